@@ -1,0 +1,6 @@
+''' <summary>
+''' Behaviour is only the designer layout.
+''' </summary>
+Public Class FrmErroMAC
+
+End Class

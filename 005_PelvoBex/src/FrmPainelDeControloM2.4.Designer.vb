@@ -1,0 +1,50 @@
+Partial Class FrmPainelDeControloM2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripDropDownButton3 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuExposicao As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnviarEmailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnviarRlatóriosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents itemConfigurarEmail2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TerminarUmRestauroToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MegaMenuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutrosDocumentosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EstadosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IMPORTAÇÃOeXPORTAÇÃOToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProdutosToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportarToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AjudaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpçõesDeManutençãoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FuncionáriosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VerUsuáriosOnlineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuRH As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents subMenuCategorias As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents subMenuFuncao As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents subMenuSubssidios As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents itemDeslocacoes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents itemSubssidios As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents subMenuTabelaIRT As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TiposDeDívidasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConcedidasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OMeuRelatórioDeVendasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DefiniçõesToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TerritórioeEEndereçosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PaísesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProvínciasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MunicípiosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CidadesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ComunasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BairrosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ManutençãoDoAplicativoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ContasBancáriasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GestãoDeAssinaturasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ServiçoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportarToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,366 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmProformaView2023
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmProformaView2023))
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.botaoEditarComentario = New System.Windows.Forms.LinkLabel()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.botaoRecarregar1 = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.botaoImprimir1 = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.Panel4 = New System.Windows.Forms.Panel()
+        Me.rodape = New System.Windows.Forms.StatusStrip()
+        Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeCodigoFactura = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabel2 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeVia = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabel6 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeModelo = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeCodigoTipoDocumento = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabel5 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.RodapeNumeroDaDuplicidade = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabel7 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapenumerodeCopias = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodape2 = New System.Windows.Forms.StatusStrip()
+        Me.ToolStripStatusLabel12 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeTamanho = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabel8 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeActividade = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabel4 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeEstouProgramando = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ReportViewer1 = New Microsoft.Reporting.WinForms.ReportViewer()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Panel3.SuspendLayout()
+        Me.Panel4.SuspendLayout()
+        Me.rodape.SuspendLayout()
+        Me.rodape2.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Panel3
+        '
+        Me.Panel3.BackColor = System.Drawing.Color.White
+        Me.Panel3.Controls.Add(Me.botaoEditarComentario)
+        Me.Panel3.Controls.Add(Me.Button1)
+        Me.Panel3.Controls.Add(Me.botaoRecarregar1)
+        Me.Panel3.Controls.Add(Me.botaoImprimir1)
+        Me.Panel3.Dock = System.Windows.Forms.DockStyle.Left
+        Me.Panel3.Location = New System.Drawing.Point(0, 0)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(101, 382)
+        Me.Panel3.TabIndex = 1
+        '
+        'botaoEditarComentario
+        '
+        Me.botaoEditarComentario.AutoSize = True
+        Me.botaoEditarComentario.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.botaoEditarComentario.Location = New System.Drawing.Point(9, 169)
+        Me.botaoEditarComentario.Name = "botaoEditarComentario"
+        Me.botaoEditarComentario.Size = New System.Drawing.Size(82, 12)
+        Me.botaoEditarComentario.TabIndex = 42
+        Me.botaoEditarComentario.TabStop = True
+        Me.botaoEditarComentario.Text = "Editar Observação"
+        '
+        'Button1
+        '
+        Me.Button1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button1.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button1.ForeColor = System.Drawing.Color.Green
+        Me.Button1.Location = New System.Drawing.Point(0, 349)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(101, 33)
+        Me.Button1.TabIndex = 41
+        Me.Button1.Text = "Tam. Pequeno"
+        Me.Button1.UseVisualStyleBackColor = True
+        Me.Button1.Visible = False
+        '
+        'botaoRecarregar1
+        '
+        Me.botaoRecarregar1.ActiveBorderThickness = 1
+        Me.botaoRecarregar1.ActiveCornerRadius = 20
+        Me.botaoRecarregar1.ActiveFillColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.botaoRecarregar1.ActiveForecolor = System.Drawing.Color.White
+        Me.botaoRecarregar1.ActiveLineColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.botaoRecarregar1.BackColor = System.Drawing.Color.White
+        Me.botaoRecarregar1.BackgroundImage = CType(resources.GetObject("botaoRecarregar1.BackgroundImage"), System.Drawing.Image)
+        Me.botaoRecarregar1.ButtonText = "Recarregar"
+        Me.botaoRecarregar1.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.botaoRecarregar1.Font = New System.Drawing.Font("Century Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.botaoRecarregar1.ForeColor = System.Drawing.Color.SeaGreen
+        Me.botaoRecarregar1.IdleBorderThickness = 1
+        Me.botaoRecarregar1.IdleCornerRadius = 20
+        Me.botaoRecarregar1.IdleFillColor = System.Drawing.Color.White
+        Me.botaoRecarregar1.IdleForecolor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.botaoRecarregar1.IdleLineColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.botaoRecarregar1.Location = New System.Drawing.Point(5, 52)
+        Me.botaoRecarregar1.Margin = New System.Windows.Forms.Padding(5)
+        Me.botaoRecarregar1.Name = "botaoRecarregar1"
+        Me.botaoRecarregar1.Size = New System.Drawing.Size(91, 38)
+        Me.botaoRecarregar1.TabIndex = 40
+        Me.botaoRecarregar1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'botaoImprimir1
+        '
+        Me.botaoImprimir1.ActiveBorderThickness = 1
+        Me.botaoImprimir1.ActiveCornerRadius = 20
+        Me.botaoImprimir1.ActiveFillColor = System.Drawing.Color.SeaGreen
+        Me.botaoImprimir1.ActiveForecolor = System.Drawing.Color.White
+        Me.botaoImprimir1.ActiveLineColor = System.Drawing.Color.SeaGreen
+        Me.botaoImprimir1.BackColor = System.Drawing.Color.White
+        Me.botaoImprimir1.BackgroundImage = CType(resources.GetObject("botaoImprimir1.BackgroundImage"), System.Drawing.Image)
+        Me.botaoImprimir1.ButtonText = "Imprimir"
+        Me.botaoImprimir1.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.botaoImprimir1.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.botaoImprimir1.ForeColor = System.Drawing.Color.SeaGreen
+        Me.botaoImprimir1.IdleBorderThickness = 1
+        Me.botaoImprimir1.IdleCornerRadius = 20
+        Me.botaoImprimir1.IdleFillColor = System.Drawing.Color.White
+        Me.botaoImprimir1.IdleForecolor = System.Drawing.Color.SeaGreen
+        Me.botaoImprimir1.IdleLineColor = System.Drawing.Color.SeaGreen
+        Me.botaoImprimir1.Location = New System.Drawing.Point(5, 6)
+        Me.botaoImprimir1.Margin = New System.Windows.Forms.Padding(5)
+        Me.botaoImprimir1.Name = "botaoImprimir1"
+        Me.botaoImprimir1.Size = New System.Drawing.Size(91, 38)
+        Me.botaoImprimir1.TabIndex = 39
+        Me.botaoImprimir1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Panel4
+        '
+        Me.Panel4.Controls.Add(Me.rodape)
+        Me.Panel4.Controls.Add(Me.rodape2)
+        Me.Panel4.Controls.Add(Me.ReportViewer1)
+        Me.Panel4.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel4.Location = New System.Drawing.Point(101, 0)
+        Me.Panel4.Name = "Panel4"
+        Me.Panel4.Size = New System.Drawing.Size(766, 382)
+        Me.Panel4.TabIndex = 2
+        '
+        'rodape
+        '
+        Me.rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.rodapeCodigoFactura, Me.ToolStripStatusLabel2, Me.rodapeVia, Me.ToolStripStatusLabel6, Me.rodapeModelo, Me.ToolStripStatusLabel3, Me.rodapeCodigoTipoDocumento, Me.ToolStripStatusLabel5, Me.RodapeNumeroDaDuplicidade, Me.ToolStripStatusLabel7, Me.rodapenumerodeCopias})
+        Me.rodape.Location = New System.Drawing.Point(0, 338)
+        Me.rodape.Name = "rodape"
+        Me.rodape.Size = New System.Drawing.Size(766, 22)
+        Me.rodape.TabIndex = 3
+        Me.rodape.Text = "StatusStrip1"
+        '
+        'ToolStripStatusLabel1
+        '
+        Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
+        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(23, 17)
+        Me.ToolStripStatusLabel1.Text = "Id: "
+        '
+        'rodapeCodigoFactura
+        '
+        Me.rodapeCodigoFactura.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rodapeCodigoFactura.Name = "rodapeCodigoFactura"
+        Me.rodapeCodigoFactura.Size = New System.Drawing.Size(28, 17)
+        Me.rodapeCodigoFactura.Text = "001"
+        '
+        'ToolStripStatusLabel2
+        '
+        Me.ToolStripStatusLabel2.Name = "ToolStripStatusLabel2"
+        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(29, 17)
+        Me.ToolStripStatusLabel2.Text = "Via: "
+        '
+        'rodapeVia
+        '
+        Me.rodapeVia.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rodapeVia.Name = "rodapeVia"
+        Me.rodapeVia.Size = New System.Drawing.Size(36, 17)
+        Me.rodapeVia.Text = "Vazio"
+        '
+        'ToolStripStatusLabel6
+        '
+        Me.ToolStripStatusLabel6.Name = "ToolStripStatusLabel6"
+        Me.ToolStripStatusLabel6.Size = New System.Drawing.Size(60, 17)
+        Me.ToolStripStatusLabel6.Text = "  Modelo: "
+        '
+        'rodapeModelo
+        '
+        Me.rodapeModelo.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rodapeModelo.ForeColor = System.Drawing.Color.Green
+        Me.rodapeModelo.Name = "rodapeModelo"
+        Me.rodapeModelo.Size = New System.Drawing.Size(34, 17)
+        Me.rodapeModelo.Text = "Vazio"
+        '
+        'ToolStripStatusLabel3
+        '
+        Me.ToolStripStatusLabel3.Name = "ToolStripStatusLabel3"
+        Me.ToolStripStatusLabel3.Size = New System.Drawing.Size(63, 17)
+        Me.ToolStripStatusLabel3.Text = "Type Doc: "
+        '
+        'rodapeCodigoTipoDocumento
+        '
+        Me.rodapeCodigoTipoDocumento.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rodapeCodigoTipoDocumento.ForeColor = System.Drawing.Color.Red
+        Me.rodapeCodigoTipoDocumento.Name = "rodapeCodigoTipoDocumento"
+        Me.rodapeCodigoTipoDocumento.Size = New System.Drawing.Size(34, 17)
+        Me.rodapeCodigoTipoDocumento.Text = "Vazio"
+        '
+        'ToolStripStatusLabel5
+        '
+        Me.ToolStripStatusLabel5.Name = "ToolStripStatusLabel5"
+        Me.ToolStripStatusLabel5.Size = New System.Drawing.Size(91, 17)
+        Me.ToolStripStatusLabel5.Text = "Nº/duplicidade:"
+        '
+        'RodapeNumeroDaDuplicidade
+        '
+        Me.RodapeNumeroDaDuplicidade.Name = "RodapeNumeroDaDuplicidade"
+        Me.RodapeNumeroDaDuplicidade.Size = New System.Drawing.Size(35, 17)
+        Me.RodapeNumeroDaDuplicidade.Text = "Vazio"
+        '
+        'ToolStripStatusLabel7
+        '
+        Me.ToolStripStatusLabel7.Name = "ToolStripStatusLabel7"
+        Me.ToolStripStatusLabel7.Size = New System.Drawing.Size(80, 17)
+        Me.ToolStripStatusLabel7.Text = "Nº de cópias: "
+        '
+        'rodapenumerodeCopias
+        '
+        Me.rodapenumerodeCopias.Name = "rodapenumerodeCopias"
+        Me.rodapenumerodeCopias.Size = New System.Drawing.Size(35, 17)
+        Me.rodapenumerodeCopias.Text = "Vazio"
+        '
+        'rodape2
+        '
+        Me.rodape2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel12, Me.rodapeTamanho, Me.ToolStripStatusLabel8, Me.rodapeActividade, Me.ToolStripStatusLabel4, Me.rodapeEstouProgramando})
+        Me.rodape2.Location = New System.Drawing.Point(0, 360)
+        Me.rodape2.Name = "rodape2"
+        Me.rodape2.Size = New System.Drawing.Size(766, 22)
+        Me.rodape2.TabIndex = 2
+        Me.rodape2.Text = "StatusStrip1"
+        '
+        'ToolStripStatusLabel12
+        '
+        Me.ToolStripStatusLabel12.Name = "ToolStripStatusLabel12"
+        Me.ToolStripStatusLabel12.Size = New System.Drawing.Size(64, 17)
+        Me.ToolStripStatusLabel12.Text = "Tamanho: "
+        '
+        'rodapeTamanho
+        '
+        Me.rodapeTamanho.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rodapeTamanho.ForeColor = System.Drawing.Color.Green
+        Me.rodapeTamanho.Name = "rodapeTamanho"
+        Me.rodapeTamanho.Size = New System.Drawing.Size(21, 17)
+        Me.rodapeTamanho.Text = "A4"
+        '
+        'ToolStripStatusLabel8
+        '
+        Me.ToolStripStatusLabel8.Name = "ToolStripStatusLabel8"
+        Me.ToolStripStatusLabel8.Size = New System.Drawing.Size(69, 17)
+        Me.ToolStripStatusLabel8.Text = "Actividade: "
+        '
+        'rodapeActividade
+        '
+        Me.rodapeActividade.Name = "rodapeActividade"
+        Me.rodapeActividade.Size = New System.Drawing.Size(22, 17)
+        Me.rodapeActividade.Text = "VD"
+        '
+        'ToolStripStatusLabel4
+        '
+        Me.ToolStripStatusLabel4.Name = "ToolStripStatusLabel4"
+        Me.ToolStripStatusLabel4.Size = New System.Drawing.Size(124, 17)
+        Me.ToolStripStatusLabel4.Text = "  Estou programando: "
+        '
+        'rodapeEstouProgramando
+        '
+        Me.rodapeEstouProgramando.ForeColor = System.Drawing.Color.Blue
+        Me.rodapeEstouProgramando.Name = "rodapeEstouProgramando"
+        Me.rodapeEstouProgramando.Size = New System.Drawing.Size(33, 17)
+        Me.rodapeEstouProgramando.Text = "False"
+        '
+        'ReportViewer1
+        '
+        Me.ReportViewer1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ReportViewer1.DocumentMapWidth = 1
+        Me.ReportViewer1.Location = New System.Drawing.Point(0, 0)
+        Me.ReportViewer1.Name = "ReportViewer1"
+        Me.ReportViewer1.Size = New System.Drawing.Size(766, 382)
+        Me.ReportViewer1.TabIndex = 0
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.Panel4)
+        Me.Panel1.Controls.Add(Me.Panel3)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel1.Location = New System.Drawing.Point(0, 0)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(867, 382)
+        Me.Panel1.TabIndex = 2
+        '
+        'FrmProformaView2023
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(867, 382)
+        Me.Controls.Add(Me.Panel1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "FrmProformaView2023"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "JALNEVAN/Factura Pró-Forma"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.Panel3.ResumeLayout(False)
+        Me.Panel3.PerformLayout()
+        Me.Panel4.ResumeLayout(False)
+        Me.Panel4.PerformLayout()
+        Me.rodape.ResumeLayout(False)
+        Me.rodape.PerformLayout()
+        Me.rodape2.ResumeLayout(False)
+        Me.rodape2.PerformLayout()
+        Me.Panel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents ReportViewer1 As Microsoft.Reporting.WinForms.ReportViewer
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents botaoImprimir1 As Bunifu.Framework.UI.BunifuThinButton2
+    Friend WithEvents botaoRecarregar1 As Bunifu.Framework.UI.BunifuThinButton2
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents rodape2 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel12 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents rodapeTamanho As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel8 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents rodapeActividade As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents botaoEditarComentario As System.Windows.Forms.LinkLabel
+    Friend WithEvents rodape As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents rodapeCodigoFactura As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents rodapeVia As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel6 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents rodapeModelo As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents rodapeCodigoTipoDocumento As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents RodapeNumeroDaDuplicidade As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel7 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents rodapenumerodeCopias As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents rodapeEstouProgramando As System.Windows.Forms.ToolStripStatusLabel
+End Class

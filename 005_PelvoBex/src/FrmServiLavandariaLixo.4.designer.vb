@@ -1,0 +1,4 @@
+Partial Class FrmServiLavandariaLixo
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Controls are built in the designer partial; inner panels ignore resizing.
+''' </summary>
+Public Class FrmViagemDetalhes
+
+End Class

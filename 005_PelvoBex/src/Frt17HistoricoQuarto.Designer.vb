@@ -1,0 +1,260 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frt17HistoricoQuarto
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frt17HistoricoQuarto))
+        Me.ReportViewer1 = New Microsoft.Reporting.WinForms.ReportViewer()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.LEGENDAnAOhArEGISTO = New System.Windows.Forms.Label()
+        Me.rodape = New System.Windows.Forms.StatusStrip()
+        Me.ToolStripStatusLabel2 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeModelo = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeCodigoQuarto = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.textoPeriodoFinal = New System.Windows.Forms.DateTimePicker()
+        Me.textoPeriodoInicial = New System.Windows.Forms.DateTimePicker()
+        Me.selectorColorir = New System.Windows.Forms.CheckBox()
+        Me.Panel4 = New System.Windows.Forms.Panel()
+        Me.botaoRecarregar = New System.Windows.Forms.Button()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.Panel1.SuspendLayout()
+        Me.Panel3.SuspendLayout()
+        Me.rodape.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'ReportViewer1
+        '
+        Me.ReportViewer1.Dock = DockStyle.Fill
+        Me.ReportViewer1.DocumentMapWidth = 1
+        Me.ReportViewer1.Location = New System.Drawing.Point(0, 0)
+        Me.ReportViewer1.Name = "ReportViewer1"
+        Me.ReportViewer1.Size = New System.Drawing.Size(560, 316)
+        Me.ReportViewer1.TabIndex = 1
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.Panel3)
+        Me.Panel1.Controls.Add(Me.Panel2)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel1.Location = New System.Drawing.Point(0, 0)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(809, 316)
+        Me.Panel1.TabIndex = 3
+        '
+        'Panel3
+        '
+        Me.Panel3.Controls.Add(Me.LEGENDAnAOhArEGISTO)
+        Me.Panel3.Controls.Add(Me.rodape)
+        Me.Panel3.Controls.Add(Me.ReportViewer1)
+        Me.Panel3.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel3.Location = New System.Drawing.Point(249, 0)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(560, 316)
+        Me.Panel3.TabIndex = 5
+        '
+        'LEGENDAnAOhArEGISTO
+        '
+        Me.LEGENDAnAOhArEGISTO.Font = New System.Drawing.Font("Century Gothic", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LEGENDAnAOhArEGISTO.ForeColor = System.Drawing.Color.Red
+        Me.LEGENDAnAOhArEGISTO.Location = New System.Drawing.Point(64, 86)
+        Me.LEGENDAnAOhArEGISTO.Name = "LEGENDAnAOhArEGISTO"
+        Me.LEGENDAnAOhArEGISTO.Size = New System.Drawing.Size(211, 95)
+        Me.LEGENDAnAOhArEGISTO.TabIndex = 2
+        Me.LEGENDAnAOhArEGISTO.Text = "NÃO HÁ REGISTOS DE ENTRADA/SAÍDAS"
+        Me.LEGENDAnAOhArEGISTO.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LEGENDAnAOhArEGISTO.Visible = False
+        '
+        'rodape
+        '
+        Me.rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel2, Me.rodapeModelo, Me.ToolStripStatusLabel1, Me.rodapeCodigoQuarto})
+        Me.rodape.Location = New System.Drawing.Point(0, 294)
+        Me.rodape.Name = "rodape"
+        Me.rodape.Size = New System.Drawing.Size(560, 22)
+        Me.rodape.TabIndex = 4
+        Me.rodape.Text = "StatusStrip1"
+        '
+        'ToolStripStatusLabel2
+        '
+        Me.ToolStripStatusLabel2.Name = "ToolStripStatusLabel2"
+        Me.ToolStripStatusLabel2.Size = New System.Drawing.Size(54, 17)
+        Me.ToolStripStatusLabel2.Text = "Modelo: "
+        '
+        'rodapeModelo
+        '
+        Me.rodapeModelo.Name = "rodapeModelo"
+        Me.rodapeModelo.Size = New System.Drawing.Size(34, 17)
+        Me.rodapeModelo.Text = "Vazio"
+        '
+        'ToolStripStatusLabel1
+        '
+        Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
+        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(50, 17)
+        Me.ToolStripStatusLabel1.Text = "Quarto: "
+        '
+        'rodapeCodigoQuarto
+        '
+        Me.rodapeCodigoQuarto.Name = "rodapeCodigoQuarto"
+        Me.rodapeCodigoQuarto.Size = New System.Drawing.Size(34, 17)
+        Me.rodapeCodigoQuarto.Text = "Vazio"
+        '
+        'Panel2
+        '
+        Me.Panel2.BackColor = System.Drawing.Color.White
+        Me.Panel2.Controls.Add(Me.Label1)
+        Me.Panel2.Controls.Add(Me.textoPeriodoFinal)
+        Me.Panel2.Controls.Add(Me.textoPeriodoInicial)
+        Me.Panel2.Controls.Add(Me.selectorColorir)
+        Me.Panel2.Controls.Add(Me.Panel4)
+        Me.Panel2.Controls.Add(Me.botaoRecarregar)
+        Me.Panel2.Controls.Add(Me.Label4)
+        Me.Panel2.Dock = System.Windows.Forms.DockStyle.Left
+        Me.Panel2.Location = New System.Drawing.Point(0, 0)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(249, 316)
+        Me.Panel2.TabIndex = 4
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.White
+        Me.Label1.Font = New System.Drawing.Font("Century Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(6, 60)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(135, 21)
+        Me.Label1.TabIndex = 214
+        Me.Label1.Text = "Periodo final:"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Label1.Visible = False
+        '
+        'textoPeriodoFinal
+        '
+        Me.textoPeriodoFinal.Font = New System.Drawing.Font("Century Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.textoPeriodoFinal.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.textoPeriodoFinal.Location = New System.Drawing.Point(6, 86)
+        Me.textoPeriodoFinal.Name = "textoPeriodoFinal"
+        Me.textoPeriodoFinal.Size = New System.Drawing.Size(135, 27)
+        Me.textoPeriodoFinal.TabIndex = 213
+        '
+        'textoPeriodoInicial
+        '
+        Me.textoPeriodoInicial.Font = New System.Drawing.Font("Century Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.textoPeriodoInicial.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.textoPeriodoInicial.Location = New System.Drawing.Point(6, 30)
+        Me.textoPeriodoInicial.Name = "textoPeriodoInicial"
+        Me.textoPeriodoInicial.Size = New System.Drawing.Size(135, 27)
+        Me.textoPeriodoInicial.TabIndex = 212
+        '
+        'selectorColorir
+        '
+        Me.selectorColorir.AutoSize = True
+        Me.selectorColorir.Checked = True
+        Me.selectorColorir.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.selectorColorir.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.selectorColorir.Location = New System.Drawing.Point(6, 179)
+        Me.selectorColorir.Name = "selectorColorir"
+        Me.selectorColorir.Size = New System.Drawing.Size(135, 20)
+        Me.selectorColorir.TabIndex = 211
+        Me.selectorColorir.Text = "O mundo é colorido"
+        Me.selectorColorir.UseVisualStyleBackColor = True
+        '
+        'Panel4
+        '
+        Me.Panel4.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Panel4.Location = New System.Drawing.Point(0, 265)
+        Me.Panel4.Name = "Panel4"
+        Me.Panel4.Size = New System.Drawing.Size(249, 51)
+        Me.Panel4.TabIndex = 209
+        '
+        'botaoRecarregar
+        '
+        Me.botaoRecarregar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.botaoRecarregar.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.botaoRecarregar.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.botaoRecarregar.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.botaoRecarregar.Font = New System.Drawing.Font("Century Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.botaoRecarregar.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.botaoRecarregar.Image = CType(resources.GetObject("botaoRecarregar.Image"), System.Drawing.Image)
+        Me.botaoRecarregar.Location = New System.Drawing.Point(6, 131)
+        Me.botaoRecarregar.Name = "botaoRecarregar"
+        Me.botaoRecarregar.Size = New System.Drawing.Size(135, 32)
+        Me.botaoRecarregar.TabIndex = 208
+        Me.botaoRecarregar.Text = "Actualizar"
+        Me.botaoRecarregar.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.botaoRecarregar.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.botaoRecarregar.UseVisualStyleBackColor = True
+        '
+        'Label4
+        '
+        Me.Label4.BackColor = System.Drawing.Color.White
+        Me.Label4.Font = New System.Drawing.Font("Century Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.Location = New System.Drawing.Point(2, 6)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(139, 21)
+        Me.Label4.TabIndex = 203
+        Me.Label4.Text = "Periodo inical:"
+        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Label4.Visible = False
+        '
+        'Frt17HistoricoQuarto
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(809, 316)
+        Me.Controls.Add(Me.Panel1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "Frt17HistoricoQuarto"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "SIGE/Histórico de Ocupação do Quarto"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel3.ResumeLayout(False)
+        Me.Panel3.PerformLayout()
+        Me.rodape.ResumeLayout(False)
+        Me.rodape.PerformLayout()
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents ReportViewer1 As Microsoft.Reporting.WinForms.ReportViewer
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents LEGENDAnAOhArEGISTO As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents rodape As System.Windows.Forms.StatusStrip
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents botaoRecarregar As System.Windows.Forms.Button
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents rodapeModelo As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents selectorColorir As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents rodapeCodigoQuarto As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents textoPeriodoFinal As System.Windows.Forms.DateTimePicker
+    Friend WithEvents textoPeriodoInicial As System.Windows.Forms.DateTimePicker
+End Class

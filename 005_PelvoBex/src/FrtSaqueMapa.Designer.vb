@@ -1,0 +1,200 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrtSaqueMapa
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrtSaqueMapa))
+        Me.ReportViewer1 = New Microsoft.Reporting.WinForms.ReportViewer()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.LEGENDAnAOhArEGISTO = New System.Windows.Forms.Label()
+        Me.rodape = New System.Windows.Forms.StatusStrip()
+        Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeCodigoSaque = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.textoDataFim = New System.Windows.Forms.DateTimePicker()
+        Me.textoDataInicio = New System.Windows.Forms.DateTimePicker()
+        Me.Panel4 = New System.Windows.Forms.Panel()
+        Me.botaoRecarregar = New System.Windows.Forms.Button()
+        Me.Panel1.SuspendLayout()
+        Me.Panel3.SuspendLayout()
+        Me.rodape.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'ReportViewer1
+        '
+        Me.ReportViewer1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ReportViewer1.DocumentMapWidth = 1
+        Me.ReportViewer1.Location = New System.Drawing.Point(0, 0)
+        Me.ReportViewer1.Name = "ReportViewer1"
+        Me.ReportViewer1.Size = New System.Drawing.Size(689, 316)
+        Me.ReportViewer1.TabIndex = 1
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.Panel3)
+        Me.Panel1.Controls.Add(Me.Panel2)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel1.Location = New System.Drawing.Point(0, 0)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(809, 316)
+        Me.Panel1.TabIndex = 3
+        '
+        'Panel3
+        '
+        Me.Panel3.Controls.Add(Me.LEGENDAnAOhArEGISTO)
+        Me.Panel3.Controls.Add(Me.rodape)
+        Me.Panel3.Controls.Add(Me.ReportViewer1)
+        Me.Panel3.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel3.Location = New System.Drawing.Point(120, 0)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(689, 316)
+        Me.Panel3.TabIndex = 5
+        '
+        'LEGENDAnAOhArEGISTO
+        '
+        Me.LEGENDAnAOhArEGISTO.Font = New System.Drawing.Font("Century Gothic", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LEGENDAnAOhArEGISTO.ForeColor = System.Drawing.Color.Red
+        Me.LEGENDAnAOhArEGISTO.Location = New System.Drawing.Point(46, 63)
+        Me.LEGENDAnAOhArEGISTO.Name = "LEGENDAnAOhArEGISTO"
+        Me.LEGENDAnAOhArEGISTO.Size = New System.Drawing.Size(587, 179)
+        Me.LEGENDAnAOhArEGISTO.TabIndex = 2
+        Me.LEGENDAnAOhArEGISTO.Text = "NÃO HÁ REGISTOS DE ENTRADA/SAÍDAS"
+        Me.LEGENDAnAOhArEGISTO.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LEGENDAnAOhArEGISTO.Visible = False
+        '
+        'rodape
+        '
+        Me.rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.rodapeCodigoSaque})
+        Me.rodape.Location = New System.Drawing.Point(0, 294)
+        Me.rodape.Name = "rodape"
+        Me.rodape.Size = New System.Drawing.Size(689, 22)
+        Me.rodape.TabIndex = 4
+        Me.rodape.Text = "StatusStrip1"
+        '
+        'ToolStripStatusLabel1
+        '
+        Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
+        Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(23, 17)
+        Me.ToolStripStatusLabel1.Text = "Id: "
+        '
+        'rodapeCodigoSaque
+        '
+        Me.rodapeCodigoSaque.Name = "rodapeCodigoSaque"
+        Me.rodapeCodigoSaque.Size = New System.Drawing.Size(13, 17)
+        Me.rodapeCodigoSaque.Text = "0"
+        '
+        'Panel2
+        '
+        Me.Panel2.BackColor = System.Drawing.Color.White
+        Me.Panel2.Controls.Add(Me.textoDataFim)
+        Me.Panel2.Controls.Add(Me.textoDataInicio)
+        Me.Panel2.Controls.Add(Me.Panel4)
+        Me.Panel2.Controls.Add(Me.botaoRecarregar)
+        Me.Panel2.Dock = System.Windows.Forms.DockStyle.Left
+        Me.Panel2.Location = New System.Drawing.Point(0, 0)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(120, 316)
+        Me.Panel2.TabIndex = 4
+        '
+        'textoDataFim
+        '
+        Me.textoDataFim.CalendarFont = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.textoDataFim.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.textoDataFim.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.textoDataFim.Location = New System.Drawing.Point(6, 38)
+        Me.textoDataFim.Name = "textoDataFim"
+        Me.textoDataFim.Size = New System.Drawing.Size(106, 23)
+        Me.textoDataFim.TabIndex = 211
+        '
+        'textoDataInicio
+        '
+        Me.textoDataInicio.CalendarFont = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.textoDataInicio.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.textoDataInicio.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.textoDataInicio.Location = New System.Drawing.Point(6, 9)
+        Me.textoDataInicio.Name = "textoDataInicio"
+        Me.textoDataInicio.Size = New System.Drawing.Size(106, 23)
+        Me.textoDataInicio.TabIndex = 210
+        '
+        'Panel4
+        '
+        Me.Panel4.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Panel4.Location = New System.Drawing.Point(0, 265)
+        Me.Panel4.Name = "Panel4"
+        Me.Panel4.Size = New System.Drawing.Size(120, 51)
+        Me.Panel4.TabIndex = 209
+        '
+        'botaoRecarregar
+        '
+        Me.botaoRecarregar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.botaoRecarregar.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.botaoRecarregar.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.botaoRecarregar.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.botaoRecarregar.Font = New System.Drawing.Font("Century Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.botaoRecarregar.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.botaoRecarregar.Image = CType(resources.GetObject("botaoRecarregar.Image"), System.Drawing.Image)
+        Me.botaoRecarregar.Location = New System.Drawing.Point(6, 68)
+        Me.botaoRecarregar.Name = "botaoRecarregar"
+        Me.botaoRecarregar.Size = New System.Drawing.Size(106, 32)
+        Me.botaoRecarregar.TabIndex = 208
+        Me.botaoRecarregar.Text = "Actualizar"
+        Me.botaoRecarregar.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.botaoRecarregar.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.botaoRecarregar.UseVisualStyleBackColor = True
+        '
+        'FrtSaqueMapa
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(809, 316)
+        Me.Controls.Add(Me.Panel1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "FrtSaqueMapa"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "FOLHA DE CAIXA"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel3.ResumeLayout(False)
+        Me.Panel3.PerformLayout()
+        Me.rodape.ResumeLayout(False)
+        Me.rodape.PerformLayout()
+        Me.Panel2.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents ReportViewer1 As Microsoft.Reporting.WinForms.ReportViewer
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents LEGENDAnAOhArEGISTO As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents rodape As System.Windows.Forms.StatusStrip
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents botaoRecarregar As System.Windows.Forms.Button
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents rodapeCodigoSaque As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents textoDataFim As System.Windows.Forms.DateTimePicker
+    Friend WithEvents textoDataInicio As System.Windows.Forms.DateTimePicker
+
+End Class

@@ -1,0 +1,88 @@
+Imports PelvoBex.NAVEGANDO
+Imports PelvoBex.REGISTO_TEMPORARIO
+
+Partial Public Class Fz02MenuProdutos
+    Inherits System.Windows.Forms.UserControl
+
+    Private Sub Fz02MenuProduto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The status footer is shown only in test mode.
+        rodape.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+
+        PREPARAR_VISIBILIDADE_DOS_BOTOES1()
+
+        ' Columns are set up before any rows are loaded, so outside test mode the grid never shows
+        ' the debug columns.
+        CONTROLAR_COLUNAS_DA_TABELA()
+        Dim AQUI_NO_PRODUTO = NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_Nivel_de_categorias
+        ' With this setting on, column widths fit only the visible cells rather than the whole
+        ' table.
+        If NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda Then tabelaProdutos.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells
+
+        CARREGAR_CATGORIAS()
+
+        CARREGAR_TABELA_GERAL12_RESUMIDO("", "")
+    End Sub
+
+    Private Sub QUANDO_SELECCIONAR_UM_PRODUTO()
+
+        ' Zero or several selected rows both disable the product actions, so each action can
+        ' assume a single selected row.
+        If tabelaProdutos.SelectedRows.Count = 1 Then
+            ' Column 10 is read as the promotion flag, and the menu text follows it. Column 10 is
+            ' hidden outside test mode, but a hidden column still holds its values, so this read
+            ' works either way.
+            Dim EM_PROMOCAO = CType(tabelaProdutos.SelectedRows(0).Cells(10).Value, Boolean)
+            If EM_PROMOCAO Then
+                botaoPromocao.Text = "Terminar promoção"
+            Else
+                botaoPromocao.Text = "Colocar em promoção"
+            End If
+            ACTIVAR_OU_DESACTIVAR_BOTOES(True)
+        Else
+            ACTIVAR_OU_DESACTIVAR_BOTOES(False)
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' One switch turns every per-product action on or off, so a new per-product button or menu
+    ''' item should be added here.
+    ''' </summary>
+    Private Sub ACTIVAR_OU_DESACTIVAR_BOTOES(ByVal mOSTRAR50 As Boolean)
+        botaoEditar.Enabled = mOSTRAR50
+        botaoExcluir.Enabled = mOSTRAR50
+        botaoDesactivar1.Enabled = mOSTRAR50
+        botaoAdicionar.Enabled = mOSTRAR50
+        botaoFicha.Enabled = mOSTRAR50
+
+        botaoEditarProduto.Enabled = mOSTRAR50
+        ExcluirDefinitivamenteToolStripMenuItem.Enabled = mOSTRAR50
+
+        opcaoAdicionar.Enabled = mOSTRAR50
+        opcaoFicha.Enabled = mOSTRAR50
+
+        botaoExcluirIten.Enabled = mOSTRAR50
+        itemBaixaDeEstoque.Enabled = mOSTRAR50
+
+        botaoPromocao.Enabled = mOSTRAR50
+        botaoEstadoDeVencimento.Enabled = mOSTRAR50
+
+    End Sub
+
+    Private Sub PREPARAR_VISIBILIDADE_DOS_BOTOES1()
+
+    End Sub
+
+    Private Sub CONTROLAR_COLUNAS_DA_TABELA()
+        ' Columns are hidden by position, so adding or reordering grid columns changes which ones
+        ' these lines hide. Column 10 must stay the promotion flag read when a product is
+        ' selected.
+        If NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste = False Then
+            tabelaProdutos.Columns(1).Visible = False
+            tabelaProdutos.Columns(10).Visible = False
+
+        End If
+
+    End Sub
+
+End Class

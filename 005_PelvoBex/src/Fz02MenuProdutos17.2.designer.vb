@@ -1,0 +1,55 @@
+Partial Class Fz02MenuProdutos17
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents tabelaProdutos As Bunifu.Framework.UI.BunifuCustomDataGrid
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents botaoFicha As System.Windows.Forms.Button
+    Friend WithEvents botaoAdicionar As System.Windows.Forms.Button
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents opcaoAdicionar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents opcaoRecarregar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents opcaoFicha As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents botaoEditar As System.Windows.Forms.Button
+    Friend WithEvents botaoExcluir As System.Windows.Forms.Button
+    Friend WithEvents botaoNovo As System.Windows.Forms.Button
+    Friend WithEvents botaoAddNovo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents botaoEditarProduto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents botaoExcluirIten As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImageListForBotoes As System.Windows.Forms.ImageList
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents contentorRodapeDireito As System.Windows.Forms.Panel
+    Friend WithEvents comboOrdenacaoGeral As System.Windows.Forms.ComboBox
+    Friend WithEvents selectorOrdenacaoGeralDecrescente As System.Windows.Forms.RadioButton
+    Friend WithEvents selectorOrdenacaoGeralCrescente As System.Windows.Forms.RadioButton
+    Friend WithEvents grupoFiltro As System.Windows.Forms.GroupBox
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents paginaPorCategoria As System.Windows.Forms.TabPage
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents comboMicroCategoria As System.Windows.Forms.ComboBox
+    Friend WithEvents paginaPorNome As System.Windows.Forms.TabPage
+    Friend WithEvents selectorOrdemNomeDecrescente As System.Windows.Forms.RadioButton
+    Friend WithEvents selectorOrdemNomeCrescente As System.Windows.Forms.RadioButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents textoPrsquisaPorNome As System.Windows.Forms.RichTextBox
+    Friend WithEvents paginaPorPreco As System.Windows.Forms.TabPage
+    Friend WithEvents selectorPorPrecoDecrescente As System.Windows.Forms.RadioButton
+    Friend WithEvents selectorPorPrecoCrescente As System.Windows.Forms.RadioButton
+    Friend WithEvents textoPrecoMaximo As System.Windows.Forms.TextBox
+    Friend WithEvents textoPrecoMinimo As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents paginaPorData As System.Windows.Forms.TabPage
+    Friend WithEvents selectorPorDataDecrescente As System.Windows.Forms.RadioButton
+    Friend WithEvents selectorPorDataCrescente As System.Windows.Forms.RadioButton
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents textoDataFim As System.Windows.Forms.DateTimePicker
+    Friend WithEvents textoDataInicio As System.Windows.Forms.DateTimePicker
+    Friend WithEvents paginaPorPromocao As System.Windows.Forms.TabPage
+    Friend WithEvents selectorPorPromocaoNao As System.Windows.Forms.RadioButton
+    Friend WithEvents selectorPorPromocaoSim As System.Windows.Forms.RadioButton
+End Class

@@ -1,0 +1,7 @@
+''' <summary>
+''' This class declares no members.
+''' </summary>
+Public Class SaftExecutando
+
+
+End Class

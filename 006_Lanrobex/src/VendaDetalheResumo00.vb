@@ -1,0 +1,25 @@
+''' <summary>
+''' Per-line figures of a sale. The class only stores values and computes none of them, so whoever
+''' fills it must keep the totals consistent with the unit prices and quantity.
+''' </summary>
+Public Class VendaDetalheResumo00
+
+    Public Property Codigo_Item As String
+    Public Property Nome_Prod As String
+    Public Property CodigoProduto As String
+    Public Property Preco_Unitario_Com_imposto As Double
+    Public Property Preco_Unitario_descontado_sem_IVA As Double
+    Public Property Preco_Unitario_nao_descontado_sem_IVA As Double
+
+    Public Property Qtd As Double
+    Public Property Imposto_Unitario As Double
+    Public Property Imposto_total As Double
+    Public Property Total_com_imposto As Double
+    Public Property Total_descontado_sem_imposto As Double
+    Public Property Total_nao_descontado_sem_imposto As Double
+    Public Property Desconto_comercial As Double
+    Public Property Desconto_Financeiro As Double
+    Public Property ValorAdiantado As Double
+    Public Property DataRegisto As Date
+
+End Class
