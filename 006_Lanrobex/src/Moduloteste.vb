@@ -1,6 +1,6 @@
 Module Moduloteste
     Public Pasta_Servidora_padrao As String = "C:\Wimdows/System32"
-    Public Pasta_Servidora_Aqui As String = "C:\Wimdows\System32"
+    Public Pasta_Servidora_Aqui As String = Application.StartupPath()
     Public Pasta_Servidora_padrao_So_a_Raiz As String = "C:\Wimdows"
     ''' <summary>
     ''' Criar_stringde_conexao_Local opens MenataSystem.accdb, not this file name.

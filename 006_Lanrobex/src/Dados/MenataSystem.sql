@@ -1,0 +1,85 @@
+-- MenataSystem.accdb: the program's own settings, beside the program (006's Aplicacao and ModuloAplicacao).
+-- The build turns this file into the SQLite file with `sqlite3 FILE < this file` (Databases.targets).
+-- Tables and columns are those the code's SQL names on this connection; dates are DATETIME
+-- ('yyyy-MM-dd HH:mm:ss' text), yes/no columns BOOLEAN (0/1), text compared without case.
+
+CREATE TABLE tb00Pakages (
+  CodigoDoModulo TEXT COLLATE NOCASE,
+  CodigoPacote TEXT COLLATE NOCASE,
+  DataInstalacao TEXT COLLATE NOCASE,
+  DataRegisto TEXT COLLATE NOCASE,
+  DataUltimaActualizacao TEXT COLLATE NOCASE,
+  EmUso DOUBLE,
+  EstadoDeActividade TEXT COLLATE NOCASE,
+  Licenciado TEXT COLLATE NOCASE,
+  NomeDoComputador TEXT COLLATE NOCASE,
+  NomeDoModulo TEXT COLLATE NOCASE,
+  NomePacote TEXT COLLATE NOCASE,
+  NumeroOrdem TEXT COLLATE NOCASE,
+  OrdemDeEmpacotamento TEXT COLLATE NOCASE,
+  Serial TEXT COLLATE NOCASE,
+  TipoPacote TEXT COLLATE NOCASE
+);
+CREATE TABLE tb00Registos (
+  CodigoDoModulo TEXT COLLATE NOCASE,
+  DataInstalacao DATETIME,
+  DataRegisto DATETIME,
+  DataUltimaActualizacao DATETIME,
+  EstadoDeActividade BOOLEAN,
+  LastKeyTime TEXT COLLATE NOCASE,
+  NomeDoComputador TEXT COLLATE NOCASE,
+  NomeDoModulo TEXT COLLATE NOCASE,
+  ParceiroKey TEXT COLLATE NOCASE,
+  Serial TEXT COLLATE NOCASE
+);
+CREATE TABLE TbModelos (
+  CodigoTamanho TEXT COLLATE NOCASE,
+  CodigoTipoDocumento TEXT COLLATE NOCASE,
+  CodigoModelo TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Apelido TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  Ordem TEXT COLLATE NOCASE
+);
+CREATE TABLE TbTamanhos (
+  CodigoTamanho TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Apelido TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  CodigoTipoDocumento TEXT COLLATE NOCASE
+);
+CREATE TABLE TbTiposDocumentos (
+  CodigoTipoDocumento TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Apelido TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Excluido BOOLEAN
+);
+CREATE TABLE VariaveisDeSistema (
+  Nome TEXT COLLATE NOCASE,
+  Valor TEXT COLLATE NOCASE
+);
+CREATE TABLE VeriaveisDoMomento (
+  DoubleDoMomento DOUBLE
+);
+
+-- First-run rows: what the start path and the jobs read before a user can enter it.
+-- PrimeiraVez: "Não" is what the code's upgrade window leaves after an install (F000021_UPGRADE), so the
+-- start goes to the login. Servidor "Aqui": the program's own folder (jalnevan under Dados/Bancos/ there).
+-- MyNsabi / MyNsabiYeto: the RSA key pair (private / public, .NET XML) the start checks with
+-- VERIFICAR_PARIDADE_DAS_CHAVES; one pair made for this install.
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('PrimeiraVez', 'Não');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('Servidor', 'Aqui');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('ServidorRegistrations', '');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('Package', 'ALL');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('FotoAmbiente', 'Vazio');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('CodigoDoMomento', '0');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('RestauroPorOrganizar', 'Não');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('BacUpEmCurso', 'Não');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('IamProgramingNow', 'Não');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('Versao', '');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('MyNsabi', '<RSAKeyValue><Modulus>ooW2tWA/dShJRmhj9nFYHnpJ+kQisdPTeCrmdn5FcPTakYVIcwhui1T7DgOHbtCEH7FBZXBVmqr6sC9txpOYJY63oaoLJVC7PFpy0vdSXZrQ2wMWc3U4bVEFX605k8AU7SZ7/QlIfSWHa+EvRnoMk1qWLqpbTrGE+pi6aXZLrSc=</Modulus><Exponent>AQAB</Exponent><P>1NkNBo7s/lzFWx1YY3ns4GJrl5gD/GCVsp2PrYcr/65I/0JCIAKp6k/bevwzoxlOHosKQ1BfhidG0DO0ybzMdQ==</P><Q>w3i7rhEnjCVLR0la55pcmcRT0npe/P9WvfwQIiCU9vof1VjxeJ/24ccVXDadzxVMkU8pRyWgxHbgebhvIttPqw==</Q><DP>OIzCTS/D/4CeXqrZRPSr3qHHfCtDQ9ZVb3M1LSFwqyme81KjRuXuRvaYlYBUJ80dWDgQrfm4p2fgBIj4S3EB0Q==</DP><DQ>EVBnZ2KzmxFOmrDfsXYVz7T5K8KVGVnQqCFkmHFEYKAFI9OuB947cwI8XR+lWMttLc3SPTATDnPtLDru9Spx4w==</DQ><InverseQ>eIyo+XNEMwdb50JxDF22fBcYcvcRi8/ERUnUJFJ5FhckvbO4GQ/xDqPIgPHb1r9QubSpG0AplTBKGUfg7f+tbw==</InverseQ><D>dGHSlBIHf0tJJc1NgEZsdu7VmQ0/1x48ujnmbYZBDgGZn0nVtuKb3tUNL1zhmD5jzxotHYoTEz5LZO2h6+j3sxEYoAQnFo0Mlb0nmWrLzbgSeM7btT4qrSeIoY32hf7N4feMRFSRwbiers1Y5ymqEA+bq9qMZ9eShlFRr0RLvZk=</D></RSAKeyValue>');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('MyNsabiYeto', '<RSAKeyValue><Modulus>ooW2tWA/dShJRmhj9nFYHnpJ+kQisdPTeCrmdn5FcPTakYVIcwhui1T7DgOHbtCEH7FBZXBVmqr6sC9txpOYJY63oaoLJVC7PFpy0vdSXZrQ2wMWc3U4bVEFX605k8AU7SZ7/QlIfSWHa+EvRnoMk1qWLqpbTrGE+pi6aXZLrSc=</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>');
+INSERT INTO VeriaveisDoMomento (DoubleDoMomento) VALUES (0);
