@@ -68,4 +68,14 @@ Public Class DatabasesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub OsDadosTemOAdministradorEOsModulosDemo()
+        Dim Banco As String = Pasta & "/Dados/Bancos/jalnevan.accdb"
+        ' Instalacao0.ESVAZIAR_TABELAS_PADRAO resets exactly this user; Rapido counts registered modules.
+        Assert.Equal(1L, Consultar(Banco, "SELECT COUNT(*) FROM Tb00Utilizadores WHERE NomeDeUsuario = 'admin' AND PalavraPasse = 'admin'")(0)(0))
+        Assert.Equal(0L, Consultar(Banco, "SELECT COUNT(Serial) FROM tb00Registos WHERE Serial <> 'Demo'")(0)(0))
+        ' Text compares without case, as in Access.
+        Assert.Equal(1L, Consultar(Banco, "SELECT COUNT(*) FROM Tb00Utilizadores WHERE NomeDeUsuario = ?", "ADMIN")(0)(0))
+    End Sub
+
 End Class

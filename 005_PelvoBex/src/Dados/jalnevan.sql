@@ -26,6 +26,9 @@ CREATE TABLE Empresa (
   SenhaDoAdmin TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE
 );
+CREATE TABLE Hospedaria_CategoriaQuartos (
+  Numeracao INTEGER
+);
 CREATE TABLE Hospedaria_Hospedes (
   BI TEXT COLLATE NOCASE,
   CodigoCategoriaHospede TEXT COLLATE NOCASE,
@@ -105,14 +108,14 @@ CREATE TABLE Tb00DireitosDaCategoria (
   Excluido BOOLEAN
 );
 CREATE TABLE tb00EstaticaProdutosAmostra (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoProduto TEXT COLLATE NOCASE,
   NomeProduto TEXT COLLATE NOCASE,
   DescricaoProduto TEXT COLLATE NOCASE,
   Excluido BOOLEAN
 );
 CREATE TABLE tb00EstaticaValores (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoValor TEXT COLLATE NOCASE,
   NomeValor TEXT COLLATE NOCASE,
   Descricao TEXT COLLATE NOCASE,
@@ -247,7 +250,7 @@ CREATE TABLE tb011DetalheServicosRealizados (
   NomeDoImposto TEXT COLLATE NOCASE,
   NomeUnidadeProduto TEXT COLLATE NOCASE,
   PrecoUnitario DOUBLE,
-  Quantidade DOUBLE,
+  Quantidade INTEGER,
   TaxaDoDesconto DOUBLE,
   TaxaDoImpostoDeConsumo DOUBLE,
   TaxaRetencao DOUBLE,
@@ -282,7 +285,7 @@ CREATE TABLE tb011DetalheServicosRealizadosProF (
   ValorDesconto DOUBLE
 );
 CREATE TABLE tb011MateriaisPS (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoMaterialDePS TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
@@ -293,7 +296,7 @@ CREATE TABLE tb011MateriaisPS (
   EstoqueActual DOUBLE
 );
 CREATE TABLE tb011Servicos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaServico TEXT COLLATE NOCASE,
   CodigoServico TEXT COLLATE NOCASE,
   CodigoDeBarras TEXT COLLATE NOCASE,
@@ -620,7 +623,7 @@ CREATE TABLE tb01Fornecedores (
   DataRegisto DATETIME
 );
 CREATE TABLE tb01MovimentosDoCliente (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoMovimento TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
   TipoEntidade TEXT COLLATE NOCASE,
@@ -643,7 +646,7 @@ CREATE TABLE tb01MovimentosDoCliente (
   MotivoDaAnulacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01RelacionamentosCliente (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoRelacionamento TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
   TipoDeContacto TEXT COLLATE NOCASE,
@@ -732,7 +735,7 @@ CREATE TABLE tb02Candidatos (
   Excluido BOOLEAN
 );
 CREATE TABLE tb02CategoriaDeslocacoes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaDeslocacao TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
@@ -740,7 +743,7 @@ CREATE TABLE tb02CategoriaDeslocacoes (
   Excluido BOOLEAN
 );
 CREATE TABLE tb02CategoriaFuncionario (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaFuncionario TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   TempoMinimoExperiencia INTEGER,
@@ -764,17 +767,17 @@ CREATE TABLE tb02CategoriaFuncionario (
   SalarioHoraEscalao DOUBLE
 );
 CREATE TABLE tb02CategoriasDeIntervalo (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaIntervalo TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  TempoMinimo DOUBLE,
-  TempoMaximo DOUBLE,
-  EhDescontavel DOUBLE,
-  Excluido BOOLEAN,
-  EhPadrao BOOLEAN
+  TempoMinimo INTEGER,
+  TempoMaximo INTEGER,
+  EhDescontavel BOOLEAN,
+  Excluido INTEGER,
+  EhPadrao INTEGER
 );
 CREATE TABLE tb02CategoriasDeSubssidio (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaSubssidio TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Impostavel TEXT COLLATE NOCASE,
@@ -794,7 +797,7 @@ CREATE TABLE tb02Departamentos (
   Tempo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb02Deslocacoes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoFuncionario TEXT COLLATE NOCASE,
   CodigoDeslocacao TEXT COLLATE NOCASE,
   DataTrabalho DATETIME,
@@ -806,7 +809,7 @@ CREATE TABLE tb02Deslocacoes (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb02DocumentosRhEmitidos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoDocumentoRH TEXT COLLATE NOCASE,
   CodigoFuncionario TEXT COLLATE NOCASE,
   CodigoTipoDocumentoRH TEXT COLLATE NOCASE,
@@ -819,7 +822,7 @@ CREATE TABLE tb02DocumentosRhEmitidos (
   SubssidioMensalDaFuncao DOUBLE
 );
 CREATE TABLE tb02Ferias (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoFeria TEXT COLLATE NOCASE,
   CodigoFuncionario TEXT COLLATE NOCASE,
   DataInicio DATETIME,
@@ -890,7 +893,7 @@ CREATE TABLE tb02HorasExtras (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb02IntervalosDoFuncionario (
-  AbriuIntervalo TEXT COLLATE NOCASE,
+  AbriuIntervalo BOOLEAN,
   CodigoCategoriaIntervalo TEXT COLLATE NOCASE,
   CodigoFuncionario TEXT COLLATE NOCASE,
   CodigoIntervaloDoFuncionario TEXT COLLATE NOCASE,
@@ -900,12 +903,13 @@ CREATE TABLE tb02IntervalosDoFuncionario (
   DataRegisto DATETIME,
   DescricaoFinal TEXT COLLATE NOCASE,
   DescricaoInicial TEXT COLLATE NOCASE,
-  EhDescontavel TEXT COLLATE NOCASE,
+  EhDescontavel BOOLEAN,
   Excluido BOOLEAN,
-  FechouIntervalo TEXT COLLATE NOCASE,
-  TempoDecorrido TEXT COLLATE NOCASE,
-  TempoMaximo TEXT COLLATE NOCASE,
-  TempoMinimo TEXT COLLATE NOCASE
+  FechouIntervalo BOOLEAN,
+  Numeracao INTEGER,
+  TempoDecorrido INTEGER,
+  TempoMaximo INTEGER,
+  TempoMinimo INTEGER
 );
 CREATE TABLE tb02MembrosDaFolhaSalarial (
   Numeracao DOUBLE,
@@ -958,7 +962,7 @@ CREATE TABLE tb02PaginaLivroDePontos (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb02ProcessamentoDeSalarios (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoProcessamentoSalarialBruto TEXT COLLATE NOCASE,
   AnoEconomico INTEGER,
   Mes INTEGER,
@@ -971,7 +975,7 @@ CREATE TABLE tb02ProcessamentoDeSalarios (
   FoiAnulado BOOLEAN
 );
 CREATE TABLE tb02ProcessamentoSalarial (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoProcSalarial TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
   Username TEXT COLLATE NOCASE,
@@ -1000,7 +1004,7 @@ CREATE TABLE tb02ProcessamentoSalarialBruto (
   Mes DOUBLE
 );
 CREATE TABLE tb02ProcessamentoSalarialPessoal (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoProcessamentoSalarialBruto TEXT COLLATE NOCASE,
   CodigoProcessamentoSalarialPessoal TEXT COLLATE NOCASE,
   CodigoFuncionario TEXT COLLATE NOCASE,
@@ -1033,7 +1037,7 @@ CREATE TABLE tb03CategoriaProdutos (
   CodigoSuperCategoriaProduto TEXT COLLATE NOCASE
 );
 CREATE TABLE tb03ContraVendasMercadoria (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoContraVenda TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
@@ -1061,7 +1065,7 @@ CREATE TABLE tb03ContraVendasMercadoria (
   LancadaNaTesouraria DOUBLE,
   LancadaNaContabilidade DOUBLE,
   CodigoEncomenda TEXT COLLATE NOCASE,
-  ValorAdiantado TEXT COLLATE NOCASE,
+  ValorAdiantado DOUBLE,
   DataDaUltimaModificacao DATETIME,
   MotivoDaAlteracaoDoEstado TEXT COLLATE NOCASE,
   UsernameDoModificador TEXT COLLATE NOCASE,
@@ -1122,16 +1126,16 @@ CREATE TABLE tb03DetalheContraVendaMercadorias (
   TaxaDoDesconto DOUBLE
 );
 CREATE TABLE tb03DetalheEncomendas (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoItemEncomenda TEXT COLLATE NOCASE,
   CodigoEncomenda TEXT COLLATE NOCASE,
   CodigoProduto TEXT COLLATE NOCASE,
   PrecoUnitario DOUBLE,
-  Quantidade DOUBLE,
+  Quantidade INTEGER,
   CMV DOUBLE,
   ImpostoDeConsumo DOUBLE,
   QuantidadeEfectivada DOUBLE,
-  TaxaDoImpostoDeConsumo INTEGER,
+  TaxaDoImpostoDeConsumo DOUBLE,
   DataRegistoDiario DATETIME,
   CodigoCategoriaImposto TEXT COLLATE NOCASE,
   CodigoDoImposto TEXT COLLATE NOCASE,
@@ -1158,7 +1162,7 @@ CREATE TABLE tb03DetalheLoteadoDoItemDeEncomenda (
 CREATE TABLE tb03DetalheLoteadoDoItemDeVenda (
   CodigoItemVenda TEXT COLLATE NOCASE,
   CodigoLote TEXT COLLATE NOCASE,
-  Quantidade DOUBLE,
+  Quantidade INTEGER,
   PrecoCompra DOUBLE,
   CodigoProduto TEXT COLLATE NOCASE
 );
@@ -1174,7 +1178,7 @@ CREATE TABLE tb03DetalheVendaMercadorias (
   Quantidade DOUBLE,
   CMV DOUBLE,
   ImpostoDeConsumo DOUBLE,
-  TaxaDoImpostoDeConsumo INTEGER,
+  TaxaDoImpostoDeConsumo DOUBLE,
   DataRegistoDiario DATETIME,
   DesignacaoDoProduto TEXT COLLATE NOCASE,
   ValorDesconto DOUBLE,
@@ -1199,7 +1203,7 @@ CREATE TABLE tb03DetalheVendaMercadorias (
   UsadoNaNc BOOLEAN
 );
 CREATE TABLE tb03DetalheVendaMercadoriasProf (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoItemVenda TEXT COLLATE NOCASE,
   CodigoVenda TEXT COLLATE NOCASE,
   CodigoProduto TEXT COLLATE NOCASE,
@@ -1207,7 +1211,7 @@ CREATE TABLE tb03DetalheVendaMercadoriasProf (
   Quantidade INTEGER,
   CMV DOUBLE,
   ImpostoDeConsumo DOUBLE,
-  TaxaDoImpostoDeConsumo INTEGER,
+  TaxaDoImpostoDeConsumo DOUBLE,
   DataRegistoDiario DATETIME,
   DesignacaoDoProduto TEXT COLLATE NOCASE,
   ValorDesconto DOUBLE,
@@ -1228,10 +1232,10 @@ CREATE TABLE tb03DetalheVendaMercadoriasProForma (
   NomeDoProduto TEXT COLLATE NOCASE,
   PrecoUnitario DOUBLE,
   Quantidade INTEGER,
-  ImpostoDeConsumo DOUBLE
+  ImpostoDeConsumo INTEGER
 );
 CREATE TABLE tb03Encomendas (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoVenda TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
@@ -1248,7 +1252,7 @@ CREATE TABLE tb03Encomendas (
   DescontoFinanceiro DOUBLE,
   AnoEconomico DOUBLE,
   ValorLiquidoEntregue DOUBLE,
-  TaxaJuros TEXT COLLATE NOCASE,
+  TaxaJuros DOUBLE,
   NumeroDePrestacoes INTEGER,
   Confirmada BOOLEAN,
   CMV TEXT COLLATE NOCASE,
@@ -1313,10 +1317,10 @@ CREATE TABLE tb03Encomendas (
   ModalidadedePagamento TEXT COLLATE NOCASE,
   TaxaDeCambio DOUBLE,
   ValorEncomenda DOUBLE,
-  ValorEntregueNoAdiantamento TEXT COLLATE NOCASE
+  ValorEntregueNoAdiantamento DOUBLE
 );
 CREATE TABLE tb03Inventarios (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoInventario TEXT COLLATE NOCASE,
   Descricao TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
@@ -1330,7 +1334,7 @@ CREATE TABLE tb03Inventarios (
   TaxaDeExecussao DOUBLE
 );
 CREATE TABLE tb03LoteHistorico (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoLote TEXT COLLATE NOCASE,
   CodigoOperacao TEXT COLLATE NOCASE,
   ExistenciaAnterior INTEGER,
@@ -1345,7 +1349,7 @@ CREATE TABLE tb03LoteHistorico (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb03LoteHistoricoSUPER (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoLote TEXT COLLATE NOCASE,
   CodigoOperacao TEXT COLLATE NOCASE,
   ExistenciaAnterior DOUBLE,
@@ -1366,8 +1370,8 @@ CREATE TABLE tb03LoteProdutos (
   PrecoCompraUnitario DOUBLE,
   DataExpiracao DATETIME,
   Username TEXT COLLATE NOCASE,
-  QuantidadeInicial DOUBLE,
-  Existencia DOUBLE,
+  QuantidadeInicial INTEGER,
+  Existencia INTEGER,
   Historico TEXT COLLATE NOCASE,
   DataRegistoDiario DATETIME,
   LotePadrao TEXT COLLATE NOCASE,
@@ -1379,14 +1383,14 @@ CREATE TABLE tb03LoteProdutos (
   CustoAdicionalUnitario DOUBLE,
   NumeroDaFactura TEXT COLLATE NOCASE,
   CustosGeraisTotal TEXT COLLATE NOCASE,
-  CustosDeArmazemTotal TEXT COLLATE NOCASE,
+  CustosDeArmazemTotal DOUBLE,
   UsuarioMesmo TEXT COLLATE NOCASE,
   DataRegistoStockDiario DATETIME,
   LetraDoLote TEXT COLLATE NOCASE,
   PrecoCompra DOUBLE
 );
 CREATE TABLE tb03LoteProdutosSUPER (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoLote TEXT COLLATE NOCASE,
   CodigoProduto TEXT COLLATE NOCASE,
   PrecoCompraUnitario TEXT COLLATE NOCASE,
@@ -1405,7 +1409,7 @@ CREATE TABLE tb03LoteProdutosSUPER (
   CustoAdicionalUnitario DOUBLE,
   NumeroDaFactura TEXT COLLATE NOCASE,
   CustosGeraisTotal TEXT COLLATE NOCASE,
-  CustosDeArmazemTotal TEXT COLLATE NOCASE,
+  CustosDeArmazemTotal DOUBLE,
   UsuarioMesmo TEXT COLLATE NOCASE,
   LetraDoLote TEXT COLLATE NOCASE,
   PrecoCompra DOUBLE
@@ -1445,7 +1449,7 @@ CREATE TABLE tb03OutrosCustosDeUmLoteSUPER (
   Comentario TEXT COLLATE NOCASE
 );
 CREATE TABLE tb03Produtos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoMicroCategoriaProduto TEXT COLLATE NOCASE,
   CodigoProduto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -1490,19 +1494,19 @@ CREATE TABLE tb03Produtos (
   CodigoModulo TEXT COLLATE NOCASE,
   CodigoTipoRetencao TEXT COLLATE NOCASE,
   PossuiRetencaoNaFonte BOOLEAN,
-  TaxaRetencaoNaFonte TEXT COLLATE NOCASE,
+  TaxaRetencaoNaFonte DOUBLE,
   NomeRetencaoNaFonte TEXT COLLATE NOCASE,
   CodigoTipoRetencaoAGT TEXT COLLATE NOCASE,
   DescricaoRetencaoAGT TEXT COLLATE NOCASE,
   CodigoCategoriaProduto TEXT COLLATE NOCASE,
   CodigoMaterialDePS TEXT COLLATE NOCASE,
-  CustoUnitarioDeArmazem TEXT COLLATE NOCASE,
-  CustoUnitarioEncargosGerais TEXT COLLATE NOCASE,
+  CustoUnitarioDeArmazem DOUBLE,
+  CustoUnitarioEncargosGerais DOUBLE,
   DescontodeAjustes DOUBLE,
   EstoqueVirtual INTEGER
 );
 CREATE TABLE tb03ProdutosDoInventario (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoInventario TEXT COLLATE NOCASE,
   CodigoProduto TEXT COLLATE NOCASE,
   CodigoItemInventario TEXT COLLATE NOCASE,
@@ -1568,7 +1572,7 @@ CREATE TABLE tb03VendasMercadoria (
   CodigoDeBarrasDaVenda TEXT COLLATE NOCASE,
   Segundo DOUBLE,
   TipoDeEmissao TEXT COLLATE NOCASE,
-  ValorAindaNaoLiquidado INTEGER,
+  ValorAindaNaoLiquidado DOUBLE,
   NifDoCliente TEXT COLLATE NOCASE,
   TelefoneDoCliente TEXT COLLATE NOCASE,
   CodigoDoDocumentoNoSaft TEXT COLLATE NOCASE,
@@ -1597,7 +1601,7 @@ CREATE TABLE tb03VendasMercadoria (
   Observaca2 TEXT COLLATE NOCASE,
   CodigoCaixaIndividual TEXT COLLATE NOCASE,
   NotificarVencimento BOOLEAN,
-  ValorRetencaoNaFonte TEXT COLLATE NOCASE,
+  ValorRetencaoNaFonte DOUBLE,
   AgtCodigoRequisicaoNaFE TEXT COLLATE NOCASE,
   AgtEstadoAgtNaFE TEXT COLLATE NOCASE,
   AgtEstadoJalnevanNaFE TEXT COLLATE NOCASE,
@@ -1631,7 +1635,7 @@ CREATE TABLE tb03VendasMercadoria (
   TaxaDeCambio DOUBLE
 );
 CREATE TABLE tb03VendasMercadoriaProf (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoVenda TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
@@ -1719,7 +1723,7 @@ CREATE TABLE tb03VendasMercadoriaProForma (
   ValorVenda DOUBLE
 );
 CREATE TABLE tb04CategoriaHospedes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaHospede TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE
@@ -1755,7 +1759,7 @@ CREATE TABLE tb04Hospedes (
   Estado TEXT COLLATE NOCASE
 );
 CREATE TABLE tb04Quartos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoQuarto TEXT COLLATE NOCASE,
   CodigoCategoriaQuarto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -1782,7 +1786,7 @@ CREATE TABLE tb05Caixas (
   UsernameFechamento TEXT COLLATE NOCASE
 );
 CREATE TABLE tb05CaixasIndividual (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoCaixaIndividual TEXT COLLATE NOCASE,
   DataRegistoDiario DATETIME,
@@ -1817,7 +1821,7 @@ CREATE TABLE tb05Lancamentos (
   DataRegistoDiario DATETIME
 );
 CREATE TABLE tb05Movimentos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoMovimento TEXT COLLATE NOCASE,
   DataRegistoDiario DATETIME,
   Historico TEXT COLLATE NOCASE,
@@ -1827,7 +1831,7 @@ CREATE TABLE tb05Movimentos (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb06CategoriaImobilizados (
-  Numeracao TEXT COLLATE NOCASE,
+  Numeracao INTEGER,
   CodigoCategoriaImobilizado TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Taxa DOUBLE,
@@ -1870,7 +1874,7 @@ CREATE TABLE tb06Imobilizados (
   Excluido BOOLEAN
 );
 CREATE TABLE tb06ImobilizadoSaida (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoFuncionarioEntrega TEXT COLLATE NOCASE,
   CodigoDepartamentoNasSaidas TEXT COLLATE NOCASE,
   UsernameEntrega TEXT COLLATE NOCASE,
@@ -1889,7 +1893,7 @@ CREATE TABLE tb06ImobilizadoSaida (
   VendaPadrao BOOLEAN
 );
 CREATE TABLE tb06ImobilizadoSaidaDetalhes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoSaidaImobilizadoNasSaidas TEXT COLLATE NOCASE,
   CodigoDepartamentoNasSaidas TEXT COLLATE NOCASE,
   UsernameEntrega TEXT COLLATE NOCASE,
@@ -1963,7 +1967,7 @@ CREATE TABLE tb08DetalhesGrupoGasto (
   Actividade TEXT COLLATE NOCASE
 );
 CREATE TABLE tb08Gastos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoGasto TEXT COLLATE NOCASE,
   CodigoFornecedor TEXT COLLATE NOCASE,
   NumeroFactura TEXT COLLATE NOCASE,
@@ -1988,7 +1992,7 @@ CREATE TABLE tb08Gastos (
   CodigoOrcamento TEXT COLLATE NOCASE
 );
 CREATE TABLE tb08GrupoDeGastos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoGrupoDeGasto TEXT COLLATE NOCASE,
   ValorTotal DOUBLE,
   NumeroDeOperacoes INTEGER,
@@ -1998,13 +2002,13 @@ CREATE TABLE tb08GrupoDeGastos (
   EstaLancadoNaTesouraria BOOLEAN,
   EstaLancadoNaContabilidade BOOLEAN,
   DataRegistoDiario DATETIME,
-  ValorCaixa INTEGER,
-  ValorBanco INTEGER,
-  ValorCliente INTEGER,
+  ValorCaixa DOUBLE,
+  ValorBanco DOUBLE,
+  ValorCliente DOUBLE,
   CodigoCaixaIndividual TEXT COLLATE NOCASE
 );
 CREATE TABLE tb08KilapiDado (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   AnoEconomico DOUBLE,
   CodigoKilapiDado TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
@@ -2028,7 +2032,7 @@ CREATE TABLE tb08KilapiDado (
   MotivoDaAnulacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb08KilapiDadoPgmto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoKilapiDadoPgmto TEXT COLLATE NOCASE,
   CodigoKilapiDado TEXT COLLATE NOCASE,
   CodigoCaeNata TEXT COLLATE NOCASE,
@@ -2047,7 +2051,7 @@ CREATE TABLE tb08KilapiDadoPgmto (
   MotivoDaAnulacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb08KilapiRecebido (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   AnoEconomico DOUBLE,
   CodigoKilapiRecebido TEXT COLLATE NOCASE,
   CodigoCategoria TEXT COLLATE NOCASE,
@@ -2085,7 +2089,7 @@ CREATE TABLE tb08KilapiRecebidoPgmto (
   ValorDaPrestacao DOUBLE
 );
 CREATE TABLE tb08orcamentosMensais (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoOrcamento TEXT COLLATE NOCASE,
   AnoFiscal DOUBLE,
   CodigoMes DOUBLE,
@@ -2134,7 +2138,7 @@ CREATE TABLE tb08OrdensDeSaque (
   ValordoSaque TEXT COLLATE NOCASE
 );
 CREATE TABLE tb08PreGastos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoGasto TEXT COLLATE NOCASE,
   CodigoFornecedor TEXT COLLATE NOCASE,
   NumeroFactura TEXT COLLATE NOCASE,
@@ -2155,7 +2159,7 @@ CREATE TABLE tb08PreGastos (
   SaqueAutorizado BOOLEAN
 );
 CREATE TABLE tb08RubricasDoOrcamento (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoRubricaOrcamento TEXT COLLATE NOCASE,
   CodigoCategoriaGasto TEXT COLLATE NOCASE,
   NomeCategoriaGasto TEXT COLLATE NOCASE,
@@ -2179,7 +2183,7 @@ CREATE TABLE tb08RubricasDoOrcamento (
   SaqueAutorizado BOOLEAN
 );
 CREATE TABLE tb09Agencias (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoMunicipio TEXT COLLATE NOCASE,
   CodigoAgencia TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -2190,7 +2194,7 @@ CREATE TABLE tb09Agencias (
   Excluido BOOLEAN
 );
 CREATE TABLE tb09Assentos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoAutocarro TEXT COLLATE NOCASE,
   CodigoAssento TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -2201,7 +2205,7 @@ CREATE TABLE tb09Assentos (
   Excluido BOOLEAN
 );
 CREATE TABLE tb09AssentosDaViagem (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoAutocarro TEXT COLLATE NOCASE,
   CodigoAssento TEXT COLLATE NOCASE,
   CodigoViagem TEXT COLLATE NOCASE,
@@ -2221,7 +2225,7 @@ CREATE TABLE tb09AssentosDaViagem (
   NumeroDeAssentos TEXT COLLATE NOCASE
 );
 CREATE TABLE tb09Autocarros (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaAutocarro TEXT COLLATE NOCASE,
   CodigoAutocarro TEXT COLLATE NOCASE,
   CodigoDeBarras TEXT COLLATE NOCASE,
@@ -2233,7 +2237,7 @@ CREATE TABLE tb09Autocarros (
   Excluido BOOLEAN
 );
 CREATE TABLE tb09CategoriaAutocarros (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaAutocarro TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   TipoDeTransporte TEXT COLLATE NOCASE,
@@ -2245,7 +2249,7 @@ CREATE TABLE tb09Classes (
   Designacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb09Contas (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   Classe INTEGER,
   Conta INTEGER,
   Designacao TEXT COLLATE NOCASE,
@@ -2256,7 +2260,7 @@ CREATE TABLE tb09Contas (
   SubGrupoPatrimonial TEXT COLLATE NOCASE
 );
 CREATE TABLE tb09DetalhesDaViagem (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoViagem TEXT COLLATE NOCASE,
   CodigoVendaServico TEXT COLLATE NOCASE,
   CodigoDetalheViagem TEXT COLLATE NOCASE,
@@ -2290,14 +2294,14 @@ CREATE TABLE tb09SubcontasFilho (
   OrdemDePesquisa INTEGER
 );
 CREATE TABLE tb09SubcontasNeto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   SubcontaFilho TEXT COLLATE NOCASE,
   SubcontaNeto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Natureza TEXT COLLATE NOCASE
 );
 CREATE TABLE tb09SubcontasPai (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   Conta INTEGER,
   SubcontaPai TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -2346,13 +2350,13 @@ CREATE TABLE tb100DocumentosElectronicos (
   DataRegistoDiario DATETIME,
   DataHoraDaVenda DATETIME,
   EstadoDoDocumento TEXT COLLATE NOCASE,
-  DataDaUltimaModificacaoAGT TEXT COLLATE NOCASE,
+  DataDaUltimaModificacaoAGT DATETIME,
   MotivoDaAlteracaoDoEstado TEXT COLLATE NOCASE,
   UsernameUltimoModificador TEXT COLLATE NOCASE,
   UsernameEmissorDaFactura TEXT COLLATE NOCASE,
   AssinaturaDigital TEXT COLLATE NOCASE,
   VersaoDaChave TEXT COLLATE NOCASE,
-  DataDaAssinaturaDigital TEXT COLLATE NOCASE,
+  DataDaAssinaturaDigital DATETIME,
   CodigoCliente TEXT COLLATE NOCASE,
   EnderecoDeCaragaXML TEXT COLLATE NOCASE,
   EnderecoDeDescargaXML TEXT COLLATE NOCASE,
@@ -2435,7 +2439,7 @@ CREATE TABLE tb100DocumentosSaft (
   CodigoDaSerie TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100FicheiroDeAuditoriaFiscal (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoSaft TEXT COLLATE NOCASE,
   DataRegistoDiario DATETIME,
   DataHoraRegistoDiario DATETIME,
@@ -2499,7 +2503,7 @@ CREATE TABLE tb100MotivosDeIsencao (
   Activo BOOLEAN
 );
 CREATE TABLE tb100NotaDeCredito (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoNotaCredito TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoCaeNata TEXT COLLATE NOCASE,
@@ -2511,7 +2515,7 @@ CREATE TABLE tb100NotaDeCredito (
   AnoFiscal DOUBLE
 );
 CREATE TABLE tb100NotaDeDebito (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoNotaDebito TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoCaeNata TEXT COLLATE NOCASE,
@@ -2524,13 +2528,13 @@ CREATE TABLE tb100NotaDeDebito (
   IdDocumento TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100NotasDeCobranca (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoNotaCobranca TEXT COLLATE NOCASE,
   CodigoNotaCobrancaAGT TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoTipoDocumento TEXT COLLATE NOCASE,
-  ValorDaNota TEXT COLLATE NOCASE,
-  DescontoFinanceiro TEXT COLLATE NOCASE,
+  ValorDaNota DOUBLE,
+  DescontoFinanceiro DOUBLE,
   DataRegistoDiario DATETIME,
   Username TEXT COLLATE NOCASE,
   AnoFiscal DOUBLE,
@@ -2549,7 +2553,7 @@ CREATE TABLE tb100NotasDeCobranca (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100NotasDeCobrancaDetalhes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoNotaCobrancaDetalhe TEXT COLLATE NOCASE,
   CodigoNotaCobranca TEXT COLLATE NOCASE,
   CodigoCaeNata TEXT COLLATE NOCASE,
@@ -2558,7 +2562,7 @@ CREATE TABLE tb100NotasDeCobrancaDetalhes (
   ValorDaDivida TEXT COLLATE NOCASE,
   DataRegistoDiario DATETIME,
   CodigoDaVendaOuPS TEXT COLLATE NOCASE,
-  DescontoFinanceiro INTEGER
+  DescontoFinanceiro DOUBLE
 );
 CREATE TABLE tb100Payments (
   Numeracao INTEGER,
@@ -2587,15 +2591,15 @@ CREATE TABLE tb100Payments (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100RecibosDePagamento (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCliente TEXT COLLATE NOCASE,
   CodigoRecibo TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoTipoDocumento TEXT COLLATE NOCASE,
-  ValorRecibo TEXT COLLATE NOCASE,
+  ValorRecibo DOUBLE,
   ValorCaixa DOUBLE,
   ValorBanco DOUBLE,
-  ValorCliente INTEGER,
+  ValorCliente DOUBLE,
   DescontoFinanceiro DOUBLE,
   DataRegistoDiario DATETIME,
   Username TEXT COLLATE NOCASE,
@@ -2617,13 +2621,13 @@ CREATE TABLE tb100RecibosDePagamento (
   TelefoneCliente TEXT COLLATE NOCASE,
   UsuarioMesmo TEXT COLLATE NOCASE,
   CodigoCaixaIndividual TEXT COLLATE NOCASE,
-  ValorRetencaoNaFonte TEXT COLLATE NOCASE,
+  ValorRetencaoNaFonte DOUBLE,
   CodigoMoeda TEXT COLLATE NOCASE,
   DescontoComercial DOUBLE,
   TaxaDeCambio DOUBLE
 );
 CREATE TABLE tb100RecibosDePagamentoDetalhes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoReciboDetalhe TEXT COLLATE NOCASE,
   CodigoRecibo TEXT COLLATE NOCASE,
   CodigoCaeNata TEXT COLLATE NOCASE,
@@ -2655,7 +2659,7 @@ CREATE TABLE tb100RegimesDeImposto (
   NomeDoRegime TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100SerieDeDocumentos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoSerie TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
   Excluido BOOLEAN,
@@ -2669,7 +2673,7 @@ CREATE TABLE tb100SerieDeDocumentos (
   EhPadrao BOOLEAN
 );
 CREATE TABLE tb100TiposDocAGT (
-  Numeracao TEXT COLLATE NOCASE,
+  Numeracao INTEGER,
   CodigoTipoDocumento TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE,
@@ -2727,7 +2731,7 @@ CREATE TABLE tb100WorkingDocuments (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb12Bancos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoDoBanco TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Abreviatura TEXT COLLATE NOCASE,
@@ -2744,7 +2748,7 @@ CREATE TABLE tb12ContasBancarias (
   Excluido BOOLEAN
 );
 CREATE TABLE tb13KilapiDado (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   AnoEconomico DOUBLE,
   CodigoKilapiDado TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
@@ -2762,7 +2766,7 @@ CREATE TABLE tb13KilapiDado (
   NomeDoCliente TEXT COLLATE NOCASE
 );
 CREATE TABLE tb13KilapiRecebido (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   AnoEconomico DOUBLE,
   CodigoKilapiRecebido TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
@@ -2778,7 +2782,7 @@ CREATE TABLE tb13KilapiRecebido (
   Codigocategoria TEXT COLLATE NOCASE
 );
 CREATE TABLE tb13PrestacoesPorPagar (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoPrestacao TEXT COLLATE NOCASE,
   CodigoKilapiRecebido TEXT COLLATE NOCASE,
   CodigoFornecedor TEXT COLLATE NOCASE,
@@ -2792,7 +2796,7 @@ CREATE TABLE tb13PrestacoesPorPagar (
   UsernameRecebe TEXT COLLATE NOCASE
 );
 CREATE TABLE tb14CategoriaProjecto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaProjecto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
@@ -2807,7 +2811,7 @@ CREATE TABLE tb14MateriaPrima (
   SubContaFilho TEXT COLLATE NOCASE
 );
 CREATE TABLE tb14ProJectosDeCC (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaProjecto TEXT COLLATE NOCASE,
   CodigoProjecto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -2835,7 +2839,7 @@ CREATE TABLE tb14ProJectosDeCC (
   PrecoEstatico DOUBLE
 );
 CREATE TABLE tb17CategoriaQuartos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaQuarto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   DescricaoParaLegenda TEXT COLLATE NOCASE,
@@ -2843,7 +2847,7 @@ CREATE TABLE tb17CategoriaQuartos (
   Excluido BOOLEAN
 );
 CREATE TABLE tb17ComprasDohospede (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoOcupacaoQuarto TEXT COLLATE NOCASE,
   CodigoCompraDoHospede TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
@@ -2878,7 +2882,7 @@ CREATE TABLE tb17OcupacoesDeQuarto (
   TempoEmHoras TEXT COLLATE NOCASE
 );
 CREATE TABLE tb17Quartos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaQuarto TEXT COLLATE NOCASE,
   CodigoQuarto TEXT COLLATE NOCASE,
   CodigoDeBarras TEXT COLLATE NOCASE,
@@ -2895,7 +2899,7 @@ CREATE TABLE tb17Quartos (
   NumeroDeAssentos TEXT COLLATE NOCASE
 );
 CREATE TABLE tb17Reservas (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoQuarto TEXT COLLATE NOCASE,
   CodigoServicoDoQuarto TEXT COLLATE NOCASE,
   CodigoReserva TEXT COLLATE NOCASE,
@@ -2919,7 +2923,7 @@ CREATE TABLE tb17Reservas (
   NumeroDeAssentos TEXT COLLATE NOCASE
 );
 CREATE TABLE tb17ServicosDoQuarto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaQuarto TEXT COLLATE NOCASE,
   CodigoServico TEXT COLLATE NOCASE,
   CodigoServicoDoQuarto TEXT COLLATE NOCASE,
@@ -2934,7 +2938,7 @@ CREATE TABLE tb17ServicosDoQuarto (
   NumeroDeAssentos TEXT COLLATE NOCASE
 );
 CREATE TABLE tb18Fabricas (
-  Numeracao TEXT COLLATE NOCASE,
+  Numeracao INTEGER,
   CodigoFabrica TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Conta INTEGER,
@@ -2943,7 +2947,7 @@ CREATE TABLE tb18Fabricas (
   CodigoProduto TEXT COLLATE NOCASE
 );
 CREATE TABLE tb18GastosDeMatPriDoPacote (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoDetalhePacote TEXT COLLATE NOCASE,
   CodigoPacote TEXT COLLATE NOCASE,
   CodigoMateriaPrima TEXT COLLATE NOCASE,
@@ -2951,7 +2955,7 @@ CREATE TABLE tb18GastosDeMatPriDoPacote (
   Quantidade INTEGER
 );
 CREATE TABLE tb18LoteMateriaPrima (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoLoteMatPri TEXT COLLATE NOCASE,
   CodigoMateriaPrima TEXT COLLATE NOCASE,
   PrecoCompra DOUBLE,
@@ -2964,7 +2968,7 @@ CREATE TABLE tb18LoteMateriaPrima (
   Designacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb18ModDoPacote (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoModDoPacote TEXT COLLATE NOCASE,
   CodigoFuncionario TEXT COLLATE NOCASE,
   CodigoPacote TEXT COLLATE NOCASE,
@@ -2973,7 +2977,7 @@ CREATE TABLE tb18ModDoPacote (
   CodigoMovimento TEXT COLLATE NOCASE
 );
 CREATE TABLE tb18Pacotes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoPacote TEXT COLLATE NOCASE,
   CodigoFabrica TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -2983,7 +2987,7 @@ CREATE TABLE tb18Pacotes (
   Estado TEXT COLLATE NOCASE
 );
 CREATE TABLE tb18ServicosDeTerceirosDoPacote (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoGastoDoPacote TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   CodigoPacote TEXT COLLATE NOCASE,
@@ -3081,18 +3085,214 @@ CREATE TABLE Usuarios (
   D03 BOOLEAN,
   Username TEXT COLLATE NOCASE
 );
-CREATE TABLE Win32_BaseBoard (
-  SerialNumber TEXT COLLATE NOCASE
-);
-CREATE TABLE Win32_BIOS (
-  SerialNumber TEXT COLLATE NOCASE
-);
-CREATE TABLE Win32_ComputerSystemProduct (
-  UUID TEXT COLLATE NOCASE
-);
-CREATE TABLE Win32_PhysicalMedia (
-  SerialNumber TEXT COLLATE NOCASE
-);
-CREATE TABLE Win32_Processor (
-  ProcessorId TEXT COLLATE NOCASE
-);
+
+-- First-run rows: what the start path and the jobs read before a user can enter it.
+-- The administrator the code's installer keeps and resets (Instalacao0.ESVAZIAR_TABELAS_PADRAO).
+INSERT INTO Tb00Utilizadores (CodigoTipoUtilizador, NomeDeUsuario, PalavraPasse, NomeCompleto, Genero, Conectado, Estado, LastLoginDate, TentativasRestantes, NextUpDateDate, CaminhoDaFoto, TelefoneDoUsuario)
+  VALUES ('', 'admin', 'admin', 'Admin', 'M', 0, '', strftime('%Y-%m-%d 00:00:00', 'now'), 0, strftime('%Y-%m-%d 00:00:00', 'now'), '', '000000000');
+-- The modules (the package codes the menus ask for), as the installer leaves them: Serial 'Demo'.
+-- No licence serial is made.
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'A', 'A', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'B', 'B', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'C', 'C', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'D', 'D', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'E', 'E', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+-- The economic year the installer adds back (AnoEconomico.ADICIONAR23(Now.Year)).
+INSERT INTO tb00AnoEconomico (AnoEconomico, Designacao, Padrao, Excluido) VALUES (CAST(strftime('%Y', 'now') AS INTEGER), strftime('%Y', 'now'), 1, 0);
+-- Every preference the code reads or writes by name; the installer's values where it sets one, else empty / 0 / False.
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('GERAL_TempoDeVencimentoDaFactura', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('GERAL_TempoDeVencimentoDaProforma', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('JALNEVAN_AnoDeValidacao', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('LimiteDeTentativasDeLogin', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('MarketingIntervaloDeContactoAoCliente', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_HoraEntrada', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_HoraSaida', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_IdadeMaxima', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_IdadeMinima', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_MinutoEntrada', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_MinutoSaida', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('User_DaysToBackUp', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('User_DaysToUpdatePassword', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDAS_AlertaDeVencimento', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NiveisDeCategorias', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaEncomenda', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaFactura', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaNcNd', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaNotaCobranca', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaProforma', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDoRecibo', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_QtdProdNoMenu', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_QtdVendaNoMenu', 0);
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('AGT_NifConsumidorFinalFactura', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('AGT_NifConsumidorFinalSaft', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('BK_LocalSecundarioDeCopias', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('BiosID', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('CpuID', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Geral_AR', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Geral_RC', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Geral_RE', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_FR', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_FT', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_GR', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_NG', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_PP', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FR', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FT', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_GR', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_NC', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_ND', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_NE', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_NG', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_PP', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_VD', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_ApelidoDaMoeda', 'AOA', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_CAE', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_CodigoDaMoeda', 'AOA', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_CodigoDoPais', 'AO', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_CodigoPostal', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_DesignacaoComercial', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_EmailLocal', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_EmailLocalPorta', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_EmailLocalSenha', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_EmailLocalServer', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_EnderecoDetalhado', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_FormaPgmtoPadrao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_IdentificacaoDoEstabelecimento', 'Geral', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_NomeDaCidade', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_NomeDaMoeda', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_NomeDaRua', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_NumeroDaPorta', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_NumeroFax', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_RegimeDoIVA', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_RegistoComercial', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_SistemaContabilistico', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_TelefoneDaEmpresa3', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('GERAL_ModoDeUsoDoJALNEVAN', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('GERAL_ObsDeFacturaProforma', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('HdID', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_Email', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_EnderecoEp', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_InfoRodapeAGT', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_InfoRodapeSIGE', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_Lema', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_ModuloStartup', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_Nif', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_NomeApp', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_NomeEmpresaProdutora', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_NumCertificado', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_Tel', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_TituloMsgBoxPadrao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_TituloMsgBoxValidacao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_Versao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_VersaoDaChave', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('MotherBoardID', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NomeDaProformaDePS', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_AreaActuacao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_PrefixoFacturaNormal', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_PrefixoFacturaProforma', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PcNameID', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('RH_TipoDeCalaculoSalarial', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('RhModeloFolhaSalarial', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFactura', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFacturaEncomenda', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFacturaPS', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFacturaRecibo', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFacturaReciboPS', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoNC', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoND', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoPP', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoPPPS', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoRC', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoRE', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TemaModeloDoPainelDeControlo', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('UUID', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_FacturaOrientacao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_LadoDoPaineldaTela', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_MetCusteioPadrao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_ModeloFacturaENCO', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_PrefixoFacturaNormal', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_SimplicidadeDoMenu', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_TipoDeBarCode', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_TipoDeTela', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_TipoDeTelaDoProduto', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('MacEdress', 'Vazio', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NomePaisPadrao', 'Angola', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('ClientePrivFE', 'Vazio', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('ClientePubFE', 'Vazio', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('EpNossaMissao', '', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('EpNossaVisao', '', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('GERAL_NotaDeGarantiaGeral', '', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('GERAL_NotaDeRodapeNaFactura1', 'Obrigado, Pela Preferência. Volte sempres', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('JALNEVAN_InfoBancaria', '', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('MinhaFE', 'Vazio', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('NossaFE', 'Vazio', '');
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('AGT_UsarSerieIntegrada', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('AGT_UsarSerieManual', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('AddDescricaoAoAddServicoNoCexto', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('AderiuNaFE', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('B1_UsarEscalao', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('B2_TributarSubssidioFuncao', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('B3_InssEhColectavel', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('C1_TodaVendaTemLancamento', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('CTBL_ODescontoAlteraImpIndustrial', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('ENCO_PermitirDescontoFinal', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('ENCO_PermitirDescontoInicial', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('EnderecoMacFoiRegistado', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('GERAL_EmpresaJaFoiConfigurada', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('GERAL_ImporLimCredito', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('GRL_GerirTrocoNaTelaDeVenda', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('GRL_MostrarLogoFacturaPequena', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('GRL_SistemaMultiplosCaixas', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('GRL_TesourariarContaBanco', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('Geral_NotificacoesDeRH', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('Geral_NotificacoesDeVenda', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('Geral_NotificacoesGerais', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('IgualarNifCompradorAoConsumidorFinal', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('JALNEVAN_WeAreTesting', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('MultiprocessamentoSalarialNoMes', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('OCaixaPodeFazerDescCom', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_CadaServicoTemPrecoEstatico', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_MostrarValorEmDolar', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_TodasSeraoLancadaNaContabilidade', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_TodasSeraoLancadaNaTesouraria', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PodeCambiarModeloDaFacturaEmRealTime', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('RH_ControlarHorasNasPresencas', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('RH_HoraExtraAutomatica', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('RH_QualquerAssinanteRubricaLivro', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('RPG_ajustarTabelasAoEcra', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('RigorNaExecucaoDoOrcamento', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('ShowMotivoIsencaoCode', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('TSR_DetalharAntesDeLancarVenda', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('TSR_NotificarAntesDeLancarVenda', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('TSR_NotificarAposLancamentoNaTesouraria', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_MostrarComentarioDeProduto', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_PrevisualizarFactura', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_PrevisualizarFacturinha', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_TodasEncoSeraoLancadaNaTesouraria', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_TodasSeraoLancadaNaTesouraria', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_TodoPagamentoSeraLancadoNaTesouraria', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_UsarCodigoManual', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_UsarLeitorDeBarras', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_UsarLimiteMaximo', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_UsarLimiteMinimo', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A1_ImpostoDeSelo', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A2_ImpostoIndustrial', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A4_TaxaDeLucro', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A5_INSS', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A7_CambioDoDolar', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A8_INSSEnpregador', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('LimiteDeCreditoDaEP', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('TaxaRetencaoNaFonte', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_MostrarValorPorExtenso', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_UsarBarCode', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_UsarModoSimplificado', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('WeAreSafting', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('PS_NumeroDeCopias', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_AlertaVencimentoProduto', 0);
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('QuebraPrivadaPEM', '', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('QuebraPrivadaXML', '', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('QuebraPublicaXML', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NomeProvinciaPadrao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_FacturaOrientacao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_ModeloDaFactura', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_TamanhoDaFactura', '', '');

@@ -9,7 +9,7 @@ CREATE TABLE tb00Pakages (
   DataInstalacao TEXT COLLATE NOCASE,
   DataRegisto TEXT COLLATE NOCASE,
   DataUltimaActualizacao TEXT COLLATE NOCASE,
-  EmUso DOUBLE,
+  EmUso BOOLEAN,
   EstadoDeActividade TEXT COLLATE NOCASE,
   Licenciado TEXT COLLATE NOCASE,
   NomeDoComputador TEXT COLLATE NOCASE,
@@ -83,3 +83,15 @@ INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('Versao', '');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('MyNsabi', '<RSAKeyValue><Modulus>ooW2tWA/dShJRmhj9nFYHnpJ+kQisdPTeCrmdn5FcPTakYVIcwhui1T7DgOHbtCEH7FBZXBVmqr6sC9txpOYJY63oaoLJVC7PFpy0vdSXZrQ2wMWc3U4bVEFX605k8AU7SZ7/QlIfSWHa+EvRnoMk1qWLqpbTrGE+pi6aXZLrSc=</Modulus><Exponent>AQAB</Exponent><P>1NkNBo7s/lzFWx1YY3ns4GJrl5gD/GCVsp2PrYcr/65I/0JCIAKp6k/bevwzoxlOHosKQ1BfhidG0DO0ybzMdQ==</P><Q>w3i7rhEnjCVLR0la55pcmcRT0npe/P9WvfwQIiCU9vof1VjxeJ/24ccVXDadzxVMkU8pRyWgxHbgebhvIttPqw==</Q><DP>OIzCTS/D/4CeXqrZRPSr3qHHfCtDQ9ZVb3M1LSFwqyme81KjRuXuRvaYlYBUJ80dWDgQrfm4p2fgBIj4S3EB0Q==</DP><DQ>EVBnZ2KzmxFOmrDfsXYVz7T5K8KVGVnQqCFkmHFEYKAFI9OuB947cwI8XR+lWMttLc3SPTATDnPtLDru9Spx4w==</DQ><InverseQ>eIyo+XNEMwdb50JxDF22fBcYcvcRi8/ERUnUJFJ5FhckvbO4GQ/xDqPIgPHb1r9QubSpG0AplTBKGUfg7f+tbw==</InverseQ><D>dGHSlBIHf0tJJc1NgEZsdu7VmQ0/1x48ujnmbYZBDgGZn0nVtuKb3tUNL1zhmD5jzxotHYoTEz5LZO2h6+j3sxEYoAQnFo0Mlb0nmWrLzbgSeM7btT4qrSeIoY32hf7N4feMRFSRwbiers1Y5ymqEA+bq9qMZ9eShlFRr0RLvZk=</D></RSAKeyValue>');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('MyNsabiYeto', '<RSAKeyValue><Modulus>ooW2tWA/dShJRmhj9nFYHnpJ+kQisdPTeCrmdn5FcPTakYVIcwhui1T7DgOHbtCEH7FBZXBVmqr6sC9txpOYJY63oaoLJVC7PFpy0vdSXZrQ2wMWc3U4bVEFX605k8AU7SZ7/QlIfSWHa+EvRnoMk1qWLqpbTrGE+pi6aXZLrSc=</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>');
 INSERT INTO VeriaveisDoMomento (DoubleDoMomento) VALUES (0);
+-- The packages (modules) the menus ask for by code, in use; and their registrations as the code's
+-- installer leaves them: Serial 'Demo' (no licence serial is made).
+INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial) VALUES ('A', 'A', 'A', 'A', 1, 'Demo');
+INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial) VALUES ('B', 'B', 'B', 'B', 1, 'Demo');
+INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial) VALUES ('C', 'C', 'C', 'C', 1, 'Demo');
+INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial) VALUES ('D', 'D', 'D', 'D', 1, 'Demo');
+INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial) VALUES ('E', 'E', 'E', 'E', 1, 'Demo');
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'A', 'A', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'B', 'B', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'C', 'C', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'D', 'D', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'E', 'E', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
