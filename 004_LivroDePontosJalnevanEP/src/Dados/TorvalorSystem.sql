@@ -15,6 +15,17 @@ CREATE TABLE BackUp (
   EhCopiaExterna BOOLEAN,
   NumeroRestauros INTEGER
 );
+CREATE TABLE Preferencias (
+  TamanhoDaFactura TEXT COLLATE NOCASE,
+  ModeloDaFactura TEXT COLLATE NOCASE,
+  NumeroDeCopias INTEGER,
+  PrevisualizarPrimeiro BOOLEAN,
+  MostrarValorPorExtenso BOOLEAN,
+  MostrarValorEmDolar BOOLEAN,
+  TempoDeAlertaDeVencimento INTEGER,
+  UsarLimiteMaximoNosProdutos BOOLEAN,
+  TextoDaNotaDeGarrantia TEXT COLLATE NOCASE
+);
 CREATE TABLE Restores (
   Numeracao DOUBLE,
   CodigoRestauro TEXT COLLATE NOCASE,
@@ -29,6 +40,49 @@ CREATE TABLE Restores (
   EmExecussao BOOLEAN,
   CaminhoDoFicheiro TEXT COLLATE NOCASE
 );
+CREATE TABLE tb00CategoriasGastos (
+  Numeracao INTEGER,
+  CodigoCategoriaGasto TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Natureza TEXT COLLATE NOCASE,
+  EhPadrao BOOLEAN,
+  Classe INTEGER,
+  Conta INTEGER,
+  SubContaPai TEXT COLLATE NOCASE,
+  Apelido TEXT COLLATE NOCASE,
+  CodigoClasseGasto TEXT COLLATE NOCASE,
+  Excluido BOOLEAN
+);
+CREATE TABLE tb00ClasseGastos (
+  Numeracao INTEGER,
+  CodigoClasseGasto TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Natureza TEXT COLLATE NOCASE,
+  Ehpadrao BOOLEAN,
+  Excluido BOOLEAN,
+  Classe INTEGER,
+  Conta INTEGER,
+  SubContaPai TEXT COLLATE NOCASE,
+  Apelido TEXT COLLATE NOCASE
+);
+CREATE TABLE Tb00Direitos (
+  Numeracao INTEGER,
+  CodigoDireito TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Observacao TEXT COLLATE NOCASE,
+  CodigoModulo TEXT COLLATE NOCASE,
+  Apelido TEXT COLLATE NOCASE,
+  Excluido BOOLEAN
+);
+CREATE TABLE Tb00DireitosDaCategoria (
+  Numeracao INTEGER,
+  CodigoTipoUtilizador TEXT COLLATE NOCASE,
+  CodigoDireito TEXT COLLATE NOCASE,
+  CodigoDireitoDaCategoria TEXT COLLATE NOCASE,
+  Excluido BOOLEAN
+);
 CREATE TABLE tb00MinhasTabelas (
   ApelidoDaTabela TEXT COLLATE NOCASE,
   CodigoEstrutura TEXT COLLATE NOCASE,
@@ -41,10 +95,395 @@ CREATE TABLE tb00MinhasTabelas (
   PosicaoModular TEXT COLLATE NOCASE,
   TipoTabela TEXT COLLATE NOCASE
 );
+CREATE TABLE Tb00Modulos (
+  Numeracao INTEGER,
+  CodigoModulo TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Observacao TEXT COLLATE NOCASE,
+  Apelido TEXT COLLATE NOCASE,
+  Excluido BOOLEAN
+);
+CREATE TABLE tb00ParametrosEmpresa (
+  Designacao TEXT COLLATE NOCASE,
+  Contribuinte TEXT COLLATE NOCASE,
+  Sede TEXT COLLATE NOCASE,
+  Tipo TEXT COLLATE NOCASE,
+  Tamanho TEXT COLLATE NOCASE,
+  Gerente TEXT COLLATE NOCASE,
+  Endereco TEXT COLLATE NOCASE,
+  Email TEXT COLLATE NOCASE,
+  Site TEXT COLLATE NOCASE,
+  Telefone1 TEXT COLLATE NOCASE,
+  Telefone2 TEXT COLLATE NOCASE,
+  CapitalSocial TEXT COLLATE NOCASE,
+  Provincia TEXT COLLATE NOCASE,
+  LogotipoExclido BOOLEAN,
+  Actividade TEXT COLLATE NOCASE,
+  ComentarioRodapeDaFactura TEXT COLLATE NOCASE,
+  EnderecoDoFacebook TEXT COLLATE NOCASE,
+  NumeroINSS TEXT COLLATE NOCASE
+);
+CREATE TABLE tb00PreferenciasGerais (
+  Nome TEXT COLLATE NOCASE,
+  Valor DOUBLE,
+  Obs TEXT COLLATE NOCASE,
+  Observacao TEXT COLLATE NOCASE
+);
+CREATE TABLE Tb00TiposDeUtilizadores (
+  Numeracao INTEGER,
+  CodigoTipoUtilizador TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Excluido BOOLEAN
+);
+CREATE TABLE Tb00Utilizadores (
+  CodigoTipoUtilizador TEXT COLLATE NOCASE,
+  NomeDeUsuario TEXT COLLATE NOCASE,
+  PalavraPasse TEXT COLLATE NOCASE,
+  NomeCompleto TEXT COLLATE NOCASE,
+  Genero TEXT COLLATE NOCASE,
+  Conectado BOOLEAN,
+  Estado TEXT COLLATE NOCASE,
+  LastLoginDate DATETIME,
+  TentativasRestantes INTEGER,
+  NextUpDateDate DATETIME,
+  CaminhoDaFoto TEXT COLLATE NOCASE,
+  TelefoneDoUsuario TEXT COLLATE NOCASE
+);
+CREATE TABLE tb011CategoriaServicos (
+  Numeracao INTEGER,
+  CodigoCategoriaServico TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Excluido BOOLEAN
+);
+CREATE TABLE tb01CategoriaClientes (
+  Numeracao INTEGER,
+  CodigoCategoriaCliente TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  EhPadrao BOOLEAN
+);
+CREATE TABLE tb01CategoriaFornecedores (
+  Numeracao INTEGER,
+  CodigoCategoriaFornecedor TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  EhPadrao BOOLEAN
+);
+CREATE TABLE tb01Clientes (
+  Numeracao DOUBLE,
+  CodigoCliente TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  CodigoCategoriaCliente TEXT COLLATE NOCASE,
+  Endereco TEXT COLLATE NOCASE,
+  Telefone1 TEXT COLLATE NOCASE,
+  Telefone2 TEXT COLLATE NOCASE,
+  Email TEXT COLLATE NOCASE,
+  Site TEXT COLLATE NOCASE,
+  Contribuinte TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  CodigoDeContas TEXT COLLATE NOCASE,
+  NomeCidade TEXT COLLATE NOCASE,
+  CodigoPostal TEXT COLLATE NOCASE,
+  NumeroDoFax TEXT COLLATE NOCASE,
+  IdAutoFacturacao TEXT COLLATE NOCASE,
+  EnderecoDeExpedicao TEXT COLLATE NOCASE,
+  EnderecoDeFacturacao TEXT COLLATE NOCASE,
+  CodigoProvincia TEXT COLLATE NOCASE,
+  CodigoMunicipio TEXT COLLATE NOCASE,
+  CodigoPais TEXT COLLATE NOCASE,
+  NomeDaRua TEXT COLLATE NOCASE,
+  NumeroDaPorta TEXT COLLATE NOCASE,
+  NomeDeContactoNaEmpresa TEXT COLLATE NOCASE,
+  LimiteDeCredito TEXT COLLATE NOCASE,
+  CompanyName TEXT COLLATE NOCASE,
+  EnderecoPadraoXML TEXT COLLATE NOCASE,
+  NumeroComprasDeProduto INTEGER,
+  NumeroComprasDeServicos INTEGER,
+  VolumeDeCompras TEXT COLLATE NOCASE,
+  DataDaPrimeiraCompra DATETIME,
+  DataDaUltimaCompra DATETIME,
+  SaldoContacorrente DOUBLE,
+  CanalDeNotificacao TEXT COLLATE NOCASE,
+  DataRegisto DATETIME,
+  CodigoFornecedor TEXT COLLATE NOCASE,
+  TipoDeContabilidade TEXT COLLATE NOCASE
+);
+CREATE TABLE tb01ClientesDividas (
+  Numeracao DOUBLE,
+  AnoEconomico DOUBLE,
+  CodigoCliente TEXT COLLATE NOCASE,
+  CodigoDivida TEXT COLLATE NOCASE,
+  Historico TEXT COLLATE NOCASE,
+  Recepcao TEXT COLLATE NOCASE,
+  Pagamento TEXT COLLATE NOCASE,
+  DataRecepcao DATETIME,
+  DataPagamento DATETIME,
+  Username TEXT COLLATE NOCASE,
+  UsuarioMesmo TEXT COLLATE NOCASE
+);
+CREATE TABLE tb01EnderecosDeClientes (
+  Numeracao DOUBLE,
+  CodigoEnderecoCliente TEXT COLLATE NOCASE,
+  CodigoCliente TEXT COLLATE NOCASE,
+  CodigoPais TEXT COLLATE NOCASE,
+  CodigoProvincia TEXT COLLATE NOCASE,
+  NomeCidade TEXT COLLATE NOCASE,
+  NomeDaRua TEXT COLLATE NOCASE,
+  NumeroDaPorta TEXT COLLATE NOCASE,
+  CodigoPostal TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  Padrao BOOLEAN,
+  EnderecoXML TEXT COLLATE NOCASE,
+  PontoDeReferencia TEXT COLLATE NOCASE
+);
+CREATE TABLE tb01EnderecosDeFornecedores (
+  Numeracao DOUBLE,
+  CodigoEnderecoFornecedor TEXT COLLATE NOCASE,
+  CodigoFornecedor TEXT COLLATE NOCASE,
+  CodigoPais TEXT COLLATE NOCASE,
+  CodigoProvincia TEXT COLLATE NOCASE,
+  NomeCidade TEXT COLLATE NOCASE,
+  NomeDaRua TEXT COLLATE NOCASE,
+  NumeroDaPorta TEXT COLLATE NOCASE,
+  CodigoPostal TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  Padrao BOOLEAN,
+  EnderecoXML TEXT COLLATE NOCASE,
+  PontoDeReferencia TEXT COLLATE NOCASE
+);
+CREATE TABLE tb01Fornecedores (
+  Numeracao DOUBLE,
+  CodigoFornecedor TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  CodigoCategoriaFornecedor TEXT COLLATE NOCASE,
+  Endereco TEXT COLLATE NOCASE,
+  Telefone1 TEXT COLLATE NOCASE,
+  Telefone2 TEXT COLLATE NOCASE,
+  Email TEXT COLLATE NOCASE,
+  Site TEXT COLLATE NOCASE,
+  Contribuinte TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  CodigoDeContas TEXT COLLATE NOCASE,
+  NomeCidade TEXT COLLATE NOCASE,
+  CodigoPostal TEXT COLLATE NOCASE,
+  NumeroDoFax TEXT COLLATE NOCASE,
+  IdAutoFacturacao TEXT COLLATE NOCASE,
+  EnderecoDeExpedicao TEXT COLLATE NOCASE,
+  EnderecoDeFacturacao TEXT COLLATE NOCASE,
+  CodigoProvincia TEXT COLLATE NOCASE,
+  CodigoMunicipio TEXT COLLATE NOCASE,
+  CodigoPais TEXT COLLATE NOCASE,
+  NomeDaRua TEXT COLLATE NOCASE,
+  NumeroDaPorta TEXT COLLATE NOCASE,
+  NomeDeContactoNaEmpresa TEXT COLLATE NOCASE,
+  LimiteDeCredito TEXT COLLATE NOCASE,
+  CompanyName TEXT COLLATE NOCASE,
+  EnderecoPadraoXML TEXT COLLATE NOCASE,
+  NumeroComprasDeProduto INTEGER,
+  NumeroComprasDeServicos INTEGER,
+  VolumeDeCompras TEXT COLLATE NOCASE,
+  DataDaPrimeiraCompra DATETIME,
+  DataDaUltimaCompra DATETIME,
+  SaldoContacorrente DOUBLE,
+  CanalDeNotificacao TEXT COLLATE NOCASE,
+  DataRegisto DATETIME,
+  CodigoCategoriaCliente TEXT COLLATE NOCASE,
+  CodigoCliente TEXT COLLATE NOCASE,
+  TipoDeContabilidade TEXT COLLATE NOCASE
+);
+CREATE TABLE tb01MovimentosDoCliente (
+  Numeracao INTEGER,
+  CodigoMovimento TEXT COLLATE NOCASE,
+  CodigoCliente TEXT COLLATE NOCASE,
+  TipoEntidade TEXT COLLATE NOCASE,
+  TipoMovimento TEXT COLLATE NOCASE,
+  CodigoTipoDocumento TEXT COLLATE NOCASE,
+  ValorMovimento DOUBLE,
+  DataRegistoDiario DATETIME,
+  DataHoraRegisto DATETIME,
+  NomeDeUsuario TEXT COLLATE NOCASE,
+  SaldoInicial DOUBLE,
+  SaldoFinal DOUBLE,
+  CodigoDoDocumento TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  Padrao BOOLEAN,
+  EsteRegistoEhFiscal BOOLEAN,
+  ValorDebito DOUBLE,
+  ValorCredito DOUBLE,
+  SaldoDoMovimento DOUBLE,
+  FoiAnulado BOOLEAN,
+  MotivoDaAnulacao TEXT COLLATE NOCASE
+);
+CREATE TABLE tb03CategoriaProdutos (
+  Numeracao INTEGER,
+  CodigoCategoriaProduto TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Expira BOOLEAN,
+  Excluido BOOLEAN,
+  CodigoSuperCategoriaProduto TEXT COLLATE NOCASE
+);
+CREATE TABLE tb03MicroCategoriaProdutos (
+  Numeracao INTEGER,
+  CodigoMicroCategoriaProduto TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Expira BOOLEAN,
+  Excluido BOOLEAN,
+  CodigoCategoriaProduto TEXT COLLATE NOCASE,
+  EhPadrao BOOLEAN
+);
+CREATE TABLE tb03SuperCategoriaProdutos (
+  Numeracao INTEGER,
+  CodigoSuperCategoriaProduto TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Expira BOOLEAN,
+  Excluido BOOLEAN
+);
+CREATE TABLE tb03UnidadeProdutos (
+  Numeracao INTEGER,
+  CodigoUnidadeProduto TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  Abreviatura TEXT COLLATE NOCASE
+);
+CREATE TABLE tb08CategoriaKilapiConcebido (
+  Numeracao INTEGER,
+  CodigoCategoria TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  EhPadrao BOOLEAN
+);
+CREATE TABLE tb100ActEncoAGT (
+  CodigoDaActividadeEconomica TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Excluido BOOLEAN
+);
+CREATE TABLE tb100CategoriaImpostos (
+  CodigoCategoriaImposto TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  AditeMontanteFixo DOUBLE,
+  Excluido BOOLEAN
+);
+CREATE TABLE tb100FormasDePgmto (
+  Numeracao DOUBLE,
+  CodigoForma TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  EhPadrao BOOLEAN,
+  Comentario TEXT COLLATE NOCASE,
+  VamosUsar BOOLEAN,
+  Conta TEXT COLLATE NOCASE,
+  TaxaDesconto DOUBLE
+);
+CREATE TABLE tb100Impostos (
+  Numeracao DOUBLE,
+  CodigoCategoriaImposto TEXT COLLATE NOCASE,
+  CodigoImposto TEXT COLLATE NOCASE,
+  PaisDoImposto TEXT COLLATE NOCASE,
+  CodigoImpostoAGT TEXT COLLATE NOCASE,
+  DescricaoDoImposto TEXT COLLATE NOCASE,
+  DataDeFimDeVigencia DATETIME,
+  EhEstatico BOOLEAN,
+  TaxaDoImposto DOUBLE,
+  MontanteDoImposto DOUBLE,
+  Excluido BOOLEAN,
+  Estado TEXT COLLATE NOCASE,
+  Observacao TEXT COLLATE NOCASE,
+  RegimeDoIva TEXT COLLATE NOCASE,
+  ObsDonoDoIVA TEXT COLLATE NOCASE
+);
+CREATE TABLE tb100Moedas (
+  Numeracao DOUBLE,
+  CodigoMoeda TEXT COLLATE NOCASE,
+  NomeDaMoeda TEXT COLLATE NOCASE,
+  TaxaDeCambio TEXT COLLATE NOCASE,
+  Activo BOOLEAN,
+  Padrao BOOLEAN
+);
+CREATE TABLE tb100MotivosDeIsencao (
+  NumeracaoDoGrupo TEXT COLLATE NOCASE,
+  CodigoCategoriaImposto TEXT COLLATE NOCASE,
+  CodigoMotivo TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  DescricaoAGT TEXT COLLATE NOCASE,
+  RegimeDoIVA TEXT COLLATE NOCASE,
+  DescricaoSigenatica TEXT COLLATE NOCASE,
+  EhParanada BOOLEAN,
+  Lei TEXT COLLATE NOCASE,
+  Numeracao DOUBLE,
+  Excluido BOOLEAN,
+  Activo BOOLEAN
+);
+CREATE TABLE tb100RegimesDeImposto (
+  Numeracao DOUBLE,
+  CodigoRegime TEXT COLLATE NOCASE,
+  NomeDoRegime TEXT COLLATE NOCASE
+);
+CREATE TABLE tb100TiposDocAGT (
+  Numeracao INTEGER,
+  CodigoTipoDocumento TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Apelido TEXT COLLATE NOCASE,
+  Modulo TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  CodigoSerieAplicacao TEXT COLLATE NOCASE,
+  CodigoSerieManual TEXT COLLATE NOCASE,
+  CodigoSerieIntegrado TEXT COLLATE NOCASE,
+  ModeloDaFactura TEXT COLLATE NOCASE
+);
+CREATE TABLE tb12Bancos (
+  Numeracao INTEGER,
+  CodigoDoBanco TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Abreviatura TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  EhPadrao BOOLEAN
+);
+CREATE TABLE tbConfVariaveisAssinantes (
+  NumeroOrdem TEXT COLLATE NOCASE,
+  CodigoAssinante TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  TituloDoAssinante TEXT COLLATE NOCASE,
+  TituloHonorifico TEXT COLLATE NOCASE,
+  NomeDoAssinante TEXT COLLATE NOCASE,
+  Genero TEXT COLLATE NOCASE
+);
 CREATE TABLE tbConfVariaveisstring (
   Grupo TEXT COLLATE NOCASE,
   Nome TEXT COLLATE NOCASE,
   Valor TEXT COLLATE NOCASE,
+  DescricaoDoGrupo TEXT COLLATE NOCASE
+);
+CREATE TABLE tbConfVariaveisStringRich (
+  Grupo TEXT COLLATE NOCASE,
+  Nome TEXT COLLATE NOCASE,
+  Valor TEXT COLLATE NOCASE,
+  DescricaoDoGrupo TEXT COLLATE NOCASE
+);
+CREATE TABLE tbConfVariveisBoleanas (
+  Grupo TEXT COLLATE NOCASE,
+  Nome TEXT COLLATE NOCASE,
+  Valor BOOLEAN,
+  DescricaoDoGrupo TEXT COLLATE NOCASE
+);
+CREATE TABLE tbConfVariveisDatas (
+  Grupo TEXT COLLATE NOCASE,
+  Nome TEXT COLLATE NOCASE,
+  Valor DATETIME,
+  DescricaoDoGrupo TEXT COLLATE NOCASE
+);
+CREATE TABLE tbConfVariveisInteiras (
+  Grupo TEXT COLLATE NOCASE,
+  Nome TEXT COLLATE NOCASE,
+  Valor INTEGER,
   DescricaoDoGrupo TEXT COLLATE NOCASE
 );
 CREATE TABLE VariaveisDeSistema (

@@ -3,6 +3,10 @@
 -- Tables and columns are those the code's SQL names on this connection; dates are DATETIME
 -- ('yyyy-MM-dd HH:mm:ss' text), yes/no columns BOOLEAN (0/1), text compared without case.
 
+CREATE TABLE Tb00Cores (
+  Codigo TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE
+);
 CREATE TABLE tb00Pakages (
   CodigoDoModulo TEXT COLLATE NOCASE,
   CodigoPacote TEXT COLLATE NOCASE,
