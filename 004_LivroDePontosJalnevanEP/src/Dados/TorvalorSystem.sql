@@ -490,3 +490,9 @@ CREATE TABLE VariaveisDeSistema (
   Nome TEXT COLLATE NOCASE,
   Valor TEXT COLLATE NOCASE
 );
+
+-- First-run rows: what the start path and the jobs read before a user can enter it.
+-- 004's Aplicacao updates Servidor (its time clock's server folder) and reads the same key pair as MenataSystem.
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('Servidor', 'Aqui');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('MyNsabi', '<RSAKeyValue><Modulus>ooW2tWA/dShJRmhj9nFYHnpJ+kQisdPTeCrmdn5FcPTakYVIcwhui1T7DgOHbtCEH7FBZXBVmqr6sC9txpOYJY63oaoLJVC7PFpy0vdSXZrQ2wMWc3U4bVEFX605k8AU7SZ7/QlIfSWHa+EvRnoMk1qWLqpbTrGE+pi6aXZLrSc=</Modulus><Exponent>AQAB</Exponent><P>1NkNBo7s/lzFWx1YY3ns4GJrl5gD/GCVsp2PrYcr/65I/0JCIAKp6k/bevwzoxlOHosKQ1BfhidG0DO0ybzMdQ==</P><Q>w3i7rhEnjCVLR0la55pcmcRT0npe/P9WvfwQIiCU9vof1VjxeJ/24ccVXDadzxVMkU8pRyWgxHbgebhvIttPqw==</Q><DP>OIzCTS/D/4CeXqrZRPSr3qHHfCtDQ9ZVb3M1LSFwqyme81KjRuXuRvaYlYBUJ80dWDgQrfm4p2fgBIj4S3EB0Q==</DP><DQ>EVBnZ2KzmxFOmrDfsXYVz7T5K8KVGVnQqCFkmHFEYKAFI9OuB947cwI8XR+lWMttLc3SPTATDnPtLDru9Spx4w==</DQ><InverseQ>eIyo+XNEMwdb50JxDF22fBcYcvcRi8/ERUnUJFJ5FhckvbO4GQ/xDqPIgPHb1r9QubSpG0AplTBKGUfg7f+tbw==</InverseQ><D>dGHSlBIHf0tJJc1NgEZsdu7VmQ0/1x48ujnmbYZBDgGZn0nVtuKb3tUNL1zhmD5jzxotHYoTEz5LZO2h6+j3sxEYoAQnFo0Mlb0nmWrLzbgSeM7btT4qrSeIoY32hf7N4feMRFSRwbiers1Y5ymqEA+bq9qMZ9eShlFRr0RLvZk=</D></RSAKeyValue>');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('MyNsabiYeto', '<RSAKeyValue><Modulus>ooW2tWA/dShJRmhj9nFYHnpJ+kQisdPTeCrmdn5FcPTakYVIcwhui1T7DgOHbtCEH7FBZXBVmqr6sC9txpOYJY63oaoLJVC7PFpy0vdSXZrQ2wMWc3U4bVEFX605k8AU7SZ7/QlIfSWHa+EvRnoMk1qWLqpbTrGE+pi6aXZLrSc=</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>');

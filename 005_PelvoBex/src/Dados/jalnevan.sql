@@ -3152,6 +3152,8 @@ INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRe
 INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'E', 'E', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
 -- The economic year the installer adds back (AnoEconomico.ADICIONAR23(Now.Year)).
 INSERT INTO tb00AnoEconomico (AnoEconomico, Designacao, Padrao, Excluido) VALUES (CAST(strftime('%Y', 'now') AS INTEGER), strftime('%Y', 'now'), 1, 0);
+-- The one company row the start reads (Parametros: LogotipoExclido) and the installer blanks (ZERRAR_VARIAVEIS).
+INSERT INTO tb00ParametrosEmpresa (Designacao, Contribuinte, Sede, Tipo, Tamanho, Gerente, Endereco, Email, Site, Telefone1, Telefone2, CapitalSocial, Provincia, LogotipoExclido, Actividade, ComentarioRodapeDaFactura, EnderecoDoFacebook, NumeroINSS) VALUES ('', '', '', '', '', '', '', '', '', '', '', '', '', 0, '', '', '', '');
 -- Every preference the code reads or writes by name; the installer's values where it sets one, else empty / 0 / False.
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('GERAL_TempoDeVencimentoDaFactura', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('GERAL_TempoDeVencimentoDaProforma', 0);
