@@ -209,8 +209,9 @@ CREATE TABLE tb01Clientes (
   SaldoContacorrente DOUBLE,
   CanalDeNotificacao TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
-  CodigoFornecedor TEXT COLLATE NOCASE,
-  TipoDeContabilidade TEXT COLLATE NOCASE
+  GeneroDoCliente TEXT COLLATE NOCASE,
+  TipoDeContabilidade TEXT COLLATE NOCASE,
+  CodigoFornecedor TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01ClientesDividas (
   Numeracao DOUBLE,
@@ -292,9 +293,10 @@ CREATE TABLE tb01Fornecedores (
   SaldoContacorrente DOUBLE,
   CanalDeNotificacao TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
+  GeneroDoFornecedor TEXT COLLATE NOCASE,
+  TipoDeContabilidade TEXT COLLATE NOCASE,
   CodigoCategoriaCliente TEXT COLLATE NOCASE,
-  CodigoCliente TEXT COLLATE NOCASE,
-  TipoDeContabilidade TEXT COLLATE NOCASE
+  CodigoCliente TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01MovimentosDoCliente (
   Numeracao INTEGER,

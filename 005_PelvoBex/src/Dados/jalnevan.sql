@@ -579,8 +579,9 @@ CREATE TABLE tb01Clientes (
   SaldoContacorrente DOUBLE,
   CanalDeNotificacao TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
-  CodigoFornecedor TEXT COLLATE NOCASE,
-  TipoDeContabilidade TEXT COLLATE NOCASE
+  GeneroDoCliente TEXT COLLATE NOCASE,
+  TipoDeContabilidade TEXT COLLATE NOCASE,
+  CodigoFornecedor TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01ClientesDividas (
   Numeracao DOUBLE,
@@ -662,9 +663,10 @@ CREATE TABLE tb01Fornecedores (
   SaldoContacorrente DOUBLE,
   CanalDeNotificacao TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
+  GeneroDoFornecedor TEXT COLLATE NOCASE,
+  TipoDeContabilidade TEXT COLLATE NOCASE,
   CodigoCategoriaCliente TEXT COLLATE NOCASE,
-  CodigoCliente TEXT COLLATE NOCASE,
-  TipoDeContabilidade TEXT COLLATE NOCASE
+  CodigoCliente TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01MovimentosDoCliente (
   Numeracao INTEGER,
@@ -1175,31 +1177,35 @@ CREATE TABLE tb03DetalheContraVendaMercadorias (
 );
 CREATE TABLE tb03DetalheEncomendas (
   Numeracao INTEGER,
-  CodigoItemEncomenda TEXT COLLATE NOCASE,
-  CodigoEncomenda TEXT COLLATE NOCASE,
+  CodigoItemVenda TEXT COLLATE NOCASE,
+  CodigoVenda TEXT COLLATE NOCASE,
   CodigoProduto TEXT COLLATE NOCASE,
   PrecoUnitario DOUBLE,
   Quantidade INTEGER,
   CMV DOUBLE,
   ImpostoDeConsumo DOUBLE,
-  QuantidadeEfectivada DOUBLE,
   TaxaDoImpostoDeConsumo DOUBLE,
   DataRegistoDiario DATETIME,
-  CodigoCategoriaImposto TEXT COLLATE NOCASE,
-  CodigoDoImposto TEXT COLLATE NOCASE,
-  CodigoItemVenda TEXT COLLATE NOCASE,
-  CodigoMotivo TEXT COLLATE NOCASE,
-  CodigoVenda TEXT COLLATE NOCASE,
-  DescontoComercial DOUBLE,
   DesignacaoDoProduto TEXT COLLATE NOCASE,
-  MarcadoParaNc BOOLEAN,
-  MotivoDaIsensao TEXT COLLATE NOCASE,
-  NomeDoImposto TEXT COLLATE NOCASE,
+  ValorDesconto DOUBLE,
   NomeUnidadeProduto TEXT COLLATE NOCASE,
-  TaxaDoDesconto DOUBLE,
+  MotivoDaIsensao TEXT COLLATE NOCASE,
+  CodigoMotivo TEXT COLLATE NOCASE,
+  DescontoComercial DOUBLE,
   TempoDeGarantia TEXT COLLATE NOCASE,
-  UsadoNaNc BOOLEAN,
-  ValorDesconto DOUBLE
+  CodigoDoImposto TEXT COLLATE NOCASE,
+  NomeDoImposto TEXT COLLATE NOCASE,
+  CodigoCategoriaImposto TEXT COLLATE NOCASE,
+  MarcadoParaNc BOOLEAN,
+  TaxaDoDesconto DOUBLE,
+  CorDoArtigo TEXT COLLATE NOCASE,
+  ObservacaoEstadoDoArtigo TEXT COLLATE NOCASE,
+  ObservacaoPedidoDoCliente TEXT COLLATE NOCASE,
+  DataHoraParaRecepcao DATETIME,
+  CodigoEncomenda TEXT COLLATE NOCASE,
+  CodigoItemEncomenda TEXT COLLATE NOCASE,
+  QuantidadeEfectivada DOUBLE,
+  UsadoNaNc BOOLEAN
 );
 CREATE TABLE tb03DetalheLoteadoDoItemDeEncomenda (
   CodigoItemEncomenda TEXT COLLATE NOCASE,
