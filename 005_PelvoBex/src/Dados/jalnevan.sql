@@ -1070,7 +1070,7 @@ CREATE TABLE tb02Subssidios (
   Observacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb02TabelaDeIRT (
-  CodigoImposto TEXT COLLATE NOCASE,
+  CodigoImposto INTEGER,
   Minimo DOUBLE,
   Maximo DOUBLE,
   ParcelaFixa DOUBLE,
