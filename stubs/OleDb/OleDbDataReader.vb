@@ -1,6 +1,8 @@
 ' Stand-in for System.Data.OleDb.OleDbDataReader and OleDbDataAdapter (Mono has no OleDb). The
 ' reader holds the whole result, already in the types Access gives (MotorAccess.Carregar), and
-' reads it through a DataTableReader. Compiled as Friend into each part (stubs/OleDb/OleDb.targets).
+' reads it through a DataTableReader. The typed reads convert as Visual Basic does (CInt, CDate,
+' CStr...), so a column typed a little apart from the Access one still reads; Null still fails.
+' Compiled as Friend into each part (stubs/OleDb/OleDb.targets).
 Imports System.Data.Common
 
 Namespace Global.System.Data.OleDb
@@ -106,11 +108,11 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetBoolean(ByVal ordinal As Integer) As Boolean
-            Return Leitor.GetBoolean(ordinal)
+            Return CBool(Leitor.GetValue(ordinal))
         End Function
 
         Public Overrides Function GetByte(ByVal ordinal As Integer) As Byte
-            Return Leitor.GetByte(ordinal)
+            Return CByte(Leitor.GetValue(ordinal))
         End Function
 
         Public Overrides Function GetBytes(ByVal ordinal As Integer, ByVal dataOffset As Long, ByVal buffer As Byte(), ByVal bufferOffset As Integer, ByVal length As Integer) As Long
@@ -118,7 +120,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetChar(ByVal ordinal As Integer) As Char
-            Return Leitor.GetChar(ordinal)
+            Return CChar(Leitor.GetValue(ordinal))
         End Function
 
         Public Overrides Function GetChars(ByVal ordinal As Integer, ByVal dataOffset As Long, ByVal buffer As Char(), ByVal bufferOffset As Integer, ByVal length As Integer) As Long
@@ -126,19 +128,19 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetDateTime(ByVal ordinal As Integer) As Date
-            Return Leitor.GetDateTime(ordinal)
+            Return CDate(Leitor.GetValue(ordinal))
         End Function
 
         Public Overrides Function GetDecimal(ByVal ordinal As Integer) As Decimal
-            Return Leitor.GetDecimal(ordinal)
+            Return CDec(Leitor.GetValue(ordinal))
         End Function
 
         Public Overrides Function GetDouble(ByVal ordinal As Integer) As Double
-            Return Leitor.GetDouble(ordinal)
+            Return CDbl(Leitor.GetValue(ordinal))
         End Function
 
         Public Overrides Function GetFloat(ByVal ordinal As Integer) As Single
-            Return Leitor.GetFloat(ordinal)
+            Return CSng(Leitor.GetValue(ordinal))
         End Function
 
         Public Overrides Function GetGuid(ByVal ordinal As Integer) As Guid
@@ -146,19 +148,19 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetInt16(ByVal ordinal As Integer) As Short
-            Return Leitor.GetInt16(ordinal)
+            Return CShort(Leitor.GetValue(ordinal))
         End Function
 
         Public Overrides Function GetInt32(ByVal ordinal As Integer) As Integer
-            Return Leitor.GetInt32(ordinal)
+            Return CInt(Leitor.GetValue(ordinal))
         End Function
 
         Public Overrides Function GetInt64(ByVal ordinal As Integer) As Long
-            Return Leitor.GetInt64(ordinal)
+            Return CLng(Leitor.GetValue(ordinal))
         End Function
 
         Public Overrides Function GetString(ByVal ordinal As Integer) As String
-            Return Leitor.GetString(ordinal)
+            Return CStr(Leitor.GetValue(ordinal))
         End Function
 
         Public Overrides Function GetEnumerator() As IEnumerator
