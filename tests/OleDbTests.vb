@@ -64,7 +64,10 @@ Public Class OleDbTests
             "CREATE TABLE tb05Diario (DataRegistoDiario DATE, TurnoUmAberto YESNO, UsernameTurnoUmAbertura TEXT, UsernameTurnoUmFecho TEXT);" &
             "INSERT INTO tb05Diario VALUES ('2026-11-20 00:00:00', 1, 'ana', NULL);" &
             "CREATE TABLE tbConfVariveisDatas (Nome TEXT, Grupo TEXT, Valor DATE);" &
-            "INSERT INTO tbConfVariveisDatas VALUES ('Inicio', 'Inicializacao', NULL);")
+            "INSERT INTO tbConfVariveisDatas VALUES ('Inicio', 'Inicializacao', NULL);" &
+            "CREATE TABLE tb02AssinaturaFuncionarios (CodigoFuncionario TEXT, Assinatura TEXT, FaltaJustificada YESNO, DataRegisto DATE);" &
+            "INSERT INTO tb02AssinaturaFuncionarios VALUES ('F1', 'Faltoso', 1, '2026-03-10 00:00:00'), ('F1', 'Faltoso', 0, '2026-03-20 00:00:00')," &
+            " ('F1', 'Faltoso', 1, '2026-04-01 00:00:00'), ('F1', 'Presente', 0, '2026-03-11 00:00:00'), ('F2', 'Faltoso', 1, '2026-03-10 00:00:00');")
         NaCultura("pt-PT",
             Sub()
                 ' cdate(DataRegistoDiario) < cdate(?) with "01/12/2026": 1 December, not 12 January.
@@ -80,6 +83,11 @@ Public Class OleDbTests
                 Assert.Equal("", Turno.User_Fecha_Turno_1)
 
                 Assert.True(New ProcuradorDePreferencias(Ligacao).ZERRAR_PREFERENCIAS_DATAS())
+
+                ' MONTH(DataRegisto) = 3 and YEAR(DataRegisto) = 2026.
+                Dim Faltas As New FuncionarioPontual(Ligacao, "F1", 3, 2026)
+                Assert.Equal(2, Faltas.Faltas_Totais)
+                Assert.Equal(1, Faltas.Faltas_Justificadas)
             End Sub)
         Using Leitura As New SqliteConnection("Data Source=" & Ligacao.Split("'"c)(3).Replace("\", "/"))
             Leitura.Open()
