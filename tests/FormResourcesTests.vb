@@ -1,0 +1,64 @@
+Imports System.Reflection
+Imports System.Resources
+Imports Xunit
+Imports Xunit.Abstractions
+
+''' <summary>
+''' Every form and user control of the parts is created (under Xvfb): none may throw for lack of a
+''' resource of its .resx (a missing .resources, a value that does not deserialize or cast, an image
+''' list with fewer images than its designer names). Throws for other reasons are only written out.
+''' </summary>
+Public Class FormResourcesTests
+
+    Private ReadOnly saida As ITestOutputHelper
+
+    Public Sub New(saida As ITestOutputHelper)
+        Me.saida = saida
+    End Sub
+
+    Private Shared ReadOnly Partes As String() = {"FacturacaoElectronica", "Torvalor", "TorvalorUniversalForms",
+                                                  "Lanrobex", "LivroDePontosJalnevanEP", "PelvoBex"}
+
+    <Fact>
+    Public Sub CadaEcraAbreComOsSeusRecursos()
+        Dim semRecurso As New List(Of String)
+        Dim criados = 0
+        For Each parte In Partes
+            For Each tipo In Assembly.Load(parte).GetTypes()
+                If tipo.IsAbstract OrElse tipo.ContainsGenericParameters OrElse
+                   Not (GetType(Form).IsAssignableFrom(tipo) OrElse GetType(UserControl).IsAssignableFrom(tipo)) OrElse
+                   tipo.GetConstructor(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing, Type.EmptyTypes, Nothing) Is Nothing Then Continue For
+                Try
+                    CType(Activator.CreateInstance(tipo, True), IDisposable).Dispose()
+                    criados += 1
+                Catch ex As Exception
+                    Dim causa = ex
+                    While TypeOf causa Is TargetInvocationException AndAlso causa.InnerException IsNot Nothing
+                        causa = causa.InnerException
+                    End While
+                    If FaltaDeRecurso(ex) Then
+                        semRecurso.Add(tipo.FullName & ": " & causa.GetType().Name & " " & causa.Message)
+                    Else
+                        saida.WriteLine("other: " & tipo.FullName & ": " & causa.GetType().Name & " " & causa.Message)
+                    End If
+                End Try
+            Next
+        Next
+        saida.WriteLine("created: " & criados)
+        Assert.True(semRecurso.Count = 0, String.Join(Environment.NewLine, semRecurso))
+    End Sub
+
+    ''' <summary>True when some exception of the chain came from reading or using a form resource.</summary>
+    Private Shared Function FaltaDeRecurso(ex As Exception) As Boolean
+        While ex IsNot Nothing
+            Dim pilha = If(ex.StackTrace, "")
+            If TypeOf ex Is MissingManifestResourceException OrElse pilha.Contains("System.Resources.") OrElse
+               (TypeOf ex Is InvalidCastException AndAlso pilha.TrimStart().StartsWith("at ") AndAlso
+                pilha.Split({vbLf}, StringSplitOptions.None)(0).Contains("InitializeComponent")) OrElse
+               pilha.Contains("SetKeyName") Then Return True
+            ex = ex.InnerException
+        End While
+        Return False
+    End Function
+
+End Class
