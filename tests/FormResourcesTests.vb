@@ -28,10 +28,10 @@ Public Class FormResourcesTests
                 If tipo.IsAbstract OrElse tipo.ContainsGenericParameters OrElse
                    Not (GetType(Form).IsAssignableFrom(tipo) OrElse GetType(UserControl).IsAssignableFrom(tipo)) OrElse
                    tipo.GetConstructor(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing, Type.EmptyTypes, Nothing) Is Nothing Then Continue For
-                Try
-                    CType(Activator.CreateInstance(tipo, True), IDisposable).Dispose()
+                Dim ex = Criar(tipo)
+                If ex Is Nothing Then
                     criados += 1
-                Catch ex As Exception
+                Else
                     Dim causa = ex
                     While TypeOf causa Is TargetInvocationException AndAlso causa.InnerException IsNot Nothing
                         causa = causa.InnerException
@@ -41,12 +41,29 @@ Public Class FormResourcesTests
                     Else
                         saida.WriteLine("other: " & tipo.FullName & ": " & causa.GetType().Name & " " & causa.Message)
                     End If
-                End Try
+                End If
             Next
         Next
         saida.WriteLine("created: " & criados)
         Assert.True(semRecurso.Count = 0, String.Join(Environment.NewLine, semRecurso))
     End Sub
+
+    ''' <summary>Creates and disposes one screen on a thread of its own, so that a dialog its constructor opens
+    ''' cannot hold the run: what it threw, or a TimeoutException.</summary>
+    Private Shared Function Criar(tipo As Type) As Exception
+        Dim erro As Exception = Nothing
+        Dim fio As New Threading.Thread(Sub()
+                                            Try
+                                                CType(Activator.CreateInstance(tipo, True), IDisposable).Dispose()
+                                            Catch ex As Exception
+                                                erro = ex
+                                            End Try
+                                        End Sub) With {.IsBackground = True}
+        fio.SetApartmentState(Threading.ApartmentState.STA)
+        fio.Start()
+        If Not fio.Join(30000) Then Return New TimeoutException("still running after 30 s")
+        Return erro
+    End Function
 
     ''' <summary>True when some exception of the chain came from reading or using a form resource.</summary>
     Private Shared Function FaltaDeRecurso(ex As Exception) As Boolean
