@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
-Imports Menata.Numeros
-Imports Menata.Soldevan
+Imports Torvalor.Numeros
+Imports Torvalor.Soldevan
 Public Class PaginaDoLivroRELATORIO01
     Public Property NomeDoFuncionario As String
     Public Property FuncaoDoFuncionario As String

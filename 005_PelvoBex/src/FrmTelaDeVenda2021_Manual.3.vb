@@ -186,7 +186,7 @@ Partial Public Class FrmTelaDeVenda2021_Manual
         If comboCodigoTipoDocumento.Text.Length > 1 Then
             If DOCUMENTO_erecificado_JAEXISTE Then
 
-                Dim ATROMETRO1 As Boolean = Lanrobex.Tempo.ESTA_STRING_EH_DATAEHORA(textoHoraCompletaVendaManual.Text)
+                Dim ATROMETRO1 As Boolean = Torvalor.Tempo.ESTA_STRING_EH_DATAEHORA(textoHoraCompletaVendaManual.Text)
                 If ATROMETRO1 Then
                     Dim Data_confirmada1 = CDate(textoHoraCompletaVendaManual.Text)
                     ' Dates must keep number order within a series. If document 10 of series A is

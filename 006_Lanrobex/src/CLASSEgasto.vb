@@ -1,5 +1,5 @@
 Imports System.Windows.Forms
-Imports Menata.Buscas
+Imports Torvalor.Buscas
 
 ''' <summary>
 ''' Each method opens and closes its own connection from the string given to the constructor.

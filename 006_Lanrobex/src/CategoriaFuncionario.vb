@@ -1,8 +1,8 @@
 Imports System.Data
 Imports System.Data.OleDb
 Imports system.Globalization.CultureInfo
-Imports Menata.Numeros
-Imports Menata.Buscas
+Imports Torvalor.Numeros
+Imports Torvalor.Buscas
 Imports iTextSharp.text
 Imports iTextSharp.text.pdf
 ''' <summary>

@@ -1,5 +1,5 @@
 Imports System.Data.OleDb
-Imports Menata.Buscas
+Imports Torvalor.Buscas
 
 ''' <summary>
 ''' A category of expenses with its class, account and nickname fields, plus the data access methods

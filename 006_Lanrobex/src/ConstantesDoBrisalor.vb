@@ -1,5 +1,5 @@
 Imports System.Data.OleDb
-Imports Menata.Buscas
+Imports Torvalor.Buscas
 ''' <summary>
 ''' Saves the shop's sales-screen settings through preference keys and the VD/FR document series;
 ''' each method builds its own helpers from the connection string given at construction.

@@ -1,5 +1,5 @@
-Imports Menata.Buscas
-Imports Menata.MensagensDeAviso
+Imports Torvalor.Buscas
+Imports Torvalor.MensagensDeAviso
 
 ''' <summary>
 ''' A cost line attached to a stock lot. Each instance also carries the connection string, and each

@@ -1,8 +1,8 @@
 Imports System.Data.OleDb
-Imports Menata.Modelagem_de_dados
-Imports Menata.Construtor_de_Aplicacoes
-Imports Menata.Metodos_de_controle_de_acesso
-Imports Menata.Converter
+Imports Torvalor.Modelagem_de_dados
+Imports Torvalor.Construtor_de_Aplicacoes
+Imports Torvalor.Metodos_de_controle_de_acesso
+Imports Torvalor.Converter
 
 Public Class Diario17
     Public Property Numero As String

@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
-Imports Menata.Construtor_de_Aplicacoes
-Imports Menata.Metodos_de_controle_de_acesso
+Imports Torvalor.Construtor_de_Aplicacoes
+Imports Torvalor.Metodos_de_controle_de_acesso
 
 Public Class DiarioDoArmazemSuper
     Public Property Data As Date

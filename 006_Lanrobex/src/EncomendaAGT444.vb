@@ -1,7 +1,7 @@
 Imports System.Data
 Imports System.Data.OleDb
 Imports System.Windows.Forms
-Imports Menata.Converter
+Imports Torvalor.Converter
 
 
 ''' <summary>

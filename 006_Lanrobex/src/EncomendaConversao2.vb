@@ -1,4 +1,4 @@
-Imports Menata.Buscas
+Imports Torvalor.Buscas
 
 ''' <summary>
 ''' Turns one stored order into a sale: the sale header, its item rows, the order's sale mark, then

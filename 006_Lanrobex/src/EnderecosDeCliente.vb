@@ -1,8 +1,8 @@
 Imports System.Data.OleDb
 Imports System.Windows.Forms
-Imports Menata.Buscas
-Imports Menata.Calculo
-Imports Menata.Converter
+Imports Torvalor.Buscas
+Imports Torvalor.Calculo
+Imports Torvalor.Converter
 ''' <summary>
 ''' One address record, and the data access for the address table of either customers or suppliers,
 ''' as chosen in the constructor. Table and column names come from the properties set there, and

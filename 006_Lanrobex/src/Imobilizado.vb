@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Imports System.Windows.Forms
-Imports Menata.Buscas
-Imports Menata.Converter
+Imports Torvalor.Buscas
+Imports Torvalor.Converter
 
 ''' <summary>
 ''' One asset row, together with figures derived from its category and the depreciation calculator.

@@ -1,6 +1,6 @@
 Imports Lanrobex.KilapiRecebido222
 Imports System.Data.OleDb
-Imports Menata.Buscas
+Imports Torvalor.Buscas
 
 ''' <summary>
 ''' Summary of one debt: its total value, the sum of instalments received, the amount still owed and

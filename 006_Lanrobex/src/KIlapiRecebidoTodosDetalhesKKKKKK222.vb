@@ -1,6 +1,6 @@
 Imports Lanrobex.KilapiRecebido222
 Imports System.Data.OleDb
-Imports Menata.Buscas
+Imports Torvalor.Buscas
 ''' <summary>
 ''' Same summary as KIlapiRecebidoTodosDetalhes, except that payment rows flagged RegistoAnulado are
 ''' left out of the paid total.

@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 Imports System.Windows.Forms
-Imports Menata.Buscas
+Imports Torvalor.Buscas
 
 ''' <summary>
 ''' One debt row of tb13KilapiRecebido, with the supplier or client name resolved from

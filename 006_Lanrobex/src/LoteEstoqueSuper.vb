@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
-Imports Menata.Produtos
-Imports Menata.Fornecedor
+Imports Torvalor.Produtos
+Imports Torvalor.Fornecedor
 
 
 ''' <summary>

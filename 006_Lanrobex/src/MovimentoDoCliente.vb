@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Imports System.Windows.Forms
-Imports Menata.Buscas
-Imports Menata.Numeros
+Imports Torvalor.Buscas
+Imports Torvalor.Numeros
 
 ''' <summary>
 ''' One row of tb01MovimentosDoCliente plus the operations on that table. Every method opens its own

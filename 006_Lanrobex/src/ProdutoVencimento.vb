@@ -1,5 +1,5 @@
 Imports System.Data.OleDb
-Imports Menata.MyGeneralTools
+Imports Torvalor
 
 ''' <summary>
 ''' Holds the expiry state of one product's stock, built from its batches in tb03LoteProdutos.

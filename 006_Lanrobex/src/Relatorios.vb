@@ -1,6 +1,6 @@
-Imports Menata.Converter
-Imports Menata.Soldevan
-Imports Menata.Buscas
+Imports Torvalor.Converter
+Imports Torvalor.Soldevan
+Imports Torvalor.Buscas
 
 ''' <summary>
 ''' One report line per financial movement of a single day, carrying the header, signature and logo

@@ -1,4 +1,4 @@
-Imports Menata.Buscas
+Imports Torvalor.Buscas
 Imports System.Data.OleDb 'para poder usar dados oleDB (acceess)
 Imports System.Text
 Imports Torvalor

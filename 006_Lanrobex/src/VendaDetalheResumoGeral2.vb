@@ -1,5 +1,5 @@
 Imports System.Data.OleDb
-Imports Menata.Converter
+Imports Torvalor.Converter
 
 ''' <summary>
 ''' This summarizes one sale from its detail lines, joined with the sale header and the product

@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 Imports System.Management
-Imports Menata.ObjectosDeNegocios
+Imports Torvalor.ObjectosDeNegocios
 Public Class VendaParaRecibo
     Private Property String_de_conexao_local80 As String
 

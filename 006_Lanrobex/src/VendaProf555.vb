@@ -1,5 +1,5 @@
 Imports Torvalor
-Imports Menata.Buscas
+Imports Torvalor.Buscas
 Imports System.Data.OleDb
 ''' <summary>
 ''' One pro-forma sale row of tb03VendasMercadoriaProf, plus the data access for that table. The

@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 Imports Torvalor
-Imports Menata.Converter
+Imports Torvalor.Converter
 ''' <summary>
 ''' One class serves both the pro forma and the real sales tables. Every query uses NomeDaTabela23,
 ''' so an instance only ever reads and writes the table chosen in the constructor.

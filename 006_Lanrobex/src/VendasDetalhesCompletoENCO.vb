@@ -1,4 +1,4 @@
-Imports Menata.Buscas
+Imports Torvalor.Buscas
 
 ''' <summary>
 ''' Writes one sale line and its stock lots for an order being converted into a sale.
