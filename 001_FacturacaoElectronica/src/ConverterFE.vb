@@ -145,15 +145,15 @@ Public Class ConverterFE
             End If
 
             Linha1 = "{" + vbCrLf
-            Linha2 = """lineNo"": " + """" + p.documentDate + """," + vbCrLf
+            Linha2 = """lineNo"": " + """" + p.lineNo + """," + vbCrLf
             ' sourceDocumentID opens a nested object that Linha5 closes with "},", so debitAmount
             ' and creditAmount sit at the item level.
             Linha2TOTAL = """sourceDocumentID"": {" + vbCrLf
-            Linha3 = """originatingON"": " + """" + p.documentDate + """," + vbCrLf
+            Linha3 = """originatingON"": " + """" + p.originatingON + """," + vbCrLf
             Linha4 = """documentDate"": " + """" + p.documentDate + """" + vbCrLf
             Linha5 = "}," + vbCrLf
-            Linha6 = """debitAmount"": " + """" + p.documentDate + """," + vbCrLf
-            Linha7 = """creditAmount"": " + """" + p.documentDate + """" + vbCrLf
+            Linha6 = """debitAmount"": " + """" + p.debitAmount + """," + vbCrLf
+            Linha7 = """creditAmount"": " + """" + p.creditAmount + """" + vbCrLf
             FACTURAS = "}"
 
             Dim Linha12345678 As String
@@ -225,7 +225,7 @@ Public Class ConverterFE
             End If
 
             Linha1 = "{" + vbCrLf
-            Linha2 = """lineNumber"": " + """" + p.unitPrice + """," + vbCrLf
+            Linha2 = """lineNumber"": " + """" + p.lineNumber + """," + vbCrLf
             ' referenceInfo opens a nested object closed by Linha7. Its last key,
             ' referenceItemLineNo, carries no trailing comma.
             Linha3 = """referenceInfo"": {" + vbCrLf
@@ -233,19 +233,19 @@ Public Class ConverterFE
             ' it is added here. If it is empty, this comma follows the one that closes
             ' referenceInfo, and the line object stops being valid JSON.
             LinhaStringDoObjecto = p.taxesNSON & "," & vbCrLf
-            Linha4 = """reference"": " + """" + p.unitPrice + """," + vbCrLf
-            Linha5 = """reason"": " + """" + p.unitPrice + """," + vbCrLf
-            Linha6 = """referenceItemLineNo"": " + """" + p.unitPrice + """" + vbCrLf
+            Linha4 = """reference"": " + """" + p.reference + """," + vbCrLf
+            Linha5 = """reason"": " + """" + p.reason + """," + vbCrLf
+            Linha6 = """referenceItemLineNo"": " + """" + p.referenceItemLineNo + """" + vbCrLf
             Linha7 = "}," + vbCrLf
-            Linha8 = """productCode"": " + """" + p.unitPrice + """," + vbCrLf
-            Linha9 = """productDescription"": " + """" + p.unitPrice + """," + vbCrLf
-            Linha10 = """quantity"": " + """" + p.unitPrice + """," + vbCrLf
-            Linha11 = """unitOfMeasure"":" + """" + p.unitPrice + """," + vbCrLf
+            Linha8 = """productCode"": " + """" + p.productCode + """," + vbCrLf
+            Linha9 = """productDescription"": " + """" + p.productDescription + """," + vbCrLf
+            Linha10 = """quantity"": " + """" + p.quantity + """," + vbCrLf
+            Linha11 = """unitOfMeasure"":" + """" + p.unitOfMeasure + """," + vbCrLf
             Linha12 = """unitPrice"":" + """" + p.unitPrice + """," + vbCrLf
-            Linha13 = """unitPriceBase"":" + """" + p.unitPrice + """," + vbCrLf
-            Linha14 = """debitAmount"": " + """" + p.unitPrice + """," + vbCrLf
-            Linha15 = """creditAmount"": " + """" + p.unitPrice + """," + vbCrLf
-            Linha16 = """settlementAmount"": " + """" + p.unitPrice + """" + vbCrLf
+            Linha13 = """unitPriceBase"":" + """" + p.unitPriceBase + """," + vbCrLf
+            Linha14 = """debitAmount"": " + """" + p.debitAmount + """," + vbCrLf
+            Linha15 = """creditAmount"": " + """" + p.creditAmount + """," + vbCrLf
+            Linha16 = """settlementAmount"": " + """" + p.settlementAmount + """" + vbCrLf
             FACTURAS = "}"
             Dim Linha1234 As String
             Dim Linha5678 As String
@@ -281,12 +281,12 @@ Public Class ConverterFE
         Dim header_followed_by_footer As String
 
         Dim totalImposto As String
-        totalImposto = "xxxxxx"
+        totalImposto = CStr(TotalImposto50)
 
         Dim Total As String
-        Total = "xxxxxx"
+        Total = CStr(TotalSemImposto50)
         Dim TotalBruto As String
-        TotalBruto = "xxxxxx"
+        TotalBruto = CStr(TotalImposto50 + TotalSemImposto50)
         Dim footer As String
         header_followed_by_footer = ""
 
@@ -454,7 +454,7 @@ Public Class ConverterFE
     ''' submissionTimeStamp, softwareInfo { softwareInfoDetail {...}, jwsSoftwareSignature },
     ''' numberOfEntries, documents.
     ''' </summary>
-    Public Shared Function DE_LISTA_DE_DOCUMENTOS_PARA_FICHEIRO_COMPLETO_JSON(ByVal Lista_de_Documentos50 As List(Of Documento))
+    Public Shared Function DE_LISTA_DE_DOCUMENTOS_PARA_FICHEIRO_COMPLETO_JSON(ByVal Cabecalho50 As CabecalhoAGT, ByVal Lista_de_Documentos50 As List(Of Documento))
 
         Dim CABECALHO_TODOS_DOCJUnTOS_EM_JSON As String
         Dim LISTA_DE_DOCJSON_MAIS_CABECALHO As String
@@ -485,27 +485,27 @@ Public Class ConverterFE
         Dim LinhaJwsSoftwareSignature As String
         Dim LinhaClosingSoftwareInfoAndJwsSSignature As String
 
-        Dim CABECALHO As New FicheiroAGT
+        Dim CABECALHO As CabecalhoAGT = Cabecalho50
         Dim documento_LISTA_JSON As Object
 
 
         LinhaVersaoSchemaVersion = """schemaVersion"": " + """" + CABECALHO.schemaVersion + """," + vbCrLf
-        LinhaSubmissionUUID = """submissionUUID"": " + """" + CABECALHO.schemaVersion + """," + vbCrLf
-        LinhaTaxRegistrationNumber = """taxRegistrationNumber"": " + """" + CABECALHO.schemaVersion + """," + vbCrLf
-        LinhaTimestamp = """submissionTimeStamp"": " + """" + CABECALHO.schemaVersion + """," + vbCrLf
+        LinhaSubmissionUUID = """submissionUUID"": " + """" + CABECALHO.submissionUUID + """," + vbCrLf
+        LinhaTaxRegistrationNumber = """taxRegistrationNumber"": " + """" + CABECALHO.taxRegistrationNumber + """," + vbCrLf
+        LinhaTimestamp = """submissionTimeStamp"": " + """" + CABECALHO.submissionTimeStamp + """," + vbCrLf
         LinhaSoftwareInfoHeader = """softwareInfo"": {" + vbCrLf
         LinhaSoftwareInfoDetaile = """softwareInfoDetail"": {" + vbCrLf
-        LinhaProductID = """productId"":" + """" + CABECALHO.schemaVersion + """," + vbCrLf
-        LinhaProductVersion = """productVersion"": " + """" + CABECALHO.schemaVersion + """," + vbCrLf
-        LinhaSoftwareValidationNumber = """softwareValidationNumber"": " + """" + CABECALHO.schemaVersion + """" + vbCrLf
+        LinhaProductID = """productId"":" + """" + CABECALHO.productId + """," + vbCrLf
+        LinhaProductVersion = """productVersion"": " + """" + CABECALHO.productVersion + """," + vbCrLf
+        LinhaSoftwareValidationNumber = """softwareValidationNumber"": " + """" + CABECALHO.softwareValidationNumber + """" + vbCrLf
         ' Closes softwareInfoDetail. The comma is needed because jwsSoftwareSignature follows
         ' inside softwareInfo.
         LinhaClosingSoftwareInfoDetail = "},".ToString + vbCrLf
-        LinhaJwsSoftwareSignature = """jwsSoftwareSignature"": " + """" + CABECALHO.schemaVersion + """" + vbCrLf
+        LinhaJwsSoftwareSignature = """jwsSoftwareSignature"": " + """" + CABECALHO.jwsSoftwareSignature + """" + vbCrLf
         ' Closes softwareInfo, so numberOfEntries follows at the top level.
         LinhaClosingSoftwareInfoAndJwsSSignature = "},".ToString + vbCrLf
         ' Ends with a comma because the documents fragment is appended right after it.
-        LinhaNumeroDeDocumentos = """numberOfEntries"": " + """" + CABECALHO.schemaVersion + """," + vbCrLf
+        LinhaNumeroDeDocumentos = """numberOfEntries"": " + """" + CABECALHO.numberOfEntries + """," + vbCrLf
 
         CABECALHO_TODOS_DOCJUnTOS_EM_JSON = LinhaVersaoSchemaVersion + LinhaSubmissionUUID + LinhaTaxRegistrationNumber + LinhaTimestamp
         CABECALHO_EM_JSON = LinhaSoftwareInfoHeader + LinhaSoftwareInfoDetaile + LinhaProductID + LinhaProductVersion + LinhaSoftwareValidationNumber + LinhaClosingSoftwareInfoDetail + LinhaJwsSoftwareSignature + LinhaClosingSoftwareInfoAndJwsSSignature + LinhaNumeroDeDocumentos
@@ -525,7 +525,7 @@ Public Class ConverterFE
     ''' "Menata" instead of rendered documents, so the array is never empty. Returns Object holding
     ''' a String.
     ''' </summary>
-    Public Shared Function CRIAR_SO_CABECALHO() As Object
+    Public Shared Function CRIAR_SO_CABECALHO(ByVal Cabecalho50 As CabecalhoAGT) As Object
         Dim CABECALHO_EM_JSON As String
 
 
@@ -535,7 +535,7 @@ Public Class ConverterFE
 
         TODOS_DOCUMENTOS_EM_JSON = """documents"": [" + vbCrLf
 
-        Dim CABECALHO As New FicheiroAGT
+        Dim CABECALHO As CabecalhoAGT = Cabecalho50
         Dim LinhaVersaoSchemaVersion As String
         Dim LinhaTimestamp As String
 
@@ -559,18 +559,18 @@ Public Class ConverterFE
         Dim TUDO1 As String
 
         LinhaVersaoSchemaVersion = """schemaVersion"": " + """" + CABECALHO.schemaVersion + """," + vbCrLf
-        LinhaSubmissionUUID = """submissionUUID"": " + """" + CABECALHO.schemaVersion + """," + vbCrLf
-        LinhaTaxRegistrationNumber = """taxRegistrationNumber"": " + """" + CABECALHO.schemaVersion + """," + vbCrLf
-        LinhaTimestamp = """submissionTimeStamp"": " + """" + CABECALHO.schemaVersion + """," + vbCrLf
+        LinhaSubmissionUUID = """submissionUUID"": " + """" + CABECALHO.submissionUUID + """," + vbCrLf
+        LinhaTaxRegistrationNumber = """taxRegistrationNumber"": " + """" + CABECALHO.taxRegistrationNumber + """," + vbCrLf
+        LinhaTimestamp = """submissionTimeStamp"": " + """" + CABECALHO.submissionTimeStamp + """," + vbCrLf
         LinhaSoftwareInfoHeader = """softwareInfo"": {" + vbCrLf
         LinhaSoftwareInfoDetaile = """softwareInfoDetail"": {" + vbCrLf
-        LinhaProductID = """productId"":" + """" + CABECALHO.schemaVersion + """," + vbCrLf
-        LinhaProductVersion = """productVersion"": " + """" + CABECALHO.schemaVersion + """," + vbCrLf
-        LinhaSoftwareValidationNumber = """softwareValidationNumber"": " + """" + CABECALHO.schemaVersion + """" + vbCrLf
+        LinhaProductID = """productId"":" + """" + CABECALHO.productId + """," + vbCrLf
+        LinhaProductVersion = """productVersion"": " + """" + CABECALHO.productVersion + """," + vbCrLf
+        LinhaSoftwareValidationNumber = """softwareValidationNumber"": " + """" + CABECALHO.softwareValidationNumber + """" + vbCrLf
         LinhaClosingSoftwareInfoDetail = "},".ToString + vbCrLf
-        LinhaJwsSoftwareSignature = """jwsSoftwareSignature"": " + """" + CABECALHO.schemaVersion + """" + vbCrLf
+        LinhaJwsSoftwareSignature = """jwsSoftwareSignature"": " + """" + CABECALHO.jwsSoftwareSignature + """" + vbCrLf
         LinhaClosingSoftwareInfoAndJwsSSignature = "},".ToString + vbCrLf
-        LinhaNumeroDeDocumentos = """numberOfEntries"": " + """" + CABECALHO.schemaVersion + """," + vbCrLf
+        LinhaNumeroDeDocumentos = """numberOfEntries"": " + """" + CABECALHO.numberOfEntries + """," + vbCrLf
 
         TUDO1 = LinhaVersaoSchemaVersion + LinhaSubmissionUUID + LinhaTaxRegistrationNumber + LinhaTimestamp
         TUDO2 = LinhaSoftwareInfoHeader + LinhaSoftwareInfoDetaile + LinhaProductID + LinhaProductVersion + LinhaSoftwareValidationNumber + LinhaClosingSoftwareInfoDetail + LinhaJwsSoftwareSignature + LinhaClosingSoftwareInfoAndJwsSSignature + LinhaNumeroDeDocumentos

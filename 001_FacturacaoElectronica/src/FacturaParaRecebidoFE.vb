@@ -9,5 +9,7 @@ Public Class FacturaParaRecebidoFE
     Public Property sourceDocumentID As String
     Public Property originatingON As String
     Public Property documentDate As String
+    Public Property debitAmount As String
+    Public Property creditAmount As String
 
 End Class
