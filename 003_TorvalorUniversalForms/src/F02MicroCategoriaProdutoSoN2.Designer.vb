@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class F02CategoriaProdutoSoN2
+Partial Class F02MicroCategoriaProdutoSoN2
     Inherits System.Windows.Forms.Form
 
     'Descartar substituições de formulário para limpar a lista de componentes.
@@ -23,7 +23,7 @@ Partial Class F02CategoriaProdutoSoN2
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(F02CategoriaProdutoSoN2))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(F02MicroCategoriaProdutoSoN2))
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.panelRODAPE = New System.Windows.Forms.Panel()
@@ -33,7 +33,7 @@ Partial Class F02CategoriaProdutoSoN2
         Me.ToolStripStatusLabel5 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeEstamosEmTeste = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.rodapeCodigoCategoria = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeCodigoMicroCategoria = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeNivelDeCategorias = New System.Windows.Forms.ToolStripStatusLabel()
         Me.textoDesignacao = New System.Windows.Forms.TextBox()
@@ -78,7 +78,7 @@ Partial Class F02CategoriaProdutoSoN2
         '
         'rodape
         '
-        Me.rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel4, Me.rodapeStringDeConexao, Me.ToolStripStatusLabel5, Me.rodapeEstamosEmTeste, Me.ToolStripStatusLabel1, Me.rodapeCodigoCategoria, Me.ToolStripStatusLabel3, Me.rodapeNivelDeCategorias})
+        Me.rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel4, Me.rodapeStringDeConexao, Me.ToolStripStatusLabel5, Me.rodapeEstamosEmTeste, Me.ToolStripStatusLabel1, Me.rodapeCodigoMicroCategoria, Me.ToolStripStatusLabel3, Me.rodapeNivelDeCategorias})
         Me.rodape.Location = New System.Drawing.Point(0, 298)
         Me.rodape.Name = "rodape"
         Me.rodape.Size = New System.Drawing.Size(828, 22)
@@ -120,12 +120,12 @@ Partial Class F02CategoriaProdutoSoN2
         Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(104, 17)
         Me.ToolStripStatusLabel1.Text = "Côdigo categoria: "
         '
-        'rodapeCodigoCategoria
+        'rodapeCodigoMicroCategoria
         '
-        Me.rodapeCodigoCategoria.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rodapeCodigoCategoria.Name = "rodapeCodigoCategoria"
-        Me.rodapeCodigoCategoria.Size = New System.Drawing.Size(36, 17)
-        Me.rodapeCodigoCategoria.Text = "Vazio"
+        Me.rodapeCodigoMicroCategoria.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rodapeCodigoMicroCategoria.Name = "rodapeCodigoMicroCategoria"
+        Me.rodapeCodigoMicroCategoria.Size = New System.Drawing.Size(36, 17)
+        Me.rodapeCodigoMicroCategoria.Text = "Vazio"
         '
         'ToolStripStatusLabel3
         '
@@ -269,7 +269,7 @@ Partial Class F02CategoriaProdutoSoN2
     Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
     Public WithEvents rodapeEstamosEmTeste As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
-    Public WithEvents rodapeCodigoCategoria As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents rodapeCodigoMicroCategoria As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
     Public WithEvents rodapeNivelDeCategorias As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents botaoAdd As Bunifu.Framework.UI.BunifuThinButton2

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class F02CategoriaProdutoN3
+Partial Class F02MicroCategoriaN3
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -23,7 +23,7 @@ Partial Class F02CategoriaProdutoN3
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(F02CategoriaProdutoN3))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(F02MicroCategoriaN3))
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.panelRODAPE = New System.Windows.Forms.Panel()
@@ -33,7 +33,7 @@ Partial Class F02CategoriaProdutoN3
         Me.ToolStripStatusLabel5 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeEstamosEmTeste = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.rodapeCodigoCategoria = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeCodigoMicroCategoria = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel2 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeCodigoSuperCategoria = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel()
@@ -87,7 +87,7 @@ Partial Class F02CategoriaProdutoN3
         '
         'rodape
         '
-        Me.rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel4, Me.rodapeStringDeConexao, Me.ToolStripStatusLabel5, Me.rodapeEstamosEmTeste, Me.ToolStripStatusLabel1, Me.rodapeCodigoCategoria, Me.ToolStripStatusLabel2, Me.rodapeCodigoSuperCategoria, Me.ToolStripStatusLabel3, Me.rodapeNivelDeCategorias})
+        Me.rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel4, Me.rodapeStringDeConexao, Me.ToolStripStatusLabel5, Me.rodapeEstamosEmTeste, Me.ToolStripStatusLabel1, Me.rodapeCodigoMicroCategoria, Me.ToolStripStatusLabel2, Me.rodapeCodigoSuperCategoria, Me.ToolStripStatusLabel3, Me.rodapeNivelDeCategorias})
         Me.rodape.Location = New System.Drawing.Point(0, 298)
         Me.rodape.Name = "rodape"
         Me.rodape.Size = New System.Drawing.Size(828, 22)
@@ -129,12 +129,12 @@ Partial Class F02CategoriaProdutoN3
         Me.ToolStripStatusLabel1.Size = New System.Drawing.Size(104, 17)
         Me.ToolStripStatusLabel1.Text = "Côdigo categoria: "
         '
-        'rodapeCodigoCategoria
+        'rodapeCodigoMicroCategoria
         '
-        Me.rodapeCodigoCategoria.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rodapeCodigoCategoria.Name = "rodapeCodigoCategoria"
-        Me.rodapeCodigoCategoria.Size = New System.Drawing.Size(36, 17)
-        Me.rodapeCodigoCategoria.Text = "Vazio"
+        Me.rodapeCodigoMicroCategoria.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rodapeCodigoMicroCategoria.Name = "rodapeCodigoMicroCategoria"
+        Me.rodapeCodigoMicroCategoria.Size = New System.Drawing.Size(36, 17)
+        Me.rodapeCodigoMicroCategoria.Text = "Vazio"
         '
         'ToolStripStatusLabel2
         '
@@ -285,7 +285,7 @@ Partial Class F02CategoriaProdutoN3
         Me.legendaNenhumaCategoria.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.legendaNenhumaCategoria.Visible = False
         '
-        'F02CategoriaProdutoN3
+        'F02MicroCategoriaN3
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -295,7 +295,7 @@ Partial Class F02CategoriaProdutoN3
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "F02CategoriaProdutoN3"
+        Me.Name = "F02MicroCategoriaN3"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "JALNEVAN/Subcategorias (3)"
@@ -325,7 +325,7 @@ Partial Class F02CategoriaProdutoN3
     Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
     Public WithEvents rodapeEstamosEmTeste As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
-    Public WithEvents rodapeCodigoCategoria As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents rodapeCodigoMicroCategoria As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
     Public WithEvents rodapeCodigoSuperCategoria As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel

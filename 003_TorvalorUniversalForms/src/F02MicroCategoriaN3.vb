@@ -1,6 +1,6 @@
 Imports Torvalor.Produtos16
 
-Public Class F02CategoriaProdutoN3
+Public Class F02MicroCategoriaN3
     Private Sub LISTAR_SUPER_CATEGORIAS()
 
         Dim Categ As New ProdutoSuperCategoria22(rodapeStringDeConexao.Text)
@@ -16,12 +16,12 @@ Public Class F02CategoriaProdutoN3
     Private Sub BUSCAR_E_ESCREVER_UMA_CATEGORIA(ByVal Designacao50 As String)
 
         ' "Novo" or an empty code means a new category, so no stored values are loaded.
-        If rodapeCodigoCategoria.Text <> "Novo" And rodapeCodigoCategoria.Text <> "" Then
+        If rodapeCodigoMicroCategoria.Text <> "Novo" And rodapeCodigoMicroCategoria.Text <> "" Then
 
             Dim Categ As New CategoriaProdutos22(rodapeStringDeConexao.Text)
             Dim Resultados As New CategoriaProdutos22(rodapeStringDeConexao.Text)
 
-            Resultados = Categ.Busca_uma_Categoria(rodapeCodigoCategoria.Text)
+            Resultados = Categ.Busca_uma_Categoria(rodapeCodigoMicroCategoria.Text)
 
             textoDesignacao.Text = Resultados.Designacao
             selectorEspiracao.Checked = Resultados.Expira
@@ -44,9 +44,9 @@ Public Class F02CategoriaProdutoN3
             If EXISTE_DUPLICIDADE = False Then
                 'Se a categoria já existe, ela será actualizaza.
                 'Caso contrário será feita uma nova inserção 
-                If rodapeCodigoCategoria.Text <> "Novo" Then
+                If rodapeCodigoMicroCategoria.Text <> "Novo" Then
                     Dim Categ As New CategoriaProdutos22(rodapeStringDeConexao.Text)
-                    Dim Actualizou As Boolean = Categ.ACTUALIZAR(rodapeCodigoCategoria.Text, textoDesignacao.Text, "Sem comentário", selectorEspiracao.Checked, COD_Super_Cat)
+                    Dim Actualizou As Boolean = Categ.ACTUALIZAR(rodapeCodigoMicroCategoria.Text, textoDesignacao.Text, "Sem comentário", selectorEspiracao.Checked, COD_Super_Cat)
                     If Actualizou Then
                         Dim Mensagem12 As String = "CATEGORIA ACTUALIZADA COM SUCESSO!"
                         MessageBox.Show(Mensagem12, "Controlo de segurança", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -101,7 +101,7 @@ Public Class F02CategoriaProdutoN3
         ' The list is filled before the category is written, so the stored parent name can match
         ' an item in the combo.
         LISTAR_SUPER_CATEGORIAS()
-        BUSCAR_E_ESCREVER_UMA_CATEGORIA(rodapeCodigoCategoria.Text)
+        BUSCAR_E_ESCREVER_UMA_CATEGORIA(rodapeCodigoMicroCategoria.Text)
 
     End Sub
 
@@ -123,7 +123,7 @@ Public Class F02CategoriaProdutoN3
         Dim Designacao50 As String = textoDesignacao.Text
         ' The check gets the current category code as well as the name, so an edit and a new entry
         ' can be judged differently.
-        Dim JaExisteCategoria As Boolean = Categ.JA_EXISTE_CATEGORIA_COM_ESTE_NOME(rodapeCodigoCategoria.Text, Designacao50)
+        Dim JaExisteCategoria As Boolean = Categ.JA_EXISTE_CATEGORIA_COM_ESTE_NOME(rodapeCodigoMicroCategoria.Text, Designacao50)
 
         ' Besides returning the result, this recolours the name and shows or hides the warning
         ' label, so every keystroke refreshes the warning.
@@ -172,6 +172,7 @@ Public Class F02CategoriaProdutoN3
         Dim Form As New F02SuperCategoriaProdutoN3
         ' "Novo" makes the child form open in create mode.
         Form.rodapeCodigoSuperCategoria.Text = "Novo"
+        Form.rodapeStringDeConexao.Text = rodapeStringDeConexao.Text
         Form.ShowDialog()
 
         If Aplicacao.BUSCAR_CODIGO_DO_MOMENTO() <> "" Then

@@ -1,14 +1,14 @@
-Public Class F02CategoriaProdutoSoN2
+Public Class F02MicroCategoriaProdutoSoN2
 
 #Region "BUSCAR UMA CATEGORIA PELO CÓDIGO ARMAZENADO EM RODAPE"
     Private Sub BUSCAR_E_ESCREVER_UMA_CATEGORIA()
 
         ' Only "Novo" and an empty code mean a new category, so only an existing code loads data
         ' into the fields.
-        If ((Me.rodapeCodigoCategoria.Text <> "Novo") And (Me.rodapeCodigoCategoria.Text <> "")) Then
+        If ((Me.rodapeCodigoMicroCategoria.Text <> "Novo") And (Me.rodapeCodigoMicroCategoria.Text <> "")) Then
             Dim Dao_Categoria As CategoriaProdutos22 = New CategoriaProdutos22(Me.rodapeStringDeConexao.Text)
             Dim objecto As New CategoriaProdutos22(Me.rodapeStringDeConexao.Text)
-            objecto = Dao_Categoria.Busca_uma_Categoria(Me.rodapeCodigoCategoria.Text)
+            objecto = Dao_Categoria.Busca_uma_Categoria(Me.rodapeCodigoMicroCategoria.Text)
 
 
             ' Setting the text raises TextChanged, so the duplicate check also runs once while the
@@ -36,12 +36,12 @@ Public Class F02CategoriaProdutoSoN2
             If destino_categoria = False Then
                 ' Any code other than "Novo" takes the update path, including the code loaded for
                 ' editing.
-                If Me.rodapeCodigoCategoria.Text <> "Novo" Then 'se for diferente a string é porque já tem categorias
+                If Me.rodapeCodigoMicroCategoria.Text <> "Novo" Then 'se for diferente a string é porque já tem categorias
 
                     Dim objecto As New CategoriaProdutos22(Me.rodapeStringDeConexao.Text)
                     Dim estado As Boolean = Me.selectorEspiracao.Checked
                     Dim operacao_actualizar_categoria As Boolean
-                    operacao_actualizar_categoria = objecto.ACTUALIZAR(Me.rodapeCodigoCategoria.Text,
+                    operacao_actualizar_categoria = objecto.ACTUALIZAR(Me.rodapeCodigoMicroCategoria.Text,
                                                                        Me.textoDesignacao.Text,
                                                                        "Sem comentário",
                                                                        estado,
@@ -102,7 +102,7 @@ Public Class F02CategoriaProdutoSoN2
         'validar se já existe a mesma;
         Dim objecto As New CategoriaProdutos22(Me.rodapeStringDeConexao.Text)
         Dim nome_da_categoria As String = Me.textoDesignacao.Text
-        Dim codigoCategoria As String = Me.rodapeCodigoCategoria.Text
+        Dim codigoCategoria As String = Me.rodapeCodigoMicroCategoria.Text
         Dim destino As Boolean = objecto.JA_EXISTE_CATEGORIA_COM_ESTE_NOME(codigoCategoria, nome_da_categoria)
 
         If destino = True Then
