@@ -124,7 +124,7 @@ Public Class CalculoSalarial
         CSA.SalarioBaseReal = CSA.SalarioFixoReal + SMG.Parte_Descontavel
 
         Dim CalculoIRT As New IRT(String_de_conexao_local80, CSA.SalarioBaseReal, INSS_eh_Coletavel50)
-        CSA.IRT = CalculoIRT.m
+        CSA.IRT = CalculoIRT.IRT
         CSA.INSS3 = CalculoIRT.INSS03
         CSA.INSS8 = CalculoIRT.INSS08
         ' INSS11 is the sum of both shares for reporting. Only INSS3 is taken from the net salary.

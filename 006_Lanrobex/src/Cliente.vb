@@ -1142,7 +1142,7 @@ Public Class Cliente
     ''' shipping address column and as the default address XML.
     ''' </summary>
     Public Function ACTUALIZAR_ENDERECO_XML_PADRAO1(ByVal Pais50 As String, ByVal Provincia50 As String, ByVal Municipio50 As String, ByVal Cidade50 As String, ByVal Rua50 As String, ByVal Porta50 As String,
-                                                   ByVal Postal50 As String, ByVal Codigo_do_Cliente50 As String, ByVal NovoEnderecoXML50) As Boolean
+                                                   ByVal Postal50 As String, ByVal Codigo_do_Cliente50 As String, ByVal NovoEnderecoXML50 As String) As Boolean
 
         '-----------------------------------------------------------------------------------------------------------
         Dim NOME_DA_TABELA_ENTIDADE As String = Me.NOME_DA_TABELA_ENTIDADE
@@ -1184,7 +1184,7 @@ Public Class Cliente
         MyCommand.Parameters.AddWithValue("?", If(Pais50, ""))
         MyCommand.Parameters.AddWithValue("?", If(Rua50, ""))
         MyCommand.Parameters.AddWithValue("?", If(Porta50, ""))
-        ' The XML argument is untyped and is converted with CStr. The two identical parameters
+        ' The two identical XML parameters
         ' fill EnderecoDeExpedicao and EnderecoPadraoXML in turn.
         MyCommand.Parameters.AddWithValue("?", If(CStr(NovoEnderecoXML50), ""))
         MyCommand.Parameters.AddWithValue("?", If(CStr(NovoEnderecoXML50), ""))

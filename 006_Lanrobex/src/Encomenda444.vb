@@ -87,7 +87,7 @@ Public Class Encomenda444
     ''' This inserts a placeholder row in which every amount is 0, Confirmada is False and the state
     ''' is "N". It returns the new sale code.
     ''' </summary>
-    Function ADICIONAR_VENDA_INICIALIZADA(ByVal CodigoCaixa50 As String, ByVal CodigoCaixaIndividual50 As String, ByVal Ano_Economico50 As Integer, ByVal CodigoCliente50 As String, ByVal Nome_Cliente50 As String, ByVal DataVenda50 As Date, ByVal Tipo_de_Emissao50 As String, ByVal Nif_Cli50 As String, ByVal Telefone_Cli50 As String, ByVal Origem_P_ou_M_ou_I50 As String, ByVal NossoEnderecoXML50, ByVal EnderecoXMLDoCliente50, ByVal User50 As String, ByVal UserAcess50 As String, ByVal NomeCompletoDoUsuario50 As String, ByVal CAEdaActividade50 As String, ByVal LocalDeEntregaDosProdutos50 As String) As String
+    Function ADICIONAR_VENDA_INICIALIZADA(ByVal CodigoCaixa50 As String, ByVal CodigoCaixaIndividual50 As String, ByVal Ano_Economico50 As Integer, ByVal CodigoCliente50 As String, ByVal Nome_Cliente50 As String, ByVal DataVenda50 As Date, ByVal Tipo_de_Emissao50 As String, ByVal Nif_Cli50 As String, ByVal Telefone_Cli50 As String, ByVal Origem_P_ou_M_ou_I50 As String, ByVal NossoEnderecoXML50 As String, ByVal EnderecoXMLDoCliente50 As String, ByVal User50 As String, ByVal UserAcess50 As String, ByVal NomeCompletoDoUsuario50 As String, ByVal CAEdaActividade50 As String, ByVal LocalDeEntregaDosProdutos50 As String) As String
         Dim Estado_da_venda50, Username50, values, SQLCOMAND, Codigo_da_factura_AGT50 As String
         Dim Endereco_ENTRADA As New EnderecoAGT
         Dim Dr1 As OleDb.OleDbDataReader
@@ -199,7 +199,7 @@ Public Class Encomenda444
     ''' <summary>
     ''' This creates the default sale, whose code is "0", using fixed NIF, phone and client values.
     ''' </summary>
-    Function CHAMAR_VENDA_PADRAO(ByVal Ano50 As Integer, ByVal IdCx50 As String, ByVal IdCaixaInd50 As String, ByVal EnderecoXML80, ByVal Username50 As String, ByVal NomeFunc50 As String) As String
+    Function CHAMAR_VENDA_PADRAO(ByVal Ano50 As Integer, ByVal IdCx50 As String, ByVal IdCaixaInd50 As String, ByVal EnderecoXML80 As String, ByVal Username50 As String, ByVal NomeFunc50 As String) As String
         Dim Encomenda1 As New Encomenda444(String_de_conexao_local80)
 
         Dim Codigo_venda_padrao0, Codigo_da_venda_padrao80, Tipo_de_Documento_padrao As String
@@ -234,7 +234,7 @@ Public Class Encomenda444
     ''' Confirmada to True. It returns True only if exactly one row changed, and it may also book
     ''' the amount paid now as a receipt.
     ''' </summary>
-    Function CONFIRMAR_VENDA_ACTUALIZANDO_A2(ByVal Codigo_Caixa50 As String, ByVal CodigoCaixaInd50 As String, ByVal Codigo_do_no_saft50 As String, ByVal Codigo_Venda50 As String, ByVal Novo_codigo_do_Cliente50 As String, ByVal Apelido_do_Cliente50 As String, ByVal Valor_da_Venda50 As Double, ByVal Imposto_de_consumo50 As Double, ByVal Prazo_Pagamento50 As Integer, ByVal Valor_pago_no_Banco50 As Double, ByVal Valor_pago_na_Caixa50 As Double, ByVal Valor_a_pagar_a_Prazo50 As Double, ByVal Valor_Entregue50 As Double, ByVal Taxa_de_Juros50 As Double, ByVal Numero_de_prestacoes50 As Integer, ByVal CMV50 As Double, ByVal Desconto_Comercial50 As Double, ByVal Desconto_financeiro50 As Double, ByVal Tipo_de_Documento50 As String, ByVal Nif_Cli50 As String, ByVal Telef_Cli5 As String, ByVal Valor_Tributavel50 As Double, ByVal Quatro_digitos_da_Assinatura50 As String, ByVal Data_Envio50 As Date, ByVal Formas_de_pagamento50 As String, ByVal Endereco_de_DescargaXML51, ByVal Morada_do_ClienteXML52, ByVal OrigemDoDocumento_P_ou_M50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal LancarTodaVenda50 As Boolean, ByVal cODIGOmOEDA50 As String, ByVal tAXACAMBIO50 As Double, ByVal OrderReferencesXML50, ByVal ReferencesXML50, ByVal CodigoDaActividadeEconomica50 As String, ByVal LocalDeEntregaDosProdutos50 As String, ByVal DataEntregaPrevista50 As Date) As Boolean
+    Function CONFIRMAR_VENDA_ACTUALIZANDO_A2(ByVal Codigo_Caixa50 As String, ByVal CodigoCaixaInd50 As String, ByVal Codigo_do_no_saft50 As String, ByVal Codigo_Venda50 As String, ByVal Novo_codigo_do_Cliente50 As String, ByVal Apelido_do_Cliente50 As String, ByVal Valor_da_Venda50 As Double, ByVal Imposto_de_consumo50 As Double, ByVal Prazo_Pagamento50 As Integer, ByVal Valor_pago_no_Banco50 As Double, ByVal Valor_pago_na_Caixa50 As Double, ByVal Valor_a_pagar_a_Prazo50 As Double, ByVal Valor_Entregue50 As Double, ByVal Taxa_de_Juros50 As Double, ByVal Numero_de_prestacoes50 As Integer, ByVal CMV50 As Double, ByVal Desconto_Comercial50 As Double, ByVal Desconto_financeiro50 As Double, ByVal Tipo_de_Documento50 As String, ByVal Nif_Cli50 As String, ByVal Telef_Cli5 As String, ByVal Valor_Tributavel50 As Double, ByVal Quatro_digitos_da_Assinatura50 As String, ByVal Data_Envio50 As Date, ByVal Formas_de_pagamento50 As String, ByVal Endereco_de_DescargaXML51 As String, ByVal Morada_do_ClienteXML52 As String, ByVal OrigemDoDocumento_P_ou_M50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal LancarTodaVenda50 As Boolean, ByVal cODIGOmOEDA50 As String, ByVal tAXACAMBIO50 As Double, ByVal OrderReferencesXML50 As String, ByVal ReferencesXML50 As String, ByVal CodigoDaActividadeEconomica50 As String, ByVal LocalDeEntregaDosProdutos50 As String, ByVal DataEntregaPrevista50 As Date) As Boolean
         Dim CommandDataString, CommandDataString2, CommandDataString3, CommandDataString4, CommandDataString5, CommandDataString6, CommandDataString7, CommandDataString8, CommandDataString9 As String
         Dim campos_sql, datavalues, SQLCOMAND As String
         Dim DataDaUltimaModificacao80 As String = Torvalor.Converter.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Now.Date.Date, Now.Hour, Now.Minute, Now.Second)
@@ -607,7 +607,7 @@ Public Class Encomenda444
     ''' <summary>
     ''' This replaces the unloading address XML of one sale.
     ''' </summary>
-    Function ACTUALIZAR_ENDERECO_DE_DESCARGA_XML(ByVal IdVenda50 As String, ByVal EnderecoDeDescargaxML50) As Boolean
+    Function ACTUALIZAR_ENDERECO_DE_DESCARGA_XML(ByVal IdVenda50 As String, ByVal EnderecoDeDescargaxML50 As String) As Boolean
         Dim campos_I80 As String
         Dim Connect1_I As OleDb.OleDbConnection = New OleDb.OleDbConnection
         Dim Command1_I As OleDb.OleDbCommand = New OleDb.OleDbCommand

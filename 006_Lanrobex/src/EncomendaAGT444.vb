@@ -66,10 +66,10 @@ Public Class EncomendaAGT444
     ''' row chains to whatever was last stored for the same type and automatic series.
     ''' </summary>
     Public Function ADICIONAR_VENDA(Username50 As String, UsuarioMesmo50 As String, Ano_Fiscal50 As Integer, MesContabilistico50 As String, Id_Tipo_Doc50 As String, NumeroSequencialManual_se_eh_manual50 As Integer, Serie_Automatica50 As String,
-                                     Serie_Manual50 As String, CAE50 As String, CodigoFactura50 As String, DataVenda50 As Date, DataHoraVenda50 As Date, Codigo_do_Cliente50 As String, EnderecoDeCargaXML50, EnderecoDeDescargaXML50, TotalSemDesconto50 As Double,
+                                     Serie_Manual50 As String, CAE50 As String, CodigoFactura50 As String, DataVenda50 As Date, DataHoraVenda50 As Date, Codigo_do_Cliente50 As String, EnderecoDeCargaXML50 As String, EnderecoDeDescargaXML50 As String, TotalSemDesconto50 As Double,
                                      Desconto50 As Double, TotalDoImposto50 As Double, Debito50 As Double, Credito50 As Double, DataEntrega50 As String,
                                     Formas_de_pagamento_AGT50 As String, OrigeDoDocumento_P_ou_M50 As String, Informacao_de_Manualidade50 As String, DataHoraManual50 As Date, Estamos_em_Teste50 As Boolean,
-                                    MoedaXML50, AcordosXML50, Usar_Assinatura_digital50 As Boolean, OrderReferencesXML50, ReferencesXML50, EhPrestacaoDeServico50 As Boolean, Dalbenia_NsabiYeto50 As String) As PreAssinatura
+                                    MoedaXML50 As String, AcordosXML50 As String, Usar_Assinatura_digital50 As Boolean, OrderReferencesXML50 As String, ReferencesXML50 As String, EhPrestacaoDeServico50 As Boolean, Dalbenia_NsabiYeto50 As String) As PreAssinatura
 
         Dim Codigo_de_Assinatura_NOVA, Minha_Assinatura_Anterior54, ComandoSQL As String
         Dim Informacao_de_Manualidade_Final As String
@@ -638,7 +638,7 @@ Public Class EncomendaAGT444
     ''' True only when exactly one row has this document code. A Nothing address is written as empty
     ''' text.
     ''' </summary>
-    Public Function ACTUALIZAR_UM_ENDERECO_DE_DESCARGAXML(IdVendaAGT50 As String, Endereco_do_Cliente0) As Boolean
+    Public Function ACTUALIZAR_UM_ENDERECO_DE_DESCARGAXML(IdVendaAGT50 As String, Endereco_do_Cliente0 As String) As Boolean
 
         'Função para alterar o endereço de descarga de um documento
 
@@ -731,7 +731,7 @@ Public Class EncomendaAGT444
     ''' Builds one XML Line for each detail row of the order, joined to its product and numbered
     ''' from 1 in read order. Returns an empty string when the order has no rows.
     ''' </summary>
-    Private Function CRIAR_ITENS_DE_UMA_ENCOMENADA_EM_XML(Codigo_da_Venda50 As String, EstamosEmTeste50 As Boolean, ListaDeReferenciasAoDocumentoXML50, ListaDeReferenciasXML50)
+    Private Function CRIAR_ITENS_DE_UMA_ENCOMENADA_EM_XML(Codigo_da_Venda50 As String, EstamosEmTeste50 As Boolean, ListaDeReferenciasAoDocumentoXML50 As String, ListaDeReferenciasXML50 As String)
 
         'Esta função deve criar os itens de uma encomenda, uma string em XML para caber em um item da tb100WorkingDocuments
 

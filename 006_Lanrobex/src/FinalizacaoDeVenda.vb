@@ -44,7 +44,7 @@ Public Class FinalizacaoDeVenda
 
     Public Property NIF As String
 
-    Public Property GalteDex50 As String
+    Public Property Dalbenia_NsabiYeto50 As String
 
     ''' <summary>
     ''' Double amounts are binary floating point, so 0.1 is inexact; round totals before comparing.

@@ -227,6 +227,34 @@ Public Class Imobilizado
         DataBase.Close()
     End Sub
 
+    ''' <summary>
+    ''' Adds a received quantity to the asset's EstoqueActual.
+    ''' </summary>
+    Public Shared Sub ACTUALIZAR_ADICAO_ESTOQUE(ByVal St50 As String, ByVal IdImob50 As String, ByVal Quantidade50 As Double)
+        ACTUALIZAR_ESTOQUE(St50, IdImob50, Quantidade50)
+    End Sub
+
+    ''' <summary>
+    ''' Takes a dispatched quantity off the asset's EstoqueActual.
+    ''' </summary>
+    Public Shared Sub ACTUALIZAR_REDUCAO_ESTOQUE(ByVal St50 As String, ByVal IdImob50 As String, ByVal Quantidade50 As Double)
+        ACTUALIZAR_ESTOQUE(St50, IdImob50, -Quantidade50)
+    End Sub
+
+    Private Shared Sub ACTUALIZAR_ESTOQUE(ByVal St50 As String, ByVal IdImob50 As String, ByVal Variacao50 As Double)
+        Dim DataBase As New OleDbConnection
+        Dim DataBaseCommand As New OleDbCommand
+        DataBase.ConnectionString = St50
+        DataBase.Open()
+        DataBaseCommand.CommandText = "UPDATE tb06Imobilizados SET EstoqueActual = EstoqueActual + ? WHERE CodigoImobilizado = ?"
+        DataBaseCommand.CommandType = System.Data.CommandType.Text
+        DataBaseCommand.Connection = DataBase
+        DataBaseCommand.Parameters.AddWithValue("@Variacao", Variacao50)
+        DataBaseCommand.Parameters.AddWithValue("@CodigoImobilizado", If(IdImob50, ""))
+        DataBaseCommand.ExecuteReader()
+        DataBase.Close()
+    End Sub
+
     Public Function BUSCAR_UM_IMOBILIZADO(ByVal Codigo_do_Imobilizado50 As String) As Imobilizado
 
         Dim ImobilizadoCategoria As New CategoriaImobilizado(String_de_conexao_local80)

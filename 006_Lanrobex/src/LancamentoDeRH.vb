@@ -1,5 +1,3 @@
-Imports Lanrobex.Movimentation
-Imports Lanrobex.Estructuras
 Imports System.Management.MethodData
 Imports System.Management.ManagementPath
 ''' <summary>
@@ -33,9 +31,9 @@ Public Class LancamentoDeRH
                                   ByVal Actividade50 As String,
                                   ByVal Username50 As String)
 
-        Dim M As New Movimentation.Movimento(Me.String_de_conexao_local80)
+        Dim M As New Movimento(Me.String_de_conexao_local80)
         Dim Data As Date = Now.Date
-        Dim LL As New Movimentation.Lancamento(Me.String_de_conexao_local80)
+        Dim LL As New Lancamento(Me.String_de_conexao_local80)
         Dim ID As String
         ' The amount is fixed at 0, so the stored movement never reflects the totals passed in.
         ID = M.ADICIONAR_UM_MOVIMENTO(Data,
@@ -63,8 +61,8 @@ Public Class LancamentoDeRH
                                            ByVal Username50 As String)
         Dim Id As String
         Dim Data As Date = Now.Date
-        Dim L As New Movimentation.Lancamento(Me.String_de_conexao_local80)
-        Dim M As New Movimentation.Movimento(Me.String_de_conexao_local80)
+        Dim L As New Lancamento(Me.String_de_conexao_local80)
+        Dim M As New Movimento(Me.String_de_conexao_local80)
         Id = M.ADICIONAR_UM_MOVIMENTO(Data, Historico50, 0, Username50, Actividade50)
         MessageBox.Show("a distribuicao nas conta será implementada!")
         MessageBox.Show("Movimento Lançado com sucesso!")

@@ -28,10 +28,10 @@ Public Class LancamentoDeRecepcaoDeDivida
                                           ByVal Mostrar_Balancete50 As Boolean,
                                           ByVal Username50 As String)
 
-        Dim M As New Movimentation.Movimento(Me.String_de_conexao_local80)
-        Dim LE As New Movimentation.Lancamento(Me.String_de_conexao_local80)
+        Dim M As New Movimento(Me.String_de_conexao_local80)
+        Dim LE As New Lancamento(Me.String_de_conexao_local80)
         Dim Data As Date = Now.Date
-        Dim L As New Movimentation.Lancamento(Me.String_de_conexao_local80)
+        Dim L As New Lancamento(Me.String_de_conexao_local80)
         Dim Continuar As Boolean
         Continuar = True
         Dim Id = M.ADICIONAR_UM_MOVIMENTO(Data,

@@ -1,5 +1,3 @@
-Imports Lanrobex.Movimentation
-Imports Lanrobex.Estructuras
 Public Class LancamentoDeSalario
     Public Property Conta As String
 
@@ -23,12 +21,12 @@ Public Class LancamentoDeSalario
                                 ByVal Mostrar_Detalhes_do_Lancamento50 As Boolean,
                                 ByVal Username50 As String)
 
-        Dim L As New Movimentation.Lancamento(Me.String_de_conexao_local80)
+        Dim L As New Lancamento(Me.String_de_conexao_local80)
         Dim Data As Date = Now.Date
-        Dim M As Movimentation.Movimento
+        Dim M As Movimento
 
-        Dim L2 As New Movimentation.Lancamento(Me.String_de_conexao_local80)
-        M = New Movimentation.Movimento(Me.String_de_conexao_local80)
+        Dim L2 As New Lancamento(Me.String_de_conexao_local80)
+        M = New Movimento(Me.String_de_conexao_local80)
         Dim Valor_bruto As Double
         ' Gross is worked out here, not passed in, so debits always equal credits. Example: net
         ' 850 + INSS 110 + IRT 40 gives 1000 on each side.
@@ -73,11 +71,11 @@ Public Class LancamentoDeSalario
             ByVal IRT50 As Double,
             ByVal Mostrar_Detalhes_do_Lancamento50 As Boolean,
             ByVal Username50 As String)
-        Dim L As New Movimentation.Lancamento(Me.String_de_conexao_local80)
+        Dim L As New Lancamento(Me.String_de_conexao_local80)
         Dim Data As Date = Now.Date
-        Dim M As Movimentation.Movimento
-        Dim L2 As New Movimentation.Lancamento(Me.String_de_conexao_local80)
-        M = New Movimentation.Movimento(Me.String_de_conexao_local80)
+        Dim M As Movimento
+        Dim L2 As New Lancamento(Me.String_de_conexao_local80)
+        M = New Movimento(Me.String_de_conexao_local80)
         Dim Valor_bruto As Double
         Valor_bruto = Salario_Liquido50 + INSS_11_porcento50 + IRT50
         Dim ID As String

@@ -1,5 +1,3 @@
-Imports Lanrobex.Movimentation
-Imports Lanrobex.Estructuras
 Public Class LancamentoDeVenda
     Public Property Conta As String
 
@@ -32,8 +30,8 @@ Public Class LancamentoDeVenda
                                            ByVal Mostar_Balancete50 As Boolean,
                                            ByVal Username50 As String)
 
-        Dim M As New Movimentation.Movimento(Me.String_de_conexao_local80)
-        Dim L As New Movimentation.Lancamento(Me.String_de_conexao_local80)
+        Dim M As New Movimento(Me.String_de_conexao_local80)
+        Dim L As New Lancamento(Me.String_de_conexao_local80)
         ' The activity "Venda" is the exact value the debt-collection posting tests to choose
         ' 61.8. The movement amount excludes tax.
         Dim Id = M.ADICIONAR_UM_MOVIMENTO(Now.Date,
@@ -111,13 +109,13 @@ Public Class LancamentoDeVenda
                                        ByVal Mostrar_Balancete50 As Boolean,
                                        ByVal Username50 As String) As String
 
-        Dim M As New Movimentation.Movimento(Me.String_de_conexao_local80)
+        Dim M As New Movimento(Me.String_de_conexao_local80)
         Dim Id = M.ADICIONAR_UM_MOVIMENTO(Now.Date,
                                           Historico50,
                                           V_Sem_Imposto50,
                                           Username50,
                                           "PS")
-        Dim L As New Movimentation.Lancamento(Me.String_de_conexao_local80)
+        Dim L As New Lancamento(Me.String_de_conexao_local80)
         L.LANCAR_VALOR_NUMA_CONTA("62",
                                   Id,
                                   0,

@@ -1,5 +1,3 @@
-Imports Lanrobex.Movimentation
-Imports Lanrobex.Estructuras
 Public Class LancamentoDiversos
     Public Property Conta As String
 
@@ -33,8 +31,8 @@ Public Class LancamentoDiversos
                                                        ByVal ValorB50 As String,
                                                        ByVal ValorC50 As Double,
                                                        ByVal ValorD50 As Double)
-        Dim L As New Movimentation.Lancamento(Me.String_de_conexao_local80)
-        Dim M As New Movimentation.Movimento(Me.String_de_conexao_local80)
+        Dim L As New Lancamento(Me.String_de_conexao_local80)
+        Dim M As New Movimento(Me.String_de_conexao_local80)
         Dim Id As String
         ' The movement amount is side A's value alone, not the total of the four lines.
         Id = M.ADICIONAR_UM_MOVIMENTO(Now.Date, Historico50, ValorA50, Username50, "Diversos")

@@ -1,4 +1,3 @@
-Imports Lanrobex.Estructuras
 Public Class LancamentoPersonalizadoTudo
     Public Property Conta As String
 
@@ -22,8 +21,8 @@ Public Class LancamentoPersonalizadoTudo
                                      ByVal Lista_de_Contas50 As List(Of Ajuda80),
                                      ByVal Mostrar_detalhes_do_Movimento50 As Boolean,
                                      ByVal Username50 As String) As String
-        Dim M As New Movimentation.Movimento(Me.String_de_conexao_local80)
-        Dim L As New Movimentation.Lancamento(Me.String_de_conexao_local80)
+        Dim M As New Movimento(Me.String_de_conexao_local80)
+        Dim L As New Lancamento(Me.String_de_conexao_local80)
         Dim Data As Date = Now.Date
         Dim Actividade As String = "Padrão"
 

@@ -46,11 +46,11 @@ Public Class TempoDeTrabalhoCalculo
         'assinaturas do funcionario 
         Dim n_AssinaturaDoLivroDePontos As New AssinaturaDoLivroDePontos(String_de_conexao_local80)
         Dim funcionarioAssinante As New FuncionarioAssinante(String_de_conexao_local80)
-        funcionarioAssinante = n_AssinaturaDoLivroDePontos.BUSCAR_ASSINATURA_DE_UM_FUNCIONÁRIO1(CodigoPaginaLivro50, CodigoFuncionario50)
+        funcionarioAssinante = n_AssinaturaDoLivroDePontos.BUSCAR_ASSINATURA_DE_UM_FUNCIONARIO(CodigoPaginaLivro50, CodigoFuncionario50)
 
         'buscar os intervalos 
         Dim n_IntervalosDoFuncionario As New IntervalosDoFuncionario(String_de_conexao_local80)
-        Dim n_IntervaloCalculo As New IntervaloCalculo
+        Dim n_IntervaloCalculo As New IntervaloCalculo(String_de_conexao_local80)
         ' Break totals are looked up by the sheet's registration date, even when an administrator
         ' supplies the start time.
         n_IntervaloCalculo = n_IntervalosDoFuncionario.BUSCAR_TOTAL_DE_TEMPOS_DOS_INTERVALOS(CodigoFuncionario50,

@@ -94,7 +94,7 @@ Public Class VendaProf555
     ''' CONFIRMAR_VENDA_ACTUALIZANDO_A2 fills in the amounts.
     ''' </summary>
     Public Function ADICIONAR_VENDA_INICIALIZADA(ByVal CodigoCaixa50 As String, ByVal IdCaixaInd50 As String, ByVal Ano_Economico50 As Integer, ByVal CodigoCliente50 As String, ByVal Nome_Cliente50 As String, ByVal DataVenda50 As Date,
-                                                 ByVal Tipo_de_Emissao50 As String, ByVal Nif_Cli50 As String, ByVal Telefone_Cli50 As String, ByVal Origem_P_ou_M_ou_I50 As String, ByVal NossoEnderecoXML50, ByVal EnderecoXMLDoCliente50,
+                                                 ByVal Tipo_de_Emissao50 As String, ByVal Nif_Cli50 As String, ByVal Telefone_Cli50 As String, ByVal Origem_P_ou_M_ou_I50 As String, ByVal NossoEnderecoXML50 As String, ByVal EnderecoXMLDoCliente50 As String,
                                                  ByVal User50 As String, ByVal UserAcess50 As String, ByVal NomeCompletoDoUsuario50 As String, ByVal CAEdaActividade50 As String, ByVal LocalDeEntregaDosProdutos50 As String) As String
 
         Dim ADICIONAR As String
@@ -299,7 +299,7 @@ Public Class VendaProf555
     ''' and emission type "0". Because of that type, ADICIONAR_VENDA_INICIALIZADA returns "0", which
     ''' is also the code EXISTE_VENDA_PADRAO looks for.
     ''' </summary>
-    Public Function CHAMAR_VENDA_PADRAO(ByVal Ano50 As Integer, ByVal IdCx50 As String, ByVal CodigoCaixaInd50 As String, ByVal EnderecoXML80, ByVal Username50 As String, ByVal NomeFunc50 As String) As String
+    Public Function CHAMAR_VENDA_PADRAO(ByVal Ano50 As Integer, ByVal IdCx50 As String, ByVal CodigoCaixaInd50 As String, ByVal EnderecoXML80 As String, ByVal Username50 As String, ByVal NomeFunc50 As String) As String
         Dim Venda As New VendaProf555(String_de_conexao_local80)
         Dim CodigoZero As String = "0"
         Dim Teste1 As String
@@ -345,10 +345,10 @@ Public Class VendaProf555
                                                     ByVal Apelido_do_Cliente50 As String, ByVal Valor_da_Venda50 As Double, ByVal Imposto_de_consumo50 As Double, ByVal Prazo_Pagamento50 As Integer, ByVal Valor_pago_no_Banco50 As Double,
                                                     ByVal Valor_pago_na_Caixa50 As Double, ByVal Valor_a_pagar_a_Prazo50 As Double, ByVal Valor_Entregue50 As Double, ByVal Taxa_de_Juros50 As Double, ByVal Numero_de_prestacoes50 As Integer,
                                                     ByVal CMV50 As Double, ByVal Desconto_Comercial50 As Double, ByVal Desconto_financeiro50 As Double, ByVal Tipo_de_Documento50 As String, ByVal Nif_Cli50 As String, ByVal Telef_Cli5 As String,
-                                                    ByVal Valor_Tributavel50 As Double, ByVal Quatro_digitos_da_Assinatura50 As String, ByVal Data_Envio50 As Date, ByVal Formas_de_pagamento50 As String, ByVal Endereco_de_DescargaXML51,
-                                                    ByVal Morada_do_ClienteXML52, ByVal OrigemDoDocumento_P_ou_M50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String,
+                                                    ByVal Valor_Tributavel50 As Double, ByVal Quatro_digitos_da_Assinatura50 As String, ByVal Data_Envio50 As Date, ByVal Formas_de_pagamento50 As String, ByVal Endereco_de_DescargaXML51 As String,
+                                                    ByVal Morada_do_ClienteXML52 As String, ByVal OrigemDoDocumento_P_ou_M50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String,
                                                     ByVal LancarTodaVenda50 As Boolean, ByVal cODIGOmOEDA50 As String, ByVal tAXACAMBIO50 As Double,
-                                                    ByVal OrderReferencesXML50, ByVal ReferencesXML50, ByVal CodigoDaActividadeEconomica50 As String, ByVal LocalDeEntregaDosProdutos50 As String) As Boolean
+                                                    ByVal OrderReferencesXML50 As String, ByVal ReferencesXML50 As String, ByVal CodigoDaActividadeEconomica50 As String, ByVal LocalDeEntregaDosProdutos50 As String) As Boolean
         Dim VAR_CONFIRMAR As String
         Dim String_de_Conexao As String
         Dim DataCorrenteGeral As Date

@@ -744,7 +744,7 @@ Public Class VendasAGT
     ''' This sets only the unload address of one document. True only when exactly one row matched
     ''' the document code.
     ''' </summary>
-    Public Function ACTUALIZAR_UM_ENDERECO_DE_DESCARGAXML(ByVal IdVendaAGT50 As String, ByVal Endereco_do_Cliente0) As Boolean
+    Public Function ACTUALIZAR_UM_ENDERECO_DE_DESCARGAXML(ByVal IdVendaAGT50 As String, ByVal Endereco_do_Cliente0 As String) As Boolean
         Dim Conexao As New OleDbConnection
         Dim Codigo_SQL As String
         Dim Actualizador As String
@@ -827,7 +827,7 @@ Public Class VendasAGT
     ''' has no rows.
     ''' </summary>
     Private Function CRIAR_ITENS_DE_UMA_VENDA_EM_XML1(ByVal EhProForma50 As Boolean, ByVal Codigo_da_Venda50 As String,
-        ByVal ListaDeReferenciasAoDocumentoXML50, ListaDeReferenciasXML50) As Object
+        ByVal ListaDeReferenciasAoDocumentoXML50 As String, ListaDeReferenciasXML50 As String) As Object
 
         Dim SQL, Actualizador, Condicao, Condicao2 As String
         Dim Conexao As New OleDbConnection
@@ -1039,7 +1039,7 @@ Public Class VendasAGT
     ''' "False" and converts back in the If.
     ''' </summary>
     Private Function CRIAR_ITENS_DE_UMA_PS_EM_XML0023(ByVal EhProforma50 As String, ByVal CodigoPrestServico50 As String,
-        ByVal ListaDeReferenciasAoDocumentoXML50, ListaDeReferenciasXML50) As Object
+        ByVal ListaDeReferenciasAoDocumentoXML50 As String, ListaDeReferenciasXML50 As String) As Object
 
         Dim SQL, Actualizador, Condicao, Condicao2 As String
         Dim Conexao As New OleDbConnection

@@ -631,7 +631,7 @@ Public Class VendasProfAGT555
     ''' <summary>
     ''' Replaces only EnderecoDeDescargaXML. True only when exactly one document matched.
     ''' </summary>
-    Public Function ACTUALIZAR_UM_ENDERECO_DE_DESCARGAXML(IdVendaAGT50 As String, Endereco_do_Cliente0) As Boolean
+    Public Function ACTUALIZAR_UM_ENDERECO_DE_DESCARGAXML(IdVendaAGT50 As String, Endereco_do_Cliente0 As String) As Boolean
 
         Dim Ole_conexao_local As New System.Data.OleDb.OleDbConnection
         Dim Ole_comando_local As New System.Data.OleDb.OleDbCommand
@@ -720,7 +720,7 @@ Public Class VendasProfAGT555
     ''' Builds one &lt;Line&gt; element per detail row of the sale, joined to the product table
     ''' through the extra AND condition. A sale with no detail rows returns the empty string.
     ''' </summary>
-    Private Function CRIAR_ITENS_DE_UMA_VENDA_EM_XML1(Codigo_da_Venda50 As String, EstamosEmTeste50 As Boolean, ListaDeReferenciasAoDocumentoXML50, ListaDeReferenciasXML50) As Object
+    Private Function CRIAR_ITENS_DE_UMA_VENDA_EM_XML1(Codigo_da_Venda50 As String, EstamosEmTeste50 As Boolean, ListaDeReferenciasAoDocumentoXML50 As String, ListaDeReferenciasXML50 As String) As Object
         Dim Ole_conexao_local As New System.Data.OleDb.OleDbConnection
         Dim Ole_comando_local As New System.Data.OleDb.OleDbCommand
         Dim VendaAtrabalhar As New VendaProf555(String_de_conexao_local80)
@@ -875,7 +875,7 @@ Public Class VendasProfAGT555
 
     End Function
 
-    Private Function CRIAR_ITENS_DE_UMA_PS_EM_XML1(CodigoPrestServico50 As String, EstamosEmTeste50 As Boolean, ListaDeReferenciasAoDocumentoXML50, ListaDeReferenciasXML50)
+    Private Function CRIAR_ITENS_DE_UMA_PS_EM_XML1(CodigoPrestServico50 As String, EstamosEmTeste50 As Boolean, ListaDeReferenciasAoDocumentoXML50 As String, ListaDeReferenciasXML50 As String)
 
     End Function
 
