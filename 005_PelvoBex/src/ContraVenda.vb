@@ -114,7 +114,7 @@ Public Class ContraVenda
                 CodigoVenda51 = "0"
             End If
             'Endereco Do Cliente
-            Dim EnderecoDoCliente1 As New EnderecoAGT
+            Dim EnderecoDoCliente1 As New Lanrobex.EnderecoAGT
             Dim Classe_venda10 As New Lanrobex.Venda(String_de_Conexao)
             Dim classe_vendaCompartilhada10 = New Lanrobex.VendaCompartilhada(String_de_Conexao, CodigoActividade50)
             ' The origin sale supplies the customer, NIF, phone, addresses, currency, exchange

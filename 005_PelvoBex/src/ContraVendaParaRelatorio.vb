@@ -62,7 +62,7 @@ Public Class ContraVendaParaRelatorio
     Public Property DataUltimaModificacao As String
     Public Property MotivoUltimaModificacao As String
     Public Property UsuarioUltimaModificacao As String
-    Public Property EnderecoDeDescarga As EnderecoAGT
+    Public Property EnderecoDeDescarga As Lanrobex.EnderecoAGT
 
     Public Property TipoDeNota As String
     '*** Dados para Venda em Moeda Estrangeira ***
@@ -187,10 +187,10 @@ Public Class ContraVendaParaRelatorio
             NovaVenda.EstaAnulado = False
         End If
 
-        Dim EnderecoDeDescarga As New EnderecoAGT
+        Dim EnderecoDeDescarga As New Lanrobex.EnderecoAGT
 
         ' The unloading address is rebuilt from the XML text stored in its column.
-        NovaVenda.EnderecoDeDescarga = EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoDeDescargaEmXML)
+        NovaVenda.EnderecoDeDescarga = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoDeDescargaEmXML)
 
         ' The literal NENHUM, in any case, means no exemption and is blanked so nothing prints.
         If UCase(MotivoDaIsencao) <> "NENHUM" Then
@@ -297,7 +297,7 @@ Public Class ContraVendaParaRelatorio
             NovaVenda.EstaAnulado = False
         End If
 
-        Dim EnderecoDeDescarga As New EnderecoAGT
+        Dim EnderecoDeDescarga As New Lanrobex.EnderecoAGT
 
         If UCase(MotivoDaIsencao) <> "NENHUM" Then
             NovaVenda.Motivo_da_Isencao = MotivoDaIsencao

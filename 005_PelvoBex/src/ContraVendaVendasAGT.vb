@@ -61,11 +61,11 @@ Public Class ContraVendaVendasAGT
 
     Public Function ADICIONAR_VENDA(Username_de_quem_Emitiu_a_factura50 As String, UsuarioMesmo50 As String, Ano_Fiscal50 As Integer, MesContabilistico50 As String,
                                     Id_Tipo_Doc50 As String, NumeroSequencialManual_se_eh_manual50 As Integer, Serie_Automatica50 As String, Serie_Manual50 As String, CAE50 As String,
-                                    CodigoFactura50 As String, DataVenda50 As Date, DataHoraVenda50 As Date, Codigo_do_Cliente50 As String, EnderecoDeCargaXML50, EnderecoDeDescargaXML50,
+                                    CodigoFactura50 As String, DataVenda50 As Date, DataHoraVenda50 As Date, Codigo_do_Cliente50 As String, EnderecoDeCargaXML50 As Object, EnderecoDeDescargaXML50 As Object,
                                     TotalSemDesconto50 As Double, TotalDesconto50 As Double, TotalDoImposto50 As Double, Debito50 As Double, Credito50 As Double,
                                     DataEntrega50 As String, Formas_de_pagamento50 As String, OrigeDoDocumento_P_ou_M50 As String, Informacao_de_Manualidade50 As String,
-                                    DataHoraManual50 As Date, Username50 As String, Estamos_em_Teste50 As Boolean, MoedaXML50, AcordosXML50, Usar_Assinatura_digital50 As Boolean,
-                                    OrderReferencesXML50, ReferencesXML50, Dalbenia_DalraLor50 As String) As PreAssinatura
+                                    DataHoraManual50 As Date, Username50 As String, Estamos_em_Teste50 As Boolean, MoedaXML50 As Object, AcordosXML50 As Object, Usar_Assinatura_digital50 As Boolean,
+                                    OrderReferencesXML50 As Object, ReferencesXML50 As Object, Dalbenia_DalraLor50 As String) As PreAssinatura
 
         Dim AssinaturaDigital As String
         ' The previous signature is read before the new number is taken, so both come from the
@@ -613,7 +613,7 @@ Public Class ContraVendaVendasAGT
     ''' numbered from 1 in reader order.
     ''' </summary>
     Private Shared Function CRIAR_ITENS_DE_UMA_VENDA_EM_XML(Codigo_da_Venda50 As String, EstamosEmTeste50 As Boolean,
-            ListaDeReferenciasAoDocumentoXML50, ListaDeReferenciasXML50)
+            ListaDeReferenciasAoDocumentoXML50 As Object, ListaDeReferenciasXML50 As Object)
         Dim SQLAGT As String
         Dim conn As New OleDb.OleDbConnection
         Dim cmd As New OleDb.OleDbCommand

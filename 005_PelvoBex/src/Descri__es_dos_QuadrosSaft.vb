@@ -10,7 +10,7 @@ Public Class FactVenServFormPagmtoRELATORIO13
     Public Property ValorPagoTexto As String
     Public Property CodigoDaMoeda As String
     'Esta função lista as formas de pagamento de uma venda
-    Public Shared Function LISTAR_TODOS_KILAPI_DADOS(ByVal Codigo_Venda50 As String) As List(Of FacVendaFormPagmtoRELATORIO)
+    Public Shared Function LISTAR_TODOS_KILAPI_DADOS(ByVal Codigo_Venda50 As String) As List(Of FacturaUniversalFormPgmtoRELATORIO)
         Dim LIN As OleDbConnection
         Dim COM As OleDbCommand
         Dim TODOS_DADOS_DAS_FORMAS_PGTO As String
@@ -56,12 +56,12 @@ Public Class FactVenServFormPagmtoRELATORIO13
         Dim MINHAFORMAPGTO As New List(Of ModoPgmtoConverter)
         MINHAFORMAPGTO = ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(FORMASDEPAGAMENTO)
         Dim NarracaoDaForma As String = "Através dos seguintes meios de pagamento:"
-        Dim TODAS_FORMAS_DE_PAGMTO As New List(Of FacVendaFormPagmtoRELATORIO)
+        Dim TODAS_FORMAS_DE_PAGMTO As New List(Of FacturaUniversalFormPgmtoRELATORIO)
         Dim Codigo = 0
         For Each iteration In MINHAFORMAPGTO
             ' Numbering starts at 1 and follows the order of the parsed payment list.
             Codigo += 1
-            Dim ESTA_FORMA_DE_PAGAMENTO As New FacVendaFormPagmtoRELATORIO
+            Dim ESTA_FORMA_DE_PAGAMENTO As New FacturaUniversalFormPgmtoRELATORIO
             With ESTA_FORMA_DE_PAGAMENTO
                 .NumeroOrdem = Codigo
                 .CodigoFormaPgmto = iteration.CodigoAGT
@@ -79,7 +79,7 @@ Public Class FactVenServFormPagmtoRELATORIO13
         Return TODAS_FORMAS_DE_PAGMTO
     End Function
 
-    Public Shared Function LISTAR_DE_TESTE(ByVal Codigo_Recibo50 As String, ByVal CodigoDaMoeda50 As String) As List(Of FacVendaFormPagmtoRELATORIO)
+    Public Shared Function LISTAR_DE_TESTE(ByVal Codigo_Recibo50 As String, ByVal CodigoDaMoeda50 As String) As List(Of FacturaUniversalFormPgmtoRELATORIO)
         Dim VALOR_DA_VENDA As Double = 9000
         Dim IVA_DA_VENDA As Double = 3430
         ' The sample holds two payment methods, 9000 and 3430. Their amounts are shown as given,
@@ -89,11 +89,11 @@ Public Class FactVenServFormPagmtoRELATORIO13
         Dim MINHAFORMAPGTO As New List(Of ModoPgmtoConverter)
         MINHAFORMAPGTO = ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(TODOS_DADOS_DAS_FORMAS_PGTO)
         Dim NarracaoDaForma As String = "Através dos seguintes meios de pagamento:"
-        Dim TODAS_FORMAS_DE_PAGMTO As New List(Of FacVendaFormPagmtoRELATORIO)
+        Dim TODAS_FORMAS_DE_PAGMTO As New List(Of FacturaUniversalFormPgmtoRELATORIO)
         Dim Codigo = 0
         For Each iteration In MINHAFORMAPGTO
             Codigo += 1
-            Dim ESTA_FORMA_DE_PAGAMENTO As New FacVendaFormPagmtoRELATORIO
+            Dim ESTA_FORMA_DE_PAGAMENTO As New FacturaUniversalFormPgmtoRELATORIO
             With ESTA_FORMA_DE_PAGAMENTO
                 .NumeroOrdem = Codigo
                 .CodigoFormaPgmto = iteration.CodigoAGT

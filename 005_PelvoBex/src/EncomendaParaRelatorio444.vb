@@ -55,7 +55,7 @@ Public Class EncomendaParaRelatorio444
     Public Property EstaAnulado As Boolean
 
     Public Property Segundo As String
-    Public Property EnderecoDeDescarga As EnderecoAGT
+    Public Property EnderecoDeDescarga As Lanrobex.EnderecoAGT
 
     Public Property CodigoDaMoedaDoDocumento As String
     Public Property CodigoDaMoedaPadrao As String
@@ -227,8 +227,8 @@ Public Class EncomendaParaRelatorio444
         End If
 
 
-        Dim EnderecoAGTEntrega As New EnderecoAGT
-        EncomendaEquivalente.EnderecoDeDescarga = EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(ObjectoAGT)
+        Dim EnderecoAGTEntrega As New Lanrobex.EnderecoAGT
+        EncomendaEquivalente.EnderecoDeDescarga = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(ObjectoAGT)
 
         'Verificar o motivo de isenção, só enviamos, caso esteja preenchido
         If (UCase(MotivoAisencaoIva) <> "NENHUM") Then

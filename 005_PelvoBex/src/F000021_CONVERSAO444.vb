@@ -42,7 +42,7 @@ Public Class F000021_CONVERSAO444
         Carregar_Valores(USERNAME)
         EXECUTAR_PRIVILEGIOS()
 
-        IR_FECHAR_A_CAIXA_DE_ONTEM(USERNAME)
+        ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_ONTEM(USERNAME)
 
 
         Dim HOJE As Date

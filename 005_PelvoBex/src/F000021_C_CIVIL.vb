@@ -102,7 +102,7 @@ Public Class F000021_C_CIVIL
         Dim pp$ = FIM
         Dim pp2$ = INICIO
 
-        Dim tbi As New frm013RelatorioDoAdmin
+        Dim tbi As New FrtVendaAdminVertical
         tbi.rodapeInicio.Text = pp2$
         tbi.rodapeFim.Text = pp$
         tbi.rodapeUsername.Text = "0"
@@ -115,7 +115,7 @@ Public Class F000021_C_CIVIL
 
     End Sub
     Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
-        Dim tbi As New frm013RelatorioDoAdmin
+        Dim tbi As New FrtVendaAdminVertical
         ' Converting Now.Date to a string uses the machine's culture and drops the midnight time
         ' part. Start and end are both today.
         Dim H2$ = Now.Date
@@ -128,7 +128,7 @@ Public Class F000021_C_CIVIL
         tbi.ShowDialog()
     End Sub
     Private Sub Button21_Click(sender As Object, e As EventArgs) Handles Button21.Click
-        Dim tbi As New frm013RelatorioDoAdmin
+        Dim tbi As New FrtVendaAdminVertical
         Dim H2$ = Now.Date
         tbi.rodapeTipo.Text = "Detalhado"
         tbi.rodapeInicio.Text = H2$
@@ -139,7 +139,7 @@ Public Class F000021_C_CIVIL
         tbi.ShowDialog()
     End Sub
     Private Sub Button22_Click(sender As Object, e As EventArgs) Handles Button22.Click
-        Dim tbi As New frm013RelatorioDoAdmin
+        Dim tbi As New FrtVendaAdminVertical
         Dim H2$ = Now.Date
         tbi.rodapeTipo.Text = "DetalhadoAGT"
         tbi.rodapeInicio.Text = H2$

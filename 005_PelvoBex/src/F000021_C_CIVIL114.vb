@@ -56,7 +56,7 @@ Public Class F000021_C_CIVIL114
         ' culture's short format. Start and end are the same day.
         Dim fimdoperiodo As String = CType(HOJE, String)
         Dim iniciodoperiodo As String = CType(HOJE, String)
-        Dim Relatorio As New frm013RelatorioDoAdmin
+        Dim Relatorio As New FrtVendaAdminVertical
         Relatorio.rodapeInicio.Text = iniciodoperiodo
         Relatorio.rodapeFim.Text = fimdoperiodo
         Relatorio.rodapeUsername.Text = "0"

@@ -56,7 +56,7 @@ Class F000021_DIVERSOS
         Dim inicio As String = objValores
         Dim fim As String = objValores
 
-        Dim relatorio = New frm013RelatorioDoAdmin
+        Dim relatorio = New FrtVendaAdminVertical
         relatorio.rodapeInicio.Text = fim
         relatorio.rodapeFim.Text = inicio
         relatorio.rodapeUsername.Text = "0"

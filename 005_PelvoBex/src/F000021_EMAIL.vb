@@ -55,14 +55,14 @@ Public Class F000021_EMAIL
     End Sub
     Private Sub CARREGAR_RELATORIO()
 
-        Dim principal As frm013RelatorioDoAdmin
+        Dim principal As FrtVendaAdminVertical
 
         Dim hoje2 As Date = Now.Date.Date
         ' Start and end are both today's date, as text in the current culture's format.
         Dim hoje As String = CStr(hoje2)
         Dim hojetexto As String = CStr(hoje2)
 
-        principal = New frm013RelatorioDoAdmin
+        principal = New FrtVendaAdminVertical
 
         principal.rodapeInicio.Text = hojetexto
         principal.rodapeFim.Text = hoje

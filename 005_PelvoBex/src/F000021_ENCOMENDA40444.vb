@@ -71,7 +71,7 @@ Public Class F000021_ENCOMENDA40444
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim OBJ As New FrmFacturaEncoBig()
+        Dim OBJ As New FrmProformaView2023()
         Dim NumeroDeCopias As Integer
         '* Variaveis de Impresao
         OBJ.rodapeVia.Text = "1"

@@ -415,11 +415,11 @@ Public Class F000021_FACTURAS_PRODUTOS
     End Sub
 
     ''' <summary>
-    ''' FrmFacturaEncoBig gets no rodapeActividade. Only via, code, model, type NE and duplicate
+    ''' FrmProformaView2023 gets no rodapeActividade. Only via, code, model, type NE and duplicate
     ''' number are set.
     ''' </summary>
     Private Sub Button33_Click(sender As Object, e As EventArgs) Handles Button33.Click
-        Dim boleto As New FrmFacturaEncoBig
+        Dim boleto As New FrmProformaView2023
         boleto.rodapeVia.Text = "1"
         boleto.rodapeCodigoFactura.Text = "001"
         boleto.rodapeModelo.Text = "NE00"
@@ -430,7 +430,7 @@ Public Class F000021_FACTURAS_PRODUTOS
     End Sub
 
     Private Sub Button35_Click(sender As Object, e As EventArgs) Handles Button35.Click
-        Dim boleto As New FrmFacturaEncoBig
+        Dim boleto As New FrmProformaView2023
         boleto.rodapeVia.Text = "1"
         boleto.rodapeCodigoFactura.Text = "001"
         boleto.rodapeModelo.Text = "NE01"
@@ -440,7 +440,7 @@ Public Class F000021_FACTURAS_PRODUTOS
     End Sub
 
     Private Sub Button34_Click(sender As Object, e As EventArgs) Handles Button34.Click
-        Dim boleto As New FrmFacturaEncoBig
+        Dim boleto As New FrmProformaView2023
         boleto.rodapeVia.Text = "1"
         boleto.rodapeCodigoFactura.Text = "001"
         boleto.rodapeModelo.Text = "NE02"
@@ -453,7 +453,7 @@ Public Class F000021_FACTURAS_PRODUTOS
     ''' Same NE00 model as the ENCO 00 button, but the invoice code is left blank instead of "001".
     ''' </summary>
     Private Sub Button30_Click(sender As Object, e As EventArgs) Handles Button30.Click
-        Dim boleto As New FrmFacturaEncoBig
+        Dim boleto As New FrmProformaView2023
         boleto.rodapeVia.Text = "1"
         boleto.rodapeCodigoFactura.Text = ""
         boleto.rodapeModelo.Text = "NE00"

@@ -31,7 +31,7 @@ Public Class F000021_HOTELARIA
         EUPOSSO.EXECUTAR_PRIVILEGIOS()
 
         ' Yesterday's cash is closed before today's journal is checked.
-        IR_FECHAR_A_CAIXA_DE_ONTEM(username)
+        ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_ONTEM(username)
         'VERIFICAR SE EXISTE UMA CAIXA PARA HOJE ,CASO ELE NAO EXISTA METER-A
         Dim hoje = Now.Date.Date
         Dim hoje_ = Now.Date

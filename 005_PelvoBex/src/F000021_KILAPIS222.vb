@@ -53,7 +53,7 @@ Public Class F000021_KILAPIS222
         Dim soma_datas As Date = Now.Date.Date
         Dim data_inicio As String = soma_datas
         Dim data_fim As String = soma_datas
-        Dim form01 As New frm013RelatorioDoAdmin
+        Dim form01 As New FrtVendaAdminVertical
         form01.rodapeInicio.Text = data_fim
         form01.rodapeFim.Text = data_inicio
         form01.rodapeUsername.Text = "0"

@@ -23,7 +23,7 @@ Public Class F000021_NOTIFICACOES
 
         ' Yesterday's cash is closed before today's journal is checked, so any journal added below
         ' comes after that step.
-        IR_FECHAR_A_CAIXA_DE_ONTEM(UsernameActual)
+        ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_ONTEM(UsernameActual)
 
 
         ' Now.Date already has the time cleared, so the second .Date changes nothing. At 14:30 on
@@ -77,7 +77,7 @@ Public Class F000021_NOTIFICACOES
         DataDatasseJuntas = hoje
 
 
-        Dim assistente As New frm013RelatorioDoAdmin
+        Dim assistente As New FrtVendaAdminVertical
         assistente.rodapeInicio.Text = DataDatasseJuntas
         assistente.rodapeFim.Text = dia
         assistente.rodapeUsername.Text = "0"
@@ -219,7 +219,7 @@ Public Class F000021_NOTIFICACOES
     End Sub
 
     Private Sub AbrirCaixaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AbrirCaixaToolStripMenuItem.Click
-        IR_FECHAR_A_CAIXA_DE_HOJE()
+        ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_HOJE()
     End Sub
 
     Private Sub SairDoAplicativoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SairDoAplicativoToolStripMenuItem.Click
@@ -227,7 +227,7 @@ Public Class F000021_NOTIFICACOES
     End Sub
 
     Private Sub FecharCaixaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FecharCaixaToolStripMenuItem.Click
-        IR_FECHAR_A_CAIXA_DE_HOJE()
+        ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_HOJE()
     End Sub
 
     Private Sub ContasÀReceberToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ContasÀReceberToolStripMenuItem.Click

@@ -67,7 +67,7 @@ Public Class F000021_RECURSOS_HUMANOS
         Dim HOJE As Date = Now().Date.Date
         Dim HOJEe = CStr(HOJE)
         Dim AGOAR = CStr(HOJE)
-        Dim TELA_RESULTADO As New frm013RelatorioDoAdmin
+        Dim TELA_RESULTADO As New FrtVendaAdminVertical
         TELA_RESULTADO.rodapeInicio.Text = AGOAR
         TELA_RESULTADO.rodapeFim.Text = HOJEe
         TELA_RESULTADO.rodapeUsername.Text = "0"
@@ -488,7 +488,7 @@ Public Class F000021_RECURSOS_HUMANOS
         ' no time is passed.
         Dim HoraInicio As String = textoIdFuncionario.Text
         Dim HoraFim As String = "001"
-        Dim TelaResultado As New FrtLivroDia
+        Dim TelaResultado As New LivroDePontosJalnevanEP.FrtLivroDia
         TelaResultado.rodapeCodigoFuncionario.Text = HoraInicio
         TelaResultado.rodapeCodigoPagina.Text = HoraFim
         TelaResultado.ShowDialog()

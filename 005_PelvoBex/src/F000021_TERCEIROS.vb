@@ -21,7 +21,7 @@ Public Class F000021_TERCEIROS
 
         EUPOSSO.EXECUTAR_PRIVILEGIOS()
 
-        IR_FECHAR_A_CAIXA_DE_ONTEM(USER)
+        ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_ONTEM(USER)
 
         Dim DT As Date = Now.Date.Date
 

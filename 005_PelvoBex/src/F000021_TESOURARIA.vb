@@ -65,7 +65,7 @@ Public Class F000021_TESOURARIA
 
 
         'CARREGA DADOS
-        Dim form As New frm013RelatorioDoAdmin
+        Dim form As New FrtVendaAdminVertical
         form.rodapeInicio.Text = DATTT
         form.rodapeFim.Text = dsdx
         form.rodapeUsername.Text = "0"

@@ -354,7 +354,7 @@ Partial Public Class F001CliForne
                 chaveEstrangeira50 = "CodigoFornecedor"
             End If
 
-            FotografiaNova.Actalizar_Foto_Num_Banco_com_quadro(nomeDoNegocio, nomeDaEntidade, FotoCliente, chaveEstrangeira50, cODIGO_fORNECEDOR50)
+            FotografiaNova17.Actalizar_Foto_Num_Banco_com_quadro(nomeDoNegocio, nomeDaEntidade, FotoCliente, chaveEstrangeira50, cODIGO_fORNECEDOR50)
 
         End If
 
@@ -581,7 +581,7 @@ Partial Public Class F001CliForne
             NomeDaEntidade = "tb01Fornecedores" : CampoChaveEstrangeira = "CodigoFornecedor"
         End If
 
-        FotoDoCliente = FotografiaNova.BUSCAR_UMA_FOTO(nome_do_negocio, NomeDaEntidade, CampoChaveEstrangeira, Codigo_do_Cliente50)
+        FotoDoCliente = FotografiaNova17.BUSCAR_UMA_FOTO(nome_do_negocio, NomeDaEntidade, CampoChaveEstrangeira, Codigo_do_Cliente50)
         FotoCliente.Image = FotoDoCliente
 
         ' Marks the photo as unchanged, so the save routine skips rewriting a photo that was only

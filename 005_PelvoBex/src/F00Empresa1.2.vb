@@ -12,7 +12,7 @@ Partial Public Class F00Empresa1
         textoNIF.Enabled = dim_nifBloqueado
 
         ' The sample-data link shows only in test mode.
-        botaoPreencher.Visible = estamos_em_teste Or NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        botaoPreencher.Visible = ModuloIni.estamos_em_teste Or NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         IR_PARA_DADOS_BANCARIOS()
 
         ''''''''''rodape''''''''''

@@ -119,7 +119,7 @@ Partial Public Class F02ProdutosPro
         Dim ImagemCurriculo54 As Image
 
         ' The photo is looked up in tb03Produtos by CodigoProduto using the auxiliary connection.
-        ImagemCurriculo54 = FotografiaNova.BUSCAR_UMA_FOTO(ConexãoLocal, Nome_da_Tabela51, Campo_de_Pesquisa52, Montante_a_Pesquisar53)
+        ImagemCurriculo54 = FotografiaNova17.BUSCAR_UMA_FOTO(ConexãoLocal, Nome_da_Tabela51, Campo_de_Pesquisa52, Montante_a_Pesquisar53)
 
         'Atribuir a foto na interface
         FotoFornecedor.Image = ImagemCurriculo54
@@ -492,7 +492,7 @@ Partial Public Class F02ProdutosPro
             Dim Montante_a_Pesquisar53 As String = cODIGO_fORNECEDOR50
 
             'Fazendo a actualização 
-            FotografiaNova.Actalizar_Foto_Num_Banco_com_quadro(ConexãoLocal, Nome_da_Tabela51, FotoFornecedor, Campo_de_Pesquisa52, Montante_a_Pesquisar53)
+            FotografiaNova17.Actalizar_Foto_Num_Banco_com_quadro(ConexãoLocal, Nome_da_Tabela51, FotoFornecedor, Campo_de_Pesquisa52, Montante_a_Pesquisar53)
 
         End If
     End Sub

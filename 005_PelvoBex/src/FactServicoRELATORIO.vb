@@ -1346,7 +1346,7 @@ Public Class FactServicoRELATORIO
                 End If
 
 
-                Dim InfocliMorada As String = EnderecoAGT.CONVERTER_DE_XML_PARA_CABECALHO_DO_RELATORIO(obj2.MoradaDoCLiente)
+                Dim InfocliMorada As String = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_CABECALHO_DO_RELATORIO(obj2.MoradaDoCLiente)
 
 
                 InfoclienteMoradaParaSi = vbNewLine & InfocliMorada
@@ -1469,7 +1469,7 @@ Public Class FactServicoRELATORIO
 
                     EmailEmpresa1 = NÓS_SOMOS.Email
                     Telefonesempresa1 = NÓS_SOMOS.Telefones
-                    Enderecoempresa1 = EnderecoAGT.CRIAR_ENDERECO_DETALHADO(NÓS_SOMOS.NumeroDaPorta, NÓS_SOMOS.NomeDaRua, NÓS_SOMOS.City, "")
+                    Enderecoempresa1 = Lanrobex.EnderecoAGT.CRIAR_ENDERECO_DETALHADO(NÓS_SOMOS.NumeroDaPorta, NÓS_SOMOS.NomeDaRua, NÓS_SOMOS.City, "")
                     Empresaprovincia1 = NÓS_SOMOS.Provincia & " - " & NÓS_SOMOS.Country_Name
                     Nomedaempresa1 = UCase(NÓS_SOMOS.Designacao)
 
@@ -1484,7 +1484,7 @@ Public Class FactServicoRELATORIO
 
 
                 Dim EnderecoCoverteinXML As String
-                EnderecoCoverteinXML = EnderecoAGT.CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(obj2.MoradaDoCLiente)
+                EnderecoCoverteinXML = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(obj2.MoradaDoCLiente)
 
                 Objecto_produto.NarrativaDataEntrega = ModuloRelatorio.CRIAR_NARRACAO_DA_FACTURA(obj2.DataVenda, obj2.DataEntregaProduto, EnderecoCoverteinXML, obj2.FizemosEntregaAoDomicilio, EhCFinal)
 
@@ -2358,7 +2358,7 @@ Public Class FactServicoRELATORIO
 
 
             Dim EnderecoCoverteinXML As String
-            EnderecoCoverteinXML = EnderecoAGT.CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(obj2.MoradaDoCLiente)
+            EnderecoCoverteinXML = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(obj2.MoradaDoCLiente)
 
             Objecto_produto.NarrativaDataEntrega = ModuloRelatorio.CRIAR_NARRACAO_DA_FACTURA(obj2.DataVenda, obj2.DataEntregaProduto, EnderecoCoverteinXML, obj2.FizemosEntregaAoDomicilio, EhCFinal)
 

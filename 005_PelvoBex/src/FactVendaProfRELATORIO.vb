@@ -381,9 +381,9 @@ Public Class FactVendaProfRELATORIO
                 ' page 2 when its running number is above the first limit and no higher than the
                 ' second. With limits 10, 25 and 40, row 12 goes to page 2, and row 41 goes into
                 ' no page subtotal at all.
-                Dim Numero_de_Produtos_por_pagina_01 As Integer = Numero_de_Produtos_por_pagina_01_Geral
-                Dim Numero_de_Produtos_por_pagina_02 As Integer = Numero_de_Produtos_por_pagina_02_Geral
-                Dim Numero_de_Produtos_por_pagina_03 As Integer = Numero_de_Produtos_por_pagina_03_Geral
+                Dim Numero_de_Produtos_por_pagina_01 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_01_Geral
+                Dim Numero_de_Produtos_por_pagina_02 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_02_Geral
+                Dim Numero_de_Produtos_por_pagina_03 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_03_Geral
                 If Numero_de_RESULTADO_NOS_GERAL <= Numero_de_Produtos_por_pagina_01 Then
                     ' Page subtotals add the unrounded row totals and set the precision only on
                     ' the running sum below. A page subtotal can therefore differ by a cent from
@@ -879,7 +879,7 @@ Public Class FactVendaProfRELATORIO
                 ' The bank nicknames, account numbers and IBANs are built as three parallel lists
                 ' joined by CRLF, with no leading break. Line n of each belongs to the same bank.
                 ' An empty bank list leaves all three empty.
-                For Each ms In NAVEGANDO.NÓS_GOSTAMOS.LISTA_DE_BANCOS
+                For Each ms As ContaBancariaINF In NAVEGANDO.NÓS_GOSTAMOS.LISTA_DE_BANCOS
                     RESULTADOVIAGEM += 1
                     VariasQuebraslinha01 = vbCrLf
                     If RESULTADOVIAGEM = 1 Then
@@ -1094,9 +1094,9 @@ Public Class FactVendaProfRELATORIO
             FactVendasProfRELATORIOAux.GlobalValorPagoTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(_______VendaProfParaRelatorio555.Valor_JaLiquidado, False, CodigoDaMoedaPadrao50, 4)
             FactVendasProfRELATORIOAux.GlobalValorApagarAprazoTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(_______VendaProfParaRelatorio555.Valor_a_prazo, False, CodigoDaMoedaPadrao50, 4)
             FactVendasProfRELATORIOAux.CodigoDaMoedaDoDocumento = _______VendaProfParaRelatorio555.CodigoDaMoedaDoDocumento
-            Dim Numero_de_Produtos_por_pagina_01 As Integer = Numero_de_Produtos_por_pagina_01_Geral
-            Dim Numero_de_Produtos_por_pagina_02 As Integer = Numero_de_Produtos_por_pagina_02_Geral
-            Dim Numero_de_Produtos_por_pagina_03 As Integer = Numero_de_Produtos_por_pagina_03_Geral
+            Dim Numero_de_Produtos_por_pagina_01 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_01_Geral
+            Dim Numero_de_Produtos_por_pagina_02 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_02_Geral
+            Dim Numero_de_Produtos_por_pagina_03 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_03_Geral
             If Numero_de_RESULTADO_NOS_GERAL <= Numero_de_Produtos_por_pagina_01 Then
                 TOTAL_TRIBUTAVEL_NATAPagina1 += FactVendasProfRELATORIOAux.PTotalComDescontoComIC
             ElseIf Numero_de_RESULTADO_NOS_GERAL > Numero_de_Produtos_por_pagina_01 And Numero_de_RESULTADO_NOS_GERAL <= Numero_de_Produtos_por_pagina_02 Then
@@ -1488,7 +1488,7 @@ Public Class FactVendaProfRELATORIO
             Dim Todos_IBAN As String = ""
 
             Dim VariasQuebraslinha01 As String
-            For Each ms In NAVEGANDO.NÓS_GOSTAMOS.LISTA_DE_BANCOS
+            For Each ms As ContaBancariaINF In NAVEGANDO.NÓS_GOSTAMOS.LISTA_DE_BANCOS
                 RESULTADOVIAGEM += 1
                 VariasQuebraslinha01 = vbCrLf
                 If RESULTADOVIAGEM = 1 Then

@@ -410,9 +410,9 @@ Public Class FactVendaRELATORIO
                 'Aqui é pra adicionar o produto a visão de um dos possiveis 3 dichiames i
 
                 Objeto.CodigoDaMoedaDoDocumento = venda.CodigoDaMoedaDoDocumento
-                Dim numero_GERAL_de_produtos_Da_Pagina_X1 As Integer = Numero_de_Produtos_por_pagina_01_Geral
-                Dim numero_GERAL_de_produtos_Da_Pagina_X2 As Integer = Numero_de_Produtos_por_pagina_02_Geral
-                Dim numero_GERAL_de_produtos_Da_Pagina_X3 As Integer = Numero_de_Produtos_por_pagina_03_Geral
+                Dim numero_GERAL_de_produtos_Da_Pagina_X1 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_01_Geral
+                Dim numero_GERAL_de_produtos_Da_Pagina_X2 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_02_Geral
+                Dim numero_GERAL_de_produtos_Da_Pagina_X3 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_03_Geral
                 'variavel
                 If ContadorDeLinhas <= numero_GERAL_de_produtos_Da_Pagina_X1 Then
                     ' Page sums add the unrounded line totals. Rounding to 2 decimals happens only
@@ -962,7 +962,7 @@ Public Class FactVendaRELATORIO
                 ' The client address is converted from its stored form for the delivery narrative,
                 ' and consumer-final status is passed along with it.
                 Dim EnderecoDetalhadoDoCliente As String = EnderecoAGT.CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(venda.MoradaDoCLiente)
-                Objeto.NarrativaDataEntrega = CRIAR_NARRACAO_DA_FACTURA(venda.DataVenda, venda.DataEntregaProduto, EnderecoDetalhadoDoCliente, venda.FizemosEntregaAoDomicilio, AEmpresaEhOConsumidorFinal)
+                Objeto.NarrativaDataEntrega = ModuloRelatorio.CRIAR_NARRACAO_DA_FACTURA(venda.DataVenda, venda.DataEntregaProduto, EnderecoDetalhadoDoCliente, venda.FizemosEntregaAoDomicilio, AEmpresaEhOConsumidorFinal)
 
 
                 Objeto.ComentarioZona1 = venda.ComentarioZona1
@@ -982,7 +982,7 @@ Public Class FactVendaRELATORIO
 
                     ' Passes the literal user "Vazio" and today's date, not values stored with the
                     ' advance.
-                    Objeto.AdiantamentoObservacao = CRIAR_OBSERVACAO_DE_ADIANTAMENTO_E_ORIGEM(UsuarioQAdiantamento, venda.Valor_Adiantado,
+                    Objeto.AdiantamentoObservacao = ModuloRelatorio.CRIAR_OBSERVACAO_DE_ADIANTAMENTO_E_ORIGEM(UsuarioQAdiantamento, venda.Valor_Adiantado,
                                                         venda.CodigoDaMoedaDoDocumento, DataDoAdiantameno, Objeto.ComentarioZona1, Objeto.ComentarioZona2)
                 End If
 
@@ -1251,9 +1251,9 @@ Public Class FactVendaRELATORIO
             'Aqui é pra adicionar o produto a visão de um dos possiveis 3 dichiames i
 
             Objeto.CodigoDaMoedaDoDocumento = venda.CodigoDaMoedaDoDocumento
-            Dim numero_GERAL_de_produtos_Da_Pagina_X1 As Integer = Numero_de_Produtos_por_pagina_01_Geral
-            Dim numero_GERAL_de_produtos_Da_Pagina_X2 As Integer = Numero_de_Produtos_por_pagina_02_Geral
-            Dim numero_GERAL_de_produtos_Da_Pagina_X3 As Integer = Numero_de_Produtos_por_pagina_03_Geral
+            Dim numero_GERAL_de_produtos_Da_Pagina_X1 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_01_Geral
+            Dim numero_GERAL_de_produtos_Da_Pagina_X2 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_02_Geral
+            Dim numero_GERAL_de_produtos_Da_Pagina_X3 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_03_Geral
             'variavel
             If ContadorDeLinhas <= numero_GERAL_de_produtos_Da_Pagina_X1 Then
                 Pagina1 += Objeto.PTotalComDescontoComIC
@@ -1736,7 +1736,7 @@ Public Class FactVendaRELATORIO
             LogotiaDaEmpresa = VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_de_Fotos_da_Empresa & "/Logo.png"
             FotoDoFundoDaEmpresa = VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_de_Fotos_da_Empresa & "/Fundo.png"
 
-            Objeto.NarrativaDataEntrega = CRIAR_NARRACAO_DA_FACTURA(venda.DataVenda, venda.DataEntregaProduto, AuxEndereco00, venda.FizemosEntregaAoDomicilio, AEmpresaEhOConsumidorFinal)
+            Objeto.NarrativaDataEntrega = ModuloRelatorio.CRIAR_NARRACAO_DA_FACTURA(venda.DataVenda, venda.DataEntregaProduto, AuxEndereco00, venda.FizemosEntregaAoDomicilio, AEmpresaEhOConsumidorFinal)
 
 
             Dim Objeto_DOBANCO As New ContaBancariaINF(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)

@@ -91,11 +91,11 @@ Public Class FacturaUniversalFormPgmtoRELATORIO
         Else
 
 
-            Dim ListaOriginalIntermediaria As New List(Of FacVendaFormPagmtoRELATORIO)
+            Dim ListaOriginalIntermediaria As New List(Of FacturaUniversalFormPgmtoRELATORIO)
 
             ' In the sales branch, numbering also restarts at 1 and follows the source list order,
             ' as in the service branch.
-            ListaOriginalIntermediaria = FacVendaFormPagmtoRELATORIO.LISTAR_TODOS_KILAPI_DADOS(Codigo_Venda50)
+            ListaOriginalIntermediaria = FactVenServFormPagmtoRELATORIO13.LISTAR_TODOS_KILAPI_DADOS(Codigo_Venda50)
 
             Dim Contador As Integer = 0
             For Each Rener In ListaOriginalIntermediaria

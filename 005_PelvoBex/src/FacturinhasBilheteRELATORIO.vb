@@ -1082,7 +1082,7 @@ Public Class FacturinhasBilheteRELATORIO
                 ' company data and the logo from the startup folder. Any other mode prints the
                 ' company's own data and images from its photo folder.
                 If UCase(NÓS_GOSTAMOS.DE_EXPOSICAO.ModoDeUsoDoJALNEVAN) = "FORMAÇÃO" Then
-                    LegendaModoDeuso = Mensagem_de_Modo_de_uso
+                    LegendaModoDeuso = moduloparanada2020.Mensagem_de_Modo_de_uso
                     nifDaEmpresa01 = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_NIF_da_empresa
                     EmailDaEmpresa01 = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_EmailDaEmpresa
                     TelefoneDaEmpresa01 = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_TelefoneDaEmpresa
@@ -1167,7 +1167,7 @@ Public Class FacturinhasBilheteRELATORIO
                 ' detailed address used in the delivery narrative.
                 enderecoDoCliente01 = EnderecoAGT.CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(servicoParaRelatorio11.MoradaDoCLiente)
 
-                TT01.NarrativaDataEntrega = CRIAR_NARRACAO_DA_FACTURA(servicoParaRelatorio11.DataVenda, servicoParaRelatorio11.DataEntregaProduto, enderecoDoCliente01, servicoParaRelatorio11.FizemosEntregaAoDomicilio, EhoConsFianal)
+                TT01.NarrativaDataEntrega = ModuloRelatorio11.CRIAR_NARRACAO_DA_FACTURA(servicoParaRelatorio11.DataVenda, servicoParaRelatorio11.DataEntregaProduto, enderecoDoCliente01, servicoParaRelatorio11.FizemosEntregaAoDomicilio, EhoConsFianal)
 
                 Dim myfr As New ContaBancariaINF(dalbenia.String_de_Conexao)
 
@@ -2041,7 +2041,7 @@ Public Class FacturinhasBilheteRELATORIO
 
 
             ' The delivery narrative uses the fixed sample address.
-            TT01.NarrativaDataEntrega = CRIAR_NARRACAO_DA_FACTURA(servicoParaRelatorio11.DataVenda, servicoParaRelatorio11.DataEntregaProduto, Endereço44, servicoParaRelatorio11.FizemosEntregaAoDomicilio, EhoConsFianal)
+            TT01.NarrativaDataEntrega = ModuloRelatorio11.CRIAR_NARRACAO_DA_FACTURA(servicoParaRelatorio11.DataVenda, servicoParaRelatorio11.DataEntregaProduto, Endereço44, servicoParaRelatorio11.FizemosEntregaAoDomicilio, EhoConsFianal)
 
             Dim myfr As New ContaBancariaINF(dalbenia.String_de_Conexao)
 

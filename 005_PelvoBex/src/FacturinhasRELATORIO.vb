@@ -465,9 +465,9 @@ Public Class FacturinhasRELATORIO
 
                 tirR.CodigoDaMoedaDoDocumento = X1.CodigoDaMoedaDoDocumento
                 'Pt com tributável
-                Dim Pr01 As Integer = Numero_de_Produtos_por_pagina_01_Geral
-                Dim Pr02 As Integer = Numero_de_Produtos_por_pagina_02_Geral
-                Dim Pr03 As Integer = Numero_de_Produtos_por_pagina_03_Geral
+                Dim Pr01 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_01_Geral
+                Dim Pr02 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_02_Geral
+                Dim Pr03 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_03_Geral
 
                 If IndexOFproduto <= Pr01 Then
                     PTotalTributavelAte01 += tirR.PTotalComDescontoComIC
@@ -938,7 +938,7 @@ Public Class FacturinhasRELATORIO
                 ' company data. The logo and the background both use the same file from the
                 ' startup folder.
                 If UCase(Nós_gostamos.De_exposicao.ModoDeUsoDoJALNEVAN) = "FORMAÇÃO" Then
-                    ModoDeUso01 = Mensagem_de_Modo_de_uso
+                    ModoDeUso01 = moduloparanada2020.Mensagem_de_Modo_de_uso
 
                     NifDaEmpresa01 = Nós_gostamos.De_programador.SIGE_NIF_da_empresa
                     EmailDaEmpresa01 = Nós_gostamos.De_programador.SIGE_EmailDaEmpresa
@@ -1240,9 +1240,9 @@ Public Class FacturinhasRELATORIO
 
                 tirR.CodigoDaMoedaDoDocumento = X1.CodigoDaMoedaDoDocumento
                 'Pt com tributável
-                Dim Pr01 As Integer = Numero_de_Produtos_por_pagina_01_Geral
-                Dim Pr02 As Integer = Numero_de_Produtos_por_pagina_02_Geral
-                Dim Pr03 As Integer = Numero_de_Produtos_por_pagina_03_Geral
+                Dim Pr01 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_01_Geral
+                Dim Pr02 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_02_Geral
+                Dim Pr03 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_03_Geral
 
                 If IndexOFproduto <= Pr01 Then
                     PTotalTributavelAte01 += tirR.PTotalComDescontoComIC
@@ -1628,7 +1628,7 @@ Public Class FacturinhasRELATORIO
 
 
                 If UCase(Nós_gostamos.De_exposicao.ModoDeUsoDoJALNEVAN) = "FORMAÇÃO" Then
-                    ModoDeUso01 = Mensagem_de_Modo_de_uso
+                    ModoDeUso01 = moduloparanada2020.Mensagem_de_Modo_de_uso
 
                     NifDaEmpresa01 = Nós_gostamos.De_programador.SIGE_NIF_da_empresa
                     EmailDaEmpresa01 = Nós_gostamos.De_programador.SIGE_EmailDaEmpresa
@@ -1932,9 +1932,9 @@ Public Class FacturinhasRELATORIO
             tirR.CodigoDaMoedaDoDocumento = X1.CodigoDaMoedaDoDocumento
 
             'Pt com tributável
-            Dim Pr01 As Integer = Numero_de_Produtos_por_pagina_01_Geral
-            Dim Pr02 As Integer = Numero_de_Produtos_por_pagina_02_Geral
-            Dim Pr03 As Integer = Numero_de_Produtos_por_pagina_03_Geral
+            Dim Pr01 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_01_Geral
+            Dim Pr02 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_02_Geral
+            Dim Pr03 As Integer = ModuloRelatorio.Numero_de_Produtos_por_pagina_03_Geral
 
             If IndexOFproduto <= Pr01 Then
                 PTotalTributavelAte01 += tirR.PTotalComDescontoComIC

@@ -120,7 +120,7 @@ Partial Public Class Frm02Funcionario
                 Msg1 = "FUNCIONÁRIO ADICIONADO COM SUCESSO!"
                 Msg2 = Msg1
                 MessageBox.Show(Msg2, "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                FotografiaNova.Actalizar_Foto_Num_Banco_com_quadro(dalbenia.String_de_Conexao, "tb02Funcionarios", FotoFuncionario, "CodigoFuncionario", Codigo_Funcionario_Gravar)
+                FotografiaNova17.Actalizar_Foto_Num_Banco_com_quadro(dalbenia.String_de_Conexao, "tb02Funcionarios", FotoFuncionario, "CodigoFuncionario", Codigo_Funcionario_Gravar)
 
             Else
                 Dim Msg1, Msg2 As String
@@ -141,7 +141,7 @@ Partial Public Class Frm02Funcionario
             If Resultado_Edicao_de_Funcionario = True Then
                 MessageBox.Show("OS DADOS FORAM GRAVADOS COM SUCESSO!", "Actualização de dados", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 If rodapeCaminhoDaFoto.Text <> "Vazio" And rodapeCaminhoDaFoto.Text <> "Vazio" Then
-                    FotografiaNova.Actalizar_Foto_Num_Banco_com_quadro(dalbenia.String_de_Conexao, "tb02Funcionarios", FotoFuncionario, "CodigoFuncionario", Codigo_Funcionario_Editar)
+                    FotografiaNova17.Actalizar_Foto_Num_Banco_com_quadro(dalbenia.String_de_Conexao, "tb02Funcionarios", FotoFuncionario, "CodigoFuncionario", Codigo_Funcionario_Editar)
                 End If
                 Me.Close()
             Else
@@ -249,7 +249,7 @@ Partial Public Class Frm02Funcionario
             End If
 
 
-            Ftografia = FotografiaNova.BUSCAR_UMA_FOTO(dalbenia.String_de_Conexao, "tb02Funcionarios", "CodigoFuncionario", Codigo_Funcionario50)
+            Ftografia = FotografiaNova17.BUSCAR_UMA_FOTO(dalbenia.String_de_Conexao, "tb02Funcionarios", "CodigoFuncionario", Codigo_Funcionario50)
             FotoFuncionario.Image = Ftografia
             ' "Vazio" here means the picture shown came from the database. Saving then skips
             ' rewriting the photo until a new file is picked.

@@ -144,7 +144,7 @@ Partial Public Class FrmConvetePSProfParaReal
         rodapeEnderecoDeDescargaXML.Text = QueroClienteBD.MoradaDoClienteXML
         ' The readable address and the discharge address are both derived from the same stored XML
         ' address.
-        rodapeEnderecoLegivel.Text = EnderecoAGT.CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(QueroClienteBD.MoradaDoClienteXML)
+        rodapeEnderecoLegivel.Text = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(QueroClienteBD.MoradaDoClienteXML)
     End Sub
     'PASSO 9
     Private Sub PREPARAR_AMBIENTE_AO_CARREGAR()

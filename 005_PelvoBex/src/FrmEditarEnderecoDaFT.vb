@@ -18,7 +18,7 @@ Public Class FrmEditarEnderecoDaFT
 
                             Dim CodigoPostal As String = ""
                             Dim idDocumentoAGT As String = rodapeIdDocumentoAGT.Text
-                            Dim EnderecoXML = EnderecoAGT.CRIAR_ENDERECO_XML_A_PARTIR_DOS_ATRIBUTOS(textoNumeroDaPorta.Text, textoRua.Text, textoCidade.Text, textoCodigoPostal.Text, CodigoPostal, textoProvincia.Text, textoPais.Text, textoBairro.Text, textoPontoDeReferencia.Text)
+                            Dim EnderecoXML = Lanrobex.EnderecoAGT.CRIAR_ENDERECO_XML_A_PARTIR_DOS_ATRIBUTOS(textoNumeroDaPorta.Text, textoRua.Text, textoCidade.Text, textoCodigoPostal.Text, CodigoPostal, textoProvincia.Text, textoPais.Text, textoBairro.Text, textoPontoDeReferencia.Text)
                             Dim resultado = vd.ACTUALIZAR_ENDERECO_DE_DESCARGA_XML(rodapeCodigoVenda.Text, EnderecoXML)
                             Dim resultadoFinal = gt.ACTUALIZAR_UM_ENDERECO_DE_DESCARGAXML(rodapeIdDocumentoAGT.Text, EnderecoXML)
 
@@ -72,10 +72,10 @@ Public Class FrmEditarEnderecoDaFT
     End Sub
     Private Sub BUSCAR_UM_ENDERECO_ATG()
         Dim EnderecoDeDescargaXML = vd.BUSCAR_UM_ENDERECO_XML_DESTA_VENDA("EnderecoDeDescargaXML", rodapeCodigoVenda.Text)
-        Dim EnderecoAGT_DESCARGA As New EnderecoAGT
-        Dim EnderecoAGT_CARGA As New EnderecoAGT
+        Dim EnderecoAGT_DESCARGA As New Lanrobex.EnderecoAGT
+        Dim EnderecoAGT_CARGA As New Lanrobex.EnderecoAGT
         'Convertendo o endereço de xml para AGT
-        EnderecoAGT_DESCARGA = EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoDeDescargaXML)
+        EnderecoAGT_DESCARGA = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoDeDescargaXML)
         textoNumeroDaPorta.Text = EnderecoAGT_DESCARGA.Porta
         textoRua.Text = EnderecoAGT_DESCARGA.Rua
         textoBairro.Text = EnderecoAGT_DESCARGA.Bairro

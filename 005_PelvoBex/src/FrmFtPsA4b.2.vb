@@ -37,11 +37,11 @@ Partial Public Class FrmFtPsA4b
                                             ByVal Valor_Credito80 As Double,
                                             ByVal Data_Envio50 As Date,
                                             ByVal Formas_de_Pagamento_SML_SIGENATICA50 As String,
-                                            ByVal MoedaXML50,
-                                            ByVal Order_referenceXML50,
-                                            ByVal ReferencesXML50,
-                                            ByVal EnderecoDeCarga80,
-                                            ByVal EnderecoDeDescargaCliente80) As PreAssinatura
+                                            ByVal MoedaXML50 As Object,
+                                            ByVal Order_referenceXML50 As Object,
+                                            ByVal ReferencesXML50 As Object,
+                                            ByVal EnderecoDeCarga80 As Object,
+                                            ByVal EnderecoDeDescargaCliente80 As Object) As PreAssinatura
 
     End Function
 

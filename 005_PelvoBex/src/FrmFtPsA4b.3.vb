@@ -140,7 +140,7 @@ Partial Public Class FrmFtPsA4b
         rodapeNIFCli.Text = ClienteEncontrado.Contribuinte
         rodapeTelefoneCliente.Text = ClienteEncontrado.Telefones_Todos
         rodapeEnderecoDeDescargaXML.Text = CStr(ClienteEncontrado.MoradaDoClienteXML)
-        rodapeEnderecoLegivel.Text = EnderecoAGT.CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(ClienteEncontrado.MoradaDoClienteXML)
+        rodapeEnderecoLegivel.Text = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(ClienteEncontrado.MoradaDoClienteXML)
     End Sub
     ''' <summary>
     ''' Fills the totals footers from the sale in rodapeCodigoVenda, then loads the customer's

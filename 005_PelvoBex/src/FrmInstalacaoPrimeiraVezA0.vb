@@ -14,7 +14,7 @@ Public Class FrmInstalacaoPrimeiraVezA0
             LIGACOES_LOCAL.INICIALIZAR()
             Dim Con = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             ' Marks setup as still in progress before the database is emptied and prepared.
-            Dim iniciado = GestorDepreferencias.ACTUALIZAR_PREFERENCIA_booleana(Con, "AindaNaoterminamoDeInstalar", True)
+            Dim iniciado = New Lanrobex.ProcuradorDePreferencias(Con).ACTUALIZAR_PREFERENCIA_booleana("AindaNaoterminamoDeInstalar", True)
             'Continuar
             ProgressBar1.Visible = True
             ProgressBar1.Style = ProgressBarStyle.Marquee

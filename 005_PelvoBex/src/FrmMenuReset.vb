@@ -209,7 +209,7 @@ Public Class FrmMenuReset
         Coluna = "CodigoFuncionario"
         ' Writes the image in the hidden Foto1, loaded from 100Foto.png at form load, to the
         ' tb02Funcionarios row whose CodigoFuncionario is "0".
-        resultado = FotografiaNova.Actalizar_Foto_Num_Banco_com_quadro(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, Tabela1, Foto1, Coluna, "0")
+        resultado = FotografiaNova17.Actalizar_Foto_Num_Banco_com_quadro(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, Tabela1, Foto1, Coluna, "0")
         Return resultado
     End Function
 

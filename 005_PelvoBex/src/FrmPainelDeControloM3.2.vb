@@ -660,7 +660,7 @@ Partial Public Class FrmPainelDeControloM3
     End Sub
 
     Private Sub ReceitasDeVendasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReceitasDeVendasToolStripMenuItem.Click
-        Dim NovoFormulario1 As New FrtRelatorioComercial
+        Dim NovoFormulario1 As New FrtVendaAdminVertical
         NovoFormulario1.rodapeTipo.Text = "03"
         NovoFormulario1.rodapeActividade.Text = "Todas"
         ' Covers one year back to today for all activities and all users.

@@ -1,4 +1,4 @@
-Imports PelvoBex.EnderecoAGT
+Imports Lanrobex.EnderecoAGT
 Imports System.Data.OleDb
 Imports Lanrobex
 Imports System.Windows.Forms.DataVisualization.Charting

@@ -216,7 +216,7 @@ Partial Public Class FrmTelaDeVenda2021_FR
         Me.rodapeNumeroDeCompras.Text = Cliente_Actual.NumeroTotalDeComprasGERAL
 
         Me.rodapeEnderecoDeDescargaXML.Text = Cliente_Actual.MoradaDoClienteXML
-        Me.rodapeEnderecoLegivel.Text = EnderecoAGT.CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(Cliente_Actual.MoradaDoClienteXML)
+        Me.rodapeEnderecoLegivel.Text = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(Cliente_Actual.MoradaDoClienteXML)
 
     End Sub
 

@@ -1,7 +1,7 @@
 Partial Public Class FrmTelaDeVenda2021_Manual
     Inherits System.Windows.Forms.Form
 
-    Private Function REGISTAR_DOCUMENTO_NA_AGT1(Codigo_da_Venda50 As String, Codigo_Cli80 As String, TotalSemDesconto50 As Double, TotalDesconto50 As Double, TotalImposto80 As Double, Valor_Debito80 As Double, Valor_Credito80 As Double, Data_Envio50 As DateTime, Formas_de_Pagamento50 As String, MoedaXML50, Order_referenceXML50, ReferencesXML50) As Lanrobex.PreAssinatura
+    Private Function REGISTAR_DOCUMENTO_NA_AGT1(Codigo_da_Venda50 As String, Codigo_Cli80 As String, TotalSemDesconto50 As Double, TotalDesconto50 As Double, TotalImposto80 As Double, Valor_Debito80 As Double, Valor_Credito80 As Double, Data_Envio50 As DateTime, Formas_de_Pagamento50 As String, MoedaXML50 As Object, Order_referenceXML50 As Object, ReferencesXML50 As Object) As Lanrobex.PreAssinatura
         Return Nothing
     End Function
 

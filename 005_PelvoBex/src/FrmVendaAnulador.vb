@@ -54,7 +54,7 @@ Public Class FrmVendaAnulador
                         ' opens FrmFacturaBig2023.
                         If UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA) = "A4" = False Then
 
-                            CARREGAR_FACTURA("VD", "FR", rodapeIdVenda.Text, 2, NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA, NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FR_MERCADORIA, 1)
+                            ModuloFACTURINHA.CARREGAR_FACTURA("VD", "FR", rodapeIdVenda.Text, 2, NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA, NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FR_MERCADORIA, 1)
 
                         Else
                             'Como já Hé essa Factura entã  se deve mostrar
@@ -339,7 +339,7 @@ Public Class FrmVendaAnulador
                 If selectorApresentar.Checked = True Then
 
                     Dim xx As Integer = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.FACTURA_NumeroDeCopias
-                    Dim frm As New FrmFacturaEncoBig
+                    Dim frm As New FrmProformaView2023
                     frm.rodapeCodigoFactura.Text = rodapeIdVenda.Text
                     frm.rodapeVia.Text = "2ª"
                     frm.rodapeModelo.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FT_MERCADORIA

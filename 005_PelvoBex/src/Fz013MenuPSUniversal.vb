@@ -1024,7 +1024,7 @@ Public Class Fz013MenuPSUniversal
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim aderiuAfacturacaoElectronica As Boolean = GestorDepreferencias.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim aderiuAfacturacaoElectronica As Boolean = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
 
         If Not aderiuAfacturacaoElectronica Then
             EMITIR_NOVA_FACTURA_RECIBO()
@@ -1211,7 +1211,7 @@ Public Class Fz013MenuPSUniversal
 
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim aderiuAfacturacaoElectronica As Boolean = GestorDepreferencias.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim aderiuAfacturacaoElectronica As Boolean = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
 
         If Not aderiuAfacturacaoElectronica Then
             EMITIR_NOVA_FACTURA()
@@ -1342,7 +1342,7 @@ Public Class Fz013MenuPSUniversal
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 
-        Dim aderiuAfacturacaoElectronica As Boolean = GestorDepreferencias.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim aderiuAfacturacaoElectronica As Boolean = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
 
         If Not aderiuAfacturacaoElectronica Then
             EMITIR_NOTA_DE_CREDITO()

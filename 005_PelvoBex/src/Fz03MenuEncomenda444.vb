@@ -360,7 +360,7 @@ Public Class Fz03MenuEncomenda444
             Dim ModeloPP As String = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_PP_MERCADORIA
             Dim NumeroDeCopias As Integer = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.FACTURA_NumeroDeCopias
             If UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_DE_NE_MERCADORIA) = "GRANDE" Then
-                Dim _Fz As New FrmFacturaEncoBig()
+                Dim _Fz As New FrmProformaView2023()
                 _Fz.rodapeCodigoFactura.Text = CodigoFactura
                 _Fz.rodapeVia.Text = "1ª"
                 _Fz.rodapeModelo.Text = ModeloPP

@@ -368,7 +368,7 @@ Public Class Fz03MenuEncomendaLava
 
             If UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_DE_NE_MERCADORIA) = "GRANDE" Then
 
-                Dim tela As New FrmFacturaEncoBig
+                Dim tela As New FrmProformaView2023
                 tela.rodapeCodigoFactura.Text = D
                 tela.rodapeVia.Text = "1ª"
                 tela.rodapeModelo.Text = Modelo
@@ -396,7 +396,7 @@ Public Class Fz03MenuEncomendaLava
 
             'Tamanho Grande
             If UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_DE_NE_MERCADORIA) = "GRANDE" Or UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_DE_NE_MERCADORIA) = "A4" Then
-                Dim tela As New FrmFacturaEncoBig
+                Dim tela As New FrmProformaView2023
                 tela.rodapeCodigoFactura.Text = D
                 tela.rodapeVia.Text = "2ª"
                 tela.rodapeModelo.Text = Modelo

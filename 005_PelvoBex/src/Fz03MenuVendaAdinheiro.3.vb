@@ -206,7 +206,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
                 Dim ObjectivoNumerado1 As Integer = 1
 
                 Dim NumeracaoDeVenda As Integer = 1
-                CARREGAR_FACTURA(VD, TIPO_DE_DOCUMENTO, CodigoDaVenda, NumeracaoDeVenda, DocV_VD, DocVendaMing1, ObjectivoNumerado1)
+                ModuloFACTURINHA.CARREGAR_FACTURA(VD, TIPO_DE_DOCUMENTO, CodigoDaVenda, NumeracaoDeVenda, DocV_VD, DocVendaMing1, ObjectivoNumerado1)
 
             End If
         Else
@@ -240,7 +240,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
                 Dim ObjectivoNumerado1 As Integer = 1
 
                 Dim NumeracaoDeVenda As Integer = 1
-                CARREGAR_FACTURA(VD, TIPO_DE_DOCUMENTO, CodigoDaVenda, NumeracaoDeVenda, DocV_VD, DocVendaMing1, ObjectivoNumerado1)
+                ModuloFACTURINHA.CARREGAR_FACTURA(VD, TIPO_DE_DOCUMENTO, CodigoDaVenda, NumeracaoDeVenda, DocV_VD, DocVendaMing1, ObjectivoNumerado1)
             Else
                 With New FrmFacturaBig2023
                     .rodapeActividade.Text = "VD"
@@ -303,7 +303,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
                 Dim ObjectivoNumerado1 As Integer = 1
 
                 Dim NumeracaoDeVenda As Integer = 1
-                CARREGAR_FACTURA(VD, TIPO_DE_DOCUMENTO, CodigoDaVenda, NumeracaoDeVenda, DocV_VD, DocVendaMing1, ObjectivoNumerado1)
+                ModuloFACTURINHA.CARREGAR_FACTURA(VD, TIPO_DE_DOCUMENTO, CodigoDaVenda, NumeracaoDeVenda, DocV_VD, DocVendaMing1, ObjectivoNumerado1)
             End If
 
         Else

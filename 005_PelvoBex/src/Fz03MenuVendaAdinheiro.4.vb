@@ -221,8 +221,8 @@ Partial Public Class Fz03MenuVendaAdinheiro
 
         ' The "AderiuNaFE" preference is read from the database on every click. When it is True,
         ' receipts are refused here and sent to the electronic invoicing application.
-        Dim Facturacao_Eletronica5 As Boolean = GestorDepreferencias.
-            BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim Facturacao_Eletronica5 As Boolean = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).
+            BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
 
         If Facturacao_Eletronica5 = False Then
             EMITIR_RECIBO()
@@ -323,8 +323,8 @@ Partial Public Class Fz03MenuVendaAdinheiro
     Private Sub botaoNotaCredito_Click(sender As Object, e As EventArgs) Handles botaoNotaCredito.Click
         ' Credit notes follow the same electronic invoicing rule as receipts. With "AderiuNaFE"
         ' set, the user is only warned.
-        Dim Facturacao_Eletronica5 As Boolean = GestorDepreferencias.
-            BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim Facturacao_Eletronica5 As Boolean = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).
+            BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
 
         If Facturacao_Eletronica5 = False Then
             EMITIR_NOTA_DE_CREDITO()

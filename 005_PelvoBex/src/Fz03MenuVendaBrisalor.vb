@@ -324,7 +324,7 @@ Public Class Fz03MenuVendaBrisalor
         Dim Fn5 As String
         Dim Fn6 As Integer
         Dim Fn7 As Integer
-        Dim Cia4 As FrmFacturaVendaShort
+        Dim Cia4 As FrmFacturaVendaShortNoShow23
         Dim Cia5 As FrmFacturaBig2023
         Dim lixo2 As String
 
@@ -370,7 +370,7 @@ Public Class Fz03MenuVendaBrisalor
                     Cia5.ShowDialog()
                 Loop
             Else
-                Cia4 = New FrmFacturaVendaShort
+                Cia4 = New FrmFacturaVendaShortNoShow23
                 Cia4.rodapeCodigoFactura.Text = Fn1
                 Cia4.rodapeVia.Text = "2ª"
                 Cia4.rodapeModelo.Text = Fn5

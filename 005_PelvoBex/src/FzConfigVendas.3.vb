@@ -166,7 +166,7 @@ Partial Public Class FzConfigVendas
             If comboTamanhoFREncomenda.Text = "A4" Then
 
                 ' Unlike the invoice-receipt forms, no activity is set on this form's footer.
-                Dim frc As New FrmFacturaEncoBig
+                Dim frc As New FrmProformaView2023
                 frc.rodapeCodigoFactura.Text = "0"
                 frc.rodapeTamanho.Text = comboTamanhoFREncomenda.Text
                 frc.rodapeVia.Text = "1"

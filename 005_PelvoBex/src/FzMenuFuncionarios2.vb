@@ -405,7 +405,7 @@ Public Class FzMenuFuncionarios2
             CODIGO_DA_PAGINA = pppp.EISTE_UMA_PAGINA_PARA_HOJE(Now.Date)
 
             If TABELA2.SelectedRows.Count = 1 Then
-                Dim f As New FrtLivroDia
+                Dim f As New LivroDePontosJalnevanEP.FrtLivroDia
                 f.rodapeCodigoFuncionario.Text = CODIGO_FUNCIONARIO
                 ' Today's page of the attendance book is found by date. Now.Date drops the time of
                 ' day.

@@ -299,14 +299,14 @@ Public Class Instalacao0
 
         'Preferencias
         For Each Item In Lista
-            GestorDepreferencias.ACTUALIZAR_PREFERENCIA_booleana(St50, Item.Key, Item.Value)
+            Call New Lanrobex.ProcuradorDePreferencias(St50).ACTUALIZAR_PREFERENCIA_booleana(Item.Key, Item.Value)
         Next
-        GestorDepreferencias.ACTUALIZAR_PREFERENCIA_STRING(St50, "NomePaisPadrao", "Angola")
-        GestorDepreferencias.ACTUALIZAR_PREFERENCIA_STRING(St50, "EMPRESA_CodigoDoPais", "AO")
-        GestorDepreferencias.ACTUALIZAR_PREFERENCIA_STRING(St50, "EMPRESA_CodigoDaMoeda", "AOA")
-        GestorDepreferencias.ACTUALIZAR_PREFERENCIA_STRING(St50, "EMPRESA_ApelidoDaMoeda", "AOA")
-        GestorDepreferencias.ACTUALIZAR_PREFERENCIA_STRING(St50, "MacEdress", "Vazio")
-        GestorDepreferencias.ACTUALIZAR_PREFERENCIA_STRING(St50, "EMPRESA_IdentificacaoDoEstabelecimento", "Geral")
+        Call New Lanrobex.ProcuradorDePreferencias(St50).ACTUALIZAR_PREFERENCIA_STRING("NomePaisPadrao", "Angola")
+        Call New Lanrobex.ProcuradorDePreferencias(St50).ACTUALIZAR_PREFERENCIA_STRING("EMPRESA_CodigoDoPais", "AO")
+        Call New Lanrobex.ProcuradorDePreferencias(St50).ACTUALIZAR_PREFERENCIA_STRING("EMPRESA_CodigoDaMoeda", "AOA")
+        Call New Lanrobex.ProcuradorDePreferencias(St50).ACTUALIZAR_PREFERENCIA_STRING("EMPRESA_ApelidoDaMoeda", "AOA")
+        Call New Lanrobex.ProcuradorDePreferencias(St50).ACTUALIZAR_PREFERENCIA_STRING("MacEdress", "Vazio")
+        Call New Lanrobex.ProcuradorDePreferencias(St50).ACTUALIZAR_PREFERENCIA_STRING("EMPRESA_IdentificacaoDoEstabelecimento", "Geral")
 
 
         'Parametros
@@ -314,12 +314,12 @@ Public Class Instalacao0
         P.ZERRAR_VARIAVEIS()
         ' Written after ZERRAR_VARIAVEIS, so this value is the one that remains if that call also
         ' sets the key.
-        GestorDepreferencias.ACTUALIZAR_PREFERENCIA_STRING_BIG(St50, "GERAL_NotaDeRodapeNaFactura1", "Obrigado, Pela Preferência. Volte sempres")
+        Call New Lanrobex.ProcuradorDePreferencias(St50).ACTUALIZAR_PREFERENCIA_STRING_BIG("GERAL_NotaDeRodapeNaFactura1", "Obrigado, Pela Preferência. Volte sempres")
 
-        GestorDepreferencias.ACTUALIZAR_PREFERENCIA_STRING_BIG(St50, "ClientePubFE", "Vazio")
-        GestorDepreferencias.ACTUALIZAR_PREFERENCIA_STRING_BIG(St50, "ClientePrivFE", "Vazio")
-        GestorDepreferencias.ACTUALIZAR_PREFERENCIA_STRING_BIG(St50, "MinhaFE", "Vazio")
-        GestorDepreferencias.ACTUALIZAR_PREFERENCIA_STRING_BIG(St50, "NossaFE", "Vazio")
+        Call New Lanrobex.ProcuradorDePreferencias(St50).ACTUALIZAR_PREFERENCIA_STRING_BIG("ClientePubFE", "Vazio")
+        Call New Lanrobex.ProcuradorDePreferencias(St50).ACTUALIZAR_PREFERENCIA_STRING_BIG("ClientePrivFE", "Vazio")
+        Call New Lanrobex.ProcuradorDePreferencias(St50).ACTUALIZAR_PREFERENCIA_STRING_BIG("MinhaFE", "Vazio")
+        Call New Lanrobex.ProcuradorDePreferencias(St50).ACTUALIZAR_PREFERENCIA_STRING_BIG("NossaFE", "Vazio")
 
         'Configuracoes do Utilizador
         Return EXECUTAR(St50, "UPDATE tbConfVariaveisAssinantes SET NomeDoAssinante = 'Admin', Genero = 'M', TituloHonorifico = 'Sr'")

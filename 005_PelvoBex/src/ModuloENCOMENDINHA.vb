@@ -14,7 +14,7 @@ Module ModuloENCOMENDINHA
             ' opens the short one.
             If Tamanho50 = "A4" Then
 
-                Dim FrmFacturaEncoA4 As New FrmFacturaEncoBig
+                Dim FrmFacturaEncoA4 As New FrmProformaView2023
                 With FrmFacturaEncoA4
                     .rodapeVia.Text = Via50.ToString
                     .rodapeCodigoFactura.Text = CodigoVenda50
@@ -28,7 +28,7 @@ Module ModuloENCOMENDINHA
 
             Else
 
-                Dim FrmFacturaENCO3 As New FrmFacturaEncoShort
+                Dim FrmFacturaENCO3 As New FrmProformaView2023
                 With FrmFacturaENCO3
                     .rodapeVia.Text = Via50.ToString
                     .rodapeCodigoFactura.Text = CodigoVenda50

@@ -74,7 +74,7 @@ Module ModuloFacturadorPS
             CodigoVenda = CodigoVenda50
             CodigoModeloFactura2 = 1
 
-            CARREGAR_FACTURA(IdActividade, IdTipoDocumentoDaVenda, CodigoVenda, Via50, TamanhoQueQueroNessaFatura, CodigoModeloFactura, CodigoModeloFactura2)
+            ModuloFACTURINHA.CARREGAR_FACTURA(IdActividade, IdTipoDocumentoDaVenda, CodigoVenda, Via50, TamanhoQueQueroNessaFatura, CodigoModeloFactura, CodigoModeloFactura2)
         End If
 
     End Sub

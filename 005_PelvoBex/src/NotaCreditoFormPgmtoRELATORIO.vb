@@ -67,9 +67,9 @@ Public Class NotaCreditoFormPgmtoRELATORIO
             X_Cliente_OleDbConnection.Close()
 
 
-            Dim Kilapi_Daddo_off As New List(Of ModoPgmtoConverter)
+            Dim Kilapi_Daddo_off As New List(Of Lanrobex.ModoPgmtoConverter)
 
-            Kilapi_Daddo_off = ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(Forma_de_Pgmto_EM_XML)
+            Kilapi_Daddo_off = Lanrobex.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(Forma_de_Pgmto_EM_XML)
 
             Dim Index As Integer = 0
 
@@ -130,9 +130,9 @@ Public Class NotaCreditoFormPgmtoRELATORIO
         Dim NovoXML As String
         NovoXML = Kilapi_DE_Pgmto_EM_XML
 
-        Dim Kilapi_Daddo_off As New List(Of ModoPgmtoConverter)
+        Dim Kilapi_Daddo_off As New List(Of Lanrobex.ModoPgmtoConverter)
 
-        Kilapi_Daddo_off = ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(NovoXML)
+        Kilapi_Daddo_off = Lanrobex.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(NovoXML)
 
         Dim Index As Integer = 0
 

@@ -515,9 +515,9 @@ Public Class NotaCreditoUniversalRELATORIO
                 ' when its number is above the page-1 limit and no more than the page-2 limit, so
                 ' the limits must ascend. With 10, 25 and 40, row 12 counts on page 2 and row 41
                 ' on no page at all.
-                Numero_de_Produtos_por_pagina_01 = Numero_de_Produtos_por_pagina_01_Geral
-                Numero_de_Produtos_por_pagina_02 = Numero_de_Produtos_por_pagina_02_Geral
-                Numero_de_Produtos_por_pagina_03 = Numero_de_Produtos_por_pagina_03_Geral
+                Numero_de_Produtos_por_pagina_01 = ModuloRelatorio.Numero_de_Produtos_por_pagina_01_Geral
+                Numero_de_Produtos_por_pagina_02 = ModuloRelatorio.Numero_de_Produtos_por_pagina_02_Geral
+                Numero_de_Produtos_por_pagina_03 = ModuloRelatorio.Numero_de_Produtos_por_pagina_03_Geral
 
                 If Contador <= Numero_de_Produtos_por_pagina_01 Then
 
@@ -1050,9 +1050,9 @@ Public Class NotaCreditoUniversalRELATORIO
             Dim Numero_de_Produtos_por_pagina_03 As Integer ' Definição do perímetro da terceira página
 
 
-            Numero_de_Produtos_por_pagina_01 = Numero_de_Produtos_por_pagina_01_Geral
-            Numero_de_Produtos_por_pagina_02 = Numero_de_Produtos_por_pagina_02_Geral
-            Numero_de_Produtos_por_pagina_03 = Numero_de_Produtos_por_pagina_03_Geral
+            Numero_de_Produtos_por_pagina_01 = ModuloRelatorio.Numero_de_Produtos_por_pagina_01_Geral
+            Numero_de_Produtos_por_pagina_02 = ModuloRelatorio.Numero_de_Produtos_por_pagina_02_Geral
+            Numero_de_Produtos_por_pagina_03 = ModuloRelatorio.Numero_de_Produtos_por_pagina_03_Geral
 
             If Contador <= Numero_de_Produtos_por_pagina_01 Then
 

@@ -43,7 +43,7 @@ Public Class PSParaRelatorio
     Public Property UsuarioUltimaModificacao As String
     Public Property EstadoDoDocumento As String
     Public Property EstaAnulado As Boolean
-    Public Property EnderecoDeDescarga As EnderecoAGT
+    Public Property EnderecoDeDescarga As Lanrobex.EnderecoAGT
     Public Property CodigoDaMoedaDoDocumento As String
     Public Property CodigoDaMoedaPadrao As String
     Public Property CodigoDaMoedaEstrangeira As String
@@ -148,9 +148,9 @@ Public Class PSParaRelatorio
             ps.EstaAnulado = False
         End If
 
-        Dim Moradaprovincia As New EnderecoAGT
+        Dim Moradaprovincia As New Lanrobex.EnderecoAGT
 
-        ps.EnderecoDeDescarga = EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoDeDescargaHHM)
+        ps.EnderecoDeDescarga = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoDeDescargaHHM)
 
         ' "NENHUM" in the database means there is no exemption, so an empty text is printed.
         If UCase(Motivo_da_Isencao_HHM) <> "NENHUM" Then
@@ -235,7 +235,7 @@ Public Class PSParaRelatorio
         VE.QuatroDigitosDoHash = "0/fr"
         VE.DataEntregaProduto = Now.Date
 
-        Dim Moradaprovincia As New EnderecoAGT
+        Dim Moradaprovincia As New Lanrobex.EnderecoAGT
         Return VE
     End Function
 End Class

@@ -296,7 +296,7 @@ Public Sub New(String_de_conexao_local50 As String)
                 ' In training mode the header shows the producer's details and logo instead of the
                 ' company's, along with the mode legend. The mode name is compared in upper case.
                 If UCase(NÓS_GOSTAMOS.DE_EXPOSICAO.ModoDeUsoDoJALNEVAN) = "FORMAÇÃO" Then
-                    LEGENDA_MODO_DEUSO = Mensagem_de_Modo_de_uso
+                    LEGENDA_MODO_DEUSO = AGORAMEMOLocal.Mensagem_de_Modo_de_uso
                     NIFDaEmpresa = programador.NIF_Desenvolvedor
                     EmailDaEmpresa = programador.Correio_Electronico
                     TelefoneEmpresa = programador.Cont_Telefonicos

@@ -100,7 +100,7 @@ Public Class VendaParaRelatorio
 
     Public Property Segundo As String
 
-    Public Property EnderecoDeDescarga As EnderecoAGT
+    Public Property EnderecoDeDescarga As Lanrobex.EnderecoAGT
 
     Public Property CodigoDaMoedaDoDocumento As String
 
@@ -303,7 +303,7 @@ Public Class VendaParaRelatorio
             End If
 
 
-            Dim EnderecoH As New EnderecoAGT
+            Dim EnderecoH As New Lanrobex.EnderecoAGT
             ' "VAZIO" and "." are treated as an empty comment, so nothing is printed for them.
             If UCase(VendaXX.ComentarioZona1) = "VAZIO" Or UCase(VendaXX.ComentarioZona1) = "." Then
                 VendaXX.ComentarioZona1 = ""
@@ -315,7 +315,7 @@ Public Class VendaParaRelatorio
             End If
 
 
-            VendaXX.EnderecoDeDescarga = EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(Temp8)
+            VendaXX.EnderecoDeDescarga = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(Temp8)
 
             ' "NENHUM" means there is no exemption reason, and it prints as empty.
             If UCase(Temp7) <> "NENHUM" Then

@@ -63,7 +63,7 @@ Public Class VendaParaRelatorio11
     Public Property EstadoDoDocumento As String
     Public Property EstaAnulado As Boolean
     Public Property Segundo As String
-    Public Property EnderecoDeDescarga As EnderecoAGT
+    Public Property EnderecoDeDescarga As Lanrobex.EnderecoAGT
     Public Property CodigoDaMoedaDoDocumento As String
     Public Property CodigoDaMoedaPadrao As String
     Public Property CodigoDaMoedaEstrangeira As String
@@ -173,9 +173,9 @@ Public Class VendaParaRelatorio11
                 venda.EstaAnulado = False
             End If
 
-            Dim Endereco As New EnderecoAGT
+            Dim Endereco As New Lanrobex.EnderecoAGT
 
-            venda.EnderecoDeDescarga = EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoDeDescargaXML)
+            venda.EnderecoDeDescarga = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoDeDescargaXML)
 
             ' "Nenhum", in any case, means no exemption and is shown as an empty reason.
             If UCase(MotivoDaIsencao) <> UCase("Nenhum") Then

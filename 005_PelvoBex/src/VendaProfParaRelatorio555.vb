@@ -51,7 +51,7 @@ Public Class VendaProfParaRelatorio555
     Public Property EstadoDoDocumento As String
     Public Property EstaAnulado As Boolean
     Public Property Segundo As String
-    Public Property EnderecoDeDescarga As EnderecoAGT
+    Public Property EnderecoDeDescarga As Lanrobex.EnderecoAGT
     Public Property CodigoDaMoedaDoDocumento As String
     Public Property CodigoDaMoedaPadrao As String
     Public Property CodigoDaMoedaEstrangeira As String
@@ -228,8 +228,8 @@ Public Class VendaProfParaRelatorio555
 
             End If
 
-            Dim EndDesc As New EnderecoAGT
-            RETORNO.EnderecoDeDescarga = EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoAGT_XML)
+            Dim EndDesc As New Lanrobex.EnderecoAGT
+            RETORNO.EnderecoDeDescarga = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoAGT_XML)
 
             ' "NENHUM" in any letter case is stored as no exemption reason.
             If UCase(Motivo_Da_isencao) <> "NENHUM" Then

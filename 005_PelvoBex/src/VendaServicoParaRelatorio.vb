@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Imports Torvalor
 Imports PelvoBex.UTILIZADOR_DA_SESSAO
-Imports PelvoBex.EnderecoAGT
+Imports Lanrobex.EnderecoAGT
 ''' <summary>
 ''' Holds one service sale or pro-forma shaped for the printed invoice. It has the stored fields
 ''' plus totals, change, foreign-currency amounts and the total in words derived from them.
@@ -52,7 +52,7 @@ Public Class VendaServicoParaRelatorio
     Public Property EstadoDoDocumento As String
     Public Property EstaAnulado As Boolean
     Public Property Segundo As String
-    Public Property EnderecoDeDescarga As EnderecoAGT  '' AQUI IRA ARMAZENAR OS DADOS PARA GERAR A FACTURA ACT
+    Public Property EnderecoDeDescarga As Lanrobex.EnderecoAGT  '' AQUI IRA ARMAZENAR OS DADOS PARA GERAR A FACTURA ACT
     Public Property CodigoDaMoedaDoDocumento As String
     Public Property CodigoDaMoedaPadrao As String
     Public Property CodigoDaMoedaEstrangeira As String
@@ -287,7 +287,7 @@ Public Class VendaServicoParaRelatorio
             Venda.FizemosEntregaAoDomicilio = IIf(UCase(TipoDeVenda50) = "ALI" Or UCase(TipoDeVenda50) = "ALÍ", True, False)
             ' Only state "A" marks the document as annulled.
             If UCase(Venda.EstadoDoDocumento) = "A" Then Venda.EstaAnulado = True Else Venda.EstaAnulado = False
-            Dim MeuEnderecoDeDescarga As New EnderecoAGT
+            Dim MeuEnderecoDeDescarga As New Lanrobex.EnderecoAGT
             Venda.EnderecoDeDescarga = MeuEnderecoDeDescarga.CONVERTER_DE_XML_PARA_AGT(EnderecoDeDescargaXML50)
             ' "NENHUM" in any case means no exemption and prints as empty.
             If UCase(Motivo_da_ISenca50) <> "NENHUM" Then Venda.Motivo_da_Isencao = Motivo_da_ISenca50 Else Venda.Motivo_da_Isencao = ""

@@ -60,7 +60,7 @@ Public Class VendaServicoParaRelatorio11
     Public Property EstaAnulado As Boolean
 
     Public Property Segundo As String
-    Public Property EnderecoDeDescarga As EnderecoAGT
+    Public Property EnderecoDeDescarga As Lanrobex.EnderecoAGT
 
     Public Property CodigoDaMoedaDoDocumento As String
     Public Property CodigoDaMoedaPadrao As String
@@ -214,9 +214,9 @@ Public Class VendaServicoParaRelatorio11
                 objViasPrePrintadas.EstaAnulado = False
             End If
 
-            Dim objEnderecoAGTDescarga As New EnderecoAGT
+            Dim objEnderecoAGTDescarga As New Lanrobex.EnderecoAGT
 
-            objViasPrePrintadas.EnderecoDeDescarga = EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(aObjecto)
+            objViasPrePrintadas.EnderecoDeDescarga = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(aObjecto)
 
 
             ' The stored word "NENHUM" means no exemption, so the report gets an empty reason

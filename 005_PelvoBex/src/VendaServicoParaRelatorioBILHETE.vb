@@ -50,7 +50,7 @@ Public Class VendaServicoParaRelatorioBILHETE
     Public Property EstadoDoDocumento As String
     Public Property EstaAnulado As Boolean        '06/11/2020 Fizemos alteracao do codigo para receber dadoos de documento anulado usando esta variavel
     Public Property Segundo As String
-    Public Property EnderecoDeDescarga As EnderecoAGT
+    Public Property EnderecoDeDescarga As Lanrobex.EnderecoAGT
     Public Property CodigoDaMoedaDoDocumento As String
     Public Property CodigoDaMoedaPadrao As String
     Public Property CodigoDaMoedaEstrangeira As String
@@ -120,7 +120,7 @@ Public Class VendaServicoParaRelatorioBILHETE
             Dim enderecos As Object
             Dim Entregamos_ao_domicilio As String
             Dim Motivo_da_isencao As String
-            Dim Descarga As EnderecoAGT
+            Dim Descarga As Lanrobex.EnderecoAGT
             Dim conversor_numero_por_extenso As NumeroPorExtensoRELATORIO
 
             ' Only the first matching row is read. With no matching row, Read returns False and
@@ -209,8 +209,8 @@ Public Class VendaServicoParaRelatorioBILHETE
                 Svd.EstaAnulado = False  '06/11/2020 Acresentei esta linha
             End If
 
-            Descarga = New EnderecoAGT
-            Svd.EnderecoDeDescarga = EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(enderecos)
+            Descarga = New Lanrobex.EnderecoAGT
+            Svd.EnderecoDeDescarga = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(enderecos)
 
             ' "NENHUM" means there is no exemption. It is stored as an empty string so the ticket
             ' prints no reason.

@@ -60,7 +60,7 @@ Public Class VendasFE
     Public Function ADICIONAR_VENDA24(ByVal User50 As String, ByVal IdTipoDoc50 As String, ByVal IdVendaSige50 As String, _
                                  ByVal IdVendaAGT50 As String, ByVal DataVenda50 As Date, _
                                  ByVal IdCli50 As String, ByVal NomeCli50 As String, ByVal IdPaisCli50 As String, ByVal NifCli50 As String, _
-                                 ByVal TotalFinal50 As Double, ByVal DocumentoJSON50, ByVal Serie_Automatica50 As String) As String
+                                 ByVal TotalFinal50 As Double, ByVal DocumentoJSON50 As Object, ByVal Serie_Automatica50 As String) As String
 
 
         Dim User62 As String = User50
@@ -86,7 +86,7 @@ Public Class VendasFE
         Dim MotivoDaAlteracaoDoEstado As String = "Estado Inicial"
 
         'inicializacao barata
-        Dim MyJsonEndereco As New EnderecoAGT()
+        Dim MyJsonEndereco As New Lanrobex.EnderecoAGT()
 
         Dim bNovo_Nome_E_Necessario As Boolean
         Dim DataRegistoDiario As Date
@@ -645,7 +645,7 @@ Public Class VendasFE
     ''' Endereco_do_Cliente0 is untyped, and appending "" stores Nothing as an empty string. Returns
     ''' True only when exactly one row with this CodigoDocumento changed.
     ''' </summary>
-    Public Function ACTUALIZAR_UM_ENDERECO_DE_DESCARGAXML(ByVal IdVendaAGT50 As String, ByVal Endereco_do_Cliente0) As Boolean
+    Public Function ACTUALIZAR_UM_ENDERECO_DE_DESCARGAXML(ByVal IdVendaAGT50 As String, ByVal Endereco_do_Cliente0 As Object) As Boolean
 
         Dim MyConexao As OleDb.OleDbConnection = New OleDb.OleDbConnection
         Dim MyCommando As OleDb.OleDbCommand = New OleDb.OleDbCommand

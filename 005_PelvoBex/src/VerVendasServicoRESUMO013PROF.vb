@@ -108,8 +108,8 @@ Public Class VerVendasServicoRESUMO013PROF
             ' The address is stored as XML, and only its Bairro is kept as Morada_do_Cliente.
             Dim Endreco_EM_XML_1 As String = leitor.Item(15) 'Endereco do cliente
             'Precisa converter o Endereco do cliente
-            Dim Endereco As New EnderecoAGT
-            Endereco = EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(Endreco_EM_XML_1)
+            Dim Endereco As New Lanrobex.EnderecoAGT
+            Endereco = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(Endreco_EM_XML_1)
             Bas.Morada_do_Cliente = Endereco.Bairro
 
             Dim Auxiliar As New VendaServicoauxiliarPROF

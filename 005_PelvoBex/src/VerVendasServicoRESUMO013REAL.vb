@@ -190,9 +190,9 @@ Public Class VerVendasServicoRESUMO013REAL
             Else
             End If
             '--Gerar Morada
-            Dim EndereçoDeEntregaNoFormatoAGT As New EnderecoAGT
+            Dim EndereçoDeEntregaNoFormatoAGT As New Lanrobex.EnderecoAGT
             ' The address column holds XML. Only its Bairro part is kept as the client's address.
-            EndereçoDeEntregaNoFormatoAGT = EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoXml)
+            EndereçoDeEntregaNoFormatoAGT = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoXml)
             cont.Morada_do_Cliente = EndereçoDeEntregaNoFormatoAGT.Bairro
 
             Dim Vendaauxiliar As New VendaServicoauxiliarREAL
@@ -324,8 +324,8 @@ Public Class VerVendasServicoRESUMO013REAL
             Else
             End If
             '--Gerar Morada
-            Dim EndereçoDeEntregaNoFormatoAGT As New EnderecoAGT
-            EndereçoDeEntregaNoFormatoAGT = EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoXml)
+            Dim EndereçoDeEntregaNoFormatoAGT As New Lanrobex.EnderecoAGT
+            EndereçoDeEntregaNoFormatoAGT = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoXml)
             cont.Morada_do_Cliente = EndereçoDeEntregaNoFormatoAGT.Bairro
 
             Dim Vendaauxiliar As New VendaServicoauxiliarREAL
@@ -432,8 +432,8 @@ Public Class VerVendasServicoRESUMO013REAL
             End If
 
             '--Gerar Morada
-            Dim EndereçoDeEntregaNoFormatoAGT As New EnderecoAGT
-            EndereçoDeEntregaNoFormatoAGT = EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoXml)
+            Dim EndereçoDeEntregaNoFormatoAGT As New Lanrobex.EnderecoAGT
+            EndereçoDeEntregaNoFormatoAGT = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(EnderecoXml)
             cont.Morada_do_Cliente = EndereçoDeEntregaNoFormatoAGT.Bairro
 
             Dim Vendaauxiliar As New VendaServicoauxiliarREAL

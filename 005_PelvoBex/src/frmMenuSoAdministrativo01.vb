@@ -286,7 +286,7 @@ Public Class frmMenuSoAdministrativo01
     End Sub
 
     Private Sub ReceitasDeVendasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReceitasDeVendasToolStripMenuItem.Click
-        Dim TTT As New FrtRelatorioComercial
+        Dim TTT As New FrtVendaAdminVertical
         TTT.rodapeTipo.Text = "03"
         TTT.rodapeActividade.Text = "Todas"
         TTT.rodapeInicio.Text = Now.Date.AddYears(-1)

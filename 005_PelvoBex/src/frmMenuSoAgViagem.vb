@@ -326,7 +326,7 @@ Public Class frmMenuSoAgViagem
     Private Sub FecharOMeuTurnoToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles FecharOMeuTurnoToolStripMenuItem1.Click
         ' The shift legend is not refreshed here; it keeps its old text until
         ' mostrar_informacao_do_turno runs again.
-        IR_FECHAR_A_CAIXA_DE_HOJE()
+        ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_HOJE()
     End Sub
     '---------------------------------------------------------------------
     Private Sub VerPrivilégiosToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles VerPrivilégiosToolStripMenuItem.Click

@@ -349,7 +349,7 @@ Public Class frmMenuSoCtblGeral
     Private Sub FecharCaixaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FecharCaixaToolStripMenuItem.Click
         ' Both "Fechar Caixa" under Utilitários and this handler route to
         ' IR_FECHAR_A_CAIXA_DE_HOJE.
-        IR_FECHAR_A_CAIXA_DE_HOJE()
+        ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_HOJE()
 
 
     End Sub

@@ -224,6 +224,6 @@ Public Class frmMenuSoPatrimunio
         G.ShowDialog()
     End Sub
     Private Sub FecharCaixaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FecharCaixaToolStripMenuItem.Click
-        IR_FECHAR_A_CAIXA_DE_HOJE()
+        ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_HOJE()
     End Sub
 End Class

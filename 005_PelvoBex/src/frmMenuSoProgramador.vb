@@ -544,9 +544,9 @@ Public Class frmMenuSoProgramador
 
         Dim RESULTADO_1, texto As String
 
-        RESULTADO_1 = GestorDepreferencias.ACTUALIZAR_PREFERENCIA_STRING(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "JALNEVAN_Versao", "F-26A")
+        RESULTADO_1 = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).ACTUALIZAR_PREFERENCIA_STRING("JALNEVAN_Versao", "F-26A")
 
-        Dim VERSAO_QUE_ESTAMOS_USANDO As String = GestorDepreferencias.BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "JALNEVAN_Versao")
+        Dim VERSAO_QUE_ESTAMOS_USANDO As String = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("JALNEVAN_Versao")
         texto = "" & "ACTUALIZADO COM SUCESSO!" & vbCrLf & vbCrLf & "Modelo: " & VERSAO_QUE_ESTAMOS_USANDO
         MessageBox.Show(texto)
 

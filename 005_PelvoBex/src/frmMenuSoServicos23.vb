@@ -410,7 +410,7 @@ Public Class frmMenuSoServicos23
 
         ' Once the preference AderiuNaFE is True, services, customers and suppliers are refused
         ' with a warning.
-        Dim EstaEmFE As Boolean = GestorDepreferencias.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim EstaEmFE As Boolean = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
 
         If EstaEmFE = False Then
 
@@ -702,7 +702,7 @@ Public Class frmMenuSoServicos23
 
     Private Sub menuClientes_Click(sender As System.Object, e As System.EventArgs) Handles menuClientes.Click
 
-        Dim EstaEmFE As Boolean = GestorDepreferencias.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim EstaEmFE As Boolean = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
 
         If EstaEmFE = False Then
 
@@ -722,7 +722,7 @@ Public Class frmMenuSoServicos23
 
     Private Sub menuFornecedores_Click(sender As System.Object, e As System.EventArgs) Handles menuFornecedores.Click
 
-        Dim EstaEmFE As Boolean = GestorDepreferencias.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim EstaEmFE As Boolean = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
 
         If EstaEmFE = False Then
 

@@ -433,7 +433,7 @@ Public Class frmMenuSoTesouraria
     End Sub
 
     Private Sub FecharCaixaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FecharCaixaToolStripMenuItem.Click
-        IR_FECHAR_A_CAIXA_DE_HOJE()
+        ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_HOJE()
     End Sub
 #Region "ENTRADA DE NOTA DE CREDITO"
     Private Sub IR_PARA_notas_de_cobranca()

@@ -369,7 +369,7 @@ Partial Public Class frmMenuSoVendas
 
         ' The preference is read on every click. Once AderiuNaFE is true, the products panel
         ' cannot be opened from here.
-        Dim aderiu_na_fact_electronica As Boolean = GestorDepreferencias.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim aderiu_na_fact_electronica As Boolean = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
 
         If aderiu_na_fact_electronica = False Then
 

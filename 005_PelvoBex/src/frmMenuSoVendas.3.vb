@@ -176,7 +176,7 @@ Partial Public Class frmMenuSoVendas
     End Sub
 
     Private Sub botaoCefharYurno1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles botaoCefharYurno1.Click
-        IR_FECHAR_A_CAIXA_DE_HOJE()
+        ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_HOJE()
     End Sub
 
     Private Sub VerPrivilégiosToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles VerPrivilégiosToolStripMenuItem.Click

@@ -72,7 +72,7 @@ Public Class fz02MenuRelatAdminEXPO
             ano2 = textoAno2.Text
 
 
-            Dim O As New FrtVendaAdminHorizontal
+            Dim O As New FrtVendaAdminVertical
             Dim DataInicial, DataFinal, DataFinal2 As String
             Select Case UCase(comboTempo.Text)
                 Case "HOJE", "Dia"
@@ -91,7 +91,7 @@ Public Class fz02MenuRelatAdminEXPO
 
             ' Type "03" always runs for all users and ignores the name chosen in comboNomes.
             If rodapeTipo.Text = "03" Then
-                Dim OV As New FrtVendaAdminHorizontal
+                Dim OV As New FrtVendaAdminVertical
                 OV.rodapeTipo.Text = "03"
                 OV.rodapeInicio.Text = DataInicial
                 OV.rodapeFim.Text = DataFinal2
@@ -231,7 +231,7 @@ Public Class fz02MenuRelatAdminEXPO
         ' so both steps rely on the same culture.
         DataInicial = CDate(dia1 & "-" & mes1 & "-" & ano1)
 
-        Dim O As New FrtVendaAdminHorizontal
+        Dim O As New FrtVendaAdminVertical
         If comboTempo.Text = "Hoje" Or comboTempo.Text = "Dia" Then
             DataFinal = DataInicial
         Else
