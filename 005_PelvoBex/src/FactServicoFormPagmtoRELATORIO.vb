@@ -22,7 +22,7 @@ Public Class FactServicoFormPagmtoRELATORIO
         '
         If Codigo_da_Venda50 <> "0" And Codigo_da_Venda50 <> "" And UCase(Codigo_da_Venda50) <> "VAZIO" Then
             Dim vLinha, vFormasDePgmto, vCodigoMoeda As String
-            Dim vFormasPagmtoList As List(Of Torvalor.ModoPgmtoConverter)
+            Dim vFormasPagmtoList As List(Of Lanrobex.ModoPgmtoConverter)
             Dim vTabela As String = ""
             If EhProForma50 = True Then
                 vTabela = "tb011VendasServicosProf"
@@ -58,9 +58,9 @@ Public Class FactServicoFormPagmtoRELATORIO
             '
             '
             Conn.Close()
-            vFormasPagmtoList = New List(Of Torvalor.ModoPgmtoConverter)
+            vFormasPagmtoList = New List(Of Lanrobex.ModoPgmtoConverter)
             '
-            vFormasPagmtoList = Torvalor.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA_MULTIPLA(vFormasDePgmto)
+            vFormasPagmtoList = Lanrobex.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA_MULTIPLA(vFormasDePgmto)
             '
             vLinha = "Através dos seguintes meios de pagamento:"
             Dim vListagem As New List(Of FactServicoFormPagmtoRELATORIO)
@@ -120,8 +120,8 @@ Public Class FactServicoFormPagmtoRELATORIO
         Dim vvalor2 As Double = 3430.00
         Dim vFormasDePgmto As String = "<FormasdePagamento><Forma><Codigo>NU</Codigo><Nome>Numerário</Nome><Valor>" & vValor1 & "</Valor></Forma><Forma><Codigo>CD</Codigo><Nome>Cartão de Débito</Nome><Valor>" & vvalor2 & "</Valor></Forma></FormasdePagamento>"
         '
-        Dim vFormasPagmtoList As New List(Of Torvalor.ModoPgmtoConverter)
-        vFormasPagmtoList = Torvalor.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(vFormasDePgmto)
+        Dim vFormasPagmtoList As New List(Of Lanrobex.ModoPgmtoConverter)
+        vFormasPagmtoList = Lanrobex.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(vFormasDePgmto)
         '
         Dim vLinha As String = "Através dos seguintes meios de pagamento:"
         Dim vListagem As New List(Of FactServicoFormPagmtoRELATORIO)

@@ -57,8 +57,8 @@ Public Class FacturaEncoFormPagmtoRELATORIO
             ' before the rows are built.
             OleDbConnection1.Close()
 
-            Dim formas_de_pagmto As New List(Of Torvalor.ModoPgmtoConverter)
-            formas_de_pagmto = Torvalor.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(CodigosDosMeiosDoPagamento)
+            Dim formas_de_pagmto As New List(Of Lanrobex.ModoPgmtoConverter)
+            formas_de_pagmto = Lanrobex.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(CodigosDosMeiosDoPagamento)
 
             Dim NarracaoDaForma As String = "Através dos seguintes meios de pagamento:"
 
@@ -71,7 +71,7 @@ Public Class FacturaEncoFormPagmtoRELATORIO
             GlobalNomesDaForma = ""
             GlobalValores = ""
 
-            For Each itemForma As Torvalor.ModoPgmtoConverter In formas_de_pagmto
+            For Each itemForma As Lanrobex.ModoPgmtoConverter In formas_de_pagmto
                 xxx = xxx + 1
 
                 Dim objForma As New FacturaEncoFormPagmtoRELATORIO
@@ -131,15 +131,15 @@ Public Class FacturaEncoFormPagmtoRELATORIO
         Dim novastring2 As String = "<FormasdePagamento><Forma><Codigo>NU</Codigo><Nome>Numerário</Nome><Valor>" & 9000 & "</Valor></Forma><Forma><Codigo>CD</Codigo><Nome>Cartão de Débito</Nome><Valor>" & 3430 & "</Valor></Forma></FormasdePagamento>"
         Dim novastring1 As String = CType(novastring2, String)
 
-        Dim formas_de_pagmto As New List(Of Torvalor.ModoPgmtoConverter)
+        Dim formas_de_pagmto As New List(Of Lanrobex.ModoPgmtoConverter)
 
-        formas_de_pagmto = Torvalor.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(novastring1)
+        formas_de_pagmto = Lanrobex.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(novastring1)
 
         Dim NarracaoDaForma As String = "Através dos seguintes meios de pagamento:"
 
         Dim FormaEncoFormPagmtoListA As New List(Of FacturaEncoFormPagmtoRELATORIO)
         Dim xxx As Integer = 0
-        For Each itemForma As Torvalor.ModoPgmtoConverter In formas_de_pagmto
+        For Each itemForma As Lanrobex.ModoPgmtoConverter In formas_de_pagmto
             xxx = xxx + 1
 
             Dim objForma As New FacturaEncoFormPagmtoRELATORIO

@@ -52,9 +52,9 @@ Public Class NotaCreditoUniversalFormaPgmtoRELATORIO
             ' not use the database.
             Conexao.Close()
 
-            Dim ModoPgmtoUm As New List(Of Torvalor.ModoPgmtoConverter)
+            Dim ModoPgmtoUm As New List(Of Lanrobex.ModoPgmtoConverter)
 
-            ModoPgmtoUm = Torvalor.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(ModoPgmto)
+            ModoPgmtoUm = Lanrobex.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(ModoPgmto)
 
             Dim Narração As String = "Através dos seguintes meios de pagamento:"
 
@@ -110,9 +110,9 @@ Public Class NotaCreditoUniversalFormaPgmtoRELATORIO
         Dim ModoPgmto As String = "<FormasdePagamento><Forma><Codigo>NU</Codigo><Nome>Numerário</Nome><Valor>" &
                             ValorDoNumerário & "</Valor></Forma><Forma><Codigo>CD</Codigo><Nome>Cartão de Débito</Nome><Valor>" & ValorDoCartão & "</Valor></Forma></FormasdePagamento>"
 
-        Dim ModoPgmtoUm As New List(Of Torvalor.ModoPgmtoConverter)
+        Dim ModoPgmtoUm As New List(Of Lanrobex.ModoPgmtoConverter)
 
-        ModoPgmtoUm = Torvalor.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(ModoPgmto)
+        ModoPgmtoUm = Lanrobex.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(ModoPgmto)
 
         Dim Narração As String = "Através dos seguintes meios de pagamento:"
 
