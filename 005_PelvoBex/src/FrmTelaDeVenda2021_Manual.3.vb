@@ -1,7 +1,7 @@
 Partial Public Class FrmTelaDeVenda2021_Manual
     Inherits System.Windows.Forms.Form
 
-    Private Function REGISTAR_DOCUMENTO_NA_AGT1(Codigo_da_Venda50 As String, Codigo_Cli80 As String, TotalSemDesconto50 As Double, TotalDesconto50 As Double, TotalImposto80 As Double, Valor_Debito80 As Double, Valor_Credito80 As Double, Data_Envio50 As DateTime, Formas_de_Pagamento50 As String, MoedaXML50, Order_referenceXML50, ReferencesXML50) As Lanrobex.PreAssinatura
+    Private Function REGISTAR_DOCUMENTO_NA_AGT1(Codigo_da_Venda50 As String, Codigo_Cli80 As String, TotalSemDesconto50 As Double, TotalDesconto50 As Double, TotalImposto80 As Double, Valor_Debito80 As Double, Valor_Credito80 As Double, Data_Envio50 As DateTime, Formas_de_Pagamento50 As String, MoedaXML50 As Object, Order_referenceXML50 As Object, ReferencesXML50 As Object) As Lanrobex.PreAssinatura
         Return Nothing
     End Function
 
@@ -186,7 +186,7 @@ Partial Public Class FrmTelaDeVenda2021_Manual
         If comboCodigoTipoDocumento.Text.Length > 1 Then
             If DOCUMENTO_erecificado_JAEXISTE Then
 
-                Dim ATROMETRO1 As Boolean = Lanrobex.Tempo.ESTA_STRING_EH_DATAEHORA(textoHoraCompletaVendaManual.Text)
+                Dim ATROMETRO1 As Boolean = Torvalor.Tempo.ESTA_STRING_EH_DATAEHORA(textoHoraCompletaVendaManual.Text)
                 If ATROMETRO1 Then
                     Dim Data_confirmada1 = CDate(textoHoraCompletaVendaManual.Text)
                     ' Dates must keep number order within a series. If document 10 of series A is

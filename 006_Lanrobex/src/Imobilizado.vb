@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Imports System.Windows.Forms
-Imports Menata.Buscas
-Imports Menata.Converter
+Imports Torvalor.Buscas
+Imports Torvalor.Converter
 
 ''' <summary>
 ''' One asset row, together with figures derived from its category and the depreciation calculator.
@@ -224,6 +224,34 @@ Public Class Imobilizado
             MessageBox.Show("Falha ao tentar Excluír o imobilizado!", "Confirmaçao de eliminaçao", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
+        DataBase.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Adds a received quantity to the asset's EstoqueActual.
+    ''' </summary>
+    Public Shared Sub ACTUALIZAR_ADICAO_ESTOQUE(ByVal St50 As String, ByVal IdImob50 As String, ByVal Quantidade50 As Double)
+        ACTUALIZAR_ESTOQUE(St50, IdImob50, Quantidade50)
+    End Sub
+
+    ''' <summary>
+    ''' Takes a dispatched quantity off the asset's EstoqueActual.
+    ''' </summary>
+    Public Shared Sub ACTUALIZAR_REDUCAO_ESTOQUE(ByVal St50 As String, ByVal IdImob50 As String, ByVal Quantidade50 As Double)
+        ACTUALIZAR_ESTOQUE(St50, IdImob50, -Quantidade50)
+    End Sub
+
+    Private Shared Sub ACTUALIZAR_ESTOQUE(ByVal St50 As String, ByVal IdImob50 As String, ByVal Variacao50 As Double)
+        Dim DataBase As New OleDbConnection
+        Dim DataBaseCommand As New OleDbCommand
+        DataBase.ConnectionString = St50
+        DataBase.Open()
+        DataBaseCommand.CommandText = "UPDATE tb06Imobilizados SET EstoqueActual = EstoqueActual + ? WHERE CodigoImobilizado = ?"
+        DataBaseCommand.CommandType = System.Data.CommandType.Text
+        DataBaseCommand.Connection = DataBase
+        DataBaseCommand.Parameters.AddWithValue("@Variacao", Variacao50)
+        DataBaseCommand.Parameters.AddWithValue("@CodigoImobilizado", If(IdImob50, ""))
+        DataBaseCommand.ExecuteReader()
         DataBase.Close()
     End Sub
 
