@@ -69,13 +69,19 @@ Public Class DatabasesTests
     End Sub
 
     <Fact>
-    Public Sub OsDadosTemOAdministradorEOsModulosDemo()
+    Public Sub OsDadosRespondemAoLoginEAsPreferenciasDoArranque()
         Dim Banco As String = Pasta & "/Dados/Bancos/jalnevan.accdb"
-        ' Instalacao0.ESVAZIAR_TABELAS_PADRAO resets exactly this user; Rapido counts registered modules.
-        Assert.Equal(1L, Consultar(Banco, "SELECT COUNT(*) FROM Tb00Utilizadores WHERE NomeDeUsuario = 'admin' AND PalavraPasse = 'admin'")(0)(0))
+        Dim St As String = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Banco & "'"
+        ' The administrator the code's installer keeps (Instalacao0), through 003's login class;
+        ' user names compare without case, as in Access.
+        Assert.True(Torvalor.UniversalForms.Utilizador.ESTE_USUARIO_EXISTE(St, "ADMIN", "admin"))
+        Assert.False(Torvalor.UniversalForms.Utilizador.O_ADMIN_JA_ACTUALIZOU_SEUS_DADOS_INICIAIS(St))
+        ' The preferences as the installer leaves them, through 006's reader of preferences.
+        Dim Preferencias As New Lanrobex.ProcuradorDePreferencias(St)
+        Assert.Equal("Angola", Preferencias.BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("NomePaisPadrao"))
+        Assert.True(Preferencias.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AindaNaoterminamoDeInstalar"))
+        ' Only Demo modules: no licence serial is made.
         Assert.Equal(0L, Consultar(Banco, "SELECT COUNT(Serial) FROM tb00Registos WHERE Serial <> 'Demo'")(0)(0))
-        ' Text compares without case, as in Access.
-        Assert.Equal(1L, Consultar(Banco, "SELECT COUNT(*) FROM Tb00Utilizadores WHERE NomeDeUsuario = ?", "ADMIN")(0)(0))
     End Sub
 
 End Class

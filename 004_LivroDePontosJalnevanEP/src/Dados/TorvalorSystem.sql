@@ -211,7 +211,8 @@ CREATE TABLE tb01Clientes (
   DataRegisto DATETIME,
   GeneroDoCliente TEXT COLLATE NOCASE,
   TipoDeContabilidade TEXT COLLATE NOCASE,
-  CodigoFornecedor TEXT COLLATE NOCASE
+  CodigoFornecedor TEXT COLLATE NOCASE,
+  Telefone TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01ClientesDividas (
   Numeracao DOUBLE,

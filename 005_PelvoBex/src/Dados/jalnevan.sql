@@ -327,6 +327,16 @@ CREATE TABLE tb011MateriaisPS (
   PrecoDeVenda DOUBLE,
   EstoqueActual DOUBLE
 );
+CREATE TABLE tb011RetencoesNaFonte (
+  Numeracao INTEGER,
+  CodigoCategoriaIpu TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  TaxaIPU DOUBLE,
+  Activo BOOLEAN,
+  Padrao BOOLEAN,
+  CodigoTipoRetencaoAGT TEXT COLLATE NOCASE,
+  DescricaoRetencaoAGT TEXT COLLATE NOCASE
+);
 CREATE TABLE tb011Servicos (
   Numeracao INTEGER,
   CodigoCategoriaServico TEXT COLLATE NOCASE,
@@ -581,7 +591,8 @@ CREATE TABLE tb01Clientes (
   DataRegisto DATETIME,
   GeneroDoCliente TEXT COLLATE NOCASE,
   TipoDeContabilidade TEXT COLLATE NOCASE,
-  CodigoFornecedor TEXT COLLATE NOCASE
+  CodigoFornecedor TEXT COLLATE NOCASE,
+  Telefone TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01ClientesDividas (
   Numeracao DOUBLE,
@@ -2927,18 +2938,21 @@ CREATE TABLE tb17ComprasDohospede (
   Excluido BOOLEAN
 );
 CREATE TABLE tb17OcupacoesDeQuarto (
-  CodigoCliente TEXT COLLATE NOCASE,
-  CodigoDocumentoAGT TEXT COLLATE NOCASE,
-  CodigoOcupacaoQuarto TEXT COLLATE NOCASE,
+  Numeracao INTEGER,
   CodigoQuarto TEXT COLLATE NOCASE,
   CodigoServicoQuarto TEXT COLLATE NOCASE,
-  DataHoraEntrada DATETIME,
+  CodigoOcupacaoQuarto TEXT COLLATE NOCASE,
+  CodigoCliente TEXT COLLATE NOCASE,
+  DataRegisto DATETIME,
   DataHoraRegisto DATETIME,
+  TempoEmHoras DOUBLE,
+  DataHoraEntrada DATETIME,
   DataHoraSaida DATETIME,
   DataHoraSaidaReal DATETIME,
-  DataRegisto DATETIME,
-  OcupacaoFinalizada TEXT COLLATE NOCASE,
-  TempoEmHoras TEXT COLLATE NOCASE
+  CodigoDocumentoAGT TEXT COLLATE NOCASE,
+  OcupacaoFinalizada BOOLEAN,
+  ValorTotal DOUBLE,
+  Username TEXT COLLATE NOCASE
 );
 CREATE TABLE tb17Quartos (
   Numeracao INTEGER,
@@ -3161,6 +3175,7 @@ INSERT INTO tb00AnoEconomico (AnoEconomico, Designacao, Padrao, Excluido) VALUES
 -- The one company row the start reads (Parametros: LogotipoExclido) and the installer blanks (ZERRAR_VARIAVEIS).
 INSERT INTO tb00ParametrosEmpresa (Designacao, Contribuinte, Sede, Tipo, Tamanho, Gerente, Endereco, Email, Site, Telefone1, Telefone2, CapitalSocial, Provincia, LogotipoExclido, Actividade, ComentarioRodapeDaFactura, EnderecoDoFacebook, NumeroINSS) VALUES ('', '', '', '', '', '', '', '', '', '', '', '', '', 0, '', '', '', '');
 -- Every preference the code reads or writes by name; the installer's values where it sets one, else empty / 0 / False.
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('Casas', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('GERAL_TempoDeVencimentoDaFactura', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('GERAL_TempoDeVencimentoDaProforma', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('JALNEVAN_AnoDeValidacao', 0);
@@ -3246,8 +3261,11 @@ INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_TituloM
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_TituloMsgBoxValidacao', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_Versao', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_VersaoDaChave', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('MacEdress', 'Vazio', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('MotherBoardID', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NaoExiste', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NomeDaProformaDePS', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NomePaisPadrao', 'Angola', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_AreaActuacao', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_PrefixoFacturaNormal', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_PrefixoFacturaProforma', '', '');
@@ -3265,6 +3283,7 @@ INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoPP', '', 
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoPPPS', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoRC', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoRE', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('Tema', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TemaModeloDoPainelDeControlo', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('UUID', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_FacturaOrientacao', '', '');
@@ -3276,8 +3295,6 @@ INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_Simplicida
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_TipoDeBarCode', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_TipoDeTela', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_TipoDeTelaDoProduto', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('MacEdress', 'Vazio', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NomePaisPadrao', 'Angola', '');
 INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('ClientePrivFE', 'Vazio', '');
 INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('ClientePubFE', 'Vazio', '');
 INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('EpNossaMissao', '', '');
@@ -3291,6 +3308,7 @@ INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('AGT_UsarSerieIntegrada
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('AGT_UsarSerieManual', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('AddDescricaoAoAddServicoNoCexto', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('AderiuNaFE', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('AindaNaoterminamoDeInstalar', 1);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('B1_UsarEscalao', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('B2_TributarSubssidioFuncao', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('B3_InssEhColectavel', 0);
@@ -3344,16 +3362,25 @@ INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A7_CambioDoDolar', 0);
 INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A8_INSSEnpregador', 0);
 INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('LimiteDeCreditoDaEP', 0);
 INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('TaxaRetencaoNaFonte', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('Luz', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_MostrarValorPorExtenso', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_UsarBarCode', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_UsarModoSimplificado', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('Som', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('WeAreSafting', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('PS_NumeroDeCopias', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_AlertaVencimentoProduto', 0);
 INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('QuebraPrivadaPEM', '', '');
 INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('QuebraPrivadaXML', '', '');
 INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('QuebraPublicaXML', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('Fonte', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NomeProvinciaPadrao', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_FacturaOrientacao', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_ModeloDaFactura', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_TamanhoDaFactura', '', '');
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('BackUpRemotoEhManual', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('BackUpRemoto', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('FezLoginAngogestao', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('UsamosSistemaDeTurnos', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('EstamosEmContingencia', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('EstamosEmManutencao', 0);
