@@ -3291,7 +3291,7 @@ INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_LadoDoPain
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_MetCusteioPadrao', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_ModeloFacturaENCO', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_PrefixoFacturaNormal', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_SimplicidadeDoMenu', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_SimplicidadeDoMenu', 'COMPLETO', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_TipoDeBarCode', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_TipoDeTela', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_TipoDeTelaDoProduto', '', '');
