@@ -212,6 +212,7 @@ CREATE TABLE tb01Clientes (
   GeneroDoCliente TEXT COLLATE NOCASE,
   TipoDeContabilidade TEXT COLLATE NOCASE,
   CodigoFornecedor TEXT COLLATE NOCASE,
+  Fotografia BLOB,
   Telefone TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01ClientesDividas (
@@ -297,7 +298,8 @@ CREATE TABLE tb01Fornecedores (
   GeneroDoFornecedor TEXT COLLATE NOCASE,
   TipoDeContabilidade TEXT COLLATE NOCASE,
   CodigoCategoriaCliente TEXT COLLATE NOCASE,
-  CodigoCliente TEXT COLLATE NOCASE
+  CodigoCliente TEXT COLLATE NOCASE,
+  Fotografia BLOB
 );
 CREATE TABLE tb01MovimentosDoCliente (
   Numeracao INTEGER,

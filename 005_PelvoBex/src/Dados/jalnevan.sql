@@ -592,6 +592,7 @@ CREATE TABLE tb01Clientes (
   GeneroDoCliente TEXT COLLATE NOCASE,
   TipoDeContabilidade TEXT COLLATE NOCASE,
   CodigoFornecedor TEXT COLLATE NOCASE,
+  Fotografia BLOB,
   Telefone TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01ClientesDividas (
@@ -677,7 +678,8 @@ CREATE TABLE tb01Fornecedores (
   GeneroDoFornecedor TEXT COLLATE NOCASE,
   TipoDeContabilidade TEXT COLLATE NOCASE,
   CodigoCategoriaCliente TEXT COLLATE NOCASE,
-  CodigoCliente TEXT COLLATE NOCASE
+  CodigoCliente TEXT COLLATE NOCASE,
+  Fotografia BLOB
 );
 CREATE TABLE tb01MovimentosDoCliente (
   Numeracao INTEGER,
@@ -929,7 +931,8 @@ CREATE TABLE tb02Funcionarios (
   CodigoDeAssinatura TEXT COLLATE NOCASE,
   UsuarioMesmo TEXT COLLATE NOCASE,
   CodigoFuncionarioMesmo TEXT COLLATE NOCASE,
-  CodigoEmpresa TEXT COLLATE NOCASE
+  CodigoEmpresa TEXT COLLATE NOCASE,
+  Fotografia BLOB
 );
 CREATE TABLE tb02FuncoesParaFuncionario (
   Numeracao INTEGER,
@@ -1569,7 +1572,8 @@ CREATE TABLE tb03Produtos (
   CustoUnitarioDeArmazem DOUBLE,
   CustoUnitarioEncargosGerais DOUBLE,
   DescontodeAjustes DOUBLE,
-  EstoqueVirtual INTEGER
+  EstoqueVirtual INTEGER,
+  Fotografia BLOB
 );
 CREATE TABLE tb03ProdutosDoInventario (
   Numeracao INTEGER,

@@ -3,6 +3,32 @@
 -- Tables and columns are those the code's SQL names on this connection; dates are DATETIME
 -- ('yyyy-MM-dd HH:mm:ss' text), yes/no columns BOOLEAN (0/1), text compared without case.
 
+CREATE TABLE BackUp (
+  Numeracao DOUBLE,
+  CodigoCopia TEXT COLLATE NOCASE,
+  Descricao TEXT COLLATE NOCASE,
+  NomeFicheiro TEXT COLLATE NOCASE,
+  DataCopia DATETIME,
+  HoraCopia INTEGER,
+  MinutoCopia INTEGER,
+  Username TEXT COLLATE NOCASE,
+  EhCopiaExterna BOOLEAN,
+  NumeroRestauros INTEGER
+);
+CREATE TABLE Restores (
+  Numeracao DOUBLE,
+  CodigoRestauro TEXT COLLATE NOCASE,
+  CodigoCopia TEXT COLLATE NOCASE,
+  Descricao TEXT COLLATE NOCASE,
+  DataRestauro DATETIME,
+  HoraRestauro DOUBLE,
+  MinutoRestauro DOUBLE,
+  SegundoRestauro DOUBLE,
+  Username TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  EmExecussao BOOLEAN,
+  CaminhoDoFicheiro TEXT COLLATE NOCASE
+);
 CREATE TABLE Tb00Cores (
   Codigo TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE
