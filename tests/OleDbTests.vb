@@ -33,13 +33,14 @@ Public Class OleDbTests
 
     <Fact>
     Public Sub PreferenciasActualizamComParametrosPelaOrdemEContamAsLinhas()
-        Dim Procurador As New ProcuradorDePreferencias(Base(
+        Dim Ligacao As String = Base(
             "CREATE TABLE tbConfVariaveisstring (Nome TEXT COLLATE NOCASE, Grupo TEXT, Valor TEXT);" &
             "CREATE TABLE tbConfVariveisInteiras (Nome TEXT COLLATE NOCASE, Valor INTEGER);" &
             "CREATE TABLE tbConfVariveisBoleanas (Nome TEXT COLLATE NOCASE, Grupo TEXT, Valor YESNO);" &
             "INSERT INTO tbConfVariaveisstring VALUES ('Tema', 'Ecra', 'Verde'), ('Fonte', 'Ecra', 'Arial');" &
             "INSERT INTO tbConfVariveisInteiras VALUES ('Casas', 2);" &
-            "INSERT INTO tbConfVariveisBoleanas VALUES ('Som', 'Inicializacao', 1), ('Rede', 'Inicializacao', 1), ('Luz', 'Outro', 1);"))
+            "INSERT INTO tbConfVariveisBoleanas VALUES ('Som', 'Inicializacao', 1), ('Rede', 'Inicializacao', 1), ('Luz', 'Outro', 1);")
+        Dim Procurador As New ProcuradorDePreferencias(Ligacao)
 
         Assert.True(Procurador.ACTUALIZAR_PREFERENCIA_STRING("Tema", "Azul"))
         Assert.Equal("Azul", Procurador.BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("Tema"))
@@ -53,6 +54,10 @@ Public Class OleDbTests
         Assert.True(Procurador.ZERRAR_PREFERENCIAS_BOOLEANAS())
         Assert.False(Procurador.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("Som"))
         Assert.True(Procurador.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("Luz"))
+
+        ' The reader's schema table names the columns.
+        Assert.True(Torvalor.BancoDeDados.ESTE_ATRIBUTO_EXISTE_NESTA_TABELA(Ligacao, "Grupo", "tbConfVariaveisstring"))
+        Assert.False(Torvalor.BancoDeDados.ESTE_ATRIBUTO_EXISTE_NESTA_TABELA(Ligacao, "Grupo", "tbConfVariveisInteiras"))
     End Sub
 
     <Fact>
