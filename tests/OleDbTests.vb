@@ -102,6 +102,14 @@ Public Class OleDbTests
     End Sub
 
     <Fact>
+    Public Sub PesquisaComLikeIgnoraMaiusculasEmTodasAsLetras()
+        Dim Ligacao As String = Base("CREATE TABLE tb02Funcionarios (CodigoFuncionario TEXT, Nome TEXT COLLATE NOCASE);" &
+            "INSERT INTO tb02Funcionarios VALUES ('F1', 'JOÃO Silva'), ('F2', 'Ana João'), ('F3', 'Joana');")
+        Dim Encontrados = New Trabalhador_RESUMO1(Ligacao).LISTAR_FUNCIONARIOS_POR_NOME("joão")
+        Assert.Equal({"F1", "F2"}, Encontrados.Select(Function(f) f.ID).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub UmaBaseQueNaoExisteFalhaAoAbrir()
         Dim Procurador As New ProcuradorDePreferencias("Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Path.Combine(Path.GetTempPath(), "nao-existe.accdb") & "'")
         Assert.ThrowsAny(Of Exception)(Function() Procurador.ESTA_VARIAVEL_EXISTE("tbConfVariaveisstring", "Tema"))

@@ -1,7 +1,8 @@
 ' Part of the OleDb stand-in (see OleDbConnection.vb): what the Access engine did and SQLite does
 ' not. The SQL changes (Reescrever), the dates (stored as text in one sortable form), the types
-' Access gives back (Carregar), the Access functions the SQL calls (CDATE, YEAR, MONTH, DAY) and
-' the Excel sheets read through the Jet provider (ExcelDataReader).
+' Access gives back (Carregar), the Access functions the SQL calls (CDATE, YEAR, MONTH, DAY), LIKE
+' blind to case in every letter (SQLite's only in A-Z) and the Excel sheets read through the Jet
+' provider (ExcelDataReader).
 Imports System.Globalization
 Imports System.IO
 Imports System.Text
@@ -17,7 +18,7 @@ Namespace Global.System.Data.OleDb
         Friend Const FormatoGuardado As String = "yyyy-MM-dd HH:mm:ss"
 
         Friend Sub RegistarFuncoes()
-            For Each Tipo As Type In {GetType(FuncaoCDATE), GetType(FuncaoYEAR), GetType(FuncaoMONTH), GetType(FuncaoDAY)}
+            For Each Tipo As Type In {GetType(FuncaoCDATE), GetType(FuncaoYEAR), GetType(FuncaoMONTH), GetType(FuncaoDAY), GetType(FuncaoLIKE)}
                 SqliteFunction.RegisterFunction(Tipo)
             Next
         End Sub
@@ -292,6 +293,17 @@ Namespace Global.System.Data.OleDb
         Inherits FuncaoDeData
         Protected Overrides Function Parte(ByVal Data As Date) As Object
             Return Data.Day
+        End Function
+    End Class
+
+    ''' <summary>X LIKE P as Access compares text: % any run, _ one character, case ignored in every letter (Ç, Ã...).</summary>
+    <SqliteFunction(Name:="LIKE", Arguments:=2, FuncType:=FunctionType.Scalar)>
+    Friend Class FuncaoLIKE
+        Inherits SqliteFunction
+        Public Overrides Function Invoke(ByVal args As Object()) As Object
+            If args.Any(Function(a) a Is Nothing OrElse a Is DBNull.Value) Then Return DBNull.Value
+            Dim Padrao As String = "^" & Regex.Escape(Convert.ToString(args(0))).Replace("%", ".*").Replace("_", ".") & "$"
+            Return If(Regex.IsMatch(Convert.ToString(args(1)), Padrao, RegexOptions.IgnoreCase Or RegexOptions.Singleline Or RegexOptions.CultureInvariant), 1, 0)
         End Function
     End Class
 
