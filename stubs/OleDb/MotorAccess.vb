@@ -12,12 +12,12 @@ Imports Mono.Data.Sqlite
 
 Namespace Global.System.Data.OleDb
 
-    Friend Module MotorAccess
+    Friend NotInheritable Class MotorAccess
 
         ''' <summary>The one form every date is stored in; its text order is the date order.</summary>
         Friend Const FormatoGuardado As String = "yyyy-MM-dd HH:mm:ss"
 
-        Friend Sub RegistarFuncoes()
+        Friend Shared Sub RegistarFuncoes()
             For Each Tipo As Type In {GetType(FuncaoCDATE), GetType(FuncaoYEAR), GetType(FuncaoMONTH), GetType(FuncaoDAY), GetType(FuncaoLIKE)}
                 SqliteFunction.RegisterFunction(Tipo)
             Next
@@ -28,7 +28,7 @@ Namespace Global.System.Data.OleDb
         ''' quotes takes the stored form, and "SELECT TOP n" becomes "LIMIT n" at the end. Text in
         ''' quotes or brackets is kept as it is; "?" marks, True/False and the rest pass unchanged.
         ''' </summary>
-        Friend Function Reescrever(ByVal Sql As String) As String
+        Friend Shared Function Reescrever(ByVal Sql As String) As String
             Dim Saida As New StringBuilder()
             Dim i As Integer = 0
             While i < Sql.Length
@@ -60,7 +60,7 @@ Namespace Global.System.Data.OleDb
             Return Resultado
         End Function
 
-        Friend Function Guardar(ByVal Data As Date) As String
+        Friend Shared Function Guardar(ByVal Data As Date) As String
             Return Data.ToString(FormatoGuardado, CultureInfo.InvariantCulture)
         End Function
 
@@ -68,7 +68,7 @@ Namespace Global.System.Data.OleDb
         ''' A Date, or Nothing. Only text exactly as the program writes a date in the user's culture
         ''' (CStr, ToString, ToShortDateString), or in the stored form: other text stays text.
         ''' </summary>
-        Friend Function DataDeCultura(ByVal Texto As String) As Object
+        Friend Shared Function DataDeCultura(ByVal Texto As String) As Object
             Dim f As DateTimeFormatInfo = CultureInfo.CurrentCulture.DateTimeFormat
             Dim Formas As String() = {FormatoGuardado, f.ShortDatePattern, f.ShortDatePattern & " " & f.LongTimePattern, f.ShortDatePattern & " " & f.ShortTimePattern}
             Dim Data As Date
@@ -77,7 +77,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ''' <summary>A Date, or Nothing: what CDATE makes of a value (any date text of the culture).</summary>
-        Friend Function ParaData(ByVal Valor As Object) As Object
+        Friend Shared Function ParaData(ByVal Valor As Object) As Object
             If TypeOf Valor Is Date Then Return Valor
             If TypeOf Valor Is Long OrElse TypeOf Valor Is Double Then Return Date.FromOADate(CDbl(Valor))
             If Not TypeOf Valor Is String Then Return Nothing
@@ -88,7 +88,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ''' <summary>A parameter's value as SQLite stores it: dates (and date text) in the stored form.</summary>
-        Friend Function ParaSqlite(ByVal Valor As Object, ByVal Tipo As OleDbType) As Object
+        Friend Shared Function ParaSqlite(ByVal Valor As Object, ByVal Tipo As OleDbType) As Object
             If Valor Is Nothing Then Return DBNull.Value
             If TypeOf Valor Is Decimal Then Return CDbl(Valor)
             Dim Data As Object = Valor
@@ -101,7 +101,7 @@ Namespace Global.System.Data.OleDb
         ''' The type Access gives for a column's declared type (the schema's names), or Nothing for
         ''' an expression, whose type comes from its values.
         ''' </summary>
-        Friend Function TipoDeclarado(ByVal Declarado As String) As Type
+        Friend Shared Function TipoDeclarado(ByVal Declarado As String) As Type
             Dim n As String = Declarado.ToUpperInvariant()
             If n = "" Then Return Nothing
             If Tem(n, "BOOL", "YESNO", "LOGICAL") OrElse n = "BIT" Then Return GetType(Boolean)
@@ -114,7 +114,7 @@ Namespace Global.System.Data.OleDb
             Return Nothing
         End Function
 
-        Private Function Tem(ByVal Nome As String, ParamArray Partes As String()) As Boolean
+        Private Shared Function Tem(ByVal Nome As String, ParamArray Partes As String()) As Boolean
             Return Partes.Any(Function(p) Nome.Contains(p))
         End Function
 
@@ -123,7 +123,7 @@ Namespace Global.System.Data.OleDb
         ''' looking (text "1,5" in a DOUBLE column reads as 1), so the reads that fit the stored
         ''' value's own kind are tried in turn, the likeliest first.
         ''' </summary>
-        Private Function Bruto(ByVal Leitor As SqliteDataReader, ByVal i As Integer, ByVal Tipo As Type) As Object
+        Private Shared Function Bruto(ByVal Leitor As SqliteDataReader, ByVal i As Integer, ByVal Tipo As Type) As Object
             If Leitor.IsDBNull(i) Then Return DBNull.Value
             If Tipo Is Nothing OrElse Tipo Is GetType(Byte()) Then Return Leitor.GetValue(i)
             Dim Ordem As String = "SLD"
@@ -147,7 +147,7 @@ Namespace Global.System.Data.OleDb
         ''' by the declared type (number text in the user's culture too); for an expression, whole
         ''' numbers as Integer and text in the stored date form as Date. What can't be read is Null.
         ''' </summary>
-        Private Function ParaAccess(ByVal Valor As Object, ByVal Tipo As Type) As Object
+        Private Shared Function ParaAccess(ByVal Valor As Object, ByVal Tipo As Type) As Object
             If Valor Is DBNull.Value Then Return Valor
             If Tipo Is Nothing Then
                 If TypeOf Valor Is Long AndAlso CLng(Valor) >= Integer.MinValue AndAlso CLng(Valor) <= Integer.MaxValue Then Return CInt(Valor)
@@ -165,7 +165,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         ''' <summary>The whole result of a query, in the types Access gives.</summary>
-        Friend Function Carregar(ByVal Leitor As SqliteDataReader) As DataTable
+        Friend Shared Function Carregar(ByVal Leitor As SqliteDataReader) As DataTable
             Dim n As Integer = Leitor.FieldCount
             Dim Nomes(n - 1) As String
             Dim Tipos(n - 1) As Type
@@ -188,7 +188,7 @@ Namespace Global.System.Data.OleDb
         ''' A column without a type takes its values' type (whole and decimal numbers together:
         ''' Double; other mixes: Object). Repeated names are made unique; the caption keeps the name.
         ''' </summary>
-        Private Function MontarTabela(ByVal Nomes As String(), ByVal Tipos As Type(), ByVal Linhas As List(Of Object())) As DataTable
+        Private Shared Function MontarTabela(ByVal Nomes As String(), ByVal Tipos As Type(), ByVal Linhas As List(Of Object())) As DataTable
             Dim Tabela As New DataTable()
             For i As Integer = 0 To Nomes.Length - 1
                 Dim Tipo As Type = Tipos(i)
@@ -225,7 +225,7 @@ Namespace Global.System.Data.OleDb
         ''' SELECT * FROM [Sheet$] of a workbook opened through the Jet provider: the first row
         ''' names the columns (unnamed ones F1, F2, ...). A missing sheet is an error.
         ''' </summary>
-        Friend Function LerFolhaExcel(ByVal Caminho As String, ByVal Sql As String) As DataTable
+        Friend Shared Function LerFolhaExcel(ByVal Caminho As String, ByVal Sql As String) As DataTable
             Dim Folha As String = Regex.Match(Sql, "\[([^\]]*)\$\]").Groups(1).Value
             Using Ficheiro As FileStream = File.OpenRead(Caminho)
                 Using Livro As IExcelDataReader = ExcelReaderFactory.CreateReader(Ficheiro)
@@ -250,7 +250,7 @@ Namespace Global.System.Data.OleDb
             Throw New InvalidOperationException("A folha '" & Folha & "' não existe em '" & Caminho & "'.")
         End Function
 
-    End Module
+    End Class
 
     ''' <summary>Access's date functions in SQL: the argument read as CDATE reads it, Null if it isn't a date.</summary>
     Friend MustInherit Class FuncaoDeData
