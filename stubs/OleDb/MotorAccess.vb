@@ -108,7 +108,7 @@ Namespace Global.System.Data.OleDb
             If Tem(n, "DATE", "TIME") Then Return GetType(Date)
             If Tem(n, "CHAR", "TEXT", "MEMO", "CLOB") Then Return GetType(String)
             If Tem(n, "BLOB", "BINARY", "OLE", "IMAGE") Then Return GetType(Byte())
-            If Tem(n, "INT", "COUNTER", "LONG", "SHORT", "BYTE") Then Return GetType(Integer)
+            If Tem(n, "INT", "COUNTER", "AUTO", "LONG", "SHORT", "BYTE") Then Return GetType(Integer)
             If Tem(n, "CURRENCY", "MONEY", "DEC") Then Return GetType(Decimal)
             If Tem(n, "DOUBLE", "REAL", "FLOA", "SINGLE", "NUM") Then Return GetType(Double)
             Return Nothing
