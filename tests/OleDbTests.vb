@@ -111,8 +111,10 @@ Public Class OleDbTests
 
     <Fact>
     Public Sub UmaBaseQueNaoExisteFalhaAoAbrir()
-        Dim Procurador As New ProcuradorDePreferencias("Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Path.Combine(Path.GetTempPath(), "nao-existe.accdb") & "'")
+        Dim Caminho As String = Path.Combine(Path.GetTempPath(), "nao-existe.accdb")
+        Dim Procurador As New ProcuradorDePreferencias("Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'")
         Assert.ThrowsAny(Of Exception)(Function() Procurador.ESTA_VARIAVEL_EXISTE("tbConfVariaveisstring", "Tema"))
+        Assert.False(File.Exists(Caminho))
     End Sub
 
 End Class
