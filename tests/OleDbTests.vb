@@ -33,13 +33,14 @@ Public Class OleDbTests
 
     <Fact>
     Public Sub PreferenciasActualizamComParametrosPelaOrdemEContamAsLinhas()
-        Dim Procurador As New ProcuradorDePreferencias(Base(
+        Dim Ligacao As String = Base(
             "CREATE TABLE tbConfVariaveisstring (Nome TEXT COLLATE NOCASE, Grupo TEXT, Valor TEXT);" &
             "CREATE TABLE tbConfVariveisInteiras (Nome TEXT COLLATE NOCASE, Valor INTEGER);" &
             "CREATE TABLE tbConfVariveisBoleanas (Nome TEXT COLLATE NOCASE, Grupo TEXT, Valor YESNO);" &
             "INSERT INTO tbConfVariaveisstring VALUES ('Tema', 'Ecra', 'Verde'), ('Fonte', 'Ecra', 'Arial');" &
             "INSERT INTO tbConfVariveisInteiras VALUES ('Casas', 2);" &
-            "INSERT INTO tbConfVariveisBoleanas VALUES ('Som', 'Inicializacao', 1), ('Rede', 'Inicializacao', 1), ('Luz', 'Outro', 1);"))
+            "INSERT INTO tbConfVariveisBoleanas VALUES ('Som', 'Inicializacao', 1), ('Rede', 'Inicializacao', 1), ('Luz', 'Outro', 1);")
+        Dim Procurador As New ProcuradorDePreferencias(Ligacao)
 
         Assert.True(Procurador.ACTUALIZAR_PREFERENCIA_STRING("Tema", "Azul"))
         Assert.Equal("Azul", Procurador.BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("Tema"))
@@ -53,6 +54,10 @@ Public Class OleDbTests
         Assert.True(Procurador.ZERRAR_PREFERENCIAS_BOOLEANAS())
         Assert.False(Procurador.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("Som"))
         Assert.True(Procurador.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("Luz"))
+
+        ' The reader's schema table names the columns.
+        Assert.True(Torvalor.BancoDeDados.ESTE_ATRIBUTO_EXISTE_NESTA_TABELA(Ligacao, "Grupo", "tbConfVariaveisstring"))
+        Assert.False(Torvalor.BancoDeDados.ESTE_ATRIBUTO_EXISTE_NESTA_TABELA(Ligacao, "Grupo", "tbConfVariveisInteiras"))
     End Sub
 
     <Fact>
@@ -64,7 +69,10 @@ Public Class OleDbTests
             "CREATE TABLE tb05Diario (DataRegistoDiario DATE, TurnoUmAberto YESNO, UsernameTurnoUmAbertura TEXT, UsernameTurnoUmFecho TEXT);" &
             "INSERT INTO tb05Diario VALUES ('2026-11-20 00:00:00', 1, 'ana', NULL);" &
             "CREATE TABLE tbConfVariveisDatas (Nome TEXT, Grupo TEXT, Valor DATE);" &
-            "INSERT INTO tbConfVariveisDatas VALUES ('Inicio', 'Inicializacao', NULL);")
+            "INSERT INTO tbConfVariveisDatas VALUES ('Inicio', 'Inicializacao', NULL);" &
+            "CREATE TABLE tb02AssinaturaFuncionarios (CodigoFuncionario TEXT, Assinatura TEXT, FaltaJustificada YESNO, DataRegisto DATE);" &
+            "INSERT INTO tb02AssinaturaFuncionarios VALUES ('F1', 'Faltoso', 1, '2026-03-10 00:00:00'), ('F1', 'Faltoso', 0, '2026-03-20 00:00:00')," &
+            " ('F1', 'Faltoso', 1, '2026-04-01 00:00:00'), ('F1', 'Presente', 0, '2026-03-11 00:00:00'), ('F2', 'Faltoso', 1, '2026-03-10 00:00:00');")
         NaCultura("pt-PT",
             Sub()
                 ' cdate(DataRegistoDiario) < cdate(?) with "01/12/2026": 1 December, not 12 January.
@@ -80,12 +88,25 @@ Public Class OleDbTests
                 Assert.Equal("", Turno.User_Fecha_Turno_1)
 
                 Assert.True(New ProcuradorDePreferencias(Ligacao).ZERRAR_PREFERENCIAS_DATAS())
+
+                ' MONTH(DataRegisto) = 3 and YEAR(DataRegisto) = 2026.
+                Dim Faltas As New FuncionarioPontual(Ligacao, "F1", 3, 2026)
+                Assert.Equal(2, Faltas.Faltas_Totais)
+                Assert.Equal(1, Faltas.Faltas_Justificadas)
             End Sub)
         Using Leitura As New SqliteConnection("Data Source=" & Ligacao.Split("'"c)(3).Replace("\", "/"))
             Leitura.Open()
             Dim Guardada As String = CStr(New SqliteCommand("SELECT Valor || '' FROM tbConfVariveisDatas", Leitura).ExecuteScalar())
             Assert.True(Math.Abs((Date.ParseExact(Guardada, "yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture) - Now).TotalMinutes) < 5, Guardada)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub PesquisaComLikeIgnoraMaiusculasEmTodasAsLetras()
+        Dim Ligacao As String = Base("CREATE TABLE tb02Funcionarios (CodigoFuncionario TEXT, Nome TEXT COLLATE NOCASE);" &
+            "INSERT INTO tb02Funcionarios VALUES ('F1', 'JOÃO Silva'), ('F2', 'Ana João'), ('F3', 'Joana');")
+        Dim Encontrados = New Trabalhador_RESUMO1(Ligacao).LISTAR_FUNCIONARIOS_POR_NOME("joão")
+        Assert.Equal({"F1", "F2"}, Encontrados.Select(Function(f) f.ID).ToArray())
     End Sub
 
     <Fact>
