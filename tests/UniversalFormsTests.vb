@@ -105,16 +105,17 @@ Public Class UniversalFormsTests
 
     Private Const Utilizadores As String =
         "INSERT INTO Tb00TiposDeUtilizadores (Numeracao, CodigoTipoUtilizador, Designacao, Excluido) VALUES (1, 'T1', 'Administrador', 0), (2, 'T2', 'Caixa', 0);" &
-        "INSERT INTO Tb00Utilizadores (CodigoTipoUtilizador, NomeDeUsuario, PalavraPasse, NomeCompleto, Genero, TelefoneDoUsuario) VALUES ('T1', 'admin', 'admin', 'Ana Admin', 'F', '000000000'), ('T2', 'rui', 'r123', 'Rui Caixa', 'M', '923000000');"
+        "INSERT INTO Tb00Utilizadores (CodigoTipoUtilizador, NomeDeUsuario, PalavraPasse, NomeCompleto, Genero, TelefoneDoUsuario) VALUES ('T2', 'rui', 'r123', 'Rui Caixa', 'M', '923000000');"
 
     <Fact>
     Public Sub LoginPedeUtilizadorESenhaCertos()
         Dim St As String = Base(Utilizadores)
+        Assert.True(Utilizador.ESTE_USUARIO_EXISTE(St, "admin", "admin"))
         Assert.True(Utilizador.ESTE_USUARIO_EXISTE(St, "rui", "r123"))
         Assert.False(Utilizador.ESTE_USUARIO_EXISTE(St, "rui", "admin"))
         Assert.False(Utilizador.ESTE_USUARIO_EXISTE(St, "ninguem", "r123"))
 
-        ' The installer's phone means the admin has not given his own data yet.
+        ' The built database holds the installer's admin, whose phone says he has not given his own data yet.
         Assert.False(Utilizador.O_ADMIN_JA_ACTUALIZOU_SEUS_DADOS_INICIAIS(St))
         Assert.True(Utilizador.O_ADMIN_JA_ACTUALIZOU_SEUS_DADOS_INICIAIS(Base(Utilizadores & "UPDATE Tb00Utilizadores SET TelefoneDoUsuario = '912345678' WHERE NomeDeUsuario = 'admin';")))
 
