@@ -103,6 +103,18 @@ CREATE TABLE Tb00Modulos (
   Apelido TEXT COLLATE NOCASE,
   Excluido BOOLEAN
 );
+CREATE TABLE Tb00Municipios (
+  CodigoMunicipio TEXT COLLATE NOCASE,
+  CodigoProvincia TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  EhCapital BOOLEAN,
+  Excluido BOOLEAN,
+  Numeracao TEXT COLLATE NOCASE
+);
+CREATE TABLE Tb00Paises (
+  CodigoPais TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE
+);
 CREATE TABLE tb00ParametrosEmpresa (
   Designacao TEXT COLLATE NOCASE,
   Contribuinte TEXT COLLATE NOCASE,
@@ -128,6 +140,12 @@ CREATE TABLE tb00PreferenciasGerais (
   Valor DOUBLE,
   Obs TEXT COLLATE NOCASE,
   Observacao TEXT COLLATE NOCASE
+);
+CREATE TABLE Tb00Provincias (
+  CodigoPais TEXT COLLATE NOCASE,
+  CodigoProvincia TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  EhCapital BOOLEAN
 );
 CREATE TABLE Tb00TiposDeUtilizadores (
   Numeracao INTEGER,
@@ -490,6 +508,16 @@ CREATE TABLE tbConfVariveisInteiras (
   Nome TEXT COLLATE NOCASE,
   Valor INTEGER,
   DescricaoDoGrupo TEXT COLLATE NOCASE
+);
+CREATE TABLE TbModelos (
+  CodigoTamanho TEXT COLLATE NOCASE,
+  CodigoTipoDocumento TEXT COLLATE NOCASE,
+  CodigoModelo TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Apelido TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  Ordem TEXT COLLATE NOCASE
 );
 CREATE TABLE VariaveisDeSistema (
   Nome TEXT COLLATE NOCASE,

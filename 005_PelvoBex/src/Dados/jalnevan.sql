@@ -78,6 +78,11 @@ CREATE TABLE tb00CategoriasGastos (
   CodigoClasseGasto TEXT COLLATE NOCASE,
   Excluido BOOLEAN
 );
+CREATE TABLE Tb00Cidades (
+  CodigoCidade TEXT COLLATE NOCASE,
+  CodigoProvincia TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE
+);
 CREATE TABLE tb00ClasseGastos (
   Numeracao INTEGER,
   CodigoClasseGasto TEXT COLLATE NOCASE,
@@ -149,6 +154,10 @@ CREATE TABLE Tb00Municipios (
   EhCapital BOOLEAN,
   Excluido BOOLEAN,
   Numeracao TEXT COLLATE NOCASE
+);
+CREATE TABLE Tb00Paises (
+  CodigoPais TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb00ParametrosEmpresa (
   Designacao TEXT COLLATE NOCASE,
