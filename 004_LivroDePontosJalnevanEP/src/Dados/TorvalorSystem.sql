@@ -4,7 +4,7 @@
 -- ('yyyy-MM-dd HH:mm:ss' text), yes/no columns BOOLEAN (0/1), text compared without case.
 
 CREATE TABLE BackUp (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCopia TEXT COLLATE NOCASE,
   Descricao TEXT COLLATE NOCASE,
   NomeFicheiro TEXT COLLATE NOCASE,
@@ -191,7 +191,7 @@ CREATE TABLE tb01CategoriaFornecedores (
   EhPadrao BOOLEAN
 );
 CREATE TABLE tb01Clientes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCliente TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   CodigoCategoriaCliente TEXT COLLATE NOCASE,
@@ -234,8 +234,8 @@ CREATE TABLE tb01Clientes (
   Telefone TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01ClientesDividas (
-  Numeracao DOUBLE,
-  AnoEconomico DOUBLE,
+  Numeracao INTEGER,
+  AnoEconomico INTEGER,
   CodigoCliente TEXT COLLATE NOCASE,
   CodigoDivida TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
@@ -247,7 +247,7 @@ CREATE TABLE tb01ClientesDividas (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01EnderecosDeClientes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoEnderecoCliente TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
   CodigoPais TEXT COLLATE NOCASE,
@@ -262,7 +262,7 @@ CREATE TABLE tb01EnderecosDeClientes (
   PontoDeReferencia TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01EnderecosDeFornecedores (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoEnderecoFornecedor TEXT COLLATE NOCASE,
   CodigoFornecedor TEXT COLLATE NOCASE,
   CodigoPais TEXT COLLATE NOCASE,
@@ -277,7 +277,7 @@ CREATE TABLE tb01EnderecosDeFornecedores (
   PontoDeReferencia TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01Fornecedores (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoFornecedor TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   CodigoCategoriaFornecedor TEXT COLLATE NOCASE,
@@ -392,11 +392,11 @@ CREATE TABLE tb100ActEncoAGT (
 CREATE TABLE tb100CategoriaImpostos (
   CodigoCategoriaImposto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  AditeMontanteFixo DOUBLE,
+  AditeMontanteFixo BOOLEAN,
   Excluido BOOLEAN
 );
 CREATE TABLE tb100FormasDePgmto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoForma TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   EhPadrao BOOLEAN,
@@ -406,7 +406,7 @@ CREATE TABLE tb100FormasDePgmto (
   TaxaDesconto DOUBLE
 );
 CREATE TABLE tb100Impostos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaImposto TEXT COLLATE NOCASE,
   CodigoImposto TEXT COLLATE NOCASE,
   PaisDoImposto TEXT COLLATE NOCASE,
@@ -423,7 +423,7 @@ CREATE TABLE tb100Impostos (
   ObsDonoDoIVA TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100Moedas (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoMoeda TEXT COLLATE NOCASE,
   NomeDaMoeda TEXT COLLATE NOCASE,
   TaxaDeCambio TEXT COLLATE NOCASE,
@@ -440,12 +440,12 @@ CREATE TABLE tb100MotivosDeIsencao (
   DescricaoSigenatica TEXT COLLATE NOCASE,
   EhParanada BOOLEAN,
   Lei TEXT COLLATE NOCASE,
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   Excluido BOOLEAN,
   Activo BOOLEAN
 );
 CREATE TABLE tb100RegimesDeImposto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoRegime TEXT COLLATE NOCASE,
   NomeDoRegime TEXT COLLATE NOCASE
 );

@@ -334,7 +334,7 @@ CREATE TABLE tb011MateriaisPS (
   CadigoCategoriaMaterialPS TEXT COLLATE NOCASE,
   EhNosso BOOLEAN,
   PrecoDeVenda DOUBLE,
-  EstoqueActual DOUBLE
+  EstoqueActual INTEGER
 );
 CREATE TABLE tb011RetencoesNaFonte (
   Numeracao INTEGER,
@@ -395,7 +395,7 @@ CREATE TABLE tb011VendasServicos (
   ValorBanco DOUBLE,
   DescontoComercial DOUBLE,
   DescontoFinanceiro DOUBLE,
-  AnoEconomico DOUBLE,
+  AnoEconomico INTEGER,
   ValorLiquidoEntregue DOUBLE,
   TaxaJuros DOUBLE,
   NumeroDePrestacoes INTEGER,
@@ -419,7 +419,7 @@ CREATE TABLE tb011VendasServicos (
   MotivoDaAlteracaoDoEstado TEXT COLLATE NOCASE,
   UsernameDoModificador TEXT COLLATE NOCASE,
   CodigoDeBarrasDaVenda TEXT COLLATE NOCASE,
-  Segundo DOUBLE,
+  Segundo INTEGER,
   TipoDeEmissao TEXT COLLATE NOCASE,
   ValorAindaNaoLiquidado DOUBLE,
   NifDoCliente TEXT COLLATE NOCASE,
@@ -479,7 +479,7 @@ CREATE TABLE tb011VendasServicosProf (
   ValorBanco DOUBLE,
   DescontoComercial DOUBLE,
   DescontoFinanceiro DOUBLE,
-  AnoEconomico DOUBLE,
+  AnoEconomico INTEGER,
   ValorLiquidoEntregue DOUBLE,
   TaxaJuros DOUBLE,
   NumeroDePrestacoes INTEGER,
@@ -503,7 +503,7 @@ CREATE TABLE tb011VendasServicosProf (
   MotivoDaAlteracaoDoEstado TEXT COLLATE NOCASE,
   UsernameDoModificador TEXT COLLATE NOCASE,
   CodigoDeBarrasDaVenda TEXT COLLATE NOCASE,
-  Segundo DOUBLE,
+  Segundo INTEGER,
   TipoDeEmissao TEXT COLLATE NOCASE,
   ValorAindaNaoLiquidado DOUBLE,
   NifDoCliente TEXT COLLATE NOCASE,
@@ -562,7 +562,7 @@ CREATE TABLE tb01CategoriaFornecedores (
   EhPadrao BOOLEAN
 );
 CREATE TABLE tb01Clientes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCliente TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   CodigoCategoriaCliente TEXT COLLATE NOCASE,
@@ -605,8 +605,8 @@ CREATE TABLE tb01Clientes (
   Telefone TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01ClientesDividas (
-  Numeracao DOUBLE,
-  AnoEconomico DOUBLE,
+  Numeracao INTEGER,
+  AnoEconomico INTEGER,
   CodigoCliente TEXT COLLATE NOCASE,
   CodigoDivida TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
@@ -618,7 +618,7 @@ CREATE TABLE tb01ClientesDividas (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01EnderecosDeClientes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoEnderecoCliente TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
   CodigoPais TEXT COLLATE NOCASE,
@@ -633,7 +633,7 @@ CREATE TABLE tb01EnderecosDeClientes (
   PontoDeReferencia TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01EnderecosDeFornecedores (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoEnderecoFornecedor TEXT COLLATE NOCASE,
   CodigoFornecedor TEXT COLLATE NOCASE,
   CodigoPais TEXT COLLATE NOCASE,
@@ -648,7 +648,7 @@ CREATE TABLE tb01EnderecosDeFornecedores (
   PontoDeReferencia TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01Fornecedores (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoFornecedor TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   CodigoCategoriaFornecedor TEXT COLLATE NOCASE,
@@ -735,10 +735,10 @@ CREATE TABLE tb02AssinaturaFuncionarios (
   Assinatura TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
   Username TEXT COLLATE NOCASE,
-  HoraEntrada DOUBLE,
-  MinutoEntrada DOUBLE,
-  HoraSaida DOUBLE,
-  MinutoSaida DOUBLE,
+  HoraEntrada INTEGER,
+  MinutoEntrada INTEGER,
+  HoraSaida INTEGER,
+  MinutoSaida INTEGER,
   UsernameDoAssinante TEXT COLLATE NOCASE,
   AssinouNaEntrada BOOLEAN,
   AssinouNaSaida BOOLEAN,
@@ -759,20 +759,20 @@ CREATE TABLE tb02AssinaturaFuncionarios (
   MinutosTrabalhados DOUBLE,
   MinutosDisperdicados DOUBLE,
   MinutosDeTrabalhoPadrao DOUBLE,
-  MinutosHorasExtra DOUBLE,
+  MinutosHorasExtra INTEGER,
   HoraEntradaPadrao DOUBLE,
   MinutoEntradapadrao DOUBLE,
   HoraSaidaPadrao DOUBLE,
   MinutoSaidaPadrao DOUBLE,
-  Minutospermanencia DOUBLE,
-  MinutosDePreTarazo DOUBLE,
-  MinutosDePosAtrazo DOUBLE,
-  MinutosDeAtrazoTotal DOUBLE,
-  MinutosIntervaloTotal DOUBLE,
-  MinutosintervaloDescontavel DOUBLE,
-  MinutosIntervaloNaoDescontavel DOUBLE,
-  MinutosExtraAutomatico DOUBLE,
-  MinutosExtramanual DOUBLE,
+  Minutospermanencia INTEGER,
+  MinutosDePreTarazo INTEGER,
+  MinutosDePosAtrazo INTEGER,
+  MinutosDeAtrazoTotal INTEGER,
+  MinutosIntervaloTotal INTEGER,
+  MinutosintervaloDescontavel INTEGER,
+  MinutosIntervaloNaoDescontavel INTEGER,
+  MinutosExtraAutomatico INTEGER,
+  MinutosExtramanual INTEGER,
   ComentarioJustificacao TEXT COLLATE NOCASE,
   FaltaJustificada BOOLEAN
 );
@@ -829,12 +829,12 @@ CREATE TABLE tb02CategoriaFuncionario (
   TaxaDaHoraExtra DOUBLE,
   IdadeMinima TEXT COLLATE NOCASE,
   IdadeMaxima TEXT COLLATE NOCASE,
-  HoraEntradaPadrao DOUBLE,
-  MinutoEntrdaPadrao DOUBLE,
-  HoraSaidaPadrao DOUBLE,
-  MinutoSaidaPadrao DOUBLE,
-  MinutosDeTrabalhoPadrao DOUBLE,
-  CodigoEmpresa DOUBLE,
+  HoraEntradaPadrao INTEGER,
+  MinutoEntrdaPadrao INTEGER,
+  HoraSaidaPadrao INTEGER,
+  MinutoSaidaPadrao INTEGER,
+  MinutosDeTrabalhoPadrao INTEGER,
+  CodigoEmpresa INTEGER,
   Excluido BOOLEAN,
   SalarioHoraEscalao DOUBLE
 );
@@ -886,8 +886,8 @@ CREATE TABLE tb02DocumentosRhEmitidos (
   CodigoFuncionario TEXT COLLATE NOCASE,
   CodigoTipoDocumentoRH TEXT COLLATE NOCASE,
   Efeito TEXT COLLATE NOCASE,
-  NumeroOrdem DOUBLE,
-  AnoEconomico DOUBLE,
+  NumeroOrdem INTEGER,
+  AnoEconomico INTEGER,
   Excluido BOOLEAN,
   CodigoFuncaoFuncionario TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -985,7 +985,7 @@ CREATE TABLE tb02IntervalosDoFuncionario (
   TempoMinimo INTEGER
 );
 CREATE TABLE tb02MembrosDaFolhaSalarial (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoProcSalarial TEXT COLLATE NOCASE,
   CodigoFuncionario TEXT COLLATE NOCASE,
   SalarioHora DOUBLE,
@@ -994,7 +994,7 @@ CREATE TABLE tb02MembrosDaFolhaSalarial (
   TotalFaltas DOUBLE,
   TotalFaltasJustificadas DOUBLE,
   TotalFaltasInjustificadas DOUBLE,
-  HorasTrabalhadas DOUBLE,
+  HorasTrabalhadas INTEGER,
   TaxaHoraExtra DOUBLE,
   TotalHorasExtras DOUBLE,
   OutrosDescontos TEXT COLLATE NOCASE,
@@ -1053,13 +1053,13 @@ CREATE TABLE tb02ProcessamentoSalarial (
   DataRegisto DATETIME,
   Username TEXT COLLATE NOCASE,
   UsuarioMesmo TEXT COLLATE NOCASE,
-  AnoFiscal DOUBLE,
-  CodigoMes DOUBLE,
+  AnoFiscal INTEGER,
+  CodigoMes INTEGER,
   Historico TEXT COLLATE NOCASE,
   ValorTotalProcessado DOUBLE,
   TotalFuncionarios DOUBLE,
   Confirmado BOOLEAN,
-  JaFoiPago DOUBLE,
+  JaFoiPago BOOLEAN,
   Estado TEXT COLLATE NOCASE,
   Excluido BOOLEAN,
   Descricao TEXT COLLATE NOCASE,
@@ -1072,9 +1072,9 @@ CREATE TABLE tb02ProcessamentoSalarial (
   TotalSalarioLiquido DOUBLE
 );
 CREATE TABLE tb02ProcessamentoSalarialBruto (
-  AnoEconomico DOUBLE,
+  AnoEconomico INTEGER,
   CodigoProcessamentoSalarialBruto TEXT COLLATE NOCASE,
-  Mes DOUBLE
+  Mes INTEGER
 );
 CREATE TABLE tb02ProcessamentoSalarialPessoal (
   Numeracao INTEGER,
@@ -1125,10 +1125,10 @@ CREATE TABLE tb03ContraVendasMercadoria (
   ValorBanco DOUBLE,
   DescontoComercial DOUBLE,
   DescontoFinanceiro DOUBLE,
-  AnoEconomico DOUBLE,
+  AnoEconomico INTEGER,
   ValorLiquidoEntregue DOUBLE,
   TaxaJuros DOUBLE,
-  NumeroDePrestacoes DOUBLE,
+  NumeroDePrestacoes INTEGER,
   Confirmada BOOLEAN,
   CMV TEXT COLLATE NOCASE,
   ImpostoDeConsumo DOUBLE,
@@ -1143,7 +1143,7 @@ CREATE TABLE tb03ContraVendasMercadoria (
   MotivoDaAlteracaoDoEstado TEXT COLLATE NOCASE,
   UsernameDoModificador TEXT COLLATE NOCASE,
   CodigoDeBarrasDaVenda TEXT COLLATE NOCASE,
-  Segundo DOUBLE,
+  Segundo INTEGER,
   TipoDeEmissao TEXT COLLATE NOCASE,
   ValorAindaNaoLiquidado DOUBLE,
   NifDoCliente TEXT COLLATE NOCASE,
@@ -1169,7 +1169,7 @@ CREATE TABLE tb03ContraVendasMercadoria (
   ReferencesAGT TEXT COLLATE NOCASE,
   TipoDeNota TEXT COLLATE NOCASE,
   DataDocumentoOrigem DATETIME,
-  VendaPadrao DOUBLE,
+  VendaPadrao BOOLEAN,
   UsuarioMesmo TEXT COLLATE NOCASE,
   CodigoCaixaIndividual TEXT COLLATE NOCASE,
   CodigoVenda TEXT COLLATE NOCASE
@@ -1327,7 +1327,7 @@ CREATE TABLE tb03Encomendas (
   ValorBanco DOUBLE,
   DescontoComercial DOUBLE,
   DescontoFinanceiro DOUBLE,
-  AnoEconomico DOUBLE,
+  AnoEconomico INTEGER,
   ValorLiquidoEntregue DOUBLE,
   TaxaJuros DOUBLE,
   NumeroDePrestacoes INTEGER,
@@ -1345,7 +1345,7 @@ CREATE TABLE tb03Encomendas (
   MotivoDaAlteracaoDoEstado TEXT COLLATE NOCASE,
   UsernameDoModificador TEXT COLLATE NOCASE,
   CodigoDeBarrasDaVenda TEXT COLLATE NOCASE,
-  Segundo DOUBLE,
+  Segundo INTEGER,
   TipoDeEmissao TEXT COLLATE NOCASE,
   ValorAindaNaoLiquidado DOUBLE,
   NifDoCliente TEXT COLLATE NOCASE,
@@ -1367,7 +1367,7 @@ CREATE TABLE tb03Encomendas (
   CodigoActividadeEconomicaAGT TEXT COLLATE NOCASE,
   LocalDeEntregaDosprodutos TEXT COLLATE NOCASE,
   EstadoDeRectificacaoPorNC TEXT COLLATE NOCASE,
-  VendaPadrao DOUBLE,
+  VendaPadrao BOOLEAN,
   UsuarioMesmo TEXT COLLATE NOCASE,
   FoiEfectivada BOOLEAN,
   CodigoFacturaAGT TEXT COLLATE NOCASE,
@@ -1402,8 +1402,8 @@ CREATE TABLE tb03Inventarios (
   Descricao TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
   Username TEXT COLLATE NOCASE,
-  AnoFiscal DOUBLE,
-  CodigoMes DOUBLE,
+  AnoFiscal INTEGER,
+  CodigoMes INTEGER,
   Historico TEXT COLLATE NOCASE,
   TotalDeProdutos DOUBLE,
   TotalDeErros DOUBLE,
@@ -1422,22 +1422,22 @@ CREATE TABLE tb03LoteHistorico (
   CodigoProduto TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
   EhBaixa BOOLEAN,
-  DataeHora TEXT COLLATE NOCASE,
+  DataeHora DATETIME,
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb03LoteHistoricoSUPER (
   Numeracao INTEGER,
   CodigoLote TEXT COLLATE NOCASE,
   CodigoOperacao TEXT COLLATE NOCASE,
-  ExistenciaAnterior DOUBLE,
+  ExistenciaAnterior INTEGER,
   Descontado INTEGER,
-  ExistenciaActual DOUBLE,
+  ExistenciaActual INTEGER,
   DataDesconto DATETIME,
   Username TEXT COLLATE NOCASE,
   CodigoProduto TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
   EhBaixa BOOLEAN,
-  DataeHora TEXT COLLATE NOCASE,
+  DataeHora DATETIME,
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb03LoteProdutos (
@@ -1543,13 +1543,13 @@ CREATE TABLE tb03Produtos (
   CodigoCriterioDoPreco TEXT COLLATE NOCASE,
   ValeIVA BOOLEAN,
   Excluido BOOLEAN,
-  AutoActualizarPrecoCoEstoque DOUBLE,
+  AutoActualizarPrecoCoEstoque BOOLEAN,
   TaxaDeLucro DOUBLE,
   CaracterizacaoAduaneira TEXT COLLATE NOCASE,
   NumeroOnu TEXT COLLATE NOCASE,
   PrecoFixoDeCompra DOUBLE,
   DataRegisto DATETIME,
-  EmPromocao DOUBLE,
+  EmPromocao BOOLEAN,
   DescontoDePromocao DOUBLE,
   DescontoDePromocaoUnidade TEXT COLLATE NOCASE,
   CodigoDoImposto TEXT COLLATE NOCASE,
@@ -1557,7 +1557,7 @@ CREATE TABLE tb03Produtos (
   CodigoMotivo TEXT COLLATE NOCASE,
   TaxaDoImposto DOUBLE,
   DesignacaoDoMotivo TEXT COLLATE NOCASE,
-  TempoDeGarantia DOUBLE,
+  TempoDeGarantia INTEGER,
   NomeDoImposto TEXT COLLATE NOCASE,
   CodigoCategoriaImpostoAGT TEXT COLLATE NOCASE,
   CodigoProdutoExterno TEXT COLLATE NOCASE,
@@ -1592,7 +1592,7 @@ CREATE TABLE tb03ProdutosDoInventario (
   NomeProduto TEXT COLLATE NOCASE,
   EstoqueAnterior DOUBLE,
   QuantidadeAlterada DOUBLE,
-  EstoqueActual DOUBLE,
+  EstoqueActual INTEGER,
   Confirmado BOOLEAN,
   DataHoraConfirmacao DATETIME,
   UsernameConfirmacao TEXT COLLATE NOCASE,
@@ -1631,7 +1631,7 @@ CREATE TABLE tb03VendasMercadoria (
   ValorBanco DOUBLE,
   DescontoComercial DOUBLE,
   DescontoFinanceiro DOUBLE,
-  AnoEconomico DOUBLE,
+  AnoEconomico INTEGER,
   ValorLiquidoEntregue DOUBLE,
   TaxaJuros DOUBLE,
   NumeroDePrestacoes INTEGER,
@@ -1649,7 +1649,7 @@ CREATE TABLE tb03VendasMercadoria (
   MotivoDaAlteracaoDoEstado TEXT COLLATE NOCASE,
   UsernameDoModificador TEXT COLLATE NOCASE,
   CodigoDeBarrasDaVenda TEXT COLLATE NOCASE,
-  Segundo DOUBLE,
+  Segundo INTEGER,
   TipoDeEmissao TEXT COLLATE NOCASE,
   ValorAindaNaoLiquidado DOUBLE,
   NifDoCliente TEXT COLLATE NOCASE,
@@ -1672,7 +1672,7 @@ CREATE TABLE tb03VendasMercadoria (
   CaeNata TEXT COLLATE NOCASE,
   LocalDeEntregaDosprodutos TEXT COLLATE NOCASE,
   EstadoDeRectificacaoPorNC TEXT COLLATE NOCASE,
-  VendaPadrao DOUBLE,
+  VendaPadrao BOOLEAN,
   UsuarioMesmo TEXT COLLATE NOCASE,
   CodigoDaPreFactura TEXT COLLATE NOCASE,
   CodigoDaPreFacturaAGT TEXT COLLATE NOCASE,
@@ -1722,17 +1722,17 @@ CREATE TABLE tb03VendasMercadoriaProf (
   ValorVenda DOUBLE,
   ValorTributaval DOUBLE,
   DataRegistoDiario DATETIME,
-  PrazoEmDias DOUBLE,
+  PrazoEmDias INTEGER,
   Username TEXT COLLATE NOCASE,
   ValorCliente DOUBLE,
   ValorCaixa DOUBLE,
   ValorBanco DOUBLE,
   DescontoComercial DOUBLE,
   DescontoFinanceiro DOUBLE,
-  AnoEconomico DOUBLE,
+  AnoEconomico INTEGER,
   ValorLiquidoEntregue DOUBLE,
   TaxaJuros DOUBLE,
-  NumeroDePrestacoes DOUBLE,
+  NumeroDePrestacoes INTEGER,
   Confirmada BOOLEAN,
   CMV TEXT COLLATE NOCASE,
   ImpostoDeConsumo DOUBLE,
@@ -1747,7 +1747,7 @@ CREATE TABLE tb03VendasMercadoriaProf (
   MotivoDaAlteracaoDoEstado TEXT COLLATE NOCASE,
   UsernameDoModificador TEXT COLLATE NOCASE,
   CodigoDeBarrasDaVenda TEXT COLLATE NOCASE,
-  Segundo DOUBLE,
+  Segundo INTEGER,
   TipoDeEmissao TEXT COLLATE NOCASE,
   ValorAindaNaoLiquidado DOUBLE,
   NifDoCliente TEXT COLLATE NOCASE,
@@ -1769,7 +1769,7 @@ CREATE TABLE tb03VendasMercadoriaProf (
   CodigoActividadeEconomicaAGT TEXT COLLATE NOCASE,
   LocalDeEntregaDosprodutos TEXT COLLATE NOCASE,
   EstadoDeRectificacaoPorNC TEXT COLLATE NOCASE,
-  VendaPadrao DOUBLE,
+  VendaPadrao BOOLEAN,
   UsuarioMesmo TEXT COLLATE NOCASE,
   FoiEfectivada BOOLEAN,
   CodigoFacturaAGT TEXT COLLATE NOCASE,
@@ -1795,7 +1795,7 @@ CREATE TABLE tb03VendasMercadoriaProForma (
   Hora INTEGER,
   Minuto INTEGER,
   UsuarioMesmo TEXT COLLATE NOCASE,
-  AnoEconomico DOUBLE,
+  AnoEconomico INTEGER,
   Desconto DOUBLE,
   ImpostoDeConsumo DOUBLE,
   ValorLiquidoEntregue DOUBLE,
@@ -1888,7 +1888,7 @@ CREATE TABLE tb05Diario (
   TurnoUmAberto BOOLEAN
 );
 CREATE TABLE tb05DiarioAdjunto (
-  DataRegistoDiario TEXT COLLATE NOCASE
+  DataRegistoDiario DATETIME
 );
 CREATE TABLE tb05Lancamentos (
   Numeracao INTEGER,
@@ -1963,7 +1963,7 @@ CREATE TABLE tb06ImobilizadoSaida (
   DataHoraSaidaImobilizado DATETIME,
   EstadoDaSaida TEXT COLLATE NOCASE,
   Excluido BOOLEAN,
-  NumeroDeItens DOUBLE,
+  NumeroDeItens INTEGER,
   CodigoVendaServico TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   EstadoDoDocumento TEXT COLLATE NOCASE,
@@ -2062,8 +2062,8 @@ CREATE TABLE tb08Gastos (
   LancadoManualmente BOOLEAN,
   Excluido BOOLEAN,
   UsuarioMesmo TEXT COLLATE NOCASE,
-  Mes DOUBLE,
-  AnoFiscal DOUBLE,
+  Mes INTEGER,
+  AnoFiscal INTEGER,
   CodigoGrupoDeGasto TEXT COLLATE NOCASE,
   CodigoCaixaIndividual TEXT COLLATE NOCASE,
   CodigoGastoDoExtorno TEXT COLLATE NOCASE,
@@ -2088,7 +2088,7 @@ CREATE TABLE tb08GrupoDeGastos (
 );
 CREATE TABLE tb08KilapiDado (
   Numeracao INTEGER,
-  AnoEconomico DOUBLE,
+  AnoEconomico INTEGER,
   CodigoKilapiDado TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
   CodigoCaeNata TEXT COLLATE NOCASE,
@@ -2122,7 +2122,7 @@ CREATE TABLE tb08KilapiDadoPgmto (
   UsernameRecebe TEXT COLLATE NOCASE,
   CodigoVendaOuPS TEXT COLLATE NOCASE,
   CodigoDocumentoAGT TEXT COLLATE NOCASE,
-  NumeroDaPrestacao DOUBLE,
+  NumeroDaPrestacao INTEGER,
   RegistoAnulado BOOLEAN,
   UsuarioMesmo TEXT COLLATE NOCASE,
   CodigoReciboSige TEXT COLLATE NOCASE,
@@ -2131,7 +2131,7 @@ CREATE TABLE tb08KilapiDadoPgmto (
 );
 CREATE TABLE tb08KilapiRecebido (
   Numeracao INTEGER,
-  AnoEconomico DOUBLE,
+  AnoEconomico INTEGER,
   CodigoKilapiRecebido TEXT COLLATE NOCASE,
   CodigoCategoria TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
@@ -2170,8 +2170,8 @@ CREATE TABLE tb08KilapiRecebidoPgmto (
 CREATE TABLE tb08orcamentosMensais (
   Numeracao INTEGER,
   CodigoOrcamento TEXT COLLATE NOCASE,
-  AnoFiscal DOUBLE,
-  CodigoMes DOUBLE,
+  AnoFiscal INTEGER,
+  CodigoMes INTEGER,
   DataRegistoDiario DATETIME,
   UsernameAbertura TEXT COLLATE NOCASE,
   UsernameFechamento TEXT COLLATE NOCASE,
@@ -2180,7 +2180,7 @@ CREATE TABLE tb08orcamentosMensais (
   DespesasPrevistas TEXT COLLATE NOCASE,
   DespesasRealizadas TEXT COLLATE NOCASE,
   SaldoDoOrcamento DOUBLE,
-  OrcamentoConcluido DOUBLE,
+  OrcamentoConcluido BOOLEAN,
   DataConclusao DATETIME,
   Excluido BOOLEAN,
   Descricao TEXT COLLATE NOCASE,
@@ -2228,11 +2228,11 @@ CREATE TABLE tb08PreGastos (
   CodigoCategoriaGasto TEXT COLLATE NOCASE,
   Operacao TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
-  Efectivado DOUBLE,
+  Efectivado BOOLEAN,
   Excluido BOOLEAN,
   UsuarioMesmo TEXT COLLATE NOCASE,
-  CodigoMes DOUBLE,
-  AnoEconomico DOUBLE,
+  CodigoMes INTEGER,
+  AnoEconomico INTEGER,
   NomeActividadedeOrigem TEXT COLLATE NOCASE,
   CodigoActividadeorigem TEXT COLLATE NOCASE,
   SaqueAutorizado BOOLEAN
@@ -2244,8 +2244,8 @@ CREATE TABLE tb08RubricasDoOrcamento (
   NomeCategoriaGasto TEXT COLLATE NOCASE,
   ApelidoDaCategoria TEXT COLLATE NOCASE,
   CodigoOrcamento TEXT COLLATE NOCASE,
-  AnoFiscal DOUBLE,
-  CodigoMes DOUBLE,
+  AnoFiscal INTEGER,
+  CodigoMes INTEGER,
   DataRegistoDiario DATETIME,
   Nomedeusuario TEXT COLLATE NOCASE,
   ValorPrevisto DOUBLE,
@@ -2387,7 +2387,7 @@ CREATE TABLE tb09SubcontasPai (
   Natureza TEXT COLLATE NOCASE
 );
 CREATE TABLE tb09Viagens (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoServico TEXT COLLATE NOCASE,
   CodigoViagem TEXT COLLATE NOCASE,
   CodigoAgencia TEXT COLLATE NOCASE,
@@ -2400,7 +2400,7 @@ CREATE TABLE tb09Viagens (
   Valor DOUBLE,
   Excluido BOOLEAN,
   Comentario TEXT COLLATE NOCASE,
-  NumeroDeAssentos DOUBLE,
+  NumeroDeAssentos INTEGER,
   JaFoiFinalizada BOOLEAN,
   Estado TEXT COLLATE NOCASE,
   Vagas INTEGER,
@@ -2418,7 +2418,7 @@ CREATE TABLE tb100ActEncoAGT (
 CREATE TABLE tb100CategoriaImpostos (
   CodigoCategoriaImposto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  AditeMontanteFixo DOUBLE,
+  AditeMontanteFixo BOOLEAN,
   Excluido BOOLEAN
 );
 CREATE TABLE tb100DocumentosElectronicos (
@@ -2452,7 +2452,7 @@ CREATE TABLE tb100DocumentosElectronicos (
   FormasDePagamento TEXT COLLATE NOCASE,
   OrigemDoDocumento TEXT COLLATE NOCASE,
   CodigoDocumentoManualAGT TEXT COLLATE NOCASE,
-  NumeroSequencialManualAGT DOUBLE,
+  NumeroSequencialManualAGT INTEGER,
   DataHoraManual DATETIME,
   CodigoSerieManual TEXT COLLATE NOCASE,
   MoedaXML TEXT COLLATE NOCASE,
@@ -2495,14 +2495,14 @@ CREATE TABLE tb100DocumentosSaft (
   ValorTotalDoImposto DOUBLE,
   ValorDebito DOUBLE,
   ValorCredito DOUBLE,
-  AnoFiscal DOUBLE,
+  AnoFiscal INTEGER,
   PeriodoTributario TEXT COLLATE NOCASE,
   CodigoSerie TEXT COLLATE NOCASE,
   DataEnvioDaMercadoria DATETIME,
   FormasDePagamento TEXT COLLATE NOCASE,
   OrigemDoDocumento TEXT COLLATE NOCASE,
   CodigoDocumentoManualAGT TEXT COLLATE NOCASE,
-  NumeroSequencialManualAGT DOUBLE,
+  NumeroSequencialManualAGT INTEGER,
   DataHoraManual DATETIME,
   CodigoSerieManual TEXT COLLATE NOCASE,
   MoedaXML TEXT COLLATE NOCASE,
@@ -2526,14 +2526,14 @@ CREATE TABLE tb100FicheiroDeAuditoriaFiscal (
   DataFim DATETIME,
   Username TEXT COLLATE NOCASE,
   Descricao TEXT COLLATE NOCASE,
-  Mes DOUBLE,
-  AnoFiscal DOUBLE,
+  Mes INTEGER,
+  AnoFiscal INTEGER,
   Excluido BOOLEAN,
   UsuarioMesmo TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100FormasDePgmto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoForma TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   EhPadrao BOOLEAN,
@@ -2543,7 +2543,7 @@ CREATE TABLE tb100FormasDePgmto (
   TaxaDesconto DOUBLE
 );
 CREATE TABLE tb100Impostos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaImposto TEXT COLLATE NOCASE,
   CodigoImposto TEXT COLLATE NOCASE,
   PaisDoImposto TEXT COLLATE NOCASE,
@@ -2560,7 +2560,7 @@ CREATE TABLE tb100Impostos (
   ObsDonoDoIVA TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100Moedas (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoMoeda TEXT COLLATE NOCASE,
   NomeDaMoeda TEXT COLLATE NOCASE,
   TaxaDeCambio TEXT COLLATE NOCASE,
@@ -2577,7 +2577,7 @@ CREATE TABLE tb100MotivosDeIsencao (
   DescricaoSigenatica TEXT COLLATE NOCASE,
   EhParanada BOOLEAN,
   Lei TEXT COLLATE NOCASE,
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   Excluido BOOLEAN,
   Activo BOOLEAN
 );
@@ -2591,7 +2591,7 @@ CREATE TABLE tb100NotaDeCredito (
   ValorDaNota TEXT COLLATE NOCASE,
   DataRegistoDiario DATETIME,
   Username TEXT COLLATE NOCASE,
-  AnoFiscal DOUBLE
+  AnoFiscal INTEGER
 );
 CREATE TABLE tb100NotaDeDebito (
   Numeracao INTEGER,
@@ -2603,7 +2603,7 @@ CREATE TABLE tb100NotaDeDebito (
   ValorDaNota TEXT COLLATE NOCASE,
   DataRegistoDiario DATETIME,
   Username TEXT COLLATE NOCASE,
-  AnoFiscal DOUBLE,
+  AnoFiscal INTEGER,
   IdDocumento TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100NotasDeCobranca (
@@ -2616,7 +2616,7 @@ CREATE TABLE tb100NotasDeCobranca (
   DescontoFinanceiro DOUBLE,
   DataRegistoDiario DATETIME,
   Username TEXT COLLATE NOCASE,
-  AnoFiscal DOUBLE,
+  AnoFiscal INTEGER,
   EstadoDoDocumento TEXT COLLATE NOCASE,
   DataHoraEstadoDoc DATETIME,
   MotivoDaAlteracao TEXT COLLATE NOCASE,
@@ -2682,7 +2682,7 @@ CREATE TABLE tb100RecibosDePagamento (
   DescontoFinanceiro DOUBLE,
   DataRegistoDiario DATETIME,
   Username TEXT COLLATE NOCASE,
-  AnoFiscal DOUBLE,
+  AnoFiscal INTEGER,
   EstadoDoDocumento TEXT COLLATE NOCASE,
   DataHoraEstadoDoc DATETIME,
   MotivoDaAlteracao TEXT COLLATE NOCASE,
@@ -2729,11 +2729,11 @@ CREATE TABLE tb100RecibosDePagamentoDetalhes (
   DataRegistoDiario DATETIME,
   CodigoDaVendaOuPS TEXT COLLATE NOCASE,
   CodigoTipoDocumento TEXT COLLATE NOCASE,
-  NumeroDaPrestacao DOUBLE,
+  NumeroDaPrestacao INTEGER,
   CodigoDoKilapiDado TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100RegimesDeImposto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoRegime TEXT COLLATE NOCASE,
   NomeDoRegime TEXT COLLATE NOCASE
 );
@@ -2742,7 +2742,7 @@ CREATE TABLE tb100SerieDeDocumentos (
   CodigoSerie TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
   Excluido BOOLEAN,
-  Periodicidade DOUBLE,
+  Periodicidade INTEGER,
   DataInicio DATETIME,
   DataFim DATETIME,
   ModoDeUso TEXT COLLATE NOCASE,
@@ -2765,7 +2765,7 @@ CREATE TABLE tb100TiposDocAGT (
   ModeloDaFactura TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100WorkingDocuments (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoDocumento TEXT COLLATE NOCASE,
   CodigoTipoDocumento TEXT COLLATE NOCASE,
   CodigoCAE TEXT COLLATE NOCASE,
@@ -2788,7 +2788,7 @@ CREATE TABLE tb100WorkingDocuments (
   ValorTotalDoImposto DOUBLE,
   ValorDebito DOUBLE,
   ValorCredito DOUBLE,
-  AnoFiscal DOUBLE,
+  AnoFiscal INTEGER,
   PeriodoTributario DOUBLE,
   CodigoSerie TEXT COLLATE NOCASE,
   DataEnvioDaMercadoria DATETIME,
@@ -2828,7 +2828,7 @@ CREATE TABLE tb12ContasBancarias (
 );
 CREATE TABLE tb13KilapiDado (
   Numeracao INTEGER,
-  AnoEconomico DOUBLE,
+  AnoEconomico INTEGER,
   CodigoKilapiDado TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
   TipoActividade TEXT COLLATE NOCASE,
@@ -2837,7 +2837,7 @@ CREATE TABLE tb13KilapiDado (
   TaxaJuros DOUBLE,
   PrazoEmDias TEXT COLLATE NOCASE,
   DataRegistoDiario DATETIME,
-  NumeroPrestacoes DOUBLE,
+  NumeroPrestacoes INTEGER,
   CodigoDoDocumento TEXT COLLATE NOCASE,
   Username TEXT COLLATE NOCASE,
   Anulado BOOLEAN,
@@ -2846,7 +2846,7 @@ CREATE TABLE tb13KilapiDado (
 );
 CREATE TABLE tb13KilapiRecebido (
   Numeracao INTEGER,
-  AnoEconomico DOUBLE,
+  AnoEconomico INTEGER,
   CodigoKilapiRecebido TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
   TipoActividade TEXT COLLATE NOCASE,
@@ -2973,7 +2973,7 @@ CREATE TABLE tb17Quartos (
   CodigoQuarto TEXT COLLATE NOCASE,
   CodigoDeBarras TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  NumeroDeCamas DOUBLE,
+  NumeroDeCamas INTEGER,
   EstaOcupado BOOLEAN,
   EstadoDoQuartoPT TEXT COLLATE NOCASE,
   DataHoraLivre DATETIME,
@@ -3015,7 +3015,7 @@ CREATE TABLE tb17ServicosDoQuarto (
   CodigoServicoDoQuarto TEXT COLLATE NOCASE,
   DesignacaoDoServico TEXT COLLATE NOCASE,
   PrecoDeVendaSemIva DOUBLE,
-  TempoEmHoras DOUBLE,
+  TempoEmHoras INTEGER,
   Excluido BOOLEAN,
   CodigoAutocarro TEXT COLLATE NOCASE,
   CodigoDeBarras TEXT COLLATE NOCASE,
@@ -3162,9 +3162,9 @@ CREATE TABLE Usuarios (
   C01 BOOLEAN,
   C02 BOOLEAN,
   C03 BOOLEAN,
-  C04 DOUBLE,
-  C05 DOUBLE,
-  C06 DOUBLE,
+  C04 BOOLEAN,
+  C05 BOOLEAN,
+  C06 BOOLEAN,
   CodigoFuncionario TEXT COLLATE NOCASE,
   D01 BOOLEAN,
   D02 BOOLEAN,

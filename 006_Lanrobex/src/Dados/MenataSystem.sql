@@ -4,7 +4,7 @@
 -- ('yyyy-MM-dd HH:mm:ss' text), yes/no columns BOOLEAN (0/1), text compared without case.
 
 CREATE TABLE BackUp (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCopia TEXT COLLATE NOCASE,
   Descricao TEXT COLLATE NOCASE,
   NomeFicheiro TEXT COLLATE NOCASE,
