@@ -104,7 +104,7 @@ INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('PrimeiraVez', 'Não');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('Servidor', 'Aqui');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('ServidorRegistrations', '');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('Package', 'ALL');
-INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('FotoAmbiente', 'Vazio');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('FotoAmbiente', 'Nenhum');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('CodigoDoMomento', '0');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('RestauroPorOrganizar', 'Não');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('BacUpEmCurso', 'Não');
