@@ -101,9 +101,9 @@ Public Class DeclaracaoDeServico2
         CABECALHO_DA_DCLARACAO_CABECALHO.SpacingAfter = 20
         document.Add(iTextSharp.text.Chunk.NEWLINE)
         document.Add(iTextSharp.text.Chunk.NEWLINE)
-        DesignacaoDaEmpresa.Alignment = iTextSharp.text.Paragraph.ALIGN_CENTER
-        DEPART_DERECUSOS_HUMANOS.Alignment = iTextSharp.text.Paragraph.ALIGN_CENTER
-        CABECALHO_DA_DCLARACAO_CABECALHO.Alignment = iTextSharp.text.Paragraph.ALIGN_CENTER
+        DesignacaoDaEmpresa.Alignment = iTextSharp.text.Element.ALIGN_CENTER
+        DEPART_DERECUSOS_HUMANOS.Alignment = iTextSharp.text.Element.ALIGN_CENTER
+        CABECALHO_DA_DCLARACAO_CABECALHO.Alignment = iTextSharp.text.Element.ALIGN_CENTER
         document.Add(DesignacaoDaEmpresa)
         document.Add(DEPART_DERECUSOS_HUMANOS)
         document.Add(iTextSharp.text.Chunk.NEWLINE)
@@ -171,10 +171,10 @@ Public Class DeclaracaoDeServico2
         STRING_DE_NOTA_PARA_PARAGRAFO_CORPO_DECLARACAO.Add(NOTA_String)
         STRING_DE_NOTA_PARA_PARAGRAFO_CORPO_DECLARACAO.SpacingAfter = 8
 
-        GRUPO1_PARA_PARAGRAFO_CORPO_DECLARACAO.Alignment = iTextSharp.text.Paragraph.ALIGN_JUSTIFIED
-        GRUPO2_PARA_PARAGRAFO_CORPO_DECLARACAO.Alignment = iTextSharp.text.Paragraph.ALIGN_JUSTIFIED
-        GRUPO_31_PARA_PARAGRAFO_CORPO_DECLARACAO.Alignment = iTextSharp.text.Paragraph.ALIGN_JUSTIFIED
-        STRING_DE_NOTA_PARA_PARAGRAFO_CORPO_DECLARACAO.Alignment = iTextSharp.text.Paragraph.ALIGN_JUSTIFIED
+        GRUPO1_PARA_PARAGRAFO_CORPO_DECLARACAO.Alignment = iTextSharp.text.Element.ALIGN_JUSTIFIED
+        GRUPO2_PARA_PARAGRAFO_CORPO_DECLARACAO.Alignment = iTextSharp.text.Element.ALIGN_JUSTIFIED
+        GRUPO_31_PARA_PARAGRAFO_CORPO_DECLARACAO.Alignment = iTextSharp.text.Element.ALIGN_JUSTIFIED
+        STRING_DE_NOTA_PARA_PARAGRAFO_CORPO_DECLARACAO.Alignment = iTextSharp.text.Element.ALIGN_JUSTIFIED
 
         ' SpacingAfter only needs to be set before the paragraph is added to the document.
         GRUPO1_PARA_PARAGRAFO_CORPO_DECLARACAO.SpacingAfter = 8
@@ -195,10 +195,10 @@ Public Class DeclaracaoDeServico2
         Dim A_DIRECAO_De_String = New iTextSharp.text.Paragraph("O DIRECTOR DA EMPRESA", TextoGrande)
         Dim LINHA = New iTextSharp.text.Paragraph("__________________________________", TextoGrande)
         Dim QUEM_ASSINA_String = New iTextSharp.text.Paragraph(UCase(NAVEGANDO.NÓS_SOMOS.Gerente), TextoGrande)
-        StringDataDoDIA_DECLARACAO.Alignment = iTextSharp.text.Paragraph.ALIGN_CENTER
-        A_DIRECAO_De_String.Alignment = iTextSharp.text.Paragraph.ALIGN_CENTER
-        LINHA.Alignment = iTextSharp.text.Paragraph.ALIGN_CENTER
-        QUEM_ASSINA_String.Alignment = iTextSharp.text.Paragraph.ALIGN_CENTER
+        StringDataDoDIA_DECLARACAO.Alignment = iTextSharp.text.Element.ALIGN_CENTER
+        A_DIRECAO_De_String.Alignment = iTextSharp.text.Element.ALIGN_CENTER
+        LINHA.Alignment = iTextSharp.text.Element.ALIGN_CENTER
+        QUEM_ASSINA_String.Alignment = iTextSharp.text.Element.ALIGN_CENTER
         document.Add(StringDataDoDIA_DECLARACAO)
 
         document.Add(iTextSharp.text.Chunk.NEWLINE)
