@@ -42,7 +42,8 @@ Namespace Chilkat
                 parametros.DP = leitor.CONTEUDO()
                 parametros.DQ = leitor.CONTEUDO()
                 parametros.InverseQ = leitor.CONTEUDO()
-                ' .NET wants D as long as the modulus and the CRT values half as long.
+                ' .NET wants the modulus without its sign byte, D as long as it and the CRT values half as long.
+                parametros.Modulus = parametros.Modulus.SkipWhile(Function(b) b = 0).ToArray()
                 Dim n = parametros.Modulus.Length
                 parametros.D = AJUSTAR(parametros.D, n)
                 parametros.P = AJUSTAR(parametros.P, (n + 1) \ 2)
