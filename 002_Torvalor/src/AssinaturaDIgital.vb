@@ -81,6 +81,20 @@ Public Class AssinaturaDIgital
 
 
 
+    ''' <summary>
+    ''' Signs the text (UTF-8) with the private key in XML form, RSA with SHA-256 and PKCS#1 v1.5
+    ''' padding, as the electronic invoice asks; the signature comes back in base64.
+    ''' </summary>
+    Public Shared Function ASSINAT_ESTE_TEXTO_SHA_256(ByVal ChavePrivada50 As String, ByVal Texto_a_encriptar50 As String) As String
+
+        Using rsa As System.Security.Cryptography.RSA = System.Security.Cryptography.RSA.Create()
+            rsa.FromXmlString(ChavePrivada50)
+            Dim assinatura As Byte() = rsa.SignData(Encoding.UTF8.GetBytes(Texto_a_encriptar50), HashAlgorithmName.SHA256, RSASignaturePadding.Pkcs1)
+            Return Convert.ToBase64String(assinatura)
+        End Using
+
+    End Function
+
     Public Shared Function VERIFICAR_ASSINATURA(ByVal TextoOriginal50 As String, ByVal TextoAssinado50 As String, ByVal ChavePublicaXML50 As String) As Boolean
 
 

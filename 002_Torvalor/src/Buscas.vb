@@ -1,12 +1,12 @@
 Imports System.Data.OleDb
 
-Public Class Buscas
+Public Module Buscas
 
     ''' <summary>
     ''' The next number of a table's numbering column: the highest value plus one. An empty table
     ''' (MAX gives NULL) starts at 1.
     ''' </summary>
-    Public Shared Function BUSCAR_NOVA_NUMERACAO(ByVal StringDeConexao50 As String, ByVal NomeDaTabela50 As String, ByVal NomeDaColuna50 As String) As Integer
+    Public Function BUSCAR_NOVA_NUMERACAO(ByVal StringDeConexao50 As String, ByVal NomeDaTabela50 As String, ByVal NomeDaColuna50 As String) As Integer
         Using Conexao As New OleDbConnection(StringDeConexao50)
             Conexao.Open()
             Dim Comando As New OleDbCommand("SELECT MAX(" & NomeDaColuna50 & ") FROM " & NomeDaTabela50, Conexao)
@@ -16,4 +16,4 @@ Public Class Buscas
         End Using
     End Function
 
-End Class
+End Module

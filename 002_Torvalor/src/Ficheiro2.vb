@@ -49,4 +49,14 @@ Public Class Ficheiro2
 
     End Sub
 
+    ''' <summary>
+    ''' Lets the user pick a folder and returns its path, or "Vazio" when the dialog is cancelled.
+    ''' </summary>
+    Public Shared Function BUSCAR_CAMINHO_DE_UMA_PASTA_NO_PC() As String
+        Using Dialogo As New FolderBrowserDialog
+            If Dialogo.ShowDialog() = DialogResult.OK Then Return Dialogo.SelectedPath
+        End Using
+        Return "Vazio"
+    End Function
+
 End Class

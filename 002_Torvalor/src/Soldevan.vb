@@ -38,4 +38,12 @@ Public Class Soldevan
         Return 0
     End Function
 
+    ''' <summary>
+    ''' The month name with only its first letter in upper case: 3 gives "Março".
+    ''' </summary>
+    Public Shared Function BUSCAR_NOME_APARTIR_DO_NUMERO_InicialMaiuscula(NumeroDiaMes50 As Object) As String
+        Dim Nome As String = BUSCAR_NOME_APARTIR_DO_NUMERO(NumeroDiaMes50)
+        Return Nome.Substring(0, 1) & LCase(Nome.Substring(1))
+    End Function
+
 End Class

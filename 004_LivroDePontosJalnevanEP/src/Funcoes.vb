@@ -1,3 +1,4 @@
+Imports Torvalor
 Imports System.Data.OleDb
 ''' <summary>
 ''' Shared OLE DB helpers. Each method opens its own connection from String_de_Conexao and closes it
