@@ -9,6 +9,10 @@ Public Class NumeroPorExtenso
     Private Shared ReadOnly Dezenas() As String = {"", "", "vinte", "trinta", "quarenta", "cinquenta", "sessenta", "setenta", "oitenta", "noventa"}
     Private Shared ReadOnly Centenas() As String = {"", "cento", "duzentos", "trezentos", "quatrocentos", "quinhentos", "seiscentos", "setecentos", "oitocentos", "novecentos"}
 
+    Public Function CONVERTER_PARA_EXTENSO(ByVal Valor50 As Decimal, ByVal CodigoDaMoeda50 As String) As String
+        Return CONVERTER_PARA_EXTENSO_AOA_USD_EUR(Valor50, CodigoDaMoeda50)
+    End Function
+
     Public Function CONVERTER_PARA_EXTENSO_AOA(ByVal Valor50 As Decimal) As String
         Return CONVERTER_PARA_EXTENSO_AOA_USD_EUR(Valor50, "AOA")
     End Function
@@ -81,4 +85,11 @@ Public Class NumeroPorExtenso
         Return Centenas(Numero50 \ 100) & If(Numero50 Mod 100 = 0, "", " e " & ATE_MIL(Numero50 Mod 100))
     End Function
 
+End Class
+
+''' <summary>
+''' The name the receipt reports use for NumeroPorExtenso.
+''' </summary>
+Public Class NumeroPorExtensoRELATORIO
+    Inherits NumeroPorExtenso
 End Class
