@@ -39,6 +39,8 @@ Public Class TorvalorTests
         Assert.Equal("mil duzentos e trinta e quatro kwanzas e cinquenta cêntimos", extenso.CONVERTER_PARA_EXTENSO_AOA(1234.5D))
         Assert.Equal("mil e cem kwanzas", extenso.CONVERTER_PARA_EXTENSO_AOA(1100D))
         Assert.Equal("dois milhões e vinte e um kwanzas", extenso.CONVERTER_PARA_EXTENSO_AOA(2000021D))
+        Assert.Equal("um milhão e duzentos mil kwanzas", extenso.CONVERTER_PARA_EXTENSO_AOA(1200000D))
+        Assert.Equal("um milhão duzentos e cinquenta mil kwanzas", extenso.CONVERTER_PARA_EXTENSO_AOA(1250000D))
         Assert.Equal("um milhão de dólares", extenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(1000000D, "USD"))
         Assert.Equal("cento e um euros e um cêntimo", extenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(101.01D, "EUR"))
     End Sub

@@ -50,8 +50,8 @@ Public Class NumeroPorExtenso
     End Function
 
     ''' <summary>
-    ''' A whole number in words; "e" joins a group that is under a hundred or a round hundred:
-    ''' 1100 "mil e cem", 1234 "mil duzentos e trinta e quatro", 2000000 "dois milhões".
+    ''' A whole number in words; "e" joins the rest when it is under a hundred or said in one piece:
+    ''' 1100 "mil e cem", 1234 "mil duzentos e trinta e quatro", 1200000 "um milhão e duzentos mil".
     ''' </summary>
     Private Shared Function PALAVRAS(ByVal Numero50 As Long) As String
         If Numero50 < 1000 Then Return ATE_MIL(CInt(Numero50))
@@ -69,8 +69,9 @@ Public Class NumeroPorExtenso
                     Texto = PALAVRAS(Alto) & If(Alto = 1, " bilião", " biliões")
                 End If
                 If Resto = 0 Then Return Texto
-                If Resto < 100 Or (Resto < 1000 And Resto Mod 100 = 0) Then Return Texto & " e " & PALAVRAS(Resto)
-                Return Texto & " " & PALAVRAS(Resto)
+                Dim TextoDoResto As String = PALAVRAS(Resto)
+                If Resto < 100 Or Not TextoDoResto.Contains(" e ") Then Return Texto & " e " & TextoDoResto
+                Return Texto & " " & TextoDoResto
             End If
         Next
         Return ""
