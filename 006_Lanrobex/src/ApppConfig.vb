@@ -33,8 +33,8 @@ Public Class ApppConfig
         Dim caminho As String = Application.StartupPath.ToString()
         Dim Estamosemprogramacao As Boolean = caminho.EndsWith("bin\Debug")
 
-        Dim S As String = BUSCAR_VALOR_DE_UMA_VARIAVEL_DO_SISTEMA("Servidor")
-        Dim MS As String = BUSCAR_VALOR_DE_UMA_VARIAVEL_DO_SISTEMA("ServidorRegistrations")
+        Dim S As String = Aplicacao.BUSCAR_VALOR_DE_UMA_VARIAVEL_DO_SISTEMA("Servidor")
+        Dim MS As String = Aplicacao.BUSCAR_VALOR_DE_UMA_VARIAVEL_DO_SISTEMA("ServidorRegistrations")
 
         ' "Local" and "Aqui"/"Raíz" map to preset folders; any other value is used as the server
         ' path exactly as written.
@@ -83,10 +83,10 @@ Public Class ApppConfig
 
         V.Caminho_completo_da_foto_do_Logotipo = V.Pasta_de_Fotos + "/Empresa/Logo.png"
         V.Caminho_completo_da_foto_do_Fundo = V.Pasta_de_Fotos + "/Empresa/Fundo.png"
-        V.Caminho_completo_da_foto_do_ambiente_de_Trabalho = BUSCAR_VALOR_DE_UMA_VARIAVEL_DO_SISTEMA("FotoAmbiente")
+        V.Caminho_completo_da_foto_do_ambiente_de_Trabalho = Aplicacao.BUSCAR_VALOR_DE_UMA_VARIAVEL_DO_SISTEMA("FotoAmbiente")
 
-        V.NsabiyetoPUBLICA = BUSCAR_NSABIYA_MONO(True)
-        V.NsabiYamePrivada = BUSCAR_NSABIYA_MONO(False)
+        V.NsabiyetoPUBLICA = Aplicacao.BUSCAR_NSABIYA_MONO(True)
+        V.NsabiYamePrivada = Aplicacao.BUSCAR_NSABIYA_MONO(False)
 
         Return V
 

@@ -114,7 +114,7 @@ Public Class EnderecosDeCliente
         Campos_20 = "CodigoPais, CodigoProvincia, NomeCidade, NomeDaRua, NumeroDaPorta, CodigoPostal, PontoDeReferencia, Excluido, Padrao, EnderecoXML"
         Nome_Pais10 = BUSCAR_NOME_DO_PAIS_PELO_CODIGO_ISO(CodigoPais50)
         'OBJETO XML DO JUNTOR DE TODAS INFORMACOES DO ENDERECOO
-        OBJECT_ENDERECO = CRIAR_ENDERECO_XML_A_PARTIR_DOS_ATRIBUTOS(Porta50, Rua50, Cidade50, CodigoPostal50, Cidade50, CodigoProvincia50, Nome_Pais10, "Desconhecido", PontoDeReferencia50)
+        OBJECT_ENDERECO = EnderecoAGT.CRIAR_ENDERECO_XML_A_PARTIR_DOS_ATRIBUTOS(Porta50, Rua50, Cidade50, CodigoPostal50, Cidade50, CodigoProvincia50, Nome_Pais10, "Desconhecido", PontoDeReferencia50)
         '------------------------------
 
         '------------------------------
@@ -176,7 +176,7 @@ Public Class EnderecosDeCliente
         Conexao_Local10.Open()
         Dim Nome_Pais10 As String = BUSCAR_NOME_DO_PAIS_PELO_CODIGO_ISO(CodigoPais50)
         'OBJETO XML DO JUNTOR DE TODAS INFORMACOES DO ENDERECOO
-        Dim OBJECT_ENDERECO As String = CRIAR_ENDERECO_XML_A_PARTIR_DOS_ATRIBUTOS(Porta50, Rua50, Cidade50, CodigoPostal50, Cidade50, CodigoProvincia50, Nome_Pais10, "Desconhecido", PontoDeReferencia50)
+        Dim OBJECT_ENDERECO As String = EnderecoAGT.CRIAR_ENDERECO_XML_A_PARTIR_DOS_ATRIBUTOS(Porta50, Rua50, Cidade50, CodigoPostal50, Cidade50, CodigoProvincia50, Nome_Pais10, "Desconhecido", PontoDeReferencia50)
         Condicao_10 = "CodigoPais = ?,"
         Condicao_20 = ""
         Condicao_30 = "CodigoProvincia = ?, NomeCidade = ?,"
@@ -496,7 +496,7 @@ Public Class EnderecosDeCliente
         ENDERECO_DO_CLIENTE_10.EnderecoXML = Leitura_Dados_Fornecedor10(11)
         ' The readable line uses only door, street, city and reference point. Country, province
         ' and postal code are left out of it.
-        ENDERECO_DO_CLIENTE_10.EnderecoCompletoCALCULADO = CRIAR_ENDERECO_DETALHADO(ENDERECO_DO_CLIENTE_10.Porta, ENDERECO_DO_CLIENTE_10.Rua, ENDERECO_DO_CLIENTE_10.Cidade, ENDERECO_DO_CLIENTE_10.PontoDeReferencia)
+        ENDERECO_DO_CLIENTE_10.EnderecoCompletoCALCULADO = EnderecoAGT.CRIAR_ENDERECO_DETALHADO(ENDERECO_DO_CLIENTE_10.Porta, ENDERECO_DO_CLIENTE_10.Rua, ENDERECO_DO_CLIENTE_10.Cidade, ENDERECO_DO_CLIENTE_10.PontoDeReferencia)
 
         Conexao_Local10.Close()
         Return ENDERECO_DO_CLIENTE_10
