@@ -1,0 +1,92 @@
+Imports System.IO
+Imports Lanrobex
+Imports Mono.Data.Sqlite
+Imports Xunit
+
+' 006's business classes against a copy of the jalnevan database the build makes, through the
+' OleDb stand-in.
+Public Class LanrobexTests
+
+    ''' <summary>Copies the built jalnevan.accdb, runs the set-up SQL on it and returns its connection string.</summary>
+    Private Shared Function Base(ByVal Sql As String) As String
+        Dim Origem As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb")
+        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
+        File.Copy(Origem, Caminho)
+        Dim Conexao As New SqliteConnection("Data Source=" & Caminho)
+        Conexao.Open()
+        If Sql <> "" Then Call New SqliteCommand(Sql, Conexao).ExecuteNonQuery()
+        Conexao.Close()
+        Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
+    End Function
+
+    <Fact>
+    Public Sub IntervaloAbertoFechadoGuardaOsMinutosEOExcessoSobreOMaximo()
+        Dim Ligacao As String = Base(
+            "INSERT INTO tb02CategoriasDeIntervalo VALUES (1, 'CINT01', 'Almoço', 10, 30, 1, 0, 0);" &
+            "INSERT INTO tb02Funcionarios (Numeracao, CodigoFuncionario, Nome) VALUES (1, 'F1', 'Ana');")
+        Dim Intervalos As New IntervalosDoFuncionario(Ligacao)
+        Dim Inicio As New Date(2026, 3, 10, 12, 0, 0)
+        Dim Feito As Boolean
+
+        Dim Codigo As String = Intervalos.ADICIONAR_INTERVALO("CINT01", "F1", "Almoço", "", "P1", Inicio, False, Feito)
+        Assert.True(Feito)
+        Assert.True(Intervalos.EXISTE_UM_INTERVALO_ABERTO_DESTE_CARA("F1", Inicio.Date))
+        Assert.Equal(Codigo, Intervalos.BUSCAR_CODIGO_DO_INTERVALO_ABERTO("F1", Inicio.Date))
+        Assert.False(Intervalos.EXISTE_UM_INTERVALO_ABERTO_DESTE_CARA("F1", Inicio.Date.AddDays(1)))
+
+        Assert.Equal(Codigo, Intervalos.TERMINAR_INTERVALO_SO_ASSINALAR_COMO_FUNCIONARIO(Codigo, Inicio.AddMinutes(45), "Fim", False))
+        Assert.False(Intervalos.EXISTE_UM_INTERVALO_ABERTO_DESTE_CARA("F1", Inicio.Date))
+        ' A closed break cannot be closed again.
+        Assert.Equal("", Intervalos.TERMINAR_INTERVALO_SO_ASSINALAR_COMO_FUNCIONARIO(Codigo, Inicio.AddMinutes(60), "Fim", False))
+
+        Dim Lido As IntervalosDoFuncionario = Intervalos.BUSCAR_UM_INTERVALO(Codigo)
+        Assert.Equal(45, Lido.TempoDecorrido)
+        Assert.Equal("Ana", Lido.NomeFuncionario)
+        Assert.Equal(Inicio, Lido.DataHoraInicio)
+
+        ' 45 minutes against the category's 30: all 45 count, 15 are excess.
+        Dim Totais As IntervaloCalculo = Intervalos.BUSCAR_TOTAL_DE_TEMPOS_DOS_INTERVALOS("F1", Inicio.Date)
+        Assert.Equal(45, Totais.TotalTempoIntervalo)
+        Assert.Equal(30, Totais.TotalTempoMaximo)
+        Assert.Equal(15, Totais.TotalExcessoDeIntrvalos)
+    End Sub
+
+    <Fact>
+    Public Sub IntervaloDeCategoriaDesconhecidaNaoEGravado()
+        Dim Intervalos As New IntervalosDoFuncionario(Base(""))
+        Dim Feito As Boolean = True
+        Assert.Equal("", Intervalos.ADICIONAR_INTERVALO("Vazio", "F1", "", "", "P1", Now, False, Feito))
+        Assert.False(Feito)
+        Assert.False(Intervalos.EXISTE_UM_INTERVALO_ABERTO_DESTE_CARA("F1", Now.Date))
+    End Sub
+
+    <Fact>
+    Public Sub EntradaESaidaDeImobilizadoMovemOEstoque()
+        Dim Ligacao As String = Base(
+            "INSERT INTO tb06Imobilizados (Numeracao, CodigoImobilizado, Designacao, EstoqueActual) VALUES (1, 'IM1', 'Mesa', 2);")
+        Dim Entrada As String = EntradaImobilizado.ADICIONAR_NOVO_ITEM(Ligacao, "IM1", "F1", "FOR1", "ana", 5, New Date(2026, 3, 1))
+        Assert.Equal("001", Entrada)
+        VendaImobilizadoDetalhe7.ADICIONAR_NOVO_ITEM(Ligacao, "IM1", "S1", "D1", "ana", 3)
+        Using Conexao As New SqliteConnection("Data Source=" & Ligacao.Split("'"c)(3))
+            Conexao.Open()
+            Assert.Equal(4.0, CDbl(New SqliteCommand("SELECT EstoqueActual FROM tb06Imobilizados", Conexao).ExecuteScalar()))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub IRTDaFaixaSobreAMateriaColectavelDepoisDoINSS()
+        Dim Ligacao As String = Base(
+            "INSERT INTO tb02TabelaDeIRT VALUES (1, 0, 70000, 0, 0, 0), (2, 70000.01, 100000, 3000, 10, 70000);")
+        ' 100000 less 3 % INSS gives 97000; 3000 + 10 % of the 27000 above 70000 gives 5700.
+        Dim Calculo As New IRT(Ligacao, 100000, True)
+        Assert.Equal(3000.0, Calculo.INSS03, 6)
+        Assert.Equal(8000.0, Calculo.INSS08, 6)
+        Assert.Equal(97000.0, Calculo.Materia_Colectavel, 6)
+        Assert.Equal(5700.0, Calculo.IRT, 6)
+        ' Without INSS the whole salary is taxable; above the last band nothing is charged.
+        Dim SemINSS As New IRT(Ligacao, 100000, False)
+        Assert.Equal(0.0, SemINSS.INSS03)
+        Assert.Equal(6000.0, SemINSS.IRT, 6)
+        Assert.Equal(0.0, New IRT(Ligacao, 200000, True).IRT)
+    End Sub
+End Class
