@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Income tax (IRT) and social security (INSS) of one gross salary, worked out in the constructor
-''' against the bands of tb02TabelaDeIRT; the properties hold the results. The worker pays 3 %
+''' against its band (Impostos); the properties hold the results. The worker pays 3 %
 ''' INSS and the employer 8 %, both only when INSS is collected. The taxable base is the salary
 ''' less the worker's 3 %, and the tax is the band's fixed part plus its rate on what exceeds the
 ''' band's Excesso. A base that falls in no band pays no IRT.
@@ -25,15 +25,10 @@ Public Class IRT
             INSS08 = Salario_Base50 * 0.08
         End If
         Materia_Colectavel = Salario_Base50 - INSS03
-        Dim Tabela As New TabelaDeIRT(String_de_conexao_local50)
-        For Each Faixa As TabelaDeIRT In Tabela.LISTAR_FAIXAR_DE_IRT()
-            If Materia_Colectavel >= Faixa.Minimo And Materia_Colectavel <= Faixa.Maximo Then
-                Parcela_Fixa = Faixa.Parcela_Fixa
-                Taxa_Parcela_Fixa = Faixa.TaxaPF / 100
-                Excesso = Faixa.Excesso
-                IRT = Parcela_Fixa + (Materia_Colectavel - Excesso) * Taxa_Parcela_Fixa
-                Exit For
-            End If
-        Next
+        Dim Faixa As Impostos = New Impostos(String_de_conexao_local50).Buscar_um_Imposto(Materia_Colectavel)
+        Parcela_Fixa = Faixa.Parcela_Fixa
+        Taxa_Parcela_Fixa = Faixa.Taxa / 100
+        Excesso = Faixa.Excesso
+        IRT = Parcela_Fixa + (Materia_Colectavel - Excesso) * Taxa_Parcela_Fixa
     End Sub
 End Class
