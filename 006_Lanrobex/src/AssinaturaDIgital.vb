@@ -1,4 +1,8 @@
+''' <summary>
+''' Torvalor's signing helpers, with this part's own signing of a document text.
+''' </summary>
 Public Class AssinaturaDIgital
+    Inherits Torvalor.AssinaturaDIgital
     Private Property String_de_conexao_local80 As String
 
     Public Sub New(ByVal String_de_conexao_local50 As String)

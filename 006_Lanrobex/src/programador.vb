@@ -49,7 +49,7 @@ Public Class programador
         ' Changing any of these three FE properties changes the signature, and a ';' inside a
         ' value would add an extra field.
         Dim CampoDeAssinatura As String = Nome_do_AplicativoFE & ";" & VersaoDoAplicativoTEXTOFE & ";" & NumCertificadoFE
-        Dim Resultado As String = Torvalor.AssinaturaDIgital.ASSINAT_ESTE_TEXTO_SHA_256(ChavePrivadaXML50, CampoDeAssinatura)
+        Dim Resultado As String = AssinaturaDIgital.ASSINAT_ESTE_TEXTO_SHA_256(ChavePrivadaXML50, CampoDeAssinatura)
 
         Return Resultado
 
