@@ -30,6 +30,7 @@ Public Class LanrobexTests
 
         Dim Codigo As String = Intervalos.ADICIONAR_INTERVALO("CINT01", "F1", "Almoço", "", "P1", Inicio, False, Feito)
         Assert.True(Feito)
+        Assert.Equal("INFU01", Codigo)
         Assert.True(Intervalos.EXISTE_UM_INTERVALO_ABERTO_DESTE_CARA("F1", Inicio.Date))
         Assert.Equal(Codigo, Intervalos.BUSCAR_CODIGO_DO_INTERVALO_ABERTO("F1", Inicio.Date))
         Assert.False(Intervalos.EXISTE_UM_INTERVALO_ABERTO_DESTE_CARA("F1", Inicio.Date.AddDays(1)))
@@ -49,6 +50,31 @@ Public Class LanrobexTests
         Assert.Equal(45, Totais.TotalTempoIntervalo)
         Assert.Equal(30, Totais.TotalTempoMaximo)
         Assert.Equal(15, Totais.TotalExcessoDeIntrvalos)
+    End Sub
+
+    <Fact>
+    Public Sub ItensDaVendaTotalizamComIVAEODescontoPorUnidade()
+        Dim Ligacao As String = Base("INSERT INTO tb03Produtos (Numeracao, CodigoProduto) VALUES (1, 'P1');")
+        Dim Itens As New VendasDetalhes(Ligacao)
+        ' Price 100 without tax, IVA 14 a unit, 3 units, commercial discount 10 a unit.
+        Itens.ADICIONAR1("V1", "P1", "Caneta", 100, 3, 150, 14, 14, New Date(2026, 3, 10), "10", "Un", "", "", "0",
+                         "I1", "IVA", "C1", New List(Of ItemDetalhe), 0)
+        Dim Linha As VendasDetalhes = Itens.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA("V1").Single()
+        Assert.Equal(114.0, Linha.PU_Comm_Imposto)
+        Assert.Equal(42.0, Linha.Iva_Total)
+        Assert.Equal(300.0, Linha.PT_sem_IMPOSTO)
+        Assert.Equal(342.0, Linha.PT_com_IMposto)
+        Assert.Equal(270.0, Itens.BUSCAR_PRECO_TOTAL_DE_UMA_VENDA("V1"))
+        Assert.Equal(0.0, Itens.BUSCAR_PRECO_TOTAL_DE_UMA_VENDA("V2"))
+    End Sub
+
+    <Fact>
+    Public Sub SaldoDoClienteSomaEntradasESaidas()
+        Dim Clientes As New Cliente(Base("INSERT INTO tb01Clientes (CodigoCliente, Designacao, SaldoContacorrente) VALUES ('Cli1', 'Ana', 200);"), "Cliente")
+        Assert.True(Clientes.ACTUALIZAR_SALDO("Cli1", 50))
+        Assert.True(Clientes.ACTUALIZAR_SALDO("Cli1", -80))
+        Assert.Equal(170.0, Clientes.BUSCAR_SALDO_DO_CLIENTE("Cli1"))
+        Assert.False(Clientes.ACTUALIZAR_SALDO("Cli9", 50))
     End Sub
 
     <Fact>
