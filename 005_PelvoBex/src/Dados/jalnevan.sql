@@ -26,6 +26,9 @@ CREATE TABLE Empresa (
   SenhaDoAdmin TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE
 );
+CREATE TABLE Hospedaria_CategoriaQuartos (
+  Numeracao INTEGER
+);
 CREATE TABLE Hospedaria_Hospedes (
   BI TEXT COLLATE NOCASE,
   CodigoCategoriaHospede TEXT COLLATE NOCASE,
@@ -88,6 +91,10 @@ CREATE TABLE tb00ClasseGastos (
   SubContaPai TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE
 );
+CREATE TABLE Tb00Cores (
+  Codigo TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE
+);
 CREATE TABLE Tb00Direitos (
   Numeracao INTEGER,
   CodigoDireito TEXT COLLATE NOCASE,
@@ -105,14 +112,14 @@ CREATE TABLE Tb00DireitosDaCategoria (
   Excluido BOOLEAN
 );
 CREATE TABLE tb00EstaticaProdutosAmostra (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoProduto TEXT COLLATE NOCASE,
   NomeProduto TEXT COLLATE NOCASE,
   DescricaoProduto TEXT COLLATE NOCASE,
   Excluido BOOLEAN
 );
 CREATE TABLE tb00EstaticaValores (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoValor TEXT COLLATE NOCASE,
   NomeValor TEXT COLLATE NOCASE,
   Descricao TEXT COLLATE NOCASE,
@@ -139,8 +146,8 @@ CREATE TABLE Tb00Municipios (
   CodigoMunicipio TEXT COLLATE NOCASE,
   CodigoProvincia TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  EhCapital TEXT COLLATE NOCASE,
-  Excluido TEXT COLLATE NOCASE,
+  EhCapital BOOLEAN,
+  Excluido BOOLEAN,
   Numeracao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb00ParametrosEmpresa (
@@ -173,7 +180,7 @@ CREATE TABLE Tb00Provincias (
   CodigoPais TEXT COLLATE NOCASE,
   CodigoProvincia TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  EhCapital TEXT COLLATE NOCASE
+  EhCapital BOOLEAN
 );
 CREATE TABLE tb00Registos (
   CodigoDoModulo TEXT COLLATE NOCASE,
@@ -215,11 +222,15 @@ CREATE TABLE tb011CategoriaServicos (
   Excluido BOOLEAN
 );
 CREATE TABLE tb011DetalheMateriaisUsados (
-  CodigoMaterialDePS TEXT COLLATE NOCASE,
   CodigoVendaServico TEXT COLLATE NOCASE,
-  DescontoUnitario DOUBLE,
+  CodigoMaterialDePS TEXT COLLATE NOCASE,
   PrecoUnitario DOUBLE,
-  Quantidade INTEGER
+  Quantidade INTEGER,
+  DescontoUnitario DOUBLE,
+  CMV DOUBLE,
+  DescontoComercial DOUBLE,
+  ImpostoDeConsumo DOUBLE,
+  TaxaDoImpostoDeConsumo DOUBLE
 );
 CREATE TABLE tb011DetalheMateriaisUsadosProf (
   CodigoVendaServico TEXT COLLATE NOCASE,
@@ -228,61 +239,85 @@ CREATE TABLE tb011DetalheMateriaisUsadosProf (
   Quantidade INTEGER,
   DescontoUnitario DOUBLE,
   CMV DOUBLE,
+  DescontoComercial DOUBLE,
   ImpostoDeConsumo DOUBLE,
-  NomeDoServico TEXT COLLATE NOCASE
+  NomeDoServico TEXT COLLATE NOCASE,
+  TaxaDoImpostoDeConsumo DOUBLE
 );
 CREATE TABLE tb011DetalheServicosRealizados (
-  CMV TEXT COLLATE NOCASE,
-  CodigoDoImposto TEXT COLLATE NOCASE,
+  Numeracao INTEGER,
   CodigoItemVenda TEXT COLLATE NOCASE,
-  CodigoMotivo TEXT COLLATE NOCASE,
-  CodigoServico TEXT COLLATE NOCASE,
   CodigoVendaServico TEXT COLLATE NOCASE,
-  DataRegistoDiario DATETIME,
-  DescontoComercial DOUBLE,
-  DesignacaoDoServico TEXT COLLATE NOCASE,
-  ImpostoDeConsumo DOUBLE,
-  MarcadoParaNc DOUBLE,
-  MotivoDaIsensao TEXT COLLATE NOCASE,
-  NomeDoImposto TEXT COLLATE NOCASE,
-  NomeUnidadeProduto TEXT COLLATE NOCASE,
+  CodigoServico TEXT COLLATE NOCASE,
   PrecoUnitario DOUBLE,
-  Quantidade DOUBLE,
-  TaxaDoDesconto DOUBLE,
+  Quantidade INTEGER,
+  CMV DOUBLE,
+  ImpostoDeConsumo DOUBLE,
   TaxaDoImpostoDeConsumo DOUBLE,
-  TaxaRetencao DOUBLE,
-  TempoDeGarantia TEXT COLLATE NOCASE,
-  UsadoNaNc BOOLEAN,
+  DataRegistoDiario DATETIME,
+  DesignacaoDoServico TEXT COLLATE NOCASE,
   ValorDesconto DOUBLE,
-  ValorUnitarioRetencao DOUBLE
-);
-CREATE TABLE tb011DetalheServicosRealizadosProF (
+  NomeUnidadeProduto TEXT COLLATE NOCASE,
+  MotivoDaIsensao TEXT COLLATE NOCASE,
+  CodigoMotivo TEXT COLLATE NOCASE,
+  DescontoComercial DOUBLE,
+  TempoDeGarantia INTEGER,
+  CodigoDoImposto TEXT COLLATE NOCASE,
+  NomeDoImposto TEXT COLLATE NOCASE,
+  CodigoCategoriaImposto TEXT COLLATE NOCASE,
+  MarcadoParaNc BOOLEAN,
+  UsadoNaNc BOOLEAN,
+  TaxaDoDesconto TEXT COLLATE NOCASE,
   Aux1 TEXT COLLATE NOCASE,
   Aux2 TEXT COLLATE NOCASE,
   Caracteristica1 TEXT COLLATE NOCASE,
   CaracteristicasXML1 TEXT COLLATE NOCASE,
-  CMV TEXT COLLATE NOCASE,
-  CodigoCategoriaImposto TEXT COLLATE NOCASE,
-  CodigoDoImposto TEXT COLLATE NOCASE,
+  DetalhesDetalhadosXML TEXT COLLATE NOCASE,
+  TaxaRetencao DOUBLE,
+  ValorUnitarioRetencao DOUBLE,
+  CodigoMaterialDePS TEXT COLLATE NOCASE,
+  CodigoPecaMecanica TEXT COLLATE NOCASE,
+  CodigoVenda TEXT COLLATE NOCASE,
+  DescontoUnitario DOUBLE
+);
+CREATE TABLE tb011DetalheServicosRealizadosProf (
+  Numeracao INTEGER,
   CodigoItemVenda TEXT COLLATE NOCASE,
-  CodigoMotivo TEXT COLLATE NOCASE,
-  CodigoServico TEXT COLLATE NOCASE,
   CodigoVendaServico TEXT COLLATE NOCASE,
-  DataRegistoDiario DATETIME,
-  DescontoComercial DOUBLE,
-  DesignacaoDoServico TEXT COLLATE NOCASE,
-  ImpostoDeConsumo DOUBLE,
-  MotivoDaIsensao TEXT COLLATE NOCASE,
-  NomeDoImposto TEXT COLLATE NOCASE,
-  NomeUnidadeProduto TEXT COLLATE NOCASE,
+  CodigoServico TEXT COLLATE NOCASE,
   PrecoUnitario DOUBLE,
   Quantidade INTEGER,
+  CMV DOUBLE,
+  ImpostoDeConsumo DOUBLE,
   TaxaDoImpostoDeConsumo DOUBLE,
-  TempoDeGarantia TEXT COLLATE NOCASE,
-  ValorDesconto DOUBLE
+  DataRegistoDiario DATETIME,
+  DesignacaoDoServico TEXT COLLATE NOCASE,
+  ValorDesconto DOUBLE,
+  NomeUnidadeProduto TEXT COLLATE NOCASE,
+  MotivoDaIsensao TEXT COLLATE NOCASE,
+  CodigoMotivo TEXT COLLATE NOCASE,
+  DescontoComercial DOUBLE,
+  TempoDeGarantia INTEGER,
+  CodigoDoImposto TEXT COLLATE NOCASE,
+  NomeDoImposto TEXT COLLATE NOCASE,
+  CodigoCategoriaImposto TEXT COLLATE NOCASE,
+  MarcadoParaNc BOOLEAN,
+  UsadoNaNc BOOLEAN,
+  TaxaDoDesconto TEXT COLLATE NOCASE,
+  Aux1 TEXT COLLATE NOCASE,
+  Aux2 TEXT COLLATE NOCASE,
+  Caracteristica1 TEXT COLLATE NOCASE,
+  CaracteristicasXML1 TEXT COLLATE NOCASE,
+  DetalhesDetalhadosXML TEXT COLLATE NOCASE,
+  TaxaRetencao DOUBLE,
+  ValorUnitarioRetencao DOUBLE,
+  CodigoMaterialDePS TEXT COLLATE NOCASE,
+  CodigoPecaMecanica TEXT COLLATE NOCASE,
+  CodigoVenda TEXT COLLATE NOCASE,
+  DescontoUnitario DOUBLE
 );
 CREATE TABLE tb011MateriaisPS (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoMaterialDePS TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
@@ -293,7 +328,7 @@ CREATE TABLE tb011MateriaisPS (
   EstoqueActual DOUBLE
 );
 CREATE TABLE tb011Servicos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaServico TEXT COLLATE NOCASE,
   CodigoServico TEXT COLLATE NOCASE,
   CodigoDeBarras TEXT COLLATE NOCASE,
@@ -327,87 +362,7 @@ CREATE TABLE tb011Servicos (
   CodigoProjecto TEXT COLLATE NOCASE
 );
 CREATE TABLE tb011VendasServicos (
-  AcordosXML TEXT COLLATE NOCASE,
-  AnoEconomico TEXT COLLATE NOCASE,
-  Aux1 TEXT COLLATE NOCASE,
-  Aux2 TEXT COLLATE NOCASE,
-  CaeNata TEXT COLLATE NOCASE,
-  Caracteristica1 TEXT COLLATE NOCASE,
-  CMV TEXT COLLATE NOCASE,
-  CodigoActividadeEconomicaAGT TEXT COLLATE NOCASE,
-  CodigoCaixaIndividual TEXT COLLATE NOCASE,
-  CodigoCategoriaServico TEXT COLLATE NOCASE,
-  CodigoCliente TEXT COLLATE NOCASE,
-  CodigoDaPreFactura TEXT COLLATE NOCASE,
-  CodigoDaPreFacturaAGT TEXT COLLATE NOCASE,
-  CodigoDeBarrasDaVenda TEXT COLLATE NOCASE,
-  CodigoDoDocumentoNoSaft TEXT COLLATE NOCASE,
-  CodigoEncomenda TEXT COLLATE NOCASE,
-  CodigoMoeda TEXT COLLATE NOCASE,
-  CodigoProjecto TEXT COLLATE NOCASE,
-  CodigoTipoProjecto TEXT COLLATE NOCASE,
-  CodigoVenda TEXT COLLATE NOCASE,
-  CodigoVendaServico TEXT COLLATE NOCASE,
-  ComentarioZona TEXT COLLATE NOCASE,
-  ComentarioZona1 TEXT COLLATE NOCASE,
-  ComentarioZona2 TEXT COLLATE NOCASE,
-  ComentarioZona3 TEXT COLLATE NOCASE,
-  ComentarioZona4 TEXT COLLATE NOCASE,
-  Confirmada BOOLEAN,
-  DataDaEntrega DATETIME,
-  DataDaUltimaModificacao DATETIME,
-  DataEnvioDaMercadoria DATETIME,
-  DataRegistoDiario DATETIME,
-  Desconto DOUBLE,
-  DescontoComercial DOUBLE,
-  DescontoFinanceiro DOUBLE,
-  Efectivado TEXT COLLATE NOCASE,
-  EnderecoDeCargaXML TEXT COLLATE NOCASE,
-  EnderecoDeDescargaXML TEXT COLLATE NOCASE,
-  EstadoDeRectificacaoPorNC TEXT COLLATE NOCASE,
-  EstadoDoDocumento TEXT COLLATE NOCASE,
-  FormasDePagamento TEXT COLLATE NOCASE,
-  Hora INTEGER,
-  ImpostoDeConsumo DOUBLE,
-  LancadaNaContabilidade TEXT COLLATE NOCASE,
-  LancadaNaTesouraria TEXT COLLATE NOCASE,
-  LocalDeEntregaDosprodutos TEXT COLLATE NOCASE,
-  MaoDeObra TEXT COLLATE NOCASE,
-  Minuto INTEGER,
-  MoradaDoCliente TEXT COLLATE NOCASE,
-  MotivoDaAlteracaoDoEstado TEXT COLLATE NOCASE,
-  MotivoDaIsencao TEXT COLLATE NOCASE,
-  NifDoCliente TEXT COLLATE NOCASE,
-  NomeCliente TEXT COLLATE NOCASE,
-  NomeCompletoDoUtilizador TEXT COLLATE NOCASE,
-  NotificarVencimento DOUBLE,
-  NumeroDePrestacoes TEXT COLLATE NOCASE,
-  OrderReferencesAGT TEXT COLLATE NOCASE,
-  OrigemDoDocumento TEXT COLLATE NOCASE,
-  PrazoEmDias TEXT COLLATE NOCASE,
-  QuatroDigitosDoHash TEXT COLLATE NOCASE,
-  ReferencesAGT TEXT COLLATE NOCASE,
-  Segundo TEXT COLLATE NOCASE,
-  TaxaDeCambio DOUBLE,
-  TaxaJuros DOUBLE,
-  TelefoneDoCliente TEXT COLLATE NOCASE,
-  TipoDeEmissao TEXT COLLATE NOCASE,
-  Username TEXT COLLATE NOCASE,
-  UsernameDoModificador TEXT COLLATE NOCASE,
-  UsuarioMesmo TEXT COLLATE NOCASE,
-  ValorAdiantado DOUBLE,
-  ValorAindaNaoLiquidado DOUBLE,
-  ValorBanco DOUBLE,
-  ValorCaixa DOUBLE,
-  ValorCliente DOUBLE,
-  ValorLiquidoEntregue DOUBLE,
-  ValorRetencaoNaFonte DOUBLE,
-  ValorTributaval DOUBLE,
-  ValorVenda DOUBLE,
-  VendaPadrao TEXT COLLATE NOCASE
-);
-CREATE TABLE tb011VendasServicosProf (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoVendaServico TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
@@ -470,33 +425,121 @@ CREATE TABLE tb011VendasServicosProf (
   CaeNata TEXT COLLATE NOCASE,
   LocalDeEntregaDosprodutos TEXT COLLATE NOCASE,
   EstadoDeRectificacaoPorNC TEXT COLLATE NOCASE,
-  VendaPadrao DOUBLE,
+  VendaPadrao BOOLEAN,
   UsuarioMesmo TEXT COLLATE NOCASE,
   CodigoTipoProjecto TEXT COLLATE NOCASE,
   CodigoProjecto TEXT COLLATE NOCASE,
-  CodigoDaFacturaProFormaMae TEXT COLLATE NOCASE,
-  CodigoDaFacturaProFormaMaeAGT TEXT COLLATE NOCASE,
-  Anulada BOOLEAN,
-  CodigoCaixaIndividual TEXT COLLATE NOCASE,
   CodigoDaPreFactura TEXT COLLATE NOCASE,
   CodigoDaPreFacturaAGT TEXT COLLATE NOCASE,
+  Aux1 TEXT COLLATE NOCASE,
+  Aux2 TEXT COLLATE NOCASE,
+  CodigoCaixaIndividual TEXT COLLATE NOCASE,
+  NotificarVencimento BOOLEAN,
+  ValorRetencaoNaFonte DOUBLE,
+  Anulada BOOLEAN,
+  CodigoDaFacturaProFormaMae TEXT COLLATE NOCASE,
+  CodigoDaFacturaProFormaMaeAGT TEXT COLLATE NOCASE,
+  CodigoVenda TEXT COLLATE NOCASE,
+  ComentarioZona TEXT COLLATE NOCASE,
+  Desconto DOUBLE,
+  Efectivado TEXT COLLATE NOCASE,
+  ValorTributaval DOUBLE
+);
+CREATE TABLE tb011VendasServicosProf (
+  Numeracao INTEGER,
+  CodigoVendaServico TEXT COLLATE NOCASE,
+  CodigoCaixa TEXT COLLATE NOCASE,
+  CodigoCliente TEXT COLLATE NOCASE,
+  NomeCliente TEXT COLLATE NOCASE,
+  ValorVenda DOUBLE,
+  DataRegistoDiario DATETIME,
+  PrazoEmDias INTEGER,
+  Username TEXT COLLATE NOCASE,
+  ValorCliente DOUBLE,
+  ValorCaixa DOUBLE,
+  ValorBanco DOUBLE,
+  DescontoComercial DOUBLE,
+  DescontoFinanceiro DOUBLE,
+  AnoEconomico DOUBLE,
+  ValorLiquidoEntregue DOUBLE,
+  TaxaJuros DOUBLE,
+  NumeroDePrestacoes INTEGER,
+  Confirmada BOOLEAN,
+  CMV TEXT COLLATE NOCASE,
+  ImpostoDeConsumo DOUBLE,
+  Hora INTEGER,
+  Minuto INTEGER,
+  MaoDeObra DOUBLE,
+  CodigoCategoriaServico TEXT COLLATE NOCASE,
+  EstadoDoDocumento TEXT COLLATE NOCASE,
+  ComentarioZona1 TEXT COLLATE NOCASE,
+  ComentarioZona2 TEXT COLLATE NOCASE,
+  ComentarioZona3 TEXT COLLATE NOCASE,
+  ComentarioZona4 TEXT COLLATE NOCASE,
+  LancadaNaTesouraria BOOLEAN,
+  LancadaNaContabilidade BOOLEAN,
+  CodigoEncomenda TEXT COLLATE NOCASE,
+  ValorAdiantado DOUBLE,
+  DataDaUltimaModificacao DATETIME,
+  MotivoDaAlteracaoDoEstado TEXT COLLATE NOCASE,
+  UsernameDoModificador TEXT COLLATE NOCASE,
+  CodigoDeBarrasDaVenda TEXT COLLATE NOCASE,
+  Segundo DOUBLE,
+  TipoDeEmissao TEXT COLLATE NOCASE,
+  ValorAindaNaoLiquidado DOUBLE,
+  NifDoCliente TEXT COLLATE NOCASE,
+  TelefoneDoCliente TEXT COLLATE NOCASE,
+  CodigoDoDocumentoNoSaft TEXT COLLATE NOCASE,
+  NomeCompletoDoUtilizador TEXT COLLATE NOCASE,
+  MotivoDaIsencao TEXT COLLATE NOCASE,
+  QuatroDigitosDoHash TEXT COLLATE NOCASE,
+  DataEnvioDaMercadoria DATETIME,
+  FormasDePagamento TEXT COLLATE NOCASE,
+  DataDaEntrega DATETIME,
+  EnderecoDeCargaXML TEXT COLLATE NOCASE,
+  EnderecoDeDescargaXML TEXT COLLATE NOCASE,
+  MoradaDoCliente TEXT COLLATE NOCASE,
+  OrigemDoDocumento TEXT COLLATE NOCASE,
+  CodigoMoeda TEXT COLLATE NOCASE,
+  TaxaDeCambio DOUBLE,
+  AcordosXML TEXT COLLATE NOCASE,
+  OrderReferencesAGT TEXT COLLATE NOCASE,
+  ReferencesAGT TEXT COLLATE NOCASE,
+  CodigoActividadeEconomicaAGT TEXT COLLATE NOCASE,
+  CaeNata TEXT COLLATE NOCASE,
+  LocalDeEntregaDosprodutos TEXT COLLATE NOCASE,
+  EstadoDeRectificacaoPorNC TEXT COLLATE NOCASE,
+  VendaPadrao BOOLEAN,
+  UsuarioMesmo TEXT COLLATE NOCASE,
+  CodigoTipoProjecto TEXT COLLATE NOCASE,
+  CodigoProjecto TEXT COLLATE NOCASE,
+  CodigoDaPreFactura TEXT COLLATE NOCASE,
+  CodigoDaPreFacturaAGT TEXT COLLATE NOCASE,
+  Aux1 TEXT COLLATE NOCASE,
+  Aux2 TEXT COLLATE NOCASE,
+  CodigoCaixaIndividual TEXT COLLATE NOCASE,
+  NotificarVencimento BOOLEAN,
+  ValorRetencaoNaFonte DOUBLE,
+  Anulada BOOLEAN,
+  CodigoDaFacturaProFormaMae TEXT COLLATE NOCASE,
+  CodigoDaFacturaProFormaMaeAGT TEXT COLLATE NOCASE,
   ComentarioZona TEXT COLLATE NOCASE,
   ValorTributaval DOUBLE
 );
 CREATE TABLE tb01CategoriaClientes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaCliente TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Excluido DOUBLE,
+  Excluido BOOLEAN,
   EhPadrao BOOLEAN
 );
 CREATE TABLE tb01CategoriaFornecedores (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaFornecedor TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Excluido DOUBLE,
+  Excluido BOOLEAN,
   EhPadrao BOOLEAN
 );
 CREATE TABLE tb01Clientes (
@@ -528,15 +571,16 @@ CREATE TABLE tb01Clientes (
   LimiteDeCredito TEXT COLLATE NOCASE,
   CompanyName TEXT COLLATE NOCASE,
   EnderecoPadraoXML TEXT COLLATE NOCASE,
-  NumeroComprasDeProduto DOUBLE,
-  NumeroComprasDeServicos DOUBLE,
+  NumeroComprasDeProduto INTEGER,
+  NumeroComprasDeServicos INTEGER,
   VolumeDeCompras TEXT COLLATE NOCASE,
   DataDaPrimeiraCompra DATETIME,
   DataDaUltimaCompra DATETIME,
   SaldoContacorrente DOUBLE,
   CanalDeNotificacao TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
-  CodigoFornecedor TEXT COLLATE NOCASE
+  CodigoFornecedor TEXT COLLATE NOCASE,
+  TipoDeContabilidade TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01ClientesDividas (
   Numeracao DOUBLE,
@@ -561,8 +605,8 @@ CREATE TABLE tb01EnderecosDeClientes (
   NomeDaRua TEXT COLLATE NOCASE,
   NumeroDaPorta TEXT COLLATE NOCASE,
   CodigoPostal TEXT COLLATE NOCASE,
-  Excluido DOUBLE,
-  Padrao DOUBLE,
+  Excluido BOOLEAN,
+  Padrao BOOLEAN,
   EnderecoXML TEXT COLLATE NOCASE,
   PontoDeReferencia TEXT COLLATE NOCASE
 );
@@ -576,8 +620,8 @@ CREATE TABLE tb01EnderecosDeFornecedores (
   NomeDaRua TEXT COLLATE NOCASE,
   NumeroDaPorta TEXT COLLATE NOCASE,
   CodigoPostal TEXT COLLATE NOCASE,
-  Excluido DOUBLE,
-  Padrao DOUBLE,
+  Excluido BOOLEAN,
+  Padrao BOOLEAN,
   EnderecoXML TEXT COLLATE NOCASE,
   PontoDeReferencia TEXT COLLATE NOCASE
 );
@@ -610,17 +654,20 @@ CREATE TABLE tb01Fornecedores (
   LimiteDeCredito TEXT COLLATE NOCASE,
   CompanyName TEXT COLLATE NOCASE,
   EnderecoPadraoXML TEXT COLLATE NOCASE,
-  NumeroComprasDeProduto DOUBLE,
-  NumeroComprasDeServicos DOUBLE,
+  NumeroComprasDeProduto INTEGER,
+  NumeroComprasDeServicos INTEGER,
   VolumeDeCompras TEXT COLLATE NOCASE,
   DataDaPrimeiraCompra DATETIME,
   DataDaUltimaCompra DATETIME,
   SaldoContacorrente DOUBLE,
   CanalDeNotificacao TEXT COLLATE NOCASE,
-  DataRegisto DATETIME
+  DataRegisto DATETIME,
+  CodigoCategoriaCliente TEXT COLLATE NOCASE,
+  CodigoCliente TEXT COLLATE NOCASE,
+  TipoDeContabilidade TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01MovimentosDoCliente (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoMovimento TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
   TipoEntidade TEXT COLLATE NOCASE,
@@ -639,11 +686,11 @@ CREATE TABLE tb01MovimentosDoCliente (
   ValorDebito DOUBLE,
   ValorCredito DOUBLE,
   SaldoDoMovimento DOUBLE,
-  FoiAnulado DOUBLE,
+  FoiAnulado BOOLEAN,
   MotivoDaAnulacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01RelacionamentosCliente (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoRelacionamento TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
   TipoDeContacto TEXT COLLATE NOCASE,
@@ -652,6 +699,10 @@ CREATE TABLE tb01RelacionamentosCliente (
   DataContacto DATETIME,
   DescricaoDaConversa TEXT COLLATE NOCASE,
   NomeDeUsuario TEXT COLLATE NOCASE
+);
+CREATE TABLE tb02AreasDeFormacao (
+  Codigo TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb02AssinaturaFuncionarios (
   Numeracao INTEGER,
@@ -732,7 +783,7 @@ CREATE TABLE tb02Candidatos (
   Excluido BOOLEAN
 );
 CREATE TABLE tb02CategoriaDeslocacoes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaDeslocacao TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
@@ -740,7 +791,7 @@ CREATE TABLE tb02CategoriaDeslocacoes (
   Excluido BOOLEAN
 );
 CREATE TABLE tb02CategoriaFuncionario (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaFuncionario TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   TempoMinimoExperiencia INTEGER,
@@ -764,17 +815,17 @@ CREATE TABLE tb02CategoriaFuncionario (
   SalarioHoraEscalao DOUBLE
 );
 CREATE TABLE tb02CategoriasDeIntervalo (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaIntervalo TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  TempoMinimo DOUBLE,
-  TempoMaximo DOUBLE,
-  EhDescontavel DOUBLE,
-  Excluido BOOLEAN,
-  EhPadrao BOOLEAN
+  TempoMinimo INTEGER,
+  TempoMaximo INTEGER,
+  EhDescontavel BOOLEAN,
+  Excluido INTEGER,
+  EhPadrao INTEGER
 );
 CREATE TABLE tb02CategoriasDeSubssidio (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaSubssidio TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Impostavel TEXT COLLATE NOCASE,
@@ -794,7 +845,7 @@ CREATE TABLE tb02Departamentos (
   Tempo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb02Deslocacoes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoFuncionario TEXT COLLATE NOCASE,
   CodigoDeslocacao TEXT COLLATE NOCASE,
   DataTrabalho DATETIME,
@@ -806,7 +857,7 @@ CREATE TABLE tb02Deslocacoes (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb02DocumentosRhEmitidos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoDocumentoRH TEXT COLLATE NOCASE,
   CodigoFuncionario TEXT COLLATE NOCASE,
   CodigoTipoDocumentoRH TEXT COLLATE NOCASE,
@@ -819,7 +870,7 @@ CREATE TABLE tb02DocumentosRhEmitidos (
   SubssidioMensalDaFuncao DOUBLE
 );
 CREATE TABLE tb02Ferias (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoFeria TEXT COLLATE NOCASE,
   CodigoFuncionario TEXT COLLATE NOCASE,
   DataInicio DATETIME,
@@ -890,7 +941,7 @@ CREATE TABLE tb02HorasExtras (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb02IntervalosDoFuncionario (
-  AbriuIntervalo TEXT COLLATE NOCASE,
+  AbriuIntervalo BOOLEAN,
   CodigoCategoriaIntervalo TEXT COLLATE NOCASE,
   CodigoFuncionario TEXT COLLATE NOCASE,
   CodigoIntervaloDoFuncionario TEXT COLLATE NOCASE,
@@ -900,12 +951,13 @@ CREATE TABLE tb02IntervalosDoFuncionario (
   DataRegisto DATETIME,
   DescricaoFinal TEXT COLLATE NOCASE,
   DescricaoInicial TEXT COLLATE NOCASE,
-  EhDescontavel TEXT COLLATE NOCASE,
+  EhDescontavel BOOLEAN,
   Excluido BOOLEAN,
-  FechouIntervalo TEXT COLLATE NOCASE,
-  TempoDecorrido TEXT COLLATE NOCASE,
-  TempoMaximo TEXT COLLATE NOCASE,
-  TempoMinimo TEXT COLLATE NOCASE
+  FechouIntervalo BOOLEAN,
+  Numeracao INTEGER,
+  TempoDecorrido INTEGER,
+  TempoMaximo INTEGER,
+  TempoMinimo INTEGER
 );
 CREATE TABLE tb02MembrosDaFolhaSalarial (
   Numeracao DOUBLE,
@@ -958,7 +1010,7 @@ CREATE TABLE tb02PaginaLivroDePontos (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb02ProcessamentoDeSalarios (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoProcessamentoSalarialBruto TEXT COLLATE NOCASE,
   AnoEconomico INTEGER,
   Mes INTEGER,
@@ -971,7 +1023,7 @@ CREATE TABLE tb02ProcessamentoDeSalarios (
   FoiAnulado BOOLEAN
 );
 CREATE TABLE tb02ProcessamentoSalarial (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoProcSalarial TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
   Username TEXT COLLATE NOCASE,
@@ -981,13 +1033,13 @@ CREATE TABLE tb02ProcessamentoSalarial (
   Historico TEXT COLLATE NOCASE,
   ValorTotalProcessado DOUBLE,
   TotalFuncionarios DOUBLE,
-  Confirmado DOUBLE,
+  Confirmado BOOLEAN,
   JaFoiPago DOUBLE,
   Estado TEXT COLLATE NOCASE,
-  Excluido DOUBLE,
+  Excluido BOOLEAN,
   Descricao TEXT COLLATE NOCASE,
-  LancadoNaTesouraria DOUBLE,
-  LancadoNaContabilidade DOUBLE,
+  LancadoNaTesouraria BOOLEAN,
+  LancadoNaContabilidade BOOLEAN,
   TotalCusto DOUBLE,
   TotalINSS DOUBLE,
   TotalIRT DOUBLE,
@@ -1000,7 +1052,7 @@ CREATE TABLE tb02ProcessamentoSalarialBruto (
   Mes DOUBLE
 );
 CREATE TABLE tb02ProcessamentoSalarialPessoal (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoProcessamentoSalarialBruto TEXT COLLATE NOCASE,
   CodigoProcessamentoSalarialPessoal TEXT COLLATE NOCASE,
   CodigoFuncionario TEXT COLLATE NOCASE,
@@ -1016,7 +1068,7 @@ CREATE TABLE tb02Subssidios (
   Observacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb02TabelaDeIRT (
-  CodigoImposto INTEGER,
+  CodigoImposto TEXT COLLATE NOCASE,
   Minimo DOUBLE,
   Maximo DOUBLE,
   ParcelaFixa DOUBLE,
@@ -1033,7 +1085,7 @@ CREATE TABLE tb03CategoriaProdutos (
   CodigoSuperCategoriaProduto TEXT COLLATE NOCASE
 );
 CREATE TABLE tb03ContraVendasMercadoria (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoContraVenda TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
@@ -1058,10 +1110,10 @@ CREATE TABLE tb03ContraVendasMercadoria (
   Hora INTEGER,
   Minuto INTEGER,
   EstadoDoDocumento TEXT COLLATE NOCASE,
-  LancadaNaTesouraria DOUBLE,
-  LancadaNaContabilidade DOUBLE,
+  LancadaNaTesouraria BOOLEAN,
+  LancadaNaContabilidade BOOLEAN,
   CodigoEncomenda TEXT COLLATE NOCASE,
-  ValorAdiantado TEXT COLLATE NOCASE,
+  ValorAdiantado DOUBLE,
   DataDaUltimaModificacao DATETIME,
   MotivoDaAlteracaoDoEstado TEXT COLLATE NOCASE,
   UsernameDoModificador TEXT COLLATE NOCASE,
@@ -1122,16 +1174,16 @@ CREATE TABLE tb03DetalheContraVendaMercadorias (
   TaxaDoDesconto DOUBLE
 );
 CREATE TABLE tb03DetalheEncomendas (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoItemEncomenda TEXT COLLATE NOCASE,
   CodigoEncomenda TEXT COLLATE NOCASE,
   CodigoProduto TEXT COLLATE NOCASE,
   PrecoUnitario DOUBLE,
-  Quantidade DOUBLE,
+  Quantidade INTEGER,
   CMV DOUBLE,
   ImpostoDeConsumo DOUBLE,
   QuantidadeEfectivada DOUBLE,
-  TaxaDoImpostoDeConsumo INTEGER,
+  TaxaDoImpostoDeConsumo DOUBLE,
   DataRegistoDiario DATETIME,
   CodigoCategoriaImposto TEXT COLLATE NOCASE,
   CodigoDoImposto TEXT COLLATE NOCASE,
@@ -1158,7 +1210,7 @@ CREATE TABLE tb03DetalheLoteadoDoItemDeEncomenda (
 CREATE TABLE tb03DetalheLoteadoDoItemDeVenda (
   CodigoItemVenda TEXT COLLATE NOCASE,
   CodigoLote TEXT COLLATE NOCASE,
-  Quantidade DOUBLE,
+  Quantidade INTEGER,
   PrecoCompra DOUBLE,
   CodigoProduto TEXT COLLATE NOCASE
 );
@@ -1174,7 +1226,7 @@ CREATE TABLE tb03DetalheVendaMercadorias (
   Quantidade DOUBLE,
   CMV DOUBLE,
   ImpostoDeConsumo DOUBLE,
-  TaxaDoImpostoDeConsumo INTEGER,
+  TaxaDoImpostoDeConsumo DOUBLE,
   DataRegistoDiario DATETIME,
   DesignacaoDoProduto TEXT COLLATE NOCASE,
   ValorDesconto DOUBLE,
@@ -1199,7 +1251,7 @@ CREATE TABLE tb03DetalheVendaMercadorias (
   UsadoNaNc BOOLEAN
 );
 CREATE TABLE tb03DetalheVendaMercadoriasProf (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoItemVenda TEXT COLLATE NOCASE,
   CodigoVenda TEXT COLLATE NOCASE,
   CodigoProduto TEXT COLLATE NOCASE,
@@ -1207,7 +1259,7 @@ CREATE TABLE tb03DetalheVendaMercadoriasProf (
   Quantidade INTEGER,
   CMV DOUBLE,
   ImpostoDeConsumo DOUBLE,
-  TaxaDoImpostoDeConsumo INTEGER,
+  TaxaDoImpostoDeConsumo DOUBLE,
   DataRegistoDiario DATETIME,
   DesignacaoDoProduto TEXT COLLATE NOCASE,
   ValorDesconto DOUBLE,
@@ -1228,10 +1280,10 @@ CREATE TABLE tb03DetalheVendaMercadoriasProForma (
   NomeDoProduto TEXT COLLATE NOCASE,
   PrecoUnitario DOUBLE,
   Quantidade INTEGER,
-  ImpostoDeConsumo DOUBLE
+  ImpostoDeConsumo INTEGER
 );
 CREATE TABLE tb03Encomendas (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoVenda TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
@@ -1248,7 +1300,7 @@ CREATE TABLE tb03Encomendas (
   DescontoFinanceiro DOUBLE,
   AnoEconomico DOUBLE,
   ValorLiquidoEntregue DOUBLE,
-  TaxaJuros TEXT COLLATE NOCASE,
+  TaxaJuros DOUBLE,
   NumeroDePrestacoes INTEGER,
   Confirmada BOOLEAN,
   CMV TEXT COLLATE NOCASE,
@@ -1308,15 +1360,15 @@ CREATE TABLE tb03Encomendas (
   DataEntregaPrevista DATETIME,
   DataEntregaReal DATETIME,
   Desconto DOUBLE,
-  FoiRectificada TEXT COLLATE NOCASE,
+  FoiRectificada BOOLEAN,
   JaEhVenda BOOLEAN,
   ModalidadedePagamento TEXT COLLATE NOCASE,
   TaxaDeCambio DOUBLE,
   ValorEncomenda DOUBLE,
-  ValorEntregueNoAdiantamento TEXT COLLATE NOCASE
+  ValorEntregueNoAdiantamento DOUBLE
 );
 CREATE TABLE tb03Inventarios (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoInventario TEXT COLLATE NOCASE,
   Descricao TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
@@ -1330,7 +1382,7 @@ CREATE TABLE tb03Inventarios (
   TaxaDeExecussao DOUBLE
 );
 CREATE TABLE tb03LoteHistorico (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoLote TEXT COLLATE NOCASE,
   CodigoOperacao TEXT COLLATE NOCASE,
   ExistenciaAnterior INTEGER,
@@ -1345,7 +1397,7 @@ CREATE TABLE tb03LoteHistorico (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb03LoteHistoricoSUPER (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoLote TEXT COLLATE NOCASE,
   CodigoOperacao TEXT COLLATE NOCASE,
   ExistenciaAnterior DOUBLE,
@@ -1366,8 +1418,8 @@ CREATE TABLE tb03LoteProdutos (
   PrecoCompraUnitario DOUBLE,
   DataExpiracao DATETIME,
   Username TEXT COLLATE NOCASE,
-  QuantidadeInicial DOUBLE,
-  Existencia DOUBLE,
+  QuantidadeInicial INTEGER,
+  Existencia INTEGER,
   Historico TEXT COLLATE NOCASE,
   DataRegistoDiario DATETIME,
   LotePadrao TEXT COLLATE NOCASE,
@@ -1379,14 +1431,14 @@ CREATE TABLE tb03LoteProdutos (
   CustoAdicionalUnitario DOUBLE,
   NumeroDaFactura TEXT COLLATE NOCASE,
   CustosGeraisTotal TEXT COLLATE NOCASE,
-  CustosDeArmazemTotal TEXT COLLATE NOCASE,
+  CustosDeArmazemTotal DOUBLE,
   UsuarioMesmo TEXT COLLATE NOCASE,
   DataRegistoStockDiario DATETIME,
   LetraDoLote TEXT COLLATE NOCASE,
   PrecoCompra DOUBLE
 );
 CREATE TABLE tb03LoteProdutosSUPER (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoLote TEXT COLLATE NOCASE,
   CodigoProduto TEXT COLLATE NOCASE,
   PrecoCompraUnitario TEXT COLLATE NOCASE,
@@ -1405,7 +1457,7 @@ CREATE TABLE tb03LoteProdutosSUPER (
   CustoAdicionalUnitario DOUBLE,
   NumeroDaFactura TEXT COLLATE NOCASE,
   CustosGeraisTotal TEXT COLLATE NOCASE,
-  CustosDeArmazemTotal TEXT COLLATE NOCASE,
+  CustosDeArmazemTotal DOUBLE,
   UsuarioMesmo TEXT COLLATE NOCASE,
   LetraDoLote TEXT COLLATE NOCASE,
   PrecoCompra DOUBLE
@@ -1445,7 +1497,7 @@ CREATE TABLE tb03OutrosCustosDeUmLoteSUPER (
   Comentario TEXT COLLATE NOCASE
 );
 CREATE TABLE tb03Produtos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoMicroCategoriaProduto TEXT COLLATE NOCASE,
   CodigoProduto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -1490,19 +1542,20 @@ CREATE TABLE tb03Produtos (
   CodigoModulo TEXT COLLATE NOCASE,
   CodigoTipoRetencao TEXT COLLATE NOCASE,
   PossuiRetencaoNaFonte BOOLEAN,
-  TaxaRetencaoNaFonte TEXT COLLATE NOCASE,
+  TaxaRetencaoNaFonte DOUBLE,
   NomeRetencaoNaFonte TEXT COLLATE NOCASE,
   CodigoTipoRetencaoAGT TEXT COLLATE NOCASE,
   DescricaoRetencaoAGT TEXT COLLATE NOCASE,
   CodigoCategoriaProduto TEXT COLLATE NOCASE,
   CodigoMaterialDePS TEXT COLLATE NOCASE,
-  CustoUnitarioDeArmazem TEXT COLLATE NOCASE,
-  CustoUnitarioEncargosGerais TEXT COLLATE NOCASE,
+  CodigoPecaMecanica TEXT COLLATE NOCASE,
+  CustoUnitarioDeArmazem DOUBLE,
+  CustoUnitarioEncargosGerais DOUBLE,
   DescontodeAjustes DOUBLE,
   EstoqueVirtual INTEGER
 );
 CREATE TABLE tb03ProdutosDoInventario (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoInventario TEXT COLLATE NOCASE,
   CodigoProduto TEXT COLLATE NOCASE,
   CodigoItemInventario TEXT COLLATE NOCASE,
@@ -1568,7 +1621,7 @@ CREATE TABLE tb03VendasMercadoria (
   CodigoDeBarrasDaVenda TEXT COLLATE NOCASE,
   Segundo DOUBLE,
   TipoDeEmissao TEXT COLLATE NOCASE,
-  ValorAindaNaoLiquidado INTEGER,
+  ValorAindaNaoLiquidado DOUBLE,
   NifDoCliente TEXT COLLATE NOCASE,
   TelefoneDoCliente TEXT COLLATE NOCASE,
   CodigoDoDocumentoNoSaft TEXT COLLATE NOCASE,
@@ -1597,16 +1650,16 @@ CREATE TABLE tb03VendasMercadoria (
   Observaca2 TEXT COLLATE NOCASE,
   CodigoCaixaIndividual TEXT COLLATE NOCASE,
   NotificarVencimento BOOLEAN,
-  ValorRetencaoNaFonte TEXT COLLATE NOCASE,
+  ValorRetencaoNaFonte DOUBLE,
   AgtCodigoRequisicaoNaFE TEXT COLLATE NOCASE,
   AgtEstadoAgtNaFE TEXT COLLATE NOCASE,
   AgtEstadoJalnevanNaFE TEXT COLLATE NOCASE,
   AgtFoiSubmetidoNaFE BOOLEAN,
   AgtNumeroFacturaNaFE TEXT COLLATE NOCASE,
-  Anulada TEXT COLLATE NOCASE,
+  Anulada BOOLEAN,
   CodigoMoeda TEXT COLLATE NOCASE,
   Desconto DOUBLE,
-  FoiRectificada TEXT COLLATE NOCASE,
+  FoiRectificada BOOLEAN,
   GlobalValorDescontoComercial TEXT COLLATE NOCASE,
   GlobalValorDescontoFinanceiro TEXT COLLATE NOCASE,
   GlobalValorImpostoExtra TEXT COLLATE NOCASE,
@@ -1631,7 +1684,7 @@ CREATE TABLE tb03VendasMercadoria (
   TaxaDeCambio DOUBLE
 );
 CREATE TABLE tb03VendasMercadoriaProf (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoVenda TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
@@ -1698,7 +1751,7 @@ CREATE TABLE tb03VendasMercadoriaProf (
   Anulada BOOLEAN,
   CodigoMoeda TEXT COLLATE NOCASE,
   Desconto DOUBLE,
-  FoiRectificada TEXT COLLATE NOCASE,
+  FoiRectificada BOOLEAN,
   TaxaDeCambio DOUBLE
 );
 CREATE TABLE tb03VendasMercadoriaProForma (
@@ -1719,13 +1772,13 @@ CREATE TABLE tb03VendasMercadoriaProForma (
   ValorVenda DOUBLE
 );
 CREATE TABLE tb04CategoriaHospedes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaHospede TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE
 );
 CREATE TABLE tb04CategoriaQuartos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaQuarto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   NumeroCamas INTEGER,
@@ -1755,7 +1808,7 @@ CREATE TABLE tb04Hospedes (
   Estado TEXT COLLATE NOCASE
 );
 CREATE TABLE tb04Quartos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoQuarto TEXT COLLATE NOCASE,
   CodigoCategoriaQuarto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -1782,7 +1835,7 @@ CREATE TABLE tb05Caixas (
   UsernameFechamento TEXT COLLATE NOCASE
 );
 CREATE TABLE tb05CaixasIndividual (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoCaixaIndividual TEXT COLLATE NOCASE,
   DataRegistoDiario DATETIME,
@@ -1817,7 +1870,7 @@ CREATE TABLE tb05Lancamentos (
   DataRegistoDiario DATETIME
 );
 CREATE TABLE tb05Movimentos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoMovimento TEXT COLLATE NOCASE,
   DataRegistoDiario DATETIME,
   Historico TEXT COLLATE NOCASE,
@@ -1827,7 +1880,7 @@ CREATE TABLE tb05Movimentos (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb06CategoriaImobilizados (
-  Numeracao TEXT COLLATE NOCASE,
+  Numeracao INTEGER,
   CodigoCategoriaImobilizado TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Taxa DOUBLE,
@@ -1843,8 +1896,8 @@ CREATE TABLE tb06ImobilizadoEntrada (
   Numeracao INTEGER,
   CodigoFuncionarioRecebe TEXT COLLATE NOCASE,
   CodigoFornecedorNoImobilizadoEntrada TEXT COLLATE NOCASE,
-  UsernameRecebe DOUBLE,
-  CodigoImobilizadoNasEntradas DATETIME,
+  UsernameRecebe TEXT COLLATE NOCASE,
+  CodigoImobilizadoNasEntradas TEXT COLLATE NOCASE,
   CodigoEntradaImobilizado TEXT COLLATE NOCASE,
   DataEntradaImobilizado DATETIME,
   DataHoraEntradaImobilizado DATETIME,
@@ -1870,7 +1923,7 @@ CREATE TABLE tb06Imobilizados (
   Excluido BOOLEAN
 );
 CREATE TABLE tb06ImobilizadoSaida (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoFuncionarioEntrega TEXT COLLATE NOCASE,
   CodigoDepartamentoNasSaidas TEXT COLLATE NOCASE,
   UsernameEntrega TEXT COLLATE NOCASE,
@@ -1879,7 +1932,7 @@ CREATE TABLE tb06ImobilizadoSaida (
   DataSaidaImobilizado DATETIME,
   DataHoraSaidaImobilizado DATETIME,
   EstadoDaSaida TEXT COLLATE NOCASE,
-  Excluido DOUBLE,
+  Excluido BOOLEAN,
   NumeroDeItens DOUBLE,
   CodigoVendaServico TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -1889,7 +1942,7 @@ CREATE TABLE tb06ImobilizadoSaida (
   VendaPadrao BOOLEAN
 );
 CREATE TABLE tb06ImobilizadoSaidaDetalhes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoSaidaImobilizadoNasSaidas TEXT COLLATE NOCASE,
   CodigoDepartamentoNasSaidas TEXT COLLATE NOCASE,
   UsernameEntrega TEXT COLLATE NOCASE,
@@ -1904,7 +1957,7 @@ CREATE TABLE tb06Manutencao (
   CodigoManutencao TEXT COLLATE NOCASE,
   DataManutencao DATETIME,
   IntervaloDeManutencao INTEGER,
-  DataProximaManutencao TEXT COLLATE NOCASE,
+  DataProximaManutencao DATETIME,
   CodigoFuncionarioTecnico TEXT COLLATE NOCASE,
   CodigoJalnevanExterno TEXT COLLATE NOCASE,
   TipoDeManutencao TEXT COLLATE NOCASE,
@@ -1950,7 +2003,7 @@ CREATE TABLE tb08CategoriaKilapiConcebido (
   CodigoCategoria TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Excluido BOOLEAN,
-  EhPadrao TEXT COLLATE NOCASE
+  EhPadrao BOOLEAN
 );
 CREATE TABLE tb08DetalhesGrupoGasto (
   CodigoGrupoDeGasto TEXT COLLATE NOCASE,
@@ -1963,7 +2016,7 @@ CREATE TABLE tb08DetalhesGrupoGasto (
   Actividade TEXT COLLATE NOCASE
 );
 CREATE TABLE tb08Gastos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoGasto TEXT COLLATE NOCASE,
   CodigoFornecedor TEXT COLLATE NOCASE,
   NumeroFactura TEXT COLLATE NOCASE,
@@ -1976,7 +2029,7 @@ CREATE TABLE tb08Gastos (
   CodigoCategoriaGasto TEXT COLLATE NOCASE,
   Operacao TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
-  LancadoManualmente DOUBLE,
+  LancadoManualmente BOOLEAN,
   Excluido BOOLEAN,
   UsuarioMesmo TEXT COLLATE NOCASE,
   Mes DOUBLE,
@@ -1988,7 +2041,7 @@ CREATE TABLE tb08Gastos (
   CodigoOrcamento TEXT COLLATE NOCASE
 );
 CREATE TABLE tb08GrupoDeGastos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoGrupoDeGasto TEXT COLLATE NOCASE,
   ValorTotal DOUBLE,
   NumeroDeOperacoes INTEGER,
@@ -1998,13 +2051,13 @@ CREATE TABLE tb08GrupoDeGastos (
   EstaLancadoNaTesouraria BOOLEAN,
   EstaLancadoNaContabilidade BOOLEAN,
   DataRegistoDiario DATETIME,
-  ValorCaixa INTEGER,
-  ValorBanco INTEGER,
-  ValorCliente INTEGER,
+  ValorCaixa DOUBLE,
+  ValorBanco DOUBLE,
+  ValorCliente DOUBLE,
   CodigoCaixaIndividual TEXT COLLATE NOCASE
 );
 CREATE TABLE tb08KilapiDado (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   AnoEconomico DOUBLE,
   CodigoKilapiDado TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
@@ -2028,7 +2081,7 @@ CREATE TABLE tb08KilapiDado (
   MotivoDaAnulacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb08KilapiDadoPgmto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoKilapiDadoPgmto TEXT COLLATE NOCASE,
   CodigoKilapiDado TEXT COLLATE NOCASE,
   CodigoCaeNata TEXT COLLATE NOCASE,
@@ -2047,7 +2100,7 @@ CREATE TABLE tb08KilapiDadoPgmto (
   MotivoDaAnulacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb08KilapiRecebido (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   AnoEconomico DOUBLE,
   CodigoKilapiRecebido TEXT COLLATE NOCASE,
   CodigoCategoria TEXT COLLATE NOCASE,
@@ -2076,7 +2129,7 @@ CREATE TABLE tb08KilapiRecebidoPgmto (
   CodigoFornecedor TEXT COLLATE NOCASE,
   DescontoDaPrestacao DOUBLE,
   DataRegistoDiario DATETIME,
-  UsernameRecebe DATETIME,
+  UsernameRecebe TEXT COLLATE NOCASE,
   CodigoVendaOuPS TEXT COLLATE NOCASE,
   CodigoDocumentoAGT TEXT COLLATE NOCASE,
   NumeroDaPrestacao TEXT COLLATE NOCASE,
@@ -2085,7 +2138,7 @@ CREATE TABLE tb08KilapiRecebidoPgmto (
   ValorDaPrestacao DOUBLE
 );
 CREATE TABLE tb08orcamentosMensais (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoOrcamento TEXT COLLATE NOCASE,
   AnoFiscal DOUBLE,
   CodigoMes DOUBLE,
@@ -2120,7 +2173,7 @@ CREATE TABLE tb08OrdensDeSaque (
   Executada BOOLEAN,
   FinalidadeDoSque TEXT COLLATE NOCASE,
   IbanDaEntidade TEXT COLLATE NOCASE,
-  LancadoNaContabilidade TEXT COLLATE NOCASE,
+  LancadoNaContabilidade BOOLEAN,
   LancadoNaTesouraria BOOLEAN,
   ListaDeDestinatariosXML TEXT COLLATE NOCASE,
   NomeEntidade TEXT COLLATE NOCASE,
@@ -2134,7 +2187,7 @@ CREATE TABLE tb08OrdensDeSaque (
   ValordoSaque TEXT COLLATE NOCASE
 );
 CREATE TABLE tb08PreGastos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoGasto TEXT COLLATE NOCASE,
   CodigoFornecedor TEXT COLLATE NOCASE,
   NumeroFactura TEXT COLLATE NOCASE,
@@ -2155,7 +2208,7 @@ CREATE TABLE tb08PreGastos (
   SaqueAutorizado BOOLEAN
 );
 CREATE TABLE tb08RubricasDoOrcamento (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoRubricaOrcamento TEXT COLLATE NOCASE,
   CodigoCategoriaGasto TEXT COLLATE NOCASE,
   NomeCategoriaGasto TEXT COLLATE NOCASE,
@@ -2168,7 +2221,7 @@ CREATE TABLE tb08RubricasDoOrcamento (
   ValorPrevisto DOUBLE,
   ValorRealizado DOUBLE,
   SaldoDaRubrica DOUBLE,
-  Excluido DOUBLE,
+  Excluido BOOLEAN,
   CodigoDaContaPGC TEXT COLLATE NOCASE,
   Natureza TEXT COLLATE NOCASE,
   NomeDaClasse TEXT COLLATE NOCASE,
@@ -2179,7 +2232,7 @@ CREATE TABLE tb08RubricasDoOrcamento (
   SaqueAutorizado BOOLEAN
 );
 CREATE TABLE tb09Agencias (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoMunicipio TEXT COLLATE NOCASE,
   CodigoAgencia TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -2190,7 +2243,7 @@ CREATE TABLE tb09Agencias (
   Excluido BOOLEAN
 );
 CREATE TABLE tb09Assentos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoAutocarro TEXT COLLATE NOCASE,
   CodigoAssento TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -2201,7 +2254,7 @@ CREATE TABLE tb09Assentos (
   Excluido BOOLEAN
 );
 CREATE TABLE tb09AssentosDaViagem (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoAutocarro TEXT COLLATE NOCASE,
   CodigoAssento TEXT COLLATE NOCASE,
   CodigoViagem TEXT COLLATE NOCASE,
@@ -2213,15 +2266,15 @@ CREATE TABLE tb09AssentosDaViagem (
   CodigoCliente TEXT COLLATE NOCASE,
   CodigoVendaSige TEXT COLLATE NOCASE,
   CodigoVendaAGT TEXT COLLATE NOCASE,
-  EhParaDeficientes DOUBLE,
-  EstaComCrianca DOUBLE,
-  EstaComBagagem DOUBLE,
+  EhParaDeficientes BOOLEAN,
+  EstaComCrianca BOOLEAN,
+  EstaComBagagem BOOLEAN,
   Designacao TEXT COLLATE NOCASE,
   Estado TEXT COLLATE NOCASE,
   NumeroDeAssentos TEXT COLLATE NOCASE
 );
 CREATE TABLE tb09Autocarros (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaAutocarro TEXT COLLATE NOCASE,
   CodigoAutocarro TEXT COLLATE NOCASE,
   CodigoDeBarras TEXT COLLATE NOCASE,
@@ -2233,7 +2286,7 @@ CREATE TABLE tb09Autocarros (
   Excluido BOOLEAN
 );
 CREATE TABLE tb09CategoriaAutocarros (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaAutocarro TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   TipoDeTransporte TEXT COLLATE NOCASE,
@@ -2245,7 +2298,7 @@ CREATE TABLE tb09Classes (
   Designacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb09Contas (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   Classe INTEGER,
   Conta INTEGER,
   Designacao TEXT COLLATE NOCASE,
@@ -2256,7 +2309,7 @@ CREATE TABLE tb09Contas (
   SubGrupoPatrimonial TEXT COLLATE NOCASE
 );
 CREATE TABLE tb09DetalhesDaViagem (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoViagem TEXT COLLATE NOCASE,
   CodigoVendaServico TEXT COLLATE NOCASE,
   CodigoDetalheViagem TEXT COLLATE NOCASE,
@@ -2290,14 +2343,14 @@ CREATE TABLE tb09SubcontasFilho (
   OrdemDePesquisa INTEGER
 );
 CREATE TABLE tb09SubcontasNeto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   SubcontaFilho TEXT COLLATE NOCASE,
   SubcontaNeto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Natureza TEXT COLLATE NOCASE
 );
 CREATE TABLE tb09SubcontasPai (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   Conta INTEGER,
   SubcontaPai TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -2346,13 +2399,13 @@ CREATE TABLE tb100DocumentosElectronicos (
   DataRegistoDiario DATETIME,
   DataHoraDaVenda DATETIME,
   EstadoDoDocumento TEXT COLLATE NOCASE,
-  DataDaUltimaModificacaoAGT TEXT COLLATE NOCASE,
+  DataDaUltimaModificacaoAGT DATETIME,
   MotivoDaAlteracaoDoEstado TEXT COLLATE NOCASE,
   UsernameUltimoModificador TEXT COLLATE NOCASE,
   UsernameEmissorDaFactura TEXT COLLATE NOCASE,
   AssinaturaDigital TEXT COLLATE NOCASE,
   VersaoDaChave TEXT COLLATE NOCASE,
-  DataDaAssinaturaDigital TEXT COLLATE NOCASE,
+  DataDaAssinaturaDigital DATETIME,
   CodigoCliente TEXT COLLATE NOCASE,
   EnderecoDeCaragaXML TEXT COLLATE NOCASE,
   EnderecoDeDescargaXML TEXT COLLATE NOCASE,
@@ -2383,7 +2436,7 @@ CREATE TABLE tb100DocumentosElectronicos (
   UsuarioModificadorMesmo TEXT COLLATE NOCASE,
   UsuarioMesmo TEXT COLLATE NOCASE,
   DocumentoJSON TEXT COLLATE NOCASE,
-  FoiReportadoNaFE DOUBLE,
+  FoiReportadoNaFE BOOLEAN,
   CodigoDocumentoNaFE TEXT COLLATE NOCASE,
   EstadoDoDocumentoNaFE TEXT COLLATE NOCASE,
   CodigoDocumento TEXT COLLATE NOCASE
@@ -2435,7 +2488,7 @@ CREATE TABLE tb100DocumentosSaft (
   CodigoDaSerie TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100FicheiroDeAuditoriaFiscal (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoSaft TEXT COLLATE NOCASE,
   DataRegistoDiario DATETIME,
   DataHoraRegistoDiario DATETIME,
@@ -2499,7 +2552,7 @@ CREATE TABLE tb100MotivosDeIsencao (
   Activo BOOLEAN
 );
 CREATE TABLE tb100NotaDeCredito (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoNotaCredito TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoCaeNata TEXT COLLATE NOCASE,
@@ -2511,7 +2564,7 @@ CREATE TABLE tb100NotaDeCredito (
   AnoFiscal DOUBLE
 );
 CREATE TABLE tb100NotaDeDebito (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoNotaDebito TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoCaeNata TEXT COLLATE NOCASE,
@@ -2524,13 +2577,13 @@ CREATE TABLE tb100NotaDeDebito (
   IdDocumento TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100NotasDeCobranca (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoNotaCobranca TEXT COLLATE NOCASE,
   CodigoNotaCobrancaAGT TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoTipoDocumento TEXT COLLATE NOCASE,
-  ValorDaNota TEXT COLLATE NOCASE,
-  DescontoFinanceiro TEXT COLLATE NOCASE,
+  ValorDaNota DOUBLE,
+  DescontoFinanceiro DOUBLE,
   DataRegistoDiario DATETIME,
   Username TEXT COLLATE NOCASE,
   AnoFiscal DOUBLE,
@@ -2549,7 +2602,7 @@ CREATE TABLE tb100NotasDeCobranca (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100NotasDeCobrancaDetalhes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoNotaCobrancaDetalhe TEXT COLLATE NOCASE,
   CodigoNotaCobranca TEXT COLLATE NOCASE,
   CodigoCaeNata TEXT COLLATE NOCASE,
@@ -2558,7 +2611,7 @@ CREATE TABLE tb100NotasDeCobrancaDetalhes (
   ValorDaDivida TEXT COLLATE NOCASE,
   DataRegistoDiario DATETIME,
   CodigoDaVendaOuPS TEXT COLLATE NOCASE,
-  DescontoFinanceiro INTEGER
+  DescontoFinanceiro DOUBLE
 );
 CREATE TABLE tb100Payments (
   Numeracao INTEGER,
@@ -2587,15 +2640,15 @@ CREATE TABLE tb100Payments (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100RecibosDePagamento (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCliente TEXT COLLATE NOCASE,
   CodigoRecibo TEXT COLLATE NOCASE,
   CodigoCaixa TEXT COLLATE NOCASE,
   CodigoTipoDocumento TEXT COLLATE NOCASE,
-  ValorRecibo TEXT COLLATE NOCASE,
+  ValorRecibo DOUBLE,
   ValorCaixa DOUBLE,
   ValorBanco DOUBLE,
-  ValorCliente INTEGER,
+  ValorCliente DOUBLE,
   DescontoFinanceiro DOUBLE,
   DataRegistoDiario DATETIME,
   Username TEXT COLLATE NOCASE,
@@ -2617,13 +2670,13 @@ CREATE TABLE tb100RecibosDePagamento (
   TelefoneCliente TEXT COLLATE NOCASE,
   UsuarioMesmo TEXT COLLATE NOCASE,
   CodigoCaixaIndividual TEXT COLLATE NOCASE,
-  ValorRetencaoNaFonte TEXT COLLATE NOCASE,
+  ValorRetencaoNaFonte DOUBLE,
   CodigoMoeda TEXT COLLATE NOCASE,
   DescontoComercial DOUBLE,
   TaxaDeCambio DOUBLE
 );
 CREATE TABLE tb100RecibosDePagamentoDetalhes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoReciboDetalhe TEXT COLLATE NOCASE,
   CodigoRecibo TEXT COLLATE NOCASE,
   CodigoCaeNata TEXT COLLATE NOCASE,
@@ -2655,7 +2708,7 @@ CREATE TABLE tb100RegimesDeImposto (
   NomeDoRegime TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100SerieDeDocumentos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoSerie TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
   Excluido BOOLEAN,
@@ -2669,7 +2722,7 @@ CREATE TABLE tb100SerieDeDocumentos (
   EhPadrao BOOLEAN
 );
 CREATE TABLE tb100TiposDocAGT (
-  Numeracao TEXT COLLATE NOCASE,
+  Numeracao INTEGER,
   CodigoTipoDocumento TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE,
@@ -2727,12 +2780,12 @@ CREATE TABLE tb100WorkingDocuments (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb12Bancos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoDoBanco TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Abreviatura TEXT COLLATE NOCASE,
   Excluido BOOLEAN,
-  EhPadrao DOUBLE
+  EhPadrao BOOLEAN
 );
 CREATE TABLE tb12ContasBancarias (
   Numeracao INTEGER,
@@ -2744,7 +2797,7 @@ CREATE TABLE tb12ContasBancarias (
   Excluido BOOLEAN
 );
 CREATE TABLE tb13KilapiDado (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   AnoEconomico DOUBLE,
   CodigoKilapiDado TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
@@ -2762,7 +2815,7 @@ CREATE TABLE tb13KilapiDado (
   NomeDoCliente TEXT COLLATE NOCASE
 );
 CREATE TABLE tb13KilapiRecebido (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   AnoEconomico DOUBLE,
   CodigoKilapiRecebido TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
@@ -2778,7 +2831,7 @@ CREATE TABLE tb13KilapiRecebido (
   Codigocategoria TEXT COLLATE NOCASE
 );
 CREATE TABLE tb13PrestacoesPorPagar (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoPrestacao TEXT COLLATE NOCASE,
   CodigoKilapiRecebido TEXT COLLATE NOCASE,
   CodigoFornecedor TEXT COLLATE NOCASE,
@@ -2792,11 +2845,15 @@ CREATE TABLE tb13PrestacoesPorPagar (
   UsernameRecebe TEXT COLLATE NOCASE
 );
 CREATE TABLE tb14CategoriaProjecto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaProjecto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
   Excluido BOOLEAN
+);
+CREATE TABLE tb14Estados (
+  Codigo TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb14MateriaPrima (
   Numeracao INTEGER,
@@ -2807,7 +2864,7 @@ CREATE TABLE tb14MateriaPrima (
   SubContaFilho TEXT COLLATE NOCASE
 );
 CREATE TABLE tb14ProJectosDeCC (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaProjecto TEXT COLLATE NOCASE,
   CodigoProjecto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -2835,7 +2892,7 @@ CREATE TABLE tb14ProJectosDeCC (
   PrecoEstatico DOUBLE
 );
 CREATE TABLE tb17CategoriaQuartos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaQuarto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   DescricaoParaLegenda TEXT COLLATE NOCASE,
@@ -2843,7 +2900,7 @@ CREATE TABLE tb17CategoriaQuartos (
   Excluido BOOLEAN
 );
 CREATE TABLE tb17ComprasDohospede (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoOcupacaoQuarto TEXT COLLATE NOCASE,
   CodigoCompraDoHospede TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
@@ -2878,7 +2935,7 @@ CREATE TABLE tb17OcupacoesDeQuarto (
   TempoEmHoras TEXT COLLATE NOCASE
 );
 CREATE TABLE tb17Quartos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaQuarto TEXT COLLATE NOCASE,
   CodigoQuarto TEXT COLLATE NOCASE,
   CodigoDeBarras TEXT COLLATE NOCASE,
@@ -2895,7 +2952,7 @@ CREATE TABLE tb17Quartos (
   NumeroDeAssentos TEXT COLLATE NOCASE
 );
 CREATE TABLE tb17Reservas (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoQuarto TEXT COLLATE NOCASE,
   CodigoServicoDoQuarto TEXT COLLATE NOCASE,
   CodigoReserva TEXT COLLATE NOCASE,
@@ -2919,7 +2976,7 @@ CREATE TABLE tb17Reservas (
   NumeroDeAssentos TEXT COLLATE NOCASE
 );
 CREATE TABLE tb17ServicosDoQuarto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaQuarto TEXT COLLATE NOCASE,
   CodigoServico TEXT COLLATE NOCASE,
   CodigoServicoDoQuarto TEXT COLLATE NOCASE,
@@ -2934,7 +2991,7 @@ CREATE TABLE tb17ServicosDoQuarto (
   NumeroDeAssentos TEXT COLLATE NOCASE
 );
 CREATE TABLE tb18Fabricas (
-  Numeracao TEXT COLLATE NOCASE,
+  Numeracao INTEGER,
   CodigoFabrica TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Conta INTEGER,
@@ -2943,7 +3000,7 @@ CREATE TABLE tb18Fabricas (
   CodigoProduto TEXT COLLATE NOCASE
 );
 CREATE TABLE tb18GastosDeMatPriDoPacote (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoDetalhePacote TEXT COLLATE NOCASE,
   CodigoPacote TEXT COLLATE NOCASE,
   CodigoMateriaPrima TEXT COLLATE NOCASE,
@@ -2951,7 +3008,7 @@ CREATE TABLE tb18GastosDeMatPriDoPacote (
   Quantidade INTEGER
 );
 CREATE TABLE tb18LoteMateriaPrima (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoLoteMatPri TEXT COLLATE NOCASE,
   CodigoMateriaPrima TEXT COLLATE NOCASE,
   PrecoCompra DOUBLE,
@@ -2964,7 +3021,7 @@ CREATE TABLE tb18LoteMateriaPrima (
   Designacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb18ModDoPacote (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoModDoPacote TEXT COLLATE NOCASE,
   CodigoFuncionario TEXT COLLATE NOCASE,
   CodigoPacote TEXT COLLATE NOCASE,
@@ -2973,7 +3030,7 @@ CREATE TABLE tb18ModDoPacote (
   CodigoMovimento TEXT COLLATE NOCASE
 );
 CREATE TABLE tb18Pacotes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoPacote TEXT COLLATE NOCASE,
   CodigoFabrica TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -2983,7 +3040,7 @@ CREATE TABLE tb18Pacotes (
   Estado TEXT COLLATE NOCASE
 );
 CREATE TABLE tb18ServicosDeTerceirosDoPacote (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoGastoDoPacote TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   CodigoPacote TEXT COLLATE NOCASE,
@@ -3003,7 +3060,7 @@ CREATE TABLE tbConfResets (
   Designacao TEXT COLLATE NOCASE,
   Excluido BOOLEAN,
   Numeracao TEXT COLLATE NOCASE,
-  Padrao TEXT COLLATE NOCASE,
+  Padrao BOOLEAN,
   Padronizavel TEXT COLLATE NOCASE,
   PrimaryKeyName TEXT COLLATE NOCASE,
   TableName TEXT COLLATE NOCASE
@@ -3081,18 +3138,216 @@ CREATE TABLE Usuarios (
   D03 BOOLEAN,
   Username TEXT COLLATE NOCASE
 );
-CREATE TABLE Win32_BaseBoard (
-  SerialNumber TEXT COLLATE NOCASE
-);
-CREATE TABLE Win32_BIOS (
-  SerialNumber TEXT COLLATE NOCASE
-);
-CREATE TABLE Win32_ComputerSystemProduct (
-  UUID TEXT COLLATE NOCASE
-);
-CREATE TABLE Win32_PhysicalMedia (
-  SerialNumber TEXT COLLATE NOCASE
-);
-CREATE TABLE Win32_Processor (
-  ProcessorId TEXT COLLATE NOCASE
-);
+
+-- First-run rows: what the start path and the jobs read before a user can enter it.
+-- The administrator the code's installer keeps and resets (Instalacao0.ESVAZIAR_TABELAS_PADRAO).
+INSERT INTO Tb00Utilizadores (CodigoTipoUtilizador, NomeDeUsuario, PalavraPasse, NomeCompleto, Genero, Conectado, Estado, LastLoginDate, TentativasRestantes, NextUpDateDate, CaminhoDaFoto, TelefoneDoUsuario)
+  VALUES ('', 'admin', 'admin', 'Admin', 'M', 0, '', strftime('%Y-%m-%d 00:00:00', 'now'), 0, strftime('%Y-%m-%d 00:00:00', 'now'), '', '000000000');
+-- The modules (the package codes the menus ask for), as the installer leaves them: Serial 'Demo'.
+-- No licence serial is made.
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'A', 'A', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'B', 'B', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'C', 'C', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'D', 'D', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'E', 'E', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+-- The economic year the installer adds back (AnoEconomico.ADICIONAR23(Now.Year)).
+INSERT INTO tb00AnoEconomico (AnoEconomico, Designacao, Padrao, Excluido) VALUES (CAST(strftime('%Y', 'now') AS INTEGER), strftime('%Y', 'now'), 1, 0);
+-- The one company row the start reads (Parametros: LogotipoExclido) and the installer blanks (ZERRAR_VARIAVEIS).
+INSERT INTO tb00ParametrosEmpresa (Designacao, Contribuinte, Sede, Tipo, Tamanho, Gerente, Endereco, Email, Site, Telefone1, Telefone2, CapitalSocial, Provincia, LogotipoExclido, Actividade, ComentarioRodapeDaFactura, EnderecoDoFacebook, NumeroINSS) VALUES ('', '', '', '', '', '', '', '', '', '', '', '', '', 0, '', '', '', '');
+-- Every preference the code reads or writes by name; the installer's values where it sets one, else empty / 0 / False.
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('GERAL_TempoDeVencimentoDaFactura', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('GERAL_TempoDeVencimentoDaProforma', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('JALNEVAN_AnoDeValidacao', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('LimiteDeTentativasDeLogin', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('MarketingIntervaloDeContactoAoCliente', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_HoraEntrada', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_HoraSaida', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_IdadeMaxima', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_IdadeMinima', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_MinutoEntrada', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_MinutoSaida', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('User_DaysToBackUp', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('User_DaysToUpdatePassword', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDAS_AlertaDeVencimento', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NiveisDeCategorias', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaEncomenda', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaFactura', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaNcNd', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaNotaCobranca', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaProforma', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDoRecibo', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_QtdProdNoMenu', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_QtdVendaNoMenu', 0);
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('AGT_NifConsumidorFinalFactura', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('AGT_NifConsumidorFinalSaft', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('BK_LocalSecundarioDeCopias', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('BiosID', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('CpuID', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Geral_AR', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Geral_RC', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Geral_RE', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_FR', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_FT', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_GR', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_NG', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_PP', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FR', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FT', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_GR', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_NC', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_ND', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_NE', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_NG', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_PP', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_VD', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_ApelidoDaMoeda', 'AOA', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_CAE', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_CodigoDaMoeda', 'AOA', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_CodigoDoPais', 'AO', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_CodigoPostal', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_DesignacaoComercial', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_EmailLocal', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_EmailLocalPorta', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_EmailLocalSenha', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_EmailLocalServer', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_EnderecoDetalhado', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_FormaPgmtoPadrao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_IdentificacaoDoEstabelecimento', 'Geral', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_NomeDaCidade', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_NomeDaMoeda', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_NomeDaRua', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_NumeroDaPorta', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_NumeroFax', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_RegimeDoIVA', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_RegistoComercial', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_SistemaContabilistico', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_TelefoneDaEmpresa3', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('GERAL_ModoDeUsoDoJALNEVAN', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('GERAL_ObsDeFacturaProforma', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('HdID', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_Email', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_EnderecoEp', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_InfoRodapeAGT', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_InfoRodapeSIGE', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_Lema', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_ModuloStartup', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_Nif', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_NomeApp', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_NomeEmpresaProdutora', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_NumCertificado', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_Tel', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_TituloMsgBoxPadrao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_TituloMsgBoxValidacao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_Versao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_VersaoDaChave', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('MotherBoardID', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NomeDaProformaDePS', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_AreaActuacao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_PrefixoFacturaNormal', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_PrefixoFacturaProforma', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PcNameID', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('RH_TipoDeCalaculoSalarial', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('RhModeloFolhaSalarial', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFactura', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFacturaEncomenda', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFacturaPS', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFacturaRecibo', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFacturaReciboPS', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoNC', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoND', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoPP', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoPPPS', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoRC', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoRE', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TemaModeloDoPainelDeControlo', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('UUID', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_FacturaOrientacao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_LadoDoPaineldaTela', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_MetCusteioPadrao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_ModeloFacturaENCO', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_PrefixoFacturaNormal', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_SimplicidadeDoMenu', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_TipoDeBarCode', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_TipoDeTela', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_TipoDeTelaDoProduto', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('MacEdress', 'Vazio', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NomePaisPadrao', 'Angola', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('ClientePrivFE', 'Vazio', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('ClientePubFE', 'Vazio', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('EpNossaMissao', '', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('EpNossaVisao', '', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('GERAL_NotaDeGarantiaGeral', '', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('GERAL_NotaDeRodapeNaFactura1', 'Obrigado, Pela Preferência. Volte sempres', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('JALNEVAN_InfoBancaria', '', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('MinhaFE', 'Vazio', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('NossaFE', 'Vazio', '');
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('AGT_UsarSerieIntegrada', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('AGT_UsarSerieManual', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('AddDescricaoAoAddServicoNoCexto', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('AderiuNaFE', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('B1_UsarEscalao', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('B2_TributarSubssidioFuncao', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('B3_InssEhColectavel', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('C1_TodaVendaTemLancamento', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('CTBL_ODescontoAlteraImpIndustrial', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('ENCO_PermitirDescontoFinal', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('ENCO_PermitirDescontoInicial', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('EnderecoMacFoiRegistado', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('GERAL_EmpresaJaFoiConfigurada', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('GERAL_ImporLimCredito', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('GRL_GerirTrocoNaTelaDeVenda', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('GRL_MostrarLogoFacturaPequena', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('GRL_SistemaMultiplosCaixas', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('GRL_TesourariarContaBanco', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('Geral_NotificacoesDeRH', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('Geral_NotificacoesDeVenda', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('Geral_NotificacoesGerais', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('IgualarNifCompradorAoConsumidorFinal', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('JALNEVAN_WeAreTesting', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('MultiprocessamentoSalarialNoMes', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('OCaixaPodeFazerDescCom', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_CadaServicoTemPrecoEstatico', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_MostrarValorEmDolar', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_TodasSeraoLancadaNaContabilidade', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_TodasSeraoLancadaNaTesouraria', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PodeCambiarModeloDaFacturaEmRealTime', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('RH_ControlarHorasNasPresencas', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('RH_HoraExtraAutomatica', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('RH_QualquerAssinanteRubricaLivro', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('RPG_ajustarTabelasAoEcra', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('RigorNaExecucaoDoOrcamento', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('ShowMotivoIsencaoCode', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('TSR_DetalharAntesDeLancarVenda', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('TSR_NotificarAntesDeLancarVenda', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('TSR_NotificarAposLancamentoNaTesouraria', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_MostrarComentarioDeProduto', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_PrevisualizarFactura', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_PrevisualizarFacturinha', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_TodasEncoSeraoLancadaNaTesouraria', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_TodasSeraoLancadaNaTesouraria', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_TodoPagamentoSeraLancadoNaTesouraria', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_UsarCodigoManual', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_UsarLeitorDeBarras', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_UsarLimiteMaximo', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('VENDA_UsarLimiteMinimo', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A1_ImpostoDeSelo', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A2_ImpostoIndustrial', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A4_TaxaDeLucro', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A5_INSS', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A7_CambioDoDolar', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('A8_INSSEnpregador', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('LimiteDeCreditoDaEP', 0);
+INSERT INTO tb00PreferenciasGerais (Nome, Valor) VALUES ('TaxaRetencaoNaFonte', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_MostrarValorPorExtenso', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_UsarBarCode', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_UsarModoSimplificado', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('WeAreSafting', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('PS_NumeroDeCopias', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_AlertaVencimentoProduto', 0);
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('QuebraPrivadaPEM', '', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('QuebraPrivadaXML', '', '');
+INSERT INTO tbConfVariaveisStringRich (Nome, Valor, Grupo) VALUES ('QuebraPublicaXML', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NomeProvinciaPadrao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_FacturaOrientacao', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_ModeloDaFactura', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_TamanhoDaFactura', '', '');
