@@ -63,7 +63,7 @@ Public Class F02RelatorioMapaDeRecibos
     End Sub
     Private Sub F_RelatorioVendasIndividual_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Only visibility depends on test mode; the labels are filled and read either way.
-        rodape.Visible = SIGE_Estamos_em_teste
+        rodape.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         ' Must run before the load below: the footer labels start as "Vazio", which CDate cannot
         ' parse.
         INICIALIZAR_E_PREPARAR_AS_DATAS()

@@ -80,7 +80,7 @@ Public Class FolhaDeSalarioDemostracaoRELATORIO01
         Dim CALC As New CalculoSalarial(dalbenia.String_de_Conexao)
         ' This call takes month before year, while the allowance listing takes year before month;
         ' keep the argument orders as they are.
-        CALC = _CSS.CRIAR_UM_CALCULO_SALARIAL1(Codigo_Funcionario50, Mes50, Ano50, DE_ESTADO.B1_Colectar_INSS, DE_ESTADO.A10_TipoCalculoSalarial)
+        CALC = _CSS.CRIAR_UM_CALCULO_SALARIAL1(Codigo_Funcionario50, Mes50, Ano50, NÓS_GOSTAMOS.DE_ESTADO.B1_Colectar_INSS, NÓS_GOSTAMOS.DE_ESTADO.A10_TipoCalculoSalarial)
 
 
         ' Dashes and zeros are what the report shows for the allowance columns when the
@@ -133,7 +133,7 @@ Public Class FolhaDeSalarioDemostracaoRELATORIO01
         DIAA01 = Numeros.CONVERTER_NUMERO_INTEIRO_EM_STRING_E_DEFINIR_O_COMPRIMENTO(Hoje03.Day, 2)
         ' The signature date comes from the current clock, not from the report's year and month.
         _FolhaSalarioDemo.DATA_ASSINATURA = UCase(NÓS_SOMOS.City) & ", AOS " & DIAA01 & " DE " & Soldevan.BUSCAR_NOME_APARTIR_DO_NUMERO(CInt(Now.Month)) & " DE " & CStr(Now.Year)
-        _FolhaSalarioDemo.RodapePublicidadeJALNEVAN = DE_PROGRAMADOR.SIGE_InfoRodapeSIGE
+        _FolhaSalarioDemo.RodapePublicidadeJALNEVAN = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_InfoRodapeSIGE
         Dim SDG As New SubssidioDetalhado(dalbenia.String_de_Conexao)
         Dim cpunt01 As Integer = 0
         ' Rows are numbered from 1 in the order the listing returns them.
@@ -181,7 +181,7 @@ Public Class FolhaDeSalarioDemostracaoRELATORIO01
 
             ' The footer is read again here instead of copied from the template; both read the
             ' same member.
-            _FolhaSalarioDemo0.RodapePublicidadeJALNEVAN = DE_PROGRAMADOR.SIGE_InfoRodapeSIGE
+            _FolhaSalarioDemo0.RodapePublicidadeJALNEVAN = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_InfoRodapeSIGE
 
             _FolhaSalarioDemo0.TITULO_DO_RELATORIO = _FolhaSalarioDemo.TITULO_DO_RELATORIO
 

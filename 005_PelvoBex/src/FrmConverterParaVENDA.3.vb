@@ -225,48 +225,48 @@ Partial Public Class FrmConverterParaVENDA
     ''' </summary>
     Private Sub PREPARAR_AMBIENTE_AO_CARREGAR()
         '''''''''''''''
-        Rodape1.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape2.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape3.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape4.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape5.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape6.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape7.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape8.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape9.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape10.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape11.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape12.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape13.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape14.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape1.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape2.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape3.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape4.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape5.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape6.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape7.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape8.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape9.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape10.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape11.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape12.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape13.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape14.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         '''''''''''''
-        tabelaProdutos.Columns.Item(1).Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        tabelaProdutos.Columns.Item(1).Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 
 
-        tabelaProdutos.Columns.Item(2).Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        tabelaProdutos.Columns.Item(9).Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        tabelaProdutos.Columns.Item(11).Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        tabelaProdutos.Columns.Item(12).Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        tabelaProdutos.Columns.Item(13).Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        tabelaProdutos.Columns.Item(14).Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        tabelaProdutos.Columns.Item(15).Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        tabelaProdutos.Columns.Item(16).Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        tabelaProdutos.Columns.Item(17).Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        tabelaProdutos.Columns.Item(18).Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        tabelaProdutos.Columns.Item(19).Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        tabelaProdutos.Columns.Item(2).Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        tabelaProdutos.Columns.Item(9).Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        tabelaProdutos.Columns.Item(11).Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        tabelaProdutos.Columns.Item(12).Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        tabelaProdutos.Columns.Item(13).Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        tabelaProdutos.Columns.Item(14).Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        tabelaProdutos.Columns.Item(15).Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        tabelaProdutos.Columns.Item(16).Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        tabelaProdutos.Columns.Item(17).Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        tabelaProdutos.Columns.Item(18).Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        tabelaProdutos.Columns.Item(19).Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         ''''''''''''''''''''''''
-        If DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda = True Then
+        If NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda = True Then
             ' Only with this screen option does the table fit its columns to the displayed cells.
             tabelaProdutos.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells
         Else
             tabelaProdutos.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
         End If
         ''''''
-        ContentorMeusRodape.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        ContentorMeusRodape.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         '''''''''''''
         Dim dataActual As Date = Now.Date.Date
         rodapeData.Text = dataActual
-        Dim puxarLeitores As Boolean = DE_FACTURAS.PRODUTO_USAR_LEITOR_DE_CODIGO_DE_BARRAS
+        Dim puxarLeitores As Boolean = NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_USAR_LEITOR_DE_CODIGO_DE_BARRAS
         ' The comparison is case-sensitive here, so only an exact "VD" gets the cash-sale title.
         ' Every other code, FT included, is titled as invoice/receipt.
         If rodapeCodigoTipoDocumento.Text = "VD" Then
@@ -294,7 +294,7 @@ Partial Public Class FrmConverterParaVENDA
         Catch ex As Exception
         End Try
         LISTAR_MOEDAS()
-        rodapeCAE.Text = DE_EMPRESA2.Codigo_CAE
+        rodapeCAE.Text = NÓS_GOSTAMOS.DE_EMPRESA2.Codigo_CAE
     End Sub
 
     ''' <summary>

@@ -12,7 +12,7 @@ Public Class FrmEstoqueAddPro17
         Dim codigo As String
         Dim p As New Produto17(dalbenia.String_de_Conexao)
         codigo = rodapeCodigoProduto.Text
-        p = pd.BUSCAR_UM_PRODUTO_POR_CODIGO_PRODUTO(codigo, PRODUTO_usar_limite_maximo)
+        p = pd.BUSCAR_UM_PRODUTO_POR_CODIGO_PRODUTO(codigo, NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_usar_limite_maximo)
         legendaProduto.Text = p.Designacao
         rodapeCodigoCriterioPreco.Text = p.Criterio_do_preco_CODIGO
         rodapeTaxaDeLucro.Text = FormatNumber(p.Margem_de_Lucro, 2)
@@ -402,7 +402,7 @@ Public Class FrmEstoqueAddPro17
                         Catch ex As Exception
                         End Try
 
-                        Dim DIAS_DE_ALERTA_PARA_NEGOCIOS As Integer = PRODUTO_dias_de_alerta_de_vencimento
+                        Dim DIAS_DE_ALERTA_PARA_NEGOCIOS As Integer = NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_dias_de_alerta_de_vencimento
                         Dim Dias_Restantes_Para_a_expiracao As Integer = Torvalor.Tempo.Dias_Restantes_desta_data_para_aquela_data(Data_de_comparacao, Data_de_Expiracao)
                         ' The batch is saved only when more days remain than the alert threshold.
                         ' Example: with 30 alert days, 31 remaining saves and 30 is refused.
@@ -458,10 +458,10 @@ Public Class FrmEstoqueAddPro17
     ''' lookup both read it. The footers store working values and are only visible in test mode.
     ''' </summary>
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Rodape2.Visible = SIGE_Estamos_em_teste
-        Rodape3.Visible = SIGE_Estamos_em_teste
-        Rodape4.Visible = SIGE_Estamos_em_teste
-        Rodape5.Visible = SIGE_Estamos_em_teste
+        Rodape2.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape3.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape4.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape5.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         INICIALIZAR_LOTE()
         BUSCAR_E_ESCREVER()
         LISTAR_FORNECEDORES()

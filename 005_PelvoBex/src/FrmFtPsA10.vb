@@ -11,7 +11,7 @@ Public Class FrmFtPsA10
         ' while the model label still holds its default "Vazio".
         Dim modeloRelatorioFt As Integer = rodapeNumeroModelo.Text
 
-        StatusStrip1.Visible = SIGE_Estamos_em_teste
+        StatusStrip1.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 
         Dim CodigoFaturaNew As String = modeloRelatorioFt
         Dim CodigoFactura As String = rodapeCodigoFactura.Text
@@ -31,7 +31,7 @@ Public Class FrmFtPsA10
         Dim cabecalhoTerceirocp = "OUTROS DADOS"
 
 
-        Dim SiglaMoeda As String = CodigoMoeda
+        Dim SiglaMoeda As String = NÓS_MOEDAS.CodigoMoeda
 
         Dim EhEstampadoFactura As Boolean = True
         Dim EhParaImprimirComentariosDoCorpo = True
@@ -57,7 +57,7 @@ Public Class FrmFtPsA10
     End Sub
     Private Sub FrFacturaRvGrande_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        StatusStrip1.Visible = SIGE_Estamos_em_teste
+        StatusStrip1.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 
         Dim modeloRelatorioFt As String = rodapeNumeroModelo.Text
 
@@ -73,7 +73,7 @@ Public Class FrmFtPsA10
 
         If rodapeTipoTesteOuReal2.Text <> "Teste" Then
 
-            Dim Ultimo_Caraceter_Do_Nome_Do_Modelo As Integer = Microsoft.VisualBasic.Right(MODELO_DE_FR_SERVICO, 1)
+            Dim Ultimo_Caraceter_Do_Nome_Do_Modelo As Integer = Microsoft.VisualBasic.Right(NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FR_SERVICO, 1)
             quero_Fechar_Este_Formulario_Agora = True
         End If
 

@@ -307,8 +307,8 @@ Public Class GastosDeTesourariaRELATORIO01
 
             EU201.SaldoPosteriorBancoCopiaTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(EU201.SaldoPosteriorBancoCopia, MostrarMoeda50, moeda5, 4)
 
-            EU201.CaminhoLogo1 = Caminho_completo_da_foto_do_Logotipo
-            EU201.Foto = Pasta_de_Fotos_da_Empresa & "/Logo.png"
+            EU201.CaminhoLogo1 = dalbenia.Caminho_completo_da_foto_do_Logotipo
+            EU201.Foto = dalbenia.Pasta_de_Fotos_da_Empresa & "/Logo.png"
 
             ' Concatenating Dates turns them into text in the current culture's format.
             EU201.Periodo = Data_Inicio50 & " - " & Data_Fim50

@@ -14,16 +14,16 @@ Module ModuloFacturadorPS
 
         ' Only "FR", in any case, takes the FR size; "FT" and any other type take the FT size.
         If UCase(IdTipoDoc50) = "FR" Then
-            TamanhoQueQueroNessaFatura = TAMANHO_FR_SERVICO
+            TamanhoQueQueroNessaFatura = NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_SERVICO
         Else
-            TamanhoQueQueroNessaFatura = TAMANHO_FT_SERVICO
+            TamanhoQueQueroNessaFatura = NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FT_SERVICO
         End If
 
         IdTipoDocumentoDaVenda = IdTipoDoc50
 
         ' Keeps only the last character of the FR model as a number, so a model ending in "3"
         ' gives "3". A non-digit there throws InvalidCastException.
-        CodigoModeloFactura = CInt(Right(MODELO_DE_FR_SERVICO, 1))
+        CodigoModeloFactura = CInt(Right(NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FR_SERVICO, 1))
 
 
         If UCase(TamanhoQueQueroNessaFatura) = "A4" Or UCase(TamanhoQueQueroNessaFatura) = "GRANDE" Then
@@ -62,12 +62,12 @@ Module ModuloFacturadorPS
 
             ' Chosen again here: any type but "FT" takes the FR size and full model code, not the
             ' digit from above.
-            TamanhoQueQueroNessaFatura = TAMANHO_FR_SERVICO
-            CodigoModeloFactura = MODELO_DE_FR_SERVICO
+            TamanhoQueQueroNessaFatura = NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_SERVICO
+            CodigoModeloFactura = NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FR_SERVICO
 
             If UCase(IdTipoDocumentoDaVenda) = "FT" Then
-                TamanhoQueQueroNessaFatura = TAMANHO_FT_SERVICO
-                CodigoModeloFactura = MODELO_DE_FT_SERVICO
+                TamanhoQueQueroNessaFatura = NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FT_SERVICO
+                CodigoModeloFactura = NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FT_SERVICO
             End If
 
             IdActividade = "PS"
