@@ -128,7 +128,7 @@ Public Class F000TESTE
     Private Sub VER_FALTAS()
         Dim codigoFuncionario As String
         codigoFuncionario = rodapeCodigoFuncionario.Text
-        Dim frt As F02JustificacaoDeFaltas = New F02JustificacaoDeFaltas
+        Dim frt As F02JustificacaoDeFaltas2 = New F02JustificacaoDeFaltas2
         frt.rodapeCodigoFuncionario.Text = codigoFuncionario
         ' Month and year go through CStr without the length-setting converter used in
         ' MOSTRAR_DATA, so March gives "3".

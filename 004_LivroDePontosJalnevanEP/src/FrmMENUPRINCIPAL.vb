@@ -303,7 +303,7 @@ Public Class FrmMENUPRINCIPAL
     Private Sub VerFaltasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VerFaltasToolStripMenuItem.Click
 
         Dim CODIGO_FUNCIONARIO As String = rodapeCodigoFuncionario.Text
-        Dim x As New F02JustificacaoDeFaltas()
+        Dim x As New F02JustificacaoDeFaltas2()
         x.rodapeCodigoFuncionario.Text = CODIGO_FUNCIONARIO
         ' The month and year integers are converted implicitly to text.
         x.rodapeMes.Text = Now.Month

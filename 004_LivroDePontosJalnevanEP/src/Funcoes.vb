@@ -325,7 +325,7 @@ Public Class Funcoes
             Minuto_Saida_GERAL_PARA_TODOS50 = Minuto_Saida50
         End If
 
-        Dim NUMERACAO50 As Integer = Buscas.BUSCAR_NOVA_NUMERACAO("tb02AssinaturaFuncionarios", "Numeracao")
+        Dim NUMERACAO50 As Integer = Torvalor.Buscas.BUSCAR_NOVA_NUMERACAO(String_de_Conexao, "tb02AssinaturaFuncionarios", "Numeracao")
         Dim Conec As OleDbConnection = New OleDbConnection()
         Dim Cmd As OleDbCommand = New OleDbCommand()
         Dim dr As OleDbDataReader
@@ -366,9 +366,9 @@ Public Class Funcoes
     ''' False for that date.
     ''' </summary>
     Public Shared Function ADICIONAR_PAGINA_NO_LIVRO1(DataRegisto50 As Date, Username50 As String, Historico50 As String, UsuarioMesmo50 As String) As Boolean
-        Dim NumeroCodigoPaginaLivro50 As Integer = Buscas.BUSCAR_NOVA_NUMERACAO("tb02PaginaLivroDePontos", "Numeracao")
+        Dim NumeroCodigoPaginaLivro50 As Integer = Torvalor.Buscas.BUSCAR_NOVA_NUMERACAO(String_de_Conexao, "tb02PaginaLivroDePontos", "Numeracao")
         ' Zero-padded to three digits: 7 becomes "007", while 1234 stays "1234".
-        Dim CodigoPaginaLivro50 As String = Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(NumeroCodigoPaginaLivro50, 3)
+        Dim CodigoPaginaLivro50 As String = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(NumeroCodigoPaginaLivro50, 3)
         Dim CmdText, IJK, DEF As String
         Dim Conec As OleDbConnection = New OleDbConnection()
         Dim Cmd As OleDbCommand = New OleDbCommand()

@@ -180,7 +180,7 @@ Public Class PaginaDoLivroDiaCategoRELAT01
                 s.GlobalCorDoTempoPoupado = "Green"
             End If
 
-            Dim PARAMETROS As New Parametros
+            Dim PARAMETROS As New Parametros(dalbenia.String_de_Conexao)
             Dim Primeira_Linha As String = PARAMETROS.Endereco & vbNewLine & "NIF: " & PARAMETROS.Contribuinte & vbNewLine
             Dim Segunda_linha As String = "Tel: " & PARAMETROS.Telefones & vbNewLine & PARAMETROS.Provincia & "-" & "Angola"
             s.CabecalhoDoRelatorio = UCase(Primeira_Linha & Segunda_linha)

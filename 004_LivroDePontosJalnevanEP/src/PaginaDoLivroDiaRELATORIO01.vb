@@ -337,7 +337,7 @@ Public Class PaginaDoLivroDiaRELATORIO01
             ' above never goes below 0.
             PaginaDoLivroRELATORIO01.GlobalTempoDescontoTotal = DuracaoMinimaa
 
-            Dim Parametros01 As New Parametros
+            Dim Parametros01 As New Parametros(dalbenia.String_de_Conexao)
 
             Dim Pasta01 As String
             Dim Provicia01 As String

@@ -108,7 +108,7 @@ Public Class PaginaDoLivroRELATORIO01
                 _x1.HoraDeEntrada = HoraEntradaS + "H" + MinutoEntradaS
                 _x1.HoraDeSaida = HoraSaidaS + "H" + MinutoSaidaS
             End If
-            Dim p1 As New Parametros()
+            Dim p1 As New Lanrobex.Parametros(dalbenia.String_de_Conexao)
             Dim Cabeçalho01 As String
             Dim Cabeçalho02 As String
             Cabeçalho01 = p1.Endereco + vbNewLine + "NIF: " + p1.Contribuinte + vbNewLine

@@ -191,7 +191,7 @@ Public Class PaginaDoLivroRELATORIO02
             End If
             ' The company header fields are rebuilt on every row, so each list item carries its
             ' own copy for the report.
-            Dim Param1 As New Parametros
+            Dim Param1 As New Lanrobex.Parametros(dalbenia.String_de_Conexao)
 
             Ponto.NomeDoFuncionario = NomeDoFuncionario
 

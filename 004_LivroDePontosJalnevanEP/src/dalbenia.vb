@@ -13,7 +13,6 @@ Module dalbenia
     Public TipoDeCalculoSalarial As String
     Public EstamosEmTeste As Boolean
 
-    Public PastaDoServidorLocal As String = "C:\Wimdows\System32"
     Public Pasta_de_fotos As String
     Public String_de_Conexao As String
 

@@ -1,13 +1,13 @@
 Imports Lanrobex
 Imports System.Data.SqlClient
 Public Class F02JustificacaoDeFaltas2
-    Dim dd As FuncionarioListaDeFaltas01 = New FuncionarioListaDeFaltas01(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+    Dim dd As FuncionarioListaDeFaltas01 = New FuncionarioListaDeFaltas01(dalbenia.String_de_Conexao)
 
     Private Sub DES_JUSTIFICAR()
         Dim idFuncionario As String = Me.tabela2.SelectedRows(0).Cells(6).Value
         Dim Id_Pagina As String = Me.tabela2.SelectedRows(0).Cells(1).Value
         Dim texto As String = "Justificação anulada"
-        Dim BD As AssinaturaDoLivroDePontos = New AssinaturaDoLivroDePontos(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+        Dim BD As AssinaturaDoLivroDePontos = New AssinaturaDoLivroDePontos(dalbenia.String_de_Conexao)
         ' False undoes the justification with a fixed text, then the list reloads.
         BD.JUSTIFICAR_DESJUSTIFICAR_UMA_FALTA(idFuncionario, Id_Pagina, False, texto)
         CARREGAR_FALTAS()
@@ -98,7 +98,7 @@ Public Class F02JustificacaoDeFaltas2
 
 
         If UCase(funcionario) <> "TODOS" Then
-            Dim Nome As String = New Funcionario(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_NOME_DE_UM_FUNCIONARIO_por_codigo_funcionario(funcionario)
+            Dim Nome As String = New Funcionario(dalbenia.String_de_Conexao).BUSCAR_NOME_DE_UM_FUNCIONARIO_por_codigo_funcionario(funcionario)
             Me.textoFuncionario.Text = Nome
         Else
             Me.textoFuncionario.Text = "Todos"
@@ -108,7 +108,7 @@ Public Class F02JustificacaoDeFaltas2
     Private Sub F02JustificacaoDeFaltas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer with the raw filter values shows only in test mode, but the list is always
         ' read from it.
-        Me.RODAPE.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Me.RODAPE.Visible = dalbenia.EstamosEmTeste
         CARREGAR_DADOS_GERAIS()
         CARREGAR_FALTAS()
     End Sub
@@ -129,7 +129,7 @@ Public Class F02JustificacaoDeFaltas2
 
             Dim frm As New FrmJustificarFalta
             frm.rodapeCodigoFuncionario.Text = idFunc
-            frm.rodapeCodigoPagina.Text = id_pag
+            frm.rodapePagina.Text = id_pag
             frm.ShowDialog()
 
             ' Reloads after the dialog closes, however it was closed, so colours show the new

@@ -20,7 +20,7 @@ Public Class F000INICIALIZACAO
             If InicializacaoLocal.O_BANCO_DE_DADOS_ESTA_DISPONIVEL() = True Then
                 ' ABRIR NORMAL
                 Dim F0 As New F000LOGIN()
-                F0.rodapeCaminhoDoServidor.Text = InicializacaoLocal.PastaDoServidorLocal
+                F0.rodapeCaminhoDoServidor.Text = PastaDoServidorLocal
                 F0.rodapeEhTintegrado.Text = "False"
 
                 Me.Visible = False

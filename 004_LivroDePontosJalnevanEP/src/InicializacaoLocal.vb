@@ -11,7 +11,6 @@ Module InicializacaoLocal
 
 
     '==> Método que determina o comportamento do software
-    Public PastaDoServidorLocal As String = "C:\Wimdows\System32"
     Public String_de_Conexao_LOCAL_MESMO As String
     Public Sub INICIAR_LOCALMENTE()
 
