@@ -1,0 +1,29 @@
+Imports System.IO
+Imports Torvalor.UniversalForms
+Imports Xunit
+
+' PelvoBex's start: the checks frmLoginNovo.FAZER_LOGIN makes before it lets a user in, through the
+' classes it calls, on a copy of the jalnevan database the build makes.
+Public Class PelvoBexStartTests
+
+    <Fact>
+    Public Sub OAdministradorEntraEUmaSenhaErradaERecusada()
+        Dim Origem As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb")
+        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
+        File.Copy(Origem, Caminho)
+        Dim St As String = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
+
+        ' In FAZER_LOGIN's order: no odd characters, the user with his password, this economic year,
+        ' the document series; then ENTRAR_MESMO.
+        Assert.True(Torvalor.Validar.NAO_EXISTEM_CARACTERES_ESTRANHOS_DE_SENHA("admin" & "admin"))
+        Assert.True(Utilizador.ESTE_USUARIO_EXISTE(St, "admin", "admin"))
+        Assert.True(New Lanrobex.AnoEconomico(St).ESTE_ANO_ECONOMICO_EXISTE(Now.Year))
+        Assert.True(Lanrobex.Seriedor.TODAS_AS_SERIES_ESTAO_EM_DIAS(St))
+
+        ' Refused: a wrong password, an empty one, and a quote meant for the SQL.
+        Assert.False(Utilizador.ESTE_USUARIO_EXISTE(St, "admin", "errada"))
+        Assert.False(Utilizador.ESTE_USUARIO_EXISTE(St, "admin", ""))
+        Assert.False(Torvalor.Validar.NAO_EXISTEM_CARACTERES_ESTRANHOS_DE_SENHA("admin" & "' OR ''='"))
+    End Sub
+
+End Class
