@@ -1,4 +1,0 @@
-Partial Class FrmServiLavandariaLixo
-    Inherits System.Windows.Forms.Form
-
-End Class
