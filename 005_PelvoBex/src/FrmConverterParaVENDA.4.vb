@@ -403,4 +403,14 @@ Partial Public Class FrmConverterParaVENDA
         Return ResultadoDaAssinaruraAgt
     End Function
 
+    ''' <summary>
+    ''' The callers set the document type, the entity ("Encomenda" or "Proforma") and its code in
+    ''' the footer before showing the form; loading prepares the screen, lists the payment methods
+    ''' and brings in that document's lines.
+    ''' </summary>
+    Private Sub FrmConverterParaVENDA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PREPARAR_AMBIENTE_AO_CARREGAR()
+        LISTAR_FORMA_DE_PAGAMENTO()
+        DETALHAR_VENDA_OU_PROFORMA()
+    End Sub
 End Class
