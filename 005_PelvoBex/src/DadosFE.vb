@@ -20,21 +20,36 @@ Public Class DadosFE
         df.companyName = "string"
         df.linesJSON = "string"
         df.sourceDocumentsJSON = "string"
-        df.taxPayable = "string"
-        df.netTotal = "string"
         df.currencyNETTOTAL = "string"
-        df.grossTotal = "string"
         df.currencyGROSSTOTAL = "string"
         df.currencyCode = "string"
         df.currencyAmount = "string"
         df.exchangeRate = "string"
         df.withholdingTaxListJSON = "string"
 
-        ' Lines and paid invoices are read from the database; every other field above is set to a
-        ' fixed text.
+        ' The sale's number, date, customer and totals, its lines, paid invoices and withholding
+        ' are read from the database; every other field above is set to a fixed text.
+        Dim conexao As New OleDb.OleDbConnection(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+        Dim cmd As New OleDb.OleDbCommand("SELECT CodigoVenda, DataRegistoDiario, NifDoCliente, NomeCliente, ValorVenda, ImpostoDeConsumo, ValorRetencaoNaFonte FROM tb03VendasMercadoria WHERE CodigoVenda = ?", conexao)
+        cmd.Parameters.AddWithValue("@CodigoVenda", IdVenda50)
+        conexao.Open()
+        Dim dr As OleDb.OleDbDataReader = cmd.ExecuteReader
+        Dim ValorRetencao As Double = 0.0
+        If dr.Read Then
+            df.documentNo = dr(0)
+            df.documentDate = Torvalor.Converter.FORMATAR_DATA_AAAA_MM_DD(dr(1))
+            df.customerTaxID = dr(2) & ""
+            df.companyName = dr(3) & ""
+            df.netTotal = dr(4)
+            df.taxPayable = dr(5)
+            df.grossTotal = CDbl(dr(4)) + CDbl(dr(5))
+            If Not IsDBNull(dr(6)) Then ValorRetencao = dr(6)
+        End If
+        conexao.Close()
+
         df.lines = DadosFE.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(IdVenda50)
         df.sourceDocuments = DadosFE.CRIA_LISTA_DE_PAGAMENTOS(IdVenda50)
-        df.withholdingTaxList = DadosFE.CRIA_LISTA_DE_RETENCOES()
+        df.withholdingTaxList = DadosFE.CRIA_LISTA_DE_RETENCOES(ValorRetencao)
 
         Return df
     End Function
@@ -59,12 +74,13 @@ Public Class DadosFE
         Return ca
     End Function
 
-    Public Shared Function CRIA_LISTA_DE_RETENCOES() As List(Of FacturacaoElectronica.RetencoesNaFonteDoDocumento)
+    Public Shared Function CRIA_LISTA_DE_RETENCOES(ByVal ValorRetencao50 As Double) As List(Of FacturacaoElectronica.RetencoesNaFonteDoDocumento)
         Dim r As New FacturacaoElectronica.RetencoesNaFonteDoDocumento
         r.withholdingTaxType = "string"
         r.withholdingTaxDescription = "string"
-        r.withholdingTaxAmount = "string"
+        r.withholdingTaxAmount = ValorRetencao50
         Dim l As New List(Of FacturacaoElectronica.RetencoesNaFonteDoDocumento)
+        l.Add(r)
         Return l
     End Function
 
@@ -97,7 +113,7 @@ Public Class DadosFE
         Dim DataOriginalAAAA_MM_DD As String
         Dim PagamentosLista As New List(Of FacturacaoElectronica.FacturaParaRecebidoFE)
 
-        ' A receipt with no detail rows gives an empty list. A DBNull in columns 1 or 2 throws
+        ' A receipt with no detail rows gives an empty list. A DBNull in columns 1 to 3 throws
         ' when assigned to a String or Date.
         While dr.Read
             Numeracao50 = dr(0)
@@ -108,6 +124,7 @@ Public Class DadosFE
             pft.lineNo = n
             pft.originatingON = Origem
             pft.documentDate = DataOriginalAAAA_MM_DD
+            pft.creditAmount = dr(3)
             PagamentosLista.Add(pft)
 
             n = n + 1
