@@ -17,10 +17,22 @@ Namespace Global.System.Data.OleDb
         ''' <summary>The one form every date is stored in; its text order is the date order.</summary>
         Friend Const FormatoGuardado As String = "yyyy-MM-dd HH:mm:ss"
 
+        ''' <summary>
+        ''' SQLite keeps one list of functions for the whole process, which each part's copy of this
+        ''' engine adds to and every Open reads: both hold this lock, shared by all the copies.
+        ''' </summary>
+        Friend Shared ReadOnly Property TrincoDasFuncoes As Object
+            Get
+                Return GetType(SqliteFunction)
+            End Get
+        End Property
+
         Friend Shared Sub RegistarFuncoes()
-            For Each Tipo As Type In {GetType(FuncaoCDATE), GetType(FuncaoYEAR), GetType(FuncaoMONTH), GetType(FuncaoDAY), GetType(FuncaoLIKE)}
-                SqliteFunction.RegisterFunction(Tipo)
-            Next
+            SyncLock TrincoDasFuncoes
+                For Each Tipo As Type In {GetType(FuncaoCDATE), GetType(FuncaoYEAR), GetType(FuncaoMONTH), GetType(FuncaoDAY), GetType(FuncaoLIKE)}
+                    SqliteFunction.RegisterFunction(Tipo)
+                Next
+            End SyncLock
         End Sub
 
         ''' <summary>

@@ -64,7 +64,9 @@ Namespace Global.System.Data.OleDb
             If Not File.Exists(Caminho) Then Throw New FileNotFoundException("Não foi possível encontrar o ficheiro '" & Caminho & "'.", Caminho)
             If Not EhExcel Then
                 Interna = New SqliteConnection(New SqliteConnectionStringBuilder With {.DataSource = Caminho}.ConnectionString)
-                Interna.Open()
+                SyncLock MotorAccess.TrincoDasFuncoes
+                    Interna.Open()
+                End SyncLock
             End If
             Estado = ConnectionState.Open
         End Sub
