@@ -93,6 +93,19 @@ Public Class TorvalorTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ChavePublicaPemLidaSemQuebrasDeLinhaDaOMesmoXml()
+        Using Rsa As New Security.Cryptography.RSACryptoServiceProvider(1024)
+            Dim Texto As New StringWriter
+            Dim Escritor As New Org.BouncyCastle.OpenSsl.PemWriter(Texto)
+            Escritor.WriteObject(Org.BouncyCastle.Security.DotNetUtilities.GetRsaPublicKey(Rsa))
+            Escritor.Writer.Flush()
+            ' Ficheiro2.LER_FICHEIRO hands the PEM over with its lines joined.
+            Dim Pem As String = Texto.ToString().Replace(vbCr, "").Replace(vbLf, "")
+            Assert.Equal(Rsa.ToXmlString(False), TorvalorRSA.CONVERTER_CHAVE_PUBLICA_PEM_PARA_XML(Pem))
+        End Using
+    End Sub
+
     ''' <summary>A copy of the built jalnevan database after the given SQL; returns the connection string the code uses.</summary>
     Private Shared Function Jalnevan(ByVal Sql As String) As String
         Dim Copia As String = Path.Combine(Path.GetTempPath(), "t002_" & Guid.NewGuid().ToString("N") & ".accdb")
@@ -119,13 +132,12 @@ Public Class TorvalorTests
             Linha & "('Demo', date('now', '-5 days'), date('now', '-1 days'), date('now', '-5 days'), 'RH', 'Recursos', 'PC', 0); " &
             Linha & "('Demo', date('now', '-40 days'), date('now', '-1 days'), date('now', '-40 days'), 'PS', 'Servicos', 'PC', 1); " &
             Linha & "(NULL, NULL, NULL, NULL, 'HT', 'Hotel', 'PC', 1);")
-        Dim Legenda As New Label
-        Assert.True(LicencaControladorACC.APRESENTAR(St, "VD", Legenda, False, ""))
-        Assert.Contains("25 dia", Legenda.Text)
-        Assert.False(LicencaControladorACC.APRESENTAR(St, "RH", Legenda, False, ""))
-        Assert.False(LicencaControladorACC.APRESENTAR(St, "PS", Legenda, True, ""))
-        Assert.StartsWith("MODO DE FORMAÇÃO", Legenda.Text)
-        Assert.False(LicencaControladorACC.APRESENTAR(St, "XX", Legenda, False, ""))
+        ' No label: the other test classes build forms on their own threads meanwhile.
+        Assert.True(LicencaControladorACC.APRESENTAR(St, "VD", Nothing, False, ""))
+        Assert.Equal(25, LicencaControladorACC.BUSCAR_POR_CODIGO_DO_MODULO(St, "VD", "").Tempo_Restante)
+        Assert.False(LicencaControladorACC.APRESENTAR(St, "RH", Nothing, False, ""))
+        Assert.False(LicencaControladorACC.APRESENTAR(St, "PS", Nothing, True, ""))
+        Assert.False(LicencaControladorACC.APRESENTAR(St, "XX", Nothing, False, ""))
         ' Only the module never installed is put into demonstration.
         Assert.Equal(1, LicencaControladorACC.INICIALIZAR_TODOS_MODULOS(St, Now.Date))
         Assert.Equal(Now.Date.AddDays(-40), LicencaControladorACC.BUSCAR_DATA_DE_INSTALACAO(St))
