@@ -34,6 +34,27 @@ Public Class CategoriaImobilizado
         String_de_conexao_local80 = String_de_conexao_local50
     End Sub
 
+    Sub New()
+    End Sub
+
+#Region "Forma partilhada: a string de conexão vem primeiro"
+    Shared Function ADICIONAR(ByVal St50 As String, ByVal Designacao50 As String, ByVal Taxa50 As Double, ByVal Tempo50 As Integer, ByVal Unidade_de_Tempo50 As String, ByVal Conta_Contabil50 As String, ByVal Natureza50 As String, ByVal Tipo_Amortizacao50 As String, ByVal Observacao50 As String) As String
+        Return New CategoriaImobilizado(St50).ADICIONAR(Designacao50, Taxa50, Tempo50, Unidade_de_Tempo50, Conta_Contabil50, Natureza50, Tipo_Amortizacao50, Observacao50)
+    End Function
+
+    Shared Function EDITAR(ByVal St50 As String, ByVal Codigo_CategoriaImobilizado80 As String, ByVal Designacao50 As String, ByVal Taxa50 As Double, ByVal Tempo50 As Integer, ByVal Unidade_de_Tempo50 As String, ByVal Conta_Contabil50 As String, ByVal Natureza50 As String, ByVal Tipo_Amortizacao50 As String, ByVal Observacao50 As String) As String
+        Return New CategoriaImobilizado(St50).EDITAR(Codigo_CategoriaImobilizado80, Designacao50, Taxa50, Tempo50, Unidade_de_Tempo50, Conta_Contabil50, Natureza50, Tipo_Amortizacao50, Observacao50)
+    End Function
+
+    Shared Function EXCLUIR_PARA_RECICLAGEM(ByVal St50 As String, ByVal Codigo_CategoriaImobilizado80 As String) As String
+        Return New CategoriaImobilizado(St50).EXCLUIR_PARA_RECICLAGEM(Codigo_CategoriaImobilizado80)
+    End Function
+
+    Shared Function BUSCAR_UMA_CATEGORIA_DE_IMOBILIZADO(ByVal St50 As String, ByVal Id_Categoria_Imobilizado50 As String) As CategoriaImobilizado
+        Return New CategoriaImobilizado(St50).BUSCAR_UMA_CATEGORIA_DE_IMOBILIZADO(Id_Categoria_Imobilizado50)
+    End Function
+#End Region
+
     Function ADICIONAR(ByVal Designacao50 As String, ByVal Taxa50 As Double, ByVal Tempo50 As Integer, ByVal Unidade_de_Tempo50 As String, ByVal Conta_Contabil50 As String, ByVal Natureza50 As String, ByVal Tipo_Amortizacao50 As String, ByVal Observacao50 As String) As String
         ' Numeracao and CodigoCategoriaImobilizado are both derived from this one number. The
         ' formatted code is what ADICIONAR returns and what the other methods use to find the row.

@@ -32,6 +32,12 @@ Public Class Imobilizado
     Public Property Tempo_de_existencia_em_anos As Double
     Public Property Tempo_de_existencia_em_dias As Integer
     Public Property Observacao As String
+    Public Property EstadoTecnico As String
+    Public ReadOnly Property CodigoImobilizado As String
+        Get
+            Return Codigo
+        End Get
+    End Property
     Private Property String_de_conexao_local80 As String
 
     ''' <summary>
@@ -255,6 +261,37 @@ Public Class Imobilizado
         DataBase.Close()
     End Sub
 
+    Public Shared Function BUSCAR_UM_IMOBILIZADO(ByVal St50 As String, ByVal Codigo_do_Imobilizado50 As String) As Imobilizado
+        Return New Imobilizado(St50).BUSCAR_UM_IMOBILIZADO(Codigo_do_Imobilizado50)
+    End Function
+
+    Public Shared Function BUSCAR_CODIGO_POR_NOME(ByVal St50 As String, ByVal Designacao50 As String) As String
+        Dim DataBase As New OleDbConnection(St50)
+        DataBase.Open()
+        Dim DataBaseCommand As New OleDbCommand("SELECT CodigoImobilizado FROM tb06Imobilizados WHERE Designacao = ?", DataBase)
+        DataBaseCommand.Parameters.AddWithValue("@Designacao", If(Designacao50, ""))
+        Dim Leitor As OleDbDataReader = DataBaseCommand.ExecuteReader()
+        Dim Codigo50 As String = ""
+        If Leitor.Read() Then Codigo50 = Leitor.GetString(0)
+        DataBase.Close()
+        Return Codigo50
+    End Function
+
+    ''' <summary>
+    ''' The names of every asset, sorted, for the pick lists.
+    ''' </summary>
+    Public Function LISTAR_NOMES() As List(Of String)
+        Dim DataBase As New OleDbConnection(String_de_conexao_local80)
+        DataBase.Open()
+        Dim Leitor As OleDbDataReader = New OleDbCommand("SELECT Designacao FROM tb06Imobilizados ORDER BY Designacao", DataBase).ExecuteReader()
+        Dim Nomes As New List(Of String)
+        While Leitor.Read()
+            Nomes.Add(Leitor.GetString(0))
+        End While
+        DataBase.Close()
+        Return Nomes
+    End Function
+
     Public Function BUSCAR_UM_IMOBILIZADO(ByVal Codigo_do_Imobilizado50 As String) As Imobilizado
 
         Dim ImobilizadoCategoria As New CategoriaImobilizado(String_de_conexao_local80)
@@ -267,7 +304,7 @@ Public Class Imobilizado
 
         'Preparaçao das partes do query
         Dim PrimeiraParte As String = "CodigoCategoriaImobilizado, CodigoImobilizado, Designacao, Preco, DataCompra, Observacao, "
-        Dim SegundaParte As String = "CriterioAmortizacao"
+        Dim SegundaParte As String = "CriterioAmortizacao, EstadoTecnico"
         Dim AllCampos As String = PrimeiraParte + SegundaParte
 
         Dim MINHA_CONDICAO As String = "CodigoImobilizado = ?"
@@ -284,7 +321,7 @@ Public Class Imobilizado
         ' throw instead of returning an empty asset.
         OneImob.Read()
         Dim Um_imobilizado As New Imobilizado(String_de_conexao_local80)
-        ' The indexes 0 to 6 follow the column order in AllCampos. A NULL in any of these columns
+        ' The indexes 0 to 7 follow the column order in AllCampos. A NULL in any of these columns
         ' makes its Get call throw.
         Um_imobilizado.Codigo_Categoria = OneImob.GetString(0)
         Um_imobilizado.Codigo = OneImob.GetString(1)
@@ -293,6 +330,7 @@ Public Class Imobilizado
         Um_imobilizado.Data_Compra = OneImob.GetDateTime(4)
         Um_imobilizado.Observacao = OneImob.GetString(5)
         Um_imobilizado.Criterio = OneImob.GetString(6)
+        Um_imobilizado.EstadoTecnico = OneImob.Item(7).ToString
 
 
         Dim ACategoriaImobilizado As New CategoriaImobilizado(String_de_conexao_local80)
