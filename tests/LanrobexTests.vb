@@ -100,6 +100,21 @@ Public Class LanrobexTests
     End Sub
 
     <Fact>
+    Public Sub LotesDaEncomendaSomamNoMesmoLoteEJuntamOsNovos()
+        Dim Ligacao As String = Base(
+            "INSERT INTO tb03DetalheEncomendas (CodigoItemEncomenda, CodigoEncomenda, CodigoProduto, QuantidadeEfectivada, CMV) VALUES ('I1', 'E1', 'P1', 0, 0);")
+        Dim Linhas As New EncomendaDetalhes(Ligacao)
+        Assert.True(Linhas.INCREMENTAR_QUANTIDADE_EFECTIVADA1("I1", "E1", "P1", 5, 12, New List(Of ItemENCODetalheCompleto) From {
+            New ItemENCODetalheCompleto(Ligacao) With {.Codigo_Lote = "L1", .Quantidade = 3, .Preco_Compra = 2},
+            New ItemENCODetalheCompleto(Ligacao) With {.Codigo_Lote = "L2", .Quantidade = 2, .Preco_Compra = 3}}))
+        Assert.True(Linhas.INCREMENTAR_QUANTIDADE_EFECTIVADA1("I1", "E1", "P1", 1, 2, New List(Of ItemENCODetalheCompleto) From {
+            New ItemENCODetalheCompleto(Ligacao) With {.Codigo_Lote = "L1", .Quantidade = 1, .Preco_Compra = 2}}))
+        Dim Lotes = New ItemENCODetalheCompleto(Ligacao).LISTAR_LOTEAMENTO_DE_ENCOMENDA("I1").OrderBy(Function(L) L.Codigo_Lote).ToList()
+        Assert.Equal({"L1", "L2"}, Lotes.Select(Function(L) L.Codigo_Lote))
+        Assert.Equal({4, 2}, Lotes.Select(Function(L) L.Quantidade))
+    End Sub
+
+    <Fact>
     Public Sub IRTDaFaixaSobreAMateriaColectavelDepoisDoINSS()
         Dim Ligacao As String = Base(
             "INSERT INTO tb02TabelaDeIRT VALUES (1, 0, 70000, 0, 0, 0), (2, 70000.01, 100000, 3000, 10, 70000);")

@@ -97,7 +97,7 @@ Public Class EncomendaDetalhes
     End Sub
 
     Public Function INCREMENTAR_QUANTIDADE_EFECTIVADA1(Id_Item_Venda80 As String, Id_Venda50 As String, Id_Prod50 As String,
-                                     QTD50 As Integer, CMV50 As Double, Lista_de_Lotes50 As List(Of ItemDetalheSuper)) As Boolean
+                                     QTD50 As Integer, CMV50 As Double, Lista_de_Lotes50 As List(Of ItemENCODetalheCompleto)) As Boolean
 
         Dim sexto_Conect As New OleDb.OleDbConnection
         Dim sexto_coma As New OleDb.OleDbCommand
@@ -127,25 +127,25 @@ Public Class EncomendaDetalhes
             ''INCREMENTE LOTES 
             Dim Contador_Acabado As Integer = 0
 
-            Dim Item_de_encomenda_que_pasou_antes As New ItemDetalheSuper(Me.String_de_conexao_local80)
+            Dim Item_de_encomenda_que_pasou_antes As New ItemENCODetalheCompleto(Me.String_de_conexao_local80)
 
-            Dim NovoDetentor As New ItemDetalheSuper(Me.String_de_conexao_local80)
+            Dim NovoDetentor As New ItemENCODetalheCompleto(Me.String_de_conexao_local80)
 
-            Dim NovoLote As New ItemDetalheSuper(Me.String_de_conexao_local80)
+            Dim NovoLote As New ItemENCODetalheCompleto(Me.String_de_conexao_local80)
 
 
-            For Each lote As ItemDetalheSuper In Lista_de_Lotes50
+            For Each lote As ItemENCODetalheCompleto In Lista_de_Lotes50
                 Dim Ja_tem_este_lote As Boolean
 
                 Ja_tem_este_lote = Item_de_encomenda_que_pasou_antes.ESTE_ITEM_JA_TEM_LOTE_AQUI(Id_Item_Venda80, lote.Codigo_Lote)
 
                 If Ja_tem_este_lote = True Then
                     ' incrementar quantidade 
-                    NovoDetentor.INCREMENTAR_QUANTIDADE1(Id_Item_Venda80, lote.Codigo_Lote, lote.Quantidade)
+                    NovoDetentor.INCREMENTAR_QUANTIDADE(Id_Item_Venda80, lote.Codigo_Lote, lote.Quantidade)
                     Contador_Acabado += 1
                 Else
 
-                    NovoLote.ADICIONAR(Id_Prod50, Id_Item_Venda80, lote.Codigo_Lote, lote.Quantidade, lote.Preco_Compra)
+                    NovoLote.ADICIONAR(Id_Item_Venda80, lote.Codigo_Lote, lote.Quantidade, lote.Preco_Compra)
                     Contador_Acabado += 1
                 End If
             Next

@@ -23,7 +23,7 @@ Public Class EstoqueParaENCO
         Dim Somador_da_Quantidade_Descontada As Integer = 0
         Dim Valor_final_total_da_Mercadoria_da_Encomenda As Double = 0
         'Colecao de Lotes
-        Dim Lista_de_itens_do_stock As New List(Of ItemDetalheSuper) 'de depois tera os itens de detalhes
+        Dim Lista_de_itens_do_stock As New List(Of ItemENCODetalheCompleto) 'de depois tera os itens de detalhes
         ' Criando o objecto de LoteNaoVazio para buscas 
         Dim LoteNaoVazio_Original_temp As New LoteNaoVazio(Me.String_de_conexao_local)
         ' Lots are used in the order LISTAR_TODOS_LOTES_ORIGINAIS_NAO_VAZIOS_AGORA returns them.
@@ -50,7 +50,7 @@ Public Class EstoqueParaENCO
                                                                                                                CInt(Quantidade_a_Subtrair_Final), _
                                                                                                                Username50, UsuarioMesmo50, String_temporaria, False)
                 '_________ INSTANCIANDO O ITEM DETALHE DA ENCOMEDA PARA DESCRICAO DA ORIGEM DO LOTE QUE FOI APROVEITADO 
-                Dim Itens_de_detalhes_de_encomenda_aproveitamento_estoque As New ItemDetalheSuper(Me.String_de_conexao_local)
+                Dim Itens_de_detalhes_de_encomenda_aproveitamento_estoque As New ItemENCODetalheCompleto(Me.String_de_conexao_local)
                 Itens_de_detalhes_de_encomenda_aproveitamento_estoque.Codigo_Lote = CStr(Item_do_lote.Id_Lote) 'Lote_aproveitado
                 Itens_de_detalhes_de_encomenda_aproveitamento_estoque.Preco_Compra = CDbl(Item_do_lote.Preco_Compra)
                 ' Items drawn from stock carry the literal code "Vazio".

@@ -385,11 +385,11 @@ Public Class LoteamentoEncomendaCALC
     Public Property CMV As Double
     Public Property Quantidade As Integer
 
-    Public Sub New(Lista_de_loteamentos50 As List(Of ItemDetalheSuper))
+    Public Sub New(Lista_de_loteamentos50 As List(Of ItemENCODetalheCompleto))
         Dim CMV50 As Double = 0
         Dim Quantidade50 As Double = 0
         Dim Loteamento50 As String = ""
-        For Each item_cmv As ItemDetalheSuper In Lista_de_loteamentos50
+        For Each item_cmv As ItemENCODetalheCompleto In Lista_de_loteamentos50
             ' Unlike LoteamentoCALC, Preco_Compra is summed as it is and is not multiplied by the
             ' quantity.
             Dim CMV_Parcial As Double = item_cmv.Preco_Compra

@@ -347,6 +347,39 @@ Public Class ItemENCODetalheCompleto
 
     End Function
 
+    Function ESTE_ITEM_JA_TEM_LOTE_AQUI(ByVal Codigo_Item50 As String, ByVal Codigo_Lote50 As String) As Boolean
+        Dim ConnectionLocal As New OleDbConnection(Me.String_de_conexao_local80)
+        ConnectionLocal.Open()
+        Dim CommandLocal As New OleDbCommand("SELECT COUNT(CodigoItemEncomenda) FROM tb03DetalheLoteadoDoItemDeEncomenda WHERE CodigoItemEncomenda = ? AND CodigoLote = ?", ConnectionLocal)
+        CommandLocal.Parameters.AddWithValue("@CodigoItemEncomenda", If(Codigo_Item50, String.Empty))
+        CommandLocal.Parameters.AddWithValue("@CodigoLote", If(Codigo_Lote50, String.Empty))
+        Dim Existe As Boolean = CInt(CommandLocal.ExecuteScalar()) > 0
+        ConnectionLocal.Close()
+        Return Existe
+    End Function
+
+    ''' <summary>
+    ''' Adds QTD50 units to the lot row the order line already has.
+    ''' </summary>
+    Sub INCREMENTAR_QUANTIDADE(ByVal Codigo_Item50 As String, ByVal Codigo_Lote50 As String, ByVal QTD50 As Integer)
+        EXECUTAR("UPDATE tb03DetalheLoteadoDoItemDeEncomenda SET Quantidade = Quantidade + ? WHERE CodigoItemEncomenda = ? AND CodigoLote = ?", QTD50, Codigo_Item50, Codigo_Lote50)
+    End Sub
+
+    Sub ADICIONAR(ByVal Codigo_Item50 As String, ByVal Codigo_Lote50 As String, ByVal Quantidade50 As Integer, ByVal Preco50 As Double)
+        EXECUTAR("INSERT INTO tb03DetalheLoteadoDoItemDeEncomenda (CodigoItemEncomenda, CodigoLote, Quantidade, PrecoCompra) VALUES (?, ?, ?, ?)", Codigo_Item50, Codigo_Lote50, Quantidade50, Preco50)
+    End Sub
+
+    Private Sub EXECUTAR(ByVal Sql50 As String, ByVal ParamArray Valores50() As Object)
+        Dim ConnectionLocal As New OleDbConnection(Me.String_de_conexao_local80)
+        ConnectionLocal.Open()
+        Dim CommandLocal As New OleDbCommand(Sql50, ConnectionLocal)
+        For Each Valor In Valores50
+            CommandLocal.Parameters.AddWithValue("?", If(Valor, String.Empty))
+        Next
+        CommandLocal.ExecuteReader()
+        ConnectionLocal.Close()
+    End Sub
+
 #End Region
 
 End Class
