@@ -1,3 +1,5 @@
+Imports System.IO
+Imports Mono.Data.Sqlite
 Imports Torvalor
 Imports Xunit
 
@@ -89,6 +91,57 @@ Public Class TorvalorTests
             Assert.False(registado.Serial_Valido)
             Assert.False(registado.Esta_em_dia)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ChavePublicaPemLidaSemQuebrasDeLinhaDaOMesmoXml()
+        Using Rsa As New Security.Cryptography.RSACryptoServiceProvider(1024)
+            Dim Texto As New StringWriter
+            Dim Escritor As New Org.BouncyCastle.OpenSsl.PemWriter(Texto)
+            Escritor.WriteObject(Org.BouncyCastle.Security.DotNetUtilities.GetRsaPublicKey(Rsa))
+            Escritor.Writer.Flush()
+            ' Ficheiro2.LER_FICHEIRO hands the PEM over with its lines joined.
+            Dim Pem As String = Texto.ToString().Replace(vbCr, "").Replace(vbLf, "")
+            Assert.Equal(Rsa.ToXmlString(False), TorvalorRSA.CONVERTER_CHAVE_PUBLICA_PEM_PARA_XML(Pem))
+        End Using
+    End Sub
+
+    ''' <summary>A copy of the built jalnevan database after the given SQL; returns the connection string the code uses.</summary>
+    Private Shared Function Jalnevan(ByVal Sql As String) As String
+        Dim Copia As String = Path.Combine(Path.GetTempPath(), "t002_" & Guid.NewGuid().ToString("N") & ".accdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb"), Copia)
+        Using Ligacao As New SqliteConnection("Data Source=" & Copia), Comando As New SqliteCommand(Sql, Ligacao)
+            Ligacao.Open()
+            Comando.ExecuteNonQuery()
+        End Using
+        Return "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Copia
+    End Function
+
+    <Fact>
+    Public Sub NovaNumeracaoEhAMaiorMaisUm()
+        Dim St As String = Jalnevan("CREATE TABLE tbT002 (Numeracao INTEGER); CREATE TABLE tbT002Vazia (Numeracao INTEGER); INSERT INTO tbT002 VALUES (7); INSERT INTO tbT002 VALUES (41);")
+        Assert.Equal(42, Buscas.BUSCAR_NOVA_NUMERACAO(St, "tbT002", "Numeracao"))
+        Assert.Equal(1, Buscas.BUSCAR_NOVA_NUMERACAO(St, "tbT002Vazia", "Numeracao"))
+    End Sub
+
+    <Fact>
+    Public Sub OMenuSoAbreComOModuloActivoEmDia()
+        Dim Linha As String = "INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade) VALUES "
+        Dim St As String = Jalnevan("DELETE FROM tb00Registos; " &
+            Linha & "('Demo', date('now', '-5 days'), date('now', '-1 days'), date('now', '-5 days'), 'VD', 'Vendas', 'PC', 1); " &
+            Linha & "('Demo', date('now', '-5 days'), date('now', '-1 days'), date('now', '-5 days'), 'RH', 'Recursos', 'PC', 0); " &
+            Linha & "('Demo', date('now', '-40 days'), date('now', '-1 days'), date('now', '-40 days'), 'PS', 'Servicos', 'PC', 1); " &
+            Linha & "(NULL, NULL, NULL, NULL, 'HT', 'Hotel', 'PC', 1);")
+        ' No label: the other test classes build forms on their own threads meanwhile.
+        Assert.True(LicencaControladorACC.APRESENTAR(St, "VD", Nothing, False, ""))
+        Assert.Equal(25, LicencaControladorACC.BUSCAR_POR_CODIGO_DO_MODULO(St, "VD", "").Tempo_Restante)
+        Assert.False(LicencaControladorACC.APRESENTAR(St, "RH", Nothing, False, ""))
+        Assert.False(LicencaControladorACC.APRESENTAR(St, "PS", Nothing, True, ""))
+        Assert.False(LicencaControladorACC.APRESENTAR(St, "XX", Nothing, False, ""))
+        ' Only the module never installed is put into demonstration.
+        Assert.Equal(1, LicencaControladorACC.INICIALIZAR_TODOS_MODULOS(St, Now.Date))
+        Assert.Equal(Now.Date.AddDays(-40), LicencaControladorACC.BUSCAR_DATA_DE_INSTALACAO(St))
+        Assert.Equal(4, LicencaControladorACC.LISTAR_MODULOS(St, "").Count)
     End Sub
 
 End Class
