@@ -3,6 +3,32 @@
 -- Tables and columns are those the code's SQL names on this connection; dates are DATETIME
 -- ('yyyy-MM-dd HH:mm:ss' text), yes/no columns BOOLEAN (0/1), text compared without case.
 
+CREATE TABLE BackUp (
+  Numeracao INTEGER,
+  CodigoCopia TEXT COLLATE NOCASE,
+  Descricao TEXT COLLATE NOCASE,
+  NomeFicheiro TEXT COLLATE NOCASE,
+  DataCopia DATETIME,
+  HoraCopia INTEGER,
+  MinutoCopia INTEGER,
+  Username TEXT COLLATE NOCASE,
+  EhCopiaExterna BOOLEAN,
+  NumeroRestauros INTEGER
+);
+CREATE TABLE Restores (
+  Numeracao DOUBLE,
+  CodigoRestauro TEXT COLLATE NOCASE,
+  CodigoCopia TEXT COLLATE NOCASE,
+  Descricao TEXT COLLATE NOCASE,
+  DataRestauro DATETIME,
+  HoraRestauro DOUBLE,
+  MinutoRestauro DOUBLE,
+  SegundoRestauro DOUBLE,
+  Username TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  EmExecussao BOOLEAN,
+  CaminhoDoFicheiro TEXT COLLATE NOCASE
+);
 CREATE TABLE Tb00Cores (
   Codigo TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE
@@ -78,7 +104,7 @@ INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('PrimeiraVez', 'Não');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('Servidor', 'Aqui');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('ServidorRegistrations', '');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('Package', 'ALL');
-INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('FotoAmbiente', 'Vazio');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('FotoAmbiente', 'Nenhum');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('CodigoDoMomento', '0');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('RestauroPorOrganizar', 'Não');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('BacUpEmCurso', 'Não');
