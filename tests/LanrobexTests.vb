@@ -19,6 +19,14 @@ Public Class LanrobexTests
         Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
     End Function
 
+    ''' <summary>Reads one value straight from the database behind the connection string.</summary>
+    Private Shared Function Valor(ByVal Ligacao As String, ByVal Sql As String) As Object
+        Using Conexao As New SqliteConnection("Data Source=" & Ligacao.Split("'"c)(3))
+            Conexao.Open()
+            Return New SqliteCommand(Sql, Conexao).ExecuteScalar()
+        End Using
+    End Function
+
     <Fact>
     Public Sub IntervaloAbertoFechadoGuardaOsMinutosEOExcessoSobreOMaximo()
         Dim Ligacao As String = Base(
@@ -93,10 +101,7 @@ Public Class LanrobexTests
         Dim Entrada As String = EntradaImobilizado.ADICIONAR_NOVO_ITEM(Ligacao, "IM1", "F1", "FOR1", "ana", 5, New Date(2026, 3, 1))
         Assert.Equal("001", Entrada)
         VendaImobilizadoDetalhe7.ADICIONAR_NOVO_ITEM(Ligacao, "IM1", "S1", "D1", "ana", 3)
-        Using Conexao As New SqliteConnection("Data Source=" & Ligacao.Split("'"c)(3))
-            Conexao.Open()
-            Assert.Equal(4.0, CDbl(New SqliteCommand("SELECT EstoqueActual FROM tb06Imobilizados", Conexao).ExecuteScalar()))
-        End Using
+        Assert.Equal(4.0, CDbl(Valor(Ligacao, "SELECT EstoqueActual FROM tb06Imobilizados")))
     End Sub
 
     <Fact>
@@ -112,6 +117,29 @@ Public Class LanrobexTests
         Dim Lotes = New ItemENCODetalheCompleto(Ligacao).LISTAR_LOTEAMENTO_DE_ENCOMENDA("I1").OrderBy(Function(L) L.Codigo_Lote).ToList()
         Assert.Equal({"L1", "L2"}, Lotes.Select(Function(L) L.Codigo_Lote))
         Assert.Equal({4, 2}, Lotes.Select(Function(L) L.Quantidade))
+    End Sub
+
+    <Fact>
+    Public Sub OcupacaoOcupaOQuartoEASaidaLiberta()
+        Dim Ligacao As String = Base(
+            "INSERT INTO tb17Quartos (Numeracao, CodigoQuarto, Designacao, EstaOcupado, EstadoDoQuartoPT, CodigoCliente) VALUES (1, 'Q1', 'Quarto 1', 0, 'Livre', '0');" &
+            "INSERT INTO tb01Clientes (CodigoCliente, Designacao, Telefone, Contribuinte) VALUES ('Cli1', 'Ana', '923', '500');")
+        Dim Ocupacoes As New OcupacaoDoQuarto(Ligacao)
+        Dim Entrada As Date = Now.AddHours(-1)
+        Dim Codigo As String = Ocupacoes.ADICIONAR_UMA_OCUPACAO("Q1", "S1", "Cli1", 24, Entrada, Entrada.AddHours(24), 5000, "ana")
+        Assert.Equal("OCP000001", Codigo)
+
+        Dim Estadia As OcupacaoDoQuarto = Ocupacoes.BUSCAR_ULTIMA_OCUPACAO_DESTE_QUARTO("Q1")
+        Assert.Equal(Codigo, Estadia.CodigoOcupacao)
+        Assert.Equal("Ana", Estadia.NomeCliente)
+        Assert.Equal("Ocupado", Estadia.EstadoOcupacaoPT)
+        Assert.Equal(22, Estadia.TempoRestante)
+        Assert.Equal("Ocupado Cli1", Valor(Ligacao, "SELECT EstadoDoQuartoPT || ' ' || CodigoCliente FROM tb17Quartos"))
+
+        Assert.True(Ocupacoes.ACTUALIZAR_SAIDA_DO_HOSPEDE("Q1", Codigo, Now))
+        Assert.Equal("Finalizada", Ocupacoes.BUSCAR_UMA_OCUPACAO_POR_CODIGO(Codigo).EstadoOcupacaoPT)
+        Assert.Equal("Livre 0", Valor(Ligacao, "SELECT EstadoDoQuartoPT || ' ' || CodigoCliente FROM tb17Quartos"))
+        Assert.False(Ocupacoes.ACTUALIZAR_SAIDA_DO_HOSPEDE("Q1", Codigo, Now))
     End Sub
 
     <Fact>
