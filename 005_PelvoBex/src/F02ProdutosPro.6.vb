@@ -108,13 +108,13 @@ Partial Public Class F02ProdutosPro
         ' The shared current code is seeded with "VAZIO". Reading it back after the dialog then
         ' shows whether a new category code was stored. A False return means the shortcut is
         ' refused.
-        If Aplicacao.ACTUALIZAR_CODIGO_DO_MOMENTO("VAZIO") = True Then
+        If Lanrobex.Aplicacao.ACTUALIZAR_CODIGO_DO_MOMENTO("VAZIO") = True Then
             IR_PARA_REGISTO_DE_CATEGORIAS(CStr(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_Nivel_de_categorias))
             ' The list is reloaded before the new code is read, so the entry it names is already
             ' present when it is put into the combo.
             LISTAR_MICRO_CATEGORIAS()
             Dim CodigoMicroCategoriaDeProduto As String
-            CodigoMicroCategoriaDeProduto = Aplicacao.BUSCAR_CODIGO_DO_MOMENTO
+            CodigoMicroCategoriaDeProduto = Lanrobex.Aplicacao.BUSCAR_CODIGO_DO_MOMENTO
             ' "VAZIO" still being there means no category was registered, so the current selection
             ' is left alone.
             If UCase(CodigoMicroCategoriaDeProduto) <> "VAZIO" Then
@@ -160,7 +160,7 @@ Partial Public Class F02ProdutosPro
     End Sub
 
     Private Sub botaoNovaUnidade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoNovaUnidade.Click
-        If Aplicacao.ACTUALIZAR_CODIGO_DO_MOMENTO("VAZIO") = True Then
+        If Lanrobex.Aplicacao.ACTUALIZAR_CODIGO_DO_MOMENTO("VAZIO") = True Then
             Dim F03UnidadeProduto As New F03UnidadeProduto
             F03UnidadeProduto.rodapeEstamosEmTeste.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
             F03UnidadeProduto.rodapeStringDeConexao.Text = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
@@ -169,7 +169,7 @@ Partial Public Class F02ProdutosPro
             ' with categories.
             Me.LISTAR_UNIDADES()
             Dim CodigoUnidade As String
-            CodigoUnidade = Aplicacao.BUSCAR_CODIGO_DO_MOMENTO
+            CodigoUnidade = Lanrobex.Aplicacao.BUSCAR_CODIGO_DO_MOMENTO
             If UCase(CodigoUnidade) <> "VAZIO" Then
                 comboUnidadeGrossista.Text = CodigoUnidade
             End If
@@ -561,7 +561,7 @@ Partial Public Class F02ProdutosPro
         Dim NovaTaxa As Double
         NovaTaxa = 0
         Dim StringDeConexaoLocal As String
-        StringDeConexaoLocal = Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL
+        StringDeConexaoLocal = Lanrobex.Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL
         Dim FrmDefinidorDeTaxaDePrecos As New FrmDefinidorDeTaxaDePrecos
         FrmDefinidorDeTaxaDePrecos.rodapeStringDeConexao.Text = StringDeConexaoLocal
         FrmDefinidorDeTaxaDePrecos.rodapePrecoDeCusto.Text = PrecoDeCusto
@@ -574,7 +574,7 @@ Partial Public Class F02ProdutosPro
 
         FrmDefinidorDeTaxaDePrecos.ShowDialog()
 
-        NovaTaxa = Aplicacao.BUSCAR_VALOR_DOUBLE_DO_MOMENTO
+        NovaTaxa = Lanrobex.Aplicacao.BUSCAR_VALOR_DOUBLE_DO_MOMENTO
 
         ' Whatever double the helper form left in the shared value becomes the margin. Setting the
         ' text fires textoTaxa_TextChanged, which recalculates the prices.
@@ -593,7 +593,7 @@ Partial Public Class F02ProdutosPro
         Dim NovaTaxa As Double
         NovaTaxa = 0
         Dim StringDeConexaoLocal As String
-        StringDeConexaoLocal = Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL
+        StringDeConexaoLocal = Lanrobex.Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL
         Dim FrmDefinidorDeTaxaDePrecos As New FrmArredondamentoDePrecos
         FrmDefinidorDeTaxaDePrecos.rodapeStringDeConexao.Text = StringDeConexaoLocal
         FrmDefinidorDeTaxaDePrecos.rodapePrecoDeCusto.Text = PrecoDeCusto
@@ -606,7 +606,7 @@ Partial Public Class F02ProdutosPro
 
         FrmDefinidorDeTaxaDePrecos.ShowDialog()
 
-        NovaTaxa = Aplicacao.BUSCAR_VALOR_DOUBLE_DO_MOMENTO
+        NovaTaxa = Lanrobex.Aplicacao.BUSCAR_VALOR_DOUBLE_DO_MOMENTO
 
         ' The rounding form's result also comes back as the margin, through the same shared value
         ' and handler.

@@ -44,7 +44,7 @@ Public Class F17MenuOcupacaoDoQuarto
 
         ' Colours come from the local table Tb00Cores, and the list replaces the items set in the
         ' designer.
-        lista = TabelaUniversalmente.LISTAR_TODOS_NOMES(Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL, "Tb00Cores")
+        lista = TabelaUniversalmente.LISTAR_TODOS_NOMES(Lanrobex.Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL, "Tb00Cores")
 
         comboCor.Items.Clear()
 
@@ -413,7 +413,7 @@ Public Class F17MenuOcupacaoDoQuarto
         ' The generic form is told its table and connection. The colours are reloaded afterwards
         ' so new entries appear.
         f.rodapeNomeTabela.Text = "Tb00Cores"
-        f.rodapeStringDeConexao.Text = Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL
+        f.rodapeStringDeConexao.Text = Lanrobex.Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL
         f.ShowDialog()
 
         LISTAR_ORES()

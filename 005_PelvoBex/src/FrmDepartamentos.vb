@@ -7,7 +7,7 @@ Public Class FrmDepartamentos
     End Sub
 
     Private Sub LISTAR_TODOS_REGISTO()
-        Dim String_de_Conexao As String = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao()
+        Dim String_de_Conexao As String = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Dim String_valor_do_textoPesquisa As String = textoPesquisa.Text()
         '--- liste aqui ---
         Dim Lista_Registos As New List(Of Departamentos7)
@@ -31,7 +31,7 @@ Public Class FrmDepartamentos
 
     Private Sub BUSCAR_E_ESCREVER(ByVal IdDepartamento50 As String)
         If rodape.Text.ToUpper <> "NOVO" And rodape.Text.ToUpper <> "VAZIO" And rodape.Text.ToUpper <> "" Then
-            Dim String_de_Conexao As String = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao()
+            Dim String_de_Conexao As String = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             '--- liste aqui ---
             Dim EstudanteEncontrado As New Departamentos7
             EstudanteEncontrado = Departamentos7.BUSCAR_UM_DEPARTAMENTO(String_de_Conexao, IdDepartamento50)
@@ -62,7 +62,7 @@ Public Class FrmDepartamentos
     End Sub
 
     Private Sub GRAVAR()
-        Dim String_de_Conexao As String = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao()
+        Dim String_de_Conexao As String = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         ' The save goes ahead only when this returns True. Otherwise nothing is sent and the panel
         ' stays as it is.
         If ESTE_FORMULARIO_EH_VALIDO Then
@@ -121,7 +121,7 @@ Public Class FrmDepartamentos
     End Sub
 
     Private Sub EXCLUIR_REGISTO()
-        Dim String_de_Conexao As String = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao()
+        Dim String_de_Conexao As String = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         If Tabela.SelectedRows.Count() = 1 Then
             Dim CodigoRegisto As String = CStr(Tabela.SelectedRows(0).Cells(1).Value)
             Dim Resultado As Boolean = Departamentos7.EXCLUIR_PARA_RECICLAGEM(String_de_Conexao, CodigoRegisto)

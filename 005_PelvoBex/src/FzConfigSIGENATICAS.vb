@@ -231,7 +231,7 @@ Public Class FzConfigSIGENATICAS
         Dim TEXTOO As String = Torvalor.TorvalorRSA.CONVERTER_CHAVE_PUBLICA_PEM_PARA_XML(TEXT)
 
         Dim minHavePrivada As String = Aplicacao.BUSCAR_VALOR_DE_UMA_VARIAVEL_DO_SISTEMA("MyNsabi")
-        Dim ParidadeVerificada As Boolean = AssinaturaDIgital.VERIFICAR_PARIDADE_DAS_CHAVES(minHavePrivada, TEXTOO)
+        Dim ParidadeVerificada As Boolean = Lanrobex.AssinaturaDIgital.VERIFICAR_PARIDADE_DAS_CHAVES(minHavePrivada, TEXTOO)
 
         If ParidadeVerificada = True Then
             Dim MENSAGEM As String = "COORECTO" & vbNewLine & "A CHAVE PRIVADA LOCAL E A CHAVE PÚBLICA QUE INFORMOU, SÃO PARES"

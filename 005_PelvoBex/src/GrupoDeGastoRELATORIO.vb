@@ -39,7 +39,7 @@ Public Class GrupoDeGastoRELATORIO
     ''' is empty and carries no header data.
     ''' </summary>
     Public Function LISTAR_PRODUTOS(ByVal CodigoGrupo50 As String) As List(Of GrupoDeGastoRELATORIO)
-        Dim M_MOEDA As String = NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.ApelidoDaMoeda()
+        Dim M_MOEDA As String = NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.ApelidoDaMoeda
 
         Dim cn As New OleDbConnection
         Dim vm As New OleDbCommand

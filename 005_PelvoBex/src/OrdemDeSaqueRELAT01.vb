@@ -102,7 +102,7 @@ Public Class OrdemDeSaqueRELAT01
 
             ' CONTADOR starts at 1 for the first row read, so numbering follows the ORDER BY
             ' above.
-            NovoObjecto1.NumeroOrdem = CONVERTER_NUMERO_INTEIRO_EM_STRING_E_DEFINIR_O_COMPRIMENTO(CONTADOR, 3)
+            NovoObjecto1.NumeroOrdem = Numeros.CONVERTER_NUMERO_INTEIRO_EM_STRING_E_DEFINIR_O_COMPRIMENTO(CONTADOR, 3)
             ' These late-bound assignments convert each column to the variable's type. A database
             ' NULL in any of the 21 columns cannot convert and raises an exception, which ends the
             ' whole call.

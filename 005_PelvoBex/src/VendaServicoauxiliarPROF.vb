@@ -19,7 +19,7 @@ Public Class VendaServicoauxiliarPROF
         Dim Tabela = "tb011VendasServicosprof"
         Dim conex As New System.Data.OleDb.OleDbConnection
         Dim cmd As New System.Data.OleDb.OleDbCommand
-        conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao()
+        conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conex.Open()
         Dim Campos As String
         Dim Condição As String
@@ -57,7 +57,7 @@ Public Class VendaServicoauxiliarPROF
         Dim Tabela = "tb011VendasServicosprof"
         Dim conex As New System.Data.OleDb.OleDbConnection
         Dim cmd As New System.Data.OleDb.OleDbCommand
-        conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao()
+        conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conex.Open()
         Dim Campos As String
         Dim Condição As String
@@ -98,7 +98,7 @@ Public Class VendaServicoauxiliarPROF
         Dim Tabela = "tb011VendasServicosprof"
         Dim conex As New System.Data.OleDb.OleDbConnection
         Dim cmd As New System.Data.OleDb.OleDbCommand
-        conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao()
+        conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conex.Open()
         'AQUI COMEÇA A CADEIA DE CARACTERES PARA PODER ACTUALIZAR TODA INFORMAÇÃO DA TABELA DE SERVIÇOS PRESTADOS
         Dim Campos As String

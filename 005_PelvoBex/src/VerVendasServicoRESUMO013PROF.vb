@@ -40,7 +40,7 @@ Public Class VerVendasServicoRESUMO013PROF
         Dim Engine As New Lanrobex.VendaServicoPRODUTIZADOPROF(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         Dim conex As New System.Data.OleDb.OleDbConnection
         Dim cmd As New System.Data.OleDb.OleDbCommand
-        conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao()
+        conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conex.Open()
         Dim Campos, Campos1, Campos2, Campos3, Campos4, Campos5, Sql, ondição, Condição_de_Usuario As String
 
@@ -158,7 +158,7 @@ Public Class VerVendasServicoRESUMO013PROF
 
         Dim conex As New System.Data.OleDb.OleDbConnection
         Dim cmd As New System.Data.OleDb.OleDbCommand
-        conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao()
+        conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conex.Open()
         Dim Campos, Campos1, Campos2, Campos3, Campos4, Campos5, Sql, ondição As String
 
