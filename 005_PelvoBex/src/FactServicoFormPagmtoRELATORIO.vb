@@ -60,7 +60,7 @@ Public Class FactServicoFormPagmtoRELATORIO
             Conn.Close()
             vFormasPagmtoList = New List(Of Lanrobex.ModoPgmtoConverter)
             '
-            vFormasPagmtoList = Lanrobex.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA_MULTIPLA(vFormasDePgmto)
+            vFormasPagmtoList = Lanrobex.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(vFormasDePgmto)
             '
             vLinha = "Através dos seguintes meios de pagamento:"
             Dim vListagem As New List(Of FactServicoFormPagmtoRELATORIO)
