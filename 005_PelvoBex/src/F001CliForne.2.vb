@@ -491,7 +491,7 @@ Partial Public Class F001CliForne
                 MessageBox.Show(advertencia, "SIGENTA/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             'valor do momento
-            Aplicacao.ACTUALIZAR_CODIGO_DO_MOMENTO(textoDesignacao.Text)
+            Lanrobex.Aplicacao.ACTUALIZAR_CODIGO_DO_MOMENTO(textoDesignacao.Text)
         Else
             Dim Objcliente As New Lanrobex.Cliente(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, rodapeEntidade.Text)
             Dim ForiexisteNovoCliente As Boolean

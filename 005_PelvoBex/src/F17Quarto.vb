@@ -338,7 +338,7 @@ Public Class F17Quarto
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         Dim camera2 As New FrmUniversalmente
         camera2.rodapeNomeTabela.Text = "Tb00Cores"
-        camera2.rodapeStringDeConexao.Text = Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL()
+        camera2.rodapeStringDeConexao.Text = Lanrobex.Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL()
         camera2.ShowDialog()
         ' The colour list is reloaded after the table editor closes so added colours appear in the
         ' combo.

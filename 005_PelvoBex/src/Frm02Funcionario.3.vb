@@ -620,7 +620,7 @@ Partial Public Class Frm02Funcionario
         F_MANUSEIO_DE_CADASTROS_Y = New FrmPaises
         F_MANUSEIO_DE_CADASTROS_Y.rodapeStringDeConexao.Text = dalbenia.String_de_Conexao
         ' The countries dialog receives a second, local connection string alongside the main one.
-        F_MANUSEIO_DE_CADASTROS_Y.rodapeStringDeConexaoBDPais.Text = Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL()
+        F_MANUSEIO_DE_CADASTROS_Y.rodapeStringDeConexaoBDPais.Text = Lanrobex.Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL()
 
         F_MANUSEIO_DE_CADASTROS_Y.ShowDialog()
         LISTAR_paises()

@@ -3,7 +3,7 @@ Imports Lanrobex
 Imports PelvoBex.VARIAVEIS_DE_CONEXAO
 Imports PelvoBex.VARIAVEIS_DE_CONEXAO_Documentos
 Imports PelvoBex.VARIAVEIS_DE_CONEXAO_AUDITORIA
-Imports Lanrobex.MODULOSAFT
+Imports PelvoBex.MODULOSAFT
 
 ''' <summary>
 ''' This is the start menu. Each tile hides it, shows a module modally, and closes it when the

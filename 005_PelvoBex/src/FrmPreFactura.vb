@@ -897,7 +897,7 @@ Public Class FrmPreFactura
         Dim TelaDePais As New FrmPaises
 
         TelaDePais.rodapeStringDeConexao.Text = dalbenia.String_de_Conexao
-        TelaDePais.rodapeStringDeConexaoBDPais.Text = Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL
+        TelaDePais.rodapeStringDeConexaoBDPais.Text = Lanrobex.Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL
 
         TelaDePais.ShowDialog()
 
