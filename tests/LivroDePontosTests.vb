@@ -5,6 +5,12 @@ Imports Xunit
 
 ' The time clock (004) against a copy of the jalnevan database the build makes; its classes read
 ' the connection from dalbenia, as the sign-in leaves it.
+<CollectionDefinition("Livro de pontos", DisableParallelization:=True)>
+Public Class ColeccaoDoLivroDePontos
+End Class
+
+' dalbenia is one for the whole run, so these tests run apart from the others.
+<Collection("Livro de pontos")>
 Public Class LivroDePontosTests
 
     ''' <summary>A fresh copy of the built jalnevan.accdb with the rows of the SQL, set as the clock's connection.</summary>
