@@ -19,7 +19,9 @@ Public Class LivroDePontosTests
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb"), Caminho)
         Using Conexao As New SqliteConnection("Data Source=" & Caminho)
             Conexao.Open()
-            Call New SqliteCommand("INSERT INTO tb02Funcionarios (Numeracao, CodigoFuncionario, Nome, CodigoDeAssinatura, Excluido) VALUES (1, 'F1', 'Ana', '1234', 0);" & Sql, Conexao).ExecuteNonQuery()
+            ' The reports head each row with the company (Parametros), whose activity the database must name.
+            Call New SqliteCommand("INSERT INTO tb100ActEncoAGT VALUES ('', 'Comércio', 0);" &
+                "INSERT INTO tb02Funcionarios (Numeracao, CodigoFuncionario, Nome, CodigoDeAssinatura, Excluido) VALUES (1, 'F1', 'Ana', '1234', 0);" & Sql, Conexao).ExecuteNonQuery()
         End Using
         dalbenia.String_de_Conexao = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
         Return dalbenia.String_de_Conexao
@@ -27,26 +29,25 @@ Public Class LivroDePontosTests
 
     <Fact>
     Public Sub OCodigoDeAssinaturaDesconhecidoNaoEntra()
-        Base("")
-        Assert.True(Funcoes.ESTE_ASSINATE_EXISTE("1234"))
-        Assert.False(Funcoes.ESTE_ASSINATE_EXISTE("9999"))
+        Dim Funcionario As New Lanrobex.Funcionario(Base(""))
+        Assert.True(Funcionario.EXISTE_UM_FUNCIONARIO_COM_ESTE_CODIGO_DE_ASSINATURA("1234"))
+        Assert.False(Funcionario.EXISTE_UM_FUNCIONARIO_COM_ESTE_CODIGO_DE_ASSINATURA("9999"))
     End Sub
 
     <Fact>
     Public Sub TrocarOCodigoDeAssinatura()
-        Base("")
-        Assert.True(Funcoes.ACTUALIZAR_CODIGO_DE_ASSINATURA("F1", "5678"))
-        Assert.True(Funcoes.ESTE_ASSINATE_EXISTE("5678"))
-        Assert.False(Funcoes.ESTE_ASSINATE_EXISTE("1234"))
+        Dim Funcionario As New Lanrobex.Funcionario(Base(""))
+        Assert.True(Funcionario.ACTUALIZAR_CODIGO_DE_ASSINATURA("F1", "5678"))
+        Assert.True(Funcionario.EXISTE_UM_FUNCIONARIO_COM_ESTE_CODIGO_DE_ASSINATURA("5678"))
+        Assert.False(Funcionario.EXISTE_UM_FUNCIONARIO_COM_ESTE_CODIGO_DE_ASSINATURA("1234"))
         ' An unknown employee changes nothing.
-        Assert.False(Funcoes.ACTUALIZAR_CODIGO_DE_ASSINATURA("F9", "0000"))
+        Assert.False(Funcionario.ACTUALIZAR_CODIGO_DE_ASSINATURA("F9", "0000"))
     End Sub
 
     <Fact>
     Public Sub OResumoMensalSomaExtrasEDescontosDoMes()
         Const Colunas As String = "INSERT INTO tb02AssinaturaFuncionarios (CodigoPaginaLivro, CodigoFuncionario, Assinatura, DataRegisto, Username, FaltaJustificada, ComentarioJustificacao, HoraEntrada, MinutoEntrada, HoraSaida, MinutoSaida, AssinouNaEntrada, AssinouNaSaida, MinutosTrabalhados, MinutosDeTrabalhoPadrao, MinutosDePreTarazo, MinutosDePosAtrazo, MinutosDeAtrazoTotal, MinutosIntervaloTotal, MinutosintervaloDescontavel, MinutosIntervaloNaoDescontavel, MinutosExtraAutomatico, MinutosExtramanual) VALUES "
-        ' The report heads each row with the company (Parametros), whose activity the database must name.
-        Base("INSERT INTO tb100ActEncoAGT VALUES ('', 'Comércio', 0);" & Colunas & "('P1', 'F1', 'Presente', '2026-03-02 00:00:00', 'ana', 0, '', 8, 5, 17, 40, 1, 1, 575, 480, 5, 0, 5, 60, 10, 50, 40, 30)," &
+        Base(Colunas & "('P1', 'F1', 'Presente', '2026-03-02 00:00:00', 'ana', 0, '', 8, 5, 17, 40, 1, 1, 575, 480, 5, 0, 5, 60, 10, 50, 40, 30)," &
              "('P2', 'F1', 'Faltoso', '2026-03-03 00:00:00', 'ana', 0, '', 0, 0, 0, 0, 0, 0, 0, 480, 0, 0, 0, 0, 0, 0, 0, 0)," &
              "('P3', 'F1', 'Presente', '2026-04-01 00:00:00', 'ana', 0, '', 8, 0, 16, 0, 1, 1, 480, 480, 0, 0, 0, 0, 0, 0, 0, 0);")
 
@@ -79,6 +80,36 @@ Public Class LivroDePontosTests
             Ecra.botaoEntrar.PerformClick()
         End Using
         Assert.False(Intervalos.EXISTE_UM_INTERVALO_ABERTO_DESTE_CARA("F1", Now.Date))
+    End Sub
+
+    <Fact>
+    Public Sub AssinarEntradaESaidaEODiarioDoDia()
+        Dim Ligacao As String = Base("DELETE FROM tb02Funcionarios;" &
+            "INSERT INTO tb02CategoriaFuncionario VALUES (1, 'C1', 'Técnico', 0, 1000, 1000, 1000, 1000, 8, 22, '', 1.5, '18', '60', 8, 0, 17, 0, 480, 1, 0, 1000);" &
+            "INSERT INTO tb02FuncoesParaFuncionario VALUES (1, 'FN1', 'Operador', 0, 18, 60, 0, '', 0);" &
+            "INSERT INTO tb12Bancos (CodigoDoBanco, Designacao, Abreviatura) VALUES ('B1', 'Banco Um', 'BU');" &
+            "INSERT INTO tb02CategoriasDeSubssidio VALUES (1, 'Deslocacoes', 'Deslocações', 'True', 0, 'Dia', '', 0), (2, 'HorasExtras', 'Horas extras', 'True', 0, 'Hora', '', 0), (3, 'DES', 'Deslocações', 'True', 0, 'Dia', '', 0), (4, 'HEX', 'Horas extras', 'True', 0, 'Hora', '', 0), (5, 'BOSS', 'Subsídio da função', 'True', 0, 'Mês', '', 0);" &
+            "INSERT INTO tb02CategoriasDeIntervalo VALUES (1, 'CINT00', 'Padrão', 0, 0, 0, 0, 0);")
+        ' An employee entered as the employee screen does; his signature code is his employee code.
+        Dim Novo As String = New Lanrobex.Funcionario(Ligacao).ADICIONAR("Rui", "", "", "M", "Solteiro", New Date(1990, 1, 1), "BI1", New Date(2020, 1, 1), "Luanda", "", "", "Luanda", "", "", "", New Date(2024, 1, 1), "admin", "", "C1", "FN1", 1, "", "", "", "Angolana", "B1", "", "")
+        dalbenia.INICIAR_VARIAVEIS_DE_RH1(Ligacao)
+        Dim Pagina As New Lanrobex.PaginaDoLivroDePontos(Ligacao)
+        Assert.True(Pagina.ADICIONAR_PAGINA_NO_LIVRO(Now.Date, "0", "0", "Rubricado", Hora_de_entrada, Minuto_de_entrada, Hora_de_Saida, Minuto_de_Saida, AutoHoraExtra10, ColectarINSS60, TipoDeCalculoSalarial))
+        Dim Codigo As String = Pagina.BUSCAR_CODIGO_DE_UMA_PAGINA_DO_LIVRO_DESTA_DATA(Now.Date)
+        Dim Livro As New Lanrobex.AssinaturaDoLivroDePontos(Ligacao)
+        Assert.False(Livro.BUSCAR_ASSINATURA_DE_UM_FUNCIONÁRIO7777777777777777(Codigo, Novo).Assinoua_entrada)
+
+        Assert.True(Livro.ASSINAR_ENTRADA_CORRECTO(Novo, Codigo, 8, 5, Novo))
+        Dim Assinante As Lanrobex.FuncionarioAssinante = Livro.BUSCAR_ASSINATURA_DE_UM_FUNCIONÁRIO7777777777777777(Codigo, Novo)
+        Assert.True(Assinante.Assinoua_entrada)
+        Assert.False(Assinante.Assinou_a_saida)
+
+        Assert.True(Livro.ASSINAR_SAIDA_DO_FUNCIONARIO_PELO_FUNCIONARIO(Novo, Codigo, 17, 0, Novo, AutoHoraExtra10, False))
+        Assert.True(Livro.BUSCAR_ASSINATURA_DE_UM_FUNCIONÁRIO7777777777777777(Codigo, Novo).Assinou_a_saida)
+
+        Dim Dia As List(Of PaginaDoLivroDiaRELATORIO01) = PaginaDoLivroDiaRELATORIO01.CRIAR_LISTA(Novo, Now.Date, Codigo)
+        ' One row per break of the day: the default one the page opens with.
+        Assert.Equal({"Rui", "Assinatura de entrada!"}, {Dia.Single().NomeDoFuncionario, Dia.Single().DescricaoInicial})
     End Sub
 
 End Class
