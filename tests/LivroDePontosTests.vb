@@ -112,4 +112,19 @@ Public Class LivroDePontosTests
         Assert.Equal({"Rui", "Assinatura de entrada!"}, {Dia.Single().NomeDoFuncionario, Dia.Single().DescricaoInicial})
     End Sub
 
+    <Fact>
+    Public Sub OArranqueSoAbreOLoginComOBancoNaPastaDoServidor()
+        Dim Antes As String = PastaDoServidorLocal
+        Try
+            PastaDoServidorLocal = AppDomain.CurrentDomain.BaseDirectory
+            INICIAR_LOCALMENTE()
+            Assert.True(O_BANCO_DE_DADOS_ESTA_DISPONIVEL())
+            PastaDoServidorLocal = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+            INICIAR_LOCALMENTE()
+            Assert.False(O_BANCO_DE_DADOS_ESTA_DISPONIVEL())
+        Finally
+            PastaDoServidorLocal = Antes
+        End Try
+    End Sub
+
 End Class
