@@ -685,7 +685,7 @@ Public Class F00EmpresaSimplifica
     Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
         Dim Novo As Torvalor.UniversalForms.FrmPaises = New Torvalor.UniversalForms.FrmPaises
         Novo.rodapeStringDeConexao.Text = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
-        Novo.rodapeStringDeConexaoBDPais.Text = Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL
+        Novo.rodapeStringDeConexaoBDPais.Text = Lanrobex.Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL
         Novo.ShowDialog()
         LISTAR_paises()
         VALIDAR_CAMPOS()

@@ -32,7 +32,7 @@ Public Class FrmRestauro
 
                 ' This runs only after the restore succeeded, so a failure here leaves the data
                 ' restored but the restore still scheduled or unflagged.
-                resultadoConfirmacao = Lanrobex.RestauroSigenatico.CONFIRMAR_EXECUSSAO_DESAGENDANDO_O(rodapeCodigoRestauro.Text)
+                resultadoConfirmacao = RestauroSigenatico.CONFIRMAR_EXECUSSAO_DESAGENDANDO_O(rodapeCodigoRestauro.Text)
                 resultadoActualiz = Lanrobex.Aplicacao.ACTUALIZAR_UMA_VARIAVEL_STRING_DO_SISTEMA("RestauroPorOrganizar", "Sim")
 
                 If resultadoConfirmacao = True And resultadoActualiz = True Then
