@@ -254,4 +254,95 @@ Partial Public Class FrmTelaDeVenda2021_PP555
         OBJECTO.ShowDialog()
 
     End Sub
+
+    ''' <summary>
+    ''' The callers set the document type ("PP"), the customer and the open pro-forma
+    ''' (rodapeCodigoDaVendaAberta, "Vazio" for a new one) before showing the screen. A pro-forma
+    ''' takes no payment, so there is no payment method to prepare.
+    ''' </summary>
+    Private Sub FrmTelaDeVenda2021_PP555_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        Me.rodapeEhChefeDeVendas.Text = "true"
+        EhVendaPadrao80 = Me.rodapeEhVendaPadrao.Text
+        If EhVendaPadrao80 = True Then
+            comboProduto.BackColor = Color.Black
+            comboProduto.ForeColor = Color.White
+            Me.legendaModoVendaPadrao.Visible = True
+        End If
+        Dim LADO_PAINEL As String = UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.LADO_DO_PAINEL_NA_TELA_DE_VENDAS)
+        If LADO_PAINEL = "ESQUERDO" Or LADO_PAINEL = "ESQUERDA" Then
+            ContentorEsquerda.Dock = DockStyle.Left
+        Else
+            ContentorEsquerda.Dock = DockStyle.Right
+        End If
+        If NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda = True Then
+            Me.tabelaProdutos.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells
+        Else
+            Me.tabelaProdutos.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+        End If
+        Me.rodapeCodigoCaixa.Text = NAVEGANDO.NÓS_A_NOSA_CAIXA.Codigo_Caixa
+        PREPARAR_AMBIENTE_AO_CARREGAR()
+        LISTAR_PRODUTOS_NO_BOMBO_BOX()
+        INICIALIZAR_VENDA()
+    End Sub
+
+    ' The minimum-stock indicator blinks while the timer runs.
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
+        Me.indicadorMinimo.Visible = Not Me.indicadorMinimo.Visible
+    End Sub
+
+    Private Sub comboMoeda_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles comboMoeda.SelectedIndexChanged
+        DEFINIR_MOEDA()
+        CARREGAR_TODOS_DETALHES_DA_VENDA(Me.rodapeCodigoFactura.Text)
+        VALIDAR_VENDA()
+    End Sub
+
+    ' Enter in the barcode box adds the product read.
+    Private Sub TextBox8_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox8.KeyPress
+        If e.KeyChar = Chr(13) Then ADICIONAR_PRODUTO_COM_O_LEITOR_DE_BARRAS1()
+        VALIDAR_VENDA()
+    End Sub
+
+    Private Sub comboProduto_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles comboProduto.SelectedIndexChanged
+        DETALHAR_UM_PRODUTO(pp.BUSCAR_CODIGO_DE_UM_PRODUTO_por_nome(Me.comboProduto.Text), 1)
+    End Sub
+
+    ' Enter in the code box looks the product up by its manual code.
+    Private Sub textoPesquisaPorCodigo_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles textoPesquisaPorCodigo.KeyPress
+        If e.KeyChar <> Chr(13) Then Exit Sub
+        If pp.EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_MANUAL(Me.textoPesquisaPorCodigo.Text) Then
+            DETALHAR_UM_PRODUTO(Me.textoPesquisaPorCodigo.Text, 3)
+        Else
+            Me.textoDescricaoProduto.Text = "PRODUTO NÃO ENCONTRADO!"
+        End If
+    End Sub
+
+    ' The product chosen goes into the pro-forma with the quantity typed, at its price without
+    ' discount and tax.
+    Private Sub botaoAddProduto_Click(sender As System.Object, e As System.EventArgs) Handles botaoAddProduto.Click
+        Dim EscolheuProduto As Boolean = Me.comboProduto.Text.Length > 0 Or Me.textoPesquisaPorCodigo.Text.Length > 1
+        If Me.rodapeCodigoProduto.Text = "Vazio" Or Not EscolheuProduto Then
+            MessageBox.Show(EU2.Adjectivo & "POR FAVOR SELECCIONE UM PRODUTO", "Verificação", MessageBoxButtons.OK, MessageBoxIcon.Stop)
+        Else
+            ADICIONAR_PRODUTO_NO_CESTO(CDbl(Me.rodapePrecoSemDescontoSemImposto.Text), CDbl(Me.TextBox1.Text))
+        End If
+        VALIDAR_VENDA()
+    End Sub
+
+    Private Sub tabelaProdutos_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tabelaProdutos.CellClick
+        EXCLUIR_OU_VER_LOTEAMENTO()
+    End Sub
+
+    ' Confirms the pro-forma when its date is not before the last document's and it holds
+    ' products; a pro-forma asks for no payment, so no credit is checked.
+    Private Sub botaoConfirmarSo_Click(sender As System.Object, e As System.EventArgs) Handles botaoConfirmarSo.Click
+        If CDate(Me.rodapeDataUltmoDocumento.Text) > Now Then
+            Dim janela As New FrmRecuouDataBisbilhotando
+            janela.ShowDialog()
+        ElseIf Me.tabelaProdutos.Rows.Count = 0 Then
+            Dim msg As String = EU2.Adjectivo & "Não existem produtos no cexto!" & vbNewLine & "Portanto, a venda não serã confirmada."
+            MessageBox.Show(msg, "JALNEVAN/Controlo de integridade", MessageBoxButtons.OK, MessageBoxIcon.Stop)
+        Else
+            CONTINUAR_COM_A_VENDA_NOVA()
+        End If
+    End Sub
 End Class
