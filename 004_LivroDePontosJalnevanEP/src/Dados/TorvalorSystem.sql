@@ -4,7 +4,7 @@
 -- ('yyyy-MM-dd HH:mm:ss' text), yes/no columns BOOLEAN (0/1), text compared without case.
 
 CREATE TABLE BackUp (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCopia TEXT COLLATE NOCASE,
   Descricao TEXT COLLATE NOCASE,
   NomeFicheiro TEXT COLLATE NOCASE,
@@ -103,6 +103,18 @@ CREATE TABLE Tb00Modulos (
   Apelido TEXT COLLATE NOCASE,
   Excluido BOOLEAN
 );
+CREATE TABLE Tb00Municipios (
+  CodigoMunicipio TEXT COLLATE NOCASE,
+  CodigoProvincia TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  EhCapital BOOLEAN,
+  Excluido BOOLEAN,
+  Numeracao TEXT COLLATE NOCASE
+);
+CREATE TABLE Tb00Paises (
+  CodigoPais TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE
+);
 CREATE TABLE tb00ParametrosEmpresa (
   Designacao TEXT COLLATE NOCASE,
   Contribuinte TEXT COLLATE NOCASE,
@@ -128,6 +140,12 @@ CREATE TABLE tb00PreferenciasGerais (
   Valor DOUBLE,
   Obs TEXT COLLATE NOCASE,
   Observacao TEXT COLLATE NOCASE
+);
+CREATE TABLE Tb00Provincias (
+  CodigoPais TEXT COLLATE NOCASE,
+  CodigoProvincia TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  EhCapital BOOLEAN
 );
 CREATE TABLE Tb00TiposDeUtilizadores (
   Numeracao INTEGER,
@@ -173,7 +191,7 @@ CREATE TABLE tb01CategoriaFornecedores (
   EhPadrao BOOLEAN
 );
 CREATE TABLE tb01Clientes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCliente TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   CodigoCategoriaCliente TEXT COLLATE NOCASE,
@@ -212,11 +230,12 @@ CREATE TABLE tb01Clientes (
   GeneroDoCliente TEXT COLLATE NOCASE,
   TipoDeContabilidade TEXT COLLATE NOCASE,
   CodigoFornecedor TEXT COLLATE NOCASE,
+  Fotografia BLOB,
   Telefone TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01ClientesDividas (
-  Numeracao DOUBLE,
-  AnoEconomico DOUBLE,
+  Numeracao INTEGER,
+  AnoEconomico INTEGER,
   CodigoCliente TEXT COLLATE NOCASE,
   CodigoDivida TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
@@ -228,7 +247,7 @@ CREATE TABLE tb01ClientesDividas (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01EnderecosDeClientes (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoEnderecoCliente TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
   CodigoPais TEXT COLLATE NOCASE,
@@ -243,7 +262,7 @@ CREATE TABLE tb01EnderecosDeClientes (
   PontoDeReferencia TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01EnderecosDeFornecedores (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoEnderecoFornecedor TEXT COLLATE NOCASE,
   CodigoFornecedor TEXT COLLATE NOCASE,
   CodigoPais TEXT COLLATE NOCASE,
@@ -258,7 +277,7 @@ CREATE TABLE tb01EnderecosDeFornecedores (
   PontoDeReferencia TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01Fornecedores (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoFornecedor TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   CodigoCategoriaFornecedor TEXT COLLATE NOCASE,
@@ -297,7 +316,8 @@ CREATE TABLE tb01Fornecedores (
   GeneroDoFornecedor TEXT COLLATE NOCASE,
   TipoDeContabilidade TEXT COLLATE NOCASE,
   CodigoCategoriaCliente TEXT COLLATE NOCASE,
-  CodigoCliente TEXT COLLATE NOCASE
+  CodigoCliente TEXT COLLATE NOCASE,
+  Fotografia BLOB
 );
 CREATE TABLE tb01MovimentosDoCliente (
   Numeracao INTEGER,
@@ -372,11 +392,11 @@ CREATE TABLE tb100ActEncoAGT (
 CREATE TABLE tb100CategoriaImpostos (
   CodigoCategoriaImposto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  AditeMontanteFixo DOUBLE,
+  AditeMontanteFixo BOOLEAN,
   Excluido BOOLEAN
 );
 CREATE TABLE tb100FormasDePgmto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoForma TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   EhPadrao BOOLEAN,
@@ -386,7 +406,7 @@ CREATE TABLE tb100FormasDePgmto (
   TaxaDesconto DOUBLE
 );
 CREATE TABLE tb100Impostos (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCategoriaImposto TEXT COLLATE NOCASE,
   CodigoImposto TEXT COLLATE NOCASE,
   PaisDoImposto TEXT COLLATE NOCASE,
@@ -403,7 +423,7 @@ CREATE TABLE tb100Impostos (
   ObsDonoDoIVA TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100Moedas (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoMoeda TEXT COLLATE NOCASE,
   NomeDaMoeda TEXT COLLATE NOCASE,
   TaxaDeCambio TEXT COLLATE NOCASE,
@@ -420,12 +440,12 @@ CREATE TABLE tb100MotivosDeIsencao (
   DescricaoSigenatica TEXT COLLATE NOCASE,
   EhParanada BOOLEAN,
   Lei TEXT COLLATE NOCASE,
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   Excluido BOOLEAN,
   Activo BOOLEAN
 );
 CREATE TABLE tb100RegimesDeImposto (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoRegime TEXT COLLATE NOCASE,
   NomeDoRegime TEXT COLLATE NOCASE
 );
@@ -488,6 +508,16 @@ CREATE TABLE tbConfVariveisInteiras (
   Nome TEXT COLLATE NOCASE,
   Valor INTEGER,
   DescricaoDoGrupo TEXT COLLATE NOCASE
+);
+CREATE TABLE TbModelos (
+  CodigoTamanho TEXT COLLATE NOCASE,
+  CodigoTipoDocumento TEXT COLLATE NOCASE,
+  CodigoModelo TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  Apelido TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Excluido BOOLEAN,
+  Ordem TEXT COLLATE NOCASE
 );
 CREATE TABLE VariaveisDeSistema (
   Nome TEXT COLLATE NOCASE,
