@@ -182,11 +182,42 @@ Partial Public Class F02ProdutosServocado
         Me.Close()
     End Sub
 
-    ' Opens the categories of the level the settings name (ModuloModulos); on return the list is
-    ' filled again, so a category made there can be chosen.
+    ''' <summary>
+    ''' Opens the category screen of the level the settings name, with the code of the moment reset
+    ''' to "VAZIO"; a category saved there is then chosen in the list.
+    ''' </summary>
     Private Sub botaoNovaMicroCategoria_Click(sender As Object, e As EventArgs) Handles botaoNovaMicroCategoria.Click
-        ModuloModulos.ABRIR_CATEGORIA_DE_PRODUTOS()
-        LISTAR_MICRO_CATEGORIAS()
+        If Torvalor.UniversalForms.Aplicacao.ACTUALIZAR_CODIGO_DO_MOMENTO("VAZIO") Then
+            Dim Conexao As String = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
+            Dim EmTeste As Boolean = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+            Dim Nivel As Integer = NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_Nivel_de_categorias
+            If Nivel = 1 Then
+                Dim fp As New Torvalor.UniversalForms.F02MicroCategoriaProdutoSoN1
+                fp.rodapeCodigoMicroCategoria.Text = "Novo"
+                fp.rodapeStringDeConexao.Text = Conexao
+                fp.rodapeEstamosEmTeste.Text = EmTeste
+                fp.ShowDialog()
+            ElseIf Nivel = 2 Then
+                Dim fp As New Torvalor.UniversalForms.F02MicroCategoriaProdutoSoN2
+                fp.rodapeCodigoMicroCategoria.Text = "Novo"
+                fp.rodapeStringDeConexao.Text = Conexao
+                fp.rodapeEstamosEmTeste.Text = EmTeste
+                fp.ShowDialog()
+            ElseIf Nivel = 3 Then
+                Dim fp As New Torvalor.UniversalForms.F02MicroCategoriaN3
+                fp.rodapeCodigoMicroCategoria.Text = "Novo"
+                fp.rodapeStringDeConexao.Text = Conexao
+                fp.rodapeEstamosEmTeste.Text = EmTeste
+                fp.ShowDialog()
+            Else
+                MessageBox.Show("Nível de categoria inválido!")
+            End If
+            LISTAR_MICRO_CATEGORIAS()
+            Dim CodigoMomentaneo As String = Torvalor.UniversalForms.Aplicacao.BUSCAR_CODIGO_DO_MOMENTO()
+            If UCase(CodigoMomentaneo) <> "VAZIO" Then comboMicroCategoria.Text = CodigoMomentaneo
+        Else
+            MessageBox.Show("Lamentamos, mas não é possível usar este atalho" & vbCrLf & "Pode registar categorias, no menu Categorias de Produtos!", "JALNEVAN/Notificação para o programador", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End If
     End Sub
 
     ' The tax is looked up by the name chosen; an exempt tax ("ISE") asks for a reason, any other
