@@ -103,4 +103,44 @@ Public Class PelvoBexClassesTests
         Assert.Equal(1200.0, Saldo.ValorFinal)
     End Sub
 
+    <Fact>
+    Public Sub MeiosDePagamentoDoReciboEDaVendaNaMoedaDoDocumento()
+        Dim Formas As String = "<FormasdePagamento><Forma><Codigo>NU</Codigo><Nome>Numerário</Nome><Valor>1000</Valor></Forma><Forma><Codigo>TB</Codigo><Nome>Transferência</Nome><Valor>500</Valor></Forma></FormasdePagamento>"
+        Base("INSERT INTO tb100RecibosDePagamento (CodigoRecibo, FormasDePagamento, CodigoMoeda, TaxaDeCambio) VALUES ('RC1', '" & Formas & "', 'USD', 500);" &
+             "INSERT INTO tb03VendasMercadoria (CodigoVenda, FormasDePagamento, CodigoMoeda) VALUES ('V1', '" & Formas & "', 'AOA');")
+        Dim Recibo As List(Of PgmtoMeiosPgmtoRELAT) = PgmtoMeiosPgmtoRELAT.LISTAR_TODOS_KILAPI_DADOS("RC1")
+        Assert.Equal({"NU", "TB"}, Recibo.Select(Function(M) M.CodigoFormaPgmto))
+        Assert.Equal({2.0, 1.0}, Recibo.Select(Function(M) M.ValorPago))
+        Assert.Equal("2", Recibo(1).NumeroOrdem)
+        ' A sale without a rate is in the base currency.
+        Assert.Equal({1000.0, 500.0}, FacVendaFormPagmtoRELATORIO.LISTAR_TODOS_KILAPI_DADOS("V1").Select(Function(M) M.ValorPago))
+        Assert.Empty(PgmtoMeiosPgmtoRELAT.LISTAR_TODOS_KILAPI_DADOS("NaoExiste"))
+    End Sub
+
+    <Fact>
+    Public Sub DiarioLevaSoOsLancamentosDosMovimentosDoDia()
+        Base("INSERT INTO tb05Movimentos (Numeracao, CodigoMovimento, DataRegistoDiario, Historico) VALUES (1, 'M1', '2026-12-14 09:30:00', 'Venda'), (2, 'M2', '2026-12-15 00:00:00', 'Outro dia'), (3, 'M3', '2026-12-14 00:00:00', 'Compra');" &
+             "INSERT INTO tb05Lancamentos (Numeracao, CodigoMovimento, CodigoConta, Debito, Credito) VALUES (1, 'M1', '45', 100, 0), (2, 'M1', '61', 0, 100), (3, 'M2', '45', 7, 0), (4, 'M3', '31', 40, 0);")
+        Dim Diario As List(Of LivroDiarioRELATORIO) = LivroDiarioRELATORIO.LISTAR_OPERACOES_DO_DIA(New Date(2026, 12, 14, 18, 0, 0))
+        Assert.Equal({"45", "61", "31"}, Diario.Select(Function(L) L.CodigoConta))
+        Assert.Equal({"Venda", "Venda", "Compra"}, Diario.Select(Function(L) L.Historico))
+        Assert.Equal(100.0, Diario(1).Credito)
+    End Sub
+
+    <Fact>
+    Public Sub TabelaDePrecosDosQuartosPorCategoriaSemOsExcluidos()
+        Base("INSERT INTO tb17CategoriaQuartos (CodigoCategoriaQuarto, Designacao, Excluido) VALUES ('C1', 'Suite', 0), ('C2', 'Duplo', 0), ('C3', 'Antigo', 1);" &
+             "INSERT INTO tb17ServicosDoQuarto (CodigoCategoriaQuarto, DesignacaoDoServico, PrecoDeVendaSemIva, TempoEmHoras, Excluido) VALUES " &
+             "('C1', 'Noite', 9000, 12, 0), ('C1', 'Hora', 2000, 1, 0), ('C2', 'Noite', 6000, 12, 0), ('C2', 'Dia', 7000, 24, 1), ('C3', 'Noite', 100, 12, 0);")
+        Dim Precos As List(Of QuartoTabelaPrecoRELATORIO) = QuartoTabelaPrecoRELATORIO.LISTAR_QUARTOS_PARA_TABELA_DE_PRECOS(True)
+        Assert.Equal({"Duplo Noite", "Suite Hora", "Suite Noite"}, Precos.Select(Function(P) P.NomeCategoria & " " & P.DesignacaoDoServico))
+        Assert.Equal(2000.0, Precos(1).PrecoSemIva)
+    End Sub
+
+    <Fact>
+    Public Sub MesVaiDoPrimeiroAoUltimoDia()
+        Assert.Equal(New Date(2028, 2, 29), New MeuMes(2028, 2).UltimoDIA)
+        Assert.Equal(New Date(2026, 12, 31), New MeuMes(2026, 12).UltimoDIA)
+    End Sub
+
 End Class

@@ -1,18 +1,13 @@
 Imports System.Data.OleDb
 ''' <summary>
 ''' One means of payment of a receipt (FrtReciboBig, FrtReciboShort): the payment text stored on
-''' the receipt split into its methods, each amount in the receipt's currency.
+''' the receipt split into its methods, each amount in the receipt's currency; the same columns as a
+''' service sale's (FactPsFormPgmtoRELATORIO13).
 ''' </summary>
 Public Class PgmtoMeiosPgmtoRELAT
-    Public Property NumeroOrdem As String
-    Public Property CodigoFormaPgmto As String
-    Public Property DesignacaoForma As String
-    Public Property ValorPago As Double
-    Public Property NarracaoDaForma As String
-    Public Property ValorPagoTexto As String
-    Public Property CodigoDaMoeda As String
+    Inherits FactPsFormPgmtoRELATORIO13
 
-    Public Shared Function LISTAR_TODOS_KILAPI_DADOS(ByVal Codigo_Recibo50 As String) As List(Of PgmtoMeiosPgmtoRELAT)
+    Public Shared Shadows Function LISTAR_TODOS_KILAPI_DADOS(ByVal Codigo_Recibo50 As String) As List(Of PgmtoMeiosPgmtoRELAT)
         Return LISTAR_MEIOS(Of PgmtoMeiosPgmtoRELAT)("tb100RecibosDePagamento", "CodigoRecibo", Codigo_Recibo50)
     End Function
 
