@@ -4,7 +4,7 @@
 -- ('yyyy-MM-dd HH:mm:ss' text), yes/no columns BOOLEAN (0/1), text compared without case.
 
 CREATE TABLE BackUp (
-  Numeracao DOUBLE,
+  Numeracao INTEGER,
   CodigoCopia TEXT COLLATE NOCASE,
   Descricao TEXT COLLATE NOCASE,
   NomeFicheiro TEXT COLLATE NOCASE,
@@ -104,7 +104,7 @@ INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('PrimeiraVez', 'Não');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('Servidor', 'Aqui');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('ServidorRegistrations', '');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('Package', 'ALL');
-INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('FotoAmbiente', 'Vazio');
+INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('FotoAmbiente', 'Nenhum');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('CodigoDoMomento', '0');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('RestauroPorOrganizar', 'Não');
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('BacUpEmCurso', 'Não');
