@@ -1,0 +1,146 @@
+Imports System.IO
+Imports System.Runtime.Serialization.Json
+Imports System.Text
+Imports System.Xml
+Imports FacturacaoElectronica
+Imports Mono.Data.Sqlite
+Imports PelvoBex
+Imports Xunit
+
+' 005's business classes written for its screens, against a copy of the jalnevan database the build
+' makes; the code reaches it through the run's connection settings (VARIAVEIS_DE_CONEXAO.dalbenia).
+Public Class PelvoBexClassesTests
+
+    ''' <summary>A fresh copy of the built jalnevan database with the rows of the SQL added, made the run's database; returns its connection string.</summary>
+    Private Shared Function Base(ByVal Sql As String) As String
+        Dim Origem As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb")
+        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
+        File.Copy(Origem, Caminho)
+        Dim Conexao As New SqliteConnection("Data Source=" & Caminho)
+        Conexao.Open()
+        If Sql <> "" Then Call New SqliteCommand(Sql, Conexao).ExecuteNonQuery()
+        Conexao.Close()
+        Dim St As String = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
+        ' The module is Friend to 005; its field holds the settings every screen reads.
+        Dim Config As Lanrobex.ApppConfig = GetType(DadosFE).Assembly.GetType("PelvoBex.VARIAVEIS_DE_CONEXAO").GetField("dalbenia").GetValue(Nothing)
+        Config.String_de_Conexao = St
+        Return St
+    End Function
+
+    Private Shared Function Dia(ByVal Dias As Integer) As String
+        Return "'" & Today.AddDays(Dias).ToString("yyyy-MM-dd HH:mm:ss") & "'"
+    End Function
+
+    <Fact>
+    Public Sub DocumentoFeDeUmaVendaLevaOsValoresDaVendaParaOJson()
+        Base("INSERT INTO tb03VendasMercadoria (CodigoVenda, DataRegistoDiario, NifDoCliente, NomeCliente, ValorVenda, ImpostoDeConsumo, ValorRetencaoNaFonte) VALUES ('FT A/9', '2026-12-10 00:00:00', '5417', 'Cliente Um', 1000, 140, 65);" &
+             "INSERT INTO tb03Produtos (CodigoProduto, Designacao) VALUES ('P1', 'Arroz');" &
+             "INSERT INTO tb03DetalheVendaMercadorias (CodigoVenda, CodigoProduto, DesignacaoDoProduto, PrecoUnitario, Quantidade, CMV, ImpostoDeConsumo, TaxaDoImpostoDeConsumo, DescontoComercial, MotivoDaIsensao, CodigoMotivo, CodigoDoImposto, CodigoCategoriaImposto) " &
+             "VALUES ('FT A/9', 'P1', 'Arroz', 380, 3, 0, 140, 0.14, 0, '', 'M00', 'IVA', 'NOR');" &
+             "INSERT INTO tb100RecibosDePagamentoDetalhes (Numeracao, CodigoReciboDetalhe, CodigoRecibo, IdInvoiceDeOrigemAGT, DataDocOrigem, ValorDaDivida) VALUES (1, 'RD1', 'FT A/9', 'FT A/2', '2026-11-02 00:00:00', 500);")
+
+        Dim Doc As Documento = DadosFE.CRIAR_UM_DOCUMENTO("FT A/9")
+        Dim Json As XElement = XElement.Load(JsonReaderWriterFactory.CreateJsonReader(Encoding.UTF8.GetBytes(ConverterFE.DE_DOCUMENTO_PARA_DOCUMENTO_JSON(Doc)), XmlDictionaryReaderQuotas.Max))
+        Assert.Equal("FT A/9", Json.<documentNo>.Value)
+        Assert.Equal("2026-12-10", Json.<documentDate>.Value)
+        Assert.Equal("5417", Json.<customerTaxID>.Value)
+        Assert.Equal("Cliente Um", Json.<companyName>.Value)
+        Assert.Equal({"140", "1000", "1140"}, {Json.<documentTotals>.<taxPayable>.Value, Json.<documentTotals>.<netTotal>.Value, Json.<documentTotals>.<grossTotal>.Value})
+        Assert.Equal("P1", Json.<lines>.<item>.Single().<productCode>.Value)
+        Assert.Equal("3", Json.<lines>.<item>.Single().<quantity>.Value)
+        Assert.Equal("65", Json.<withholdingTaxList>.<item>.Single().<withholdingTaxAmount>.Value)
+
+        ' As a receipt, the invoices it pays go out with the amount paid.
+        Doc.documentType = "RC"
+        Json = XElement.Load(JsonReaderWriterFactory.CreateJsonReader(Encoding.UTF8.GetBytes(ConverterFE.DE_DOCUMENTO_PARA_DOCUMENTO_JSON(Doc)), XmlDictionaryReaderQuotas.Max))
+        Dim Paga As XElement = Json.<paymentReceipt>.<sourceDocuments>.<item>.Single()
+        Assert.Equal("FT A/2", Paga.<sourceDocumentID>.<originatingON>.Value)
+        Assert.Equal("500", Paga.<creditAmount>.Value)
+    End Sub
+
+    <Fact>
+    Public Sub DocumentoVenceQuandoOPrazoPassaComANotificacaoLigada()
+        Dim Campos As String = "INSERT INTO tb03VendasMercadoria (CodigoVenda, CodigoDoDocumentoNoSaft, NomeCliente, Username, DataRegistoDiario, PrazoEmDias, EstadoDoDocumento, NotificarVencimento) VALUES "
+        Base(Campos & "('V1', 'FT A/1', 'Ana', 'joao', " & Dia(-10) & ", 5, 'N', 1);" &
+             Campos & "('V2', 'FT A/2', 'Rui', 'joao', " & Dia(-10) & ", 5, 'N', 0);" &
+             Campos & "('V3', 'FT A/3', 'Eva', 'joao', " & Dia(-10) & ", 5, 'A', 1);" &
+             Campos & "('V4', 'FT A/4', 'Leo', 'joao', " & Dia(-1) & ", 2, 'N', 1);" &
+             Campos & "('V5', 'FT A/5', 'Mia', 'joao', " & Dia(-1) & ", 30, 'N', 1);" &
+             "INSERT INTO tb03Encomendas (CodigoEncomenda, Username, DataRegistoDiario, PrazoEmDias, EstadoDoDocumento, NotificarVencimento) VALUES ('E1', 'maria', " & Dia(-3) & ", 0, 'N', 1);")
+        Assert.Equal(1, DocumentoFacturacaoVencido.QUANTAS_FACTURAS_de_MERCADORIA_ESTAO_VENCIDAS())
+        Assert.Equal(1, DocumentoFacturacaoVencido.QUANTAS_ENCOMENDAS_ESTAO_VENCIDAS())
+        Assert.Equal(0, DocumentoFacturacaoVencido.QUANTAS_PROFORMAS_ESTAO_VENCIDAS())
+
+        ' The user's list: overdue first, then the one due tomorrow; the far one and other users' stay out.
+        Dim Lista As List(Of DocumentoFacturacaoVencido) = DocumentoFacturacaoVencido.LISTAR_TODOS_DOCUMENTOS("joao", False)
+        Assert.Equal({"V1", "V4"}, Lista.Select(Function(D) D.CodigoDocumentoSige))
+        Assert.Equal({-5, 1}, Lista.Select(Function(D) D.DiasRestantes))
+        Assert.Equal("FT A/1", Lista(0).CodigoDocumentoAGT)
+        Assert.Equal({"V1", "V2", "V4"}, DocumentoFacturacaoVencido.LISTAR_TODOS_DOCUMENTOS("joao", True).Select(Function(D) D.CodigoDocumentoSige).OrderBy(Function(C) C))
+
+        ' Turned off from the list's row (module, type, code), it stops counting.
+        Assert.True(DocumentoFacturacaoVencido.ACTUALIZAR_NOTIFICACAO_DE_VENCIMENTO(Lista(0).CodigoModulo, Lista(0).CodigoTipo, "V1", False))
+        Assert.Equal(0, DocumentoFacturacaoVencido.QUANTAS_FACTURAS_de_MERCADORIA_ESTAO_VENCIDAS())
+        Assert.False(DocumentoFacturacaoVencido.ACTUALIZAR_NOTIFICACAO_DE_VENCIMENTO("Venda", "FT", "NaoExiste", True))
+    End Sub
+
+    <Fact>
+    Public Sub SaldoDeHojeSomaAsActividadesDaCaixaEGuardaSoODinheiro()
+        Dim Venda As String = " (CodigoCaixaIndividual, ValorVenda, ImpostoDeConsumo, DescontoFinanceiro, ValorCaixa, ValorBanco, ValorCliente, EstadoDoDocumento, LancadaNaTesouraria) VALUES "
+        Dim St As String = Base(
+            "INSERT INTO tb05CaixasIndividual VALUES (1, 'CX1', 'CI1', '2026-12-14 00:00:00', '2026-12-14 08:00:00', 'joao', 100, '0', 1, 'joao', '2026-12-14 08:00:00');" &
+            "INSERT INTO tb03VendasMercadoria" & Venda & "('CI1', 1000, 140, 0, 800, 340, 0, 'N', 0), ('CI1', 500, 70, 0, 570, 0, 0, 'A', 0), ('CI2', 900, 0, 0, 900, 0, 0, 'N', 0);" &
+            "INSERT INTO tb011VendasServicos" & Venda & "('CI1', 200, 0, 0, 0, 0, 200, 'N', 0);" &
+            "INSERT INTO tb100RecibosDePagamento (CodigoCaixaIndividual, ValorRecibo, DescontoFinanceiro, ValorCaixa, ValorBanco, ValorCliente, EstadoDoDocumento, LancadaNaTesouraria) VALUES ('CI1', 300, 0, 300, 0, 0, 'N', 0);")
+        Dim Saldo As New MeuSaldoDeHoje(St, "joao", "CI1")
+        Assert.Equal(100.0, Saldo.ValorInicial)
+        ' Sales and services invoice; the receipt only brings money in. Cancelled and other tills stay out.
+        Assert.Equal(1340.0, Saldo.ValorFacturado)
+        Assert.Equal(1100.0, Saldo.ValorRecebidooNaCaixa)
+        Assert.Equal(340.0, Saldo.ValorRecebidoNoBanco)
+        Assert.Equal(200.0, Saldo.ValorRecebidoNoCliente)
+        Assert.Equal(1440.0, Saldo.ValorRecebidoTotal)
+        Assert.Equal(1200.0, Saldo.ValorFinal)
+    End Sub
+
+    <Fact>
+    Public Sub MeiosDePagamentoDoReciboEDaVendaNaMoedaDoDocumento()
+        Dim Formas As String = "<FormasdePagamento><Forma><Codigo>NU</Codigo><Nome>Numerário</Nome><Valor>1000</Valor></Forma><Forma><Codigo>TB</Codigo><Nome>Transferência</Nome><Valor>500</Valor></Forma></FormasdePagamento>"
+        Base("INSERT INTO tb100RecibosDePagamento (CodigoRecibo, FormasDePagamento, CodigoMoeda, TaxaDeCambio) VALUES ('RC1', '" & Formas & "', 'USD', 500);" &
+             "INSERT INTO tb03VendasMercadoria (CodigoVenda, FormasDePagamento, CodigoMoeda) VALUES ('V1', '" & Formas & "', 'AOA');")
+        Dim Recibo As List(Of PgmtoMeiosPgmtoRELAT) = PgmtoMeiosPgmtoRELAT.LISTAR_TODOS_KILAPI_DADOS("RC1")
+        Assert.Equal({"NU", "TB"}, Recibo.Select(Function(M) M.CodigoFormaPgmto))
+        Assert.Equal({2.0, 1.0}, Recibo.Select(Function(M) M.ValorPago))
+        Assert.Equal("2", Recibo(1).NumeroOrdem)
+        ' A sale without a rate is in the base currency.
+        Assert.Equal({1000.0, 500.0}, FacVendaFormPagmtoRELATORIO.LISTAR_TODOS_KILAPI_DADOS("V1").Select(Function(M) M.ValorPago))
+        Assert.Empty(PgmtoMeiosPgmtoRELAT.LISTAR_TODOS_KILAPI_DADOS("NaoExiste"))
+    End Sub
+
+    <Fact>
+    Public Sub DiarioLevaSoOsLancamentosDosMovimentosDoDia()
+        Base("INSERT INTO tb05Movimentos (Numeracao, CodigoMovimento, DataRegistoDiario, Historico) VALUES (1, 'M1', '2026-12-14 09:30:00', 'Venda'), (2, 'M2', '2026-12-15 00:00:00', 'Outro dia'), (3, 'M3', '2026-12-14 00:00:00', 'Compra');" &
+             "INSERT INTO tb05Lancamentos (Numeracao, CodigoMovimento, CodigoConta, Debito, Credito) VALUES (1, 'M1', '45', 100, 0), (2, 'M1', '61', 0, 100), (3, 'M2', '45', 7, 0), (4, 'M3', '31', 40, 0);")
+        Dim Diario As List(Of LivroDiarioRELATORIO) = LivroDiarioRELATORIO.LISTAR_OPERACOES_DO_DIA(New Date(2026, 12, 14, 18, 0, 0))
+        Assert.Equal({"45", "61", "31"}, Diario.Select(Function(L) L.CodigoConta))
+        Assert.Equal({"Venda", "Venda", "Compra"}, Diario.Select(Function(L) L.Historico))
+        Assert.Equal(100.0, Diario(1).Credito)
+    End Sub
+
+    <Fact>
+    Public Sub TabelaDePrecosDosQuartosPorCategoriaSemOsExcluidos()
+        Base("INSERT INTO tb17CategoriaQuartos (CodigoCategoriaQuarto, Designacao, Excluido) VALUES ('C1', 'Suite', 0), ('C2', 'Duplo', 0), ('C3', 'Antigo', 1);" &
+             "INSERT INTO tb17ServicosDoQuarto (CodigoCategoriaQuarto, DesignacaoDoServico, PrecoDeVendaSemIva, TempoEmHoras, Excluido) VALUES " &
+             "('C1', 'Noite', 9000, 12, 0), ('C1', 'Hora', 2000, 1, 0), ('C2', 'Noite', 6000, 12, 0), ('C2', 'Dia', 7000, 24, 1), ('C3', 'Noite', 100, 12, 0);")
+        Dim Precos As List(Of QuartoTabelaPrecoRELATORIO) = QuartoTabelaPrecoRELATORIO.LISTAR_QUARTOS_PARA_TABELA_DE_PRECOS(True)
+        Assert.Equal({"Duplo Noite", "Suite Hora", "Suite Noite"}, Precos.Select(Function(P) P.NomeCategoria & " " & P.DesignacaoDoServico))
+        Assert.Equal(2000.0, Precos(1).PrecoSemIva)
+    End Sub
+
+    <Fact>
+    Public Sub MesVaiDoPrimeiroAoUltimoDia()
+        Assert.Equal(New Date(2028, 2, 29), New MeuMes(2028, 2).UltimoDIA)
+        Assert.Equal(New Date(2026, 12, 31), New MeuMes(2026, 12).UltimoDIA)
+    End Sub
+
+End Class
