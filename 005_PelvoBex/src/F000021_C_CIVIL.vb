@@ -43,7 +43,7 @@ Public Class F000021_C_CIVIL
         ' it through Dock Fill.
         contentorSala.Controls.Clear()
 
-        Dim y As New Fz013MenuPSGeral
+        Dim y As New Fz013MenuPSUniversal
         y.Dock = DockStyle.Fill
         contentorSala.Controls.Add(y)
     End Sub

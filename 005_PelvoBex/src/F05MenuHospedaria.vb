@@ -5,7 +5,7 @@
 Public Class F05MenuHospedaria
 
     Private Sub VerEstadoDosQuartosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VerEstadoDosQuartosToolStripMenuItem.Click
-        Dim frm As New F11QuartosGestao
+        Dim frm As New F11Quartos
         frm.ShowDialog()
     End Sub
 

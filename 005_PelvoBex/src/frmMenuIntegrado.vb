@@ -397,7 +397,7 @@ Public Class frmMenuIntegrado
     End Sub
 
     Private Sub menuContabilidadeGeral_Click(sender As System.Object, e As System.EventArgs)
-        Dim F00MenuCtblGERAL_Frm As New F00MenuCtblGERAL
+        Dim F00MenuCtblGERAL_Frm As New frmMenuSoCtblGeral
         F00MenuCtblGERAL_Frm.ShowDialog()
     End Sub
 

@@ -121,7 +121,7 @@ Public Class frmMenuSoAdministrativo01
     End Sub
 
     Private Sub SobreOAplicativoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SobreOAplicativoToolStripMenuItem.Click
-        Dim FRE As New FrmSobre
+        Dim FRE As New LivroDePontosJalnevanEP.FrmSobre
         FRE.ShowDialog()
     End Sub
 

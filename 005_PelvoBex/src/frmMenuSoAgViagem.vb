@@ -215,7 +215,7 @@ Public Class frmMenuSoAgViagem
     '*******************************************************************
     '*******************************************************************
     Private Sub SobreOAplicativoToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SobreOAplicativoToolStripMenuItem.Click
-        Dim ff As New FrmSobre
+        Dim ff As New LivroDePontosJalnevanEP.FrmSobre
         ff.ShowDialog()
     End Sub
     Private Sub botaoReiniciar2_Click(sender As System.Object, e As System.EventArgs) Handles botaoReiniciar2.Click

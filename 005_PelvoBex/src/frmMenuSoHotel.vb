@@ -198,7 +198,7 @@ Public Class frmMenuSoHotel
 
     End Sub
     Private Sub SobreOAplicativoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SobreOAplicativoToolStripMenuItem.Click
-        Dim ddd As New FrmSobre
+        Dim ddd As New LivroDePontosJalnevanEP.FrmSobre
         ddd.ShowDialog()
     End Sub
 

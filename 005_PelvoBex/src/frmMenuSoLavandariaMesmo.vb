@@ -298,7 +298,7 @@ Public Class frmMenuSoLavandariaMesmo
         Registar.ShowDialog()
     End Sub
     Private Sub SobreOAplicativoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SobreOAplicativoToolStripMenuItem.Click
-        Dim Registar As New FrmSobre
+        Dim Registar As New LivroDePontosJalnevanEP.FrmSobre
         Registar.ShowDialog()
     End Sub
     Private Sub botaoReiniciar2_Click(sender As Object, e As EventArgs) Handles botaoReiniciar2.Click

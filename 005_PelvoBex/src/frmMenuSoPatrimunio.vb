@@ -189,7 +189,7 @@ Public Class frmMenuSoPatrimunio
         r2.ShowDialog()
     End Sub
     Private Sub SobreOAplicativoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SobreOAplicativoToolStripMenuItem.Click
-        Dim a As New FrmSobre
+        Dim a As New LivroDePontosJalnevanEP.FrmSobre
         a.ShowDialog()
     End Sub
     Private Sub EbrirMegaMenuToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EbrirMegaMenuToolStripMenuItem.Click

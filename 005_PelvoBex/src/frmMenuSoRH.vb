@@ -258,7 +258,7 @@ Public Class frmMenuSoRH
         frmSobreRegistoo.ShowDialog()
     End Sub
     Private Sub SobreOAplicativoToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SobreOAplicativoToolStripMenuItem.Click
-        Dim frmSobre66 = New FrmSobre
+        Dim frmSobre66 = New LivroDePontosJalnevanEP.FrmSobre
         frmSobre66.ShowDialog()
     End Sub
     Private Sub CalculadoraDeIRTToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CalculadoraDeIRTToolStripMenuItem.Click
@@ -274,7 +274,7 @@ Public Class frmMenuSoRH
         ' Otherwise an error message is shown and no form is opened.
         If existe = True Then
             Dim codigoDaPagina As String = paginaLivroDePontos.BUSCAR_CODIGO_DE_UMA_PAGINA_DO_LIVRO_DESTA_DATA(Now.Date.Date)
-            Dim formRubricarPontos1 As New FrmAssinaturaDigital00
+            Dim formRubricarPontos1 As New FrmAssinaturaDigital
             formRubricarPontos1.ShowDialog()
         Else
             Dim notificacao As String = "A página do livro não foi rubricada!"

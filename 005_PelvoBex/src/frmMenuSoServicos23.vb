@@ -475,7 +475,7 @@ Public Class frmMenuSoServicos23
     End Sub
 
     Private Sub SobreOAplicativoToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SobreOAplicativoToolStripMenuItem.Click
-        Dim FrmIinc As New FrmSobre
+        Dim FrmIinc As New LivroDePontosJalnevanEP.FrmSobre
         FrmIinc.ShowDialog()
     End Sub
 

@@ -228,7 +228,7 @@ Public Class frmMenuSoTesouraria
     End Sub
 
     Private Sub SobreOAplicativoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SobreOAplicativoToolStripMenuItem.Click
-        Dim s As New FrmSobre
+        Dim s As New LivroDePontosJalnevanEP.FrmSobre
         s.ShowDialog()
     End Sub
 

@@ -460,7 +460,7 @@ Partial Public Class frmMenuSoVendas
 
     Private Sub SobreOAplicativoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SobreOAplicativoToolStripMenuItem.Click
 
-        Dim FomularioSOBRE As New FrmSobre
+        Dim FomularioSOBRE As New LivroDePontosJalnevanEP.FrmSobre
         FomularioSOBRE.ShowDialog()
 
     End Sub

@@ -263,7 +263,7 @@ Partial Public Class frmMenuSoVendasSimples
     End Sub
 
     Private Sub SobreOAplicativoToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SobreOAplicativoToolStripMenuItem.Click
-        Dim frmSobre As New FrmSobre
+        Dim frmSobre As New LivroDePontosJalnevanEP.FrmSobre
         frmSobre.ShowDialog()
     End Sub
 
