@@ -1949,7 +1949,7 @@ CREATE TABLE tb06Imobilizados (
   CriterioAmortizacao TEXT COLLATE NOCASE,
   Estado TEXT COLLATE NOCASE,
   EstadoTecnico TEXT COLLATE NOCASE,
-  EstoqueActual TEXT COLLATE NOCASE,
+  EstoqueActual DOUBLE,
   Excluido BOOLEAN
 );
 CREATE TABLE tb06ImobilizadoSaida (
@@ -3183,6 +3183,8 @@ INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRe
 INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'C', 'C', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
 INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'D', 'D', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
 INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'E', 'E', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+-- The standard break that each new attendance page opens for every employee (IntervalosDoFuncionario).
+INSERT INTO tb02CategoriasDeIntervalo (Numeracao, CodigoCategoriaIntervalo, Designacao, TempoMinimo, TempoMaximo, EhDescontavel, Excluido, EhPadrao) VALUES (0, 'CINT00', 'Intervalo', 0, 60, 0, 0, 1);
 -- The modules the menus check (LicencaControladorACC.APRESENTAR: VD sales, PS services, RH human resources).
 INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'VD', 'VD', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
 INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'PS', 'PS', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
