@@ -55,7 +55,7 @@ Partial Class FrmSobre
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "FrmSobre"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Sobre"
         Me.ResumeLayout(False)
         Me.PerformLayout()
