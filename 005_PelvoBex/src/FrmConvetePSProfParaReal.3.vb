@@ -23,25 +23,25 @@ Partial Public Class FrmConvetePSProfParaReal
         LISTAR_MOEDAS()
 
         ' The diagnostic footer fields and Panel5 are visible only in test mode.
-        Rodape0.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        rodape1.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        rodape2.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape3.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape4.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape5.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape6.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Rodape7.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        rodape8.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        rodape9.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        rodape10.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        rodape11.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        rodape12.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        rodape13.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        Panel5.Visible = DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape0.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        rodape1.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        rodape2.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape3.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape4.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape5.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape6.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape7.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        rodape8.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        rodape9.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        rodape10.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        rodape11.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        rodape12.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        rodape13.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Panel5.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 
         ' Sizing columns to their displayed cells is used when either the screen option or test
         ' mode is on.
-        If DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda = True Or DE_PROGRAMADOR.SIGE_Estamos_em_teste = True Then
+        If NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda = True Or NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste = True Then
             tabelaProdutos.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells
         End If
 
@@ -148,7 +148,7 @@ Partial Public Class FrmConvetePSProfParaReal
     End Sub
     'PASSO 9
     Private Sub PREPARAR_AMBIENTE_AO_CARREGAR()
-        Dim Estamos_em_modo_de_teste As Boolean = DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Dim Estamos_em_modo_de_teste As Boolean = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         'PASSO 1 DESIGNAR A DATA POR VOLTA DA ORELHA
 
         Dim NossaData As Date = Now.Date.Date
@@ -311,7 +311,7 @@ Partial Public Class FrmConvetePSProfParaReal
         'A TAXA DE JUROS DEVE SER PASSADA AQUI EM PERCENTAGEM.
         FacturaFinalizadaToShow_STEP_1.TaxaJuros = 0.0
         ' For "FT" this value is replaced by rodapePrazo further down.
-        FacturaFinalizadaToShow_STEP_1.PrazoEmDias = Tempo_de_Vencimendo_da_Proforma
+        FacturaFinalizadaToShow_STEP_1.PrazoEmDias = NÓS_GOSTAMOS.DE_EXPOSICAO.Tempo_de_Vencimendo_da_Proforma
         FacturaFinalizadaToShow_STEP_1.NumeroPrestacoes = (CInt(rodapeNumeroPrestacoes.Text))
 
         FacturaFinalizadaToShow_STEP_1.CodigocaixaGeral = rodapeCodigoCaixa.Text
@@ -362,14 +362,14 @@ Partial Public Class FrmConvetePSProfParaReal
         NumeroDocumentoAgt1 = resultado_do_processod_no_site_da_agt.Codigo_do_documentoAgt
         '=========================================================================================================================================================== esta funcao jaza aqui.
 
-        Dim AUTOMATIZAR_O_PROCESSO_TESOURARIAL As Boolean = DE_TESOURARIA.PS_Toda_Ps_sera_Registada_na_tesouraria
+        Dim AUTOMATIZAR_O_PROCESSO_TESOURARIAL As Boolean = NÓS_GOSTAMOS.DE_TESOURARIA.PS_Toda_Ps_sera_Registada_na_tesouraria
 
         Dim Debita0Credita1Nula2 As String = "P"
         '------------------------
         Dim QMoedePagT As String = rodapeCodigoMoeda.Text
         Dim TaxaCambio As Double = CDbl(rodapeTaxaCambio.Text)
         Dim CaeDaFactura As String = rodapeCAE.Text
-        Dim AnoRecebimento As Integer = DE_GLOBAIS.Ano_Economico_Actual
+        Dim AnoRecebimento As Integer = NÓS_GOSTAMOS.DE_GLOBAIS.Ano_Economico_Actual
         ' The retention flag as it stands at completion, not as it was set when the client loaded.
         Dim DoCliente As Boolean = selectorRetencao.Checked
         Dim Caixa As String = NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual

@@ -136,7 +136,7 @@ Public Class Fz013MenuPSUniversal777
                                                              DataFim,
                                                              selectorMostraDeTodos.Checked,
                                                              UsernamePesquisar,
-                                                             Torvalor.Comum.NAVEGANDO.NÓS_GOSTAMOS.DE_EXPOSICAO.Tempo_de_Vencimendo_da_factura)
+                                                             NAVEGANDO.NÓS_GOSTAMOS.DE_EXPOSICAO.Tempo_de_Vencimendo_da_factura)
 
         Dim Ordem As Integer = 0
         ' Cleared before filling; an empty result leaves an empty grid with no message.
@@ -151,8 +151,8 @@ Public Class Fz013MenuPSUniversal777
             Dim Codigo_Factura_AGT As String = xxx.FacturaAGT
             Dim None_do_Cliente As String = xxx.None_do_Cliente
             Dim Nome_do_Funcionario_Emissor As String = xxx.NomeFuncionarioEmissor
-            Dim Hora_Texto As String = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(xxx.Hora, 2)
-            Dim Minuto_Texto As String = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(xxx.Minuto, 2)
+            Dim Hora_Texto As String = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(xxx.Hora, 2)
+            Dim Minuto_Texto As String = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(xxx.Minuto, 2)
             Dim Descricao_do_ILAPI As String = xxx.Descricao_Atributo1
             Dim Modelo_da_Viatura As String = xxx.Modelo_da_Viatura
             Dim Matricula_da_Viatura As String = xxx.Matricula_da_Viatura
@@ -170,7 +170,7 @@ Public Class Fz013MenuPSUniversal777
                 tesss = True
             End If
 
-            Dim DataActualPT As String = FORMATAR_DATA_DD_MM_AAAA_SEPARADOR_TRACO(xxx.Data_da_Venda)
+            Dim DataActualPT As String = Torvalor.Converter.FORMATAR_DATA_DD_MM_AAAA_SEPARADOR_TRACO(xxx.Data_da_Venda)
 
             Dim Lancada_na_Tesouraria As Boolean = xxx.Lancada_na_Teso
 
@@ -266,7 +266,7 @@ Public Class Fz013MenuPSUniversal777
                                                              textoPesquisaNome.Text,
                                                              selectorMostraDeTodos.Checked,
                                                              UsernamePesquisar,
-                                                             Torvalor.Comum.NAVEGANDO.NÓS_GOSTAMOS.DE_EXPOSICAO.Tempo_de_Vencimendo_da_factura)
+                                                             NAVEGANDO.NÓS_GOSTAMOS.DE_EXPOSICAO.Tempo_de_Vencimendo_da_factura)
 
 
         Dim Ordem As Integer = 0
@@ -281,8 +281,8 @@ Public Class Fz013MenuPSUniversal777
             Dim Codigo_Factura_AGT As String = xxx.FacturaAGT
             Dim None_do_Cliente As String = xxx.None_do_Cliente
             Dim Nome_do_Funcionario_Emissor As String = xxx.NomeFuncionarioEmissor
-            Dim Hora_Texto As String = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(xxx.Hora, 2)
-            Dim Minuto_Texto As String = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(xxx.Minuto, 2)
+            Dim Hora_Texto As String = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(xxx.Hora, 2)
+            Dim Minuto_Texto As String = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(xxx.Minuto, 2)
             Dim Descricao_do_ILAPI As String = xxx.Descricao_Atributo1
             Dim Modelo_da_Viatura As String = xxx.Modelo_da_Viatura
             Dim Matricula_da_Viatura As String = xxx.Matricula_da_Viatura
@@ -306,7 +306,7 @@ Public Class Fz013MenuPSUniversal777
                 tesss = True
             End If
 
-            Dim DataActualPT As String = FORMATAR_DATA_DD_MM_AAAA_SEPARADOR_TRACO(xxx.Data_da_Venda)
+            Dim DataActualPT As String = Torvalor.Converter.FORMATAR_DATA_DD_MM_AAAA_SEPARADOR_TRACO(xxx.Data_da_Venda)
 
             Dim Lancada_na_Tesouraria As Boolean = xxx.Lancada_na_Teso
 
@@ -392,8 +392,8 @@ Public Class Fz013MenuPSUniversal777
             Dim Codigo_Factura_AGT As String = xxx.FacturaAGT
             Dim None_do_Cliente As String = xxx.None_do_Cliente
             Dim Nome_do_Funcionario_Emissor As String = xxx.NomeFuncionarioEmissor
-            Dim Hora_Texto As String = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(xxx.Hora, 2)
-            Dim Minuto_Texto As String = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(xxx.Minuto, 2)
+            Dim Hora_Texto As String = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(xxx.Hora, 2)
+            Dim Minuto_Texto As String = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(xxx.Minuto, 2)
             Dim Descricao_do_ILAPI As String = xxx.Descricao_Atributo1
             Dim Modelo_da_Viatura As String = xxx.Modelo_da_Viatura
             Dim Matricula_da_Viatura As String = xxx.Matricula_da_Viatura
@@ -414,7 +414,7 @@ Public Class Fz013MenuPSUniversal777
                 tesss = True
             End If
 
-            Dim DataActualPT As String = FORMATAR_DATA_DD_MM_AAAA_SEPARADOR_TRACO(xxx.Data_da_Venda)
+            Dim DataActualPT As String = Torvalor.Converter.FORMATAR_DATA_DD_MM_AAAA_SEPARADOR_TRACO(xxx.Data_da_Venda)
 
             Dim Lancada_na_Tesouraria As Boolean = xxx.Lancada_na_Teso
 
@@ -1270,9 +1270,9 @@ Public Class Fz013MenuPSUniversal777
 
                 If questionarCaixa = Windows.Forms.DialogResult.Yes Then
 
-                    Dim HorraMinTelaa1 As String = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Hour, 2)
-                    Dim MinutoMinTelaa2 As String = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Minute, 2)
-                    Dim SegundoMinTelaa3 As String = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Second, 2)
+                    Dim HorraMinTelaa1 As String = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Hour, 2)
+                    Dim MinutoMinTelaa2 As String = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Minute, 2)
+                    Dim SegundoMinTelaa3 As String = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Second, 2)
                     Dim HoraComMinutosString1 As String = HorraMinTelaa1 & ": " & MinutoMinTelaa2 & ": " & SegundoMinTelaa3
 
 

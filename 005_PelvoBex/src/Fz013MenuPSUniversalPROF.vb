@@ -672,7 +672,7 @@ Public Class Fz013MenuPSUniversalPROF
         ' With the "AderiuNaFE" preference on, creating proformas here is refused and the user is
         ' sent to the electronic invoicing application; Button1, Button2 and Button4 repeat the
         ' same check.
-        Dim VerSeOMenuDeExportacaoEstaAtivado As Boolean = BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim VerSeOMenuDeExportacaoEstaAtivado As Boolean = New Lanrobex.ProcuradorDePreferencias(dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
         If VerSeOMenuDeExportacaoEstaAtivado = False Then
             EMITIR_NOVA_FACTURA()
         Else
@@ -725,7 +725,7 @@ Public Class Fz013MenuPSUniversalPROF
         End If
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim VerSeOMenuDeExportacaoEstaAtivado As Boolean = BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim VerSeOMenuDeExportacaoEstaAtivado As Boolean = New Lanrobex.ProcuradorDePreferencias(dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
         If VerSeOMenuDeExportacaoEstaAtivado = False Then
             CONVERTER_FACTURA("FT")
         Else
@@ -738,7 +738,7 @@ Public Class Fz013MenuPSUniversalPROF
 
     End Sub
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim VerSeOMenuDeExportacaoEstaAtivado As Boolean = BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim VerSeOMenuDeExportacaoEstaAtivado As Boolean = New Lanrobex.ProcuradorDePreferencias(dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
         If VerSeOMenuDeExportacaoEstaAtivado = False Then
             CONVERTER_FACTURA("FR")
         Else
@@ -755,7 +755,7 @@ Public Class Fz013MenuPSUniversalPROF
     ''' the preference and register checks; the grid is not reloaded afterwards.
     ''' </summary>
     Private Sub Button4_Click_1(sender As Object, e As EventArgs) Handles Button4.Click
-        Dim VerSeOMenuDeExportacaoEstaAtivado As Boolean = BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim VerSeOMenuDeExportacaoEstaAtivado As Boolean = New Lanrobex.ProcuradorDePreferencias(dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
         If VerSeOMenuDeExportacaoEstaAtivado = False Then
             Dim VerificarSeOCaixaEstaAberto As Boolean
             VerificarSeOCaixaEstaAberto = ModuloExposicao.VERIFICAR_E_VALIDAR_CAIXA()

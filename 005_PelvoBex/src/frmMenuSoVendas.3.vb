@@ -298,7 +298,7 @@ Partial Public Class frmMenuSoVendas
     Private Sub menuClientes_Click(ByVal sender As Object, ByVal e As EventArgs) Handles menuClientes.Click
         ' The e-invoicing preference is read again on every click, so enabling it blocks this
         ' screen without a restart.
-        Dim menuFE_está_activado = BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim menuFE_está_activado = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
 
         If menuFE_está_activado = False Then
             ' The highlight colours are set after SELECCIONAR(1), so they are what stays on this
@@ -327,7 +327,7 @@ Partial Public Class frmMenuSoVendas
 
         ' Same gate as the customer button. Once e-invoicing is enabled, suppliers are managed
         ' only in the e-invoicing application.
-        Dim menuFE_está_activado = BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "AderiuNaFE")
+        Dim menuFE_está_activado = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
 
         If menuFE_está_activado = False Then
             SELECCIONAR(1)
