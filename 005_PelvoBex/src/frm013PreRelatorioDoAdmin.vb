@@ -79,7 +79,7 @@ Public Class frm013PreRelatorioDoAdmin
             If comboNomes.Text <> "Todos" Then
 
 
-                form.rodapeUsername.Text = True
+                form.rodapeUsername.Text = comboNomes.Text
 
 
             Else
