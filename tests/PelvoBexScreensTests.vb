@@ -11,12 +11,14 @@ Public Class PelvoBexScreensTests
         Dim Origem As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb")
         Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
         File.Copy(Origem, Caminho)
-        Using Ligacao As New SqliteConnection("Data Source=" & Caminho)
-            Ligacao.Open()
-            Using Comando As New SqliteCommand(Sql, Ligacao)
-                Comando.ExecuteNonQuery()
+        If Sql <> "" Then
+            Using Ligacao As New SqliteConnection("Data Source=" & Caminho)
+                Ligacao.Open()
+                Using Comando As New SqliteCommand(Sql, Ligacao)
+                    Comando.ExecuteNonQuery()
+                End Using
             End Using
-        End Using
+        End If
         Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
     End Function
 
@@ -73,4 +75,67 @@ Public Class PelvoBexScreensTests
         Assert.True(Lanrobex.Seriedor.TODAS_AS_SERIES_ESTAO_EM_DIAS(St))
     End Sub
 
+    ' FrmAcordos: a sale's financial discount is kept with its Settlement block, which reads back.
+    <Fact>
+    Public Sub DescontoFinanceiroFicaNaVendaComOsAcordos()
+        Dim St As String = Base("INSERT INTO tb03VendasMercadoria (CodigoVenda, DescontoFinanceiro, AcordosXML) VALUES ('VDX1', 0, 'Vazio');")
+        Dim Xml As String = New Lanrobex.AcordosAGT().CRIAR_ACORDO_XML("Pronto pagamento", "150.00", "2026-03-01", "30 dias")
+        Dim Descontos As New Lanrobex.DescontoFinanceiro(St)
+        Assert.True(Descontos.ACTUALIZAR_ACORDOS_XML("Venda", "VDX1", 150, Xml))
+        Assert.False(Descontos.ACTUALIZAR_ACORDOS_XML("Venda", "NaoExiste", 150, Xml))
+
+        Dim Lido = New Lanrobex.AcordosAGT().CONVERTER_DE_XML_PARA_AGT(New Lanrobex.Venda(St).BUSCAR_OS_ACORDOS_XML("VDX1"))
+        Assert.Equal("150.00", Lido.Desconto)
+        Assert.Equal("30 dias", Lido.AcordosDoPagamento)
+    End Sub
+
+    ' Fz03MenuNotaCobranca: the latest notes are listed; only one not yet issued can be deleted.
+    <Fact>
+    Public Sub NotasDeCobrancaListadasESoAsNaoEmitidasSeApagam()
+        Dim St As String = Base("INSERT INTO tb100NotasDeCobranca (CodigoNotaCobranca, CodigoTipoDocumento, ValorDaNota, DescontoFinanceiro, DataRegistoDiario, Username, AnoFiscal, EmitidoMesmo) VALUES " &
+                                "('NCX1', 'NB', 1000, 0, '2026-02-01', 'admin', 2026, 0), ('NCX2', 'NB', 500, 10, '2026-02-02', 'admin', 2026, 1);")
+        Dim Notas As New Lanrobex.NotaDeCobranca(St)
+        Assert.Equal({"NCX1", "NCX2"}, Notas.LISTAR_NOTAS_DE_COBRANCA(100).Select(Function(N) N.CodigoRecibo).Where(Function(C) C.StartsWith("NCX")))
+        Assert.Equal(500.0, Notas.LISTAR_NOTAS_DE_COBRANCA(100).Single(Function(N) N.CodigoRecibo = "NCX2").Valor_recibo)
+
+        Assert.False(Notas.APAGAR_MESMO("NCX2"))
+        Assert.True(Notas.APAGAR_MESMO("NCX1"))
+        Assert.Equal({"NCX2"}, Notas.LISTAR_NOTAS_DE_COBRANCA(100).Select(Function(N) N.CodigoRecibo).Where(Function(C) C.StartsWith("NCX")))
+    End Sub
+
+    ' FrmAnos: a year added becomes the only default; another made default takes its place; an
+    ' excluded one leaves the list.
+    <Fact>
+    Public Sub AnosEconomicosAdicionadosPadronizadosEExcluidos()
+        Dim St As String = Base("")
+        Dim Anos As New Lanrobex.AnoEconomico(St)
+        Assert.Equal(2091, Anos.ADICIONAR23(2091))
+        Assert.True(Anos.ESTE_ANO_ECONOMICO_EXISTE(2091))
+        Assert.Equal(2091, Anos.BUSCAR_ANO_PADRAO())
+        Assert.Equal(1, Anos.CONTAR_ANOS_PADRAO1())
+
+        Anos.ACTUALIZAR_ANO_COMO_PADRAO1(Now.Year)
+        Assert.Equal(Now.Year, Anos.BUSCAR_ANO_PADRAO())
+        Assert.True(Anos.EXCLUIR(2091))
+        Assert.DoesNotContain(2091, Anos.LISTAR_anos_economicos().Select(Function(A) CInt(A.AnoEc)))
+    End Sub
+
+    ' FrmCategoriaIntervalo: a break category added, changed and excluded.
+    <Fact>
+    Public Sub CategoriasDeIntervaloAdicionadasAlteradasEExcluidas()
+        Dim St As String = Base("")
+        Dim Categorias As New Lanrobex.CategoriaIntervalo(St)
+        Dim Codigo As String = Categorias.ADICIONAR11("Almoço", 30, 60, False)
+        Assert.Equal(Codigo, Categorias.BUSCAR_CODIGO_POR_NOME("Almoço"))
+        Assert.True(Categorias.ACTUALIZAR(Codigo, "Almoço longo", 30, 90, True))
+        Dim Lida = Categorias.BUSCAR_UMA_CATEGORIA(Codigo)
+        Assert.Equal("Almoço longo", Lida.Designacao)
+        Assert.Equal(90.0, Lida.TempoMaximo)
+        Assert.True(Lida.EhDescontavel)
+
+        Assert.True(Categorias.EXCLUIR(Codigo))
+        Assert.DoesNotContain("Almoço longo", Categorias.LISTAR_NOMES_DE_TODAS_CATEGORIAS())
+    End Sub
+
 End Class
+

@@ -211,7 +211,7 @@ Public Class F000021_C_CIVIL
     Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
         contentorSala.Controls.Clear()
 
-        Dim y As New Fz02MenuServicos
+        Dim y As New Fz02MenuServicos114
         y.Dock = DockStyle.Fill
         contentorSala.Controls.Add(y)
     End Sub

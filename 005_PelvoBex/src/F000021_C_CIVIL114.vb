@@ -73,8 +73,7 @@ Public Class F000021_C_CIVIL114
     End Sub
 
     ''' <summary>
-    ''' The startup view and Button4 use Fz02MenuServicos114. Button5 uses the plain
-    ''' Fz02MenuServicos.
+    ''' The startup view, Button4 and Button5 use Fz02MenuServicos114.
     ''' </summary>
     Private Sub ir_para_projectos()
         contentorSala.Controls.Clear()
@@ -96,7 +95,7 @@ Public Class F000021_C_CIVIL114
 
     Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
         contentorSala.Controls.Clear()
-        Dim proj As New Fz02MenuServicos
+        Dim proj As New Fz02MenuServicos114
         proj.Dock = DockStyle.Fill
         contentorSala.Controls.Add(proj)
     End Sub
@@ -111,7 +110,7 @@ Public Class F000021_C_CIVIL114
     End Sub
     Private Sub IR_PARA_PRO_FORMA()
         Dim Areas As String = UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS_de_PS.Area_de_Actuacao)
-        Dim Proforma As New Fz013MenuPSGProF
+        Dim Proforma As New Fz013MenuPSUniversalPROF
         contentorSala.Controls.Clear()
         Proforma.Dock = DockStyle.Fill
         contentorSala.Controls.Add(Proforma)

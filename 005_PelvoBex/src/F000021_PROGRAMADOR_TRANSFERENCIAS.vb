@@ -52,7 +52,7 @@ Public Class F000021_PROGRAMADOR_TRANSFERENCIAS
         ' contentorSala holds one menu at a time. It is cleared, and then the new menu is docked
         ' to fill it.
         contentorSala.Controls.Clear()
-        Dim MENU_A_SER_INSERIDA As New Fz013MenuPSGProF
+        Dim MENU_A_SER_INSERIDA As New Fz013MenuPSUniversalPROF
         MENU_A_SER_INSERIDA.Dock = DockStyle.Fill
         contentorSala.Controls.Add(MENU_A_SER_INSERIDA)
     End Sub
@@ -123,7 +123,7 @@ Public Class F000021_PROGRAMADOR_TRANSFERENCIAS
     End Sub
     Private Sub IR_PARA_MENU_SERVICOS()
         contentorSala.Controls.Clear()
-        Dim MENU_A_SER_INSERIDA As New Fz02MenuServicos
+        Dim MENU_A_SER_INSERIDA As New Fz02MenuServicos114
         MENU_A_SER_INSERIDA.Dock = DockStyle.Fill
         contentorSala.Controls.Add(MENU_A_SER_INSERIDA)
     End Sub

@@ -69,7 +69,7 @@ Public Class F000021_VENDA_DE_LAVANDARIA
         ' contentorSala holds one menu at a time. Each of these helpers clears it, then adds a new
         ' instance docked to fill it.
         contentorSala.Controls.Clear()
-        Dim etiqueta As New Fz013MenuPSGProF
+        Dim etiqueta As New Fz013MenuPSUniversalPROF
         etiqueta.Dock = DockStyle.Fill
         contentorSala.Controls.Add(etiqueta)
     End Sub
@@ -167,7 +167,7 @@ Public Class F000021_VENDA_DE_LAVANDARIA
 
     Private Sub IR_PARA_MENU_SERVICOS()
         contentorSala.Controls.Clear()
-        Dim menu As New Fz02MenuServicos
+        Dim menu As New Fz02MenuServicos114
         menu.Dock = DockStyle.Fill
         contentorSala.Controls.Add(menu)
     End Sub

@@ -67,7 +67,7 @@ Public Class F000021_VENDA_DE_SERVIÇOS23
     Private Sub IR_PARA_MENU_VENDAS_DE_SERVICOS_GERAL_PROFORMA()
         'Primeiro Limpamos
         contentorSala.Controls.Clear()
-        Dim UserControlTeste As New Fz013MenuPSGProF
+        Dim UserControlTeste As New Fz013MenuPSUniversalPROF
         UserControlTeste.Dock = DockStyle.Fill
         'Deoos adicionamos
         contentorSala.Controls.Add(UserControlTeste)
@@ -171,7 +171,7 @@ Public Class F000021_VENDA_DE_SERVIÇOS23
     Private Sub IR_PARA_MENU_SERVICOS()
         'Primeiro Limpamos
         contentorSala.Controls.Clear()
-        Dim UserControlTeste As New Fz02MenuServicos
+        Dim UserControlTeste As New Fz02MenuServicos114
         UserControlTeste.Dock = DockStyle.Fill
         'Deoos adicionamos
         contentorSala.Controls.Add(UserControlTeste)

@@ -434,7 +434,7 @@ Public Class frmMenuSoAgViagem
     End Sub
     Private Sub IR_PARA_MENU_SERVICOS()
         contentorSala.Controls.Clear()
-        Dim BotoesVenda1 As New Fz02MenuServicos
+        Dim BotoesVenda1 As New Fz02MenuServicos114
         BotoesVenda1.Dock = DockStyle.Fill
         contentorSala.Controls.Add(BotoesVenda1)
     End Sub

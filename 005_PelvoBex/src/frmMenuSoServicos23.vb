@@ -314,7 +314,7 @@ Public Class frmMenuSoServicos23
     Private Sub IR_PARA_MENU_PRODUTOS()
 
         contentorSala.Controls.Clear()
-        Dim Wx2 As New Fz02MenuServicos
+        Dim Wx2 As New Fz02MenuServicos114
         Wx2.Dock = DockStyle.Fill
         contentorSala.Controls.Add(Wx2)
 
