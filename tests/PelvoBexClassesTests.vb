@@ -8,7 +8,9 @@ Imports PelvoBex
 Imports Xunit
 
 ' 005's business classes written for its screens, against a copy of the jalnevan database the build
-' makes; the code reaches it through the run's connection settings (VARIAVEIS_DE_CONEXAO.dalbenia).
+' makes; the code reaches it through the run's connection settings (VARIAVEIS_DE_CONEXAO.dalbenia),
+' which tests of 005's session share: they run one at a time in the collection Sessao005.
+<Collection("Sessao005")>
 Public Class PelvoBexClassesTests
 
     ''' <summary>A fresh copy of the built jalnevan database with the rows of the SQL added, made the run's database; returns its connection string.</summary>
@@ -21,9 +23,8 @@ Public Class PelvoBexClassesTests
         If Sql <> "" Then Call New SqliteCommand(Sql, Conexao).ExecuteNonQuery()
         Conexao.Close()
         Dim St As String = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
-        ' The module is Friend to 005; its field holds the settings every screen reads.
-        Dim Config As Lanrobex.ApppConfig = GetType(DadosFE).Assembly.GetType("PelvoBex.VARIAVEIS_DE_CONEXAO").GetField("dalbenia").GetValue(Nothing)
-        Config.String_de_Conexao = St
+        ' The settings every screen reads.
+        VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao = St
         Return St
     End Function
 
@@ -141,6 +142,16 @@ Public Class PelvoBexClassesTests
     Public Sub MesVaiDoPrimeiroAoUltimoDia()
         Assert.Equal(New Date(2028, 2, 29), New MeuMes(2028, 2).UltimoDIA)
         Assert.Equal(New Date(2026, 12, 31), New MeuMes(2026, 12).UltimoDIA)
+    End Sub
+
+    <Fact>
+    Public Sub ListaDeFornecedoresPorCategoriaECidadeSemOsExcluidos()
+        Base("INSERT INTO tb01Fornecedores (CodigoFornecedor, Designacao, CodigoCategoriaFornecedor, NomeCidade, Excluido) VALUES " &
+             "('F1', 'Beta', 'CF1', 'Luanda', 0), ('F2', 'Alfa', 'CF1', 'Luanda', 0), ('F3', 'Gama', 'CF2', 'Luanda', 0), ('F4', 'Delta', 'CF1', 'Huambo', 0), ('F5', 'Zeta', 'CF1', 'Luanda', 1);" &
+             "INSERT INTO tb01Clientes (CodigoCliente, Designacao, CodigoCategoriaCliente, NomeCidade, Excluido) VALUES ('C1', 'Cliente', 'CF1', 'Luanda', 0);")
+        Assert.Equal({"F2", "F1"}, CliForneListaRELATORIO.LISTAR_PRODUTOS("Fornecedor", "CF1", "Luanda").Select(Function(L) L.Codigo))
+        Assert.Equal({"Alfa", "Beta", "Delta", "Gama"}, CliForneListaRELATORIO.LISTAR_PRODUTOS("Fornecedor", "Todas", "Todas").Select(Function(L) L.Nome))
+        Assert.Equal("C1", CliForneListaRELATORIO.LISTAR_PRODUTOS("Cliente", "Todas", "Luanda").Single().Codigo)
     End Sub
 
 End Class
