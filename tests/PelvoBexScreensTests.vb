@@ -137,5 +137,34 @@ Public Class PelvoBexScreensTests
         Assert.DoesNotContain("Almoço longo", Categorias.LISTAR_NOMES_DE_TODAS_CATEGORIAS())
     End Sub
 
+    ' F09CategoriaCarro777: a bus category added, then edited, reads back as saved.
+    <Fact>
+    Public Sub CategoriaDeAutocarroAdicionadaEEditada()
+        Dim St As String = Base("")
+        Dim Categorias As New Lanrobex.CategoriaAutocarro(St)
+        Dim Codigo As String = Categorias.ADICIONAR1("Executivo", "Autocarro", "")
+        Assert.Equal(Codigo, Categorias.BUSCAR_CODIGO_DE_CATEGORIA("Executivo"))
+        Assert.True(Categorias.ACTUALIZAR1(Codigo, "Executivo 50", "Autocarro", "Com casa de banho"))
+        Dim Lida = Categorias.BUSCAR_UMA_CATEGORIA_POR_CODIGO(Codigo)
+        Assert.Equal("Executivo 50", Lida.Designacao)
+        Assert.Equal("Com casa de banho", Lida.Comentario)
+    End Sub
+
+    ' Frm02Categoria04: an employee category added, changed (its pay and times) and excluded.
+    <Fact>
+    Public Sub CategoriaDeFuncionarioAdicionadaAlteradaEExcluida()
+        Dim St As String = Base("")
+        Dim Categorias As New Lanrobex.CategoriaFuncionario(St)
+        Dim Codigo As String = Categorias.ADICIONAR_NOVA_CATEGORIA("Motorista", 2, 500, 8, 22, "", 1.5, 21, 60, 8, 0, 17, 0, 480)
+        Assert.True(Categorias.ACTUALIZAR(Codigo, "Motorista pesados", 3, 600, 8, 22, "", 1.5, 23, 60, 7, 30, 16, 30, 480))
+        Dim Lida = Categorias.BUSCAR_UMA_CATEGORIA_POR_CODIGO(Codigo)
+        Assert.Equal("Motorista pesados", Lida.Designacao)
+        Assert.Equal(600.0, Lida.SalarioHoraEscalao1)
+        Assert.Equal(30, Lida.MinutoEntradaPadrao)
+
+        Assert.True(Categorias.EXCLUIR(Codigo))
+        Assert.DoesNotContain(Codigo, Categorias.LISTAR_TUDO().Select(Function(C) C.Codigo_Categoria_Funcionario))
+    End Sub
+
 End Class
 

@@ -31,7 +31,7 @@ Public Class F000021_KILAPIS222
     Private Sub IR_PARA_CONTAS_A_RECEBER()
         ' The container is emptied first so only one embedded view shows at a time.
         contentorSala.Controls.Clear()
-        Dim form01 As New Fz02MenuFornecedoresDevidos222
+        Dim form01 As New Fz02FornecedoresKilapieiros
         ' Fill makes the view take all of contentorSala above the bottom-docked Panel1.
         form01.Dock = DockStyle.Fill
         contentorSala.Controls.Add(form01)

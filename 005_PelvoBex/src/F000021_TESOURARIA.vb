@@ -39,7 +39,7 @@ Public Class F000021_TESOURARIA
     End Sub
     Private Sub IR_PARA_DIVIDAS_A_FORNECEDORES()
         contentorSala.Controls.Clear()
-        Dim novoForm As New Fz02MenuFornecedoresDevidos222
+        Dim novoForm As New Fz02FornecedoresKilapieiros
         novoForm.Dock = DockStyle.Fill
         contentorSala.Controls.Add(novoForm)
     End Sub

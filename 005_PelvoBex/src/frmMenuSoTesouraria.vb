@@ -371,7 +371,7 @@ Public Class frmMenuSoTesouraria
     Private Sub IR_PARA_DIVIDAS_A_FORNECEDORES()
 
         contentorSala.Controls.Clear()
-        Dim sala As New Fz02MenuFornecedoresDevidos222
+        Dim sala As New Fz02FornecedoresKilapieiros
         sala.Dock = DockStyle.Fill
         contentorSala.Controls.Add(sala)
     End Sub
