@@ -25,7 +25,7 @@ Public Class F000021_C_CIVIL
         End If
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        Dim ff As New frmMenuSoCOnstrucao
+        Dim ff As New frmMenuSoCOnstrucao114
         ff.ShowDialog()
     End Sub
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click

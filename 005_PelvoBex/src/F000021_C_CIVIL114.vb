@@ -18,8 +18,7 @@ Public Class F000021_C_CIVIL114
     End Sub
 
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
-        ' Button3 and Button6 carry the same caption. Button3 opens the 114 menu and Button6 opens
-        ' frmMenuSoCOnstrucao.
+        ' Button3 and Button6 carry the same caption and both open the 114 menu.
         Dim MENU As New frmMenuSoCOnstrucao114
         MENU.ShowDialog()
     End Sub
@@ -129,7 +128,7 @@ Public Class F000021_C_CIVIL114
     End Sub
 
     Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
-        Dim MENU As New frmMenuSoCOnstrucao
+        Dim MENU As New frmMenuSoCOnstrucao114
         MENU.ShowDialog()
     End Sub
 

@@ -154,7 +154,7 @@ Class F000021_DIVERSOS
     End Sub
 
     Private Sub Button8_Click(sender As System.Object, e As System.EventArgs) Handles Button8.Click
-        Dim S = New frmMenuSoLavandariasTola()
+        Dim S = New frmMenuSoLavandariaMesmo()
         S.ShowDialog()
     End Sub
 

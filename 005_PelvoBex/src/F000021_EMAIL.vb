@@ -86,7 +86,7 @@ Public Class F000021_EMAIL
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        Dim t As frmMenuSoLavandariasTola = New frmMenuSoLavandariasTola
+        Dim t As frmMenuSoLavandariaMesmo = New frmMenuSoLavandariaMesmo
 
         t.ShowDialog()
     End Sub

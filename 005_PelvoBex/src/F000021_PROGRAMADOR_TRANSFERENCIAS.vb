@@ -88,7 +88,7 @@ Public Class F000021_PROGRAMADOR_TRANSFERENCIAS
     End Sub
     Private Sub IR_PARA_MENU_VENDAS_DE_SERVICOS()
         contentorSala.Controls.Clear()
-        Dim MENU_A_SER_INSERIDA As New MenuTodaPS
+        Dim MENU_A_SER_INSERIDA As New Fz013MenuPSUniversal
         MENU_A_SER_INSERIDA.Dock = DockStyle.Fill
         contentorSala.Controls.Add(MENU_A_SER_INSERIDA)
     End Sub

@@ -49,7 +49,7 @@ Public Class F000021_UNIVERSAL23
         ' Clear detaches the previous view but does not dispose it. Only the new view stays
         ' hosted.
         contentorSala.Controls.Clear()
-        Dim chamar As New MenuTodaPS
+        Dim chamar As New Fz013MenuPSUniversal
         chamar.Dock = DockStyle.Fill
         contentorSala.Controls.Add(chamar)
     End Sub

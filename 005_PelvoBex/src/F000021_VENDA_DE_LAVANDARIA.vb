@@ -116,7 +116,7 @@ Public Class F000021_VENDA_DE_LAVANDARIA
 
     Private Sub IR_PARA_MENU_VENDAS_DE_SERVICOS()
         contentorSala.Controls.Clear()
-        Dim etiqueta As New MenuTodaPS
+        Dim etiqueta As New Fz013MenuPSUniversal
         etiqueta.Dock = DockStyle.Fill
         contentorSala.Controls.Add(etiqueta)
     End Sub
@@ -454,14 +454,14 @@ Public Class F000021_VENDA_DE_LAVANDARIA
     End Sub
 
     Private Sub Button27_Click(sender As Object, e As EventArgs) Handles Button27.Click
-        Dim guga As New frmMenuSoLavandarias
+        Dim guga As New frmMenuSoLavandariaMesmo
         guga.ShowInTaskbar = False
         guga.ShowDialog()
 
     End Sub
 
     Private Sub Button28_Click(sender As Object, e As EventArgs) Handles Button28.Click
-        Dim guga As New frmMenuSoLavandariasTola
+        Dim guga As New frmMenuSoLavandariaMesmo
         guga.ShowInTaskbar = False
         guga.ShowDialog()
     End Sub

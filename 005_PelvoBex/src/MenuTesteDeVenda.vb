@@ -121,7 +121,7 @@ Public Class F000021_VENDA_DE_SERVIÇOS23
     Private Sub IR_PARA_MENU_VENDAS_DE_SERVICOS()
         'Primeiro Limpamos
         contentorSala.Controls.Clear()
-        Dim UserControlTeste As New MenuTodaPS
+        Dim UserControlTeste As New Fz013MenuPSUniversal
         UserControlTeste.Dock = DockStyle.Fill
         'Deoos adicionamos
         contentorSala.Controls.Add(UserControlTeste)

@@ -57,7 +57,7 @@ Public Class frmMenuSoCtblGeral
     Private Sub IR_PARA_PAGINA_INICIAL()
         ' Clearing first keeps contentorSala holding only the newly added screen.
         Me.contentorSala.Controls.Clear()
-        Dim Fz00Imciio As New Fz00PaginaInicialCTBL
+        Dim Fz00Imciio As New Fz00PaginaInicialGeral
 
         ' Fill makes the embedded screen take the whole host panel.
         Fz00Imciio.Dock = DockStyle.Fill
