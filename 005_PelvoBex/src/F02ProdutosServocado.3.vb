@@ -70,6 +70,9 @@ Partial Public Class F02ProdutosServocado
     Private Sub MOSTRAR_OU_ESCONDER_CAMPOS_DE_ESTOQUE()
     End Sub
 
+    ' The service being edited, as read: the screen has no unit field, so the save keeps its unit.
+    Private ServicoEmEdicao As Produto
+
     ''' <summary>
     ''' "Novo" in rodapeCodigoProduto opens an empty screen; any other text is the code of the
     ''' product to edit, whose values fill the fields.
@@ -80,6 +83,7 @@ Partial Public Class F02ProdutosServocado
             textoDesignacao.Focus()
         Else
             Dim oProduto As Produto = pp.BUSCAR_UM_PRODUTO_POR_CODIGO_PRODUTO(rodapeCodigoProduto.Text, False)
+            ServicoEmEdicao = oProduto
             comboMicroCategoria.Text = oProduto.Nome_Categoria
             rodapeCodigoCategoria.Text = oProduto.Codigo_Micro_Categoria
             rodapeExpira.Text = oProduto.Este_produto_Expira
@@ -142,8 +146,8 @@ Partial Public Class F02ProdutosServocado
 
     ''' <summary>
     ''' Saves the service as a product: "Novo" adds it, any other code updates that product. The
-    ''' price typed is the price of the service without tax; a service has no unit, stock or
-    ''' barcode.
+    ''' price typed is the price of the service without tax; a service has no stock or barcode, and
+    ''' one edited keeps the unit it has.
     ''' </summary>
     Private Sub CADASTRAR_OU_EDITAR()
         If UCase(rodapeCidgoMotivo.Text) = "VAZIO" Or UCase(rodapeNomeMotivo.Text) = "VAZIO" Then
@@ -163,7 +167,8 @@ Partial Public Class F02ProdutosServocado
             Dim Codigo As String = pp.ADICIONAR1(rodapeCodigoCategoriaImposto.Text, textoDesignacao.Text, Preco, rodapeCodigoCategoria.Text, "", 1, 0, 0, "", 0, Metodo, "", rodapeNomeCriterio.Text, rodapeCodigoCriterio.Text, CBool(rodapeValeIva.Text), False, 0, "", "", Preco, False, 0, rodapeDescontoUnidade.Text, TaxaImposto, rodapeCidgoMotivo.Text, rodapeNomeMotivo.Text, rodapeCodigoImpostoSige.Text, CInt(textoTempoDeGarantia.Text), rodapeNomeDoImposto.Text, rodapeCodigoImpostoAGT.Text, "Novo", False, Expira, comboMicroCategoria.Text, "", "", Now.Date)
             Gravou = Codigo <> "Vazio"
         Else
-            Gravou = pp.Actualiar(rodapeCodigoCategoriaImposto.Text, rodapeCodigoCategoria.Text, rodapeCodigoProduto.Text, textoDesignacao.Text, "", 1, 0, 0, "", Preco, 0, "", Metodo, rodapeNomeCriterio.Text, rodapeCodigoCriterio.Text, rodapeValeIva.Text, False, 0, "", "", Preco, False, 0, rodapeDescontoUnidade.Text, TaxaImposto, rodapeCidgoMotivo.Text, rodapeNomeMotivo.Text, rodapeCodigoImpostoSige.Text, CInt(textoTempoDeGarantia.Text), rodapeNomeDoImposto.Text, rodapeCodigoImpostoAGT.Text, textoCodigoManual.Text, 0, Expira, comboMicroCategoria.Text, "", "")
+            Dim S As Produto = ServicoEmEdicao
+            Gravou = pp.Actualiar(rodapeCodigoCategoriaImposto.Text, rodapeCodigoCategoria.Text, rodapeCodigoProduto.Text, textoDesignacao.Text, S.Codigo_Unidade_Grossista, S.QuantidadeGrossista, 0, 0, "", Preco, 0, "", Metodo, rodapeNomeCriterio.Text, rodapeCodigoCriterio.Text, rodapeValeIva.Text, False, 0, "", "", Preco, False, 0, rodapeDescontoUnidade.Text, TaxaImposto, rodapeCidgoMotivo.Text, rodapeNomeMotivo.Text, rodapeCodigoImpostoSige.Text, CInt(textoTempoDeGarantia.Text), rodapeNomeDoImposto.Text, rodapeCodigoImpostoAGT.Text, textoCodigoManual.Text, 0, Expira, comboMicroCategoria.Text, S.Nome_Unidade, S.Nome_Unidade_Abreviada)
         End If
         If Gravou Then
             MessageBox.Show("Dados gravados com sucesso!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
