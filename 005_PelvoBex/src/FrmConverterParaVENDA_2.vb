@@ -241,4 +241,97 @@ Partial Public Class FrmConverterParaVENDA
         MessageBox.Show(MSG, "JALNEVAN/Controlo de integridade", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
     End Sub
+
+    ''' <summary>
+    ''' The change is what was handed over less what is to pay, shown in the document's currency;
+    ''' an invoice (FT) leaves all it costs to be paid later.
+    ''' </summary>
+    Private Sub CALCULA_TROCO()
+        Dim Entregue As Double = If(IsNumeric(rodapeValorEntregue.Text), CDbl(rodapeValorEntregue.Text), 0)
+        Dim Apagar As Double = If(IsNumeric(rodapeTotalGeralaPagar.Text), CDbl(rodapeTotalGeralaPagar.Text), 0)
+        Dim ValorTroco As Double = Entregue - Apagar
+        If ValorTroco >= 0 Then
+            rodapeValorTroco.Text = ValorTroco
+            legendaTroco.Text = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(ValorTroco / rodapeTaxaCambio.Text, True, rodapeCodigoMoeda.Text, 4)
+        Else
+            rodapeValorTroco.Text = "0"
+            legendaTroco.Text = "0.00 " & rodapeCodigoMoeda.Text
+        End If
+        If UCase(rodapeCodigoTipoDocumento.Text) = "FT" Then rodapeValorPrazo.Text = Apagar.ToString
+    End Sub
+
+    ''' <summary>
+    ''' One payment method fills the footers from its record (an empty choice is "Numerário") and
+    ''' takes the cash typed; "Múltiplas Formas" opens the table of methods instead.
+    ''' </summary>
+    Private Sub SELECCIONAR_FORMA()
+        If ComboFormaDePagamento.Text <> "Múltiplas Formas" Then
+            PanelMultiplosPagamentos.Visible = False
+            PanelEsquerdaCaixa.Visible = True
+            Dim designacao As String = If(Trim(ComboFormaDePagamento.Text) = "", "Numerário", ComboFormaDePagamento.Text)
+            Dim forma As FormasDePagamentoBD = dd1.BUSCAR_UMA_FORMA(designacao)
+            rodapeContaFormaPagamento.Text = forma.ContaRelacionada
+            rodapeCodigoForma.Text = forma.CodigoAGT
+            rodapeFormasDePagamento.Text = ModoPgmtoConverter.DE_NUMEROS_PARA_XML_E_TOTAIS(forma.Designacao, forma.CodigoAGT, forma.ContaRelacionada, rodapeTotalGeralaPagar.Text).Texto
+            rodapeValorEntregue.Text = If(IsNumeric(textoValorCaixa.Text), CDbl(textoValorCaixa.Text), 0)
+        Else
+            PanelMultiplosPagamentos.Visible = True
+            PanelEsquerdaCaixa.Visible = False
+            rodapeFormasDePagamento.Text = "Múltiplas"
+            rodapeContaFormaPagamento.Text = "Múltiplas"
+            rodapeCodigoForma.Text = "Múltiplas"
+            textoValorCaixa.Text = ""
+            LISTAR_FORMA_DE_PAGAMENTO()
+            rodapeValorEntregue.Text = "0"
+        End If
+    End Sub
+
+    ' The amounts typed in the table of several methods give what was handed over, by kind.
+    Private Sub calcular_total_ENTREGU_MULTIPLAMENTE()
+        Dim Pagamentos As FormaDePgmtDaFacturaresumo = ModoPgmtoConverter.DE_GRID_PARA_XML_E_TOTAL(TabelaPagamentos2)
+        rodapeValorEntregue.Text = CStr(Pagamentos.Valor_Total)
+        rodapeValorCaixa.Text = CStr(Pagamentos.Valor_Caixa)
+        rodapeValorBanco.Text = CStr(Pagamentos.Valor_Banco)
+        rodapeValorPrazo.Text = CStr(Pagamentos.Valor_a_prazo)
+        rodapeFormasDePagamento.Text = Pagamentos.Texto
+        CALCULA_TROCO()
+        VALIDAR_VENDA()
+    End Sub
+
+    ''' <summary>
+    ''' Finishes the sale made from the order or pro-forma: the sale's footers go to the AGT
+    ''' register, which gives the document its number and the four characters of its signature;
+    ''' the sale is confirmed with them and the order or pro-forma is marked as made into it.
+    ''' </summary>
+    Private Sub CONTINUAR_COM_A_VENDA_NOVA1(ByVal CodigoVenda50 As String, ByVal CodigoCliente50 As String, ByVal NomeCliente50 As String, ByVal Nif50 As String, ByVal Telefone50 As String, ByVal CodigoEntidade50 As String)
+        Dim Numero = Function(Texto As String) If(IsNumeric(Texto), CDbl(Texto), 0)
+        Dim Venda As New Lanrobex.FinalizacaoDeVenda With {
+            .CodigoVenda = CodigoVenda50, .CodigoCliente = CodigoCliente50, .NomeCliente = NomeCliente50, .NIF = Nif50, .TelefoneCliente = Telefone50,
+            .CodigoTipoDoc = rodapeCodigoTipoDocumento.Text, .CaeAGT = rodapeCAE.Text, .Serie = rodapeCodigoSerie.Text, .Username = EU2.USER_NAME,
+            .DataVenda = Now.Date, .DataHoraVenda = Now, .DataDataEntrega = Now,
+            .FormasDePagamentoJalnevan = rodapeFormasDePagamento.Text, .FormasDePagamentoAgtXML = rodapeFormasDePagamento.Text,
+            .MoedaXML = rodapeMoedaXML.Text, .AcordosXML = rodapeAcordosXML.Text, .OrderReferencesXML50 = "Vazio", .ReferencesXML50 = "Vazio",
+            .EnderecoDescargaXML = rodapeEnderecoDeDescargaXML.Text, .MoradaDoClienteXML80 = rodapeMoradaDoClienteXML.Text, .LocalDeEntregaDosProdutosJalnevan80 = "Aqui",
+            .TotalBrutoSemDescontoComercial = Numero(rodapeTotalGeralSemDesconto.Text), .TotalDescontoComercial = Numero(rodapeTotalGeralDescontoComercial.Text),
+            .TotalDescontoFinanceiro = Numero(rodapeTotalGeralDescontoFinanceiro.Text), .TotalIVA = Numero(rodapeTotalGeralIva.Text),
+            .TotalBrutoComIVA = Numero(rodapeTotalGeralComImposto.Text), .TotalAdiantamentos = Numero(rodapeValorAdiantado.Text),
+            .TotalRetencaoNaFonte = Numero(rodapeTotalRetencaoNaFonte.Text), .TotalPorPagar = Numero(rodapeTotalGeralaPagar.Text),
+            .Valortributavel = Numero(rodapeTotalGeralTributavel.Text), .ValorCaixa = Numero(rodapeValorCaixa.Text), .ValorBanco = Numero(rodapeValorBanco.Text),
+            .ValorCliente = Numero(rodapeValorPrazo.Text), .ValorEntregue = Numero(rodapeValorEntregue.Text), .CMV = Numero(rodapeTotalGeralCMV.Text),
+            .PrazoEmDias = Numero(rodapePrazo.Text), .NumeroPrestacoes = Numero(rodapeNumeroPrestacoes.Text),
+            .CodigocaixaGeral = rodapeCodigoCaixa.Text, .CodigocaixaIndividual = NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual,
+            .cODIGOmOEDA50 = rodapeCodigoMoeda.Text, .tAXACAMBIO50 = rodapeTaxaCambio.Text}
+        Dim Assinatura As Lanrobex.PreAssinatura = REGISTAR_DOCUMENTO_NA_AGT(Venda)
+        If ssa.CONFIRMAR_VENDA_ACTUALIZANDO_A2(Venda, Assinatura.Codigo_do_documentoAgt, Assinatura.Quatro_caracteres) Then
+            If UCase(rodapeNomeEntidade.Text) = "ENCOMENDA" Or UCase(rodapeNomeEntidade.Text) = "ENCO" Then
+                Call New Encomenda444(dalbenia.String_de_Conexao).ACTUALIZAR_EFECTIVACAO(CodigoEntidade50, CodigoVenda50, Assinatura.Codigo_do_documentoAgt)
+            Else
+                Call New VendaProf555(dalbenia.String_de_Conexao).ACTUALIZAR_EFECTIVACAO(CodigoEntidade50, CodigoVenda50, Assinatura.Codigo_do_documentoAgt)
+            End If
+            MessageBox.Show("Documento emitido: " & Assinatura.Codigo_do_documentoAgt, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.Close()
+        Else
+            MessageBox.Show("Falha: Não foi possível concluir a venda!", "JALNEVAN/Controlo de integridade", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+    End Sub
 End Class
