@@ -154,4 +154,14 @@ Public Class PelvoBexClassesTests
         Assert.Equal("C1", CliForneListaRELATORIO.LISTAR_PRODUTOS("Cliente", "Todas", "Luanda").Single().Codigo)
     End Sub
 
+    <Fact>
+    Public Sub EntradasESaidasDoPeriodoPelaNatureza()
+        Base("INSERT INTO tb08Gastos (DataRegistoDiario, Operacao, Comentario, ValorGasto, Excluido) VALUES ('2026-12-10 08:00:00', 'Receita', 'Aluguer', 100, 0), ('2026-12-11 17:00:00', 'Entrada', 'Juros', 50, 0)," &
+             " ('2026-12-11 09:00:00', 'Saída', 'Luz', 30, 0), ('2026-12-12 00:00:00', 'Receita', 'Anulada', 10, 1), ('2026-12-20 00:00:00', 'Receita', 'Depois', 5, 0);")
+        Dim Inicio As String = CStr(New Date(2026, 12, 10))
+        Dim Fim As String = CStr(New Date(2026, 12, 11))
+        Assert.Equal({100.0, 50.0}, EntradaSaidaJustificaRELATORIO.LISTAR("Receita", Inicio, Fim).Select(Function(E) E.Valor))
+        Assert.Equal("Luz", EntradaSaidaJustificaRELATORIO.LISTAR("Despesa", Inicio, Fim).Single().Comentario)
+    End Sub
+
 End Class
