@@ -69,7 +69,7 @@ Public Class F000021_VENDA_DE_LAVANDARIA
         ' contentorSala holds one menu at a time. Each of these helpers clears it, then adds a new
         ' instance docked to fill it.
         contentorSala.Controls.Clear()
-        Dim etiqueta As New Fz013MenuPSGProF
+        Dim etiqueta As New Fz013MenuPSUniversalPROF
         etiqueta.Dock = DockStyle.Fill
         contentorSala.Controls.Add(etiqueta)
     End Sub
@@ -116,7 +116,7 @@ Public Class F000021_VENDA_DE_LAVANDARIA
 
     Private Sub IR_PARA_MENU_VENDAS_DE_SERVICOS()
         contentorSala.Controls.Clear()
-        Dim etiqueta As New MenuTodaPS
+        Dim etiqueta As New Fz013MenuPSUniversal
         etiqueta.Dock = DockStyle.Fill
         contentorSala.Controls.Add(etiqueta)
     End Sub
@@ -167,7 +167,7 @@ Public Class F000021_VENDA_DE_LAVANDARIA
 
     Private Sub IR_PARA_MENU_SERVICOS()
         contentorSala.Controls.Clear()
-        Dim menu As New Fz02MenuServicos
+        Dim menu As New Fz02MenuServicos114
         menu.Dock = DockStyle.Fill
         contentorSala.Controls.Add(menu)
     End Sub
@@ -454,14 +454,14 @@ Public Class F000021_VENDA_DE_LAVANDARIA
     End Sub
 
     Private Sub Button27_Click(sender As Object, e As EventArgs) Handles Button27.Click
-        Dim guga As New frmMenuSoLavandarias
+        Dim guga As New frmMenuSoLavandariaMesmo
         guga.ShowInTaskbar = False
         guga.ShowDialog()
 
     End Sub
 
     Private Sub Button28_Click(sender As Object, e As EventArgs) Handles Button28.Click
-        Dim guga As New frmMenuSoLavandariasTola
+        Dim guga As New frmMenuSoLavandariaMesmo
         guga.ShowInTaskbar = False
         guga.ShowDialog()
     End Sub
