@@ -34,13 +34,13 @@ Public Class PelvoBexClassesTests
 
     <Fact>
     Public Sub DocumentoFeDeUmaVendaLevaOsValoresDaVendaParaOJson()
-        Base("INSERT INTO tb03VendasMercadoria (CodigoVenda, DataRegistoDiario, NifDoCliente, NomeCliente, ValorVenda, ImpostoDeConsumo, ValorRetencaoNaFonte) VALUES ('FT A/9', '2026-12-10 00:00:00', '5417', 'Cliente Um', 1000, 140, 65);" &
+        Base("INSERT INTO tb03VendasMercadoria (CodigoVenda, CodigoDoDocumentoNoSaft, DataRegistoDiario, NifDoCliente, NomeCliente, ValorVenda, ImpostoDeConsumo, ValorRetencaoNaFonte) VALUES ('V9', 'FT A/9', '2026-12-10 00:00:00', '5417', 'Cliente Um', 1000, 140, 65);" &
              "INSERT INTO tb03Produtos (CodigoProduto, Designacao) VALUES ('P1', 'Arroz');" &
              "INSERT INTO tb03DetalheVendaMercadorias (CodigoVenda, CodigoProduto, DesignacaoDoProduto, PrecoUnitario, Quantidade, CMV, ImpostoDeConsumo, TaxaDoImpostoDeConsumo, DescontoComercial, MotivoDaIsensao, CodigoMotivo, CodigoDoImposto, CodigoCategoriaImposto) " &
-             "VALUES ('FT A/9', 'P1', 'Arroz', 380, 3, 0, 140, 0.14, 0, '', 'M00', 'IVA', 'NOR');" &
-             "INSERT INTO tb100RecibosDePagamentoDetalhes (Numeracao, CodigoReciboDetalhe, CodigoRecibo, IdInvoiceDeOrigemAGT, DataDocOrigem, ValorDaDivida) VALUES (1, 'RD1', 'FT A/9', 'FT A/2', '2026-11-02 00:00:00', 500);")
+             "VALUES ('V9', 'P1', 'Arroz', 380, 3, 0, 140, 0.14, 0, '', 'M00', 'NOR', 'IVA');" &
+             "INSERT INTO tb100RecibosDePagamentoDetalhes (Numeracao, CodigoReciboDetalhe, CodigoRecibo, IdInvoiceDeOrigemAGT, DataDocOrigem, ValorDaDivida) VALUES (1, 'RD1', 'V9', 'FT A/2', '2026-11-02 00:00:00', 500);")
 
-        Dim Doc As Documento = DadosFE.CRIAR_UM_DOCUMENTO("FT A/9")
+        Dim Doc As Documento = DadosFE.CRIAR_UM_DOCUMENTO("V9")
         Dim Json As XElement = XElement.Load(JsonReaderWriterFactory.CreateJsonReader(Encoding.UTF8.GetBytes(ConverterFE.DE_DOCUMENTO_PARA_DOCUMENTO_JSON(Doc)), XmlDictionaryReaderQuotas.Max))
         Assert.Equal("FT A/9", Json.<documentNo>.Value)
         Assert.Equal("2026-12-10", Json.<documentDate>.Value)
@@ -49,6 +49,8 @@ Public Class PelvoBexClassesTests
         Assert.Equal({"140", "1000", "1140"}, {Json.<documentTotals>.<taxPayable>.Value, Json.<documentTotals>.<netTotal>.Value, Json.<documentTotals>.<grossTotal>.Value})
         Assert.Equal("P1", Json.<lines>.<item>.Single().<productCode>.Value)
         Assert.Equal("3", Json.<lines>.<item>.Single().<quantity>.Value)
+        Dim Taxa As XElement = Json.<lines>.<item>.<taxes>.<item>.Single()
+        Assert.Equal({"IVA", "NOR"}, {Taxa.<taxType>.Value, Taxa.<taxCode>.Value})
         Assert.Equal("65", Json.<withholdingTaxList>.<item>.Single().<withholdingTaxAmount>.Value)
 
         ' As a receipt, the invoices it pays go out with the amount paid.

@@ -30,13 +30,13 @@ Public Class DadosFE
         ' The sale's number, date, customer and totals, its lines, paid invoices and withholding
         ' are read from the database; every other field above is set to a fixed text.
         Dim conexao As New OleDb.OleDbConnection(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-        Dim cmd As New OleDb.OleDbCommand("SELECT CodigoVenda, DataRegistoDiario, NifDoCliente, NomeCliente, ValorVenda, ImpostoDeConsumo, ValorRetencaoNaFonte FROM tb03VendasMercadoria WHERE CodigoVenda = ?", conexao)
+        Dim cmd As New OleDb.OleDbCommand("SELECT CodigoDoDocumentoNoSaft, DataRegistoDiario, NifDoCliente, NomeCliente, ValorVenda, ImpostoDeConsumo, ValorRetencaoNaFonte FROM tb03VendasMercadoria WHERE CodigoVenda = ?", conexao)
         cmd.Parameters.AddWithValue("@CodigoVenda", IdVenda50)
         conexao.Open()
         Dim dr As OleDb.OleDbDataReader = cmd.ExecuteReader
         Dim ValorRetencao As Double = 0.0
         If dr.Read Then
-            df.documentNo = dr(0)
+            df.documentNo = dr(0) & ""
             df.documentDate = Torvalor.Converter.FORMATAR_DATA_AAAA_MM_DD(dr(1))
             df.customerTaxID = dr(2) & ""
             df.companyName = dr(3) & ""
@@ -210,8 +210,9 @@ Public Class DadosFE
             Dim n As String = dr(13)
 
             CodigoDoMotivo50 = dr(14)
-            taxType50 = dr(14)
-            taxID50 = dr(14)
+            ' The tax's code and its category (IVA, IS, NS) go to taxCode and taxType.
+            taxType50 = dr(15)
+            taxID50 = dr(16)
 
             ' Base price is the unit price minus column 12. For example, 1140 - 140 = 1000.
             unitPriceBase50 = PrecoAntesTaxaImposto - CDbl(TaxaDaVenda)
