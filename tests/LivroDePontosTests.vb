@@ -87,8 +87,7 @@ Public Class LivroDePontosTests
         Dim Ligacao As String = Base("DELETE FROM tb02Funcionarios;" &
             "INSERT INTO tb02CategoriaFuncionario VALUES (1, 'C1', 'Técnico', 0, 1000, 1000, 1000, 1000, 8, 22, '', 1.5, '18', '60', 8, 0, 17, 0, 480, 1, 0, 1000);" &
             "INSERT INTO tb02FuncoesParaFuncionario VALUES (1, 'FN1', 'Operador', 0, 18, 60, 0, '', 0);" &
-            "INSERT INTO tb12Bancos (CodigoDoBanco, Designacao, Abreviatura) VALUES ('B1', 'Banco Um', 'BU');" &
-            "INSERT INTO tb02CategoriasDeSubssidio VALUES (1, 'Deslocacoes', 'Deslocações', 'True', 0, 'Dia', '', 0), (2, 'HorasExtras', 'Horas extras', 'True', 0, 'Hora', '', 0), (3, 'DES', 'Deslocações', 'True', 0, 'Dia', '', 0), (4, 'HEX', 'Horas extras', 'True', 0, 'Hora', '', 0), (5, 'BOSS', 'Subsídio da função', 'True', 0, 'Mês', '', 0);")
+            "INSERT INTO tb12Bancos (CodigoDoBanco, Designacao, Abreviatura) VALUES ('B1', 'Banco Um', 'BU');")
         ' An employee entered as the employee screen does; his signature code is his employee code.
         Dim Novo As String = New Lanrobex.Funcionario(Ligacao).ADICIONAR("Rui", "", "", "M", "Solteiro", New Date(1990, 1, 1), "BI1", New Date(2020, 1, 1), "Luanda", "", "", "Luanda", "", "", "", New Date(2024, 1, 1), "admin", "", "C1", "FN1", 1, "", "", "", "Angolana", "B1", "", "")
         dalbenia.INICIAR_VARIAVEIS_DE_RH1(Ligacao)

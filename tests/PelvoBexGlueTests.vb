@@ -8,10 +8,9 @@ Imports Xunit
 ' SDK's test host folder, so the start's own CRIAR_VARIAVEIS_DE_CONEXAO is not run here.
 Public Class PelvoBexGlueTests
 
-    ' The built jalnevan is as the installer leaves it (AindaNaoterminamoDeInstalar): it has no default
-    ' payment form (tb100FormasDePgmto.EhPadrao) nor default currency (tb100Moedas.Padrao), which the
-    ' session reads; the first-run screens make them. Runs once the database holds them.
-    <Fact(Skip:="waits on the first-run rows the session reads: a default payment form and currency")>
+    ' Carregar_Valores also reads MenataSystem.accdb beside Application.StartupPath (PreferenciasModulares),
+    ' which under `dotnet test` is the SDK's test host folder, where that file is not.
+    <Fact(Skip:="waits on MenataSystem.accdb where Application.StartupPath points under the test host")>
     Public Sub ASessaoLeAsPreferenciasDaBaseDoArranqueEReleApósUmaAlteracao()
         ' A copy of the built database, so the built one stays as the installer leaves it.
         Dim Banco As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
@@ -19,11 +18,6 @@ Public Class PelvoBexGlueTests
         Try
             dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Banco & "'"}
             Dim Procurador As New Lanrobex.ProcuradorDePreferencias(String_de_Conexao)
-            ' The company's activity, which the company data (NÓS_SOMOS) names; the built database
-            ' leaves it to the first-run screens.
-            Call New Lanrobex.ActividadesEconomicas(String_de_Conexao).ADICIONAR("47190", "Comércio a retalho")
-            Procurador.ACTUALIZAR_PREFERENCIA_STRING("EMPRESA_CAE", "47190")
-
             Procurador.ACTUALIZAR_PREFERENCIA_booleana("JALNEVAN_WeAreTesting", True)
             Iniciando.Carregar_Valores("admin")
             Assert.True(NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste)

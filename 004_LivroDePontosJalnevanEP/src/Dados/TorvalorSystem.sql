@@ -1,87 +1,88 @@
 -- TorvalorSystem.accdb: backups, restores and local tables, beside the program (004's Aplicacao, 005's AGORAMEMOLocal and LIGACOES_LOCAL).
 -- The build turns this file into the SQLite file with `sqlite3 FILE < this file` (Databases.targets).
 -- Tables and columns are those the code's SQL names on this connection; dates are DATETIME
--- ('yyyy-MM-dd HH:mm:ss' text), yes/no columns BOOLEAN (0/1), text compared without case.
+-- ('yyyy-MM-dd HH:mm:ss' text), yes/no columns BOOLEAN (0/1), text compared without case; yes/no and
+-- number columns default to 0 (False) as Access's do, so a row the code adds without them reads back.
 
 CREATE TABLE BackUp (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoCopia TEXT COLLATE NOCASE,
   Descricao TEXT COLLATE NOCASE,
   NomeFicheiro TEXT COLLATE NOCASE,
   DataCopia DATETIME,
-  HoraCopia INTEGER,
-  MinutoCopia INTEGER,
+  HoraCopia INTEGER DEFAULT 0,
+  MinutoCopia INTEGER DEFAULT 0,
   Username TEXT COLLATE NOCASE,
-  EhCopiaExterna BOOLEAN,
-  NumeroRestauros INTEGER
+  EhCopiaExterna BOOLEAN DEFAULT 0,
+  NumeroRestauros INTEGER DEFAULT 0
 );
 CREATE TABLE Preferencias (
   TamanhoDaFactura TEXT COLLATE NOCASE,
   ModeloDaFactura TEXT COLLATE NOCASE,
-  NumeroDeCopias INTEGER,
-  PrevisualizarPrimeiro BOOLEAN,
-  MostrarValorPorExtenso BOOLEAN,
-  MostrarValorEmDolar BOOLEAN,
-  TempoDeAlertaDeVencimento INTEGER,
-  UsarLimiteMaximoNosProdutos BOOLEAN,
+  NumeroDeCopias INTEGER DEFAULT 0,
+  PrevisualizarPrimeiro BOOLEAN DEFAULT 0,
+  MostrarValorPorExtenso BOOLEAN DEFAULT 0,
+  MostrarValorEmDolar BOOLEAN DEFAULT 0,
+  TempoDeAlertaDeVencimento INTEGER DEFAULT 0,
+  UsarLimiteMaximoNosProdutos BOOLEAN DEFAULT 0,
   TextoDaNotaDeGarrantia TEXT COLLATE NOCASE
 );
 CREATE TABLE Restores (
-  Numeracao DOUBLE,
+  Numeracao DOUBLE DEFAULT 0,
   CodigoRestauro TEXT COLLATE NOCASE,
   CodigoCopia TEXT COLLATE NOCASE,
   Descricao TEXT COLLATE NOCASE,
   DataRestauro DATETIME,
-  HoraRestauro DOUBLE,
-  MinutoRestauro DOUBLE,
-  SegundoRestauro DOUBLE,
+  HoraRestauro DOUBLE DEFAULT 0,
+  MinutoRestauro DOUBLE DEFAULT 0,
+  SegundoRestauro DOUBLE DEFAULT 0,
   Username TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
-  EmExecussao BOOLEAN,
+  Excluido BOOLEAN DEFAULT 0,
+  EmExecussao BOOLEAN DEFAULT 0,
   CaminhoDoFicheiro TEXT COLLATE NOCASE
 );
 CREATE TABLE tb00CategoriasGastos (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoCategoriaGasto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
   Natureza TEXT COLLATE NOCASE,
-  EhPadrao BOOLEAN,
-  Classe INTEGER,
-  Conta INTEGER,
+  EhPadrao BOOLEAN DEFAULT 0,
+  Classe INTEGER DEFAULT 0,
+  Conta INTEGER DEFAULT 0,
   SubContaPai TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE,
   CodigoClasseGasto TEXT COLLATE NOCASE,
-  Excluido BOOLEAN
+  Excluido BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb00ClasseGastos (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoClasseGasto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
   Natureza TEXT COLLATE NOCASE,
-  Ehpadrao BOOLEAN,
-  Excluido BOOLEAN,
-  Classe INTEGER,
-  Conta INTEGER,
+  Ehpadrao BOOLEAN DEFAULT 0,
+  Excluido BOOLEAN DEFAULT 0,
+  Classe INTEGER DEFAULT 0,
+  Conta INTEGER DEFAULT 0,
   SubContaPai TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE
 );
 CREATE TABLE Tb00Direitos (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoDireito TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Observacao TEXT COLLATE NOCASE,
   CodigoModulo TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE,
-  Excluido BOOLEAN
+  Excluido BOOLEAN DEFAULT 0
 );
 CREATE TABLE Tb00DireitosDaCategoria (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoTipoUtilizador TEXT COLLATE NOCASE,
   CodigoDireito TEXT COLLATE NOCASE,
   CodigoDireitoDaCategoria TEXT COLLATE NOCASE,
-  Excluido BOOLEAN
+  Excluido BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb00MinhasTabelas (
   ApelidoDaTabela TEXT COLLATE NOCASE,
@@ -96,19 +97,19 @@ CREATE TABLE tb00MinhasTabelas (
   TipoTabela TEXT COLLATE NOCASE
 );
 CREATE TABLE Tb00Modulos (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoModulo TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Observacao TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE,
-  Excluido BOOLEAN
+  Excluido BOOLEAN DEFAULT 0
 );
 CREATE TABLE Tb00Municipios (
   CodigoMunicipio TEXT COLLATE NOCASE,
   CodigoProvincia TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  EhCapital BOOLEAN,
-  Excluido BOOLEAN,
+  EhCapital BOOLEAN DEFAULT 0,
+  Excluido BOOLEAN DEFAULT 0,
   Numeracao TEXT COLLATE NOCASE
 );
 CREATE TABLE Tb00Paises (
@@ -129,7 +130,7 @@ CREATE TABLE tb00ParametrosEmpresa (
   Telefone2 TEXT COLLATE NOCASE,
   CapitalSocial TEXT COLLATE NOCASE,
   Provincia TEXT COLLATE NOCASE,
-  LogotipoExclido BOOLEAN,
+  LogotipoExclido BOOLEAN DEFAULT 0,
   Actividade TEXT COLLATE NOCASE,
   ComentarioRodapeDaFactura TEXT COLLATE NOCASE,
   EnderecoDoFacebook TEXT COLLATE NOCASE,
@@ -137,7 +138,7 @@ CREATE TABLE tb00ParametrosEmpresa (
 );
 CREATE TABLE tb00PreferenciasGerais (
   Nome TEXT COLLATE NOCASE,
-  Valor DOUBLE,
+  Valor DOUBLE DEFAULT 0,
   Obs TEXT COLLATE NOCASE,
   Observacao TEXT COLLATE NOCASE
 );
@@ -145,13 +146,13 @@ CREATE TABLE Tb00Provincias (
   CodigoPais TEXT COLLATE NOCASE,
   CodigoProvincia TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  EhCapital BOOLEAN
+  EhCapital BOOLEAN DEFAULT 0
 );
 CREATE TABLE Tb00TiposDeUtilizadores (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoTipoUtilizador TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  Excluido BOOLEAN
+  Excluido BOOLEAN DEFAULT 0
 );
 CREATE TABLE Tb00Utilizadores (
   CodigoTipoUtilizador TEXT COLLATE NOCASE,
@@ -159,39 +160,39 @@ CREATE TABLE Tb00Utilizadores (
   PalavraPasse TEXT COLLATE NOCASE,
   NomeCompleto TEXT COLLATE NOCASE,
   Genero TEXT COLLATE NOCASE,
-  Conectado BOOLEAN,
+  Conectado BOOLEAN DEFAULT 0,
   Estado TEXT COLLATE NOCASE,
   LastLoginDate DATETIME,
-  TentativasRestantes INTEGER,
+  TentativasRestantes INTEGER DEFAULT 0,
   NextUpDateDate DATETIME,
   CaminhoDaFoto TEXT COLLATE NOCASE,
   TelefoneDoUsuario TEXT COLLATE NOCASE
 );
 CREATE TABLE tb011CategoriaServicos (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoCategoriaServico TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Excluido BOOLEAN
+  Excluido BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb01CategoriaClientes (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoCategoriaCliente TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
-  EhPadrao BOOLEAN
+  Excluido BOOLEAN DEFAULT 0,
+  EhPadrao BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb01CategoriaFornecedores (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoCategoriaFornecedor TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
-  EhPadrao BOOLEAN
+  Excluido BOOLEAN DEFAULT 0,
+  EhPadrao BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb01Clientes (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoCliente TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   CodigoCategoriaCliente TEXT COLLATE NOCASE,
@@ -202,7 +203,7 @@ CREATE TABLE tb01Clientes (
   Site TEXT COLLATE NOCASE,
   Contribuinte TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
+  Excluido BOOLEAN DEFAULT 0,
   CodigoDeContas TEXT COLLATE NOCASE,
   NomeCidade TEXT COLLATE NOCASE,
   CodigoPostal TEXT COLLATE NOCASE,
@@ -219,12 +220,12 @@ CREATE TABLE tb01Clientes (
   LimiteDeCredito TEXT COLLATE NOCASE,
   CompanyName TEXT COLLATE NOCASE,
   EnderecoPadraoXML TEXT COLLATE NOCASE,
-  NumeroComprasDeProduto INTEGER,
-  NumeroComprasDeServicos INTEGER,
+  NumeroComprasDeProduto INTEGER DEFAULT 0,
+  NumeroComprasDeServicos INTEGER DEFAULT 0,
   VolumeDeCompras TEXT COLLATE NOCASE,
   DataDaPrimeiraCompra DATETIME,
   DataDaUltimaCompra DATETIME,
-  SaldoContacorrente DOUBLE,
+  SaldoContacorrente DOUBLE DEFAULT 0,
   CanalDeNotificacao TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
   GeneroDoCliente TEXT COLLATE NOCASE,
@@ -234,8 +235,8 @@ CREATE TABLE tb01Clientes (
   Telefone TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01ClientesDividas (
-  Numeracao INTEGER,
-  AnoEconomico INTEGER,
+  Numeracao INTEGER DEFAULT 0,
+  AnoEconomico INTEGER DEFAULT 0,
   CodigoCliente TEXT COLLATE NOCASE,
   CodigoDivida TEXT COLLATE NOCASE,
   Historico TEXT COLLATE NOCASE,
@@ -247,7 +248,7 @@ CREATE TABLE tb01ClientesDividas (
   UsuarioMesmo TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01EnderecosDeClientes (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoEnderecoCliente TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
   CodigoPais TEXT COLLATE NOCASE,
@@ -256,13 +257,13 @@ CREATE TABLE tb01EnderecosDeClientes (
   NomeDaRua TEXT COLLATE NOCASE,
   NumeroDaPorta TEXT COLLATE NOCASE,
   CodigoPostal TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
-  Padrao BOOLEAN,
+  Excluido BOOLEAN DEFAULT 0,
+  Padrao BOOLEAN DEFAULT 0,
   EnderecoXML TEXT COLLATE NOCASE,
   PontoDeReferencia TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01EnderecosDeFornecedores (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoEnderecoFornecedor TEXT COLLATE NOCASE,
   CodigoFornecedor TEXT COLLATE NOCASE,
   CodigoPais TEXT COLLATE NOCASE,
@@ -271,13 +272,13 @@ CREATE TABLE tb01EnderecosDeFornecedores (
   NomeDaRua TEXT COLLATE NOCASE,
   NumeroDaPorta TEXT COLLATE NOCASE,
   CodigoPostal TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
-  Padrao BOOLEAN,
+  Excluido BOOLEAN DEFAULT 0,
+  Padrao BOOLEAN DEFAULT 0,
   EnderecoXML TEXT COLLATE NOCASE,
   PontoDeReferencia TEXT COLLATE NOCASE
 );
 CREATE TABLE tb01Fornecedores (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoFornecedor TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   CodigoCategoriaFornecedor TEXT COLLATE NOCASE,
@@ -288,7 +289,7 @@ CREATE TABLE tb01Fornecedores (
   Site TEXT COLLATE NOCASE,
   Contribuinte TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
+  Excluido BOOLEAN DEFAULT 0,
   CodigoDeContas TEXT COLLATE NOCASE,
   NomeCidade TEXT COLLATE NOCASE,
   CodigoPostal TEXT COLLATE NOCASE,
@@ -305,12 +306,12 @@ CREATE TABLE tb01Fornecedores (
   LimiteDeCredito TEXT COLLATE NOCASE,
   CompanyName TEXT COLLATE NOCASE,
   EnderecoPadraoXML TEXT COLLATE NOCASE,
-  NumeroComprasDeProduto INTEGER,
-  NumeroComprasDeServicos INTEGER,
+  NumeroComprasDeProduto INTEGER DEFAULT 0,
+  NumeroComprasDeServicos INTEGER DEFAULT 0,
   VolumeDeCompras TEXT COLLATE NOCASE,
   DataDaPrimeiraCompra DATETIME,
   DataDaUltimaCompra DATETIME,
-  SaldoContacorrente DOUBLE,
+  SaldoContacorrente DOUBLE DEFAULT 0,
   CanalDeNotificacao TEXT COLLATE NOCASE,
   DataRegisto DATETIME,
   GeneroDoFornecedor TEXT COLLATE NOCASE,
@@ -320,115 +321,115 @@ CREATE TABLE tb01Fornecedores (
   Fotografia BLOB
 );
 CREATE TABLE tb01MovimentosDoCliente (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoMovimento TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
   TipoEntidade TEXT COLLATE NOCASE,
   TipoMovimento TEXT COLLATE NOCASE,
   CodigoTipoDocumento TEXT COLLATE NOCASE,
-  ValorMovimento DOUBLE,
+  ValorMovimento DOUBLE DEFAULT 0,
   DataRegistoDiario DATETIME,
   DataHoraRegisto DATETIME,
   NomeDeUsuario TEXT COLLATE NOCASE,
-  SaldoInicial DOUBLE,
-  SaldoFinal DOUBLE,
+  SaldoInicial DOUBLE DEFAULT 0,
+  SaldoFinal DOUBLE DEFAULT 0,
   CodigoDoDocumento TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
-  Padrao BOOLEAN,
-  EsteRegistoEhFiscal BOOLEAN,
-  ValorDebito DOUBLE,
-  ValorCredito DOUBLE,
-  SaldoDoMovimento DOUBLE,
-  FoiAnulado BOOLEAN,
+  Excluido BOOLEAN DEFAULT 0,
+  Padrao BOOLEAN DEFAULT 0,
+  EsteRegistoEhFiscal BOOLEAN DEFAULT 0,
+  ValorDebito DOUBLE DEFAULT 0,
+  ValorCredito DOUBLE DEFAULT 0,
+  SaldoDoMovimento DOUBLE DEFAULT 0,
+  FoiAnulado BOOLEAN DEFAULT 0,
   MotivoDaAnulacao TEXT COLLATE NOCASE
 );
 CREATE TABLE tb03CategoriaProdutos (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoCategoriaProduto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Expira BOOLEAN,
-  Excluido BOOLEAN,
+  Expira BOOLEAN DEFAULT 0,
+  Excluido BOOLEAN DEFAULT 0,
   CodigoSuperCategoriaProduto TEXT COLLATE NOCASE
 );
 CREATE TABLE tb03MicroCategoriaProdutos (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoMicroCategoriaProduto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Expira BOOLEAN,
-  Excluido BOOLEAN,
+  Expira BOOLEAN DEFAULT 0,
+  Excluido BOOLEAN DEFAULT 0,
   CodigoCategoriaProduto TEXT COLLATE NOCASE,
-  EhPadrao BOOLEAN
+  EhPadrao BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb03SuperCategoriaProdutos (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoSuperCategoriaProduto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Expira BOOLEAN,
-  Excluido BOOLEAN
+  Expira BOOLEAN DEFAULT 0,
+  Excluido BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb03UnidadeProdutos (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoUnidadeProduto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
+  Excluido BOOLEAN DEFAULT 0,
   Abreviatura TEXT COLLATE NOCASE
 );
 CREATE TABLE tb08CategoriaKilapiConcebido (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoCategoria TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
-  EhPadrao BOOLEAN
+  Excluido BOOLEAN DEFAULT 0,
+  EhPadrao BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb100ActEncoAGT (
   CodigoDaActividadeEconomica TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  Excluido BOOLEAN
+  Excluido BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb100CategoriaImpostos (
   CodigoCategoriaImposto TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  AditeMontanteFixo BOOLEAN,
-  Excluido BOOLEAN
+  AditeMontanteFixo BOOLEAN DEFAULT 0,
+  Excluido BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb100FormasDePgmto (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoForma TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
-  EhPadrao BOOLEAN,
+  EhPadrao BOOLEAN DEFAULT 0,
   Comentario TEXT COLLATE NOCASE,
-  VamosUsar BOOLEAN,
+  VamosUsar BOOLEAN DEFAULT 0,
   Conta TEXT COLLATE NOCASE,
-  TaxaDesconto DOUBLE
+  TaxaDesconto DOUBLE DEFAULT 0
 );
 CREATE TABLE tb100Impostos (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoCategoriaImposto TEXT COLLATE NOCASE,
   CodigoImposto TEXT COLLATE NOCASE,
   PaisDoImposto TEXT COLLATE NOCASE,
   CodigoImpostoAGT TEXT COLLATE NOCASE,
   DescricaoDoImposto TEXT COLLATE NOCASE,
   DataDeFimDeVigencia DATETIME,
-  EhEstatico BOOLEAN,
-  TaxaDoImposto DOUBLE,
-  MontanteDoImposto DOUBLE,
-  Excluido BOOLEAN,
+  EhEstatico BOOLEAN DEFAULT 0,
+  TaxaDoImposto DOUBLE DEFAULT 0,
+  MontanteDoImposto DOUBLE DEFAULT 0,
+  Excluido BOOLEAN DEFAULT 0,
   Estado TEXT COLLATE NOCASE,
   Observacao TEXT COLLATE NOCASE,
   RegimeDoIva TEXT COLLATE NOCASE,
   ObsDonoDoIVA TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100Moedas (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoMoeda TEXT COLLATE NOCASE,
   NomeDaMoeda TEXT COLLATE NOCASE,
   TaxaDeCambio TEXT COLLATE NOCASE,
-  Activo BOOLEAN,
-  Padrao BOOLEAN
+  Activo BOOLEAN DEFAULT 0,
+  Padrao BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb100MotivosDeIsencao (
   NumeracaoDoGrupo TEXT COLLATE NOCASE,
@@ -438,37 +439,37 @@ CREATE TABLE tb100MotivosDeIsencao (
   DescricaoAGT TEXT COLLATE NOCASE,
   RegimeDoIVA TEXT COLLATE NOCASE,
   DescricaoSigenatica TEXT COLLATE NOCASE,
-  EhParanada BOOLEAN,
+  EhParanada BOOLEAN DEFAULT 0,
   Lei TEXT COLLATE NOCASE,
-  Numeracao INTEGER,
-  Excluido BOOLEAN,
-  Activo BOOLEAN
+  Numeracao INTEGER DEFAULT 0,
+  Excluido BOOLEAN DEFAULT 0,
+  Activo BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb100RegimesDeImposto (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoRegime TEXT COLLATE NOCASE,
   NomeDoRegime TEXT COLLATE NOCASE
 );
 CREATE TABLE tb100TiposDocAGT (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoTipoDocumento TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE,
   Modulo TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
+  Excluido BOOLEAN DEFAULT 0,
   CodigoSerieAplicacao TEXT COLLATE NOCASE,
   CodigoSerieManual TEXT COLLATE NOCASE,
   CodigoSerieIntegrado TEXT COLLATE NOCASE,
   ModeloDaFactura TEXT COLLATE NOCASE
 );
 CREATE TABLE tb12Bancos (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoDoBanco TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
   Abreviatura TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
-  EhPadrao BOOLEAN
+  Excluido BOOLEAN DEFAULT 0,
+  EhPadrao BOOLEAN DEFAULT 0
 );
 CREATE TABLE tbConfVariaveisAssinantes (
   NumeroOrdem TEXT COLLATE NOCASE,
@@ -494,7 +495,7 @@ CREATE TABLE tbConfVariaveisStringRich (
 CREATE TABLE tbConfVariveisBoleanas (
   Grupo TEXT COLLATE NOCASE,
   Nome TEXT COLLATE NOCASE,
-  Valor BOOLEAN,
+  Valor BOOLEAN DEFAULT 0,
   DescricaoDoGrupo TEXT COLLATE NOCASE
 );
 CREATE TABLE tbConfVariveisDatas (
@@ -506,7 +507,7 @@ CREATE TABLE tbConfVariveisDatas (
 CREATE TABLE tbConfVariveisInteiras (
   Grupo TEXT COLLATE NOCASE,
   Nome TEXT COLLATE NOCASE,
-  Valor INTEGER,
+  Valor INTEGER DEFAULT 0,
   DescricaoDoGrupo TEXT COLLATE NOCASE
 );
 CREATE TABLE TbModelos (
@@ -516,7 +517,7 @@ CREATE TABLE TbModelos (
   Designacao TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
+  Excluido BOOLEAN DEFAULT 0,
   Ordem TEXT COLLATE NOCASE
 );
 CREATE TABLE VariaveisDeSistema (

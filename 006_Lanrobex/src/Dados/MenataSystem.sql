@@ -1,32 +1,33 @@
 -- MenataSystem.accdb: the program's own settings, beside the program (006's Aplicacao and ModuloAplicacao).
 -- The build turns this file into the SQLite file with `sqlite3 FILE < this file` (Databases.targets).
 -- Tables and columns are those the code's SQL names on this connection; dates are DATETIME
--- ('yyyy-MM-dd HH:mm:ss' text), yes/no columns BOOLEAN (0/1), text compared without case.
+-- ('yyyy-MM-dd HH:mm:ss' text), yes/no columns BOOLEAN (0/1), text compared without case; yes/no and
+-- number columns default to 0 (False) as Access's do, so a row the code adds without them reads back.
 
 CREATE TABLE BackUp (
-  Numeracao INTEGER,
+  Numeracao INTEGER DEFAULT 0,
   CodigoCopia TEXT COLLATE NOCASE,
   Descricao TEXT COLLATE NOCASE,
   NomeFicheiro TEXT COLLATE NOCASE,
   DataCopia DATETIME,
-  HoraCopia INTEGER,
-  MinutoCopia INTEGER,
+  HoraCopia INTEGER DEFAULT 0,
+  MinutoCopia INTEGER DEFAULT 0,
   Username TEXT COLLATE NOCASE,
-  EhCopiaExterna BOOLEAN,
-  NumeroRestauros INTEGER
+  EhCopiaExterna BOOLEAN DEFAULT 0,
+  NumeroRestauros INTEGER DEFAULT 0
 );
 CREATE TABLE Restores (
-  Numeracao DOUBLE,
+  Numeracao DOUBLE DEFAULT 0,
   CodigoRestauro TEXT COLLATE NOCASE,
   CodigoCopia TEXT COLLATE NOCASE,
   Descricao TEXT COLLATE NOCASE,
   DataRestauro DATETIME,
-  HoraRestauro DOUBLE,
-  MinutoRestauro DOUBLE,
-  SegundoRestauro DOUBLE,
+  HoraRestauro DOUBLE DEFAULT 0,
+  MinutoRestauro DOUBLE DEFAULT 0,
+  SegundoRestauro DOUBLE DEFAULT 0,
   Username TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
-  EmExecussao BOOLEAN,
+  Excluido BOOLEAN DEFAULT 0,
+  EmExecussao BOOLEAN DEFAULT 0,
   CaminhoDoFicheiro TEXT COLLATE NOCASE
 );
 CREATE TABLE Tb00Cores (
@@ -39,9 +40,9 @@ CREATE TABLE tb00Pakages (
   DataInstalacao TEXT COLLATE NOCASE,
   DataRegisto TEXT COLLATE NOCASE,
   DataUltimaActualizacao TEXT COLLATE NOCASE,
-  EmUso BOOLEAN,
+  EmUso BOOLEAN DEFAULT 0,
   EstadoDeActividade TEXT COLLATE NOCASE,
-  Licenciado TEXT COLLATE NOCASE,
+  Licenciado BOOLEAN DEFAULT 0,
   NomeDoComputador TEXT COLLATE NOCASE,
   NomeDoModulo TEXT COLLATE NOCASE,
   NomePacote TEXT COLLATE NOCASE,
@@ -55,7 +56,7 @@ CREATE TABLE tb00Registos (
   DataInstalacao DATETIME,
   DataRegisto DATETIME,
   DataUltimaActualizacao DATETIME,
-  EstadoDeActividade BOOLEAN,
+  EstadoDeActividade BOOLEAN DEFAULT 0,
   LastKeyTime TEXT COLLATE NOCASE,
   NomeDoComputador TEXT COLLATE NOCASE,
   NomeDoModulo TEXT COLLATE NOCASE,
@@ -69,7 +70,7 @@ CREATE TABLE TbModelos (
   Designacao TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
+  Excluido BOOLEAN DEFAULT 0,
   Ordem TEXT COLLATE NOCASE
 );
 CREATE TABLE TbTamanhos (
@@ -77,7 +78,7 @@ CREATE TABLE TbTamanhos (
   Designacao TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Excluido BOOLEAN,
+  Excluido BOOLEAN DEFAULT 0,
   CodigoTipoDocumento TEXT COLLATE NOCASE
 );
 CREATE TABLE TbTiposDocumentos (
@@ -85,14 +86,14 @@ CREATE TABLE TbTiposDocumentos (
   Designacao TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE,
   Comentario TEXT COLLATE NOCASE,
-  Excluido BOOLEAN
+  Excluido BOOLEAN DEFAULT 0
 );
 CREATE TABLE VariaveisDeSistema (
   Nome TEXT COLLATE NOCASE,
   Valor TEXT COLLATE NOCASE
 );
 CREATE TABLE VeriaveisDoMomento (
-  DoubleDoMomento DOUBLE
+  DoubleDoMomento DOUBLE DEFAULT 0
 );
 
 -- First-run rows: what the start path and the jobs read before a user can enter it.
@@ -114,12 +115,14 @@ INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('MyNsabi', '<RSAKeyValue><M
 INSERT INTO VariaveisDeSistema (Nome, Valor) VALUES ('MyNsabiYeto', '<RSAKeyValue><Modulus>ooW2tWA/dShJRmhj9nFYHnpJ+kQisdPTeCrmdn5FcPTakYVIcwhui1T7DgOHbtCEH7FBZXBVmqr6sC9txpOYJY63oaoLJVC7PFpy0vdSXZrQ2wMWc3U4bVEFX605k8AU7SZ7/QlIfSWHa+EvRnoMk1qWLqpbTrGE+pi6aXZLrSc=</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>');
 INSERT INTO VeriaveisDoMomento (DoubleDoMomento) VALUES (0);
 -- The packages (modules) the menus ask for by code, in use; and their registrations as the code's
--- installer leaves them: Serial 'Demo' (no licence serial is made).
-INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial) VALUES ('A', 'A', 'A', 'A', 1, 'Demo');
-INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial) VALUES ('B', 'B', 'B', 'B', 1, 'Demo');
-INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial) VALUES ('C', 'C', 'C', 'C', 1, 'Demo');
-INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial) VALUES ('D', 'D', 'D', 'D', 1, 'Demo');
-INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial) VALUES ('E', 'E', 'E', 'E', 1, 'Demo');
+-- installer leaves them: Serial 'Demo' (no licence serial is made), not licensed. Their TipoPacote is
+-- not 'Pacote', which the package screen hides (PacotesDeInstalacao.LISTAR_MODULOS), and their order
+-- is the one the package code is made in (GERAR_CODIGO_DO_PACOTE_COMPLETO).
+INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial, Licenciado, TipoPacote, NumeroOrdem, OrdemDeEmpacotamento) VALUES ('A', 'A', 'A', 'A', 1, 'Demo', 0, 'Modulo', '1', '1');
+INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial, Licenciado, TipoPacote, NumeroOrdem, OrdemDeEmpacotamento) VALUES ('B', 'B', 'B', 'B', 1, 'Demo', 0, 'Modulo', '2', '2');
+INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial, Licenciado, TipoPacote, NumeroOrdem, OrdemDeEmpacotamento) VALUES ('C', 'C', 'C', 'C', 1, 'Demo', 0, 'Modulo', '3', '3');
+INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial, Licenciado, TipoPacote, NumeroOrdem, OrdemDeEmpacotamento) VALUES ('D', 'D', 'D', 'D', 1, 'Demo', 0, 'Modulo', '4', '4');
+INSERT INTO tb00Pakages (CodigoPacote, NomePacote, CodigoDoModulo, NomeDoModulo, EmUso, Serial, Licenciado, TipoPacote, NumeroOrdem, OrdemDeEmpacotamento) VALUES ('E', 'E', 'E', 'E', 1, 'Demo', 0, 'Modulo', '5', '5');
 INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'A', 'A', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
 INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'B', 'B', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
 INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'C', 'C', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
