@@ -19,9 +19,7 @@ Public Class LivroDePontosTests
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb"), Caminho)
         Using Conexao As New SqliteConnection("Data Source=" & Caminho)
             Conexao.Open()
-            ' The reports head each row with the company (Parametros), whose activity the database must name.
-            Call New SqliteCommand("INSERT INTO tb100ActEncoAGT VALUES ('', 'Comércio', 0);" &
-                "INSERT INTO tb02Funcionarios (Numeracao, CodigoFuncionario, Nome, CodigoDeAssinatura, Excluido) VALUES (1, 'F1', 'Ana', '1234', 0);" & Sql, Conexao).ExecuteNonQuery()
+            Call New SqliteCommand("INSERT INTO tb02Funcionarios (Numeracao, CodigoFuncionario, Nome, CodigoDeAssinatura, Excluido) VALUES (1, 'F1', 'Ana', '1234', 0);" & Sql, Conexao).ExecuteNonQuery()
         End Using
         dalbenia.String_de_Conexao = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
         Return dalbenia.String_de_Conexao
