@@ -19,9 +19,7 @@ Public Class LivroDePontosTests
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb"), Caminho)
         Using Conexao As New SqliteConnection("Data Source=" & Caminho)
             Conexao.Open()
-            ' The reports head each row with the company (Parametros), whose activity the database must name.
-            Call New SqliteCommand("INSERT INTO tb100ActEncoAGT VALUES ('', 'Comércio', 0);" &
-                "INSERT INTO tb02Funcionarios (Numeracao, CodigoFuncionario, Nome, CodigoDeAssinatura, Excluido) VALUES (1, 'F1', 'Ana', '1234', 0);" & Sql, Conexao).ExecuteNonQuery()
+            Call New SqliteCommand("INSERT INTO tb02Funcionarios (Numeracao, CodigoFuncionario, Nome, CodigoDeAssinatura, Excluido) VALUES (1, 'F1', 'Ana', '1234', 0);" & Sql, Conexao).ExecuteNonQuery()
         End Using
         dalbenia.String_de_Conexao = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
         Return dalbenia.String_de_Conexao
@@ -87,8 +85,7 @@ Public Class LivroDePontosTests
         Dim Ligacao As String = Base("DELETE FROM tb02Funcionarios;" &
             "INSERT INTO tb02CategoriaFuncionario VALUES (1, 'C1', 'Técnico', 0, 1000, 1000, 1000, 1000, 8, 22, '', 1.5, '18', '60', 8, 0, 17, 0, 480, 1, 0, 1000);" &
             "INSERT INTO tb02FuncoesParaFuncionario VALUES (1, 'FN1', 'Operador', 0, 18, 60, 0, '', 0);" &
-            "INSERT INTO tb12Bancos (CodigoDoBanco, Designacao, Abreviatura) VALUES ('B1', 'Banco Um', 'BU');" &
-            "INSERT INTO tb02CategoriasDeSubssidio VALUES (1, 'Deslocacoes', 'Deslocações', 'True', 0, 'Dia', '', 0), (2, 'HorasExtras', 'Horas extras', 'True', 0, 'Hora', '', 0), (3, 'DES', 'Deslocações', 'True', 0, 'Dia', '', 0), (4, 'HEX', 'Horas extras', 'True', 0, 'Hora', '', 0), (5, 'BOSS', 'Subsídio da função', 'True', 0, 'Mês', '', 0);")
+            "INSERT INTO tb12Bancos (CodigoDoBanco, Designacao, Abreviatura) VALUES ('B1', 'Banco Um', 'BU');")
         ' An employee entered as the employee screen does; his signature code is his employee code.
         Dim Novo As String = New Lanrobex.Funcionario(Ligacao).ADICIONAR("Rui", "", "", "M", "Solteiro", New Date(1990, 1, 1), "BI1", New Date(2020, 1, 1), "Luanda", "", "", "Luanda", "", "", "", New Date(2024, 1, 1), "admin", "", "C1", "FN1", 1, "", "", "", "Angolana", "B1", "", "")
         dalbenia.INICIAR_VARIAVEIS_DE_RH1(Ligacao)
