@@ -27,7 +27,7 @@ Public Class F000021_Inicio
                 If E_a_primeira_vez = False Then
                     Dim Parametros As New Lanrobex.Parametros(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
                     If Parametros.A_FOTO_DO_LOGOTIPO_deve_ser_excluida111 Then
-                        If Torvalor.Fotografia.RENOMEAR_A_LOGO_ALTERNATIVA(VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_de_Fotos_da_Empresa) Then
+                        If Fotografia.RENOMEAR_A_LOGO_ALTERNATIVA(VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_de_Fotos_da_Empresa) Then
 
                             Dim Parametros_do_FICHEIRO_LOGOTIPO_que_foi_deletado As New Lanrobex.Parametros(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
                             ' The deletion flag is cleared only after the logo file was renamed,

@@ -62,4 +62,18 @@ Public Class Fotografia
         End Try
     End Function
 
+    ''' <summary>
+    ''' Puts the alternative logo (Logo2.png, saved when Logo.png was in use) in place of Logo.png.
+    ''' </summary>
+    Public Shared Function RENOMEAR_A_LOGO_ALTERNATIVA(ByVal Pasta As String) As Boolean
+        Try
+            Dim Logo As String = Pasta & "/Logo.png"
+            If My.Computer.FileSystem.FileExists(Logo) Then My.Computer.FileSystem.DeleteFile(Logo)
+            My.Computer.FileSystem.RenameFile(Pasta & "/Logo2.png", "Logo.png")
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
 End Class
