@@ -26,4 +26,19 @@ Public Class PelvoBexStartTests
         Assert.False(Torvalor.Validar.NAO_EXISTEM_CARACTERES_ESTRANHOS_DE_SENHA("admin" & "' OR ''='"))
     End Sub
 
+    <Fact>
+    Public Sub ALogoAlternativaTomaOLugarDaLogoEFaltandoNaoHaTroca()
+        ' F000021_Inicio: the logo saved as Logo2.png (Logo.png was in use) becomes Logo.png.
+        Dim Pasta As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        File.WriteAllText(Path.Combine(Pasta, "Logo.png"), "velha")
+        File.WriteAllText(Path.Combine(Pasta, "Logo2.png"), "nova")
+        Assert.True(PelvoBex.Fotografia.RENOMEAR_A_LOGO_ALTERNATIVA(Pasta))
+        Assert.Equal("nova", File.ReadAllText(Path.Combine(Pasta, "Logo.png")))
+        Assert.False(File.Exists(Path.Combine(Pasta, "Logo2.png")))
+
+        ' No alternative logo: the rename fails, so the start keeps the deletion flag set.
+        Assert.False(PelvoBex.Fotografia.RENOMEAR_A_LOGO_ALTERNATIVA(Pasta))
+        Assert.Equal("nova", File.ReadAllText(Path.Combine(Pasta, "Logo.png")))
+    End Sub
+
 End Class

@@ -67,9 +67,11 @@ Public Class Fotografia
     ''' </summary>
     Public Shared Function RENOMEAR_A_LOGO_ALTERNATIVA(ByVal Pasta As String) As Boolean
         Try
+            Dim Alternativa As String = Pasta & "/Logo2.png"
             Dim Logo As String = Pasta & "/Logo.png"
+            If Not My.Computer.FileSystem.FileExists(Alternativa) Then Return False
             If My.Computer.FileSystem.FileExists(Logo) Then My.Computer.FileSystem.DeleteFile(Logo)
-            My.Computer.FileSystem.RenameFile(Pasta & "/Logo2.png", "Logo.png")
+            My.Computer.FileSystem.RenameFile(Alternativa, "Logo.png")
             Return True
         Catch ex As Exception
             Return False
