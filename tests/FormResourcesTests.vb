@@ -21,6 +21,11 @@ Public Class FormResourcesTests
 
     <Fact>
     Public Sub CadaEcraAbreComOsSeusRecursos()
+        ' Created as before any sign-in: no connection or session that another test left behind, whose
+        ' queries in the screens' constructors would stop on their error boxes.
+        PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig()
+        PelvoBex.NAVEGANDO.NÓS_GOSTAMOS = Nothing
+        LivroDePontosJalnevanEP.dalbenia.String_de_Conexao = Nothing
         Dim semRecurso As New List(Of String)
         Dim criados = 0
         For Each parte In Partes
