@@ -714,4 +714,11 @@ Partial Public Class FrmTelaDeVendaQuarto
 
     End Sub
 
+    Private Sub LISTAR_MOEDAS()
+        comboMoeda.Items.Clear()
+        For Each x As String In ddww.LISTAR_TODOS_CODIGOS()
+            comboMoeda.Items.Add(x)
+        Next
+    End Sub
+
 End Class

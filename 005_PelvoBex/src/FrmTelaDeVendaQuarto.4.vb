@@ -324,4 +324,69 @@ Partial Public Class FrmTelaDeVendaQuarto
     End Sub
 
 
+    ''' <summary>
+    ''' Load: payment forms and currencies, the document's term, the new (or open) sale, and the
+    ''' services of the room's category.
+    ''' </summary>
+    Private Sub CARREGAMENTO_INICIAL()
+        CONTROLAR_VISIBILIDADE()
+
+        rodapeData.Text = Now()
+
+        LISTAR_FORMA_DE_PAGAMENTO()
+        LISTAR_MOEDAS()
+
+        If NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda = True Or NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste = True Then
+            tabelaProdutos.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells
+        End If
+
+        Select Case UCase(rodapeCodigoTipoDocumento.Text)
+            Case "FT"
+                rodapePrazo.Text = NÓS_GOSTAMOS.DE_EXPOSICAO.Tempo_de_Vencimendo_da_factura
+                textoApelido2.Enabled = False
+            Case Else
+                rodapePrazo.Text = "0"
+                textoApelido2.Enabled = True
+        End Select
+        rodapeCodigoCaixa.Text = NÓS_A_NOSA_CAIXA.Codigo_Caixa
+
+        PREPARAR_AMBIENTE_AO_CARREGAR()
+        cadastrar_novo()
+        MOSTRAR_OU_ESCONDER_CAMPOS_DE_PAGAMENTO()
+
+        LISTAR_SERVICOS_DESTA_ACTEGORIA(rodapeCodigoCategoriaQuarto.Text)
+    End Sub
+
+    ''' <summary>
+    ''' FT, PP and OR hide the cash payment fields and set the cash value to 0; other types show them.
+    ''' </summary>
+    Private Sub CONTROLAR_VISIBILIDADE()
+        Dim SemCaixa As Boolean = (UCase(rodapeCodigoTipoDocumento.Text) = "FT" Or UCase(rodapeCodigoTipoDocumento.Text) = "PP" Or UCase(rodapeCodigoTipoDocumento.Text) = "OR")
+        ComboFormaDePagamento.Visible = Not SemCaixa
+        Label16.Visible = Not SemCaixa
+        textoValorCaixa.Enabled = Not SemCaixa
+        Label17.Visible = Not SemCaixa
+        PanelEsquerdaCaixa.Visible = Not SemCaixa
+        If SemCaixa Then
+            textoValorCaixa.Text = "0"
+            rodapeFormasDePagamento.Text = "Vazio"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The room services of one room category, in comboServico.
+    ''' </summary>
+    Private Sub LISTAR_SERVICOS_DESTA_ACTEGORIA(ByVal CodigoCategoria50 As String)
+        comboServico.Items.Clear()
+        For Each x As String In esteServicoDoQuarto80.LISTAR_TODOS_NOMES_DE_SERVICOS_DO_QUARTO_DESTA_CATEGORIA(CodigoCategoria50)
+            comboServico.Items.Add(x)
+            comboServico.AutoCompleteCustomSource.Add(x)
+        Next
+    End Sub
+
+    Private Sub adicionar_item_de_facto()
+        CARREGAR_TODOS_DETALHES_DA_VENDA(rodapeCodigoFactura.Text)
+        ENTREGAR_VALOR()
+    End Sub
+
 End Class

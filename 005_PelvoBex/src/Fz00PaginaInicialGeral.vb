@@ -5,7 +5,7 @@ Public Class Fz00PaginaInicialGeral
     Private Sub MOSTRAR_PAINEL_DIREITO()
         ' Clearing first keeps repeated calls from stacking a second start panel.
         contentorPainelDireito.Controls.Clear()
-        Dim painelInicio As New FzPainelInicio99
+        Dim painelInicio As New FzInicioDoPainelControlo
         painelInicio.Dock = DockStyle.Fill
         Me.contentorPainelDireito.Controls.Add(painelInicio)
     End Sub

@@ -285,7 +285,7 @@ Public Class Fz02MenuViagens
             Dim NumeroVagas As Integer = Me.tabelaProdutos.SelectedRows(0).Cells(4).Value
             Dim codigoViagem As String = Me.tabelaProdutos.SelectedRows(0).Cells(1).Value
 
-            Dim janela As New FrmDetalhesViagem18
+            Dim janela As New F09AssentosDaViagem
 
             janela.rodapeCodigoViagem.Text = codigoViagem
             ' Only the trip code is known here, so the bus code is passed as "Vazio".

@@ -13,7 +13,7 @@ Public Class frmMenuIntegrado
     ''' cleared so the new control is its only child.
     ''' </summary>
     Private Sub IR_PARA_CONFIGURACAO_DO_SISTEMA()
-        Dim objeto As New Fz00ConfiguracaoDoSistema
+        Dim objeto As New FzConfigGerais1
         objeto.Dock = DockStyle.Fill
         contentorSala.Controls.Clear()
         contentorSala.Controls.Add(objeto)

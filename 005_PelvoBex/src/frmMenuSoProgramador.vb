@@ -69,7 +69,7 @@ Public Class frmMenuSoProgramador
     End Sub
 
     Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
-        Dim formulario As New frmMenuSoMecanica
+        Dim formulario As New frmMenuSoServicos23
         formulario.ShowInTaskbar = False
         formulario.ShowDialog()
     End Sub
@@ -77,9 +77,9 @@ Public Class frmMenuSoProgramador
     Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
         ' These two buttons are made visible before ShowDialog so the menu opened from here offers
         ' a way back.
-        Dim formulario As New frmMenuSoLavandarias
-        formulario.botaoVoltar2.Visible = True
-        formulario.botaoMudarDeAplicativo.Visible = True
+        Dim formulario As New frmMenuSoLavandariaMesmo
+        formulario.botaoVoltar.Visible = True
+        formulario.botaoReiniciar2.Visible = True
         formulario.ShowInTaskbar = False
         formulario.ShowDialog()
     End Sub
@@ -88,9 +88,9 @@ Public Class frmMenuSoProgramador
     ''' Same setup as the ToolStripMenuItem3 handler, for the fast variant.
     ''' </summary>
     Private Sub MenuSóLavandariaRápidoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MenuSóLavandariaRápidoToolStripMenuItem.Click
-        Dim formulario As New frmMenuSoLavandariasTola
-        formulario.botaoVoltar2.Visible = True
-        formulario.botaoMudarDeAplicativo.Visible = True
+        Dim formulario As New frmMenuSoLavandariaMesmo
+        formulario.botaoVoltar.Visible = True
+        formulario.botaoReiniciar2.Visible = True
         formulario.ShowInTaskbar = False
         formulario.ShowDialog()
     End Sub

@@ -127,4 +127,58 @@ Public Class OcupacaoDoQuarto
         Conexao.Close()
         Return Resultado
     End Function
+    ''' <summary>
+    ''' Updates one stay's own details (category, barcode, name, places, colour, plate, comment) by its
+    ''' code, as Reserva and Autocarro do for theirs. True when exactly one row changed.
+    ''' </summary>
+    Public Function ACTUALIZAR_AUTOCARRO(ByVal IdCatAutocarro50 As String, ByVal IdAutocarro50 As String, ByVal Designacao50 As String, ByVal NumeroAssentos50 As String,
+                                         ByVal Barcode50 As String, ByVal Cor50 As String, ByVal Matricula50 As String, ByVal Comentario50 As String) As Boolean
+        Dim Sql As String = "UPDATE tb17OcupacoesDeQuarto SET CodigoCategoriaQuarto = ?, CodigoDeBarras = ?, Designacao = ?, NumeroDeAssentos = ?, Cor = ?, Matricula = ?, Comentario = ? WHERE CodigoOcupacaoQuarto = ?"
+        Return EXECUTAR(Sql, IdCatAutocarro50, Barcode50, Designacao50, NumeroAssentos50, Cor50, Matricula50, Comentario50, IdAutocarro50) = 1
+    End Function
+
+    ''' <summary>
+    ''' Sends one stay to the recycle bin (Excluido). True when exactly one row changed.
+    ''' </summary>
+    Public Function EXCLUIR_PARA_RECICLAGEM(ByVal IdOcupacao50 As String) As Boolean
+        Return EXECUTAR("UPDATE tb17OcupacoesDeQuarto SET Excluido = True WHERE CodigoOcupacaoQuarto = ?", IdOcupacao50) = 1
+    End Function
+
+    ''' <summary>
+    ''' Whether another stay has this name. As in Reserva and Autocarro, the category filter keeps
+    ''' out the rows of the given category.
+    ''' </summary>
+    Public Function EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE(ByVal NomeAutocarro50 As String, ByVal IdAutocarro50 As String, ByVal IdCategoria50 As String) As Boolean
+        Dim Conexao As New OleDbConnection
+        Dim Comando As New OleDbCommand
+        Conexao.ConnectionString = String_de_conexao_local80
+        Conexao.Open()
+        Comando.CommandText = "SELECT COUNT(CodigoOcupacaoQuarto) FROM tb17OcupacoesDeQuarto WHERE Designacao = ? AND CodigoOcupacaoQuarto <> ? AND CodigoCategoriaQuarto <> ?"
+        Comando.CommandType = CommandType.Text
+        Comando.Connection = Conexao
+        Comando.Parameters.AddWithValue("?", If(NomeAutocarro50, ""))
+        Comando.Parameters.AddWithValue("?", If(IdAutocarro50, ""))
+        Comando.Parameters.AddWithValue("?", If(IdCategoria50, ""))
+        Dim Leitor As OleDbDataReader = Comando.ExecuteReader()
+        Leitor.Read()
+        Dim Quantos As Integer = Leitor.GetInt32(0)
+        Conexao.Close()
+        Return Quantos > 0
+    End Function
+
+    Private Function EXECUTAR(ByVal Sql50 As String, ByVal ParamArray Valores50() As String) As Integer
+        Dim Conexao As New OleDbConnection
+        Dim Comando As New OleDbCommand
+        Conexao.ConnectionString = String_de_conexao_local80
+        Conexao.Open()
+        Comando.CommandText = Sql50
+        Comando.CommandType = CommandType.Text
+        Comando.Connection = Conexao
+        For Each Valor As String In Valores50
+            Comando.Parameters.AddWithValue("?", If(Valor, ""))
+        Next
+        Dim Linhas As Integer = Comando.ExecuteReader().RecordsAffected
+        Conexao.Close()
+        Return Linhas
+    End Function
 End Class

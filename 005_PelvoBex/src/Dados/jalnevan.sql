@@ -2966,7 +2966,15 @@ CREATE TABLE tb17OcupacoesDeQuarto (
   CodigoDocumentoAGT TEXT COLLATE NOCASE,
   OcupacaoFinalizada BOOLEAN DEFAULT 0,
   ValorTotal DOUBLE DEFAULT 0,
-  Username TEXT COLLATE NOCASE
+  Username TEXT COLLATE NOCASE,
+  CodigoCategoriaQuarto TEXT COLLATE NOCASE,
+  CodigoDeBarras TEXT COLLATE NOCASE,
+  Designacao TEXT COLLATE NOCASE,
+  NumeroDeAssentos TEXT COLLATE NOCASE,
+  Cor TEXT COLLATE NOCASE,
+  Matricula TEXT COLLATE NOCASE,
+  Comentario TEXT COLLATE NOCASE,
+  Excluido BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb17Quartos (
   Numeracao INTEGER DEFAULT 0,
