@@ -39,4 +39,49 @@ Public Class PelvoBexHotelViagensTests
         Assert.True(Ocupacao.EXCLUIR_PARA_RECICLAGEM("OCP000002"))
         Assert.Equal(1L, Ler(St, "SELECT COUNT(*) FROM tb17OcupacoesDeQuarto WHERE Excluido = 1"))
     End Sub
+    ' FrmTelaDeVendaQuarto: choosing a room lists the services of that room's category.
+    <Fact>
+    Public Sub VendaDeQuartoListaOsServicosDaCategoriaDoQuarto()
+        Dim St As String = Base("INSERT INTO tb17Quartos (Numeracao, CodigoQuarto, CodigoCategoriaQuarto, Designacao) VALUES (1, 'QT1', 'CQ1', 'Quarto 1');" &
+                                "INSERT INTO tb17ServicosDoQuarto (Numeracao, CodigoServicoDoQuarto, CodigoCategoriaQuarto, DesignacaoDoServico) VALUES (1, 'SQ1', 'CQ1', 'Noite'), (2, 'SQ2', 'CQ1', 'Dia'), (3, 'SQ3', 'CQ2', 'Suite');")
+        Dim Antes = PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia
+        PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St}
+        Try
+            Using Tela As New PelvoBex.FrmTelaDeVendaQuarto
+                Tela.comboQuartos.Text = "Quarto 1"
+                GetType(PelvoBex.FrmTelaDeVendaQuarto).GetMethod("comboQuartos_SelectedIndexChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Tela, {Nothing, EventArgs.Empty})
+                Assert.Equal("CQ1", Tela.rodapeCodigoCategoriaQuarto.Text)
+                Assert.Equal({"Noite", "Dia"}, Tela.comboServico.Items.Cast(Of String)())
+            End Using
+        Finally
+            PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia = Antes
+        End Try
+    End Sub
+
+    ' F06Manutencao: a bus's maintenance is added and listed with its technician and next date.
+    <Fact>
+    Public Sub ManutencaoDoAutocarroEhAdicionadaEListada()
+        Dim St As String = Base("INSERT INTO tb02Funcionarios (Numeracao, CodigoFuncionario, Nome) VALUES (1, 'FUN1', 'Carlos Mateus');")
+        Dim Manutencao As New Lanrobex.Manutencao777(St)
+        Manutencao.ADICIONAR1("", "AUT01", New Date(2026, 3, 1), "FUN1", 30, "Preventiva", "Óleo")
+        Dim Lista = Manutencao.LISTAR_MANUTENCOES("AUT01")
+        Assert.Equal("Carlos Mateus|Preventiva|Óleo", String.Join("|", Lista.Select(Function(M) M.NomeFuncionarioTecnico & "|" & M.TipoDeManutencao & "|" & M.Descricao)))
+        Assert.Equal(New Date(2026, 3, 31), CDate(Lista(0).DataProximaManutencao).Date)
+        Assert.Empty(Manutencao.LISTAR_MANUTENCOES("AUT02"))
+    End Sub
+
+    ' The programmer menu's IPU repair: on a database without the categories table, the table and
+    ' its default row are made and the services that name no category take it.
+    <Fact>
+    Public Sub ReparacaoDoIPUCriaATabelaEApontaOsServicos()
+        Dim St As String = Base("DROP TABLE tb011RetencoesNaFonte;" &
+                                "INSERT INTO tb011Servicos (Numeracao, CodigoServico, Designacao, CodigoTipoRetencao) VALUES (1, 'SV1', 'Lavagem', ''), (2, 'SV2', 'Revisão', 'IPU01');")
+        Assert.True(PelvoBex.Urgentemente.ACTUALIZAR_CODIGO_CATEGORIA_IPU_TODOS(St))
+        Assert.True(PelvoBex.Urgentemente.CRIAR_TABELA_CATEGORIAS_IPU(St))
+        Assert.True(PelvoBex.Urgentemente.INSERIR_LINHAS_PADRAO_CATEGORIAS_IPU(St))
+        Assert.True(PelvoBex.Urgentemente.INSERIR_LINHAS_PADRAO_CATEGORIAS_IPU(St))
+        Assert.Equal(1L, Ler(St, "SELECT COUNT(*) FROM tb011RetencoesNaFonte"))
+        Assert.Equal(0.0, Torvalor.UniversalForms.RetencaoNaFonte.BUSCAR_UMA_RETENCAO_POR_CODIGO(St, "Padrao").TaxaIPU)
+        Assert.Equal("Padrao,IPU01", Ler(St, "SELECT group_concat(CodigoTipoRetencao) FROM (SELECT CodigoTipoRetencao FROM tb011Servicos WHERE CodigoServico IN ('SV1', 'SV2') ORDER BY CodigoServico)"))
+    End Sub
 End Class
