@@ -39,35 +39,62 @@ Public Class PelvoBexHotelViagensTests
         Assert.True(Ocupacao.EXCLUIR_PARA_RECICLAGEM("OCP000002"))
         Assert.Equal(1L, Ler(St, "SELECT COUNT(*) FROM tb17OcupacoesDeQuarto WHERE Excluido = 1"))
     End Sub
+
     ' FrmTelaDeVendaQuarto: choosing a room lists the services of that room's category.
     <Fact>
     Public Sub VendaDeQuartoListaOsServicosDaCategoriaDoQuarto()
         Dim St As String = Base("INSERT INTO tb17Quartos (Numeracao, CodigoQuarto, CodigoCategoriaQuarto, Designacao) VALUES (1, 'QT1', 'CQ1', 'Quarto 1');" &
                                 "INSERT INTO tb17ServicosDoQuarto (Numeracao, CodigoServicoDoQuarto, CodigoCategoriaQuarto, DesignacaoDoServico) VALUES (1, 'SQ1', 'CQ1', 'Noite'), (2, 'SQ2', 'CQ1', 'Dia'), (3, 'SQ3', 'CQ2', 'Suite');")
+        NaSessao(St, Sub()
+                         Using Tela As New PelvoBex.FrmTelaDeVendaQuarto
+                             Tela.comboQuartos.Text = "Quarto 1"
+                             GetType(PelvoBex.FrmTelaDeVendaQuarto).GetMethod("comboQuartos_SelectedIndexChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Tela, {Nothing, EventArgs.Empty})
+                             Assert.Equal("CQ1", Tela.rodapeCodigoCategoriaQuarto.Text)
+                             Assert.Equal({"Noite", "Dia"}, Tela.comboServico.Items.Cast(Of String)())
+                         End Using
+                     End Sub)
+    End Sub
+
+
+    ''' <summary>Runs the screen work with the copy as the session's database and its programmer settings loaded.</summary>
+    Private Shared Sub NaSessao(ByVal St As String, ByVal Trabalho As Action)
         Dim Antes = PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia
+        Dim GostosAntes = PelvoBex.NAVEGANDO.NÓS_GOSTAMOS
+        Dim CulturaAntes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        ' The program runs in the user's Portuguese culture (its constants hold dates as "31-12-2026").
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
         PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St}
+        Dim Gostos = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Lanrobex.Preferencias)), Lanrobex.Preferencias)
+        Gostos.DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
+        PelvoBex.NAVEGANDO.NÓS_GOSTAMOS = Gostos
         Try
-            Using Tela As New PelvoBex.FrmTelaDeVendaQuarto
-                Tela.comboQuartos.Text = "Quarto 1"
-                GetType(PelvoBex.FrmTelaDeVendaQuarto).GetMethod("comboQuartos_SelectedIndexChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Tela, {Nothing, EventArgs.Empty})
-                Assert.Equal("CQ1", Tela.rodapeCodigoCategoriaQuarto.Text)
-                Assert.Equal({"Noite", "Dia"}, Tela.comboServico.Items.Cast(Of String)())
-            End Using
+            Trabalho()
         Finally
             PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia = Antes
+            PelvoBex.NAVEGANDO.NÓS_GOSTAMOS = GostosAntes
+            Threading.Thread.CurrentThread.CurrentCulture = CulturaAntes
         End Try
     End Sub
 
-    ' F06Manutencao: a bus's maintenance is added and listed with its technician and next date.
+    ' F06Manutencao: a bus's maintenance is added with its technician and listed with the next date.
     <Fact>
     Public Sub ManutencaoDoAutocarroEhAdicionadaEListada()
         Dim St As String = Base("INSERT INTO tb02Funcionarios (Numeracao, CodigoFuncionario, Nome) VALUES (1, 'FUN1', 'Carlos Mateus');")
-        Dim Manutencao As New Lanrobex.Manutencao777(St)
-        Manutencao.ADICIONAR1("", "AUT01", New Date(2026, 3, 1), "FUN1", 30, "Preventiva", "Óleo")
-        Dim Lista = Manutencao.LISTAR_MANUTENCOES("AUT01")
-        Assert.Equal("Carlos Mateus|Preventiva|Óleo", String.Join("|", Lista.Select(Function(M) M.NomeFuncionarioTecnico & "|" & M.TipoDeManutencao & "|" & M.Descricao)))
-        Assert.Equal(New Date(2026, 3, 31), CDate(Lista(0).DataProximaManutencao).Date)
-        Assert.Empty(Manutencao.LISTAR_MANUTENCOES("AUT02"))
+        NaSessao(St, Sub()
+                         Using Janela As New PelvoBex.F06Manutencao
+                             Janela.rodapeCodigoExterno.Text = "AUT01"
+                             Janela.Show()
+                             Janela.textoData.Value = New Date(2026, 3, 1)
+                             Janela.textoIntervalo.Value = 30
+                             Janela.textoDescricao.Text = "Óleo"
+                             Janela.botaoAdicionar.PerformClick()
+                             Assert.Equal(1, Janela.tabela.Rows.Count)
+                             Dim Linha = Janela.tabela.Rows(0)
+                             Assert.Equal("Carlos Mateus|Preventiva|Óleo", Linha.Cells(Janela.colunaTecnico.Index).Value & "|" & Linha.Cells(Janela.colunaTipo.Index).Value & "|" & Linha.Cells(Janela.colunaDescricao.Index).Value)
+                             Assert.Equal(New Date(2026, 3, 31), CDate(Linha.Cells(Janela.colunaProxima.Index).Value).Date)
+                         End Using
+                     End Sub)
+        Assert.Empty(New Lanrobex.Manutencao777(St).LISTAR_MANUTENCOES("AUT02"))
     End Sub
 
     ' The programmer menu's IPU repair: on a database without the categories table, the table and
