@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Windows.Forms
 Imports Mono.Data.Sqlite
 Imports Xunit
 
@@ -110,5 +111,34 @@ Public Class PelvoBexHotelViagensTests
         Assert.Equal(1L, Ler(St, "SELECT COUNT(*) FROM tb011RetencoesNaFonte"))
         Assert.Equal(0.0, Torvalor.UniversalForms.RetencaoNaFonte.BUSCAR_UMA_RETENCAO_POR_CODIGO(St, "Padrao").TaxaIPU)
         Assert.Equal("Padrao,IPU01", Ler(St, "SELECT group_concat(CodigoTipoRetencao) FROM (SELECT CodigoTipoRetencao FROM tb011Servicos WHERE CodigoServico IN ('SV1', 'SV2') ORDER BY CodigoServico)"))
+    End Sub
+    ' Fz02MenuAnoEconomico: the economic years are listed with the default one marked.
+    <Fact>
+    Public Sub AnosEconomicosSaoListados()
+        Dim St As String = Base("INSERT INTO tb00AnoEconomico (AnoEconomico, Designacao, Padrao, Excluido) VALUES (2027, 'Ano 2027', 0, 0), (2025, 'Ano 2025', 0, 1);")
+        NaSessao(St, Sub()
+                         Using Janela As New Form, Painel As New PelvoBex.Fz02MenuAnoEconomico
+                             Janela.Controls.Add(Painel)
+                             Janela.Show()
+                             Assert.Equal({"2026|2026|True", "2027|Ano 2027|False"}, Painel.tabela.Rows.Cast(Of DataGridViewRow)().Select(Function(L) L.Cells(0).Value & "|" & L.Cells(1).Value & "|" & L.Cells(2).Value))
+                         End Using
+                     End Sub)
+    End Sub
+    ' Frm17DetalhesHospedeReserva: a reserved room's tile shows that room's reservations.
+    <Fact>
+    Public Sub ReservasDoQuartoSaoListadas()
+        Dim St As String = Base("INSERT INTO tb01Clientes (Numeracao, CodigoCliente, Designacao, Excluido) VALUES (91, 'CLX1', 'Ana Kiala', 0);" &
+                                "INSERT INTO tb17Quartos (Numeracao, CodigoQuarto, CodigoCategoriaQuarto, Designacao) VALUES (1, 'QT1', 'CQ1', 'Quarto 1'), (2, 'QT2', 'CQ1', 'Quarto 2');" &
+                                "INSERT INTO tb17ServicosDoQuarto (Numeracao, CodigoServicoDoQuarto, CodigoCategoriaQuarto, CodigoServico, DesignacaoDoServico) VALUES (1, 'SQ1', 'CQ1', 'SV1', 'Noite');" &
+                                "INSERT INTO tb17Reservas (Numeracao, CodigoReserva, CodigoQuarto, CodigoServicoDoQuarto, CodigoCliente, DataRegisto, DataHoraRegisto, TempoEmHoras, DataHoraEntrada, DataHoraSaida, CodigoDocumentoAGT, EstadoDaReserva, ValorTotal, ValorAdiantado, Comentario, Excluido) VALUES " &
+                                "(1, 'RS1', 'QT1', 'SQ1', 'CLX1', '2026-03-01', '2026-03-01 09:00:00', '24', '2026-03-05 12:00:00', '2026-03-06 12:00:00', '', 'P', 9000, 3000, '', 0)," &
+                                "(2, 'RS2', 'QT2', 'SQ1', 'CLX1', '2026-03-01', '2026-03-01 09:00:00', '24', '2026-03-05 12:00:00', '2026-03-06 12:00:00', '', 'P', 9000, 0, '', 0);")
+        NaSessao(St, Sub()
+                         Using Janela As New PelvoBex.Frm17DetalhesHospedeReserva
+                             Janela.rodapeCodigoQuarto.Text = "QT1"
+                             Janela.Show()
+                             Assert.Equal({"RS1|Ana Kiala|Noite|3000|Pendente"}, Janela.tabela.Rows.Cast(Of DataGridViewRow)().Select(Function(L) L.Cells(0).Value & "|" & L.Cells(1).Value & "|" & L.Cells(2).Value & "|" & L.Cells(6).Value & "|" & L.Cells(7).Value))
+                         End Using
+                     End Sub)
     End Sub
 End Class
