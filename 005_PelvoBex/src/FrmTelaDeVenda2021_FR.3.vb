@@ -624,4 +624,387 @@ Partial Public Class FrmTelaDeVenda2021_FR
 
     End Sub
 
+#Region "A VENDA NO CESTO"
+
+    ''' <summary>
+    ''' Footers of the test mode, the date, the title, the series of the document type, the
+    ''' currency and the company's activity.
+    ''' </summary>
+    Private Sub PREPARAR_AMBIENTE_AO_CARREGAR()
+        Dim EmTeste As Boolean = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        For Each Rodape As Control In {Rodape1, Rodape2, Rodape3, Rodape4, Rodape5, Rodape6, Rodape7, ContentorMeusRodape}
+            Rodape.Visible = EmTeste
+        Next
+        rodapeData.Text = Now.Date
+        If UCase(rodapeCodigoTipoDocumento.Text) = "VD" Then
+            Me.Text = "EMISSÃO DE VENDA À DINHEIRO"
+        Else
+            Me.Text = "EMISSÃO DE FACTURA/RECIBO"
+        End If
+        ' FT keeps its own series; every other type takes the FR series.
+        Dim Tipo As String = If(UCase(rodapeCodigoTipoDocumento.Text) = "FT", "FT", "FR")
+        rodapeCodigoSerie.Text = Lanrobex.Seriedor.BUSCAR_SERIE_LOCAL_DESTE_DOCUMENTO(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, Tipo)
+        ' The text is set while the list is still empty, so no change of currency runs yet.
+        comboMoeda.Text = NAVEGANDO.NÓS_MOEDAS.CodigoMoeda
+        rodapeCodigoMoeda.Text = NAVEGANDO.NÓS_MOEDAS.CodigoMoeda
+        rodapeTaxaCambio.Text = NAVEGANDO.NÓS_MOEDAS.TaxaDeCambio
+        comboMoeda.Items.Clear()
+        For Each CodigoMoeda As String In xx1.LISTAR_TODOS_CODIGOS()
+            comboMoeda.Items.Add(CodigoMoeda)
+        Next
+        rodapeCAE.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_EMPRESA2.Codigo_CAE
+    End Sub
+
+    Private Sub LISTAR_PRODUTOS_NO_BOMBO_BOX()
+        comboProduto.Items.Clear()
+        For Each Nome As String In pp.LISTAR_TODOS_NOMES_DOS_PRODUTOS(False)
+            comboProduto.Items.Add(Nome)
+            comboProduto.AutoCompleteCustomSource.Add(Nome)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' With no open sale a new one is opened for the client in the footer (the callers leave the
+    ''' invoice "Novo" or "Vazio"); an open sale, or an invoice code given, is loaded.
+    ''' </summary>
+    Private Sub INICIALIZAR_VENDA()
+        Dim Aberta As String = UCase(rodapeCodigoDaVendaAberta.Text)
+        Dim Factura As String = UCase(rodapeCodigoFactura.Text)
+        If rodapeCodigoCliente.Text = "" Then rodapeCodigoCliente.Text = "0"
+        BUSCAR_E_TETALHAR_CLIENTE(rodapeCodigoCliente.Text)
+        rodapeDataUltmoDocumento.Text = Now.Date
+        If (Aberta = "VAZIO" Or Aberta = "") And (Factura = "NOVO" Or Factura = "VAZIO" Or Factura = "") Then
+            rodapeCodigoFactura.Text = vvvvv.ADICIONAR_VENDA_INICIALIZADA(rodapeCodigoCaixa.Text, NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual,
+                        NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS.Ano_Economico_Actual, rodapeCodigoCliente.Text, rodapeApelido.Text, Now, rodapeCodigoTipoDocumento.Text,
+                        rodapeNIFCli.Text, rodapeTelefoneCliente.Text, "P", NAVEGANDO.NÓS_SOMOS.EnderecoXML, rodapeEnderecoDeDescargaXML.Text,
+                        EU2.USER_NAME, EU2.USER_NAME, EU2.NOME_COMPLETO, rodapeCAE.Text, "Aqui", rodapeCodigoPreVenda.Text, rodapeCodigoPreVendaAGT.Text)
+        ElseIf Not (Aberta = "VAZIO" Or Aberta = "") Then
+            rodapeCodigoFactura.Text = rodapeCodigoDaVendaAberta.Text
+        End If
+        If UCase(rodapeCodigoTipoDocumento.Text) = "FT" Then
+            ' FT is confirmed without payment and carries the due period.
+            ComboFormaDePagamento.Enabled = False
+            textoValorCaixa.Enabled = False
+            rodapePrazo.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_EXPOSICAO.Tempo_de_Vencimendo_da_factura
+        Else
+            rodapePrazo.Text = "0"
+        End If
+        CARREGAR_TODOS_DETALHES_DA_VENDA(rodapeCodigoFactura.Text)
+    End Sub
+
+    ''' <summary>
+    ''' The sale's lines in the basket and its totals (from the lines, the financial discount and
+    ''' the advance) in the footers and the legends, in the sale's currency.
+    ''' </summary>
+    Private Sub CARREGAR_TODOS_DETALHES_DA_VENDA(ByVal Codigo_Venda50 As String)
+        Dim Moeda As String = rodapeCodigoMoeda.Text
+        Dim Cambio As Double = If(IsNumeric(rodapeTaxaCambio.Text) AndAlso CDbl(rodapeTaxaCambio.Text) <> 0, CDbl(rodapeTaxaCambio.Text), 1)
+        Dim Totais As New Lanrobex.VendaDetalheResumoGeral2(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, Codigo_Venda50, Moeda, Cambio)
+        rodapeTotalGeralCMV.Text = Totais.TotalCurstoDasExistencias
+        rodapeTotalGeralSemDesconto.Text = Totais.TotalSemDescontos
+        rodapeTotalGeralDescontoComercial.Text = Totais.TotalDescontoComercial
+        rodapeTotalGeralDescontoFinanceiro.Text = Totais.TotalDescontoFinanceiro
+        rodapeTotalGeralIva.Text = Totais.TotalDoIva
+        rodapeTotalGeralComImposto.Text = Totais.TotalComDescontoComercialComIva
+        rodapeTotalGeralComDescontoFinanceiro.Text = Totais.TotalComDescontoFinanceiro
+        rodapeTotalGeralTributavel.Text = Totais.TotalTributavel
+        rodapeTotalGeralDebitoOuCredito.Text = Totais.ValorDebitoOuCredito
+        rodapeValorAdiantado.Text = Totais.ValorAdiantado
+        rodapeTotalGeralaPagar.Text = Totais.TotalFinalaPagarAOA
+        rodapeTotalGeralaPagarUSD.Text = Totais.TotalFinalaPagarUSD
+        rodapeTotalRetencaoNaFonte.Text = "0"
+        rodapeAcordosXML.Text = If(IsDBNull(Totais.AcordosXML) OrElse CStr(Totais.AcordosXML) = "", "Vazio", CStr(Totais.AcordosXML))
+        rodapeTotalDeItens.Text = Totais.Lista_de_Itens.Count
+
+        legendaPrecoTotal.Text = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(Totais.TotalSemDescontos / Cambio, True, Moeda, 4)
+        legendaDesconto.Text = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(Totais.TotalDescontoComercial / Cambio, True, Moeda, 4)
+        legendaIVA.Text = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(Totais.TotalDoIva / Cambio, True, Moeda, 4)
+        legendaDescontoGlobal.Text = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(Totais.TotalDescontoFinanceiro / Cambio, True, Moeda, 4)
+        legendaAdiantamento.Text = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(Totais.ValorAdiantado / Cambio, True, Moeda, 4)
+        legendaPrecoFinal2.Text = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(Totais.TotalFinalaPagarUSD, True, Moeda, 4)
+
+        ' Columns: 1 name, 3 quantity, 5 line code, 8 product code, 9 unit price without tax.
+        tabelaProdutos.Rows.Clear()
+        Dim Numero As Integer = 0
+        For Each Item As Lanrobex.VendaDetalheResumo00 In Totais.Lista_de_Itens
+            Numero += 1
+            tabelaProdutos.Rows.Add(Numero, Item.Nome_Prod, Item.Preco_Unitario_Com_imposto.ToString("#,##0.00"), Item.Qtd,
+                                    Item.Total_com_imposto.ToString("#,##0.00"), Item.Codigo_Item, Nothing, "Lotes", Item.CodigoProduto, Item.Preco_Unitario_nao_descontado_sem_IVA)
+        Next
+        tabelaProdutos.ClearSelection()
+    End Sub
+
+    ''' <summary>
+    ''' Loads a product found by its code (1), bar code (2) or manual code (3) into the footers,
+    ''' with its stock; a stock at or under the minimum blinks the alert.
+    ''' </summary>
+    Private Sub DETALHAR_UM_PRODUTO(ByVal Codigo_do_Produto_Informado50 As String, ByVal Tipo_1Codigo_2Barcode_3ManualCode50 As Integer)
+        Dim Limite As Boolean = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_usar_limite_maximo
+        Dim Produto As Lanrobex.Produto
+        If Tipo_1Codigo_2Barcode_3ManualCode50 = 2 Then
+            Produto = pp.BUSCAR_UM_PRODUTO_POR_CODIGO_DE_BARRAS(Codigo_do_Produto_Informado50, Limite)
+        ElseIf Tipo_1Codigo_2Barcode_3ManualCode50 = 3 Then
+            Produto = pp.BUSCAR_UM_PRODUTO_POR_CODIGO_MANUAL(Codigo_do_Produto_Informado50, Limite)
+        Else
+            Produto = pp.BUSCAR_UM_PRODUTO_POR_CODIGO_PRODUTO(Codigo_do_Produto_Informado50, Limite)
+        End If
+        If String.IsNullOrEmpty(Produto.CodigoProduto) Then
+            rodapeCodigoProduto.Text = "Vazio"
+            textoDescricaoProduto.Text = "PRODUTO NÃO ENCONTRADO!"
+            Exit Sub
+        End If
+        textoDescricaoProduto.Text = Produto.Designacao
+        rodapeCodigoProduto.Text = Produto.CodigoProduto
+        rodapePrecoSemDescontoSemImposto.Text = Produto.Preco_de_Venda_sem_Desconto_Sem_Imposto
+        rodapeDescontodeUmProduto.Text = Produto.Desconto_Comercial_de_Promocao
+        rodapeTaxaDesconto.Text = Produto.TaxaDesconto_de_Promocao
+        rodapePrecoComDescontoSemIVA.Text = Produto.Preco_de_Venda_com_Desconto_Sem_Imposto
+        rodapeTaxaDoIVA.Text = Produto.Taxa_do_IVA
+        rodapeIVA.Text = Produto.Imposto_de_Consumo
+        rodapePrecoComDescontoComIVA.Text = Produto.Preco_de_Venda_Com_Desconto_Com_Imposto
+        textoPrecoUnitarioVisulizacao.Text = Produto.Preco_de_Venda_Com_Desconto_Com_Imposto.ToString("#,##0.00")
+        rodapeValeIva.Text = Produto.Vale_IVA
+        rodapeCodigoMotivo.Text = Produto.CodigoMotivo
+        rodapeMotivo.Text = Produto.Nome_motivo
+        rodapeUnidade.Text = Produto.Nome_Unidade
+        rodapeTempodeGarantia.Text = Produto.TempoDeGarantia
+        rodapeCodigoImposto.Text = Produto.CodigoDoImpostoAGT
+        rodapeNomeImposto.Text = Produto.NomeDoImposto
+        rodapeCodigoCategoriaImposto.Text = Produto.CodigoCategoriaImposto
+
+        Dim Stock As Integer = New Lanrobex.LoteEstoque(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_QUANTIDADE_EXISTENTE_NO_ESTOQUE_DESTE_PRODUTO_AGORA(Produto.CodigoProduto)
+        rodapeEstoque.Text = Stock
+        rodapeEstoqueMinimo.Text = Produto.StockMinimo
+        rodapeEstoqueDisponivel.Text = Stock
+        textoStockExistente.Text = Stock & " " & Produto.Nome_Unidade
+        Timer1.Enabled = Stock <= Produto.StockMinimo
+        indicadorMinimo.Visible = Stock <= Produto.StockMinimo
+    End Sub
+
+    ''' <summary>
+    ''' Takes the quantity out of stock and puts it in the basket at the price given (the unit
+    ''' tax follows the price): a new line, or more on the product's line.
+    ''' </summary>
+    Private Sub ADICIONAR_PRODUTO_NO_CESTO(ByVal Preco50 As Double, ByVal Quantidade50 As Double)
+        If Quantidade50 <= 0 Then
+            MessageBox.Show("A quantidade deve ser maior que zero!")
+        ElseIf CDbl(rodapeEstoqueDisponivel.Text) < Quantidade50 And UCase(rodapeCodigoModulo.Text) <> "PS" Then
+            MessageBox.Show("Não existe stock para a quantidade solicitada!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Else
+            Dim Venda As String = rodapeCodigoFactura.Text
+            Dim Produto As String = rodapeCodigoProduto.Text
+            Dim Motivo As String = "Na emissão de uma venda (REF. " & Venda & ")"
+            Dim Lotes As List(Of Lanrobex.ItemDetalhe) = est.REDUZIR_PRODUTOS_NO_STOCK(Produto, Quantidade50, EU2.USER_NAME, Motivo, False, cONTROLARsTOQUE)
+            Dim CMV As Double = New Lanrobex.LoteamentoCALC(Lotes).CMV
+            If dv.JA_EXISTE_ESTE_PRODUTO_NO_SEXTO(Venda, Produto) Then
+                dv.INCREMENTAR_QUANTIDADE(dv.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA(Venda, Produto), Venda, Produto, Quantidade50, CMV, Lotes)
+            Else
+                Dim Taxa As Double = If(CBool(rodapeValeIva.Text), CDbl(rodapeTaxaDoIVA.Text), 0)
+                Dim Desconto As Double = rodapeDescontodeUmProduto.Text
+                Dim Iva As Double = (Preco50 - Desconto) * Taxa / 100
+                dv.ADICIONAR1(Venda, Produto, textoDescricaoProduto.Text, Preco50, Quantidade50, CMV, Iva, Taxa, Now.Date, Desconto, rodapeUnidade.Text,
+                              rodapeMotivo.Text, rodapeCodigoMotivo.Text, rodapeTempodeGarantia.Text, rodapeCodigoImposto.Text, rodapeNomeImposto.Text,
+                              rodapeCodigoCategoriaImposto.Text, Lotes, rodapeTaxaDesconto.Text)
+            End If
+            rodapeTotalGeralDescontoFinanceiro.Text = "0"
+            CARREGAR_TODOS_DETALHES_DA_VENDA(Venda)
+            DETALHAR_UM_PRODUTO(Produto, 1)
+        End If
+    End Sub
+
+    ' The reader's code ends with Enter: the product of that bar code goes in the basket, one unit.
+    Private Sub ADICIONAR_PRODUTO_COM_O_LEITOR_DE_BARRAS1()
+        DETALHAR_UM_PRODUTO(TextBox8.Text, 2)
+        If rodapeCodigoProduto.Text <> "Vazio" Then
+            ADICIONAR_PRODUTO_NO_CESTO(CDbl(rodapePrecoSemDescontoSemImposto.Text), 1)
+        End If
+        TextBox8.Text = ""
+        SELECCIONAR_FORMA()
+    End Sub
+
+    ''' <summary>
+    ''' The line's product goes back to stock and comes in again with the new price or quantity.
+    ''' </summary>
+    Private Sub REFAZER_LINHA(ByVal Linha As DataGridViewRow, ByVal Preco50 As Double, ByVal Quantidade50 As Double)
+        Dim Produto As String = CStr(Linha.Cells(8).Value)
+        Dim Razao As String = "Alteração na venda nº " & rodapeCodigoFactura.Text & ", pelo utilizador [" & EU2.USER_NAME & "]"
+        If ff1.EXCLUIR_ITEM1(Produto, CStr(Linha.Cells(5).Value), EU2.USER_NAME, cONTROLARsTOQUE, Razao) Then
+            DETALHAR_UM_PRODUTO(Produto, 1)
+            ADICIONAR_PRODUTO_NO_CESTO(Preco50, Quantidade50)
+            CARREGAR_TODOS_DETALHES_DA_VENDA(rodapeCodigoFactura.Text)
+            SELECCIONAR_FORMA()
+        Else
+            MessageBox.Show("Não foi possível actualiar os dados!" & vbNewLine & "Por favor, tente novamente", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+    End Sub
+
+    Private Sub ALTERAR_PRECO()
+        Dim Linha As DataGridViewRow = tabelaProdutos.Rows(tabelaProdutos.SelectedCells(0).RowIndex)
+        If EUPOSSO.GERIR_PRODUTO = True Then
+            Dim Preco As String = InputBox("DIGITE O NOVO PREÇO (SEM IMPOSTO):", "Alterando o preço:", CStr(Linha.Cells(9).Value))
+            If IsNumeric(Preco) AndAlso CDbl(Preco) >= 0 Then
+                REFAZER_LINHA(Linha, CDbl(Preco), CDbl(Linha.Cells(3).Value))
+            ElseIf Preco <> "" Then
+                MessageBox.Show("O valor deve ser positivo!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
+        Else
+            MessageBox.Show("Está tentando alterar o preço!" & vbNewLine & "Mas, notamos que não tem permissão para tal.", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+    End Sub
+
+    Private Sub ALTERAR_QUANTIDADE()
+        Dim Linha As DataGridViewRow = tabelaProdutos.Rows(tabelaProdutos.SelectedCells(0).RowIndex)
+        Dim Quantidade As String = InputBox("DIGITE A QUANTIDADE:", "Alterando a quantidade:", CStr(Linha.Cells(3).Value))
+        If IsNumeric(Quantidade) AndAlso CDbl(Quantidade) > 0 Then
+            ' The line's own units go back to stock first, so they count as available.
+            DETALHAR_UM_PRODUTO(CStr(Linha.Cells(8).Value), 1)
+            If CDbl(rodapeEstoqueDisponivel.Text) + CDbl(Linha.Cells(3).Value) >= CDbl(Quantidade) Or UCase(rodapeCodigoModulo.Text) = "PS" Then
+                REFAZER_LINHA(Linha, CDbl(Linha.Cells(9).Value), CDbl(Quantidade))
+            Else
+                MessageBox.Show("Não existe stock para a quantidade pretendida!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
+        ElseIf Quantidade <> "" Then
+            MessageBox.Show("A quantidade deve ser maior que zero!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+    End Sub
+
+    ' A click on the EXCLUIR column (6) takes the line out of the basket and its units back to stock.
+    Private Sub EXCLUIR_OU_VER_LOTEAMENTO()
+        If tabelaProdutos.SelectedCells.Count = 0 OrElse tabelaProdutos.SelectedCells(0).ColumnIndex <> 6 Then Exit Sub
+        Dim Linha As DataGridViewRow = tabelaProdutos.Rows(tabelaProdutos.SelectedCells(0).RowIndex)
+        Dim Razao As String = "Cancelamento da venda nº " & rodapeCodigoFactura.Text & ", pelo utilizador [" & EU2.USER_NAME & "]"
+        If ff1.EXCLUIR_ITEM1(CStr(Linha.Cells(8).Value), CStr(Linha.Cells(5).Value), EU2.USER_NAME, cONTROLARsTOQUE, Razao) Then
+            CARREGAR_TODOS_DETALHES_DA_VENDA(rodapeCodigoFactura.Text)
+            SELECCIONAR_FORMA()
+        Else
+            MessageBox.Show("Não foi possível excluir este item!" & vbNewLine & "Por favor, tente novamente", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+    End Sub
+
+    Private Sub LISTAR_FORMA_DE_PAGAMENTO()
+        ComboFormaDePagamento.Items.Clear()
+        TabelaPagamentos2.Rows.Clear()
+        For Each Forma As Lanrobex.FormasDePagamentoBD In fm.LISTAR_TODAS_FORMAS(True)
+            ComboFormaDePagamento.Items.Add(Forma.Designacao)
+            ' "MF" is offered in the combo but gets no row in the table of several forms.
+            If Forma.CodigoAGT <> "MF" Then TabelaPagamentos2.Rows.Add(Forma.CodigoAGT, Forma.Designacao, "", Forma.ContaRelacionada)
+        Next
+        ComboFormaDePagamento.Items.Add("Múltiplas Formas")
+        PanelMultiplosPagamentos.Height = 16 + 24 * TabelaPagamentos2.Rows.Count + 5
+    End Sub
+
+    ''' <summary>
+    ''' One payment form fills the footers from its record (an empty choice is "Numerário") and
+    ''' takes what is typed in the cash box; "Múltiplas Formas" opens the table of forms instead.
+    ''' </summary>
+    Private Sub SELECCIONAR_FORMA()
+        If ComboFormaDePagamento.Text <> "Múltiplas Formas" Then
+            PanelMultiplosPagamentos.Visible = False
+            PanelEsquerdaCaixa.Visible = True
+            Dim Designacao As String = If(Trim(ComboFormaDePagamento.Text) = "", "Numerário", ComboFormaDePagamento.Text)
+            Dim Forma As Lanrobex.FormasDePagamentoBD = dd1.BUSCAR_UMA_FORMA(Designacao)
+            rodapeContaFormaPagamento.Text = Forma.ContaRelacionada
+            rodapeCodigoForma.Text = Forma.CodigoAGT
+            digitar_valor_da_caixa()
+        Else
+            PanelMultiplosPagamentos.Visible = True
+            PanelEsquerdaCaixa.Visible = False
+            rodapeFormasDePagamento.Text = "Múltiplas"
+            rodapeContaFormaPagamento.Text = "Múltiplas"
+            rodapeCodigoForma.Text = "Múltiplas"
+            textoValorCaixa.Text = ""
+            LISTAR_FORMA_DE_PAGAMENTO()
+            rodapeValorEntregue.Text = "0"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The confirmation stays off until the discount is not negative, what was handed over covers
+    ''' what is to pay (an FT is paid later) and the basket holds a product.
+    ''' </summary>
+    Private Sub VALIDAR_VENDA()
+        Dim Entregue As Double = If(IsNumeric(rodapeValorEntregue.Text), CDbl(rodapeValorEntregue.Text), 0)
+        Dim APagar As Double = If(IsNumeric(rodapeTotalGeralaPagar.Text), CDbl(rodapeTotalGeralaPagar.Text), 0)
+        Dim Desconto As Double = If(IsNumeric(rodapeTotalGeralDescontoFinanceiro.Text), CDbl(rodapeTotalGeralDescontoFinanceiro.Text), 0)
+        Dim Mensagem As String = "Correcto!"
+        If Desconto < 0 Then
+            Mensagem = "O valor do desconto informado é negativo!"
+        ElseIf Entregue < APagar And UCase(rodapeCodigoTipoDocumento.Text) <> "FT" Then
+            Mensagem = "O valor entregue é inferior ao Valor líquido!"
+        ElseIf tabelaProdutos.Rows.Count = 0 Then
+            Mensagem = "Não existe produtos no cexto!"
+        End If
+        legendaValidaPagamento.Text = Mensagem
+        legendaValidaPagamento.ForeColor = If(Mensagem = "Correcto!", Color.Green, Color.Red)
+        legendaValidaPagamento.Visible = True
+        botaoConfirmarSo.Enabled = Mensagem = "Correcto!"
+    End Sub
+
+    ''' <summary>
+    ''' Finishes the sale: its footers go to the AGT register, which numbers and signs the
+    ''' document; the sale is confirmed with them, the client's statistics move, an FT's part on
+    ''' credit becomes a debt, and the document is printed.
+    ''' </summary>
+    Private Sub CONTINUAR_COM_A_VENDA_NOVA()
+        Dim Numero = Function(Texto As String) If(IsNumeric(Texto), CDbl(Texto), 0)
+        Dim Entrega As Boolean = selectorEntregaAoDomicilio.Checked
+        Dim Venda As New Lanrobex.FinalizacaoDeVenda With {
+            .CodigoVenda = rodapeCodigoFactura.Text, .CodigoCliente = rodapeCodigoCliente.Text, .NomeCliente = rodapeApelido.Text,
+            .NIF = rodapeNIFCli.Text, .TelefoneCliente = rodapeTelefoneCliente.Text, .CodigoTipoDoc = rodapeCodigoTipoDocumento.Text,
+            .CaeAGT = rodapeCAE.Text, .Serie = rodapeCodigoSerie.Text, .Username = EU2.USER_NAME, .DataVenda = Now.Date, .DataHoraVenda = Now,
+            .DataDataEntrega = textoDataEnvioDaMercadoria.Value.Date, .EnderecoCargaXML = NAVEGANDO.NÓS_SOMOS.EnderecoXML,
+            .EnderecoDescargaXML = If(Entrega, rodapeEnderecoDeDescargaXML.Text, NAVEGANDO.NÓS_SOMOS.EnderecoXML),
+            .LocalDeEntregaDosProdutosJalnevan80 = If(Entrega, "Ali", "Aqui"), .MoradaDoClienteXML80 = rodapeMoradaDoClienteXML.Text,
+            .FormasDePagamentoJalnevan = If(UCase(rodapeCodigoTipoDocumento.Text) = "FT", "Vazio", rodapeFormasDePagamento.Text),
+            .FormasDePagamentoAgtXML = rodapeFormasDePagamento.Text, .MoedaXML = rodapeMoedaXML.Text, .AcordosXML = rodapeAcordosXML.Text,
+            .OrderReferencesXML50 = "Vazio", .ReferencesXML50 = "Vazio", .Dalbenia_NsabiYeto50 = VARIAVEIS_DE_CONEXAO.dalbenia.NsabiYamePrivada,
+            .TotalBrutoSemDescontoComercial = Numero(rodapeTotalGeralSemDesconto.Text), .TotalDescontoComercial = Numero(rodapeTotalGeralDescontoComercial.Text),
+            .TotalBrutoComDescontoComercial = Numero(rodapeTotalGeralDebitoOuCredito.Text),
+            .TotalDescontoFinanceiro = Numero(rodapeTotalGeralDescontoFinanceiro.Text), .TotalIVA = Numero(rodapeTotalGeralIva.Text),
+            .TotalBrutoComIVA = Numero(rodapeTotalGeralComImposto.Text), .TotalAdiantamentos = Numero(rodapeValorAdiantado.Text),
+            .TotalRetencaoNaFonte = Numero(rodapeTotalRetencaoNaFonte.Text), .TotalPorPagar = Numero(rodapeTotalGeralaPagar.Text),
+            .Valortributavel = Numero(rodapeTotalGeralTributavel.Text), .Credito = Numero(rodapeTotalGeralDebitoOuCredito.Text),
+            .ValorCaixa = Numero(rodapeValorCaixa.Text), .ValorBanco = Numero(rodapeValorBanco.Text), .ValorCliente = Numero(rodapeValorPrazo.Text),
+            .ValorEntregue = Numero(rodapeValorEntregue.Text), .CMV = Numero(rodapeTotalGeralCMV.Text), .PrazoEmDias = Numero(rodapePrazo.Text),
+            .NumeroPrestacoes = Numero(rodapeNumeroPrestacoes.Text), .CodigocaixaGeral = rodapeCodigoCaixa.Text,
+            .CodigocaixaIndividual = NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, .cODIGOmOEDA50 = rodapeCodigoMoeda.Text, .tAXACAMBIO50 = rodapeTaxaCambio.Text}
+
+        ' The standard sale (code "0") is not registered with AGT and keeps these defaults.
+        Dim Assinatura As New Lanrobex.PreAssinatura(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao) With {.Quatro_caracteres = "mnta", .Codigo_do_documentoAgt = "FR " & Now.Year & "/0"}
+        If EhVendaPadrao80 = False And Venda.CodigoVenda <> "0" Then Assinatura = gggg.ADICIONAR_VENDA24(Venda)
+
+        Dim Confirmada As Boolean = ssa.CONFIRMAR_VENDA_ACTUALIZANDO_A2(Venda, Assinatura.Codigo_do_documentoAgt, Assinatura.Quatro_caracteres)
+        Dim PrimeiraCompra As Boolean = Not IsNumeric(rodapeNumeroDeCompras.Text) OrElse CInt(rodapeNumeroDeCompras.Text) = 0
+        Dim Cliente As New Lanrobex.Cliente(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "Cliente")
+        Dim Movimentado As Boolean = Cliente.ACTUALIZAESTATISTICA_e_REGISTAR_MOVIMENTO_DEPOIS_DA_VENDA8888888(Venda.CodigoCliente, Venda.TotalPorPagar, 0, Now.Date,
+                                        PrimeiraCompra, "V", EU2.USER_NAME, Venda.CodigoTipoDoc, Assinatura.Codigo_do_documentoAgt, "Compra de mercadoria (Produtos)")
+        If Not (Confirmada And Movimentado) Then
+            MessageBox.Show("Algumas operações falharam!", "TORVALOR/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+        If UCase(Venda.CodigoTipoDoc) = "FT" And EhVendaPadrao80 = False And Venda.ValorCliente > 0 Then
+            kd.ADICIONAR(Venda.CodigocaixaIndividual, "Venda de mercadoria (Factura nº " & Venda.CodigoVenda & ")", "Venda", Venda.CodigoCliente, Venda.ValorCliente, 0,
+                         Venda.PrazoEmDias, Now.Date, Now.Date.AddDays(Venda.PrazoEmDias), Venda.CodigoVenda, Assinatura.Codigo_do_documentoAgt,
+                         NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS.Ano_Economico_Actual, EU2.USER_NAME, EU2.USER_NAME, Venda.TotalRetencaoNaFonte)
+        End If
+        If NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA = "A4" Or UCase(Venda.CodigoTipoDoc) = "FT" Then
+            Dim Factura As New FrmFacturaBig2023
+            Factura.rodapeActividade.Text = "VD"
+            Factura.rodapeVia.Text = "1"
+            Factura.rodapeCodigoFactura.Text = Venda.CodigoVenda
+            Factura.rodapeModelo.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FT_MERCADORIA
+            Factura.rodapeCodigoTipoDocumento.Text = Venda.CodigoTipoDoc
+            For Copia As Integer = 1 To NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.FACTURA_NumeroDeCopias
+                Factura.RodapeNumeroDaDuplicidade.Text = Copia
+                Factura.ShowDialog()
+            Next
+        Else
+            ModuloFACTURINHA.CARREGAR_FACTURA("VD", "FR", Venda.CodigoVenda, 1, NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA,
+                                              NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FR_MERCADORIA, 1)
+        End If
+        Me.Close()
+    End Sub
+
+#End Region
+
 End Class
