@@ -1688,7 +1688,7 @@ CREATE TABLE tb03VendasMercadoria (
   AgtFoiSubmetidoNaFE BOOLEAN DEFAULT 0,
   AgtNumeroFacturaNaFE TEXT COLLATE NOCASE,
   Anulada BOOLEAN DEFAULT 0,
-  CodigoMoeda TEXT COLLATE NOCASE,
+  CodigoMoeda TEXT COLLATE NOCASE DEFAULT 'AOA',
   Desconto DOUBLE DEFAULT 0,
   FoiRectificada BOOLEAN DEFAULT 0,
   GlobalValorDescontoComercial TEXT COLLATE NOCASE,
