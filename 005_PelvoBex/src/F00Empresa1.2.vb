@@ -6,7 +6,7 @@ Partial Public Class F00Empresa1
 
     Private Sub F00Empresa_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ''''BloquearTIntPoint'''''''
-        Dim dim_nifBloqueado As Boolean = ESTE_PC_AINDA_NAO_REGISTOU_NENHUM_MODULO()
+        Dim dim_nifBloqueado As Boolean = Rapido.ESTE_PC_AINDA_NAO_REGISTOU_NENHUM_MODULO()
         ' The tax number can be edited only while this computer has no registered module; once one
         ' is registered the field is locked.
         textoNIF.Enabled = dim_nifBloqueado
@@ -209,7 +209,7 @@ Partial Public Class F00Empresa1
             Dim DialogoResultante As String = OpenFileDialog1.FileName
             ''Carregar e salvar imagem
             PictureBox1.Load(DialogoResultante)
-            Dim Logo1_Salvo As Boolean = SALVAR_UMA_IMAGEM_PNG_A_PARTIR_DE_UM_PICTURBOX(PictureBox1, dalbenia.Pasta_de_Fotos_da_Empresa, "Logo")
+            Dim Logo1_Salvo As Boolean = Fotografia.SALVAR_UMA_IMAGEM_PNG_A_PARTIR_DE_UM_PICTURBOX(PictureBox1, dalbenia.Pasta_de_Fotos_da_Empresa, "Logo")
             ' After a successful save, the database is told not to delete the company photo.
             If Logo1_Salvo = True Then
                 Dim desativou As Boolean = pp.Desactivar_Exclusao_da_foto_da_empresa111()
@@ -221,7 +221,7 @@ Partial Public Class F00Empresa1
                 ' If saving as "Logo" fails, the image is saved as "Logo2" and photo replacement
                 ' is switched on. The result of this second save is not checked; the message shown
                 ' depends only on the replacement call.
-                SALVAR_UMA_IMAGEM_PNG_A_PARTIR_DE_UM_PICTURBOX(PictureBox1, dalbenia.Pasta_de_Fotos_da_Empresa, "Logo2")
+                Fotografia.SALVAR_UMA_IMAGEM_PNG_A_PARTIR_DE_UM_PICTURBOX(PictureBox1, dalbenia.Pasta_de_Fotos_da_Empresa, "Logo2")
                 Dim desativou As Boolean = pp.ACTIVAR_A_SUBSTITUIÇÃO_DA_FOTO111()
                 If desativou = True Then
                     Dim Mens As String = "Parabéns, o logotipo foi alterado com sucesso!" + vbCrLf + vbCrLf + "Alguns documentos poderão não acessá-lo!" + vbCrLf + "Recomendamos que reinicie a aplicação, para concluir o processo!"
@@ -248,7 +248,7 @@ Partial Public Class F00Empresa1
             PictureBox2.Load(DialogoResultante)
             ' The background is always saved under the name "Fundo", and its result is not
             ' checked.
-            SALVAR_UMA_IMAGEM_PNG_A_PARTIR_DE_UM_PICTURBOX(PictureBox2, dalbenia.Pasta_de_Fotos_da_Empresa, "Fundo")
+            Fotografia.SALVAR_UMA_IMAGEM_PNG_A_PARTIR_DE_UM_PICTURBOX(PictureBox2, dalbenia.Pasta_de_Fotos_da_Empresa, "Fundo")
             ''Fim'''
             VALIDAR_CAMPOS()
         End If
@@ -322,7 +322,7 @@ Partial Public Class F00Empresa1
     Private Sub CALCULAR_ENDERECO_DETALHADO()
         ' The full address is rebuilt from door number, street and city only, with an empty fourth
         ' part. Province and postal code are not included.
-        textoEnderecoDetalhado.Text = CRIAR_ENDERECO_DETALHADO(textoNumeroDaPorta.Text, textoNomeDaRua.Text, comboCidade.Text, "")
+        textoEnderecoDetalhado.Text = EnderecoAGT.CRIAR_ENDERECO_DETALHADO(textoNumeroDaPorta.Text, textoNomeDaRua.Text, comboCidade.Text, "")
 
     End Sub
 

@@ -18,7 +18,7 @@ Partial Public Class F02Candidatos
         ' values.
         Total_de_Campos_Obrigatorios_Vazios = 0
         '///Validando--Nome
-        Dim validaNome1 As String = (EXISTE_ALGUEM_COM_ESTE_NOME_ALEM_DESTE(rodapeCodigoFuncionario.Text, textoNome.Text) = False)
+        Dim validaNome1 As String = (dd.EXISTE_ALGUEM_COM_ESTE_NOME_ALEM_DESTE(rodapeCodigoFuncionario.Text, textoNome.Text) = False)
         If (Torvalor.Validar.NomeDePessoa(textoNome.Text) = True) And (validaNome1 = True) Then
             validaNome.Visible = False
         Else
@@ -76,7 +76,7 @@ Partial Public Class F02Candidatos
         '//Assim evitando erro, porque o sistema só deve calcular a Idade com datas diferentes.
         If (textoDatanascimento.Value.Date <> Now.Date) Then
             DataNascimento = textoDatanascimento.Value
-            lIdadeIntercao = Calcula_idade(DataNascimento)
+            lIdadeIntercao = Nvuo.Calcula_idade(DataNascimento)
             ' Both bounds are inclusive. With limits 18 and 35, an age of 35 passes and 36 fails.
             Dim CalculatedValue As Boolean = (lIdadeIntercao >= IdadeMinima) And (lIdadeIntercao <= IdadeMaxima)
             If (CalculatedValue = True) Then
@@ -98,7 +98,7 @@ Partial Public Class F02Candidatos
         End If
 
         '///Validar o campo: BI
-        Dim validaBI1 As String = (EXISTE_ALGUEM_COM_ESTE_BI_ALEM_DESTE(rodapeCodigoFuncionario.Text, textoBi.Text) = False)
+        Dim validaBI1 As String = (dd.EXISTE_ALGUEM_COM_ESTE_BI_ALEM_DESTE(rodapeCodigoFuncionario.Text, textoBi.Text) = False)
         If (Torvalor.Validar.NumeroDoBilhete(textoBi.Text) = True) And (validaBI1 = True) Then
             validaBI.Visible = False
         Else
@@ -175,7 +175,7 @@ Partial Public Class F02Candidatos
         If (ComboCategorias.Text <> "") Then
             ' The category code is looked up as soon as a category name is present, while
             ' validating.
-            CodigoCategoria80 = CategoriaFuncionario.BUSCAR_CODIGO_DE_UMA_CATEGORIA_POR_NOME(ComboCategorias.Text)
+            CodigoCategoria80 = aa.BUSCAR_CODIGO_DE_UMA_CATEGORIA_POR_NOME(ComboCategorias.Text)
             validaCategoria.Visible = False
         Else
             Total_de_Campos_Obrigatorios_Vazios = Total_de_Campos_Obrigatorios_Vazios + 1
@@ -308,7 +308,7 @@ Partial Public Class F02Candidatos
         ' CDate throws if the date text cannot be read as a date, before any field is saved.
         Dim FormatNascimento As String = CDate(textoDatanascimento.Text)
         Dim FormatEmissaoBI As String = CDate(textoDataBi.Text)
-        Dim CodigoCategoria As String = Categoria.BUSCAR_CODIGO_DE_UMA_CATEGORIA_POR_NOME(ComboCategorias.Text)
+        Dim CodigoCategoria As String = aa.BUSCAR_CODIGO_DE_UMA_CATEGORIA_POR_NOME(ComboCategorias.Text)
         Dim Data_de_registro25 As String = Now.Date
         Dim Nome50 As String = textoNome.Text
         Dim Pai50 As String = textoPai.Text
@@ -393,13 +393,13 @@ Partial Public Class F02Candidatos
             ' "Novo" in the footer code marks a record not yet stored, so it is inserted. Any
             ' other value is the code of a record being edited.
             If (rodapeCodigoFuncionario.Text = "Novo") Then
-                CodigoDeFuncionarioModificado = ADICIONAR1(Nome50, Pai50, Mae50, Genero1, EstadoCivil20, FormatNascimento, BI20, FormatEmissaoBI, Local_Bi30, Naturalidade100, Municipio50, Provincia50, Area_Formacao100, Nivel_Academico50, Profissao50, Data_de_registro25, USER_NAME, USER_NAME, Observacao100, CodigoCategoria, Morada100, Telefone50, Email50)
+                CodigoDeFuncionarioModificado = dd.ADICIONAR1(Nome50, Pai50, Mae50, Genero1, EstadoCivil20, FormatNascimento, BI20, FormatEmissaoBI, Local_Bi30, Naturalidade100, Municipio50, Provincia50, Area_Formacao100, Nivel_Academico50, Profissao50, Data_de_registro25, USER_NAME, USER_NAME, Observacao100, CodigoCategoria, Morada100, Telefone50, Email50)
                 ' A returned code of zero or one characters is treated as not added. The form then
                 ' stays open.
                 If (CodigoDeFuncionarioModificado.Length > 1) Then
                     ' The photo is saved only after the record exists, because its file name is
                     ' the record code.
-                    Dim fotoActualizada As Boolean = SALVAR_UMA_IMAGEM_PNG_A_PARTIR_DE_UM_PICTURBOX(FotoFuncionario, dalbenia.Pasta_de_Fotos_de_Funcionarios, CodigoDeFuncionarioModificado)
+                    Dim fotoActualizada As Boolean = Fotografia.SALVAR_UMA_IMAGEM_PNG_A_PARTIR_DE_UM_PICTURBOX(FotoFuncionario, dalbenia.Pasta_de_Fotos_de_Funcionarios, CodigoDeFuncionarioModificado)
                     ' A failed photo save does not undo the record. The user is told and the form
                     ' still closes.
                     If (fotoActualizada = True) Then
@@ -414,11 +414,11 @@ Partial Public Class F02Candidatos
                 End If
             Else
                 CodigoDeFuncionarioModificado = rodapeCodigoFuncionario.Text
-                Dim Editado As Boolean = EDITAR1(CodigoDeFuncionarioModificado, Nome50, Pai50, Mae50, Genero1, EstadoCivil20, FormatNascimento, BI20, FormatEmissaoBI, Local_Bi30, Naturalidade100, Municipio50, Provincia50, Area_Formacao100, Nivel_Academico50, Profissao50, Data_de_registro25, Observacao100, CodigoCategoria, Morada100, Telefone50, Email50)
+                Dim Editado As Boolean = dd.EDITAR1(CodigoDeFuncionarioModificado, Nome50, Pai50, Mae50, Genero1, EstadoCivil20, FormatNascimento, BI20, FormatEmissaoBI, Local_Bi30, Naturalidade100, Municipio50, Provincia50, Area_Formacao100, Nivel_Academico50, Profissao50, Data_de_registro25, Observacao100, CodigoCategoria, Morada100, Telefone50, Email50)
                 ' If the edit fails, nothing else is written and the form stays open with the
                 ' typed data.
                 If (Editado = True) Then
-                    Dim fotoActualizada As Boolean = SALVAR_UMA_IMAGEM_PNG_A_PARTIR_DE_UM_PICTURBOX(FotoFuncionario, dalbenia.Pasta_de_Fotos_de_Funcionarios, CodigoDeFuncionarioModificado)
+                    Dim fotoActualizada As Boolean = Fotografia.SALVAR_UMA_IMAGEM_PNG_A_PARTIR_DE_UM_PICTURBOX(FotoFuncionario, dalbenia.Pasta_de_Fotos_de_Funcionarios, CodigoDeFuncionarioModificado)
                     If (fotoActualizada = True) Then
                         Dim Mensagem7 As String = "Dados gravados com sucesso!"
                         MessageBox.Show(Mensagem7, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -445,7 +445,7 @@ Partial Public Class F02Candidatos
         ' CARREGAMENTO_INICIAL and again from the Load handler.
         ComboCategorias.Items.Clear()
         Dim Lista5 As New List(Of String)
-        Lista5 = Categoria.LISTAR_TODOS_NOMES_DE_CATEGORIAS()
+        Lista5 = aa.LISTAR_TODOS_NOMES_DE_CATEGORIAS()
         For Each fx As String In Lista5
             ComboCategorias.Items.Add(fx)
         Next
@@ -505,7 +505,7 @@ Partial Public Class F02Candidatos
         legendaEstado.Text = Candidato.Estado
         rodapeIdade.Text = Candidato.Idade
         ' The photo is read by record code, the same name used when saving it.
-        CARREGAR_UMA_IMAGEM_DO_COMPUTADOR_no_PICTURE(dalbenia.Pasta_de_Fotos_de_Funcionarios, Codigo_Funcionario50, FotoFuncionario)
+        Fotografia.CARREGAR_UMA_IMAGEM_DO_COMPUTADOR_no_PICTURE(dalbenia.Pasta_de_Fotos_de_Funcionarios, Codigo_Funcionario50, FotoFuncionario)
 
     End Sub
 
@@ -587,7 +587,7 @@ Partial Public Class F02Candidatos
         ' A new entry has the code "Novo", which is not empty, so a photo can be chosen before the
         ' record exists.
         If (rodapeCodigoFuncionario.Text <> "") Then
-            BUSCAR_E_CARRGAR_UMA_FOTOGRAFIA(FotoFuncionario)
+            Fotografia.BUSCAR_E_CARRGAR_UMA_FOTOGRAFIA(FotoFuncionario)
         Else
             MessageBox.Show("Seleccione um funcionário!")
         End If
@@ -670,7 +670,7 @@ Partial Public Class F02Candidatos
         Dim Categoria1 As New CategoriaFuncionario(dalbenia.String_de_Conexao)
         ' The category's age limits go into the footer labels that VALIDAT_TUDO reads. They must
         ' be written before the call below, or the previous category's limits would be used.
-        Categoria1 = CategoriaFuncionario.BUSCAR_UMA_CATEGORIA_POR_DESIGNACAO(ComboCategorias.Text)
+        Categoria1 = Categoria1.BUSCAR_UMA_CATEGORIA_POR_DESIGNACAO(ComboCategorias.Text)
         rodapeCodigoCategoria.Text = Categoria1.Codigo_Categoria_Funcionario
         rodapeIdadeMaxima.Text = Categoria1.IdadeMaxima
         rodapeIdadeMinima.Text = Categoria1.IdadeMinima

@@ -115,7 +115,7 @@ Public Class FrmMenuPacoteABD
             Dim b As String = "Não é possível continuar, porque a caixa " & vbNewLine
             Dim c As String = " do dia " & a & " não foi fechada." & vbNewLine & vbNewLine
             Dim d As String = b & c & "DESEJA FECHÁ-LA E CONTINUAR?"
-            If MessageBox.Show(d, TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            If MessageBox.Show(d, programador.TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 ' The box to close is read from the footer label, so that label must hold the box
                 ' code. Both footer parts are then refreshed.
                 FECHAR_CAIXA_DE_UM_DIA_ANTERIOR(rodapeCaixaOntem.Text)
@@ -140,7 +140,7 @@ Public Class FrmMenuPacoteABD
             Dim b As String = "Não é possível continuar, porque a caixa " & vbNewLine
             Dim c As String = " do dia " & a & " não foi fechada." & vbNewLine & vbNewLine
             Dim d As String = b & c & "DESEJA FECHÁ-LA E CONTINUAR?"
-            If MessageBox.Show(d, TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            If MessageBox.Show(d, programador.TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 FECHAR_CAIXA_DE_UM_DIA_ANTERIOR(rodapeCaixaOntem.Text)
                 PREPARANDO_CAIXA_DE_ONTEM()
                 PREPARANDO_CAIXA_DE_HOJE()
@@ -168,7 +168,7 @@ Public Class FrmMenuPacoteABD
             Dim b As String = "Não é possível continuar, porque a caixa " & vbNewLine
             Dim c As String = " do dia " & a & " não foi fechada." & vbNewLine & vbNewLine
             Dim d As String = b & c & "DESEJA FECHÁ-LA E CONTINUAR?"
-            If MessageBox.Show(d, TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            If MessageBox.Show(d, programador.TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 FECHAR_CAIXA_DE_UM_DIA_ANTERIOR(rodapeCaixaOntem.Text)
                 PREPARANDO_CAIXA_DE_ONTEM()
                 PREPARANDO_CAIXA_DE_HOJE()
@@ -201,7 +201,7 @@ Public Class FrmMenuPacoteABD
             Dim b As String = "Não é possível continuar, porque a caixa " & vbNewLine
             Dim c As String = " do dia " & a & " não foi fechada." & vbNewLine & vbNewLine
             Dim d As String = b & c & "DESEJA FECHÁ-LA E CONTINUAR?"
-            If MessageBox.Show(d, TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            If MessageBox.Show(d, programador.TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 FECHAR_CAIXA_DE_UM_DIA_ANTERIOR(rodapeCaixaOntem.Text)
                 PREPARANDO_CAIXA_DE_ONTEM()
                 PREPARANDO_CAIXA_DE_HOJE()

@@ -174,6 +174,17 @@ Public Class FrmMenuReset
             CARREGAR_TABELA()
         End If
     End Sub
+    ''' <summary>
+    ''' Puts the preferences back as a new install has them: the 'Inicializacao' switches off and
+    ''' their dates to now, the 'AutoActivas' switches on. All three run; True only if all did.
+    ''' </summary>
+    Private Function FAZER_RESSET_DAS_VARIÁVEIS() As Boolean
+        Dim Procurador As New ProcuradorDePreferencias(dalbenia.String_de_Conexao)
+        Dim Booleanas As Boolean = Procurador.ZERRAR_PREFERENCIAS_BOOLEANAS()
+        Dim Activas As Boolean = Procurador.ZERRAR_PREFERENCIAS_BOOLEANAS_ACTIVAS1()
+        Dim Datas As Boolean = Procurador.ZERRAR_PREFERENCIAS_DATAS()
+        Return Booleanas And Activas And Datas
+    End Function
     Private Sub ZERRAR_UMA_TABELA()
         ' The grid uses full-row selection, so exactly one selected row means exactly one table.
         If Tabela.SelectedRows.Count = 1 Then

@@ -459,7 +459,7 @@ Public Class Fz03MenuProforma
 
                     If Not Anulado50 Then
                         If Not Efectivada50 Then
-                            If Not EXISTE_UMA_VENDA_NAO_CONCLUIDA() Then
+                            If Not ContraVenda.EXISTE_UMA_VENDA_NAO_CONCLUIDA() Then
                                 Dim Devolver As New FrmConverterParaVENDA
                                 Devolver.ShowInTaskbar = False
                                 Devolver.rodapeCodigoTipoDocumento.Text = CodigoTipoDocumento50

@@ -1,6 +1,7 @@
 Partial Class Fz03MenuVendaAdinheiro
     Inherits System.Windows.Forms.UserControl
 
+    Private components As System.ComponentModel.IContainer
     Friend WithEvents panelTopo As System.Windows.Forms.Panel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents contentorPrincipal As System.Windows.Forms.Panel

@@ -247,7 +247,7 @@ Public Class ProjectoServicosGastosRE01
             ProductoVendido.CabecalhoDoRelatorio = UCase(Cabecalho05RE04)
 
             ProductoVendido.RodapePublicidadeJALNEVAN = Lanrobex.programador.DEFINIR_RODAPE_BUBLICIDADE_JALNEVAN(0)
-            ProductoVendido.InfoCertificadoAGT = Lanrobex.programador.DEFINIR_INFO_CERTIFICADO_AGT()
+            ProductoVendido.InfoCertificadoAGT = Lanrobex.programador.DEFINIR_INFO_CERTIFICADO_AGT("")
 
 
             ProductoVendido.NomeDaEmpresa = UCase(NAVEGANDO.NÓS_SOMOS.Designacao)

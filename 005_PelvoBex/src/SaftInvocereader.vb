@@ -4,6 +4,7 @@
 ''' </summary>
 Public Class SaftInvocereader
     Public Property CodigoAGT As String
+    Public Property NumeroDeDocumento As String
     Public Property Valor As String
     Public Property DataRegistoSimples As String
     Public Property DataRegistoCompleta As String
@@ -30,6 +31,7 @@ Public Class SaftInvocereader
             Dim Inv_reader As New SaftInvocereader
 
             Inv_reader.CodigoAGT = Inv.InvoiceNo
+            Inv_reader.NumeroDeDocumento = BUSCAR_NUMERACAO_DESTE_DOCUMENTO(Inv.InvoiceNo, Inv.InvoiceType, Inv.Serie_code_1)
             Inv_reader.Codigo_do_Tipo_de_Documento = Inv.InvoiceType
             Inv_reader.Nome_do_tipo_de_documento = Lanrobex.ConversaoPARAELIMINAR.DE_CODIGO_PARA_NOME_DO_TIPO_DE_DOCUMENTO(Inv.InvoiceType)
             Inv_reader.Valor = Inv.GrossTotalJaNoFormatoAGT

@@ -72,5 +72,16 @@ Public Class CategoriaImobilizadoRESUMO01
 
     End Function
 
+    ''' <summary>
+    ''' As Departamentos7 does: a blank name or "VAZIO" lists every category; otherwise only those
+    ''' whose Designacao holds the text, in any case.
+    ''' </summary>
+    Public Shared Function LISTAR_LISTAR_TODOS_REGISTOS(ByVal St50 As String, ByVal Nome50 As String) As List(Of CategoriaImobilizadoRESUMO01)
+        Dim Todas As List(Of CategoriaImobilizadoRESUMO01) = New CategoriaImobilizadoRESUMO01(St50).LISTAR()
+        If Trim(Nome50) = "" Or UCase(Trim(Nome50)) = "VAZIO" Then
+            Return Todas
+        End If
+        Return Todas.FindAll(Function(c) InStr(c.Designacao, Nome50, CompareMethod.Text) > 0)
+    End Function
 
 End Class

@@ -271,4 +271,22 @@ Public Class ConstantesDoEstado
 
         Return ActualizaçãoConjuntaComSucesso
     End Function
+    ''' <summary>
+    ''' Saves the user settings (login attempts, password and backup days, secondary backup folder)
+    ''' under the keys BUSCAR_TODAS_CONSTANTES reads them from. True only if all four writes succeed.
+    ''' </summary>
+    Public Function ACTUALIZAR_CONSTANTES_EXPOSTAS(ByVal Limite_de_tentativas50 As Integer,
+                                                   ByVal Tempo_da_senha50 As Integer,
+                                                   ByVal Tempo_da_Back_up50 As Integer,
+                                                   ByVal Local_do_BackUp_Secundario50 As String) As Boolean
+        Dim Actualizador_de_Preferencia As New ProcuradorDePreferencias(Me.String_de_conexao_local80)
+
+        Dim ActualizarPreferencia_Tentativas As Boolean = Actualizador_de_Preferencia.ACTUALIZAR_PREFERENCIA_Inteiras("LimiteDeTentativasDeLogin", Limite_de_tentativas50)
+        Dim ActualizarPreferencia_Senha As Boolean = Actualizador_de_Preferencia.ACTUALIZAR_PREFERENCIA_Inteiras("User_DaysToUpdatePassword", Tempo_da_senha50)
+        Dim ActualizarPreferencia_BackUp As Boolean = Actualizador_de_Preferencia.ACTUALIZAR_PREFERENCIA_Inteiras("User_DaysToBackUp", Tempo_da_Back_up50)
+        Dim ActualizarPreferencia_Local As Boolean = Actualizador_de_Preferencia.ACTUALIZAR_PREFERENCIA_STRING("BK_LocalSecundarioDeCopias", Local_do_BackUp_Secundario50)
+
+        Return ActualizarPreferencia_Tentativas And ActualizarPreferencia_Senha And
+               ActualizarPreferencia_BackUp And ActualizarPreferencia_Local
+    End Function
 End Class

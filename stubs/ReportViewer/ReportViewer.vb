@@ -18,6 +18,10 @@ Namespace Microsoft.Reporting.WinForms
         Public Sub New()
         End Sub
 
+        Public Sub New(name As String)
+            Me.Name = name
+        End Sub
+
         Public Sub New(name As String, value As Object)
             Me.Name = name
             Me.Value = value

@@ -1,0 +1,74 @@
+Imports System.IO
+Imports Xunit
+
+' The members written for the screens that called them (issue 9), through the program's own classes,
+' on a copy of the jalnevan database the build makes.
+Public Class LanrobexMembrosTests
+
+    ''' <summary>A fresh copy of the built jalnevan database; returns its connection string.</summary>
+    Private Shared Function Base() As String
+        Dim Origem As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb")
+        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
+        File.Copy(Origem, Caminho)
+        Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
+    End Function
+
+    ' FrmCategoriaImobilizado: a blank search or "Vazio" lists every category, a text only those
+    ' whose name holds it, in any case.
+    <Fact>
+    Public Sub CategoriasDeImobilizadoListamTodasOuAsDoNome()
+        Dim St As String = Base()
+        Dim Codigo As String = Lanrobex.CategoriaImobilizado.ADICIONAR(St, "Viaturas ligeiras", 25, 4, "Anos", "43", "Corpóreo", "Linear", "")
+        Lanrobex.CategoriaImobilizado.ADICIONAR(St, "Mobiliário", 12.5, 8, "Anos", "43", "Corpóreo", "Linear", "")
+
+        Assert.Equal({"Mobiliário", "Viaturas ligeiras"}, Lanrobex.CategoriaImobilizadoRESUMO01.LISTAR_LISTAR_TODOS_REGISTOS(St, "").Select(Function(C) C.Designacao).OrderBy(Function(N) N))
+        Assert.Equal(2, Lanrobex.CategoriaImobilizadoRESUMO01.LISTAR_LISTAR_TODOS_REGISTOS(St, "vazio").Count)
+        Dim Achadas = Lanrobex.CategoriaImobilizadoRESUMO01.LISTAR_LISTAR_TODOS_REGISTOS(St, "VIATURA")
+        Assert.Equal({Codigo}, Achadas.Select(Function(C) C.Codigo_Categoria_Imobilizado))
+        Assert.Equal(4, Achadas(0).Tempo)
+    End Sub
+
+    ' FzConfigUsusrios: the user settings are saved under the keys they are read back from; a real
+    ' folder counts as a configured secondary backup, the word "Sistema" does not.
+    <Fact>
+    Public Sub ConstantesExpostasGravamELeem()
+        Dim Constantes As New Lanrobex.ConstantesDoEstado(Base())
+        Assert.True(Constantes.ACTUALIZAR_CONSTANTES_EXPOSTAS(3, 30, 7, "/tmp/copias"))
+        Dim Lidas = Constantes.BUSCAR_TODAS_CONSTANTES()
+        Assert.Equal({3, 30, 7}, {Lidas.U1_Limite_de_tentativas_de_login, Lidas.U1_Tempo_da_senha, Lidas.U1_Tempo_da_Back_up})
+        Assert.True(Lidas.Local_do_BackUp_Secundario_Esta_Configurado)
+
+        Assert.True(Constantes.ACTUALIZAR_CONSTANTES_EXPOSTAS(3, 30, 7, "Sistema"))
+        Assert.False(Constantes.BUSCAR_TODAS_CONSTANTES().Local_do_BackUp_Secundario_Esta_Configurado)
+    End Sub
+
+    ' ModuloCREATETABLE: a table is made from its columns (key and foreign key included) once; a
+    ' table that already stands answers False.
+    <Fact>
+    Public Sub TabelaDoBancoCriaUmaVez()
+        Dim St As String = Base()
+        Dim Colunas As New List(Of Torvalor.ColunaBD) From {New Torvalor.ColunaBD("CodigoIntervalo", "VARCHAR(25)", True), New Torvalor.ColunaBD("CodigoCategoriaIntervalo", "VARCHAR(25)", False)}
+        Assert.True(Torvalor.TabelaDoBanco.CRIAR_UMA_TABELA(St, "tbTesteIntervalos", Colunas, "CodigoCategoriaIntervalo", "tb02CategoriasDeIntervalo"))
+        Assert.True(Torvalor.BancoDeDados.ESTE_ATRIBUTO_EXISTE_NESTA_TABELA(St, "CodigoCategoriaIntervalo", "tbTesteIntervalos"))
+        Assert.False(Torvalor.TabelaDoBanco.CRIAR_UMA_TABELA(St, "tbTesteIntervalos", Colunas, "", ""))
+        Assert.False(Torvalor.TabelaDoBanco.CRIAR_UMA_TABELA(St, "tb02CategoriasDeIntervalo", Colunas, "", ""))
+    End Sub
+
+    ' F02Candidatos: a candidate is added, edited, and its name and ID number count as taken for
+    ' anyone else but not for itself.
+    <Fact>
+    Public Sub CandidatoAdicionaEditaEReservaNomeEBI()
+        Dim Candidatos As New Lanrobex.Candidato(Base())
+        Dim Nascimento As New Date(1995, 4, 2)
+        Dim Codigo As String = Candidatos.ADICIONAR1("Pedro Exemplo", "Paulo", "Maria", "M", "Solteiro", Nascimento, "000111222LA033", New Date(2020, 1, 10), "Luanda", "Luanda", "Viana", "Luanda", "Gestão", "Licenciado", "Vazio", Now.Date, "admin", "admin", "Vazio", "CAT1", "Vazio", "900000000", "Vazio")
+        Assert.True(Codigo.Length > 1)
+        Assert.True(Candidatos.EDITAR1(Codigo, "Pedro Exemplo Silva", "Paulo", "Maria", "M", "Casado", Nascimento, "000111222LA033", New Date(2020, 1, 10), "Luanda", "Luanda", "Viana", "Luanda", "Gestão", "Licenciado", "Vazio", Now.Date, "Vazio", "CAT1", "Vazio", "900000000", "Vazio"))
+        Assert.Equal("Pedro Exemplo Silva", Candidatos.BUSCAR_NOME_DE_UM_CANDIDATO_POR_CODIGO(Codigo))
+
+        Assert.True(Candidatos.EXISTE_ALGUEM_COM_ESTE_NOME_ALEM_DESTE("Novo", "Pedro Exemplo Silva"))
+        Assert.False(Candidatos.EXISTE_ALGUEM_COM_ESTE_NOME_ALEM_DESTE(Codigo, "Pedro Exemplo Silva"))
+        Assert.True(Candidatos.EXISTE_ALGUEM_COM_ESTE_BI_ALEM_DESTE("Novo", "000111222LA033"))
+        Assert.False(Candidatos.EXISTE_ALGUEM_COM_ESTE_BI_ALEM_DESTE(Codigo, "000111222LA033"))
+    End Sub
+
+End Class
