@@ -519,7 +519,7 @@ Partial Public Class Frm02Funcionario
 
     Private Sub opcaoFaltas_Click(sender As Object, e As EventArgs) Handles opcaoFaltas.Click
         If rodapeCodigoFuncionario.Text <> "Vazio" Then
-            Dim kkkk = New F02JustificacaoDeFaltasXXXXXXXXXXXXXXX()
+            Dim kkkk = New LivroDePontosJalnevanEP.F02JustificacaoDeFaltas2()
             kkkk.rodapeCodigoFuncionario.Text = rodapeCodigoFuncionario.Text
             ' The absence dialog always opens on the current month and year.
             kkkk.rodapeMes.Text = Now.Month

@@ -486,7 +486,7 @@ Public Class FrmSalarioProcessa30
     End Sub
 
     Private Sub VER_PEDIDOS_DE_JUSTIFICACAO()
-        Dim FoForm403 As New F02JustificacaoDeFaltas2
+        Dim FoForm403 As New LivroDePontosJalnevanEP.F02JustificacaoDeFaltas2
         FoForm403.rodapeCodigoFuncionario.Text = "Todos"
         ' The justifications dialog is opened for the current calendar month and year, whatever
         ' run is shown.

@@ -382,7 +382,7 @@ Public Class FzMenuFuncionarios2
 
     Private Sub JustificarFaltasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JustificarFaltasToolStripMenuItem.Click
         Dim codigoFuncionario As String = TABELA2.SelectedRows(0).Cells(1).Value.ToString
-        Dim f As New F02JustificacaoDeFaltas2
+        Dim f As New LivroDePontosJalnevanEP.F02JustificacaoDeFaltas2
         f.rodapeCodigoFuncionario.Text = codigoFuncionario
         ' The justification form opens on the current month and year.
         f.rodapeMes.Text = CStr(Now.Month)

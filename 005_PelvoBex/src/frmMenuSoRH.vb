@@ -460,7 +460,7 @@ Public Class frmMenuSoRH
     End Sub
 
     Private Sub JustificarFaltasToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles JustificarFaltasToolStripMenuItem.Click
-        Dim telaLivroPontoGeral = New F02JustificacaoDeFaltas2
+        Dim telaLivroPontoGeral = New LivroDePontosJalnevanEP.F02JustificacaoDeFaltas2
         ' Opens for all employees in the current month and year.
         telaLivroPontoGeral.rodapeCodigoFuncionario.Text = "Todos"
         telaLivroPontoGeral.rodapeMes.Text = Now.Month
