@@ -455,7 +455,7 @@ Public Class FrmSalarioProcessa30
     Private Sub opcaoAdicionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opcaoAdicionar.Click
         Dim Test00a As New FrmPresencasMensais
         Test00a.rodapeDocumento.Text = "1"
-        Test00a.rodapeCodigoFuncionarioActual.Text = tabelaProdutos.SelectedRows(0).Cells(0).Value
+        Test00a.rodapeCodigoFuncionarioActual.Text = tabelaProdutos.SelectedRows(0).Cells(6).Value
         Test00a.ShowDialog()
     End Sub
 
@@ -513,7 +513,7 @@ Public Class FrmSalarioProcessa30
 
     Private Sub VerMétodoDeCálculoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerMétodoDeCálculoToolStripMenuItem.Click
         If tabelaProdutos.SelectedRows.Count = 1 Then
-            Dim Valor2_CodigoFuncionario As String = CType(tabelaProdutos.SelectedRows(0).Cells(1).Value, String)
+            Dim Valor2_CodigoFuncionario As String = CType(tabelaProdutos.SelectedRows(0).Cells(6).Value, String)
             Dim Valor3_CodigoProcessamento As String = rodapeCodigoProcessamento.Text
             Dim tyu As New F_Teste_dos_calculos
             tyu.rodapeCodigoFuncionario.Text = Valor2_CodigoFuncionario
