@@ -158,7 +158,8 @@ CREATE TABLE Tb00Municipios (
 );
 CREATE TABLE Tb00Paises (
   CodigoPais TEXT COLLATE NOCASE,
-  Designacao TEXT COLLATE NOCASE
+  Designacao TEXT COLLATE NOCASE,
+  Activo BOOLEAN DEFAULT 1
 );
 CREATE TABLE tb00ParametrosEmpresa (
   Designacao TEXT COLLATE NOCASE,
@@ -774,7 +775,7 @@ CREATE TABLE tb02AssinaturaFuncionarios (
   MinutosIntervaloNaoDescontavel INTEGER DEFAULT 0,
   MinutosExtraAutomatico INTEGER DEFAULT 0,
   MinutosExtramanual INTEGER DEFAULT 0,
-  ComentarioJustificacao TEXT COLLATE NOCASE,
+  ComentarioJustificacao TEXT COLLATE NOCASE DEFAULT '',
   FaltaJustificada BOOLEAN DEFAULT 0
 );
 CREATE TABLE tb02Candidatos (
@@ -1025,7 +1026,7 @@ CREATE TABLE tb02MembrosDaFolhaSalarial (
   MinutosDeTrabalhoPadrao DOUBLE DEFAULT 0,
   SalarioBasePadrao DOUBLE DEFAULT 0,
   SalarioAntecipado DOUBLE DEFAULT 0,
-  SubssidioExtraordinario TEXT COLLATE NOCASE
+  SubssidioExtraordinario DOUBLE DEFAULT 0
 );
 CREATE TABLE tb02PaginaLivroDePontos (
   Numeracao INTEGER DEFAULT 0,
@@ -1688,7 +1689,7 @@ CREATE TABLE tb03VendasMercadoria (
   AgtFoiSubmetidoNaFE BOOLEAN DEFAULT 0,
   AgtNumeroFacturaNaFE TEXT COLLATE NOCASE,
   Anulada BOOLEAN DEFAULT 0,
-  CodigoMoeda TEXT COLLATE NOCASE,
+  CodigoMoeda TEXT COLLATE NOCASE DEFAULT 'AOA',
   Desconto DOUBLE DEFAULT 0,
   FoiRectificada BOOLEAN DEFAULT 0,
   GlobalValorDescontoComercial TEXT COLLATE NOCASE,
@@ -3234,8 +3235,8 @@ INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('LimiteDeTentativasDeLo
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('MarketingIntervaloDeContactoAoCliente', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_HoraEntrada', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_HoraSaida', 0);
-INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_IdadeMaxima', 0);
-INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_IdadeMinima', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_IdadeMaxima', 68);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_IdadeMinima', 18);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_MinutoEntrada', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_MinutoSaida', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('User_DaysToBackUp', 0);
