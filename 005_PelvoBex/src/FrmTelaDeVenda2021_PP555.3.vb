@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports Lanrobex
 Imports Lanrobex.CONTROLER_SMART
 Partial Public Class FrmTelaDeVenda2021_PP555
     Inherits System.Windows.Forms.Form
@@ -343,6 +344,235 @@ Partial Public Class FrmTelaDeVenda2021_PP555
             MessageBox.Show(msg, "JALNEVAN/Controlo de integridade", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         Else
             CONTINUAR_COM_A_VENDA_NOVA()
+        End If
+    End Sub
+    ''' <summary>
+    ''' Footer fields show only in test mode; the pro-forma's date, series (of its document type),
+    ''' currency, activity and the date of the last document (which confirmation checks) are set.
+    ''' </summary>
+    Private Sub PREPARAR_AMBIENTE_AO_CARREGAR()
+        Dim EstamosEmTeste As Boolean = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        ContentorMeusRodape.Visible = EstamosEmTeste
+        rodapeData.Text = Now.Date
+        rodapeCodigoSerie.Text = Seriedor.BUSCAR_SERIE_LOCAL_DESTE_DOCUMENTO(dalbenia.String_de_Conexao, rodapeCodigoTipoDocumento.Text)
+        ' The combo is filled after its text is set, so no currency change runs before the pro-forma exists.
+        comboMoeda.Text = NAVEGANDO.NÓS_MOEDAS.CodigoMoeda
+        rodapeCodigoMoeda.Text = NAVEGANDO.NÓS_MOEDAS.CodigoMoeda
+        rodapeTaxaCambio.Text = NAVEGANDO.NÓS_MOEDAS.TaxaDeCambio
+        comboMoeda.Items.AddRange(xx1.LISTAR_TODOS_CODIGOS().ToArray())
+        rodapeCAE.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_EMPRESA2.Codigo_CAE
+        rodapeDataUltmoDocumento.Text = MODULOSAFT.Data_do_Ultimo_documento
+    End Sub
+
+    Private Sub LISTAR_PRODUTOS_NO_BOMBO_BOX()
+        comboProduto.Items.Clear()
+        comboProduto.Items.AddRange(pp.LISTAR_TODOS_NOMES_DOS_PRODUTOS(False).ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' A new pro-forma ("Vazio" in rodapeCodigoDaVendaAberta) is created for the customer in the
+    ''' footer and its code goes to rodapeCodigoFactura; an open one comes back with its customer.
+    ''' </summary>
+    Private Sub INICIALIZAR_VENDA()
+        If UCase(rodapeCodigoDaVendaAberta.Text) = "VAZIO" Or rodapeCodigoDaVendaAberta.Text = "" Then
+            BUSCAR_E_TETALHAR_CLIENTE(rodapeCodigoCliente.Text)
+            rodapeCodigoFactura.Text = vvvvv.ADICIONAR_VENDA_INICIALIZADA(rodapeCodigoCaixa.Text, NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS.Ano_Economico_Actual,
+                rodapeCodigoCliente.Text, rodapeApelido.Text, Now, rodapeCodigoTipoDocumento.Text, rodapeNIFCli.Text, rodapeTelefoneCliente.Text, "P",
+                NAVEGANDO.NÓS_SOMOS.EnderecoXML, rodapeMoradaDoClienteXML.Text, EU2.USER_NAME, EU2.USER_NAME, EU2.NOME_COMPLETO, rodapeCAE.Text, "Aqui")
+        Else
+            rodapeCodigoFactura.Text = rodapeCodigoDaVendaAberta.Text
+            BUSCAR_E_TETALHAR_CLIENTE(vvvvv.BUSCAR_UMA_VENDA(rodapeCodigoDaVendaAberta.Text).Codigo_Cliente)
+        End If
+        CARREGAR_TODOS_DETALHES_DA_VENDA(rodapeCodigoFactura.Text)
+    End Sub
+
+    ' A pro-forma asks for no payment, so the customer's credit is not shown.
+    Private Sub BUSCAR_E_TETALHAR_CLIENTE(ByVal Codigo_do_Cliente50 As String)
+        Dim CLIE As Cliente = New Cliente(dalbenia.String_de_Conexao, "Cliente").BUSCAR_UM_CLIENTE_POR_CODIGO("Cliente", Codigo_do_Cliente50)
+        rodapeCodigoCliente.Text = CLIE.Codigo_Cliente
+        rodapeApelido.Text = CLIE.Nome_Cliente
+        rodapeApelido2.Text = CLIE.Nome_Cliente
+        rodapeMoradaDoClienteXML.Text = CLIE.MoradaDoClienteXML
+        rodapeEnderecoDeDescargaXML.Text = CLIE.MoradaDoClienteXML
+        rodapeNIFCli.Text = CLIE.Contribuinte
+        rodapeTelefoneCliente.Text = CLIE.Telefones_Todos
+        rodapeNumeroDeCompras.Text = CLIE.NumeroTotalDeComprasGERAL
+    End Sub
+
+    ''' <summary>
+    ''' Loads one product (1 by its code, 2 by barcode, 3 by manual code) into the footer the basket
+    ''' reads; the stock there is now is only shown, as a pro-forma takes none.
+    ''' </summary>
+    Private Sub DETALHAR_UM_PRODUTO(ByVal Codigo_do_Produto_Informado50 As String, ByVal Tipo_1Codigo_2Barcode_3ManualCode50 As Integer)
+        Dim produto As Produto = If(Tipo_1Codigo_2Barcode_3ManualCode50 = 2, pp.BUSCAR_UM_PRODUTO_POR_CODIGO_DE_BARRAS(Codigo_do_Produto_Informado50, False),
+            If(Tipo_1Codigo_2Barcode_3ManualCode50 = 3, pp.BUSCAR_UM_PRODUTO_POR_CODIGO_MANUAL(Codigo_do_Produto_Informado50, False), pp.BUSCAR_UM_PRODUTO_POR_CODIGO_PRODUTO(Codigo_do_Produto_Informado50, False)))
+        With produto
+            textoDescricaoProduto.Text = .Designacao
+            rodapeCodigoProduto.Text = .CodigoProduto
+            rodapePrecoSemDescontoSemImposto.Text = .Preco_de_Venda_sem_Desconto_Sem_Imposto
+            rodapeDescontodeUmProduto.Text = .Desconto_Comercial_de_Promocao
+            rodapeTaxaDesconto.Text = .TaxaDesconto_de_Promocao
+            rodapePrecoComDescontoSemIVA.Text = .Preco_de_Venda_com_Desconto_Sem_Imposto
+            rodapeTaxaDoIVA.Text = .Taxa_do_IVA
+            rodapeIVA.Text = .Imposto_de_Consumo
+            rodapePrecoComDescontoComIVA.Text = .Preco_de_Venda_Com_Desconto_Com_Imposto
+            textoPrecoUnitarioVisulizacao.Text = CDbl(.Preco_de_Venda_Com_Desconto_Com_Imposto).ToString("#,##0.00")
+            rodapeValeIva.Text = .Vale_IVA
+            rodapeCodigoMotivo.Text = .CodigoMotivo
+            rodapeMotivo.Text = .Nome_motivo
+            rodapeUnidade.Text = .Nome_Unidade
+            rodapeTempodeGarantia.Text = .TempoDeGarantia
+            rodapeCodigoImposto.Text = .CodigoDoImpostoAGT
+            rodapeNomeImposto.Text = .NomeDoImposto
+            rodapeCodigoCategoriaImposto.Text = .CodigoCategoriaImposto
+        End With
+        textoStockExistente.Text = "Stock: " & st.BUSCAR_QUANTIDADE_EXISTENTE_NO_ESTOQUE_DESTE_PRODUTO_AGORA(produto.CodigoProduto)
+    End Sub
+
+    ''' <summary>
+    ''' The product in the footer goes on the pro-forma at the price given: a new line, or more of
+    ''' the line it already has.
+    ''' </summary>
+    Private Sub ADICIONAR_PRODUTO_NO_CESTO(ByVal NovoPreco50 As Double, ByVal Quantidade50 As Double)
+        If Quantidade50 <= 0 Then
+            MessageBox.Show("A quantidade deve ser maior que zero!")
+            Exit Sub
+        End If
+        Dim CodigoProforma As String = rodapeCodigoFactura.Text
+        Dim CodigoProduto As String = rodapeCodigoProduto.Text
+        If dv.JA_EXISTE_ESTE_PRODUTO_NO_SEXTO(CodigoProforma, CodigoProduto) Then
+            dv.INCREMENTAR_QUANTIDADE(dv.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA(CodigoProforma, CodigoProduto), CodigoProforma, CodigoProduto, Quantidade50)
+        Else
+            dv.ADICIONAR1(CodigoProforma, CodigoProduto, textoDescricaoProduto.Text, NovoPreco50, Quantidade50, CDbl(rodapeIVA.Text),
+                          If(CBool(rodapeValeIva.Text), CDbl(rodapeTaxaDoIVA.Text), 0), CDate(rodapeData.Text), rodapeDescontodeUmProduto.Text, rodapeUnidade.Text,
+                          rodapeMotivo.Text, rodapeCodigoMotivo.Text, rodapeTempodeGarantia.Text, rodapeCodigoImposto.Text, rodapeNomeImposto.Text,
+                          rodapeCodigoCategoriaImposto.Text, CDbl(rodapeTaxaDesconto.Text))
+        End If
+        rodapeTotalGeralDescontoFinanceiro.Text = "0"
+        CARREGAR_TODOS_DETALHES_DA_VENDA(CodigoProforma)
+    End Sub
+
+    ' The barcode read in TextBox8 adds one unit of its product.
+    Private Sub ADICIONAR_PRODUTO_COM_O_LEITOR_DE_BARRAS1()
+        If pp.BUSCAR_CODIGO_DE_UM_PRODUTO_por_CODIGO_DE_BARRAS(TextBox8.Text) <> "" Then
+            DETALHAR_UM_PRODUTO(TextBox8.Text, 2)
+            ADICIONAR_PRODUTO_NO_CESTO(CDbl(rodapePrecoSemDescontoSemImposto.Text), 1)
+        Else
+            textoDescricaoProduto.Text = "PRODUTO NÃO ENCONTRADO!"
+        End If
+        TextBox8.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' The pro-forma's lines (0 number, 1 product, 2 unit price, 3 quantity, 4 total, 5 item, 8
+    ''' product code) and its totals, in the document's currency.
+    ''' </summary>
+    Private Sub CARREGAR_TODOS_DETALHES_DA_VENDA(ByVal Codigo_Venda50 As String)
+        Dim Moeda As String = rodapeCodigoMoeda.Text
+        Dim Formatar = Function(Valor As Double) Converter.COLOCAR_NO_FORMATO_CLIENTE(Valor, True, Moeda, 4)
+        Dim Totais As New VendaDetalheProfResumoGeral2(dalbenia.String_de_Conexao, Codigo_Venda50, Moeda, Converter.DEFINIR_PRECISAO_DECIMAL(rodapeTaxaCambio.Text, 4))
+        tabelaProdutos.Rows.Clear()
+        For Each Item As ProformaDetalhes555 In dv.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Codigo_Venda50)
+            tabelaProdutos.Rows.Add(tabelaProdutos.Rows.Count + 1, Item.NomeDoProduto, Converter.COLOCAR_NO_FORMATO_CLIENTE(Item.PU_Comm_Imposto, False, Moeda, 4),
+                                    Item.Quantidade, Converter.COLOCAR_NO_FORMATO_CLIENTE(Item.PT_com_IMposto, False, Moeda, 4), Item.CodigoItem, Nothing, "Lotes", Item.CodigoProduto)
+        Next
+        tabelaProdutos.ClearSelection()
+        rodapeTotalDeItens.Text = tabelaProdutos.Rows.Count
+        With Totais
+            rodapeTotalGeralCMV.Text = .TotalCurstoDasExistencias
+            rodapeTotalGeralSemDesconto.Text = .TotalSemDescontos
+            rodapeTotalGeralDescontoComercial.Text = .TotalDescontoComercial
+            rodapeTotalGeralDescontoFinanceiro.Text = .TotalDescontoFinanceiro
+            rodapeTotalGeralComImposto.Text = .TotalComDescontoComercialComIva
+            rodapeTotalGeralComDescontoFinanceiro.Text = .TotalComDescontoFinanceiro
+            rodapeTotalGeralDebitoOuCredito.Text = .ValorDebitoOuCredito
+            rodapeTotalGeralTributavel.Text = .TotalTributavel
+            rodapeTotalGeralIva.Text = .TotalDoIva
+            rodapeValorAdiantado.Text = .ValorAdiantado
+            rodapeAcordosXML.Text = CStr(.AcordosXML)
+            rodapeTotalGeralaPagar.Text = .TotalFinalaPagarAOA
+            rodapeTotalGeralaPagarUSD.Text = .TotalFinalaPagarUSD
+            legendaPrecoTotal.Text = Formatar(.TotalSemDescontos)
+            legendaDesconto.Text = Formatar(.TotalDescontoComercial)
+            legendaIVA.Text = Formatar(.TotalDoIva)
+            legendaDescontoGlobal.Text = Formatar(.TotalDescontoFinanceiro)
+            legendaPrecoFinal2.Text = Formatar(If(UCase(Moeda) = "AOA", .TotalFinalaPagarAOA, .TotalFinalaPagarUSD))
+        End With
+        DEFINIR_MOEDA()
+    End Sub
+
+    Private Sub DEFINIR_MOEDA()
+        Dim Escolhida As Moeda = xx1.BUSCAR_UM_IMPOSTO_POR_CODIGO(If(comboMoeda.Text = "", rodapeCodigoMoeda.Text, comboMoeda.Text))
+        rodapeCodigoMoeda.Text = Escolhida.CodigoMoeda
+        rodapeTaxaCambio.Text = Escolhida.TaxaDeCambio
+        rodapeMoedaXML.Text = MoedaAGT.CRIAR_MOEDA_XML(Escolhida.CodigoMoeda, Converter.DEFINIR_PRECISAO_DECIMAL(rodapeTotalGeralaPagarUSD.Text, 4), Escolhida.TaxaDeCambio)
+    End Sub
+
+    ' Column 6 of a line takes it off the pro-forma; its lines have no lots (column 7).
+    Private Sub EXCLUIR_OU_VER_LOTEAMENTO()
+        If tabelaProdutos.SelectedCells.Count = 0 OrElse tabelaProdutos.SelectedCells(0).ColumnIndex <> 6 Then Exit Sub
+        Dim Linha As DataGridViewRow = tabelaProdutos.Rows(tabelaProdutos.SelectedCells(0).RowIndex)
+        If Not ff1.EXCLUIR_ITEM1(CStr(Linha.Cells(8).Value), CStr(Linha.Cells(5).Value), EU2.USER_NAME, EU2.USER_NAME, False) Then
+            MessageBox.Show("Não foi possível excluir este item!" & vbNewLine & "Por favor, tente novamente", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+        CARREGAR_TODOS_DETALHES_DA_VENDA(rodapeCodigoFactura.Text)
+        VALIDAR_VENDA()
+    End Sub
+
+    ' Column 1 opens the product to edit it; column 3 asks for a new quantity of the line.
+    Private Sub ALTERAR_PRECO_OU_QUANTIDADE()
+        If tabelaProdutos.SelectedCells.Count = 0 Then Exit Sub
+        Dim Coluna As Integer = tabelaProdutos.SelectedCells(0).ColumnIndex
+        Dim Linha As DataGridViewRow = tabelaProdutos.Rows(tabelaProdutos.SelectedCells(0).RowIndex)
+        DETALHAR_UM_PRODUTO(CStr(Linha.Cells(8).Value), 1)
+        If Coluna = 1 Then
+            EDITAR_PRODUTO()
+        ElseIf Coluna = 3 Then
+            Dim Quantidade As String = InputBox("DIGITE A QUANTIDADE:", "Alterando a quantidade:")
+            If IsNumeric(Quantidade) AndAlso CDbl(Quantidade) > 0 AndAlso ff1.EXCLUIR_ITEM1(rodapeCodigoProduto.Text, CStr(Linha.Cells(5).Value), EU2.USER_NAME, EU2.USER_NAME, False) Then
+                ADICIONAR_PRODUTO_NO_CESTO(CDbl(rodapePrecoSemDescontoSemImposto.Text), CDbl(Quantidade))
+            End If
+        End If
+        VALIDAR_VENDA()
+    End Sub
+
+    ' A pro-forma may be confirmed when it holds products and its discount is not negative.
+    Private Sub VALIDAR_VENDA()
+        Dim Desconto As Double = If(IsNumeric(rodapeTotalGeralDescontoFinanceiro.Text), CDbl(rodapeTotalGeralDescontoFinanceiro.Text), 0)
+        Dim Aviso As String = If(Desconto < 0, "O valor do desconto informado é negativo!", If(tabelaProdutos.Rows.Count = 0, "Não existe produtos no cexto!", "Correcto!"))
+        botaoConfirmarSo.Enabled = Aviso = "Correcto!"
+        legendaValidaPagamento.Text = Aviso
+        legendaValidaPagamento.ForeColor = If(botaoConfirmarSo.Enabled, Color.Green, Color.Red)
+        legendaValidaPagamento.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' The pro-forma goes to the AGT register, which numbers and signs it, and is confirmed with that
+    ''' number and its totals (nothing is paid on a pro-forma); the screen then closes.
+    ''' </summary>
+    Private Sub CONTINUAR_COM_A_VENDA_NOVA()
+        Dim Valor = Function(Texto As String) If(IsNumeric(Texto), CDbl(Texto), 0)
+        Dim Proforma As New FinalizacaoDeVenda With {
+            .CodigoVenda = rodapeCodigoFactura.Text, .CodigoCliente = rodapeCodigoCliente.Text, .NomeCliente = rodapeApelido.Text, .NIF = rodapeNIFCli.Text,
+            .TelefoneCliente = rodapeTelefoneCliente.Text, .CodigoTipoDoc = rodapeCodigoTipoDocumento.Text, .CaeAGT = rodapeCAE.Text, .Serie = rodapeCodigoSerie.Text,
+            .Username = EU2.USER_NAME, .DataVenda = Now.Date, .DataHoraVenda = Now, .DataDataEntrega = Now, .EhProForma50 = True,
+            .EnderecoCargaXML = NAVEGANDO.NÓS_SOMOS.EnderecoXML, .EnderecoDescargaXML = rodapeEnderecoDeDescargaXML.Text, .FormasDePagamentoAgtXML = "Vazio",
+            .MoedaXML = rodapeMoedaXML.Text, .AcordosXML = rodapeAcordosXML.Text, .OrderReferencesXML50 = "Vazio", .ReferencesXML50 = "Vazio",
+            .TotalBrutoSemDescontoComercial = Valor(rodapeTotalGeralSemDesconto.Text), .TotalDescontoComercial = Valor(rodapeTotalGeralDescontoComercial.Text),
+            .TotalBrutoComDescontoComercial = Valor(rodapeTotalGeralSemDesconto.Text) - Valor(rodapeTotalGeralDescontoComercial.Text),
+            .TotalIVA = Valor(rodapeTotalGeralIva.Text), .TotalBrutoComIVA = Valor(rodapeTotalGeralComImposto.Text), .Debito = 0, .Credito = Valor(rodapeTotalGeralComImposto.Text),
+            .Dalbenia_NsabiYeto50 = dalbenia.NsabiYamePrivada}
+        Dim Assinatura As PreAssinatura = gggg.ADICIONAR_VENDA(Proforma)
+        If vvvvv.CONFIRMAR_VENDA_ACTUALIZANDO_A2(rodapeCodigoCaixa.Text, NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, Assinatura.Codigo_do_documentoAgt, Proforma.CodigoVenda,
+                Proforma.CodigoCliente, Proforma.NomeCliente, Proforma.TotalBrutoSemDescontoComercial, Proforma.TotalIVA, CInt(Valor(rodapePrazo.Text)), 0, 0, 0, 0, 0,
+                CInt(Valor(rodapeNumeroPrestacoes.Text)), Valor(rodapeTotalGeralCMV.Text), Proforma.TotalDescontoComercial, Valor(rodapeTotalGeralDescontoFinanceiro.Text),
+                Proforma.CodigoTipoDoc, Proforma.NIF, Proforma.TelefoneCliente, Valor(rodapeTotalGeralTributavel.Text), Assinatura.Quatro_caracteres, Now, "Vazio",
+                Proforma.EnderecoDescargaXML, rodapeMoradaDoClienteXML.Text, "P", EU2.USER_NAME, EU2.USER_NAME, False, rodapeCodigoMoeda.Text, Valor(rodapeTaxaCambio.Text),
+                "Vazio", "Vazio", rodapeCAE.Text, "Aqui") Then
+            MessageBox.Show("Documento emitido: " & Assinatura.Codigo_do_documentoAgt, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.Close()
+        Else
+            MessageBox.Show("Falha: Não foi possível concluir a pró-forma!", "JALNEVAN/Controlo de integridade", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
 End Class
