@@ -396,26 +396,35 @@ Dim xx1 As New Moeda(dalbenia.String_de_Conexao)
     End Sub
 
     ''' <summary>
-    ''' Column 1 opens the product to edit it; column 3 asks for a new quantity, and the line is
-    ''' written again with it at the product's price.
+    ''' Column 1 opens the product to edit it (for those who manage products), column 3 asks for a
+    ''' new quantity; the line is then written again at the product's price.
     ''' </summary>
     Private Sub ALTERAR_PRECO_OU_QUANTIDADE()
         If tabelaProdutos.SelectedCells.Count = 0 Then Exit Sub
-        Dim Celula As DataGridViewCell = tabelaProdutos.SelectedCells(0)
-        Dim Linha As DataGridViewRow = tabelaProdutos.Rows(Celula.RowIndex)
+        Dim Coluna As Integer = tabelaProdutos.SelectedCells(0).ColumnIndex
+        Dim Linha As DataGridViewRow = tabelaProdutos.Rows(tabelaProdutos.SelectedCells(0).RowIndex)
         Dim CodigoProduto As String = CStr(Linha.Cells(8).Value)
-        If Celula.ColumnIndex = 1 Then
-            DETALHAR_UM_PRODUTO(CodigoProduto, 1)
-            EDITAR_PRODUTO()
-        ElseIf Celula.ColumnIndex = 3 Then
-            Dim NovaQuantidade As String = InputBox("DIGITE A QUANTIDADE:", "Alterando a quantidade:")
-            If IsNumeric(NovaQuantidade) AndAlso CDbl(NovaQuantidade) > 0 Then
-                If ff1.EXCLUIR_ITEM1(CodigoProduto, CStr(Linha.Cells(5).Value), EU2.USER_NAME, EU2.USER_NAME, False) Then
-                    DETALHAR_UM_PRODUTO(CodigoProduto, 1)
-                    ADICIONAR_PRODUTO_NO_CESTO(CDbl(rodapePrecoSemDescontoSemImposto.Text), CDbl(NovaQuantidade))
-                    SELECCIONAR_FORMA()
-                End If
+        Dim Quantidade As String = CStr(Linha.Cells(3).Value)
+        If Coluna = 1 Then
+            If Not EUPOSSO.GERIR_PRODUTO Then
+                MessageBox.Show("Está tentando editar o produto!" & vbNewLine & "Mas, notamaos que não tem permissão para tal.", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End If
+            Dim Editor As New F02ProdutosPro
+            Editor.rodapeCodigoProduto.Text = CodigoProduto
+            Editor.ShowDialog()
+        ElseIf Coluna = 3 Then
+            Quantidade = InputBox("DIGITE A QUANTIDADE:", "Alterando a quantidade:")
+            If Not IsNumeric(Quantidade) OrElse CDbl(Quantidade) <= 0 Then Exit Sub
+        Else
+            Exit Sub
+        End If
+        If ff1.EXCLUIR_ITEM1(CodigoProduto, CStr(Linha.Cells(5).Value), EU2.USER_NAME, EU2.USER_NAME, False) Then
+            DETALHAR_UM_PRODUTO(CodigoProduto, 1)
+            ADICIONAR_PRODUTO_NO_CESTO(CDbl(rodapePrecoSemDescontoSemImposto.Text), CDbl(Quantidade))
+            SELECCIONAR_FORMA()
+        Else
+            MessageBox.Show("Não foi possível actualiar os dados!" & vbNewLine & "Por favor, tente novamente", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
 

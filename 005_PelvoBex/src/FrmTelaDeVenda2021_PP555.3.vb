@@ -519,19 +519,24 @@ Partial Public Class FrmTelaDeVenda2021_PP555
         VALIDAR_VENDA()
     End Sub
 
-    ' Column 1 opens the product to edit it; column 3 asks for a new quantity of the line.
+    ' Column 1 opens the product to edit it, column 3 asks for a new quantity; the line is then
+    ' written again at the product's price.
     Private Sub ALTERAR_PRECO_OU_QUANTIDADE()
         If tabelaProdutos.SelectedCells.Count = 0 Then Exit Sub
         Dim Coluna As Integer = tabelaProdutos.SelectedCells(0).ColumnIndex
         Dim Linha As DataGridViewRow = tabelaProdutos.Rows(tabelaProdutos.SelectedCells(0).RowIndex)
-        DETALHAR_UM_PRODUTO(CStr(Linha.Cells(8).Value), 1)
-        If Coluna = 1 Then
-            EDITAR_PRODUTO()
+        Dim Quantidade As String = CStr(Linha.Cells(3).Value)
+        If Coluna = 1 And EUPOSSO.GERIR_PRODUTO Then
+            Dim Editor As New F02ProdutosPro
+            Editor.rodapeCodigoProduto.Text = CStr(Linha.Cells(8).Value)
+            Editor.ShowDialog()
         ElseIf Coluna = 3 Then
-            Dim Quantidade As String = InputBox("DIGITE A QUANTIDADE:", "Alterando a quantidade:")
-            If IsNumeric(Quantidade) AndAlso CDbl(Quantidade) > 0 AndAlso ff1.EXCLUIR_ITEM1(rodapeCodigoProduto.Text, CStr(Linha.Cells(5).Value), EU2.USER_NAME, EU2.USER_NAME, False) Then
-                ADICIONAR_PRODUTO_NO_CESTO(CDbl(rodapePrecoSemDescontoSemImposto.Text), CDbl(Quantidade))
-            End If
+            Quantidade = InputBox("DIGITE A QUANTIDADE:", "Alterando a quantidade:")
+        End If
+        If (Coluna = 1 And EUPOSSO.GERIR_PRODUTO Or Coluna = 3) AndAlso IsNumeric(Quantidade) AndAlso CDbl(Quantidade) > 0 AndAlso
+           ff1.EXCLUIR_ITEM1(CStr(Linha.Cells(8).Value), CStr(Linha.Cells(5).Value), EU2.USER_NAME, EU2.USER_NAME, False) Then
+            DETALHAR_UM_PRODUTO(CStr(Linha.Cells(8).Value), 1)
+            ADICIONAR_PRODUTO_NO_CESTO(CDbl(rodapePrecoSemDescontoSemImposto.Text), CDbl(Quantidade))
         End If
         VALIDAR_VENDA()
     End Sub
