@@ -110,6 +110,12 @@ Public Class VendaNEPPTests
         Avisos(AddressOf Botao.PerformClick)
     End Sub
 
+    ' Enter typed in a box, as the keyboard hands it to the box's KeyPress.
+    Private Shared Sub Enter(ByVal Caixa As TextBox, ByVal Texto As String)
+        Caixa.Text = Texto
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Caixa, {New KeyPressEventArgs(Chr(13))})
+    End Sub
+
     <Fact>
     Public Sub EncomendaComDoisProdutosEhConfirmada()
         EmPortugues(Sub()
@@ -125,7 +131,11 @@ Public Class VendaNEPPTests
                             Consultar(St, "UPDATE tb03Encomendas SET CodigoMoeda = 'AOA' WHERE CodigoVenda = '" & Codigo & "'")
                             Assert.Equal("Ana Kiala", Ecra.rodapeApelido.Text)
                             Adicionar(Ecra.comboProduto, Ecra.TextBox1, Ecra.botaoAddProduto, "Arroz", 2)
-                            Adicionar(Ecra.comboProduto, Ecra.TextBox1, Ecra.botaoAddProduto, "Feijão", 3)
+                            ' The second is found by its manual code.
+                            Enter(Ecra.textoPesquisaPorCodigo, "A2")
+                            Assert.Equal("Feijão", Ecra.textoDescricaoProduto.Text)
+                            Ecra.TextBox1.Value = 3
+                            Avisos(AddressOf Ecra.botaoAddProduto.PerformClick)
                             Assert.Equal(2, Ecra.tabelaProdutos.Rows.Count)
                             ' 2 x 1000 + 3 x 500, with 14% VAT.
                             Assert.Equal(3990.0, CDbl(Ecra.rodapeTotalGeralaPagar.Text))
@@ -156,15 +166,16 @@ Public Class VendaNEPPTests
                             Consultar(St, "UPDATE tb03VendasMercadoriaProf SET CodigoMoeda = 'AOA' WHERE CodigoVenda = '" & Codigo & "'") ' as the order's
                             ' Nothing is paid on a pro-forma: products are all it needs.
                             Adicionar(Ecra.comboProduto, Ecra.TextBox1, Ecra.botaoAddProduto, "Arroz", 1)
-                            Adicionar(Ecra.comboProduto, Ecra.TextBox1, Ecra.botaoAddProduto, "Feijão", 4)
+                            ' The barcode reader adds one of the product it reads.
+                            Avisos(Sub() Enter(Ecra.TextBox8, "5602"))
                             Assert.Equal(2, Ecra.tabelaProdutos.Rows.Count)
                             Assert.True(Ecra.botaoConfirmarSo.Enabled, Ecra.legendaValidaPagamento.Text)
                             Assert.Equal("JALNEVAN/Notificação", Avisos(AddressOf Ecra.botaoConfirmarSo.PerformClick).Single())
                         End Using
                         Dim Proforma = Consultar(St, "SELECT Confirmada, CodigoDoDocumentoNoSaft, CodigoCliente, ValorVenda FROM tb03VendasMercadoriaProf WHERE CodigoVenda = '" & Codigo & "'").Single()
-                        Assert.Equal({True, "PP 2026P/1", "CLN1", 3000.0}, {CBool(Proforma(0)), Proforma(1), Proforma(2), CDbl(Proforma(3))})
+                        Assert.Equal({True, "PP 2026P/1", "CLN1", 1500.0}, {CBool(Proforma(0)), Proforma(1), Proforma(2), CDbl(Proforma(3))})
                         Dim Linhas = Consultar(St, "SELECT CodigoProduto, Quantidade FROM tb03DetalheVendaMercadoriasProf WHERE CodigoVenda = '" & Codigo & "' ORDER BY CodigoProduto")
-                        Assert.Equal({"PR1:1", "PR2:4"}, Linhas.Select(Function(L) L(0) & ":" & CDbl(L(1))))
+                        Assert.Equal({"PR1:1", "PR2:1"}, Linhas.Select(Function(L) L(0) & ":" & CDbl(L(1))))
                     End Sub)
     End Sub
 
