@@ -565,7 +565,7 @@ Dim xx1 As New Moeda(dalbenia.String_de_Conexao)
         Dim Assinatura As PreAssinatura = gggg.ADICIONAR_VENDA(EU2.USER_NAME, EU2.USER_NAME, NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS.Ano_Economico_Actual, CStr(Now.Month), Tipo, 0,
             rodapeCodigoSerie.Text, rodapeCodigoSerie.Text, rodapeCAE.Text, CodigoEncomenda, Now.Date, Now, rodapeCodigoCliente.Text, NAVEGANDO.NÓS_SOMOS.EnderecoXML,
             rodapeEnderecoDeDescargaXML.Text, Numero(rodapeTotalGeralSemDesconto.Text), Numero(rodapeTotalGeralDescontoComercial.Text), Numero(rodapeTotalGeralIva.Text),
-            0, Numero(rodapeTotalGeralComImposto.Text), CStr(DataEnvio), rodapeFormasDePagamento.Text, "P", "", Now, NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste,
+            0, Numero(rodapeTotalGeralDebitoOuCredito.Text), CStr(DataEnvio), rodapeFormasDePagamento.Text, "P", "", Now, NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste,
             rodapeMoedaXML.Text, rodapeAcordosXML.Text, True, "Vazio", "Vazio", False, dalbenia.NsabiYamePrivada)
         Dim Confirmada As Boolean = vvvvv.CONFIRMAR_VENDA_ACTUALIZANDO_A2(rodapeCodigoCaixa.Text, NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, Assinatura.Codigo_do_documentoAgt,
             CodigoEncomenda, rodapeCodigoCliente.Text, rodapeApelido.Text, Numero(rodapeTotalGeralSemDesconto.Text), Numero(rodapeTotalGeralIva.Text), CInt(Numero(rodapePrazo.Text)),

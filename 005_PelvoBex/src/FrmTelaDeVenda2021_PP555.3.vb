@@ -565,7 +565,7 @@ Partial Public Class FrmTelaDeVenda2021_PP555
             .MoedaXML = rodapeMoedaXML.Text, .AcordosXML = rodapeAcordosXML.Text, .OrderReferencesXML50 = "Vazio", .ReferencesXML50 = "Vazio",
             .TotalBrutoSemDescontoComercial = Valor(rodapeTotalGeralSemDesconto.Text), .TotalDescontoComercial = Valor(rodapeTotalGeralDescontoComercial.Text),
             .TotalBrutoComDescontoComercial = Valor(rodapeTotalGeralSemDesconto.Text) - Valor(rodapeTotalGeralDescontoComercial.Text),
-            .TotalIVA = Valor(rodapeTotalGeralIva.Text), .TotalBrutoComIVA = Valor(rodapeTotalGeralComImposto.Text), .Debito = 0, .Credito = Valor(rodapeTotalGeralComImposto.Text),
+            .TotalIVA = Valor(rodapeTotalGeralIva.Text), .TotalBrutoComIVA = Valor(rodapeTotalGeralComImposto.Text), .Debito = 0, .Credito = Valor(rodapeTotalGeralDebitoOuCredito.Text),
             .Dalbenia_NsabiYeto50 = dalbenia.NsabiYamePrivada}
         Dim Assinatura As PreAssinatura = gggg.ADICIONAR_VENDA(Proforma)
         If vvvvv.CONFIRMAR_VENDA_ACTUALIZANDO_A2(rodapeCodigoCaixa.Text, NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, Assinatura.Codigo_do_documentoAgt, Proforma.CodigoVenda,
