@@ -507,7 +507,7 @@ Dim xx1 As New Moeda(dalbenia.String_de_Conexao)
     End Sub
 
     ''' <summary>
-    ''' With one method, all the order costs goes to cash, bank or credit by the method's account, and
+    ''' With one method, what the order costs goes to cash, bank or credit by the method's account, and
     ''' the cash typed (in the document's currency) is what was handed over.
     ''' </summary>
     Private Sub digitar_valor_da_caixa()
