@@ -1,4 +1,4 @@
-Imports System.IO
+﻿Imports System.IO
 Imports System.Windows.Forms
 Imports Mono.Data.Sqlite
 Imports PelvoBex
@@ -126,9 +126,6 @@ Public Class VendaNEPPTests
                             Ecra.rodapeCodigoCliente.Text = "CLN1"
                             Ecra.Show()
                             Codigo = Ecra.rodapeCodigoFactura.Text
-                            ' The register reads the new order's currency before confirmation writes it:
-                            ' the row takes the currency the Access column gives it (not in the built schema).
-                            Consultar(St, "UPDATE tb03Encomendas SET CodigoMoeda = 'AOA' WHERE CodigoVenda = '" & Codigo & "'")
                             Assert.Equal("Ana Kiala", Ecra.rodapeApelido.Text)
                             Adicionar(Ecra.comboProduto, Ecra.TextBox1, Ecra.botaoAddProduto, "Arroz", 2)
                             ' The second is found by its manual code.
@@ -163,7 +160,6 @@ Public Class VendaNEPPTests
                             Ecra.rodapeCodigoCliente.Text = "CLN1"
                             Ecra.Show()
                             Codigo = Ecra.rodapeCodigoFactura.Text
-                            Consultar(St, "UPDATE tb03VendasMercadoriaProf SET CodigoMoeda = 'AOA' WHERE CodigoVenda = '" & Codigo & "'") ' as the order's
                             ' Nothing is paid on a pro-forma: products are all it needs.
                             Adicionar(Ecra.comboProduto, Ecra.TextBox1, Ecra.botaoAddProduto, "Arroz", 1)
                             ' The barcode reader adds one of the product it reads.
@@ -185,8 +181,8 @@ Public Class VendaNEPPTests
                         Dim St As String = Sessao()
                         Dim Encomendas As New Lanrobex.Encomenda444(St)
                         Dim Codigo As String = Encomendas.ADICIONAR_VENDA_INICIALIZADA("CX1", "CXI1", Now.Year, "CLN1", "Ana Kiala", Now, "NE", "5000000000", "923000000", "P", "", "", "admin", "admin", "Admin", "47190", "Aqui")
-                        ' An order is converted once confirmed, which gives it its currency.
-                        Consultar(St, "UPDATE tb03Encomendas SET CodigoMoeda = 'AOA', Confirmada = 1 WHERE CodigoVenda = '" & Codigo & "'")
+                        ' An order is converted once confirmed.
+                        Consultar(St, "UPDATE tb03Encomendas SET Confirmada = 1 WHERE CodigoVenda = '" & Codigo & "'")
                         Dim Linhas As New Lanrobex.EncomendaDetalhes444(St)
                         Avisos(Sub()
                                    Linhas.ADICIONAR1111(Codigo, "PR1", "Arroz", 1000, 2, 140, 14, Now.Date, "0", "Unidade", "Sem isenção", "IVA", "0", "NOR", "IVA 14%", "IVA", 0, "", "", "", Now)
