@@ -43,7 +43,7 @@ Public Class FLancamentoPersonal
             debito = 0.0
         End If
 
-        dd.ACTUALIZAR(conta, operacao, debito, credito, 0)
+        dd.ACTUALIZAR(rodapeId.Text, conta, operacao, debito, credito)
     End Sub
 
     Private Sub BUSCAR_E_ESCREVER()

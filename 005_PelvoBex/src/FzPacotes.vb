@@ -79,7 +79,7 @@ Public Class FzPacotes
         Dim nome_pacote As String = ListaDeLotes.SelectedItems(0).Text
         Dim CODIGO_DO_PACOTE As String = pc.BUSCAR_CODIGO(rodapeCodigoFabrica.Text, nome_pacote)
         If pc.ESTE_LOTE_NA_ESTA_ESVAZIADO(CODIGO_DO_PACOTE) Then
-            Dim telaLote As New F18DetalhesDoLoteMesmo
+            Dim telaLote As New F18AddMatPriNumPacote
             telaLote.rodapeCodigoPacote.Text = CODIGO_DO_PACOTE
             telaLote.rodapeCodigoFabrica.Text = rodapeCodigoFabrica.Text
             ' Show does not block, so the reload below runs at once, before anything is changed in
