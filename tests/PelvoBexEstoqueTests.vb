@@ -1,0 +1,178 @@
+Imports System.IO
+Imports Lanrobex
+Imports Mono.Data.Sqlite
+Imports PelvoBex
+Imports Xunit
+
+' The jobs of the stock, product and accounting screens written for 005's menus (issue 14), through
+' the business classes they call, on a copy of the jalnevan database the build makes.
+<Collection("Sessao005")>
+Public Class PelvoBexEstoqueTests
+
+    ''' <summary>A fresh copy of the built database (jalnevan, or MenataSystem beside the program) with the rows of the SQL added; returns its connection string.</summary>
+    Private Shared Function Base(ByVal Sql As String, Optional ByVal Origem As String = "Dados/Bancos/jalnevan.accdb") As String
+        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Origem), Caminho)
+        If Sql <> "" Then
+            Using Ligacao As New SqliteConnection("Data Source=" & Caminho)
+                Ligacao.Open()
+                Call New SqliteCommand(Sql, Ligacao).ExecuteNonQuery()
+            End Using
+        End If
+        Dim St As String = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
+        VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao = St
+        Return St
+    End Function
+
+    ''' <summary>The first column of every row the SQL gives, straight from the SQLite file.</summary>
+    Private Shared Function Consultar(ByVal St As String, ByVal Sql As String) As List(Of Object)
+        Dim Lista As New List(Of Object)
+        Using Ligacao As New SqliteConnection("Data Source=" & St.Split("'"c)(3))
+            Ligacao.Open()
+            Using Leitor = New SqliteCommand(Sql, Ligacao).ExecuteReader()
+                While Leitor.Read()
+                    Lista.Add(Leitor.GetValue(0))
+                End While
+            End Using
+        End Using
+        Return Lista
+    End Function
+
+    Private Const Contas As String = "INSERT INTO tb09Contas (Classe, Conta, Designacao) VALUES (4, 45, 'Caixa'), (1, 11, 'Imobilizações corpóreas');"
+
+    ' A product in the shop: 10 units in one batch there, bought from F1; none in the warehouse.
+    Private Const Produto As String =
+        "INSERT INTO tb01Fornecedores (CodigoFornecedor, Designacao) VALUES ('F1', 'Grossista');" &
+        "INSERT INTO tb03Produtos (Numeracao, CodigoProduto, Designacao, EstoqueActual, MetodoCusteio, PrecoFixoDeCompra, DataExpiracao) VALUES (1, 'P1', 'Arroz', 10, 'FIFO', 250, '2027-06-30 00:00:00');" &
+        "INSERT INTO tb03LoteProdutos (Numeracao, CodigoLote, CodigoProduto, PrecoCompraUnitario, DataExpiracao, Username, QuantidadeInicial, Existencia, Historico, DataRegistoDiario, LotePadrao, CodigoFornecedor, NomeLote, DataCompra, PrecoCompraTotal, NumeroDaFactura, CustosGeraisTotal, UsuarioMesmo) " &
+        "VALUES (1, 'L1', 'P1', 250, '2027-06-30 00:00:00', 'joao', 12, 10, '', '2026-03-01 00:00:00', 'False', 'F1', 'Lote 1', '2026-03-01 00:00:00', 3000, 'FT 7', '0', 'joao');"
+
+    ' Diversos000: the lines kept (each written in FLancamentoPersonal) are posted as one movement,
+    ' then cleared.
+    <Fact>
+    Public Sub LancamentosDiversosViramUmMovimentoEApagamSe()
+        Dim St As String = Base(Contas & "INSERT INTO tbAjudaLancamentoContabil (Numeracao, Codigo, Conta, Operacao, Debito, Credito) VALUES (1, '001', '45', 'D', 500, 0), (2, '002', '11', 'C', 0, 500);")
+        Dim Linhas As New Ajuda80(St)
+        Dim Lista = Linhas.LISTAR_CONTAS()
+        Assert.Equal({"Caixa", "Imobilizações corpóreas"}, Lista.Select(Function(L) L.Designacao))
+        Assert.Equal(500.0, Lista.Sum(Function(L) L.Credito))
+
+        Dim Id As String = New LancamentoPersonalizadoTudo(St).LANCAR_CONJUNTO_DE_CONTAS("Acerto", Lista, False, "joao")
+        Linhas.INICIALIZANDO_A_TABELA_APAGANDO_TUDO()
+        Assert.Equal({"11", "45"}, Consultar(St, "SELECT CodigoConta FROM tb05Lancamentos WHERE CodigoMovimento = '" & Id & "' ORDER BY CodigoConta").Select(Function(C) CStr(C)))
+        Assert.Equal(500.0, CDbl(Consultar(St, "SELECT SUM(Debito) - SUM(Credito) + 500 FROM tb05Lancamentos WHERE CodigoMovimento = '" & Id & "'").Single()))
+        Assert.Empty(Linhas.LISTAR_CONTAS())
+    End Sub
+
+    ' F01PreFluxoDeCaixa: a month day by day, each day's debits, credits and balance.
+    <Fact>
+    Public Sub FluxoDeCaixaMostraCadaDiaDoMes()
+        ' The program runs in the user's Portuguese culture (the month's days are written "5-3-2026").
+        Dim Antes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
+        Try
+            FluxoDeMarco()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Antes
+        End Try
+    End Sub
+
+    Private Shared Sub FluxoDeMarco()
+        Dim St As String = Base("INSERT INTO tb05Lancamentos (CodigoMovimento, CodigoConta, Debito, Credito, DataRegistoDiario) VALUES ('M1', '45', 300, 0, '2026-03-05 00:00:00'), ('M1', '11', 0, 100, '2026-03-05 00:00:00'), ('M2', '45', 0, 50, '2026-03-20 00:00:00');")
+        Dim Dias = New FluxoCaixaResumoMensalDiarioRELATORIO01(St).RESUMO_MENSAL_POR_DIAS(2026, 3, "joao", "", "", "")
+        Assert.Equal(31, Dias.Count)
+        Dim Dia5 = Dias.Single(Function(D) D.Dia = "05")
+        Assert.Equal({300.0, 100.0, 200.0}, {Dia5.ValorDebito, Dia5.ValorCredito, Dia5.ValorSaldo})
+        Assert.Equal("Red", Dias.Single(Function(D) D.Dia = "20").CorSaldo)
+        Assert.Equal("2ª Quinzena", Dias.Single(Function(D) D.Dia = "20").Quinzena)
+    End Sub
+
+    ' Fz45ComparaMercadoria and Fz45ServicoTerceirosNovo: a purchase of goods and a bought service are
+    ' posted as movements whose debits and credits match.
+    <Fact>
+    Public Sub CompraDeMercadoriaEServicoDeTerceirosSaoLancados()
+        Dim St As String = Base("")
+        Dim Compra As New LancamentoDeCompra(St)
+        Dim Id As String = Compra.LANCAR_UMA_COMPRA_DE_MERCADORIAS(1000, 140, 640, 500, 0, 0, False, "joao")
+        Assert.Equal(2140.0, CDbl(Consultar(St, "SELECT SUM(Debito) FROM tb05Lancamentos WHERE CodigoMovimento = '" & Id & "'").Single()))
+        Assert.Equal(2140.0, CDbl(Consultar(St, "SELECT SUM(Credito) FROM tb05Lancamentos WHERE CodigoMovimento = '" & Id & "'").Single()))
+
+        Compra.LANCAR_UM_UM_SERVICO_DE_TERCEIROS("75.2.1", "Limpeza", 114, 0, 0, 100, 14, 0, False, "joao")
+        Dim Servico As String = CStr(Consultar(St, "SELECT CodigoMovimento FROM tb05Movimentos WHERE Historico = 'Limpeza'").Single())
+        Assert.Equal(114.0, CDbl(Consultar(St, "SELECT Valor FROM tb05Movimentos WHERE CodigoMovimento = '" & Servico & "'").Single()))
+        Assert.Equal({100.0, 14.0}, Consultar(St, "SELECT Debito FROM tb05Lancamentos WHERE CodigoMovimento = '" & Servico & "' AND Debito > 0 ORDER BY Debito DESC").Select(Function(V) CDbl(V)))
+    End Sub
+
+    ' FDetalheLoteamento and FzMatPriEstoque2: the batches of a product and of a raw material.
+    <Fact>
+    Public Sub LotesDoProdutoEDaMateriaPrimaSaoListados()
+        Dim St As String = Base(Produto & "INSERT INTO tb18LoteMateriaPrima (CodigoLoteMatPri, CodigoMateriaPrima, PrecoCompra, DataExpiracao, QuantidadeInicial, Existencia) VALUES ('LM1', 'MP1', 80, '2027-01-01 00:00:00', 40, 25), ('LM2', 'MP2', 10, '2027-01-01 00:00:00', 5, 5);")
+        Dim Lote As LoteEstoque = New LoteEstoque(St).LISTAR_LOTES_DESTE_PRODUTO("P1").Single()
+        Assert.Equal({"Lote 1", "10", "FT 7"}, {Lote.Nome_Lote, Lote.Existencia, Lote.NumeroDaFactura})
+        Assert.Equal(250.0, Lote.PrecoUnitarioDeCompra)
+
+        Dim Materia As LoteMateriaPrima = New LoteMateriaPrima(St).LISTAR_TODOS_LOTES_ORIGINAIS("MP1").Single()
+        Assert.Equal({"LM1", "40", "25"}, {Materia.Id_Lote, CStr(Materia.Existencia_Inicial), CStr(Materia.Existencia_Actual)})
+    End Sub
+
+    ' FzMenuFabricas2 and Fz02MenuMateriaPrima: the factories, with the product each makes, and the raw
+    ' materials, with their category.
+    <Fact>
+    Public Sub FabricasEMateriasPrimasSaoListadas()
+        Dim St As String = Base(Produto &
+            "INSERT INTO tb09SubcontasPai (Conta, SubcontaPai, Designacao) VALUES (23, '23.1', 'Produção de arroz'), (32, '32.1', 'Cereais');" &
+            "INSERT INTO tb18Fabricas (Numeracao, CodigoFabrica, Designacao, Conta, SubContaPai, Observacao, CodigoProduto) VALUES (1, 'FB1', 'Descasque', 23, '23.1', '', 'P1');" &
+            "INSERT INTO tb14MateriaPrima (Numeracao, CodigoMateriaPrima, SubContaPai, Designacao, Observacao, SubContaFilho) VALUES (1, 'MP1', '32.1', 'Arroz em casca', '', '32.1.1');")
+        Dim Fabricas As New Fabrica(St)
+        Dim F As Fabrica = Fabricas.LISTAR().Single()
+        Assert.Equal({"FB1", "Descasque", "Arroz"}, {F.Codigo_Fabrica, F.Designacao, F.Nome_Produto})
+
+        Dim Materias As New MateriaPrima(St)
+        Dim M As MateriaPrima = Materias.LISTAR_MATERIAS_PRIMAS().Single()
+        Assert.Equal({"MP1", "Arroz em casca", "Cereais"}, {M.Codigo_Materia_Prima, M.Designacao, M.Categoria_Mat})
+    End Sub
+
+    ' FrmCriarInventario: an inventory is created with every product; the counted quantity sets the
+    ' stock, and concluding confirms it.
+    <Fact>
+    Public Sub InventarioCriadoContaOsProdutosEConclui()
+        Dim St As String = Base(Produto)
+        Dim Inventarios As New Inventario(St)
+        Dim Codigo As String = Inventarios.ADICIONAR23(New Date(2026, 3, 10), "Fim do trimestre", "Inventário", "joao")
+        Assert.Equal(1, Inventarios.QUANTOS_INVENTARIOS_NAO_CONFIRMADOS_EXISTEM())
+        Dim Linhas As New ProdutosDoInventario(St)
+        Dim Linha As ProdutosDoInventario = Linhas.LISTAR_PRODUTOS_DESTE_INVENTARIO(Codigo).Single()
+        Assert.Equal({"P1", "10"}, {Linha.CodigoProduto, CStr(CInt(Linha.EstoqueAnterior))})
+
+        Linhas.ACTUALIZAR_STOCK(Codigo, "P1", Linha.CodigoItemDoInventario, Linha.PrecoDeCompra, Linha.Dataexpiracao, 10, 7, "joao")
+        Assert.Equal(7, CInt(Consultar(St, "SELECT Existencia FROM tb03LoteProdutos WHERE CodigoLote = 'L1'").Single()))
+        Assert.True(Linhas.LISTAR_PRODUTOS_DESTE_INVENTARIO(Codigo).Single().FoiConfirmado)
+
+        Assert.True(Inventarios.ACTUALIZAR_CONFIRMANDO(Codigo, 1, 1))
+        Assert.Equal(0, Inventarios.QUANTOS_INVENTARIOS_NAO_CONFIRMADOS_EXISTEM())
+    End Sub
+
+    ' FrmTransferirParaArmazemA: units go back from the shop's batches to the warehouse.
+    <Fact>
+    Public Sub TransferenciaDaLojaParaOArmazemMoveOEstoque()
+        Dim St As String = Base(Produto)
+        Assert.True(New Estoque17(St).REDUZIR_PRODUTOS_NO_STOCK_TRANSFERINDO("P1", 4, "joao"))
+        Assert.Equal(6, New LoteEstoque17(St).BUSCAR_QUANTIDADE_EXISTENTE_NO_ESTOQUE_DESTE_PRODUTO_AGORA("P1"))
+        Assert.Equal(4, New EstoqueSuper(St).BUSCAR_ESTOQUE_DINAMICO_DOS_LOTES("P1"))
+    End Sub
+
+    ' FrmDefinidorDeTaxaDePrecos and FrmArredondamentoDePrecos: the margin that gives the price typed in
+    ' or rounded up reaches the product through VeriaveisDoMomento.
+    <Fact>
+    Public Sub MargemDoPrecoDesejadoOuArredondadoVoltaAoProduto()
+        ' Cost 100, IVA 15%: 138 with IVA is a 20% margin; 137.2 rounded to tens is 140.
+        Assert.Equal(20.0, FrmDefinidorDeTaxaDePrecos.MARGEM(100, 138, 15))
+        Assert.Equal(140.0, FrmArredondamentoDePrecos.ARREDONDAR(137.2, 10))
+        Assert.Equal(140.0, FrmArredondamentoDePrecos.ARREDONDAR(140, 10))
+        Assert.Equal(0.0, FrmDefinidorDeTaxaDePrecos.MARGEM(0, 138, 15))
+
+        Dim St As String = Base("", "MenataSystem.accdb")
+        FrmDefinidorDeTaxaDePrecos.GUARDAR_TAXA(St, 21.7391)
+        Assert.Equal(21.7391, CDbl(Consultar(St, "SELECT DoubleDoMomento FROM VeriaveisDoMomento").Single()))
+    End Sub
+End Class
