@@ -303,7 +303,7 @@ Partial Public Class F02ProdutosPro
 
         Dim Codigp1 As String
         Codigp1 = rodapeCodigoProduto.Text
-        Dim F30 As New F02FichaDeStoqueSuper
+        Dim F30 As New F02FichaDeStoqueOriginal
         F30.rodapeCodigoProduto.Text = Codigp1
         F30.ShowDialog()
     End Sub

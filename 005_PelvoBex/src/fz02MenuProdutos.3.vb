@@ -315,7 +315,7 @@ Partial Public Class Fz02MenuProdutos
         If tabelaProdutos.SelectedRows.Count = 1 Then
             Dim CodigoDoProduto As String = tabelaProdutos.SelectedRows(0).Cells(1).Value.ToString()
 
-            Dim FORMULARIO1Aberto As New F02FichaDeStoqueSuper
+            Dim FORMULARIO1Aberto As New F02FichaDeStoqueOriginal
             FORMULARIO1Aberto.rodapeCodigoProduto.Text = CodigoDoProduto
             FORMULARIO1Aberto.ShowDialog()
 
