@@ -19,38 +19,51 @@ Public Class VendaFRTests
     <Fact>
     Public Sub VendaDeDoisProdutosEhConfirmadaComImpostoEStock()
         Dim Antes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
         Dim Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS
         Try
-            Dim St As String = SplitFormsTests.Sessao()
-            SplitFormsTests.Consultar(St, PelvoBexScreensTests.Clientes & Produtos)
-            Dim Lotes As New Lanrobex.LoteEstoque(St)
-            Lotes.INSERIR_PRODUTO_NO_ESTOQUE11("PX1", "0", "600", #12/31/2099#, "05-01-2026", "05-01-2026", "", "admin", 10, 6000, 0, 0, "F1", "admin")
-            Lotes.INSERIR_PRODUTO_NO_ESTOQUE11("PX2", "0", "300", #12/31/2099#, "05-01-2026", "05-01-2026", "", "admin", 10, 3000, 0, 0, "F1", "admin")
-            ' The session the start leaves: the till, the currency, the company and its signing key.
-            NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM = New Lanrobex.ConstantesDeResolucaoDeEcram(St).BUSCAR_VARIAVEIS_DE_ECRA()
-            NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS = New Lanrobex.PreferenciasGlobais(St).CRIA_PREFERENCIAS_GLOBAIS()
+            Dim St As String = AbrirCaixa()
+            Call New Lanrobex.LoteEstoque(St).INSERIR_PRODUTO_NO_ESTOQUE11("PX2", "0", "300", #12/31/2099#, "05-01-2026", "05-01-2026", "", "admin", 10, 3000, 0, 0, "F1", "admin")
             ' A4 with no copies: the sale ends without printing (the print screens are not this test's).
             NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA = "A4"
             NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.FACTURA_NumeroDeCopias = 0
-            NAVEGANDO.NÓS_A_NOSA_CAIXA = New Lanrobex.Caixa(St) With {.Codigo_Caixa = "CXG1"}
-            NAVEGANDO.NÓS_A_MINHA_CAIXA = New Lanrobex.CaixaIndividual(St) With {.CodigoCaixaIndividual = "CXI1"}
-            NAVEGANDO.NÓS_MOEDAS = New Lanrobex.Moeda(St) With {.CodigoMoeda = "AOA", .TaxaDeCambio = 1}
-            NAVEGANDO.NÓS_SOMOS = New Lanrobex.Parametros(St) With {.EnderecoXML = "Vazio"}
-            Using Rsa As New RSACryptoServiceProvider(512)
-                VARIAVEIS_DE_CONEXAO.dalbenia.NsabiYamePrivada = Rsa.ToXmlString(True)
-            End Using
-            EU2.USER_NAME = "admin"
             Vender(St)
         Finally
-            NAVEGANDO.NÓS_GOSTAMOS = Gostos
-            NAVEGANDO.NÓS_A_NOSA_CAIXA = Nothing
-            NAVEGANDO.NÓS_A_MINHA_CAIXA = Nothing
-            NAVEGANDO.NÓS_MOEDAS = Nothing
-            NAVEGANDO.NÓS_SOMOS = Nothing
-            EU2.USER_NAME = ""
-            Threading.Thread.CurrentThread.CurrentCulture = Antes
+            FecharCaixa(Gostos, Antes)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The session (SplitFormsTests.Sessao) with the clients, the two products, ten of the first in
+    ''' stock and what the start leaves for the sale screen: the till, the currency, the company and its
+    ''' signing key, the user; in the user's Portuguese culture. Returns the connection string.
+    ''' </summary>
+    Friend Shared Function AbrirCaixa() As String
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
+        Dim St As String = SplitFormsTests.Sessao()
+        SplitFormsTests.Consultar(St, PelvoBexScreensTests.Clientes & Produtos)
+        Call New Lanrobex.LoteEstoque(St).INSERIR_PRODUTO_NO_ESTOQUE11("PX1", "0", "600", #12/31/2099#, "05-01-2026", "05-01-2026", "", "admin", 10, 6000, 0, 0, "F1", "admin")
+        NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM = New Lanrobex.ConstantesDeResolucaoDeEcram(St).BUSCAR_VARIAVEIS_DE_ECRA()
+        NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS = New Lanrobex.PreferenciasGlobais(St).CRIA_PREFERENCIAS_GLOBAIS()
+        NAVEGANDO.NÓS_A_NOSA_CAIXA = New Lanrobex.Caixa(St) With {.Codigo_Caixa = "CXG1"}
+        NAVEGANDO.NÓS_A_MINHA_CAIXA = New Lanrobex.CaixaIndividual(St) With {.CodigoCaixaIndividual = "CXI1"}
+        NAVEGANDO.NÓS_MOEDAS = New Lanrobex.Moeda(St) With {.CodigoMoeda = "AOA", .TaxaDeCambio = 1}
+        NAVEGANDO.NÓS_SOMOS = New Lanrobex.Parametros(St) With {.EnderecoXML = "Vazio"}
+        Using Rsa As New RSACryptoServiceProvider(512)
+            VARIAVEIS_DE_CONEXAO.dalbenia.NsabiYamePrivada = Rsa.ToXmlString(True)
+        End Using
+        EU2.USER_NAME = "admin"
+        Return St
+    End Function
+
+    ''' <summary>Puts back the preferences and culture found before AbrirCaixa and clears the rest it set.</summary>
+    Friend Shared Sub FecharCaixa(ByVal Gostos As Lanrobex.Preferencias, ByVal Antes As Globalization.CultureInfo)
+        NAVEGANDO.NÓS_GOSTAMOS = Gostos
+        NAVEGANDO.NÓS_A_NOSA_CAIXA = Nothing
+        NAVEGANDO.NÓS_A_MINHA_CAIXA = Nothing
+        NAVEGANDO.NÓS_MOEDAS = Nothing
+        NAVEGANDO.NÓS_SOMOS = Nothing
+        EU2.USER_NAME = ""
+        Threading.Thread.CurrentThread.CurrentCulture = Antes
     End Sub
 
     Private Shared Sub Vender(ByVal St As String)

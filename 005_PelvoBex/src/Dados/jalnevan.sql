@@ -3205,6 +3205,9 @@ INSERT INTO tb100ActEncoAGT (CodigoDaActividadeEconomica, Designacao, Excluido) 
 -- installer's currency "AOA", the Kwanza (ModuloMoedas).
 INSERT INTO tb100FormasDePgmto (Numeracao, CodigoForma, Designacao, EhPadrao, Comentario, VamosUsar, Conta, TaxaDesconto) VALUES (1, 'NU', 'Numerário', 1, '', 1, '', 0);
 INSERT INTO tb100Moedas (Numeracao, CodigoMoeda, NomeDaMoeda, TaxaDeCambio, Activo, Padrao) VALUES (1, 'AOA', 'Kwanza', '1', 1, 1);
+-- The dollar, which no screen may add (Moeda.ADICIONAR) and the receipts read for their counter-value
+-- (FacturinhasRELATORIO: Moeda.BUSCAR_TAXA_POR_CODIGO("USD")): inactive, at a rate of 1 until the user sets it.
+INSERT INTO tb100Moedas (Numeracao, CodigoMoeda, NomeDaMoeda, TaxaDeCambio, Activo, Padrao) VALUES (2, 'USD', 'Dólar', '1', 0, 0);
 -- The subsidy categories the time clock's HR classes read by code when a new employee's attendance page
 -- is made (Subssidio, SubssidioDetalhado, SubssidioMensalDeHorasExtras, SubssidioMensalDaFuncao).
 INSERT INTO tb02CategoriasDeSubssidio VALUES (1, 'Deslocacoes', 'Deslocações', 'True', 0, 'Dia', '', 0), (2, 'HorasExtras', 'Horas extras', 'True', 0, 'Hora', '', 0), (3, 'DES', 'Deslocações', 'True', 0, 'Dia', '', 0), (4, 'HEX', 'Horas extras', 'True', 0, 'Hora', '', 0), (5, 'BOSS', 'Subsídio da função', 'True', 0, 'Mês', '', 0);
