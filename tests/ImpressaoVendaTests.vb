@@ -1,4 +1,5 @@
 Imports System.Windows.Forms
+Imports Microsoft.Reporting.WinForms
 Imports PelvoBex
 Imports Xunit
 
@@ -10,27 +11,54 @@ Public Class ImpressaoVendaTests
     ' leaves no size, so not "A4"): the receipt gets the sale's header, its line and its totals.
     <Fact>
     Public Sub ReciboDaVendaConfirmadaRecebeCabecalhoLinhasETotais()
+        Dim Fontes = Vender("FR", Function(Janela) If(TypeOf Janela Is FrmFacturaVendaShortNoShow23, CType(Janela, FrmFacturaVendaShortNoShow23).ReportViewer1, Nothing))
+        Assert.Equal({"DsFacturinhas"}, Fontes.Select(Function(F) F.Name))
+        Dim Linha As FacturinhasRELATORIO = Assert.Single(CType(Fontes(0).Value, List(Of FacturinhasRELATORIO)))
+        Assert.Equal({"FACTURA RECIBO", "Ana Kiala"}, {Linha.NomeTipoDocumento, Linha.NomeCliente})
+        Assert.StartsWith("FR ", Linha.NumeroDaFacturaAGT)
+        Assert.Equal({"Sumo", "2,0000", "2.280,0000"}, {Linha.NomeProduto, Linha.QtdProdutoTexto, Linha.PTotalComDescontoComIcTexto})
+        Assert.Equal({"280,0000", "2.280,0000", "720,0000"}, {Linha.GlobalImpostoConsumoTexto, Linha.GlobalValorLiquidoTexto, Linha.GlobalTrocoAOATexto})
+    End Sub
+
+    ' An FT always prints on A4, in the model the first run leaves (FT01): the invoice, its VAT table
+    ' and its payment forms.
+    <Fact>
+    Public Sub FacturaDaVendaConfirmadaSaiEmA4NoModeloDaPrimeiraExecucao()
+        Dim Fontes = Vender("FT", Function(Janela) If(TypeOf Janela Is FrmFacturaBig2023, CType(Janela, FrmFacturaBig2023).ReportViewer1, Nothing))
+        Assert.Equal({"DsVendasFT01", "DsVendasQuadroIvaFT01", "DsVendasMotIseFT01", "DsVendasFormPamtoFT01"}, Fontes.Select(Function(F) F.Name))
+        Dim Linha As FactVendaRELATORIO = Assert.Single(CType(Fontes(0).Value, List(Of FactVendaRELATORIO)))
+        Assert.Equal({"Sumo", "2.280,0000"}, {Linha.NomeProduto, Linha.GlobalValorLiquidoTexto})
+        Assert.Equal(280.0, Assert.Single(CType(Fontes(1).Value, List(Of FacVendaQuadroIvaRELATORIO))).ValorDoImposto)
+    End Sub
+
+    ''' <summary>
+    ''' Sells two of the first product for 3000 in cash on the FR sale screen as a document of the type,
+    ''' one copy; returns the data sources of the print screen the viewer of which Visor finds.
+    ''' </summary>
+    Private Shared Function Vender(ByVal Tipo As String, ByVal Visor As Func(Of Form, ReportViewer)) As List(Of ReportDataSource)
         Dim Antes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Dim Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS
+        Dim Fontes As New List(Of ReportDataSource)
         Try
             Dim St As String = VendaFRTests.AbrirCaixa()
-            ' The groups the start's preferences also load, which the receipt reads.
+            SplitFormsTests.Consultar(St, "INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, Excluido, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado) VALUES (2, 'FT', 'Factura', 'FT', 'Vendas', '', 0, '2026A', 'Vazio', 'Vazio')")
+            ' The groups the start's preferences also load, which the print screens read.
             NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
             NAVEGANDO.NÓS_GOSTAMOS.DE_AGT = New Lanrobex.PreferenciasDocAGT(St).BUSCAR_TODAS()
             NAVEGANDO.NÓS_GOSTAMOS.DE_BANCOS = New Lanrobex.ContaBancariaINF(St).buscar()
             NAVEGANDO.NÓS_GOSTAMOS.LISTA_DE_BANCOS = New Lanrobex.ContaBancariaINF(St).LISTAR_BANCOS()
-            Dim Fontes As New List(Of Microsoft.Reporting.WinForms.ReportDataSource)
+            NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.FACTURA_NumeroDeCopias = 1
             Using Ecra As New FrmTelaDeVenda2021_FR, Relogio As New Timer With {.Interval = 200}
-                ' The receipt's data sources are taken as it shows; it and any message box are closed.
+                ' The data sources are taken as the print screen shows; it and any message box are closed.
                 AddHandler Relogio.Tick, Sub()
                                              For Each Janela As Form In Application.OpenForms.Cast(Of Form)().Where(Function(J) J.Modal).ToList()
-                                                 If TypeOf Janela Is FrmFacturaVendaShortNoShow23 Then Fontes.AddRange(CType(Janela, FrmFacturaVendaShortNoShow23).ReportViewer1.LocalReport.DataSources)
+                                                 If Visor(Janela) IsNot Nothing Then Fontes.AddRange(Visor(Janela).LocalReport.DataSources)
                                                  Janela.Close()
                                              Next
                                          End Sub
                 Relogio.Start()
                 Ecra.rodapeCodigoCliente.Text = "CLX1"
-                Ecra.rodapeCodigoTipoDocumento.Text = "FR"
+                Ecra.rodapeCodigoTipoDocumento.Text = Tipo
                 Ecra.rodapeCodigoFactura.Text = "Novo"
                 Ecra.Show()
                 Ecra.comboProduto.SelectedIndex = Ecra.comboProduto.Items.IndexOf("Sumo")
@@ -39,16 +67,10 @@ Public Class ImpressaoVendaTests
                 Ecra.textoValorCaixa.Text = "3000"
                 Ecra.botaoConfirmarSo.PerformClick()
             End Using
-
-            Assert.Equal({"DsFacturinhas"}, Fontes.Select(Function(F) F.Name))
-            Dim Linha As FacturinhasRELATORIO = Assert.Single(CType(Fontes(0).Value, List(Of FacturinhasRELATORIO)))
-            Assert.Equal({"FACTURA RECIBO", "Ana Kiala"}, {Linha.NomeTipoDocumento, Linha.NomeCliente})
-            Assert.StartsWith("FR ", Linha.NumeroDaFacturaAGT)
-            Assert.Equal({"Sumo", "2,0000", "2.280,0000"}, {Linha.NomeProduto, Linha.QtdProdutoTexto, Linha.PTotalComDescontoComIcTexto})
-            Assert.Equal({"280,0000", "2.280,0000", "720,0000"}, {Linha.GlobalImpostoConsumoTexto, Linha.GlobalValorLiquidoTexto, Linha.GlobalTrocoAOATexto})
         Finally
             VendaFRTests.FecharCaixa(Gostos, Antes)
         End Try
-    End Sub
+        Return Fontes
+    End Function
 
 End Class

@@ -3260,7 +3260,8 @@ INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_NG', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_PP', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FR', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FT', '', '');
+-- An FT always prints on A4 (FrmFacturaBig2023), whose model code ends in its number: template 01, "FT01".
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FT', 'FT01', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_GR', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_NC', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_ND', '', '');
