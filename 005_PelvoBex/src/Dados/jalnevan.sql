@@ -3213,6 +3213,9 @@ INSERT INTO tb100ActEncoAGT (CodigoDaActividadeEconomica, Designacao, Excluido) 
 -- installer's currency "AOA", the Kwanza (ModuloMoedas).
 INSERT INTO tb100FormasDePgmto (Numeracao, CodigoForma, Designacao, EhPadrao, Comentario, VamosUsar, Conta, TaxaDesconto) VALUES (1, 'NU', 'Numerário', 1, '', 1, '', 0);
 INSERT INTO tb100Moedas (Numeracao, CodigoMoeda, NomeDaMoeda, TaxaDeCambio, Activo, Padrao) VALUES (1, 'AOA', 'Kwanza', '1', 1, 1);
+-- The dollar, which no screen may add (Moeda.ADICIONAR) and the receipts read for their counter-value
+-- (FacturinhasRELATORIO: Moeda.BUSCAR_TAXA_POR_CODIGO("USD")): inactive, at a rate of 1 until the user sets it.
+INSERT INTO tb100Moedas (Numeracao, CodigoMoeda, NomeDaMoeda, TaxaDeCambio, Activo, Padrao) VALUES (2, 'USD', 'Dólar', '1', 0, 0);
 -- The subsidy categories the time clock's HR classes read by code when a new employee's attendance page
 -- is made (Subssidio, SubssidioDetalhado, SubssidioMensalDeHorasExtras, SubssidioMensalDaFuncao).
 INSERT INTO tb02CategoriasDeSubssidio VALUES (1, 'Deslocacoes', 'Deslocações', 'True', 0, 'Dia', '', 0), (2, 'HorasExtras', 'Horas extras', 'True', 0, 'Hora', '', 0), (3, 'DES', 'Deslocações', 'True', 0, 'Dia', '', 0), (4, 'HEX', 'Horas extras', 'True', 0, 'Hora', '', 0), (5, 'BOSS', 'Subsídio da função', 'True', 0, 'Mês', '', 0);
@@ -3265,7 +3268,8 @@ INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_NG', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_PP', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FR', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FT', '', '');
+-- An FT always prints on A4 (FrmFacturaBig2023), whose model code ends in its number: template 01, "FT01".
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FT', 'FT01', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_GR', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_NC', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_ND', '', '');
