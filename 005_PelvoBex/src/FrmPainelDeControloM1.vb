@@ -18,7 +18,8 @@ Public Class FrmPainelDeControloM1
     End Sub
 
     Private Sub itemSeriesdeDocumentos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemSeriesdeDocumentos.Click
-        Dim Abrir As New FrmSeriesAGT
+        Dim Abrir As New fRM00MinhaSerie
+        Abrir.rodapeOrigem.Text = "P"
         Abrir.ShowDialog()
     End Sub
 
@@ -97,7 +98,7 @@ Public Class FrmPainelDeControloM1
     End Sub
 
     Private Sub IR_PARA_RELATORIO_DE_VENDAS()
-        Dim Carregar As New fz02MenuRelatAdmin
+        Dim Carregar As New fz02MenuRelatAdminEXPO
         Carregar.Dock = DockStyle.Fill
 
         contentorSala.Controls.Clear()

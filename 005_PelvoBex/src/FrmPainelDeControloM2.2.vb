@@ -304,7 +304,8 @@ Partial Public Class FrmPainelDeControloM2
     End Sub
 
     Private Sub SériesDeDocumentosToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemSeriesdeDocumentos.Click
-        Dim X As New FrmSeriesAGT
+        Dim X As New fRM00MinhaSerie
+        X.rodapeOrigem.Text = "P"
         X.ShowDialog()
     End Sub
 

@@ -883,8 +883,9 @@ Partial Public Class FrmPainelDeControloM2
     End Sub
 
     Private Sub SolicitarSériesDeDocumentosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SolicitarSériesDeDocumentosToolStripMenuItem.Click
-        Dim Form As New FrmSolicitarSerieFE
+        Dim Form As New fRM00MinhaSerie
         With Form
+            .rodapeOrigem.Text = "P"
             .ShowDialog()
         End With
     End Sub

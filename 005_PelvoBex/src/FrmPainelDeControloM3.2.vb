@@ -152,7 +152,7 @@ Partial Public Class FrmPainelDeControloM3
     ''' or any other text gives the services title.
     ''' </summary>
     Private Sub IR_PARA_RELATORIO_DE_VENDAS(ByVal Actividade_Venda_ou_PS50 As String)
-        Dim UC As New fz02MenuRelatAdmin()
+        Dim UC As New fz02MenuRelatAdminEXPO()
         UC.rodapeActividade.Text = Actividade_Venda_ou_PS50
         UC.Dock = DockStyle.Fill
         contentorSala.Controls.Clear()
@@ -532,7 +532,7 @@ Partial Public Class FrmPainelDeControloM3
     End Sub
 
     Private Sub VerFichaDaEmpresaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VerFichaDaEmpresaToolStripMenuItem.Click
-        Dim NovoFormulario = New FrmFichaDaEMPRESA
+        Dim NovoFormulario = New F00Empresa1
         NovoFormulario.ShowDialog()
     End Sub
 

@@ -1,0 +1,160 @@
+Imports System.IO
+Imports Mono.Data.Sqlite
+Imports Xunit
+
+' The jobs of the documents, services and control-panel screens of issue 14 (frm013AddServicoRealizado,
+' frm013PecaMecanica, frmGeralCategoriaServico13, FrmNotaDeCobranca, F02RelatorioMapaDeNC,
+' FrmCatdividasConcebidas, Fz02MenuClientesMarketing, FrmOrcamentoCadastro99, and fRM00MinhaSerie
+' that the series menus now open), through the business classes they call, on a copy of the built
+' jalnevan database.
+Public Class PelvoBexDocumentosTests
+
+    ''' <summary>A fresh copy of the built jalnevan database with the rows of the SQL added; returns its connection string.</summary>
+    Private Shared Function Base(ByVal Sql As String) As String
+        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb"), Caminho)
+        If Sql <> "" Then
+            Using Ligacao As New SqliteConnection("Data Source=" & Caminho)
+                Ligacao.Open()
+                Using Comando As New SqliteCommand(Sql, Ligacao)
+                    Comando.ExecuteNonQuery()
+                End Using
+            End Using
+        End If
+        Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
+    End Function
+
+    ''' <summary>One client of category CATX, added as the clients' screen adds it; returns its code.</summary>
+    Private Shared Function UmCliente(St As String) As String
+        Dim V As String = ""
+        Return New Lanrobex.Cliente(St, "Cliente").ADICIONAR("CATX", "Ana Kiala", V, "923000000", V, V, V, "5000000000", V, V, V, V, V, V, V, V, V, V, V, V, V, V, 0, V, V, V, V)
+    End Function
+
+    Private Const Categoria As String = "INSERT INTO tb01CategoriaClientes (Numeracao, CodigoCategoriaCliente, Designacao, Excluido) VALUES (91, 'CATX', 'Particulares', 0);"
+
+    ' frm013AddServicoRealizado: a service added to a pro-forma goes to the pro-forma's lines only; added
+    ' again it grows in quantity; removed it leaves the list.
+    <Fact>
+    Public Sub ServicoAcrescentadoAoDocumentoCresceESaiDaLista()
+        Dim St As String = Base("INSERT INTO tb011Servicos (Numeracao, CodigoServico, Designacao, PrecoDeVenda, TaxaDoImposto, CodigoTipoRetencao, PossuiRetencaoNaFonte, TaxaRetencaoNaFonte) " &
+                                "VALUES (91, 'SVX1', 'Alinhamento', '1000', '14', 'Padrao', 'False', 0);")
+        Dim Linhas As New Lanrobex.ServicosRealizadosDeUmaPSREAL23(St, True)
+        Dim Item As String = Linhas.ADICIONAR_NOVO_ITEM("PSX1", "SVX1", "Alinhamento", 1000, 2, 14, 100, "", 0, 126, Now.Date, "0", "", "", "Un", 0, "IVA", "IVA", "IVA", True)
+        Assert.True(Linhas.JA_EXISTE_ESTE_SERVICO_NO_SEXTO("PSX1", "SVX1"))
+        Linhas.INCREMENTAR_QUANTIDADE("PSX1", "SVX1", 1, 0)
+
+        Dim Linha = Linhas.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA("PSX1").Single()
+        Assert.Equal(3.0, Linha.Quantidade)
+        Assert.Equal((900 + 126) * 3.0, Linha.PT_com_IMposto)
+        Assert.Empty(New Lanrobex.ServicosRealizadosDeUmaPSREAL23(St, False).LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA("PSX1"))
+
+        Assert.True(Linhas.EXCLUIR_ITEM("PSX1", Item))
+        Assert.Empty(Linhas.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA("PSX1"))
+    End Sub
+
+    ' frm013PecaMecanica: a new part is found by its name (as the parts window picks it), and a change
+    ' of name and price reads back.
+    <Fact>
+    Public Sub PecaNovaEncontradaPeloNomeEAlterada()
+        Dim Pecas As New Lanrobex.Material(Base(""))
+        Dim Codigo As String = Pecas.ADICIONAR_MATERIAL1("Filtro de óleo", "", True, 2500)
+        Assert.Equal(Codigo, Pecas.BUSCAR_CODIGO_DE_UMA_CATEGORIA_DE_FORNECEDOR("Filtro de óleo"))
+
+        Assert.True(Pecas.ACTUALIZAR(Codigo, "Filtro de ar", 3000))
+        Assert.Equal("Filtro de ar", Pecas.BUSCAR_UM_MATERIAL(Codigo).Designacao)
+        Assert.Equal(3000.0, Pecas.BUSCAR_UM_MATERIAL(Codigo).Preco_de_Venda)
+    End Sub
+
+    ' frmGeralCategoriaServico13: a new service category is found by its name (as the services screens
+    ' pick it), and a renamed one under the new name.
+    <Fact>
+    Public Sub CategoriaDeServicoNovaEAlterada()
+        Dim Categorias As New Lanrobex.CategoriaServico(Base(""))
+        Dim Codigo As String = Categorias.ADICIONAR1("Mecânica", "")
+        Assert.Equal(Codigo, Categorias.BUSCAR_CODIGO_DE_CATEGORIA1("Mecânica"))
+
+        Assert.True(Categorias.ACTUALIZAR1(Codigo, "Electricidade", "auto"))
+        Assert.Equal("Electricidade", Categorias.BUSCAR_NOME_DE_CATEGORIA(Codigo))
+    End Sub
+
+    ' FrmNotaDeCobranca: a collection notice for an invoice carries the client and the invoice with
+    ' the value, is issued at once, and an issued one can no longer be deleted.
+    <Fact>
+    Public Sub AvisoDeCobrancaEmitidoComAFactura()
+        Dim St As String = Base(Categoria)
+        Dim Cliente As String = UmCliente(St)
+        Dim Notas As New Lanrobex.NotaDeCobranca(St)
+        Dim Codigo As String = Notas.ADD_INICIALIZADO("CX1", 2026, Cliente, "admin", "Administrador")
+        Call New Lanrobex.NotaDeCobrancaDetalhe(St).ADD1(Codigo, "0", "FT 2026/7", "FT", "15000", Now.Date, "VDX7", "admin")
+        Assert.True(Notas.ACTUALIZAR(Codigo, 15000, 500, "AC " & Codigo))
+
+        Dim Nota = Notas.BUSCAR_UMA_NOTA(Codigo, 100)
+        Assert.Equal("Ana Kiala", Nota.NomeDoDoCliente)
+        Assert.Equal(15000.0, Nota.Valor_recibo)
+        Assert.Equal("FT 2026/7", New Lanrobex.NotaDeCobrancaDetalhe(St).LISTAR_ITENS(Codigo, 100).Single().CodigoDocOrigemAGT)
+        Assert.False(Notas.APAGAR_MESMO(Codigo))
+    End Sub
+
+    ' F02RelatorioMapaDeNC: a credit note of today is in today's map, with its document and value.
+    <Fact>
+    Public Sub NotaDeCreditoNoMapaDoDia()
+        Dim Notas As New Lanrobex.NotaDecredito(Base(""))
+        Dim Codigo As String = Notas.ADICIONAR_VENDA_INICIALIZADA("CX1", "Venda", "FT 2026/3", 4500, Now, Now.Year, "admin")
+        Dim Nota = Notas.LISTAR_VENDAS(Now.Date, Now.Date, 100).Single()
+        Assert.Equal(Codigo, Nota.CodigoRecibo)
+        Assert.Equal("FT 2026/3", Nota.CodigoDocOrigem)
+        Assert.Equal(4500.0, Nota.Valor)
+        Assert.Empty(Notas.LISTAR_VENDAS(Now.Date.AddDays(-9), Now.Date.AddDays(-1), 100))
+    End Sub
+
+    ' FrmCatdividasConcebidas: a category added is listed, renamed, and leaves the list once excluded.
+    <Fact>
+    Public Sub CategoriaDeDividaConcedidaListadaAlteradaEExcluida()
+        Dim Categorias As New Lanrobex.CategoriaDividaConcebida(Base(""))
+        Assert.True(Categorias.ADICIONAR("DCX1", "Empréstimo"))
+        Assert.Equal("DCX1", Categorias.BUSCAR_CODIGO_POR_NOME("Empréstimo"))
+
+        Assert.True(Categorias.ACTUALIZAR("DCX1", "Adiantamento"))
+        Assert.Contains("Adiantamento", Categorias.LISTAR_TODOS_NOMES())
+        Assert.True(Categorias.excluir("DCX1"))
+        Assert.DoesNotContain("Adiantamento", Categorias.LISTAR_TODOS_NOMES())
+    End Sub
+
+    ' Fz02MenuClientesMarketing: a client never contacted is due a contact the interval from today.
+    <Fact>
+    Public Sub ClienteSemContactoTemOProximoNoIntervalo()
+        Dim St As String = Base(Categoria)
+        UmCliente(St)
+        Dim Cliente = New Lanrobex.ClienteMarketing(St).LISTAR_CLIENTES(30).Single()
+        Assert.Equal("Ana Kiala", Cliente.NomeCliente)
+        Assert.Equal(Now.Date.AddDays(30), Cliente.DataproximaConversa)
+        Assert.Equal("Faltam 30 dias", Cliente.Situacao)
+    End Sub
+
+    ' FrmOrcamentoCadastro99: a month's budget is opened once, and its planned values change.
+    <Fact>
+    Public Sub OrcamentoDoMesAbertoEAlterado()
+        Dim Orcamentos As New Lanrobex.OrcamentoMensal99(Base(""))
+        Assert.False(Orcamentos.EXISTE_ORCAMENTO_DESTE_MES(2091, 3))
+        Dim Codigo As String = Orcamentos.ADICIONAR14(2091, 3, "admin", 1000, 800)
+        Assert.True(Orcamentos.EXISTE_ORCAMENTO_DESTE_MES(2091, 3))
+
+        Assert.True(Orcamentos.ACCTUALIZAR_VALORES(Codigo, 2091, 3, 1500, 900))
+        Dim Orcamento = Orcamentos.BUSCAR_UMA_VENDA(Codigo)
+        Assert.Equal(1500.0, Orcamento.ReceitasPrevistas)
+        Assert.Equal(900.0, Orcamento.DespesasPrevistas)
+    End Sub
+
+    ' fRM00MinhaSerie, opened by the series menus with the origin "P": a new series of that origin is
+    ' the one shown, and once discontinued there is none.
+    <Fact>
+    Public Sub SerieNovaDaOrigemPEAPadraoAteSerDescontinuada()
+        Dim Series As New Lanrobex.SerieDeDocumento(Base("INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Excluido) VALUES (1, 'FT', 'Factura', 0);"))
+        Assert.True(Series.ADICIONAR33("2091Z", "Sem comentário", 12, Now.Date, Now.Date.AddYears(12), "Profissional", "P"c))
+        Assert.True(Series.EXISTE_UMA_SERIE_PADRAO_EM_DIA23("P"))
+        Assert.Equal("2091Z", Series.BUSCAR_NOME_DASERIE_PADRAO23("P"))
+
+        Series.DESCONTINUAR_UMA_SERIE("2091Z")
+        Assert.False(Series.EXISTE_UMA_SERIE_PADRAO_EM_DIA23("P"))
+    End Sub
+End Class
