@@ -105,7 +105,7 @@ Partial Public Class FrmTelaDeVendaQuarto
         CARREGAR_TODOS_DETALHES_DA_VENDA(rodapeCodigoFactura.Text)
     End Sub
 
-    Private Sub textoValorCaixa_TextChanged(sender As Object, e As EventArgs)
+    Private Sub textoValorCaixa_TextChanged(sender As Object, e As EventArgs) Handles textoValorCaixa.TextChanged
         ENTREGAR_VALOR()
     End Sub
 
@@ -211,13 +211,13 @@ Partial Public Class FrmTelaDeVendaQuarto
     End Sub
     Private Sub EDITAR_RESUMIDO()
     End Sub
-    Private Sub botaoEditarProduto_Click(sender As Object, e As EventArgs)
+    Private Sub botaoEditarProduto_Click(sender As Object, e As EventArgs) Handles botaoEditarProduto.Click
         EDITAR_RESUMIDO()
         MessageBox.Show("Deve-se actualizar o preços do serviço. Ou excluir e depois voltar a adicionar")
         CARREGAR_TODOS_DETALHES_DA_VENDA(rodapeCodigoFactura.Text)
     End Sub
 
-    Private Sub EditarOPreçoDoServiçoToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub EditarOPreçoDoServiçoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditarOPreçoDoServiçoToolStripMenuItem.Click
         EDITAR_SOMENTE_O_PRECO()
     End Sub
 
@@ -237,7 +237,7 @@ Partial Public Class FrmTelaDeVendaQuarto
         End If
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
 
         ' Pausing only closes the form. The open document is not deleted and can be resumed later.
         Dim string1 As String = "Esta opção permite manter o documento aberto"
@@ -254,7 +254,7 @@ Partial Public Class FrmTelaDeVendaQuarto
         EDITAR_SOMENTE_O_PRECO()
     End Sub
 
-    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         Dim novo As New FrmComentarioDeFT
         novo.rodapeEhProforma.Text = rodapeEhProforma.Text
         novo.rodapeCodigoVenda.Text = rodapeCodigoFactura.Text
@@ -264,7 +264,7 @@ Partial Public Class FrmTelaDeVendaQuarto
 
     End Sub
 
-    Private Sub textoApelido2_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub textoApelido2_MouseClick(sender As Object, e As MouseEventArgs) Handles textoApelido2.MouseClick
         ' Clicking clears the "CONSUMIDOR FINAL" placeholder so a name can be typed.
         If UCase(textoApelido2.Text) = "CONSUMIDOR FINAL" Then
             textoApelido2.Text = ""
@@ -272,7 +272,7 @@ Partial Public Class FrmTelaDeVendaQuarto
         End If
     End Sub
 
-    Private Sub textoApelido2_Validated(sender As Object, e As EventArgs)
+    Private Sub textoApelido2_Validated(sender As Object, e As EventArgs) Handles textoApelido2.Validated
         ' An empty or single-space name reverts to "CONSUMIDOR FINAL" once the field is validated.
         If (UCase(textoApelido2.Text) = "" Or UCase(textoApelido2.Text) = " ") Then
             textoApelido2.Text = "CONSUMIDOR FINAL"
@@ -297,7 +297,7 @@ Partial Public Class FrmTelaDeVendaQuarto
     Private Sub Panel1_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
 
     End Sub
-    Private Sub comboServico_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub comboServico_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboServico.SelectedIndexChanged
         ' The service is looked up by category and name, so the room must be chosen first to fill
         ' the category code.
         Dim CODIGO_DA_CATEGORIA_DO_QUARTO As String = rodapeCodigoCategoriaQuarto.Text
@@ -306,7 +306,7 @@ Partial Public Class FrmTelaDeVendaQuarto
         DETALHAR_UM_PRODUTO17(CODIGO_DO_SERVICO_DO_QUARTO)
     End Sub
 
-    Private Sub comboQuartos_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub comboQuartos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboQuartos.SelectedIndexChanged
         ' Choosing a room fills the room and category codes, then reloads the service list for
         ' that category.
         Dim CODIGO_DO_QUARTO As String = esteQuarto80.BUSCAR_CODIGO_DE_UM_QUARTO_POR_NOME(comboQuartos.Text)
@@ -319,7 +319,7 @@ Partial Public Class FrmTelaDeVendaQuarto
 
 
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ADICIONAR_ITEM()
     End Sub
 
@@ -354,6 +354,10 @@ Partial Public Class FrmTelaDeVendaQuarto
         cadastrar_novo()
         MOSTRAR_OU_ESCONDER_CAMPOS_DE_PAGAMENTO()
 
+        ' The rooms, with the one the rooms panel passed chosen: choosing it sets its category.
+        comboQuartos.Items.Clear()
+        comboQuartos.Items.AddRange(esteQuarto80.LISTAR_TODOS_NOMES_DE_QUARTOS().ToArray())
+        comboQuartos.SelectedIndex = comboQuartos.Items.IndexOf(esteQuarto80.BUSCAR_NOME_DE_UM_autocarro(rodapeCodigoQuarto.Text))
         LISTAR_SERVICOS_DESTA_ACTEGORIA(rodapeCodigoCategoriaQuarto.Text)
     End Sub
 

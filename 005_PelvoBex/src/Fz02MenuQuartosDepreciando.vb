@@ -193,7 +193,7 @@ Public Class Fz02MenuQuartosDepreciando
                 Dim nForm As String = tabelaProdutos.SelectedRows(0).Cells(1).Value
 
                 Dim Fr As New FrmTelaDeVendaQuarto
-                Fr.rodapeCodigoViagem.Text = nForm
+                Fr.rodapeCodigoQuarto.Text = nForm
                 Fr.rodapeCodigoFactura.Text = "Novo"
                 Fr.rodapeEhProforma.Text = "False"
                 Fr.rodapeCodigoCliente.Text = "0"
