@@ -137,7 +137,7 @@ Partial Public Class FrmTelaDeVenda2021_Manual
 
 
     Private Sub botaoBuscarCliente_Click(sender As System.Object, e As System.EventArgs) Handles botaoBuscarCliente.Click
-        Dim PINTAS As New FrmBuscaCliForne
+        Dim PINTAS As New FrmClienteTelaDeVenda
         PINTAS.rodapeEntidade.Text = "Cliente"
         PINTAS.ShowDialog()
 

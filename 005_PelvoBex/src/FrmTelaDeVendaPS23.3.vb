@@ -551,6 +551,7 @@ Partial Public Class FrmTelaDeVendaPS23
       Descricao_Form.rodapeCodigoDetalhe.Text = CodigoiTEM80
       Descricao_Form.rodapeCodigoVenda.Text = Codigo_Venda80
       Descricao_Form.legendaNomeServico.Text = NomeServico80
+      Descricao_Form.rodapeEhProforma.Text = rodapeEhProforma.Text
       Descricao_Form.ShowDialog()
 
    End Sub
