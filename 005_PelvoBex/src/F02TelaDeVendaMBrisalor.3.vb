@@ -201,4 +201,147 @@ Partial Public Class F02TelaDeVendaMBrisalor
         CALCULAR_VALORES_FINAIS()
     End Sub
 
+    ''' <summary>
+    ''' The footers are shown only in test mode; the sale is dated today with the company's activity.
+    ''' </summary>
+    Private Sub PREPARAR_AMBIENTE_AO_CARREGAR()
+        Dim ESTAMOS_EM_TESTE As Boolean = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape1.Visible = ESTAMOS_EM_TESTE
+        rodape2.Visible = ESTAMOS_EM_TESTE
+        Rodape3.Visible = ESTAMOS_EM_TESTE
+        Rodape4.Visible = ESTAMOS_EM_TESTE
+        Rodape5.Visible = ESTAMOS_EM_TESTE
+        Rodape6.Visible = ESTAMOS_EM_TESTE
+        Rodape7.Visible = ESTAMOS_EM_TESTE
+        rodapeData.Text = Now.Date
+        rodapeCAE.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_EMPRESA2.Codigo_CAE
+    End Sub
+
+    Private Sub LISTAR_PRODUTOS_NO_BOMBO_BOX()
+        comboProduto.Items.Clear()
+        For Each Nome_do_produto As String In pp.LISTAR_TODOS_NOMES_DOS_PRODUTOS(False)
+            comboProduto.Items.Add(Nome_do_produto)
+            comboProduto.AutoCompleteCustomSource.Add(Nome_do_produto)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Opens the sale of this screen (state "P") for the customer in the footer; every basket line
+    ''' goes to the code it leaves in rodapeCodigoFactura.
+    ''' </summary>
+    Private Sub INICIALIZAR_VENDA()
+        Dim dataActual As Date = Now
+        rodapeCodigoFactura.Text = vv.ADICIONAR_VENDA_INICIALIZADA(rodapeCodigoCaixa.Text, NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual,
+                                    NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS.Ano_Economico_Actual, rodapeCodigoCliente.Text, rodapeApelido.Text, dataActual,
+                                    rodapeCodigoTipoDocumento.Text, rodapeNIFCli.Text, rodapeTelefoneCliente.Text, "P", NAVEGANDO.NÓS_SOMOS.EnderecoXML,
+                                    NAVEGANDO.NÓS_SOMOS.EnderecoXML, EU2.USER_NAME, EU2.USER_NAME, EU2.NOME_COMPLETO, rodapeCAE.Text, "Aqui", "Vazio", "Vazio")
+        rodapeData.Text = dataActual
+    End Sub
+
+    ''' <summary>
+    ''' Lists the lines of the sale in the basket (number, product, unit price, quantity, total,
+    ''' code) and puts its totals in the footers, which CALCULAR_VALORES_FINAIS turns into what is
+    ''' to pay and the change.
+    ''' </summary>
+    Private Sub CARREGAR_factura_de_venda()
+        Dim Item_numero As Integer = 0
+        Dim Total_sem_IVA, Total_IVA, Total_com_IVA, Total_CMV As Double
+        tabelaProdutos.Rows.Clear()
+        For Each Linha As VendasDetalhes In dv.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(rodapeCodigoFactura.Text)
+            Item_numero = Item_numero + 1
+            tabelaProdutos.Rows.Add(Item_numero, Linha.NomeDoProduto, Linha.PU_Comm_Imposto, Linha.Quantidade, Linha.PT_com_IMposto, Linha.CodigoProduto)
+            Total_sem_IVA = Total_sem_IVA + Linha.PT_sem_IMPOSTO
+            Total_IVA = Total_IVA + Linha.Iva_Total
+            Total_com_IVA = Total_com_IVA + Linha.PT_com_IMposto
+            Total_CMV = Total_CMV + Linha.CMV
+        Next
+        tabelaProdutos.ClearSelection()
+        rodapeTotalDeItens.Text = Item_numero
+        rodapeCMVTotal.Text = Total_CMV
+        rodapeTotalBrutoSemIVA.Text = Total_sem_IVA
+        rodapeIVATotal.Text = Total_IVA
+        rodapeTotalBrutoComIVA.Text = Total_com_IVA
+        textoPrecoTotalVisualizacao.Text = Total_com_IVA.ToString("#,##0.00 KZ")
+        CALCULAR_VALORES_FINAIS()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the product's price, tax and stock; the minimum-stock indicator blinks when what is
+    ''' in stock does not pass the product's minimum.
+    ''' </summary>
+    Private Sub DETALHAR_UM_PRODUTO(ByVal Codigo_do_Produto50 As String)
+        Dim Ps As Produto = pp.BUSCAR_UM_PRODUTO_POR_CODIGO_PRODUTO(Codigo_do_Produto50, NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_usar_limite_maximo)
+        Dim Quantidade As Integer = New LoteEstoque(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_QUANTIDADE_EXISTENTE_NO_ESTOQUE_DESTE_PRODUTO_AGORA(Codigo_do_Produto50)
+
+        textoCodigoProduto.Text = Ps.CodigoProduto
+        textoDescricaoProduto.Text = Ps.Designacao
+        textoPrecoUnitarioVisulizacao.Text = Ps.Preco_de_Venda_Com_Desconto_Com_Imposto.ToString("#,##0.00 KZ")
+        textoStockExistente.Text = Quantidade
+        rodapePrecoSemImposto.Text = Ps.Preco_de_Venda_sem_Desconto_Sem_Imposto
+        rodapePrecoComIVA.Text = Ps.Preco_de_Venda_Com_Desconto_Com_Imposto
+        rodapeIVA.Text = Ps.Imposto_de_Consumo
+        rodapeTaxaIxaDesteProduto.Text = Ps.Taxa_do_IVA
+        rodapeValeIva.Text = Ps.Vale_IVA
+        rodapeDescontoDeUmProduto.Text = Ps.Desconto_Comercial_de_Promocao
+        rodapeCodigoMotivo.Text = Ps.CodigoMotivo
+        rodapeMotivo.Text = Ps.Nome_motivo
+        rodapeUnidade.Text = Ps.Nome_Unidade
+        rodapeEstoque.Text = Quantidade
+        rodapeEstoqueMinimo.Text = Ps.StockMinimo
+        rodapeEstoqueDisponivel.Text = Quantidade - Ps.StockMinimo
+        Timer1.Enabled = Quantidade <= Ps.StockMinimo
+        indicadorMinimo.Visible = Timer1.Enabled
+    End Sub
+
+    ''' <summary>
+    ''' Takes the quantity typed out of stock and writes it on the sale: a new line, or more of the
+    ''' line that already holds the product. The basket is then reloaded.
+    ''' </summary>
+    Private Sub ADICIONAR_PRODUTO_NO_CESTO()
+        Dim Codigo_Venda As String = rodapeCodigoFactura.Text
+        Dim Codigo_Produto As String = textoCodigoProduto.Text
+        Dim Quantidade As Integer = CInt(textoQuantidade.Text)
+        Dim Motivo As String = "Na emissão de uma venda (REF. " & Codigo_Venda & ")"
+        Dim Ps As Produto = pp.BUSCAR_UM_PRODUTO_POR_CODIGO_PRODUTO(Codigo_Produto, NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_usar_limite_maximo)
+        Dim Lotes As List(Of ItemDetalhe) = New Estoque(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto, Quantidade, EU2.USER_NAME, Motivo, False, cONTROLARsTOQUE)
+        Dim CMV As Double = New LoteamentoCALC(Lotes).CMV
+
+        If dv.JA_EXISTE_ESTE_PRODUTO_NO_SEXTO(Codigo_Venda, Codigo_Produto) = False Then
+            ' A product whose price carries no VAT goes in at rate 0.
+            Dim Taxa_de_iva As Double = If(Ps.Vale_IVA, Ps.Taxa_do_IVA, 0)
+            dv.ADICIONAR1(Codigo_Venda, Codigo_Produto, Ps.Designacao, Ps.Preco_de_Venda_sem_Desconto_Sem_Imposto, Quantidade, CMV, Ps.Imposto_de_Consumo, Taxa_de_iva,
+                          CDate(rodapeData.Text), Ps.Desconto_Comercial_de_Promocao, Ps.Nome_Unidade, Ps.Nome_motivo, Ps.CodigoMotivo, Ps.TempoDeGarantia,
+                          Ps.CodigoDoImpostoAGT, Ps.NomeDoImposto, Ps.CodigoCategoriaImposto, Lotes, 0)
+        Else
+            Dim Codigo_Item As String = dv.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA(Codigo_Venda, Codigo_Produto)
+            dv.INCREMENTAR_QUANTIDADE(Codigo_Item, Codigo_Venda, Codigo_Produto, Quantidade, CMV, Lotes)
+        End If
+        CARREGAR_factura_de_venda()
+    End Sub
+
+    ' The scanner's code names the product, which goes into the basket at the quantity typed.
+    Private Sub ADICIONAR_PRODUTO_COM_O_LEITOR_DE_BARRAS()
+        Dim Codigo_produto As String = pp.BUSCAR_CODIGO_DE_UM_PRODUTO_por_CODIGO_DE_BARRAS(Trim(textoCodigoScanneado.Text))
+        textoCodigoScanneado.Text = ""
+        If Codigo_produto <> "" And UCase(Codigo_produto) <> "VAZIO" Then
+            DETALHAR_UM_PRODUTO(Codigo_produto)
+            ADICIONAR_PRODUTO_NO_CESTO()
+        Else
+            textoDescricaoProduto.Text = "PRODUTO NÃO ENCONTRADO!"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Removes the basket line of the product named (its stock goes back) and reloads the basket.
+    ''' </summary>
+    Private Sub ECLUIR_ITEM_DA_LISTA(ByVal Nome_do_Produto50 As String, ByVal Quantidade50 As Integer)
+        Dim Codigo_Produto As String = pp.BUSCAR_CODIGO_DE_UM_PRODUTO_por_nome(Nome_do_Produto50)
+        Dim Codigo_Item As String = dv.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA(rodapeCodigoFactura.Text, Codigo_Produto)
+        Dim Historico As String = "Excluído de uma venda (REF. " & rodapeCodigoFactura.Text & ", " & Quantidade50 & " un.)"
+        If Not dv.EXCLUIR_ITEM1(Codigo_Produto, Codigo_Item, EU2.USER_NAME, cONTROLARsTOQUE, Historico) Then
+            MessageBox.Show("Falha: Não foi possível concluír a acçaõ!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+        CARREGAR_factura_de_venda()
+    End Sub
+
 End Class
