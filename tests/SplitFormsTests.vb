@@ -14,7 +14,7 @@ Public Class SplitFormsTests
     ''' the database of the session (VARIAVEIS_DE_CONEXAO.dalbenia) with its preferences loaded
     ''' (NAVEGANDO.NÓS_GOSTAMOS), as the start leaves them; returns its connection string.
     ''' </summary>
-    Private Shared Function Sessao() As String
+    Friend Shared Function Sessao() As String
         Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb"), Caminho)
         Using Ligacao As New SqliteConnection("Data Source=" & Caminho)
@@ -46,7 +46,7 @@ Public Class SplitFormsTests
     End Function
 
     ''' <summary>Runs the SQL on the copy; returns the first row it reads, if any.</summary>
-    Private Shared Function Consultar(ByVal St As String, ByVal Sql As String) As Object()
+    Friend Shared Function Consultar(ByVal St As String, ByVal Sql As String) As Object()
         Using Ligacao As New SqliteConnection("Data Source=" & St.Split("'"c)(3))
             Ligacao.Open()
             Using Leitor As SqliteDataReader = New SqliteCommand(Sql, Ligacao).ExecuteReader()
@@ -59,7 +59,7 @@ Public Class SplitFormsTests
     End Function
 
     ''' <summary>Clicks a button whose handler ends in a message box, and closes the box when it shows.</summary>
-    Private Shared Sub ClicarEFecharAviso(ByVal Botao As Button)
+    Friend Shared Sub ClicarEFecharAviso(ByVal Botao As Button)
         Using Relogio As New Timer With {.Interval = 200}
             AddHandler Relogio.Tick, Sub()
                                          For Each Janela As Form In Application.OpenForms.Cast(Of Form)().ToList()
