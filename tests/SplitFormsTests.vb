@@ -60,6 +60,11 @@ Public Class SplitFormsTests
 
     ''' <summary>Clicks a button whose handler ends in a message box, and closes the box when it shows.</summary>
     Friend Shared Sub ClicarEFecharAviso(ByVal Botao As Button)
+        FecharAvisosDurante(AddressOf Botao.PerformClick)
+    End Sub
+
+    ''' <summary>Runs the job, closing every modal window (message box or dialog) it opens.</summary>
+    Friend Shared Sub FecharAvisosDurante(ByVal Trabalho As Action)
         Using Relogio As New Timer With {.Interval = 200}
             AddHandler Relogio.Tick, Sub()
                                          For Each Janela As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -67,7 +72,7 @@ Public Class SplitFormsTests
                                          Next
                                      End Sub
             Relogio.Start()
-            Botao.PerformClick()
+            Trabalho()
         End Using
     End Sub
 

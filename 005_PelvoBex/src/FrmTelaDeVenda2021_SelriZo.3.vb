@@ -267,4 +267,153 @@ Partial Public Class FrmTelaDeVenda2021_SelriZo
         Call CALCULAR_TEMPO()
     End Sub
 
+    ''' <summary>
+    ''' Puts the customer's name, contacts and credit in the footers: what is left of the limit once
+    ''' what the customer owes is taken off (it goes negative past the limit).
+    ''' </summary>
+    Private Sub BUSCAR_E_TETALHAR_CLIENTE(ByVal Codigo_do_Cliente50 As String)
+        Dim Nome_da_Tabela As String = "Cliente"
+        Dim OBJECTO_Cliente As New Lanrobex.Cliente(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, Nome_da_Tabela)
+        Dim OBJECTO_Cliente_CARREGADO As Lanrobex.Cliente = OBJECTO_Cliente.BUSCAR_UM_CLIENTE_POR_CODIGO(Nome_da_Tabela, Codigo_do_Cliente50)
+        Dim Total_Dividas_Deste_Cliente As Double = kd.QUANTO_DEVE_ESTE_CLIENTE(OBJECTO_Cliente_CARREGADO.Codigo_Cliente)
+
+        rodapeCodigoCliente.Text = OBJECTO_Cliente_CARREGADO.Codigo_Cliente
+        rodapeApelido.Text = OBJECTO_Cliente_CARREGADO.Nome_Cliente
+        rodapeApelido2.Text = OBJECTO_Cliente_CARREGADO.Nome_Cliente
+        rodapeMoradaDoClienteXML.Text = OBJECTO_Cliente_CARREGADO.MoradaDoClienteXML
+        rodapeCreditoActual.Text = Total_Dividas_Deste_Cliente
+        rodapeVolumeCredito.Text = OBJECTO_Cliente_CARREGADO.Limite_de_credito
+        rodapeCreditoClienteDisponivel.Text = OBJECTO_Cliente_CARREGADO.Limite_de_credito - Total_Dividas_Deste_Cliente
+        rodapeNIFCli.Text = OBJECTO_Cliente_CARREGADO.Contribuinte
+        rodapeTelefoneCliente.Text = OBJECTO_Cliente_CARREGADO.Telefones_Todos
+        rodapeNumeroDeCompras.Text = OBJECTO_Cliente_CARREGADO.NumeroTotalDeComprasDeProdutos
+    End Sub
+
+    ''' <summary>
+    ''' Lists the order's lines in the basket (number, service, unit price, quantity, total, item,
+    ''' product) and puts its totals in the footers and legends, in the currency of the footer.
+    ''' </summary>
+    Private Sub CARREGAR_TODOS_DETALHES_DA_VENDA(ByVal Codigo_Venda50 As String)
+        Dim Codigo_da_moeda As String = rodapeCodigoMoeda.Text
+        Dim Taxa_de_cambio As Double = 0
+        If IsNumeric(rodapeTaxaCambio.Text) Then Taxa_de_cambio = Converter.DEFINIR_PRECISAO_DECIMAL(rodapeTaxaCambio.Text, 4)
+        Dim TOTAIS As New Lanrobex.EncoDetalheResumoGeral2444(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, Codigo_Venda50, Codigo_da_moeda, Taxa_de_cambio)
+
+        rodapeTotalGeralCMV.Text = TOTAIS.TotalCurstoDasExistencias
+        rodapeTotalGeralDescontoComercial.Text = TOTAIS.TotalDescontoComercial
+        rodapeTotalGeralDescontoFinanceiro.Text = TOTAIS.TotalDescontoFinanceiro
+        rodapeTotalGeralSemDesconto.Text = TOTAIS.TotalSemDescontos
+        rodapeTotalGeralComImposto.Text = TOTAIS.TotalComDescontoComercialComIva
+        rodapeAcordosXML.Text = CStr(TOTAIS.AcordosXML)
+        rodapeDataUltmoDocumento.Text = Now()
+        rodapeTotalGeralDebitoOuCredito.Text = TOTAIS.ValorDebitoOuCredito
+        rodapeTotalGeralComDescontoFinanceiro.Text = TOTAIS.TotalComDescontoFinanceiro
+        rodapeValorAdiantado.Text = TOTAIS.ValorAdiantado
+        rodapeTotalGeralaPagar.Text = TOTAIS.TotalFinalaPagarAOA
+        rodapeTotalGeralaPagarUSD.Text = TOTAIS.TotalFinalaPagarUSD
+        rodapeTotalGeralIva.Text = TOTAIS.TotalDoIva
+        rodapeTotalGeralTributavel.Text = TOTAIS.TotalTributavel
+
+        legendaAdiantamento.Text = Converter.COLOCAR_NO_FORMATO_CLIENTE(TOTAIS.ValorAdiantado, True, "Kz", 4)
+        legendaDescontoGlobal.Text = Converter.COLOCAR_NO_FORMATO_CLIENTE(TOTAIS.TotalDescontoFinanceiro, True, Codigo_da_moeda, 4)
+        legendaPrecoTotal.Text = Converter.COLOCAR_NO_FORMATO_CLIENTE(TOTAIS.TotalSemDescontos, True, Codigo_da_moeda, 4)
+        legendaDesconto.Text = Converter.COLOCAR_NO_FORMATO_CLIENTE(TOTAIS.TotalDescontoComercial, True, Codigo_da_moeda, 4)
+        legendaIVA.Text = Converter.COLOCAR_NO_FORMATO_CLIENTE(TOTAIS.TotalDoIva, True, Codigo_da_moeda, 4)
+        ' Only AOA shows the kwanza total; any other currency shows the USD total.
+        If UCase(Codigo_da_moeda) = "AOA" Then
+            legendaPrecoFinal2.Text = Converter.COLOCAR_NO_FORMATO_CLIENTE(TOTAIS.TotalFinalaPagarAOA, True, Codigo_da_moeda, 4)
+        Else
+            legendaPrecoFinal2.Text = Converter.COLOCAR_NO_FORMATO_CLIENTE(TOTAIS.TotalFinalaPagarUSD, True, Codigo_da_moeda, 4)
+        End If
+
+        Dim Contador As Integer = 0
+        tabelaProdutos.Rows.Clear()
+        For Each LinhaVenda As Lanrobex.EncomendaDetalhes444 In ff1.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Codigo_Venda50)
+            Contador += 1
+            tabelaProdutos.Rows.Add(Contador, LinhaVenda.NomeDoProduto, Converter.COLOCAR_NO_FORMATO_CLIENTE(LinhaVenda.PU_Comm_Imposto, False, "AOA", 4), LinhaVenda.Quantidade,
+                                    Converter.COLOCAR_NO_FORMATO_CLIENTE(LinhaVenda.PT_com_IMposto, False, "AOA", 4), LinhaVenda.CodigoItem, "Excluir", "Lotes", LinhaVenda.CodigoProduto)
+        Next
+        tabelaProdutos.ClearSelection()
+        rodapeTotalDeItens.Text = Contador
+    End Sub
+
+    ''' <summary>
+    ''' Enables the confirmation when the discount is not negative, what was handed over (at the
+    ''' exchange rate) covers what is to pay, or the document is an FT, and the basket has lines;
+    ''' otherwise the legend says what is missing.
+    ''' </summary>
+    Private Sub VALIDAR_VENDA()
+        Dim valorEntregue As Double = 0
+        If IsNumeric(rodapeTaxaCambio.Text) And IsNumeric(rodapeValorEntregue.Text) Then
+            valorEntregue = rodapeValorEntregue.Text * rodapeTaxaCambio.Text
+        End If
+        Dim valorFinalDestaVenda As Double = 0
+        If IsNumeric(rodapeTotalGeralaPagar.Text) Then valorFinalDestaVenda = rodapeTotalGeralaPagar.Text
+        Dim descontoFinanceiroTodosItems As Double = 0
+        If IsNumeric(rodapeTotalGeralDescontoFinanceiro.Text) Then descontoFinanceiroTodosItems = rodapeTotalGeralDescontoFinanceiro.Text
+        Dim totalDeItems As Integer = 0
+        If IsNumeric(rodapeTotalDeItens.Text) Then totalDeItems = rodapeTotalDeItens.Text
+
+        Dim Falta As String = ""
+        If descontoFinanceiroTodosItems < 0 Then
+            Falta = "O valor do desconto informado é negativo!"
+        ElseIf valorEntregue < valorFinalDestaVenda And UCase(rodapeCodigoTipoDocumento.Text) <> "FT" Then
+            Falta = "O valor entregue é inferior ao Valor líquido!"
+        ElseIf totalDeItems = 0 Then
+            Falta = "Não existe produtos no cexto!"
+        End If
+        legendaValidaPagamento.Text = If(Falta = "", "Correcto!", Falta)
+        legendaValidaPagamento.ForeColor = If(Falta = "", Color.Green, Color.Red)
+        legendaValidaPagamento.Visible = True
+        botaoConfirmarSo.Enabled = Falta = ""
+    End Sub
+
+    ''' <summary>
+    ''' Confirms the order with the footers' totals and payments and the pickup date as the expected
+    ''' delivery; then registers it in the AGT register, which reads it back whole and gives it its
+    ''' number and the four characters of its signature, and confirms it again with them (the
+    ''' standard sale and code "0" are not registered and keep the defaults below). Closes when done.
+    ''' </summary>
+    Private Sub CONTINUAR_COM_A_VENDA_NOVA()
+        Dim Numero = Function(Texto As String) If(IsNumeric(Texto), CDbl(Texto), 0)
+        Dim CodigoDaFactura As String = rodapeCodigoFactura.Text
+        Dim CodigoDoTipoDeDocumento As String = rodapeCodigoTipoDocumento.Text
+        Dim FormaDePagamento As String = rodapeFormasDePagamento.Text
+        ' An FT is paid later: no payment form, the whole amount at term.
+        If UCase(CodigoDoTipoDeDocumento) = "FT" Then FormaDePagamento = "Vazio"
+        Dim DataDeEmissao As Date = Now
+        Dim EnderecoXML As String = CStr(NAVEGANDO.NÓS_SOMOS.EnderecoXML)
+        Dim Confirmar = Function(CodigoAGT As String, Hash As String, Lancar As Boolean) ssa.CONFIRMAR_VENDA_ACTUALIZANDO_A2(
+                                    rodapeCodigoCaixa.Text, NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, CodigoAGT, CodigoDaFactura,
+                                    rodapeCodigoCliente.Text, rodapeApelido.Text, Numero(rodapeTotalGeralSemDesconto.Text), Numero(rodapeTotalGeralIva.Text), CInt(Numero(rodapePrazo.Text)),
+                                    Numero(rodapeValorBanco.Text), Numero(rodapeValorCaixa.Text), Numero(rodapeValorPrazo.Text), Numero(rodapeValorEntregue.Text), 0, CInt(Numero(rodapeNumeroPrestacoes.Text)),
+                                    Numero(rodapeTotalGeralCMV.Text), Numero(rodapeTotalGeralDescontoComercial.Text), Numero(rodapeTotalGeralDescontoFinanceiro.Text), CodigoDoTipoDeDocumento,
+                                    rodapeNIFCli.Text, rodapeTelefoneCliente.Text, Numero(rodapeTotalGeralTributavel.Text), Hash, DataDeEmissao.Date, FormaDePagamento, EnderecoXML,
+                                    rodapeMoradaDoClienteXML.Text, "P", EU2.USER_NAME, EU2.USER_NAME, Lancar, rodapeCodigoMoeda.Text, Numero(rodapeTaxaCambio.Text), "Vazio", "Vazio",
+                                    rodapeCAE.Text, "Aqui", textoDataLevantamento.Value)
+        Dim LancarNaTesouraria As Boolean = NAVEGANDO.NÓS_GOSTAMOS.DE_TESOURARIA.B1_Toda_venda_sera_lancada_na_tesouraria
+
+        Dim quatro_caracteres As String = "mnta"
+        Dim Codigo_4digitos_ano As String = CodigoDoTipoDeDocumento & " " & Now.Year & "/0"
+        Dim Registar As Boolean = EhVendaPadrao80 = False And CodigoDaFactura <> "0"
+        Dim Confirmada As Boolean = Confirmar(Codigo_4digitos_ano, quatro_caracteres, LancarNaTesouraria And Not Registar)
+        If Confirmada And Registar Then
+            Dim Credito As Double = Lanrobex.ConversaoPARAELIMINAR.DEFINIR_PRECISAO_DECIMAL(Numero(rodapeTotalGeralDebitoOuCredito.Text), 4)
+            Dim Assinatura As Lanrobex.PreAssinatura = gggg.ADICIONAR_VENDA(EU2.USER_NAME, EU2.USER_NAME, NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS.Ano_Economico_Actual, CStr(Now.Month), CodigoDoTipoDeDocumento, 0,
+                                    rodapeCodigoSerie.Text, "Vazio", rodapeCAE.Text, CodigoDaFactura, DataDeEmissao.Date, DataDeEmissao, rodapeCodigoCliente.Text, EnderecoXML, EnderecoXML,
+                                    Numero(rodapeTotalGeralSemDesconto.Text), Numero(rodapeTotalGeralDescontoComercial.Text), Numero(rodapeTotalGeralIva.Text), 0, Credito, CStr(DataDeEmissao.Date),
+                                    Lanrobex.ModoPgmtoConverter.DE_TEXTO_JALNEVAN_PARA_TEXTO_XML_AGT(FormaDePagamento, DataDeEmissao.Date), "P", "Vazio", DataDeEmissao, NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste,
+                                    rodapeMoedaXML.Text, rodapeAcordosXML.Text, True, "Vazio", "Vazio", True, VARIAVEIS_DE_CONEXAO.dalbenia.NsabiYamePrivada)
+            Codigo_4digitos_ano = Assinatura.Codigo_do_documentoAgt
+            Confirmada = Confirmar(Codigo_4digitos_ano, Assinatura.Quatro_caracteres, LancarNaTesouraria)
+        End If
+
+        If Confirmada Then
+            MessageBox.Show("Documento emitido: " & Codigo_4digitos_ano, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.Close()
+        Else
+            MessageBox.Show("Falha: Não foi possível concluir a venda!", "JALNEVAN/Controlo de integridade", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+    End Sub
+
 End Class
