@@ -132,4 +132,27 @@ Public Class VendaOutrasTests
                  End Sub)
     End Sub
 
+    ' FrmDetalheDetalhadoServico (from FrmTelaDeVendaPS23): a new service line shows no description;
+    ' the one typed is saved on the line of the document's own table (here the pro-forma's).
+    <Fact>
+    Public Sub DescricaoDoServicoFicaNaLinhaDaProforma()
+        NaSessao(Sub(St)
+                     For Each Tabela In {"tb011DetalheServicosRealizados", "tb011DetalheServicosRealizadosProf"}
+                         SplitFormsTests.Consultar(St, "INSERT INTO " & Tabela & " (CodigoItemVenda, CodigoVendaServico, DetalhesDetalhadosXML) VALUES ('IT1', 'PS1', 'Vazio')")
+                     Next
+                     Using Ecra As New FrmDetalheDetalhadoServico
+                         Ecra.rodapeCodigoVenda.Text = "PS1"
+                         Ecra.rodapeCodigoDetalhe.Text = "IT1"
+                         Ecra.rodapeEhProforma.Text = "True"
+                         Ecra.Show()
+                         Assert.Equal("", Ecra.textoDescricao.Text)
+                         Ecra.textoDescricao.Text = "Lavagem a seco, sem goma"
+                         Ecra.botaoGuardar.PerformClick()
+                         Assert.True(Ecra.IsDisposed)
+                     End Using
+                     Assert.Equal("Lavagem a seco, sem goma", SplitFormsTests.Consultar(St, "SELECT DetalhesDetalhadosXML FROM tb011DetalheServicosRealizadosProf WHERE CodigoItemVenda = 'IT1'")(0))
+                     Assert.Equal("Vazio", SplitFormsTests.Consultar(St, "SELECT DetalhesDetalhadosXML FROM tb011DetalheServicosRealizados WHERE CodigoItemVenda = 'IT1'")(0))
+                 End Sub)
+    End Sub
+
 End Class
