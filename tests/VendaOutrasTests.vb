@@ -24,6 +24,7 @@ Public Class VendaOutrasTests
             NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM = New Lanrobex.ConstantesDeResolucaoDeEcram(St).BUSCAR_VARIAVEIS_DE_ECRA()
             NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS = New Lanrobex.PreferenciasGlobais(St).CRIA_PREFERENCIAS_GLOBAIS()
             NAVEGANDO.NÓS_GOSTAMOS.DE_TESOURARIA = New Lanrobex.ConstantesDeTesouraria(St).BUSCAR_TODAS_CONSTANTES()
+            NAVEGANDO.NÓS_GOSTAMOS.DE_BANCOS = New Lanrobex.ContaBancariaINF(St).buscar()
             NAVEGANDO.NÓS_A_NOSA_CAIXA = New Lanrobex.Caixa(St) With {.Codigo_Caixa = "CX1"}
             NAVEGANDO.NÓS_A_MINHA_CAIXA = New Lanrobex.CaixaIndividual(St) With {.CodigoCaixaIndividual = "CXI1"}
             NAVEGANDO.NÓS_SOMOS = New Lanrobex.Parametros(St) With {.EnderecoXML = "Vazio"}
@@ -152,6 +153,22 @@ Public Class VendaOutrasTests
                      End Using
                      Assert.Equal("Lavagem a seco, sem goma", SplitFormsTests.Consultar(St, "SELECT DetalhesDetalhadosXML FROM tb011DetalheServicosRealizadosProf WHERE CodigoItemVenda = 'IT1'")(0))
                      Assert.Equal("Vazio", SplitFormsTests.Consultar(St, "SELECT DetalhesDetalhadosXML FROM tb011DetalheServicosRealizados WHERE CodigoItemVenda = 'IT1'")(0))
+                 End Sub)
+    End Sub
+
+    ' FrmNCBView (from FzConfigVendas): in test mode the template chosen is previewed on the sample
+    ' collection note.
+    <Fact>
+    Public Sub ModeloDaNotaDeCobrancaEhVistoNaNotaDeExemplo()
+        NaSessao(Sub(St)
+                     Using Ecra As New FrmNCBView
+                         Ecra.rodapeTestando.Text = "Teste"
+                         Ecra.rodapeModelo.Text = "NCB01"
+                         Ecra.Show()
+                         Dim Fonte = Ecra.ReportViewer1.LocalReport.DataSources.Single()
+                         Assert.Equal("DsCobrancaNCB01", Fonte.Name)
+                         Assert.Equal("FT 2020/008", CType(Fonte.Value, List(Of CobrancaRELATORIO)).Single().CodigoDocumentoAGT)
+                     End Using
                  End Sub)
     End Sub
 
