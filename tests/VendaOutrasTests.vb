@@ -172,4 +172,38 @@ Public Class VendaOutrasTests
                  End Sub)
     End Sub
 
+    ' F001CliForne (the client form): a deposit typed in the prompt raises the client's balance and
+    ' is listed among the client's movements, on the deposits' document code (GERAL).
+    <Fact>
+    Public Sub DepositoSobeOSaldoDoCliente()
+        NaSessao(Sub(St)
+                     SplitFormsTests.Consultar(St, "INSERT INTO tb01Clientes (Numeracao, CodigoCliente, Designacao, SaldoContacorrente, Excluido) VALUES (91, 'CLX1', 'Ana Kiala', 200, 0)")
+                     Using Ecra As New F001CliForne
+                         Ecra.rodapeCodigoCliente.Text = "CLX1"
+                         Ecra.rodapeEntidade.Text = "Cliente"
+                         ' The prompt gets 1500 and its OK; the notice and the slip that follow are closed.
+                         Using Relogio As New Timer With {.Interval = 200}
+                             AddHandler Relogio.Tick, Sub()
+                                                          For Each Janela As Form In Application.OpenForms.Cast(Of Form)().Where(Function(F) F.Modal).ToList()
+                                                              Dim Caixas = Janela.Controls.Cast(Of Control)().SelectMany(Function(C) C.Controls.Cast(Of Control)().Concat({C})).ToList()
+                                                              Dim Texto = Caixas.OfType(Of TextBox)().FirstOrDefault()
+                                                              If Texto IsNot Nothing AndAlso Texto.Text = "" Then
+                                                                  Texto.Text = "1500"
+                                                                  Caixas.OfType(Of Button)().First(Function(B) B.DialogResult = DialogResult.OK).PerformClick()
+                                                              Else
+                                                                  Janela.Close()
+                                                              End If
+                                                          Next
+                                                      End Sub
+                             Relogio.Start()
+                             GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ecra.botaoDeposito, {New LinkLabelLinkClickedEventArgs(Nothing)})
+                         End Using
+                         Assert.Equal(1700.0, CDbl(Ecra.rodapeSaldoCorrente.Text), 2)
+                         Dim Movimento = Linhas(Ecra.tabelaMovimentos).Single()
+                         Assert.Equal({"GERAL", "Depósito"}, {CStr(Movimento.Cells(4).Value), CStr(Movimento.Cells(5).Value)})
+                     End Using
+                     Assert.Equal(1700.0, CDbl(SplitFormsTests.Consultar(St, "SELECT SaldoContacorrente FROM tb01Clientes WHERE CodigoCliente = 'CLX1'")(0)), 2)
+                 End Sub)
+    End Sub
+
 End Class
