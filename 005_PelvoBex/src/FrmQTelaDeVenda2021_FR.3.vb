@@ -124,12 +124,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
         Dim Pendente As String = "P"
         Dim CAE_recebido As String = rodapeCAE.Text
 
-        Dim resultado_comparacao As Boolean = ssa.CONFIRMAR_VENDA_ACTUALIZANDO_A2(CodigoCaixa, CodigoCaixa28, Codigo_4digitos_ano, CodigoDaFactura, CodigoCliente,
-                                    Nome_Do_Cliente, CDbl(TotalGeralSemDesconto1), IvaAPAgar2, PrazoEmDias,
-                                    ValorDePagamento2, ValorDePagamento3, ValorDePagamento4, Adiantamento,
-                                    MontanteRecebido3, DescontoFinanceiro, NumeroDePrestacoes, ValorDeCmv, CDbl(TotalGeralDescontoComercial),
-                                    Desconto, CodigoDoTipoDeDocumento, NifCliente, TelefoneCliente, CDbl(ValorTotalGeralTributavel), quatro_caracteres,
-                                    DataDeEmissaoDestaFactura, FormaDePagamento2, EnderecoAlternativoDoCliente, MoradaDoCliente, Pendente, EU2.USER_NAME, EU2.USER_NAME, NAVEGANDO.NÓS_GOSTAMOS.DE_TESOURARIA.B1_Toda_venda_sera_lancada_na_tesouraria, CodigoMoedaDoDocumento, TaxaCambioDaMoedaDeReferencia, texto_Clausula, RazaoDeCancelamento, CAE_recebido, textoDiz)
+        Dim resultado_comparacao As Boolean = ssa.CONFIRMAR_VENDA_ACTUALIZANDO_A2(VENDA_DO_RODAPE(), Codigo_4digitos_ano, quatro_caracteres)
 
         Dim RazaoDeMovimento As String = "Compra de mercadoria (Produtos)"
         ' A purchase count of 0 means not a consignment request. Non-numeric text makes CInt
@@ -161,7 +156,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
                 ' PrazoEmDias of 30 on 1 March gives 31 March.
                 Dim data_de_pagamento1 As Date = data_de_vencimeto1.AddDays(PrazoEmDias)
                 Dim resultado_comparacao3 As Boolean = kd.ADICIONAR(CodigoCaixa28, Motivo1, TipoDeDivida1, CodigoCliente, ValorDePagamento4, DescontoFinanceiro, PrazoEmDias, data_de_vencimeto1,
-                                                                         data_de_pagamento1, CodigoDaFactura, Codigo_4digitos_ano, NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS.Ano_Economico_Actual, EU2.USER_NAME, EU2.USER_NAME)
+                                                                         data_de_pagamento1, CodigoDaFactura, Codigo_4digitos_ano, NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS.Ano_Economico_Actual, EU2.USER_NAME, EU2.USER_NAME, 0)
 
                 ' Outside test mode the debt result is never shown, and a failed debt does not
                 ' stop printing.
@@ -534,5 +529,269 @@ Partial Public Class FrmQTelaDeVenda2021_FR
         End If
 
     End Sub
+
+#Region "A VENDA NO CESTO"
+
+    ''' <summary>
+    ''' Footers of the test mode, the date, the title, the series of the document type, the
+    ''' currency and the company's activity.
+    ''' </summary>
+    Private Sub PREPARAR_AMBIENTE_AO_CARREGAR()
+        Dim EmTeste As Boolean = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        For Each Rodape As Control In {Rodape1, Rodape2, Rodape3, Rodape4, Rodape5, Rodape6, Rodape7, ContentorMeusRodape}
+            Rodape.Visible = EmTeste
+        Next
+        rodapeData.Text = Now.Date
+        Me.Text = If(UCase(rodapeCodigoTipoDocumento.Text) = "VD", "EMISSÃO DE VENDA À DINHEIRO", "EMISSÃO DE FACTURA/RECIBO")
+        ' FT keeps its own series; every other type takes the FR series.
+        Dim Tipo As String = If(UCase(rodapeCodigoTipoDocumento.Text) = "FT", "FT", "FR")
+        rodapeCodigoSerie.Text = Lanrobex.Seriedor.BUSCAR_SERIE_LOCAL_DESTE_DOCUMENTO(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, Tipo)
+        comboMoeda.Text = NAVEGANDO.NÓS_MOEDAS.CodigoMoeda
+        rodapeCodigoMoeda.Text = NAVEGANDO.NÓS_MOEDAS.CodigoMoeda
+        rodapeTaxaCambio.Text = NAVEGANDO.NÓS_MOEDAS.TaxaDeCambio
+        comboMoeda.Items.Clear()
+        For Each CodigoMoeda As String In xx1.LISTAR_TODOS_CODIGOS()
+            comboMoeda.Items.Add(CodigoMoeda)
+        Next
+        rodapeCAE.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_EMPRESA2.Codigo_CAE
+    End Sub
+
+    Private Sub LISTAR_PRODUTOS_NO_BOMBO_BOX()
+        comboProduto.Items.Clear()
+        For Each Nome As String In pp.LISTAR_TODOS_NOMES_DOS_PRODUTOS(False)
+            comboProduto.Items.Add(Nome)
+            comboProduto.AutoCompleteCustomSource.Add(Nome)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' With no open sale a new one is opened for the client in the footer (the invoice "Novo",
+    ''' "Vazio" or empty); an open sale is loaded.
+    ''' </summary>
+    Private Sub INICIALIZAR_VENDA()
+        Dim Aberta As String = UCase(rodapeCodigoDaVendaAberta.Text)
+        Dim Factura As String = UCase(rodapeCodigoFactura.Text)
+        If rodapeCodigoCliente.Text = "" Then rodapeCodigoCliente.Text = "0"
+        BUSCAR_E_TETALHAR_CLIENTE(rodapeCodigoCliente.Text)
+        rodapeDataUltmoDocumento.Text = Now.Date
+        If (Aberta = "VAZIO" Or Aberta = "") And (Factura = "NOVO" Or Factura = "VAZIO" Or Factura = "") Then
+            rodapeCodigoFactura.Text = vvvvv.ADICIONAR_VENDA_INICIALIZADA(rodapeCodigoCaixa.Text, NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual,
+                        NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS.Ano_Economico_Actual, rodapeCodigoCliente.Text, rodapeApelido.Text, Now, rodapeCodigoTipoDocumento.Text,
+                        rodapeNIFCli.Text, rodapeTelefoneCliente.Text, "P", NAVEGANDO.NÓS_SOMOS.EnderecoXML, rodapeEnderecoDeDescargaXML.Text,
+                        EU2.USER_NAME, EU2.USER_NAME, EU2.NOME_COMPLETO, rodapeCAE.Text, "Aqui", rodapeCodigoPreVenda.Text, rodapeCodigoPreVendaAGT.Text)
+        ElseIf Not (Aberta = "VAZIO" Or Aberta = "") Then
+            rodapeCodigoFactura.Text = rodapeCodigoDaVendaAberta.Text
+        End If
+        ' FT is confirmed without payment and carries the due period.
+        Dim EhFT As Boolean = UCase(rodapeCodigoTipoDocumento.Text) = "FT"
+        ComboFormaDePagamento.Enabled = Not EhFT
+        textoValorCaixa.Enabled = Not EhFT
+        rodapePrazo.Text = If(EhFT, NAVEGANDO.NÓS_GOSTAMOS.DE_EXPOSICAO.Tempo_de_Vencimendo_da_factura, "0")
+        CARREGAR_TODOS_DETALHES_DA_VENDA(rodapeCodigoFactura.Text)
+    End Sub
+
+    ''' <summary>
+    ''' The sale's lines in the basket and its totals in the footers and the legends, in the sale's
+    ''' currency.
+    ''' </summary>
+    Private Sub CARREGAR_TODOS_DETALHES_DA_VENDA(ByVal Codigo_Venda50 As String)
+        Dim Moeda As String = rodapeCodigoMoeda.Text
+        Dim Cambio As Double = If(IsNumeric(rodapeTaxaCambio.Text) AndAlso CDbl(rodapeTaxaCambio.Text) <> 0, CDbl(rodapeTaxaCambio.Text), 1)
+        Dim Totais As New Lanrobex.VendaDetalheResumoGeral2(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, Codigo_Venda50, Moeda, Cambio)
+        rodapeTotalGeralCMV.Text = Totais.TotalCurstoDasExistencias
+        rodapeTotalGeralSemDesconto.Text = Totais.TotalSemDescontos
+        rodapeTotalGeralDescontoComercial.Text = Totais.TotalDescontoComercial
+        rodapeTotalGeralDescontoFinanceiro.Text = Totais.TotalDescontoFinanceiro
+        rodapeTotalGeralIva.Text = Totais.TotalDoIva
+        rodapeTotalGeralComImposto.Text = Totais.TotalComDescontoComercialComIva
+        rodapeTotalGeralComDescontoFinanceiro.Text = Totais.TotalComDescontoFinanceiro
+        rodapeTotalGeralTributavel.Text = Totais.TotalTributavel
+        rodapeTotalGeralDebitoOuCredito.Text = Totais.ValorDebitoOuCredito
+        rodapeValorAdiantado.Text = Totais.ValorAdiantado
+        rodapeTotalGeralaPagar.Text = Totais.TotalFinalaPagarAOA
+        rodapeTotalGeralaPagarUSD.Text = Totais.TotalFinalaPagarUSD
+        rodapeAcordosXML.Text = If(IsDBNull(Totais.AcordosXML) OrElse CStr(Totais.AcordosXML) = "", "Vazio", CStr(Totais.AcordosXML))
+        rodapeTotalDeItens.Text = Totais.Lista_de_Itens.Count
+
+        Dim NoFormato = Function(Valor As Double) Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(Valor, True, Moeda, 4)
+        legendaPrecoTotal.Text = NoFormato(Totais.TotalSemDescontos / Cambio)
+        legendaDesconto.Text = NoFormato(Totais.TotalDescontoComercial / Cambio)
+        legendaIVA.Text = NoFormato(Totais.TotalDoIva / Cambio)
+        legendaDescontoGlobal.Text = NoFormato(Totais.TotalDescontoFinanceiro / Cambio)
+        legendaAdiantamento.Text = NoFormato(Totais.ValorAdiantado / Cambio)
+        legendaPrecoFinal2.Text = NoFormato(Totais.TotalFinalaPagarUSD)
+
+        ' Columns: 1 name, 3 quantity, 5 line code, 8 product code.
+        tabelaProdutos.Rows.Clear()
+        For Each Item As Lanrobex.VendaDetalheResumo00 In Totais.Lista_de_Itens
+            tabelaProdutos.Rows.Add(tabelaProdutos.Rows.Count + 1, Item.Nome_Prod, Item.Preco_Unitario_Com_imposto.ToString("#,##0.00"), Item.Qtd,
+                                    Item.Total_com_imposto.ToString("#,##0.00"), Item.Codigo_Item, Nothing, "Lotes", Item.CodigoProduto)
+        Next
+        tabelaProdutos.ClearSelection()
+    End Sub
+
+    ''' <summary>
+    ''' Loads a product found by its code (1), bar code (2) or manual code (3) into the footers,
+    ''' with its stock; a stock at or under the minimum blinks the alert.
+    ''' </summary>
+    Private Sub DETALHAR_UM_PRODUTO(ByVal Codigo_do_Produto_Informado50 As String, ByVal Tipo_1Codigo_2Barcode_3ManualCode50 As Integer)
+        Dim Limite As Boolean = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_usar_limite_maximo
+        Dim Produto As Lanrobex.Produto
+        If Tipo_1Codigo_2Barcode_3ManualCode50 = 2 Then
+            Produto = pp.BUSCAR_UM_PRODUTO_POR_CODIGO_DE_BARRAS(Codigo_do_Produto_Informado50, Limite)
+        ElseIf Tipo_1Codigo_2Barcode_3ManualCode50 = 3 Then
+            Produto = pp.BUSCAR_UM_PRODUTO_POR_CODIGO_MANUAL(Codigo_do_Produto_Informado50, Limite)
+        Else
+            Produto = pp.BUSCAR_UM_PRODUTO_POR_CODIGO_PRODUTO(Codigo_do_Produto_Informado50, Limite)
+        End If
+        If String.IsNullOrEmpty(Produto.CodigoProduto) Then
+            rodapeCodigoProduto.Text = "Vazio"
+            textoDescricaoProduto.Text = "PRODUTO NÃO ENCONTRADO!"
+            Exit Sub
+        End If
+        textoDescricaoProduto.Text = Produto.Designacao
+        rodapeCodigoProduto.Text = Produto.CodigoProduto
+        rodapePrecoSemDescontoSemImposto.Text = Produto.Preco_de_Venda_sem_Desconto_Sem_Imposto
+        rodapeDescontodeUmProduto.Text = Produto.Desconto_Comercial_de_Promocao
+        rodapeTaxaDesconto.Text = Produto.TaxaDesconto_de_Promocao
+        rodapePrecoComDescontoSemIVA.Text = Produto.Preco_de_Venda_com_Desconto_Sem_Imposto
+        rodapeTaxaDoIVA.Text = Produto.Taxa_do_IVA
+        rodapeIVA.Text = Produto.Imposto_de_Consumo
+        rodapePrecoComDescontoComIVA.Text = Produto.Preco_de_Venda_Com_Desconto_Com_Imposto
+        textoPrecoUnitarioVisulizacao.Text = Produto.Preco_de_Venda_Com_Desconto_Com_Imposto.ToString("#,##0.00")
+        rodapeValeIva.Text = Produto.Vale_IVA
+        rodapeCodigoMotivo.Text = Produto.CodigoMotivo
+        rodapeMotivo.Text = Produto.Nome_motivo
+        rodapeUnidade.Text = Produto.Nome_Unidade
+        rodapeTempodeGarantia.Text = Produto.TempoDeGarantia
+        rodapeCodigoImposto.Text = Produto.CodigoDoImpostoAGT
+        rodapeNomeImposto.Text = Produto.NomeDoImposto
+        rodapeCodigoCategoriaImposto.Text = Produto.CodigoCategoriaImposto
+
+        Dim Stock As Integer = New Lanrobex.LoteEstoque(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_QUANTIDADE_EXISTENTE_NO_ESTOQUE_DESTE_PRODUTO_AGORA(Produto.CodigoProduto)
+        rodapeEstoque.Text = Stock
+        rodapeEstoqueMinimo.Text = Produto.StockMinimo
+        rodapeEstoqueDisponivel.Text = Stock
+        textoStockExistente.Text = Stock & " " & Produto.Nome_Unidade
+        Timer1.Enabled = Stock <= Produto.StockMinimo
+        indicadorMinimo.Visible = Stock <= Produto.StockMinimo
+    End Sub
+
+    ''' <summary>
+    ''' Takes the quantity of the product out of stock and puts it in the basket at its price (the
+    ''' callers check the stock): a new line, or more on the product's line.
+    ''' </summary>
+    Private Sub ADICIONAR_PRODUTO_NoO_BANCO(ByVal Codigo_Produto50 As String, ByVal Nome_do_produto50 As String, ByVal Quantidade50 As Integer)
+        ' The footers read below must hold this product: a change of quantity comes here with
+        ' another one loaded.
+        DETALHAR_UM_PRODUTO(Codigo_Produto50, 1)
+        Dim Venda As String = rodapeCodigoFactura.Text
+        Dim Motivo As String = "Na emissão de uma venda (REF. " & Venda & ")"
+        Dim Lotes As List(Of Lanrobex.ItemDetalhe) = est.REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto50, Quantidade50, EU2.USER_NAME, Motivo, False, cONTROLARsTOQUE)
+        Dim CMV As Double = New Lanrobex.LoteamentoCALC(Lotes).CMV
+        If dv.JA_EXISTE_ESTE_PRODUTO_NO_SEXTO(Venda, Codigo_Produto50) Then
+            dv.INCREMENTAR_QUANTIDADE(dv.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA(Venda, Codigo_Produto50), Venda, Codigo_Produto50, Quantidade50, CMV, Lotes)
+        Else
+            Dim Preco As Double = rodapePrecoSemDescontoSemImposto.Text
+            Dim Taxa As Double = If(CBool(rodapeValeIva.Text), CDbl(rodapeTaxaDoIVA.Text), 0)
+            Dim Desconto As Double = rodapeDescontodeUmProduto.Text
+            dv.ADICIONAR1(Venda, Codigo_Produto50, Nome_do_produto50, Preco, Quantidade50, CMV, (Preco - Desconto) * Taxa / 100, Taxa, Now.Date, Desconto,
+                          rodapeUnidade.Text, rodapeMotivo.Text, rodapeCodigoMotivo.Text, rodapeTempodeGarantia.Text, rodapeCodigoImposto.Text,
+                          rodapeNomeImposto.Text, rodapeCodigoCategoriaImposto.Text, Lotes, rodapeTaxaDesconto.Text)
+        End If
+        CARREGAR_TODOS_DETALHES_DA_VENDA(Venda)
+    End Sub
+
+    ' The reader's code ends with Enter: the product of that bar code goes in the basket, one unit.
+    Private Sub ADICIONAR_PRODUTO_COM_O_LEITOR_DE_BARRAS1()
+        DETALHAR_UM_PRODUTO(TextBox8.Text, 2)
+        If rodapeCodigoProduto.Text <> "Vazio" AndAlso CDbl(rodapeEstoqueDisponivel.Text) >= 1 Then
+            ADICIONAR_PRODUTO_NoO_BANCO(rodapeCodigoProduto.Text, textoDescricaoProduto.Text, 1)
+        ElseIf rodapeCodigoProduto.Text <> "Vazio" Then
+            MessageBox.Show("Não existe stock para a quantidade solicitada!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+        TextBox8.Text = ""
+        SELECCIONAR_FORMA()
+    End Sub
+
+    Private Sub LISTAR_FORMA_DE_PAGAMENTO()
+        ComboFormaDePagamento.Items.Clear()
+        TabelaPagamentos2.Rows.Clear()
+        For Each Forma As Lanrobex.FormasDePagamentoBD In fm.LISTAR_TODAS_FORMAS(True)
+            ComboFormaDePagamento.Items.Add(Forma.Designacao)
+            ' "MF" is offered in the combo but gets no row in the table of several forms.
+            If Forma.CodigoAGT <> "MF" Then TabelaPagamentos2.Rows.Add(Forma.CodigoAGT, Forma.Designacao, "", Forma.ContaRelacionada)
+        Next
+        ComboFormaDePagamento.Items.Add("Múltiplas Formas")
+        PanelMultiplosPagamentos.Height = 16 + 24 * TabelaPagamentos2.Rows.Count + 5
+    End Sub
+
+    ''' <summary>
+    ''' The confirmation stays off until the discount is not negative, what was handed over covers
+    ''' what is to pay (an FT is paid later) and the basket holds a product.
+    ''' </summary>
+    Private Sub VALIDAR_VENDA()
+        Dim Entregue As Double = If(IsNumeric(rodapeValorEntregue.Text), CDbl(rodapeValorEntregue.Text), 0)
+        Dim APagar As Double = If(IsNumeric(rodapeTotalGeralaPagar.Text), CDbl(rodapeTotalGeralaPagar.Text), 0)
+        Dim Desconto As Double = If(IsNumeric(rodapeTotalGeralDescontoFinanceiro.Text), CDbl(rodapeTotalGeralDescontoFinanceiro.Text), 0)
+        Dim Mensagem As String = "Correcto!"
+        If Desconto < 0 Then
+            Mensagem = "O valor do desconto informado é negativo!"
+        ElseIf Entregue < APagar And UCase(rodapeCodigoTipoDocumento.Text) <> "FT" Then
+            Mensagem = "O valor entregue é inferior ao Valor líquido!"
+        ElseIf tabelaProdutos.Rows.Count = 0 Then
+            Mensagem = "Não existe produtos no cexto!"
+        End If
+        legendaValidaPagamento.Text = Mensagem
+        legendaValidaPagamento.ForeColor = If(Mensagem = "Correcto!", Color.Green, Color.Red)
+        legendaValidaPagamento.Visible = True
+        botaoConfirmarSo.Enabled = Mensagem = "Correcto!"
+    End Sub
+
+    ''' <summary>The sale as its footers hold it, for the AGT register and the confirmation.</summary>
+    Private Function VENDA_DO_RODAPE() As Lanrobex.FinalizacaoDeVenda
+        Dim Numero = Function(Texto As String) If(IsNumeric(Texto), CDbl(Texto), 0)
+        Dim Entrega As Boolean = selectorEntregaAoDomicilio.Checked
+        Return New Lanrobex.FinalizacaoDeVenda With {
+            .CodigoVenda = rodapeCodigoFactura.Text, .CodigoCliente = rodapeCodigoCliente.Text, .NomeCliente = rodapeApelido.Text,
+            .NIF = rodapeNIFCli.Text, .TelefoneCliente = rodapeTelefoneCliente.Text, .CodigoTipoDoc = rodapeCodigoTipoDocumento.Text,
+            .CaeAGT = rodapeCAE.Text, .Serie = rodapeCodigoSerie.Text, .Username = EU2.USER_NAME, .DataVenda = Now.Date, .DataHoraVenda = Now,
+            .DataDataEntrega = textoDataEnvioDaMercadoria.Value.Date, .EnderecoCargaXML = NAVEGANDO.NÓS_SOMOS.EnderecoXML,
+            .EnderecoDescargaXML = If(Entrega, rodapeEnderecoDeDescargaXML.Text, NAVEGANDO.NÓS_SOMOS.EnderecoXML),
+            .LocalDeEntregaDosProdutosJalnevan80 = If(Entrega, "Ali", "Aqui"), .MoradaDoClienteXML80 = rodapeMoradaDoClienteXML.Text,
+            .FormasDePagamentoJalnevan = If(UCase(rodapeCodigoTipoDocumento.Text) = "FT", "Vazio", rodapeFormasDePagamento.Text),
+            .FormasDePagamentoAgtXML = rodapeFormasDePagamento.Text, .MoedaXML = rodapeMoedaXML.Text, .AcordosXML = rodapeAcordosXML.Text,
+            .OrderReferencesXML50 = "Vazio", .ReferencesXML50 = "Vazio", .Dalbenia_NsabiYeto50 = VARIAVEIS_DE_CONEXAO.dalbenia.NsabiYamePrivada,
+            .TotalBrutoSemDescontoComercial = Numero(rodapeTotalGeralSemDesconto.Text), .TotalDescontoComercial = Numero(rodapeTotalGeralDescontoComercial.Text),
+            .TotalBrutoComDescontoComercial = Numero(rodapeTotalGeralDebitoOuCredito.Text),
+            .TotalDescontoFinanceiro = Numero(rodapeTotalGeralDescontoFinanceiro.Text), .TotalIVA = Numero(rodapeTotalGeralIva.Text),
+            .TotalBrutoComIVA = Numero(rodapeTotalGeralComImposto.Text), .TotalAdiantamentos = Numero(rodapeValorAdiantado.Text),
+            .TotalPorPagar = Numero(rodapeTotalGeralaPagar.Text), .Valortributavel = Numero(rodapeTotalGeralTributavel.Text),
+            .Credito = Numero(rodapeTotalGeralDebitoOuCredito.Text), .ValorCaixa = Numero(rodapeValorCaixa.Text), .ValorBanco = Numero(rodapeValorBanco.Text),
+            .ValorCliente = Numero(rodapeValorPrazo.Text), .ValorEntregue = Numero(rodapeValorEntregue.Text), .CMV = Numero(rodapeTotalGeralCMV.Text),
+            .PrazoEmDias = Numero(rodapePrazo.Text), .NumeroPrestacoes = Numero(rodapeNumeroPrestacoes.Text), .CodigocaixaGeral = rodapeCodigoCaixa.Text,
+            .CodigocaixaIndividual = NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, .cODIGOmOEDA50 = rodapeCodigoMoeda.Text, .tAXACAMBIO50 = rodapeTaxaCambio.Text}
+    End Function
+
+    ''' <summary>
+    ''' Registers the sale with AGT (numbered and signed) with the totals, payment forms, currency,
+    ''' references and addresses given; the rest comes from the footers.
+    ''' </summary>
+    Private Function REGISTAR_DOCUMENTO_NA_AGT1(ByVal Codigo_da_Venda50 As String, ByVal Codigo_Cli80 As String,
+                                                ByVal TotalSemDesconto50 As Double, ByVal TotalDesconto50 As Double,
+                                                ByVal TotalImposto80 As Double, ByVal Valor_Debito80 As Double, ByVal Valor_Credito80 As Double,
+                                                ByVal Data_Envio50 As Date, Formas_de_Pagamento_SML_SIGENATICA50 As String, ByVal MoedaXML50 As Object, ByVal Order_referenceXML50 As Object, ByVal ReferencesXML50 As Object,
+                                                ByVal EnderecoDeCarga80 As Object, ByVal EnderecoDeDescargaCliente80 As Object) As Lanrobex.PreAssinatura
+        Dim Venda As Lanrobex.FinalizacaoDeVenda = VENDA_DO_RODAPE()
+        Venda.CodigoVenda = Codigo_da_Venda50 : Venda.CodigoCliente = Codigo_Cli80
+        Venda.TotalBrutoSemDescontoComercial = TotalSemDesconto50 : Venda.TotalDescontoComercial = TotalDesconto50 : Venda.TotalIVA = TotalImposto80
+        Venda.Debito = Valor_Debito80 : Venda.Credito = Valor_Credito80 : Venda.DataDataEntrega = Data_Envio50
+        Venda.FormasDePagamentoAgtXML = Formas_de_Pagamento_SML_SIGENATICA50 : Venda.MoedaXML = MoedaXML50
+        Venda.OrderReferencesXML50 = Order_referenceXML50 : Venda.ReferencesXML50 = ReferencesXML50
+        Venda.EnderecoCargaXML = EnderecoDeCarga80 : Venda.EnderecoDescargaXML = EnderecoDeDescargaCliente80
+        Return gggg.ADICIONAR_VENDA24(Venda)
+    End Function
+
+#End Region
 
 End Class

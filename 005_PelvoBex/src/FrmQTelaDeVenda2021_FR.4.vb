@@ -184,25 +184,25 @@ Partial Public Class FrmQTelaDeVenda2021_FR
         VALIDAR_VENDA()
     End Sub
 
-    Private Sub TabelaPagamentos2_CellValidated(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub TabelaPagamentos2_CellValidated(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TabelaPagamentos2.CellValidated
 
         calcular_total_ENTREGU_MULTIPLAMENTE()
 
     End Sub
 
-    Private Sub TabelaPagamentos2_CellValidating(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
+    Private Sub TabelaPagamentos2_CellValidating(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles TabelaPagamentos2.CellValidating
 
         calcular_total_ENTREGU_MULTIPLAMENTE()
 
 
     End Sub
 
-    Private Sub TabelaPagamentos2_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub TabelaPagamentos2_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TabelaPagamentos2.CellValueChanged
 
         calcular_total_ENTREGU_MULTIPLAMENTE()
     End Sub
 
-    Private Sub TabelaPagamentos2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TabelaPagamentos2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabelaPagamentos2.MouseLeave
 
 
         calcular_total_ENTREGU_MULTIPLAMENTE()
@@ -230,7 +230,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
         rodapeMoedaXML.Text = ModademoedaNO_xml
 
     End Sub
-    Private Sub comboMoeda_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub comboMoeda_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboMoeda.SelectedIndexChanged
 
 
         ' DEFINIR_MOEDA must run first, because the recomputation below reads the new exchange
@@ -242,7 +242,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
 
     End Sub
 
-    Private Sub TextBox8_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TextBox8_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox8.KeyPress
 
         ' Enter adds the scanned product; validation runs on every key press.
         If e.KeyChar = Chr(13) Then
@@ -252,7 +252,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
         VALIDAR_VENDA()
     End Sub
 
-    Private Sub comboProduto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub comboProduto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboProduto.SelectedIndexChanged
 
         Dim COM As New Produto(dalbenia.String_de_Conexao) : Dim COD As String
 
@@ -264,7 +264,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
 
 
     End Sub
-    Private Sub botaoAddProduto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub botaoAddProduto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoAddProduto.Click
 
 
         Dim escolheu_user_algum_produto As Boolean
@@ -297,7 +297,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
     End Sub
 
 
-    Private Sub textoPesquisaPorCodigo_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub textoPesquisaPorCodigo_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles textoPesquisaPorCodigo.KeyPress
 
         ' The lookup runs only on Enter (Chr(13)), not on every key.
         If e.KeyChar = Chr(13) Then
@@ -377,7 +377,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
         End If
 
     End Sub
-    Private Sub botaoConfirmarSo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub botaoConfirmarSo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoConfirmarSo.Click
 
 
         ' A last-document date later than now blocks confirmation and opens
@@ -736,7 +736,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
 
     End Sub
 
-    Private Sub rodapeApelido2_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rodapeApelido2_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rodapeApelido2.DoubleClick
 
         BUSCAR_CLIENTE()
 
@@ -791,7 +791,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
     End Function
     'QUANDO CLICAMOS NO BOTAO ANULAR PARA CANCELAR A EMISSAO
 
-    Private Sub botaoAnular_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub botaoAnular_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoAnular.Click
 
         ANULAR_EMISSAO_DO_DOCUMENTO()
 
