@@ -70,7 +70,7 @@ Public Class FDetalheDeKilapisRecebido222
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
 
-        Dim RESUMO_DE_DETALHES As New FrDetalheDeUmKilapiRecebido222
+        Dim RESUMO_DE_DETALHES As New FrDetalheDeUmKilapiRecebido
         RESUMO_DE_DETALHES.rodapeCodigoKilapi.Text = rodapeCodigoKilapi.Text
         RESUMO_DE_DETALHES.ShowDialog()
 

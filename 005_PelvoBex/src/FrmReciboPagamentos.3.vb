@@ -718,7 +718,7 @@ Partial Public Class FrmReciboPagamentos
                 ' less prints nothing but still closes the form.
                 While Vezes_impressas < VezesASerImpressas
                     Vezes_impressas = Vezes_impressas + 1
-                    Dim RC2 As New FrmRCView
+                    Dim RC2 As New FrtReciboBig
                     RC2.rodapeCodigoRecibo.Text = rodapeCodigoRecibo.Text
 
                     ' The via is always "1", and only the copy number changes.
