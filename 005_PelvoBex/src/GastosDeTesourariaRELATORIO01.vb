@@ -123,7 +123,7 @@ Public Class GastosDeTesourariaRELATORIO01
         ' here shifts every GetXxx index in the loop.
         WHERE_PARTE_1 = "CodigoCaixa, DataRegistoDiario, Username, Turno,"
         WHERE_PARTE_2 = " cdate(DataFechamento), HoraAbertura, Horafechamento, SaldoInicialNaCaixa, SaldoInicialNoBanco,"
-        WHERE_PARTE_3 = "EstaAberto, UsernameFechamento,"
+        WHERE_PARTE_3 = "EstaAberto, UsuarioFechamentoMesmo,"
         WHERE_PARTE_4 = " SaldoDoDiaNaCaixa, SaldoDoDiaNoBanco, EhCaxaCentral"
 
         Dim Parte_do_WHERE As String

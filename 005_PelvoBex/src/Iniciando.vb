@@ -14,5 +14,7 @@ Module Iniciando
         NÓS_A_NOSA_CAIXA = New Caixa(St).BUSCAR_CAIXA_POR_DATA(Now.Date)
         NÓS_A_MINHA_CAIXA = New CaixaIndividual(St).BUSCAR_ULTIMA_DE_HOJE_CAIXA_POR_USERNAME_E_DATA1(Username50, Now.Date)
         NÓS_NOTIFICACOES = NotificacaoFacturacao.BUSCAR_TODAS_NOTIFICACOES(St)
+        ' The time clock's screens that the menus open read its own module on the same server.
+        LivroDePontosJalnevanEP.dalbenia.INICIAR1222222(dalbenia.Servidor)
     End Sub
 End Module

@@ -3234,7 +3234,7 @@ INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('RH_MinutoSaida', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('User_DaysToBackUp', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('User_DaysToUpdatePassword', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDAS_AlertaDeVencimento', 0);
-INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NiveisDeCategorias', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NiveisDeCategorias', 1);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaEncomenda', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaFactura', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaNcNd', 0);
@@ -3245,7 +3245,7 @@ INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_QtdProdNoMenu', 
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_QtdVendaNoMenu', 0);
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('AGT_NifConsumidorFinalFactura', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('AGT_NifConsumidorFinalSaft', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('BK_LocalSecundarioDeCopias', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('BK_LocalSecundarioDeCopias', 'Vazio', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('BiosID', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('CpuID', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Geral_AR', '', '');
@@ -3328,7 +3328,7 @@ INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoPPPS', ''
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoRC', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoRE', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('Tema', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TemaModeloDoPainelDeControlo', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TemaModeloDoPainelDeControlo', 'Painel 1', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('UUID', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_FacturaOrientacao', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('VENDA_LadoDoPaineldaTela', '', '');
@@ -3428,3 +3428,11 @@ INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('FezLoginAngogestao', 0
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('UsamosSistemaDeTurnos', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('EstamosEmContingencia', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('EstamosEmManutencao', 0);
+-- The install's switches by the groups FrmMenuReset puts back (ProcuradorDePreferencias.ZERRAR_PREFERENCIAS_*):
+-- 'Inicializacao' those Instalacao0.ESVAZIAR_VARIAVEIS sets off and the date of the last document
+-- (ClasseGeralAGT), 'AutoActivas' the one it sets on.
+UPDATE tbConfVariveisBoleanas SET Grupo = 'Inicializacao' WHERE Nome IN ('JALNEVAN_WeAreTesting', 'BackUpRemotoEhManual', 'BackUpRemoto', 'EnderecoMacFoiRegistado', 'FezLoginAngogestao', 'UsamosSistemaDeTurnos', 'EstamosEmContingencia', 'AderiuNaFE', 'GERAL_EmpresaJaFoiConfigurada', 'WeAreSafting', 'EstamosEmManutencao', 'VENDA_PrevisualizarFactura');
+UPDATE tbConfVariveisBoleanas SET Grupo = 'AutoActivas' WHERE Nome = 'AindaNaoterminamoDeInstalar';
+INSERT INTO tbConfVariveisDatas (Grupo, Nome, Valor) VALUES ('Inicializacao', 'LastdateDoEmitedNata', strftime('%Y-%m-%d %H:%M:%S', 'now'));
+-- The installer's default country (Instalacao0.ESVAZIAR_VARIAVEIS: NomePaisPadrao "Angola", EMPRESA_CodigoDoPais "AO").
+INSERT INTO Tb00Paises (CodigoPais, Designacao, Activo) VALUES ('AO', 'Angola', 1);

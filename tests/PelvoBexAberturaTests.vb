@@ -1,0 +1,89 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports PelvoBex
+Imports Xunit
+
+' The screens that PelvoBex's area menus open, on a copy of the jalnevan database the build makes:
+' the first-run rows their jobs rest on.
+Public Class PelvoBexAberturaTests
+
+    Private Shared Function Copia() As String
+        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb"), Caminho)
+        Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
+    End Function
+
+    ''' <summary>Runs the job; closes each modal window it opens; returns their types' names.</summary>
+    Private Shared Function Abertas(ByVal Trabalho As Action) As List(Of String)
+        Dim Nomes As New List(Of String)
+        Using Relogio As New Timer With {.Interval = 200}
+            AddHandler Relogio.Tick, Sub()
+                                         For Each Janela As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                             If Janela.Modal Then Nomes.Add(Janela.GetType().Name) : Janela.Close()
+                                         Next
+                                     End Sub
+            Relogio.Start()
+            Trabalho()
+        End Using
+        Return Nomes
+    End Function
+
+    ' The settings tile and the menus' control-panel items open the panel model the install leaves;
+    ' the product-category items open the categories of the depth the sales settings start at.
+    <Fact>
+    Public Sub OPainelEAsCategoriasAbremNosModelosDaInstalacao()
+        Dim Antes = NAVEGANDO.NÓS_GOSTAMOS, Ligacao = VARIAVEIS_DE_CONEXAO.dalbenia
+        Try
+            Dim St As String = Copia()
+            VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St}
+            Dim Gostos As Lanrobex.Preferencias = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Lanrobex.Preferencias)), Lanrobex.Preferencias)
+            Gostos.DE_EXPOSICAO = New Lanrobex.ConstantesExpostas(St).BUSCAR_VARIAVEIS_DE_ECRA()
+            Gostos.DE_FACTURAS = New Lanrobex.PreferenciasDeFacturas(St).BUSCAR_TODAS()
+            Gostos.DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
+            NAVEGANDO.NÓS_GOSTAMOS = Gostos
+            Assert.Equal({"FrmPainelDeControloM1"}, Abertas(AddressOf ModuloModulos.ABRIR_PAINEL_DE_CONTROLO))
+            Assert.Equal({"FrmMenuCategoriaSoN1"}, Abertas(AddressOf ModuloModulos.ABRIR_CATEGORIA_DE_PRODUTOS))
+        Finally
+            NAVEGANDO.NÓS_GOSTAMOS = Antes
+            VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
+        End Try
+    End Sub
+
+    ' The daily backup on a new install makes no alternative copy and warns of no missing folder.
+    <Fact>
+    Public Sub ACopiaAlternativaNaoEstaDefinidaNaInstalacao()
+        Dim St As String = Copia()
+        Dim Estado = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+        Dim Feita As Boolean
+        Assert.Empty(Abertas(Sub() Feita = New Lanrobex.CopiasSigenatica(St).EXECTAR_UM_BACK_UP_ALTERNATIVO(False, True, St.Split("'"c)(3), Estado.Local_do_BackUp_Secundario)))
+        Assert.True(Feita)
+    End Sub
+
+    ' FrmMenuReset puts the preferences back as the install has them: its groups hold the install's
+    ' switches and the date of the last document, which the sales update.
+    <Fact>
+    Public Sub OResetRepoeAsPreferenciasDaInstalacao()
+        Dim St As String = Copia()
+        Dim Procurador As New Lanrobex.ProcuradorDePreferencias(St)
+        Procurador.ACTUALIZAR_PREFERENCIA_booleana("GERAL_EmpresaJaFoiConfigurada", True)
+        Procurador.ACTUALIZAR_PREFERENCIA_booleana("AindaNaoterminamoDeInstalar", False)
+        Assert.True(Lanrobex.ClasseGeralAGT.ACTUALIZAR_DATA_DO_ULTIMO_DOCUMENTO(St, New Date(2020, 5, 4)))
+        Assert.Equal(New Date(2020, 5, 4), Lanrobex.ClasseGeralAGT.BUSCAR_DATA_DO_ULTIMO_DOCUMENTO(St).Date)
+
+        Assert.True(Procurador.ZERRAR_PREFERENCIAS_BOOLEANAS())
+        Assert.True(Procurador.ZERRAR_PREFERENCIAS_BOOLEANAS_ACTIVAS1())
+        Assert.True(Procurador.ZERRAR_PREFERENCIAS_DATAS())
+        Assert.False(Procurador.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("GERAL_EmpresaJaFoiConfigurada"))
+        Assert.True(Procurador.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AindaNaoterminamoDeInstalar"))
+        Assert.Equal(Now.Date, Lanrobex.ClasseGeralAGT.BUSCAR_DATA_DO_ULTIMO_DOCUMENTO(St).Date)
+    End Sub
+
+    ' The company's first-run screen finds the install's default country among the countries.
+    <Fact>
+    Public Sub OPaisPadraoDaInstalacaoEstaNaListaDePaises()
+        Dim St As String = Copia()
+        Dim Padrao As String = New Lanrobex.ProcuradorDePreferencias(St).BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("NomePaisPadrao")
+        Assert.Equal({Padrao}, Torvalor.UniversalForms.Pais.LISTAR_TODOS_NOMES(St, True))
+    End Sub
+
+End Class
