@@ -58,7 +58,7 @@ Public Class FgCopiaDeSeguranca
                 Local = "Externo"
             End If
             Restaurar = "Restaurar a partir daqui"
-            tabela2.Rows.Add(iii, ID, Descricao, DataRegisto, Hora, Local, Restaurar)
+            tabela2.Rows.Add(iii, ID, Descricao, DataRegisto, Hora, Local)
 
         Next
         ' No row starts selected, so the restore path is set only by a click in CellClick.
