@@ -11,9 +11,9 @@ Public Class VendaOutrasTests
     ''' the company, the document series "2026A" of type VD and FR, the unit UNI01 and the groups of preferences the
     ''' sale screens read, as the start and the till leave them; puts back what it set.
     ''' </summary>
-    Private Shared Sub NaSessao(ByVal Trabalho As Action(Of String))
+    Friend Shared Sub NaSessao(ByVal Trabalho As Action(Of String))
         Dim Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-        Dim Caixa = NAVEGANDO.NÓS_A_NOSA_CAIXA, MinhaCaixa = NAVEGANDO.NÓS_A_MINHA_CAIXA, Somos = NAVEGANDO.NÓS_SOMOS
+        Dim Caixa = NAVEGANDO.NÓS_A_NOSA_CAIXA, MinhaCaixa = NAVEGANDO.NÓS_A_MINHA_CAIXA, Somos = NAVEGANDO.NÓS_SOMOS, Moedas = NAVEGANDO.NÓS_MOEDAS
         ' The program's constants hold dates as "31-12-2026".
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
         Try
@@ -28,6 +28,7 @@ Public Class VendaOutrasTests
             NAVEGANDO.NÓS_A_NOSA_CAIXA = New Lanrobex.Caixa(St) With {.Codigo_Caixa = "CX1"}
             NAVEGANDO.NÓS_A_MINHA_CAIXA = New Lanrobex.CaixaIndividual(St) With {.CodigoCaixaIndividual = "CXI1"}
             NAVEGANDO.NÓS_SOMOS = New Lanrobex.Parametros(St) With {.EnderecoXML = "Vazio"}
+            NAVEGANDO.NÓS_MOEDAS = New Lanrobex.Moeda(St) With {.CodigoMoeda = "AOA", .TaxaDeCambio = 1}
             ' The key the documents are signed with, which the start reads from MenataSystem.
             Dim Menata As String = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MenataSystem.accdb") & "'"
             VARIAVEIS_DE_CONEXAO.dalbenia.NsabiYamePrivada = CStr(SplitFormsTests.Consultar(Menata, "SELECT Valor FROM VariaveisDeSistema WHERE Nome = 'MyNsabi'")(0))
@@ -37,11 +38,12 @@ Public Class VendaOutrasTests
             NAVEGANDO.NÓS_A_NOSA_CAIXA = Caixa
             NAVEGANDO.NÓS_A_MINHA_CAIXA = MinhaCaixa
             NAVEGANDO.NÓS_SOMOS = Somos
+            NAVEGANDO.NÓS_MOEDAS = Moedas
         End Try
     End Sub
 
     ''' <summary>A laundry-category product in unit UNI01 at the price given, as the product screens add it; returns its code.</summary>
-    Private Shared Function Produto(ByVal St As String, ByVal Nome As String, ByVal Preco As Double) As String
+    Friend Shared Function Produto(ByVal St As String, ByVal Nome As String, ByVal Preco As Double) As String
         Dim Categoria As String = CStr(SplitFormsTests.Consultar(St, "SELECT CodigoMicroCategoriaProduto FROM tb03MicroCategoriaProdutos WHERE Designacao = 'Lavagem'")(0))
         Return New Lanrobex.Produto(St).ADICIONAR1("IVA", Nome, Preco, Categoria, "UNI01", 1, 0, 100, "", 0, "FIFO", Nome, "Preço fixo", "0", True, False, "0", "", "", Preco,
                                                    False, 0, "%", 14, "IVA", "Sem isenção", "IMP01", 0, "IVA 14%", "NOR", Nome, False, False, "Lavagem", "Peça", "pc", Now.AddYears(1))
@@ -80,57 +82,71 @@ Public Class VendaOutrasTests
                  End Sub)
     End Sub
 
-    ' FrmTelaDeVenda2021_SelriZo (a laundry order): the two services of the open order fill the
-    ' basket when the service dialog closes; the confirmation stays off until what is handed over
-    ' covers the total; confirmed, the order is numbered and signed, with the pickup date.
+    ' FrmTelaDeVenda2021_SelriZo (a laundry order), opened as the pre-invoice screen opens it for the
+    ' laundry: a new order for the customer takes two services from the service dialog; the
+    ' confirmation stays off until what is handed over covers the total; confirmed, the order is
+    ' numbered and signed, with the pickup date and what was paid in cash.
     <Fact>
     Public Sub EncomendaDeLavandariaComDoisServicosEhConfirmada()
         NaSessao(Sub(St)
-                     Dim Encomendas As New Lanrobex.Encomenda444(St)
-                     Dim Codigo As String = Encomendas.ADICIONAR_VENDA_INICIALIZADA("CX1", "CXI1", 2026, "0", "Consumidor Final", Now, "FR", "", "", "P", "Vazio", "Vazio", "ana", "ana", "Ana", "47190", "Aqui")
-                     Dim Linha As New Lanrobex.EncomendaDetalhes444(St)
-                     ' The line insert shows a message box of its own, which is closed.
-                     For Each Servico In {("Lavar camisa", 1000.0, 2.0), ("Passar calça", 500.0, 1.0)}
-                         Dim Servico1 = Servico
-                         SplitFormsTests.FecharAvisosDurante(Sub() Linha.ADICIONAR1111(Codigo, Produto(St, Servico1.Item1, Servico1.Item2), Servico1.Item1, Servico1.Item2, Servico1.Item3, 0, 0, Now, "0", "Peça", "Sem isenção", "IVA", "0", "IMP01", "IVA 14%", "IVA", 0, "Branco", "", "", Now))
-                     Next
-                     Dim Levantamento As Date = Now.Date.AddDays(2)
-                     Dim Abrir = Function(Pago As Boolean) As FrmTelaDeVenda2021_SelriZo
-                                     Dim Ecra As New FrmTelaDeVenda2021_SelriZo
-                                     Ecra.rodapeCodigoTipoDocumento.Text = "FR"
-                                     Ecra.rodapeCodigoFactura.Text = Codigo
-                                     Ecra.rodapeCodigoSerie.Text = "2026A"
-                                     Ecra.textoDataLevantamento.Value = Levantamento
-                                     If Pago Then
-                                         ' Paid in cash, as the payment panel leaves the footers.
-                                         Ecra.rodapeTaxaCambio.Text = "1"
-                                         For Each Rodape In {Ecra.rodapeValorEntregue, Ecra.rodapeValorCaixa}
-                                             Rodape.Text = "2500"
-                                         Next
-                                         Ecra.rodapeValorBanco.Text = "0"
-                                         Ecra.rodapeValorPrazo.Text = "0"
-                                         Ecra.rodapeFormasDePagamento.Text = Lanrobex.ModoPgmtoConverter.DE_NUMEROS_PARA_XML_E_TOTAIS("Numerário", "NU", "", 2500).Texto
-                                     End If
-                                     Ecra.Show()
-                                     SplitFormsTests.ClicarEFecharAviso(Ecra.Button1)
-                                     Return Ecra
-                                 End Function
-                     Using Ecra = Abrir(False)
+                     SplitFormsTests.Consultar(St, PelvoBexScreensTests.Clientes & "UPDATE tb100FormasDePgmto SET Conta = 'Caixa', Comentario = '';" &
+                                               "INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, Excluido, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado) VALUES (3, 'NE', 'Nota de encomenda', 'NE', 'Vendas', '', 0, '2026A', 'Vazio', 'Vazio')")
+                     Produto(St, "Lavar camisa", 1000)
+                     Produto(St, "Passar calça", 500)
+                     Dim Codigo As String, Levantamento As Date
+                     Using Ecra As New FrmTelaDeVenda2021_SelriZo
+                         Ecra.rodapeCodigoFactura.Text = "Novo"
+                         Ecra.rodapeCodigoCliente.Text = "CLX1"
+                         Ecra.rodapeCodigoTipoDocumento.Text = "NE"
+                         Ecra.Show()
+                         Codigo = Ecra.rodapeCodigoFactura.Text
+                         Assert.Equal("Ana Kiala", Ecra.rodapeApelido.Text)
+                         Servir(Ecra.Button1, "Lavar camisa", 2)
+                         Servir(Ecra.Button1, "Passar calça", 1)
                          Assert.Equal({"Lavar camisa", "Passar calça"}, Linhas(Ecra.tabelaProdutos).Select(Function(L) CStr(L.Cells(1).Value)))
-                         Assert.Equal(2500.0, CDbl(Ecra.rodapeTotalGeralaPagar.Text), 2)
+                         Dim Total As Double = CDbl(Ecra.rodapeTotalGeralaPagar.Text)
+                         Assert.Equal(2850.0, Total, 2)
+                         Ecra.textoValorCaixa.Text = "2000"
                          Assert.False(Ecra.botaoConfirmarSo.Enabled)
                          Assert.Equal("O valor entregue é inferior ao Valor líquido!", Ecra.legendaValidaPagamento.Text)
-                     End Using
-                     Using Ecra = Abrir(True)
+                         Ecra.textoValorCaixa.Text = "3000"
                          Assert.True(Ecra.botaoConfirmarSo.Enabled, Ecra.legendaValidaPagamento.Text)
+                         Levantamento = Ecra.textoDataLevantamento.Value.Date
                          SplitFormsTests.ClicarEFecharAviso(Ecra.botaoConfirmarSo)
+                         Assert.True(Ecra.IsDisposed)
                      End Using
-                     Dim Confirmada As Object() = SplitFormsTests.Consultar(St, "SELECT Confirmada, CodigoDoDocumentoNoSaft, DataEntregaPrevista, ValorCaixa FROM tb03Encomendas WHERE CodigoVenda = '" & Codigo & "'")
+                     Dim Confirmada As Object() = SplitFormsTests.Consultar(St, "SELECT Confirmada, CodigoDoDocumentoNoSaft, DataEntregaPrevista, ValorCaixa, ValorLiquidoEntregue FROM tb03Encomendas WHERE CodigoVenda = '" & Codigo & "'")
                      Assert.True(CBool(Confirmada(0)))
-                     Assert.StartsWith("FR 2026A/", CStr(Confirmada(1)))
+                     Assert.StartsWith("NE 2026A/", CStr(Confirmada(1)))
                      Assert.Equal(Levantamento, CDate(Confirmada(2)).Date)
-                     Assert.Equal(2500.0, CDbl(Confirmada(3)), 2)
+                     Assert.Equal({2850.0, 3000.0}, {CDbl(Confirmada(3)), CDbl(Confirmada(4))})
                  End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the laundry service dialog with the button and adds the service in the quantity given;
+    ''' the notices it shows are closed.
+    ''' </summary>
+    Private Shared Sub Servir(ByVal Botao As Button, ByVal Servico As String, ByVal Quantidade As Integer)
+        Dim Servidos As New List(Of Form)
+        Using Relogio As New Timer With {.Interval = 200}
+            AddHandler Relogio.Tick, Sub()
+                                         For Each Janela As Form In Application.OpenForms.Cast(Of Form)().Where(Function(F) F.Modal And Not Servidos.Contains(F)).ToList()
+                                             Dim Dialogo = TryCast(Janela, FrmAddServicoEncoLava)
+                                             If Dialogo Is Nothing Then
+                                                 Janela.Close()
+                                             Else
+                                                 Servidos.Add(Dialogo)
+                                                 Dialogo.comboProduto.SelectedItem = Servico
+                                                 Dialogo.TextBox1.Value = Quantidade
+                                                 ' Clicked after this tick, so that the timer closes the notices the click shows.
+                                                 Dialogo.BeginInvoke(New Action(AddressOf Dialogo.botaoAddProduto.PerformClick))
+                                             End If
+                                         Next
+                                     End Sub
+            Relogio.Start()
+            Botao.PerformClick()
+        End Using
     End Sub
 
     ' FrmDetalheDetalhadoServico (from FrmTelaDeVendaPS23): a new service line shows no description;

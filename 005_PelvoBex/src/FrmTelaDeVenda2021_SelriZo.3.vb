@@ -259,11 +259,11 @@ Partial Public Class FrmTelaDeVenda2021_SelriZo
     End Sub
 
 
-    Private Sub textoTempo_ValueChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub textoTempo_ValueChanged(sender As System.Object, e As System.EventArgs) Handles textoTempo.ValueChanged
         Call CALCULAR_TEMPO()
     End Sub
 
-    Private Sub comboUnidadeTempo_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub comboUnidadeTempo_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles comboUnidadeTempo.SelectedIndexChanged
         Call CALCULAR_TEMPO()
     End Sub
 
@@ -331,7 +331,7 @@ Partial Public Class FrmTelaDeVenda2021_SelriZo
         For Each LinhaVenda As Lanrobex.EncomendaDetalhes444 In ff1.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Codigo_Venda50)
             Contador += 1
             tabelaProdutos.Rows.Add(Contador, LinhaVenda.NomeDoProduto, Converter.COLOCAR_NO_FORMATO_CLIENTE(LinhaVenda.PU_Comm_Imposto, False, "AOA", 4), LinhaVenda.Quantidade,
-                                    Converter.COLOCAR_NO_FORMATO_CLIENTE(LinhaVenda.PT_com_IMposto, False, "AOA", 4), LinhaVenda.CodigoItem, "Excluir", "Lotes", LinhaVenda.CodigoProduto)
+                                    Converter.COLOCAR_NO_FORMATO_CLIENTE(LinhaVenda.PT_com_IMposto, False, "AOA", 4), LinhaVenda.CodigoItem, Nothing, "Lotes", LinhaVenda.CodigoProduto)
         Next
         tabelaProdutos.ClearSelection()
         rodapeTotalDeItens.Text = Contador
@@ -414,6 +414,142 @@ Partial Public Class FrmTelaDeVenda2021_SelriZo
         Else
             MessageBox.Show("Falha: Não foi possível concluir a venda!", "JALNEVAN/Controlo de integridade", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The callers set the document type and the customer, and "Novo" (or nothing) for a new order
+    ''' or the code of the open one in rodapeCodigoFactura.
+    ''' </summary>
+    Private Sub FrmTelaDeVenda2021_SelriZo_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        rodapeCodigoCaixa.Text = NAVEGANDO.NÓS_A_NOSA_CAIXA.Codigo_Caixa
+        PREPARAR_AMBIENTE_AO_CARREGAR()
+        INICIALIZAR_VENDA()
+        PREPARAR_PAGAMENTOS()
+        VALIDAR_VENDA()
+    End Sub
+
+    Private Sub ComboFormaDePagamento_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboFormaDePagamento.SelectedIndexChanged
+        SELECCIONAR_FORMA()
+        digitar_valor_da_caixa()
+        VALIDAR_VENDA()
+    End Sub
+
+    Private Sub textoValorCaixa_TextChanged(sender As System.Object, e As System.EventArgs) Handles textoValorCaixa.TextChanged
+        digitar_valor_da_caixa()
+        VALIDAR_VENDA()
+    End Sub
+
+    ' Any change in the table of several payment methods recomputes what was handed over, by kind.
+    Private Sub TabelaPagamentos2_Mudou(sender As Object, e As EventArgs) Handles TabelaPagamentos2.CellValidated, TabelaPagamentos2.CellValidating, TabelaPagamentos2.CellValueChanged, TabelaPagamentos2.MouseLeave
+        Dim Pagamentos As Lanrobex.FormaDePgmtDaFacturaresumo = Lanrobex.ModoPgmtoConverter.DE_GRID_PARA_XML_E_TOTAL(TabelaPagamentos2)
+        rodapeValorEntregue.Text = CStr(Pagamentos.Valor_Total)
+        rodapeValorCaixa.Text = CStr(Pagamentos.Valor_Caixa)
+        rodapeValorBanco.Text = CStr(Pagamentos.Valor_Banco)
+        rodapeValorPrazo.Text = CStr(Pagamentos.Valor_a_prazo)
+        rodapeFormasDePagamento.Text = Pagamentos.Texto
+        CALCULA_TROCO()
+        VALIDAR_VENDA()
+    End Sub
+
+    ' The totals are shown again in the currency chosen, at its rate.
+    Private Sub comboMoeda_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles comboMoeda.SelectedIndexChanged
+        Dim MoedaEscolhida As Lanrobex.Moeda = xx1.BUSCAR_UM_IMPOSTO_POR_CODIGO(comboMoeda.Text)
+        rodapeCodigoMoeda.Text = MoedaEscolhida.CodigoMoeda
+        rodapeTaxaCambio.Text = MoedaEscolhida.TaxaDeCambio
+        CARREGAR_TODOS_DETALHES_DA_VENDA(rodapeCodigoFactura.Text)
+        rodapeMoedaXML.Text = Lanrobex.MoedaAGT.CRIAR_MOEDA_XML(MoedaEscolhida.CodigoMoeda, Converter.DEFINIR_PRECISAO_DECIMAL(rodapeTotalGeralaPagarUSD.Text, 4), MoedaEscolhida.TaxaDeCambio)
+        digitar_valor_da_caixa()
+        VALIDAR_VENDA()
+    End Sub
+
+    ''' <summary>
+    ''' The order's date (its services take it), series (of its document type), currency and the
+    ''' company's activity.
+    ''' </summary>
+    Private Sub PREPARAR_AMBIENTE_AO_CARREGAR()
+        rodapeData.Text = Now.Date
+        rodapeCodigoSerie.Text = Lanrobex.Seriedor.BUSCAR_SERIE_LOCAL_DESTE_DOCUMENTO(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, rodapeCodigoTipoDocumento.Text)
+        ' The combo is filled after its text is set, so no currency change runs before the order exists.
+        comboMoeda.Text = NAVEGANDO.NÓS_MOEDAS.CodigoMoeda
+        rodapeCodigoMoeda.Text = NAVEGANDO.NÓS_MOEDAS.CodigoMoeda
+        rodapeTaxaCambio.Text = NAVEGANDO.NÓS_MOEDAS.TaxaDeCambio
+        rodapeMoedaXML.Text = Lanrobex.MoedaAGT.CRIAR_MOEDA_XML(NAVEGANDO.NÓS_MOEDAS.CodigoMoeda, 0, NAVEGANDO.NÓS_MOEDAS.TaxaDeCambio)
+        comboMoeda.Items.AddRange(xx1.LISTAR_TODOS_CODIGOS().ToArray())
+        rodapeCAE.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_EMPRESA2.Codigo_CAE
+    End Sub
+
+    ''' <summary>
+    ''' A new order is created for the customer in the footer and its code goes to
+    ''' rodapeCodigoFactura; an open one is brought back with its customer and its services.
+    ''' </summary>
+    Private Sub INICIALIZAR_VENDA()
+        If UCase(rodapeCodigoFactura.Text) = "NOVO" Or UCase(rodapeCodigoFactura.Text) = "VAZIO" Then
+            BUSCAR_E_TETALHAR_CLIENTE(rodapeCodigoCliente.Text)
+            rodapeCodigoFactura.Text = vvvvv.ADICIONAR_VENDA_INICIALIZADA(rodapeCodigoCaixa.Text, NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS.Ano_Economico_Actual,
+                rodapeCodigoCliente.Text, rodapeApelido.Text, Now, rodapeCodigoTipoDocumento.Text, rodapeNIFCli.Text, rodapeTelefoneCliente.Text, "P",
+                NAVEGANDO.NÓS_SOMOS.EnderecoXML, rodapeMoradaDoClienteXML.Text, EU2.USER_NAME, EU2.USER_NAME, EU2.NOME_COMPLETO, rodapeCAE.Text, "Aqui")
+        Else
+            BUSCAR_E_TETALHAR_CLIENTE(vvvvv.BUSCAR_UMA_ENCOMENDA(rodapeCodigoFactura.Text).Codigo_Cliente)
+        End If
+        CARREGAR_TODOS_DETALHES_DA_VENDA(rodapeCodigoFactura.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Fills the payment methods (the combo, and the table for several methods) and takes the
+    ''' default one.
+    ''' </summary>
+    Private Sub PREPARAR_PAGAMENTOS()
+        For Each forma As Lanrobex.FormasDePagamentoBD In fm.LISTAR_TODAS_FORMAS(True)
+            ComboFormaDePagamento.Items.Add(forma.Designacao)
+            ' "MF" (several methods) has no row of its own in the table.
+            If forma.CodigoAGT <> "MF" Then TabelaPagamentos2.Rows.Add(forma.CodigoAGT, forma.Designacao, "", forma.ContaRelacionada)
+        Next
+        ComboFormaDePagamento.Items.Add("Múltiplas Formas")
+        ComboFormaDePagamento.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.FORMA_DE_PAGAMENTO_PADRAO
+        SELECCIONAR_FORMA()
+        digitar_valor_da_caixa()
+    End Sub
+
+    ''' <summary>
+    ''' One method (an empty choice is "Numerário") takes its account and code from its record;
+    ''' "Múltiplas Formas" shows the table of methods instead.
+    ''' </summary>
+    Private Sub SELECCIONAR_FORMA()
+        Dim Multiplas As Boolean = ComboFormaDePagamento.Text = "Múltiplas Formas"
+        PanelMultiplosPagamentos.Visible = Multiplas
+        PanelEsquerdaCaixa.Visible = Not Multiplas
+        If Multiplas Then
+            rodapeContaFormaPagamento.Text = "Múltiplas"
+            rodapeCodigoForma.Text = "Múltiplas"
+            textoValorCaixa.Text = ""
+        Else
+            Dim forma As Lanrobex.FormasDePagamentoBD = dd1.BUSCAR_UMA_FORMA(If(Trim(ComboFormaDePagamento.Text) = "", "Numerário", ComboFormaDePagamento.Text))
+            rodapeContaFormaPagamento.Text = forma.ContaRelacionada
+            rodapeCodigoForma.Text = forma.CodigoAGT
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' With one method, what the order costs goes to cash, bank or term by the method's account,
+    ''' and the cash typed (in the document's currency) is what was handed over.
+    ''' </summary>
+    Private Sub digitar_valor_da_caixa()
+        If ComboFormaDePagamento.Text = "Múltiplas Formas" Then Exit Sub
+        Dim Conta As String = UCase(rodapeContaFormaPagamento.Text)
+        Dim Apagar As Double = If(IsNumeric(rodapeTotalGeralaPagar.Text), CDbl(rodapeTotalGeralaPagar.Text), 0)
+        rodapeValorCaixa.Text = If(Conta = "CAIXA", Apagar, 0)
+        rodapeValorBanco.Text = If(Conta = "BANCO", Apagar, 0)
+        rodapeValorPrazo.Text = If(Conta <> "CAIXA" And Conta <> "BANCO", Apagar, 0)
+        rodapeValorEntregue.Text = If(IsNumeric(textoValorCaixa.Text), CDbl(textoValorCaixa.Text) * CDbl(rodapeTaxaCambio.Text), 0)
+        rodapeFormasDePagamento.Text = Lanrobex.ModoPgmtoConverter.DE_NUMEROS_PARA_XML_E_TOTAIS(ComboFormaDePagamento.Text, rodapeCodigoForma.Text, rodapeContaFormaPagamento.Text, Apagar).Texto
+        CALCULA_TROCO()
+    End Sub
+
+    ' The change is what was handed over less what is to pay, never below zero.
+    Private Sub CALCULA_TROCO()
+        Dim Troco As Double = Math.Max(CDbl(rodapeValorEntregue.Text) - CDbl(rodapeTotalGeralaPagar.Text), 0)
+        rodapeValorTroco.Text = Troco
+        legendaTroco.Text = Converter.COLOCAR_NO_FORMATO_CLIENTE(Troco / CDbl(rodapeTaxaCambio.Text), True, rodapeCodigoMoeda.Text, 4)
     End Sub
 
 End Class
