@@ -21,6 +21,7 @@ Partial Public Class F02TelaDeVendaMBrisalor
             rodapeCodigoSerie.Text = Seriedor.BUSCAR_SERIE_LOCAL_DESTE_DOCUMENTO(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "FR")
         Else
             rodapeCodigoSerie.Text = Seriedor.BUSCAR_SERIE_LOCAL_DESTE_DOCUMENTO(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "VD")
+            rodapeCodigoTipoDocumento.Text = "VD"
         End If
         ContraRelatorio.Dock = DockStyle.Fill
         rodapeCodigoCaixa.Text = NAVEGANDO.NÓS_A_NOSA_CAIXA.Codigo_Caixa
@@ -36,6 +37,10 @@ Partial Public Class F02TelaDeVendaMBrisalor
     End Function
 
 
+    ''' <summary>
+    ''' Finishes the sale, paid in cash: its footers go to the AGT register, which numbers and signs
+    ''' the document; the sale is confirmed with them and its receipt is shown.
+    ''' </summary>
     Private Sub CONTINUAR_COM_A_VENDA_NOVA()
 
         Dim CodigoConstaEDebito As Double = CDbl(rodapeDebitoOuCredito.Text)
@@ -43,11 +48,39 @@ Partial Public Class F02TelaDeVendaMBrisalor
         Dim Valor_Debito As Double = CodigoConstaEDebito
 
         Dim vc = "P"
+        Dim Apagar As Double = CDbl(rodapeValorApagar.Text)
+        Dim Formas As String = ModoPgmtoConverter.DE_NUMEROS_PARA_XML_E_TOTAIS("Numerário", "NU", "Caixa", Apagar).Texto
+        Dim Venda As New FinalizacaoDeVenda With {
+            .CodigoVenda = rodapeCodigoFactura.Text, .CodigoCliente = rodapeCodigoCliente.Text, .NomeCliente = rodapeApelido.Text, .NIF = rodapeNIFCli.Text,
+            .TelefoneCliente = rodapeTelefoneCliente.Text, .CodigoTipoDoc = rodapeCodigoTipoDocumento.Text, .CaeAGT = rodapeCAE.Text, .Serie = rodapeCodigoSerie.Text,
+            .Username = EU2.USER_NAME, .DataVenda = Now.Date, .DataHoraVenda = Now, .DataDataEntrega = Now.Date, .LocalDeEntregaDosProdutosJalnevan80 = "Aqui",
+            .EnderecoCargaXML = NAVEGANDO.NÓS_SOMOS.EnderecoXML, .EnderecoDescargaXML = NAVEGANDO.NÓS_SOMOS.EnderecoXML, .MoradaDoClienteXML80 = NAVEGANDO.NÓS_SOMOS.EnderecoXML,
+            .FormasDePagamentoJalnevan = Formas, .FormasDePagamentoAgtXML = Formas, .MoedaXML = MoedaAGT.CRIAR_MOEDA_XML("AOA", 0, 1), .AcordosXML = "Vazio",
+            .OrderReferencesXML50 = "Vazio", .ReferencesXML50 = "Vazio", .Dalbenia_NsabiYeto50 = VARIAVEIS_DE_CONEXAO.dalbenia.NsabiYamePrivada,
+            .TotalBrutoSemDescontoComercial = CDbl(rodapeTotalBrutoSemIVA.Text), .TotalDescontoComercial = CDbl(rodapeDescontoComercial.Text),
+            .TotalBrutoComDescontoComercial = CodigoConstaEDebito, .Credito = CodigoConstaEDebito, .Valortributavel = CodigoConstaEDebito,
+            .TotalDescontoFinanceiro = CDbl(rodapeDescontoFinanceiro.Text), .TotalIVA = CDbl(rodapeIVATotal.Text), .TotalBrutoComIVA = CDbl(rodapeTotalBrutoComIVA.Text),
+            .TotalPorPagar = Apagar, .ValorCaixa = Apagar, .ValorEntregue = CDbl(rodapeValorEntregue.Text), .CMV = CDbl(rodapeCMVTotal.Text),
+            .CodigocaixaGeral = rodapeCodigoCaixa.Text, .CodigocaixaIndividual = NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, .cODIGOmOEDA50 = "AOA", .tAXACAMBIO50 = "1"}
 
+        Dim Assinatura As PreAssinatura = New VendasAGT(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).ADICIONAR_VENDA24(Venda)
+        If vv.CONFIRMAR_VENDA_ACTUALIZANDO_A2(Venda, Assinatura.Codigo_do_documentoAgt, Assinatura.Quatro_caracteres) Then
+            ModuloFACTURINHA.CARREGAR_FACTURA("VD", Venda.CodigoTipoDoc, Venda.CodigoVenda, 1, NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA,
+                                              NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FR_MERCADORIA, 1)
+            Me.Close()
+        Else
+            MessageBox.Show("Falha: Não foi possível concluir a venda!", "JALNEVAN/Controlo de integridade", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
+    ' The sale goes on when the cash handed over covers what is to pay (the change is not negative).
     Private Sub CONFIRMAR_PAGAMENTO()
-
+        If CDbl(rodapeValorTroco.Text) >= 0 Then
+            CONTINUAR_COM_A_VENDA_NOVA()
+        Else
+            MessageBox.Show("O VALOR ENTREGUE É INFERIOR" & vbCrLf & vbCrLf & "O preço a pagar é: " & textoPrecoAPagarlVisualizacao.Text & vbCrLf &
+                            "Portanto, deve informar um valor igual ou superior", "Validaçao", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
     End Sub
 
 
@@ -261,6 +294,8 @@ Partial Public Class F02TelaDeVendaMBrisalor
         rodapeTotalBrutoSemIVA.Text = Total_sem_IVA
         rodapeIVATotal.Text = Total_IVA
         rodapeTotalBrutoComIVA.Text = Total_com_IVA
+        ' What the sale is worth without VAT, which the register takes as its credit.
+        rodapeDebitoOuCredito.Text = Total_sem_IVA
         textoPrecoTotalVisualizacao.Text = Total_com_IVA.ToString("#,##0.00 KZ")
         CALCULAR_VALORES_FINAIS()
     End Sub

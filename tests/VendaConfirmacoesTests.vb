@@ -1,0 +1,44 @@
+Imports System.Windows.Forms
+Imports PelvoBex
+Imports Xunit
+
+' 005's sale screens confirmed as a cashier confirms them, opened as their menus open them, under
+' Xvfb on the session of VendaOutrasTests (a copy of the built jalnevan database).
+Public Class VendaConfirmacoesTests
+
+    ' F02TelaDeVendaMBrisalor (the simple sale screen, which the sales menu opens as it is): two
+    ' products, too little cash keeps the sale open, enough confirms it as a VD, numbered and signed.
+    <Fact>
+    Public Sub VendaSimplesPagaEmDinheiroEhConfirmada()
+        VendaOutrasTests.NaSessao(Sub(St)
+                                      VendaOutrasTests.Produto(St, "Arroz", 1000)
+                                      VendaOutrasTests.Produto(St, "Feijão", 500)
+                                      ' The groups the start's preferences also load, which the receipt reads.
+                                      NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+                                      NAVEGANDO.NÓS_GOSTAMOS.DE_AGT = New Lanrobex.PreferenciasDocAGT(St).BUSCAR_TODAS()
+                                      NAVEGANDO.NÓS_GOSTAMOS.LISTA_DE_BANCOS = New Lanrobex.ContaBancariaINF(St).LISTAR_BANCOS()
+                                      Dim Venda As String
+                                      Using Ecra As New F02TelaDeVendaMBrisalor
+                                          Ecra.Show()
+                                          Venda = Ecra.rodapeCodigoFactura.Text
+                                          For Each Escolha In {("Arroz", "1"), ("Feijão", "2")}
+                                              Ecra.comboProduto.SelectedItem = Escolha.Item1
+                                              Ecra.textoQuantidade.Text = Escolha.Item2
+                                              Ecra.botaoAddProduto.PerformClick()
+                                          Next
+                                          Assert.Equal(2280.0, CDbl(Ecra.rodapeValorApagar.Text), 2)
+                                          Ecra.textoValorCaixa.Text = "2000"
+                                          SplitFormsTests.ClicarEFecharAviso(Ecra.botaoVender)
+                                          Assert.False(Ecra.IsDisposed)
+                                          Ecra.textoValorCaixa.Text = "2500"
+                                          SplitFormsTests.ClicarEFecharAviso(Ecra.botaoVender)
+                                          Assert.True(Ecra.IsDisposed)
+                                      End Using
+                                      Dim Confirmada As Object() = SplitFormsTests.Consultar(St, "SELECT Confirmada, CodigoDoDocumentoNoSaft, ValorCaixa, ValorLiquidoEntregue, ImpostoDeConsumo FROM tb03VendasMercadoria WHERE CodigoVenda = '" & Venda & "'")
+                                      Assert.True(CBool(Confirmada(0)))
+                                      Assert.StartsWith("VD 2026A/", CStr(Confirmada(1)))
+                                      Assert.Equal({2280.0, 2500.0, 280.0}, {CDbl(Confirmada(2)), CDbl(Confirmada(3)), CDbl(Confirmada(4))})
+                                  End Sub)
+    End Sub
+
+End Class
