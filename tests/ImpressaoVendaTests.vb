@@ -8,11 +8,12 @@ Imports Xunit
 Public Class ImpressaoVendaTests
 
     ' The FR sale screen ends a confirmed sale by opening its receipt on small paper (the first run
-    ' leaves no size, so not "A4"): the receipt gets the sale's header, its line and its totals.
+    ' leaves no size, so not "A4"), in the FR's model (FR01): the receipt gets the sale's header, its
+    ' line and its totals.
     <Fact>
     Public Sub ReciboDaVendaConfirmadaRecebeCabecalhoLinhasETotais()
         Dim Fontes = Vender("FR", Function(Janela) If(TypeOf Janela Is FrmFacturaVendaShortNoShow23, CType(Janela, FrmFacturaVendaShortNoShow23).ReportViewer1, Nothing))
-        Assert.Equal({"DsFacturinhas"}, Fontes.Select(Function(F) F.Name))
+        Assert.Equal({"DsFacturinhasFR01"}, Fontes.Select(Function(F) F.Name))
         Dim Linha As FacturinhasRELATORIO = Assert.Single(CType(Fontes(0).Value, List(Of FacturinhasRELATORIO)))
         Assert.Equal({"FACTURA RECIBO", "Ana Kiala"}, {Linha.NomeTipoDocumento, Linha.NomeCliente})
         Assert.StartsWith("FR ", Linha.NumeroDaFacturaAGT)
@@ -33,9 +34,10 @@ Public Class ImpressaoVendaTests
 
     ''' <summary>
     ''' Sells two of the first product for 3000 in cash on the FR sale screen as a document of the type,
-    ''' one copy; returns the data sources of the print screen the viewer of which Visor finds.
+    ''' one copy, to the client (none: the screen's own choice) on the FR's paper size if one is given;
+    ''' returns the data sources of the print screen the viewer of which Visor finds.
     ''' </summary>
-    Private Shared Function Vender(ByVal Tipo As String, ByVal Visor As Func(Of Form, ReportViewer)) As List(Of ReportDataSource)
+    Friend Shared Function Vender(ByVal Tipo As String, ByVal Visor As Func(Of Form, ReportViewer), Optional ByVal Cliente As String = "CLX1", Optional ByVal Tamanho As String = "") As List(Of ReportDataSource)
         Dim Antes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Dim Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS
         Dim Fontes As New List(Of ReportDataSource)
@@ -48,6 +50,7 @@ Public Class ImpressaoVendaTests
             NAVEGANDO.NÓS_GOSTAMOS.DE_BANCOS = New Lanrobex.ContaBancariaINF(St).buscar()
             NAVEGANDO.NÓS_GOSTAMOS.LISTA_DE_BANCOS = New Lanrobex.ContaBancariaINF(St).LISTAR_BANCOS()
             NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.FACTURA_NumeroDeCopias = 1
+            If Tamanho <> "" Then NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA = Tamanho
             Using Ecra As New FrmTelaDeVenda2021_FR, Relogio As New Timer With {.Interval = 200}
                 ' The data sources are taken as the print screen shows; it and any message box are closed.
                 AddHandler Relogio.Tick, Sub()
@@ -57,7 +60,7 @@ Public Class ImpressaoVendaTests
                                              Next
                                          End Sub
                 Relogio.Start()
-                Ecra.rodapeCodigoCliente.Text = "CLX1"
+                Ecra.rodapeCodigoCliente.Text = Cliente
                 Ecra.rodapeCodigoTipoDocumento.Text = Tipo
                 Ecra.rodapeCodigoFactura.Text = "Novo"
                 Ecra.Show()

@@ -120,12 +120,13 @@ Public Class PelvoBexDocumentosTests
         Assert.DoesNotContain("Adiantamento", Categorias.LISTAR_TODOS_NOMES())
     End Sub
 
-    ' Fz02MenuClientesMarketing: a client never contacted is due a contact the interval from today.
+    ' Fz02MenuClientesMarketing: a client never contacted is due a contact the interval from today (the
+    ' first run's final consumer, client '0', is listed too).
     <Fact>
     Public Sub ClienteSemContactoTemOProximoNoIntervalo()
         Dim St As String = Base(Categoria)
         UmCliente(St)
-        Dim Cliente = New Lanrobex.ClienteMarketing(St).LISTAR_CLIENTES(30).Single()
+        Dim Cliente = New Lanrobex.ClienteMarketing(St).LISTAR_CLIENTES(30).Single(Function(C) C.CodigoCliente <> "0")
         Assert.Equal("Ana Kiala", Cliente.NomeCliente)
         Assert.Equal(Now.Date.AddDays(30), Cliente.DataproximaConversa)
         Assert.Equal("Faltam 30 dias", Cliente.Situacao)

@@ -3216,6 +3216,13 @@ INSERT INTO tb100Moedas (Numeracao, CodigoMoeda, NomeDaMoeda, TaxaDeCambio, Acti
 -- The dollar, which no screen may add (Moeda.ADICIONAR) and the receipts read for their counter-value
 -- (FacturinhasRELATORIO: Moeda.BUSCAR_TAXA_POR_CODIGO("USD")): inactive, at a rate of 1 until the user sets it.
 INSERT INTO tb100Moedas (Numeracao, CodigoMoeda, NomeDaMoeda, TaxaDeCambio, Activo, Padrao) VALUES (2, 'USD', 'Dólar', '1', 0, 0);
+-- The final consumer, client '0' "Consumidor Final", whom the sale screens sell to when no client is chosen
+-- (FrmTelaDeVenda2021_FR, the rooms panel) and the installer keeps (Instalacao0); in category '0', the one
+-- the category lists leave out (ClienteCategoria) and the installer keeps as standard (EhPadrao), which the
+-- client's lookup joins (Cliente.BUSCAR_UM_CLIENTE_POR_CODIGO). Its texts are empty, as the lookup reads each.
+INSERT INTO tb01CategoriaClientes (Numeracao, CodigoCategoriaCliente, Designacao, Comentario, Excluido, EhPadrao) VALUES (0, '0', 'Consumidor Final', '', 0, 1);
+INSERT INTO tb01Clientes (Numeracao, CodigoCliente, Designacao, CodigoCategoriaCliente, Excluido, LimiteDeCredito, NumeroComprasDeProduto, NumeroComprasDeServicos, VolumeDeCompras, SaldoContacorrente, DataDaPrimeiraCompra, DataDaUltimaCompra, DataRegisto, Endereco, Telefone1, Telefone2, Email, Site, Contribuinte, Comentario, CodigoDeContas, NomeCidade, CodigoPostal, NumeroDoFax, IdAutoFacturacao, EnderecoDeExpedicao, EnderecoDeFacturacao, CodigoProvincia, CodigoMunicipio, CodigoPais, NomeDaRua, NumeroDaPorta, NomeDeContactoNaEmpresa, CompanyName, EnderecoPadraoXML, CanalDeNotificacao, GeneroDoCliente, TipoDeContabilidade)
+  VALUES (0, '0', 'Consumidor Final', '0', 0, 0, 0, 0, 0, 0, strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '');
 -- The subsidy categories the time clock's HR classes read by code when a new employee's attendance page
 -- is made (Subssidio, SubssidioDetalhado, SubssidioMensalDeHorasExtras, SubssidioMensalDaFuncao).
 INSERT INTO tb02CategoriasDeSubssidio VALUES (1, 'Deslocacoes', 'Deslocações', 'True', 0, 'Dia', '', 0), (2, 'HorasExtras', 'Horas extras', 'True', 0, 'Hora', '', 0), (3, 'DES', 'Deslocações', 'True', 0, 'Dia', '', 0), (4, 'HEX', 'Horas extras', 'True', 0, 'Hora', '', 0), (5, 'BOSS', 'Subsídio da função', 'True', 0, 'Mês', '', 0);
@@ -3262,12 +3269,14 @@ INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('CpuID', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Geral_AR', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Geral_RC', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Geral_RE', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_FR', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_FT', '', '');
+-- The services' FR and FT print in template 01 too, the model the settings screen offers (MenataSystem's TbModelos).
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_FR', 'FR01', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_FT', 'FT01', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_GR', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_NG', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_PP', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FR', '', '');
+-- An FR prints in the FR template 01 on A4 and on small paper alike (the only model the settings screen offers).
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FR', 'FR01', '');
 -- An FT always prints on A4 (FrmFacturaBig2023), whose model code ends in its number: template 01, "FT01".
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FT', 'FT01', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_GR', '', '');
@@ -3328,9 +3337,11 @@ INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_PrefixoFactur
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PcNameID', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('RH_TipoDeCalaculoSalarial', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('RhModeloFolhaSalarial', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFactura', '', '');
+-- The FT's size, goods and services: A4, the only one the settings screen offers it (MenataSystem's TbTamanhos),
+-- which it then picks and locks; left empty, the screen's size stays blank and it cannot save.
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFactura', 'A4', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFacturaEncomenda', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFacturaPS', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFacturaPS', 'A4', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFacturaRecibo', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoFacturaReciboPS', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('TamanhoNC', '', '');

@@ -128,3 +128,18 @@ INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRe
 INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'C', 'C', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
 INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'D', 'D', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
 INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto, CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade, LastKeyTime, ParceiroKey) VALUES ('Demo', strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now'), 'E', 'E', 'PC', 1, 'unIYd87dXCY=', 'Nenhuma');
+-- The document sizes and models the sales settings screen offers (005 FzConfigVendas, through
+-- LocalTamanhoDeFactura and LocalModeloDeFactura), per document type it names: FTVM / FTPS the FT of
+-- goods / services, FRVM / FRPS the FR. "A4" is the size the print paths compare against (the A4 invoice,
+-- FrmFacturaBig2023); an FT always prints on it. The FR may also print on small paper, the size the code
+-- names for it, "AG08" (ModuloFACTURINHA; the service tickets print on AG08 with model FR01). A size code is
+-- "T" + type + size, as the codes the screen names itself (TGRVDA4). Each size has template 01, whose
+-- code ends in its number (FrmFacturaBig2023 reads it from the last two digits): "FT01", "FR01".
+INSERT INTO TbTamanhos (CodigoTamanho, Designacao, Apelido, Comentario, Excluido, CodigoTipoDocumento) VALUES
+  ('TFTVMA4', 'A4', 'A4', '', 0, 'FTVM'), ('TFTPSA4', 'A4', 'A4', '', 0, 'FTPS'),
+  ('TFRVMA4', 'A4', 'A4', '', 0, 'FRVM'), ('TFRPSA4', 'A4', 'A4', '', 0, 'FRPS'),
+  ('TFRVMAG08', 'AG08', 'AG08', '', 0, 'FRVM'), ('TFRPSAG08', 'AG08', 'AG08', '', 0, 'FRPS');
+INSERT INTO TbModelos (CodigoTamanho, CodigoTipoDocumento, CodigoModelo, Designacao, Apelido, Comentario, Excluido, Ordem) VALUES
+  ('TFTVMA4', 'FTVM', 'TFTVMA4FT01', 'FT01', 'FT01', '', 0, '1'), ('TFTPSA4', 'FTPS', 'TFTPSA4FT01', 'FT01', 'FT01', '', 0, '1'),
+  ('TFRVMA4', 'FRVM', 'TFRVMA4FR01', 'FR01', 'FR01', '', 0, '1'), ('TFRPSA4', 'FRPS', 'TFRPSA4FR01', 'FR01', 'FR01', '', 0, '1'),
+  ('TFRVMAG08', 'FRVM', 'TFRVMAG08FR01', 'FR01', 'FR01', '', 0, '1'), ('TFRPSAG08', 'FRPS', 'TFRPSAG08FR01', 'FR01', 'FR01', '', 0, '1');
