@@ -8,11 +8,8 @@ Public Class VendaQuartoTests
 
     ' A free room of a category whose night is a general service of 10000 with 14% VAT, the FR's
     ' series, and cash paid into the till. The panel sells to client '0', the final consumer that the
-    ' installer (Instalacao0) keeps but the schema's first run does not make: it is added here.
+    ' schema's first run makes.
     Private Const Quarto As String =
-        "INSERT INTO tb01Clientes (Numeracao, CodigoCliente, Designacao, CodigoCategoriaCliente, Excluido, LimiteDeCredito, NumeroComprasDeProduto, NumeroComprasDeServicos, VolumeDeCompras, SaldoContacorrente, DataDaPrimeiraCompra, DataDaUltimaCompra, DataRegisto, Endereco, Telefone1, Telefone2, Email, Site, Contribuinte, Comentario, CodigoDeContas, NomeCidade, CodigoPostal, NumeroDoFax, IdAutoFacturacao, EnderecoDeExpedicao, EnderecoDeFacturacao, CodigoProvincia, CodigoMunicipio, CodigoPais, NomeDaRua, NumeroDaPorta, NomeDeContactoNaEmpresa, CompanyName, EnderecoPadraoXML, CanalDeNotificacao, GeneroDoCliente, TipoDeContabilidade) " &
-        "SELECT 1, '0', 'Consumidor Final', 'CATX', 0, 0, 0, 0, 0, 0, '2026-01-05', '2026-01-05', '2026-01-05', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '';" &
-        "INSERT INTO tb01CategoriaClientes (Numeracao, CodigoCategoriaCliente, Designacao, Excluido) VALUES (1, 'CATX', 'Particulares', 0);" &
         "INSERT INTO tb17CategoriaQuartos (Numeracao, CodigoCategoriaQuarto, Designacao, DescricaoParaLegenda, Comentario, Excluido) VALUES (1, 'CQ1', 'Duplo', '', '', 0);" &
         "INSERT INTO tb17Quartos (Numeracao, CodigoCategoriaQuarto, CodigoQuarto, CodigoDeBarras, Designacao, NumeroDeCamas, EstaOcupado, EstadoDoQuartoPT, DataHoraLivre, CodigoCliente, Comentario, Excluido) VALUES (1, 'CQ1', 'QT1', '', 'Quarto 101', 2, 0, 'Livre', '2026-01-05', '0', '', 0);" &
         "INSERT INTO tb011CategoriaServicos (Numeracao, CodigoCategoriaServico, Designacao, Comentario, Excluido) VALUES (1, 'CS1', 'Hotelaria', '', 0);" &
