@@ -86,4 +86,31 @@ Public Class PelvoBexAberturaTests
         Assert.Equal({Padrao}, Torvalor.UniversalForms.Pais.LISTAR_TODOS_NOMES(St, True))
     End Sub
 
+    ' The security settings open on the install's login attempts, password and backup days, each
+    ' within the range its field takes.
+    <Fact>
+    Public Sub ASegurancaAbreNosValoresDaInstalacao()
+        Dim Ligacao = VARIAVEIS_DE_CONEXAO.dalbenia
+        Try
+            VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = Copia()}
+            Dim Estado = New Lanrobex.ConstantesDoEstado(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_TODAS_CONSTANTES()
+            Using Painel As New FzConfiguracaoDeSeguranca
+                Assert.InRange(Estado.U1_Limite_de_tentativas_de_login, Painel.textoLimiteDeTentativas.Minimum, Painel.textoLimiteDeTentativas.Maximum)
+                Assert.InRange(Estado.U1_Tempo_da_senha, Painel.textoTempoDaSenha.Minimum, Painel.textoTempoDaSenha.Maximum)
+                Assert.InRange(Estado.U1_Tempo_da_Back_up, Painel.textoTempoDeCopia.Minimum, Painel.textoTempoDeCopia.Maximum)
+            End Using
+        Finally
+            VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
+        End Try
+    End Sub
+
+    ' The sales menu's "my sales" panel builds its controls: the menu sets its module label.
+    <Fact>
+    Public Sub OPainelDasVendasConstroiOsSeusControlos()
+        Using Painel As New Fz03MenuVendaAdinheiro
+            Painel.rodapeCodigoModulo.Text = "VD"
+            Assert.Contains(Painel.Tabela, Painel.contentorPrincipal.Controls.Cast(Of Control)())
+        End Using
+    End Sub
+
 End Class

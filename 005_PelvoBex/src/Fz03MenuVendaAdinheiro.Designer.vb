@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Fz03MenuVendaAdinheiro
     Inherits System.Windows.Forms.UserControl
 
