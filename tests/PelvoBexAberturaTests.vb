@@ -13,6 +13,13 @@ Public Class PelvoBexAberturaTests
         Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
     End Function
 
+    ''' <summary>Points the program at the copy, with a session that holds no group yet (the caller adds them).</summary>
+    Private Shared Function Sessao(ByVal St As String) As Lanrobex.Preferencias
+        VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St}
+        NAVEGANDO.NÓS_GOSTAMOS = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Lanrobex.Preferencias)), Lanrobex.Preferencias)
+        Return NAVEGANDO.NÓS_GOSTAMOS
+    End Function
+
     ''' <summary>Runs the job; closes each modal window it opens; returns their types' names.</summary>
     Private Shared Function Abertas(ByVal Trabalho As Action) As List(Of String)
         Dim Nomes As New List(Of String)
@@ -35,12 +42,10 @@ Public Class PelvoBexAberturaTests
         Dim Antes = NAVEGANDO.NÓS_GOSTAMOS, Ligacao = VARIAVEIS_DE_CONEXAO.dalbenia
         Try
             Dim St As String = Copia()
-            VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St}
-            Dim Gostos As Lanrobex.Preferencias = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Lanrobex.Preferencias)), Lanrobex.Preferencias)
+            Dim Gostos As Lanrobex.Preferencias = Sessao(St)
             Gostos.DE_EXPOSICAO = New Lanrobex.ConstantesExpostas(St).BUSCAR_VARIAVEIS_DE_ECRA()
             Gostos.DE_FACTURAS = New Lanrobex.PreferenciasDeFacturas(St).BUSCAR_TODAS()
             Gostos.DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
-            NAVEGANDO.NÓS_GOSTAMOS = Gostos
             Assert.Equal({"FrmPainelDeControloM1"}, Abertas(AddressOf ModuloModulos.ABRIR_PAINEL_DE_CONTROLO))
             Assert.Equal({"FrmMenuCategoriaSoN1"}, Abertas(AddressOf ModuloModulos.ABRIR_CATEGORIA_DE_PRODUTOS))
         Finally
@@ -111,6 +116,23 @@ Public Class PelvoBexAberturaTests
             Painel.rodapeCodigoModulo.Text = "VD"
             Assert.Contains(Painel.Tabela, Painel.contentorPrincipal.Controls.Cast(Of Control)())
         End Using
+    End Sub
+
+    ' The time book's "add every employee to the page" runs on the install's pay-calculation type: with
+    ' none missing from the page it says so.
+    <Fact>
+    Public Sub OLivroAdicionaOsFuncionariosNoTipoDeCalculoDaInstalacao()
+        Dim Antes = NAVEGANDO.NÓS_GOSTAMOS, Ligacao = VARIAVEIS_DE_CONEXAO.dalbenia
+        Try
+            Dim St As String = Copia()
+            Sessao(St).DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+            Using Painel As New Fz01LivroDePontos
+                Assert.Equal({"MessageBoxForm"}, Abertas(AddressOf Painel.AdicionarTodosFuncionáriosNoLivroToolStripMenuItem.PerformClick))
+            End Using
+        Finally
+            NAVEGANDO.NÓS_GOSTAMOS = Antes
+            VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
+        End Try
     End Sub
 
 End Class

@@ -446,7 +446,7 @@ Public Class Fz01LivroDePontos
         'PEG AS PERMISSOES ...
         Dim PERMISSAO_BOOL_INSS As Boolean = NÓS_GOSTAMOS.DE_ESTADO.B1_Colectar_INSS
         Dim PERMISSAO_BOOL_HORA_EXTRA As Boolean = NÓS_GOSTAMOS.DE_ESTADO.HoraExtraAutomatica
-        Dim PERMISSAO_ALTO_A10_TIPO_CALCULO_SALARIO As Boolean = NÓS_GOSTAMOS.DE_ESTADO.A10_TipoCalculoSalarial
+        Dim PERMISSAO_ALTO_A10_TIPO_CALCULO_SALARIO As String = NÓS_GOSTAMOS.DE_ESTADO.A10_TipoCalculoSalarial
         'OBJECTS
         Dim pp As New AssinaturaDoLivroDePontos(dalbenia.String_de_Conexao)
         'VERIFICAR SE AINDA HÁ FUNCIONÁRIOS PARA RUBRICAR...
