@@ -6,6 +6,7 @@ Imports Xunit
 ' The screens that PelvoBex's area menus open, on a copy of the jalnevan database the build makes:
 ' the first-run rows their jobs rest on.
 Public Class PelvoBexAberturaTests
+    Implements IDisposable
 
     Private Shared Function Copia() As String
         Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
@@ -13,12 +14,20 @@ Public Class PelvoBexAberturaTests
         Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
     End Function
 
-    ''' <summary>Points the program at the copy, with a session that holds no group yet (the caller adds them).</summary>
+    Private ReadOnly Antes As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS, Ligacao As Lanrobex.ApppConfig = VARIAVEIS_DE_CONEXAO.dalbenia
+
+    ''' <summary>Points the program at the copy, in a session that holds no group yet (the test adds the ones
+    ''' it needs); Dispose puts the program's connection and session back.</summary>
     Private Shared Function Sessao(ByVal St As String) As Lanrobex.Preferencias
         VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St}
         NAVEGANDO.NÓS_GOSTAMOS = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Lanrobex.Preferencias)), Lanrobex.Preferencias)
         Return NAVEGANDO.NÓS_GOSTAMOS
     End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        NAVEGANDO.NÓS_GOSTAMOS = Antes
+        VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
+    End Sub
 
     ''' <summary>Runs the job; closes each modal window it opens; returns their types' names.</summary>
     Private Shared Function Abertas(ByVal Trabalho As Action) As List(Of String)
@@ -39,19 +48,13 @@ Public Class PelvoBexAberturaTests
     ' the product-category items open the categories of the depth the sales settings start at.
     <Fact>
     Public Sub OPainelEAsCategoriasAbremNosModelosDaInstalacao()
-        Dim Antes = NAVEGANDO.NÓS_GOSTAMOS, Ligacao = VARIAVEIS_DE_CONEXAO.dalbenia
-        Try
-            Dim St As String = Copia()
-            Dim Gostos As Lanrobex.Preferencias = Sessao(St)
-            Gostos.DE_EXPOSICAO = New Lanrobex.ConstantesExpostas(St).BUSCAR_VARIAVEIS_DE_ECRA()
-            Gostos.DE_FACTURAS = New Lanrobex.PreferenciasDeFacturas(St).BUSCAR_TODAS()
-            Gostos.DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
-            Assert.Equal({"FrmPainelDeControloM1"}, Abertas(AddressOf ModuloModulos.ABRIR_PAINEL_DE_CONTROLO))
-            Assert.Equal({"FrmMenuCategoriaSoN1"}, Abertas(AddressOf ModuloModulos.ABRIR_CATEGORIA_DE_PRODUTOS))
-        Finally
-            NAVEGANDO.NÓS_GOSTAMOS = Antes
-            VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
-        End Try
+        Dim St As String = Copia()
+        Dim Gostos As Lanrobex.Preferencias = Sessao(St)
+        Gostos.DE_EXPOSICAO = New Lanrobex.ConstantesExpostas(St).BUSCAR_VARIAVEIS_DE_ECRA()
+        Gostos.DE_FACTURAS = New Lanrobex.PreferenciasDeFacturas(St).BUSCAR_TODAS()
+        Gostos.DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
+        Assert.Equal({"FrmPainelDeControloM1"}, Abertas(AddressOf ModuloModulos.ABRIR_PAINEL_DE_CONTROLO))
+        Assert.Equal({"FrmMenuCategoriaSoN1"}, Abertas(AddressOf ModuloModulos.ABRIR_CATEGORIA_DE_PRODUTOS))
     End Sub
 
     ' The daily backup on a new install makes no alternative copy and warns of no missing folder.
@@ -95,18 +98,14 @@ Public Class PelvoBexAberturaTests
     ' within the range its field takes.
     <Fact>
     Public Sub ASegurancaAbreNosValoresDaInstalacao()
-        Dim Ligacao = VARIAVEIS_DE_CONEXAO.dalbenia
-        Try
-            VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = Copia()}
-            Dim Estado = New Lanrobex.ConstantesDoEstado(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_TODAS_CONSTANTES()
-            Using Painel As New FzConfiguracaoDeSeguranca
-                Assert.InRange(Estado.U1_Limite_de_tentativas_de_login, Painel.textoLimiteDeTentativas.Minimum, Painel.textoLimiteDeTentativas.Maximum)
-                Assert.InRange(Estado.U1_Tempo_da_senha, Painel.textoTempoDaSenha.Minimum, Painel.textoTempoDaSenha.Maximum)
-                Assert.InRange(Estado.U1_Tempo_da_Back_up, Painel.textoTempoDeCopia.Minimum, Painel.textoTempoDeCopia.Maximum)
-            End Using
-        Finally
-            VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
-        End Try
+        Dim St As String = Copia()
+        Sessao(St)
+        Dim Estado = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+        Using Painel As New FzConfiguracaoDeSeguranca
+            Assert.InRange(Estado.U1_Limite_de_tentativas_de_login, Painel.textoLimiteDeTentativas.Minimum, Painel.textoLimiteDeTentativas.Maximum)
+            Assert.InRange(Estado.U1_Tempo_da_senha, Painel.textoTempoDaSenha.Minimum, Painel.textoTempoDaSenha.Maximum)
+            Assert.InRange(Estado.U1_Tempo_da_Back_up, Painel.textoTempoDeCopia.Minimum, Painel.textoTempoDeCopia.Maximum)
+        End Using
     End Sub
 
     ' The sales menu's "my sales" panel builds its controls: the menu sets its module label.
@@ -122,17 +121,32 @@ Public Class PelvoBexAberturaTests
     ' none missing from the page it says so.
     <Fact>
     Public Sub OLivroAdicionaOsFuncionariosNoTipoDeCalculoDaInstalacao()
-        Dim Antes = NAVEGANDO.NÓS_GOSTAMOS, Ligacao = VARIAVEIS_DE_CONEXAO.dalbenia
-        Try
-            Dim St As String = Copia()
-            Sessao(St).DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
-            Using Painel As New Fz01LivroDePontos
-                Assert.Equal({"MessageBoxForm"}, Abertas(AddressOf Painel.AdicionarTodosFuncionáriosNoLivroToolStripMenuItem.PerformClick))
-            End Using
-        Finally
-            NAVEGANDO.NÓS_GOSTAMOS = Antes
-            VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
-        End Try
+        Dim St As String = Copia()
+        Sessao(St).DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+        Using Painel As New Fz01LivroDePontos
+            Assert.Equal({"MessageBoxForm"}, Abertas(AddressOf Painel.AdicionarTodosFuncionáriosNoLivroToolStripMenuItem.PerformClick))
+        End Using
+    End Sub
+
+    ' The economic-activity list (the install's activities) and the exemption-reason list show each
+    ' record in their grids' own columns.
+    <Fact>
+    Public Sub AsListasDeActividadesEDeMotivosMostramOsRegistos()
+        Dim St As String = Copia()
+        Sessao(St).DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
+        Using Base As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & St.Split("'"c)(3)), Comando As New Mono.Data.Sqlite.SqliteCommand("INSERT INTO tb100MotivosDeIsencao (NumeracaoDoGrupo, CodigoCategoriaImposto, CodigoMotivo, Designacao, DescricaoAGT, RegimeDoIVA, DescricaoSigenatica, Lei) VALUES (1, 'IVA', ?, ?, '', '', '', '')", Base)
+            Base.Open()
+            Comando.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = "M10"})
+            Comando.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = "Isento"})
+            Comando.ExecuteNonQuery()
+        End Using
+        Using Actividades As New F03MenuActEcon, Motivos As New FrmMotivodDeIsencao
+            Actividades.Show()
+            Motivos.Show()
+            Assert.Equal(New Lanrobex.ActividadesEconomicas(St).Listar_Todas_Categorias().Count, Actividades.Tabela.Rows.Count)
+            Assert.NotEqual(0, Actividades.Tabela.Rows.Count)
+            Assert.Equal(1, Motivos.Tabela.Rows.Count)
+        End Using
     End Sub
 
 End Class

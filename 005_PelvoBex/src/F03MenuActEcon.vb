@@ -35,7 +35,7 @@ Public Class F03MenuActEcon
             Dim CAE As String = obj.Codigo_CAE
             Dim DESIGNACAO As String = obj.Designacao
             '______________________________________
-            Me.Tabela.Rows.Add(NUMERO, CAE, DESIGNACAO, Me.ImageList1.Images.Item(0), Me.ImageList1.Images.Item(1))
+            Me.Tabela.Rows.Add(NUMERO, CAE, DESIGNACAO)
         Next
         '..........................
         Me.Tabela.ClearSelection()
@@ -67,7 +67,7 @@ Public Class F03MenuActEcon
             Dim CAE As String = obj.Codigo_CAE
             Dim DESIGNACAO As String = obj.Designacao
             '______________________________________
-            Me.Tabela.Rows.Add(NUMERO, CAE, DESIGNACAO, Me.ImageList1.Images.Item(0), Me.ImageList1.Images.Item(1))
+            Me.Tabela.Rows.Add(NUMERO, CAE, DESIGNACAO)
         Next
         '..........................
         Me.Tabela.ClearSelection()

@@ -40,7 +40,7 @@ Public Class FrmMotivodDeIsencao
             ' This is a running position in the list, not the reason's code. The code goes into
             ' column 1, which EDITAR and OpcaoActivar_Click read back.
             Dim numeroActual As String = ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(a, 2)
-            Tabela.Rows.Add(numeroActual, k.Codigo_motivo, k.Designacao1, k.Estado1, k.Designacao1)
+            Tabela.Rows.Add(numeroActual, k.Codigo_motivo, k.Designacao1, k.Estado1)
         Next
         ' Clearing the selection first means the next call finds no selected row and disables
         ' Editar and the activate item after every reload.

@@ -57,7 +57,7 @@ Public Class Fz02Turnos
             Dim Valor_facturado As String = "0,00 AOA"
             Dim Img_Linha = 1
 
-            Me.Tabela_Funcionario.Rows.Add(linhaLetra, Codigo_de_Caixa_Individual, Nome_del_usuário, Data_Hora_Registo, Data_Hora_Fechamento, Documento_numero, Valor_facturado, Me.ImageList1.Images(0), Me.ImageList1.Images(Img_Linha))
+            Me.Tabela_Funcionario.Rows.Add(linhaLetra, Codigo_de_Caixa_Individual, Nome_del_usuário, Data_Hora_Registo, Data_Hora_Fechamento, Documento_numero, Valor_facturado, Me.ImageList1.Images(0))
 
         Next
         PINTAR_TABELA()
