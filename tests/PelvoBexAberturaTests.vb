@@ -128,10 +128,10 @@ Public Class PelvoBexAberturaTests
         End Using
     End Sub
 
-    ' The economic-activity list (the install's activities) and the exemption-reason list show each
-    ' record in their grids' own columns.
+    ' The economic-activity list (the install's activities), the exemption-reason list and the day's
+    ' shifts show each record in their grids' own columns.
     <Fact>
-    Public Sub AsListasDeActividadesEDeMotivosMostramOsRegistos()
+    Public Sub AsListasDeActividadesMotivosETurnosMostramOsRegistos()
         Dim St As String = Copia()
         Sessao(St).DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
         Using Base As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & St.Split("'"c)(3)), Comando As New Mono.Data.Sqlite.SqliteCommand("INSERT INTO tb100MotivosDeIsencao (NumeracaoDoGrupo, CodigoCategoriaImposto, CodigoMotivo, Designacao, DescricaoAGT, RegimeDoIVA, DescricaoSigenatica, Lei) VALUES (1, 'IVA', ?, ?, '', '', '', '')", Base)
@@ -146,6 +146,12 @@ Public Class PelvoBexAberturaTests
             Assert.Equal(New Lanrobex.ActividadesEconomicas(St).Listar_Todas_Categorias().Count, Actividades.Tabela.Rows.Count)
             Assert.NotEqual(0, Actividades.Tabela.Rows.Count)
             Assert.Equal(1, Motivos.Tabela.Rows.Count)
+        End Using
+        Call New Lanrobex.CaixaIndividual(St).ADICIONAR1(0, Now.Date, "CX1", "admin")
+        Using Janela As New Form, Turnos As New Fz02Turnos
+            Janela.Controls.Add(Turnos)
+            Assert.Empty(Abertas(AddressOf Janela.Show))
+            Assert.Equal(1, Turnos.Tabela_Funcionario.Rows.Count)
         End Using
     End Sub
 
