@@ -15,6 +15,12 @@ Public Class PelvoBexAberturaTests
     End Function
 
     Private ReadOnly Antes As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS, Ligacao As Lanrobex.ApppConfig = VARIAVEIS_DE_CONEXAO.dalbenia
+    Private ReadOnly Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    ' The program runs in the user's culture (its dates are written day first).
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
+    End Sub
 
     ''' <summary>Points the program at the copy, in a session that holds no group yet (the test adds the ones
     ''' it needs); Dispose puts the program's connection and session back.</summary>
@@ -27,6 +33,7 @@ Public Class PelvoBexAberturaTests
     Public Sub Dispose() Implements IDisposable.Dispose
         NAVEGANDO.NÓS_GOSTAMOS = Antes
         VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
+        Threading.Thread.CurrentThread.CurrentCulture = Cultura
     End Sub
 
     ''' <summary>Runs the job; closes each modal window it opens; returns their types' names.</summary>
