@@ -6,12 +6,35 @@ Imports Xunit
 ' The screens that PelvoBex's area menus open, on a copy of the jalnevan database the build makes:
 ' the first-run rows their jobs rest on.
 Public Class PelvoBexAberturaTests
+    Implements IDisposable
 
     Private Shared Function Copia() As String
         Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb"), Caminho)
         Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
     End Function
+
+    Private ReadOnly Antes As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS, Ligacao As Lanrobex.ApppConfig = VARIAVEIS_DE_CONEXAO.dalbenia
+    Private ReadOnly Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    ' The program runs in the user's culture (its dates are written day first).
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
+    End Sub
+
+    ''' <summary>Points the program at the copy, in a session that holds no group yet (the test adds the ones
+    ''' it needs); Dispose puts the program's connection and session back.</summary>
+    Private Shared Function Sessao(ByVal St As String) As Lanrobex.Preferencias
+        VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St}
+        NAVEGANDO.NÓS_GOSTAMOS = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Lanrobex.Preferencias)), Lanrobex.Preferencias)
+        Return NAVEGANDO.NÓS_GOSTAMOS
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        NAVEGANDO.NÓS_GOSTAMOS = Antes
+        VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
+        Threading.Thread.CurrentThread.CurrentCulture = Cultura
+    End Sub
 
     ''' <summary>Runs the job; closes each modal window it opens; returns their types' names.</summary>
     Private Shared Function Abertas(ByVal Trabalho As Action) As List(Of String)
@@ -32,21 +55,13 @@ Public Class PelvoBexAberturaTests
     ' the product-category items open the categories of the depth the sales settings start at.
     <Fact>
     Public Sub OPainelEAsCategoriasAbremNosModelosDaInstalacao()
-        Dim Antes = NAVEGANDO.NÓS_GOSTAMOS, Ligacao = VARIAVEIS_DE_CONEXAO.dalbenia
-        Try
-            Dim St As String = Copia()
-            VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St}
-            Dim Gostos As Lanrobex.Preferencias = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Lanrobex.Preferencias)), Lanrobex.Preferencias)
-            Gostos.DE_EXPOSICAO = New Lanrobex.ConstantesExpostas(St).BUSCAR_VARIAVEIS_DE_ECRA()
-            Gostos.DE_FACTURAS = New Lanrobex.PreferenciasDeFacturas(St).BUSCAR_TODAS()
-            Gostos.DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
-            NAVEGANDO.NÓS_GOSTAMOS = Gostos
-            Assert.Equal({"FrmPainelDeControloM1"}, Abertas(AddressOf ModuloModulos.ABRIR_PAINEL_DE_CONTROLO))
-            Assert.Equal({"FrmMenuCategoriaSoN1"}, Abertas(AddressOf ModuloModulos.ABRIR_CATEGORIA_DE_PRODUTOS))
-        Finally
-            NAVEGANDO.NÓS_GOSTAMOS = Antes
-            VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
-        End Try
+        Dim St As String = Copia()
+        Dim Gostos As Lanrobex.Preferencias = Sessao(St)
+        Gostos.DE_EXPOSICAO = New Lanrobex.ConstantesExpostas(St).BUSCAR_VARIAVEIS_DE_ECRA()
+        Gostos.DE_FACTURAS = New Lanrobex.PreferenciasDeFacturas(St).BUSCAR_TODAS()
+        Gostos.DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
+        Assert.Equal({"FrmPainelDeControloM1"}, Abertas(AddressOf ModuloModulos.ABRIR_PAINEL_DE_CONTROLO))
+        Assert.Equal({"FrmMenuCategoriaSoN1"}, Abertas(AddressOf ModuloModulos.ABRIR_CATEGORIA_DE_PRODUTOS))
     End Sub
 
     ' The daily backup on a new install makes no alternative copy and warns of no missing folder.
@@ -84,6 +99,67 @@ Public Class PelvoBexAberturaTests
         Dim St As String = Copia()
         Dim Padrao As String = New Lanrobex.ProcuradorDePreferencias(St).BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("NomePaisPadrao")
         Assert.Equal({Padrao}, Torvalor.UniversalForms.Pais.LISTAR_TODOS_NOMES(St, True))
+    End Sub
+
+    ' The security settings open on the install's login attempts, password and backup days, each
+    ' within the range its field takes.
+    <Fact>
+    Public Sub ASegurancaAbreNosValoresDaInstalacao()
+        Dim St As String = Copia()
+        Sessao(St)
+        Dim Estado = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+        Using Painel As New FzConfiguracaoDeSeguranca
+            Assert.InRange(Estado.U1_Limite_de_tentativas_de_login, Painel.textoLimiteDeTentativas.Minimum, Painel.textoLimiteDeTentativas.Maximum)
+            Assert.InRange(Estado.U1_Tempo_da_senha, Painel.textoTempoDaSenha.Minimum, Painel.textoTempoDaSenha.Maximum)
+            Assert.InRange(Estado.U1_Tempo_da_Back_up, Painel.textoTempoDeCopia.Minimum, Painel.textoTempoDeCopia.Maximum)
+        End Using
+    End Sub
+
+    ' The sales menu's "my sales" panel builds its controls: the menu sets its module label.
+    <Fact>
+    Public Sub OPainelDasVendasConstroiOsSeusControlos()
+        Using Painel As New Fz03MenuVendaAdinheiro
+            Painel.rodapeCodigoModulo.Text = "VD"
+            Assert.Contains(Painel.Tabela, Painel.contentorPrincipal.Controls.Cast(Of Control)())
+        End Using
+    End Sub
+
+    ' The time book's "add every employee to the page" runs on the install's pay-calculation type: with
+    ' none missing from the page it says so.
+    <Fact>
+    Public Sub OLivroAdicionaOsFuncionariosNoTipoDeCalculoDaInstalacao()
+        Dim St As String = Copia()
+        Sessao(St).DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+        Using Painel As New Fz01LivroDePontos
+            Assert.Equal({"MessageBoxForm"}, Abertas(AddressOf Painel.AdicionarTodosFuncionáriosNoLivroToolStripMenuItem.PerformClick))
+        End Using
+    End Sub
+
+    ' The economic-activity list (the install's activities), the exemption-reason list and the day's
+    ' shifts show each record in their grids' own columns.
+    <Fact>
+    Public Sub AsListasDeActividadesMotivosETurnosMostramOsRegistos()
+        Dim St As String = Copia()
+        Sessao(St).DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
+        Using Base As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & St.Split("'"c)(3)), Comando As New Mono.Data.Sqlite.SqliteCommand("INSERT INTO tb100MotivosDeIsencao (NumeracaoDoGrupo, CodigoCategoriaImposto, CodigoMotivo, Designacao, DescricaoAGT, RegimeDoIVA, DescricaoSigenatica, Lei) VALUES (1, 'IVA', ?, ?, '', '', '', '')", Base)
+            Base.Open()
+            Comando.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = "M10"})
+            Comando.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = "Isento"})
+            Comando.ExecuteNonQuery()
+        End Using
+        Using Actividades As New F03MenuActEcon, Motivos As New FrmMotivodDeIsencao
+            Actividades.Show()
+            Motivos.Show()
+            Assert.Equal(New Lanrobex.ActividadesEconomicas(St).Listar_Todas_Categorias().Count, Actividades.Tabela.Rows.Count)
+            Assert.NotEqual(0, Actividades.Tabela.Rows.Count)
+            Assert.Equal(1, Motivos.Tabela.Rows.Count)
+        End Using
+        Call New Lanrobex.CaixaIndividual(St).ADICIONAR1(0, Now.Date, "CX1", "admin")
+        Using Janela As New Form, Turnos As New Fz02Turnos
+            Janela.Controls.Add(Turnos)
+            Assert.Empty(Abertas(AddressOf Janela.Show))
+            Assert.Equal(1, Turnos.Tabela_Funcionario.Rows.Count)
+        End Using
     End Sub
 
 End Class
