@@ -5,14 +5,6 @@ Imports Xunit
 ' on a copy of the jalnevan database the build makes.
 Public Class LanrobexMembrosTests
 
-    ''' <summary>A fresh copy of the built jalnevan database; returns its connection string.</summary>
-    Private Shared Function Base() As String
-        Dim Origem As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb")
-        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
-        File.Copy(Origem, Caminho)
-        Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
-    End Function
-
     ' FrmCategoriaImobilizado: a blank search or "Vazio" lists every category, a text only those
     ' whose name holds it, in any case.
     <Fact>

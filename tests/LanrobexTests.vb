@@ -7,18 +7,6 @@ Imports Xunit
 ' OleDb stand-in.
 Public Class LanrobexTests
 
-    ''' <summary>Copies the built jalnevan.accdb, runs the set-up SQL on it and returns its connection string.</summary>
-    Private Shared Function Base(ByVal Sql As String) As String
-        Dim Origem As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb")
-        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
-        File.Copy(Origem, Caminho)
-        Dim Conexao As New SqliteConnection("Data Source=" & Caminho)
-        Conexao.Open()
-        If Sql <> "" Then Call New SqliteCommand(Sql, Conexao).ExecuteNonQuery()
-        Conexao.Close()
-        Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
-    End Function
-
     ''' <summary>Reads one value straight from the database behind the connection string.</summary>
     Private Shared Function Valor(ByVal Ligacao As String, ByVal Sql As String) As Object
         Using Conexao As New SqliteConnection("Data Source=" & Ligacao.Split("'"c)(3))

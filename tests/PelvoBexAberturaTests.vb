@@ -8,12 +8,6 @@ Imports Xunit
 Public Class PelvoBexAberturaTests
     Implements IDisposable
 
-    Private Shared Function Copia() As String
-        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb"), Caminho)
-        Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
-    End Function
-
     Private ReadOnly Antes As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS, Ligacao As Lanrobex.ApppConfig = VARIAVEIS_DE_CONEXAO.dalbenia
     Private ReadOnly Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
@@ -55,7 +49,7 @@ Public Class PelvoBexAberturaTests
     ' the product-category items open the categories of the depth the sales settings start at.
     <Fact>
     Public Sub OPainelEAsCategoriasAbremNosModelosDaInstalacao()
-        Dim St As String = Copia()
+        Dim St As String = Base()
         Dim Gostos As Lanrobex.Preferencias = Sessao(St)
         Gostos.DE_EXPOSICAO = New Lanrobex.ConstantesExpostas(St).BUSCAR_VARIAVEIS_DE_ECRA()
         Gostos.DE_FACTURAS = New Lanrobex.PreferenciasDeFacturas(St).BUSCAR_TODAS()
@@ -67,7 +61,7 @@ Public Class PelvoBexAberturaTests
     ' The daily backup on a new install makes no alternative copy and warns of no missing folder.
     <Fact>
     Public Sub ACopiaAlternativaNaoEstaDefinidaNaInstalacao()
-        Dim St As String = Copia()
+        Dim St As String = Base()
         Dim Estado = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
         Dim Feita As Boolean
         Assert.Empty(Abertas(Sub() Feita = New Lanrobex.CopiasSigenatica(St).EXECTAR_UM_BACK_UP_ALTERNATIVO(False, True, St.Split("'"c)(3), Estado.Local_do_BackUp_Secundario)))
@@ -78,7 +72,7 @@ Public Class PelvoBexAberturaTests
     ' switches and the date of the last document, which the sales update.
     <Fact>
     Public Sub OResetRepoeAsPreferenciasDaInstalacao()
-        Dim St As String = Copia()
+        Dim St As String = Base()
         Dim Procurador As New Lanrobex.ProcuradorDePreferencias(St)
         Procurador.ACTUALIZAR_PREFERENCIA_booleana("GERAL_EmpresaJaFoiConfigurada", True)
         Procurador.ACTUALIZAR_PREFERENCIA_booleana("AindaNaoterminamoDeInstalar", False)
@@ -96,7 +90,7 @@ Public Class PelvoBexAberturaTests
     ' The company's first-run screen finds the install's default country among the countries.
     <Fact>
     Public Sub OPaisPadraoDaInstalacaoEstaNaListaDePaises()
-        Dim St As String = Copia()
+        Dim St As String = Base()
         Dim Padrao As String = New Lanrobex.ProcuradorDePreferencias(St).BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("NomePaisPadrao")
         Assert.Equal({Padrao}, Torvalor.UniversalForms.Pais.LISTAR_TODOS_NOMES(St, True))
     End Sub
@@ -105,7 +99,7 @@ Public Class PelvoBexAberturaTests
     ' within the range its field takes.
     <Fact>
     Public Sub ASegurancaAbreNosValoresDaInstalacao()
-        Dim St As String = Copia()
+        Dim St As String = Base()
         Sessao(St)
         Dim Estado = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
         Using Painel As New FzConfiguracaoDeSeguranca
@@ -128,7 +122,7 @@ Public Class PelvoBexAberturaTests
     ' none missing from the page it says so.
     <Fact>
     Public Sub OLivroAdicionaOsFuncionariosNoTipoDeCalculoDaInstalacao()
-        Dim St As String = Copia()
+        Dim St As String = Base()
         Sessao(St).DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
         Using Painel As New Fz01LivroDePontos
             Assert.Equal({"MessageBoxForm"}, Abertas(AddressOf Painel.AdicionarTodosFuncionáriosNoLivroToolStripMenuItem.PerformClick))
@@ -139,7 +133,7 @@ Public Class PelvoBexAberturaTests
     ' shifts show each record in their grids' own columns.
     <Fact>
     Public Sub AsListasDeActividadesMotivosETurnosMostramOsRegistos()
-        Dim St As String = Copia()
+        Dim St As String = Base()
         Sessao(St).DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
         Using Base As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & St.Split("'"c)(3)), Comando As New Mono.Data.Sqlite.SqliteCommand("INSERT INTO tb100MotivosDeIsencao (NumeracaoDoGrupo, CodigoCategoriaImposto, CodigoMotivo, Designacao, DescricaoAGT, RegimeDoIVA, DescricaoSigenatica, Lei) VALUES (1, 'IVA', ?, ?, '', '', '', '')", Base)
             Base.Open()

@@ -15,14 +15,7 @@ Public Class PelvoBexClassesTests
 
     ''' <summary>A fresh copy of the built jalnevan database with the rows of the SQL added, made the run's database; returns its connection string.</summary>
     Private Shared Function Base(ByVal Sql As String) As String
-        Dim Origem As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb")
-        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
-        File.Copy(Origem, Caminho)
-        Dim Conexao As New SqliteConnection("Data Source=" & Caminho)
-        Conexao.Open()
-        If Sql <> "" Then Call New SqliteCommand(Sql, Conexao).ExecuteNonQuery()
-        Conexao.Close()
-        Dim St As String = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
+        Dim St As String = BancoDeTeste.Base(Sql)
         ' The settings every screen reads.
         VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao = St
         Return St

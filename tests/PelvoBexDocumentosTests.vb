@@ -9,21 +9,6 @@ Imports Xunit
 ' jalnevan database.
 Public Class PelvoBexDocumentosTests
 
-    ''' <summary>A fresh copy of the built jalnevan database with the rows of the SQL added; returns its connection string.</summary>
-    Private Shared Function Base(ByVal Sql As String) As String
-        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb"), Caminho)
-        If Sql <> "" Then
-            Using Ligacao As New SqliteConnection("Data Source=" & Caminho)
-                Ligacao.Open()
-                Using Comando As New SqliteCommand(Sql, Ligacao)
-                    Comando.ExecuteNonQuery()
-                End Using
-            End Using
-        End If
-        Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
-    End Function
-
     ''' <summary>One client of category CATX, added as the clients' screen adds it; returns its code.</summary>
     Private Shared Function UmCliente(St As String) As String
         Dim V As String = ""

@@ -11,15 +11,7 @@ Public Class PelvoBexEstoqueTests
 
     ''' <summary>A fresh copy of the built database (jalnevan, or MenataSystem beside the program) with the rows of the SQL added; returns its connection string.</summary>
     Private Shared Function Base(ByVal Sql As String, Optional ByVal Origem As String = "Dados/Bancos/jalnevan.accdb") As String
-        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Origem), Caminho)
-        If Sql <> "" Then
-            Using Ligacao As New SqliteConnection("Data Source=" & Caminho)
-                Ligacao.Open()
-                Call New SqliteCommand(Sql, Ligacao).ExecuteNonQuery()
-            End Using
-        End If
-        Dim St As String = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
+        Dim St As String = BancoDeTeste.Base(Sql, Origem)
         VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao = St
         Return St
     End Function

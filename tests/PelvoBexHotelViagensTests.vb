@@ -7,14 +7,6 @@ Imports Xunit
 ' they call, on a copy of the jalnevan database the build makes.
 Public Class PelvoBexHotelViagensTests
 
-    ''' <summary>A fresh copy of the built jalnevan with the rows of the SQL added; returns its connection string.</summary>
-    Private Shared Function Base(ByVal Sql As String) As String
-        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb"), Caminho)
-        If Sql <> "" Then Ler("Provider='x';Data Source='" & Caminho & "'", Sql)
-        Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
-    End Function
-
     ''' <summary>Runs the SQL on the copy; returns the first column of its first row, if any.</summary>
     Private Shared Function Ler(ByVal St As String, ByVal Sql As String) As Object
         Using Ligacao As New SqliteConnection("Data Source=" & St.Split("'"c)(3))

@@ -6,22 +6,6 @@ Imports Xunit
 ' call, on a copy of the jalnevan database the build makes.
 Public Class PelvoBexScreensTests
 
-    ''' <summary>A fresh copy of the built jalnevan database with the rows of the SQL added; returns its connection string.</summary>
-    Private Shared Function Base(ByVal Sql As String) As String
-        Dim Origem As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb")
-        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
-        File.Copy(Origem, Caminho)
-        If Sql <> "" Then
-            Using Ligacao As New SqliteConnection("Data Source=" & Caminho)
-                Ligacao.Open()
-                Using Comando As New SqliteCommand(Sql, Ligacao)
-                    Comando.ExecuteNonQuery()
-                End Using
-            End Using
-        End If
-        Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
-    End Function
-
     ' Two clients as the program writes them: every text column filled, the figures at zero.
     Friend Const Clientes As String =
         "INSERT INTO tb01CategoriaClientes (Numeracao, CodigoCategoriaCliente, Designacao, Excluido) VALUES (91, 'CATX', 'Particulares', 0);" &

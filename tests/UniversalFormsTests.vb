@@ -9,17 +9,7 @@ Public Class UniversalFormsTests
 
     ''' <summary>A fresh copy of the built jalnevan database with the rows of the SQL added; returns its connection string.</summary>
     Private Shared Function Base(ByVal Sql As String) As String
-        Dim Origem As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb")
-        Dim Caminho As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
-        File.Copy(Origem, Caminho)
-        Using Ligacao As New SqliteConnection("Data Source=" & Caminho)
-            Ligacao.Open()
-            Using Comando As New SqliteCommand(
-                "CREATE TABLE IF NOT EXISTS tb011RetencoesNaFonte (Numeracao INTEGER, CodigoCategoriaIpu TEXT COLLATE NOCASE, Designacao TEXT COLLATE NOCASE, TaxaIPU DOUBLE, Activo BOOLEAN, Padrao BOOLEAN, CodigoTipoRetencaoAGT TEXT, DescricaoRetencaoAGT TEXT);" & Sql, Ligacao)
-                Comando.ExecuteNonQuery()
-            End Using
-        End Using
-        Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Caminho & "'"
+        Return BancoDeTeste.Base("CREATE TABLE IF NOT EXISTS tb011RetencoesNaFonte (Numeracao INTEGER, CodigoCategoriaIpu TEXT COLLATE NOCASE, Designacao TEXT COLLATE NOCASE, TaxaIPU DOUBLE, Activo BOOLEAN, Padrao BOOLEAN, CodigoTipoRetencaoAGT TEXT, DescricaoRetencaoAGT TEXT);" & Sql)
     End Function
 
     <Fact>
