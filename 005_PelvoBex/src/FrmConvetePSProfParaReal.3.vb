@@ -56,8 +56,51 @@ Partial Public Class FrmConvetePSProfParaReal
 
 
     End Sub
+    ''' <summary>
+    ''' Shows the lines and totals of the pro-forma being turned into this document (the lines the
+    ''' load copies into the new sale), as FrmTelaDeVendaPS23 shows those of its own document.
+    ''' </summary>
     Private Sub CARREGAR_TODOS_DETALHES_DA_VENDA()
+        Dim Codigo_Venda As String = rodapeCodigoProforma77.Text
+        Dim Codigo_da_moeda As String = rodapeCodigoMoeda.Text
+        Dim Contabilidade_Em As String = If(selectorRetencao.Checked, "O", "D")
+        Dim TOTAIS As New Lanrobex.VendaServRealizadoRESUMO2REAL_Copia23(dalbenia.String_de_Conexao, True, Codigo_Venda, CDbl(rodapeTaxaCambio.Text), Contabilidade_Em)
+        rodapeTotalGeralCMV.Text = TOTAIS.Total_CMV
+        rodapeTotalGeralDescontoComercial.Text = TOTAIS.DescontoComercial
+        rodapeTotalGeralDescontoFinanceiro.Text = TOTAIS.DescontoFinanceiro
+        rodapeTotalGeralSemDesconto.Text = TOTAIS.Total_Sem_Imposto_Sem_desconto
+        rodapeTotalGeralComImposto.Text = TOTAIS.Total_Com_Imposto_Com_desconto
+        rodapeAcordosXML.Text = "Vazio"
+        rodapeTotalGeralDebitoOuCredito.Text = TOTAIS.ValorDebitoOuCredito11
+        rodapeTotalGeralComDescontoFinanceiro.Text = TOTAIS.DescontoFinanceiro
+        rodapeValorAdiantado.Text = "0"
+        rodapeTotalGeralaPagar.Text = TOTAIS.Total_a_Pagar_KZ
+        rodapeTotalGeralaPagarUSD.Text = TOTAIS.Total_a_Pagar_USD
+        rodapeTotalGeralIva.Text = TOTAIS.Total_Imposto
+        rodapeTotalGeralTributavel.Text = TOTAIS.Total_Tributavel
+        rodapeTotalRetencaoNaFonte.Text = TOTAIS.RetencaoNaFonte
+        ' AOA shows the local total. Any other currency shows the USD total.
+        If UCase(Codigo_da_moeda) = "AOA" Then
+            legendaTotalMaoDeObra.Text = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(TOTAIS.Total_a_Pagar_KZ, True, Codigo_da_moeda, 4)
+        Else
+            legendaTotalMaoDeObra.Text = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(TOTAIS.Total_a_Pagar_USD, True, Codigo_da_moeda, 4)
+        End If
 
+        Dim Item_numero As Integer = 0
+        tabelaProdutos.Rows.Clear()
+        For Each im As Lanrobex.ServicosRealizadosDeUmaPSREAL23 In New Lanrobex.ServicosRealizadosDeUmaPSREAL23(dalbenia.String_de_Conexao, True).LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Codigo_Venda)
+            Item_numero = Item_numero + 1
+            ' Columns as in FrmTelaDeVendaPS23: 3 quantity, 5 item code, 7 service code.
+            tabelaProdutos.Rows.Add(Item_numero, im.NomeDoProduto, Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(im.PU_Comm_Imposto, False, "Kz", 4), im.Quantidade,
+                                    Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(im.PT_com_IMposto, False, "Kz", 4), im.CodigoItem, "---", im.CodigoProduto)
+        Next
+        tabelaProdutos.ClearSelection()
+        ' For FR without change handling, the cash field starts at the full total.
+        If NÓS_GOSTAMOS.DE_EXPOSICAO.Gerir_troco_na_tela_de_venda = False And UCase(rodapeCodigoTipoDocumento.Text) = "FR" Then
+            textoValorCaixa.Text = TOTAIS.Total_a_Pagar_KZ
+        Else
+            textoValorCaixa.Text = ""
+        End If
     End Sub
     ''' <summary>
     ''' Clears the list before refilling it, so calling it more than once, as the load sequence

@@ -91,19 +91,19 @@ Partial Class FrmTelaDeVendaPS23
     Private EhVendaPadrao80 As Boolean
 
     ''' <summary>
-    ''' Each of these reference fields starts as Nothing. Reading a member of one before it has been
-    ''' assigned throws NullReferenceException.
+    ''' Each of these data-access fields is created with the form, on the program's connection, as
+    ''' the sibling sale screens (FrmConvetePSProfParaReal) create theirs.
     ''' </summary>
-    Private dd As FormasDePagamentoBD
-    Private gggg As VendasProfAGT555
+    Private dd As New FormasDePagamentoBD(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+    Private gggg As New VendasProfAGT555(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
     ''' <summary>
     ''' ggg and ddww are two separate fields of type Moeda. Assigning one does not assign the other.
     ''' </summary>
-    Private ggg As Moeda
-    Private kd As KilapiDado
-    Private hh As Servico
-    Private ww As VendasAGT
-    Private ddww As Moeda
+    Private ggg As New Moeda(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+    Private kd As New KilapiDado(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+    Private hh As New Servico(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+    Private ww As New VendasAGT(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+    Private ddww As New Moeda(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 
 #End Region
 

@@ -76,17 +76,30 @@ Public Class VendaServicoMecanico013PROF
         Comando50.Parameters.AddWithValue("?", CStr("" & Valor50))
     End Sub
 
+    ''' <summary>
+    ''' Turns the pro-forma into a sale of the sales table as VendaServicoMecanico013REAL does (its
+    ''' parts, services and labour copied under the new code), and returns the new sale's code.
+    ''' </summary>
     Public Function CONVERTER_PROFORMA_PARA_NORMAL(ByVal CodigoFacturaProforma50 As String, ByVal CodigoCaixa50 As String, ByVal Data50 As Date,
                                                    ByVal Usuario50 As String, ByVal UsuarioMesmo50 As String, ByVal NomeUsuario50 As String,
                                                    ByVal CodigoProjecto50 As String, ByVal CodigoTipoDocumento50 As String) As String
 
-        Dim Codigo_de_Venda As String
+        Dim VendaNormal As New VendaServicoMecanico013REAL(String_de_conexao_local80, False)
 
-        Return Codigo_de_Venda
+        Return VendaNormal.CONVERTER_PROFORMA_PARA_NORMAL(CodigoFacturaProforma50, CodigoCaixa50, Data50, Usuario50, UsuarioMesmo50, NomeUsuario50, CodigoProjecto50, CodigoTipoDocumento50)
     End Function
+    ''' <summary>
+    ''' Reads one pro-forma of tb011VendasServicosProf as VendaServicoMecanico013REAL reads it from
+    ''' that table (same columns, same totals of parts, services and labour) and returns its values
+    ''' in this class's properties, which have the same names.
+    ''' </summary>
     Public Function BUSCAR_UMA_VENDA1(ByVal CodigoVenda50 As String) As VendaServicoMecanico013PROF
 
-        Dim Venda As VendaServicoMecanico013PROF
+        Dim Lida As VendaServicoMecanico013REAL = New VendaServicoMecanico013REAL(String_de_conexao_local80, True).BUSCAR_UMA_VENDA1(CodigoVenda50)
+        Dim Venda As New VendaServicoMecanico013PROF(String_de_conexao_local80)
+        For Each Propriedade In GetType(VendaServicoMecanico013PROF).GetProperties()
+            Propriedade.SetValue(Venda, GetType(VendaServicoMecanico013REAL).GetProperty(Propriedade.Name).GetValue(Lida, Nothing), Nothing)
+        Next
 
         Return Venda
     End Function
@@ -289,7 +302,7 @@ Public Class VendaServicoMecanico013PROF
         OrigemDoDocumento = "OrigemDoDocumento, CodigoMoeda, TaxaDeCambio, AcordosXML,"
         OrderReferencesAGT = "OrderReferencesAGT, ReferencesAGT, CodigoActividadeEconomicaAGT, CaeNata, LocalDeEntregaDosprodutos,"
         EstadoDeRectificacaoPorNC = "EstadoDeRectificacaoPorNC, VendaPadrao, UsuarioMesmo, CodigoTipoProjecto,"
-        CodigoProjecto1 = "CodigoProjecto, CodigoDaFacturaProFormaMae, CodigoDaFacturaProFormaMaeAGT"
+        CodigoProjecto1 = "CodigoProjecto, CodigoDaPreFactura, CodigoDaPreFacturaAGT"
         CodigoInternoDocumentoNoSaft = ""
 
         '++++++++++++++++++++++++++++++++++++++++++++++++++
@@ -341,7 +354,7 @@ Public Class VendaServicoMecanico013PROF
         ' EhPadrao50 joined to text gives True or False, which Access reads as a Boolean literal
         ' for VendaPadrao.
         Resetar_stock = "'" & Estado_de_rectificacao_por_nc & "', " & EhPadrao50 & ", ?, ?, ?,"
-        ' "CodigoProjecto, CodigoDaFacturaProFormaMae, CodigoDaFacturaProFormaMaeAGT"
+        ' "CodigoProjecto, CodigoDaPreFactura, CodigoDaPreFacturaAGT"
         Dim Proximo_Mes_Para_ver As String
         Proximo_Mes_Para_ver = "?, ?"
         Dim Sem_numeracao As String
@@ -394,7 +407,7 @@ Public Class VendaServicoMecanico013PROF
         ADICIONAR_PARAMETRO(Comando, UsuarioMesmo50)
         ADICIONAR_PARAMETRO(Comando, CaeNata50)
         ADICIONAR_PARAMETRO(Comando, CodigoProjecto50)
-        ' The last two values fill CodigoDaFacturaProFormaMae and CodigoDaFacturaProFormaMaeAGT,
+        ' The last two values fill CodigoDaPreFactura and CodigoDaPreFacturaAGT,
         ' the final two ? marks, which come from Proximo_Mes_Para_ver.
         ADICIONAR_PARAMETRO(Comando, CodigoVendaProForma50)
         ADICIONAR_PARAMETRO(Comando, CodigoVendaProFormaAGT50)

@@ -456,7 +456,7 @@ Public Class VendaServicoMecanico013REAL
         Query00016 = "OrderReferencesAGT, ReferencesAGT, CodigoActividadeEconomicaAGT, CaeNata, LocalDeEntregaDosprodutos,"
         Query00017 = "EstadoDeRectificacaoPorNC, VendaPadrao, UsuarioMesmo, CodigoTipoProjecto,"
         '__________________________________
-        Query0005 = "CodigoProjecto, CodigoDaFacturaProFormaMae, CodigoDaFacturaProFormaMaeAGT"
+        Query0005 = "CodigoProjecto, CodigoDaPreFactura, CodigoDaPreFacturaAGT"
         '__________________________________________________________________________________
         Query0006 = ""
 
