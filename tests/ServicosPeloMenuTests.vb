@@ -145,6 +145,47 @@ Public Class ServicosPeloMenuTests
         Assert.Equal("2", Linha("SELECT COUNT(*) FROM tb011DetalheServicosRealizados WHERE CodigoVendaServico = '" & Factura(0) & "'")(0))
     End Sub
 
+    ' LAVANDARIA → ENCOMENDAS: Encomenda → the client → two items → less than the total keeps the order
+    ' from being confirmed; paid in full, it is confirmed, numbered and signed, with its pickup date.
+    <Fact>
+    Public Sub UmaEncomendaDeLavandariaDeDuasPecasEhPagaPeloMenu()
+        SplitFormsTests.Consultar(St, "INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, Excluido, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado) VALUES (3, 'NE', 'Nota de encomenda', 'NE', 'Vendas', '', 0, '2026H', 'Vazio', 'Vazio');" &
+                                  "INSERT INTO tb03UnidadeProdutos (Numeracao, CodigoUnidadeProduto, Designacao, Excluido, Abreviatura) VALUES (1, 'UNI01', 'Peça', 0, 'pc')")
+        VendaOutrasTests.Produto(St, "Lavar camisa", 1000)
+        VendaOutrasTests.Produto(St, "Passar calça", 500)
+        Using Janela As New Form, Painel As New Fz03MenuEncomenda444
+            Painel.rodapeCodigoModulo.Text = "LAVA"
+            Painel.rodapeRequerente.Text = "PS1"
+            Janela.Controls.Add(Painel)
+            Janela.Show()
+            Janelas(AddressOf Painel.botaoProforma.PerformClick,
+                    Sub(Ecra As FrmPreFactura)
+                        Ecra.comboClientes.SelectedIndex = Ecra.comboClientes.Items.IndexOf("Joana Silva")
+                        Janelas(AddressOf Ecra.botaoContinuar.PerformClick,
+                                Sub(Ordem As FrmTelaDeVenda2021_SelriZo)
+                                    For Each Peca In {("Lavar camisa", 2), ("Passar calça", 1)}
+                                        Janelas(AddressOf Ordem.Button1.PerformClick, Sub(Dialogo As FrmAddServicoEncoLava)
+                                                                                          Dialogo.comboProduto.SelectedItem = Peca.Item1
+                                                                                          Dialogo.TextBox1.Value = Peca.Item2
+                                                                                          Dialogo.botaoAddProduto.PerformClick()
+                                                                                      End Sub)
+                                    Next
+                                    Assert.Equal(2850.0, CDbl(Ordem.rodapeTotalGeralaPagar.Text), 2)
+                                    Ordem.textoValorCaixa.Text = "2000"
+                                    Assert.False(Ordem.botaoConfirmarSo.Enabled)
+                                    Ordem.textoValorCaixa.Text = "2850"
+                                    Ordem.botaoConfirmarSo.PerformClick()
+                                End Sub)
+                    End Sub)
+        End Using
+        Dim Encomenda As Object() = SplitFormsTests.Consultar(St, "SELECT Confirmada, CodigoDoDocumentoNoSaft, ValorCaixa, QuatroDigitosDoHash, DataEntregaPrevista FROM tb03Encomendas WHERE CodigoCliente = 'CL1'")
+        Assert.True(CBool(Encomenda(0)))
+        Assert.StartsWith("NE 2026H/", CStr(Encomenda(1)))
+        Assert.Equal(2850.0, CDbl(Encomenda(2)))
+        Assert.NotEqual("", CStr(Encomenda(3)))
+        Assert.IsType(Of Date)(Encomenda(4))
+    End Sub
+
     ''' <summary>The first row of the query, each value as text (numbers without decimals when whole).</summary>
     Private Function Linha(ByVal Sql As String) As String()
         Return SplitFormsTests.Consultar(St, Sql).Select(Function(Valor) If(TypeOf Valor Is Double, CDbl(Valor).ToString(Globalization.CultureInfo.InvariantCulture), Convert.ToString(Valor, Globalization.CultureInfo.InvariantCulture))).ToArray()
