@@ -101,6 +101,7 @@ Public Class ClienteTalaoDepositoRELAT01
             ' InvalidCastException, so these columns must hold values.
             Boom.CodigoMovimento = drMovimento(0)
             Boom.CodigoCliente = drMovimento(1)
+            Boom.NomeCliente = Cliente.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(Boom.CodigoCliente)
             Boom.CodigoEntidade = drMovimento(2)
 
             Boom.TipoMovimento = drMovimento(3)

@@ -254,7 +254,17 @@ Public Class Fz02MenuPreGastos
             TituloDaJenela = "JALNEVAN/Registo de despesas"
             msg6 = "Fornecedor:"
         End If
-       
+
+        ' The budget's line is entered in the treasury's entry form, which records an "Entrada" or
+        ' "Saída" as a line of this month's budget.
+        Dim F = New frmCompras
+        F.rodapeCodigoCompra.Text = "Novo"
+        F.rodapeOperacao.Text = Operacao50
+        F.rodapeEntidade.Text = Tipo
+        F.Label6.Text = msg6
+        F.Text = TituloDaJenela
+        F.ShowDialog()
+        CARREGAR_TABELA_GERAL()
     End Sub
      
     Private Sub RecarregarTabelaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RecarregarTabelaToolStripMenuItem.Click

@@ -15,7 +15,11 @@ Public Class frmCompras
 
     Private Sub LISTAR_CATEGORIAS()
         Dim Arraysss As New List(Of String)
-        Arraysss = cc.LISTAR_NOMES_DE_CATEGORIAS(rodapeOperacao.Text)
+        ' A budget line's "Entrada" or "Saída" takes the categories of the nature "Receita" or "Despesa".
+        Dim Natureza As String = rodapeOperacao.Text
+        If UCase(Natureza) = "ENTRADA" Then Natureza = "Receita"
+        If UCase(Natureza) = "SAÍDA" Then Natureza = "Despesa"
+        Arraysss = cc.LISTAR_NOMES_DE_CATEGORIAS(Natureza)
         comboCategoria.Items.Clear()
         For Each itd As String In Arraysss
             comboCategoria.Items.Add(itd)
@@ -104,7 +108,12 @@ Public Class frmCompras
         ' Adding succeeds when a non-empty string comes back. Updating succeeds on True. The form
         ' closes only on success, so the user can correct the data and retry.
         If UCase(rodapeCodigoCompra.Text) = "NOVO" Then
-            resultado2 = gg.ADICIONAR(CodigoCaixa, CodigoDamina_Caixa_Neste_Instante, CodigoEntidade, NumeroFactura, valorTotal, dataDoMovimento, EU2.USER_NAME, valorBanco, valorCaixa, Descricao, Codigocategoria, Operacao, False, estadoCompra, CodigoDeReferenciaOuUtilizadorCaixa)
+            If UCase(Operacao) = "ENTRADA" Or UCase(Operacao) = "SAÍDA" Then
+                ' A line of this month's budget (Fz02MenuPreGastos), entered by hand.
+                resultado2 = New PreGastos(dalbenia.String_de_Conexao).ADICIONAR1(CodigoCaixa, CodigoEntidade, NumeroFactura, valorTotal, dataDoMovimento, EU2.USER_NAME, EU2.USER_NAME, Descricao, Codigocategoria, Operacao, False, Now.Month, Now.Year, False, "Orçamento", "0")
+            Else
+                resultado2 = gg.ADICIONAR(CodigoCaixa, CodigoDamina_Caixa_Neste_Instante, CodigoEntidade, NumeroFactura, valorTotal, dataDoMovimento, EU2.USER_NAME, valorBanco, valorCaixa, Descricao, Codigocategoria, Operacao, False, estadoCompra, CodigoDeReferenciaOuUtilizadorCaixa)
+            End If
             If resultado2.Length > 0 Then
                 switcher = UCase((rodapeOperacao.Text)) & " DE VALORES REGISTADA COM SUCCESSO!"
                 MessageBox.Show(switcher, "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)

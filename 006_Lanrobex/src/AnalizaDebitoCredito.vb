@@ -10,7 +10,7 @@ Public Class AnalizaDebitoCredito
 
 
         Select Case UCase(CodigoTipoDocumento50)
-            Case "RE", "RC", "RG" 'Recibo de Entrega, Recibo e Recibo Geral
+            Case "RE", "RC", "RG", "GERAL" 'Recibo de Entrega, Recibo, Recibo Geral e Depósito
                 ValorDebito = 0
                 ValorCrdito = ValorFinalDaVenda50
 

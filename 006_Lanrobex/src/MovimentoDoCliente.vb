@@ -234,11 +234,11 @@ Public Class MovimentoDoCliente
     End Function
 
     ''' <summary>
-    ''' Filters by client code only and returns the first row the database gives. The first argument
-    ''' is only used to build the returned object. When no row matches, the column reads throw. A
+    ''' Returns the client's movement of that code. The first argument is only used to build the
+    ''' returned object. When no row matches, the column reads throw. A
     ''' NULL in any column also throws when it is assigned to a String, Double or Date property.
     ''' </summary>
-    Function BUSCAR_UM_MOVIMENTO(ByVal NomeEntidade50 As String, ByVal Codigo_dO_Cliente50 As String) As MovimentoDoCliente
+    Function BUSCAR_UM_MOVIMENTO(ByVal NomeEntidade50 As String, ByVal Codigo_dO_Cliente50 As String, ByVal Codigo_dO_Movimento50 As String) As MovimentoDoCliente
         Dim Conexao50 As New OleDbConnection
         Dim Comando50 As New OleDbCommand
 
@@ -255,7 +255,7 @@ Public Class MovimentoDoCliente
         Dim Aspas As String = ""
 
         'Cláusula WHERE 
-        Dim Condicao01 As String = "E.CodigoCliente = ?"
+        Dim Condicao01 As String = "E.CodigoCliente = ? AND E.CodigoMovimento = ?"
 
         Dim Clausula_WHERE50 As String = " WHERE " & Aspas & Condicao01 & ""
 
@@ -264,6 +264,7 @@ Public Class MovimentoDoCliente
 
         Comando50.CommandText = Comando_Sql_Puro
         Comando50.Parameters.AddWithValue("@CodigoCliente", If(Codigo_dO_Cliente50, ""))
+        Comando50.Parameters.AddWithValue("@CodigoMovimento", If(Codigo_dO_Movimento50, ""))
         Comando50.CommandType = CommandType.Text
         Comando50.Connection = Conexao50
         Dim DataReader50 As OleDbDataReader = Comando50.ExecuteReader
@@ -326,7 +327,7 @@ Public Class MovimentoDoCliente
             Contador += 1
 
             Dim Cliente50 As New MovimentoDoCliente(Me.String_de_conexao_local80, NOME_DA_ENTIDADE)
-            Cliente50 = BUSCAR_UM_MOVIMENTO(DataReader50.GetString(0), cODIGO_DO_cLIENTE50)
+            Cliente50 = BUSCAR_UM_MOVIMENTO(NOME_DA_ENTIDADE, cODIGO_DO_cLIENTE50, DataReader50.GetString(0))
             Cliente50.Numero = Contador
             ListarClientes50.Add(Cliente50)
         Loop

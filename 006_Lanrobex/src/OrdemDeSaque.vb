@@ -111,8 +111,61 @@ Public Class OrdemDeSaque
         Return OrdemDeSaque80
     End Function
 
+    ''' <summary>
+    ''' Inserts a new order, not yet executed nor posted, and returns its code ("OS0" followed by the
+    ''' new Numeracao), or "" when no row was inserted. The values are bound as ACCTUALIZAR_VALORES
+    ''' binds them.
+    ''' </summary>
     Public Function ADICIONAR(ByVal AnoEconomico50 As Integer, ByVal TipoEntidade50 As String, ByVal CodigoEntidade50 As String, ByVal NomeEntidade50 As String, ByVal Valor50 As Double, ByVal Data_Registo50 As Date, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal Conta50 As String, ByVal Iban50 As String, ByVal Destino50 As String, ByVal ObsAnexos50 As String, ByVal ListaDeDestinatarios50 As Object, ByVal ObsGeral50 As String, ByVal ObsGeralXML50 As String) As String
+        Dim Numeracao As Integer = Torvalor.Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb08OrdensDeSaque", "Numeracao")
+        Dim CodigoOrdemSaque50 As String = "OS0" & Numeracao
 
+        Dim Conexao_Com_Banco As New OleDbConnection
+        Dim Executor_De_SQL As New OleDbCommand
+        Conexao_Com_Banco.ConnectionString = String_de_conexao_local80
+        Conexao_Com_Banco.Open()
+
+        Dim Sql_Campos1 As String = "Numeracao, CodigoOrdemSaque, AnoEconomico, TipoEntidade, CodigoEntidade, NomeEntidade,"
+        Dim Sql_Campos2 As String = "ValordoSaque, DataRegistoDiario, Username, UsuarioMesmo, ContaBancariaDaEntidade, IbanDaEntidade,"
+        Dim Sql_Campos3 As String = "FinalidadeDoSque, ObservacaoDeAnexos, ListaDeDestinatariosXML, ObservacaoGeralTexto, ObservacaoGeralXML,"
+        Dim Sql_Campos4 As String = "LancadoNaTesouraria, LancadoNaContabilidade, Executada, Excluido, DataExecussao, UsuarioExecutor"
+        Dim Campos As String = Sql_Campos1 & Sql_Campos2 & Sql_Campos3 & Sql_Campos4
+        ' The order is not executed yet: its execution date is the registration date until
+        ' ASSINALAR_LANCAMENTO_NA_TESOURARIA writes the real one.
+        Dim Valores As String = "?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, False, False, False, False, ?, ''"
+        Dim SQL As String = "INSERT INTO tb08OrdensDeSaque (" & Campos & ") VALUES (" & Valores & ")"
+        Executor_De_SQL.CommandText = SQL
+        Executor_De_SQL.CommandType = System.Data.CommandType.Text
+        Executor_De_SQL.Connection = Conexao_Com_Banco
+        Executor_De_SQL.Parameters.AddWithValue("@Numeracao", Numeracao)
+        Executor_De_SQL.Parameters.AddWithValue("@CodigoOrdemSaque", CodigoOrdemSaque50)
+        Executor_De_SQL.Parameters.AddWithValue("@AnoEconomico", AnoEconomico50)
+        Executor_De_SQL.Parameters.AddWithValue("@TipoEntidade", "" & TipoEntidade50)
+        Executor_De_SQL.Parameters.AddWithValue("@CodigoEntidade", "" & CodigoEntidade50)
+        Executor_De_SQL.Parameters.AddWithValue("@NomeEntidade", "" & NomeEntidade50)
+        Executor_De_SQL.Parameters.AddWithValue("@ValordoSaque", CStr(Valor50))
+        Executor_De_SQL.Parameters.AddWithValue("@DataRegistoDiario", CStr(Data_Registo50))
+        Executor_De_SQL.Parameters.AddWithValue("@Username", "" & Username50)
+        Executor_De_SQL.Parameters.AddWithValue("@UsuarioMesmo", "" & UsuarioMesmo50)
+        Executor_De_SQL.Parameters.AddWithValue("@ContaBancariaDaEntidade", "" & Conta50)
+        Executor_De_SQL.Parameters.AddWithValue("@IbanDaEntidade", "" & Iban50)
+        Executor_De_SQL.Parameters.AddWithValue("@FinalidadeDoSque", "" & Destino50)
+        Executor_De_SQL.Parameters.AddWithValue("@ObservacaoDeAnexos", "" & ObsAnexos50)
+        Executor_De_SQL.Parameters.AddWithValue("@ListaDeDestinatariosXML", "" & ListaDeDestinatarios50)
+        Executor_De_SQL.Parameters.AddWithValue("@ObservacaoGeralTexto", "" & ObsGeral50)
+        Executor_De_SQL.Parameters.AddWithValue("@ObservacaoGeralXML", "" & ObsGeralXML50)
+        Executor_De_SQL.Parameters.AddWithValue("@DataExecussao", CStr(Data_Registo50))
+        Dim MDadosRecebidos As OleDbDataReader
+        MDadosRecebidos = Executor_De_SQL.ExecuteReader
+        Dim RA As Integer = MDadosRecebidos.RecordsAffected
+
+        Conexao_Com_Banco.Close()
+
+        If RA = 1 Then
+            Return CodigoOrdemSaque50
+        Else
+            Return ""
+        End If
     End Function
 
     ''' <summary>

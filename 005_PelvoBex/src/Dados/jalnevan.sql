@@ -3459,3 +3459,5 @@ UPDATE tbConfVariveisBoleanas SET Grupo = 'AutoActivas' WHERE Nome = 'AindaNaote
 INSERT INTO tbConfVariveisDatas (Grupo, Nome, Valor) VALUES ('Inicializacao', 'LastdateDoEmitedNata', strftime('%Y-%m-%d %H:%M:%S', 'now'));
 -- The installer's default country (Instalacao0.ESVAZIAR_VARIAVEIS: NomePaisPadrao "Angola", EMPRESA_CodigoDoPais "AO").
 INSERT INTO Tb00Paises (CodigoPais, Designacao, Activo) VALUES ('AO', 'Angola', 1);
+-- issue 24: the numbering of the payment orders (OrdemDeSaque.ADICIONAR numbers them as PreGastos.ADICIONAR1 numbers its rows).
+ALTER TABLE tb08OrdensDeSaque ADD COLUMN Numeracao INTEGER DEFAULT 0;
