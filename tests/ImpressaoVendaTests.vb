@@ -43,7 +43,6 @@ Public Class ImpressaoVendaTests
         Dim Fontes As New List(Of ReportDataSource)
         Try
             Dim St As String = VendaFRTests.AbrirCaixa()
-            SplitFormsTests.Consultar(St, "INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, Excluido, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado) VALUES (2, 'FT', 'Factura', 'FT', 'Vendas', '', 0, '2026A', 'Vazio', 'Vazio')")
             ' The groups the start's preferences also load, which the print screens read.
             NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
             NAVEGANDO.NÓS_GOSTAMOS.DE_AGT = New Lanrobex.PreferenciasDocAGT(St).BUSCAR_TODAS()

@@ -132,18 +132,18 @@ Public Class LanrobexTests
 
     <Fact>
     Public Sub IRTDaFaixaSobreAMateriaColectavelDepoisDoINSS()
-        Dim Ligacao As String = Base(
-            "INSERT INTO tb02TabelaDeIRT VALUES (1, 0, 70000, 0, 0, 0), (2, 70000.01, 100000, 3000, 10, 70000);")
-        ' 100000 less 3 % INSS gives 97000; 3000 + 10 % of the 27000 above 70000 gives 5700.
-        Dim Calculo As New IRT(Ligacao, 100000, True)
-        Assert.Equal(3000.0, Calculo.INSS03, 6)
-        Assert.Equal(8000.0, Calculo.INSS08, 6)
-        Assert.Equal(97000.0, Calculo.Materia_Colectavel, 6)
-        Assert.Equal(5700.0, Calculo.IRT, 6)
-        ' Without INSS the whole salary is taxable; above the last band nothing is charged.
-        Dim SemINSS As New IRT(Ligacao, 100000, False)
+        ' The IRT table the build ships (Angola's, group A).
+        Dim Ligacao As String = Base()
+        ' 200000 less 3 % INSS gives 194000; 12500 + 16 % of the 44000 above 150000 gives 19540.
+        Dim Calculo As New IRT(Ligacao, 200000, True)
+        Assert.Equal(6000.0, Calculo.INSS03, 6)
+        Assert.Equal(16000.0, Calculo.INSS08, 6)
+        Assert.Equal(194000.0, Calculo.Materia_Colectavel, 6)
+        Assert.Equal(19540.0, Calculo.IRT, 6)
+        ' Without INSS the whole salary is taxable; up to 100000 nothing is charged.
+        Dim SemINSS As New IRT(Ligacao, 200000, False)
         Assert.Equal(0.0, SemINSS.INSS03)
-        Assert.Equal(6000.0, SemINSS.IRT, 6)
-        Assert.Equal(0.0, New IRT(Ligacao, 200000, True).IRT)
+        Assert.Equal(20500.0, SemINSS.IRT, 6)
+        Assert.Equal(0.0, New IRT(Ligacao, 100000, True).IRT)
     End Sub
 End Class

@@ -129,24 +129,19 @@ Public Class PelvoBexAberturaTests
         End Using
     End Sub
 
-    ' The economic-activity list (the install's activities), the exemption-reason list and the day's
+    ' The economic-activity list (the install's activities), the exemption-reason list (the AGT's) and the day's
     ' shifts show each record in their grids' own columns.
     <Fact>
     Public Sub AsListasDeActividadesMotivosETurnosMostramOsRegistos()
         Dim St As String = Base()
         Sessao(St).DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
-        Using Base As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & St.Split("'"c)(3)), Comando As New Mono.Data.Sqlite.SqliteCommand("INSERT INTO tb100MotivosDeIsencao (NumeracaoDoGrupo, CodigoCategoriaImposto, CodigoMotivo, Designacao, DescricaoAGT, RegimeDoIVA, DescricaoSigenatica, Lei) VALUES (1, 'IVA', ?, ?, '', '', '', '')", Base)
-            Base.Open()
-            Comando.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = "M10"})
-            Comando.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = "Isento"})
-            Comando.ExecuteNonQuery()
-        End Using
         Using Actividades As New F03MenuActEcon, Motivos As New FrmMotivodDeIsencao
             Actividades.Show()
             Motivos.Show()
             Assert.Equal(New Lanrobex.ActividadesEconomicas(St).Listar_Todas_Categorias().Count, Actividades.Tabela.Rows.Count)
             Assert.NotEqual(0, Actividades.Tabela.Rows.Count)
-            Assert.Equal(1, Motivos.Tabela.Rows.Count)
+            Assert.Equal(New Lanrobex.MotivoDeIsencao(St).LISTAR_TODOS().Count, Motivos.Tabela.Rows.Count)
+            Assert.NotEqual(0, Motivos.Tabela.Rows.Count)
         End Using
         Call New Lanrobex.CaixaIndividual(St).ADICIONAR1(0, Now.Date, "CX1", "admin")
         Using Janela As New Form, Turnos As New Fz02Turnos

@@ -135,7 +135,7 @@ Public Class PelvoBexDocumentosTests
     ' the one shown, and once discontinued there is none.
     <Fact>
     Public Sub SerieNovaDaOrigemPEAPadraoAteSerDescontinuada()
-        Dim Series As New Lanrobex.SerieDeDocumento(Base("INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Excluido) VALUES (1, 'FT', 'Factura', 0);"))
+        Dim Series As New Lanrobex.SerieDeDocumento(Base())
         Assert.True(Series.ADICIONAR33("2091Z", "Sem comentário", 12, Now.Date, Now.Date.AddYears(12), "Profissional", "P"c))
         Assert.True(Series.EXISTE_UMA_SERIE_PADRAO_EM_DIA23("P"))
         Assert.Equal("2091Z", Series.BUSCAR_NOME_DASERIE_PADRAO23("P"))

@@ -45,8 +45,8 @@ Public Class PelvoBexScreensTests
     ' for each origin puts it in order, and one given to all puts every type in order.
     <Fact>
     Public Sub SeriesAtribuidasPoemOsTiposDeDocumentoEmDia()
-        Dim St As String = Base("INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, Excluido, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado) VALUES " &
-                                "(1, 'FT', 'Factura', 'FT', 'Vendas', '', 0, 'Vazio', 'Vazio', 'Vazio'), (2, 'RC', 'Recibo', 'RC', 'Vendas', '', 0, '2026A', 'Vazio', '2026A');")
+        Dim St As String = Base("UPDATE tb100TiposDocAGT SET CodigoSerieAplicacao = 'Vazio', CodigoSerieManual = 'Vazio', CodigoSerieIntegrado = 'Vazio' WHERE CodigoTipoDocumento = 'FT';" &
+                                "UPDATE tb100TiposDocAGT SET CodigoSerieManual = 'Vazio' WHERE CodigoTipoDocumento = 'RC';")
         Dim Tipos As New Lanrobex.TiposDeDocumentos(St)
         Assert.False(Lanrobex.Seriedor.TODAS_AS_SERIES_ESTAO_EM_DIAS(St))
         Assert.Equal({"FT", "RC"}, Tipos.LISTAR_TODOS_TIPOS_DE_DOCUMENTO(True, True, True).Select(Function(T) T.Codigo_Tipo))

@@ -41,8 +41,6 @@ Public Class SplitFamiliesTests
     <Fact>
     Public Sub ReciboPagaADividaEscolhida()
         NaCaixa(Sub(St)
-            ' The receipts' series (the installer's document types hold it).
-            SplitFormsTests.Consultar(St, "INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, Excluido, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado) VALUES (2, 'RC', 'Recibo', 'RC', 'Vendas', '', 0, '2026A', 'Vazio', 'Vazio')")
             Dim Vendas As New Lanrobex.Venda(St)
             Dim Factura As String = Vendas.ADICIONAR_VENDA_INICIALIZADA("CXG1", "CXI1", 2026, "CLX1", "Ana Kiala", Now, "FT", "", "", "P", "Vazio", "Vazio", "admin", "admin", "Admin", "47190", "Aqui", "Vazio", "Vazio")
             Vendas.CONFIRMAR_VENDA_ACTUALIZANDO_A2(New Lanrobex.FinalizacaoDeVenda With {.CodigoVenda = Factura, .CodigoCliente = "CLX1", .NomeCliente = "Ana Kiala", .CodigoTipoDoc = "FT",

@@ -10,7 +10,7 @@ Public Class SplitFormsTests
 
     ''' <summary>
     ''' A copy of the built jalnevan with the rows the first run makes (default payment form,
-    ''' currency and the company's activity), a VAT tax, its default reason and a laundry category, made
+    ''' currency and the company's activity, the VAT taxes and their default reason) and a laundry category, made
     ''' the database of the session (VARIAVEIS_DE_CONEXAO.dalbenia) with its preferences loaded
     ''' (NAVEGANDO.NÓS_GOSTAMOS), as the start leaves them; returns its connection string.
     ''' </summary>
@@ -20,11 +20,8 @@ Public Class SplitFormsTests
         Using Ligacao As New SqliteConnection("Data Source=" & Caminho)
             Ligacao.Open()
             Using Comando As New SqliteCommand(
-                "INSERT INTO tb100CategoriaImpostos (CodigoCategoriaImposto, Designacao, AditeMontanteFixo, Excluido) VALUES ('IVA', 'IVA', 0, 0);" &
-                "INSERT INTO tb100Impostos (Numeracao, CodigoCategoriaImposto, CodigoImposto, PaisDoImposto, CodigoImpostoAGT, DescricaoDoImposto, DataDeFimDeVigencia, EhEstatico, TaxaDoImposto, MontanteDoImposto, Excluido, Estado) VALUES (1, 'IVA', 'IMP01', 'AO', 'NOR', 'IVA 14%', '2099-12-31', 1, 14, 0, 0, 'Activo');" &
                 "INSERT INTO tb100FormasDePgmto (Numeracao, CodigoForma, Designacao, EhPadrao, VamosUsar, Conta, TaxaDesconto) VALUES (1, 'NU', 'Numerário', 1, 1, '', 0);" &
-                "INSERT INTO tb100Moedas (Numeracao, CodigoMoeda, NomeDaMoeda, TaxaDeCambio, Activo, Padrao) VALUES (1, 'AOA', 'Kwanza', '1', 1, 1);" &
-                "INSERT INTO tb100MotivosDeIsencao (CodigoCategoriaImposto, CodigoMotivo, Designacao, DescricaoAGT, DescricaoSigenatica, Lei, Numeracao, Excluido, Activo) VALUES ('IVA', 'IVA', 'Sem isenção', 'Sem isenção', 'Sem isenção', '-', 1, 0, 1);", Ligacao)
+                "INSERT INTO tb100Moedas (Numeracao, CodigoMoeda, NomeDaMoeda, TaxaDeCambio, Activo, Padrao) VALUES (1, 'AOA', 'Kwanza', '1', 1, 1);", Ligacao)
                 Comando.ExecuteNonQuery()
             End Using
         End Using

@@ -79,15 +79,17 @@ Public Class UniversalFormsTests
 
     <Fact>
     Public Sub RetencaoNaFonteAdicionaActualizaEListaAsActivas()
+        ' Beside the three the build ships (Imposto Industrial, Imposto Predial, Aplicação de Capitais).
         Dim St As String = Base("INSERT INTO tb011RetencoesNaFonte VALUES (7, 'IPU07', 'Antiga', 3, 0, 0, '', '');")
         Dim Codigo As String = RetencaoNaFonte.ADICIONAR(St, "Serviços", 6.5)
         Assert.Equal("IPU08", Codigo)
         Assert.True(RetencaoNaFonte.ACTUALIZAR(St, Codigo, "Serviços técnicos", 10))
 
         Dim Todas = RetencaoNaFonte.LISTAR_TODAS(St)
-        Assert.Equal({"Antiga", "Serviços técnicos"}, Todas.Select(Function(R) R.Designacao))
-        Assert.True(Todas(1).Activo)
-        Assert.Equal({"Serviços técnicos"}, RetencaoNaFonte.LISTAR_NOMES_TODAS_FUNCOES(St, True))
+        Assert.Equal({"Antiga", "Serviços técnicos"}, Todas.Where(Function(R) R.Designacao.StartsWith("Antiga") Or R.Designacao.StartsWith("Serviços")).Select(Function(R) R.Designacao))
+        Assert.True(Todas.Last().Activo)
+        Assert.DoesNotContain("Antiga", RetencaoNaFonte.LISTAR_NOMES_TODAS_FUNCOES(St, True))
+        Assert.Contains("Serviços técnicos", RetencaoNaFonte.LISTAR_NOMES_TODAS_FUNCOES(St, True))
         Assert.Equal(10.0, RetencaoNaFonte.BUSCAR_TAXA_DE_UM_IPU_POR_NOME(St, "Serviços técnicos"))
         Assert.Equal(Codigo, RetencaoNaFonte.BUSCAR_CODIGO_POR_NOMO(St, "Serviços técnicos"))
         Assert.Equal(0.0, RetencaoNaFonte.BUSCAR_UMA_RETENCAO_POR_CODIGO(St, "NaoExiste").TaxaIPU)

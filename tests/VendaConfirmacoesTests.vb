@@ -36,7 +36,7 @@ Public Class VendaConfirmacoesTests
                                       End Using
                                       Dim Confirmada As Object() = SplitFormsTests.Consultar(St, "SELECT Confirmada, CodigoDoDocumentoNoSaft, ValorCaixa, ValorLiquidoEntregue, ImpostoDeConsumo FROM tb03VendasMercadoria WHERE CodigoVenda = '" & Venda & "'")
                                       Assert.True(CBool(Confirmada(0)))
-                                      Assert.StartsWith("VD 2026A/", CStr(Confirmada(1)))
+                                      Assert.StartsWith("VD " & Now.Year & "/", CStr(Confirmada(1)))
                                       Assert.Equal({2280.0, 2500.0, 280.0}, {CDbl(Confirmada(2)), CDbl(Confirmada(3)), CDbl(Confirmada(4))})
                                   End Sub)
     End Sub

@@ -6,14 +6,13 @@ Imports Xunit
 ' jalnevan database the build makes (SplitFormsTests.Sessao).
 Public Class VendaFRTests
 
-    ' Two products at 1000 and 500 without tax, VAT 14%; the FR's series.
+    ' Two products at 1000 and 500 without tax, VAT 14% (the FR's series is a first-run row).
     Private Const Produtos As String =
         "INSERT INTO tb03MicroCategoriaProdutos (Numeracao, CodigoMicroCategoriaProduto, Designacao, Comentario, Excluido) VALUES (91, 'MCX', 'Bebidas', '', 0);" &
         "INSERT INTO tb03UnidadeProdutos (Numeracao, CodigoUnidadeProduto, Designacao, Excluido, Abreviatura) VALUES (91, 'UNX', 'Unidade', 0, 'un');" &
         "INSERT INTO tb03Produtos (Numeracao, CodigoMicroCategoriaProduto, CodigoProduto, Designacao, CodigoUnidadeProduto, QuantidadeGrossista, StockMinimo, StockMaximo, Comentario, PrecoDeVenda, LimitePreventivo, CodigoDeBarras, MetodoCusteio, CriterioDoPreco, CodigoCriterioDoPreco, ValeIVA, Excluido, AutoActualizarPrecoCoEstoque, TaxaDeLucro, CaracterizacaoAduaneira, NumeroOnu, PrecoFixoDeCompra, DataRegisto, EmPromocao, DescontoDePromocao, DescontoDePromocaoUnidade, CodigoDoImposto, CodigoDoImpostoAGT, CodigoMotivo, TaxaDoImposto, DesignacaoDoMotivo, TempoDeGarantia, NomeDoImposto, CodigoCategoriaImpostoAGT, CodigoProdutoExterno, EstoqueActual, EssaCategoriaExpira, NomeDaCategoria, NomeDaUnidade, ApelidoDaUnidade, DataExpiracao, CodigoModulo) " &
         "SELECT 91, 'MCX', 'PX1', 'Sumo', 'UNX', 1, 0, 0, '', 1000, 0, 'B1', 'FIFO', 'Fixo', 'F', 1, 0, 0, 0, '', '', 1000, '2026-01-05', 0, 0, 'Kz', 'IMP01', 'NOR', 'IVA', 14, 'Sem isenção', 0, 'IVA 14%', 'IVA', 'M1', 0, 0, 'Bebidas', 'Unidade', 'un', '2099-12-31', 'VD' " &
         "UNION ALL SELECT 92, 'MCX', 'PX2', 'Água', 'UNX', 1, 0, 0, '', 500, 0, 'B2', 'FIFO', 'Fixo', 'F', 1, 0, 0, 0, '', '', 500, '2026-01-05', 0, 0, 'Kz', 'IMP01', 'NOR', 'IVA', 14, 'Sem isenção', 0, 'IVA 14%', 'IVA', 'M2', 0, 0, 'Bebidas', 'Unidade', 'un', '2099-12-31', 'VD';" &
-        "INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, Excluido, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado) VALUES (1, 'FR', 'Factura/Recibo', 'FR', 'Vendas', '', 0, '2026A', 'Vazio', 'Vazio');" &
         "UPDATE tb100FormasDePgmto SET Conta = 'Caixa', Comentario = '';"
 
     <Fact>

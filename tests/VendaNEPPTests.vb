@@ -9,10 +9,9 @@ Imports Xunit
 ' Xvfb, on a copy of the jalnevan database the build makes.
 Public Class VendaNEPPTests
 
-    ' Two products of 1000 and 500 (14% VAT), a client, and the series of the order (NE) and of the
-    ' pro-forma (PP), as the product, client and series screens write them.
+    ' Two products of 1000 and 500 (14% VAT) and a client, as the product and client screens write them;
+    ' the series of the order (NE) and of the pro-forma (PP) are the schema's first-run rows.
     Private Const Dados As String =
-        "INSERT INTO tb100CategoriaImpostos (CodigoCategoriaImposto, Designacao) VALUES ('IVA', 'IVA');" &
         "INSERT INTO tb03UnidadeProdutos (Numeracao, CodigoUnidadeProduto, Designacao, Abreviatura) VALUES (1, 'UN1', 'Unidade', 'un');" &
         "INSERT INTO tb03MicroCategoriaProdutos (Numeracao, CodigoMicroCategoriaProduto, Designacao, Comentario, CodigoCategoriaProduto) VALUES (1, 'MC1', 'Mercearia', '', '');" &
         "INSERT INTO tb03Produtos (Numeracao, CodigoMicroCategoriaProduto, CodigoProduto, Designacao, CodigoUnidadeProduto, QuantidadeGrossista, Comentario, PrecoDeVenda, CodigoDeBarras, MetodoCusteio, CriterioDoPreco, CodigoCriterioDoPreco, ValeIVA, CaracterizacaoAduaneira, NumeroOnu, PrecoFixoDeCompra, DataRegisto, DescontoDePromocaoUnidade, CodigoDoImposto, CodigoDoImpostoAGT, CodigoMotivo, TaxaDoImposto, DesignacaoDoMotivo, TempoDeGarantia, NomeDoImposto, CodigoCategoriaImpostoAGT, CodigoProdutoExterno, NomeDaCategoria, NomeDaUnidade, ApelidoDaUnidade, DataExpiracao, CodigoModulo, CodigoTipoRetencao) " &
@@ -20,9 +19,7 @@ Public Class VendaNEPPTests
         "UNION ALL SELECT 2, 'MC1', 'PR2', 'Feijão', 'UN1', 1, '', 500, '5602', 'FIFO', 'Fixo', 'F', 1, '', '', 500, '2026-01-05', 'KZ', 'IMP01', 'NOR', 'IVA', 14, 'Sem isenção', 0, 'IVA 14%', 'IVA', 'A2', 'Mercearia', 'Unidade', 'un', '2099-12-31', 'VD', 'Padrao';" &
         "INSERT INTO tb01Clientes (Numeracao, CodigoCliente, Designacao, CodigoCategoriaCliente, Excluido, LimiteDeCredito, NumeroComprasDeProduto, NumeroComprasDeServicos, VolumeDeCompras, SaldoContacorrente, DataDaPrimeiraCompra, DataDaUltimaCompra, DataRegisto, Endereco, Telefone1, Telefone2, Email, Site, Contribuinte, Comentario, CodigoDeContas, NomeCidade, CodigoPostal, NumeroDoFax, IdAutoFacturacao, EnderecoDeExpedicao, EnderecoDeFacturacao, CodigoProvincia, CodigoMunicipio, CodigoPais, NomeDaRua, NumeroDaPorta, NomeDeContactoNaEmpresa, CompanyName, EnderecoPadraoXML, CanalDeNotificacao, GeneroDoCliente, TipoDeContabilidade) " &
         "SELECT 91, 'CLN1', 'Ana Kiala', 'CAT1', 0, 0, 0, 0, 0, 0, '2026-01-05', '2026-01-05', '2026-01-05', '', '923000000', '', '', '', '5000000000', '', '', 'Luanda', '', '', '', '', '', '', '', 'AO', '', '', '', '', '', '', '', '';" &
-        "INSERT INTO tb01CategoriaClientes (Numeracao, CodigoCategoriaCliente, Designacao) VALUES (91, 'CAT1', 'Particulares');" &
-        "INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado) VALUES " &
-        "(1, 'NE', 'Nota de encomenda', 'NE', 'Vendas', '', '2026E', '2026E', '2026E'), (2, 'PP', 'Factura pró-forma', 'PP', 'Vendas', '', '2026P', '2026P', '2026P'), (3, 'FR', 'Factura/recibo', 'FR', 'Vendas', '', '2026R', '2026R', '2026R');"
+        "INSERT INTO tb01CategoriaClientes (Numeracao, CodigoCategoriaCliente, Designacao) VALUES (91, 'CAT1', 'Particulares');"
 
     ''' <summary>
     ''' The copy with the rows above made the session's database, with what the start and the opened
@@ -144,7 +141,7 @@ Public Class VendaNEPPTests
                             Assert.Equal("JALNEVAN/Notificação", Avisos(AddressOf Ecra.botaoConfirmarSo.PerformClick).Single())
                         End Using
                         Dim Encomenda = Consultar(St, "SELECT Confirmada, CodigoDoDocumentoNoSaft, CodigoCliente, ValorVenda FROM tb03Encomendas WHERE CodigoVenda = '" & Codigo & "'").Single()
-                        Assert.Equal({True, "NE 2026E/1", "CLN1", 3500.0}, {CBool(Encomenda(0)), Encomenda(1), Encomenda(2), CDbl(Encomenda(3))})
+                        Assert.Equal({True, "NE " & Now.Year & "/1", "CLN1", 3500.0}, {CBool(Encomenda(0)), Encomenda(1), Encomenda(2), CDbl(Encomenda(3))})
                         Dim Linhas = Consultar(St, "SELECT CodigoProduto, Quantidade FROM tb03DetalheEncomendas WHERE CodigoVenda = '" & Codigo & "' ORDER BY CodigoProduto")
                         Assert.Equal({"PR1:2", "PR2:3"}, Linhas.Select(Function(L) L(0) & ":" & CDbl(L(1))))
                     End Sub)
@@ -169,7 +166,7 @@ Public Class VendaNEPPTests
                             Assert.Equal("JALNEVAN/Notificação", Avisos(AddressOf Ecra.botaoConfirmarSo.PerformClick).Single())
                         End Using
                         Dim Proforma = Consultar(St, "SELECT Confirmada, CodigoDoDocumentoNoSaft, CodigoCliente, ValorVenda FROM tb03VendasMercadoriaProf WHERE CodigoVenda = '" & Codigo & "'").Single()
-                        Assert.Equal({True, "PP 2026P/1", "CLN1", 1500.0}, {CBool(Proforma(0)), Proforma(1), Proforma(2), CDbl(Proforma(3))})
+                        Assert.Equal({True, "PP " & Now.Year & "/1", "CLN1", 1500.0}, {CBool(Proforma(0)), Proforma(1), Proforma(2), CDbl(Proforma(3))})
                         Dim Linhas = Consultar(St, "SELECT CodigoProduto, Quantidade FROM tb03DetalheVendaMercadoriasProf WHERE CodigoVenda = '" & Codigo & "' ORDER BY CodigoProduto")
                         Assert.Equal({"PR1:1", "PR2:1"}, Linhas.Select(Function(L) L(0) & ":" & CDbl(L(1))))
                     End Sub)

@@ -8,7 +8,7 @@ Public Class VendaOutrasTests
 
     ''' <summary>
     ''' Runs the job in SplitFormsTests' session, in the user's Portuguese culture, with the till,
-    ''' the company, the document series "2026A" of type VD and FR, the unit UNI01 and the groups of preferences the
+    ''' the company, the unit UNI01 and the groups of preferences the
     ''' sale screens read, as the start and the till leave them; puts back what it set.
     ''' </summary>
     Friend Shared Sub NaSessao(ByVal Trabalho As Action(Of String))
@@ -18,8 +18,6 @@ Public Class VendaOutrasTests
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
         Try
             Dim St As String = SplitFormsTests.Sessao()
-            SplitFormsTests.Consultar(St, "INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, Excluido, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado) VALUES " &
-                                      "(1, 'VD', 'Venda a dinheiro', 'VD', 'Vendas', '', 0, '2026A', 'Vazio', 'Vazio'), (2, 'FR', 'Factura-recibo', 'FR', 'Vendas', '', 0, '2026A', 'Vazio', 'Vazio')")
             SplitFormsTests.Consultar(St, "INSERT INTO tb03UnidadeProdutos (Numeracao, CodigoUnidadeProduto, Designacao, Excluido, Abreviatura) VALUES (1, 'UNI01', 'Peça', 0, 'pc')")
             NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM = New Lanrobex.ConstantesDeResolucaoDeEcram(St).BUSCAR_VARIAVEIS_DE_ECRA()
             NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS = New Lanrobex.PreferenciasGlobais(St).CRIA_PREFERENCIAS_GLOBAIS()
@@ -89,8 +87,7 @@ Public Class VendaOutrasTests
     <Fact>
     Public Sub EncomendaDeLavandariaComDoisServicosEhConfirmada()
         NaSessao(Sub(St)
-                     SplitFormsTests.Consultar(St, PelvoBexScreensTests.Clientes & "UPDATE tb100FormasDePgmto SET Conta = 'Caixa', Comentario = '';" &
-                                               "INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, Excluido, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado) VALUES (3, 'NE', 'Nota de encomenda', 'NE', 'Vendas', '', 0, '2026A', 'Vazio', 'Vazio')")
+                     SplitFormsTests.Consultar(St, PelvoBexScreensTests.Clientes & "UPDATE tb100FormasDePgmto SET Conta = 'Caixa', Comentario = '';")
                      Produto(St, "Lavar camisa", 1000)
                      Produto(St, "Passar calça", 500)
                      Dim Codigo As String, Levantamento As Date
@@ -117,7 +114,7 @@ Public Class VendaOutrasTests
                      End Using
                      Dim Confirmada As Object() = SplitFormsTests.Consultar(St, "SELECT Confirmada, CodigoDoDocumentoNoSaft, DataEntregaPrevista, ValorCaixa, ValorLiquidoEntregue FROM tb03Encomendas WHERE CodigoVenda = '" & Codigo & "'")
                      Assert.True(CBool(Confirmada(0)))
-                     Assert.StartsWith("NE 2026A/", CStr(Confirmada(1)))
+                     Assert.StartsWith("NE " & Now.Year & "/", CStr(Confirmada(1)))
                      Assert.Equal(Levantamento, CDate(Confirmada(2)).Date)
                      Assert.Equal({2850.0, 3000.0}, {CDbl(Confirmada(3)), CDbl(Confirmada(4))})
                  End Sub)

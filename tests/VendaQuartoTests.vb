@@ -6,8 +6,8 @@ Imports Xunit
 ' as a receptionist opens it, driven under Xvfb on a copy of the jalnevan database the build makes.
 Public Class VendaQuartoTests
 
-    ' A free room of a category whose night is a general service of 10000 with 14% VAT, the FR's
-    ' series, and cash paid into the till. The panel sells to client '0', the final consumer that the
+    ' A free room of a category whose night is a general service of 10000 with 14% VAT, and cash paid
+    ' into the till (the FR's series is a first-run row). The panel sells to client '0', the final consumer that the
     ' schema's first run makes.
     Private Const Quarto As String =
         "INSERT INTO tb17CategoriaQuartos (Numeracao, CodigoCategoriaQuarto, Designacao, DescricaoParaLegenda, Comentario, Excluido) VALUES (1, 'CQ1', 'Duplo', '', '', 0);" &
@@ -16,7 +16,6 @@ Public Class VendaQuartoTests
         "INSERT INTO tb011Servicos (Numeracao, CodigoCategoriaServico, CodigoServico, CodigoDeBarras, Designacao, QuantidadeGrossista, PrecoDeVenda, ValeIVA, ValePrecoFixo, PrecoFixoDeCompra, DataRegisto, EmPromocao, DescontoDePromocao, CodigoDoImposto, CodigoDoImpostoAGT, NomeDoImposto, TaxaDoImposto, CodigoCategoriaImpostoAGT, CodigoMotivo, DesignacaoDoMotivo, TempoDeGarantia, Excluido, CodigoBasePartida, CodigoBaseChegada, Comentario, CodigoTipoRetencao, PossuiRetencaoNaFonte, TaxaRetencaoNaFonte, NomeRetencaoNaFonte, CodigoTipoRetencaoAGT, DescricaoRetencaoAGT) " &
         "VALUES (1, 'CS1', 'SV1', '', 'Alojamento', 1, '10000', 1, 1, '0', '2026-01-05', 0, '0', 'IMP01', 'NOR', 'IVA 14%', '14', 'IVA', 'IVA', 'Sem isenção', 0, 0, '', '', '', 'Padrao', 'False', 0, '', '', '');" &
         "INSERT INTO tb17ServicosDoQuarto (Numeracao, CodigoCategoriaQuarto, CodigoServico, CodigoServicoDoQuarto, DesignacaoDoServico, PrecoDeVendaSemIva, TempoEmHoras, Excluido) VALUES (1, 'CQ1', 'SV1', 'SQ1', 'Noite', 10000, 24, 0);" &
-        "INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, Excluido, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado) VALUES (1, 'FR', 'Factura/Recibo', 'FR', 'Vendas', '', 0, '2026H', 'Vazio', 'Vazio');" &
         "UPDATE tb100FormasDePgmto SET Conta = 'Caixa', Comentario = '';"
 
     <Fact>
@@ -45,10 +44,10 @@ Public Class VendaQuartoTests
             Dim Venda As Object() = SplitFormsTests.Consultar(St, "SELECT Confirmada, ValorVenda, ImpostoDeConsumo, ValorCaixa, CodigoDoDocumentoNoSaft FROM tb011VendasServicos WHERE CodigoVendaServico = '" & Codigo & "'")
             Assert.True(CBool(Venda(0)))
             Assert.Equal({10000.0, 1400.0, 11400.0}, {CDbl(Venda(1)), CDbl(Venda(2)), CDbl(Venda(3))})
-            Assert.Equal("FR 2026H/1", Venda(4))
+            Assert.Equal("FR " & Now.Year & "/1", Venda(4))
             Dim Linha As Object() = SplitFormsTests.Consultar(St, "SELECT CodigoServico, Quantidade FROM tb011DetalheServicosRealizados WHERE CodigoVendaServico = '" & Codigo & "'")
             Assert.Equal({"SV1", "1"}, {Linha(0), CDbl(Linha(1)).ToString()})
-            Assert.Equal(1400.0, CDbl(SplitFormsTests.Consultar(St, "SELECT ValorTotalDoImposto FROM tb100DocumentosSaft WHERE CodigoDocumento = 'FR 2026H/1'")(0)))
+            Assert.Equal(1400.0, CDbl(SplitFormsTests.Consultar(St, "SELECT ValorTotalDoImposto FROM tb100DocumentosSaft WHERE CodigoDocumento = 'FR " & Now.Year & "/1'")(0)))
             Dim Ocupacao As Object() = SplitFormsTests.Consultar(St, "SELECT CodigoServicoQuarto, CodigoCliente, ValorTotal FROM tb17OcupacoesDeQuarto WHERE CodigoQuarto = 'QT1'")
             Assert.Equal({"SQ1", "0", "11400"}, {Ocupacao(0), Ocupacao(1), CDbl(Ocupacao(2)).ToString()})
             Assert.True(CBool(SplitFormsTests.Consultar(St, "SELECT EstaOcupado FROM tb17Quartos WHERE CodigoQuarto = 'QT1'")(0)))

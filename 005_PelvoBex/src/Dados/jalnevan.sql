@@ -84,6 +84,26 @@ CREATE TABLE Tb00Cidades (
   CodigoProvincia TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE
 );
+-- First-run rows: the capital city of each province (Cidade.LISTAR_TODOS_NOMES_DESTA_PROVINCIA_POR_NOME_PROVINCIA).
+INSERT INTO Tb00Cidades (CodigoCidade, CodigoProvincia, Designacao) VALUES
+  ('BGO01', 'BGO', 'Caxito'),
+  ('BGU01', 'BGU', 'Benguela'),
+  ('BIE01', 'BIE', 'Cuíto'),
+  ('CAB01', 'CAB', 'Cabinda'),
+  ('CCU01', 'CCU', 'Menongue'),
+  ('CNO01', 'CNO', 'Ndalatando'),
+  ('CUS01', 'CUS', 'Sumbe'),
+  ('CNN01', 'CNN', 'Ondjiva'),
+  ('HUA01', 'HUA', 'Huambo'),
+  ('HUI01', 'HUI', 'Lubango'),
+  ('LUA01', 'LUA', 'Luanda'),
+  ('LNO01', 'LNO', 'Dundo'),
+  ('LSU01', 'LSU', 'Saurimo'),
+  ('MAL01', 'MAL', 'Malanje'),
+  ('MOX01', 'MOX', 'Luena'),
+  ('NAM01', 'NAM', 'Moçâmedes'),
+  ('UIG01', 'UIG', 'Uíge'),
+  ('ZAI01', 'ZAI', 'Mbanza Kongo');
 CREATE TABLE tb00ClasseGastos (
   Numeracao INTEGER DEFAULT 0,
   CodigoClasseGasto TEXT COLLATE NOCASE,
@@ -156,6 +176,26 @@ CREATE TABLE Tb00Municipios (
   Excluido BOOLEAN DEFAULT 0,
   Numeracao TEXT COLLATE NOCASE
 );
+-- First-run rows: the municipality of each province's capital (Municipio: by CodigoProvincia).
+INSERT INTO Tb00Municipios (CodigoMunicipio, CodigoProvincia, Designacao, EhCapital, Excluido, Numeracao) VALUES
+  ('BGO01', 'BGO', 'Caxito', 1, 0, '1'),
+  ('BGU01', 'BGU', 'Benguela', 1, 0, '2'),
+  ('BIE01', 'BIE', 'Cuíto', 1, 0, '3'),
+  ('CAB01', 'CAB', 'Cabinda', 1, 0, '4'),
+  ('CCU01', 'CCU', 'Menongue', 1, 0, '5'),
+  ('CNO01', 'CNO', 'Ndalatando', 1, 0, '6'),
+  ('CUS01', 'CUS', 'Sumbe', 1, 0, '7'),
+  ('CNN01', 'CNN', 'Ondjiva', 1, 0, '8'),
+  ('HUA01', 'HUA', 'Huambo', 1, 0, '9'),
+  ('HUI01', 'HUI', 'Lubango', 1, 0, '10'),
+  ('LUA01', 'LUA', 'Luanda', 1, 0, '11'),
+  ('LNO01', 'LNO', 'Dundo', 1, 0, '12'),
+  ('LSU01', 'LSU', 'Saurimo', 1, 0, '13'),
+  ('MAL01', 'MAL', 'Malanje', 1, 0, '14'),
+  ('MOX01', 'MOX', 'Luena', 1, 0, '15'),
+  ('NAM01', 'NAM', 'Moçâmedes', 1, 0, '16'),
+  ('UIG01', 'UIG', 'Uíge', 1, 0, '17'),
+  ('ZAI01', 'ZAI', 'Mbanza Kongo', 1, 0, '18');
 CREATE TABLE Tb00Paises (
   CodigoPais TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
@@ -193,6 +233,27 @@ CREATE TABLE Tb00Provincias (
   Designacao TEXT COLLATE NOCASE,
   EhCapital BOOLEAN DEFAULT 0
 );
+-- First-run rows: Angola's 18 provinces (ISO 3166-2:AO codes), the lists of the company, client and supplier
+-- forms (Provincia.LISTAR_TODOS_NOMES_DE_PROVINCIAS_DESTE_PAIS_POR_NOME_PAIS, through Tb00Paises 'AO'); Luanda the capital.
+INSERT INTO Tb00Provincias (CodigoPais, CodigoProvincia, Designacao, EhCapital) VALUES
+  ('AO', 'BGO', 'Bengo', 0),
+  ('AO', 'BGU', 'Benguela', 0),
+  ('AO', 'BIE', 'Bié', 0),
+  ('AO', 'CAB', 'Cabinda', 0),
+  ('AO', 'CCU', 'Cuando Cubango', 0),
+  ('AO', 'CNO', 'Cuanza Norte', 0),
+  ('AO', 'CUS', 'Cuanza Sul', 0),
+  ('AO', 'CNN', 'Cunene', 0),
+  ('AO', 'HUA', 'Huambo', 0),
+  ('AO', 'HUI', 'Huíla', 0),
+  ('AO', 'LUA', 'Luanda', 1),
+  ('AO', 'LNO', 'Lunda Norte', 0),
+  ('AO', 'LSU', 'Lunda Sul', 0),
+  ('AO', 'MAL', 'Malanje', 0),
+  ('AO', 'MOX', 'Moxico', 0),
+  ('AO', 'NAM', 'Namibe', 0),
+  ('AO', 'UIG', 'Uíge', 0),
+  ('AO', 'ZAI', 'Zaire', 0);
 CREATE TABLE tb00Registos (
   CodigoDoModulo TEXT COLLATE NOCASE,
   DataInstalacao DATETIME,
@@ -232,6 +293,8 @@ CREATE TABLE tb011CategoriaServicos (
   Comentario TEXT COLLATE NOCASE,
   Excluido BOOLEAN DEFAULT 0
 );
+-- First-run rows: the category of the hotel's general service.
+INSERT INTO tb011CategoriaServicos (Numeracao, CodigoCategoriaServico, Designacao, Comentario, Excluido) VALUES (1, 'HT', 'Hotelaria', '', 0);
 CREATE TABLE tb011DetalheMateriaisUsados (
   CodigoVendaServico TEXT COLLATE NOCASE,
   CodigoMaterialDePS TEXT COLLATE NOCASE,
@@ -348,6 +411,13 @@ CREATE TABLE tb011RetencoesNaFonte (
   CodigoTipoRetencaoAGT TEXT COLLATE NOCASE,
   DescricaoRetencaoAGT TEXT COLLATE NOCASE
 );
+-- First-run rows: Angola's withholding taxes the services take (RetencaoNaFonte; codes "IPU0" + number, as
+-- ADICIONAR makes them; AGT withholding types II, IP, IAC): Imposto Industrial on services 6.5 % (the default),
+-- Imposto Predial on rents 15 %, Imposto sobre a Aplicação de Capitais 10 %.
+INSERT INTO tb011RetencoesNaFonte (Numeracao, CodigoCategoriaIpu, Designacao, TaxaIPU, Activo, Padrao, CodigoTipoRetencaoAGT, DescricaoRetencaoAGT) VALUES
+  (1, 'IPU01', 'Imposto Industrial (prestação de serviços)', 6.5, 1, 1, 'II', 'Imposto Industrial'),
+  (2, 'IPU02', 'Imposto Predial (rendas)', 15, 1, 0, 'IP', 'Imposto Predial'),
+  (3, 'IPU03', 'Imposto sobre a Aplicação de Capitais', 10, 1, 0, 'IAC', 'Imposto sobre a Aplicação de Capitais');
 CREATE TABLE tb011Servicos (
   Numeracao INTEGER DEFAULT 0,
   CodigoCategoriaServico TEXT COLLATE NOCASE,
@@ -382,6 +452,10 @@ CREATE TABLE tb011Servicos (
   DescricaoRetencaoAGT TEXT COLLATE NOCASE,
   CodigoProjecto TEXT COLLATE NOCASE
 );
+-- First-run rows: the hotel's general service 'HT', the code the room-price services are saved under
+-- (f17MenuServicoDoQuarto) and the room sales read for their tax: IVA 14 %, price set by each room service.
+INSERT INTO tb011Servicos (Numeracao, CodigoCategoriaServico, CodigoServico, CodigoDeBarras, Designacao, QuantidadeGrossista, PrecoDeVenda, ValeIVA, ValePrecoFixo, PrecoFixoDeCompra, DataRegisto, EmPromocao, DescontoDePromocao, CodigoDoImposto, CodigoDoImpostoAGT, NomeDoImposto, TaxaDoImposto, CodigoCategoriaImpostoAGT, CodigoMotivo, DesignacaoDoMotivo, TempoDeGarantia, Excluido, Comentario, CodigoBasePartida, CodigoBaseChegada, CodigoTipoRetencao, PossuiRetencaoNaFonte, TaxaRetencaoNaFonte, NomeRetencaoNaFonte, CodigoTipoRetencaoAGT, DescricaoRetencaoAGT, CodigoProjecto)
+  VALUES (1, 'HT', 'HT', '', 'Alojamento', 1, '0', 1, 0, '0', strftime('%Y-%m-%d 00:00:00', 'now'), 0, '0', 'IMP01', 'NOR', 'IVA 14%', '14', 'IVA', 'IVA', 'Sem isenção', 0, 0, '', '', '', '', 'False', 0, '', '', '', '');
 CREATE TABLE tb011VendasServicos (
   Numeracao INTEGER DEFAULT 0,
   CodigoVendaServico TEXT COLLATE NOCASE,
@@ -1102,6 +1176,21 @@ CREATE TABLE tb02TabelaDeIRT (
   Taxa DOUBLE DEFAULT 0,
   Excesso DOUBLE DEFAULT 0
 );
+-- First-run rows: Angola's IRT table for employees (group A, Lei 28/20): from Minimo to Maximo, the fixed part
+-- plus Taxa % of what exceeds Excesso (IRT: ParcelaFixa + (matéria colectável - Excesso) * Taxa / 100).
+INSERT INTO tb02TabelaDeIRT (CodigoImposto, Minimo, Maximo, ParcelaFixa, Taxa, Excesso) VALUES
+  (1, 0, 100000, 0, 0, 0),
+  (2, 100000.01, 150000, 0, 13, 100000),
+  (3, 150000.01, 200000, 12500, 16, 150000),
+  (4, 200000.01, 300000, 31250, 18, 200000),
+  (5, 300000.01, 500000, 49250, 19, 300000),
+  (6, 500000.01, 1000000, 87250, 20, 500000),
+  (7, 1000000.01, 1500000, 187249, 21, 1000000),
+  (8, 1500000.01, 2000000, 292249, 22, 1500000),
+  (9, 2000000.01, 2500000, 402249, 23, 2000000),
+  (10, 2500000.01, 5000000, 517249, 24, 2500000),
+  (11, 5000000.01, 10000000, 1117249, 24.5, 5000000),
+  (12, 10000000.01, 999999999999, 2342248, 25, 10000000);
 CREATE TABLE tb03CategoriaProdutos (
   Numeracao INTEGER DEFAULT 0,
   CodigoCategoriaProduto TEXT COLLATE NOCASE,
@@ -2329,6 +2418,10 @@ CREATE TABLE tb09Classes (
   Classe INTEGER DEFAULT 0,
   Designacao TEXT COLLATE NOCASE
 );
+-- First-run rows: the classes of Angola's chart of accounts (Plano Geral de Contabilidade), under which accounts are added.
+INSERT INTO tb09Classes (Classe, Designacao) VALUES
+  (1, 'Meios fixos e investimentos'), (2, 'Existências'), (3, 'Terceiros'), (4, 'Meios monetários'),
+  (5, 'Capital e reservas'), (6, 'Proveitos e ganhos por natureza'), (7, 'Custos e perdas por natureza'), (8, 'Resultados');
 CREATE TABLE tb09Contas (
   Numeracao INTEGER DEFAULT 0,
   Classe INTEGER DEFAULT 0,
@@ -2423,6 +2516,9 @@ CREATE TABLE tb100CategoriaImpostos (
   AditeMontanteFixo BOOLEAN DEFAULT 0,
   Excluido BOOLEAN DEFAULT 0
 );
+-- First-run rows: the tax categories the AGT documents name (IVA, Imposto do Selo, Não sujeição).
+INSERT INTO tb100CategoriaImpostos (CodigoCategoriaImposto, Designacao, AditeMontanteFixo, Excluido) VALUES
+  ('IVA', 'IVA', 0, 0), ('IS', 'Imposto do Selo', 0, 0), ('NS', 'Não sujeição', 0, 0);
 CREATE TABLE tb100DocumentosElectronicos (
   Numeracao DOUBLE DEFAULT 0,
   CodigoDocumentoElectronico TEXT COLLATE NOCASE,
@@ -2561,6 +2657,13 @@ CREATE TABLE tb100Impostos (
   RegimeDoIva TEXT COLLATE NOCASE,
   ObsDonoDoIVA TEXT COLLATE NOCASE
 );
+-- First-run rows: Angola's VAT rates, the product and service forms' tax list (Imposto: Estado 'Activo'), with the
+-- AGT tax codes (NOR normal 14 %, INT 7 %, RED 5 % the food basket, ISE exempt, the code the forms ask a reason for).
+INSERT INTO tb100Impostos (Numeracao, CodigoCategoriaImposto, CodigoImposto, PaisDoImposto, CodigoImpostoAGT, DescricaoDoImposto, DataDeFimDeVigencia, EhEstatico, TaxaDoImposto, MontanteDoImposto, Excluido, Estado, Observacao, RegimeDoIva, ObsDonoDoIVA) VALUES
+  (1, 'IVA', 'IMP01', 'AO', 'NOR', 'IVA 14%', '2099-12-31 00:00:00', 1, 14, 0, 0, 'Activo', '', 'Regime Geral', ''),
+  (2, 'IVA', 'IMP02', 'AO', 'INT', 'IVA 7%', '2099-12-31 00:00:00', 1, 7, 0, 0, 'Activo', '', 'Regime Geral', ''),
+  (3, 'IVA', 'IMP03', 'AO', 'RED', 'IVA 5%', '2099-12-31 00:00:00', 1, 5, 0, 0, 'Activo', '', 'Regime Geral', ''),
+  (4, 'IVA', 'IMP04', 'AO', 'ISE', 'Isento', '2099-12-31 00:00:00', 1, 0, 0, 0, 'Activo', '', 'Regime Geral', '');
 CREATE TABLE tb100Moedas (
   Numeracao INTEGER DEFAULT 0,
   CodigoMoeda TEXT COLLATE NOCASE,
@@ -2583,6 +2686,40 @@ CREATE TABLE tb100MotivosDeIsencao (
   Excluido BOOLEAN DEFAULT 0,
   Activo BOOLEAN DEFAULT 0
 );
+-- First-run rows: the AGT's VAT exemption codes, the reasons an exempt (ISE) product or service is given
+-- (LISTAR_DESCRICOES_COMPLETAS_DOS_MOTIVOS_DE_ISENCAO: the active ones), and the category's own reason 'IVA',
+-- "Sem isenção", which BUSCAR_MOTIVO_PADRAO_do_iva reads for every taxed item (EhParanada: the category's default,
+-- kept out of the reasons screen and, inactive, out of the exemption list).
+INSERT INTO tb100MotivosDeIsencao (NumeracaoDoGrupo, CodigoCategoriaImposto, CodigoMotivo, Designacao, DescricaoAGT, RegimeDoIVA, DescricaoSigenatica, EhParanada, Lei, Numeracao, Excluido, Activo) VALUES
+  ('1', 'IVA', 'IVA', 'Sem isenção', 'Sem isenção', 'Regime Geral', 'Sem isenção', 1, '-', 1, 0, 0),
+  ('1', 'IVA', 'M00', 'M00', 'Regime Transitório', 'Regime Simplificado', 'Regime Transitório', 0, 'Regime Transitório', 2, 0, 1),
+  ('1', 'IVA', 'M02', 'M02', 'Transmissão de bens e serviço não sujeita', 'Regime Geral', 'Transmissão de bens e serviço não sujeita', 0, 'Transmissão de bens e serviço não sujeita', 3, 0, 1),
+  ('1', 'IVA', 'M04', 'M04', 'IVA - Regime de Exclusão', 'Regime de Exclusão', 'IVA - Regime de Exclusão', 0, 'IVA - Regime de Exclusão', 4, 0, 1),
+  ('1', 'IVA', 'M10', 'M10', 'Isento nos termos da alínea a) do nº1 do artigo 12.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea a) do nº1 do artigo 12.º do CIVA', 0, 'Artigo 12.º, nº1, alínea a) do CIVA', 5, 0, 1),
+  ('1', 'IVA', 'M11', 'M11', 'Isento nos termos da alínea b) do nº1 do artigo 12.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea b) do nº1 do artigo 12.º do CIVA', 0, 'Artigo 12.º, nº1, alínea b) do CIVA', 6, 0, 1),
+  ('1', 'IVA', 'M12', 'M12', 'Isento nos termos da alínea c) do nº1 do artigo 12.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea c) do nº1 do artigo 12.º do CIVA', 0, 'Artigo 12.º, nº1, alínea c) do CIVA', 7, 0, 1),
+  ('1', 'IVA', 'M13', 'M13', 'Isento nos termos da alínea d) do nº1 do artigo 12.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea d) do nº1 do artigo 12.º do CIVA', 0, 'Artigo 12.º, nº1, alínea d) do CIVA', 8, 0, 1),
+  ('1', 'IVA', 'M14', 'M14', 'Isento nos termos da alínea e) do nº1 do artigo 12.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea e) do nº1 do artigo 12.º do CIVA', 0, 'Artigo 12.º, nº1, alínea e) do CIVA', 9, 0, 1),
+  ('1', 'IVA', 'M15', 'M15', 'Isento nos termos da alínea f) do nº1 do artigo 12.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea f) do nº1 do artigo 12.º do CIVA', 0, 'Artigo 12.º, nº1, alínea f) do CIVA', 10, 0, 1),
+  ('1', 'IVA', 'M16', 'M16', 'Isento nos termos da alínea g) do nº1 do artigo 12.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea g) do nº1 do artigo 12.º do CIVA', 0, 'Artigo 12.º, nº1, alínea g) do CIVA', 11, 0, 1),
+  ('1', 'IVA', 'M17', 'M17', 'Isento nos termos da alínea h) do nº1 do artigo 12.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea h) do nº1 do artigo 12.º do CIVA', 0, 'Artigo 12.º, nº1, alínea h) do CIVA', 12, 0, 1),
+  ('1', 'IVA', 'M18', 'M18', 'Isento nos termos da alínea i) do nº1 do artigo 12.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea i) do nº1 do artigo 12.º do CIVA', 0, 'Artigo 12.º, nº1, alínea i) do CIVA', 13, 0, 1),
+  ('1', 'IVA', 'M19', 'M19', 'Isento nos termos da alínea j) do nº1 do artigo 12.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea j) do nº1 do artigo 12.º do CIVA', 0, 'Artigo 12.º, nº1, alínea j) do CIVA', 14, 0, 1),
+  ('1', 'IVA', 'M20', 'M20', 'Isento nos termos da alínea k) do nº1 do artigo 12.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea k) do nº1 do artigo 12.º do CIVA', 0, 'Artigo 12.º, nº1, alínea k) do CIVA', 15, 0, 1),
+  ('1', 'IVA', 'M30', 'M30', 'Isento nos termos da alínea a) do artigo 15.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea a) do artigo 15.º do CIVA', 0, 'Artigo 15.º, alínea a) do CIVA', 16, 0, 1),
+  ('1', 'IVA', 'M31', 'M31', 'Isento nos termos da alínea b) do artigo 15.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea b) do artigo 15.º do CIVA', 0, 'Artigo 15.º, alínea b) do CIVA', 17, 0, 1),
+  ('1', 'IVA', 'M32', 'M32', 'Isento nos termos da alínea c) do artigo 15.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea c) do artigo 15.º do CIVA', 0, 'Artigo 15.º, alínea c) do CIVA', 18, 0, 1),
+  ('1', 'IVA', 'M33', 'M33', 'Isento nos termos da alínea d) do artigo 15.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea d) do artigo 15.º do CIVA', 0, 'Artigo 15.º, alínea d) do CIVA', 19, 0, 1),
+  ('1', 'IVA', 'M34', 'M34', 'Isento nos termos da alínea e) do artigo 15.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea e) do artigo 15.º do CIVA', 0, 'Artigo 15.º, alínea e) do CIVA', 20, 0, 1),
+  ('1', 'IVA', 'M35', 'M35', 'Isento nos termos da alínea f) do artigo 15.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea f) do artigo 15.º do CIVA', 0, 'Artigo 15.º, alínea f) do CIVA', 21, 0, 1),
+  ('1', 'IVA', 'M36', 'M36', 'Isento nos termos da alínea g) do artigo 15.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea g) do artigo 15.º do CIVA', 0, 'Artigo 15.º, alínea g) do CIVA', 22, 0, 1),
+  ('1', 'IVA', 'M37', 'M37', 'Isento nos termos da alínea h) do artigo 15.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea h) do artigo 15.º do CIVA', 0, 'Artigo 15.º, alínea h) do CIVA', 23, 0, 1),
+  ('1', 'IVA', 'M38', 'M38', 'Isento nos termos da alínea i) do artigo 15.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea i) do artigo 15.º do CIVA', 0, 'Artigo 15.º, alínea i) do CIVA', 24, 0, 1),
+  ('1', 'IVA', 'M90', 'M90', 'Isento nos termos da alínea a) do nº1 do artigo 16.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea a) do nº1 do artigo 16.º do CIVA', 0, 'Artigo 16.º, nº1, alínea a) do CIVA', 25, 0, 1),
+  ('1', 'IVA', 'M91', 'M91', 'Isento nos termos da alínea b) do nº1 do artigo 16.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea b) do nº1 do artigo 16.º do CIVA', 0, 'Artigo 16.º, nº1, alínea b) do CIVA', 26, 0, 1),
+  ('1', 'IVA', 'M92', 'M92', 'Isento nos termos da alínea c) do nº1 do artigo 16.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea c) do nº1 do artigo 16.º do CIVA', 0, 'Artigo 16.º, nº1, alínea c) do CIVA', 27, 0, 1),
+  ('1', 'IVA', 'M93', 'M93', 'Isento nos termos da alínea d) do nº1 do artigo 16.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea d) do nº1 do artigo 16.º do CIVA', 0, 'Artigo 16.º, nº1, alínea d) do CIVA', 28, 0, 1),
+  ('1', 'IVA', 'M94', 'M94', 'Isento nos termos da alínea e) do nº1 do artigo 16.º do CIVA', 'Regime Geral', 'Isento nos termos da alínea e) do nº1 do artigo 16.º do CIVA', 0, 'Artigo 16.º, nº1, alínea e) do CIVA', 29, 0, 1);
 CREATE TABLE tb100NotaDeCredito (
   Numeracao INTEGER DEFAULT 0,
   CodigoNotaCredito TEXT COLLATE NOCASE,
@@ -2739,6 +2876,8 @@ CREATE TABLE tb100RegimesDeImposto (
   CodigoRegime TEXT COLLATE NOCASE,
   NomeDoRegime TEXT COLLATE NOCASE
 );
+-- First-run rows: the VAT regimes the company form offers.
+INSERT INTO tb100RegimesDeImposto (Numeracao, CodigoRegime, NomeDoRegime) VALUES (1, '0', 'Regime Geral'), (2, '1', 'Regime Simplificado'), (3, '2', 'Regime de Exclusão');
 CREATE TABLE tb100SerieDeDocumentos (
   Numeracao INTEGER DEFAULT 0,
   CodigoSerie TEXT COLLATE NOCASE,
@@ -2753,6 +2892,11 @@ CREATE TABLE tb100SerieDeDocumentos (
   Designacao TEXT COLLATE NOCASE,
   EhPadrao BOOLEAN DEFAULT 0
 );
+-- First-run rows: the series of the economic year the build makes (tb00AnoEconomico), as the login makes one for a
+-- new year (frmLoginNovo.CRIAR_NOVA_SERIE_DE_DOCUMENTOS: code the year, twelve years long, "Profissional", origin P,
+-- the default); later years get theirs from the login.
+INSERT INTO tb100SerieDeDocumentos (Numeracao, CodigoSerie, Comentario, Excluido, Periodicidade, DataInicio, DataFim, ModoDeUso, EstaDepreciado, OrigemDoDocumento, Designacao, EhPadrao)
+  VALUES (1, strftime('%Y', 'now'), 'Sem comentário', 0, 12, strftime('%Y-%m-%d 00:00:00', 'now'), strftime('%Y-%m-%d 00:00:00', 'now', '+12 years'), 'Profissional', 0, 'P', strftime('%Y', 'now'), 1);
 CREATE TABLE tb100TiposDocAGT (
   Numeracao INTEGER DEFAULT 0,
   CodigoTipoDocumento TEXT COLLATE NOCASE,
@@ -2766,6 +2910,24 @@ CREATE TABLE tb100TiposDocAGT (
   CodigoSerieIntegrado TEXT COLLATE NOCASE,
   ModeloDaFactura TEXT COLLATE NOCASE
 );
+-- First-run rows: the document types the program issues, each with the year's series for its three origins, as the
+-- login gives a new year's series to every type (TiposDeDocumentos.ATRIBUIR_SERIE_A_TODOS_DOCUMENTOS_so_P); the sale,
+-- order, pro-forma and receipt screens read their series here (Seriedor.BUSCAR_SERIE_LOCAL_DESTE_DOCUMENTO).
+INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, Excluido, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado, ModeloDaFactura) VALUES
+  (1, 'FT', 'Factura', 'FT', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), ''),
+  (2, 'FR', 'Factura/Recibo', 'FR', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), ''),
+  (3, 'VD', 'Venda a Dinheiro', 'VD', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), ''),
+  (4, 'NC', 'Nota de Crédito', 'NC', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), ''),
+  (5, 'ND', 'Nota de Débito', 'ND', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), ''),
+  (6, 'RC', 'Recibo', 'RC', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), ''),
+  (7, 'RE', 'Estorno de Recibo', 'RE', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), ''),
+  (8, 'AR', 'Aviso de Cobrança', 'AR', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), ''),
+  (9, 'PP', 'Pró-Forma', 'PP', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), ''),
+  (10, 'OR', 'Orçamento', 'OR', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), ''),
+  (11, 'NE', 'Nota de Encomenda', 'NE', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), ''),
+  (12, 'GR', 'Guia de Remessa', 'GR', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), ''),
+  (13, 'GT', 'Guia de Transporte', 'GT', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), ''),
+  (14, 'NG', 'Nota de Garantia', 'NG', 'Vendas', '', 0, strftime('%Y', 'now'), strftime('%Y', 'now'), strftime('%Y', 'now'), '');
 CREATE TABLE tb100WorkingDocuments (
   Numeracao INTEGER DEFAULT 0,
   CodigoDocumento TEXT COLLATE NOCASE,
@@ -3259,8 +3421,8 @@ INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDa
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaNotaCobranca', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDaProforma', 0);
 INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_NumeroDeCopiasDoRecibo', 0);
-INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_QtdProdNoMenu', 0);
-INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_QtdVendaNoMenu', 0);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_QtdProdNoMenu', 100);
+INSERT INTO tbConfVariveisInteiras (Nome, Valor) VALUES ('VENDA_QtdVendaNoMenu', 100);
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('AGT_NifConsumidorFinalFactura', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('AGT_NifConsumidorFinalSaft', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('BK_LocalSecundarioDeCopias', 'Vazio', '');
@@ -3272,18 +3434,18 @@ INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Geral_R
 -- The services' FR and FT print in template 01 too, the model the settings screen offers (MenataSystem's TbModelos).
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_FR', 'FR01', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_FT', 'FT01', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_GR', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_NG', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_GR', 'SNE06', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_NG', 'SNG01', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Servico_PP', '', '');
 -- An FR prints in the FR template 01 on A4 and on small paper alike (the only model the settings screen offers).
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FR', 'FR01', '');
 -- An FT always prints on A4 (FrmFacturaBig2023), whose model code ends in its number: template 01, "FT01".
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_FT', 'FT01', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_GR', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_GR', 'SNE06', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_NC', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_ND', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_NE', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_NG', '', '');
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_NG', 'SNG01', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_PP', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('DocModel_Venda_VD', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('EMPRESA_ApelidoDaMoeda', 'AOA', '');

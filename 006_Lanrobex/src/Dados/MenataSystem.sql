@@ -73,6 +73,12 @@ CREATE TABLE TbModelos (
   Excluido BOOLEAN DEFAULT 0,
   Ordem TEXT COLLATE NOCASE
 );
+-- First-run rows: the delivery note (GR) and the guarantee letter (NG) the sales settings offer, goods and services
+-- (FzConfigVendas: types GRVD / GRPS at TGRVDA4 / TGRPSA4, NGVD at TNGVD, TNGPS at TNGPS), in the models the code
+-- names for them (the services' delivery note SNE06, guarantee letter SNG01: Fz013MenuPSUniversal).
+INSERT INTO TbModelos (CodigoTamanho, CodigoTipoDocumento, CodigoModelo, Designacao, Apelido, Comentario, Excluido, Ordem) VALUES
+  ('TGRVDA4', 'GRVD', 'TGRVDA4SNE06', 'SNE06', 'SNE06', '', 0, '1'), ('TGRPSA4', 'GRPS', 'TGRPSA4SNE06', 'SNE06', 'SNE06', '', 0, '1'),
+  ('TNGVD', 'NGVD', 'TNGVDSNG01', 'SNG01', 'SNG01', '', 0, '1'), ('TNGPS', 'TNGPS', 'TNGPSSNG01', 'SNG01', 'SNG01', '', 0, '1');
 CREATE TABLE TbTamanhos (
   CodigoTamanho TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
