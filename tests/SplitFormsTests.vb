@@ -106,8 +106,7 @@ Public Class SplitFormsTests
         Dim Codigo As String = CStr(Linha(0))
 
         ' Opened with its code, the screen shows the service (the product lookups read it with its
-        ' unit); the new price is saved on it and the unit stays.
-        Consultar(St, "INSERT INTO tb03UnidadeProdutos (Numeracao, CodigoUnidadeProduto, Designacao, Excluido, Abreviatura) VALUES (1, 'UNI01', 'Peça', 0, 'pc')")
+        ' unit, the build's UNI01); the new price is saved on it and the unit stays.
         Consultar(St, "UPDATE tb03Produtos SET CodigoUnidadeProduto = 'UNI01', QuantidadeGrossista = 1 WHERE CodigoProduto = '" & Codigo & "'")
         Using Ecra As New F02ProdutosServocado
             Ecra.rodapeCodigoProduto.Text = Codigo

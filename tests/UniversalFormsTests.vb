@@ -22,14 +22,16 @@ Public Class UniversalFormsTests
         Assert.True(UnidadeProduto.ACTUALIZAR(St, Codigo, "Caixa de 12", "Sem comentário", "cx12"))
         Assert.False(UnidadeProduto.ACTUALIZAR(St, "NaoExiste", "X", "", ""))
 
-        Assert.Equal({"Caixa de 12", "Quilograma"}, UnidadeProduto.Listar_Todas_Categorias(St).Select(Function(U) U.Designacao))
+        ' Beside the unit the build ships.
+        Assert.Equal({"Caixa de 12", "Quilograma", "Unidade"}, UnidadeProduto.Listar_Todas_Categorias(St).Select(Function(U) U.Designacao))
         Assert.Equal("cx12", UnidadeProduto.BUSCAR_UMA_UNIDADE(St, Codigo).Abreviatura)
         Assert.Equal("Quilograma", UnidadeProduto.Listar_Todas_Categorias_Por_Nome_Aproximado(St, "grama").Single().Designacao)
     End Sub
 
     <Fact>
     Public Sub UnidadeContaOsSeusProdutosEExcluidaSaiDasListas()
-        Dim St As String = Base("INSERT INTO tb03UnidadeProdutos (Numeracao, CodigoUnidadeProduto, Designacao, Excluido, Abreviatura) VALUES (1, 'UNI01', 'Litro', 0, 'l');" &
+        ' The build's unit UNI01, renamed.
+        Dim St As String = Base("UPDATE tb03UnidadeProdutos SET Designacao = 'Litro', Abreviatura = 'l' WHERE CodigoUnidadeProduto = 'UNI01';" &
                                 "INSERT INTO tb03Produtos (CodigoProduto, CodigoUnidadeProduto, Excluido) VALUES ('P1', 'UNI01', 0), ('P2', 'UNI01', 0), ('P3', 'UNI01', 1);")
         Assert.Equal(2, UnidadeProduto.QUANTOS_PRODUTOS_TEM_ESTA_UNIDADE_A_GROSSO(St, "UNI01"))
 
@@ -61,7 +63,7 @@ Public Class UniversalFormsTests
         Dim Micro As New ProdutoMicroCategoria22(St)
         Dim CodigoMicro As String = Micro.ADICIONAR("Iogurtes", "Sem Comentário", True, "0")
         Assert.True(Micro.ACTUALIZAR(CodigoMicro, "Iogurtes gregos", "Sem comentário", False, "0"))
-        Assert.Equal({"Iogurtes gregos"}, Micro.LISTAR_NOME_DE_CATEGORIA())
+        Assert.Equal({"Geral", "Iogurtes gregos"}, Micro.LISTAR_NOME_DE_CATEGORIA())
         Assert.Equal(CodigoMicro, Micro.Busca_uma_Categoria_Por_Nome1("Iogurtes gregos").Codigo_micro_Categoria)
     End Sub
 

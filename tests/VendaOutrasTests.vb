@@ -8,7 +8,7 @@ Public Class VendaOutrasTests
 
     ''' <summary>
     ''' Runs the job in SplitFormsTests' session, in the user's Portuguese culture, with the till,
-    ''' the company, the unit UNI01 and the groups of preferences the
+    ''' the company, the unit UNI01 (a first-run row) and the groups of preferences the
     ''' sale screens read, as the start and the till leave them; puts back what it set.
     ''' </summary>
     Friend Shared Sub NaSessao(ByVal Trabalho As Action(Of String))
@@ -18,7 +18,6 @@ Public Class VendaOutrasTests
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
         Try
             Dim St As String = SplitFormsTests.Sessao()
-            SplitFormsTests.Consultar(St, "INSERT INTO tb03UnidadeProdutos (Numeracao, CodigoUnidadeProduto, Designacao, Excluido, Abreviatura) VALUES (1, 'UNI01', 'Peça', 0, 'pc')")
             NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM = New Lanrobex.ConstantesDeResolucaoDeEcram(St).BUSCAR_VARIAVEIS_DE_ECRA()
             NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS = New Lanrobex.PreferenciasGlobais(St).CRIA_PREFERENCIAS_GLOBAIS()
             NAVEGANDO.NÓS_GOSTAMOS.DE_TESOURARIA = New Lanrobex.ConstantesDeTesouraria(St).BUSCAR_TODAS_CONSTANTES()

@@ -112,8 +112,11 @@ Public Class Validar
         Return Nome_com_mais_de_1_caracteres(Texto50)
     End Function
 
+    ''' <summary>
+    ''' The SAF-T accounting basis, one capital letter: the company form offers "F" (invoicing).
+    ''' </summary>
     Public Shared Function SistemaContabilisticoAGT(ByVal Texto50 As String) As Boolean
-        Return Nome_com_mais_de_1_caracteres(Texto50)
+        Return Confere(Texto50, "^[A-Z]$")
     End Function
 
     Public Shared Function ActividadeEconomicaAGT(ByVal Texto50 As String) As Boolean

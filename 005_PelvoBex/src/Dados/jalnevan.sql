@@ -1592,6 +1592,9 @@ CREATE TABLE tb03MicroCategoriaProdutos (
   CodigoCategoriaProduto TEXT COLLATE NOCASE,
   EhPadrao BOOLEAN DEFAULT 0
 );
+-- First-run rows: the standard product category, which the installer keeps (Instalacao0: EhPadrao) and the product
+-- form requires (no screen of the build adds one; the categories screen lists them).
+INSERT INTO tb03MicroCategoriaProdutos (Numeracao, CodigoMicroCategoriaProduto, Designacao, Comentario, Expira, Excluido, CodigoCategoriaProduto, EhPadrao) VALUES (1, 'MCP01', 'Geral', '', 0, 0, '', 1);
 CREATE TABLE tb03OutrosCustosDeUmLote (
   Numeracao INTEGER DEFAULT 0,
   CodigoLote TEXT COLLATE NOCASE,
@@ -1706,6 +1709,8 @@ CREATE TABLE tb03UnidadeProdutos (
   Excluido BOOLEAN DEFAULT 0,
   Abreviatura TEXT COLLATE NOCASE
 );
+-- First-run rows: the unit the product form requires (codes "UNI0" + number, as UnidadeProduto.ADICIONAR makes them).
+INSERT INTO tb03UnidadeProdutos (Numeracao, CodigoUnidadeProduto, Designacao, Comentario, Excluido, Abreviatura) VALUES (1, 'UNI01', 'Unidade', '', 0, 'un');
 CREATE TABLE tb03VendasMercadoria (
   Numeracao INTEGER DEFAULT 0,
   CodigoVenda TEXT COLLATE NOCASE,
