@@ -9,14 +9,24 @@ Imports Xunit
 Public Class PelvoBexGlueTests
 
     ' Carregar_Valores also reads MenataSystem.accdb beside Application.StartupPath (PreferenciasModulares),
-    ' which under `dotnet test` is the SDK's test host folder, where that file is not.
-    <Fact(Skip:="waits on MenataSystem.accdb where Application.StartupPath points under the test host")>
+    ' which under `dotnet test` is the SDK's test host folder: the built file is put there for the test
+    ' when none is.
+    <Fact>
     Public Sub ASessaoLeAsPreferenciasDaBaseDoArranqueEReleApósUmaAlteracao()
         ' A copy of the built database, so the built one stays as the installer leaves it.
         Dim Banco As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
         File.Copy(AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c) & "/Dados/Bancos/jalnevan.accdb", Banco)
+        Dim Local As String = Path.Combine(System.Windows.Forms.Application.StartupPath, "MenataSystem.accdb")
+        Dim Posto As Boolean = Not File.Exists(Local)
+        Dim Ligacao As Lanrobex.ApppConfig = dalbenia
+        Dim Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        ' The user's culture, in which the program's constants hold their dates ("31-12-2026").
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
         Try
-            dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Banco & "'"}
+            If Posto Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MenataSystem.accdb"), Local)
+            ' Servidor, the folder whose Dados/Bancos the time clock's part reads: the built one beside the tests.
+            dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Banco & "'",
+                                                    .Servidor = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c)}
             Dim Procurador As New Lanrobex.ProcuradorDePreferencias(String_de_Conexao)
             Procurador.ACTUALIZAR_PREFERENCIA_booleana("JALNEVAN_WeAreTesting", True)
             Iniciando.Carregar_Valores("admin")
@@ -29,6 +39,9 @@ Public Class PelvoBexGlueTests
             ' The user's own till: none opened today in the built database.
             Assert.False(NAVEGANDO.NÓS_A_MINHA_CAIXA.Existe)
         Finally
+            dalbenia = Ligacao
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+            If Posto Then File.Delete(Local)
             File.Delete(Banco)
         End Try
     End Sub

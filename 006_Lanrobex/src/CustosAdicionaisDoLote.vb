@@ -149,12 +149,13 @@ Public Class CustosAdicionaisDoLote
 
         Campos1 = "Numeracao, CodigoLote, CodigoProduto, PrecoCompraUnitario, DataExpiracao,Username, QuantidadeInicial,"
         Campos2 = "Existencia, Historico, DataRegistoDiario, CodigoFornecedor, NomeLote, DataCompra,"
-        Campos2 += "PrecoCompraTotal, CustoAdicionalTotal, CustoAdicionalUnitario, NumeroDaFactura, CustosGeraisTotal, CustosDeArmazemTotal, UsuarioMesmo"
+        Campos2 += "PrecoCompraTotal, CustoAdicionalTotal, CustoAdicionalUnitario, NumeroDaFactura, CustosGeraisTotal, CustosDeArmazemTotal, UsuarioMesmo, LotePadrao"
 
         AllCampos = Campos1 & Campos2
 
-        ' Values match the column list by position only; keep the 20 entries aligned with Campos1
-        ' and Campos2 when adding or removing a column.
+        ' Values match the column list by position only; keep the 21 entries aligned with Campos1
+        ' and Campos2 when adding or removing a column. The product's first, empty lot is its
+        ' default one (LotePadrao 'Sim', which the stock card leaves out while it is empty).
         QueryValores = "" & Numeracao & ",  '" & CodigoLote & "', ?, '" & PrecoCompraUnitario _
          & "',"
 
@@ -165,7 +166,7 @@ Public Class CustosAdicionaisDoLote
 
 
         QueryValores = QueryValores & "'" & DataCompra & "', '" & Custos_de_geral & "', '" & Custos_de_geral & "', '" _
-           & Custos_de_geral & "', 'Vazio', '" & Custos_de_geral & "', '" & Custos_de_geral & "',?"
+           & Custos_de_geral & "', 'Vazio', '" & Custos_de_geral & "', '" & Custos_de_geral & "',?, 'Sim'"
         Query = "INSERT INTO tb03LoteProdutos (" & AllCampos & ") VALUES (" & QueryValores & ")"
 
         CommandT.CommandText = Query
