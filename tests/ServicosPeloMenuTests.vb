@@ -15,7 +15,6 @@ Public Class ServicosPeloMenuTests
         "INSERT INTO tb011Servicos (Numeracao, CodigoCategoriaServico, CodigoServico, CodigoDeBarras, Designacao, QuantidadeGrossista, PrecoDeVenda, ValeIVA, ValePrecoFixo, PrecoFixoDeCompra, DataRegisto, EmPromocao, DescontoDePromocao, CodigoDoImposto, CodigoDoImpostoAGT, NomeDoImposto, TaxaDoImposto, CodigoCategoriaImpostoAGT, CodigoMotivo, DesignacaoDoMotivo, TempoDeGarantia, Excluido, CodigoBasePartida, CodigoBaseChegada, Comentario, CodigoTipoRetencao, PossuiRetencaoNaFonte, TaxaRetencaoNaFonte, NomeRetencaoNaFonte, CodigoTipoRetencaoAGT, DescricaoRetencaoAGT) " &
         "VALUES (11, 'CS1', 'SV1', '', 'Revisão geral', 1, '10000', 1, 1, '0', '2026-01-05', 0, '0', 'IMP01', 'NOR', 'IVA 14%', '14', 'IVA', 'IVA', 'Sem isenção', 0, 0, '', '', '', 'Padrao', 'False', 0, '', '', ''), " &
         "(12, 'CS1', 'SV2', '', 'Troca de óleo', 1, '5000', 1, 1, '0', '2026-01-05', 0, '0', 'IMP01', 'NOR', 'IVA 14%', '14', 'IVA', 'IVA', 'Sem isenção', 0, 0, '', '', '', 'Padrao', 'False', 0, '', '', '');" &
-        "INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, Excluido, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado) VALUES (1, 'OR', 'Orçamento', 'OR', 'Vendas', '', 0, '2026H', 'Vazio', 'Vazio'), (2, 'FT', 'Factura', 'FT', 'Vendas', '', 0, '2026H', 'Vazio', 'Vazio');" &
         "INSERT INTO tb01Clientes SELECT * FROM tb01Clientes WHERE CodigoCliente = '0';" &
         "UPDATE tb01Clientes SET CodigoCliente = 'CL1', Designacao = 'Joana Silva', Numeracao = 1 WHERE rowid = (SELECT MAX(rowid) FROM tb01Clientes);" &
         "UPDATE tb100FormasDePgmto SET Conta = 'Caixa', Comentario = '';"
@@ -149,8 +148,6 @@ Public Class ServicosPeloMenuTests
     ' from being confirmed; paid in full, it is confirmed, numbered and signed, with its pickup date.
     <Fact>
     Public Sub UmaEncomendaDeLavandariaDeDuasPecasEhPagaPeloMenu()
-        SplitFormsTests.Consultar(St, "INSERT INTO tb100TiposDocAGT (Numeracao, CodigoTipoDocumento, Designacao, Apelido, Modulo, Comentario, Excluido, CodigoSerieAplicacao, CodigoSerieManual, CodigoSerieIntegrado) VALUES (3, 'NE', 'Nota de encomenda', 'NE', 'Vendas', '', 0, '2026H', 'Vazio', 'Vazio');" &
-                                  "INSERT INTO tb03UnidadeProdutos (Numeracao, CodigoUnidadeProduto, Designacao, Excluido, Abreviatura) VALUES (1, 'UNI01', 'Peça', 0, 'pc')")
         VendaOutrasTests.Produto(St, "Lavar camisa", 1000)
         VendaOutrasTests.Produto(St, "Passar calça", 500)
         Using Janela As New Form, Painel As New Fz03MenuEncomenda444
@@ -180,7 +177,7 @@ Public Class ServicosPeloMenuTests
         End Using
         Dim Encomenda As Object() = SplitFormsTests.Consultar(St, "SELECT Confirmada, CodigoDoDocumentoNoSaft, ValorCaixa, QuatroDigitosDoHash, DataEntregaPrevista FROM tb03Encomendas WHERE CodigoCliente = 'CL1'")
         Assert.True(CBool(Encomenda(0)))
-        Assert.StartsWith("NE 2026H/", CStr(Encomenda(1)))
+        Assert.StartsWith("NE " & Now.Year & "/", CStr(Encomenda(1)))
         Assert.Equal(2850.0, CDbl(Encomenda(2)))
         Assert.NotEqual("", CStr(Encomenda(3)))
         Assert.IsType(Of Date)(Encomenda(4))
