@@ -37,7 +37,33 @@ Public Class F14CategoriasEJuros
         contentorTOPO.Visible = Not (Codigo50)
     End Sub
 
+    ''' <summary>
+    ''' As FrmCategoriaImobilizado saves: the footer "Novo" adds the category (ADICIONAR returns its
+    ''' new code), any other footer text is the code of the category to change.
+    ''' </summary>
     Private Sub GRAVAR()
+        Dim Taxa As Double = textoTaxa.Text
+        Dim TempoVidaUtil As Integer = CInt(textoTempo.Text)
+        Dim Gravado As Boolean
+        If UCase(rodapeCodigoCategoria.Text) = "NOVO" Then
+            Dim NovoRegisto As String = vv.ADICIONAR(textoDesignacao.Text, Taxa, TempoVidaUtil, comboUnidadeDeTempo.Text, textoConta.Text,
+                                                     comboNatureza.Text, comboTipoAmorizacao.Text, "Sem comentário")
+            Gravado = NovoRegisto.Length > 1
+            If Gravado Then
+                Moduloteste.String_do_momento = textoDesignacao.Text
+                Moduloteste.Codigo_do_momento = NovoRegisto
+            End If
+        Else
+            Gravado = vv.EDITAR(rodapeCodigoCategoria.Text, textoDesignacao.Text, Taxa, TempoVidaUtil, comboUnidadeDeTempo.Text, textoConta.Text,
+                                comboNatureza.Text, comboTipoAmorizacao.Text, "Sem comentário")
+        End If
+        If Gravado Then
+            MessageBox.Show("Registo Gravado com sucesso", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MOSTRAR_ESCONDER(False)
+            LISTAR_TODOS_REGISTO()
+        Else
+            MessageBox.Show("Falha ao tenta gravar os dados", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
     Private Sub PREPARAR_AMBIENTE()

@@ -329,7 +329,7 @@ Public Class Imobilizado
         Um_imobilizado.Preco = OneImob.GetDouble(3)
         Um_imobilizado.Data_Compra = OneImob.GetDateTime(4)
         Um_imobilizado.Observacao = OneImob.GetString(5)
-        Um_imobilizado.Criterio = OneImob.GetString(6)
+        Um_imobilizado.Criterio = OneImob.Item(6).ToString
         Um_imobilizado.EstadoTecnico = OneImob.Item(7).ToString
 
 
@@ -408,7 +408,7 @@ Public Class Imobilizado
             UmImob.Preco = ALLImobilizados.GetDouble(3)
             UmImob.Data_Compra = ALLImobilizados.GetDateTime(4)
             UmImob.Observacao = ALLImobilizados.GetString(5)
-            UmImob.Criterio = ALLImobilizados.GetString(6)
+            UmImob.Criterio = ALLImobilizados.Item(6).ToString
 
             Dim ACategoriaImobilizado As New CategoriaImobilizado(String_de_conexao_local80)
             ' One category lookup runs for each asset while this reader is still open, so the cost
