@@ -67,7 +67,7 @@ Public Class BalanceteDeVerifRELATORIO01
             Dim Classe34 As New Lanrobex.Conta(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
             Conta.CodigoDaConta = Codigo_da_Conta
             Conta.NomeDaConta = Classe34.BUSCAR_DESIGNACAO_DE_UMA_CONTA_de_qualquer_nivel_POR_CONTA(Codigo_da_Conta)
-            Dim Classe3 As New Lanrobex.SaldoGeral(Codigo_da_Conta, Data_Inicio50, Data_Fim50)
+            Dim Classe3 As New Lanrobex.SaldoGeral(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, Codigo_da_Conta, Data_Inicio50, Data_Fim50)
             Conta.ValorDebito = Classe3.Valor_do_Debito
             Conta.ValorCredito = Classe3.Valor_do_Credito
             ' These totals cover every account, so the status cannot be set until the loop has

@@ -69,7 +69,7 @@ Public Class BalancoPatrimonialRELATORIO01
             ' the same way.
             Dim Data_Inicio51 As Date = "01-01-2000"
             Dim Data_Fim51 As Date = "01-01-2020"
-            Dim Classe311 As New Lanrobex.SaldoGeral(newcombar0.ContaContabil, Data_Inicio51, Data_Fim51)
+            Dim Classe311 As New Lanrobex.SaldoGeral(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, newcombar0.ContaContabil, Data_Inicio51, Data_Fim51)
             newcombar0.SaldoActual = Classe311.Saldo_Actual
             Convar.Add(newcombar0)
             item += 1

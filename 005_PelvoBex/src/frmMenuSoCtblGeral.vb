@@ -44,7 +44,16 @@ Public Class frmMenuSoCtblGeral
         frmFluxo.ShowDialog()
 
     End Sub
+    ''' <summary>
+    ''' The sales report, embedded as the control panel embeds it, on the sales activity.
+    ''' </summary>
     Private Sub IR_PARA_MRELATORIO_DE_VENDAS()
+        Dim RelatorioDeVendas As New fz02MenuRelatAdminEXPO
+        RelatorioDeVendas.rodapeActividade.Text = "Venda"
+        RelatorioDeVendas.Dock = DockStyle.Fill
+
+        Me.contentorSala.Controls.Clear()
+        Me.contentorSala.Controls.Add(RelatorioDeVendas)
     End Sub
 
 
@@ -352,6 +361,15 @@ Public Class frmMenuSoCtblGeral
         ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_HOJE()
 
 
+    End Sub
+
+    ''' <summary>
+    ''' Opens today's till and this user's shift, which the movements (MOVIMENTOS) ask for, then
+    ''' shows the till's state on the menu.
+    ''' </summary>
+    Private Sub opcaoAbrirCaixa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opcaoAbrirCaixa.Click
+        ControladorDeCaixa.ABRIR_NOVO_TURNO_AGORA(EU2.USER_NAME, False, "GERAL")
+        Call CONTROLO_DE_CAIXA()
     End Sub
 
     Private Sub IR_PARA_REGISTOS()

@@ -221,7 +221,8 @@ Public Class SaldoGeral
 
     End Sub
 
-    Public Sub New(ByVal Codigo_da_conta_Conta50 As String, ByVal Data_Inicio50 As Date, ByVal Data_Fim50 As Date)
+    Public Sub New(ByVal String_de_conexao_local50 As String, ByVal Codigo_da_conta_Conta50 As String, ByVal Data_Inicio50 As Date, ByVal Data_Fim50 As Date)
+        String_de_conexao_local80 = String_de_conexao_local50
 
         Dim Con As New OleDb.OleDbConnection
         Dim Cmd As New OleDb.OleDbCommand

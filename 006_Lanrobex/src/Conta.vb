@@ -207,12 +207,12 @@ Public Class Conta
             Comando.Parameters.AddWithValue("?", Conta50)
         End If
         Dim leitor As OleDbDataReader = Comando.ExecuteReader
-        leitor.Read()
+        Dim Existe As Boolean = leitor.Read()
         Dim pf As New Conta(String_de_conexao_local80)
-        ' This value is returned only for four or more dots. For levels 0 to 3, an unmatched code
-        ' throws at GetString instead.
+        ' This value is returned for four or more dots and for a code that is not in the chart.
         Dim Designacao As String = "Nome não identificado"
-        If QuantidadeDePontos = 0 Then
+        If Not Existe Then
+        ElseIf QuantidadeDePontos = 0 Then
             Designacao = leitor.GetString(0)
         ElseIf QuantidadeDePontos = 1 Then
             Designacao = leitor.GetString(0)
