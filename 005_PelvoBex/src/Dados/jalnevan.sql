@@ -3630,5 +3630,3 @@ INSERT INTO tbConfVariveisDatas (Grupo, Nome, Valor) VALUES ('Inicializacao', 'L
 INSERT INTO Tb00Paises (CodigoPais, Designacao, Activo) VALUES ('AO', 'Angola', 1);
 -- issue 24: the numbering of the payment orders (OrdemDeSaque.ADICIONAR numbers them as PreGastos.ADICIONAR1 numbers its rows).
 ALTER TABLE tb08OrdensDeSaque ADD COLUMN Numeracao INTEGER DEFAULT 0;
--- issue 22: the name the services give their pro-forma (PreferenciasDePS.NomeDaProforma): the services menu's ORÇAMENTOS item and the quotes panel's new-quote button are captioned with it.
-UPDATE tbConfVariaveisstring SET Valor = 'Orçamento' WHERE Nome = 'NomeDaProformaDePS';
