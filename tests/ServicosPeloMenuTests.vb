@@ -144,12 +144,28 @@ Public Class ServicosPeloMenuTests
         Assert.Equal("2", Linha("SELECT COUNT(*) FROM tb011DetalheServicosRealizados WHERE CodigoVendaServico = '" & Factura(0) & "'")(0))
     End Sub
 
-    ' LAVANDARIA → ENCOMENDAS: Encomenda → the client → two items → less than the total keeps the order
-    ' from being confirmed; paid in full, it is confirmed, numbered and signed, with its pickup date.
+    ' LAVANDARIA: two items saved with the item form (IVA 14 %); ENCOMENDAS: Encomenda → the client → the
+    ' two items → less than the total keeps the order from being confirmed; paid in full, it is
+    ' confirmed, numbered and signed, with its pickup date.
     <Fact>
     Public Sub UmaEncomendaDeLavandariaDeDuasPecasEhPagaPeloMenu()
-        VendaOutrasTests.Produto(St, "Lavar camisa", 1000)
-        VendaOutrasTests.Produto(St, "Passar calça", 500)
+        For Each Item In {("Lavar camisa", "1000"), ("Passar calça", "500")}
+            ' The item form as the laundry's items panel opens it for a new one.
+            Janelas(Sub()
+                        Using Ficha As New F02ProdutosServocado
+                            Ficha.rodapeCodigoProduto.Text = "Novo"
+                            Ficha.ShowDialog()
+                        End Using
+                    End Sub,
+                    Sub(Ficha As F02ProdutosServocado)
+                        Ficha.textoDesignacao.Text = Item.Item1
+                        Ficha.comboMicroCategoria.SelectedIndex = Ficha.comboMicroCategoria.Items.IndexOf("Geral")
+                        Ficha.comboImposto.SelectedIndex = Ficha.comboImposto.Items.IndexOf("IVA 14%")
+                        Ficha.textoPrecoDeCompra1.Text = Item.Item2
+                        Ficha.textoTempoDeGarantia.Text = "0"
+                        Ficha.botaoAdicionar.PerformClick()
+                    End Sub)
+        Next
         Using Janela As New Form, Painel As New Fz03MenuEncomenda444
             Painel.rodapeCodigoModulo.Text = "LAVA"
             Painel.rodapeRequerente.Text = "PS1"

@@ -146,8 +146,8 @@ Partial Public Class F02ProdutosServocado
 
     ''' <summary>
     ''' Saves the service as a product: "Novo" adds it, any other code updates that product. The
-    ''' price typed is the price of the service without tax; a service has no stock or barcode, and
-    ''' one edited keeps the unit it has.
+    ''' price typed is the price of the service without tax; a service has no stock or barcode, a new
+    ''' one takes the first unit listed, and one edited keeps the unit it has.
     ''' </summary>
     Private Sub CADASTRAR_OU_EDITAR()
         If UCase(rodapeCidgoMotivo.Text) = "VAZIO" Or UCase(rodapeNomeMotivo.Text) = "VAZIO" Then
@@ -164,7 +164,9 @@ Partial Public Class F02ProdutosServocado
                 MessageBox.Show("Este produto já existe no sistema!")
                 Exit Sub
             End If
-            Dim Codigo As String = pp.ADICIONAR1(rodapeCodigoCategoriaImposto.Text, textoDesignacao.Text, Preco, rodapeCodigoCategoria.Text, "", 1, 0, 0, "", 0, Metodo, "", rodapeNomeCriterio.Text, rodapeCodigoCriterio.Text, CBool(rodapeValeIva.Text), False, 0, "", "", Preco, False, 0, rodapeDescontoUnidade.Text, TaxaImposto, rodapeCidgoMotivo.Text, rodapeNomeMotivo.Text, rodapeCodigoImpostoSige.Text, CInt(textoTempoDeGarantia.Text), rodapeNomeDoImposto.Text, rodapeCodigoImpostoAGT.Text, "Novo", False, Expira, comboMicroCategoria.Text, "", "", Now.Date)
+            ' A new service is counted in the first unit listed: the product readers join every product to its unit.
+            Dim Unidade As Torvalor.UniversalForms.UnidadeProduto = If(Torvalor.UniversalForms.UnidadeProduto.Listar_Todas_Categorias(dalbenia.String_de_Conexao).FirstOrDefault(), New Torvalor.UniversalForms.UnidadeProduto With {.Codigo_Unidade = "", .Designacao = "", .Abreviatura = ""})
+            Dim Codigo As String = pp.ADICIONAR1(rodapeCodigoCategoriaImposto.Text, textoDesignacao.Text, Preco, rodapeCodigoCategoria.Text, Unidade.Codigo_Unidade, 1, 0, 0, "", 0, Metodo, "", rodapeNomeCriterio.Text, rodapeCodigoCriterio.Text, CBool(rodapeValeIva.Text), False, 0, "", "", Preco, False, 0, rodapeDescontoUnidade.Text, TaxaImposto, rodapeCidgoMotivo.Text, rodapeNomeMotivo.Text, rodapeCodigoImpostoSige.Text, CInt(textoTempoDeGarantia.Text), rodapeNomeDoImposto.Text, rodapeCodigoImpostoAGT.Text, "Novo", False, Expira, comboMicroCategoria.Text, Unidade.Designacao, Unidade.Abreviatura, Now.Date)
             Gravou = Codigo <> "Vazio"
         Else
             Dim S As Produto = ServicoEmEdicao
