@@ -3630,3 +3630,5 @@ INSERT INTO tbConfVariveisDatas (Grupo, Nome, Valor) VALUES ('Inicializacao', 'L
 INSERT INTO Tb00Paises (CodigoPais, Designacao, Activo) VALUES ('AO', 'Angola', 1);
 -- issue 24: the numbering of the payment orders (OrdemDeSaque.ADICIONAR numbers them as PreGastos.ADICIONAR1 numbers its rows).
 ALTER TABLE tb08OrdensDeSaque ADD COLUMN Numeracao INTEGER DEFAULT 0;
+-- issue 22: cash (NU) is paid into the till's account: the sale and order screens count what is handed over in cash only when the method's account is 'Caixa' (else the whole total goes on credit).
+UPDATE tb100FormasDePgmto SET Conta = 'Caixa' WHERE CodigoForma = 'NU';
