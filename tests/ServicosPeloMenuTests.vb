@@ -113,19 +113,14 @@ Public Class ServicosPeloMenuTests
             Painel.rodapeCodigoModulo.Text = "PS"
             Janela.Controls.Add(Painel)
             Janela.Show()
-            Janelas(AddressOf Painel.Button3.PerformClick,
-                    Sub(Ecra As FrmPreFactura)
-                        Ecra.comboClientes.SelectedIndex = Ecra.comboClientes.Items.IndexOf("Joana Silva")
-                        Janelas(AddressOf Ecra.botaoContinuar.PerformClick,
-                                Sub(Venda As FrmTelaDeVendaPS23)
-                                    For Each Nome As String In {"Revisão geral", "Troca de óleo"}
-                                        Venda.comboProduto.SelectedIndex = Venda.comboProduto.Items.IndexOf(Nome)
-                                        Venda.botaoAdicionarServico.PerformClick()
-                                    Next
-                                    Assert.Equal(2, Venda.tabelaProdutos.Rows.Count)
-                                    Venda.botaoConfirmarSo.PerformClick()
-                                End Sub)
-                    End Sub)
+            NoCliente(Painel.Button3, Sub(Venda As FrmTelaDeVendaPS23)
+                For Each Nome As String In {"Revisão geral", "Troca de óleo"}
+                    Venda.comboProduto.SelectedIndex = Venda.comboProduto.Items.IndexOf(Nome)
+                    Venda.botaoAdicionarServico.PerformClick()
+                Next
+                Assert.Equal(2, Venda.tabelaProdutos.Rows.Count)
+                Venda.botaoConfirmarSo.PerformClick()
+            End Sub)
             Dim Orcamento As Object() = SplitFormsTests.Consultar(St, "SELECT CodigoVendaServico, Confirmada, CodigoDoDocumentoNoSaft FROM tb011VendasServicosProf WHERE TipoDeEmissao = 'OR'")
             Assert.True(CBool(Orcamento(1)))
             Assert.StartsWith("OR ", CStr(Orcamento(2)))
@@ -171,25 +166,20 @@ Public Class ServicosPeloMenuTests
             Painel.rodapeRequerente.Text = "PS1"
             Janela.Controls.Add(Painel)
             Janela.Show()
-            Janelas(AddressOf Painel.botaoProforma.PerformClick,
-                    Sub(Ecra As FrmPreFactura)
-                        Ecra.comboClientes.SelectedIndex = Ecra.comboClientes.Items.IndexOf("Joana Silva")
-                        Janelas(AddressOf Ecra.botaoContinuar.PerformClick,
-                                Sub(Ordem As FrmTelaDeVenda2021_SelriZo)
-                                    For Each Peca In {("Lavar camisa", 2), ("Passar calça", 1)}
-                                        Janelas(AddressOf Ordem.Button1.PerformClick, Sub(Dialogo As FrmAddServicoEncoLava)
-                                                                                          Dialogo.comboProduto.SelectedItem = Peca.Item1
-                                                                                          Dialogo.TextBox1.Value = Peca.Item2
-                                                                                          Dialogo.botaoAddProduto.PerformClick()
-                                                                                      End Sub)
-                                    Next
-                                    Assert.Equal(2850.0, CDbl(Ordem.rodapeTotalGeralaPagar.Text), 2)
-                                    Ordem.textoValorCaixa.Text = "2000"
-                                    Assert.False(Ordem.botaoConfirmarSo.Enabled)
-                                    Ordem.textoValorCaixa.Text = "2850"
-                                    Ordem.botaoConfirmarSo.PerformClick()
-                                End Sub)
-                    End Sub)
+            NoCliente(Painel.botaoProforma, Sub(Ordem As FrmTelaDeVenda2021_SelriZo)
+                For Each Peca In {("Lavar camisa", 2), ("Passar calça", 1)}
+                    Janelas(AddressOf Ordem.Button1.PerformClick, Sub(Dialogo As FrmAddServicoEncoLava)
+                                                                      Dialogo.comboProduto.SelectedItem = Peca.Item1
+                                                                      Dialogo.TextBox1.Value = Peca.Item2
+                                                                      Dialogo.botaoAddProduto.PerformClick()
+                                                                  End Sub)
+                Next
+                Assert.Equal(2850.0, CDbl(Ordem.rodapeTotalGeralaPagar.Text), 2)
+                Ordem.textoValorCaixa.Text = "2000"
+                Assert.False(Ordem.botaoConfirmarSo.Enabled)
+                Ordem.textoValorCaixa.Text = "2850"
+                Ordem.botaoConfirmarSo.PerformClick()
+            End Sub)
         End Using
         Dim Encomenda As Object() = SplitFormsTests.Consultar(St, "SELECT Confirmada, CodigoDoDocumentoNoSaft, ValorCaixa, QuatroDigitosDoHash, DataEntregaPrevista FROM tb03Encomendas WHERE CodigoCliente = 'CL1'")
         Assert.True(CBool(Encomenda(0)))
@@ -203,6 +193,17 @@ Public Class ServicosPeloMenuTests
     Private Function Linha(ByVal Sql As String) As String()
         Return SplitFormsTests.Consultar(St, Sql).Select(Function(Valor) If(TypeOf Valor Is Double, CDbl(Valor).ToString(Globalization.CultureInfo.InvariantCulture), Convert.ToString(Valor, Globalization.CultureInfo.InvariantCulture))).ToArray()
     End Function
+
+    ''' <summary>
+    ''' Clicks the panel's new-document button; in the first window chooses the client and continues;
+    ''' does the action in the document's screen that opens.
+    ''' </summary>
+    Private Shared Sub NoCliente(Of T As Form)(ByVal Botao As Button, ByVal Accao As Action(Of T))
+        Janelas(AddressOf Botao.PerformClick, Sub(Ecra As FrmPreFactura)
+                                                  Ecra.comboClientes.SelectedIndex = Ecra.comboClientes.Items.IndexOf("Joana Silva")
+                                                  Janelas(AddressOf Ecra.botaoContinuar.PerformClick, Accao)
+                                              End Sub)
+    End Sub
 
     ''' <summary>
     ''' Runs the job; when a window of type T opens, does the action in it once and closes it if it is
