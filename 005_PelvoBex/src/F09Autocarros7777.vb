@@ -17,8 +17,7 @@ Public Class F09Autocarros7777
 
     ''' <summary>
     ''' Rebuilds the grid from the database. The argument is an SQL fragment appended to the query:
-    ''' empty lists every bus, " and ..." narrows it to one category. Each bus costs one extra query
-    ''' for its trip count.
+    ''' empty lists every bus, " and ..." narrows it to one category.
     ''' </summary>
     Private Sub CARREGAR_TABELA_GERAL(Filtro_Estatico_com_espaco_e_AND50 As String)
         Dim Filtro_Dinamico_50 As String = DEFINIR_FILTRO()
@@ -38,11 +37,10 @@ Public Class F09Autocarros7777
             Dim Cor As String = UM.CorDoAutocarro
             Dim CodigoLocal As String = UM.CodigoDeBarras
             Dim MatriculaDoAutocarro As String = UM.MatriculaDoAutocarro
-            Dim QuantasViagens As String = vv.QUANTAS_VIAGENS_TEM_ESTE_AUTOCARRO(UM.CodigoAutocarro)
 
             ' Values fill the columns by position: Nº, hidden Id, DESIGNAÇÃO, hidden ID,
             ' MATRÍCULA, COR, CATEGORIA.
-            Tabela2.Rows.Add({UmTXT, CodigoAutocarro, Designacao, CodigoLocal, MatriculaDoAutocarro, Cor, Categoria, QuantasViagens})
+            Tabela2.Rows.Add({UmTXT, CodigoAutocarro, Designacao, CodigoLocal, MatriculaDoAutocarro, Cor, Categoria})
         Next
         PINTAR_TABELA_INSERCAO()
         Tabela2.ClearSelection()
@@ -202,8 +200,9 @@ Public Class F09Autocarros7777
         Return RR
     End Function
 
+    ''' <summary>The order of the list, by name as the travel panels list by default.</summary>
     Private Function DEFINIR_FILTRO() As String
-
+        Return " ORDER BY S.Designacao Asc"
     End Function
 
     ''' <summary>

@@ -242,7 +242,8 @@ Public Class Frm17DefineTempo
       minTaxaDoImposto = Me.rodapeTaxaDoIVA.Text
       Dim EhUmaFacturarealizada As Boolean = ServicosDoQuarto.JA_EXISTE_ESTE_SERVICO_NO_SEXTO(MinCodigoFactura, MinCodigoDoServico)
       Dim MinCodigoBaarraDoServico As String = "---"
-      Dim minIVALIQUIDO As Double = minPrecoBruto * minTaxaDoImposto
+      ' The rate is a percentage: 14 on a night of 15000 is 2100 of tax.
+      Dim minIVALIQUIDO As Double = minPrecoBruto * minTaxaDoImposto / 100
       ' The item start time is the cash register's opening date, not the room's entry time.
       MinHoraInicio = NAVEGANDO.NÓS_A_NOSA_CAIXA.Data_Abertura
       minIdentidadeDoMotivoDeIsencao = Me.rodapeCodigoMotivoDeIsencao.Text

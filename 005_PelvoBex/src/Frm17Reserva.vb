@@ -91,7 +91,8 @@ Public Class Frm17Reserva
         Dim codigoServicoDoQuarto As String = rodapeCodigoServicoDoQuarto.Text
         Dim codigoCategoria As String = rodapeCodigoCategoriaQuarto.Text
         Dim codigoCliente As String = rodapeCodigoCliente.Text
-        Dim valorTotal As Double = CDbl(rodapeValorTotal.Text)
+        ' The price is one unit's (a night's); the reservation is worth all of them.
+        Dim valorTotal As Double = CDbl(rodapeValorTotal.Text) * quantidade
         Dim val As Double = CDbl(textoValorAdiantado.Text)
         Dim resultado As String
         resultado = rr.ADICIONAR_UMA_RESERVA(codigoQuarto, codigoServicoDoQuarto, codigoCliente, tempoHoras, datainicioTotal, datafinalTotal, valorTotal, val, quantidade)

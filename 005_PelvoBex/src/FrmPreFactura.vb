@@ -17,6 +17,12 @@ Public Class FrmPreFactura
     Private dd As New KilapiDado(dalbenia.String_de_Conexao)
 
     ''' <summary>
+    ''' The room's category and code (Codigo_do_momento, String_do_momento) as the opener left them,
+    ''' kept before the category and client pickers reuse those globals.
+    ''' </summary>
+    Private QuartoDoMomento As String() = {Codigo_do_momento, String_do_momento}
+
+    ''' <summary>
     ''' Clears and refills the province list. Country text changes call this on every change.
     ''' </summary>
     Private Sub LISTAR_PROVINCIAS(ByVal NomePais50 As String)
@@ -459,12 +465,12 @@ Public Class FrmPreFactura
 
     ''' <summary>
     ''' Hotel screen. The room code and description come from the shared Codigo_do_momento and
-    ''' String_do_momento, read when this runs.
+    ''' String_do_momento, as they were when this picker opened.
     ''' </summary>
     Private Sub ENTRAR_NA_TELA_DE_HOTEL(ByVal tIPO_DE_DOCUMENTO80 As String, ByVal EhProforma50 As Boolean)
 
-        Dim codigo As String = Codigo_do_momento
-        Dim descricao As String = String_do_momento
+        Dim codigo As String = QuartoDoMomento(0)
+        Dim descricao As String = QuartoDoMomento(1)
         Dim Objecto_tela_de_venda As New FrmTelaDeVendaQuartoResumo
 
         Objecto_tela_de_venda.rodapeCodigoQuarto.Text = descricao
@@ -484,8 +490,8 @@ Public Class FrmPreFactura
 
     Private Sub ENTRAR_NA_TELA_DE_HOTEL_RESERVA(ByVal tIPO_DE_DOCUMENTO80 As String, ByVal EhProforma50 As Boolean)
 
-        Dim codigo As String = Codigo_do_momento
-        Dim descricao As String = String_do_momento
+        Dim codigo As String = QuartoDoMomento(0)
+        Dim descricao As String = QuartoDoMomento(1)
 
         Dim Objecto_tela_de_venda As New Frm17Reserva
 

@@ -362,6 +362,8 @@ Partial Public Class FrmTelaDeVendaQuartoResumo
             ' The form closes only when the delete succeeded. On failure it stays open so the user
             ' can retry.
             If CancelarVenda = True Then
+                ' The stay that Frm17DefineTempo recorded for this sale ends with it: the room is free again.
+                estaOcupacao80.ACTUALIZAR_SAIDA_DO_HOSPEDE(rodapeCodigoQuarto.Text, estaOcupacao80.BUSCAR_ULTIMA_OCUPACAO_DESTE_QUARTO(rodapeCodigoQuarto.Text).CodigoOcupacao, Now)
                 MessageBox.Show("A FACTURA FOI CANCELADA!", "SIGANATA/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Me.Close()
             Else

@@ -1538,6 +1538,8 @@ Public Class VendaServicoMecanico013REAL23
 
         Conexao1.Close()
         If RecordAfectados = 1 Then
+            ' Its lines go with it, or the next sale, given the same code, would take them up.
+            Call New ServicosRealizadosDeUmaPSREAL23(String_de_conexao_local80, EhProforma23).EXCLUIR_TODOS_ITENS(Codigo_Venda50)
             Return True
         Else
             Return False
