@@ -278,8 +278,32 @@ Partial Public Class FrmTelaDeVendaBilhetes
     '******** * * * ******** * * * ******** * * * ******** * * * ******** * * * ******** * * *
     '   CONTINUAR_COM_A_VENDA_NOVA
     '******** * * * ******** * * * ******** * * * ******** * * * ******** * * * ******** * * *
+    ''' <summary>
+    ''' Finishes the ticket sale: the AGT register numbers and signs it, the sale is confirmed with
+    ''' that number and the client's statistics move; then the chosen seat is taken on the trip (its
+    ''' vacancies counted again) and named on the ticket and the sale, and the ticket is printed.
+    ''' </summary>
     Private Sub CONTINUAR_COM_A_VENDA_NOVA()
-
+        Dim Venda As FinalizacaoDeVenda = VENDA_DO_RODAPE()
+        Dim Assinatura As PreAssinatura = REGISTAR_DOCUMENTO_NA_AGT1(Venda.CodigoVenda, Venda.CodigoCliente, Venda.TotalBrutoSemDescontoComercial, Venda.TotalDescontoComercial,
+                                                                     Venda.TotalIVA, 0, Venda.Credito, Venda.DataDataEntrega, Venda.FormasDePagamentoAgtXML, Venda.MoedaXML,
+                                                                     "Vazio", "Vazio", Venda.EnderecoCargaXML, Venda.EnderecoDescargaXML)
+        Dim LogicaDaVenda As New VendaServicoMecanico013REAL23(dalbenia.String_de_Conexao, Venda.EhProForma50)
+        Dim Confirmada As Boolean = LogicaDaVenda.ACTUALIZAR_CONCLUINDO_A_VENDA(Venda, Assinatura.Codigo_do_documentoAgt, Assinatura.Quatro_caracteres)
+        Dim PrimeiraCompra As Boolean = Not IsNumeric(rodapeNumeroDeVendas1.Text) OrElse CInt(rodapeNumeroDeVendas1.Text) = 0
+        Dim Cliente As New Cliente(dalbenia.String_de_Conexao, "Cliente")
+        Dim Movimentado As Boolean = Cliente.ACTUALIZAESTATISTICA_e_REGISTAR_MOVIMENTO_DEPOIS_DA_VENDA8888888(Venda.CodigoCliente, Venda.TotalPorPagar, 0, Now.Date,
+                                        PrimeiraCompra, "S", USER_NAME, Venda.CodigoTipoDoc, Assinatura.Codigo_do_documentoAgt, "Compra (de Serviços)")
+        ' The seat is taken only by a confirmed sale.
+        If Not (Confirmada AndAlso Movimentado AndAlso ACTUALIZAR_OCUPACAO_DO_ASSENTO(Venda.CodigoVenda, Assinatura.Codigo_do_documentoAgt, selectorComCriancao.Checked, selectorComBagagem.Checked) _
+                AndAlso ADICIONAR_DETALHES() AndAlso ACTUALIZAR_DETALHE_PARA_NUMERO_DO_ASSENTO()) Then
+            MessageBox.Show("Algumas operações falharam!", "TORVALOR/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+        For Copia As Integer = 1 To NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS_de_PS.FACTURA_Numero_De_Copias
+            AbreRelatorio_de_PS_Bilhetes(Venda.CodigoVenda, 1, Copia, Venda.EhProForma50, Venda.CodigoTipoDoc)
+        Next
+        Me.Close()
     End Sub
 
     '******** * * * ******** * * * ******** * * * ******** * * * ******** * * * ******** * * *
@@ -440,9 +464,41 @@ Partial Public Class FrmTelaDeVendaBilhetes
                                                 Formas_de_Pagamento_SML_SIGENATICA50 As String,
                                                 MoedaXML50 As Object, Order_referenceXML50 As Object, ReferencesXML50 As Object,
                                                 EnderecoDeCarga80 As Object, EnderecoDeDescargaCliente80 As Object) As Lanrobex.PreAssinatura
+        Dim Venda As FinalizacaoDeVenda = VENDA_DO_RODAPE()
+        Venda.CodigoVenda = Codigo_da_Venda50 : Venda.CodigoCliente = Codigo_Cli80
+        Venda.TotalBrutoSemDescontoComercial = TotalSemDesconto50 : Venda.TotalDescontoComercial = TotalDesconto50 : Venda.TotalIVA = TotalImposto80
+        Venda.Debito = Valor_Debito80 : Venda.Credito = Valor_Credito80 : Venda.DataDataEntrega = Data_Envio50
+        Venda.FormasDePagamentoAgtXML = Formas_de_Pagamento_SML_SIGENATICA50 : Venda.MoedaXML = MoedaXML50
+        Venda.OrderReferencesXML50 = Order_referenceXML50 : Venda.ReferencesXML50 = ReferencesXML50
+        Venda.EnderecoCargaXML = EnderecoDeCarga80 : Venda.EnderecoDescargaXML = EnderecoDeDescargaCliente80
+        Return ww.ADICIONAR_VENDA24(Venda)
+    End Function
 
-
-
+    ''' <summary>The sale as its footers hold it, for the AGT register and the confirmation.</summary>
+    Private Function VENDA_DO_RODAPE() As FinalizacaoDeVenda
+        Dim Numero = Function(Texto As String) If(IsNumeric(Texto), CDbl(Texto), 0)
+        Dim Entrega As Boolean = selectorEntregaAoDomicilio.Checked
+        Return New FinalizacaoDeVenda With {
+            .CodigoVenda = rodapeCodigoFactura.Text, .CodigoCliente = rodapeCodigoCliente.Text, .NomeCliente = textoApelido2.Text,
+            .NIF = rodapeNIFCli.Text, .TelefoneCliente = rodapeTelefoneCliente.Text, .CodigoTipoDoc = rodapeCodigoTipoDocumento.Text,
+            .CaeAGT = rodapeCAE.Text, .Serie = rodapeCodigoSerie.Text, .EhPrestacaoDeServico50 = True, .Username = EU2.USER_NAME,
+            .DataVenda = Now.Date, .DataHoraVenda = Now, .DataDataEntrega = textoDataEnvioDaMercadoria.Value.Date,
+            .EnderecoCargaXML = NAVEGANDO.NÓS_SOMOS.EnderecoXML, .EnderecoDescargaXML = If(Entrega, rodapeEnderecoDeDescargaXML.Text, NAVEGANDO.NÓS_SOMOS.EnderecoXML),
+            .LocalDeEntregaDosProdutosJalnevan80 = If(Entrega, "Ali", "Aqui"), .MoradaDoClienteXML80 = rodapeMoradaDoClienteXML.Text,
+            .FormasDePagamentoJalnevan = If(UCase(rodapeCodigoTipoDocumento.Text) = "FT", "Vazio", rodapeFormasDePagamento.Text),
+            .FormasDePagamentoAgtXML = ModoPgmtoConverter.DE_TEXTO_JALNEVAN_PARA_TEXTO_XML_AGT(rodapeFormasDePagamento.Text, Now.Date),
+            .MoedaXML = rodapeMoedaXML.Text, .AcordosXML = rodapeAcordosXML.Text, .OrderReferencesXML50 = "Vazio", .ReferencesXML50 = "Vazio",
+            .EhProForma50 = CBool(rodapeEhProforma.Text), .Dalbenia_NsabiYeto50 = dalbenia.NsabiYamePrivada,
+            .TotalBrutoSemDescontoComercial = Numero(rodapeTotalGeralSemDesconto.Text), .TotalDescontoComercial = Numero(rodapeTotalGeralDescontoComercial.Text),
+            .TotalBrutoComDescontoComercial = Numero(rodapeTotalGeralDebitoOuCredito.Text),
+            .TotalDescontoFinanceiro = Numero(rodapeTotalGeralDescontoFinanceiro.Text), .TotalIVA = Numero(rodapeTotalGeralIva.Text),
+            .TotalBrutoComIVA = Numero(rodapeTotalGeralComImposto.Text), .TotalAdiantamentos = Numero(rodapeValorAdiantado.Text),
+            .TotalRetencaoNaFonte = Numero(rodapeTotalGeralComImposto.Text) - Numero(rodapeTotalGeralaPagar.Text),
+            .TotalPorPagar = Numero(rodapeTotalGeralaPagar.Text), .Valortributavel = Numero(rodapeTotalGeralTributavel.Text),
+            .Credito = Numero(rodapeTotalGeralDebitoOuCredito.Text), .ValorCaixa = Numero(rodapeValorCaixa.Text), .ValorBanco = Numero(rodapeValorBanco.Text),
+            .ValorCliente = Numero(rodapeValorPrazo.Text), .ValorEntregue = Numero(rodapeValorEntregue.Text), .CMV = Numero(rodapeTotalGeralCMV.Text),
+            .PrazoEmDias = Numero(rodapePrazo.Text), .NumeroPrestacoes = Numero(rodapeNumeroPrestacoes.Text), .CodigocaixaGeral = rodapeCodigoCaixa.Text,
+            .CodigocaixaIndividual = NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, .cODIGOmOEDA50 = rodapeCodigoMoeda.Text, .tAXACAMBIO50 = rodapeTaxaCambio.Text}
     End Function
 
 
@@ -495,7 +551,44 @@ Partial Public Class FrmTelaDeVendaBilhetes
     '      CARREGAR_TODOS_DETALHES_DA_VENDA
     '******** * * * ******** * * * ******** * * * ******** * * * ******** * * * ******** * * *
     Private Sub CARREGAR_TODOS_DETALHES_DA_VENDA(Codigo_Venda50 As String)
+        Dim EhProforma As Boolean = CBool(rodapeEhProforma.Text)
+        Dim Moeda As String = rodapeCodigoMoeda.Text
+        ' Withholding applies to a client with organised accounting ("O"), as the client's selector shows.
+        Dim TOTAIS As New VendaServRealizadoRESUMO2REAL_Copia23(dalbenia.String_de_Conexao, EhProforma, Codigo_Venda50,
+                                                               CDbl(rodapeTaxaCambio.Text), If(selectorRetencao.Checked, "O", "D"))
+        rodapeTotalGeralCMV.Text = TOTAIS.Total_CMV
+        rodapeTotalGeralDescontoComercial.Text = TOTAIS.DescontoComercial
+        rodapeTotalGeralDescontoFinanceiro.Text = TOTAIS.DescontoFinanceiro
+        rodapeTotalGeralSemDesconto.Text = TOTAIS.Total_Sem_Imposto_Sem_desconto
+        rodapeTotalGeralComImposto.Text = TOTAIS.Total_Com_Imposto_Com_desconto
+        rodapeAcordosXML.Text = "Vazio"
+        rodapeDataUltmoDocumento.Text = Now()
+        rodapeTotalGeralDebitoOuCredito.Text = TOTAIS.ValorDebitoOuCredito11
+        rodapeTotalGeralComDescontoFinanceiro.Text = TOTAIS.DescontoFinanceiro
+        rodapeValorAdiantado.Text = "0"
+        rodapeTotalGeralaPagar.Text = TOTAIS.Total_a_Pagar_KZ
+        rodapeTotalGeralaPagarUSD.Text = TOTAIS.Total_a_Pagar_USD
+        rodapeTotalGeralIva.Text = TOTAIS.Total_Imposto
+        rodapeTotalGeralTributavel.Text = TOTAIS.Total_Tributavel
+        ' AOA shows the local total, any other currency the USD total.
+        legendaTotalMaoDeObra.Text = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(If(UCase(Moeda) = "AOA", TOTAIS.Total_a_Pagar_KZ, TOTAIS.Total_a_Pagar_USD), True, Moeda, 4)
 
+        Dim Servicos As New ServicosRealizadosDeUmaPSREAL23(dalbenia.String_de_Conexao, EhProforma)
+        Dim Item_numero As Integer = 0
+        tabelaProdutos.Rows.Clear()
+        For Each im As ServicosRealizadosDeUmaPSREAL23 In Servicos.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Codigo_Venda50)
+            Item_numero = Item_numero + 1
+            tabelaProdutos.Rows.Add(Item_numero, im.NomeDoProduto, Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(im.PU_Comm_Imposto, False, "Kz", 4), im.Quantidade,
+                                    Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(im.PT_com_IMposto, False, "Kz", 4), im.CodigoItem, "---", im.CodigoProduto)
+        Next
+        tabelaProdutos.ClearSelection()
+        ' Setting the cash text reruns ENTREGAR_VALOR. For an FR without change handling, the
+        ' cash field starts at the full total.
+        If NAVEGANDO.NÓS_GOSTAMOS.DE_EXPOSICAO.Gerir_troco_na_tela_de_venda = False And rodapeCodigoTipoDocumento.Text = "FR" Then
+            textoValorCaixa.Text = TOTAIS.Total_a_Pagar_KZ
+        Else
+            textoValorCaixa.Text = ""
+        End If
     End Sub
 
     '******** * * * ******** * * * ******** * * * ******** * * * ******** * * * ******** * * *
