@@ -156,9 +156,11 @@ Public Class Fz02MenuViagens
         CARREGAR_TABELA_GERAL()
     End Sub
 
+    ''' <summary>"Add novo" makes a new trip (FrmViagemDetalhes); the list then shows it.</summary>
     Private Sub botaoAddNovo_Click(sender As System.Object, e As System.EventArgs) Handles botaoAddNovo.Click
-        ADICIONAR_NOVA_FACTURA()
-
+        Dim NovaViagem As New FrmViagemDetalhes
+        NovaViagem.ShowDialog()
+        CARREGAR_TABELA_GERAL()
     End Sub
 
     Private Sub tabelaProdutos_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tabelaProdutos.CellDoubleClick
@@ -288,8 +290,8 @@ Public Class Fz02MenuViagens
             Dim janela As New F09AssentosDaViagem
 
             janela.rodapeCodigoViagem.Text = codigoViagem
-            ' Only the trip code is known here, so the bus code is passed as "Vazio".
-            janela.rodapeCodigoAutocarro.Text = "Vazio"
+            ' The seats shown are those of the trip's bus.
+            janela.rodapeCodigoAutocarro.Text = ss.BUSCAR_UMA_VIAGEM(codigoViagem).CodigoAutocarro
 
             janela.ShowDialog()
             CARREGAR_TABELA_GERAL()
