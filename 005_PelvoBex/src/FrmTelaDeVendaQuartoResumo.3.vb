@@ -708,8 +708,8 @@ NODAR_ISSO_NO_FUTURO:
     End Sub
 
     ''' <summary>
-    ''' The sale's totals in the footers and the big total, and its services in the grid (columns 3
-    ''' quantity, 5 item code, 7 service code, which the removal and price edit read).
+    ''' The sale's totals in the footers and the big total, and its services in the grid's six columns
+    ''' (3 the unit price the price edit reads, 5 the line's code the removals read).
     ''' </summary>
     Private Sub CARREGAR_TODOS_DETALHES_DA_VENDA(ByVal Codigo_Venda50 As String)
         Dim EhProforma As Boolean = CBool(rodapeEhProforma.Text)
@@ -739,8 +739,8 @@ NODAR_ISSO_NO_FUTURO:
         tabelaProdutos.Rows.Clear()
         For Each im As ServicosRealizadosDeUmaPSREAL23 In Servicos.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Codigo_Venda50)
             Item_numero = Item_numero + 1
-            tabelaProdutos.Rows.Add(Item_numero, im.NomeDoProduto, Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(im.PU_Comm_Imposto, False, "Kz", 4), im.Quantidade,
-                                    Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(im.PT_com_IMposto, False, "Kz", 4), im.CodigoItem, "---", im.CodigoProduto)
+            tabelaProdutos.Rows.Add(Item_numero, im.NomeDoProduto, im.Quantidade, Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(im.PU_Comm_Imposto, False, "Kz", 4),
+                                    im.CodigoProduto, im.CodigoItem)
         Next
         tabelaProdutos.ClearSelection()
         ' Setting the cash text reruns ENTREGAR_VALOR. For an FR without change handling, the

@@ -3,9 +3,9 @@ Imports Lanrobex
 ''' <summary>
 ''' A new trip: its route (a service, tb011Servicos, whose price is the ticket's and whose comment
 ''' holds the stops), the bases it leaves from and reaches, its bus and driver, and when it leaves
-''' and arrives. Gravar writes it with the bus's seats (Viagem.ADICIONAR1); "Nova rota" opens the
-''' service form for a route between the chosen bases. The fields are laid out here in the
-''' designer's panel.
+''' and arrives. Gravar writes it, once all are chosen, with the bus's seats (Viagem.ADICIONAR1);
+''' "Nova rota" opens the service form for a route between the chosen bases. The fields are laid
+''' out here in the designer's panel.
 ''' </summary>
 Public Class FrmViagemDetalhes
 
@@ -75,14 +75,15 @@ Public Class FrmViagemDetalhes
     ''' both bases and a bus it says what is missing.
     ''' </summary>
     Private Sub GRAVAR_VIAGEM()
-        If comboRota.Text = "" Or comboBasePartida.Text = "" Or comboBaseChegada.Text = "" Or comboAutocarro.Text = "" Then
-            MessageBox.Show("Por favor, escolha a rota, as bases e o autocarro!", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        If comboRota.Text = "" Or comboBasePartida.Text = "" Or comboBaseChegada.Text = "" Or comboAutocarro.Text = "" Or comboMotorista.Text = "" Then
+            MessageBox.Show("Por favor, escolha a rota, as bases, o autocarro e o motorista!", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
         Dim Rota As Servico = Rotas.BUSCAR_UM_SERVICO_POR_CODIGO(Rotas.BUSCAR_CODIGO_DE_UM_SERVICO_POR_NOME(comboRota.Text))
-        Dim Motorista As String = If(comboMotorista.Text = "", "", Motoristas.BUSCAR_CODIGO_DE_UM_FUNCIONARIO(comboMotorista.Text))
+        ' The trips' list names the driver and his assistant, so the driver is his own assistant here.
+        Dim Motorista As String = Motoristas.BUSCAR_CODIGO_DE_UM_FUNCIONARIO(comboMotorista.Text)
         Viagens.ADICIONAR1(Rota.Codigo_Servico, Bases.BUSCAR_CODIGO_DE_UMA_AGENCIA_POR_NOME1(comboBasePartida.Text),
-                           Bases.BUSCAR_CODIGO_DE_UMA_AGENCIA_POR_NOME1(comboBaseChegada.Text), Motorista, "",
+                           Bases.BUSCAR_CODIGO_DE_UMA_AGENCIA_POR_NOME1(comboBaseChegada.Text), Motorista, Motorista,
                            Autocarros.BUSCAR_CODIGO_DE_UM_autocarro_POR_NOME(comboAutocarro.Text), comboBasePartida.Text & " - " & comboBaseChegada.Text,
                            textoPartida.Value, textoChegada.Value, Rota.Preco_Com_Desconto_Com_IVA, "Sem comentário",
                            textoPartida.Value.ToString("HH:mm"), textoChegada.Value.ToString("HH:mm"))
