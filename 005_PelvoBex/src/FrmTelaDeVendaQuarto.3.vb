@@ -297,15 +297,11 @@ Partial Public Class FrmTelaDeVendaQuarto
 
     End Sub
 
-    ''' <summary>
-    ''' Finishes the room sale: its footers go to the AGT register, which numbers and signs the
-    ''' document; the sale is confirmed with them (an FT's part on credit becoming a debt), the
-    ''' client's statistics move, the room's occupation is recorded and the document is printed.
-    ''' </summary>
-    Private Sub CONTINUAR_COM_A_VENDA_NOVA()
+    ''' <summary>The sale as its footers hold it, for the AGT register and the confirmation.</summary>
+    Private Function VENDA_DO_RODAPE() As FinalizacaoDeVenda
         Dim Numero = Function(Texto As String) If(IsNumeric(Texto), CDbl(Texto), 0)
         Dim Entrega As Boolean = selectorEntregaAoDomicilio.Checked
-        Dim Venda As New FinalizacaoDeVenda With {
+        Return New FinalizacaoDeVenda With {
             .CodigoVenda = rodapeCodigoFactura.Text, .CodigoCliente = rodapeCodigoCliente.Text, .NomeCliente = textoApelido2.Text,
             .NIF = rodapeNIFCli.Text, .TelefoneCliente = rodapeTelefoneCliente.Text, .CodigoTipoDoc = rodapeCodigoTipoDocumento.Text,
             .CaeAGT = rodapeCAE.Text, .Serie = rodapeCodigoSerie.Text, .EhPrestacaoDeServico50 = True, .Username = EU2.USER_NAME,
@@ -326,8 +322,18 @@ Partial Public Class FrmTelaDeVendaQuarto
             .ValorCliente = Numero(rodapeValorPrazo.Text), .ValorEntregue = Numero(rodapeValorEntregue.Text), .CMV = Numero(rodapeTotalGeralCMV.Text),
             .PrazoEmDias = Numero(rodapePrazo.Text), .NumeroPrestacoes = Numero(rodapeNumeroPrestacoes.Text), .CodigocaixaGeral = rodapeCodigoCaixa.Text,
             .CodigocaixaIndividual = NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, .cODIGOmOEDA50 = rodapeCodigoMoeda.Text, .tAXACAMBIO50 = rodapeTaxaCambio.Text}
+    End Function
 
-        Dim Assinatura As PreAssinatura = ww.ADICIONAR_VENDA24(Venda)
+    ''' <summary>
+    ''' Finishes the room sale: its footers go to the AGT register, which numbers and signs the
+    ''' document; the sale is confirmed with them (an FT's part on credit becoming a debt), the
+    ''' client's statistics move, the room's occupation is recorded and the document is printed.
+    ''' </summary>
+    Private Sub CONTINUAR_COM_A_VENDA_NOVA()
+        Dim Venda As FinalizacaoDeVenda = VENDA_DO_RODAPE()
+        Dim Assinatura As PreAssinatura = REGISTAR_DOCUMENTO_NA_AGT1(Venda.CodigoVenda, Venda.CodigoCliente, Venda.TotalBrutoSemDescontoComercial, Venda.TotalDescontoComercial,
+                                                                     Venda.TotalIVA, 0, Venda.Credito, Venda.DataDataEntrega, Venda.FormasDePagamentoAgtXML, Venda.MoedaXML,
+                                                                     "Vazio", "Vazio", Venda.EnderecoCargaXML, Venda.EnderecoDescargaXML)
         Dim LogicaDaVenda As New VendaServicoMecanico013REAL23(dalbenia.String_de_Conexao, Venda.EhProForma50)
         Dim Confirmada As Boolean = LogicaDaVenda.ACTUALIZAR_CONCLUINDO_A_VENDA(Venda, Assinatura.Codigo_do_documentoAgt, Assinatura.Quatro_caracteres)
         Dim PrimeiraCompra As Boolean = Not IsNumeric(rodapeNumeroDeVendas1.Text) OrElse CInt(rodapeNumeroDeVendas1.Text) = 0
@@ -523,7 +529,14 @@ Partial Public Class FrmTelaDeVendaQuarto
                                                ByVal Formas_de_Pagamento_SML_SIGENATICA50 As String,
                                                ByVal MoedaXML50 As Object, Order_referenceXML50 As Object, ReferencesXML50 As Object,
                                                ByVal EnderecoDeCarga80 As Object, ByVal EnderecoDeDescargaCliente80 As Object) As PreAssinatura
-
+        Dim Venda As FinalizacaoDeVenda = VENDA_DO_RODAPE()
+        Venda.CodigoVenda = Codigo_da_Venda50 : Venda.CodigoCliente = Codigo_Cli80
+        Venda.TotalBrutoSemDescontoComercial = TotalSemDesconto50 : Venda.TotalDescontoComercial = TotalDesconto50 : Venda.TotalIVA = TotalImposto80
+        Venda.Debito = Valor_Debito80 : Venda.Credito = Valor_Credito80 : Venda.DataDataEntrega = Data_Envio50
+        Venda.FormasDePagamentoAgtXML = Formas_de_Pagamento_SML_SIGENATICA50 : Venda.MoedaXML = MoedaXML50
+        Venda.OrderReferencesXML50 = Order_referenceXML50 : Venda.ReferencesXML50 = ReferencesXML50
+        Venda.EnderecoCargaXML = EnderecoDeCarga80 : Venda.EnderecoDescargaXML = EnderecoDeDescargaCliente80
+        Return ww.ADICIONAR_VENDA24(Venda)
     End Function
 
     Private Sub PREPARAR_PAGAMENTOS()
