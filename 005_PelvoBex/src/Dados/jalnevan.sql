@@ -1592,6 +1592,9 @@ CREATE TABLE tb03MicroCategoriaProdutos (
   CodigoCategoriaProduto TEXT COLLATE NOCASE,
   EhPadrao BOOLEAN DEFAULT 0
 );
+-- First-run rows: the standard product category, which the installer keeps (Instalacao0: EhPadrao) and the product
+-- form requires (no screen of the build adds one; the categories screen lists them).
+INSERT INTO tb03MicroCategoriaProdutos (Numeracao, CodigoMicroCategoriaProduto, Designacao, Comentario, Expira, Excluido, CodigoCategoriaProduto, EhPadrao) VALUES (1, 'MCP01', 'Geral', '', 0, 0, '', 1);
 CREATE TABLE tb03OutrosCustosDeUmLote (
   Numeracao INTEGER DEFAULT 0,
   CodigoLote TEXT COLLATE NOCASE,
@@ -1706,6 +1709,8 @@ CREATE TABLE tb03UnidadeProdutos (
   Excluido BOOLEAN DEFAULT 0,
   Abreviatura TEXT COLLATE NOCASE
 );
+-- First-run rows: the unit the product form requires (codes "UNI0" + number, as UnidadeProduto.ADICIONAR makes them).
+INSERT INTO tb03UnidadeProdutos (Numeracao, CodigoUnidadeProduto, Designacao, Comentario, Excluido, Abreviatura) VALUES (1, 'UNI01', 'Unidade', '', 0, 'un');
 CREATE TABLE tb03VendasMercadoria (
   Numeracao INTEGER DEFAULT 0,
   CodigoVenda TEXT COLLATE NOCASE,
@@ -3621,3 +3626,5 @@ UPDATE tbConfVariveisBoleanas SET Grupo = 'AutoActivas' WHERE Nome = 'AindaNaote
 INSERT INTO tbConfVariveisDatas (Grupo, Nome, Valor) VALUES ('Inicializacao', 'LastdateDoEmitedNata', strftime('%Y-%m-%d %H:%M:%S', 'now'));
 -- The installer's default country (Instalacao0.ESVAZIAR_VARIAVEIS: NomePaisPadrao "Angola", EMPRESA_CodigoDoPais "AO").
 INSERT INTO Tb00Paises (CodigoPais, Designacao, Activo) VALUES ('AO', 'Angola', 1);
+-- issue 24: the numbering of the payment orders (OrdemDeSaque.ADICIONAR numbers them as PreGastos.ADICIONAR1 numbers its rows).
+ALTER TABLE tb08OrdensDeSaque ADD COLUMN Numeracao INTEGER DEFAULT 0;
