@@ -199,7 +199,7 @@ Partial Class FrmPainelDeControloM1
         TreeNode1.Text = "Parámetros"
         TreeNode3.Name = "Node0"
         TreeNode3.Text = "1 - DADOS GERAIS"
-        TreeNode4.Name = "Node1"
+        TreeNode4.Name = "botaoDefinicoesDeRecursosHumanos"
         TreeNode4.Text = "REC. HUMANDOS"
         TreeNode5.Name = "botaoDefinicoesDeTesouraria"
         TreeNode5.Text = "Definições"

@@ -111,8 +111,16 @@ Public Class FrmPainelDeControloM1
         Carregar.Dock = DockStyle.Fill
         contentorSala.Controls.Clear()
         contentorSala.Controls.Add(Carregar)
-        ' This is the only page that sets the title label. Other pages leave it as it was.
+        ' The treasury and HR pages set the title label. Other pages leave it as it was.
         LEGENDAtITULOmENU.Text = "CONFIGURAÇÕES DE TESOURARIA"
+    End Sub
+
+    Private Sub IR_PARA_RECURSOS_HUMANOS()
+        Dim Carregar As New Fz01ConfiguracoesRH
+        Carregar.Dock = DockStyle.Fill
+        contentorSala.Controls.Clear()
+        contentorSala.Controls.Add(Carregar)
+        LEGENDAtITULOmENU.Text = "CONFIGURAÇÕES DE RECURSOS HUMANOS"
     End Sub
 
     ''' <summary>
@@ -137,6 +145,8 @@ Public Class FrmPainelDeControloM1
             IR_PARA_RELATORIO_DE_VENDAS()
         ElseIf e.Node.Name = "botaoDefinicoesDeTesouraria" Then
             IR_PARA_TESOURARIA()
+        ElseIf e.Node.Name = "botaoDefinicoesDeRecursosHumanos" Then
+            IR_PARA_RECURSOS_HUMANOS()
         End If
     End Sub
 

@@ -248,20 +248,20 @@ Public Class Fz01LivroDePontos
             Me.Tabela_Funcionario.Rows.Clear()
         End If
     End Sub
-    Private Sub alterar()
+    Private Sub alterar(ByVal Celula As DataGridViewCellEventArgs)
         Dim A As Integer = 6
         Dim M As Integer = 5
-        ' The action runs only when exactly one cell is selected; otherwise the user is asked to
-        ' select a record.
-        If Me.Tabela_Funcionario.SelectedCells.Count = 1 Then
+        ' The action runs on the clicked cell (Mono raises CellClick before it selects the cell); a
+        ' click outside the rows asks the user to select a record.
+        If Celula.RowIndex >= 0 Then
             Dim H_Norm_Ent As String = Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(NÓS_GOSTAMOS.DE_ESTADO.Hora_de_Entrada, 2)
             Dim H_Norm_Sai As String = Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(NÓS_GOSTAMOS.DE_ESTADO.Hora_de_Saida, 2)
             Dim M_Norm_Ent As String = Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(NÓS_GOSTAMOS.DE_ESTADO.Minuto_de_Entrada, 2)
             Dim M_Norm_Sai As String = Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(NÓS_GOSTAMOS.DE_ESTADO.Minuto_de_Saida, 2)
-            Dim ln As Integer = Me.Tabela_Funcionario.SelectedCells(0).RowIndex
+            Dim ln As Integer = Celula.RowIndex
             ' Only a click on column 6, the edit image, acts. Clicks on other cells do nothing and
             ' show no message.
-            If Me.Tabela_Funcionario.SelectedCells(0).ColumnIndex = A Then
+            If Celula.ColumnIndex = A Then
                 Dim CODIGO_FUNC As String = Me.Tabela_Funcionario.Rows(ln).Cells(1).Value
                 Dim CONTROLAR_HORAS As Boolean = NÓS_GOSTAMOS.DE_ESTADO.Controlar_Horas
                 ' When hours are controlled, times are entered in a separate dialog and the grid
@@ -431,7 +431,7 @@ Public Class Fz01LivroDePontos
         Form.ShowDialog()
     End Sub
     Private Sub Tabela_Funcionario_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Tabela_Funcionario.CellClick
-        Call alterar()
+        Call alterar(e)
     End Sub
     Private Sub botaoVerResumo2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoVerResumo2.Click
         Call VER_RESUMO()

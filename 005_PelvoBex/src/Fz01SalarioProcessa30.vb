@@ -210,11 +210,11 @@ Public Class Fz01SalarioProcessa30
                 Dim WWW As Boolean = ProcessamentoSalarial30_X.EXCLUIRDEFINITIVAMENTE(codigo)
                 'eliminar definitivamente o processamento
                 If WWW = True Then
-                    ' E preciso verificar se ja existe o ggasto
                     'agora Vou eliminar o pre-gasto tambem, ainda que nao seja eliminacao propriamente dita, mas sim, apagar deixar sem valor
                     Dim PreGastos_X As New Lanrobex.PreGastos(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
                     ' The pre-expense is found by using the processing code as its origin code, so
-                    ' this lookup must use the same code just deleted.
+                    ' this lookup must use the same code just deleted. A run that made none finds an
+                    ' empty code, and nothing is deleted.
                     Dim CodPreGasto As String = PreGastos_X.BUSCAR_CODIGO_PRE_GASTO_POR_CODIGO_ACT_ORIGEM(codigo)
                     Dim QEPGE As Boolean = PreGastos_X.EXCLUIR_PARA_DEFINITIVAMENTE1(CodPreGasto)
                     ' Fim da remocao do pre-gasto

@@ -47,10 +47,11 @@ Public Class FzMenuFuncionarios2
             End If
         Next
     End Sub
-    Private Sub SELECCIONAR_LINHA()
+    Private Sub SELECCIONAR_LINHA(ByVal Linha As Integer)
 
-        ' Edit and delete are enabled only for rows whose status text is not "Excluído".
-        If Not TABELA2.SelectedRows(0).Cells(8).Value = "Excluído" Then
+        ' Edit and delete are enabled only for rows whose status text is not "Excluído". The row is
+        ' the clicked one: Mono raises CellClick before it selects the row.
+        If Not TABELA2.Rows(Linha).Cells(8).Value = "Excluído" Then
             botaoEditar.Enabled = True
             botaoExcluir.Enabled = True
         Else
@@ -265,7 +266,7 @@ Public Class FzMenuFuncionarios2
 
 
     Private Sub TABELA2_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TABELA2.CellClick
-        SELECCIONAR_LINHA()
+        SELECCIONAR_LINHA(e.RowIndex)
     End Sub
 
     Private Sub selectorAjustamento_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles selectorAjustamento.CheckedChanged

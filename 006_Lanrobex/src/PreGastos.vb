@@ -460,13 +460,12 @@ Public Class PreGastos
         Dados_vindos_do_banco = Comando_banco_de_dados.ExecuteReader()
 
 
-        Dim Codigo_de_compra As String
+        Dim Codigo_de_compra As String = ""
 
 
-        ' Only the first row that matches is read, and no order is given. With no match, GetString
-        ' throws.
-        Dados_vindos_do_banco.Read()
-        Codigo_de_compra = Dados_vindos_do_banco.GetString(0)
+        ' Only the first row that matches is read, and no order is given. With no match the code
+        ' is empty (an activity that made no pre-expense).
+        If Dados_vindos_do_banco.Read() Then Codigo_de_compra = Dados_vindos_do_banco.GetString(0)
         Coneccao_com_tabela.Close()
         Return Codigo_de_compra
 

@@ -291,8 +291,9 @@ Public Class ProcessamentoSalarial30
 
     'INSTRUCCAO PARA EXCLUIR DEFINITIVAMENTE ARRUMACAO 4
     Function EXCLUIRDEFINITIVAMENTE(ByVal cODIGOpROCESSAMENTO50 As String) As Boolean
-        ' Only the matching row of tb02ProcessamentoSalarial is deleted, and True is returned only
-        ' when exactly one row went.
+        ' The matching row of tb02ProcessamentoSalarial is deleted with its members, so a later run
+        ' given the same code does not count them again; True is returned only when exactly one
+        ' run row went.
         Dim Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
         Conexao.ConnectionString = String_de_conexao_local80
@@ -305,6 +306,9 @@ Public Class ProcessamentoSalarial30
         Dim Leitor As OleDbDataReader = Comando.ExecuteReader
         Dim Afectados As Integer
         Afectados = Leitor.RecordsAffected
+        Leitor.Close()
+        Comando.CommandText = "DELETE FROM tb02MembrosDaFolhaSalarial WHERE CodigoProcSalarial = ?"
+        Comando.ExecuteNonQuery()
         Conexao.Close()
         If (Afectados = 1) Then
             Return True

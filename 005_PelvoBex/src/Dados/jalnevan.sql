@@ -3459,3 +3459,18 @@ UPDATE tbConfVariveisBoleanas SET Grupo = 'AutoActivas' WHERE Nome = 'AindaNaote
 INSERT INTO tbConfVariveisDatas (Grupo, Nome, Valor) VALUES ('Inicializacao', 'LastdateDoEmitedNata', strftime('%Y-%m-%d %H:%M:%S', 'now'));
 -- The installer's default country (Instalacao0.ESVAZIAR_VARIAVEIS: NomePaisPadrao "Angola", EMPRESA_CodigoDoPais "AO").
 INSERT INTO Tb00Paises (CodigoPais, Designacao, Activo) VALUES ('AO', 'Angola', 1);
+-- issue 25: the HR settings a first run works with, at what the HR settings screen (Fz01ConfiguracoesRH) offers
+-- first: a working day of 08H00 to 17H00, the fixed monthly salary ("Salário Fixo", its first pay type) and
+-- sheet "Folha1", INSS collected at the worker's 3 % and the employer's 8 % (the rates IRT applies; the time
+-- clock's own start value collects it), and any signer may sign the day's page of the book, so the time
+-- clock's first sign-in of the day opens it.
+UPDATE tbConfVariveisInteiras SET Valor = 8 WHERE Nome = 'RH_HoraEntrada';
+UPDATE tbConfVariveisInteiras SET Valor = 17 WHERE Nome = 'RH_HoraSaida';
+UPDATE tbConfVariaveisstring SET Valor = 'Salário Fixo' WHERE Nome = 'RH_TipoDeCalaculoSalarial';
+UPDATE tbConfVariaveisstring SET Valor = 'Folha1' WHERE Nome = 'RhModeloFolhaSalarial';
+UPDATE tb00PreferenciasGerais SET Valor = 3 WHERE Nome = 'A5_INSS';
+UPDATE tb00PreferenciasGerais SET Valor = 8 WHERE Nome = 'A8_INSSEnpregador';
+UPDATE tbConfVariveisBoleanas SET Valor = 1 WHERE Nome IN ('B3_InssEhColectavel', 'RH_QualquerAssinanteRubricaLivro');
+-- issue 25: the bank of an employee without a bank account (code '0', as Frm02Funcionario's "Não possui conta
+-- bancária" and the default employee have it), named NENHUM so the employee form keeps it out of its bank list.
+INSERT INTO tb12Bancos (Numeracao, CodigoDoBanco, Designacao, Abreviatura, Excluido, EhPadrao) VALUES (0, '0', 'Nenhum', 'Nenhum', 0, 0);

@@ -1,0 +1,163 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Mono.Data.Sqlite
+Imports PelvoBex
+Imports Xunit
+
+' The jobs of the REC. HUMANOS tile (employees, the attendance book, the HR settings, payroll) driven
+' through the screens its menu opens, on a copy of the jalnevan database the build makes, with the
+' session the start leaves; Dispose puts the session and the culture back.
+<Collection("Sessao005")>
+Public Class RHPeloMenuTests
+    Implements IDisposable
+
+    Private ReadOnly Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+    Private ReadOnly Ligacao As Lanrobex.ApppConfig = VARIAVEIS_DE_CONEXAO.dalbenia
+    Private ReadOnly Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS
+    Private ReadOnly Somos As Lanrobex.Parametros = NAVEGANDO.NÓS_SOMOS
+    Private ReadOnly NossaCaixa As Lanrobex.Caixa = NAVEGANDO.NÓS_A_NOSA_CAIXA
+    Private ReadOnly MinhaCaixa As Lanrobex.CaixaIndividual = NAVEGANDO.NÓS_A_MINHA_CAIXA
+    Private ReadOnly Moedas As Lanrobex.Moeda = NAVEGANDO.NÓS_MOEDAS
+    Private ReadOnly Livro As String = LivroDePontosJalnevanEP.dalbenia.String_de_Conexao
+    Private ReadOnly St As String
+    ' Two employees as the employee screen enters them: Rui in a category of 1000 Kz an hour, 8 hours a
+    ' day, 22 days a month (176 000 a month), standard day 08H00-17H00; Eva without a bank account.
+    Private ReadOnly Rui, Eva As String
+
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
+        St = Base("INSERT INTO tb02CategoriaFuncionario VALUES (1, 'C1', 'Técnico', 0, 1000, 1000, 1000, 1000, 8, 22, '', 1.5, '18', '60', 8, 0, 17, 0, 480, 1, 0, 1000);" &
+                  "INSERT INTO tb02FuncoesParaFuncionario VALUES (1, 'FN1', 'Operador', 0, 18, 60, 0, '', 0);" &
+                  "INSERT INTO tb12Bancos (Numeracao, CodigoDoBanco, Designacao, Abreviatura) VALUES (1, 'B1', 'Banco Um', 'BU');")
+        VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St, .Servidor = AppDomain.CurrentDomain.BaseDirectory}
+        ' Preferencias' own constructor also reads MenataSystem beside the test host: the session takes
+        ' the groups the HR screens read.
+        Dim Sessao As Lanrobex.Preferencias = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Lanrobex.Preferencias)), Lanrobex.Preferencias)
+        Sessao.DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
+        Sessao.DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+        Sessao.DE_GLOBAIS = New Lanrobex.PreferenciasGlobais(St).CRIA_PREFERENCIAS_GLOBAIS()
+        Sessao.DE_EXPOSICAO = New Lanrobex.ConstantesExpostas(St).BUSCAR_VARIAVEIS_DE_ECRA()
+        Sessao.DE_FACTURAS = New Lanrobex.PreferenciasDeFacturas(St).BUSCAR_TODAS()
+        Sessao.DE_ECRAM = New Lanrobex.ConstantesDeResolucaoDeEcram(St).BUSCAR_VARIAVEIS_DE_ECRA()
+        NAVEGANDO.NÓS_GOSTAMOS = Sessao
+        NAVEGANDO.NÓS_SOMOS = New Lanrobex.Parametros(St)
+        NAVEGANDO.NÓS_A_MINHA_CAIXA = New Lanrobex.CaixaIndividual(St) With {.CodigoCaixaIndividual = "CXI1"}
+        EU2.USER_NAME = "admin"
+        Dim Funcionarios As New Lanrobex.Funcionario(St)
+        Rui = Funcionarios.ADICIONAR("Rui", "", "", "M", "Solteiro", New Date(1990, 1, 1), "BI1", New Date(2020, 1, 1), "Luanda", "", "", "Luanda", "", "", "", New Date(2024, 1, 1), "admin", "", "C1", "FN1", 1, "", "", "", "Angolana", "B1", "C1", "IB1")
+        ' "Não possui conta bancária": the bank '0', account and IBAN "Vazio".
+        Eva = Funcionarios.ADICIONAR("Eva", "", "", "F", "Solteira", New Date(1992, 1, 1), "BI2", New Date(2020, 1, 1), "Luanda", "", "", "Luanda", "", "", "", New Date(2024, 1, 1), "admin", "", "C1", "FN1", 1, "", "", "", "Angolana", "0", "Vazio", "Vazio")
+    End Sub
+
+    ''' <summary>The employee's photo, as the employee screen stores a picked picture (the screen shows it
+    ''' when it opens him).</summary>
+    Private Sub Fotografar(ByVal Codigo As String)
+        Using Base As New SqliteConnection("Data Source=" & St.Split("'"c)(3)), Comando As New SqliteCommand("UPDATE tb02Funcionarios SET Fotografia = @Foto WHERE CodigoFuncionario = @Codigo", Base)
+            Base.Open()
+            Comando.Parameters.AddWithValue("@Foto", File.ReadAllBytes(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "100Foto.png")))
+            Comando.Parameters.AddWithValue("@Codigo", Codigo)
+            Comando.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
+        NAVEGANDO.NÓS_GOSTAMOS = Gostos
+        NAVEGANDO.NÓS_SOMOS = Somos
+        NAVEGANDO.NÓS_A_NOSA_CAIXA = NossaCaixa
+        NAVEGANDO.NÓS_A_MINHA_CAIXA = MinhaCaixa
+        NAVEGANDO.NÓS_MOEDAS = Moedas
+        LivroDePontosJalnevanEP.dalbenia.String_de_Conexao = Livro
+        EU2.USER_NAME = ""
+        Threading.Thread.CurrentThread.CurrentCulture = Cultura
+    End Sub
+
+    ''' <summary>Runs the job; each modal window it opens is handed once to Tratar (which may answer it)
+    ''' and closed if still open; returns their types' names.</summary>
+    Friend Shared Function Modais(ByVal Trabalho As Action, Optional ByVal Tratar As Action(Of Form) = Nothing) As List(Of String)
+        Dim Nomes As New List(Of String)
+        Dim Vistas As New HashSet(Of Form), Abertas As New HashSet(Of Form)
+        Using Relogio As New Timer With {.Interval = 200}
+            AddHandler Relogio.Tick, Sub()
+                                         For Each Janela As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                             ' A window is answered at the tick after the one that first sees it, once its Load is over.
+                                             If Janela.Modal AndAlso Not Abertas.Add(Janela) AndAlso Vistas.Add(Janela) Then
+                                                 Nomes.Add(Janela.GetType().Name)
+                                                 ' Answered after the tick, so a window it opens is seen by the next ticks.
+                                                 Janela.BeginInvoke(Sub()
+                                                                        If Tratar IsNot Nothing Then Tratar(Janela)
+                                                                        If Not Janela.IsDisposed AndAlso Janela.Visible Then Janela.Close()
+                                                                    End Sub)
+                                             End If
+                                         Next
+                                     End Sub
+            Relogio.Start()
+            Trabalho()
+        End Using
+        Return Nomes
+    End Function
+
+    ''' <summary>A click of the mouse on a cell, as the grid takes it (Mono raises CellClick on the press,
+    ''' before it selects the cell).</summary>
+    Friend Shared Sub Clicar(ByVal Tabela As DataGridView, ByVal Linha As Integer, ByVal Coluna As Integer)
+        Dim Zona As Drawing.Rectangle = Tabela.GetCellDisplayRectangle(Coluna, Linha, False)
+        Dim Rato As New MouseEventArgs(MouseButtons.Left, 1, Zona.X + Zona.Width \ 2, Zona.Y + Zona.Height \ 2, 0)
+        For Each Evento As String In {"OnMouseDown", "OnMouseUp"}
+            GetType(DataGridView).GetMethod(Evento, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Tabela, {Rato})
+        Next
+    End Sub
+
+    Private Function Consultar(ByVal Sql As String) As String
+        Using Base As New SqliteConnection("Data Source=" & St.Split("'"c)(3)), Comando As New SqliteCommand(Sql, Base)
+            Base.Open()
+            Return Convert.ToString(Comando.ExecuteScalar())
+        End Using
+    End Function
+
+    ' Funcionários (FzMenuFuncionarios2): a click on an employee's row enables edit and delete; Editar
+    ' opens the employee without a bank account, as saved, and saves him again.
+    <Fact>
+    Public Sub FuncionarioSemContaBancariaEditadoPeloCliqueNaLinha()
+        Fotografar(Eva)
+        Using Janela As New Form With {.Size = New Drawing.Size(1200, 700)}, Menu As New FzMenuFuncionarios2 With {.Dock = DockStyle.Fill}
+            Janela.Controls.Add(Menu)
+            Janela.Show()
+            Dim Linha As Integer = Menu.TABELA2.Rows.Cast(Of DataGridViewRow)().Single(Function(L) CStr(L.Cells(1).Value) = Eva).Index
+            Clicar(Menu.TABELA2, Linha, 2)
+            Assert.True(Menu.botaoEditar.Enabled)
+            Dim Vistos As New List(Of String)
+            Dim Abertas = Modais(AddressOf Menu.botaoEditar.PerformClick,
+                                 Sub(Ecra)
+                                     Dim Ficha = TryCast(Ecra, Frm02Funcionario)
+                                     If Ficha Is Nothing Then Return
+                                     Vistos.AddRange({CStr(Ficha.selectorNaoPossuiContaBancaria.Checked), Ficha.comboBanco.Text, Ficha.rodapeCodigoDoBanco.Text})
+                                     Ficha.botaoAdicionar.PerformClick()
+                                 End Sub)
+            Assert.Equal({"True", "Nenhum", "0"}, Vistos)
+            Assert.Equal({"Frm02Funcionario", "MessageBoxForm"}, Abertas)
+        End Using
+        Assert.Equal("0", Consultar("SELECT CodigoDoBanco FROM tb02Funcionarios WHERE CodigoFuncionario = '" & Eva & "'"))
+    End Sub
+
+    ' Definições → Painel de controlo (model 1, as installed): the "REC. HUMANDOS" node opens the HR
+    ' settings at the first run's day and pay type, which save as they are.
+    <Fact>
+    Public Sub OPainelAbreAsDefinicoesDeRHQueSeGravam()
+        Dim Vistos As New List(Of String)
+        Dim Abertas = Modais(AddressOf ModuloModulos.ABRIR_PAINEL_DE_CONTROLO,
+                             Sub(Ecra)
+                                 Dim Painel = TryCast(Ecra, FrmPainelDeControloM1)
+                                 If Painel Is Nothing Then Return
+                                 Dim Arvore = Painel.Controls.Find("MenuArvore", True).OfType(Of TreeView)().Single()
+                                 Dim No As TreeNode = Arvore.Nodes.Cast(Of TreeNode)().Single(Function(N) N.Text = "REC. HUMANDOS")
+                                 GetType(TreeView).GetMethod("OnNodeMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Arvore, {New TreeNodeMouseClickEventArgs(No, MouseButtons.Left, 1, 0, 0)})
+                                 Dim Definicoes = Painel.Controls.Find("contentorSala", True).Single().Controls.OfType(Of Fz01ConfiguracoesRH)().Single()
+                                 Vistos.AddRange({Definicoes.textoHoraEntrada1.Text, Definicoes.textoHoraSaida1.Text, Definicoes.comboTipoDeCalculo.Text})
+                                 Definicoes.botaoGravar1.PerformClick()
+                             End Sub)
+        Assert.Equal({"FrmPainelDeControloM1", "MessageBoxForm"}, Abertas)
+        Assert.Equal({"08H00", "17H00", "Salário Fixo"}, Vistos)
+    End Sub
+
+End Class
