@@ -160,4 +160,105 @@ Public Class RHPeloMenuTests
         Assert.Equal({"08H00", "17H00", "Salário Fixo"}, Vistos)
     End Sub
 
+    ' Liv. de Pontos (Fz01LivroDePontos): the day's page rubricated, every employee put on it, and a click
+    ' on Rui's edit image marks him Presente for the first run's day, 08H00 to 17H00: 540 minutes worked,
+    ' none wasted.
+    <Fact>
+    Public Sub UmDiaDePresencaComMinutosTrabalhados()
+        Using Janela As New Form With {.Size = New Drawing.Size(1200, 700)}, Livro As New Fz01LivroDePontos With {.Dock = DockStyle.Fill}
+            Janela.Controls.Add(Livro)
+            Janela.Show()
+            Modais(AddressOf Livro.botaoRubricar2.PerformClick)
+            Modais(AddressOf Livro.AdicionarTodosFuncionáriosNoLivroToolStripMenuItem.PerformClick)
+            Dim Linha As Integer = Livro.Tabela_Funcionario.Rows.Cast(Of DataGridViewRow)().Single(Function(L) CStr(L.Cells(1).Value) = Rui).Index
+            Assert.Empty(Modais(Sub() Clicar(Livro.Tabela_Funcionario, Linha, 6)))
+        End Using
+        Assert.Equal("Presente|540|0", Consultar("SELECT Assinatura || '|' || CAST(MinutosTrabalhados AS INTEGER) || '|' || CAST(MinutosDisperdicados AS INTEGER) FROM tb02AssinaturaFuncionarios WHERE CodigoFuncionario = '" & Rui & "'"))
+    End Sub
+
+    ' Proc. Salarial (Fz01SalarioProcessa30) → Novo: a run left unconfirmed (no pre-expense) is cancelled
+    ' and leaves no member behind; the next run pays each of the two employees his month once: base
+    ' 176 000, the worker's INSS 3 % (5 280), the IRT of his bracket, net the base less both; the
+    ' confirmed run's payslip (título de vencimento) shows them.
+    <Fact>
+    Public Sub ProcessamentoSalarialCanceladoEPagoComTituloDeVencimento()
+        Using Janela As New Form With {.Size = New Drawing.Size(1200, 700)}, Lista As New Fz01SalarioProcessa30 With {.Dock = DockStyle.Fill}
+            Janela.Controls.Add(Lista)
+            Janela.Show()
+            Assert.Equal({"FrmSalarioProcessa30"}, Modais(AddressOf Lista.botaoRubricar2.PerformClick))
+            Assert.Equal("2", Consultar("SELECT COUNT(*) FROM tb02MembrosDaFolhaSalarial"))
+            Lista.Tabela_Funcionario.Rows(0).Selected = True
+            Modais(AddressOf Lista.botaoExcluir.PerformClick, Sub(Ecra) If Ecra.Text = "Confirmação de anulação!" Then Ecra.DialogResult = DialogResult.Yes)
+            Assert.Equal("0|0", Consultar("SELECT (SELECT COUNT(*) FROM tb02ProcessamentoSalarial) || '|' || (SELECT COUNT(*) FROM tb02MembrosDaFolhaSalarial)"))
+
+            Dim Folha As New List(Of String)
+            Modais(AddressOf Lista.botaoRubricar2.PerformClick,
+                   Sub(Ecra)
+                       Dim Processa = TryCast(Ecra, FrmSalarioProcessa30)
+                       If Processa Is Nothing Then Return
+                       Folha.AddRange({CStr(Processa.tabelaProdutos.Rows.Count), Processa.rodapeSB.Text, Processa.rodapeINSS3.Text})
+                       Processa.botaoNovo.PerformClick()
+                   End Sub)
+            Assert.Equal({"2", "352000", "10560"}, Folha)
+            Dim Titulos As List(Of FolhaSalarialRELATORIO) = Nothing
+            Lista.Tabela_Funcionario.Rows(0).Selected = True
+            Assert.Equal({"FrmPresencasMensais"}, Modais(AddressOf Lista.botaoTituloVencimento.PerformClick,
+                                                          Sub(Ecra) Titulos = CType(CType(Ecra, FrmPresencasMensais).ReportViewer1.LocalReport.DataSources.Single().Value, List(Of FolhaSalarialRELATORIO))))
+            Assert.Equal({"EVA", "RUI"}, Titulos.Select(Function(T) T.NomeCompleto))
+            For Each Titulo In Titulos
+                Assert.Equal({176000.0, 5280.0}, {Titulo.SalarioBase, Titulo.Inss3})
+                Assert.Equal(Titulo.SalarioBase - Titulo.Inss3 - Titulo.ValorIRT, Titulo.SalarioLiquido, 2)
+            Next
+        End Using
+    End Sub
+
+End Class
+
+' The time clock (004) from its start: the sign-in (F000LOGIN) on the server folder, as its splash opens it.
+<Collection("Livro de pontos")>
+Public Class RelogioDePontoPrimeiroDiaTests
+
+    ' The first sign-in of the day, on a first run's database, opens today's page at the first run's day
+    ' (08H00-17H00) and the employee's menu, where he clocks in.
+    <Fact>
+    Public Sub APrimeiraAssinaturaDoDiaAbreAPaginaDeHoje()
+        Dim Antes As String = LivroDePontosJalnevanEP.dalbenia.String_de_Conexao
+        Dim Pasta As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(Pasta, "Dados", "Bancos"))
+        Dim Banco As String = Path.Combine(Pasta, "Dados", "Bancos", "jalnevan.accdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Dados", "Bancos", "jalnevan.accdb"), Banco)
+        Dim St As String = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Banco & "'"
+        Using Ligacao As New SqliteConnection("Data Source=" & Banco), Comando As New SqliteCommand("INSERT INTO tb02CategoriaFuncionario VALUES (1, 'C1', 'Técnico', 0, 1000, 1000, 1000, 1000, 8, 22, '', 1.5, '18', '60', 8, 0, 17, 0, 480, 1, 0, 1000);" &
+                                                                                                   "INSERT INTO tb02FuncoesParaFuncionario VALUES (1, 'FN1', 'Operador', 0, 18, 60, 0, '', 0);", Ligacao)
+            Ligacao.Open()
+            Comando.ExecuteNonQuery()
+        End Using
+        ' An employee entered as the employee screen does; his signature code is his employee code.
+        Dim Rui As String = New Lanrobex.Funcionario(St).ADICIONAR("Rui", "", "", "M", "Solteiro", New Date(1990, 1, 1), "BI1", New Date(2020, 1, 1), "Luanda", "", "", "Luanda", "", "", "", New Date(2024, 1, 1), "admin", "", "C1", "FN1", 1, "", "", "", "Angolana", "0", "Vazio", "Vazio")
+        Try
+            Dim Menu As New List(Of String)
+            Using Entrada As New LivroDePontosJalnevanEP.F000LOGIN
+                Entrada.rodapeCaminhoDoServidor.Text = Pasta
+                Entrada.Show()
+                Entrada.textoSenha.Text = Rui
+                Dim Abertas = RHPeloMenuTests.Modais(AddressOf Entrada.botaoEntrar.PerformClick,
+                                                     Sub(Ecra)
+                                                         Dim Principal = TryCast(Ecra, LivroDePontosJalnevanEP.FrmMENUPRINCIPAL)
+                                                         If Principal Is Nothing Then Return
+                                                         Menu.Add(Principal.textoNomeCompleto.Text)
+                                                         Principal.botaoEntrada.PerformClick()
+                                                         Menu.Add(CStr(Principal.botaoEntrada.Visible))
+                                                     End Sub)
+                Assert.Equal({"FrmMENUPRINCIPAL", "MessageBoxForm"}, Abertas)
+            End Using
+            Assert.Equal({"Olá, Sr. Rui", "False"}, Menu)
+            Dim Pagina As New Lanrobex.PaginaDoLivroDePontos(St)
+            Assert.True(Pagina.EXISTE_UMA_PAGINA_PARA_HOJE(Now.Date))
+            Dim Assinante = New Lanrobex.AssinaturaDoLivroDePontos(St).BUSCAR_ASSINATURA_DE_UM_FUNCIONÁRIO7777777777777777(Pagina.BUSCAR_CODIGO_DE_UMA_PAGINA_DO_LIVRO_DESTA_DATA(Now.Date), Rui)
+            Assert.True(Assinante.Assinoua_entrada)
+        Finally
+            LivroDePontosJalnevanEP.dalbenia.String_de_Conexao = Antes
+        End Try
+    End Sub
+
 End Class
