@@ -178,7 +178,7 @@ Public Class RHPeloMenuTests
 
     ' Proc. Salarial (Fz01SalarioProcessa30) → Novo: a run left unconfirmed (no pre-expense) is cancelled
     ' and leaves no member behind; the next run pays each of the two employees his month once: base
-    ' 176 000, the worker's INSS 3 % (5 280), the IRT of his bracket, net the base less both; the
+    ' 176 000, the worker's INSS 3 % (5 280), the IRT of his bracket (15 815,20), net 154 904,80; the
     ' confirmed run's payslip (título de vencimento) shows them.
     <Fact>
     Public Sub ProcessamentoSalarialCanceladoEPagoComTituloDeVencimento()
@@ -207,7 +207,9 @@ Public Class RHPeloMenuTests
             Assert.Equal({"EVA", "RUI"}, Titulos.Select(Function(T) T.NomeCompleto))
             For Each Titulo In Titulos
                 Assert.Equal({176000.0, 5280.0}, {Titulo.SalarioBase, Titulo.Inss3})
-                Assert.Equal(Titulo.SalarioBase - Titulo.Inss3 - Titulo.ValorIRT, Titulo.SalarioLiquido, 2)
+                ' Taxable 170 720 in the 150 000-200 000 bracket: 12 500 + 16 % of 20 720.
+                Assert.Equal(15815.2, Titulo.ValorIRT, 2)
+                Assert.Equal(154904.8, Titulo.SalarioLiquido, 2)
             Next
         End Using
     End Sub
