@@ -47,7 +47,7 @@ Public Class RHPeloMenuTests
         Dim Funcionarios As New Lanrobex.Funcionario(St)
         Rui = Funcionarios.ADICIONAR("Rui", "", "", "M", "Solteiro", New Date(1990, 1, 1), "BI1", New Date(2020, 1, 1), "Luanda", "", "", "Luanda", "", "", "", New Date(2024, 1, 1), "admin", "", "C1", "FN1", 1, "", "", "", "Angolana", "B1", "C1", "IB1")
         ' "Não possui conta bancária": the bank '0', account and IBAN "Vazio".
-        Eva = Funcionarios.ADICIONAR("Eva", "", "", "F", "Solteira", New Date(1992, 1, 1), "BI2", New Date(2020, 1, 1), "Luanda", "", "", "Luanda", "", "", "", New Date(2024, 1, 1), "admin", "", "C1", "FN1", 1, "", "", "", "Angolana", "0", "Vazio", "Vazio")
+        Eva = Funcionarios.ADICIONAR("Eva", "Pai", "Mãe", "F", "Solteira", New Date(1992, 1, 1), "000000002LA041", New Date(2020, 1, 1), "Luanda", "Luanda", "Belas", "Luanda", "", "", "", New Date(2024, 1, 1), "admin", "", "C1", "FN1", 1, "Rua B", "923000000", "", "Angolana", "0", "Vazio", "Vazio")
     End Sub
 
     ''' <summary>The employee's photo, as the employee screen stores a picked picture (the screen shows it
@@ -127,15 +127,17 @@ Public Class RHPeloMenuTests
             Clicar(Menu.TABELA2, Linha, 2)
             Assert.True(Menu.botaoEditar.Enabled)
             Dim Vistos As New List(Of String)
-            Dim Abertas = Modais(AddressOf Menu.botaoEditar.PerformClick,
-                                 Sub(Ecra)
-                                     Dim Ficha = TryCast(Ecra, Frm02Funcionario)
-                                     If Ficha Is Nothing Then Return
-                                     Vistos.AddRange({CStr(Ficha.selectorNaoPossuiContaBancaria.Checked), Ficha.comboBanco.Text, Ficha.rodapeCodigoDoBanco.Text})
-                                     Ficha.botaoAdicionar.PerformClick()
-                                 End Sub)
-            Assert.Equal({"True", "Nenhum", "0"}, Vistos)
-            Assert.Equal({"Frm02Funcionario", "MessageBoxForm"}, Abertas)
+            Modais(AddressOf Menu.botaoEditar.PerformClick,
+                   Sub(Ecra)
+                       Dim Ficha = TryCast(Ecra, Frm02Funcionario)
+                       If Ficha Is Nothing Then Vistos.Add(Ecra.Text) : Return
+                       Vistos.AddRange({CStr(Ficha.selectorNaoPossuiContaBancaria.Checked), Ficha.comboBanco.Text, Ficha.rodapeCodigoDoBanco.Text})
+                       ' The province, which the screen leaves blank on opening (its country reloads the list), is picked again.
+                       Ficha.comboProvincia.Text = "Luanda"
+                       Ficha.comboMunicipios.Text = "Belas"
+                       Ficha.botaoAdicionar.PerformClick()
+                   End Sub)
+            Assert.Equal({"True", "Nenhum", "0", "Actualização de dados"}, Vistos)
         End Using
         Assert.Equal("0", Consultar("SELECT CodigoDoBanco FROM tb02Funcionarios WHERE CodigoFuncionario = '" & Eva & "'"))
     End Sub
