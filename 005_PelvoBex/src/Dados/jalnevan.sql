@@ -3496,7 +3496,9 @@ INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('JALNEVAN_VersaoD
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('MacEdress', 'Vazio', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('MotherBoardID', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NaoExiste', '', '');
-INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NomeDaProformaDePS', '', '');
+-- The services' pro-forma is named as the first of the names the sales settings offer (FzConfigVendas: "Pró-Forma", "Orçamento"),
+-- which the services menu shows in the plural (frmMenuSoServicos23).
+INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NomeDaProformaDePS', 'Pró-Forma', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('NomePaisPadrao', 'Angola', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_AreaActuacao', '', '');
 INSERT INTO tbConfVariaveisstring (Nome, Valor, Grupo) VALUES ('PS_PrefixoFacturaNormal', '', '');
@@ -3641,3 +3643,5 @@ UPDATE tbConfVariveisBoleanas SET Valor = 1 WHERE Nome IN ('B3_InssEhColectavel'
 -- issue 25: the bank of an employee without a bank account (code '0', as Frm02Funcionario's "Não possui conta
 -- bancária" and the default employee have it), named NENHUM so the employee form keeps it out of its bank list.
 INSERT INTO tb12Bancos (Numeracao, CodigoDoBanco, Designacao, Abreviatura, Excluido, EhPadrao) VALUES (0, '0', 'Nenhum', 'Nenhum', 0, 0);
+-- issue 24: the numbering of the payment orders (OrdemDeSaque.ADICIONAR numbers them as PreGastos.ADICIONAR1 numbers its rows).
+ALTER TABLE tb08OrdensDeSaque ADD COLUMN Numeracao INTEGER DEFAULT 0;
