@@ -56,11 +56,23 @@ Public Class FrmPainelDeControloM1
         abrir.ShowDialog()
     End Sub
 
+    ''' <summary>
+    ''' The SAF-T menu: the generator of the file and the history of those made.
+    ''' </summary>
+    Private Sub itemSaft2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemSaft2.Click
+        Dim Abrir As New FrmMenuSaftMenu
+        Abrir.ShowInTaskbar = False
+        Abrir.ShowDialog()
+    End Sub
+
     Private Sub ItemReciclagem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         IR_PARA_RECICLAGEM()
     End Sub
 
     Private Sub IR_PARA_USUARIOS()
+        Dim Abrir As New Torvalor.UniversalForms.FrmUtilizadores
+        Abrir.rodapeStringDeConexao.Text = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
+        Abrir.ShowDialog()
     End Sub
 
     Private Sub IR_PARA_RECICLAGEM()

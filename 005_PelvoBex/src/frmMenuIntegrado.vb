@@ -162,7 +162,9 @@ Public Class frmMenuIntegrado
     'utilizadores
     '|||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||
     Private Sub IR_PARA_USUARIOS()
-     
+        Dim Abrir As New Torvalor.UniversalForms.FrmUtilizadores
+        Abrir.rodapeStringDeConexao.Text = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
+        Abrir.ShowDialog()
     End Sub
 
     '||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||

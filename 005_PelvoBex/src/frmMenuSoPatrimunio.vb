@@ -59,6 +59,9 @@ Public Class frmMenuSoPatrimunio
         legendTituloDaOpcao.Text = "OS NOSSOS " & Entidade50
     End Sub
     Private Sub IR_PARA_USUARIOS()
+        Dim Abrir As New Torvalor.UniversalForms.FrmUtilizadores
+        Abrir.rodapeStringDeConexao.Text = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
+        Abrir.ShowDialog()
     End Sub
     Private Sub CONTROLO_DE_CAIXA()
         rodapeCodigoCaixa.Text = NAVEGANDO.NÓS_A_NOSA_CAIXA.Codigo_Caixa

@@ -84,7 +84,9 @@ Public Class frmMenuSoTesouraria
     End Sub
 
     Private Sub IR_PARA_USUARIOS()
-
+        Dim Abrir As New Torvalor.UniversalForms.FrmUtilizadores
+        Abrir.rodapeStringDeConexao.Text = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
+        Abrir.ShowDialog()
     End Sub
     Private Sub IR_PARA_FUNCIONARIOS()
         Dim sala As New FzMenuFuncionarios2
