@@ -34,26 +34,25 @@ Public Class DefinicoesPeloMenuTests
     ''' <summary>Runs the job; the first modal window of type T is handed to Accao and then closed; every
     ''' other modal window (message boxes, file dialogs) is closed and its type's name returned.</summary>
     Private Shared Function Conduzir(Of T As Form)(ByVal Trabalho As Action, ByVal Accao As Action(Of T)) As List(Of String)
-        Dim Outras As New List(Of String), Feito As Boolean
+        Dim Outras As New List(Of String), Feito As Boolean, Sozinha As Integer
         Using Relogio As New Timer With {.Interval = 200}
             AddHandler Relogio.Tick, Sub()
-                                         For Each Janela As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                             If Not Janela.Modal OrElse Janela.IsDisposed Then Continue For
-                                             If TypeOf Janela Is T Then
-                                                 If Feito Then Continue For
-                                                 Feito = True
-                                                 ' Run from the window's queue, not inside the tick, so the timer
-                                                 ' goes on closing the message boxes the action opens.
-                                                 Dim Esta As Form = Janela
-                                                 Esta.BeginInvoke(Sub()
-                                                                      Accao(CType(Esta, T))
-                                                                      Esta.Close()
-                                                                  End Sub)
-                                             Else
-                                                 Outras.Add(Janela.GetType().Name)
-                                                 Janela.Close()
-                                             End If
+                                         Dim Modais As List(Of Form) = Application.OpenForms.Cast(Of Form)().Where(Function(Janela) Janela.Modal AndAlso Janela.Visible).ToList()
+                                         For Each Janela As Form In Modais.Where(Function(Outra) Not TypeOf Outra Is T)
+                                             Outras.Add(Janela.GetType().Name)
+                                             Janela.Close()
                                          Next
+                                         ' T gets the action once it has been the only window open for two ticks (the message
+                                         ' boxes of its loading closed), run from its queue, not inside the tick, so the timer
+                                         ' goes on closing the action's.
+                                         Sozinha = If(Modais.Count = 1 AndAlso TypeOf Modais(0) Is T, Sozinha + 1, 0)
+                                         If Feito OrElse Sozinha < 2 Then Exit Sub
+                                         Feito = True
+                                         Dim Esta As Form = Modais(0)
+                                         Esta.BeginInvoke(Sub()
+                                                              Accao(CType(Esta, T))
+                                                              Esta.Close()
+                                                          End Sub)
                                      End Sub
             Relogio.Start()
             Trabalho()
@@ -119,6 +118,46 @@ Public Class DefinicoesPeloMenuTests
         Assert.False(Utilizador.ESTE_USUARIO_EXISTE(St, "caixa1", "1234"))
         Assert.True(Utilizador.GRAVAR(St, "caixa1", "Ana Caixa", "", Utilizador.CODIGO_DO_TIPO(St, "Caixa"), True))
         Assert.True(Utilizador.ESTE_USUARIO_EXISTE(St, "caixa1", "1234"))
+    End Sub
+
+    ' Painel 1 → Utilitários → Gestor de Ficheiro SAFT: the month holding a confirmed sale (VendaFRTests)
+    ' is written to the SAF-T folder as Saft<code>.xml, whose XML holds the sale, and TESOURARIA's SAF-T
+    ' manager (Fz02MenuSaft) lists it.
+    <Fact>
+    Public Sub OSaftDoMesComUmaVendaFicaNaPastaENaLista()
+        Dim Modelo As String = MODULOSAFT.Caminho_do_XML_Modelo, EmCriacao As String = MODULOSAFT.Caminho_do_Saft_em_Criacao
+        Dim Pasta As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        Try
+            Dim St As String = VendaFRTests.AbrirCaixa()
+            Call New Lanrobex.LoteEstoque(St).INSERIR_PRODUTO_NO_ESTOQUE11("PX2", "0", "300", #12/31/2099#, "05-01-2026", "05-01-2026", "", "admin", 10, 3000, 0, 0, "F1", "admin")
+            NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA = "A4"
+            NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.FACTURA_NumeroDeCopias = 0
+            VendaFRTests.Vender(St)
+            NAVEGANDO.NÓS_SOMOS = New Lanrobex.Parametros(St)
+            VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_do_Saft = Pasta
+            MODULOSAFT.Caminho_do_XML_Modelo = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "005_PelvoBex", "src", "TorvalorStockxManager.xml")
+            MODULOSAFT.Caminho_do_Saft_em_Criacao = Path.Combine(Pasta, "Saft.xml")
+            Using Painel As New FrmPainelDeControloM1
+                Conduzir(Of FrmMenuSaftMenu)(AddressOf Painel.itemSaft2.PerformClick, Sub(Menu) Controlo(Of Button)(Menu, "botaoNovo").PerformClick())
+            End Using
+
+            Dim Ficheiro As RegistoDeSaft = RegistoDeSaft.LISTAR_TODOS_FICHEIROS_SAFT(Now.Year).Single()
+            Dim Xml As New XmlDocument
+            Xml.Load(Path.Combine(Pasta, "Saft" & Ficheiro.Codigo_Saft & ".xml"))
+            Dim Nomes As New XmlNamespaceManager(Xml.NameTable)
+            Nomes.AddNamespace("s", Xml.DocumentElement.NamespaceURI)
+            Dim Documento As String = CStr(Consultar(St, "SELECT CodigoDoDocumentoNoSaft FROM tb03VendasMercadoria WHERE Confirmada"))
+            Assert.Equal(Documento, Xml.SelectSingleNode("/s:AuditFile/s:SourceDocuments/s:SalesInvoices/s:Invoice/s:InvoiceNo", Nomes).InnerText)
+            Using Tesouraria As New Form, Lista As New Fz02MenuSaft
+                Tesouraria.Controls.Add(Lista)
+                Tesouraria.Show()
+                Assert.Equal(Ficheiro.Codigo_Saft, CStr(Lista.tabela.Rows(0).Cells(0).Value))
+            End Using
+        Finally
+            VendaFRTests.FecharCaixa(Antes, Cultura)
+            MODULOSAFT.Caminho_do_XML_Modelo = Modelo
+            MODULOSAFT.Caminho_do_Saft_em_Criacao = EmCriacao
+        End Try
     End Sub
 
     Private Shared Function Consultar(ByVal St As String, ByVal Sql As String) As Object

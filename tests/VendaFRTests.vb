@@ -66,7 +66,7 @@ Public Class VendaFRTests
         Threading.Thread.CurrentThread.CurrentCulture = Antes
     End Sub
 
-    Private Shared Sub Vender(ByVal St As String)
+    Friend Shared Sub Vender(ByVal St As String)
         Dim Codigo As String
         Using Ecra As New FrmTelaDeVenda2021_FR
             Ecra.rodapeCodigoCliente.Text = "CLX1"
