@@ -2,6 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports System.Xml
+Imports FacturacaoElectronica
 Imports PelvoBex
 Imports Torvalor.UniversalForms
 Imports Xunit
@@ -158,6 +159,21 @@ Public Class DefinicoesPeloMenuTests
             MODULOSAFT.Caminho_do_XML_Modelo = Modelo
             MODULOSAFT.Caminho_do_Saft_em_Criacao = EmCriacao
         End Try
+    End Sub
+
+    ' The README's example of 001: a document of two lines and its JSON, printed (the test's output).
+    <Fact>
+    Public Sub ExemploDoLeiaMeImprimeOJsonDeUmDocumentoDeDuasLinhas()
+        Dim Documento As Documento = DadosFEParaTestes.CRIAR_UM_DOCUMENTO("1")
+        Documento.lines.AddRange(DadosFEParaTestes.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA("1"))
+        Documento.taxPayable = "28"
+        Documento.netTotal = "200"
+        Dim Json As String = ConverterFE.DE_LISTA_DE_DOCUMENTOS_PARA_FICHEIRO_COMPLETO_JSON(DadosFEParaTestes.CRIAR_CABECALHO(), New List(Of Documento) From {Documento})
+        Console.WriteLine(Json)
+
+        Dim Lido As XElement = XElement.Load(Runtime.Serialization.Json.JsonReaderWriterFactory.CreateJsonReader(Text.Encoding.UTF8.GetBytes(Json), Xml.XmlDictionaryReaderQuotas.Max))
+        Assert.Equal(2, Lido.<documents>.<item>.Single().<lines>.<item>.Count())
+        Assert.Equal("228", Lido.<documents>.<item>.<documentTotals>.<grossTotal>.Value)
     End Sub
 
     Private Shared Function Consultar(ByVal St As String, ByVal Sql As String) As Object
