@@ -161,6 +161,27 @@ Public Class DefinicoesPeloMenuTests
         End Try
     End Sub
 
+    ' Painel 1 → Tabelas → Impostos: the first-run VAT rate of 14 % is picked, its text edited and saved;
+    ' the rate stays 14 %.
+    <Fact>
+    Public Sub OTextoDaTaxaDoIvaEditadoFicaGravado()
+        Dim St As String = Base()
+        VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St}
+        NAVEGANDO.NÓS_GOSTAMOS = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Lanrobex.Preferencias)), Lanrobex.Preferencias)
+        NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
+        Using Painel As New FrmPainelDeControloM1
+            Conduzir(Of FrmImpostosSujeitos)(AddressOf Painel.itemTabelaImpostos.PerformClick,
+                Sub(Janela)
+                    Janela.Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(Linha) CStr(Linha.Cells(1).Value) = "IMP01").Selected = True
+                    Janela.itemEditar.PerformClick()
+                    Janela.textoDesignacao.Text = "IVA 14% (taxa geral)"
+                    Janela.botaoAdicionar.PerformClick()
+                End Sub)
+        End Using
+        Assert.Equal("IVA 14% (taxa geral)", Consultar(St, "SELECT DescricaoDoImposto FROM tb100Impostos WHERE CodigoImposto = 'IMP01'"))
+        Assert.Equal(14.0, CDbl(Consultar(St, "SELECT TaxaDoImposto FROM tb100Impostos WHERE CodigoImposto = 'IMP01'")))
+    End Sub
+
     ' The README's example of 001: a document of two lines and its JSON, printed (the test's output).
     <Fact>
     Public Sub ExemploDoLeiaMeImprimeOJsonDeUmDocumentoDeDuasLinhas()

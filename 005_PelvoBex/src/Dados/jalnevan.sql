@@ -2663,12 +2663,13 @@ CREATE TABLE tb100Impostos (
   ObsDonoDoIVA TEXT COLLATE NOCASE
 );
 -- First-run rows: Angola's VAT rates, the product and service forms' tax list (Imposto: Estado 'Activo'), with the
--- AGT tax codes (NOR normal 14 %, INT 7 %, RED 5 % the food basket, ISE exempt, the code the forms ask a reason for).
+-- AGT tax codes (NOR normal 14 %, INT 7 %, RED 5 % the food basket, ISE exempt, the code the forms ask a reason for);
+-- rates, not fixed amounts (EhEstatico 0: FrmImpostosSujeitos edits a fixed one's MontanteDoImposto).
 INSERT INTO tb100Impostos (Numeracao, CodigoCategoriaImposto, CodigoImposto, PaisDoImposto, CodigoImpostoAGT, DescricaoDoImposto, DataDeFimDeVigencia, EhEstatico, TaxaDoImposto, MontanteDoImposto, Excluido, Estado, Observacao, RegimeDoIva, ObsDonoDoIVA) VALUES
-  (1, 'IVA', 'IMP01', 'AO', 'NOR', 'IVA 14%', '2099-12-31 00:00:00', 1, 14, 0, 0, 'Activo', '', 'Regime Geral', ''),
-  (2, 'IVA', 'IMP02', 'AO', 'INT', 'IVA 7%', '2099-12-31 00:00:00', 1, 7, 0, 0, 'Activo', '', 'Regime Geral', ''),
-  (3, 'IVA', 'IMP03', 'AO', 'RED', 'IVA 5%', '2099-12-31 00:00:00', 1, 5, 0, 0, 'Activo', '', 'Regime Geral', ''),
-  (4, 'IVA', 'IMP04', 'AO', 'ISE', 'Isento', '2099-12-31 00:00:00', 1, 0, 0, 0, 'Activo', '', 'Regime Geral', '');
+  (1, 'IVA', 'IMP01', 'AO', 'NOR', 'IVA 14%', '2099-12-31 00:00:00', 0, 14, 0, 0, 'Activo', '', 'Regime Geral', ''),
+  (2, 'IVA', 'IMP02', 'AO', 'INT', 'IVA 7%', '2099-12-31 00:00:00', 0, 7, 0, 0, 'Activo', '', 'Regime Geral', ''),
+  (3, 'IVA', 'IMP03', 'AO', 'RED', 'IVA 5%', '2099-12-31 00:00:00', 0, 5, 0, 0, 'Activo', '', 'Regime Geral', ''),
+  (4, 'IVA', 'IMP04', 'AO', 'ISE', 'Isento', '2099-12-31 00:00:00', 0, 0, 0, 0, 'Activo', '', 'Regime Geral', '');
 CREATE TABLE tb100Moedas (
   Numeracao INTEGER DEFAULT 0,
   CodigoMoeda TEXT COLLATE NOCASE,
