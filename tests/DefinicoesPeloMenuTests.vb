@@ -35,7 +35,7 @@ Public Class DefinicoesPeloMenuTests
     ''' <summary>Runs the job; the first modal window of type T is handed to Accao and then closed; every
     ''' other modal window (message boxes, file dialogs) is closed and its type's name returned.</summary>
     Private Shared Function Conduzir(Of T As Form)(ByVal Trabalho As Action, ByVal Accao As Action(Of T)) As List(Of String)
-        Dim Outras As New List(Of String), Feito As Boolean, Sozinha As Integer
+        Dim Outras As New List(Of String), Feito As Boolean, Sozinha As Integer, Falha As Exception = Nothing
         Using Relogio As New Timer With {.Interval = 200}
             AddHandler Relogio.Tick, Sub()
                                          Dim Modais As List(Of Form) = Application.OpenForms.Cast(Of Form)().Where(Function(Janela) Janela.Modal AndAlso Janela.Visible).ToList()
@@ -51,13 +51,19 @@ Public Class DefinicoesPeloMenuTests
                                          Feito = True
                                          Dim Esta As Form = Modais(0)
                                          Esta.BeginInvoke(Sub()
-                                                              Accao(CType(Esta, T))
-                                                              Esta.Close()
+                                                              Try
+                                                                  Accao(CType(Esta, T))
+                                                              Catch Erro As Exception
+                                                                  Falha = Erro
+                                                              Finally
+                                                                  Esta.Close()
+                                                              End Try
                                                           End Sub)
                                      End Sub
             Relogio.Start()
             Trabalho()
         End Using
+        If Falha IsNot Nothing Then Throw New Exception("The action on " & GetType(T).Name & " failed", Falha)
         Assert.True(Feito, GetType(T).Name & " did not open")
         Return Outras
     End Function
@@ -159,6 +165,51 @@ Public Class DefinicoesPeloMenuTests
             MODULOSAFT.Caminho_do_XML_Modelo = Modelo
             MODULOSAFT.Caminho_do_Saft_em_Criacao = EmCriacao
         End Try
+    End Sub
+
+    ' Painel 1 → 1-DADOS GERAIS → Parámetros (F00Empresa1): the company's data, with the first-run lists'
+    ' country, province, city, regime and the accounting basis "F", and the logo the form saves, are saved
+    ' and shown again when the form opens anew.
+    <Fact>
+    Public Sub OsDadosDaEmpresaFicamGravadosEVoltamAAparecer()
+        Dim St As String = Base()
+        Dim Pasta As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "100Foto.png"), Path.Combine(Pasta, "Logo.png"))
+        VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St, .Pasta_de_Fotos_da_Empresa = Pasta, .Caminho_completo_da_foto_do_Logotipo = Path.Combine(Pasta, "Logo.png"), .Servidor = AppDomain.CurrentDomain.BaseDirectory}
+        NAVEGANDO.NÓS_GOSTAMOS = New Lanrobex.Preferencias(St)
+        Dim Mostrado As String = "", Cidade As String = ""
+        Using Painel As New FrmPainelDeControloM1
+            Conduzir(Of F00Empresa1)(Sub() Abrir(Painel, "IR_PARA_PARAMETROS_DA_EMPRESA"),
+                Sub(Janela)
+                    Janela.textoDesignacao.Text = "Loja Kiala"
+                    Janela.textoSede.Text = "Luanda, Rua da Missão, 12"
+                    Janela.textoObjectoSocial.Text = "Comércio a retalho"
+                    Janela.textoNIF.Text = "5000000000"
+                    Janela.textoNumeroINSS.Text = "1234"
+                    Janela.textoCapitalSocial.Text = "50000"
+                    Janela.textotamanho.Text = "Pequena"
+                    Janela.textoGerente.Text = "Ana Kiala"
+                    Janela.textoRegistoComercial.Text = "1234"
+                    Janela.textoDesignacaoComercial.Text = "LDA"
+                    Janela.comboPais.Text = "Angola"
+                    Janela.comboProvincia.SelectedIndex = 0
+                    Janela.comboCidade.SelectedIndex = 0
+                    Cidade = Janela.comboCidade.Text
+                    Janela.textoNumeroDaPorta.Text = "12"
+                    Janela.textoNomeDaRua.Text = "Rua da Missão"
+                    Janela.textoEmail.Text = "loja@kiala.example"
+                    Janela.textoTelefone1.Text = "923000001"
+                    Janela.textoTelefone2.Text = "923000002"
+                    Janela.textoTelefoneN.Text = "923000003"
+                    For Each Lista As ComboBox In {Janela.textoSistemaContabilistico, Janela.textoCodigoDaMoeda, Janela.textoIdentificacaoEstabelecimento, Janela.comboRegime, Janela.comboActividadeEconomica}
+                        Lista.SelectedIndex = 0
+                    Next
+                    Janela.botaoAdicionar.PerformClick()
+                End Sub)
+            Conduzir(Of F00Empresa1)(Sub() Abrir(Painel, "IR_PARA_PARAMETROS_DA_EMPRESA"), Sub(Janela) Mostrado = Janela.textoDesignacao.Text & "|" & Janela.textoSistemaContabilistico.Text & "|" & Janela.comboCidade.Text)
+        End Using
+        Assert.NotEqual("", Cidade)
+        Assert.Equal("Loja Kiala|F|" & Cidade, Mostrado)
     End Sub
 
     ' Painel 1 → Tabelas → Impostos: the first-run VAT rate of 14 % is picked, its text edited and saved;
