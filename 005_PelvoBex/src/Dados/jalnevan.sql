@@ -2663,12 +2663,13 @@ CREATE TABLE tb100Impostos (
   ObsDonoDoIVA TEXT COLLATE NOCASE
 );
 -- First-run rows: Angola's VAT rates, the product and service forms' tax list (Imposto: Estado 'Activo'), with the
--- AGT tax codes (NOR normal 14 %, INT 7 %, RED 5 % the food basket, ISE exempt, the code the forms ask a reason for).
+-- AGT tax codes (NOR normal 14 %, INT 7 %, RED 5 % the food basket, ISE exempt, the code the forms ask a reason for);
+-- rates, not fixed amounts (EhEstatico 0: FrmImpostosSujeitos edits a fixed one's MontanteDoImposto).
 INSERT INTO tb100Impostos (Numeracao, CodigoCategoriaImposto, CodigoImposto, PaisDoImposto, CodigoImpostoAGT, DescricaoDoImposto, DataDeFimDeVigencia, EhEstatico, TaxaDoImposto, MontanteDoImposto, Excluido, Estado, Observacao, RegimeDoIva, ObsDonoDoIVA) VALUES
-  (1, 'IVA', 'IMP01', 'AO', 'NOR', 'IVA 14%', '2099-12-31 00:00:00', 1, 14, 0, 0, 'Activo', '', 'Regime Geral', ''),
-  (2, 'IVA', 'IMP02', 'AO', 'INT', 'IVA 7%', '2099-12-31 00:00:00', 1, 7, 0, 0, 'Activo', '', 'Regime Geral', ''),
-  (3, 'IVA', 'IMP03', 'AO', 'RED', 'IVA 5%', '2099-12-31 00:00:00', 1, 5, 0, 0, 'Activo', '', 'Regime Geral', ''),
-  (4, 'IVA', 'IMP04', 'AO', 'ISE', 'Isento', '2099-12-31 00:00:00', 1, 0, 0, 0, 'Activo', '', 'Regime Geral', '');
+  (1, 'IVA', 'IMP01', 'AO', 'NOR', 'IVA 14%', '2099-12-31 00:00:00', 0, 14, 0, 0, 'Activo', '', 'Regime Geral', ''),
+  (2, 'IVA', 'IMP02', 'AO', 'INT', 'IVA 7%', '2099-12-31 00:00:00', 0, 7, 0, 0, 'Activo', '', 'Regime Geral', ''),
+  (3, 'IVA', 'IMP03', 'AO', 'RED', 'IVA 5%', '2099-12-31 00:00:00', 0, 5, 0, 0, 'Activo', '', 'Regime Geral', ''),
+  (4, 'IVA', 'IMP04', 'AO', 'ISE', 'Isento', '2099-12-31 00:00:00', 0, 0, 0, 0, 'Activo', '', 'Regime Geral', '');
 CREATE TABLE tb100Moedas (
   Numeracao INTEGER DEFAULT 0,
   CodigoMoeda TEXT COLLATE NOCASE,
@@ -3628,6 +3629,24 @@ UPDATE tbConfVariveisBoleanas SET Grupo = 'AutoActivas' WHERE Nome = 'AindaNaote
 INSERT INTO tbConfVariveisDatas (Grupo, Nome, Valor) VALUES ('Inicializacao', 'LastdateDoEmitedNata', strftime('%Y-%m-%d %H:%M:%S', 'now'));
 -- The installer's default country (Instalacao0.ESVAZIAR_VARIAVEIS: NomePaisPadrao "Angola", EMPRESA_CodigoDoPais "AO").
 INSERT INTO Tb00Paises (CodigoPais, Designacao, Activo) VALUES ('AO', 'Angola', 1);
+-- issue 25: the HR settings a first run works with, at what the HR settings screen (Fz01ConfiguracoesRH) offers
+-- first: a working day of 08H00 to 17H00, the fixed monthly salary ("Salário Fixo", its first pay type) and
+-- sheet "Folha1", INSS collected at the worker's 3 % and the employer's 8 % (the rates IRT applies; the time
+-- clock's own start value collects it), and any signer may sign the day's page of the book, so the time
+-- clock's first sign-in of the day opens it.
+UPDATE tbConfVariveisInteiras SET Valor = 8 WHERE Nome = 'RH_HoraEntrada';
+UPDATE tbConfVariveisInteiras SET Valor = 17 WHERE Nome = 'RH_HoraSaida';
+UPDATE tbConfVariaveisstring SET Valor = 'Salário Fixo' WHERE Nome = 'RH_TipoDeCalaculoSalarial';
+UPDATE tbConfVariaveisstring SET Valor = 'Folha1' WHERE Nome = 'RhModeloFolhaSalarial';
+UPDATE tb00PreferenciasGerais SET Valor = 3 WHERE Nome = 'A5_INSS';
+UPDATE tb00PreferenciasGerais SET Valor = 8 WHERE Nome = 'A8_INSSEnpregador';
+UPDATE tbConfVariveisBoleanas SET Valor = 1 WHERE Nome IN ('B3_InssEhColectavel', 'RH_QualquerAssinanteRubricaLivro');
+-- issue 25: the bank of an employee without a bank account (code '0', as Frm02Funcionario's "Não possui conta
+-- bancária" and the default employee have it), named NENHUM so the employee form keeps it out of its bank list.
+INSERT INTO tb12Bancos (Numeracao, CodigoDoBanco, Designacao, Abreviatura, Excluido, EhPadrao) VALUES (0, '0', 'Nenhum', 'Nenhum', 0, 0);
+-- issue 26: the public key the SAF-T generator checks the sales' signatures with (QuebraPublicaXML, read as
+-- ConstantesSIGENATICAS.Chave_publicaXML): the install's own, MyNsabiYeto in MenataSystem.sql, whose private half signs them.
+UPDATE tbConfVariaveisStringRich SET Valor = '<RSAKeyValue><Modulus>ooW2tWA/dShJRmhj9nFYHnpJ+kQisdPTeCrmdn5FcPTakYVIcwhui1T7DgOHbtCEH7FBZXBVmqr6sC9txpOYJY63oaoLJVC7PFpy0vdSXZrQ2wMWc3U4bVEFX605k8AU7SZ7/QlIfSWHa+EvRnoMk1qWLqpbTrGE+pi6aXZLrSc=</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>' WHERE Nome = 'QuebraPublicaXML';
 -- issue 24: the numbering of the payment orders (OrdemDeSaque.ADICIONAR numbers them as PreGastos.ADICIONAR1 numbers its rows).
 ALTER TABLE tb08OrdensDeSaque ADD COLUMN Numeracao INTEGER DEFAULT 0;
 -- issue 22: cash (NU) is paid into the till's account: the sale and order screens count what is handed over in cash only when the method's account is 'Caixa' (else the whole total goes on credit).
