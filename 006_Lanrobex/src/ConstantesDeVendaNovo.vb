@@ -22,6 +22,10 @@ Public Class ConstantesDeVendaNovo
 
         Dim Constantes As New ConstantesDeVendaNovo(Me.String_de_conexao_local80)
 
+        Constantes.Orientacao_Factura = PROCURADOR_DE_PREFERENCIAS.BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("VENDA_FacturaOrientacao")
+        Constantes.Tota_Encomenda_Sera_Lancada_na_Tesouraia = PROCURADOR_DE_PREFERENCIAS.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("VENDA_TodasEncoSeraoLancadaNaTesouraria")
+        Constantes.Lado_do_painel = PROCURADOR_DE_PREFERENCIAS.BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("VENDA_LadoDoPaineldaTela")
+
         Return Constantes
 
     End Function

@@ -15,14 +15,16 @@ Public Class PreferenciasDocAGT
 
     Public Property FACTURA_Numero_De_Copias As Integer
     ''' <summary>
-    ''' The returned instance shares this connection string, and its fields keep their defaults of
-    ''' Nothing and 0.
+    ''' The returned instance shares this connection string. Only the invoice's copy count is read;
+    ''' the other fields keep Nothing.
     ''' </summary>
     Public Function BUSCAR_TODAS() As PreferenciasDocAGT
 
         Dim Procurador As New ProcuradorDePreferencias(String_de_conexao_local80)
 
         Dim Resultado As New PreferenciasDocAGT(String_de_conexao_local80)
+
+        Resultado.FACTURA_Numero_De_Copias = Procurador.BUSCAR_VALO_DE_UMA_PREFERENCIA_INTEIRAS("VENDA_NumeroDeCopiasDaFactura")
 
         Return Resultado
     End Function
