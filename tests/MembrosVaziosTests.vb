@@ -35,4 +35,44 @@ Public Class MembrosVaziosTests
         Assert.True(Sessao.DE_VENDAS.Tota_Encomenda_Sera_Lancada_na_Tesouraia)
     End Sub
 
+    ' ADMINISTRAÇÃO > Ordens de pagamento (Fz02MenuOrdemDeSaque): Executar opens the order's payment
+    ' (FrmOrdemDeSaquePagamento); Gravar pays it from today's till as an expense of the order's
+    ' category and marks the order paid.
+    <Fact>
+    Public Sub AOrdemDeSaqueExecutadaEhUmaDespesaDaCaixa()
+        VendaOutrasTests.NaSessao(
+            Sub(St)
+                PelvoBex.EU2.USER_NAME = "admin"
+                PelvoBex.NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+                Dim Codigo As String = New Lanrobex.OrdemDeSaque(St).ADICIONAR(Now.Year, "Fornecedor", "FOX1", "Casa Lunda", 7000, Now.Date, "admin", "admin", "", "", "Renda do armazém", "", "", "", "")
+                Using Janela As New Windows.Forms.Form, Ordens As New PelvoBex.Fz02MenuOrdemDeSaque
+                    Janela.Controls.Add(Ordens)
+                    Janela.Show()
+                    Ordens.tabelaProdutos.Rows(0).Selected = True
+                    Dim Pago As Boolean
+                    Using Relogio As New Windows.Forms.Timer With {.Interval = 200}
+                        AddHandler Relogio.Tick, Sub()
+                                                     For Each Aberta As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(F) F.Modal).ToList()
+                                                         If TypeOf Aberta Is PelvoBex.FrmOrdemDeSaquePagamento AndAlso Not Pago Then
+                                                             Pago = True
+                                                             Dim Pagamento = CType(Aberta, PelvoBex.FrmOrdemDeSaquePagamento)
+                                                             Pagamento.BeginInvoke(New Action(Sub()
+                                                                                                  Pagamento.botaoGravar2.PerformClick()
+                                                                                                  If Not Pagamento.IsDisposed Then Pagamento.Close()
+                                                                                              End Sub))
+                                                         ElseIf Not TypeOf Aberta Is PelvoBex.FrmOrdemDeSaquePagamento Then
+                                                             Aberta.Close()
+                                                         End If
+                                                     Next
+                                                 End Sub
+                        Relogio.Start()
+                        Ordens.botaoOrdemDeSaque.PerformClick()
+                    End Using
+                    Assert.Equal("Pago", CStr(Ordens.tabelaProdutos.Rows(0).Cells(5).Value))
+                End Using
+                Dim Despesa = SplitFormsTests.Consultar(St, "SELECT Operacao, ValorGasto, ValorCaixa, CodigoCategoriaGasto, NumeroFactura, CodigoCaixa FROM tb08Gastos")
+                Assert.Equal({"Despesa", "7000", "7000", "ODS", Codigo, "CX1"}, Despesa.Select(Function(V) CStr(V)).ToArray())
+            End Sub)
+    End Sub
+
 End Class

@@ -24,7 +24,31 @@ Public Class FrmOrdemDeSaquePagamento
     End Sub
 
     Private Sub GRAVAR()
+        ' The order is paid as an expense of today's till (as frmCompras records one), under the
+        ' order's category and with the order's code as its document; the order is then marked paid.
+        Dim valorTotal As Double = rodapeValorDoSaque.Text
 
+        Dim valorBanco As Double = 0
+        If IsNumeric(rodapeValorBanco.Text) Then
+            valorBanco = rodapeValorBanco.Text
+        End If
+
+        Dim valorCaixa As Double = 0
+        If IsNumeric(rodapeValorCaixa.Text) Then
+            valorCaixa = rodapeValorCaixa.Text
+        End If
+
+        Dim CodigoOrdemSaque As String = rodapeCodigoOrdemSaque.Text
+        Dim O_Saque As OrdemDeSaque = zz.BUSCAR_UMA_ORDEM_DE_SAQUE(CodigoOrdemSaque)
+
+        Dim resultado2 As String = gg.ADICIONAR(NAVEGANDO.NÓS_A_NOSA_CAIXA.Codigo_Caixa, NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, O_Saque.CodigoEntidade, CodigoOrdemSaque, valorTotal, Now.Date, EU2.USER_NAME, valorBanco, valorCaixa, textoMotivo.Text, rodapeCodigoCategoria.Text, "Saída", False, True, "0")
+
+        If resultado2.Length > 0 AndAlso zz.ASSINALAR_LANCAMENTO_NA_TESOURARIA(CodigoOrdemSaque, EU2.USER_NAME) Then
+            MessageBox.Show("ORDEM DE SAQUE EXECUTADA COM SUCCESSO!", "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.Close()
+        Else
+            MessageBox.Show("Os dados não foram gravados!" & vbNewLine & "Verifique os dados e tente novamente", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
     Private Sub CONTROLADOR_DE_CAMPOS()
@@ -152,7 +176,7 @@ Public Class FrmOrdemDeSaquePagamento
         End If
     End Sub
 
-    Private Sub textoPrecoCompra_TextChanged(sender As Object, e As EventArgs)
+    Private Sub textoPrecoCompra_TextChanged(sender As Object, e As EventArgs) Handles textoPrecoCompra.TextChanged
         Me.rodapeValorDoSaque.Text = textoPrecoCompra.Text
         ORGANIZAR_VALORES()
     End Sub
