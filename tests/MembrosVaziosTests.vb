@@ -75,4 +75,43 @@ Public Class MembrosVaziosTests
             End Sub)
     End Sub
 
+    ''' <summary>Runs the job; closes each modal window it opens; returns their types' names.</summary>
+    Private Shared Function Abertas(ByVal Trabalho As Action) As List(Of String)
+        Dim Nomes As New List(Of String)
+        Using Relogio As New Windows.Forms.Timer With {.Interval = 200}
+            AddHandler Relogio.Tick, Sub()
+                                         For Each Janela As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().ToList()
+                                             If Janela.Modal Then Nomes.Add(Janela.GetType().Name) : Janela.Close()
+                                         Next
+                                     End Sub
+            Relogio.Start()
+            Trabalho()
+        End Using
+        Return Nomes
+    End Function
+
+    ' G. PATRIMONIAL > Abrir Mega Menu (frmMenuIntegrado): the HR items open their screens as the HR
+    ' menu (frmMenuSoRH) opens them, the price table as the sales menu does, the company's parameters
+    ' as the control panel does; TESOURARIA > Definições > Gerais opens the company's parameters too.
+    <Fact>
+    Public Sub OMegaMenuEATesourariaAbremOsSeusEcras()
+        VendaOutrasTests.NaSessao(
+            Sub(St)
+                PelvoBex.NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+                ' The company is set up (its screens write this on the first run), so its form closes.
+                Assert.True(New Lanrobex.ProcuradorDePreferencias(St).ACTUALIZAR_PREFERENCIA_booleana("GERAL_EmpresaJaFoiConfigurada", True))
+                Using Menu As New PelvoBex.frmMenuIntegrado, Tesouraria As New PelvoBex.frmMenuSoTesouraria
+                    Menu.subMenuCandidatos.PerformClick()
+                    Assert.IsType(Of PelvoBex.Fz01MenuCandidato)(Menu.contentorSala.Controls(0))
+                    For Each Item In {({"Frm02Categoria04", Menu.subMenuRHCategorias}), ({"FrmFuncionarioFuncao", Menu.subMenuRhFuncoes}),
+                                      ({"FrmMenuSubssidios22", Menu.subMenuRhSubssidios}), ({"FrmMenuDeslocacoes22", Menu.subMenuRhDeslocacoes}),
+                                      ({"FrmRegistoIRT", Menu.TabelaDeIRTToolStripMenuItem}), ({"Frm02ListaDeProdutos22", Menu.TabelaDePreçosToolStripMenuItem}),
+                                      ({"F00Empresa1", Menu.CToolStripMenuItem}), ({"F00Empresa1", Tesouraria.itemDefinicoesGerais})}
+                        Dim Opcao = CType(Item(1), Windows.Forms.ToolStripMenuItem)
+                        Assert.Equal(CStr(Item(0)), Abertas(AddressOf Opcao.PerformClick).FirstOrDefault())
+                    Next
+                End Using
+            End Sub)
+    End Sub
+
 End Class

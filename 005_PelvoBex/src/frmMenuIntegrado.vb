@@ -19,7 +19,9 @@ Public Class frmMenuIntegrado
         contentorSala.Controls.Add(objeto)
     End Sub
     Private Sub IR_PARA_UCONFIGURACAO_DA_EMPRESA()
-
+        ' The company's parameters open as the control panel opens them (FrmPainelDeControloM1).
+        Dim abrir As New F00Empresa1
+        abrir.ShowDialog()
     End Sub
     Private Sub IR_PARA_CONSTANTES()
         Dim objeto As New Fz00ConfiguracaoDeConstantes
@@ -98,7 +100,10 @@ Public Class frmMenuIntegrado
     'RECURSOS HUMANOS
     '|||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||||
     Private Sub IR_PARA_CANDIDATOS()
-
+        Dim Fz01MenuCandidato14 As New Fz01MenuCandidato
+        Fz01MenuCandidato14.Dock = DockStyle.Fill
+        contentorSala.Controls.Clear()
+        contentorSala.Controls.Add(Fz01MenuCandidato14)
     End Sub
     Private Sub IR_PARA_FUNCIONARIOS()
         ' The employees screen is embedded and replaces the current screen, like the other sidebar
@@ -109,16 +114,21 @@ Public Class frmMenuIntegrado
         contentorSala.Controls.Add(frm02)
     End Sub
     Private Sub IR_PARA_CATEGORIAR_DE_FUNCIONARIOS()
-
+        ' The HR settings screens open as modal dialogs, as in frmMenuSoRH.
+        Dim telaCategoria As New Frm02Categoria04
+        telaCategoria.ShowDialog()
     End Sub
     Private Sub IR_PARA_FUNCOES_DE_FUNCIONARIOS()
-
+        Dim telaCategoria As New FrmFuncionarioFuncao
+        telaCategoria.ShowDialog()
     End Sub
     Private Sub IR_PARA_SUBSSIDIOS_DE_FUNCIONARIOS()
-
+        Dim telaCategoria As New FrmMenuSubssidios22
+        telaCategoria.ShowDialog()
     End Sub
     Private Sub IR_PARA_DESLOCACOES_DE_FUNCIONARIOS()
-
+        Dim telaCategoria As New FrmMenuDeslocacoes22
+        telaCategoria.ShowDialog()
     End Sub
     Private Sub IR_PARA_LIVRO_DE_PONTOS()
         Dim LivroP As New Fz01LivroDePontos
@@ -142,7 +152,8 @@ Public Class frmMenuIntegrado
     End Sub
 
     Private Sub IR_PARA_TABELA_DE_IRT()
-
+        Dim frmRegoistoDeirt = New FrmRegistoIRT
+        frmRegoistoDeirt.ShowDialog()
     End Sub
     Private Sub IR_PARA_PARAMETROS_RG()
         ' The HR configuration menu item leads here. The new control is the only child of
@@ -224,7 +235,9 @@ Public Class frmMenuIntegrado
         contentorSala.Controls.Add(frm07)
     End Sub
     Private Sub IR_PARA_TABELA_DE_PRECOS()
-
+        Dim abriFormulario As New Frm02ListaDeProdutos22
+        abriFormulario.rodapeHabilitarAvancado.Text = "True"
+        abriFormulario.ShowDialog()
     End Sub
     Private Sub IR_PARA_DEMOSTRACAO_SALARIAL()
         ' The calculation dialog opens with employee code "0" and the current year and month.

@@ -284,7 +284,9 @@ Public Class frmMenuSoTesouraria
     End Sub
 
     Private Sub IR_PARA_EMPRESA()
-
+        ' The company's parameters open as the control panel opens them (FrmPainelDeControloM1).
+        Dim abrir As New F00Empresa1
+        abrir.ShowDialog()
     End Sub
 
     Private Sub IR_PARA_DEFINICOES_DE_TESOURARIA()
