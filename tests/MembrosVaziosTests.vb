@@ -49,46 +49,14 @@ Public Class MembrosVaziosTests
                     Janela.Controls.Add(Ordens)
                     Janela.Show()
                     Ordens.tabelaProdutos.Rows(0).Selected = True
-                    Dim Pago As Boolean
-                    Using Relogio As New Windows.Forms.Timer With {.Interval = 200}
-                        AddHandler Relogio.Tick, Sub()
-                                                     For Each Aberta As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(F) F.Modal).ToList()
-                                                         If TypeOf Aberta Is PelvoBex.FrmOrdemDeSaquePagamento AndAlso Not Pago Then
-                                                             Pago = True
-                                                             Dim Pagamento = CType(Aberta, PelvoBex.FrmOrdemDeSaquePagamento)
-                                                             Pagamento.BeginInvoke(New Action(Sub()
-                                                                                                  Pagamento.botaoGravar2.PerformClick()
-                                                                                                  If Not Pagamento.IsDisposed Then Pagamento.Close()
-                                                                                              End Sub))
-                                                         ElseIf Not TypeOf Aberta Is PelvoBex.FrmOrdemDeSaquePagamento Then
-                                                             Aberta.Close()
-                                                         End If
-                                                     Next
-                                                 End Sub
-                        Relogio.Start()
-                        Ordens.botaoOrdemDeSaque.PerformClick()
-                    End Using
+                    RHPeloMenuTests.Modais(AddressOf Ordens.botaoOrdemDeSaque.PerformClick,
+                                           Sub(Aberta) If TypeOf Aberta Is PelvoBex.FrmOrdemDeSaquePagamento Then CType(Aberta, PelvoBex.FrmOrdemDeSaquePagamento).botaoGravar2.PerformClick())
                     Assert.Equal("Pago", CStr(Ordens.tabelaProdutos.Rows(0).Cells(5).Value))
                 End Using
                 Dim Despesa = SplitFormsTests.Consultar(St, "SELECT Operacao, ValorGasto, ValorCaixa, CodigoCategoriaGasto, NumeroFactura, CodigoCaixa FROM tb08Gastos")
                 Assert.Equal({"Despesa", "7000", "7000", "ODS", Codigo, "CX1"}, Despesa.Select(Function(V) CStr(V)).ToArray())
             End Sub)
     End Sub
-
-    ''' <summary>Runs the job; closes each modal window it opens; returns their types' names.</summary>
-    Private Shared Function Abertas(ByVal Trabalho As Action) As List(Of String)
-        Dim Nomes As New List(Of String)
-        Using Relogio As New Windows.Forms.Timer With {.Interval = 200}
-            AddHandler Relogio.Tick, Sub()
-                                         For Each Janela As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().ToList()
-                                             If Janela.Modal Then Nomes.Add(Janela.GetType().Name) : Janela.Close()
-                                         Next
-                                     End Sub
-            Relogio.Start()
-            Trabalho()
-        End Using
-        Return Nomes
-    End Function
 
     ' G. PATRIMONIAL > Abrir Mega Menu (frmMenuIntegrado): the HR items open their screens as the HR
     ' menu (frmMenuSoRH) opens them, the price table as the sales menu does, the company's parameters
@@ -108,7 +76,7 @@ Public Class MembrosVaziosTests
                                       ({"FrmRegistoIRT", Menu.TabelaDeIRTToolStripMenuItem}), ({"Frm02ListaDeProdutos22", Menu.TabelaDePreçosToolStripMenuItem}),
                                       ({"F00Empresa1", Menu.CToolStripMenuItem}), ({"F00Empresa1", Tesouraria.itemDefinicoesGerais})}
                         Dim Opcao = CType(Item(1), Windows.Forms.ToolStripMenuItem)
-                        Assert.Equal(CStr(Item(0)), Abertas(AddressOf Opcao.PerformClick).FirstOrDefault())
+                        Assert.Equal(CStr(Item(0)), RHPeloMenuTests.Modais(AddressOf Opcao.PerformClick).FirstOrDefault())
                     Next
                 End Using
             End Sub)
