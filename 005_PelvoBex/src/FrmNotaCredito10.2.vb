@@ -179,9 +179,9 @@ Partial Public Class FrmNotaCredito10
             Dim Preco_Unitario_Com_IVA_Formatada As String = Converter.COLOCAR_NO_FORMATO_CLIENTE(Detalhe_de_Venda.Preco_Unitario_Com_imposto, False, "AOA", 4)
             Dim Total_de_Preco_Com_IVA_Formatada As String = Converter.COLOCAR_NO_FORMATO_CLIENTE(Detalhe_de_Venda.Total_com_imposto, False, "AOA", 4)
 
-            ' These twelve values must match the grid's column order: row number from 1, name,
-            ' four unit amounts, quantity, line total, item code, icon, and the "Ver lotes" link
-            ' text.
+            ' These eleven values must match the grid's column order: row number from 1, name,
+            ' the unit amounts, quantity, line total, item code, and the "Ver lotes" text of the
+            ' lots button.
             tabelaProdutos.Rows.Add(Total_De_Itens_Neste_Pedido_De_Venda,
                                     Detalhe_de_Venda.Nome_Prod,
                                     Preco_Unitario_Sem_IVA_Sem_Desconto_Formatada,
@@ -191,7 +191,7 @@ Partial Public Class FrmNotaCredito10
                                     Preco_Unitario_Com_IVA_Formatada,
                                     Detalhe_de_Venda.Qtd,
                                     Total_de_Preco_Com_IVA_Formatada,
-                                    Detalhe_de_Venda.Codigo_Item, ImageList2.Images(0), Ver_Lotes)
+                                    Detalhe_de_Venda.Codigo_Item, Ver_Lotes)
 
 
         Next
@@ -248,7 +248,7 @@ Partial Public Class FrmNotaCredito10
                                     Preco_Unitario_Com_IVA_Formatada,
                                     Detalhe_de_Venda.Qtd,
                                     Total_de_Preco_Com_IVA_Formatada,
-                                    Detalhe_de_Venda.Codigo_Item, ImageList2.Images(0), Ver_Lotes)
+                                    Detalhe_de_Venda.Codigo_Item, Ver_Lotes)
 
 
         Next
@@ -297,7 +297,7 @@ Partial Public Class FrmNotaCredito10
                Preco_Unitario_Com_IVA_Formatada,
                Detalhe_de_Venda.Qtd,
                Total_de_Preco_Com_IVA_Formatada,
-               Detalhe_de_Venda.Codigo_Item, ImageList2.Images(0), Ver_Lotes)
+               Detalhe_de_Venda.Codigo_Item)
 
         Next
 

@@ -670,7 +670,7 @@ Partial Public Class FrmTelaDeVenda2021_FR
     Private Sub INICIALIZAR_VENDA()
         Dim Aberta As String = UCase(rodapeCodigoDaVendaAberta.Text)
         Dim Factura As String = UCase(rodapeCodigoFactura.Text)
-        If rodapeCodigoCliente.Text = "" Then rodapeCodigoCliente.Text = "0"
+        If rodapeCodigoCliente.Text = "" Or UCase(rodapeCodigoCliente.Text) = "VAZIO" Then rodapeCodigoCliente.Text = "0"
         BUSCAR_E_TETALHAR_CLIENTE(rodapeCodigoCliente.Text)
         rodapeDataUltmoDocumento.Text = Now.Date
         If (Aberta = "VAZIO" Or Aberta = "") And (Factura = "NOVO" Or Factura = "VAZIO" Or Factura = "") Then

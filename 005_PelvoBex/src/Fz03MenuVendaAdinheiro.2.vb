@@ -5,12 +5,8 @@ Partial Public Class Fz03MenuVendaAdinheiro
     '
 
 
-    Dim rrSo As Lanrobex.CaixaIndividual
-    ''' <summary>
-    ''' INICIAR_NOVA_FACTURA_FT calls vd and rrSo directly, so both must be set before it runs or
-    ''' the call throws NullReferenceException.
-    ''' </summary>
-    Dim vd As Lanrobex.Venda
+    Dim rrSo As New Lanrobex.CaixaIndividual(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+    Dim vd As New Lanrobex.Venda(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 
 
     '=================================================================

@@ -2,7 +2,7 @@ Imports Lanrobex
 Partial Public Class Fz03MenuVendaAdinheiro
     Inherits System.Windows.Forms.UserControl
 
-    Dim ff1 As VendasDetalhes
+    Dim ff1 As New VendasDetalhes(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
     ''' <summary>
     ''' Reopens the open sale on the screen that matches its origin. "P" accepts FT, FR or VD types
     ''' on the FR screen, "M" passes any type to the manual screen, and "I" is not supported yet.
