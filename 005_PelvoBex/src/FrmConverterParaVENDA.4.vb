@@ -92,9 +92,10 @@ Partial Public Class FrmConverterParaVENDA
             Dim CodigoItem As String = LinhaVenda.CodigoItem
             Dim CodigoProduto As String = LinhaVenda.CodigoProduto
             Dim DescritivoProduto As String = LinhaVenda.NomeDoProduto
-            ' Columns 5 and 7 both come from PU_Comm_Imposto and are stored as formatted AOA text,
-            ' which the save routine parses back.
-            Dim PUSemIVACMCSemDescontoString As String = Converter.COLOCAR_NO_FORMATO_CLIENTE(LinhaVenda.PU_Comm_Imposto, False, "AOA", 4)
+            ' Column 5 holds the unit price without VAT and column 7 the line total without VAT (as
+            ' the pro-forma's rows have them), as formatted AOA text, which the save routine parses
+            ' back.
+            Dim PUSemIVACMCSemDescontoString As String = Converter.COLOCAR_NO_FORMATO_CLIENTE(LinhaVenda.PU_Sem_Imposto, False, "AOA", 4)
             Dim PUSemIVACMCSemDescontoDouble As Double = 0.0
             Dim Quantidade As Integer = LinhaVenda.Quantidade
             Dim IVAUnitarioextraidodoprecoString As String = Converter.COLOCAR_NO_FORMATO_CLIENTE(LinhaVenda.IVA_Unitario, False, "AOA", 4)
@@ -107,7 +108,7 @@ Partial Public Class FrmConverterParaVENDA
             Dim CodigoImposto As String = LinhaVenda.CodigoImposto
             Dim NomeImposto As String = LinhaVenda.NomeImposto
             Dim CodigoCatImposto = LinhaVenda.CodigoCatImposto
-            Dim PUSemIvaComDescontoString = Converter.COLOCAR_NO_FORMATO_CLIENTE(LinhaVenda.PU_Comm_Imposto, False, "AOA", 4)
+            Dim PUSemIvaComDescontoString = Converter.COLOCAR_NO_FORMATO_CLIENTE(LinhaVenda.PT_sem_IMPOSTO, False, "AOA", 4)
             Dim TotalSemIvaDescontoString = Converter.COLOCAR_NO_FORMATO_CLIENTE(LinhaVenda.PT_sem_IMPOSTO, False, "AOA", 4)
             Dim DesContoPercentual As Double = LinhaVenda.TaxaDesconto
             Dim EstoqueActualDoprduto As Integer = LinhaVenda.EstoqueActual
@@ -406,11 +407,14 @@ Partial Public Class FrmConverterParaVENDA
     ''' <summary>
     ''' The callers set the document type, the entity ("Encomenda" or "Proforma") and its code in
     ''' the footer before showing the form; loading prepares the screen, lists the payment methods
-    ''' and brings in that document's lines.
+    ''' and brings in that document's lines; the default payment method is then chosen, as the
+    ''' sale screens choose it.
     ''' </summary>
     Private Sub FrmConverterParaVENDA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PREPARAR_AMBIENTE_AO_CARREGAR()
         LISTAR_FORMA_DE_PAGAMENTO()
         DETALHAR_VENDA_OU_PROFORMA()
+        ComboFormaDePagamento.Text = NÓS_GOSTAMOS.DE_FACTURAS.FORMA_DE_PAGAMENTO_PADRAO
+        SELECCIONAR_FORMA()
     End Sub
 End Class

@@ -301,7 +301,8 @@ Partial Public Class FrmConverterParaVENDA
     ''' <summary>
     ''' Finishes the sale made from the order or pro-forma: the sale's footers go to the AGT
     ''' register, which gives the document its number and the four characters of its signature;
-    ''' the sale is confirmed with them and the order or pro-forma is marked as made into it.
+    ''' the sale is confirmed with them, the order or pro-forma is marked as made into it and an
+    ''' FT's part on credit becomes a debt.
     ''' </summary>
     Private Sub CONTINUAR_COM_A_VENDA_NOVA1(ByVal CodigoVenda50 As String, ByVal CodigoCliente50 As String, ByVal NomeCliente50 As String, ByVal Nif50 As String, ByVal Telefone50 As String, ByVal CodigoEntidade50 As String)
         Dim Numero = Function(Texto As String) If(IsNumeric(Texto), CDbl(Texto), 0)
@@ -311,7 +312,7 @@ Partial Public Class FrmConverterParaVENDA
             .DataVenda = Now.Date, .DataHoraVenda = Now, .DataDataEntrega = Now,
             .FormasDePagamentoJalnevan = rodapeFormasDePagamento.Text, .FormasDePagamentoAgtXML = rodapeFormasDePagamento.Text,
             .MoedaXML = rodapeMoedaXML.Text, .AcordosXML = rodapeAcordosXML.Text, .OrderReferencesXML50 = "Vazio", .ReferencesXML50 = "Vazio",
-            .EnderecoDescargaXML = rodapeEnderecoDeDescargaXML.Text, .MoradaDoClienteXML80 = rodapeMoradaDoClienteXML.Text, .LocalDeEntregaDosProdutosJalnevan80 = "Aqui",
+            .Dalbenia_NsabiYeto50 = dalbenia.NsabiYamePrivada, .EnderecoDescargaXML = rodapeEnderecoDeDescargaXML.Text, .MoradaDoClienteXML80 = rodapeMoradaDoClienteXML.Text, .LocalDeEntregaDosProdutosJalnevan80 = "Aqui",
             .TotalBrutoSemDescontoComercial = Numero(rodapeTotalGeralSemDesconto.Text), .TotalDescontoComercial = Numero(rodapeTotalGeralDescontoComercial.Text),
             .TotalDescontoFinanceiro = Numero(rodapeTotalGeralDescontoFinanceiro.Text), .TotalIVA = Numero(rodapeTotalGeralIva.Text),
             .TotalBrutoComIVA = Numero(rodapeTotalGeralComImposto.Text), .TotalAdiantamentos = Numero(rodapeValorAdiantado.Text),
@@ -327,6 +328,12 @@ Partial Public Class FrmConverterParaVENDA
                 Call New Encomenda444(dalbenia.String_de_Conexao).ACTUALIZAR_EFECTIVACAO(CodigoEntidade50, CodigoVenda50, Assinatura.Codigo_do_documentoAgt)
             Else
                 Call New VendaProf555(dalbenia.String_de_Conexao).ACTUALIZAR_EFECTIVACAO(CodigoEntidade50, CodigoVenda50, Assinatura.Codigo_do_documentoAgt)
+            End If
+            ' An FT's part on credit becomes the client's debt, as the sale screens record it.
+            If UCase(Venda.CodigoTipoDoc) = "FT" And Venda.ValorCliente > 0 Then
+                kd.ADICIONAR(Venda.CodigocaixaIndividual, "Venda de mercadoria (Factura nº " & Venda.CodigoVenda & ")", "Venda", Venda.CodigoCliente, Venda.ValorCliente, 0,
+                             Venda.PrazoEmDias, Now.Date, Now.Date.AddDays(Venda.PrazoEmDias), Venda.CodigoVenda, Assinatura.Codigo_do_documentoAgt,
+                             NÓS_GOSTAMOS.DE_GLOBAIS.Ano_Economico_Actual, EU2.USER_NAME, EU2.USER_NAME, Venda.TotalRetencaoNaFonte)
             End If
             MessageBox.Show("Documento emitido: " & Assinatura.Codigo_do_documentoAgt, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
