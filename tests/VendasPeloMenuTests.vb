@@ -98,6 +98,15 @@ Public Class VendasPeloMenuTests
         Next
     End Sub
 
+    ''' <summary>The screen gets the basket (and 4000 handed over, where it takes cash) and is confirmed.</summary>
+    Private Shared Function Confirmar(ByVal Ecra As Form, ByVal Produto As ComboBox, ByVal Quantidade As NumericUpDown, ByVal Adicionar As Button, ByVal Confirmacao As Button, ByVal Caixa As TextBox) As Boolean
+        Return Depois(Ecra, Sub()
+                                Encher(Produto, Quantidade, Adicionar)
+                                If Caixa IsNot Nothing Then Caixa.Text = "4000"
+                                Confirmacao.PerformClick()
+                            End Sub)
+    End Function
+
     ''' <summary>
     ''' The pre-invoice screen (FrmPreFactura) the menus open for a document to a client: Continuar with
     ''' no client chosen, then with the client; the sale, pro-forma or order screen it opens gets the
@@ -113,23 +122,13 @@ Public Class VendasPeloMenuTests
                                    End Sub)
         ElseIf TypeOf Janela Is FrmTelaDeVenda2021_FR Then
             Dim Venda = CType(Janela, FrmTelaDeVenda2021_FR)
-            Return Depois(Venda, Sub()
-                                     Encher(Venda.comboProduto, Venda.TextBox1, Venda.botaoAddProduto)
-                                     Venda.botaoConfirmarSo.PerformClick()
-                                 End Sub)
+            Return Confirmar(Venda, Venda.comboProduto, Venda.TextBox1, Venda.botaoAddProduto, Venda.botaoConfirmarSo, Nothing)
         ElseIf TypeOf Janela Is FrmTelaDeVenda2021_PP555 Then
             Dim Proforma = CType(Janela, FrmTelaDeVenda2021_PP555)
-            Return Depois(Proforma, Sub()
-                                        Encher(Proforma.comboProduto, Proforma.TextBox1, Proforma.botaoAddProduto)
-                                        Proforma.botaoConfirmarSo.PerformClick()
-                                    End Sub)
+            Return Confirmar(Proforma, Proforma.comboProduto, Proforma.TextBox1, Proforma.botaoAddProduto, Proforma.botaoConfirmarSo, Nothing)
         ElseIf TypeOf Janela Is FrmTelaDeVenda2021_NE Then
             Dim Encomenda = CType(Janela, FrmTelaDeVenda2021_NE)
-            Return Depois(Encomenda, Sub()
-                                         Encher(Encomenda.comboProduto, Encomenda.TextBox1, Encomenda.botaoAddProduto)
-                                         Encomenda.textoValorCaixa.Text = "4000"
-                                         Encomenda.botaoConfirmarSo.PerformClick()
-                                     End Sub)
+            Return Confirmar(Encomenda, Encomenda.comboProduto, Encomenda.TextBox1, Encomenda.botaoAddProduto, Encomenda.botaoConfirmarSo, Encomenda.textoValorCaixa)
         End If
         Return False
     End Function
@@ -209,26 +208,27 @@ Public Class VendasPeloMenuTests
         End Sub)
     End Sub
 
+    ''' <summary>Makes the FT (Facturar) and runs the panel's option on its row; the window of type J it opens gets the steps.</summary>
+    Private Shared Function NaFactura(Of J As Form)(ByVal Painel As Fz03MenuVendaAdinheiro, ByVal Opcao As Action, ByVal Passos As Action(Of J)) As List(Of String)
+        Facturar(Painel)
+        Return NaLinha(Painel.Tabela, "FT " & Now.Year & "/1", Opcao, Function(Janela) TypeOf Janela Is J AndAlso Depois(Janela, Sub() Passos(CType(Janela, J))))
+    End Function
+
     ' FACTURAS > N. Crédito on the FT: with no line moved, or no reason, the note is refused with its
     ' message; the first product's line with a reason gives a signed NC against the FT.
     <Fact>
     Public Sub NotaDeCreditoRectificaAFactura()
         NoPainel(Of Fz03MenuVendaAdinheiro)(AddressOf DasVendas, Sub(St, Painel)
-            Facturar(Painel)
             Dim Factura As String = "FT " & Now.Year & "/1"
-            Dim Avisos = NaLinha(Painel.Tabela, Factura, AddressOf Painel.botaoNotaCredito.PerformClick,
-                                 Function(Janela)
-                                     Dim Nota = TryCast(Janela, FrmNotaCredito10)
-                                     If Nota Is Nothing Then Return False
-                                     Return Depois(Nota, Sub()
-                                                             Nota.botaoGravar.PerformClick()
-                                                             Nota.tabelaFactura.Rows(0).Selected = True
-                                                             Nota.Button4.PerformClick()
-                                                             Nota.botaoGravar.PerformClick()
-                                                             Nota.textoMotivo.SelectedIndex = Nota.textoMotivo.Items.IndexOf("Rectificação da factura")
-                                                             Nota.botaoGravar.PerformClick()
-                                                         End Sub)
-                                 End Function)
+            Dim Avisos = NaFactura(Of FrmNotaCredito10)(Painel, AddressOf Painel.botaoNotaCredito.PerformClick,
+                                                        Sub(Nota)
+                                                            Nota.botaoGravar.PerformClick()
+                                                            Nota.tabelaFactura.Rows(0).Selected = True
+                                                            Nota.Button4.PerformClick()
+                                                            Nota.botaoGravar.PerformClick()
+                                                            Nota.textoMotivo.SelectedIndex = Nota.textoMotivo.Items.IndexOf("Rectificação da factura")
+                                                            Nota.botaoGravar.PerformClick()
+                                                        End Sub)
             Assert.Equal({"O valor da nota deve ser maior que zero!", "Por favor informe um motivo da emissão deta nota!"}, Avisos.Take(2))
             Dim Emitida = Ler(St, "SELECT CodigoDoDocumentoNoSaft, CodigoVendaOrigemAGT, ValorVenda, MotivoDaEmissao, LENGTH(QuatroDigitosDoHash) FROM tb03ContraVendasMercadoria")
             Assert.Equal({"NC " & Now.Year & "/1", Factura, "2000", "Rectificação da factura", "4"}, Emitida.Select(Function(V) CStr(V)))
@@ -240,19 +240,13 @@ Public Class VendasPeloMenuTests
     <Fact>
     Public Sub FacturaEhAnuladaComOSeuMotivo()
         NoPainel(Of Fz03MenuVendaAdinheiro)(AddressOf DasVendas, Sub(St, Painel)
-            Facturar(Painel)
-            Dim Factura As String = "FT " & Now.Year & "/1"
-            Dim Avisos = NaLinha(Painel.Tabela, Factura, AddressOf Painel.itemAnularVenda.PerformClick,
-                                 Function(Janela)
-                                     Dim Anulador = TryCast(Janela, FrmVendaAnulador)
-                                     If Anulador Is Nothing Then Return False
-                                     Return Depois(Anulador, Sub()
-                                                                 Anulador.selectorApresentar.Checked = False
-                                                                 Anulador.Button3.PerformClick()
-                                                                 Anulador.textoMotivo.Text = "Cliente desistiu"
-                                                                 Anulador.Button3.PerformClick()
-                                                             End Sub)
-                                 End Function)
+            Dim Avisos = NaFactura(Of FrmVendaAnulador)(Painel, AddressOf Painel.itemAnularVenda.PerformClick,
+                                                        Sub(Anulador)
+                                                            Anulador.selectorApresentar.Checked = False
+                                                            Anulador.Button3.PerformClick()
+                                                            Anulador.textoMotivo.Text = "Cliente desistiu"
+                                                            Anulador.Button3.PerformClick()
+                                                        End Sub)
             Assert.Contains("Por favor informe um motivo da anulação", Avisos)
             Assert.DoesNotContain(Avisos, Function(A) A.StartsWith("Falha"))
             Assert.Equal({"A", "Cliente desistiu"}, Ler(St, "SELECT EstadoDoDocumento, MotivoDaAlteracaoDoEstado FROM tb03VendasMercadoria").Select(Function(V) CStr(V)))
