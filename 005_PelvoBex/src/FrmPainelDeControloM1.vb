@@ -56,11 +56,23 @@ Public Class FrmPainelDeControloM1
         abrir.ShowDialog()
     End Sub
 
+    ''' <summary>
+    ''' The SAF-T menu: the generator of the file and the history of those made.
+    ''' </summary>
+    Private Sub itemSaft2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemSaft2.Click
+        Dim Abrir As New FrmMenuSaftMenu
+        Abrir.ShowInTaskbar = False
+        Abrir.ShowDialog()
+    End Sub
+
     Private Sub ItemReciclagem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         IR_PARA_RECICLAGEM()
     End Sub
 
     Private Sub IR_PARA_USUARIOS()
+        Dim Abrir As New Torvalor.UniversalForms.FrmUtilizadores
+        Abrir.rodapeStringDeConexao.Text = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
+        Abrir.ShowDialog()
     End Sub
 
     Private Sub IR_PARA_RECICLAGEM()
@@ -111,8 +123,16 @@ Public Class FrmPainelDeControloM1
         Carregar.Dock = DockStyle.Fill
         contentorSala.Controls.Clear()
         contentorSala.Controls.Add(Carregar)
-        ' This is the only page that sets the title label. Other pages leave it as it was.
+        ' The treasury and HR pages set the title label. Other pages leave it as it was.
         LEGENDAtITULOmENU.Text = "CONFIGURAÇÕES DE TESOURARIA"
+    End Sub
+
+    Private Sub IR_PARA_RECURSOS_HUMANOS()
+        Dim Carregar As New Fz01ConfiguracoesRH
+        Carregar.Dock = DockStyle.Fill
+        contentorSala.Controls.Clear()
+        contentorSala.Controls.Add(Carregar)
+        LEGENDAtITULOmENU.Text = "CONFIGURAÇÕES DE RECURSOS HUMANOS"
     End Sub
 
     ''' <summary>
@@ -137,6 +157,8 @@ Public Class FrmPainelDeControloM1
             IR_PARA_RELATORIO_DE_VENDAS()
         ElseIf e.Node.Name = "botaoDefinicoesDeTesouraria" Then
             IR_PARA_TESOURARIA()
+        ElseIf e.Node.Name = "botaoDefinicoesDeRecursosHumanos" Then
+            IR_PARA_RECURSOS_HUMANOS()
         End If
     End Sub
 
