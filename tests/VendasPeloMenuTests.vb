@@ -47,7 +47,7 @@ Public Class VendasPeloMenuTests
     ''' <summary>
     ''' Runs the job while a timer takes each modal window it opens once: a message box is answered
     ''' Yes and its text kept; any other window goes to Passo, which says whether it took it (the rest
-    ''' are closed). Returns the messages' texts.
+    ''' are closed). Returns the messages' texts; an exception the program throws meanwhile fails it.
     ''' </summary>
     Private Shared Function Conduzir(ByVal Trabalho As Action, Optional ByVal Passo As Func(Of Form, Boolean) = Nothing) As List(Of String)
         Dim Textos As New List(Of String), Vistas As New List(Of Form)
@@ -66,7 +66,16 @@ Public Class VendasPeloMenuTests
                                          Next
                                      End Sub
             Relogio.Start()
-            Trabalho()
+            ' An exception of the program's is kept (Mono would otherwise close every window) and fails the test.
+            Dim Falha As Exception = Nothing
+            Dim Guardar As New Threading.ThreadExceptionEventHandler(Sub(Origem, Erro) Falha = If(Falha, Erro.Exception))
+            AddHandler Application.ThreadException, Guardar
+            Try
+                Trabalho()
+            Finally
+                RemoveHandler Application.ThreadException, Guardar
+            End Try
+            If Falha IsNot Nothing Then Throw New InvalidOperationException("O programa falhou: " & Falha.Message, Falha)
         End Using
         Return Textos
     End Function
@@ -82,8 +91,11 @@ Public Class VendasPeloMenuTests
                          Janela.BeginInvoke(Correr)
                          Return
                      End If
-                     Passos()
-                     If Not Janela.IsDisposed Then Janela.Close()
+                     Try
+                         Passos()
+                     Finally
+                         If Not Janela.IsDisposed Then Janela.Close()
+                     End Try
                  End Sub
         Janela.BeginInvoke(Correr)
         Return True
