@@ -3629,6 +3629,8 @@ UPDATE tbConfVariveisBoleanas SET Grupo = 'AutoActivas' WHERE Nome = 'AindaNaote
 INSERT INTO tbConfVariveisDatas (Grupo, Nome, Valor) VALUES ('Inicializacao', 'LastdateDoEmitedNata', strftime('%Y-%m-%d %H:%M:%S', 'now'));
 -- The installer's default country (Instalacao0.ESVAZIAR_VARIAVEIS: NomePaisPadrao "Angola", EMPRESA_CodigoDoPais "AO").
 INSERT INTO Tb00Paises (CodigoPais, Designacao, Activo) VALUES ('AO', 'Angola', 1);
+-- issue 21: the default payment form (cash, NU) is paid into the till, so a sale paid in cash is booked as cash
+UPDATE tb100FormasDePgmto SET Conta = 'Caixa' WHERE CodigoForma = 'NU';
 -- issue 25: the HR settings a first run works with, at what the HR settings screen (Fz01ConfiguracoesRH) offers
 -- first: a working day of 08H00 to 17H00, the fixed monthly salary ("Salário Fixo", its first pay type) and
 -- sheet "Folha1", INSS collected at the worker's 3 % and the employer's 8 % (the rates IRT applies; the time
