@@ -3378,8 +3378,9 @@ INSERT INTO tb00Registos (Serial, DataInstalacao, DataUltimaActualizacao, DataRe
 INSERT INTO tb100ActEncoAGT (CodigoDaActividadeEconomica, Designacao, Excluido) VALUES ('0', 'Vazio', 0);
 -- The default payment form and currency the session reads (FormasDePagamentoBD.BUSCAR_NOME_DA_FORMA_PADRAO,
 -- Moeda.BUSCAR_A_MOEDA_PADRAO): cash, "NU"/"Numerário", the form the sale screens fall back to, and the
--- installer's currency "AOA", the Kwanza (ModuloMoedas).
-INSERT INTO tb100FormasDePgmto (Numeracao, CodigoForma, Designacao, EhPadrao, Comentario, VamosUsar, Conta, TaxaDesconto) VALUES (1, 'NU', 'Numerário', 1, '', 1, '', 0);
+-- installer's currency "AOA", the Kwanza (ModuloMoedas). Cash is paid into the till (account 'Caixa'): the sale
+-- and order screens count what is handed over in cash only then, else the whole total goes on credit.
+INSERT INTO tb100FormasDePgmto (Numeracao, CodigoForma, Designacao, EhPadrao, Comentario, VamosUsar, Conta, TaxaDesconto) VALUES (1, 'NU', 'Numerário', 1, '', 1, 'Caixa', 0);
 INSERT INTO tb100Moedas (Numeracao, CodigoMoeda, NomeDaMoeda, TaxaDeCambio, Activo, Padrao) VALUES (1, 'AOA', 'Kwanza', '1', 1, 1);
 -- The dollar, which no screen may add (Moeda.ADICIONAR) and the receipts read for their counter-value
 -- (FacturinhasRELATORIO: Moeda.BUSCAR_TAXA_POR_CODIGO("USD")): inactive, at a rate of 1 until the user sets it.
@@ -3629,8 +3630,6 @@ UPDATE tbConfVariveisBoleanas SET Grupo = 'AutoActivas' WHERE Nome = 'AindaNaote
 INSERT INTO tbConfVariveisDatas (Grupo, Nome, Valor) VALUES ('Inicializacao', 'LastdateDoEmitedNata', strftime('%Y-%m-%d %H:%M:%S', 'now'));
 -- The installer's default country (Instalacao0.ESVAZIAR_VARIAVEIS: NomePaisPadrao "Angola", EMPRESA_CodigoDoPais "AO").
 INSERT INTO Tb00Paises (CodigoPais, Designacao, Activo) VALUES ('AO', 'Angola', 1);
--- issue 21: the default payment form (cash, NU) is paid into the till, so a sale paid in cash is booked as cash
-UPDATE tb100FormasDePgmto SET Conta = 'Caixa' WHERE CodigoForma = 'NU';
 -- issue 25: the HR settings a first run works with, at what the HR settings screen (Fz01ConfiguracoesRH) offers
 -- first: a working day of 08H00 to 17H00, the fixed monthly salary ("Salário Fixo", its first pay type) and
 -- sheet "Folha1", INSS collected at the worker's 3 % and the employer's 8 % (the rates IRT applies; the time
@@ -3651,5 +3650,3 @@ INSERT INTO tb12Bancos (Numeracao, CodigoDoBanco, Designacao, Abreviatura, Exclu
 UPDATE tbConfVariaveisStringRich SET Valor = '<RSAKeyValue><Modulus>ooW2tWA/dShJRmhj9nFYHnpJ+kQisdPTeCrmdn5FcPTakYVIcwhui1T7DgOHbtCEH7FBZXBVmqr6sC9txpOYJY63oaoLJVC7PFpy0vdSXZrQ2wMWc3U4bVEFX605k8AU7SZ7/QlIfSWHa+EvRnoMk1qWLqpbTrGE+pi6aXZLrSc=</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>' WHERE Nome = 'QuebraPublicaXML';
 -- issue 24: the numbering of the payment orders (OrdemDeSaque.ADICIONAR numbers them as PreGastos.ADICIONAR1 numbers its rows).
 ALTER TABLE tb08OrdensDeSaque ADD COLUMN Numeracao INTEGER DEFAULT 0;
--- issue 22: cash (NU) is paid into the till's account: the sale and order screens count what is handed over in cash only when the method's account is 'Caixa' (else the whole total goes on credit).
-UPDATE tb100FormasDePgmto SET Conta = 'Caixa' WHERE CodigoForma = 'NU';
