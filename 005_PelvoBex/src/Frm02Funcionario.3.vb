@@ -327,11 +327,11 @@ Partial Public Class Frm02Funcionario
         CARREGAR_NOME_DE_BANCOS()
         LISTAR_AREAS_DE_FORMACAO()
         LISTAR_paises()
-        BUSCAR_E_ESCRVER_UM_FUNCIONARIO(rodapeCodigoFuncionario.Text)
-        ' This runs after the record is loaded, so the default country and province replace
-        ' whatever BUSCAR_E_ESCRVER_UM_FUNCIONARIO wrote into these combos.
+        ' The default country and province go in before the record, which replaces them when an
+        ' employee is edited.
         comboPais.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS.NOME_PAIS_PADRAO
         comboProvincia.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_GLOBAIS.NOME_PROVINCIA_PADRAO
+        BUSCAR_E_ESCRVER_UM_FUNCIONARIO(rodapeCodigoFuncionario.Text)
     End Sub
 
     Private Sub comboGenero_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboGenero.SelectedIndexChanged
