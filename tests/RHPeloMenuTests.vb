@@ -132,9 +132,6 @@ Public Class RHPeloMenuTests
                        Dim Ficha = TryCast(Ecra, Frm02Funcionario)
                        If Ficha Is Nothing Then Vistos.Add(Ecra.Text) : Return
                        Vistos.AddRange({CStr(Ficha.selectorNaoPossuiContaBancaria.Checked), Ficha.comboBanco.Text, Ficha.rodapeCodigoDoBanco.Text})
-                       ' The province, which the screen leaves blank on opening (its country reloads the list), is picked again.
-                       Ficha.comboProvincia.Text = "Luanda"
-                       Ficha.comboMunicipios.Text = "Belas"
                        Ficha.botaoAdicionar.PerformClick()
                    End Sub)
             Assert.Equal({"True", "Nenhum", "0", "Actualização de dados"}, Vistos)
