@@ -308,7 +308,7 @@ Public Class Fz03MenuEncomenda444
                                 Facetas.rodapeCodigoPreFactura.Text = CodigoFactura
                                 Facetas.rodapeCodigoPreFacturaAGT.Text = CodigoFacturaJalnevan
                                 Facetas.rodapeNomeEntidade.Text = "Encomenda"
-                                Facetas.rodapeEhParaServico.Text = "False"
+                                Facetas.rodapeEhParaServico.Text = CStr(UCase(rodapeCodigoModulo.Text) = "LAVA")
                                 Facetas.ShowDialog()
                                 LISTAR_TODAS_ENCOMENDAS("")
                             Else
