@@ -99,10 +99,14 @@ Namespace Global.System.Data.OleDb
             Return Data
         End Function
 
-        ''' <summary>A parameter's value as SQLite stores it: dates (and date text) in the stored form.</summary>
+        ''' <summary>
+        ''' A parameter's value as SQLite stores it: dates (and date text) in the stored form; a whole
+        ''' number as an integer, so a TEXT column keeps "14" as Access does, not SQLite's "14.0".
+        ''' </summary>
         Friend Shared Function ParaSqlite(ByVal Valor As Object, ByVal Tipo As OleDbType) As Object
             If Valor Is Nothing Then Return DBNull.Value
-            If TypeOf Valor Is Decimal Then Return CDbl(Valor)
+            If TypeOf Valor Is Decimal Then Valor = CDbl(Valor)
+            If TypeOf Valor Is Double AndAlso Math.Abs(CDbl(Valor)) < 1.0E+15 AndAlso CDbl(Valor) = Math.Truncate(CDbl(Valor)) Then Return CLng(Valor)
             Dim Data As Object = Valor
             If TypeOf Valor Is String Then Data = If(Tipo = OleDbType.Date, ParaData(Valor), DataDeCultura(CStr(Valor)))
             If TypeOf Data Is Date Then Return Guardar(CDate(Data))
