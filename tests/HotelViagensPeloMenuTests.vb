@@ -18,7 +18,7 @@ Public Class HotelViagensPeloMenuTests
 
     ' What the travel screens make before a ticket: two bases, a driver, a bus of three seats and a
     ' route between the bases at 5000 with 14% VAT.
-    Private Const Viagem As String =
+    Friend Const Viagem As String =
         "INSERT INTO tb02Funcionarios (Numeracao, CodigoFuncionario, Nome, Excluido) VALUES (91, 'FUN91', 'Carlos Mateus', 0);" &
         "INSERT INTO tb09Agencias (Numeracao, CodigoAgencia, Designacao, Excluido) VALUES (1, 'AG1', 'Luanda', 0), (2, 'AG2', 'Benguela', 0);" &
         "INSERT INTO tb09CategoriaAutocarros (Numeracao, CodigoCategoriaAutocarro, Designacao, Excluido) VALUES (1, 'CA1', 'Executivo', 0);" &
@@ -219,7 +219,7 @@ Public Class HotelViagensPeloMenuTests
     ''' type the table names (their actions may open the next ones) and answers every message box
     ''' with its first button (Sim/OK). Rethrows what an action threw.
     ''' </summary>
-    Private Shared Sub Conduzir(ByVal Abrir As Action, ByVal Accoes As Dictionary(Of Type, Action(Of Form)))
+    Friend Shared Sub Conduzir(ByVal Abrir As Action, ByVal Accoes As Dictionary(Of Type, Action(Of Form)))
         Dim Tratados As New HashSet(Of Form)
         Dim Falha As Exception = Nothing
         Using Relogio As New Timer With {.Interval = 150}
@@ -256,7 +256,7 @@ Public Class HotelViagensPeloMenuTests
     ''' Runs the job on a copy of the built database with the rows its screens would have made, in
     ''' the session the start and the opened till leave (no copies, so nothing is printed).
     ''' </summary>
-    Private Shared Sub NaSessao(ByVal Sql As String, ByVal Trabalho As Action(Of String))
+    Friend Shared Sub NaSessao(ByVal Sql As String, ByVal Trabalho As Action(Of String))
         Dim Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Dim Ligacao As Lanrobex.ApppConfig = VARIAVEIS_DE_CONEXAO.dalbenia
         Dim Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS

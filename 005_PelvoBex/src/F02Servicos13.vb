@@ -224,7 +224,7 @@ Public Class F02Servicos13
             ' A new service is sent with the code "Novo". Success is any non-empty returned code.
             ' That code and the name are left in Codigo_do_momento and String_do_momento for the
             ' form that opened this one.
-            Dim resultado As String = ss.ADICIONAR_SERVICO1(codigoServico, designacao, CodigoCategoria, descricao, preco, ValeIva, garantia, hasDiscount, Desconto_de_promocao, CodigoDoImpostoSige, CodigoDoImpostoAGT, nomeDoImposto, taxaDoImposto, codigoMotivo, motivoIsencao, codigoCategoriaIva, codigoBaseChegada, codigoBaspePartida, CodigoRetencao1)
+            Dim resultado As String = ss.ADICIONAR_SERVICO1(codigoServico, designacao, CodigoCategoria, descricao, preco, ValeIva, garantia, hasDiscount, Desconto_de_promocao, CodigoDoImpostoSige, CodigoDoImpostoAGT, nomeDoImposto, taxaDoImposto, codigoMotivo, motivoIsencao, codigoCategoriaIva, codigoBaspePartida, codigoBaseChegada, CodigoRetencao1)
             If resultado.Length > 0 Then
                 Dim mensagemSucesso = "SERVÍÇO REGISTADO COM SUCESSO!"
                 MessageBox.Show(mensagemSucesso, "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -239,7 +239,7 @@ Public Class F02Servicos13
             ' On edit, duplicates are checked only within the same category, and the current
             ' service is excluded.
             If Not ss.EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE(textoDesignacao.Text, rodapeCodigoServico.Text, rodapeCodigoCategoria.Text) Then
-                Dim resultado As String = ss.ADICIONAR_SERVICO1(codigoServico, designacao, CodigoCategoria, descricao, preco, ValeIva, garantia, hasDiscount, Desconto_de_promocao, CodigoDoImpostoSige, CodigoDoImpostoAGT, nomeDoImposto, taxaDoImposto, codigoMotivo, motivoIsencao, codigoCategoriaIva, codigoBaseChegada, codigoBaspePartida, CodigoRetencao1)
+                Dim resultado As String = ss.ADICIONAR_SERVICO1(codigoServico, designacao, CodigoCategoria, descricao, preco, ValeIva, garantia, hasDiscount, Desconto_de_promocao, CodigoDoImpostoSige, CodigoDoImpostoAGT, nomeDoImposto, taxaDoImposto, codigoMotivo, motivoIsencao, codigoCategoriaIva, codigoBaspePartida, codigoBaseChegada, CodigoRetencao1)
                 ' On edit, success is only the literal "Sucesso". The form closes whether or not
                 ' the update succeeded.
                 If resultado = "Sucesso" Then
@@ -270,8 +270,8 @@ Public Class F02Servicos13
                                                          ) Then
                     'Preço de venda aparece se na emceção estiver activo o envio de preços de vendas arbitrários
                     If Torvalor.Validar.PRECO_DE_PRODUTO(textoPrecoSemIVA.Text) Or Not NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS_de_PS.PS_Toda_Ps_Tem_Preco_Estatico Then
-                        ' An empty discount or warranty is accepted, and both are saved as 0.
-                        If Torvalor.Validar.PRECO_DE_PRODUTO(textoDesconto2.Text) Or textoDesconto2.Text = "" Then
+                        ' An empty or zero discount or warranty is accepted, and both are saved as 0.
+                        If Torvalor.Validar.CapitalSocial(textoDesconto2.Text) Or textoDesconto2.Text = "" Then
                             'Validar se é número
                             If IsNumeric(textoGarantia.Text) Or textoGarantia.Text = "" Then
                                 resultado = True
