@@ -195,7 +195,7 @@ Public Class HotelViagensPeloMenuTests
     End Function
 
     ''' <summary>A click on a control that is not a button (the picker's picture links).</summary>
-    Private Shared Sub Clicar(ByVal Controlo As Control)
+    Friend Shared Sub Clicar(ByVal Controlo As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Controlo, {EventArgs.Empty})
     End Sub
 

@@ -27,6 +27,7 @@ Partial Class frm013AddServicoRealizado
         Me.botaoRemover = New System.Windows.Forms.Button()
         Me.legendacomboServico = New System.Windows.Forms.Label()
         Me.comboServico = New System.Windows.Forms.ComboBox()
+        Me.botaoAddNovoServico = New System.Windows.Forms.LinkLabel()
         Me.legendatextoPreco = New System.Windows.Forms.Label()
         Me.textoPreco = New System.Windows.Forms.TextBox()
         Me.legendatextoQuantidade = New System.Windows.Forms.Label()
@@ -55,6 +56,7 @@ Partial Class frm013AddServicoRealizado
         Me.painelTopo.Controls.Add(Me.botaoRemover)
         Me.painelTopo.Controls.Add(Me.legendacomboServico)
         Me.painelTopo.Controls.Add(Me.comboServico)
+        Me.painelTopo.Controls.Add(Me.botaoAddNovoServico)
         Me.painelTopo.Controls.Add(Me.legendatextoPreco)
         Me.painelTopo.Controls.Add(Me.textoPreco)
         Me.painelTopo.Controls.Add(Me.legendatextoQuantidade)
@@ -76,6 +78,11 @@ Partial Class frm013AddServicoRealizado
         Me.comboServico.Name = "comboServico"
         Me.comboServico.Size = New System.Drawing.Size(320, 22)
         Me.comboServico.TabIndex = 1
+        'botaoAddNovoServico
+        Me.botaoAddNovoServico.AutoSize = True
+        Me.botaoAddNovoServico.Location = New System.Drawing.Point(500, 15)
+        Me.botaoAddNovoServico.Name = "botaoAddNovoServico"
+        Me.botaoAddNovoServico.Text = "Novo serviço"
         'legendatextoPreco
         Me.legendatextoPreco.AutoSize = True
         Me.legendatextoPreco.Location = New System.Drawing.Point(12, 45)
@@ -201,6 +208,7 @@ Partial Class frm013AddServicoRealizado
     Friend WithEvents botaoRemover As System.Windows.Forms.Button
     Friend WithEvents legendacomboServico As System.Windows.Forms.Label
     Friend WithEvents comboServico As System.Windows.Forms.ComboBox
+    Friend WithEvents botaoAddNovoServico As System.Windows.Forms.LinkLabel
     Friend WithEvents legendatextoPreco As System.Windows.Forms.Label
     Friend WithEvents textoPreco As System.Windows.Forms.TextBox
     Friend WithEvents legendatextoQuantidade As System.Windows.Forms.Label

@@ -22,8 +22,13 @@ Public Class frm013AddServicoRealizado
         Next
     End Sub
 
-    Private Sub frm013AddServicoRealizado_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub LISTAR_SERVICOS()
+        comboServico.Items.Clear()
         comboServico.Items.AddRange(SERVICOS().LISTAR_TODOS_NOMES_DO_SERVICOS().ToArray)
+    End Sub
+
+    Private Sub frm013AddServicoRealizado_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        LISTAR_SERVICOS()
         textoQuantidade.Text = "1"
         textoDesconto.Text = "0"
         LISTAR()
@@ -57,6 +62,19 @@ Public Class frm013AddServicoRealizado
             Linhas.ADICIONAR_NOVO_ITEM(Documento, S.Codigo_Servico, S.Designacao, Preco, Quantidade, S.TaxaDoImposto, Desconto, "", 0, Imposto, Now.Date, "0",
                                        S.CodigoMotivoDeIsencao, S.MotivoDeIsencaoDoImposto, "Un", S.Garantia, S.CodigoDoImpostoAGT, S.NomeDoImposto, S.CodigoCategoriaDoImposto, CBool(rodapeEhProForma.Text))
         End If
+    End Sub
+
+    ''' <summary>
+    ''' A new price-list service, as the parts' window (frm013AddPecas) adds a new part: the service
+    ''' form opens for a new one and the list, reloaded, selects the name it leaves behind.
+    ''' </summary>
+    Private Sub botaoAddNovoServico_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles botaoAddNovoServico.LinkClicked
+        String_do_momento = ""
+        Dim Novo As New F02Servicos13
+        Novo.rodapeCodigoServico.Text = "Novo"
+        Novo.ShowDialog()
+        LISTAR_SERVICOS()
+        comboServico.SelectedItem = String_do_momento
     End Sub
 
     Private Sub botaoRemover_Click(sender As Object, e As EventArgs) Handles botaoRemover.Click
