@@ -322,11 +322,12 @@ Public Class Venda
             Dim Codigo_de_movimento89 As String
             Dim Foi_Confirmada52 As String
             Dim ValorRecebidoQueNaoFoiLancadoNaTesouraria70 As Double
-            Foi_Confirmada52 = CStr(True)
+            ' As in the sibling confirmations (VendaProf555), the sale is posted at once only when every sale
+            ' is to be (VENDA_TodasSeraoLancadaNaTesouraria); otherwise the shift's close posts it, once.
+            Foi_Confirmada52 = CStr(New ConstantesDeTesouraria(String_de_conexao_local80).BUSCAR_TODAS_CONSTANTES().B1_Toda_venda_sera_lancada_na_tesouraria)
             ' Only money received now goes to the cash record, as cash plus bank: 3000 in cash and
             ' 2000 by bank give an entry of 5000. The amount left on credit is not part of it, so
-            ' a sale paid fully on credit writes no entry. Foi_Confirmada52 is set to True just
-            ' above, so the test depends only on this amount.
+            ' a sale paid fully on credit writes no entry.
             ValorRecebidoQueNaoFoiLancadoNaTesouraria70 = Venda50.ValorCaixa + Venda50.ValorBanco
             If CBool(Foi_Confirmada52) And ValorRecebidoQueNaoFoiLancadoNaTesouraria70 > 0 Then
                 Codigo_da_Fornecedora16 = "0"
