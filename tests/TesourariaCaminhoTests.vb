@@ -2,7 +2,7 @@ Imports Xunit
 
 ' The takings of a shift reach the treasury once (issue 24): an FR confirmed in cash is left for the
 ' shift's close when the preference VENDA_TodasSeraoLancadaNaTesouraria is off (as the build makes it),
-' and the close's grouped posting (what frmMenuVendaAgrupada does) writes its one receipt.
+' and the close's grouped posting (what frmMenuVendaAgrupada does) writes its one receipt, listed by the treasury.
 Public Class TesourariaCaminhoTests
 
     <Fact>
@@ -19,6 +19,8 @@ Public Class TesourariaCaminhoTests
                 Assert.True(New Lanrobex.GrupoGeral(St).LANCAR_GRUPO_NA_TESOURARIA(Turno, "Venda", Grupo, "admin", "admin"))
                 Dim Receitas = SplitFormsTests.Consultar(St, "SELECT COUNT(*), SUM(ValorCaixa) FROM tb08Gastos WHERE Operacao = 'Receita' AND CodigoCaixaIndividual = '" & Turno & "'")
                 Assert.Equal({1.0, 1140.0}, {CDbl(Receitas(0)), CDbl(Receitas(1))})
+                ' The treasury's list (TESOURARIA → Registos) shows it under its standard category.
+                Assert.Equal({"Vendas"}, New Lanrobex.Gastos(St).LISTAR_TODOS_GASTOS1("Receita", Now.Date, Now.Date).Select(Function(G) G.Nome_Categoria).ToArray())
             End Sub)
     End Sub
 End Class

@@ -79,6 +79,15 @@ CREATE TABLE tb00CategoriasGastos (
   CodigoClasseGasto TEXT COLLATE NOCASE,
   Excluido BOOLEAN DEFAULT 0
 );
+-- The standard categories the program posts under by itself, which no screen can make (new ones get CatUsNN
+-- codes) and without which the treasury's list (Gastos.LISTAR_TODOS_GASTOS1) hides those postings: a shift's
+-- sales, services and payments (frmMenuVendaAgrupada: 'Venda', 'PS', 'Pag') and paid payment orders
+-- (FrmOrdemDeSaquePagamento: 'ODS').
+INSERT INTO tb00CategoriasGastos (CodigoCategoriaGasto, Designacao, Comentario, Natureza, EhPadrao, Apelido) VALUES
+  ('Venda', 'Vendas', '', 'Receita', 1, 'Vendas'),
+  ('PS', 'Prestação de serviços', '', 'Receita', 1, 'Serviços'),
+  ('Pag', 'Pagamentos recebidos', '', 'Receita', 1, 'Pagamentos'),
+  ('ODS', 'Ordens de saque', '', 'Despesa', 1, 'Ordens de saque');
 CREATE TABLE Tb00Cidades (
   CodigoCidade TEXT COLLATE NOCASE,
   CodigoProvincia TEXT COLLATE NOCASE,
