@@ -6,6 +6,14 @@ Public Class FrmCadastroCustosAdd17
 
     Private Sub CARREGAR_SUB_CONTAS()
 
+        Dim estanciadoEmSubConta As New Lanrobex.SubContaFILHO(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+        Dim listaDeSubContas As List(Of String)
+        comboServico.Items.Clear()
+        listaDeSubContas = estanciadoEmSubConta.LISTAR_NOMES("75.2")
+        For Each i As String In listaDeSubContas
+            comboServico.Items.Add(i)
+        Next
+
     End Sub
 
     Private Sub LISTAR_FORNECEDORES()

@@ -81,7 +81,37 @@ Partial Public Class Fz02MenuProdutos17
 
 
     Private Sub CARREGAR_TABELA_GERAL12_RESUMIDO(ByVal Filtro50 As String, Optional ByVal Ordenacao50 As String = "")
+        ACTIVAR_OU_DESACTIVAR_BOTOES(False)
+        Dim VARIAVEL_USAR_LIMITE_MAXIMO As Boolean = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_usar_limite_maximo
+        Dim VARIAVEL_Numero_maximo_de_itens_a_listar_no_menu = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_NumeroProdutos_no_menu
 
+        Dim listaProdutos As New List(Of ProdutoResumoSuper)
+        listaProdutos = ppRR.LISTAR_TODOS_PRODUTOS(VARIAVEL_USAR_LIMITE_MAXIMO, VARIAVEL_Numero_maximo_de_itens_a_listar_no_menu, Filtro50, Ordenacao50)
+
+        tabelaProdutos.Rows.Clear()
+
+        Dim RowCount = 0
+        Dim total_de_produtos_encontrados As Double = 0
+        For Each p As ProdutoResumoSuper In listaProdutos
+            RowCount = RowCount + 1
+            total_de_produtos_encontrados = total_de_produtos_encontrados + 1
+            Dim RowCountSTR As String = Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(RowCount, 2)
+            Dim Preco_De_Venda_Com_Desconto As String = COLOCAR_NO_FORMATO_CLIENTE(p.Preco_de_Venda_Com_Desconto_Com_Imposto, False, NAVEGANDO.NÓS_MOEDAS.CodigoMoeda, 4)
+            ' The summary has no deletion flag, so column 10 is False; the columns keep the full
+            ' loader's order, which PINTAR_TABELA_INSERCAO and Cells(1) rely on.
+            Dim Existentes As String = "Normal"
+            If p.Existe_Expirados = True And p.Este_produto_Expira = True Then
+                Existentes = "Expirado"
+            End If
+
+            tabelaProdutos.Rows.Add(RowCountSTR, p.CodigoProduto, p.Codigo_Manual, p.Designacao, CStr(p.STOCK) + " Un", CStr(p.StockMinimo), CStr(p.StockMaximo), Preco_De_Venda_Com_Desconto, p.Met_Custeio, Existentes, False, _
+                                    p.Esta_em_promocao_ptBR, p.Este_produto_Expira, p.STOCK)
+        Next
+        PINTAR_TABELA_INSERCAO()
+        tabelaProdutos.ClearSelection()
+        Dim QUANTIDADE_DE_TODOS_PRODUTOS As Integer = pp.QUANTOS_PRODUTOS_TEM()
+        legentaTotalProdutos.Text = "Listados: " & total_de_produtos_encontrados & "/" & QUANTIDADE_DE_TODOS_PRODUTOS
+        rodapeTotalProdutos.Text = QUANTIDADE_DE_TODOS_PRODUTOS
     End Sub
     Private Sub ADICIONAR_PRODUTO_NO_ESTOQUE()
         If VERIFICAR_E_VALIDAR_CAIXA() = True Then
