@@ -148,7 +148,7 @@ Public Class Fz02MenuViagens
 
     End Sub
 
-    Private Sub tabelaProdutos_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tabelaProdutos.CellClick
+    Private Sub tabelaProdutos_CellClick(sender As Object, e As System.EventArgs) Handles tabelaProdutos.CellClick, tabelaProdutos.SelectionChanged
         PREPARAR_VISIBILIDADE_DOS_BOTOES2()
     End Sub
 
