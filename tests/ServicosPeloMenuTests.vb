@@ -22,7 +22,7 @@ Public Class ServicosPeloMenuTests
     Private ReadOnly Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
     Private ReadOnly Ligacao As Lanrobex.ApppConfig = VARIAVEIS_DE_CONEXAO.dalbenia
     Private ReadOnly Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS
-    Private ReadOnly St As String
+    Friend ReadOnly St As String
 
     ' The session the start and the opened till leave (the program's dates are day first); no copies,
     ' so nothing is printed.
@@ -58,7 +58,7 @@ Public Class ServicosPeloMenuTests
     End Sub
 
     ' SERVIÇOS: Categorias adds a category; Novo refuses a service with no category, then saves it with
-    ' its pro-forma, which the open-document check reads (type FP, not a quote to resume). "Serviço"
+    ' its pro-forma, which the open-document check leaves out (type FP, not a quote to resume). "Serviço"
     ' with no row chosen is refused; with the row, it adds a service done, and "Peças" a part, to the
     ' service's pro-forma.
     <Fact>
@@ -82,7 +82,7 @@ Public Class ServicosPeloMenuTests
                                                                  Ecra.botaoAdicionar.PerformClick()
                                                              End Sub)
             Dim Proforma As String = CStr(SplitFormsTests.Consultar(St, "SELECT CodigoVendaServicoProF FROM tb14ProJectosDeCC WHERE Designacao = 'Reparação do carro'")(0))
-            Assert.Equal("FP", New Lanrobex.VendaServicoMecanico013REAL23(St, True).BUSCAR_VENDA_QUE_ESTA_ABERTA().Tipo_de_documento)
+            Assert.False(New Lanrobex.VendaServicoMecanico013REAL23(St, True).EXISTE_UMA_VENDA_NAO_CONCLUIDA())
 
             Painel.tabelaProdutos.ClearSelection()
             Assert.Equal({"MessageBoxForm"}, Janelas(AddressOf Painel.Button2.PerformClick, Sub(Ecra As frm013AddServicoRealizado)
@@ -198,7 +198,7 @@ Public Class ServicosPeloMenuTests
     ''' Clicks the panel's new-document button; in the first window chooses the client and continues;
     ''' does the action in the document's screen that opens.
     ''' </summary>
-    Private Shared Sub NoCliente(Of T As Form)(ByVal Botao As Button, ByVal Accao As Action(Of T))
+    Friend Shared Sub NoCliente(Of T As Form)(ByVal Botao As Button, ByVal Accao As Action(Of T))
         Janelas(AddressOf Botao.PerformClick, Sub(Ecra As FrmPreFactura)
                                                   Ecra.comboClientes.SelectedIndex = Ecra.comboClientes.Items.IndexOf("Joana Silva")
                                                   Janelas(AddressOf Ecra.botaoContinuar.PerformClick, Accao)
@@ -210,7 +210,7 @@ Public Class ServicosPeloMenuTests
     ''' still open (the action may open its own windows through Janelas). Every other modal window that opens meanwhile (a message) is closed. Returns the
     ''' names of the types of the modal windows that opened.
     ''' </summary>
-    Private Shared Function Janelas(Of T As Form)(ByVal Trabalho As Action, ByVal Accao As Action(Of T)) As List(Of String)
+    Friend Shared Function Janelas(Of T As Form)(ByVal Trabalho As Action, ByVal Accao As Action(Of T)) As List(Of String)
         Dim Nomes As New List(Of String)
         Dim Feito As Boolean
         Dim Falha As Exception = Nothing

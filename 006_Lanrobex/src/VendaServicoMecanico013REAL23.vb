@@ -319,7 +319,8 @@ Public Class VendaServicoMecanico013REAL23
     End Function
 
     ''' <summary>
-    ''' Returns the first row with Confirmada = False. There is no ORDER BY, so when several such
+    ''' Returns the first row with Confirmada = False, leaving out the rows that
+    ''' EXISTE_UMA_VENDA_NAO_CONCLUIDA leaves out. There is no ORDER BY, so when several such
     ''' rows exist, which one comes back is undefined. When there are none, the first field access
     ''' throws; EXISTE_UMA_VENDA_NAO_CONCLUIDA tells whether one exists. The column list and ordinal
     ''' mapping must stay in step with BUSCAR_UMA_VENDA_DE_SERVICO23.
@@ -367,7 +368,7 @@ Public Class VendaServicoMecanico013REAL23
 
         TodosOsCampos = Campos01 & CamposP02 & CamposP03 & CamposP06 & CamposP07 & CamposP08 & CamposP09 & CamposP10 & CamposP11 & CamposP12 & Campos13 & Campos14 & Campos15
 
-        Dim Criterio11 As String = " WHERE C.CodigoCliente = VS.CodigoCliente and VS.Confirmada = False"
+        Dim Criterio11 As String = " WHERE C.CodigoCliente = VS.CodigoCliente and VS.Confirmada = False and VS.VendaPadrao = False and VS.TipoDeEmissao <> ?"
 
 
         Dim Comando As String = "SELECT " & TodosOsCampos &
@@ -376,6 +377,7 @@ Public Class VendaServicoMecanico013REAL23
         Comando1.CommandText = Comando
         Comando1.CommandType = CommandType.Text
         Comando1.Connection = Conexao1
+        ADICIONAR_PARAMETRO(Comando1, "FP")
 
         Dim LeitorComida As OleDbDataReader = Comando1.ExecuteReader
 
@@ -1988,7 +1990,10 @@ Public Class VendaServicoMecanico013REAL23
 
     ''' <summary>
     ''' Unconfirmed rows are those inserted by ADICIONAR_VENDA_INICIALIZADA and not yet completed by
-    ''' ACTUALIZAR_CONCLUINDO_A_VENDA.
+    ''' ACTUALIZAR_CONCLUINDO_A_VENDA. Neither a service project's own pro-forma (FP, inserted
+    ''' unconfirmed by VendaServicoMecanico013PROF for the project's whole life) nor a pro-forma
+    ''' already turned into an invoice (VendaPadrao, set by ASSINAR_PROFORMA_EFECTIVADA) is a sale
+    ''' left open on a screen.
     ''' </summary>
     Public Function EXISTE_UMA_VENDA_NAO_CONCLUIDA() As Boolean
 
@@ -1998,11 +2003,12 @@ Public Class VendaServicoMecanico013REAL23
         Conexao1.ConnectionString = String_de_conexao_local80
         Conexao1.Open()
 
-        Dim Criterio As String = " WHERE Confirmada = False"
+        Dim Criterio As String = " WHERE Confirmada = False AND VendaPadrao = False AND TipoDeEmissao <> ?"
         Dim Comando As String = "SELECT COUNT(CodigoVendaServico) FROM " & NomeDaTabela23 & "" & Criterio & ""
         Comando1.CommandText = Comando
         Comando1.CommandType = CommandType.Text
         Comando1.Connection = Conexao1
+        ADICIONAR_PARAMETRO(Comando1, "FP")
 
         Dim Leitor As OleDbDataReader = Comando1.ExecuteReader
 

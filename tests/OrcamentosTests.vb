@@ -1,0 +1,78 @@
+Imports System.Windows.Forms
+Imports PelvoBex
+Imports Xunit
+
+' ORÇAMENTOS (the services' quotes, Fz013MenuPSUniversalPROF) once a service (project) exists: the
+' service's own pro-forma (FP), unconfirmed for the project's whole life, is no quote left open, so a new
+' quote opens, is saved and turns into a confirmed invoice; on a copy of the jalnevan database the build
+' makes, with the services, client and session of ServicosPeloMenuTests.
+Public Class OrcamentosTests
+    Implements IDisposable
+
+    Private ReadOnly Servicos As New ServicosPeloMenuTests()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Servicos.Dispose()
+    End Sub
+
+    ''' <summary>SERVIÇOS: Novo saves a service of the category Mecânica for Joana Silva, as its form does.</summary>
+    Private Sub UmServicoPeloPainel(ByVal Projectos As Fz02MenuServicos114)
+        SplitFormsTests.Consultar(Servicos.St, "INSERT INTO tb14CategoriaProjecto (Numeracao, CodigoCategoriaProjecto, Designacao, Comentario, Excluido) VALUES (1, 'CAT01', 'Mecânica', '', 0)")
+        ServicosPeloMenuTests.Janelas(AddressOf Projectos.botaoNovo.PerformClick, Sub(Ecra As F014Projectos)
+                                                                                      Ecra.textoDesignacao.Text = "Reparação do carro"
+                                                                                      Ecra.comboCategoria.SelectedIndex = Ecra.comboCategoria.Items.IndexOf("Mecânica")
+                                                                                      Ecra.comboCliente.SelectedIndex = Ecra.comboCliente.Items.IndexOf("Joana Silva")
+                                                                                      Ecra.botaoAdicionar.PerformClick()
+                                                                                  End Sub)
+    End Sub
+
+    ' With a service saved: ORÇAMENTOS → Pró-Forma → the client → two services → Confirmar saves the
+    ' quote (OR); Gerar FT on it confirms its invoice of the same value, numbered and signed.
+    <Fact>
+    Public Sub UmOrcamentoViraFacturaDepoisDeUmServico()
+        Using Janela As New Form, Projectos As New Fz02MenuServicos114
+            Janela.Controls.Add(Projectos)
+            Janela.Show()
+            UmServicoPeloPainel(Projectos)
+        End Using
+        Using Janela As New Form, Painel As New Fz013MenuPSUniversalPROF
+            Painel.rodapeEhProForma.Text = "True"
+            Painel.rodapeCodigoModulo.Text = "PS"
+            Janela.Controls.Add(Painel)
+            Janela.Show()
+            ServicosPeloMenuTests.NoCliente(Painel.Button3, Sub(Venda As FrmTelaDeVendaPS23)
+                                                                For Each Nome As String In {"Revisão geral", "Troca de óleo"}
+                                                                    Venda.comboProduto.SelectedIndex = Venda.comboProduto.Items.IndexOf(Nome)
+                                                                    Venda.botaoAdicionarServico.PerformClick()
+                                                                Next
+                                                                Venda.botaoConfirmarSo.PerformClick()
+                                                            End Sub)
+            Painel.Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(Linha) CStr(Linha.Cells(13).Value) = "OR").Selected = True
+            ServicosPeloMenuTests.Janelas(AddressOf Painel.Button1.PerformClick, Sub(Ecra As FrmConvetePSProfParaReal) Ecra.botaoConfirmarSo.PerformClick())
+        End Using
+        Dim Factura As Object() = SplitFormsTests.Consultar(Servicos.St, "SELECT ValorVenda, CodigoDoDocumentoNoSaft, QuatroDigitosDoHash FROM tb011VendasServicos WHERE Confirmada = 1")
+        Assert.Equal(15000.0, CDbl(Factura(0)))
+        Assert.StartsWith("FT " & Now.Year & "/", CStr(Factura(1)))
+        Assert.NotEqual("", CStr(Factura(2)))
+    End Sub
+
+    ' SERVIÇOS → Criar documento → Factura copies the service's pro-forma into an FT among the pro-formas,
+    ' left open until it is turned into an invoice: till then it is the open document; once marked
+    ' effectivated (ASSINAR_PROFORMA_EFECTIVADA, as Gerar FT does), no document is open.
+    <Fact>
+    Public Sub AFacturaDeUmServicoFicaAbertaAteSerEfectivada()
+        Using Janela As New Form, Projectos As New Fz02MenuServicos114
+            Janela.Controls.Add(Projectos)
+            Janela.Show()
+            UmServicoPeloPainel(Projectos)
+            Projectos.tabelaProdutos.Rows(0).Selected = True
+            Projectos.FacturaToolStripMenuItem1.PerformClick()
+        End Using
+        Dim Proformas As New Lanrobex.VendaServicoMecanico013REAL23(Servicos.St, True)
+        Dim Aberta As Lanrobex.VendaServicoMecanico013REAL23 = Proformas.BUSCAR_VENDA_QUE_ESTA_ABERTA()
+        Assert.Equal("FT", Aberta.Tipo_de_documento)
+        Assert.True(Proformas.ASSINAR_PROFORMA_EFECTIVADA(Aberta.Codigo_Venda))
+        Assert.False(Proformas.EXISTE_UMA_VENDA_NAO_CONCLUIDA())
+    End Sub
+
+End Class
