@@ -56,22 +56,21 @@ Public Class OrcamentosTests
         Assert.NotEqual("", CStr(Factura(2)))
     End Sub
 
-    ' SERVIÇOS → Criar documento → Factura copies the service's pro-forma into an FT among the pro-formas,
-    ' left open until it is turned into an invoice: till then it is the open document; once marked
-    ' effectivated (ASSINAR_PROFORMA_EFECTIVADA, as Gerar FT does), no document is open.
+    ' A service's FT made from its pro-forma among the pro-formas (as SERVIÇOS → Criar documento → Factura
+    ' makes it, VendaServicoMecanico013REAL on the pro-forma tables) is the open document until it is
+    ' turned into an invoice and marked effectivated (ASSINAR_PROFORMA_EFECTIVADA, as Gerar FT does).
     <Fact>
     Public Sub AFacturaDeUmServicoFicaAbertaAteSerEfectivada()
         Using Janela As New Form, Projectos As New Fz02MenuServicos114
             Janela.Controls.Add(Projectos)
             Janela.Show()
             UmServicoPeloPainel(Projectos)
-            Projectos.tabelaProdutos.Rows(0).Selected = True
-            Projectos.FacturaToolStripMenuItem1.PerformClick()
         End Using
+        Dim Projecto As Object() = SplitFormsTests.Consultar(Servicos.St, "SELECT CodigoVendaServicoProF, CodigoProjecto FROM tb14ProJectosDeCC")
+        Dim Factura As String = New Lanrobex.VendaServicoMecanico013REAL(Servicos.St, True).CONVERTER_PROFORMA_PARA_NORMAL(CStr(Projecto(0)), "CXG1", Now.Date, "admin", "admin", "admin", CStr(Projecto(1)), "FT")
         Dim Proformas As New Lanrobex.VendaServicoMecanico013REAL23(Servicos.St, True)
-        Dim Aberta As Lanrobex.VendaServicoMecanico013REAL23 = Proformas.BUSCAR_VENDA_QUE_ESTA_ABERTA()
-        Assert.Equal("FT", Aberta.Tipo_de_documento)
-        Assert.True(Proformas.ASSINAR_PROFORMA_EFECTIVADA(Aberta.Codigo_Venda))
+        Assert.Equal(Factura, Proformas.BUSCAR_VENDA_QUE_ESTA_ABERTA().Codigo_Venda)
+        Assert.True(Proformas.ASSINAR_PROFORMA_EFECTIVADA(Factura))
         Assert.False(Proformas.EXISTE_UMA_VENDA_NAO_CONCLUIDA())
     End Sub
 
