@@ -68,7 +68,7 @@ Public Class LivroDePontosTests
         Dim Ligacao As String = Base("INSERT INTO tb02CategoriasDeIntervalo VALUES (1, 'CINT01', 'Almoço', 10, 30, 1, 0, 0);")
         Dim Intervalos As New Lanrobex.IntervalosDoFuncionario(Ligacao)
         Dim Aberto As Boolean
-        Dim Codigo As String = Intervalos.ADICIONAR_INTERVALO("CINT01", "F1", "Almoço", "", "P1", Now.AddMinutes(-20), False, Aberto)
+        Dim Codigo As String = Intervalos.ADICIONAR_INTERVALO("CINT01", "F1", "Almoço", "", "P1", Now, False, Aberto)
         Assert.True(Intervalos.EXISTE_UM_INTERVALO_ABERTO_DESTE_CARA("F1", Now.Date))
 
         Using Ecra As New FrmIntervaloFecho
