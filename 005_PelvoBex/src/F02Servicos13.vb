@@ -210,9 +210,12 @@ Public Class F02Servicos13
         Dim codigoDAmodalidade As String = rodapeCodigoModulo.Text
         Dim CategoriaIRPU As String = comboCategoriaIPU.Text
         Dim CodigoRetencao1 As String = Torvalor.UniversalForms.RetencaoNaFonte.BUSCAR_CODIGO_POR_NOMO(dalbenia.String_de_Conexao, CategoriaIRPU)
-        ' Requires a withholding entry to have been chosen or loaded, so that the label holds a
-        ' number instead of "Vazio".
-        Dim valorRetencao As Double = rodapeTaxaRetencao.Text
+        ' With no withholding chosen the label still holds "Vazio", read as 0 like the price and
+        ' discount above.
+        Dim valorRetencao As Double = 0
+        If IsNumeric(rodapeTaxaRetencao.Text) Then
+            valorRetencao = rodapeTaxaRetencao.Text
+        End If
         Dim ExisteRettencao As Boolean = valorRetencao > 0
         '###################
         '_TIPO_DO_SERVICO
