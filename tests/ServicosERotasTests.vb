@@ -79,7 +79,7 @@ Public Class ServicosERotasTests
     End Sub
 
     ''' <summary>A click on a link (LinkLabel has no PerformClick).</summary>
-    Private Shared Sub Ligar(ByVal Link As LinkLabel)
+    Friend Shared Sub Ligar(ByVal Link As LinkLabel)
         GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Link, {New LinkLabelLinkClickedEventArgs(Nothing)})
     End Sub
 

@@ -10,7 +10,7 @@ Public Class ServicosPeloMenuTests
 
     ' Two services of the price list and their category, as the services forms save them (IVA 14 %),
     ' and a client, as the new-client tab of the quote's first window saves one.
-    Private Const Servicos As String =
+    Friend Const Servicos As String =
         "INSERT INTO tb011CategoriaServicos (Numeracao, CodigoCategoriaServico, Designacao, Comentario, Excluido) VALUES (11, 'CS1', 'Oficina', '', 0);" &
         "INSERT INTO tb011Servicos (Numeracao, CodigoCategoriaServico, CodigoServico, CodigoDeBarras, Designacao, QuantidadeGrossista, PrecoDeVenda, ValeIVA, ValePrecoFixo, PrecoFixoDeCompra, DataRegisto, EmPromocao, DescontoDePromocao, CodigoDoImposto, CodigoDoImpostoAGT, NomeDoImposto, TaxaDoImposto, CodigoCategoriaImpostoAGT, CodigoMotivo, DesignacaoDoMotivo, TempoDeGarantia, Excluido, CodigoBasePartida, CodigoBaseChegada, Comentario, CodigoTipoRetencao, PossuiRetencaoNaFonte, TaxaRetencaoNaFonte, NomeRetencaoNaFonte, CodigoTipoRetencaoAGT, DescricaoRetencaoAGT) " &
         "VALUES (11, 'CS1', 'SV1', '', 'Revisão geral', 1, '10000', 1, 1, '0', '2026-01-05', 0, '0', 'IMP01', 'NOR', 'IVA 14%', '14', 'IVA', 'IVA', 'Sem isenção', 0, 0, '', '', '', 'Padrao', 'False', 0, '', '', ''), " &
