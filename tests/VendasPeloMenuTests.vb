@@ -12,7 +12,7 @@ Public Class VendasPeloMenuTests
     ''' menu's room shows it, for a session with two clients, two products with ten of each in stock, the
     ''' admin's rights (as the login reads them) and a shift opened today on the day's open till.
     ''' </summary>
-    Private Shared Sub NoPainel(Of T As {UserControl, New})(ByVal Preparar As Action(Of T), ByVal Trabalho As Action(Of String, T))
+    Friend Shared Sub NoPainel(Of T As {UserControl, New})(ByVal Preparar As Action(Of T), ByVal Trabalho As Action(Of String, T))
         VendaOutrasTests.NaSessao(
             Sub(St)
                 ' The session adds a cash payment form of its own, which the built database now holds.
@@ -40,7 +40,7 @@ Public Class VendasPeloMenuTests
     End Sub
 
     ''' <summary>The sales panel as IR_PARA_MENU_VENDAS sets it.</summary>
-    Private Shared Sub DasVendas(ByVal Painel As Fz03MenuVendaAdinheiro)
+    Friend Shared Sub DasVendas(ByVal Painel As Fz03MenuVendaAdinheiro)
         Painel.rodapeCodigoModulo.Text = "VD"
     End Sub
 
@@ -49,7 +49,7 @@ Public Class VendasPeloMenuTests
     ''' Yes and its text kept; any other window goes to Passo, which says whether it took it (the rest
     ''' are closed). Returns the messages' texts; an exception the program throws meanwhile fails it.
     ''' </summary>
-    Private Shared Function Conduzir(ByVal Trabalho As Action, Optional ByVal Passo As Func(Of Form, Boolean) = Nothing) As List(Of String)
+    Friend Shared Function Conduzir(ByVal Trabalho As Action, Optional ByVal Passo As Func(Of Form, Boolean) = Nothing) As List(Of String)
         Dim Textos As New List(Of String), Vistas As New List(Of Form)
         Dim Mensagem = GetType(MessageBox).GetNestedType("MessageBoxForm", Reflection.BindingFlags.NonPublic).GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Using Relogio As New Timer With {.Interval = 200}
@@ -83,7 +83,7 @@ Public Class VendasPeloMenuTests
     Private Shared ReadOnly Mostrada As Reflection.FieldInfo = GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
 
     ''' <summary>Runs the steps on the window once it has been shown (after the timer's tick), and closes it if they leave it open.</summary>
-    Private Shared Function Depois(ByVal Janela As Form, ByVal Passos As Action) As Boolean
+    Friend Shared Function Depois(ByVal Janela As Form, ByVal Passos As Action) As Boolean
         Dim Correr As Action = Nothing
         Correr = Sub()
                      If Janela.IsDisposed Then Return
@@ -124,7 +124,7 @@ Public Class VendasPeloMenuTests
     ''' no client chosen, then with the client; the sale, pro-forma or order screen it opens gets the
     ''' basket (the order 4000 paid ahead) and is confirmed.
     ''' </summary>
-    Private Shared Function ParaOCliente(ByVal Janela As Form) As Boolean
+    Friend Shared Function ParaOCliente(ByVal Janela As Form) As Boolean
         If TypeOf Janela Is FrmPreFactura Then
             Dim Escolha = CType(Janela, FrmPreFactura)
             Return Depois(Escolha, Sub()
@@ -146,7 +146,7 @@ Public Class VendasPeloMenuTests
     End Function
 
     ''' <summary>Selects the panel's row of the document and runs the panel's option on it.</summary>
-    Private Shared Function NaLinha(ByVal Tabela As DataGridView, ByVal Documento As String, ByVal Opcao As Action, Optional ByVal Passo As Func(Of Form, Boolean) = Nothing) As List(Of String)
+    Friend Shared Function NaLinha(ByVal Tabela As DataGridView, ByVal Documento As String, ByVal Opcao As Action, Optional ByVal Passo As Func(Of Form, Boolean) = Nothing) As List(Of String)
         Tabela.ClearSelection()
         Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(L) L.Cells.Cast(Of DataGridViewCell)().Any(Function(C) CStr(C.Value) = Documento)).Selected = True
         Return Conduzir(Opcao, Passo)
@@ -157,7 +157,7 @@ Public Class VendasPeloMenuTests
     End Function
 
     ''' <summary>The rows of the report's (first) data source, which the viewer shows.</summary>
-    Private Shared Function Linhas(ByVal Relatorio As Microsoft.Reporting.WinForms.ReportViewer) As IList
+    Friend Shared Function Linhas(ByVal Relatorio As Microsoft.Reporting.WinForms.ReportViewer) As IList
         Return CType(Relatorio.LocalReport.DataSources(0).Value, IList)
     End Function
 

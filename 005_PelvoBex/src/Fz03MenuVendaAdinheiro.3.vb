@@ -216,8 +216,8 @@ Partial Public Class Fz03MenuVendaAdinheiro
     End Sub
 
     ''' <summary>
-    ''' Here non-A4 sizes take the small-format path first. The A4 path prints the copies labelled
-    ''' "2ª".
+    ''' Here an FR in a non-A4 size takes the small-format path; an FT, as the sale screen prints it,
+    ''' is always A4. The A4 path prints the copies labelled "2ª".
     ''' </summary>
     Private Sub FACTURA_SEGUNDA_VIA()
         If Tabela.SelectedRows.Count = 1 Then
@@ -233,7 +233,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
             End If
 
             Dim NumeroDasCopias As Integer = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.FACTURA_NumeroDeCopias
-            If UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA) <> "A4" Then
+            If UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA) <> "A4" And UCase(TIPO_DE_DOCUMENTO) <> "FT" Then
                 Dim VD As String = "VD"
                 Dim DocV_VD As String = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA
                 Dim DocVendaMing1 As String = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FR_MERCADORIA
@@ -278,7 +278,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
 
             Dim NumeroDasCopias As Integer = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.FACTURA_NumeroDeCopias
             ' The three print methods each test a different size setting: this one checks the FT
-            ' size for GRANDE or A4, the second copy checks the FR size for A4, and the textless
+            ' size for GRANDE or A4, the second copy checks the FR size for A4 (an FT is A4), and the textless
             ' one checks the FT size for A4 only. Changing a setting's values means checking all
             ' three.
             If UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FT_MERCADORIA) = "GRANDE" Or UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FT_MERCADORIA) = "A4" Then

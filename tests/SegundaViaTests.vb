@@ -1,0 +1,58 @@
+Imports System.Windows.Forms
+Imports PelvoBex
+Imports Xunit
+
+' What the sales panel (FACTURAS, Fz03MenuVendaAdinheiro) prints on the copy of the database the build
+' makes, with its first-run print preferences (issue 21): the FT's invoice when it is confirmed, the FT's
+' 2ª Via, and the credit note's print. Driven as VendasPeloMenuTests drives the panel.
+Public Class SegundaViaTests
+
+    ''' <summary>The rows of each A4 invoice window (FrmFacturaBig2023) the job opens, with its copy label.</summary>
+    Private Shared Function Facturas(ByVal Vistas As List(Of String), ByVal Passo As Func(Of Form, Boolean)) As Func(Of Form, Boolean)
+        Return Function(Janela)
+                   Dim Factura = TryCast(Janela, FrmFacturaBig2023)
+                   If Factura Is Nothing Then Return Passo IsNot Nothing AndAlso Passo(Janela)
+                   Vistas.Add(Factura.rodapeVia.Text & " " & String.Join(" ", VendasPeloMenuTests.Linhas(Factura.ReportViewer1).Cast(Of FactVendaRELATORIO)().Select(Function(L) L.NomeProduto & "x" & L.QtdProduto)))
+                   Return False
+               End Function
+    End Function
+
+    ' FACTURAS > Factura of two products to the client: once confirmed its invoice is shown in A4 with the
+    ' two lines; 2ª Via on its row shows it again, labelled "2ª", with the same lines.
+    <Fact>
+    Public Sub FacturaConfirmadaEASuaSegundaViaMostramAsLinhas()
+        VendasPeloMenuTests.NoPainel(Of Fz03MenuVendaAdinheiro)(AddressOf VendasPeloMenuTests.DasVendas, Sub(St, Painel)
+            Dim Vistas As New List(Of String)
+            VendasPeloMenuTests.Conduzir(AddressOf Painel.botaoFactura.PerformClick, Facturas(Vistas, AddressOf VendasPeloMenuTests.ParaOCliente))
+            VendasPeloMenuTests.NaLinha(Painel.Tabela, "FT " & Now.Year & "/1", AddressOf Painel.botaoSegundaVia.PerformClick, Facturas(Vistas, Nothing))
+            Assert.Equal({"1 Sumox2 Águax3", "2ª Sumox2 Águax3"}, Vistas)
+        End Sub)
+    End Sub
+
+    ' FACTURAS > N. Crédito on the FT: the note of the first product's line, with its reason, is shown
+    ' once saved, in the credit-note model the first run leaves, with that line.
+    <Fact>
+    Public Sub NotaDeCreditoEmitidaEhMostradaComASuaLinha()
+        VendasPeloMenuTests.NoPainel(Of Fz03MenuVendaAdinheiro)(AddressOf VendasPeloMenuTests.DasVendas, Sub(St, Painel)
+            VendasPeloMenuTests.Conduzir(AddressOf Painel.botaoFactura.PerformClick, AddressOf VendasPeloMenuTests.ParaOCliente)
+            Dim Mostrada As String = ""
+            VendasPeloMenuTests.NaLinha(Painel.Tabela, "FT " & Now.Year & "/1", AddressOf Painel.botaoNotaCredito.PerformClick,
+                Function(Janela)
+                    If TypeOf Janela Is FrmNCView2023 Then
+                        Dim Vista = CType(Janela, FrmNCView2023)
+                        Mostrada = Vista.rodapeModelo.Text & " " & String.Join(" ", VendasPeloMenuTests.Linhas(Vista.ReportViewer1).Cast(Of NotaCreditoRELATORIO)().Select(Function(L) L.NomeProduto))
+                        Return False
+                    End If
+                    Dim Nota = TryCast(Janela, FrmNotaCredito10)
+                    Return Nota IsNot Nothing AndAlso VendasPeloMenuTests.Depois(Nota, Sub()
+                                                                                          Nota.tabelaFactura.Rows(0).Selected = True
+                                                                                          Nota.Button4.PerformClick()
+                                                                                          Nota.textoMotivo.SelectedIndex = Nota.textoMotivo.Items.IndexOf("Rectificação da factura")
+                                                                                          Nota.botaoGravar.PerformClick()
+                                                                                      End Sub)
+                End Function)
+            Assert.Equal("NC01 Sumo", Mostrada)
+        End Sub)
+    End Sub
+
+End Class
