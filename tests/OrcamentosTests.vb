@@ -16,25 +16,25 @@ Public Class OrcamentosTests
     End Sub
 
     ''' <summary>SERVIÇOS: Novo saves a service of the category Mecânica for Joana Silva, as its form does.</summary>
-    Private Sub UmServicoPeloPainel(ByVal Projectos As Fz02MenuServicos114)
-        SplitFormsTests.Consultar(Servicos.St, "INSERT INTO tb14CategoriaProjecto (Numeracao, CodigoCategoriaProjecto, Designacao, Comentario, Excluido) VALUES (1, 'CAT01', 'Mecânica', '', 0)")
-        ServicosPeloMenuTests.Janelas(AddressOf Projectos.botaoNovo.PerformClick, Sub(Ecra As F014Projectos)
-                                                                                      Ecra.textoDesignacao.Text = "Reparação do carro"
-                                                                                      Ecra.comboCategoria.SelectedIndex = Ecra.comboCategoria.Items.IndexOf("Mecânica")
-                                                                                      Ecra.comboCliente.SelectedIndex = Ecra.comboCliente.Items.IndexOf("Joana Silva")
-                                                                                      Ecra.botaoAdicionar.PerformClick()
-                                                                                  End Sub)
+    Private Sub UmServicoPeloPainel()
+        Using Janela As New Form, Projectos As New Fz02MenuServicos114
+            Janela.Controls.Add(Projectos)
+            Janela.Show()
+            SplitFormsTests.Consultar(Servicos.St, "INSERT INTO tb14CategoriaProjecto (Numeracao, CodigoCategoriaProjecto, Designacao, Comentario, Excluido) VALUES (1, 'CAT01', 'Mecânica', '', 0)")
+            ServicosPeloMenuTests.Janelas(AddressOf Projectos.botaoNovo.PerformClick, Sub(Ecra As F014Projectos)
+                                                                                          Ecra.textoDesignacao.Text = "Reparação do carro"
+                                                                                          Ecra.comboCategoria.SelectedIndex = Ecra.comboCategoria.Items.IndexOf("Mecânica")
+                                                                                          Ecra.comboCliente.SelectedIndex = Ecra.comboCliente.Items.IndexOf("Joana Silva")
+                                                                                          Ecra.botaoAdicionar.PerformClick()
+                                                                                      End Sub)
+        End Using
     End Sub
 
     ' With a service saved: ORÇAMENTOS → Pró-Forma → the client → two services → Confirmar saves the
     ' quote (OR); Gerar FT on it confirms its invoice of the same value, numbered and signed.
     <Fact>
     Public Sub UmOrcamentoViraFacturaDepoisDeUmServico()
-        Using Janela As New Form, Projectos As New Fz02MenuServicos114
-            Janela.Controls.Add(Projectos)
-            Janela.Show()
-            UmServicoPeloPainel(Projectos)
-        End Using
+        UmServicoPeloPainel()
         Using Janela As New Form, Painel As New Fz013MenuPSUniversalPROF
             Painel.rodapeEhProForma.Text = "True"
             Painel.rodapeCodigoModulo.Text = "PS"
@@ -61,11 +61,7 @@ Public Class OrcamentosTests
     ' turned into an invoice and marked effectivated (ASSINAR_PROFORMA_EFECTIVADA, as Gerar FT does).
     <Fact>
     Public Sub AFacturaDeUmServicoFicaAbertaAteSerEfectivada()
-        Using Janela As New Form, Projectos As New Fz02MenuServicos114
-            Janela.Controls.Add(Projectos)
-            Janela.Show()
-            UmServicoPeloPainel(Projectos)
-        End Using
+        UmServicoPeloPainel()
         Dim Projecto As Object() = SplitFormsTests.Consultar(Servicos.St, "SELECT CodigoVendaServicoProF, CodigoProjecto FROM tb14ProJectosDeCC")
         Dim Factura As String = New Lanrobex.VendaServicoMecanico013REAL(Servicos.St, True).CONVERTER_PROFORMA_PARA_NORMAL(CStr(Projecto(0)), "CXG1", Now.Date, "admin", "admin", "admin", CStr(Projecto(1)), "FT")
         Dim Proformas As New Lanrobex.VendaServicoMecanico013REAL23(Servicos.St, True)
