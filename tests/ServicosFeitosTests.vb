@@ -58,40 +58,14 @@ Public Class ServicosFeitosTests
     ' and numbered, that names the pro-forma it comes from.
     <Fact>
     Public Sub OsServicosFeitosNumServicoViramFacturaPelasProformas()
-        HotelViagensPeloMenuTests.NaSessao(ServicosPeloMenuTests.Servicos & "INSERT INTO tb14CategoriaProjecto (Numeracao, CodigoCategoriaProjecto, Designacao, Comentario, Excluido) VALUES (1, 'CP1', 'Mecânica', '', 0);", Sub(St)
-            NAVEGANDO.NÓS_A_MINHA_CAIXA.EstaAberto = True
-            NAVEGANDO.NÓS_GOSTAMOS.DE_TESOURARIA = New Lanrobex.ConstantesDeTesouraria(St).BUSCAR_TODAS_CONSTANTES()
-            ' The administrator's rights, as the login reads them: the pro-forma the service's form
-            ' makes is listed for the users who see every user's documents.
-            EUPOSSO.EXECUTAR_PRIVILEGIOS()
+        HotelViagensPeloMenuTests.NaSessao(Projecto, Sub(St)
             Using Janela As New Form, Painel As New Fz02MenuServicos114
                 Janela.Controls.Add(Painel)
                 Janela.Show()
-                Conduzir(AddressOf Painel.botaoNovo.PerformClick, Sub(F As F014Projectos)
-                                                                      F.textoDesignacao.Text = "Reparação do carro"
-                                                                      F.comboCategoria.SelectedItem = "Mecânica"
-                                                                      F.comboCliente.SelectedItem = "Joana Silva"
-                                                                      F.textoPreco.Text = "20000"
-                                                                      F.botaoAdicionar.PerformClick()
-                                                                  End Sub)
-                Painel.tabelaProdutos.Rows(0).Selected = True
-                Conduzir(AddressOf Painel.Button2.PerformClick, Sub(F As frm013AddServicoRealizado)
-                                                                    For Each Nome As String In {"Revisão geral", "Troca de óleo"}
-                                                                        F.comboServico.SelectedItem = Nome
-                                                                        F.botaoAdicionar.PerformClick()
-                                                                    Next
-                                                                    F.Close()
-                                                                End Sub)
+                UmServicoComDoisServicosFeitos(Painel)
             End Using
             Dim Proforma As String = CStr(SplitFormsTests.Consultar(St, "SELECT CodigoVendaServicoProF FROM tb14ProJectosDeCC")(0))
-            Using Janela As New Form, Painel As New Fz013MenuPSUniversalPROF
-                Painel.rodapeEhProForma.Text = "True"
-                Painel.rodapeCodigoModulo.Text = "PS"
-                Janela.Controls.Add(Painel)
-                Janela.Show()
-                Painel.Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(L) CStr(L.Cells(1).Value) = Proforma).Selected = True
-                Conduzir(AddressOf Painel.Button1.PerformClick, Sub(F As FrmConvetePSProfParaReal) F.botaoConfirmarSo.PerformClick())
-            End Using
+            GerarFT(Proforma, Sub(F) F.botaoConfirmarSo.PerformClick())
             Dim Factura As Object() = SplitFormsTests.Consultar(St, "SELECT CodigoVendaServico, Confirmada, ValorVenda, CodigoDoDocumentoNoSaft, QuatroDigitosDoHash, CodigoDaPreFactura FROM tb011VendasServicos WHERE TipoDeEmissao = 'FT'")
             Assert.True(CBool(Factura(1)))
             Assert.Equal(15000.0, CDbl(Factura(2)))
@@ -100,6 +74,50 @@ Public Class ServicosFeitosTests
             Assert.Equal(Proforma, CStr(Factura(5)))
             Assert.Equal("SV1,SV2", CStr(SplitFormsTests.Consultar(St, "SELECT group_concat(CodigoServico) FROM (SELECT CodigoServico FROM tb011DetalheServicosRealizados WHERE CodigoVendaServico = '" & CStr(Factura(0)) & "' ORDER BY CodigoServico)")(0)))
         End Sub)
+    End Sub
+
+    ' The services and client of ServicosPeloMenuTests, and a service (project) category.
+    Friend Const Projecto As String = ServicosPeloMenuTests.Servicos & "INSERT INTO tb14CategoriaProjecto (Numeracao, CodigoCategoriaProjecto, Designacao, Comentario, Excluido) VALUES (1, 'CP1', 'Mecânica', '', 0);"
+
+    ''' <summary>
+    ''' SERVIÇOS (the panel): Novo saves a service (project) for Joana Silva with its pro-forma; its row
+    ''' chosen, "Serviço" records two services done on it, in the session of an administrator with the
+    ''' till open.
+    ''' </summary>
+    Friend Shared Sub UmServicoComDoisServicosFeitos(ByVal Painel As Fz02MenuServicos114)
+        NAVEGANDO.NÓS_A_MINHA_CAIXA.EstaAberto = True
+        NAVEGANDO.NÓS_GOSTAMOS.DE_TESOURARIA = New Lanrobex.ConstantesDeTesouraria(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_TODAS_CONSTANTES()
+        ' The administrator's rights, as the login reads them: the pro-forma the service's form
+        ' makes is listed for the users who see every user's documents.
+        EUPOSSO.EXECUTAR_PRIVILEGIOS()
+        Conduzir(AddressOf Painel.botaoNovo.PerformClick, Sub(F As F014Projectos)
+                                                              F.textoDesignacao.Text = "Reparação do carro"
+                                                              F.comboCategoria.SelectedItem = "Mecânica"
+                                                              F.comboCliente.SelectedItem = "Joana Silva"
+                                                              F.textoPreco.Text = "20000"
+                                                              F.botaoAdicionar.PerformClick()
+                                                          End Sub)
+        Painel.tabelaProdutos.Rows(0).Selected = True
+        Conduzir(AddressOf Painel.Button2.PerformClick, Sub(F As frm013AddServicoRealizado)
+                                                            For Each Nome As String In {"Revisão geral", "Troca de óleo"}
+                                                                F.comboServico.SelectedItem = Nome
+                                                                F.botaoAdicionar.PerformClick()
+                                                            Next
+                                                            F.Close()
+                                                        End Sub)
+    End Sub
+
+    ''' <summary>PRÓ-FORMAS (the services' pro-formas, as the menu opens them): "Gerar FT" on the document alone chosen, and the action in the window it opens.</summary>
+    Friend Shared Sub GerarFT(ByVal Documento As String, ByVal Accao As Action(Of FrmConvetePSProfParaReal))
+        Using Janela As New Form, Painel As New Fz013MenuPSUniversalPROF
+            Painel.rodapeEhProForma.Text = "True"
+            Painel.rodapeCodigoModulo.Text = "PS"
+            Janela.Controls.Add(Painel)
+            Janela.Show()
+            Painel.Tabela.ClearSelection()
+            Painel.Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(L) CStr(L.Cells(1).Value) = Documento).Selected = True
+            Conduzir(AddressOf Painel.Button1.PerformClick, Accao)
+        End Using
     End Sub
 
     ''' <summary>Runs the job; when a window of type T opens, does the action in it (messages get their first button).</summary>
