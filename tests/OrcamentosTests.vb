@@ -31,29 +31,33 @@ Public Class OrcamentosTests
     End Sub
 
     ' With a service saved: ORÇAMENTOS → Pró-Forma → the client → two services → Confirmar saves the
-    ' quote (OR); Gerar FT on it confirms its invoice of the same value, numbered and signed.
+    ' quote (OR; its print is closed); Gerar FT on it confirms its invoice of the same value, numbered
+    ' and signed, shown in A4 with the two services (the first-run print preferences as the login reads them).
     <Fact>
     Public Sub UmOrcamentoViraFacturaDepoisDeUmServico()
         UmServicoPeloPainel()
+        NAVEGANDO.NÓS_GOSTAMOS = New Lanrobex.Preferencias(Servicos.St)
+        Dim Linhas As New List(Of String)
         Using Janela As New Form, Painel As New Fz013MenuPSUniversalPROF
             Painel.rodapeEhProForma.Text = "True"
             Painel.rodapeCodigoModulo.Text = "PS"
             Janela.Controls.Add(Painel)
             Janela.Show()
-            ServicosPeloMenuTests.NoCliente(Painel.Button3, Sub(Venda As FrmTelaDeVendaPS23)
-                                                                For Each Nome As String In {"Revisão geral", "Troca de óleo"}
-                                                                    Venda.comboProduto.SelectedIndex = Venda.comboProduto.Items.IndexOf(Nome)
-                                                                    Venda.botaoAdicionarServico.PerformClick()
-                                                                Next
-                                                                Venda.botaoConfirmarSo.PerformClick()
-                                                            End Sub)
+            VendasPeloMenuTests.Conduzir(AddressOf Painel.Button3.PerformClick, AddressOf Orcamento)
             Painel.Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(Linha) CStr(Linha.Cells(13).Value) = "OR").Selected = True
-            ServicosPeloMenuTests.Janelas(AddressOf Painel.Button1.PerformClick, Sub(Ecra As FrmConvetePSProfParaReal) Ecra.botaoConfirmarSo.PerformClick())
+            VendasPeloMenuTests.Conduzir(AddressOf Painel.Button1.PerformClick,
+                Function(Ecra)
+                    Dim Impressa = TryCast(Ecra, FrmFacturaBig2023)
+                    If Impressa IsNot Nothing Then Linhas.AddRange(VendasPeloMenuTests.Linhas(Impressa.ReportViewer1).Cast(Of FactServicoRELATORIO)().Select(Function(L) L.NomeServico))
+                    Dim Conversao = TryCast(Ecra, FrmConvetePSProfParaReal)
+                    Return Conversao IsNot Nothing AndAlso VendasPeloMenuTests.Depois(Conversao, AddressOf Conversao.botaoConfirmarSo.PerformClick)
+                End Function)
         End Using
         Dim Factura As Object() = SplitFormsTests.Consultar(Servicos.St, "SELECT ValorVenda, CodigoDoDocumentoNoSaft, QuatroDigitosDoHash FROM tb011VendasServicos WHERE Confirmada = 1")
         Assert.Equal(15000.0, CDbl(Factura(0)))
         Assert.StartsWith("FT " & Now.Year & "/", CStr(Factura(1)))
         Assert.NotEqual("", CStr(Factura(2)))
+        Assert.Equal({"Revisão geral", "Troca de óleo"}, Linhas)
     End Sub
 
     ' A service's FT made from its pro-forma among the pro-formas (as SERVIÇOS → Criar documento → Factura
@@ -69,5 +73,24 @@ Public Class OrcamentosTests
         Assert.True(Proformas.ASSINAR_PROFORMA_EFECTIVADA(Factura))
         Assert.False(Proformas.EXISTE_UMA_VENDA_NAO_CONCLUIDA())
     End Sub
+
+    ''' <summary>The quote's windows: Joana Silva in the first, then the two services, confirmed.</summary>
+    Private Shared Function Orcamento(ByVal Ecra As Form) As Boolean
+        If TypeOf Ecra Is FrmPreFactura Then
+            Dim Escolha = CType(Ecra, FrmPreFactura)
+            Return VendasPeloMenuTests.Depois(Escolha, Sub()
+                                                           Escolha.comboClientes.SelectedIndex = Escolha.comboClientes.Items.IndexOf("Joana Silva")
+                                                           Escolha.botaoContinuar.PerformClick()
+                                                       End Sub)
+        End If
+        Dim Venda = TryCast(Ecra, FrmTelaDeVendaPS23)
+        Return Venda IsNot Nothing AndAlso VendasPeloMenuTests.Depois(Venda, Sub()
+                                                                                 For Each Nome As String In {"Revisão geral", "Troca de óleo"}
+                                                                                     Venda.comboProduto.SelectedIndex = Venda.comboProduto.Items.IndexOf(Nome)
+                                                                                     Venda.botaoAdicionarServico.PerformClick()
+                                                                                 Next
+                                                                                 Venda.botaoConfirmarSo.PerformClick()
+                                                                             End Sub)
+    End Function
 
 End Class

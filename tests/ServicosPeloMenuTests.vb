@@ -198,7 +198,7 @@ Public Class ServicosPeloMenuTests
     ''' Clicks the panel's new-document button; in the first window chooses the client and continues;
     ''' does the action in the document's screen that opens.
     ''' </summary>
-    Friend Shared Sub NoCliente(Of T As Form)(ByVal Botao As Button, ByVal Accao As Action(Of T))
+    Private Shared Sub NoCliente(Of T As Form)(ByVal Botao As Button, ByVal Accao As Action(Of T))
         Janelas(AddressOf Botao.PerformClick, Sub(Ecra As FrmPreFactura)
                                                   Ecra.comboClientes.SelectedIndex = Ecra.comboClientes.Items.IndexOf("Joana Silva")
                                                   Janelas(AddressOf Ecra.botaoContinuar.PerformClick, Accao)
