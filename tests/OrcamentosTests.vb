@@ -17,16 +17,11 @@ Public Class OrcamentosTests
 
     ''' <summary>SERVIÇOS: Novo saves a service of the category Mecânica for Joana Silva, as its form does.</summary>
     Private Sub UmServicoPeloPainel()
+        SplitFormsTests.Consultar(Servicos.St, "INSERT INTO tb14CategoriaProjecto (Numeracao, CodigoCategoriaProjecto, Designacao, Comentario, Excluido) VALUES (1, 'CAT01', 'Mecânica', '', 0)")
         Using Janela As New Form, Projectos As New Fz02MenuServicos114
             Janela.Controls.Add(Projectos)
             Janela.Show()
-            SplitFormsTests.Consultar(Servicos.St, "INSERT INTO tb14CategoriaProjecto (Numeracao, CodigoCategoriaProjecto, Designacao, Comentario, Excluido) VALUES (1, 'CAT01', 'Mecânica', '', 0)")
-            ServicosPeloMenuTests.Janelas(AddressOf Projectos.botaoNovo.PerformClick, Sub(Ecra As F014Projectos)
-                                                                                          Ecra.textoDesignacao.Text = "Reparação do carro"
-                                                                                          Ecra.comboCategoria.SelectedIndex = Ecra.comboCategoria.Items.IndexOf("Mecânica")
-                                                                                          Ecra.comboCliente.SelectedIndex = Ecra.comboCliente.Items.IndexOf("Joana Silva")
-                                                                                          Ecra.botaoAdicionar.PerformClick()
-                                                                                      End Sub)
+            ServicosFeitosTests.UmServico(Projectos)
         End Using
     End Sub
 

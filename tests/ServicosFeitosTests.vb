@@ -90,13 +90,7 @@ Public Class ServicosFeitosTests
         ' The administrator's rights, as the login reads them: the pro-forma the service's form
         ' makes is listed for the users who see every user's documents.
         EUPOSSO.EXECUTAR_PRIVILEGIOS()
-        Conduzir(AddressOf Painel.botaoNovo.PerformClick, Sub(F As F014Projectos)
-                                                              F.textoDesignacao.Text = "Reparação do carro"
-                                                              F.comboCategoria.SelectedItem = "Mecânica"
-                                                              F.comboCliente.SelectedItem = "Joana Silva"
-                                                              F.textoPreco.Text = "20000"
-                                                              F.botaoAdicionar.PerformClick()
-                                                          End Sub)
+        UmServico(Painel)
         Painel.tabelaProdutos.Rows(0).Selected = True
         Conduzir(AddressOf Painel.Button2.PerformClick, Sub(F As frm013AddServicoRealizado)
                                                             For Each Nome As String In {"Revisão geral", "Troca de óleo"}
@@ -105,6 +99,17 @@ Public Class ServicosFeitosTests
                                                             Next
                                                             F.Close()
                                                         End Sub)
+    End Sub
+
+    ''' <summary>SERVIÇOS (the panel): Novo saves a service (project) of the category Mecânica for Joana Silva, with its pro-forma.</summary>
+    Friend Shared Sub UmServico(ByVal Painel As Fz02MenuServicos114)
+        Conduzir(AddressOf Painel.botaoNovo.PerformClick, Sub(F As F014Projectos)
+                                                              F.textoDesignacao.Text = "Reparação do carro"
+                                                              F.comboCategoria.SelectedItem = "Mecânica"
+                                                              F.comboCliente.SelectedItem = "Joana Silva"
+                                                              F.textoPreco.Text = "20000"
+                                                              F.botaoAdicionar.PerformClick()
+                                                          End Sub)
     End Sub
 
     ''' <summary>PRÓ-FORMAS (the services' pro-formas, as the menu opens them): "Gerar FT" on the document alone chosen, and the action in the window it opens.</summary>
