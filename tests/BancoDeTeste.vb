@@ -21,3 +21,22 @@ Public Module BancoDeTeste
     End Function
 
 End Module
+
+''' <summary>The built MenataSystem beside Application.StartupPath, which under `dotnet test` is the SDK's
+''' test host folder, where the session's preferences (PreferenciasModulares) read it: put there for the
+''' test when none is, and taken away again on Dispose.</summary>
+Public NotInheritable Class MenataJuntoAoAnfitriao
+    Implements IDisposable
+
+    Private ReadOnly Local As String = Path.Combine(Windows.Forms.Application.StartupPath, "MenataSystem.accdb")
+    Private ReadOnly Posto As Boolean = Not File.Exists(Local)
+
+    Public Sub New()
+        If Posto Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MenataSystem.accdb"), Local)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Posto Then File.Delete(Local)
+    End Sub
+
+End Class

@@ -13,10 +13,8 @@ Public Class DadosIniciaisTests
     Public Sub ConfiguracaoDeVendasOfereceTamanhosEModelos()
         Dim Antes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Dim Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS
-        Dim Local As String = IO.Path.Combine(Application.StartupPath, "MenataSystem.accdb")
-        Dim Posto As Boolean = Not IO.File.Exists(Local)
+        Dim Menata As New MenataJuntoAoAnfitriao
         Try
-            If Posto Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MenataSystem.accdb"), Local)
             VendaFRTests.AbrirCaixa()
             Using Janela As New Form, Ecra As New FzConfigVendas
                 Janela.Controls.Add(Ecra)
@@ -32,7 +30,7 @@ Public Class DadosIniciaisTests
             End Using
         Finally
             VendaFRTests.FecharCaixa(Gostos, Antes)
-            If Posto Then IO.File.Delete(Local)
+            Menata.Dispose()
         End Try
     End Sub
 

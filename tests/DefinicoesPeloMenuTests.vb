@@ -144,7 +144,7 @@ Public Class DefinicoesPeloMenuTests
             VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_do_Saft = Pasta
             MODULOSAFT.Caminho_do_XML_Modelo = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "005_PelvoBex", "src", "TorvalorStockxManager.xml")
             MODULOSAFT.Caminho_do_Saft_em_Criacao = Path.Combine(Pasta, "Saft.xml")
-            Using Painel As New FrmPainelDeControloM1
+            Using Menata As New MenataJuntoAoAnfitriao, Painel As New FrmPainelDeControloM1
                 Conduzir(Of FrmMenuSaftMenu)(AddressOf Painel.itemSaft2.PerformClick, Sub(Menu) Controlo(Of Button)(Menu, "botaoNovo").PerformClick())
             End Using
 
@@ -176,37 +176,39 @@ Public Class DefinicoesPeloMenuTests
         Dim Pasta As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "100Foto.png"), Path.Combine(Pasta, "Logo.png"))
         VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St, .Pasta_de_Fotos_da_Empresa = Pasta, .Caminho_completo_da_foto_do_Logotipo = Path.Combine(Pasta, "Logo.png"), .Servidor = AppDomain.CurrentDomain.BaseDirectory}
-        NAVEGANDO.NÓS_GOSTAMOS = New Lanrobex.Preferencias(St)
         Dim Mostrado As String = "", Cidade As String = ""
-        Using Painel As New FrmPainelDeControloM1
-            Conduzir(Of F00Empresa1)(Sub() Abrir(Painel, "IR_PARA_PARAMETROS_DA_EMPRESA"),
-                Sub(Janela)
-                    Janela.textoDesignacao.Text = "Loja Kiala"
-                    Janela.textoSede.Text = "Luanda, Rua da Missão, 12"
-                    Janela.textoObjectoSocial.Text = "Comércio a retalho"
-                    Janela.textoNIF.Text = "5000000000"
-                    Janela.textoNumeroINSS.Text = "1234"
-                    Janela.textoCapitalSocial.Text = "50000"
-                    Janela.textotamanho.Text = "Pequena"
-                    Janela.textoGerente.Text = "Ana Kiala"
-                    Janela.textoRegistoComercial.Text = "1234"
-                    Janela.textoDesignacaoComercial.Text = "LDA"
-                    Janela.comboPais.Text = "Angola"
-                    Janela.comboProvincia.SelectedIndex = 0
-                    Janela.comboCidade.SelectedIndex = 0
-                    Cidade = Janela.comboCidade.Text
-                    Janela.textoNumeroDaPorta.Text = "12"
-                    Janela.textoNomeDaRua.Text = "Rua da Missão"
-                    Janela.textoEmail.Text = "loja@kiala.example"
-                    Janela.textoTelefone1.Text = "923000001"
-                    Janela.textoTelefone2.Text = "923000002"
-                    Janela.textoTelefoneN.Text = "923000003"
-                    For Each Lista As ComboBox In {Janela.textoSistemaContabilistico, Janela.textoCodigoDaMoeda, Janela.textoIdentificacaoEstabelecimento, Janela.comboRegime, Janela.comboActividadeEconomica}
-                        Lista.SelectedIndex = 0
-                    Next
-                    Janela.botaoAdicionar.PerformClick()
-                End Sub)
-            Conduzir(Of F00Empresa1)(Sub() Abrir(Painel, "IR_PARA_PARAMETROS_DA_EMPRESA"), Sub(Janela) Mostrado = Janela.textoDesignacao.Text & "|" & Janela.textoSistemaContabilistico.Text & "|" & Janela.comboCidade.Text)
+        Using New MenataJuntoAoAnfitriao
+            NAVEGANDO.NÓS_GOSTAMOS = New Lanrobex.Preferencias(St)
+            Using Painel As New FrmPainelDeControloM1
+                Conduzir(Of F00Empresa1)(Sub() Abrir(Painel, "IR_PARA_PARAMETROS_DA_EMPRESA"),
+                    Sub(Janela)
+                        Janela.textoDesignacao.Text = "Loja Kiala"
+                        Janela.textoSede.Text = "Luanda, Rua da Missão, 12"
+                        Janela.textoObjectoSocial.Text = "Comércio a retalho"
+                        Janela.textoNIF.Text = "5000000000"
+                        Janela.textoNumeroINSS.Text = "1234"
+                        Janela.textoCapitalSocial.Text = "50000"
+                        Janela.textotamanho.Text = "Pequena"
+                        Janela.textoGerente.Text = "Ana Kiala"
+                        Janela.textoRegistoComercial.Text = "1234"
+                        Janela.textoDesignacaoComercial.Text = "LDA"
+                        Janela.comboPais.Text = "Angola"
+                        Janela.comboProvincia.SelectedIndex = 0
+                        Janela.comboCidade.SelectedIndex = 0
+                        Cidade = Janela.comboCidade.Text
+                        Janela.textoNumeroDaPorta.Text = "12"
+                        Janela.textoNomeDaRua.Text = "Rua da Missão"
+                        Janela.textoEmail.Text = "loja@kiala.example"
+                        Janela.textoTelefone1.Text = "923000001"
+                        Janela.textoTelefone2.Text = "923000002"
+                        Janela.textoTelefoneN.Text = "923000003"
+                        For Each Lista As ComboBox In {Janela.textoSistemaContabilistico, Janela.textoCodigoDaMoeda, Janela.textoIdentificacaoEstabelecimento, Janela.comboRegime, Janela.comboActividadeEconomica}
+                            Lista.SelectedIndex = 0
+                        Next
+                        Janela.botaoAdicionar.PerformClick()
+                    End Sub)
+                Conduzir(Of F00Empresa1)(Sub() Abrir(Painel, "IR_PARA_PARAMETROS_DA_EMPRESA"), Sub(Janela) Mostrado = Janela.textoDesignacao.Text & "|" & Janela.textoSistemaContabilistico.Text & "|" & Janela.comboCidade.Text)
+            End Using
         End Using
         Assert.NotEqual("", Cidade)
         Assert.Equal("Loja Kiala|F|" & Cidade, Mostrado)

@@ -28,11 +28,13 @@ Public Class MembrosVaziosTests
         Assert.True(Procurador.ACTUALIZAR_PREFERENCIA_STRING("VENDA_LadoDoPaineldaTela", "Esquerdo"))
         Assert.True(Procurador.ACTUALIZAR_PREFERENCIA_booleana("VENDA_TodasEncoSeraoLancadaNaTesouraria", True))
 
-        Dim Sessao As New Lanrobex.Preferencias(St)
+        Using New MenataJuntoAoAnfitriao
+            Dim Sessao As New Lanrobex.Preferencias(St)
 
-        Assert.Equal(2, Sessao.DE_AGT.FACTURA_Numero_De_Copias)
-        Assert.Equal("Esquerdo", Sessao.DE_VENDAS.Lado_do_painel)
-        Assert.True(Sessao.DE_VENDAS.Tota_Encomenda_Sera_Lancada_na_Tesouraia)
+            Assert.Equal(2, Sessao.DE_AGT.FACTURA_Numero_De_Copias)
+            Assert.Equal("Esquerdo", Sessao.DE_VENDAS.Lado_do_painel)
+            Assert.True(Sessao.DE_VENDAS.Tota_Encomenda_Sera_Lancada_na_Tesouraia)
+        End Using
     End Sub
 
     ' ADMINISTRAÇÃO > Ordens de pagamento (Fz02MenuOrdemDeSaque): Executar opens the order's payment

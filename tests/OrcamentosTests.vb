@@ -31,22 +31,24 @@ Public Class OrcamentosTests
     <Fact>
     Public Sub UmOrcamentoViraFacturaDepoisDeUmServico()
         UmServicoPeloPainel()
-        NAVEGANDO.NÓS_GOSTAMOS = New Lanrobex.Preferencias(Servicos.St)
         Dim Linhas As New List(Of String)
-        Using Janela As New Form, Painel As New Fz013MenuPSUniversalPROF
-            Painel.rodapeEhProForma.Text = "True"
-            Painel.rodapeCodigoModulo.Text = "PS"
-            Janela.Controls.Add(Painel)
-            Janela.Show()
-            VendasPeloMenuTests.Conduzir(AddressOf Painel.Button3.PerformClick, AddressOf Orcamento)
-            Painel.Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(Linha) CStr(Linha.Cells(13).Value) = "OR").Selected = True
-            VendasPeloMenuTests.Conduzir(AddressOf Painel.Button1.PerformClick,
-                Function(Ecra)
-                    Dim Impressa = TryCast(Ecra, FrmFacturaBig2023)
-                    If Impressa IsNot Nothing Then Linhas.AddRange(VendasPeloMenuTests.Linhas(Impressa.ReportViewer1).Cast(Of FactServicoRELATORIO)().Select(Function(L) L.NomeServico))
-                    Dim Conversao = TryCast(Ecra, FrmConvetePSProfParaReal)
-                    Return Conversao IsNot Nothing AndAlso VendasPeloMenuTests.Depois(Conversao, AddressOf Conversao.botaoConfirmarSo.PerformClick)
-                End Function)
+        Using New MenataJuntoAoAnfitriao
+            NAVEGANDO.NÓS_GOSTAMOS = New Lanrobex.Preferencias(Servicos.St)
+            Using Janela As New Form, Painel As New Fz013MenuPSUniversalPROF
+                Painel.rodapeEhProForma.Text = "True"
+                Painel.rodapeCodigoModulo.Text = "PS"
+                Janela.Controls.Add(Painel)
+                Janela.Show()
+                VendasPeloMenuTests.Conduzir(AddressOf Painel.Button3.PerformClick, AddressOf Orcamento)
+                Painel.Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(Linha) CStr(Linha.Cells(13).Value) = "OR").Selected = True
+                VendasPeloMenuTests.Conduzir(AddressOf Painel.Button1.PerformClick,
+                    Function(Ecra)
+                        Dim Impressa = TryCast(Ecra, FrmFacturaBig2023)
+                        If Impressa IsNot Nothing Then Linhas.AddRange(VendasPeloMenuTests.Linhas(Impressa.ReportViewer1).Cast(Of FactServicoRELATORIO)().Select(Function(L) L.NomeServico))
+                        Dim Conversao = TryCast(Ecra, FrmConvetePSProfParaReal)
+                        Return Conversao IsNot Nothing AndAlso VendasPeloMenuTests.Depois(Conversao, AddressOf Conversao.botaoConfirmarSo.PerformClick)
+                    End Function)
+            End Using
         End Using
         Dim Factura As Object() = SplitFormsTests.Consultar(Servicos.St, "SELECT ValorVenda, CodigoDoDocumentoNoSaft, QuatroDigitosDoHash FROM tb011VendasServicos WHERE Confirmada = 1")
         Assert.Equal(15000.0, CDbl(Factura(0)))

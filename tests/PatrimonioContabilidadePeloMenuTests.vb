@@ -14,8 +14,7 @@ Public Class PatrimonioContabilidadePeloMenuTests
     Private ReadOnly Caixa As Lanrobex.Caixa = NAVEGANDO.NÓS_A_NOSA_CAIXA, MinhaCaixa As Lanrobex.CaixaIndividual = NAVEGANDO.NÓS_A_MINHA_CAIXA
     Private ReadOnly Moedas As Lanrobex.Moeda = NAVEGANDO.NÓS_MOEDAS, Utilizador As String = EU2.USER_NAME
     Private ReadOnly Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-    Private ReadOnly Local As String = Path.Combine(Application.StartupPath, "MenataSystem.accdb")
-    Private ReadOnly Posto As Boolean = Not File.Exists(Local)
+    Private ReadOnly Menata As New MenataJuntoAoAnfitriao
     Private ReadOnly St As String
 
     ''' <summary>
@@ -26,7 +25,6 @@ Public Class PatrimonioContabilidadePeloMenuTests
     ''' </summary>
     Public Sub New()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
-        If Posto Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MenataSystem.accdb"), Local)
         St = BancoDeTeste.Base()
         dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St, .Servidor = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c)}
         EU2.Cria("admin")
@@ -43,7 +41,7 @@ Public Class PatrimonioContabilidadePeloMenuTests
         NAVEGANDO.NÓS_MOEDAS = Moedas
         EU2.USER_NAME = Utilizador
         Threading.Thread.CurrentThread.CurrentCulture = Cultura
-        If Posto Then File.Delete(Local)
+        Menata.Dispose()
     End Sub
 
     ''' <summary>

@@ -16,14 +16,12 @@ Public Class PelvoBexGlueTests
         ' A copy of the built database, so the built one stays as the installer leaves it.
         Dim Banco As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".accdb")
         File.Copy(AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c) & "/Dados/Bancos/jalnevan.accdb", Banco)
-        Dim Local As String = Path.Combine(System.Windows.Forms.Application.StartupPath, "MenataSystem.accdb")
-        Dim Posto As Boolean = Not File.Exists(Local)
         Dim Ligacao As Lanrobex.ApppConfig = dalbenia
         Dim Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         ' The user's culture, in which the program's constants hold their dates ("31-12-2026").
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
+        Dim Menata As New MenataJuntoAoAnfitriao
         Try
-            If Posto Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MenataSystem.accdb"), Local)
             ' Servidor, the folder whose Dados/Bancos the time clock's part reads: the built one beside the tests.
             dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Banco & "'",
                                                     .Servidor = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c)}
@@ -41,7 +39,7 @@ Public Class PelvoBexGlueTests
         Finally
             dalbenia = Ligacao
             Threading.Thread.CurrentThread.CurrentCulture = Cultura
-            If Posto Then File.Delete(Local)
+            Menata.Dispose()
             File.Delete(Banco)
         End Try
     End Sub

@@ -82,10 +82,8 @@ Public Class PrimeiraExecucaoTests
     <Fact>
     Public Sub AEmpresaEhConfiguradaPelosEcrasENaoVoltaASerPedida()
         Dim St As String = Base()
-        Dim Local As String = Path.Combine(Application.StartupPath, "MenataSystem.accdb")
-        Dim Posto As Boolean = Not File.Exists(Local)
+        Dim Menata As New MenataJuntoAoAnfitriao
         Try
-            If Posto Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MenataSystem.accdb"), Local)
             VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St, .Servidor = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c)}
             Iniciando.Carregar_Valores("admin")
             Assert.Equal({"FrmTeritorioPadrao", "F00EmpresaLogoTipoSimplifica", "F00EmpresaSimplifica", "FrmContaBancarias"}, Configurar())
@@ -99,7 +97,7 @@ Public Class PrimeiraExecucaoTests
             NAVEGANDO.NÓS_A_MINHA_CAIXA = Nothing
             NAVEGANDO.NÓS_MOEDAS = Nothing
             NAVEGANDO.NÓS_SOMOS = Nothing
-            If Posto Then File.Delete(Local)
+            Menata.Dispose()
         End Try
     End Sub
 

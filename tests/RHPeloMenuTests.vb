@@ -78,6 +78,7 @@ Public Class RHPeloMenuTests
     Friend Shared Function Modais(ByVal Trabalho As Action, Optional ByVal Tratar As Action(Of Form) = Nothing) As List(Of String)
         Dim Nomes As New List(Of String)
         Dim Vistas As New HashSet(Of Form), Abertas As New HashSet(Of Form)
+        Dim Erro As Exception = Nothing
         Using Relogio As New Timer With {.Interval = 200}
             AddHandler Relogio.Tick, Sub()
                                          For Each Janela As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -85,9 +86,15 @@ Public Class RHPeloMenuTests
                                              If Janela.Modal AndAlso Not Abertas.Add(Janela) AndAlso Vistas.Add(Janela) Then
                                                  Nomes.Add(Janela.GetType().Name)
                                                  ' Answered after the tick, so a window it opens is seen by the next ticks.
+                                                 ' A handler that throws fails the test with its exception, once the window is closed.
                                                  Janela.BeginInvoke(Sub()
-                                                                        If Tratar IsNot Nothing Then Tratar(Janela)
-                                                                        If Not Janela.IsDisposed AndAlso Janela.Visible Then Janela.Close()
+                                                                        Try
+                                                                            If Tratar IsNot Nothing Then Tratar(Janela)
+                                                                        Catch Ex As Exception
+                                                                            If Erro Is Nothing Then Erro = Ex
+                                                                        Finally
+                                                                            If Not Janela.IsDisposed AndAlso Janela.Visible Then Janela.Close()
+                                                                        End Try
                                                                     End Sub)
                                              End If
                                          Next
@@ -95,6 +102,7 @@ Public Class RHPeloMenuTests
             Relogio.Start()
             Trabalho()
         End Using
+        If Erro IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Erro).Throw()
         Return Nomes
     End Function
 
@@ -144,18 +152,20 @@ Public Class RHPeloMenuTests
     <Fact>
     Public Sub OPainelAbreAsDefinicoesDeRHQueSeGravam()
         Dim Vistos As New List(Of String)
-        Dim Abertas = Modais(AddressOf ModuloModulos.ABRIR_PAINEL_DE_CONTROLO,
-                             Sub(Ecra)
-                                 Dim Painel = TryCast(Ecra, FrmPainelDeControloM1)
-                                 If Painel Is Nothing Then Return
-                                 Dim Arvore = Painel.Controls.Find("MenuArvore", True).OfType(Of TreeView)().Single()
-                                 Dim No As TreeNode = Arvore.Nodes.Cast(Of TreeNode)().Single(Function(N) N.Text = "REC. HUMANDOS")
-                                 GetType(TreeView).GetMethod("OnNodeMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Arvore, {New TreeNodeMouseClickEventArgs(No, MouseButtons.Left, 1, 0, 0)})
-                                 Dim Definicoes = Painel.Controls.Find("contentorSala", True).Single().Controls.OfType(Of Fz01ConfiguracoesRH)().Single()
-                                 Vistos.AddRange({Definicoes.textoHoraEntrada1.Text, Definicoes.textoHoraSaida1.Text, Definicoes.comboTipoDeCalculo.Text})
-                                 Definicoes.botaoGravar1.PerformClick()
-                             End Sub)
-        Assert.Equal({"FrmPainelDeControloM1", "MessageBoxForm"}, Abertas)
+        Using New MenataJuntoAoAnfitriao
+            Dim Abertas = Modais(AddressOf ModuloModulos.ABRIR_PAINEL_DE_CONTROLO,
+                                 Sub(Ecra)
+                                     Dim Painel = TryCast(Ecra, FrmPainelDeControloM1)
+                                     If Painel Is Nothing Then Return
+                                     Dim Arvore = Painel.Controls.Find("MenuArvore", True).OfType(Of TreeView)().Single()
+                                     Dim No As TreeNode = Arvore.Nodes.Cast(Of TreeNode)().Single(Function(N) N.Text = "REC. HUMANDOS")
+                                     GetType(TreeView).GetMethod("OnNodeMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Arvore, {New TreeNodeMouseClickEventArgs(No, MouseButtons.Left, 1, 0, 0)})
+                                     Dim Definicoes = Painel.Controls.Find("contentorSala", True).Single().Controls.OfType(Of Fz01ConfiguracoesRH)().Single()
+                                     Vistos.AddRange({Definicoes.textoHoraEntrada1.Text, Definicoes.textoHoraSaida1.Text, Definicoes.comboTipoDeCalculo.Text})
+                                     Definicoes.botaoGravar1.PerformClick()
+                                 End Sub)
+            Assert.Equal({"FrmPainelDeControloM1", "MessageBoxForm"}, Abertas)
+        End Using
         Assert.Equal({"08H00", "17H00", "Salário Fixo"}, Vistos)
     End Sub
 
