@@ -2053,7 +2053,7 @@ CREATE TABLE tb06Imobilizados (
   CodigoTipoImobilizado TEXT COLLATE NOCASE,
   CriterioAmortizacao TEXT COLLATE NOCASE,
   Estado TEXT COLLATE NOCASE,
-  EstadoTecnico TEXT COLLATE NOCASE,
+  EstadoTecnico TEXT COLLATE NOCASE DEFAULT '',
   EstoqueActual DOUBLE DEFAULT 0,
   Excluido BOOLEAN DEFAULT 0
 );
