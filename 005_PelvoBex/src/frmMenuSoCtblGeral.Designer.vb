@@ -315,7 +315,7 @@ Partial Class frmMenuSoCtblGeral
         Me.subMenuVendaRelatorio.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.subMenuVendaRelatorio.Name = "subMenuVendaRelatorio"
         Me.subMenuVendaRelatorio.Size = New System.Drawing.Size(234, 30)
-        Me.subMenuVendaRelatorio.Text = "Balancete"
+        Me.subMenuVendaRelatorio.Text = "Relatório de vendas"
         '
         'subMenuBalancete
         '
@@ -323,7 +323,7 @@ Partial Class frmMenuSoCtblGeral
         Me.subMenuBalancete.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.subMenuBalancete.Name = "subMenuBalancete"
         Me.subMenuBalancete.Size = New System.Drawing.Size(234, 30)
-        Me.subMenuBalancete.Text = "Relatório de vendas"
+        Me.subMenuBalancete.Text = "Balancete"
         '
         'ToolStripSeparator1
         '
