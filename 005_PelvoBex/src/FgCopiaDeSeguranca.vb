@@ -5,15 +5,16 @@ Imports Torvalor.Validar
 Public Class FgCopiaDeSeguranca
     Dim rr As New CopiasSigenatica(LIGACOES_LOCAL.USCAR_STRING_DE_CONEXAO_LOCAL())
 
-    Private Sub SELECCIONAR_COPIA_INTERNA()
+    Private Sub SELECCIONAR_COPIA_INTERNA(ByVal Linha As Integer)
         Dim Id As String
         Dim tipo As String
 
-        If tabela2.SelectedRows.Count = 1 Then
+        ' The row is the clicked one: Mono raises CellClick before it selects the row.
+        If Linha >= 0 Then
             ' Cell 1 is the Id column and cell 5 is the Servidor column. This depends on the
             ' column order set in the designer and on the value order in CARREGAR_TABELA.
-            Id = tabela2.SelectedRows(0).Cells(1).Value
-            tipo = tabela2.SelectedRows(0).Cells(5).Value
+            Id = tabela2.Rows(Linha).Cells(1).Value
+            tipo = tabela2.Rows(Linha).Cells(5).Value
             ' Rows are written as "Local" or "Externo", so the comparison is done in upper case.
             If UCase(tipo) = "LOCAL" Then
                 Dim r As New CopiasSigenatica(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
@@ -101,9 +102,10 @@ Public Class FgCopiaDeSeguranca
                 Dim texto As String
                 texto = "O restauro foi efectuado!" & vbNewLine & vbNewLine & "Para concluir a operação, o sistema será reiniciado"
                 MessageBox.Show(texto, "JALNEVAN/Restauro de dados", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                ' After a successful restore the application restarts, so nothing after this line
-                ' runs in this session.
+                ' After a successful restore the application restarts and this process ends: under
+                ' Mono, Application.Exit ends only the innermost of the nested ShowDialog loops.
                 Application.Restart()
+                End
             Else
                 MessageBox.Show("O restauro falhou. tente novamente!", "Restauro de dados", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
@@ -121,7 +123,7 @@ Public Class FgCopiaDeSeguranca
     End Sub
 
     Private Sub tabela2_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles tabela2.CellClick
-        SELECCIONAR_COPIA_INTERNA()
+        SELECCIONAR_COPIA_INTERNA(e.RowIndex)
     End Sub
 
     Private Sub EXECUTAR_A_COPIA()

@@ -6,5 +6,6 @@ Public Class FrmMensagemDeRestauro
 
     Private Sub botaoOK_Click(sender As System.Object, e As System.EventArgs) Handles botaoOK.Click
         Application.Restart()
+        End
     End Sub
 End Class
