@@ -22,17 +22,20 @@ Public Module BancoDeTeste
 
 End Module
 
-''' <summary>The built MenataSystem beside Application.StartupPath, which under `dotnet test` is the SDK's
-''' test host folder, where the session's preferences (PreferenciasModulares) read it: put there for the
-''' test when none is, and taken away again on Dispose.</summary>
+''' <summary>The built MenataSystem (or the built file named) beside Application.StartupPath, which under
+''' `dotnet test` is the SDK's test host folder, where the session's preferences (PreferenciasModulares)
+''' read it (and the backups' list its TorvalorSystem): put there for the test when none is, and taken
+''' away again on Dispose.</summary>
 Public NotInheritable Class MenataJuntoAoAnfitriao
     Implements IDisposable
 
-    Private ReadOnly Local As String = Path.Combine(Windows.Forms.Application.StartupPath, "MenataSystem.accdb")
-    Private ReadOnly Posto As Boolean = Not File.Exists(Local)
+    Private ReadOnly Local As String
+    Private ReadOnly Posto As Boolean
 
-    Public Sub New()
-        If Posto Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MenataSystem.accdb"), Local)
+    Public Sub New(Optional ByVal Nome As String = "MenataSystem.accdb")
+        Local = Path.Combine(Windows.Forms.Application.StartupPath, Nome)
+        Posto = Not File.Exists(Local)
+        If Posto Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Nome), Local)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -221,7 +221,7 @@ Public Class PatrimonioContabilidadePeloMenuTests
     End Sub
 
     ' A balanced entry made in Diversos (Caixa 500 against services) shows in the trial balance that
-    ' the menu's "Relatório de vendas" item opens (F02PreRelatBalancete2, today): each account's debit
+    ' the menu's "Balancete" item opens (F02PreRelatBalancete2, today): each account's debit
     ' and credit, and the totals agree.
     <Fact>
     Public Sub OBalanceteMostraOLancamentoEquilibrado()
@@ -262,10 +262,10 @@ Public Class PatrimonioContabilidadePeloMenuTests
         Assert.All(Balancete, Sub(C) Assert.Equal("Green", C.CorDoLancamento))
     End Sub
 
-    ' DOCUMENTOS > "Balancete" (IR_PARA_MRELATORIO_DE_VENDAS) puts the sales report in the menu's
+    ' DOCUMENTOS > "Relatório de vendas" (IR_PARA_MRELATORIO_DE_VENDAS) puts the sales report in the menu's
     ' work area, on the sales activity.
     <Fact>
-    Public Sub OItemBalanceteAbreORelatorioDeVendas()
+    Public Sub OItemRelatorioDeVendasAbreORelatorioDeVendas()
         Using Menu As New frmMenuSoCtblGeral
             Menu.Show()
             Menu.subMenuVendaRelatorio.PerformClick()
