@@ -3580,7 +3580,7 @@ INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('IgualarNifCompradorAoC
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('JALNEVAN_WeAreTesting', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('MultiprocessamentoSalarialNoMes', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('OCaixaPodeFazerDescCom', 0);
-INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_CadaServicoTemPrecoEstatico', 0);
+INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_CadaServicoTemPrecoEstatico', 1);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_MostrarValorEmDolar', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_TodasSeraoLancadaNaContabilidade', 0);
 INSERT INTO tbConfVariveisBoleanas (Nome, Valor) VALUES ('PS_TodasSeraoLancadaNaTesouraria', 0);
