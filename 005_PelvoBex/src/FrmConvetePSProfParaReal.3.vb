@@ -436,6 +436,8 @@ Partial Public Class FrmConvetePSProfParaReal
             Dim Controlador_de_Servico_Pro_Forma_Nitendos As New Lanrobex.VendaServicoMecanico013REAL23(dalbenia.String_de_Conexao, True)
             Dim Nonsense As String = rodapeCodigoProforma77.Text
             Dim OPERACAO As Boolean = Controlador_de_Servico_Pro_Forma_Nitendos.ASSINAR_PROFORMA_EFECTIVADA(Nonsense)
+            ' The project whose pro-forma this is (a quote names none) records this invoice, so it reads as invoiced.
+            Call New Lanrobex.Projecto(dalbenia.String_de_Conexao).ACTUALIZAR_DADOS_DA_VENDA_NESTE_PROJECTO1(Controlador_de_Servico_Pro_Forma_Nitendos.BUSCAR_VALOR_DE_UM_ATRIBUTO_STRIN(Nonsense, "CodigoProjecto"), rodapeCodigoVendaReal77.Text, rodapeCodigoTipoDocumento.Text)
             Dim DeuErro As Boolean = False
             If DeuErro = False Then
                 ' Prints copies 1 to N, passing the copy index to the report; when the configured
