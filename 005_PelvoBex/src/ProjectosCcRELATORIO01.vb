@@ -152,7 +152,8 @@ Public Class ProjectosCcRELATORIO01
             Reg.TaxaDeExecucaoTexto = COLOCAR_NO_FORMATO_CLIENTE(Reg.TaxaDeExecucao, False, "%", 4)
 
             Dim FuncionarioControler As New Funcionario(String_de_Conexao)
-            Reg.ResponsavelDoProjecto = FuncionarioControler.BUSCAR_NOME_DE_UM_FUNCIONARIO_por_codigo_funcionario(CodigoFuncionario17)
+            ' A project saved with no employee keeps the screen's "Vazio", which names no employee.
+            If CodigoFuncionario17 <> "Vazio" Then Reg.ResponsavelDoProjecto = FuncionarioControler.BUSCAR_NOME_DE_UM_FUNCIONARIO_por_codigo_funcionario(CodigoFuncionario17)
 
             Dim ObterCategoriaProjectoControler As New CategoriaProjecto(String_de_Conexao)
             Reg.NomeCategoriaProj = ObterCategoriaProjectoControler.BUSCAR_NOME_DE_CATEGORIA(Reg.CodigoCategoriaProjecto)
