@@ -2,8 +2,8 @@ Imports System.Windows.Forms
 Imports PelvoBex
 Imports Xunit
 
-' SERVIÇOS / G. PROJECTOS (CC): the price a service takes with the first-run preferences, a project's FT
-' and its map, from the panel the tile shows and the windows it opens, on a copy of the
+' SERVIÇOS / G. PROJECTOS (CC): the price a service takes with the first-run preferences, a project's FT,
+' its map and its parts, from the panel the tile shows and the windows it opens, on a copy of the
 ' jalnevan database the build makes.
 Public Class ProjectosServicosTests
 
@@ -89,6 +89,29 @@ Public Class ProjectosServicosTests
                                              End Function)
             End Using
             Assert.Equal({Nothing, "Carlos Mateus"}, Responsaveis.OrderBy(Function(R) R))
+        End Sub)
+    End Sub
+
+    ' A project's "Peças" records a part; opened again, the window lists it.
+    <Fact>
+    Public Sub AsPecasDeUmProjectoReabertasListamAsGravadas()
+        HotelViagensPeloMenuTests.NaSessao(ServicosFeitosTests.Projecto, Sub(St)
+            Call New Lanrobex.Material(St).ADICIONAR_MATERIAL1("Filtro de óleo", "", True, 2500)
+            Dim Listadas As Integer = -1
+            Using Janela As New Form, Painel As New Fz02MenuServicos114
+                Janela.Controls.Add(Painel)
+                Janela.Show()
+                ServicosFeitosTests.UmServico(Painel)
+                Painel.tabelaProdutos.Rows(0).Selected = True
+                ServicosPeloMenuTests.Janelas(AddressOf Painel.Button1.PerformClick, Sub(Ecra As frm013AddPecas)
+                                                                                          Ecra.comboProduto.SelectedItem = "Filtro de óleo"
+                                                                                          Ecra.textoQuantidade.Text = "2"
+                                                                                          Ecra.botaoAddProduto.PerformClick()
+                                                                                      End Sub)
+                Painel.tabelaProdutos.Rows(0).Selected = True
+                ServicosPeloMenuTests.Janelas(AddressOf Painel.Button1.PerformClick, Sub(Ecra As frm013AddPecas) Listadas = Ecra.tabelaProdutos.Rows.Count)
+            End Using
+            Assert.Equal(1, Listadas)
         End Sub)
     End Sub
 
