@@ -3658,6 +3658,11 @@ UPDATE tbConfVariveisBoleanas SET Valor = 1 WHERE Nome IN ('B3_InssEhColectavel'
 -- issue 25: the bank of an employee without a bank account (code '0', as Frm02Funcionario's "Não possui conta
 -- bancária" and the default employee have it), named NENHUM so the employee form keeps it out of its bank list.
 INSERT INTO tb12Bancos (Numeracao, CodigoDoBanco, Designacao, Abreviatura, Excluido, EhPadrao) VALUES (0, '0', 'Nenhum', 'Nenhum', 0, 0);
+-- issue 34: the category and the function '0' of an employee who has none, as the drivers' quick add
+-- (Funcionario.ADICIONAR_RESUMIDAMENTE) writes him; the category lists leave code '0' out, the function is the
+-- default one FuncaoFuncionario.ADICIONAR_FUNCAO_PADRAO writes (Nenhuma, 17 to 100 years); the category's day is the HR day.
+INSERT INTO tb02CategoriaFuncionario (Numeracao, CodigoCategoriaFuncionario, Designacao, HorasDeTrabalhoDia, DiasDeTrabalhoPorMes, Comentario, IdadeMinima, IdadeMaxima, HoraEntradaPadrao, HoraSaidaPadrao, MinutosDeTrabalhoPadrao) VALUES (0, '0', 'Nenhuma', 8, 22, 'Sem comentário', '17', '100', 8, 17, 480);
+INSERT INTO tb02FuncoesParaFuncionario (Numeracao, CodigoFuncaoFuncionario, Designacao, TempoMinimoDeTrabalho, IdadeMinima, IdadeMaxima, SubssidioMensalDaFuncao, Comentario) VALUES (0, '0', 'Nenhuma', 0, 17, 100, 0, 'Sem comentário');
 -- issue 26: the public key the SAF-T generator checks the sales' signatures with (QuebraPublicaXML, read as
 -- ConstantesSIGENATICAS.Chave_publicaXML): the install's own, MyNsabiYeto in MenataSystem.sql, whose private half signs them.
 UPDATE tbConfVariaveisStringRich SET Valor = '<RSAKeyValue><Modulus>ooW2tWA/dShJRmhj9nFYHnpJ+kQisdPTeCrmdn5FcPTakYVIcwhui1T7DgOHbtCEH7FBZXBVmqr6sC9txpOYJY63oaoLJVC7PFpy0vdSXZrQ2wMWc3U4bVEFX605k8AU7SZ7/QlIfSWHa+EvRnoMk1qWLqpbTrGE+pi6aXZLrSc=</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>' WHERE Nome = 'QuebraPublicaXML';
