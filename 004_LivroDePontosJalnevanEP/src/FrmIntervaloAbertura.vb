@@ -76,7 +76,7 @@ Public Class FrmIntervaloAbertura
                             MessageBoxIcon.Information)
 
             ' Exits the whole application, while Cancel closes only this form.
-            Application.Exit()
+            End
         Else
             MessageBox.Show("Falha ao tenta gravar os dados",
                             "Jalnevan/Notificação",

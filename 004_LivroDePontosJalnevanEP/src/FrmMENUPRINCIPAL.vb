@@ -276,7 +276,7 @@ Public Class FrmMENUPRINCIPAL
             ' Only an explicit Yes continues; any other answer leaves the form open.
             Resposta = MessageBox.Show("Tem certeza de que deseja sair do aplicativo?", "JALNEVAN/Confirmação de saída!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes
             If (Resposta) Then
-                Application.Exit()
+                End
             End If
 
         Else
