@@ -38,6 +38,7 @@ Partial Class FrmAssinaturaDigital
         Me.textoHoraEntrada = New System.Windows.Forms.Label()
         Me.contentorTopo = New System.Windows.Forms.Panel()
         Me.textoNomeCompleto = New System.Windows.Forms.Label()
+        Me.textoCodigoAssinante = New System.Windows.Forms.TextBox()
         Me.contentorBaixo = New System.Windows.Forms.Panel()
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
         Me.Panel1 = New System.Windows.Forms.Panel()
@@ -224,6 +225,7 @@ Partial Class FrmAssinaturaDigital
         'contentorTopo
         '
         Me.contentorTopo.Controls.Add(Me.textoNomeCompleto)
+        Me.contentorTopo.Controls.Add(Me.textoCodigoAssinante)
         Me.contentorTopo.Dock = System.Windows.Forms.DockStyle.Top
         Me.contentorTopo.Location = New System.Drawing.Point(0, 0)
         Me.contentorTopo.Name = "contentorTopo"
@@ -240,6 +242,13 @@ Partial Class FrmAssinaturaDigital
         Me.textoNomeCompleto.TabIndex = 0
         Me.textoNomeCompleto.Text = "Título do livro"
         Me.textoNomeCompleto.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'textoCodigoAssinante
+        '
+        Me.textoCodigoAssinante.Dock = System.Windows.Forms.DockStyle.Right
+        Me.textoCodigoAssinante.Name = "textoCodigoAssinante"
+        Me.textoCodigoAssinante.Size = New System.Drawing.Size(120, 20)
+        Me.textoCodigoAssinante.UseSystemPasswordChar = True
         '
         'contentorBaixo
         '
@@ -391,6 +400,7 @@ Partial Class FrmAssinaturaDigital
     Friend WithEvents contentorCentralSaida As System.Windows.Forms.Panel
     Friend WithEvents contentorCentralEntrada As System.Windows.Forms.Panel
     Friend WithEvents textoNomeCompleto As System.Windows.Forms.Label
+    Friend WithEvents textoCodigoAssinante As System.Windows.Forms.TextBox
     Friend WithEvents textoHoraSaida As System.Windows.Forms.Label
     Friend WithEvents textoHoraEntrada As System.Windows.Forms.Label
     Friend WithEvents textoHoraActual As System.Windows.Forms.Label

@@ -2,8 +2,8 @@ Imports Torvalor
 
 ''' <summary>
 ''' Attendance-book screen for one signer on one page. The signer and page codes come from the
-''' hidden footer labels. This form never writes them itself, so they must be set before Load, or
-''' the lookup runs on the designer text "Vazio".
+''' hidden footer labels: the caller sets the page before Load; the signer's code is the one typed
+''' in textoCodigoAssinante (Enter), so the form opens with "Vazio" and no employee.
 ''' </summary>
 Public Class FrmAssinaturaDigital
 
@@ -135,9 +135,10 @@ Public Class FrmAssinaturaDigital
 
     End Sub
 
-    Private Sub textoCodigoAssinante_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub textoCodigoAssinante_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles textoCodigoAssinante.KeyPress
         ' Character 13 is the Enter key.
         If e.KeyChar = Convert.ToChar(13) Then
+            rodapeCodigoAssinatura.Text = textoCodigoAssinante.Text
             BUSCAR_DADOS_DO_FUNCIONARIO()
         End If
 
@@ -169,7 +170,17 @@ Public Class FrmAssinaturaDigital
     End Sub
 
     Private Sub botaoSaida_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoSaida.Click
-
+        Dim codigo_assinante As String = rodapeCodigoAssinatura.Text
+        Dim codigo_funcionario As String = rodapeCodigoFuncionario.Text
+        Dim codigo_pagina As String = rodapeCodigoPagina.Text
+        Dim assinador As New Lanrobex.AssinaturaDoLivroDePontos(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+        ' The last False: the final exit of the day, not one taken only for a break.
+        If assinador.ASSINAR_SAIDA_DO_FUNCIONARIO_PELO_FUNCIONARIO(codigo_funcionario, codigo_pagina, Now.Hour, Now.Minute, codigo_assinante, NÓS_GOSTAMOS.DE_ESTADO.HoraExtraAutomatica, False) = True Then
+            MessageBox.Show("ASSINATURA CONFIRMADA!", "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            BUSCAR_DADOS_DO_FUNCIONARIO()
+        Else
+            MessageBox.Show("Não foi possível concluir a operação!", "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End If
     End Sub
 
 

@@ -275,6 +275,7 @@ Public Class frmMenuSoRH
         If existe = True Then
             Dim codigoDaPagina As String = paginaLivroDePontos.BUSCAR_CODIGO_DE_UMA_PAGINA_DO_LIVRO_DESTA_DATA(Now.Date.Date)
             Dim formRubricarPontos1 As New FrmAssinaturaDigital
+            formRubricarPontos1.rodapeCodigoPagina.Text = codigoDaPagina
             formRubricarPontos1.ShowDialog()
         Else
             Dim notificacao As String = "A página do livro não foi rubricada!"
