@@ -34,7 +34,7 @@ Public Class DefinicoesPeloMenuTests
 
     ''' <summary>Runs the job; the first modal window of type T is handed to Accao and then closed; every
     ''' other modal window (message boxes, file dialogs) is closed and its type's name returned.</summary>
-    Private Shared Function Conduzir(Of T As Form)(ByVal Trabalho As Action, ByVal Accao As Action(Of T)) As List(Of String)
+    Friend Shared Function Conduzir(Of T As Form)(ByVal Trabalho As Action, ByVal Accao As Action(Of T)) As List(Of String)
         Dim Outras As New List(Of String), Feito As Boolean, Sozinha As Integer, Falha As Exception = Nothing
         Using Relogio As New Timer With {.Interval = 200}
             AddHandler Relogio.Tick, Sub()

@@ -2583,6 +2583,8 @@ CREATE TABLE tb100DocumentosElectronicos (
   EstadoDoDocumentoNaFE TEXT COLLATE NOCASE,
   CodigoDocumento TEXT COLLATE NOCASE
 );
+-- The status and signature times are the signed text (yyyy-MM-ddTHH:mm:ss) the sales write and the SAF-T
+-- reads back as it is (SaftInvoce: InvoiceStatusDate, SystemEntryDate), not dates.
 CREATE TABLE tb100DocumentosSaft (
   Numeracao INTEGER DEFAULT 0,
   CodigoDocumento TEXT COLLATE NOCASE,
@@ -2591,13 +2593,13 @@ CREATE TABLE tb100DocumentosSaft (
   DataRegistoDiario DATETIME,
   DataHoraDaVenda DATETIME,
   EstadoDoDocumento TEXT COLLATE NOCASE,
-  DataDaUltimaModificacaoAGT DATETIME,
+  DataDaUltimaModificacaoAGT TEXT COLLATE NOCASE,
   MotivoDaAlteracaoDoEstado TEXT COLLATE NOCASE,
   UsernameUltimoModificador TEXT COLLATE NOCASE,
   UsernameEmissorDaFactura TEXT COLLATE NOCASE,
   AssinaturaDigital TEXT COLLATE NOCASE,
   VersaoDaChave TEXT COLLATE NOCASE,
-  DataDaAssinaturaDigital DATETIME,
+  DataDaAssinaturaDigital TEXT COLLATE NOCASE,
   CodigoCliente TEXT COLLATE NOCASE,
   EnderecoDeCaragaXML TEXT COLLATE NOCASE,
   EnderecoDeDescargaXML TEXT COLLATE NOCASE,

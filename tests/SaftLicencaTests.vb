@@ -1,0 +1,75 @@
+Imports System.IO
+Imports System.Security.Cryptography
+Imports System.Text.RegularExpressions
+Imports System.Windows.Forms
+Imports System.Xml
+Imports PelvoBex
+Imports Xunit
+
+' The SAF-T of a month with two FRs (its signatures and dates) and the registration of a module's
+' serial, each through the screens that open them.
+Public Class SaftLicencaTests
+    Implements IDisposable
+
+    Private ReadOnly Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS, Ligacao As Lanrobex.ApppConfig = VARIAVEIS_DE_CONEXAO.dalbenia
+    Private ReadOnly Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    ' The program runs in the user's culture (its dates are written day first).
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        VendaFRTests.FecharCaixa(Gostos, Cultura)
+        VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
+    End Sub
+
+    ' Painel 1 → Utilitários → Gestor de Ficheiro SAFT after two FRs: the screen shows each signature
+    ' right, and the file it writes holds each FR's status and entry time as signed (yyyy-MM-ddTHH:mm:ss).
+    <Fact>
+    Public Sub OSaftDeDuasFRsTemAsDatasComoAssinadasEAsAssinaturasCertas()
+        Dim Modelo As String = MODULOSAFT.Caminho_do_XML_Modelo, EmCriacao As String = MODULOSAFT.Caminho_do_Saft_em_Criacao
+        Dim Pasta As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        Dim Estados As New List(Of String)
+        Try
+            Dim St As String = VendaFRTests.AbrirCaixa()
+            Call New Lanrobex.LoteEstoque(St).INSERIR_PRODUTO_NO_ESTOQUE11("PX2", "0", "300", #12/31/2099#, "05-01-2026", "05-01-2026", "", "admin", 10, 3000, 0, 0, "F1", "admin")
+            NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA = "A4"
+            NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.FACTURA_NumeroDeCopias = 0
+            VendaFRTests.Vender(St)
+            ' The sale helper counts the stock down from 10 of each product.
+            SplitFormsTests.Consultar(St, "UPDATE tb03LoteProdutos SET Existencia = 10")
+            VendaFRTests.Vender(St)
+            ' The screen checks with the public half of the key the sales were signed with.
+            Using Rsa As New RSACryptoServiceProvider
+                Rsa.FromXmlString(VARIAVEIS_DE_CONEXAO.dalbenia.NsabiYamePrivada)
+                NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.Chave_publicaXML = Rsa.ToXmlString(False)
+            End Using
+            NAVEGANDO.NÓS_SOMOS = New Lanrobex.Parametros(St)
+            VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_do_Saft = Pasta
+            MODULOSAFT.Caminho_do_XML_Modelo = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "005_PelvoBex", "src", "TorvalorStockxManager.xml")
+            MODULOSAFT.Caminho_do_Saft_em_Criacao = Path.Combine(Pasta, "Saft.xml")
+            Using Menata As New MenataJuntoAoAnfitriao, Painel As New FrmPainelDeControloM1
+                DefinicoesPeloMenuTests.Conduzir(Of FrmMenuSaftMenu)(AddressOf Painel.itemSaft2.PerformClick,
+                    Sub(Menu)
+                        Dim Tabela As DataGridView = CType(Menu.Controls.Find("tabelaProdutos", True).Single(), DataGridView)
+                        Estados.AddRange(Tabela.Rows.Cast(Of DataGridViewRow)().Select(Function(Linha) CStr(Linha.Cells(7).Value)))
+                        CType(Menu.Controls.Find("botaoNovo", True).Single(), Button).PerformClick()
+                    End Sub)
+            End Using
+            Assert.Equal({"Correcto", "Correcto"}, Estados)
+
+            Dim Xml As New XmlDocument
+            Xml.Load(Path.Combine(Pasta, "Saft" & RegistoDeSaft.LISTAR_TODOS_FICHEIROS_SAFT(Now.Year).Single().Codigo_Saft & ".xml"))
+            Dim Nomes As New XmlNamespaceManager(Xml.NameTable)
+            Nomes.AddNamespace("s", Xml.DocumentElement.NamespaceURI)
+            Dim Datas As List(Of String) = Xml.SelectNodes("//s:Invoice/s:DocumentStatus/s:InvoiceStatusDate | //s:Invoice/s:SystemEntryDate", Nomes).Cast(Of XmlNode)().Select(Function(No) No.InnerText).ToList()
+            Assert.Equal(4, Datas.Count)
+            Assert.All(Datas, Sub(Data) Assert.Matches("^\d{4}-\d\d-\d\dT\d\d:\d\d:\d\d$", Data))
+        Finally
+            MODULOSAFT.Caminho_do_XML_Modelo = Modelo
+            MODULOSAFT.Caminho_do_Saft_em_Criacao = EmCriacao
+        End Try
+    End Sub
+
+End Class
