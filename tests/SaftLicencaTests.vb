@@ -72,4 +72,35 @@ Public Class SaftLicencaTests
         End Try
     End Sub
 
+    ' Programador → Registo de módulos (F00MenuModulos) → Registar agora on the sales module: a made-up
+    ' serial is refused with a message and the module's row stays in demonstration as it was.
+    <Fact>
+    Public Sub UmSerialInventadoEhRecusadoEOModuloFicaEmDemonstracao()
+        Dim St As String = SplitFormsTests.Sessao()
+        NAVEGANDO.NÓS_SOMOS = New Lanrobex.Parametros(St)
+        Dim Linha As String = "SELECT Serial, DataInstalacao, DataRegisto, DataUltimaActualizacao, EstadoDeActividade FROM tb00Registos WHERE CodigoDoModulo = 'VD'"
+        Dim Antes As Object() = SplitFormsTests.Consultar(St, Linha)
+        Dim Mensagens As List(Of String)
+        Using Menata As New MenataJuntoAoAnfitriao, Painel As New frmMenuSoProgramador
+            Mensagens = VendasPeloMenuTests.Conduzir(AddressOf Painel.itemRegistoDeModulos.PerformClick,
+                Function(Janela)
+                    If TypeOf Janela Is F00MenuModulos Then
+                        Dim Modulos As F00MenuModulos = CType(Janela, F00MenuModulos)
+                        Return VendasPeloMenuTests.Depois(Modulos, Sub()
+                                                                      Modulos.Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(L) CStr(L.Cells(1).Value) = "VD").Selected = True
+                                                                      Modulos.botaoRegistar.PerformClick()
+                                                                  End Sub)
+                    End If
+                    Return TypeOf Janela Is Torvalor.UniversalForms.FrmRegistoDeLicenca AndAlso VendasPeloMenuTests.Depois(Janela,
+                        Sub()
+                            Janela.Controls.Find("textoSerial", True).Single().Text = "ABCD-EFGH-IJKL-MNOP"
+                            CType(Janela.Controls.Find("botaoRegistar", True).Single(), Button).PerformClick()
+                        End Sub)
+                End Function)
+        End Using
+        Assert.Equal({"Número de série inválido!"}, Mensagens)
+        Assert.Equal("Demo", CStr(Antes(0)))
+        Assert.Equal(Antes, SplitFormsTests.Consultar(St, Linha))
+    End Sub
+
 End Class
