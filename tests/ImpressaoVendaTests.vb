@@ -7,13 +7,12 @@ Imports Xunit
 ' Report Viewer is a stand-in, so a test reads the data sources the print screen hands it.
 Public Class ImpressaoVendaTests
 
-    ' The FR sale screen ends a confirmed sale by opening its receipt on small paper (the first run
-    ' leaves no size, so not "A4"), in the FR's model (FR01): the receipt gets the sale's header, its
-    ' line and its totals.
+    ' The FR sale screen ends a confirmed sale by opening its receipt on small paper (the FR's size AG08,
+    ' not "A4"), in the FR's model (FR01): the receipt gets the sale's header, its line and its totals.
     <Fact>
     Public Sub ReciboDaVendaConfirmadaRecebeCabecalhoLinhasETotais()
-        Dim Fontes = Vender("FR", Function(Janela) If(TypeOf Janela Is FrmFacturaVendaShortNoShow23, CType(Janela, FrmFacturaVendaShortNoShow23).ReportViewer1, Nothing))
-        Assert.Equal({"DsFacturinhasFR01"}, Fontes.Select(Function(F) F.Name))
+        Dim Fontes = Vender("FR", Function(Janela) If(TypeOf Janela Is FrmFacturaVendaShortNoShow23, CType(Janela, FrmFacturaVendaShortNoShow23).ReportViewer1, Nothing), Tamanho:="AG08")
+        Assert.Equal({"DsFacturinhasAG08FR01"}, Fontes.Select(Function(F) F.Name))
         Dim Linha As FacturinhasRELATORIO = Assert.Single(CType(Fontes(0).Value, List(Of FacturinhasRELATORIO)))
         Assert.Equal({"FACTURA RECIBO", "Ana Kiala"}, {Linha.NomeTipoDocumento, Linha.NomeCliente})
         Assert.StartsWith("FR ", Linha.NumeroDaFacturaAGT)

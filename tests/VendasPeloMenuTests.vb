@@ -170,7 +170,7 @@ Public Class VendasPeloMenuTests
             Dim Recusa As String = "", Troco As String = "", Talao As Integer = -1
             Conduzir(AddressOf Painel.botaoFacturaRecibo.PerformClick,
                      Function(Janela)
-                         If TypeOf Janela Is FrmFacturaVendaShortNoShow23 Then Talao = Linhas(CType(Janela, FrmFacturaVendaShortNoShow23).ReportViewer1).Count : Return False
+                         If TypeOf Janela Is FrmFacturaBig2023 Then Talao = Linhas(CType(Janela, FrmFacturaBig2023).ReportViewer1).Count : Return False
                          Dim Ecra = TryCast(Janela, FrmTelaDeVenda2021_FR)
                          If Ecra Is Nothing Then Return False
                          Return Depois(Ecra, Sub()
@@ -266,7 +266,7 @@ Public Class VendasPeloMenuTests
         End Sub)
     End Sub
 
-    ' FACTURAS > 2ª Via and Gerar nota de entrega on an FR: the reprint shows the document's two lines,
+    ' FACTURAS > 2ª Via and Gerar nota de entrega on an FR: the reprint shows the document's two lines on A4 (the first run's FR size),
     ' the delivery note (the install's model SNE06, one record of all the lines) both products.
     <Fact>
     Public Sub SegundaViaENotaDeEntregaMostramAsLinhas()
@@ -284,13 +284,13 @@ Public Class VendasPeloMenuTests
             Dim Documento As String = "FR " & Now.Year & "/1"
             Dim Mostradas As New Dictionary(Of String, IList)
             Dim Guardar = Function(Janela As Form)
-                              If TypeOf Janela Is FrmFacturaVendaShortNoShow23 Then Mostradas(Janela.GetType().Name) = Linhas(CType(Janela, FrmFacturaVendaShortNoShow23).ReportViewer1)
+                              If TypeOf Janela Is FrmFacturaBig2023 Then Mostradas(Janela.GetType().Name) = Linhas(CType(Janela, FrmFacturaBig2023).ReportViewer1)
                               If TypeOf Janela Is FrmNotasView2023 Then Mostradas(Janela.GetType().Name) = Linhas(CType(Janela, FrmNotasView2023).ReportViewer1)
                               Return False
                           End Function
             NaLinha(Painel.Tabela, Documento, AddressOf Painel.botaoSegundaVia.PerformClick, Guardar)
             NaLinha(Painel.Tabela, Documento, AddressOf Painel.opcaoNotaDeEntrega.PerformClick, Guardar)
-            Assert.Equal(2, Mostradas("FrmFacturaVendaShortNoShow23").Count)
+            Assert.Equal(2, Mostradas("FrmFacturaBig2023").Count)
             Assert.Equal("Sumo Água", String.Join(" ", {"Sumo", "Água"}.Where(Function(Nome) CType(Mostradas("FrmNotasView2023")(0), NotaEntregaUniversalRELATORIO).TodosNomes.Contains(Nome))))
         End Sub)
     End Sub

@@ -26,7 +26,6 @@ Public Class FrmCaixaIndividual
             ' The returned id is taken as the new till's code unless it equals "VAZIO" in any
             ' letter case, which means the opening failed.
             If UCase(respostaId) <> "VAZIO" Then
-                Me.Hide()
                 Dim NOVA_CAIXA As New Lanrobex.CaixaIndividual(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
                 NOVA_CAIXA = caixa.BUSCAR_CAIXA_POR_CODIGO_CAIXA_INDIVIDUAL(respostaId)
                 ' The shared current till is set before the form closes.

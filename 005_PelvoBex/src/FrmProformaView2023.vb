@@ -146,9 +146,13 @@ Public Class FrmProformaView2023
             Modelo = Me.rodapeModelo.Text
 
 
+            ' An order (type NE) is read from the orders' tables, by their own report classes.
+            Dim EhEncomenda As Boolean = UCase(rodapeCodigoTipoDocumento.Text) = "NE"
+            If Not EhEncomenda Then
             List_Vendas = FactVendaProfRELATORIO.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(CodigoDaFactura, Via, Numero_da_Duplicidade, Com_Detalhes, Com_casas_decimais, Mostra_legendas_no_final, Modelo, _Des, False)
             List_Vendas_Quadro_Iva = FacVendaProfQuadroIvaRELATORIO.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(CodigoDaFactura)
             List_Vendas_Prof_MotIse = FacVendaProfMotIseRELATORIO.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(CodigoDaFactura)
+            End If
 
             ReportViewer1.LocalReport.DataSources.Clear()
 
@@ -170,6 +174,11 @@ Public Class FrmProformaView2023
             RDS.Value = List_Vendas
             RDSQuadroIva.Value = List_Vendas_Quadro_Iva
             RDSMotIse.Value = List_Vendas_Prof_MotIse
+            If EhEncomenda Then
+                RDS.Value = FacturaEncoRELATORIO.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(CodigoDaFactura, Via, Numero_da_Duplicidade, Com_Detalhes, Com_casas_decimais, Mostra_legendas_no_final, Modelo, _Des, False)
+                RDSQuadroIva.Value = FacturaEncoQuadroIvaRELATORIO.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(CodigoDaFactura)
+                RDSMotIse.Value = FacturaEncoMotIseRELATORIO.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(CodigoDaFactura)
+            End If
 
             Me.ReportViewer1.RefreshReport()
 

@@ -130,6 +130,8 @@ Partial Public Class FrmTelaDeVenda2021_FR
 
         If UCase(Me.rodapeCodigoTipoDocumento.Text) = "FT" Then
             Me.rodapeValorPrazo.Text = Apagar.ToString
+            Me.rodapeValorCaixa.Text = "0"
+            Me.rodapeValorBanco.Text = "0"
         End If
 
     End Sub
