@@ -3,7 +3,7 @@ Imports PelvoBex
 Imports Xunit
 
 ' The service form (F02Servicos13, a price-list service of tb011Servicos) as the menus open it for a
-' new one, with the default preference that hides its price: SERVIÇOS' window of the services done
+' new one, with the PS preferences left unread (its price box hidden): SERVIÇOS' window of the services done
 ' on a service makes two services and their category there, and AG. VIAGENS' new trip its route, on
 ' a copy of the jalnevan database the build makes.
 Public Class ServicosERotasTests
