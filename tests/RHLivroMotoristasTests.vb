@@ -79,20 +79,26 @@ Public Class RHLivroMotoristasTests
     Public Sub SairEAberturaDeIntervaloTerminamOPrograma()
         For Each Metodo As MethodInfo In {GetType(LivroDePontosJalnevanEP.FrmMENUPRINCIPAL).GetMethod("FecharOLivroToolStripMenuItem_Click", BindingFlags.Instance Or BindingFlags.NonPublic),
                                           GetType(LivroDePontosJalnevanEP.FrmIntervaloAbertura).GetMethod("botaoEntrar_Click", BindingFlags.Instance Or BindingFlags.NonPublic)}
-            Dim Chamados As New List(Of String)
-            Dim IL As Byte() = Metodo.GetMethodBody().GetILAsByteArray()
-            For I As Integer = 0 To IL.Length - 5
-                ' call (0x28) and callvirt (0x6F), each followed by its method's token.
-                If IL(I) <> &H28 AndAlso IL(I) <> &H6F Then Continue For
-                Try
-                    Dim Chamado As MethodBase = Metodo.Module.ResolveMethod(BitConverter.ToInt32(IL, I + 1))
-                    Chamados.Add(Chamado.DeclaringType.Name & "." & Chamado.Name)
-                Catch Ex As ArgumentException
-                End Try
-            Next
+            Dim Chamados As List(Of String) = MetodosChamados(Metodo)
             Assert.Contains("ProjectData.EndApp", Chamados)
             Assert.DoesNotContain("Application.Exit", Chamados)
         Next
     End Sub
+
+    ' The methods that a method's IL calls, as Type.Method.
+    Friend Shared Function MetodosChamados(Metodo As MethodInfo) As List(Of String)
+        Dim Chamados As New List(Of String)
+        Dim IL As Byte() = Metodo.GetMethodBody().GetILAsByteArray()
+        For I As Integer = 0 To IL.Length - 5
+            ' call (0x28) and callvirt (0x6F), each followed by its method's token.
+            If IL(I) <> &H28 AndAlso IL(I) <> &H6F Then Continue For
+            Try
+                Dim Chamado As MethodBase = Metodo.Module.ResolveMethod(BitConverter.ToInt32(IL, I + 1))
+                Chamados.Add(Chamado.DeclaringType.Name & "." & Chamado.Name)
+            Catch Ex As ArgumentException
+            End Try
+        Next
+        Return Chamados
+    End Function
 
 End Class

@@ -12,7 +12,9 @@ Public Class F000LOGIN
                        MessageBoxButtons.YesNo,
                        MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
+            ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
             Application.Exit()
+            End
 
         End If
 

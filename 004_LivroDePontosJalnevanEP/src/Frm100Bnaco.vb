@@ -33,7 +33,9 @@ Public Class Frm100Bnaco
     End Sub
 
     Private Sub botaoSair_Click(sender As Object, e As EventArgs) Handles botaoSair.Click
+        ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
         Application.Exit()
+        End
     End Sub
 
 End Class

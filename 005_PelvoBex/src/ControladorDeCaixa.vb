@@ -115,7 +115,9 @@ Module ControladorDeCaixa
     Public Sub SAIR_DO_APLICATIVO()
         If MessageBox.Show("Tem certeza de que deseja sair do aplicativo?", "Confirmação de reinício!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             If CONTROLO_DA_COPIA_DE_SEGURANCA() = True Then
+                ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
                 Application.Exit()
+                End
             Else
                 ' The parts are not zero-padded. Day 5 of month 3 gives "AutoBackUp_5_3_" plus the
                 ' year, so every exit on the same day reuses this name.
@@ -125,6 +127,7 @@ Module ControladorDeCaixa
                 MensagemNormal = "Acabamos de efectuar a cópia de segurança." & vbCrLf & "Agora o sistema será encerrado!"
                 MessageBox.Show(MensagemNormal, Lanrobex.programador.TituloDoMessageBoxPadrao, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Application.Exit()
+                End
             End If
         End If
 

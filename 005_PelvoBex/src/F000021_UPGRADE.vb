@@ -129,7 +129,9 @@ Public Class F000021_UPGRADE
     Private Sub botaoNovo_Click(sender As System.Object, e As System.EventArgs) Handles botaoNovo.Click
         If MessageBox.Show("Tem certeza de que deseja cancelar a instalação?", "ANGOGESTÃO/Validação de dados!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) _
             = Windows.Forms.DialogResult.Yes Then
+            ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
             Application.Exit()
+            End
         End If
     End Sub
 End Class

@@ -39,7 +39,9 @@ Public Class F000FaltaACCESS
 
     Private Sub botaoSair_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoSair.Click
         ' Ends the whole application, not just this window.
+        ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
         Application.Exit()
+        End
     End Sub
 
     Private Sub INSTALAR_AGORA()

@@ -25,6 +25,8 @@ Public Class F000PrimeiraCONEXAO
     End Sub
 
     Private Sub botaoSair_Click(sender As System.Object, e As System.EventArgs) Handles botaoSair.Click
+        ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
         Application.Exit()
+        End
     End Sub
 End Class

@@ -163,7 +163,9 @@ Partial Public Class F00Empresa1
             Dim Minimo As String = "Deseja sair da aplicação?"
             Dim Mensagem As String = Observacao + vbCrLf + vbCrLf + Minimo
             If MessageBox.Show(Mensagem, "Confirmação de reinício!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+                ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
                 Application.Exit()
+                End
             End If
         Else
             Me.Close()

@@ -476,7 +476,9 @@ Public Class F00EmpresaSimplifica
             Frase2 = "Deseja sair da aplicação?"
             Frase_Chave = Frase1 & ControlChars.NewLine & ControlChars.NewLine & Frase2
             If MessageBox.Show(Frase_Chave, "Confirmação de reinício!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+                ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
                 Application.Exit()
+                End
             End If
         Else
             Me.Close()

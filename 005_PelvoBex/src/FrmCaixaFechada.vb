@@ -38,7 +38,9 @@ Public Class FrmCaixaFechada
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
+            ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
             Application.Exit()
+            End
         Catch ex As Exception
 
         End Try

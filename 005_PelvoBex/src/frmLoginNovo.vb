@@ -215,7 +215,9 @@ Public Class frmLoginNovo
             fmd.rodapeStringDeConexao.Text = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             fmd.ShowDialog()
             If UCase(Torvalor.UniversalForms.Aplicacao.BUSCAR_CODIGO_DO_MOMENTO()) = "SAIR" Then
+                ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
                 Application.Exit()
+                End
             End If
 
         End If
@@ -257,6 +259,7 @@ Public Class frmLoginNovo
 
         If MessageBox.Show("Tem certeza de que deseja sair do aplicativo?", "Confirmação de reinício!", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
             Application.Exit()
+            End
         End If
     End Sub
 

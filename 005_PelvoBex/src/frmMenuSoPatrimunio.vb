@@ -76,7 +76,9 @@ Public Class frmMenuSoPatrimunio
         Dim resultado = MessageBox.Show("Tem certeza de que deseja sair do aplicativo?", "Confirmação de reinício!", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If resultado = DialogResult.Yes Then
             Dim CAIXA_FOI_FECHADA = True
+            ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
             Application.Exit()
+            End
         End If
     End Sub
     Private Sub MUDAR_DE_USUARIO()

@@ -185,7 +185,9 @@ Public Class frmMenuSoRH
         If System.Windows.Forms.MessageBox.Show("Tem certeza de que deseja sair do aplicativo?", "Confirmação de reinício!", MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             ' Application.Exit runs only after Yes. No keeps the form open.
             Dim recuperar = True
+            ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
             Application.Exit()
+            End
         End If
 
     End Sub

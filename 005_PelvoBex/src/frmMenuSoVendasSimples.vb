@@ -228,7 +228,9 @@ Partial Public Class frmMenuSoVendasSimples
                 ' Reached whatever the state of the user's cash register. The messages above do
                 ' not stop the exit.
                 Dim VOUSAIR As Boolean = True
+                ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
                 Application.Exit()
+                End
             End If
         End If
     End Sub

@@ -463,7 +463,9 @@ Public Class frmVendasNaoLancadasNaTeso
 
         End If
         If Me.selectorFecharApp.Checked = True Then
+            ' Under Mono, Application.Exit ends only the innermost ShowDialog loop: End ends the process.
             Application.Exit()
+            End
         Else
             ' Close does not end this method. The lines below still run and replace the session
             ' register with the user's latest register for today.

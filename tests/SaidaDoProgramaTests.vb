@@ -1,0 +1,30 @@
+Imports System.Reflection
+Imports Xunit
+
+' Issue 39: the exit points that the programs reach end the process (End) after Application.Exit,
+' which under Mono ends only the innermost ShowDialog loop. A real End would stop the test host, so
+' the handlers' IL is read; the ending itself was seen by use.
+Public Class SaidaDoProgramaTests
+
+    <Fact>
+    Public Sub CadaSaidaAlcancadaTerminaOProcesso()
+        Dim Saidas As New List(Of MethodInfo)
+        For Each Saida In {(GetType(PelvoBex.frmLoginNovo), "botaoSair_Click"), (GetType(PelvoBex.frmLoginNovo), "CONTROLAR_RECUO_DE_DATA"),
+                           (GetType(PelvoBex.frmVendasNaoLancadasNaTeso), "LANÇAR_TUDO"), (GetType(PelvoBex.frmMenuSoPatrimunio), "SAIR"),
+                           (GetType(PelvoBex.frmMenuSoRH), "SAIR"), (GetType(PelvoBex.frmMenuSoVendasSimples), "SAIR"),
+                           (GetType(PelvoBex.FrmCaixaFechada), "Button1_Click"), (GetType(PelvoBex.F00Empresa1), "SAIR_DO_APLICATIVO"),
+                           (GetType(PelvoBex.F00EmpresaSimplifica), "SAIR_DO_APLICATIVO"), (GetType(PelvoBex.F000FaltaACCESS), "botaoSair_Click"),
+                           (GetType(PelvoBex.F000PrimeiraCONEXAO), "botaoSair_Click"), (GetType(PelvoBex.F000021_UPGRADE), "botaoNovo_Click"),
+                           (GetType(LivroDePontosJalnevanEP.F000LOGIN), "ABRIR_FORMULARIO_DE_ASSINATURA"), (GetType(LivroDePontosJalnevanEP.Frm100Bnaco), "botaoSair_Click"),
+                           (GetType(PelvoBex.ControladorDeCaixa), "SAIR_DO_APLICATIVO")}
+            Saidas.Add(Saida.Item1.GetMethod(Saida.Item2, BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic))
+        Next
+        For Each Metodo As MethodInfo In Saidas
+            Dim Chamados As List(Of String) = RHLivroMotoristasTests.MetodosChamados(Metodo)
+            ' As many Ends as Application.Exits: SAIR_DO_APLICATIVO of the till has two, with and without the backup.
+            Assert.Equal(Chamados.FindAll(Function(C) C = "Application.Exit").Count, Chamados.FindAll(Function(C) C = "ProjectData.EndApp").Count)
+            Assert.Contains("ProjectData.EndApp", Chamados)
+        Next
+    End Sub
+
+End Class
