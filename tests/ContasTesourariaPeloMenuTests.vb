@@ -90,6 +90,8 @@ Public Class ContasTesourariaPeloMenuTests
                             If Not TypeOf Janela Is frmVendasNaoLancadasNaTeso Then Return False
                             Dim Fecho = CType(Janela, frmVendasNaoLancadasNaTeso)
                             Fecho.selectorMostrarRelatorio.Checked = False
+                            ' "Fechar o App" would end the test host (End).
+                            Fecho.selectorFecharApp.Checked = False
                             Fecho.textoValorInformado.Text = "8000"
                             Esperado = Fecho.legendaValidaValores.Text
                             Fecho.BeginInvoke(New Action(Sub()
