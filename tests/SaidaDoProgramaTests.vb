@@ -8,7 +8,6 @@ Public Class SaidaDoProgramaTests
 
     <Fact>
     Public Sub CadaSaidaAlcancadaTerminaOProcesso()
-        Dim Saidas As New List(Of MethodInfo)
         For Each Saida In {(GetType(PelvoBex.frmLoginNovo), "botaoSair_Click"), (GetType(PelvoBex.frmLoginNovo), "CONTROLAR_RECUO_DE_DATA"),
                            (GetType(PelvoBex.frmVendasNaoLancadasNaTeso), "LANÇAR_TUDO"), (GetType(PelvoBex.frmMenuSoPatrimunio), "SAIR"),
                            (GetType(PelvoBex.frmMenuSoRH), "SAIR"), (GetType(PelvoBex.frmMenuSoVendasSimples), "SAIR"),
@@ -17,9 +16,7 @@ Public Class SaidaDoProgramaTests
                            (GetType(PelvoBex.F000PrimeiraCONEXAO), "botaoSair_Click"), (GetType(PelvoBex.F000021_UPGRADE), "botaoNovo_Click"),
                            (GetType(LivroDePontosJalnevanEP.F000LOGIN), "ABRIR_FORMULARIO_DE_ASSINATURA"), (GetType(LivroDePontosJalnevanEP.Frm100Bnaco), "botaoSair_Click"),
                            (GetType(PelvoBex.ControladorDeCaixa), "SAIR_DO_APLICATIVO")}
-            Saidas.Add(Saida.Item1.GetMethod(Saida.Item2, BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic))
-        Next
-        For Each Metodo As MethodInfo In Saidas
+            Dim Metodo As MethodInfo = Saida.Item1.GetMethod(Saida.Item2, BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
             Dim Chamados As List(Of String) = RHLivroMotoristasTests.MetodosChamados(Metodo)
             ' As many Ends as Application.Exits: SAIR_DO_APLICATIVO of the till has two, with and without the backup.
             Assert.Equal(Chamados.FindAll(Function(C) C = "Application.Exit").Count, Chamados.FindAll(Function(C) C = "ProjectData.EndApp").Count)
