@@ -24,4 +24,25 @@ Public Class SaidaDoProgramaTests
         Next
     End Sub
 
+    ' Issue 42: under Mono, Application.Restart starts the new process but, like Application.Exit, ends only
+    ' the innermost ShowDialog loop; each restart that the program reaches is followed at once by End.
+    <Fact>
+    Public Sub CadaReinicioAlcancadoTerminaOPrimeiroProcesso()
+        For Each Reinicio In {(GetType(PelvoBex.frmMenuSoVendas), "botaoReiniciar_Click"), (GetType(PelvoBex.frmMenuSoServicos23), "botaoReiniciar_Click"),
+                              (GetType(PelvoBex.frmMenuSoRH), "botaoReiniciar_Click"), (GetType(PelvoBex.frmMenuSoHotel), "botaoReiniciar_Click"),
+                              (GetType(PelvoBex.frmMenuSoAgViagem), "botaoReiniciar_Click"), (GetType(PelvoBex.frmMenuSoLavandariaMesmo), "botaoReiniciar_Click"),
+                              (GetType(PelvoBex.frmMenuIntegrado), "botaoReiniciar_Click"), (GetType(PelvoBex.frmMenuIntegrado), "botaoTerminarSessao_Click"),
+                              (GetType(PelvoBex.FrmRestauro), "CANCELAR"), (GetType(PelvoBex.FzConfigSIGENATICAS), "ACTUALIZAR_DADOS_LOCAIS"),
+                              (GetType(PelvoBex.F000PrimeiraCONEXAO), "botaoLigar_Click"), (GetType(PelvoBex.F000021_UPGRADE), "continuar"),
+                              (GetType(PelvoBex.FgCopiaDeSeguranca), "EXECUTAR_RESTAURO"), (GetType(PelvoBex.FrmMensagemDeRestauro), "botaoOK_Click")}
+            Dim Chamados As List(Of String) = RHLivroMotoristasTests.MetodosChamados(Reinicio.Item1.GetMethod(Reinicio.Item2, BindingFlags.Instance Or BindingFlags.NonPublic))
+            Dim Posicao As Integer = Chamados.IndexOf("Application.Restart")
+            Assert.NotEqual(-1, Posicao)
+            Do While Posicao <> -1
+                Assert.Equal("ProjectData.EndApp", Chamados(Posicao + 1))
+                Posicao = Chamados.IndexOf("Application.Restart", Posicao + 1)
+            Loop
+        Next
+    End Sub
+
 End Class

@@ -41,8 +41,9 @@ Public Class F000021_UPGRADE
 
             Dim ManterOuNaoManter As String = ""
             MessageBox.Show("A APLICAÇÃO SERÁ REINICIADA...", "JALNEVAN/Instalação", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            ' Restart ends this process, so nothing may follow this call.
+            ' Under Mono, Application.Restart ends only the innermost ShowDialog loop: End ends this process.
             Application.Restart()
+            End
         Else
             If selectorReinstalar.Checked = True And selectorActualizar.Checked = False Then
                 Dim F As New F000PrimeiraCONEXAO

@@ -15,7 +15,9 @@ Public Class F000PrimeiraCONEXAO
     Private Sub botaoLigar_Click(sender As System.Object, e As System.EventArgs) Handles botaoLigar.Click
         If My.Computer.FileSystem.FileExists(textoServidor.Text & "/Dados/Bancos/jalnevan.accdb") Then
             If Torvalor.UniversalForms.Aplicacao.ACTUALIZAR_UMA_VARIAVEL_STRING_DO_SISTEMA("Servidor", textoServidor.Text) Then
+                ' Under Mono, Application.Restart ends only the innermost ShowDialog loop: End ends this process.
                 Application.Restart()
+                End
             Else
                 MessageBox.Show("Falha ao tentar gravar os dados!", "JALNEVAN/Instalação", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If

@@ -65,7 +65,9 @@ Public Class FrmRestauro
         Dim resultadoCancelando = RestauroSigenatico.EXCLUIR_O_RESTAURO(rodapeCodigoRestauro.Text)
         If resultadoCancelando = True Then
             MessageBox.Show("O RESTAURO FOI CANCELARO!")
+            ' Under Mono, Application.Restart ends only the innermost ShowDialog loop: End ends this process.
             Application.Restart()
+            End
         Else
             MessageBox.Show("Não foi possível cancelar o restauro!")
         End If

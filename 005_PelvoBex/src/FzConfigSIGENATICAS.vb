@@ -153,7 +153,9 @@ Public Class FzConfigSIGENATICAS
                 Dim MENSAGEM_A_EXIBIR As String = MENSAGEM_A_EXIBIR1 & vbNewLine & MENSAGEM_A_EXIBIR2
                 Dim TITTULO_DA_NOTIFICACAO As String = "JALNEVAN/Notification for Developer"
                 MessageBox.Show(MENSAGEM_A_EXIBIR, TITTULO_DA_NOTIFICACAO, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ' Under Mono, Application.Restart ends only the innermost ShowDialog loop: End ends this process.
                 Application.Restart()
+                End
             Else
                 Dim MENSAGEM_A_EXIBIR1 As String = "Não foi possível actualizar o caminho do servidor!"
                 Dim MENSAGEM_A_EXIBIR2 As String = "Por favor, tente novamente!"

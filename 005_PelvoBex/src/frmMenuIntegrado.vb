@@ -475,7 +475,9 @@ Public Class frmMenuIntegrado
             Dim terminar_sessão As Boolean = True
             ' Application.Restart closes this window and the other open forms, then starts a new
             ' instance. Ending the session and restarting both run this same call.
+            ' Under Mono, Application.Restart ends only the innermost ShowDialog loop: End ends this process.
             Application.Restart()
+            End
 
         End If
     End Sub
@@ -489,7 +491,9 @@ Public Class frmMenuIntegrado
             Dim reiniciar As Boolean = True
             ' Same call as ending the session. The whole application starts again from the
             ' beginning.
+            ' Under Mono, Application.Restart ends only the innermost ShowDialog loop: End ends this process.
             Application.Restart()
+            End
 
         End If
     End Sub

@@ -417,7 +417,9 @@ Public Class frmMenuSoAgViagem
     Private Sub botaoReiniciar_Click(sender As System.Object, e As System.EventArgs) Handles botaoReiniciar.Click
         ' Application.Restart closes every open form and starts the process again with the same
         ' command line.
+        ' Under Mono, Application.Restart ends only the innermost ShowDialog loop: End ends this process.
         Application.Restart()
+        End
     End Sub
     Private Sub botaoInicio_Click(sender As System.Object, e As System.EventArgs) Handles botaoInicio.Click
         ir_para_inicio()

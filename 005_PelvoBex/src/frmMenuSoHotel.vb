@@ -424,7 +424,9 @@ Public Class frmMenuSoHotel
     End Sub
 
     Private Sub botaoReiniciar_Click(sender As Object, e As EventArgs) Handles botaoReiniciar.Click
+        ' Under Mono, Application.Restart ends only the innermost ShowDialog loop: End ends this process.
         Application.Restart()
+        End
     End Sub
 
     Private Sub botaoInicio_Click(sender As Object, e As EventArgs) Handles botaoInicio.Click

@@ -570,7 +570,9 @@ Public Class frmMenuSoLavandariaMesmo
     Private Sub botaoReiniciar_Click(sender As Object, e As EventArgs) Handles botaoReiniciar.Click
         ' Starts a new instance of the application and ends this one. Nothing here closes the cash
         ' shift first.
+        ' Under Mono, Application.Restart ends only the innermost ShowDialog loop: End ends this process.
         Application.Restart()
+        End
     End Sub
 
     Private Sub botaoInicio_Click(sender As Object, e As EventArgs) Handles botaoInicio.Click

@@ -474,7 +474,9 @@ Public Class frmMenuSoRH
 
     Private Sub botaoReiniciar_Click(sender As System.Object, e As System.EventArgs) Handles botaoReiniciar.Click
         ' Restarting skips the Yes/No confirmation that SAIR asks for.
+        ' Under Mono, Application.Restart ends only the innermost ShowDialog loop: End ends this process.
         Application.Restart()
+        End
     End Sub
 
     ''' <summary>

@@ -816,7 +816,9 @@ Public Class frmMenuSoServicos23
 
     Private Sub botaoReiniciar_Click(sender As System.Object, e As System.EventArgs) Handles botaoReiniciar.Click
         ' Application.Restart closes this instance and starts a new one.
+        ' Under Mono, Application.Restart ends only the innermost ShowDialog loop: End ends this process.
         Application.Restart()
+        End
     End Sub
 
     Private Sub botaoInicio_Click(sender As System.Object, e As System.EventArgs) Handles botaoInicio.Click

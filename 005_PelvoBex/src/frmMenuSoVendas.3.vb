@@ -363,7 +363,9 @@ Partial Public Class frmMenuSoVendas
     Private Sub botaoReiniciar_Click(sender As System.Object, e As System.EventArgs) Handles botaoReiniciar.Click
         ' Closes every open form and starts a new instance, so unsaved data in other windows is
         ' lost. A form that cancels its closing also cancels the restart.
+        ' Under Mono, Application.Restart ends only the innermost ShowDialog loop: End ends this process.
         Application.Restart()
+        End
     End Sub
 
     Private Sub SintéticoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SintéticoToolStripMenuItem.Click
