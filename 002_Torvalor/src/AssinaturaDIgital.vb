@@ -65,17 +65,19 @@ Public Class AssinaturaDIgital
     Public Shared Function ASSINAT_ESTE_TEXTO11(ByVal ChavePrivada50 As String, ByVal Texto_a_encriptar50 As String) As String
 
 
-        Dim rsa As New RSACryptoServiceProvider
-        rsa.FromXmlString(ChavePrivada50)
+        Using rsa As New RSACryptoServiceProvider
+            rsa.FromXmlString(ChavePrivada50)
 
-        Dim sha1 As New SHA1CryptoServiceProvider
-        Dim retorno As String
-        Dim text As Byte() = Encoding.UTF8.GetBytes(Texto_a_encriptar50)
-        Dim hash As Byte() = sha1.ComputeHash(text)
-        Dim assinatura As Byte() = rsa.SignHash(hash, CryptoConfig.MapNameToOID("SHA1"))
-        retorno = Convert.ToBase64String(assinatura)
+            Using sha1 As New SHA1CryptoServiceProvider
+                Dim retorno As String
+                Dim text As Byte() = Encoding.UTF8.GetBytes(Texto_a_encriptar50)
+                Dim hash As Byte() = sha1.ComputeHash(text)
+                Dim assinatura As Byte() = rsa.SignHash(hash, CryptoConfig.MapNameToOID("SHA1"))
+                retorno = Convert.ToBase64String(assinatura)
 
-        Return retorno
+                Return retorno
+            End Using
+        End Using
 
     End Function
 
