@@ -132,7 +132,7 @@ Public Class ColunasUpDate
 
         CON.Close()
 
-        If XQ = 1 Then
+        If XQ >= 1 Then
             Return True
         Else
             Return False
@@ -151,6 +151,7 @@ Public Class ColunasUpDate
 
         CON.ConnectionString = StConecaoLocalDaRAIZ50
         CON.Open()
+        Try
 
         Dim Parte1 As String
 
@@ -185,20 +186,21 @@ Public Class ColunasUpDate
 
         Dim ATRIBUTOS As New ColunasUpDate
 
-        ATRIBUTOS.CodigoColuna = DataReader.Item(0)
-        ATRIBUTOS.NomeTabela = DataReader.Item(1)
-        ATRIBUTOS.NomeColuna = DataReader.Item(2)
-        ATRIBUTOS.TipoDeDados = DataReader.Item(3)
-        ATRIBUTOS.LetraTipoDeDados = DataReader.Item(4)
-        ATRIBUTOS.TipoDeDadosDetalhe = DataReader.Item(5)
-        ATRIBUTOS.VersaoDoAplicativo = DataReader.Item(6)
-        ATRIBUTOS.ValorPadrao = DataReader.Item(7)
-
-        CON.Close()
+        ATRIBUTOS.CodigoColuna = If(IsDBNull(DataReader.Item(0)), Nothing, DataReader.Item(0))
+        ATRIBUTOS.NomeTabela = If(IsDBNull(DataReader.Item(1)), Nothing, DataReader.Item(1))
+        ATRIBUTOS.NomeColuna = If(IsDBNull(DataReader.Item(2)), Nothing, DataReader.Item(2))
+        ATRIBUTOS.TipoDeDados = If(IsDBNull(DataReader.Item(3)), Nothing, DataReader.Item(3))
+        ATRIBUTOS.LetraTipoDeDados = If(IsDBNull(DataReader.Item(4)), Nothing, DataReader.Item(4))
+        ATRIBUTOS.TipoDeDadosDetalhe = If(IsDBNull(DataReader.Item(5)), Nothing, DataReader.Item(5))
+        ATRIBUTOS.VersaoDoAplicativo = If(IsDBNull(DataReader.Item(6)), Nothing, DataReader.Item(6))
+        ATRIBUTOS.ValorPadrao = If(IsDBNull(DataReader.Item(7)), Nothing, DataReader.Item(7))
 
         Dim SUCESSO As Boolean = True
 
         Return ATRIBUTOS
+        Finally
+            CON.Close()
+        End Try
 
 
     End Function
