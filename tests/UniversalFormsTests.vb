@@ -1,5 +1,6 @@
 Imports System.IO
 Imports Mono.Data.Sqlite
+Imports System.Windows.Forms
 Imports Torvalor.UniversalForms
 Imports Xunit
 
@@ -95,6 +96,28 @@ Public Class UniversalFormsTests
         Assert.Equal(10.0, RetencaoNaFonte.BUSCAR_TAXA_DE_UM_IPU_POR_NOME(St, "Serviços técnicos"))
         Assert.Equal(Codigo, RetencaoNaFonte.BUSCAR_CODIGO_POR_NOMO(St, "Serviços técnicos"))
         Assert.Equal(0.0, RetencaoNaFonte.BUSCAR_UMA_RETENCAO_POR_CODIGO(St, "NaoExiste").TaxaIPU)
+    End Sub
+
+    ''' <summary>A control of a 003 screen by its name (the designer's fields are Friend).</summary>
+    Private Shared Function Campo(Of C As Control)(ByVal Ecra As Form, ByVal Nome As String) As C
+        Return CType(Ecra.Controls.Find(Nome, True).Single(), C)
+    End Function
+
+    <Fact>
+    Public Sub CategoriaAbertaGuardaASuaValidadeENaoADoPai()
+        Dim St As String = Base("")
+        Dim CodigoSuper As String = New ProdutoSuperCategoria22(St).ADICIONAR1("Alimentos", "Sem Comentário", True)
+        Dim Categoria As New CategoriaProdutos22(St)
+        Dim Codigo As String = Categoria.ADICIONAR1("Lacticínios", "Sem Comentário", False, CodigoSuper)
+        Using Ecra As New F02MicroCategoriaN3
+            Ecra.rodapeStringDeConexao.Text = St
+            Ecra.rodapeCodigoMicroCategoria.Text = Codigo
+            Ecra.Show()
+            Assert.Equal("Alimentos", Campo(Of ComboBox)(Ecra, "comboSuperCategoria").Text)
+            Assert.False(Campo(Of CheckBox)(Ecra, "selectorEspiracao").Checked)
+            SplitFormsTests.ClicarEFecharAviso(Campo(Of Button)(Ecra, "BunifuThinButton21"))
+        End Using
+        Assert.False(Categoria.Busca_uma_Categoria(Codigo).Expira)
     End Sub
 
     Private Const Utilizadores As String =

@@ -24,8 +24,8 @@ Public Class F02MicroCategoriaN3
             Resultados = Categ.Busca_uma_Categoria(rodapeCodigoMicroCategoria.Text)
 
             textoDesignacao.Text = Resultados.Designacao
-            selectorEspiracao.Checked = Resultados.Expira
             comboSuperCategoria.Text = Resultados.Nome_Super_Categoria
+            selectorEspiracao.Checked = Resultados.Expira
             rodapeCodigoSuperCategoria.Text = Resultados.Codigo_Super_Categoria
 
         End If
@@ -54,6 +54,7 @@ Public Class F02MicroCategoriaN3
                     Else
                         Dim Mensagem2 As String = "A operação não foi bem sucedida!" & vbNewLine & "Tente novamente."
                         MessageBox.Show(Mensagem2, "Controlo de segurança", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Return
                     End If
                 Else
 
@@ -73,6 +74,7 @@ Public Class F02MicroCategoriaN3
                     Else
                         Dim Mensagem21 As String = "A operação não foi bem sucedida!" & vbNewLine & "Tente novamente."
                         MessageBox.Show(Mensagem21, "Controlo de segurança", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Return
                     End If
 
                 End If
@@ -176,8 +178,8 @@ Public Class F02MicroCategoriaN3
         Form.ShowDialog()
 
         If Aplicacao.BUSCAR_CODIGO_DO_MOMENTO() <> "" Then
-            comboSuperCategoria.Text = Aplicacao.BUSCAR_CODIGO_DO_MOMENTO()
             LISTAR_SUPER_CATEGORIAS()
+            comboSuperCategoria.Text = Aplicacao.BUSCAR_CODIGO_DO_MOMENTO()
         End If
 
     End Sub
