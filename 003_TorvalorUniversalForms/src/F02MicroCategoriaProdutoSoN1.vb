@@ -84,8 +84,6 @@ Public Class F02MicroCategoriaProdutoSoN1
 
                     End If
 
-                    Close()
-
 
                 Else
                     MessageBox.Show("Você deve informar o nome da Categoria!")

@@ -81,7 +81,6 @@ Public Class F02MicroCategoriaProdutoSoN2
                         MessageBox.Show(mensagem, "Controlo de segurança", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 End If
-                Me.Close()
             Else
                 MessageBox.Show("A categoria " + UCase(nomeDaCategoria) + " já existe no sistema!" + vbNewLine + vbNewLine +
                               "Por favor, informe uma outra designação.", "Controlo de segurança", MessageBoxButtons.OK, MessageBoxIcon.Error)
