@@ -104,6 +104,26 @@ Public Class UniversalFormsTests
     End Function
 
     <Fact>
+    Public Sub UnidadeEditadaDepoisDeAdicionarEhActualizadaPeloEcra()
+        Dim St As String = Base("")
+        Assert.True(UnidadeProduto.ADICIONAR(St, "Caixa", "Sem comentário", "cx"))
+        Using Ecra As New F03UnidadeProduto
+            Ecra.rodapeStringDeConexao.Text = St
+            Ecra.Show()
+            Campo(Of Button)(Ecra, "botaoAdd").PerformClick()
+            ' Then the edit icon (column 4) of Caixa.
+            Dim Tabela As DataGridView = Campo(Of DataGridView)(Ecra, "Tabela")
+            Tabela.CurrentCell = Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(Linha) CStr(Linha.Cells(2).Value) = "Caixa").Cells(4)
+            GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Tabela, {New DataGridViewCellEventArgs(4, Tabela.CurrentCell.RowIndex)})
+            Dim Nome As TextBox = Campo(Of TextBox)(Ecra, "textoDesignacao")
+            Assert.Equal("Caixa", Nome.Text)
+            Nome.Text = "Caixa de 12"
+            SplitFormsTests.ClicarEFecharAviso(Campo(Of Button)(Ecra, "BunifuThinButton21"))
+        End Using
+        Assert.Equal({"Caixa de 12", "Unidade"}, UnidadeProduto.Listar_Todas_Categorias(St).Select(Function(U) U.Designacao))
+    End Sub
+
+    <Fact>
     Public Sub CategoriaAbertaGuardaASuaValidadeENaoADoPai()
         Dim St As String = Base("")
         Dim CodigoSuper As String = New ProdutoSuperCategoria22(St).ADICIONAR1("Alimentos", "Sem Comentário", True)

@@ -28,8 +28,8 @@ Public Class F03UnidadeProduto
     End Sub
 
     Private Sub BUSCAR_E_ESCREVER_UMA_CATEGORIA(Codigo50 As String)
-        ' "Novo" marks add mode, so nothing is loaded into the fields then.
-        If rodapeCodigoCategoria.Text <> "Novo" Then
+        ' A requested code of "Novo" marks add mode, so nothing is loaded into the fields then.
+        If Codigo50 <> "Novo" Then
             'Preenchê-lo para alteração
             Dim Classe As New UnidadeProduto
             Classe = UnidadeProduto.BUSCAR_UMA_UNIDADE(rodapeStringDeConexao.Text, Codigo50)
