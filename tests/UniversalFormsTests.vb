@@ -104,6 +104,20 @@ Public Class UniversalFormsTests
     End Function
 
     <Fact>
+    Public Sub RetencaoGuardaATaxaComDecimaisPeloEcra()
+        Dim St As String = Base("")
+        Using Ecra As New FrmMenuRetencao
+            Ecra.rodapeStringDeConexao.Text = St
+            Ecra.Show()
+            Campo(Of Button)(Ecra, "botaoNovo").PerformClick()
+            Campo(Of TextBox)(Ecra, "textoDesignacao").Text = "Serviços"
+            Campo(Of TextBox)(Ecra, "textoTaxa").Text = (6.5).ToString()
+            SplitFormsTests.ClicarEFecharAviso(Campo(Of Button)(Ecra, "botaoGravar"))
+        End Using
+        Assert.Equal(6.5, RetencaoNaFonte.BUSCAR_TAXA_DE_UM_IPU_POR_NOME(St, "Serviços"))
+    End Sub
+
+    <Fact>
     Public Sub UnidadeEditadaDepoisDeAdicionarEhActualizadaPeloEcra()
         Dim St As String = Base("")
         Assert.True(UnidadeProduto.ADICIONAR(St, "Caixa", "Sem comentário", "cx"))

@@ -82,7 +82,7 @@ Public Class FrmMenuRetencao
     End Sub
 
     Private Sub GRAVAR()
-        Dim checkAntes As Boolean = True
+        Dim checkAntes As Boolean = IsNumeric(textoTaxa.Text)
         If (checkAntes = True) Then
             Dim Designacao2, rodape50, Comentario, resultadoString As String
             Designacao2 = textoDesignacao.Text
@@ -93,9 +93,8 @@ Public Class FrmMenuRetencao
             ' rodapeCodigoFuncao doubles as the mode flag. "Novo" (any case) inserts; any other
             ' text is the code of the record to update.
             If (UCase(rodapeCodigoFuncao.Text) = "NOVO") Then
-                ' CInt rounds to the nearest whole number, ties to even. A rate of 6.5 is stored
-                ' as 6 and 7.5 as 8.
-                resultadoString = RetencaoNaFonte.ADICIONAR(rodape50, Designacao2, CInt(Taxa))
+                ' The rate is passed as entered, so a rate of 6.5 is stored as 6.5.
+                resultadoString = RetencaoNaFonte.ADICIONAR(rodape50, Designacao2, Taxa)
                 ' An empty or one-character result is treated as a failed insert.
                 If (resultadoString.Length > 1) Then
                     MessageBox.Show("Registo Gravado com sucesso", "Jalnevan/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -105,7 +104,7 @@ Public Class FrmMenuRetencao
                 End If
             Else
                 Dim codigo30 As String = rodapeCodigoFuncao.Text
-                resposta = RetencaoNaFonte.ACTUALIZAR(rodape50, codigo30, Designacao2, CInt(Taxa))
+                resposta = RetencaoNaFonte.ACTUALIZAR(rodape50, codigo30, Designacao2, Taxa)
                 If (resposta = True) Then
                     MessageBox.Show("Registo Gravado com sucesso", "Jalnevan/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     MOSTRAR_ESCONDER(False)
