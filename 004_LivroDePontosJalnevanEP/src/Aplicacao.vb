@@ -26,12 +26,15 @@ Public Class Aplicacao
         Comando_2.Parameters.AddWithValue("?", Valor50 & "")
         Comando_2.Parameters.AddWithValue("?", Nome_da_Variavel50 & "")
 
-        Dim Leitor_3 As OleDb.OleDbDataReader
-        Leitor_3 = Comando_2.ExecuteReader()
-        ' RecordsAffected holds the number of rows the UPDATE changed.
-        Dim Numero_de_resultados_afectados As Integer = Leitor_3.RecordsAffected
-
-        Conexao_2.Close()
+        Dim Numero_de_resultados_afectados As Integer
+        Try
+            Dim Leitor_3 As OleDb.OleDbDataReader
+            Leitor_3 = Comando_2.ExecuteReader()
+            ' RecordsAffected holds the number of rows the UPDATE changed.
+            Numero_de_resultados_afectados = Leitor_3.RecordsAffected
+        Finally
+            Conexao_2.Close()
+        End Try
 
         ' True only when exactly one row changed. No matching name, or duplicate names, gives
         ' False.
@@ -96,14 +99,17 @@ Public Class Aplicacao
         Comando_2.Connection = Conexao_2
         Comando_2.Parameters.AddWithValue("?", Nome_da_Variavel50 & "")
 
-        Dim Leitor_3 As OleDb.OleDbDataReader
-        Leitor_3 = Comando_2.ExecuteReader()
-        ' The result of Read is not checked. If no row matches, or Valor is null, GetString
-        ' throws.
-        Leitor_3.Read()
         Dim Valor_da_variavel As String
-        Valor_da_variavel = Leitor_3.GetString(0)
-        Conexao_2.Close()
+        Try
+            Dim Leitor_3 As OleDb.OleDbDataReader
+            Leitor_3 = Comando_2.ExecuteReader()
+            ' The result of Read is not checked. If no row matches, or Valor is null, GetString
+            ' throws.
+            Leitor_3.Read()
+            Valor_da_variavel = Leitor_3.GetString(0)
+        Finally
+            Conexao_2.Close()
+        End Try
 
         Return Valor_da_variavel
     End Function
