@@ -160,10 +160,6 @@ Public Class F000LOGIN_TESTE
         ' Runs before the first sign-in attempt and receives the footer's text, which is "Vazio"
         ' unless something has changed it.
         INICIAR1222222(v)
-
-        ' On load the access code box still holds the designer's default "0", so this first
-        ' attempt runs with that code before the user types anything.
-        entrar_mesmo_ja()
     End Sub
 
 
