@@ -6,17 +6,18 @@
 Public Class F000TESTE
 
     ''' <summary>
-    ''' Builds the footer text as "weekday, day DE month DE year   hour: minute: second", with each
-    ''' part read from its own call to Now.
+    ''' Builds the footer text as "weekday, day DE month DE year   hour: minute: second", with the
+    ''' time parts read from one call to Now and each date part from its own call.
     ''' </summary>
     Private Sub MOSTRAR_DATA()
         Dim Hour, minutos, segundos As String
         Dim DIA_Numerico, DIA_Comp, MES_comp, DiaDaSemana, DIA_Letras As String
         Dim ANO, DataLEtras, HoraLetras, TudoJunto As String
 
-        segundos = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Second, 2)
-        minutos = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Minute, 2)
-        Hour = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Hour, 2)
+        Dim agora As Date = Now
+        segundos = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(agora.Second, 2)
+        minutos = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(agora.Minute, 2)
+        Hour = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(agora.Hour, 2)
 
         DIA_Numerico = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Day, 2)
         Dim ljm As Lanrobex.Lumingo = New Lanrobex.Lumingo(Now.Date, True)
