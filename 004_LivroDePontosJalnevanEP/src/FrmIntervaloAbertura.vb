@@ -57,6 +57,13 @@ Public Class FrmIntervaloAbertura
 
         ' Still "Vazio" if no category was ever picked.
         codigoCategoria = rodapeCodigoCategoriaIntervalo.Text
+        If codigoCategoria = "Vazio" Then
+            MessageBox.Show("Selecione uma categoria de intervalo.",
+                            "Jalnevan/Notificação",
+                            MessageBoxButtons.OK,
+                            MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         comentario = textoComentario.Text
         Dim dado As String = intervalo.ADICIONAR_INTERVALO(codigoCategoria,
                                                   codigoFuncionario,
