@@ -81,6 +81,28 @@ Public Class LivroDePontosTests
     End Sub
 
     <Fact>
+    Public Sub OMenuDeixaDeMostrarAbertoOIntervaloFechadoAoEntrar()
+        Dim Ligacao As String = Base("INSERT INTO tb02CategoriasDeIntervalo VALUES (1, 'CINT01', 'Almoço', 10, 30, 1, 0, 0);" &
+            "INSERT INTO tb02AssinaturaFuncionarios (CodigoPaginaLivro, CodigoFuncionario, Assinatura, DataRegisto, Username, HoraEntrada, MinutoEntrada, UsernameDoAssinante, AssinouNaEntrada, AssinouNaSaida) VALUES ('P1', 'F1', 'Presente', date('now') || ' 00:00:00', 'ana', 8, 0, '1234', 1, 0);")
+        Dim Aberto As Boolean
+        Call New Lanrobex.IntervalosDoFuncionario(Ligacao).ADICIONAR_INTERVALO("CINT01", "F1", "Almoço", "", "P1", Now, False, Aberto)
+        ' The menu opens the close dialog during its Load; the employee confirms it there.
+        Using Menu As New FrmMENUPRINCIPAL, Relogio As New Windows.Forms.Timer With {.Interval = 200}
+            AddHandler Relogio.Tick, Sub()
+                                         For Each Fecho As FrmIntervaloFecho In Windows.Forms.Application.OpenForms.OfType(Of FrmIntervaloFecho)().ToList()
+                                             Fecho.botaoEntrar.PerformClick()
+                                         Next
+                                     End Sub
+            Relogio.Start()
+            Menu.rodapeCodigoAssinatura.Text = "1234"
+            Menu.rodapeCodigoPagina.Text = "P1"
+            Menu.Show()
+            Assert.Equal("False", Menu.rodapeExisteIntervaloAberto.Text)
+            Assert.Equal("Tirar intervalo", Menu.subItemIntervalo.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AssinarEntradaESaidaEODiarioDoDia()
         Dim Ligacao As String = Base("DELETE FROM tb02Funcionarios;" &
             "INSERT INTO tb02CategoriaFuncionario VALUES (1, 'C1', 'Técnico', 0, 1000, 1000, 1000, 1000, 8, 22, '', 1.5, '18', '60', 8, 0, 17, 0, 480, 1, 0, 1000);" &

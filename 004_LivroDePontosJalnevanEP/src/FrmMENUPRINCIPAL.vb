@@ -126,7 +126,7 @@ Public Class FrmMENUPRINCIPAL
 
     ''' <summary>
     ''' When a break is still open for today, the close dialog opens straight away during Load. The
-    ''' footer is then set to "True" without querying again after the dialog returns.
+    ''' footer is then set from a fresh query made after the dialog returns.
     ''' </summary>
     Private Sub BUSCAR_DADOS_SOBRE_INTERVALO()
 
@@ -149,6 +149,10 @@ Public Class FrmMENUPRINCIPAL
             Dim k As New FrmIntervaloFecho()
             k.rodapeCodigoIntervalo.Text = CODIGO_INTERVALOX
             k.ShowDialog()
+            existe_estef_101 = INTERVALOX.EXISTE_UM_INTERVALO_ABERTO_DESTE_CARA(CODIGO_FUNCIONARIO, DATA)
+        End If
+
+        If (existe_estef_101) Then
             rodapeExisteIntervaloAberto.Text = "True"
             subItemIntervalo.ForeColor = Color.Red
             subItemIntervalo.Text = "Fechar intervalo"
