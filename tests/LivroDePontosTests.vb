@@ -64,6 +64,18 @@ Public Class LivroDePontosTests
     End Sub
 
     <Fact>
+    Public Sub OResumoMensalNaoCaiComUmAnoQueNaoEhNumero()
+        Base("")
+        Using Ecra As New FrmRelatorio
+            Ecra.rodapeCodigoFuncionario.Text = "F1"
+            Ecra.Show()
+            ' A letter O typed for the zero, then a month chosen.
+            Ecra.comboAnoEconomico.Text = "2O26"
+            Assert.Null(Record.Exception(Sub() Ecra.comboMes.SelectedIndex = 2))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FecharOIntervaloAbertoPeloEcra()
         Dim Ligacao As String = Base("INSERT INTO tb02CategoriasDeIntervalo VALUES (1, 'CINT01', 'Almoço', 10, 30, 1, 0, 0);")
         Dim Intervalos As New Lanrobex.IntervalosDoFuncionario(Ligacao)

@@ -37,8 +37,9 @@ Public Class FrmRelatorio
         ' what it last showed.
         If comboAnoEconomico.Text <> "" And comboMes.Text <> "" And comboAnoEconomico.Text <> "" Then
 
-            ' The year text must be numeric, since CInt throws otherwise.
-            Dim ANO As Integer = CInt(comboAnoEconomico.Text)
+            ' A year text that is not numeric builds no report, and the viewer keeps what it last showed.
+            Dim ANO As Integer
+            If Not Integer.TryParse(comboAnoEconomico.Text, ANO) Then Exit Sub
             Dim MES As Integer = Soldevan.BUSCAR_NUMERO_APARTIR_DO_NOME(comboMes.Text)
             ' The employee code and document type come from the footer labels, so the caller must
             ' set them before the form loads, since Load builds the report at once.

@@ -85,9 +85,9 @@ Public Class FrmFuncionariosLista10
             legendaValidacao.Visible = False
             Dim nome_mes As String = comboMes.Text
             Dim mes As Integer = BUSCAR_NUMERO_APARTIR_DO_NOME(nome_mes)
-            ' CInt throws if the year text typed into the editable combo is not numeric; only
-            ' empty text is rejected above.
-            Dim ano As Integer = CInt(comboAno.Text)
+            ' A year text typed into the editable combo that is not numeric builds no report.
+            Dim ano As Integer
+            If Not Integer.TryParse(comboAno.Text, ano) Then Exit Sub
 
             Dim _Lista As List(Of FuncionarioListaMODELO1)
             _Lista = dd.LISTAR_RESUMIDA_DE_FUNCIONARIOS_DESEMPENHO(mes, ano)
@@ -116,7 +116,8 @@ Public Class FrmFuncionariosLista10
             legendaValidacao.Visible = False
             Dim nome_mes As String = comboMes.Text
             Dim mes As Integer = BUSCAR_NUMERO_APARTIR_DO_NOME(nome_mes)
-            Dim ano As Integer = CInt(comboAno.Text)
+            Dim ano As Integer
+            If Not Integer.TryParse(comboAno.Text, ano) Then Exit Sub
 
             Dim _Lista As List(Of FuncionarioListaMODELO1)
             ' Same query as the absence map; only the report layout and dataset name differ.
