@@ -60,7 +60,7 @@ Public Class FrmRelatorio
                 ReportViewer1.LocalReport.DataSources.Add(News)
                 News.Value = Lista
                 ReportViewer1.RefreshReport()
-                ReportViewer1.Visible = True
+                ReportViewer1.Visible = (Lista.Count > 0)
             Else
                 Dim Lista = PaginaDoLivroRELATORIO02.CRIAR(COD, MES, ANO)
                 VISIBILIDADE_INTELIGENTE(Lista.Count)
@@ -72,7 +72,7 @@ Public Class FrmRelatorio
                 ReportViewer1.LocalReport.DataSources.Add(News)
                 News.Value = Lista
                 ReportViewer1.RefreshReport()
-                ReportViewer1.Visible = True
+                ReportViewer1.Visible = (Lista.Count > 0)
             End If
 
         End If

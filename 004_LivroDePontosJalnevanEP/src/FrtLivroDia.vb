@@ -52,7 +52,7 @@ Public Class FrtLivroDia
         Me.ReportViewer1.LocalReport.DataSources.Add(objectDataSource1)
         objectDataSource1.Value = listaPaginasDif
         Me.ReportViewer1.RefreshReport()
-        Me.ReportViewer1.Visible = True
+        Me.ReportViewer1.Visible = (listaPaginasDif.Count > 0)
     End Sub
 
     Private Sub CARREGAR_MODELO_POR_CATEGORIAS()
@@ -81,7 +81,7 @@ Public Class FrtLivroDia
         Me.ReportViewer1.LocalReport.DataSources.Add(objectDataSource1)
         objectDataSource1.Value = listaPaginasDif
         Me.ReportViewer1.RefreshReport()
-        Me.ReportViewer1.Visible = True
+        Me.ReportViewer1.Visible = (listaPaginasDif.Count > 0)
 
     End Sub
 

@@ -55,7 +55,7 @@ Public Class FrmFuncionariosLista10
         Me.ReportViewer1.LocalReport.DataSources.Add(DataSource01PontoApartirVenda)
         DataSource01PontoApartirVenda.Value = _Lista
         Me.ReportViewer1.RefreshReport()
-        ReportViewer1.Visible = True
+        ReportViewer1.Visible = (_Lista.Count > 0)
     End Sub
 
 
@@ -74,7 +74,7 @@ Public Class FrmFuncionariosLista10
         Me.ReportViewer1.LocalReport.DataSources.Add(DataSource01PontoApartirVenda)
         DataSource01PontoApartirVenda.Value = _Lista
         Me.ReportViewer1.RefreshReport()
-        ReportViewer1.Visible = True
+        ReportViewer1.Visible = (_Lista.Count > 0)
     End Sub
 
 
@@ -102,7 +102,7 @@ Public Class FrmFuncionariosLista10
             Me.ReportViewer1.LocalReport.DataSources.Add(DataSource01PontoApartirVenda)
             DataSource01PontoApartirVenda.Value = _Lista
             Me.ReportViewer1.RefreshReport()
-            ReportViewer1.Visible = True
+            ReportViewer1.Visible = (_Lista.Count > 0)
 
         Else
             ReportViewer1.Visible = False
@@ -133,7 +133,7 @@ Public Class FrmFuncionariosLista10
             Me.ReportViewer1.LocalReport.DataSources.Add(DataSource01PontoApartirVenda)
             DataSource01PontoApartirVenda.Value = _Lista
             Me.ReportViewer1.RefreshReport()
-            ReportViewer1.Visible = True
+            ReportViewer1.Visible = (_Lista.Count > 0)
 
         Else
             ReportViewer1.Visible = False
