@@ -90,7 +90,8 @@ Public Class FuncionarioListaDeFaltas07
         Comando.Parameters.AddWithValue("@CodigoFuncionario", If(Cod_Func50, ""))
 
 
-        Dim Leitor_de_Pagina As OleDb.OleDbDataReader
+        Dim Leitor_de_Pagina As OleDb.OleDbDataReader = Nothing
+        Try
         Leitor_de_Pagina = Comando.ExecuteReader
 
         Dim ListaCompleta99 As New List(Of FuncionarioListaDeFaltas07)
@@ -109,7 +110,7 @@ Public Class FuncionarioListaDeFaltas07
             Novo_funcionario.Username = Leitor_de_Pagina(4)
 
             Novo_funcionario.FaltaJustificada = Leitor_de_Pagina(5)
-            Novo_funcionario.ComentarioJustificacao = Leitor_de_Pagina(6)
+            Novo_funcionario.ComentarioJustificacao = SemNulo(Leitor_de_Pagina(6))
             Novo_funcionario.HoraEntrada = Leitor_de_Pagina(7)
             Novo_funcionario.MinutoEntrada = Leitor_de_Pagina(8)
             Novo_funcionario.HoraSaida = Leitor_de_Pagina(9)
@@ -119,16 +120,16 @@ Public Class FuncionarioListaDeFaltas07
             Novo_funcionario.Assinoutrada = Leitor_de_Pagina(12)
             Novo_funcionario.AssinouSaida = Leitor_de_Pagina(13)
             Novo_funcionario.DescricaoDaFalta = Leitor_de_Pagina(14)
-            Novo_funcionario.JustificacaoSolicitada = Leitor_de_Pagina(15)
-            Novo_funcionario.JustificacaoSolicitadaDescricao = Leitor_de_Pagina(16)
-            Novo_funcionario.JustificacaoSolicitadaData = Leitor_de_Pagina(17)
-            Novo_funcionario.JustificaoVistaDA = Leitor_de_Pagina(18)
-            Novo_funcionario.JustificaoVistaDADescricao = Leitor_de_Pagina(19)
-            Novo_funcionario.JustificaoVistaDAData = Leitor_de_Pagina(20)
-            Novo_funcionario.JustificaoVistaDG = Leitor_de_Pagina(21)
-            Novo_funcionario.JustificaoVistaDGDescricao = Leitor_de_Pagina(22)
-            Novo_funcionario.JustificaoVistaDGData = Leitor_de_Pagina(23)
-            Novo_funcionario.NumeroDoDespachoDeJustificacao = Leitor_de_Pagina(24)
+            Novo_funcionario.JustificacaoSolicitada = SemNulo(Leitor_de_Pagina(15))
+            Novo_funcionario.JustificacaoSolicitadaDescricao = SemNulo(Leitor_de_Pagina(16))
+            Novo_funcionario.JustificacaoSolicitadaData = SemNulo(Leitor_de_Pagina(17))
+            Novo_funcionario.JustificaoVistaDA = SemNulo(Leitor_de_Pagina(18))
+            Novo_funcionario.JustificaoVistaDADescricao = SemNulo(Leitor_de_Pagina(19))
+            Novo_funcionario.JustificaoVistaDAData = SemNulo(Leitor_de_Pagina(20))
+            Novo_funcionario.JustificaoVistaDG = SemNulo(Leitor_de_Pagina(21))
+            Novo_funcionario.JustificaoVistaDGDescricao = SemNulo(Leitor_de_Pagina(22))
+            Novo_funcionario.JustificaoVistaDGData = SemNulo(Leitor_de_Pagina(23))
+            Novo_funcionario.NumeroDoDespachoDeJustificacao = SemNulo(Leitor_de_Pagina(24))
             ' Holds the Boolean as its text, "True" or "False".
             Novo_funcionario.EstadoJustificadoEN = Novo_funcionario.FaltaJustificada
             If Novo_funcionario.FaltaJustificada = True Then
@@ -140,8 +141,16 @@ Public Class FuncionarioListaDeFaltas07
             ListaCompleta99.Add(Novo_funcionario)
         Loop
         ' The reader needs the open connection, so it is closed only after the last row.
-        Nova_Conecxao.Close()
         Return ListaCompleta99
+        Finally
+            If Leitor_de_Pagina IsNot Nothing Then Leitor_de_Pagina.Close()
+            Nova_Conecxao.Close()
+        End Try
+    End Function
+
+    Private Shared Function SemNulo(ByVal Valor As Object) As Object
+        If IsDBNull(Valor) Then Return Nothing
+        Return Valor
     End Function
 
 End Class
