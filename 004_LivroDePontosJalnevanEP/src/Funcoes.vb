@@ -156,13 +156,16 @@ Public Class Funcoes
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Dec
         Cmd.Parameters.AddWithValue("?", If(Codigo_DE_ASSINATURA50, ""))
-        dr = Cmd.ExecuteReader()
-        dr.Read()
-        ' With no matching employee, Read returns False and GetString throws. With several
-        ' matches, only the first row is read. A non-text or null column also throws.
-        Dim fer As String = dr.GetString(0)
-
-        Dec.Close()
+        Dim fer As String = Nothing
+        Try
+            dr = Cmd.ExecuteReader()
+            dr.Read()
+            ' With no matching employee, Read returns False and GetString throws. With several
+            ' matches, only the first row is read. A non-text or null column also throws.
+            fer = dr.GetString(0)
+        Finally
+            Dec.Close()
+        End Try
         Return fer
     End Function
 
@@ -181,10 +184,14 @@ Public Class Funcoes
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Dec
         Cmd.Parameters.AddWithValue("?", If(Nome_Funcionario50, ""))
-        dr = Cmd.ExecuteReader()
-        dr.Read()
-        Dim fer As String = dr.GetString(0)
-        Dec.Close()
+        Dim fer As String = Nothing
+        Try
+            dr = Cmd.ExecuteReader()
+            dr.Read()
+            fer = dr.GetString(0)
+        Finally
+            Dec.Close()
+        End Try
         Return fer
     End Function
 
@@ -203,10 +210,14 @@ Public Class Funcoes
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Dec
         Cmd.Parameters.AddWithValue("?", If(Codigo_Funcionario50, ""))
-        dr = Cmd.ExecuteReader()
-        dr.Read()
-        Dim fer As String = dr.GetString(0)
-        Dec.Close()
+        Dim fer As String = Nothing
+        Try
+            dr = Cmd.ExecuteReader()
+            dr.Read()
+            fer = dr.GetString(0)
+        Finally
+            Dec.Close()
+        End Try
         Return fer
     End Function
 
@@ -392,6 +403,7 @@ Public Class Funcoes
         Cmd.Parameters.AddWithValue("?", If(Username50, ""))
         Cmd.Parameters.AddWithValue("?", If(Historico50, ""))
         Cmd.Parameters.AddWithValue("?", If(UsuarioMesmo50, ""))
+        Try
         dr = Cmd.ExecuteReader()
         ' The page row is written first; each signature insert then opens its own connection.
         Dim LISTA As List(Of String) = LISTA_DE_CODIGOS_DE_TODOS_FUNCIONARIOS()
@@ -408,7 +420,9 @@ Public Class Funcoes
             ' Arguments map by position to hour in, hour out, minute in, minute out.
             ADICIONAR_ASSINATURA(Elemento, CodigoPaginaLivro50, DataRegisto50, Username50, Hora_de_Saida_As_7_Horas_50, Hora_As_15_Horas_50, Hora_de_Saida_As_7_Horas_e_30_Minutos_50, Hora_As_15_Horas_e_30_Minutos_50)
         Next
-        Conec.Close()
+        Finally
+            Conec.Close()
+        End Try
         Return True
     End Function
 
