@@ -92,6 +92,7 @@ Public Class PaginaDoLivroDiaCategoRELAT01
         Command.CommandType = CommandType.Text : Command.Connection = Connection
         Reader = Command.ExecuteReader()
         Dim LISTA As New List(Of PaginaDoLivroDiaCategoRELAT01)
+        Try
 
 
         Dim NumeroOrdem As Integer = 0
@@ -164,7 +165,6 @@ Public Class PaginaDoLivroDiaCategoRELAT01
             s.DuracaoFeitaTexto = s.DuracaoFeita & " Min"
             s.DuracaoMaximaTexto = s.DuracaoMaxima & " Min"
             s.DuracaoExcessoTexto = s.DuracaoExcesso & " Min"
-            s.TempoPoupadoTexto = s.TempoPoupado & " Min"
 
             Dim PadraoDiarioEmString As String = Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(PadraoDiarioCalculado, 2)
             Dim TrabalhadoEmString As String = Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(TempoTrabalhadoEmMinutos, 2)
@@ -194,7 +194,10 @@ Public Class PaginaDoLivroDiaCategoRELAT01
             s.RodapePublicidadeJALNEVAN = "Processado por Software Cyderex [Sistema Integrado de Gestão Empresarial]"
             LISTA.Add(s)
             End While
+        Finally
+            Reader.Close()
             Connection.Close()
+        End Try
 
 
         Return LISTA
