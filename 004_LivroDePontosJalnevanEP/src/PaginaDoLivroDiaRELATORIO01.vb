@@ -138,7 +138,8 @@ Public Class PaginaDoLivroDiaRELATORIO01
 
         Comando_5_do_Jalnevan.Connection = Conexao_1
 
-        Dim Leitor05_Comando_5_do_Jalnevan As OleDbDataReader
+        Dim Leitor05_Comando_5_do_Jalnevan As OleDbDataReader = Nothing
+        Try
         Leitor05_Comando_5_do_Jalnevan = Comando_5_do_Jalnevan.ExecuteReader
 
         Dim Lista_de_Paginas_dos_dias As New List(Of PaginaDoLivroDiaRELATORIO01)
@@ -366,9 +367,12 @@ Public Class PaginaDoLivroDiaRELATORIO01
         End While
 
 
-        Conexao_1.Close()
-        ' If a row fails to convert, the exception leaves this method before Close is reached.
+        ' If a row fails to convert, the reader and connection are still closed before the exception leaves.
         Return Lista_de_Paginas_dos_dias
+        Finally
+            If Leitor05_Comando_5_do_Jalnevan IsNot Nothing Then Leitor05_Comando_5_do_Jalnevan.Close()
+            Conexao_1.Close()
+        End Try
 
     End Function
 
