@@ -32,9 +32,10 @@ Public Class PaginaDoLivroRELATORIO01
         Dim db As New OleDbConnection
         Dim Sql01 As String
         Dim cmd As New OleDbCommand
-        Dim rs As OleDbDataReader
+        Dim rs As OleDbDataReader = Nothing
         db.ConnectionString = String_de_Conexao
         db.Open()
+        Try
         Dim _3a As String = "A.CodigoPaginaLivro, A.CodigoFuncionario, A.Assinatura, A.DataRegisto, A.Username, A.FaltaJustificada,"
         Dim _3b As String = "A.ComentarioJustificacao, A.HoraEntrada, A.MinutoEntrada, A.HoraSaida,"
         Dim _3c As String = "A.MinutoSaida, F.Nome"
@@ -124,7 +125,10 @@ Public Class PaginaDoLivroRELATORIO01
             Lista.Add(_x1)
         End While
         ' Every row has been copied into Lista before the connection closes.
-        db.Close()
         Return Lista
+        Finally
+            If rs IsNot Nothing Then rs.Close()
+            db.Close()
+        End Try
     End Function
 End Class
