@@ -106,6 +106,7 @@ Public Class PaginaDoLivroRELATORIO02
 
         Dim NumeroOrdem As Integer = 0
         ' A month with no matching rows returns an empty list.
+        Try
         While Leitor_1.Read
 
             ' The sequence number counts rows in date order, starting at 1 for each call.
@@ -211,9 +212,10 @@ Public Class PaginaDoLivroRELATORIO02
 
             Lista_de_2_StringEDataStrings.Add(Ponto)
         End While
-
-
-        Conexao_1.Close()
+        Finally
+            Leitor_1.Close()
+            Conexao_1.Close()
+        End Try
 
         Return Lista_de_2_StringEDataStrings
 
