@@ -30,6 +30,7 @@ Public Class ProcuradorDePreferencias
         Comando.Parameters.AddWithValue("@Nome", If(Nome_da_Preferencia50, String.Empty))
 
         'Executa comando
+        Try
         reader = Comando.ExecuteReader()
         ' The result of Read is not checked. With no matching row, GetDouble throws. With
         ' duplicate names, only the first row returned is used.
@@ -37,7 +38,9 @@ Public Class ProcuradorDePreferencias
         ' GetDouble does not convert, so Valor must be stored as a double column. A null Valor
         ' throws.
         Resultado = reader.GetDouble(0)
-        BD_Connection.Close()
+        Finally
+            BD_Connection.Close()
+        End Try
 
         Return Resultado
     End Function
@@ -148,10 +151,13 @@ Public Class ProcuradorDePreferencias
         Comando.Parameters.AddWithValue("@Nome", If(Nome_da_Preferencia50, String.Empty))
 
         'Executa comando
+        Try
         reader = Comando.ExecuteReader()
         reader.Read()
         Resultado = reader.GetBoolean(0)
-        BD_Connection.Close()
+        Finally
+            BD_Connection.Close()
+        End Try
 
         Return Resultado
     End Function
@@ -176,11 +182,14 @@ Public Class ProcuradorDePreferencias
         Comando.Parameters.AddWithValue("@Nome", If(Nome_da_Preferencia50, String.Empty))
 
         'Executa comando
+        Try
         reader = Comando.ExecuteReader()
         reader.Read()
         ' A null Valor makes GetString throw, so stored text must not be null.
         Resultado = reader.GetString(0)
-        BD_Connection.Close()
+        Finally
+            BD_Connection.Close()
+        End Try
 
         Return Resultado
     End Function
@@ -205,10 +214,13 @@ Public Class ProcuradorDePreferencias
         Comando.Parameters.AddWithValue("@Nome", If(Nome_da_Preferencia50, String.Empty))
 
         'Executa comando
+        Try
         reader = Comando.ExecuteReader()
         reader.Read()
         Resultado = reader.GetInt32(0)
-        BD_Connection.Close()
+        Finally
+            BD_Connection.Close()
+        End Try
 
         Return Resultado
     End Function
