@@ -54,7 +54,7 @@ Public Class AplicacaoRemota
         ' There is no zero padding, so day 5 of month 3 gives "Cópia_5_3_" followed by the year. A
         ' second copy on the same day uses the same folder.
         Dim nome_da_copia As String = (PASTA_DE_COPIAS & "/Cópia_" & Now.Day & "_" & Now.Month & "_" & Now.Year)
-        My.Computer.FileSystem.CopyDirectory(PASTA_DE_DADOS, nome_da_copia)
+        My.Computer.FileSystem.CopyDirectory(PASTA_DE_DADOS, nome_da_copia, True)
         MessageBox.Show("Cópia de segurança criada com sucesso!")
 
     End Sub
