@@ -121,6 +121,7 @@ Public Class BaixaDeEstoqueRELATORIO01
         CONEXAO_local03.ConnectionString = String_de_conexao_local80 ' Defini que tipo de conexão eu quero usar.
         CONEXAO_local03.Open() '2c) Abri a conexão 
 
+        Try
         '3) Inicio a definição da minha SELECT
 
         Dim CodigoOperacao As String
@@ -350,7 +351,9 @@ Public Class BaixaDeEstoqueRELATORIO01
             ConjuntoDeVendas.Add(ListaDeLoteHistorico)
 
         End While
-        CONEXAO_local03.Close()
+        Finally
+            CONEXAO_local03.Close()
+        End Try
 
         Return ConjuntoDeVendas
 
