@@ -75,6 +75,7 @@ Public Class BaixaDeEstoqueSuperRELATORIO01
         Dim Comando1 As OleDbCommand = New OleDbCommand
         Consulta1.ConnectionString = Me.String_de_conexao_local80
         Consulta1.Open()
+        Try
 
         'Banco de dados
         Dim CamposDaTabelaHistoricoQUEREMSERLISTADOS As String
@@ -118,7 +119,7 @@ Public Class BaixaDeEstoqueSuperRELATORIO01
         Comando1.CommandType = CommandType.Text
         Comando1.Connection = Consulta1
 
-        Dim Leitor1 As OleDbDataReader = Comando1.ExecuteReader
+        Using Leitor1 As OleDbDataReader = Comando1.ExecuteReader
 
         Dim BaixaTotalMensal As Double = 0
         Dim ValorTotalRecebido As Double = 0
@@ -281,8 +282,11 @@ Public Class BaixaDeEstoqueSuperRELATORIO01
 
         End While
 
-        Consulta1.Close()
         Return ListaDeProdutosListados
+        End Using
+        Finally
+            Consulta1.Close()
+        End Try
 
 
     End Function
