@@ -262,6 +262,30 @@ Public Class PatrimonioContabilidadePeloMenuTests
         Assert.All(Balancete, Sub(C) Assert.Equal("Green", C.CorDoLancamento))
     End Sub
 
+    ' A balanced entry in cents (Caixa 0,10 and 0,20 against services 0,30), made in Diversos, leaves
+    ' today's trial balance without posting errors.
+    <Fact>
+    Public Sub OBalanceteDeCentimosEquilibradosNaoAcusaErros()
+        Using Base As New SqliteConnection("Data Source=" & St.Split("'"c)(3)), Comando As New SqliteCommand(Contas, Base)
+            Base.Open()
+            Comando.ExecuteNonQuery()
+        End Using
+        Using Menu As New frmMenuSoCtblGeral
+            Conduzir(AddressOf Menu.subMenuLancamentoDiverso.PerformClick,
+                     Function(Janela)
+                         Dim Diversos = TryCast(Janela, Diversos000)
+                         If Diversos Is Nothing Then Return False
+                         Adicionar(Diversos, ("45", "D", "0,10"), ("45", "D", "0,20"), ("62", "C", "0,30"))
+                         Avisado(AddressOf Diversos.botaoLancar.PerformClick)
+                         Diversos.Close()
+                         Return True
+                     End Function)
+        End Using
+        Dim Balancete = BalanceteDeVerifRELATORIO01.LISTAR_OPERACOES_DO_DIA(Now.Date, Now.Date)
+        Assert.Equal({"45", "62"}, Balancete.Select(Function(C) C.CodigoDaConta).OrderBy(Function(C) C))
+        Assert.All(Balancete, Sub(C) Assert.Equal("Green", C.CorDoLancamento))
+    End Sub
+
     ' DOCUMENTOS > "Relatório de vendas" (IR_PARA_MRELATORIO_DE_VENDAS) puts the sales report in the menu's
     ' work area, on the sales activity.
     <Fact>

@@ -51,8 +51,8 @@ Public Class BalanceteDeVerifRELATORIO01
         Comando.Parameters.Add("?", OleDb.OleDbType.Date).Value = Data_Fim50
         Dim Linha As OleDb.OleDbDataReader
 
-        Dim SaldoTotalDeBebitos2 As Double = 0
-        Dim SaldoTotalDeCreditos2 As Double = 0
+        Dim SaldoTotalDeBebitos2 As Decimal = 0
+        Dim SaldoTotalDeCreditos2 As Decimal = 0
         Dim Espelho_das_Contas3 As New List(Of BalanceteDeVerifRELATORIO01)
         ' Numero starts at 1 and follows the order the reader returns codes in, which the query
         ' does not fix.
@@ -72,8 +72,8 @@ Public Class BalanceteDeVerifRELATORIO01
             Conta.ValorCredito = Classe3.Valor_do_Credito
             ' These totals cover every account, so the status cannot be set until the loop has
             ' read all rows.
-            SaldoTotalDeBebitos2 += Classe3.Valor_do_Debito
-            SaldoTotalDeCreditos2 += Classe3.Valor_do_Credito
+            SaldoTotalDeBebitos2 += CDec(Classe3.Valor_do_Debito)
+            SaldoTotalDeCreditos2 += CDec(Classe3.Valor_do_Credito)
             Conta.TituloDoRelatorio = "BALANCETE DE VERIFICAÇÃO"
             Conta.TextoPublicidade = Lanrobex.VariaveisEstaticas.Texto_da_Publicidade_do_Rodape
             Conta.DataDeAssinatura = NAVEGANDO.NÓS_SOMOS.Provincia & ", AOS " & Now.Day & "  DE " & Torvalor.Soldevan.BUSCAR_NOME_APARTIR_DO_NUMERO(Now.Month) & " DE " & Now.Year
