@@ -50,10 +50,11 @@ Public Class BalancoPatrimonialRELATORIO01
         Comando.CommandText = Comando_do_Contabilista
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
-        Dim Linha As OleDb.OleDbDataReader
+        Dim Linha As OleDb.OleDbDataReader = Nothing
         Dim Convar As New List(Of BalancoPatrimonialRELATORIO01)
         ' NumeroDeOrdem starts at 1. No flagged accounts gives an empty list.
         Dim item As Integer = 1
+        Try
         Linha = Comando.ExecuteReader
         While Linha.Read
             Dim newcombar0 As New BalancoPatrimonialRELATORIO01
@@ -65,17 +66,20 @@ Public Class BalancoPatrimonialRELATORIO01
             newcombar0.DesignacaoPatrimonial = "---"
             Dim Classe21 As New Lanrobex.Conta(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
             newcombar0.DesignacaoDaConta = Classe21.BUSCAR_DESIGNACAO_DE_UMA_CONTA_POR_CONTA(newcombar0.ContaContabil)
-            ' Day and month are both 01, so day-first and month-first cultures parse these dates
+            ' Day and month are both 01, so day-first and month-first cultures parse the start date
             ' the same way.
             Dim Data_Inicio51 As Date = "01-01-2000"
-            Dim Data_Fim51 As Date = "01-01-2020"
+            Dim Data_Fim51 As Date = Date.Today
             Dim Classe311 As New Lanrobex.SaldoGeral(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, newcombar0.ContaContabil, Data_Inicio51, Data_Fim51)
             newcombar0.SaldoActual = Classe311.Saldo_Actual
             Convar.Add(newcombar0)
             item += 1
         End While
-        Conexao.Close()
         Return Convar
+        Finally
+            If Linha IsNot Nothing Then Linha.Close()
+            Conexao.Close()
+        End Try
     End Function
 
 End Class
