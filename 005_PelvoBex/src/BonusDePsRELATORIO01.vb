@@ -62,6 +62,7 @@ Public Class BonusDePsRELATORIO01
         Dim cmd As New OleDb.OleDbCommand
         conexao.ConnectionString = String_de_conexao_local80
         conexao.Open()
+        Try
 
         cmd.CommandText = sql
         cmd.CommandType = CommandType.Text
@@ -159,8 +160,10 @@ Public Class BonusDePsRELATORIO01
             nova_Lista.Add(nova_Instancia_de_relatorio)
 
         End While
-        conexao.Close()
         Return nova_Lista
+        Finally
+            conexao.Close()
+        End Try
     End Function
 
     Public Function LISTAR_TODOS_FUNCIONARIOS_DA_EP(ByVal Data_Inicio50 As Date, ByVal Data_Fim50 As Date, _
