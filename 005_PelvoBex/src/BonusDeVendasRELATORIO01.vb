@@ -58,6 +58,8 @@ Public Class BonusDeVendasRELATORIO01
         Dim cmd As New OleDb.OleDbCommand
         con.ConnectionString = Me.String_de_conexao_local80
         con.Open()
+        Dim rd_1 As OleDb.OleDbDataReader = Nothing
+        Try
 
         Dim Fu As New Lanrobex.Funcionario(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         Dim Venda As New Lanrobex.VendasOuPsDoUsuario(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
@@ -75,7 +77,7 @@ Public Class BonusDeVendasRELATORIO01
         cmd.Parameters.Add("@DataInicio", OleDb.OleDbType.Date).Value = Data_Inicio50
         cmd.Parameters.Add("@DataFim", OleDb.OleDbType.Date).Value = Data_Fim50
 
-        Dim rd_1 As OleDb.OleDbDataReader = cmd.ExecuteReader
+        rd_1 = cmd.ExecuteReader
         Dim LISTA As New List(Of BonusDeVendasRELATORIO01)
         Dim Numero_que_vai_sendo_preenchido As Integer
 
@@ -171,9 +173,11 @@ Public Class BonusDeVendasRELATORIO01
             LISTA.Add(registoOriginal)
         Loop
 
-        con.Close()
-
         Return LISTA
+        Finally
+            If rd_1 IsNot Nothing Then rd_1.Close()
+            con.Close()
+        End Try
     End Function
 
 
@@ -187,6 +191,8 @@ Public Class BonusDeVendasRELATORIO01
         Dim cmd As New OleDb.OleDbCommand
         con.ConnectionString = Me.String_de_conexao_local80
         con.Open()
+        Dim rd_1 As OleDb.OleDbDataReader = Nothing
+        Try
 
         ' Only employees not marked as excluded are listed. There is no date filter here, so
         ' the employee list does not depend on the period.
@@ -197,7 +203,7 @@ Public Class BonusDeVendasRELATORIO01
         cmd.CommandType = System.Data.CommandType.Text
         cmd.Connection = con
 
-        Dim rd_1 As OleDb.OleDbDataReader = cmd.ExecuteReader
+        rd_1 = cmd.ExecuteReader
         Dim LISTA As New List(Of BonusDeVendasRELATORIO01)
         Dim Numero_que_vai_sendo_preenchido As Integer
 
@@ -272,8 +278,10 @@ Public Class BonusDeVendasRELATORIO01
             LISTA.Add(registoOriginal)
         Loop
 
-        con.Close()
-
         Return LISTA
+        Finally
+            If rd_1 IsNot Nothing Then rd_1.Close()
+            con.Close()
+        End Try
     End Function
 End Class
