@@ -14,6 +14,7 @@ Public Class BuscaRapida
         Dim modulo_cmd50 As New OleDbCommand
         aa_Conn50.ConnectionString = Raiz.BUSCAR_STRING_DE_CONEXAO_LOCAL()
         aa_Conn50.Open()
+        Try
         Dim sql50 As String
         sql50 = "SELECT Valor FROM tbConfVariaveisstring WHERE Nome = '" + Tipo50 + "'"
         modulo_cmd50.CommandText = sql50
@@ -21,11 +22,13 @@ Public Class BuscaRapida
         modulo_cmd50.Connection = aa_Conn50
         Dim aa_rd50 As OleDbDataReader
         aa_rd50 = modulo_cmd50.ExecuteReader
-        ' Only the first matching row is read; with no row, GetString throws before the connection
-        ' is closed.
+        ' Only the first matching row is read; with no row, GetString throws and the connection
+        ' is still closed.
         aa_rd50.Read()
         saida50 = aa_rd50.GetString(0)
-        aa_Conn50.Close()
         Return saida50
+        Finally
+        aa_Conn50.Close()
+        End Try
     End Function
 End Class
