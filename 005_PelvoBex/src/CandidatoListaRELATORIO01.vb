@@ -33,9 +33,10 @@ Public Class CandidatoListaRELATORIO01
     ''' </summary>
     Public Shared Function LISTAR_RESUMIDA_DE_FUNCIONARIOS_GERAL() As List(Of CandidatoListaRELATORIO01)
         Dim cn As New OleDbConnection, cmd As New OleDbCommand
-        Dim dr As OleDbDataReader
+        Dim dr As OleDbDataReader = Nothing
         cn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         cn.Open()
+        Try
         Dim frase_Filtro, frase_SQL As String
 
         frase_Filtro = " where Estado = 'Normal'"
@@ -90,7 +91,10 @@ Public Class CandidatoListaRELATORIO01
 
             Lista01.Add(mIten)
         Loop
-        cn.Close()
         Return Lista01
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
+        End Try
     End Function
 End Class
