@@ -11,9 +11,9 @@ Module ModuloRelatorio
     Public Function CRIAR_NARRACAO_DA_FACTURA(DataVenda50 As Date, DataEntrega50 As Date, LocalEntrega50 As String, EhAoDomicilio50 As Boolean, Eh_o_Consumidor_final50 As Boolean) As String
         Dim DateStr As String = ""
 
-        ' The Date is converted to a string using the current culture. Only its first 10
-        ' characters are kept, which drops the time part under the usual short date formats.
-        DateStr = Microsoft.VisualBasic.Left(DataEntrega50, 10)
+        ' Only the date part is converted to a string, using the current culture's short date
+        ' format. At most its first 10 characters are kept.
+        DateStr = Microsoft.VisualBasic.Left(DataEntrega50.ToShortDateString(), 10)
 
         Dim Mensagem1 As String = ""
         Dim Mensagem2 As String = ""
@@ -21,9 +21,9 @@ Module ModuloRelatorio
 
         Mensagem2 = "" & ""
 
-        ' Dates are compared as these 10-character strings, so a sale and a delivery on the same
+        ' Only the date parts are compared, so a sale and a delivery on the same
         ' day but at different times count as the same date.
-        If Microsoft.VisualBasic.Left(DataVenda50, 10) <> Microsoft.VisualBasic.Left(DataEntrega50, 10) Then
+        If DataVenda50.Date <> DataEntrega50.Date Then
             If EhAoDomicilio50 = True Then
                 If Eh_o_Consumidor_final50 = True Then
                     Mensagem2 = ""

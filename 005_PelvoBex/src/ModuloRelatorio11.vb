@@ -5,9 +5,9 @@ Module ModuloRelatorio11
     Public Numero_de_Produtos_por_pagina_03_Geral As Integer = 25
 
     Function CRIAR_NARRACAO_DA_FACTURA(DataVenda50 As Date, DataEntrega50 As Date, LocalEntrega50 As String, EhAoDomicilio50 As Boolean, Eh_o_Consumidor_final50 As Boolean) As String
-        ' Only this text form of the delivery date is printed. The time of day is cut off when the
-        ' date text is ten characters long.
-        Dim Data50 = Microsoft.VisualBasic.Left(DataEntrega50, 10)
+        ' Only the date part of the delivery date is printed, in the current culture's short date
+        ' format, at most its first 10 characters.
+        Dim Data50 = Microsoft.VisualBasic.Left(DataEntrega50.ToShortDateString(), 10)
         Dim TodoTexto = ""
         Dim TextoLocal As String
         TextoLocal = ""
@@ -15,10 +15,9 @@ Module ModuloRelatorio11
         Dim TextoBaseFinal As String
         TextoBaseFinal = ""
 
-        ' Both dates are compared as the first ten characters of their text form, so with a
-        ' ten-character date format two times on the same day count as one date and the shorter
-        ' wording is used.
-        If Microsoft.VisualBasic.Left(DataVenda50, 10) <> Microsoft.VisualBasic.Left(DataEntrega50, 10) Then
+        ' Only the date parts are compared, so two times on the same day count as one date and the
+        ' shorter wording is used.
+        If DataVenda50.Date <> DataEntrega50.Date Then
             If EhAoDomicilio50 = True Then
                 ' A final consumer's address is left out. Other customers get the delivery place
                 ' in brackets.
