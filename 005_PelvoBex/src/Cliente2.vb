@@ -20,6 +20,7 @@ Public Class Cliente2
 
         cn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         cn.Open()
+        Try
 
         Dim st As String = ""
         Dim sql As String = ""
@@ -37,8 +38,8 @@ Public Class Cliente2
 
         Dim dr As OleDb.OleDbDataReader = cmm.ExecuteReader()
 
-        ' The result of Read is not checked, so a code with no match throws at GetString below.
-        dr.Read()
+        ' A code with no match returns Nothing.
+        If Not dr.Read() Then Return Nothing
         Dim Cliente2 As New Cliente2
         With Cliente2
 
@@ -55,9 +56,10 @@ Public Class Cliente2
         st = ""
         sql = ""
 
-        cn.Close()
-
         Return Cliente2
+        Finally
+            cn.Close()
+        End Try
     End Function
 
     Public Shared Function LISTAR_CLINTES(ByVal Entidade_cLIENTE_ou_FORNECEDOR_50 As String) As List(Of Cliente2)
