@@ -66,6 +66,7 @@ Public Class ClienteDividaRELATORIO
         ' The signatory is fetched once and reused on every row.
         Dim NOME_USUARIO As String = UniversalForms.ChefeAssinateRESUMO.BUSCAR_UMA_ASSINATURA_COMPLETA(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "DCO")
         COSTANTE_Conexao.Open()
+        Try
         ' Each piece ends with a comma except the last, so the pieces join into one valid column
         ' list. The Item indexes 0 to 17 below follow exactly this order.
         Dim CAMPOS_UM As String = "AnoEconomico, CodigoKilapiDado, Historico, CodigoCaeNata,"
@@ -145,19 +146,19 @@ Public Class ClienteDividaRELATORIO
             Dim CodigoCaixaIndividual As String = dataReader.Item(17)
             '''''''''''''''''''''FIM DE QUERY 
 
-            RETORNAR_CLIENTE.ValorDividaResidual = RETORNAR_CLIENTE.ValorDividaInicial - RETORNAR_CLIENTE.ValorDividaPaga
+            RETORNAR_CLIENTE.ValorDividaPaga = RETORNAR_CLIENTE.ValorDividaInicial - RETORNAR_CLIENTE.ValorDividaResidual
             RETORNAR_CLIENTE.CodigoCliente = CLIENTE.Codigo_Cliente
             RETORNAR_CLIENTE.NomeDoCliente = CLIENTE.Nome_Cliente
             RETORNAR_CLIENTE.NifDoCliente = CLIENTE.Contribuinte
-            ' "Normal" stays only when neither branch below applies. Residual equal to the initial
-            ' amount gives "Não Pago", and any other positive residual gives "Parcial".
+            ' "Normal" stays only when no branch below applies. Residual equal to the initial amount
+            ' gives "Não Pago", any other positive residual "Parcial", and none left "Finalizado".
             RETORNAR_CLIENTE.EstadoDaDivida = "Normal"
 
             If RETORNAR_CLIENTE.ValorDividaInicial = RETORNAR_CLIENTE.ValorDividaResidual Then
                 RETORNAR_CLIENTE.EstadoDaDivida = "Não Pago"
             ElseIf RETORNAR_CLIENTE.ValorDividaResidual > 0 Then
                 RETORNAR_CLIENTE.EstadoDaDivida = "Parcial"
-            ElseIf RETORNAR_CLIENTE.ValorDividaInicial < RETORNAR_CLIENTE.ValorDividaResidual Then
+            ElseIf RETORNAR_CLIENTE.ValorDividaResidual = 0 Then
                 RETORNAR_CLIENTE.EstadoDaDivida = "Finalizado"
             End If
 
@@ -196,8 +197,10 @@ Public Class ClienteDividaRELATORIO
             LISTA_DE_CLIENTE_Relatorio.Add(RETORNAR_CLIENTE)
         End While
 
-        COSTANTE_Conexao.Close()
         Return LISTA_DE_CLIENTE_Relatorio
+        Finally
+        COSTANTE_Conexao.Close()
+        End Try
 
     End Function
 End Class
