@@ -89,6 +89,7 @@ Public Class ClienteMovimentoRELATORIO
         Dim total As Double = 0
         Dim List As New List(Of ClienteMovimentoRELATORIO)
         Dim Numero As Integer = 0
+        Try
 
 
 
@@ -173,7 +174,10 @@ Public Class ClienteMovimentoRELATORIO
             List.Add(Produtos)
             Numero = Numero + 1
         End While
-        Conn.Close()
+        Finally
+            Reader.Close()
+            Conn.Close()
+        End Try
         Return List
     End Function
 
