@@ -103,6 +103,7 @@ Public Class ClienteRelacionamentoRELATORIO
         ' The signatory is looked up once, before the loop, and then copied onto every row.
         Dim NomeDoSenhorAssinante As String = BUSCAR_UMA_ASSINATURA_COMPLETA(dalbenia.String_de_Conexao, "DCO")
         Conexao4.Open()
+        Try
         Dim Campos11, Campos12, Campos13, Campos14, Campos15 As String
         ' The trailing commas matter because the three field groups are joined without any
         ' separator.
@@ -127,6 +128,7 @@ Public Class ClienteRelacionamentoRELATORIO
         Comando4.Connection = Conexao4
         Dim resultado5 As OleDbDataReader
         resultado5 = Comando4.ExecuteReader()
+        Try
 
         Dim LISTAN_DE_PRODUTOS_NO_RELATORIO As New List(Of ClienteRelacionamentoRELATORIO),
         NONUMERODEPRODUTOS As Integer = 0, VALORTOTALGERALNORELATORIO As Double = 0.0
@@ -196,7 +198,12 @@ Public Class ClienteRelacionamentoRELATORIO
             LISTAN_DE_PRODUTOS_NO_RELATORIO.Add(item)
 
         End While
-        Conexao4.Close()
         Return LISTAN_DE_PRODUTOS_NO_RELATORIO
+        Finally
+            resultado5.Close()
+        End Try
+        Finally
+            Conexao4.Close()
+        End Try
     End Function
 End Class
