@@ -59,7 +59,7 @@ Public Class ClienteTalaoDepositoRELAT01
         Dim RoOrigen27B2 As String
         Dim Cliente As New Cliente(dalbenia.String_de_Conexao, Entidade50)
         'Now a reader is created
-        Dim drMovimento As OleDb.OleDbDataReader
+        Dim drMovimento As OleDb.OleDbDataReader = Nothing
         ' Command is created
         Dim cmdMovimento As New OleDb.OleDbCommand
         Dim Conn As New OleDb.OleDbConnection
@@ -67,6 +67,7 @@ Public Class ClienteTalaoDepositoRELAT01
         Conn.ConnectionString = dalbenia.String_de_Conexao
 
         Conn.Open()
+        Try
 
         ' The reader reads these columns by position (0 to 11), so any change to this order must
         ' be matched in the assignments below.
@@ -163,7 +164,10 @@ Public Class ClienteTalaoDepositoRELAT01
 
             ListaRa.Add(Boom)
         End While
-        Conn.Close()
         Return ListaRa
+        Finally
+            If drMovimento IsNot Nothing Then drMovimento.Close()
+            Conn.Close()
+        End Try
     End Function
 End Class
