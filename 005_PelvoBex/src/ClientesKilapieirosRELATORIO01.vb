@@ -48,6 +48,8 @@ Public Class ClientesKilapieirosRELATORIO01
 
         'Open the connection-that is starting talking with database
         minhaConexao.Open()
+        Dim meuLeitorDeDados As OleDb.OleDbDataReader = Nothing
+        Try
 
         Dim Campos05, Campos04, Campos03, Campos02, Campos01, Todos_Campos As String
         Campos01 = "CodigoKilapiDado, Historico, CodigoCaeNata, CodigoCliente,"
@@ -70,7 +72,6 @@ Public Class ClientesKilapieirosRELATORIO01
         comandoSQL.Connection = minhaConexao
 
         'Loads the data processed by the SQL into the objet Data Read
-        Dim meuLeitorDeDados As OleDb.OleDbDataReader
         meuLeitorDeDados = comandoSQL.ExecuteReader()
 
         '(build a new list of Kilapi Dados.)
@@ -171,9 +172,12 @@ Public Class ClientesKilapieirosRELATORIO01
 
         Loop
 
-        'Close the database Connection
-        minhaConexao.Close()
         'Return the list of Clientes.
         Return KilapisEncontrados
+        Finally
+            If meuLeitorDeDados IsNot Nothing Then meuLeitorDeDados.Close()
+            'Close the database Connection
+            minhaConexao.Close()
+        End Try
     End Function
 End Class
