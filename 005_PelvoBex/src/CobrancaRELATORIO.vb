@@ -108,6 +108,7 @@ Public Class CobrancaRELATORIO
             ' parameter, or stay in step with the order of the "?" marks.
             cmd.Parameters.AddWithValue("@CodigoNotaCobranca", IdNotaCobranca50)
             Dim Reader As OleDb.OleDbDataReader 'permite ler cada linha do Retorno da Tablea na base de dados
+            Try
 
             Reader = cmd.ExecuteReader
 
@@ -298,7 +299,10 @@ Public Class CobrancaRELATORIO
 
             End While
 
-            cnn.Close()
+            Finally
+                If Reader IsNot Nothing Then Reader.Close()
+                cnn.Close()
+            End Try
 
         Else
             Resultado = New List(Of CobrancaRELATORIO)
