@@ -17,6 +17,7 @@ Public Class ContaBancariaRELATORIO
         Dim Registos As OleDbDataReader
         Conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Conex.Open()
+        Try
         ' Concatenating the Booleans puts the text True and False into the SQL, so the database
         ' must accept those words as values.
         Dim Frase_filtro01 As String = " WHERE CB.CodigoDoBanco = B.CodigoDoBanco and ApareceNaFactura = " & True & " and Excluido = " & False
@@ -39,7 +40,9 @@ Public Class ContaBancariaRELATORIO
             mItem.ApelidoDoBanco10 = Registos.GetString(3)
             Lista.Add(mItem)
         Loop
-        Conex.Close()
         Return Lista
+        Finally
+            Conex.Close()
+        End Try
     End Function
 End Class
