@@ -54,6 +54,7 @@ Public Class Contentor
 
         ' Values are converted without null checks. A null code or registration date throws here
         ' and ends the run, but updates already made are kept.
+        Try
         While leitor.Read
             'CODIGO
             CodigoCaixaIndividual = leitor.Item(0)
@@ -69,6 +70,7 @@ Public Class Contentor
                 Dim comando2 As OleDbCommand
                 conta2.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
                 conta2.Open()
+                Try
                 comando2 = New OleDbCommand
                 Dim aliasParte1 As String = "DataHoraFechamento = ?"
                 Dim condicaoParte2 As String = " WHERE CodigoCaixaIndividual = ?"
@@ -83,12 +85,14 @@ Public Class Contentor
                 Dim leitorcodigo4 As OleDbDataReader
                 leitorcodigo4 = comando2.ExecuteReader()
                 Dim numeroRegistosAfectados2 As Integer = leitorcodigo4.RecordsAffected
-                conta2.Close()
                 ' Only updates that touch exactly one row are counted. A code shared by several
                 ' rows updates them all but adds nothing.
                 If (numeroRegistosAfectados2 = 1) Then
                     contadorDeRegistos = contadorDeRegistos + 1
                 End If
+                Finally
+                    conta2.Close()
+                End Try
 
             Else
                 contadorPorcaoIgual = contadorPorcaoIgual + 1
@@ -96,7 +100,9 @@ Public Class Contentor
             End If
 
         End While 'fim leitor
-        conta.Close()
+        Finally
+            conta.Close()
+        End Try
         Return contadorDeRegistos
     End Function
 
