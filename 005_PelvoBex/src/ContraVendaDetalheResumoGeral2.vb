@@ -51,7 +51,7 @@ Public Class ContraVendaDetalheResumoGeral2
         strCondicao = condicao_global0 + condicao0
 
 
-        Dim CMD_Reader As OleDb.OleDbDataReader
+        Dim CMD_Reader As OleDb.OleDbDataReader = Nothing
         Dim Tabelas As String = "tb03ContraVendasMercadoria as V, tb03Produtos as P, tb03DetalheContraVendaMercadorias as D"
 
         Dim contador As Integer = 0
@@ -74,6 +74,7 @@ Public Class ContraVendaDetalheResumoGeral2
         ' OleDb binds parameters by position, so this value fills the single "?" and its name is
         ' not used.
         CMD.Parameters.AddWithValue("@CodigoContraVenda", If(Codigo_da_Venda50, ""))
+        Try
         CMD_Reader = CMD.ExecuteReader
 
         While CMD_Reader.Read
@@ -133,7 +134,10 @@ Public Class ContraVendaDetalheResumoGeral2
 
 
 
-        CBD.Close()
+        Finally
+            If CMD_Reader IsNot Nothing Then CMD_Reader.Close()
+            CBD.Close()
+        End Try
         TotalSemDescontos = TotalnoIVA
         TotalDescontoComercial = TotalNaoDescontado
         TotalDescontoFinanceiro = Desconto_financeiro
