@@ -86,6 +86,8 @@ Public Class ContraVendaParaRelatorio
         Dim ComandoLocal As New OleDb.OleDbCommand
         ConexaoLocal.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         ConexaoLocal.Open()
+        Dim Leitor As OleDb.OleDbDataReader = Nothing
+        Try
         Dim Colunas1, Colunas2, Colunas3, Colunas4, Colunas5 As String
         Colunas1 = "NomeCliente, ValorVenda, ValorTributaval, DataRegistoDiario,"
         Colunas2 = "PrazoEmDias, Username, ValorCliente, ValorCaixa, ValorBanco,"
@@ -104,7 +106,7 @@ Public Class ContraVendaParaRelatorio
         ComandoLocal.Connection = ConexaoLocal
         ' OLE DB binds "?" by position, not by name. A Nothing code is sent as an empty string.
         ComandoLocal.Parameters.AddWithValue("@CodigoContraVenda", If(CodigoVenda50, ""))
-        Dim Leitor As OleDb.OleDbDataReader = ComandoLocal.ExecuteReader
+        Leitor = ComandoLocal.ExecuteReader
         Leitor.Read()
         Dim NovaVenda As New ContraVendaParaRelatorio
         Dim MotivoDaIsencao As String
@@ -215,8 +217,11 @@ Public Class ContraVendaParaRelatorio
         Dim Extenso As New NumeroPorExtenso
         ' The amount in words comes from the total with tax before discounts.
         NovaVenda.Valor_Liquido_Extenso = Extenso.CONVERTER_PARA_EXTENSO_AOA(NovaVenda.Valor_Total_Com_imposto)
-        ConexaoLocal.Close()
         Return NovaVenda
+        Finally
+            If Leitor IsNot Nothing Then Leitor.Close()
+            ConexaoLocal.Close()
+        End Try
     End Function
 
 
