@@ -16,6 +16,8 @@ Public Class ContraVendaRELATORIO
 
         Dim dbCommand As New OleDb.OleDbCommand
         bdConnection.ConnectionString = String_de_conexao_local80
+        Dim Reg As OleDbDataReader = Nothing
+        Try
         bdConnection.Open()
 
         Dim partedaClausula As String
@@ -54,7 +56,7 @@ Public Class ContraVendaRELATORIO
         End With
 
         'Reg recebe o objeto Datareader
-        Dim Reg As OleDbDataReader = dbCommand.ExecuteReader()
+        Reg = dbCommand.ExecuteReader()
 
         Dim ValorSubTotal As Double = 0
         Dim ValorIva As Double = 0
@@ -210,10 +212,12 @@ Public Class ContraVendaRELATORIO
             Lista.Add(tudo)
         End While
 
-        bdConnection.Close()
-
         'Return a lista
         Return Lista
+        Finally
+            If Reg IsNot Nothing Then Reg.Close()
+            bdConnection.Close()
+        End Try
 
     End Function
 
