@@ -162,6 +162,7 @@ Public Class ContraVendaVendasAGT
 
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
+        Try
 
         ' The order of this column list must match the value list built below, one value per
         ' column.
@@ -233,7 +234,9 @@ Public Class ContraVendaVendasAGT
         ' The INSERT runs here. If it throws, the last-document date below is not updated.
         Dataa = cmd.ExecuteReader()
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
 
         ' This runs only after the insert, so the stored and cached last-document date follows
         ' only documents that were written.
@@ -256,6 +259,7 @@ Public Class ContraVendaVendasAGT
 
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
+        Try
         WHERE_DO_ComandoCodigoDeProduto = " WHERE CodigoTipoDocumento = ? and CodigoSerie = ?"
 
         SQLCodigoDeProduto = "SELECT MAX(Numeracao) FROM tb100DocumentosSaft" & WHERE_DO_ComandoCodigoDeProduto & ""
@@ -272,7 +276,9 @@ Public Class ContraVendaVendasAGT
             NovoCodigo = 0
         End Try
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
         Return NovoCodigo + 1
 
     End Function
@@ -289,6 +295,7 @@ Public Class ContraVendaVendasAGT
 
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
+        Try
         WHERE_DO_ComandoCodigoDeProduto = " WHERE CodigoCliente = ?"
 
         SQLCodigoDeProduto = "SELECT COUNT(CodigoCliente) FROM tb100DocumentosSaft" & WHERE_DO_ComandoCodigoDeProduto & ""
@@ -299,7 +306,9 @@ Public Class ContraVendaVendasAGT
         Dim DR = cmd.ExecuteReader
         DR.Read()
         NovoCodigo = DR.Item(0)
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
         If NovoCodigo < 1 Then
             Return True
         Else
@@ -321,6 +330,7 @@ Public Class ContraVendaVendasAGT
 
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
+        Try
         WHERE_DO_Comando = " WHERE CodigoDocumentoManualAGT = ?"
 
         SQLCodigoDeProduto = "SELECT COUNT(CodigoDocumentoManualAGT) FROM tb100DocumentosSaft" & WHERE_DO_Comando & ""
@@ -331,7 +341,9 @@ Public Class ContraVendaVendasAGT
         Dim DR = cmd.ExecuteReader
         DR.Read()
         NovoCodigo = DR.Item(0)
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
         If NovoCodigo < 1 Then
             Return True
         Else
@@ -354,6 +366,7 @@ Public Class ContraVendaVendasAGT
 
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
+        Try
         ' The date is inlined as text and parsed by CDATE in the database. The number is
         ' inlined, and only the series is bound as a parameter.
         WHERE_DO_Comando = " WHERE NumeroSequencialManualAGT < " & NumSequencial50 &
@@ -374,7 +387,9 @@ Public Class ContraVendaVendasAGT
         DataEncontrada = DR.Item(1)
 
         Resultado = String.Concat("O Documento nº ", NumSequencial, " tem a data ", DataEncontrada, "")
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
         Return Resultado
     End Function
 
@@ -392,6 +407,7 @@ Public Class ContraVendaVendasAGT
 
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
+        Try
         WHERE_DO_Comando = " WHERE NumeroSequencialManualAGT < " & NumSequencial50 &
                 " and CDATE(DataHoraManual) >= CDATE('" & Data50 & "')"
 
@@ -409,7 +425,9 @@ Public Class ContraVendaVendasAGT
         DR.Read()
         NumeroDeResultados = DR.Item(0)
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
         If NumeroDeResultados > 0 Then
             Return True
         Else
@@ -433,6 +451,7 @@ Public Class ContraVendaVendasAGT
         Dim Data_da_conversao_textocompleto As String = ConversaoPARAELIMINAR.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Now.Date.Date, Now.Hour, Now.Minute, Now.Second)
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
+        Try
 
         Dim mudarestado As String, mudardata As String, Motivodeanulacao As String, Sql_O_parametro As String
         mudarestado = "EstadoDoDocumento = ?,"
@@ -454,12 +473,14 @@ Public Class ContraVendaVendasAGT
         Dim DR = cmd.ExecuteReader
         Dim ResultadoDaAlteracao As Integer
         ResultadoDaAlteracao = DR.RecordsAffected
-        conn.Close()
         If ResultadoDaAlteracao = 1 Then
             Return True
         Else
             Return False
         End If
+        Finally
+            conn.Close()
+        End Try
 
     End Function
 
@@ -476,6 +497,7 @@ Public Class ContraVendaVendasAGT
 
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
+        Try
         ORDERBy_Do_ComandoCodigodeP = " ORDER BY Numeracao DESC"
         WHERE_DO_ComandoCodigoDeProduto = " WHERE CodigoTipoDocumento = ? and CodigoSerie = ?"
 
@@ -493,7 +515,9 @@ Public Class ContraVendaVendasAGT
             NovoCodigo = ""
         End Try
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
         Return NovoCodigo
     End Function
 
@@ -509,6 +533,7 @@ Public Class ContraVendaVendasAGT
 
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
+        Try
         ORDERBy_Do_ComandoCodigodeP = " ORDER BY DataRegistoDiario DESC"
         WHERE_DO_ComandoCodigoDeProduto = " WHERE DataRegistoDiario = (SELECT MAX(DataRegistoDiario) FROM tb100DocumentosSaft)"
 
@@ -524,7 +549,9 @@ Public Class ContraVendaVendasAGT
             NovoCodigo = Now.Date
         End Try
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
         Return NovoCodigo
     End Function
 
@@ -540,6 +567,7 @@ Public Class ContraVendaVendasAGT
 
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
+        Try
 
 
         Sql_O_parametro = "EnderecoDeDescargaXML = ?"
@@ -556,12 +584,14 @@ Public Class ContraVendaVendasAGT
         Dim DR = cmd.ExecuteReader
         Dim ResultadoDaAlteracao As Integer
         ResultadoDaAlteracao = DR.RecordsAffected
-        conn.Close()
         If ResultadoDaAlteracao = 1 Then
             Return True
         Else
             Return False
         End If
+        Finally
+            conn.Close()
+        End Try
 
     End Function
 
@@ -580,6 +610,7 @@ Public Class ContraVendaVendasAGT
         Dim Data_da_conversao_textocompleto As String = ConversaoPARAELIMINAR.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Now.Date.Date, Now.Hour, Now.Minute, Now.Second)
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
+        Try
 
         Dim mudarestado As String, mudardata As String, Motivodeanulacao As String, Sql_O_parametro As String
         mudarestado = "EstadoDoDocumento = ?,"
@@ -599,12 +630,14 @@ Public Class ContraVendaVendasAGT
         Dim DR = cmd.ExecuteReader
         Dim ResultadoDaAlteracao As Integer
         ResultadoDaAlteracao = DR.RecordsAffected
-        conn.Close()
         If ResultadoDaAlteracao = 1 Then
             Return True
         Else
             Return False
         End If
+        Finally
+            conn.Close()
+        End Try
 
     End Function
 
@@ -649,6 +682,7 @@ Public Class ContraVendaVendasAGT
         VendaSaft = ContraVenda.BUSCAR_UMA_VENDA1(Codigo_da_Venda50)
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
+        Try
 
 
         campos = "DV.CodigoItemContraVenda, DV.CodigoContraVenda, DV.CodigoProduto,"
@@ -721,7 +755,7 @@ Public Class ContraVendaVendasAGT
             TaxExemption0 = ""
             ' The exemption reason and code are added only when the rate is 0 or less.
             If TaxaImposto <= 0 Then
-                TaxExemption0 = "<TaxExemptionReason>" & MotivoDaIsensao & "</TaxExemptionReason><TaxExemptionCode>" & CodigoMotivo & "</TaxExemptionCode>"
+                TaxExemption0 = "<TaxExemptionReason>" & System.Security.SecurityElement.Escape(MotivoDaIsensao) & "</TaxExemptionReason><TaxExemptionCode>" & CodigoMotivo & "</TaxExemptionCode>"
             End If
 
             LinhaDebitoCredito = ""
@@ -761,12 +795,12 @@ Public Class ContraVendaVendasAGT
 
             Item_Produto = "<Line>" & "<LineNumber>" & LinhaDoProduto0 & "</LineNumber>" & ReferencesXML0 &
                 "<ProductCode>" & CodigoProduto & "</ProductCode>" &
-                "<ProductDescription>" & DescricaoProduto & "</ProductDescription>" &
+                "<ProductDescription>" & System.Security.SecurityElement.Escape(DescricaoProduto) & "</ProductDescription>" &
                 "<Quantity>" & Converter.COLOCAR_NO_FORMATO_AGT(Quantidade) & "</Quantity>" &
-                "<UnitOfMeasure>" & UnidadeDaVenda & "</UnitOfMeasure>" &
+                "<UnitOfMeasure>" & System.Security.SecurityElement.Escape(UnidadeDaVenda) & "</UnitOfMeasure>" &
                 "<UnitPrice>" & Converter.COLOCAR_NO_FORMATO_AGT(TotalSemDesconto) & "</UnitPrice>" & TaxBase0 &
                 "<TaxPointDate>" & Data_da_VendaString0 & "</TaxPointDate>" & ListaDeReferenciasXML &
-                "<Description>" & ProductDescription & "</Description>" & LinhaDebitoCredito &
+                "<Description>" & System.Security.SecurityElement.Escape(ProductDescription) & "</Description>" & LinhaDebitoCredito &
                 "<Tax>" & "<TaxType>" & CodigoCategoriaImposto & "</TaxType>" &
                 "<TaxCountryRegion>" & ImpostoDeste0 & "</TaxCountryRegion>" &
                 "<TaxCode>" & CodigoDoImposto & "</TaxCode>" &
@@ -775,7 +809,9 @@ Public Class ContraVendaVendasAGT
             ListaDoProduto = ListaDoProduto & Item_Produto
         End While
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
         CRIAR_ITENS_DE_UMA_VENDA_EM_XML = ListaDoProduto
 
     End Function

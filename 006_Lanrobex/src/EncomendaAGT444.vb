@@ -841,7 +841,7 @@ Public Class EncomendaAGT444
             ' The exemption reason and code go only on lines with a rate of zero or less, placed
             ' after the Tax block.
             If TaxaDoImpostoDeConsumo <= 0 Then
-                TextoDeIsencao = "<TaxExemptionReason>" & Motivo_de_Isencao & "</TaxExemptionReason><TaxExemptionCode>" & CodigoDoMotivo & "</TaxExemptionCode>"
+                TextoDeIsencao = "<TaxExemptionReason>" & System.Security.SecurityElement.Escape(Motivo_de_Isencao) & "</TaxExemptionReason><TaxExemptionCode>" & CodigoDoMotivo & "</TaxExemptionCode>"
             End If
 
             TextoDebitoCredito = ""
@@ -872,7 +872,7 @@ Public Class EncomendaAGT444
 
             ' Elements are emitted in this fixed order. The optional fragments are empty strings
             ' when absent, so they drop out without leaving empty tags.
-            LinhaXML = "<Line><LineNumber>" & NovaNumeroDelinha2 & "</LineNumber>" & ReferenciasAoDocumentoXML32 & "<ProductCode>" & CodigoDoProduto & "</ProductCode>" & "<ProductDescription>" & Designacao_Do_Produto_Na_Fatura & "</ProductDescription>" & "<Quantity>" & COLOCAR_NO_FORMATO_AGT(Quantidade) & "</Quantity>" & "<UnitOfMeasure>" & UnidadeDeMedicao & "</UnitOfMeasure>" & "<UnitPrice>" & COLOCAR_NO_FORMATO_AGT(PrecoComDesconto) & "</UnitPrice>" & TextoBaseTributavel & "<TaxPointDate>" & DataDoImpostoFormatada & "</TaxPointDate>" & ReferenciasXML32 & "<Description>" & DescricaoDaLinha & "</Description>" & TextoDebitoCredito & "<Tax>" & "<TaxType>" & CodigoDaCategoriaDeImposto & "</TaxType>" & "<TaxCountryRegion>" & PaisDoImposto & "</TaxCountryRegion>" & "<TaxCode>" & CodigoDoImposto & "</TaxCode>" & "<TaxPercentage>" & COLOCAR_NO_FORMATO_AGT(TaxaDoImpostoDeConsumo) & "</TaxPercentage>" & "</Tax>" & TextoDeIsencao & "<SettlementAmount>" & COLOCAR_NO_FORMATO_AGT(DescontoComercial) & "</SettlementAmount>" & "</Line>"
+            LinhaXML = "<Line><LineNumber>" & NovaNumeroDelinha2 & "</LineNumber>" & ReferenciasAoDocumentoXML32 & "<ProductCode>" & CodigoDoProduto & "</ProductCode>" & "<ProductDescription>" & System.Security.SecurityElement.Escape(Designacao_Do_Produto_Na_Fatura) & "</ProductDescription>" & "<Quantity>" & COLOCAR_NO_FORMATO_AGT(Quantidade) & "</Quantity>" & "<UnitOfMeasure>" & System.Security.SecurityElement.Escape(UnidadeDeMedicao) & "</UnitOfMeasure>" & "<UnitPrice>" & COLOCAR_NO_FORMATO_AGT(PrecoComDesconto) & "</UnitPrice>" & TextoBaseTributavel & "<TaxPointDate>" & DataDoImpostoFormatada & "</TaxPointDate>" & ReferenciasXML32 & "<Description>" & System.Security.SecurityElement.Escape(DescricaoDaLinha) & "</Description>" & TextoDebitoCredito & "<Tax>" & "<TaxType>" & CodigoDaCategoriaDeImposto & "</TaxType>" & "<TaxCountryRegion>" & PaisDoImposto & "</TaxCountryRegion>" & "<TaxCode>" & CodigoDoImposto & "</TaxCode>" & "<TaxPercentage>" & COLOCAR_NO_FORMATO_AGT(TaxaDoImpostoDeConsumo) & "</TaxPercentage>" & "</Tax>" & TextoDeIsencao & "<SettlementAmount>" & COLOCAR_NO_FORMATO_AGT(DescontoComercial) & "</SettlementAmount>" & "</Line>"
 
             LinhaTotal = LinhaTotal & LinhaXML
         End While

@@ -963,7 +963,7 @@ Public Class VendasAGT
             ' Exemption reason and code are added only for lines with a rate of 0 or less. They
             ' come straight from MotivoDaIsensao and CodigoMotivo.
             If Taxa_do_imposto <= 0 Then
-                Veio_em_branco = "<TaxExemptionReason>" & Motivo_da_isencao & "</TaxExemptionReason><TaxExemptionCode>" & Codigo_para_Isencao & "</TaxExemptionCode>"
+                Veio_em_branco = "<TaxExemptionReason>" & System.Security.SecurityElement.Escape(Motivo_da_isencao) & "</TaxExemptionReason><TaxExemptionCode>" & Codigo_para_Isencao & "</TaxExemptionCode>"
             End If
 
             OrderReferenceXML = ""
@@ -1013,14 +1013,14 @@ Public Class VendasAGT
             Item_em_XML = "<Line><LineNumber>" & Numero_de_item & "</LineNumber>" &
                         Referencia_do_item_anulado &
                         "<ProductCode>" & Codigo_do_produto & "</ProductCode>" &
-                        "<ProductDescription>" & Designacao_do_produto & "</ProductDescription>" &
+                        "<ProductDescription>" & System.Security.SecurityElement.Escape(Designacao_do_produto) & "</ProductDescription>" &
                         "<Quantity>" & Converter.COLOCAR_NO_FORMATO_AGT(CDbl(Quantidade)) & "</Quantity>" &
-                        "<UnitOfMeasure>" & Unidade_do_produto & "</UnitOfMeasure>" &
+                        "<UnitOfMeasure>" & System.Security.SecurityElement.Escape(Unidade_do_produto) & "</UnitOfMeasure>" &
                         "<UnitPrice>" & Converter.COLOCAR_NO_FORMATO_AGT(Total_liquido_sem_desconto) & "</UnitPrice>" &
                         Xml_do_aso_com_taxa_zero &
                         "<TaxPointDate>" & Data_de_envio & "</TaxPointDate>" &
                         Referencia_do_item_anulado_ERP &
-                        "<Description>" & Descricao_do_produto & "</Description>" &
+                        "<Description>" & System.Security.SecurityElement.Escape(Descricao_do_produto) & "</Description>" &
                         OrderReferenceXML &
                         "<Tax>" & "<TaxType>" & CodigoCategoriaImposto & "</TaxType>" & "<TaxCountryRegion>" & Pais_que_cobra & "</TaxCountryRegion>" &
                         "<TaxCode>" & CodigoDoImposto & "</TaxCode>" & "<TaxPercentage>" & Converter.COLOCAR_NO_FORMATO_AGT(Taxa_do_imposto) & "</TaxPercentage>" & "</Tax>" & Veio_em_branco &
@@ -1161,7 +1161,7 @@ Public Class VendasAGT
             End If
             Veio_em_branco = ""
             If Taxa_do_imposto <= 0 Then
-                Veio_em_branco = "<TaxExemptionReason>" & Motivo_da_isencao & "</TaxExemptionReason><TaxExemptionCode>" & Codigo_para_Isencao & "</TaxExemptionCode>"
+                Veio_em_branco = "<TaxExemptionReason>" & System.Security.SecurityElement.Escape(Motivo_da_isencao) & "</TaxExemptionReason><TaxExemptionCode>" & Codigo_para_Isencao & "</TaxExemptionCode>"
             End If
 
             OrderReferenceXML = ""
@@ -1205,14 +1205,14 @@ Public Class VendasAGT
             Item_em_XML = "<Line><LineNumber>" & Numero_de_item & "</LineNumber>" &
                         Referencia_do_item_anulado &
                         "<ProductCode>" & Codigo_do_produto & "</ProductCode>" &
-                        "<ProductDescription>" & Designacao_do_produto & "</ProductDescription>" &
+                        "<ProductDescription>" & System.Security.SecurityElement.Escape(Designacao_do_produto) & "</ProductDescription>" &
                         "<Quantity>" & Converter.COLOCAR_NO_FORMATO_AGT(CDbl(Quantidade)) & "</Quantity>" &
-                        "<UnitOfMeasure>" & Unidade_do_produto & "</UnitOfMeasure>" &
+                        "<UnitOfMeasure>" & System.Security.SecurityElement.Escape(Unidade_do_produto) & "</UnitOfMeasure>" &
                         "<UnitPrice>" & Converter.COLOCAR_NO_FORMATO_AGT(Total_liquido_sem_desconto) & "</UnitPrice>" &
                         Xml_do_aso_com_taxa_zero &
                         "<TaxPointDate>" & Data_de_envio & "</TaxPointDate>" &
                         Referencia_do_item_anulado_ERP &
-                        "<Description>" & Descricao_do_produto & "</Description>" &
+                        "<Description>" & System.Security.SecurityElement.Escape(Descricao_do_produto) & "</Description>" &
                         OrderReferenceXML &
                         "<Tax>" & "<TaxType>" & CodigoCategoriaImposto & "</TaxType>" & "<TaxCountryRegion>" & Pais_que_cobra & "</TaxCountryRegion>" &
                         "<TaxCode>" & CodigoDoImposto & "</TaxCode>" & "<TaxPercentage>" & Converter.COLOCAR_NO_FORMATO_AGT(Taxa_do_imposto) & "</TaxPercentage>" & "</Tax>" & Veio_em_branco &

@@ -815,7 +815,7 @@ Public Class VendasProfAGT555
             ' Lines with a rate of 0 or less also get the exemption reason and code from the
             ' detail row.
             If TaxaDoImpostoDeConsumo <= 0 Then
-                AdicionaCodigoDeIsencao = "<TaxExemptionReason>" & MotivoDaIsensao & "</TaxExemptionReason><TaxExemptionCode>" & TaxCodeIsento & "</TaxExemptionCode>"
+                AdicionaCodigoDeIsencao = "<TaxExemptionReason>" & System.Security.SecurityElement.Escape(MotivoDaIsensao) & "</TaxExemptionReason><TaxExemptionCode>" & TaxCodeIsento & "</TaxExemptionCode>"
             End If
 
 
@@ -865,7 +865,7 @@ Public Class VendasProfAGT555
 
 
 
-            Dim LinhaXML As String = "<Line><LineNumber>" & NumLinha & "</LineNumber>" & adicionaRferenciaAoDocumento & "<ProductCode>" & DescricaoDoProduto & "</ProductCode>" & "<ProductDescription>" & TituloDaVenda & "</ProductDescription>" & "<Quantity>" & Torvalor.Converter.COLOCAR_NO_FORMATO_AGT(Quantidade) & "</Quantity>" & "<UnitOfMeasure>" & TipoDeMedida & "</UnitOfMeasure>" & "<UnitPrice>" & Torvalor.Converter.COLOCAR_NO_FORMATO_AGT(PrecoComDesconto) & "</UnitPrice>" & AdicionaTaxBase & "<TaxPointDate>" & DataDaVenda & "</TaxPointDate>" & adicionaRferenciaAoItem & "<Description>" & Descricao & "</Description>" & AdicionaEfeito & "<Tax>" & "<TaxType>" & CategoriaDoImposto & "</TaxType>" & "<TaxCountryRegion>" & CountryRegion & "</TaxCountryRegion>" & "<TaxCode>" & TaxCode & "</TaxCode>" & "<TaxPercentage>" & Torvalor.Converter.COLOCAR_NO_FORMATO_AGT(TaxaDoImpostoDeConsumo) & "</TaxPercentage>" & "</Tax>" & AdicionaCodigoDeIsencao & "<SettlementAmount>" & Torvalor.Converter.COLOCAR_NO_FORMATO_AGT(DescontoComercial) & "</SettlementAmount>" & "</Line>"
+            Dim LinhaXML As String = "<Line><LineNumber>" & NumLinha & "</LineNumber>" & adicionaRferenciaAoDocumento & "<ProductCode>" & DescricaoDoProduto & "</ProductCode>" & "<ProductDescription>" & System.Security.SecurityElement.Escape(TituloDaVenda) & "</ProductDescription>" & "<Quantity>" & Torvalor.Converter.COLOCAR_NO_FORMATO_AGT(Quantidade) & "</Quantity>" & "<UnitOfMeasure>" & System.Security.SecurityElement.Escape(TipoDeMedida) & "</UnitOfMeasure>" & "<UnitPrice>" & Torvalor.Converter.COLOCAR_NO_FORMATO_AGT(PrecoComDesconto) & "</UnitPrice>" & AdicionaTaxBase & "<TaxPointDate>" & DataDaVenda & "</TaxPointDate>" & adicionaRferenciaAoItem & "<Description>" & System.Security.SecurityElement.Escape(Descricao) & "</Description>" & AdicionaEfeito & "<Tax>" & "<TaxType>" & CategoriaDoImposto & "</TaxType>" & "<TaxCountryRegion>" & CountryRegion & "</TaxCountryRegion>" & "<TaxCode>" & TaxCode & "</TaxCode>" & "<TaxPercentage>" & Torvalor.Converter.COLOCAR_NO_FORMATO_AGT(TaxaDoImpostoDeConsumo) & "</TaxPercentage>" & "</Tax>" & AdicionaCodigoDeIsencao & "<SettlementAmount>" & Torvalor.Converter.COLOCAR_NO_FORMATO_AGT(DescontoComercial) & "</SettlementAmount>" & "</Line>"
             LinhaDeItemParaDocumento += LinhaXML
         End While
 
