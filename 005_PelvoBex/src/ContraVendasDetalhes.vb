@@ -104,13 +104,13 @@ Public Class ContraVendasDetalhes
 
 
         For Each Produto As VendasDetalhes In _ItensDeUmaVenda
-            contador = contador + 1
 
             ' True here means no line of this origin sale with this item code is in any credit
             ' note yet, so the item may be added.
             Dim ja_existe_sta_nota As Boolean = ESTE_ITEM_AINDA_NAO_EXISTE_EM_ALGUMA_NOTA(IdVendaOrigem50, Produto.CodigoItem)
 
             If ja_existe_sta_nota = True Then
+                contador = contador + 1
 
                 ' Steps for each item run in this order: write the note line, mark the sale item
                 ' as exported, then return the product to stock. Each step opens its own
@@ -197,6 +197,7 @@ Public Class ContraVendasDetalhes
             Contra.IVA_Unitario = leitor.GetDouble(6)
             Contra.DescontoUnitario = leitor.GetDouble(7)
             Contra.NomeUnidade = leitor.GetString(8)
+            Contra.NomeDoProduto = leitor.GetString(9)
             ' These are derived values. With unit price 100, unit tax 14 and quantity 3, the price
             ' with tax is 114, the total tax 42, the total without tax 300 and the total with tax
             ' 342.
@@ -233,12 +234,14 @@ Public Class ContraVendasDetalhes
         Comando.Parameters.AddWithValue("@CodigoContraVenda", CodigoVenda50)
         Comando.Parameters.AddWithValue("@CodigoProduto", Codigo_Produto50)
 
-        Dim leitor = Comando.ExecuteReader
-        leitor.Read()
+        Try
+            Dim leitor = Comando.ExecuteReader
+            leitor.Read()
 
-        Codigo = leitor.GetString(0)
-
-        Conexao.Close()
+            Codigo = leitor.GetString(0)
+        Finally
+            Conexao.Close()
+        End Try
         Return Codigo
     End Function
 
