@@ -160,10 +160,9 @@ Module ControladorDeCaixa
     Public Sub FECHAR_CAIXA_DE_UM_DIA_ANTERIOR(ByVal Codigo_Caixa50 As String)
         Dim CaixaGeral As New Lanrobex.Caixa(dalbenia.String_de_Conexao)
         CaixaGeral = rr.BUSCAR_CAIXA_POR_CODIGO(Codigo_Caixa50)
-        ' The open check reads the current global till record, while posting and closing use the
-        ' till found by code.
-        If NÓS_A_NOSA_CAIXA.Existe = True Then
-            If NÓS_A_NOSA_CAIXA.EstadoBooleano = True Then
+        ' The open check, posting and closing all use the till found by code.
+        If CaixaGeral.Existe = True Then
+            If CaixaGeral.EstadoBooleano = True Then
                 LANCAR_ACTIVIDADES_ANTES_dE_FECHAR(CaixaGeral.Data_Abertura)
                 ' The till is closed by its opening date, and the result is not checked.
                 Dim l As Boolean = rr.FECHAR_CAIXA(CaixaGeral.Data_Abertura, "Vazio")
