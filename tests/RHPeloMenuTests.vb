@@ -147,6 +147,29 @@ Public Class RHPeloMenuTests
         Assert.Equal("0", Consultar("SELECT CodigoDoBanco FROM tb02Funcionarios WHERE CodigoFuncionario = '" & Eva & "'"))
     End Sub
 
+    ' Funcionários → Declaração de serviço, with no company logo set: the declaration is written with the
+    ' blank picture the build puts beside the program, under its number in three digits (the first, 001).
+    <Fact>
+    Public Sub DeclaracaoDeServicoSemLogotipoComONumeroEmTresAlgarismos()
+        Dim Vistas As New List(Of String)
+        Using Foto As New MenataJuntoAoAnfitriao("100Foto.png"), Janela As New Form With {.Size = New Drawing.Size(1200, 700)}, Menu As New FzMenuFuncionarios2 With {.Dock = DockStyle.Fill}
+            Janela.Controls.Add(Menu)
+            Janela.Show()
+            Clicar(Menu.TABELA2, Menu.TABELA2.Rows.Cast(Of DataGridViewRow)().Single(Function(L) CStr(L.Cells(1).Value) = Rui).Index, 2)
+            Try
+                Modais(AddressOf Menu.botaoDeclaracaoDeServico.PerformClick, Sub(Ecra) Vistas.Add(Ecra.Text))
+            Catch Ex As System.ComponentModel.Win32Exception
+                ' The PDF written is then opened in the desktop's PDF viewer, which this machine has not.
+            End Try
+        End Using
+        Assert.Equal({"É PARA EFEITO DE DE:", "JALNEVAN/Notificação"}, Vistas)
+        Dim Leitor As New iTextSharp.text.pdf.PdfReader("DECLRui.pdf")
+        Dim Pagina As String = System.Text.Encoding.ASCII.GetString(Leitor.GetPageContent(1))
+        Leitor.Close()
+        File.Delete("DECLRui.pdf")
+        Assert.Contains("(001)Tj", Pagina)
+    End Sub
+
     ' Definições → Painel de controlo (model 1, as installed): the "REC. HUMANDOS" node opens the HR
     ' settings at the first run's day and pay type, which save as they are.
     <Fact>

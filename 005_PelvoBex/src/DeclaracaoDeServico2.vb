@@ -38,6 +38,7 @@ Public Class DeclaracaoDeServico2
         StringFile = "DECL" & Funcionario.Nome & ".pdf"
         Dim fs As New System.IO.FileStream(StringFile, IO.FileMode.Create)
         Dim document As New iTextSharp.text.Document
+        Try
 
         ' we create a writer that listens to the document
         ' and directs a PDF-stream to a file
@@ -69,7 +70,7 @@ Public Class DeclaracaoDeServico2
         ' The border runs from (20, 30) to (570, 810) points, inside the default A4 page of 595 x
         ' 842.
         content.ClosePathStroke()
-        Dim StringCaminhoDologotipo = Application.StartupPath + "100Foto.png"
+        Dim StringCaminhoDologotipo = System.IO.Path.Combine(Application.StartupPath, "100Foto.png")
         ' The configured logo is used only when its file exists; otherwise the file under the
         ' startup path is used.
         If My.Computer.FileSystem.FileExists(VARIAVEIS_DE_CONEXAO.dalbenia.Caminho_completo_da_foto_do_Logotipo) Then
@@ -86,8 +87,8 @@ Public Class DeclaracaoDeServico2
         Dim DesignacaoDaEmpresa As New iTextSharp.text.Paragraph(UCase(NAVEGANDO.NÓS_SOMOS.Designacao), TextoGrande)
         Dim DEPART_DERECUSOS_HUMANOS As New iTextSharp.text.Paragraph("DEPARTAMENTO DE RECURSOS HUMANOS", TextoGrande)
 
-        Dim NumeroDeDeclaraco As Integer = Numero_de_Ordem_para_Declaracoes_As_Retorn
-        NumeroDeDeclaraco = Torvalor.Numeros.CONVERTER_NUMERO_INTEIRO_EM_STRING_E_DEFINIR_O_COMPRIMENTO(NumeroDeDeclaraco, 3)
+        Dim NumeroDeDeclaraco As String = Numero_de_Ordem_para_Declaracoes_As_Retorn.ToString()
+        NumeroDeDeclaraco = Torvalor.Numeros.CONVERTER_NUMERO_INTEIRO_EM_STRING_E_DEFINIR_O_COMPRIMENTO(Numero_de_Ordem_para_Declaracoes_As_Retorn, 3)
         ' The heading is built from three phrases so that only the order number is printed in red.
         Dim PARTE_FIXA_DA_BI_String = New iTextSharp.text.Phrase("DECLARAÇÃO DE SERVÍÇO Nº ", Texto_dos_cabecalhos_Versao_preta)
         Dim VARIAVEL_NUMERO_DE_DECLARACAO_String = New iTextSharp.text.Phrase(NumeroDeDeclaraco, Texto_dos_cabecalhos_Versao_vermelha)
@@ -187,7 +188,7 @@ Public Class DeclaracaoDeServico2
         document.Add(iTextSharp.text.Chunk.NEWLINE)
         document.Add(iTextSharp.text.Chunk.NEWLINE)
         document.Add(iTextSharp.text.Chunk.NEWLINE)
-        Dim DIADEHOJE_DIA As Integer = Torvalor.Numeros.CONVERTER_NUMERO_INTEIRO_EM_STRING_E_DEFINIR_O_COMPRIMENTO(Now.Day, 2)
+        Dim DIADEHOJE_DIA As String = Torvalor.Numeros.CONVERTER_NUMERO_INTEIRO_EM_STRING_E_DEFINIR_O_COMPRIMENTO(Now.Day, 2)
         Dim DIADEHOJE_MES As String = Torvalor.Soldevan.BUSCAR_NOME_APARTIR_DO_NUMERO(Now.Month)
         Dim Ano = Now.Year
         Dim STRING_DE_DATA As String = UCase(NAVEGANDO.NÓS_SOMOS.Designacao & ", AOS " & DIADEHOJE_DIA & " DE " & DIADEHOJE_MES & " DE " & Ano)
@@ -212,6 +213,15 @@ Public Class DeclaracaoDeServico2
         ' opened.
         document.Close()
         fs.Close()
+        Finally
+            If document.IsOpen() Then
+                Try
+                    document.Close()
+                Catch
+                End Try
+            End If
+            fs.Close()
+        End Try
         MessageBox.Show("Documento emitido com sucesso!", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
         ' The PDF opens in whatever program Windows associates with .pdf files.
         System.Diagnostics.Process.Start(StringFile)
