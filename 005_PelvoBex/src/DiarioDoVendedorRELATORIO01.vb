@@ -76,6 +76,7 @@ Public Class DiarioDoVendedorRELATORIO01
 
         connDatabase.ConnectionString = String_de_conexao_local80
         connDatabase.Open()
+        Try
         '=========================================================================================================================
 
         'FILTRANDO PELA DATA ENTRE SI
@@ -304,6 +305,9 @@ Public Class DiarioDoVendedorRELATORIO01
 
         connDatabase.Close()
         Return lINHAS_DETALHADO
+        Finally
+            connDatabase.Close()
+        End Try
         '========================================================================================================================
 
     End Function
@@ -351,9 +355,12 @@ Public Class DiarioDoVendedorRELATORIO01
 
             Dim Dinheiro_recebido_HOJE As Double
 
-            ' When nothing matches, Read returns False and the read below throws. The Catch then
-            ' turns that into 0.
-            dbdataReader.Read()
+            ' When nothing matches, Read returns False and the function returns 0 without
+            ' reading.
+            If Not dbdataReader.Read() Then
+                connDatabase.Close()
+                Return 0
+            End If
 
             Dinheiro_recebido_HOJE = dbdataReader(0)
 
