@@ -105,6 +105,7 @@ Public Class DinheiroDeHojeDetalhadoRELATORIO
 
         cn.ConnectionString = String_de_conexao_local80
         cn.Open()
+        Try
 
         Dim row_to_fetch As String
 
@@ -170,9 +171,9 @@ Public Class DinheiroDeHojeDetalhadoRELATORIO
             DinheiroDeHojeDetalhadoRELATORIO1.DataRegistoDiarioTexto = dr.Item(2)
             DinheiroDeHojeDetalhadoRELATORIO1.NomeDeUsuario = dr.Item(3)
 
-            ' A null ValorInicial or ValorFinal fails the implicit conversion to Double and aborts
-            ' the whole listing.
-            ValorInicial = dr.Item(4) : ValorFinal = dr.Item(5)
+            ' A null ValorInicial fails the implicit conversion to Double and aborts the whole
+            ' listing. A null ValorFinal reads as 0.
+            ValorInicial = dr.Item(4) : ValorFinal = If(IsDBNull(dr.Item(5)), 0, dr.Item(5))
             ' The cash received is looked up by user and date, not by till code, so if one user
             ' has two till rows on the same date, each row shows that user's full day total.
             dinheiro_recebido_hoje = BUSCAR_DINHEIRO_RECEBIDO_HOJE(Data_Inicio50, DinheiroDeHojeDetalhadoRELATORIO1.NomeDeUsuario)
@@ -256,14 +257,15 @@ Public Class DinheiroDeHojeDetalhadoRELATORIO
             LDC.Add(DinheiroDeHojeDetalhadoRELATORIO1)
 
         Loop
-        cn.Close()
         Return LDC
+        Finally
+            cn.Close()
+        End Try
     End Function
 
     ''' <summary>
-    ''' Sums ValorCaixa from tb08Gastos for one user on one date. No matching rows gives 0. Any
-    ''' exception also gives 0, including a null ValorCaixa that fails conversion, so a failed
-    ''' lookup reads the same as a day with no cash.
+    ''' Sums ValorCaixa from tb08Gastos for one user on one date. No matching rows gives 0. A
+    ''' null ValorCaixa counts as 0, and any exception is passed on to the caller.
     ''' </summary>
     Public Function BUSCAR_DINHEIRO_RECEBIDO_HOJE(ByVal Data_Inicio50 As Date, ByVal UsuarioMesmo50 As String) As Double
 
@@ -281,6 +283,7 @@ Public Class DinheiroDeHojeDetalhadoRELATORIO
 
             cn.ConnectionString = String_de_conexao_local80
             cn.Open()
+            Try
 
             Dim row_to_fetch As String
 
@@ -304,15 +307,17 @@ Public Class DinheiroDeHojeDetalhadoRELATORIO
             Dim dado As Double
             Do While dr.Read
 
-                dado = dr.Item(0)
+                dado = If(IsDBNull(dr.Item(0)), 0, dr.Item(0))
 
                 Soma = Soma + dado
             Loop
-            cn.Close()
 
             Return Soma
+            Finally
+                cn.Close()
+            End Try
         Catch ex As Exception
-            Return 0
+            Throw
         End Try
     End Function
 
