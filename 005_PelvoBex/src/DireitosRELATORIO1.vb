@@ -66,6 +66,7 @@ Public Class DireitosRELATORIO1
         Dim Comando As New OleDbCommand
         Conexao.ConnectionString = Me.String_de_conexao_local80
         Conexao.Open()
+        Try
         '-------------------------------------------------------
         Dim Coluna, Comando_SQL, Condicao, Tabela As String
         Dim Leitor As OleDbDataReader
@@ -95,7 +96,7 @@ Public Class DireitosRELATORIO1
             ' Apelido, so columns are read by position, not by name.
             Item.CodigoDireito = Leitor.Item(0)
             Item.NomeDireito = Leitor.Item(1)
-            Item.DetalhesDoDireito = Leitor.Item(2)
+            Item.DetalhesDoDireito = Convert.ToString(Leitor.Item(2))
             Item.CodigoModulo = Leitor.Item(3)
             Item.ApelidoDoDireito = Leitor.Item(4)
             Item.NomeModulo = Leitor.Item(5)
@@ -165,6 +166,9 @@ Public Class DireitosRELATORIO1
         Conexao.Close()
         ' Empty when no right matches a module.
         Return Lista
+        Finally
+            Conexao.Close()
+        End Try
     End Function
     '--------------------------------------------------
 End Class
