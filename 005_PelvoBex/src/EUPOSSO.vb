@@ -45,7 +45,7 @@ Module EUPOSSO
 
         ' EMITIR_VENDA is derived, not looked up. It is True when any of these document rights is
         ' granted. For example, holding only VD06 (credit note) gives True.
-        EMITIR_VENDA = EMITIR_FACTURA Or EMITIR_RECIBO Or ANULAR_DOCUMENTO Or EMITIR_RECIBO Or EMITIR_nota_de_credito
+        EMITIR_VENDA = EMITIR_FACTURA Or EMITIR_RECIBO Or ANULAR_DOCUMENTO Or EMITIR_FACTURA_recibo Or EMITIR_nota_de_credito
         ' No derived flag reads these two, so they can be loaded in any order.
         GERIR_CLIENTES = DireitosDoUsuario.BUSCAR_UMA_AUTORIZACAO(dalbenia.String_de_Conexao, USER_NAME, "GR03")
         GERIR_FORNECEDORES = DireitosDoUsuario.BUSCAR_UMA_AUTORIZACAO(dalbenia.String_de_Conexao, USER_NAME, "GR06")
