@@ -107,10 +107,10 @@ Public Class EncomendaOK
         ' as an empty string, which then matches no row unless one has an empty CodigoVenda.
         Cmd.Parameters.AddWithValue("?", If(Codigo_da_Venda50, ""))
 
+        Try
         DR = Cmd.ExecuteReader
-        ' The result of Read is not checked. When no row matches the code, the first DR(0) access
-        ' below raises an exception instead of returning Nothing.
-        DR.Read()
+        ' When no row matches the code, Nothing is returned.
+        If Not DR.Read() Then Return Nothing
 
 
         Dim Encomenda_Enc As New EncomendaOK
@@ -229,11 +229,11 @@ Public Class EncomendaOK
         Dim N As New NumeroPorExtenso
 
 
-
-        Cn.Close()
-
-
         Return Encomenda_Enc
+        Finally
+            If DR IsNot Nothing Then DR.Close()
+            Cn.Close()
+        End Try
 
 
     End Function
