@@ -87,12 +87,16 @@ Public Class EncomendaParaRelatorio444
         ManipularTabela.CommandType = CommandType.Text
         ManipularTabela.Connection = ManipularBaseDeDados
         ManipularTabela.Parameters.AddWithValue("@CodigoVenda", If(IdVenda50, ""))
-        Dim DR As OleDbDataReader = ManipularTabela.ExecuteReader
+        Try
+        Using DR As OleDbDataReader = ManipularTabela.ExecuteReader
         DR.Read()
         ' The sale code must match a row. If Read found none, reading Item(0) throws, and a NULL
         ' value in the column fails the conversion to String.
         ResultString = DR.Item(0)
+        End Using
+        Finally
         ManipularBaseDeDados.Close()
+        End Try
         Return ResultString
     End Function
 
@@ -158,7 +162,8 @@ Public Class EncomendaParaRelatorio444
         ManipularTabela.CommandType = CommandType.Text
         ManipularTabela.Connection = ManipularBaseDeDados
         ManipularTabela.Parameters.AddWithValue("@CodigoVenda", If(CodigoVenda50, ""))
-        Dim DR As OleDbDataReader = ManipularTabela.ExecuteReader
+        Try
+        Using DR As OleDbDataReader = ManipularTabela.ExecuteReader
 
         ' With no matching row, the first Item access throws before the record is built.
         DR.Read()
@@ -281,12 +286,14 @@ Public Class EncomendaParaRelatorio444
 
 
         Dim Numero_Extenso As New NumeroPorExtenso
-        ' The amount in words is built from Valor_Total_Com_imposto, the total before discounts,
-        ' not from the net amount.
-        EncomendaEquivalente.Valor_Liquido_Extenso = Numero_Extenso.CONVERTER_PARA_EXTENSO_AOA(EncomendaEquivalente.Valor_Total_Com_imposto)
+        ' The amount in words is built from Valor_Liquido_Com_imposto, the net amount after
+        ' discounts.
+        EncomendaEquivalente.Valor_Liquido_Extenso = Numero_Extenso.CONVERTER_PARA_EXTENSO_AOA(EncomendaEquivalente.Valor_Liquido_Com_imposto)
 
-
+        End Using
+        Finally
         ManipularBaseDeDados.Close()
+        End Try
 
         Return EncomendaEquivalente
     End Function
@@ -411,7 +418,7 @@ Public Class EncomendaParaRelatorio444
 
 
         Dim Numero_Extenso As New NumeroPorExtenso
-        EncomendaTeste.Valor_Liquido_Extenso = Numero_Extenso.CONVERTER_PARA_EXTENSO_AOA(EncomendaTeste.Valor_Total_Com_imposto)
+        EncomendaTeste.Valor_Liquido_Extenso = Numero_Extenso.CONVERTER_PARA_EXTENSO_AOA(EncomendaTeste.Valor_Liquido_Com_imposto)
 
         Return EncomendaTeste
     End Function
