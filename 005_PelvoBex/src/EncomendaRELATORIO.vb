@@ -72,6 +72,7 @@ Public Class EncomendaRELATORIO
         Dim my_command As New OleDb.OleDbCommand
         my_conn.ConnectionString = String_de_conexao_local80
         my_conn.Open()
+        Try
         Dim Filtro As String
         Dim Todos As String
         Dim Seleccao As String
@@ -104,7 +105,7 @@ Public Class EncomendaRELATORIO
         If Username50 <> "Todos" Then
             my_command.Parameters.AddWithValue("?", If(Username50, ""))
         End If
-        Dim reader As OleDb.OleDbDataReader = my_command.ExecuteReader()
+        Using reader As OleDb.OleDbDataReader = my_command.ExecuteReader()
 
         Dim Deposito As Double
         Dim DepositosComoclientes As Double
@@ -285,6 +286,10 @@ Public Class EncomendaRELATORIO
         End While
         my_conn.Close()
         Return LISTA_DE_ENCOMENDAS
+        End Using
+        Finally
+            my_conn.Close()
+        End Try
     End Function
 
 End Class
