@@ -109,6 +109,36 @@ Public Class ContasTesourariaPeloMenuTests
             End Sub)
     End Sub
 
+    ' TESOURARIA > Relatório > Diário and Geral: the treasury writes a till's takings as a "Receita"; a day
+    ' with a receipt of 3000 and an expense of 1500 counts 3000 in and 1500 out on both reports.
+    <Fact>
+    Public Sub RelatoriosDoDiaEGeralContamAReceitaComoEntrada()
+        VendaOutrasTests.NaSessao(
+            Sub(St)
+                Assert.True(New Lanrobex.Diario(St).ADICIONAR_DIARIO_INCLUIR_CAIXA_GERAL(Now.Date, False, "admin"))
+                Dim Caixa As String = New Lanrobex.Caixa(St).BUSCAR_CAIXA_POR_DATA(Now.Date).Codigo_Caixa
+                Dim Turno As String = New Lanrobex.CaixaIndividual(St).ADICIONAR1(5000, Now.Date, Caixa, "admin")
+                Dim Registos As New Lanrobex.Gastos(St)
+                Registos.ADICIONAR(Caixa, Turno, "0", "FR1", 3000, Now.Date, "admin", 0, 3000, "Vendas", "0", "Receita", False, True, "0")
+                Registos.ADICIONAR(Caixa, Turno, "0", "SN", 1500, Now.Date, "admin", 0, 1500, "Água", "0", "Despesa", False, True, "0")
+                Dim Diario As List(Of EntradasMaisSaidasRELATORIO) = Nothing, Geral As List(Of EntradasMaisSaidasUniversalRELATORIO) = Nothing
+                Using Tesouraria As New frmMenuSoTesouraria
+                    Durante(AddressOf Tesouraria.itemDiario.PerformClick,
+                            Function(Janela)
+                                If TypeOf Janela Is frmRelatorioGastosDia Then Diario = CType(Janela, frmRelatorioGastosDia).ReportViewer1.LocalReport.DataSources.Single().Value
+                                Return False
+                            End Function)
+                    Durante(AddressOf Tesouraria.GeralToolStripMenuItem.PerformClick,
+                            Function(Janela)
+                                If TypeOf Janela Is frmRelatorioGastosGeraisM1 Then Geral = CType(Janela, frmRelatorioGastosGeraisM1).ReportViewer1.LocalReport.DataSources.Single().Value
+                                Return False
+                            End Function)
+                End Using
+                Assert.Equal({3000.0, 1500.0, 1500.0}, {Diario.Last().ValorTotalEntradas, Diario.Last().ValorTotalSaidas, Diario.Last().SaldoDoDia})
+                Assert.Equal({3000.0, 1500.0}, {Geral.Last().ValorTotalEntradas, Geral.Last().ValorTotalSaidas})
+            End Sub)
+    End Sub
+
     ' TESOURARIA > Orçamento (Fz02MenuPreGastos): Receita and Despesa add the month's lines in the
     ' treasury's entry form; Aprovar turns the expense into a payment order.
     <Fact>

@@ -125,6 +125,7 @@ Public Class EntradasMaisSaidasRELATORIO
 
         BD.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         BD.Open()
+        Try
         Dim SELECIONAR_TUDO,
             CamposDaEntrada,
              CamposDoUsuario,
@@ -218,9 +219,9 @@ Public Class EntradasMaisSaidasRELATORIO
             End Try
 
             ' The totals run across the whole loop, so each line carries the sums up to and
-            ' including itself. Only an operation equal to "ENTRADA", ignoring case, counts as
-            ' income; anything else adds to the outgoing side.
-            If UCase(dado1.TipoOperacao) = "ENTRADA" Then
+            ' including itself. Only an operation equal to "ENTRADA" or "RECEITA", ignoring case,
+            ' counts as income; anything else adds to the outgoing side.
+            If UCase(dado1.TipoOperacao) = "ENTRADA" Or UCase(dado1.TipoOperacao) = "RECEITA" Then
                 ValorEntradaCopia += dado1.ValorCaixa
                 ValorEntradaBancoCopia += dado1.ValorBanco
             Else
@@ -383,7 +384,9 @@ Public Class EntradasMaisSaidasRELATORIO
 
             End If
         Loop
-        BD.Close()
         Return Dados
+        Finally
+            BD.Close()
+        End Try
     End Function
 End Class

@@ -108,10 +108,10 @@ Public Class EntradasMaisSaidasUniversalRELATORIO
                 REL.NomeDoFornecedor = REL.CodigoFornecedor
             End Try
 
-            ' These four sums are cash and bank inflows (ENTRADA only) and cash and bank outflows
-            ' (every other operation). They grow row by row, so each row carries the totals up to
-            ' and including itself, and the last row holds the final figures.
-            If UCase(REL.TipoOperacao) = "ENTRADA" Then
+            ' These four sums are cash and bank inflows (ENTRADA or RECEITA) and cash and bank
+            ' outflows (every other operation). They grow row by row, so each row carries the totals
+            ' up to and including itself, and the last row holds the final figures.
+            If UCase(REL.TipoOperacao) = "ENTRADA" Or UCase(REL.TipoOperacao) = "RECEITA" Then
                 GravarMesYYY_HOJE += REL.ValorCaixa
                 GravarMesXXX_HOJE += REL.ValorBanco
             Else
@@ -325,9 +325,9 @@ Public Class EntradasMaisSaidasUniversalRELATORIO
                 REL.NomeDoFornecedor = REL.CodigoFornecedor
             End Try
 
-            ' These are running cash and bank sums for ENTRADA rows and for all other rows. Each
-            ' row holds the totals up to itself.
-            If UCase(REL.TipoOperacao) = "ENTRADA" Then
+            ' These are running cash and bank sums for ENTRADA or RECEITA rows and for all other
+            ' rows. Each row holds the totals up to itself.
+            If UCase(REL.TipoOperacao) = "ENTRADA" Or UCase(REL.TipoOperacao) = "RECEITA" Then
                 GravarMesYYY_HOJE += REL.ValorCaixa
                 GravarMesXXX_HOJE += REL.ValorBanco
 
