@@ -21,7 +21,8 @@ Public Class EntradasMaisSaidasUniversalRELATORIO
         Dim Vcon As New OleDb.OleDbConnection
         Vcon.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao : Vcon.Open()
         Dim VcmdVendaNormal As New OleDb.OleDbCommand
-        Dim VdrVendaNormal As OleDb.OleDbDataReader
+        Dim VdrVendaNormal As OleDb.OleDbDataReader = Nothing
+        Try
 
         Dim REGISTOS_DO_RELATORIO As New List(Of EntradasMaisSaidasUniversalRELATORIO)
         Dim VSELECT As String = "CodigoGasto, CodigoFornecedor, NumeroFactura, ValorGasto, "
@@ -106,6 +107,7 @@ Public Class EntradasMaisSaidasUniversalRELATORIO
             Catch ex As Exception
                 ' If the lookup throws, the row shows the raw CodigoFornecedor as its name.
                 REL.NomeDoFornecedor = REL.CodigoFornecedor
+                If UCase(REL.TipoOperacao) = "ENTRADA" Or UCase(REL.TipoOperacao) = "RECEITA" Then TotalGeralReceitas += REL.ValorGasto Else TotalGeralDespesas += REL.ValorGasto
             End Try
 
             ' These four sums are cash and bank inflows (ENTRADA or RECEITA) and cash and bank
@@ -221,6 +223,10 @@ Public Class EntradasMaisSaidasUniversalRELATORIO
         Vcon.Close()
 
         Return REGISTOS_DO_RELATORIO
+        Finally
+            If VdrVendaNormal IsNot Nothing Then VdrVendaNormal.Close()
+            Vcon.Close()
+        End Try
 
     End Function
     Public Shared Function LISTAR_GASTOS_DE_UM_ORCAMENTO(ByVal IdOrcamento50 As String, ByVal IdCatGasto50 As String, ByVal mONDOcOLORIDO50 As Boolean) As List(Of EntradasMaisSaidasUniversalRELATORIO)
@@ -239,7 +245,8 @@ Public Class EntradasMaisSaidasUniversalRELATORIO
         Dim Vcon As New OleDb.OleDbConnection
         Vcon.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao : Vcon.Open()
         Dim VcmdVendaNormal As New OleDb.OleDbCommand
-        Dim VdrVendaNormal As OleDb.OleDbDataReader
+        Dim VdrVendaNormal As OleDb.OleDbDataReader = Nothing
+        Try
 
         Dim REGISTOS_DO_RELATORIO As New List(Of EntradasMaisSaidasUniversalRELATORIO)
         Dim VSELECT As String = "CodigoGasto, CodigoFornecedor, NumeroFactura, ValorGasto, "
@@ -323,6 +330,7 @@ Public Class EntradasMaisSaidasUniversalRELATORIO
                 End If
             Catch ex As Exception
                 REL.NomeDoFornecedor = REL.CodigoFornecedor
+                If UCase(REL.TipoOperacao) = "ENTRADA" Or UCase(REL.TipoOperacao) = "RECEITA" Then TotalGeralReceitas_ANO += REL.ValorGasto Else TotalGeralDespesas_ANO += REL.ValorGasto
             End Try
 
             ' These are running cash and bank sums for ENTRADA or RECEITA rows and for all other
@@ -420,6 +428,10 @@ Public Class EntradasMaisSaidasUniversalRELATORIO
         Vcon.Close()
 
         Return REGISTOS_DO_RELATORIO
+        Finally
+            If VdrVendaNormal IsNot Nothing Then VdrVendaNormal.Close()
+            Vcon.Close()
+        End Try
 
     End Function
     Public Property Numeracao As String
