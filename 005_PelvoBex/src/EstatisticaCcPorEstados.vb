@@ -28,6 +28,7 @@ Public Class EstatisticaCcPorEstados
 
         Conn.ConnectionString = BaseDados
         Conn.Open()
+        Try
 
 
         ' OLE DB binds ? markers by position, not name, so the start date must be added before the
@@ -52,14 +53,15 @@ Public Class EstatisticaCcPorEstados
 
         While dr.Read()
             oEstatistica = New EstatisticaCcPorEstados
-            oEstatistica.NomeBairro = dr(0)
+            oEstatistica.NomeBairro = dr(0).ToString()
             oEstatistica.Quantidade = dr(1)
             oLista.Add(oEstatistica)
         End While
 
-        Conn.Close()
-
         Return oLista
+        Finally
+            Conn.Close()
+        End Try
 
     End Function
     Public Shared Function LISTAR_CIDADES(Data_Inicio50 As Date, DataFim50 As Date, TopBairros50 As Integer) As List(Of EstatisticaCcPorEstados)
