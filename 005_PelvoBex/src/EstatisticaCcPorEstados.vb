@@ -37,7 +37,7 @@ Public Class EstatisticaCcPorEstados
 
         strSelect = "EstadoDoProjecto, COUNT(EstadoDoProjecto)"
 
-        strSQL = "SELECT TOP " & TopBairros50 & " " + strSelect + " FROM tb14ProJectosDeCC" + CondicaoDatas + " Group BY EstadoDoProjecto"
+        strSQL = "SELECT TOP " & TopBairros50 & " " + strSelect + " FROM tb14ProJectosDeCC" + CondicaoDatas + " Group BY EstadoDoProjecto ORDER BY COUNT(EstadoDoProjecto) DESC"
 
         cmd.CommandText = strSQL
         cmd.CommandType = CommandType.Text
@@ -85,7 +85,7 @@ Public Class EstatisticaCcPorEstados
         ' counts only projects with a status.
         strSelect = "CodigoMunicipio, COUNT(EstadoDoProjecto)"
 
-        strSQL = "SELECT TOP " & TopBairros50 & " " + strSelect + " FROM tb14ProJectosDeCC" + CondicaoDatas + " Group BY CodigoMunicipio"
+        strSQL = "SELECT TOP " & TopBairros50 & " " + strSelect + " FROM tb14ProJectosDeCC" + CondicaoDatas + " Group BY CodigoMunicipio ORDER BY COUNT(EstadoDoProjecto) DESC"
 
         cmd.CommandText = strSQL
         cmd.CommandType = CommandType.Text

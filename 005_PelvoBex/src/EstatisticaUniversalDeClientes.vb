@@ -26,9 +26,8 @@ Public Class EstatisticaUniversalDeClientes
         'string
         Campos = "CodigoProvincia, COUNT(CodigoCliente)"
 
-        ' TOP without ORDER BY keeps whichever groups the provider returns first, not the largest
-        ' counts.
-        SQL_Comando = "SELECT TOP " & TopDeProvincias50 & " " & Campos & " FROM tb01Clientes" & Condicao & " Group BY CodigoProvincia"
+        ' Groups are ordered by count so TOP keeps the provinces with the most customers.
+        SQL_Comando = "SELECT TOP " & TopDeProvincias50 & " " & Campos & " FROM tb01Clientes" & Condicao & " Group BY CodigoProvincia ORDER BY COUNT(CodigoCliente) DESC"
         Comando.CommandText = SQL_Comando
         Comando.CommandType = CommandType.Text
         Comando.Connection = Banco
@@ -69,7 +68,7 @@ Public Class EstatisticaUniversalDeClientes
 
         ' COUNT on the grouping column itself ignores nulls. For example, a null-category group of
         ' 12 customers is still returned, with a count of 0.
-        SQL_Comando = "SELECT TOP " & TopDeTipos50 & " " & Campos & " FROM tb01Clientes" & Condicao & " Group BY CodigoCategoriaCliente"
+        SQL_Comando = "SELECT TOP " & TopDeTipos50 & " " & Campos & " FROM tb01Clientes" & Condicao & " Group BY CodigoCategoriaCliente ORDER BY COUNT(CodigoCategoriaCliente) DESC"
         Comando.CommandText = SQL_Comando
         Comando.CommandType = CommandType.Text
         Comando.Connection = Banco
@@ -78,7 +77,7 @@ Public Class EstatisticaUniversalDeClientes
         Dim Objectos As New List(Of EstatisticaUniversalDeClientes)
         While LeitorDeDados.Read
             Cliente = New EstatisticaUniversalDeClientes
-            Dim Nome As String = LeitorDeDados.Item(0)
+            Dim Nome As String = Convert.ToString(LeitorDeDados.Item(0))
             Cliente.Quantidade = LeitorDeDados.Item(1)
             ' Resolves the category name with one lookup call per returned group, while the reader
             ' is still open.
@@ -111,7 +110,7 @@ Public Class EstatisticaUniversalDeClientes
 
         ' Grouping uses the city name text, so spelling or case variants of a city can end up as
         ' separate groups. A null-city group reports 0, as with categories.
-        SQL_Comando = "SELECT TOP " & TopDeTipos50 & " " & Campos & " FROM tb01Clientes" & Condicao & " Group BY NomeCidade"
+        SQL_Comando = "SELECT TOP " & TopDeTipos50 & " " & Campos & " FROM tb01Clientes" & Condicao & " Group BY NomeCidade ORDER BY COUNT(NomeCidade) DESC"
         Comando.CommandText = SQL_Comando
         Comando.CommandType = CommandType.Text
         Comando.Connection = Banco
@@ -120,7 +119,7 @@ Public Class EstatisticaUniversalDeClientes
         Dim Objectos As New List(Of EstatisticaUniversalDeClientes)
         While LeitorDeDados.Read
             Cliente = New EstatisticaUniversalDeClientes
-            Cliente.NomeDaaClasse = LeitorDeDados.Item(0)
+            Cliente.NomeDaaClasse = Convert.ToString(LeitorDeDados.Item(0))
             Cliente.Quantidade = LeitorDeDados.Item(1)           
             Objectos.Add(Cliente)
         End While
@@ -147,7 +146,7 @@ Public Class EstatisticaUniversalDeClientes
         'string
         Campos = "CodigoProvincia, COUNT(CodigoCliente)"
 
-        SQL_Comando = "SELECT TOP " & TopBairros50 & " " & Campos & " FROM tb01Clientes" & Condicao & " Group BY CodigoProvincia"
+        SQL_Comando = "SELECT TOP " & TopBairros50 & " " & Campos & " FROM tb01Clientes" & Condicao & " Group BY CodigoProvincia ORDER BY COUNT(CodigoCliente) DESC"
         Comando.CommandText = SQL_Comando
         Comando.CommandType = CommandType.Text
         Comando.Connection = Banco
