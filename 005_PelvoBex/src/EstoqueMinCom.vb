@@ -34,6 +34,7 @@ Public Class EstoqueMinCom
 
             OleConn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             OleConn.Open()
+            Try
 
             Dim Campos_10 As String : Campos_10 = "CodigoLote, PrecoCompraUnitario, DataExpiracao, QuantidadeInicial, Existencia,"
             Dim CamposA = "DataRegistoDiario, PrecoCompraTotal, CustoAdicionalTotal,"
@@ -68,7 +69,9 @@ Public Class EstoqueMinCom
             ' The additional costs, not the purchase totals, become CustoGeral and CustoDeArmazem.
             Me.CustoGeral = CustoTotal
             Me.CustoDeArmazem = CustoUnitario
-            OleConn.Close()
+            Finally
+                OleConn.Close()
+            End Try
         Else
             Me.Id_Lote = "Vazio"
             Me.Preco_Compra = 0.0
