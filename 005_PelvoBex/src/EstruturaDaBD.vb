@@ -61,6 +61,7 @@ Public Class EstruturaDaBD
         Dim StCriation As String
         conexao.ConnectionString = StringDeConexao50
         conexao.Open()
+        Try
         StCriation = "select count(" & NomeDaChave50 & ") FROM " & NomeDaTabela50 & ""
 
         comando.CommandText = StCriation
@@ -76,6 +77,9 @@ Public Class EstruturaDaBD
         conexao.Close()
 
         Return QTasDasTabelas
+        Finally
+            conexao.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Compares only how many keyed rows the same table holds in two databases. The Boolean result
@@ -147,6 +151,7 @@ Public Class EstruturaDaBD
         Dim StCriation As String = "SELECT NomeDaTabela, NomeChavePrimaria FROM tb00MinhasTabelas" & ADDaopGrupo & ""
         Conn01.ConnectionString = StringDeConexaoLocal
         Conn01.Open()
+        Try
         Cmm01.CommandText = StCriation
         Cmm01.CommandType = CommandType.Text
         Cmm01.Connection = Conn01
@@ -183,6 +188,9 @@ Public Class EstruturaDaBD
         Dim GrupoDeTabelasEstaoEmDia = QtTabelasExistentesNoGrupo = QtTabelasEquivalentesNoGrupo
 
         Return GrupoDeTabelasEstaoEmDia
+        Finally
+            Conn01.Close()
+        End Try
 
     End Function 'fim de funcao
 
@@ -198,6 +206,7 @@ Public Class EstruturaDaBD
 
         CONN02.ConnectionString = BUSCAR_STRING_DE_CONEXAO_LOCAL()
         CONN02.Open()
+        Try
         StCriation00 = "PosicaoGeral, PosicaoModular,"
         StCriation01 = "Grupo, CodigoModulo, CodigoEstrutura, NomeDaTabela, ApelidoDaTabela,"
         StCriation02 = "NomeChavePrimaria, TipoTabela, Comentario"
@@ -240,6 +249,9 @@ Public Class EstruturaDaBD
         CONN02.Close()
         Dim ESVAZIAMENTO_COM_SUCESSO = TotTabelas = QtTabelasEsvaziadas
         Return ESVAZIAMENTO_COM_SUCESSO
+        Finally
+            CONN02.Close()
+        End Try
     End Function 'fim de funcao
 
     ''' <summary>
