@@ -4,6 +4,7 @@ Public Class F000021_CONTABILIDADEG23
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Dim frmSo As New frmMenuSoCtblGeral
         frmSo.ShowDialog()
+        frmSo.Dispose()
     End Sub
     Private Sub INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()
 
@@ -25,7 +26,7 @@ Public Class F000021_CONTABILIDADEG23
     Private Sub IR_PARA_COMPRA_DE_MERCADORIAS()
         Dim ComprasEfectuadas1 As New Fz45ComparaMercadoria
         ComprasEfectuadas1.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR()
         contentorSala.Controls.Add(ComprasEfectuadas1)
     End Sub
 
@@ -42,14 +43,14 @@ Public Class F000021_CONTABILIDADEG23
     Private Sub IR_PARA_COMPRA_DE_SERVICOS()
         Dim Servicos As New Fz45ServicoTerceirosNovo
         Servicos.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR()
         contentorSala.Controls.Add(Servicos)
 
     End Sub
     Private Sub IR_PARA_VENDA_DE_MERCADORIAS()
         Dim VendASComprovativo As New Fz45VendaDeMercadoria
         VendASComprovativo.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR()
         contentorSala.Controls.Add(VendASComprovativo)
 
     End Sub
@@ -58,7 +59,7 @@ Public Class F000021_CONTABILIDADEG23
     Private Sub IR_PARA_VENDA_DE_SERVICOS()
         Dim VendASdeSERVICOS As New Fz45VendaDeServicos
         VendASdeSERVICOS.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR()
         contentorSala.Controls.Add(VendASdeSERVICOS)
     End Sub
 
@@ -66,6 +67,7 @@ Public Class F000021_CONTABILIDADEG23
 
         Dim diversos As New Diversos000
         diversos.ShowDialog()
+        diversos.Dispose()
 
     End Sub
 
@@ -85,8 +87,16 @@ Public Class F000021_CONTABILIDADEG23
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         IR_PARA_LANCAMENTOS_DIVERCOS()
     End Sub
-    Private Sub IR_PARA_REGISTOS()
+    Private Sub LIMPAR_CONTENTOR()
+        Dim antigos(contentorSala.Controls.Count - 1) As Control
+        contentorSala.Controls.CopyTo(antigos, 0)
         contentorSala.Controls.Clear()
+        For Each c As Control In antigos
+            c.Dispose()
+        Next
+    End Sub
+    Private Sub IR_PARA_REGISTOS()
+        LIMPAR_CONTENTOR()
         Dim Form2 As New Fz02MenuLancamentosCTBL
 
         Form2.Dock = DockStyle.Fill
