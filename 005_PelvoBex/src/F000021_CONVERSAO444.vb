@@ -21,6 +21,7 @@ Public Class F000021_CONVERSAO444
         menuSoVendas.botaoVoltarSeparador.Visible = True
         menuSoVendas.botaoReiniciar2.Visible = True
         menuSoVendas.ShowDialog()
+        menuSoVendas.Dispose()
     End Sub
 
 #End Region
@@ -78,11 +79,17 @@ Public Class F000021_CONVERSAO444
     Private Sub IR_PARA_MENU_VENDAS()
 
         ' Each switch builds a new menu, so nothing typed in the previous one is kept.
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim menu_vendas As New Fz03MenuVendaAdinheiro
         menu_vendas.Dock = DockStyle.Fill
         contentorSala.Controls.Add(menu_vendas)
 
+    End Sub
+
+    Private Sub LIMPAR_CONTENTOR_SALA()
+        While contentorSala.Controls.Count > 0
+            contentorSala.Controls(0).Dispose()
+        End While
     End Sub
 #End Region
 
@@ -90,12 +97,13 @@ Public Class F000021_CONVERSAO444
         Dim menu_programador As New frmMenuSoProgramador
         menu_programador.ShowInTaskbar = False
         menu_programador.ShowDialog()
+        menu_programador.Dispose()
     End Sub
 
 #Region "IR PARA MENU PRODUTO"
     Private Sub MENU_PRODUTO()
 
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim menu_produtos As New Fz02MenuProdutos
         menu_produtos.Dock = DockStyle.Fill
         contentorSala.Controls.Add(menu_produtos)
@@ -107,7 +115,7 @@ Public Class F000021_CONVERSAO444
     Private Sub IR_PARA_MENU_VENDAS_PRO_FORMA()
 
 
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim menu_vendas As New Fz03MenuProforma
         menu_vendas.Dock = DockStyle.Fill
         contentorSala.Controls.Add(menu_vendas)
@@ -119,7 +127,7 @@ Public Class F000021_CONVERSAO444
 #Region "IR PARA MENU VENDAS"
     Private Sub IR_PARA_MENU_VENDAS_ENCOMENDA()
 
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim menu_vendas As New Fz03MenuEncomenda444
         menu_vendas.Dock = DockStyle.Fill
         contentorSala.Controls.Add(menu_vendas)
@@ -142,6 +150,7 @@ Public Class F000021_CONVERSAO444
         CONVERTER.rodapeNomeEntidade.Text = "Encomenda"
 
         CONVERTER.ShowDialog()
+        CONVERTER.Dispose()
 
     End Sub
 
@@ -163,6 +172,7 @@ Public Class F000021_CONVERSAO444
         pre_encomenda.rodapeCodigoTipoDocumento.Text = "NE"
         pre_encomenda.rodapeReurente.Text = "ENCO"
         pre_encomenda.ShowDialog()
+        pre_encomenda.Dispose()
     End Sub
 #End Region
 
@@ -185,6 +195,7 @@ Public Class F000021_CONVERSAO444
 
 
         CONVERTER.ShowDialog()
+        CONVERTER.Dispose()
     End Sub
 
 #End Region
@@ -200,6 +211,7 @@ Public Class F000021_CONVERSAO444
         CONVERTER.rodapeNomeEntidade.Text = "Proforma"
 
         CONVERTER.ShowDialog()
+        CONVERTER.Dispose()
     End Sub
 #End Region
 
@@ -214,6 +226,7 @@ Public Class F000021_CONVERSAO444
         CONVERTER.rodapeNomeEntidade.Text = "Proforma"
 
         CONVERTER.ShowDialog()
+        CONVERTER.Dispose()
     End Sub
 #End Region
 
