@@ -9,6 +9,7 @@ Public Class F000021_ENCOMENDA40444
         Menu.botaoVoltarSeparador.Visible = True
         Menu.botaoReiniciar2.Visible = True
         Menu.ShowDialog()
+        Menu.Dispose()
     End Sub
 
     Private Sub INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()
@@ -44,6 +45,9 @@ Public Class F000021_ENCOMENDA40444
     End Sub
 
     Private Sub IR_PARA_MENU_VENDAS()
+        While contentorSala.Controls.Count > 0
+            contentorSala.Controls(0).Dispose()
+        End While
         contentorSala.Controls.Clear()
         Dim OBJECTO As New Fz03MenuEncomenda444
         OBJECTO.Dock = DockStyle.Fill
@@ -53,6 +57,7 @@ Public Class F000021_ENCOMENDA40444
         Dim Menu As New frmMenuSoProgramador
         Menu.ShowInTaskbar = False
         Menu.ShowDialog()
+        Menu.Dispose()
     End Sub
     Private Sub MENU_PRODUTO()
     End Sub
@@ -68,6 +73,7 @@ Public Class F000021_ENCOMENDA40444
         TELA_DE_VENDA.rodapeCodigoCliente.Text = "0"
         TELA_DE_VENDA.rodapeCodigoDaVendaAberta.Text = "Vazio"
         TELA_DE_VENDA.ShowDialog()
+        TELA_DE_VENDA.Dispose()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -82,6 +88,7 @@ Public Class F000021_ENCOMENDA40444
         Dim aux As Integer = 0
         OBJ.RodapeNumeroDaDuplicidade.Text = "1"
         OBJ.ShowDialog()
+        OBJ.Dispose()
     End Sub
 
     Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
@@ -91,6 +98,7 @@ Public Class F000021_ENCOMENDA40444
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim f As New FrmRelatProdEnco
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -100,9 +108,13 @@ Public Class F000021_ENCOMENDA40444
         TELA_DE_VENDA.rodapeCodigoCliente.Text = "0"
         TELA_DE_VENDA.rodapeCodigoDaVendaAberta.Text = "Vazio"
         TELA_DE_VENDA.ShowDialog()
+        TELA_DE_VENDA.Dispose()
     End Sub
     Private Sub IR_PARA_CONTAS_A_RECEBER()
 
+        While contentorSala.Controls.Count > 0
+            contentorSala.Controls(0).Dispose()
+        End While
         contentorSala.Controls.Clear()
         Dim sala As New Fz02MenuClientesKilapieiros
         sala.Dock = DockStyle.Fill
