@@ -58,6 +58,7 @@ Public Class F000021_FACTURAS_PRODUTOS
         Dim Contadorcopias As Integer = 0
         factura.RodapeNumeroDaDuplicidade.Text = "1"
         factura.ShowDialog()
+        factura.Dispose()
     End Sub
 
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
