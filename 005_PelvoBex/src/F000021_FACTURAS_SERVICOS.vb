@@ -54,6 +54,7 @@ Public Class F000021_FACTURAS_SERVICOS
         ' ShowDialog blocks this screen until the preview closes, so only one layout is open from
         ' here at a time.
         prof.ShowDialog()
+        prof.Dispose()
     End Sub
     'Pronta
     'Testdo
