@@ -14,6 +14,7 @@ Public Class F000021_HOTELARIA
         f.botaoVoltarSeparador.Visible = True
         f.botaoReiniciar2.Visible = True
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
 
@@ -68,10 +69,17 @@ Public Class F000021_HOTELARIA
     End Sub
 
     Private Sub CARREGAR_TODOS_DOCUMENTOS()
-        Me.contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim _Fz02MenuSaftDocument_1 As New Fz02MenuSaftDocument
         _Fz02MenuSaftDocument_1.Dock = DockStyle.Fill
         Me.contentorSala.Controls.Add(_Fz02MenuSaftDocument_1)
+    End Sub
+
+    Private Sub LIMPAR_CONTENTOR_SALA()
+        For i As Integer = Me.contentorSala.Controls.Count - 1 To 0 Step -1
+            Me.contentorSala.Controls(i).Dispose()
+        Next
+        Me.contentorSala.Controls.Clear()
     End Sub
 
 
@@ -79,20 +87,21 @@ Public Class F000021_HOTELARIA
         Dim f = New frmMenuIntegrado3
         f.ShowInTaskbar = False
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     ''' <summary>
     ''' Each panel method clears contentorSala first, so only one panel fills the area at a time.
     ''' </summary>
     Private Sub IR_PARA_MENU_quartos_bacana()
-        Me.contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim _Fz02MenuQuartosBacana1 As New Fz02MenuQuartosBacana17
         _Fz02MenuQuartosBacana1.Dock = DockStyle.Fill
         Me.contentorSala.Controls.Add(_Fz02MenuQuartosBacana1)
 
     End Sub
     Private Sub IR_PARA_MENU_RESERVAS()
-        Me.contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim _Fz02MenuReservas_1 As New Fz02MenuReservas
         _Fz02MenuReservas_1.Dock = DockStyle.Fill
         Me.contentorSala.Controls.Add(_Fz02MenuReservas_1)
@@ -103,7 +112,7 @@ Public Class F000021_HOTELARIA
     ''' when the panel is shown.
     ''' </summary>
     Private Sub IR_PARA_MENU_COMPRAS_DO_HOSPEDE(ByVal IdOcupacao50 As String)
-        Me.contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim _Fz02MenuComprasDoHospede_1 As New Fz02MenuComprasDoHospede
         _Fz02MenuComprasDoHospede_1.rodapeCodigoOcupacao.Text = IdOcupacao50
         _Fz02MenuComprasDoHospede_1.Dock = DockStyle.Fill
@@ -111,7 +120,7 @@ Public Class F000021_HOTELARIA
 
     End Sub
     Private Sub IR_PARA_MENU_VIAGENS()
-        Me.contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim _Fz02MenuQuartosDepreciando_1 As New Fz02MenuQuartosDepreciando
         _Fz02MenuQuartosDepreciando_1.Dock = DockStyle.Fill
         Me.contentorSala.Controls.Add(_Fz02MenuQuartosDepreciando_1)
@@ -133,6 +142,7 @@ Public Class F000021_HOTELARIA
         _FrmTelaDeVendaQuarto_1.rodapeCodigoTipoDocumento.Text = "FR"
         _FrmTelaDeVendaQuarto_1.comboTipoDocumento.Text = "FR"
         _FrmTelaDeVendaQuarto_1.ShowDialog()
+        _FrmTelaDeVendaQuarto_1.Dispose()
     End Sub
 
     ''' <summary>
@@ -145,11 +155,13 @@ Public Class F000021_HOTELARIA
     Private Sub Button13_Click(sender As System.Object, e As System.EventArgs) Handles Button13.Click
         Dim _F09CategoriaQuarto_1 As New F09CategoriaQuarto
         _F09CategoriaQuarto_1.ShowDialog()
+        _F09CategoriaQuarto_1.Dispose()
     End Sub
 
     Private Sub Button12_Click(sender As System.Object, e As System.EventArgs) Handles Button12.Click
         Dim _F17Quarto_1 As New F17Quarto
         _F17Quarto_1.ShowDialog()
+        _F17Quarto_1.Dispose()
 
     End Sub
 
@@ -160,16 +172,19 @@ Public Class F000021_HOTELARIA
         Dim _F17MenuServicoDoQuarto_1 As New F17MenuServicoDoQuarto
         _F17MenuServicoDoQuarto_1.rodapeCodigoCategoria.Text = "Padrao"
         _F17MenuServicoDoQuarto_1.ShowDialog()
+        _F17MenuServicoDoQuarto_1.Dispose()
     End Sub
 
     Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
         Dim _F17MenuOcupacaoDoQuarto_1 As New F17MenuOcupacaoDoQuarto
         _F17MenuOcupacaoDoQuarto_1.ShowDialog()
+        _F17MenuOcupacaoDoQuarto_1.Dispose()
     End Sub
 
     Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
         Dim _FrmMenuQuartosBcana17_1 As New FrmMenuQuartosBcana17
         _FrmMenuQuartosBcana17_1.ShowDialog()
+        _FrmMenuQuartosBcana17_1.Dispose()
     End Sub
 
     ''' <summary>
@@ -193,6 +208,7 @@ Public Class F000021_HOTELARIA
         _Frm17Reserva_1.rodapeCodigoQuarto.Text = "QT1"
         _Frm17Reserva_1.rodapeCodigoServicoDoQuarto.Text = "SQT5"
         _Frm17Reserva_1.ShowDialog()
+        _Frm17Reserva_1.Dispose()
     End Sub
 
     Private Sub Button18_Click(sender As System.Object, e As System.EventArgs) Handles Button18.Click
@@ -203,6 +219,7 @@ Public Class F000021_HOTELARIA
         _Frm17CompraDoHospede_1.rodapeCodigoQuarto.Text = "QT1"
         _Frm17CompraDoHospede_1.rodapeCodigoServicoDoQuarto.Text = "SQT5"
         _Frm17CompraDoHospede_1.ShowDialog()
+        _Frm17CompraDoHospede_1.Dispose()
     End Sub
 
     Private Sub Button19_Click(sender As System.Object, e As System.EventArgs) Handles Button19.Click
@@ -217,6 +234,7 @@ Public Class F000021_HOTELARIA
         _Frm17DetalhesHospede_1.rodapeCodigoCategoriaQuarto.Text = "CAT04"
         _Frm17DetalhesHospede_1.rodapeCodigoQuarto.Text = "QT6"
         _Frm17DetalhesHospede_1.ShowDialog()
+        _Frm17DetalhesHospede_1.Dispose()
     End Sub
 
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
@@ -226,6 +244,7 @@ Public Class F000021_HOTELARIA
         _Frm17DefineTempo_1.rodapeCodigoCliente.Text = "0"
         _Frm17DefineTempo_1.rodapeEhProforma.Text = "False"
         _Frm17DefineTempo_1.ShowDialog()
+        _Frm17DefineTempo_1.Dispose()
     End Sub
 
     Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
@@ -238,6 +257,7 @@ Public Class F000021_HOTELARIA
         _FrmTelaDeVendaQuartoResumo_1.rodapeCodigoTipoDocumento.Text = "FR"
         _FrmTelaDeVendaQuartoResumo_1.comboTipoDocumento.Text = "FR"
         _FrmTelaDeVendaQuartoResumo_1.ShowDialog()
+        _FrmTelaDeVendaQuartoResumo_1.Dispose()
 
     End Sub
 
@@ -251,5 +271,6 @@ Public Class F000021_HOTELARIA
         _FrmTelaDeVendaQuartoNN_1.rodapeCodigoTipoDocumento.Text = "FR"
         _FrmTelaDeVendaQuartoNN_1.comboTipoDocumento.Text = "FR"
         _FrmTelaDeVendaQuartoNN_1.ShowDialog()
+        _FrmTelaDeVendaQuartoNN_1.Dispose()
     End Sub
 End Class
