@@ -30,6 +30,9 @@ Public Class F000021_KILAPIS222
 
     Private Sub IR_PARA_CONTAS_A_RECEBER()
         ' The container is emptied first so only one embedded view shows at a time.
+        While contentorSala.Controls.Count > 0
+            contentorSala.Controls(0).Dispose()
+        End While
         contentorSala.Controls.Clear()
         Dim form01 As New Fz02FornecedoresKilapieiros
         ' Fill makes the view take all of contentorSala above the bottom-docked Panel1.
@@ -151,6 +154,9 @@ Public Class F000021_KILAPIS222
 
     Private Sub Button10_Click(sender As Object, e As System.EventArgs) Handles Button10.Click
         ' Same swap pattern as IR_PARA_CONTAS_A_RECEBER, with the payables view.
+        While contentorSala.Controls.Count > 0
+            contentorSala.Controls(0).Dispose()
+        End While
         contentorSala.Controls.Clear()
         Dim form01 As New Fz02FornecedoresKilapieiros
         form01.Dock = DockStyle.Fill
