@@ -30,6 +30,9 @@ Public Class F000021_PROFORMA40555
     Private Sub IR_PARA_MENU_VENDAS()
         ' Clearing first keeps a single menu in the container, so pressing the PROFORMAS button
         ' again replaces it instead of stacking another.
+        Do While contentorSala.Controls.Count > 0
+            contentorSala.Controls(0).Dispose()
+        Loop
         contentorSala.Controls.Clear()
         Dim tela = New Fz03MenuProforma
 
