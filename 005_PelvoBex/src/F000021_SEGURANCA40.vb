@@ -18,6 +18,7 @@ Public Class F000021_SEGURANCA40
         Dim B As New frmMenuSoVendas
         B.ShowInTaskbar = False
         B.ShowDialog()
+        B.Dispose()
     End Sub
 
     ''' <summary>
@@ -104,6 +105,9 @@ Public Class F000021_SEGURANCA40
         A.Dock = DockStyle.Fill
         ' The privilege editor receives the username "0" through its label's text.
         A.rodapeUsername.Text = "0"
+        While Me.contentorSala.Controls.Count > 0
+            Me.contentorSala.Controls(0).Dispose()
+        End While
         Me.contentorSala.Controls.Clear()
         Me.contentorSala.Controls.Add(A)
     End Sub
