@@ -63,8 +63,17 @@ Public Class F000021_TERCEIROS
     Private Sub MENU_CLIENTE_PARA_MARKETING()
         Dim menu As New Fz02MenuClientesMarketing
         menu.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(menu)
+    End Sub
+
+    Private Sub LIMPAR_CONTENTOR_SALA()
+        Dim antigos(contentorSala.Controls.Count - 1) As Control
+        contentorSala.Controls.CopyTo(antigos, 0)
+        contentorSala.Controls.Clear()
+        For Each c As Control In antigos
+            c.Dispose()
+        Next
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -133,7 +142,7 @@ Public Class F000021_TERCEIROS
         menu.Dock = DockStyle.Fill
 
         menu.rodapeEntidade.Text = rodapeEntidade.Text
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(menu)
     End Sub
 
@@ -144,7 +153,7 @@ Public Class F000021_TERCEIROS
         ' Same menu as Button9, switched to suppliers through its footer text.
         menu.rodapeEntidade.Text = "Fornecedor"
 
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(menu)
     End Sub
 
