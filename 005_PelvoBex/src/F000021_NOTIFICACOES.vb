@@ -219,7 +219,7 @@ Public Class F000021_NOTIFICACOES
     End Sub
 
     Private Sub AbrirCaixaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AbrirCaixaToolStripMenuItem.Click
-        ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_HOJE()
+        SOLICITAR_VENDA()
     End Sub
 
     Private Sub SairDoAplicativoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SairDoAplicativoToolStripMenuItem.Click
@@ -263,8 +263,9 @@ Public Class F000021_NOTIFICACOES
         Dim Relatorio As New FrmEntradaSaidaJustifica
         Relatorio.rodapeNatureza.Text = "Receita"
 
-        Relatorio.rodapeInicio.Text = "01-02-2023"
-        Relatorio.rodapeFinal.Text = "28-02-2023"
+        Dim inicioMes As Date = New Date(Now.Year, Now.Month, 1)
+        Relatorio.rodapeInicio.Text = inicioMes.ToString("dd-MM-yyyy")
+        Relatorio.rodapeFinal.Text = inicioMes.AddMonths(1).AddDays(-1).ToString("dd-MM-yyyy")
 
         Relatorio.ShowDialog()
     End Sub
@@ -273,8 +274,9 @@ Public Class F000021_NOTIFICACOES
         Dim Relatorio As New FrmEntradaSaidaJustifica
         Relatorio.rodapeNatureza.Text = "Despesa"
 
-        Relatorio.rodapeInicio.Text = "01-02-2023"
-        Relatorio.rodapeFinal.Text = "28-02-2023"
+        Dim inicioMes As Date = New Date(Now.Year, Now.Month, 1)
+        Relatorio.rodapeInicio.Text = inicioMes.ToString("dd-MM-yyyy")
+        Relatorio.rodapeFinal.Text = inicioMes.AddMonths(1).AddDays(-1).ToString("dd-MM-yyyy")
 
         Relatorio.ShowDialog()
     End Sub

@@ -199,7 +199,7 @@ Public Class F000021_TESOURARIA
     End Sub
 
     Private Sub AbrirCaixaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AbrirCaixaToolStripMenuItem.Click
-        ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_HOJE()
+        SOLICITAR_VENDA()
     End Sub
 
     Private Sub SairDoAplicativoToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SairDoAplicativoToolStripMenuItem.Click
@@ -242,15 +242,17 @@ Public Class F000021_TESOURARIA
     Private Sub JustificarReceitaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles JustificarReceitaToolStripMenuItem.Click
         Dim balanco As New FrmEntradaSaidaJustifica
         balanco.rodapeNatureza.Text = "Receita"
-        balanco.rodapeInicio.Text = "01-02-2023"
-        balanco.rodapeFinal.Text = "28-02-2023"
+        Dim inicioMes As Date = New Date(Now.Year, Now.Month, 1)
+        balanco.rodapeInicio.Text = inicioMes.ToString("dd-MM-yyyy")
+        balanco.rodapeFinal.Text = inicioMes.AddMonths(1).AddDays(-1).ToString("dd-MM-yyyy")
         balanco.ShowDialog()
     End Sub
     Private Sub JustificarDespesaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles JustificarDespesaToolStripMenuItem.Click
         Dim balanco As New FrmEntradaSaidaJustifica
         balanco.rodapeNatureza.Text = "Despesa"
-        balanco.rodapeInicio.Text = "01-02-2023"
-        balanco.rodapeFinal.Text = "28-02-2023"
+        Dim inicioMes As Date = New Date(Now.Year, Now.Month, 1)
+        balanco.rodapeInicio.Text = inicioMes.ToString("dd-MM-yyyy")
+        balanco.rodapeFinal.Text = inicioMes.AddMonths(1).AddDays(-1).ToString("dd-MM-yyyy")
         balanco.ShowDialog()
     End Sub
 
