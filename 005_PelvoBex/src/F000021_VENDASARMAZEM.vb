@@ -51,6 +51,9 @@ Public Class F000021_VENDASARMAZEM
     Private Sub MENU_PRODUTO()
         ' Clearing first means repeated calls, such as after each dialog, replace the menu rather
         ' than stack a second one.
+        For i As Integer = contentorSala.Controls.Count - 1 To 0 Step -1
+            contentorSala.Controls(i).Dispose()
+        Next
         contentorSala.Controls.Clear()
         Dim Menu020 As New Fz02MenuProdutos17
         Menu020.Dock = DockStyle.Fill
@@ -86,6 +89,7 @@ Public Class F000021_VENDASARMAZEM
             ' The Boolean is written as its text, "True" or "False".
             F02MicroCategoriaProdutoSoN1.rodapeEstamosEmTeste.Text = estamosEmTeste
             F02MicroCategoriaProdutoSoN1.ShowDialog()
+            F02MicroCategoriaProdutoSoN1.Dispose()
 
         Else
 
@@ -95,6 +99,7 @@ Public Class F000021_VENDASARMAZEM
                 F02MicroCategoriaProdutoSoN2.rodapeStringDeConexao.Text = Stringdeconexao
                 F02MicroCategoriaProdutoSoN2.rodapeEstamosEmTeste.Text = estamosEmTeste
                 F02MicroCategoriaProdutoSoN2.ShowDialog()
+                F02MicroCategoriaProdutoSoN2.Dispose()
 
 
             Else
@@ -104,6 +109,7 @@ Public Class F000021_VENDASARMAZEM
                     F02MicroCategoriaN3.rodapeStringDeConexao.Text = Stringdeconexao
                     F02MicroCategoriaN3.rodapeEstamosEmTeste.Text = estamosEmTeste
                     F02MicroCategoriaN3.ShowDialog()
+                    F02MicroCategoriaN3.Dispose()
                 Else
                     MessageBox.Show("Nível de categoria inválido!")
                 End If
@@ -126,6 +132,7 @@ Public Class F000021_VENDASARMAZEM
         Dim frm As New FrmTransferirParaArmazemB
         frm.rodapeCodigoProduto.Text = codigodoproduto
         frm.ShowDialog()
+        frm.Dispose()
         ' ShowDialog blocks, so the menu is rebuilt only after the dialog closes.
         MENU_PRODUTO()
     End Sub
@@ -137,6 +144,7 @@ Public Class F000021_VENDASARMAZEM
         Dim frm As New FrmTransferirParaArmazemA
         frm.rodapeCodigoProduto.Text = codigodoproduto
         frm.ShowDialog()
+        frm.Dispose()
         MENU_PRODUTO()
     End Sub
 
@@ -147,5 +155,6 @@ Public Class F000021_VENDASARMAZEM
         Dim F02FichaDeStoqueSuper As New F02FichaDeStoqueSuper
         F02FichaDeStoqueSuper.rodapeCodigoProduto.Text = "0001"
         F02FichaDeStoqueSuper.ShowDialog()
+        F02FichaDeStoqueSuper.Dispose()
     End Sub
 End Class
