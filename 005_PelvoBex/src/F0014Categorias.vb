@@ -42,7 +42,7 @@ Public Class F0014Categorias
         Dim conexao As New CategoriaProjecto(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         Tabela.Rows.Clear()
         Dim item As New List(Of CategoriaProjecto)
-        item = conexao.LISTAR_TODAS_CATEGORIAS
+        item = conexao.LISTAR_TODAS_CATEGORIAS_por_nome(Nome50)
         Dim a As Integer = 0
         For Each or1 As CategoriaProjecto In item
             a = a + 1
@@ -217,7 +217,7 @@ Public Class F0014Categorias
             legendaValidacao.Visible = False
         Else
             legendaValidacao.Text = "Digitou caracteres que não são permitidos!"
-            legendaValidacao.Visible = False
+            legendaValidacao.Visible = True
         End If
     End Sub
     Private Sub botaoAdicionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoAdicionar.Click
