@@ -445,7 +445,7 @@ Partial Public Class F001CliForne
             ' shown.
             String_do_momento = Designacao
             Codigo_do_momento = cODIGO_cLIENTE_cRIADO40
-            If cODIGO_cLIENTE_cRIADO40.Length >= 0 Then
+            If cODIGO_cLIENTE_cRIADO40.Length > 0 Then
                 Dim advertencia As String
                 advertencia = "REGISTO GRAVADO COM SUCESSO!"
                 MessageBox.Show(advertencia, "SIGENTA/Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
