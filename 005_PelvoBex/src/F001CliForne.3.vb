@@ -214,6 +214,7 @@ Partial Public Class F001CliForne
             For Each item As EnderecosDeCliente In ListaDeEndereco
                 Dim PAD = "Não"
                 If item.Padrao = True Then PAD = "Sim"
+                totalDeLinhas += 1
                 tabela2.Rows.Add(totalDeLinhas, item.CodigoeNDERECO, item.Codigo_Cliente, item.Cidade, item.Rua, item.Porta, item.Provincia, item.CodigoPais, item.CodigoPostal, item.PontoDeReferencia, PAD, item.Padrao, item.Foi_Excluido, item.EnderecoXML)
             Next
             ' No row is left selected, so editing, deleting and setting the default each need an
@@ -328,12 +329,19 @@ Partial Public Class F001CliForne
             Dim cidade As String = tabela2.SelectedRows(0).Cells(4).Value
             Dim codigoPostal As String = tabela2.SelectedRows(0).Cells(5).Value
 
+            ' rua holds the city and cidade the street, porta the postal code and codigoPostal the door:
+            ' PADRONIZAR takes the city before the street and the door before the postal code.
             Dim FoiPadronizado = Endereco.PADRONIZAR(CodigoPais, provincia, nomePais, rua, cidade,
                                                                codigoPostal, porta, idCiente, id)
-            Dim msg As String
-            msg = "O ENDEREÇO FOI DEFINIDO COMO PADRÃO"
-            MessageBox.Show(msg, "JALNEVAN/Confirmação", _
-                        MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If FoiPadronizado = True Then
+                Dim msg As String
+                msg = "O ENDEREÇO FOI DEFINIDO COMO PADRÃO"
+                MessageBox.Show(msg, "JALNEVAN/Confirmação", _
+                            MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                MessageBox.Show("Não foi possível definir o endereço como padrão!", programador.TituloDoMessageBoxPadrao, _
+                            MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End If
             CARREGAR_TABELA_DE_ENDERECOS()
 
 
@@ -527,9 +535,14 @@ Partial Public Class F001CliForne
         Dim F As New FrmEscolherEndereco
         F.rodapeCodigoEntidade.Text = rodapeEntidade.Text
 
-        F.rodapeCodigoCliente.Text = tabela2.SelectedRows(0).Cells(2).Value
-        F.ShowDialog()
-        MessageBox.Show(Moduloteste.String_do_momento)
+        If tabela2.SelectedRows.Count > 0 Then
+            F.rodapeCodigoCliente.Text = tabela2.SelectedRows(0).Cells(2).Value
+            F.ShowDialog()
+            MessageBox.Show(Moduloteste.String_do_momento)
+        Else
+            MessageBox.Show("Por favor, seleccione um registo!", programador.TituloDoMessageBoxPadrao, _
+                                            MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
     Private Sub tabela2_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles tabela2.CellDoubleClick
