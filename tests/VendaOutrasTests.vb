@@ -185,7 +185,8 @@ Public Class VendaOutrasTests
     End Sub
 
     ' F001CliForne (the client form): a deposit typed in the prompt raises the client's balance and
-    ' is listed among the client's movements, on the deposits' document code (GERAL).
+    ' is listed among the client's movements, on the deposits' document code (GERAL); the prompt
+    ' cancelled before deposits nothing.
     <Fact>
     Public Sub DepositoSobeOSaldoDoCliente()
         NaSessao(Sub(St)
@@ -193,6 +194,7 @@ Public Class VendaOutrasTests
                      Using Ecra As New F001CliForne
                          Ecra.rodapeCodigoCliente.Text = "CLX1"
                          Ecra.rodapeEntidade.Text = "Cliente"
+                         SplitFormsTests.FecharAvisosDurante(Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Ecra.botaoDeposito, {New LinkLabelLinkClickedEventArgs(Nothing)}))
                          ' The prompt gets 1500 and its OK; the notice and the slip that follow are closed.
                          Using Relogio As New Timer With {.Interval = 200}
                              AddHandler Relogio.Tick, Sub()

@@ -109,6 +109,7 @@ Partial Public Class F001CliForne
         FrtClientesMovimento.rodapeCodigoPessoa.Text = Me.rodapeCodigoCliente.Text
         FrtClientesMovimento.rodapePessoa.Text = Me.rodapeEntidade.Text
         FrtClientesMovimento.ShowDialog()
+        FrtClientesMovimento.Dispose()
     End Sub
 
     Private Sub botaoDeposito_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles botaoDeposito.LinkClicked
@@ -117,13 +118,17 @@ Partial Public Class F001CliForne
 
         Dim actualizarSaldo As Boolean
         ' Cancelling the prompt returns an empty string. Like any non-numeric entry, it leaves the
-        ' amount at 0, and the balance update below still runs with 0.
+        ' amount at 0, which is rejected below together with negative amounts.
         Dim valorASerDepositado As String = InputBox("Informe o valor para depositar:", "Capturando o valor do depósito")
 
         Dim valorDoDeposito As Double = 0
         ' IsNumeric and CType follow the current culture. Under a comma-decimal culture, "1500,50"
         ' becomes 1500.5.
         If IsNumeric(valorASerDepositado) Then valorDoDeposito = CType(valorASerDepositado, Double)
+        If valorDoDeposito <= 0 Then
+            MessageBox.Show("Valor inválido para depósito!", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         actualizarSaldo = objectoCliente.ACTUALIZAR_SALDO(codigoDoCliente, valorDoDeposito)
         ' The financial movement and the slip are produced only after the balance update reports
@@ -146,6 +151,7 @@ Partial Public Class F001CliForne
             ' ShowDialog blocks until the slip is closed. Only then are the table and the balance
             ' reloaded.
             FrtTalaoDeDeposito.ShowDialog()
+            FrtTalaoDeDeposito.Dispose()
 
             CARREGAR_TABELA_DE_ENDERECOS222222()
             ' The balance is read back from the store rather than computed from the deposit, so
@@ -185,6 +191,7 @@ Partial Public Class F001CliForne
             FrmCidades.rodapeStringDeConexao.Text = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             FrmCidades.rodapeCodigoProvinciaEmGestao.Text = codigoDaProvincia
             FrmCidades.ShowDialog()
+            FrmCidades.Dispose()
             ' The dialog is modal, so the cities are reloaded only after it closes. This lets
             ' entries added there appear in the list.
             LISTAR_CIDADES(comboProvincia.Text)
@@ -203,6 +210,7 @@ Partial Public Class F001CliForne
             FrmProvincias.rodapeStringDeConexao.Text = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             FrmProvincias.rodapeCodigoPaisEmGestao.Text = codigoDoPais
             FrmProvincias.ShowDialog()
+            FrmProvincias.Dispose()
             ' The provinces are reloaded after the modal dialog closes to pick up its changes.
             LISTAR_PROVINCIAS(comboPais.Text)
             VALIDAT_TUDO()
@@ -218,6 +226,7 @@ Partial Public Class F001CliForne
         ' one.
         FrmPaises.rodapeStringDeConexaoBDPais.Text = Lanrobex.Aplicacao.CRIAR_STRING_DE_CONEXAO_LOCAL()
         FrmPaises.ShowDialog()
+        FrmPaises.Dispose()
         LISTAR_paises()
     End Sub
 
