@@ -300,7 +300,7 @@ Public Class F001CliForneCatMenu
         Else
             ' Tinemos caracteres estranhos 
             Me.legendaValidacao.Text = "Digitou caracteres que não são permitidos!"
-            Me.legendaValidacao.Visible = False
+            Me.legendaValidacao.Visible = True
         End If
 
     End Sub
@@ -359,7 +359,7 @@ Public Class F001CliForneCatMenu
 
     Private Sub TEXTOnOME_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TEXTOnOME.KeyPress
 
-        If e.KeyChar = Chr(Keys.Enter) Then
+        If e.KeyChar = Chr(Keys.Enter) AndAlso Me.VALIDAR_NOME() Then
             Me.GRAVAR_DADOS()
         End If
 
