@@ -153,7 +153,7 @@ Public Class F001EnderecoDeClientes
             Dim Sv = New Lanrobex.EnderecosDeCliente(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, rodapeEntidade.Text)
             Dim SvResult As String
             SvResult = Sv.ADICIONAR(ValorCodigoDeCliente, ValorNomePais, ValorNomeProvincia, ValorNomeCidade, ValorNomeRua, ValorNumeroPorta, ValorCodigoPostal, ValorPontoDeReferencia)
-            If SvResult.Length >= 0 Then
+            If SvResult <> "" Then
 
                 Dim Msg As String = "REGISTO GRAVADO COM SUCESSO!"
                 MessageBox.Show(Msg, "SIGENTA/Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
