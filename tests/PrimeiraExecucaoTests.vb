@@ -68,6 +68,7 @@ Public Class PrimeiraExecucaoTests
         Ecra.textoEmail.Text = "geral@kiala.co.ao"
         Ecra.textoTelefone1.Text = "923456789"
         Ecra.textoTelefone2.Text = "923456780"
+        Ecra.textoTelefone3.Text = "923456781"
         Ecra.botaoAdicionar.PerformClick()
         If Not Ecra.IsDisposed Then
             NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste = True
@@ -89,8 +90,9 @@ Public Class PrimeiraExecucaoTests
             Assert.Equal({"FrmTeritorioPadrao", "F00EmpresaLogoTipoSimplifica", "F00EmpresaSimplifica", "FrmContaBancarias"}, Configurar())
             Assert.True(New Lanrobex.ProcuradorDePreferencias(St).BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("GERAL_EmpresaJaFoiConfigurada"))
             Assert.Equal({"Kiala Comércio Lda", "Benguela"}, SplitFormsTests.Consultar(St, "SELECT Designacao, Provincia FROM tb00ParametrosEmpresa"))
-            Assert.Equal({"Benguela", "F"}, {New Lanrobex.ProcuradorDePreferencias(St).BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("EMPRESA_NomeDaCidade"),
-                                             New Lanrobex.ProcuradorDePreferencias(St).BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("EMPRESA_SistemaContabilistico")})
+            Assert.Equal({"Benguela", "F", "923456781"}, {New Lanrobex.ProcuradorDePreferencias(St).BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("EMPRESA_NomeDaCidade"),
+                                             New Lanrobex.ProcuradorDePreferencias(St).BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("EMPRESA_SistemaContabilistico"),
+                                             New Lanrobex.ProcuradorDePreferencias(St).BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("EMPRESA_TelefoneDaEmpresa3")})
             Assert.Empty(Configurar())
         Finally
             NAVEGANDO.NÓS_A_NOSA_CAIXA = Nothing

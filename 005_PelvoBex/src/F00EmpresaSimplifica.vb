@@ -281,7 +281,7 @@ Public Class F00EmpresaSimplifica
         ' The CAE code is sent in the LocalDeFicheiros38 position.
         LocalDeFicheiros38 = rodapeCodigoCAE.Text
         regime27 = comboRegime.Text
-        telefone36 = textoTelefone2.Text
+        telefone36 = textoTelefone3.Text
         If ff.ACTUALIZAR(registoComercial1, designacaoComercial5, endereco10, Cidade13, CodigodoPais11, telefone25, telefone22, numeroPorta14, nomeRua15, codigoPostal16, TextoFoter21, codigobarra37, LocalDeFicheiros38, regime27, telefone36) = True Then
             Return True
         Else
@@ -411,10 +411,10 @@ Public Class F00EmpresaSimplifica
             ' And does not short-circuit, so both saves always run, even when the first one fails.
             Dim VariaveisGuardadas As Boolean = ACTUALIZAR_VARIAVEIS() And ACTUALIZAR_PREFERENCIAS_DA_FACTURA_DE_VENDA()
 
-            Dim EmpresaActualizada As String
-            ' The configured flag is written before the save results are checked. After this,
-            ' FormClosing no longer blocks, even if the message below reports unsaved settings.
-            EmpresaActualizada = CStr(dd1.ACTUALIZAR_PREFERENCIA_booleana("GERAL_EmpresaJaFoiConfigurada", True))
+            Dim EmpresaActualizada As String = CStr(False)
+            ' The configured flag is written only when both saves succeeded. After this,
+            ' FormClosing no longer blocks.
+            If VariaveisGuardadas Then EmpresaActualizada = CStr(dd1.ACTUALIZAR_PREFERENCIA_booleana("GERAL_EmpresaJaFoiConfigurada", True))
             If VariaveisGuardadas And CBool(EmpresaActualizada) Then
                 Dim Ano_fiscal As New AnoEconomico(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
                 ' If any fiscal year already exists, no year or series is created.
