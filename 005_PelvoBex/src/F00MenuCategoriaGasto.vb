@@ -8,6 +8,7 @@ Public Class F00MenuCategoriaGasto
     Dim ff As New Lanrobex.CategoriaGasto(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
     Dim gg As New Lanrobex.CategoriaGasto(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
     Dim cc As New Lanrobex.ClasseGasto((VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao))
+    Dim Gravacao_bem_sucedida As Boolean = False
 
     ''' <summary>
     ''' Fills both class combos from the same list. Only the filter combo gets "Todas" appended, so
@@ -64,6 +65,7 @@ Public Class F00MenuCategoriaGasto
 
     End Sub
     Private Sub GRAVAR_DADOS()
+        Gravacao_bem_sucedida = False
         Dim Formato_Contabilistico As String = "11.1"
         Dim Eh_categoria_padrao As String = "NÃO"
         Dim Designacao_desta_categoria As String = textoDesignacao.Text
@@ -83,6 +85,7 @@ Public Class F00MenuCategoriaGasto
                 ' botaoNovaMicroCategoria_Click reads after its dialog.
                 Moduloteste.String_do_momento = Designacao_desta_categoria
                 Moduloteste.Codigo_do_momento = Codigo_do_Resultado
+                Gravacao_bem_sucedida = True
                 Carregar_Tabela()
             Else
                 MessageBox.Show("Falha ao tentar registar a categoria!")
@@ -93,6 +96,7 @@ Public Class F00MenuCategoriaGasto
             If RESPOSTA_DO_ACTUALIZADOR_DE_CONTAS Then
                 Dim Mensagem As String = "Dados gravados com sucesso!"
                 MessageBox.Show(Mensagem, "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Gravacao_bem_sucedida = True
                 Carregar_Tabela()
             Else
                 Dim Mensagem_de_insucesso = "Falha: Não foi possível gravar os daodos!" & vbCrLf & "tente novamente."
@@ -230,14 +234,21 @@ Public Class F00MenuCategoriaGasto
         EXCLUIR_REGISTO()
     End Sub
     ''' <summary>
-    ''' Fields are cleared only when validation passes, so a rejected save keeps the user's input.
+    ''' Fields are cleared only when validation passes and the save succeeds, so a rejected or
+    ''' failed save keeps the user's input. A saved name and code stay in Moduloteste for the caller.
     ''' </summary>
     Private Sub GRAVAR()
         If VALIDAR_CAMPOS() = True Then
             GRAVAR_DADOS()
-            Panel1.Visible = True
-            painelFormulario.Visible = False
-            LIMPAR_CAMPOS()
+            If Gravacao_bem_sucedida Then
+                Dim Nome_gravado As String = Moduloteste.String_do_momento
+                Dim Codigo_gravado As String = Moduloteste.Codigo_do_momento
+                Panel1.Visible = True
+                painelFormulario.Visible = False
+                LIMPAR_CAMPOS()
+                Moduloteste.String_do_momento = Nome_gravado
+                Moduloteste.Codigo_do_momento = Codigo_gravado
+            End If
         End If
 
     End Sub
@@ -333,6 +344,7 @@ Public Class F00MenuCategoriaGasto
         Try
             Carregar_Tabela()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
