@@ -5,6 +5,7 @@ Public Class F00MenuClasseGasto
     ''' </summary>
     Dim ff As New Lanrobex.ClasseGasto(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
     Dim gg As New Lanrobex.ClasseGasto(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+    Private gravouComSucesso As Boolean = False
 
     ''' <summary>
     ''' Rebuilds the grid from scratch with the nature filter, where "Todas" is one of the filter's
@@ -37,6 +38,7 @@ Public Class F00MenuClasseGasto
     ''' </summary>
     Private Sub GRAVAR_DADOS()
         'criar ou editar
+        gravouComSucesso = False
         Dim criador As String = "11"
         Dim designacao As String = textoDesignacao.Text
         Dim apelido As String = textoApelido.Text
@@ -55,6 +57,7 @@ Public Class F00MenuClasseGasto
                 ' read. Cancelling clears them.
                 Moduloteste.String_do_momento = designacao
                 Moduloteste.Codigo_do_momento = resultadoDoRegisto
+                gravouComSucesso = True
                 Carregar_Tabela()
             Else
                 MessageBox.Show("Falha ao tentar registar a categoria!")
@@ -66,6 +69,7 @@ Public Class F00MenuClasseGasto
             If resultadoDoRegisto Then
                 Moduloteste.String_do_momento = designacao
                 Moduloteste.Codigo_do_momento = codigo
+                gravouComSucesso = True
                 Dim mensagem As String
                 mensagem = "Dados gravados com sucesso!"
                 MessageBox.Show(mensagem, "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -197,10 +201,12 @@ Public Class F00MenuClasseGasto
         If textoDesignacao.Text.Length > 1 Then
             If comboNatureza.Text.Length > 1 Then
                 GRAVAR_DADOS()
-                Panel1.Visible = True
-                painelFormulario.Visible = False
-                textoDesignacao.Text = "" : textoApelido.Text = ""
-                comboNatureza.Text = ""
+                If gravouComSucesso Then
+                    Panel1.Visible = True
+                    painelFormulario.Visible = False
+                    textoDesignacao.Text = "" : textoApelido.Text = ""
+                    comboNatureza.Text = ""
+                End If
             Else
                 Dim mensagem As String = "Por favor, digite a natureza da rubrica!"
                 MessageBox.Show(mensagem, "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
