@@ -124,6 +124,19 @@ Public Class PelvoBexEstoqueTests
         Assert.Equal({"MP1", "Arroz em casca", "Cereais"}, {M.Codigo_Materia_Prima, M.Designacao, M.Categoria_Mat})
     End Sub
 
+    ' Fz02MenuMateriaPrima > new type (F014MateriaPrima): saved with no category picked from the list,
+    ' it is refused and nothing is written.
+    <Fact>
+    Public Sub MateriaPrimaSemCategoriaEhRecusada()
+        Dim St As String = Base("")
+        Using Ecra As New F014MateriaPrima
+            Ecra.Show()
+            Ecra.textoDesignacao.Text = "Milho"
+            SplitFormsTests.ClicarEFecharAviso(Ecra.botaoGuardar)
+        End Using
+        Assert.Empty(Consultar(St, "SELECT CodigoMateriaPrima FROM tb14MateriaPrima"))
+    End Sub
+
     ' FrmCriarInventario: an inventory is created with every product; the counted quantity sets the
     ' stock, and concluding confirms it.
     <Fact>

@@ -49,8 +49,8 @@ Public Class F014MateriaPrima
         Dim _SubContaFilho As String = rodapeSubConteDeRegisto.Text
 
         Dim _DesignacaoF As String = "M. Prima-" & textoDesignacao.Text
-        ' Requires a category to have been chosen first; while the footer still shows "Vazio",
-        ' CInt throws and nothing is saved.
+        ' Requires a category to have been chosen first; the save handler checks the footer
+        ' holds a number before calling this.
         Dim _Numeracao As Integer = CInt(rodapeNumeracaoNovaConta.Text)
 
         ' The ledger sub-account is created before the material type record that refers to it.
@@ -103,6 +103,12 @@ Public Class F014MateriaPrima
     Private Sub botaoGuardar_Click(sender As System.Object, e As System.EventArgs) Handles botaoGuardar.Click
 
         If rodapeCodigoMatPri.Text = "Novo" Then
+
+            Dim _NumeracaoValida As Integer
+            If Not Integer.TryParse(rodapeNumeracaoNovaConta.Text, _NumeracaoValida) Then
+                MessageBox.Show("Escolha uma categoria da lista.")
+                Exit Sub
+            End If
 
             ADICIONAR_UM_MATERIA_PRIMA()
 
