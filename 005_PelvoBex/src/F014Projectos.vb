@@ -296,7 +296,7 @@ Public Class F014Projectos
         Dim PROV As New FrmMunicipios
         PROV.rodapeStringDeConexao.Text = dalbenia.String_de_Conexao
         PROV.ShowDialog()
-        CARREGAR_PROVINCIAS()
+        CARREGAR_MUNICIPIOS()
         Me.comboMunicipio.Text = String_do_momento
         Me.rodapeCodigoMunicipio.Text = Codigo_do_momento
     End Sub
