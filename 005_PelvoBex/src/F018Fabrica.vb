@@ -42,9 +42,9 @@ Public Class F018Fabrica
         If textObservacao.Text <> "" Then
             comentario = textObservacao.Text
         End If
-        ' Only the exact text "Novo" starts an insert. Any other footer value is taken as the code
+        ' Only the exact text "Novo" or "Nova" starts an insert. Any other footer value is taken as the code
         ' of an existing unit and goes to the edit branch.
-        If rodapeCodigo.Text = "Novo" Then
+        If rodapeCodigo.Text = "Novo" Or rodapeCodigo.Text = "Nova" Then
             ''INICIO DE INSERCAO
 
             Dim designacao As String = textoDesignacao.Text
