@@ -219,7 +219,7 @@ Partial Class F018pACOTES
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(232, 44)
         Me.Label4.TabIndex = 86
-        Me.Label4.Text = "DESIGNAÇÃO DO LOTE:"
+        Me.Label4.Text = "QUANTIDADE:"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label2
