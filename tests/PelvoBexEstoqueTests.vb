@@ -124,6 +124,22 @@ Public Class PelvoBexEstoqueTests
         Assert.Equal({"MP1", "Arroz em casca", "Cereais"}, {M.Codigo_Materia_Prima, M.Designacao, M.Categoria_Mat})
     End Sub
 
+    ' FzPacotes > new batch (F018pACOTES): the batch is saved in its factory with the quantity and the
+    ' observation typed.
+    <Fact>
+    Public Sub LoteNovoGuardaAObservacaoEscrita()
+        Dim St As String = Base("")
+        Using Ecra As New F018pACOTES
+            Ecra.rodapeIdPacoteLote.Text = "Novo"
+            Ecra.rodapeFabrica1.Text = "FB1"
+            Ecra.Show()
+            Ecra.textoQuantidade.Text = "30"
+            Ecra.txtObservacao.Text = "Arroz da colheita de Março"
+            SplitFormsTests.ClicarEFecharAviso(Ecra.Button13)
+        End Using
+        Assert.Equal({"FB1", "30", "Arroz da colheita de Março"}, {"CodigoFabrica", "Quantidade", "Observacao"}.Select(Function(C) CStr(Consultar(St, "SELECT " & C & " FROM tb18Pacotes").Single())))
+    End Sub
+
     ' Fz02MenuMateriaPrima > new type (F014MateriaPrima): saved with no category picked from the list,
     ' it is refused and nothing is written.
     <Fact>

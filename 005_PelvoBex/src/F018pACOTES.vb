@@ -21,7 +21,7 @@ Public Class F018pACOTES
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         Dim msg As String = "Nenhum comentário"
         If txtObservacao.Text <> "" Then
-            msg = textoDesignacaoLote.Text
+            msg = txtObservacao.Text
         End If
         If rodapeIdPacoteLote.Text = "Novo" Then
             Dim P_CodleFabrica As String
