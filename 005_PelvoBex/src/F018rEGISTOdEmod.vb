@@ -30,21 +30,27 @@ Public Class F018rEGISTOdEmod
 
         If textoValor.Text <> "" Then
 
-            Dim valorQueJaVaiNoCaixa As Double = 0
-            Dim valorQueJaVaiNoBanco As Double = 0
-            Dim valorDoLancamento As Double = 0
+            Dim valorQueJaVaiNoCaixa As Decimal = 0
+            Dim valorQueJaVaiNoBanco As Decimal = 0
+            Dim valorDoLancamento As Decimal = 0
 
-            ' Implicit String-to-Double conversion; text that is not a number throws here.
-            valorDoLancamento = textoValor.Text
+            ' Implicit String-to-Decimal conversion; text that is not a number is reported below.
+            Try
+                valorDoLancamento = textoValor.Text
 
-            If textoValorCaixa.Text <> "" Then
-                valorQueJaVaiNoCaixa = textoValorCaixa.Text
-            End If
-            If textoValorBanco.Text <> "" Then
+                If textoValorCaixa.Text <> "" Then
+                    valorQueJaVaiNoCaixa = textoValorCaixa.Text
+                End If
+                If textoValorBanco.Text <> "" Then
 
-                valorQueJaVaiNoBanco = textoValorBanco.Text
+                    valorQueJaVaiNoBanco = textoValorBanco.Text
 
-            End If
+                End If
+            Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+                legendaErros.Text = "O valor informado não é um número válido!"
+                botaoLancamento.Enabled = False
+                Exit Sub
+            End Try
 
             ' An empty cash or bank box counts as 0; value 1000 with cash 600 and bank 400 enables
             ' the button, while cash 600 alone does not.
