@@ -240,7 +240,6 @@ Partial Public Class F02Candidatos
         If (Torvalor.Validar.NomeDoMunicipio(comboMunicipio.Text) = True) Then
             validaMunicipio.Visible = False
         Else
-            Total_de_Campos_Obrigatorios_Vazios = Total_de_Campos_Obrigatorios_Vazios + 1
             validaMunicipio.Visible = True
         End If
 
@@ -662,7 +661,8 @@ Partial Public Class F02Candidatos
         Dim frm As New Torvalor.UniversalForms.FrmMunicipios
         frm.rodapeStringDeConexao.Text = dalbenia.String_de_Conexao
         frm.ShowDialog()
-        LISTAR_MUNICIPIOS(comboProvincia.Text)
+        Dim Provincias As New Torvalor.UniversalForms.Provincia(dalbenia.String_de_Conexao)
+        LISTAR_MUNICIPIOS(Provincias.BUSCAR_CODIGO_POR_DESIGNACAO(comboProvincia.Text))
         VALIDAT_TUDO()
     End Sub
 
