@@ -286,6 +286,31 @@ Public Class PatrimonioContabilidadePeloMenuTests
         Assert.All(Balancete, Sub(C) Assert.Equal("Green", C.CorDoLancamento))
     End Sub
 
+    ' A day the month lacks (31 of February, "Um Dia") is told as an invalid date, and no trial
+    ' balance opens.
+    <Fact>
+    Public Sub UmDiaQueOMesNaoTemNaoAbreOBalancete()
+        Dim Abertas As New List(Of String)
+        Using Menu As New frmMenuSoCtblGeral
+            Conduzir(AddressOf Menu.subMenuBalancete.PerformClick,
+                     Function(Janela)
+                         Dim Pedido = TryCast(Janela, F02PreRelatBalancete2)
+                         If Pedido Is Nothing Then Return False
+                         Pedido.comboTempo.SelectedIndex = 1
+                         Pedido.textoDia1.Text = "31"
+                         Pedido.textoMes1.Text = "02"
+                         Conduzir(AddressOf Pedido.Button1.PerformClick,
+                                  Function(Aberta)
+                                      If Aberta IsNot Pedido Then Abertas.Add(Aberta.GetType().Name)
+                                      Return Aberta Is Pedido
+                                  End Function)
+                         Pedido.Close()
+                         Return True
+                     End Function)
+        End Using
+        Assert.Equal({"MessageBoxForm"}, Abertas)
+    End Sub
+
     ' DOCUMENTOS > "Relatório de vendas" (IR_PARA_MRELATORIO_DE_VENDAS) puts the sales report in the menu's
     ' work area, on the sales activity.
     <Fact>

@@ -53,18 +53,23 @@ Public Class F02PreRelatBalancete2
 
         Dim detalheVendas As FBalanceteDeVerif
 
-        ' CDate parses the joined text under the current culture and throws on an impossible date
-        ' such as 31-02. The Date is then stored back as a String in that culture's short date
-        ' format.
-        DataInicio = CDate(Dia & "-" & Mes & "-" & Ano)
+        ' CDate parses the joined text under the current culture; an impossible date such as 31-02
+        ' is told as invalid and no report opens. The Date is then stored back as a String in that
+        ' culture's short date format.
+        Try
+            DataInicio = CDate(Dia & "-" & Mes & "-" & Ano)
 
-        ' "Dia" is the text the comboTempo handler writes for "Um Dia", so both single-day modes
-        ' reuse the start date as the end date.
-        If comboTempo.Text = "Hoje" Or comboTempo.Text = "Dia" Then
-            DataFim = DataInicio
-        Else
-            DataFim = CDate(DiaB & "-" & MesB & "-" & AnoB)
-        End If
+            ' "Dia" is the text the comboTempo handler writes for "Um Dia", so both single-day modes
+            ' reuse the start date as the end date.
+            If comboTempo.Text = "Hoje" Or comboTempo.Text = "Dia" Then
+                DataFim = DataInicio
+            Else
+                DataFim = CDate(DiaB & "-" & MesB & "-" & AnoB)
+            End If
+        Catch ex As InvalidCastException
+            MsgBox("Data inválida.")
+            Exit Sub
+        End Try
 
         detalheVendas = New FBalanceteDeVerif
 
@@ -73,6 +78,7 @@ Public Class F02PreRelatBalancete2
 
         ' Modal, so this dialog waits until the report window is closed.
         detalheVendas.ShowDialog()
+        detalheVendas.Dispose()
     End Sub
 
     Private Sub INICIALIZAR_E_PREPARAR_AS_DATAS()

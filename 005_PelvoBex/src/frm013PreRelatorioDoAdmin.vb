@@ -53,23 +53,30 @@ Public Class frm013PreRelatorioDoAdmin
             Dim ano2 As String = textoAno2.Text
 
             ' CDate parses the joined day-month-year string with the current culture, and the
-            ' result is stored back as culture-formatted text.
-            Dim DATA_INICIO As String = CDate(dia1 & "-" & mes1 & "-" & ano1)
+            ' result is stored back as culture-formatted text. A day the month lacks, such as
+            ' 31 FEVEREIRO, is told and no report opens.
+            Dim DATA_INICIO As String
             Dim DATA_FINAL As String
+            Try
+                DATA_INICIO = CDate(dia1 & "-" & mes1 & "-" & ano1)
+                ' "Dia" and "Intervalo" come from comboTempo_SelectedIndexChanged; any other text
+                ' falls through to using the second date.
+                If comboTempo.Text = "Hoje" Or comboTempo.Text = "Dia" Then
+                    DATA_FINAL = DATA_INICIO
+
+
+                Else
+                    DATA_FINAL = CDate(dia2 & "-" & mes2 & "-" & ano2)
+
+
+                End If
+            Catch ex As InvalidCastException
+                MessageBox.Show("Data inválida.")
+                Exit Sub
+            End Try
 
             Dim form = New frm013RelatorioDoAdmin()
             form.rodapeEhProforma.Text = rodapeEhProforma.Text
-            ' "Dia" and "Intervalo" come from comboTempo_SelectedIndexChanged; any other text
-            ' falls through to using the second date.
-            If comboTempo.Text = "Hoje" Or comboTempo.Text = "Dia" Then
-                DATA_FINAL = DATA_INICIO
-
-
-            Else
-                DATA_FINAL = CDate(dia2 & "-" & mes2 & "-" & ano2)
-
-
-            End If
 
 
             form.rodapeTipo.Text = rodapeTipo.Text

@@ -74,19 +74,24 @@ Public Class fz02MenuRelatAdminEXPO
 
             Dim O As New FrtVendaAdminVertical
             Dim DataInicial, DataFinal, DataFinal2 As String
-            Select Case UCase(comboTempo.Text)
-                Case "HOJE", "Dia"
-                    DataInicial = Now.Date.Date
-                    DataFinal2 = DataInicial
-                Case "UM DIA", "DIÁRIO", "DIA"
-                    ' CDate reads the day-month-year string using the current culture and throws
-                    ' on an impossible date such as 31 FEVEREIRO.
-                    DataInicial = CDate(dia1 & "-" & mes1 & "-" & ano1)
-                    DataFinal2 = DataInicial
-                Case Else
-                    DataInicial = CDate(dia1 & "-" & mes1 & "-" & ano1)
-                    DataFinal2 = CDate(dia2 & "-" & mes2 & "-" & ano2)
-            End Select
+            Try
+                Select Case UCase(comboTempo.Text)
+                    Case "HOJE", "Dia"
+                        DataInicial = Now.Date.Date
+                        DataFinal2 = DataInicial
+                    Case "UM DIA", "DIÁRIO", "DIA"
+                        ' CDate reads the day-month-year string using the current culture; an
+                        ' impossible date such as 31 FEVEREIRO is told and no report opens.
+                        DataInicial = CDate(dia1 & "-" & mes1 & "-" & ano1)
+                        DataFinal2 = DataInicial
+                    Case Else
+                        DataInicial = CDate(dia1 & "-" & mes1 & "-" & ano1)
+                        DataFinal2 = CDate(dia2 & "-" & mes2 & "-" & ano2)
+                End Select
+            Catch ex As InvalidCastException
+                MessageBox.Show("Data inválida.")
+                Exit Sub
+            End Try
 
 
             ' Type "03" always runs for all users and ignores the name chosen in comboNomes.
@@ -229,14 +234,19 @@ Public Class fz02MenuRelatAdminEXPO
 
         ' The date is stored as text and converted again by CDate when GERAR_RELATORIO is called,
         ' so both steps rely on the same culture.
-        DataInicial = CDate(dia1 & "-" & mes1 & "-" & ano1)
-
         Dim O As New FrtVendaAdminVertical
-        If comboTempo.Text = "Hoje" Or comboTempo.Text = "Dia" Then
-            DataFinal = DataInicial
-        Else
-            DataFinal = CDate(dia2 & "-" & mes2 & "-" & ano2)
-        End If
+        Try
+            DataInicial = CDate(dia1 & "-" & mes1 & "-" & ano1)
+
+            If comboTempo.Text = "Hoje" Or comboTempo.Text = "Dia" Then
+                DataFinal = DataInicial
+            Else
+                DataFinal = CDate(dia2 & "-" & mes2 & "-" & ano2)
+            End If
+        Catch ex As InvalidCastException
+            MessageBox.Show("Data inválida.")
+            Exit Sub
+        End Try
 
         'FAZENDO FUNCIONAR TODOS OS CENAR1IOS PREPARADOS
         Dim DD As String = Application.StartupPath
