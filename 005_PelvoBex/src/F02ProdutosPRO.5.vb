@@ -82,8 +82,13 @@ Partial Public Class F02ProdutosPro
             CampoCodigoDeBarras = textoCodigoBarras.Text
             CampoDesignacao = textoDesignacao.Text
             CampoCodigoUnidade = rodapeCodigoUnidade.Text
+            If Not (IsNumeric(textoQuantidadeGrossista.Text) And IsNumeric(textoLimiteMinimo.Text) And IsNumeric(textoTempoDeGarantia.Text) And IsNumeric(textoLimitePreventivo.Text) And (textoLimiteMaximo.Text = "" Or textoLimiteMaximo.Text = " " Or IsNumeric(textoLimiteMaximo.Text))) Then
+                MessageBox.Show("Por favor, informe apenas números nas quantidades, limites e garantia!", "Notificação",
+                                MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             ' These casts need whole-number text. VALIDAR_TODOS_CAMPOS checks these boxes only for
-            ' being non-empty, so non-numeric text throws here before anything is saved.
+            ' being non-empty, so the numeric test above stops the save before anything is saved.
             CampoQuantidade = CType(textoQuantidadeGrossista.Text, Integer)
 
             CampoLimiteMinimo = CType(textoLimiteMinimo.Text, Integer)
@@ -355,7 +360,7 @@ Partial Public Class F02ProdutosPro
 
                 'tenho os dois dados, agora vamos ao que interessa
 
-                Dim JaExpira As Boolean = CType(rodapeExpira.Text, Boolean)
+                Dim JaExpira As Boolean = UCase(rodapeExpira.Text) <> "VAZIO" AndAlso rodapeExpira.Text.Length > 2 AndAlso CType(rodapeExpira.Text, Boolean)
 
                 Dim validadeinicial As Date
 
@@ -377,12 +382,11 @@ Partial Public Class F02ProdutosPro
                 ' picker shows.
                 Dim validade_maior As Boolean = validadeinicial > VALIDADE2 Or JaExpira = False
 
-                ' Because validade_maior alone passes this test, an expiring product with any date
-                ' after today is accepted even inside the alert window. The alert-days comparison
-                ' decides only when validade_maior is False, that is, for an expiring product
-                ' dated today or earlier. Example: alert 30 days, expiry in 10 days, expiring
-                ' product: validade_maior is True, so the stock passes.
-                If DIAS_RESTANTES_ATE_EXPIRAO > CType(Stockinicial, Integer) Or validade_maior Then
+                ' A product that does not expire, or an expiring one dated today or earlier, goes to
+                ' the inner test. An expiring product dated after today passes only when its days
+                ' remaining exceed the alert days. Example: alert 30 days, expiry in 10 days,
+                ' expiring product: the stock is rejected as about to expire.
+                If DIAS_RESTANTES_ATE_EXPIRAO > CType(Stockinicial, Integer) Or JaExpira = False Or validadeinicial <= VALIDADE2 Then
 
                     If validade_maior Then
                         LegendaValidacao.Text = "Todos campos estão correctamente preenchidos"
@@ -610,7 +614,7 @@ Partial Public Class F02ProdutosPro
                                                                     LegendaValidacao.Text =
                                                                         "Por favor, informe  número ONU!"
                                                                     validaNumeroONU.Visible = True
-                                                                    botaoAdicionar.Enabled = True
+                                                                    botaoAdicionar.Enabled = False
                                                                     '========================================================
                                                                 End If
                                                             Else
