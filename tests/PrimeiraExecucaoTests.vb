@@ -169,6 +169,28 @@ Public Class PrimeiraExecucaoTests
         End Try
     End Sub
 
+    ' The product form's prices: cost 1000 at a margin of 20 % with a discount of 10 % sells at 1080
+    ' before tax; IVA 14 % is charged on that, 151,2, for 1231,2.
+    <Fact>
+    Public Sub OIvaDoProdutoEhCobradoSobreOPrecoComDesconto()
+        Dim Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS
+        Try
+            Dim St As String = VendaFRTests.AbrirCaixa()
+            NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+            Using Ecra As New F02ProdutosPro
+                Ecra.rodapeCodigoProduto.Text = "Novo"
+                Ecra.Show()
+                Ecra.comboImposto.SelectedItem = "IVA 14%"
+                Ecra.textoPrecoDeCompra1.Text = "1000"
+                Ecra.textoTaxa.Text = "20"
+                Ecra.textoDesconto.Text = "10"
+                Assert.Equal({"1080", "151,2", "1231,2"}, {Ecra.rodapePrecoComDescontoSemIva.Text, Ecra.rodapeIVA.Text, Ecra.rodapePrecoComDescontoComIva.Text})
+            End Using
+        Finally
+            VendaFRTests.FecharCaixa(Gostos, Threading.Thread.CurrentThread.CurrentCulture)
+        End Try
+    End Sub
+
     ' Every document type the program issues has the build year's series for its three origins, as the
     ' login gives a new year's series to all types, so the login finds them in order and each sale,
     ' order, pro-forma and receipt screen reads its series.

@@ -444,7 +444,7 @@ Partial Public Class F02ProdutosPro
     
             ''************************************************
             ''****calulando o imposto IVA****
-            Dim impostoIVA As Double = Converter.DEFINIR_PRECISAO_DECIMAL(precoSemDescontoSemIva * (taxaIva / 100), 4)
+            Dim impostoIVA As Double = Converter.DEFINIR_PRECISAO_DECIMAL(precoComDescontoSemIva * (taxaIva / 100), 4)
 
             ''****preço_Com_Desconto_e_Iva****
             Dim precoComDescontoComIVA As Double = Converter.DEFINIR_PRECISAO_DECIMAL(precoComDescontoSemIva + impostoIVA, 4)
@@ -470,7 +470,7 @@ Partial Public Class F02ProdutosPro
             rodapePrecoComDescontoComIva.Text = precoComDescontoComIVA
 
         Catch ex As Exception
-
+            MessageBox.Show("Não foi possível calcular os preços: " & ex.Message)
         End Try
 
     End Sub
