@@ -191,6 +191,34 @@ Public Class PrimeiraExecucaoTests
         End Try
     End Sub
 
+    ' Both product forms (F02ProdutosPro, F02ProdutosPro17) take an opening stock typed before the
+    ' category: the unit of the stock is offered, and no expiry date is asked while the category that
+    ' says whether the product expires is not chosen.
+    <Fact>
+    Public Sub StockInicialAntesDaCategoriaEhAceite()
+        Dim Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS
+        Try
+            Dim St As String = VendaFRTests.AbrirCaixa()
+            NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+            Using Ecra As New F02ProdutosPro
+                Ecra.rodapeCodigoProduto.Text = "Novo"
+                Ecra.Show()
+                Ecra.comboUnidadeGrossista.SelectedItem = "Unidade"
+                Ecra.textoStockInicial.Text = "10"
+                Assert.Equal({True, False}, {Ecra.comboUnidadesDoEstoque.Visible, Ecra.textoDataExpiracao.Visible})
+            End Using
+            Using Ecra As New F02ProdutosPro17
+                Ecra.rodapeCodigoProduto.Text = "Novo"
+                Ecra.Show()
+                Ecra.comboUnidadeGrossista.SelectedItem = "Unidade"
+                Ecra.textoStockInicial.Text = "10"
+                Assert.Equal({True, False}, {Ecra.comboUnidadesDoEstoque.Visible, Ecra.textoDataExpiracao.Visible})
+            End Using
+        Finally
+            VendaFRTests.FecharCaixa(Gostos, Threading.Thread.CurrentThread.CurrentCulture)
+        End Try
+    End Sub
+
     ' Every document type the program issues has the build year's series for its three origins, as the
     ' login gives a new year's series to all types, so the login finds them in order and each sale,
     ' order, pro-forma and receipt screen reads its series.

@@ -201,7 +201,8 @@ Partial Public Class F02ProdutosPro17
             Dim simSeleccionou_unidade_do_stock As Boolean = Not (comboUnidadesDoEstoque.Text = "")
 
             If simSeleccionou_unidade_do_stock Then
-                Dim expira As Boolean = rodapeExpira.Text
+                Dim expira As Boolean = False
+                If (Not UCase(rodapeExpira.Text) = "VAZIO" And rodapeExpira.Text.Length > 2) Then expira = rodapeExpira.Text
 
                 Dim dataExpiracao As Date = Now.Date.Date
                 ' Date text of five characters or fewer leaves today's date. That fails the strict
@@ -357,8 +358,8 @@ Partial Public Class F02ProdutosPro17
                                                                 Me.validaLimiteDeAlerta.Visible = False
                                                                 botaoAdicionar.Enabled = True
                                                                 ' A missing ONU number leaves Editar_conta False.
-                                                                ' The click handler therefore does not save, even
-                                                                ' though this branch leaves the button enabled.
+                                                                ' The click handler therefore does not save, and
+                                                                ' this branch disables the button.
                                                                 If Me.textonumeroONU.Text <> "" Then
                                                                     Me.validaNumeroONU.Visible = False
                                                                     botaoAdicionar.Enabled = True
@@ -406,7 +407,7 @@ Partial Public Class F02ProdutosPro17
 
                                                                     LegendaValidacao.Text = "Por favor, informe  número ONU!"
                                                                     validaNumeroONU.Visible = True
-                                                                    botaoAdicionar.Enabled = True
+                                                                    botaoAdicionar.Enabled = False
                                                                 End If
                                                             Else
 
