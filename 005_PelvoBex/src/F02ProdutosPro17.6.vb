@@ -450,15 +450,15 @@ Partial Public Class F02ProdutosPro17
     End Sub
 
     Private Sub textoDesconto_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles textoDesconto.KeyPress
-        ' Only numeric characters get through, so no sign or decimal separator can be typed.
-        If Not Char.IsNumber(e.KeyChar) Then
+        ' Only numeric characters and Backspace get through, so no sign or decimal separator can be typed.
+        If Not Char.IsNumber(e.KeyChar) AndAlso e.KeyChar <> ChrW(Keys.Back) Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub textoQuantidadeGrossista_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles textoQuantidadeGrossista.KeyPress
-        ' Only numeric characters get through, so the pack size stays a whole number for CInt.
-        If Not Char.IsNumber(e.KeyChar) Then
+        ' Only numeric characters and Backspace get through, so the pack size stays a whole number for CInt.
+        If Not Char.IsNumber(e.KeyChar) AndAlso e.KeyChar <> ChrW(Keys.Back) Then
             e.Handled = True
         End If
     End Sub
