@@ -38,11 +38,11 @@ Public Class F02RelatBaixaDeEstoque
         ' The flag is the inverse of the checkbox, so a checked box passes False.
         Dim NÃO_MOSTRAR_ITEMS_AUTO_GERADOS As Boolean = Not Me.selectorTudo.Checked '// Checkbox ligada para mostrar documentos auto gerados!
 
-        VISIBILIDADE_INTELIGENTE(TodosOsRelatorios2.Count)
-
         ReportViewer1.Visible = True
         legendaInformacao.Visible = False
         TodosOsRelatorios2 = O.LISTAR_VENDAS_DESTE_USUARIO_DURANTE_UM_PERIODO(CODIGO_PRODUTO, CDate(DATA_INICIO), CDate(DATA_FIM), NÃO_MOSTRAR_ITEMS_AUTO_GERADOS)
+
+        VISIBILIDADE_INTELIGENTE(TodosOsRelatorios2.Count)
 
         Me.ReportViewer1.LocalReport.DataSources.Clear()
         Me.ReportViewer1.LocalReport.EnableExternalImages = True
