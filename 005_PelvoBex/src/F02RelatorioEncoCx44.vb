@@ -121,7 +121,7 @@ Public Class F02RelatorioEncoCx44
             CARREGAR_O_RELATORIO()
 
         Catch ex As Exception
-
+            MessageBox.Show("Não foi possível carregar o relatório." & vbNewLine & ex.Message)
         End Try
 
     End Sub
