@@ -87,7 +87,7 @@ Public Class F02ServicosEdicaoNaVenda
         '###################VERIFICAÇÃO DO TEXTO NOME DO ARTIGO
         If textoDesignacao.Text <> "" And textoDesignacao.Text.Length > 1 Then
             '###################VERIFICAÇÃO DO TEXTO PREÇO
-            If (textoPrecoSemIVA.Text <> "" And textoPrecoSemIVA.Text <> "Vazio") Or NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS_de_PS.PS_Toda_Ps_Tem_Preco_Estatico = False Then
+            If IsNumeric(textoPrecoSemIVA.Text) Or NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS_de_PS.PS_Toda_Ps_Tem_Preco_Estatico = False Then
                 VALIDAR_TODOS_CAMPOS = True
             Else
                 MessageBox.Show("Por favor informe o preço de venda!")
