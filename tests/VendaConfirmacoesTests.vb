@@ -41,4 +41,36 @@ Public Class VendaConfirmacoesTests
                                   End Sub)
     End Sub
 
+    ' The same screen with the cash typed with a thousands point ("1.500"), which it cannot read:
+    ' the screen stays open and refuses the sale; a discount typed and erased again leaves the sale
+    ' to be confirmed at its full price.
+    <Fact>
+    Public Sub VendaSimplesComValorIlegivelFicaAbertaEDepoisEhConfirmada()
+        VendaOutrasTests.NaSessao(Sub(St)
+                                      VendaOutrasTests.Produto(St, "Arroz", 1000)
+                                      NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+                                      NAVEGANDO.NÓS_GOSTAMOS.DE_AGT = New Lanrobex.PreferenciasDocAGT(St).BUSCAR_TODAS()
+                                      NAVEGANDO.NÓS_GOSTAMOS.LISTA_DE_BANCOS = New Lanrobex.ContaBancariaINF(St).LISTAR_BANCOS()
+                                      Dim Venda As String
+                                      Using Ecra As New F02TelaDeVendaMBrisalor
+                                          Ecra.Show()
+                                          Venda = Ecra.rodapeCodigoFactura.Text
+                                          Ecra.comboProduto.SelectedItem = "Arroz"
+                                          Ecra.textoQuantidade.Text = "1"
+                                          Ecra.botaoAddProduto.PerformClick()
+                                          Ecra.textoDesconto.Text = "100"
+                                          Ecra.textoDesconto.Text = ""
+                                          Ecra.textoValorCaixa.Text = "1.500"
+                                          SplitFormsTests.ClicarEFecharAviso(Ecra.botaoVender)
+                                          Assert.False(Ecra.IsDisposed)
+                                          Ecra.textoValorCaixa.Text = "1500"
+                                          SplitFormsTests.ClicarEFecharAviso(Ecra.botaoVender)
+                                          Assert.True(Ecra.IsDisposed)
+                                      End Using
+                                      Dim Confirmada As Object() = SplitFormsTests.Consultar(St, "SELECT Confirmada, ValorCaixa, ValorLiquidoEntregue FROM tb03VendasMercadoria WHERE CodigoVenda = '" & Venda & "'")
+                                      Assert.True(CBool(Confirmada(0)))
+                                      Assert.Equal({1140.0, 1500.0}, {CDbl(Confirmada(1)), CDbl(Confirmada(2))})
+                                  End Sub)
+    End Sub
+
 End Class

@@ -193,9 +193,9 @@ Partial Public Class F02TelaDeVendaMBrisalor
 
         'OPERACOES NECESSARIAS PARA O RODAPE
         Dim Desconto = 0.0
-        If rodapeDescontoFinanceiro.Text <> "" Then Desconto = CDbl(rodapeDescontoFinanceiro.Text) 'quando não ha desconto
+        If rodapeDescontoFinanceiro.Text <> "" Then Double.TryParse(rodapeDescontoFinanceiro.Text, Desconto) 'quando não ha desconto
         Dim ValorDoCaixa = 0.0
-        If textoValorCaixa.Text <> "" Then ValorDoCaixa = CDbl(textoValorCaixa.Text) 'quando não foi digitado valor no preço a pagar
+        If textoValorCaixa.Text <> "" Then Double.TryParse(textoValorCaixa.Text, ValorDoCaixa) 'quando não foi digitado valor no preço a pagar
         ' The total has no empty check, unlike the discount and the cash. It must always hold a
         ' number, or CDbl throws.
         Dim PrecoComIVAOriginal = CDbl(rodapeTotalBrutoComIVA.Text)
@@ -210,6 +210,9 @@ Partial Public Class F02TelaDeVendaMBrisalor
         ' This goes negative when the cash is less than the amount to pay. It is shown as it is.
         Dim ValorDoTroco = ValorDoCaixa - PrecoAPagar
 
+        ' The footer takes back the discount as read, which the confirmation stores: an empty or
+        ' unreadable discount counts as 0.
+        rodapeDescontoFinanceiro.Text = Desconto
         rodapeValorEntregue.Text = ValorDoCaixa
         rodapeValorTroco.Text = ValorDoTroco 'carrega o valor que resultou da conta para troco
         rodapeValorCaixa.Text = PrecoAPagar 'carrega o valor que resultou da conta para valor total a apagar
