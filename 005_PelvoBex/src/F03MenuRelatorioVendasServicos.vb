@@ -55,17 +55,24 @@ Public Class F03MenuRelatorioVendasServicos
         Dim fimAno As String = textoAno2.Text
 
         ' The parts are joined as day-month-year, e.g. "5-3-2016", and parsed by CDate with the
-        ' current culture. Text that is not a date makes CDate throw before the report form is
-        ' created.
-        Dim inicio_Data As String = CDate(inicioDia + "-" + inicioMes + "-" + inicioAno)
-        Dim fim_Data As String
+        ' current culture. Text that is not a date makes CDate throw; the user is told and no
+        ' report form is created.
+        Dim inicio_Data As String = Nothing
+        Dim fim_Data As String = Nothing
 
-        ' Any other text, including "Intervalo", reads the second date set.
-        If comboTempo.Text = "Hoje" Or comboTempo.Text = "Dia" Then
-            fim_Data = inicio_Data
-        Else
-            fim_Data = CDate(fimDia + "-" + fimMes + "-" + fimAno)
-        End If
+        Try
+            inicio_Data = CDate(inicioDia + "-" + inicioMes + "-" + inicioAno)
+
+            ' Any other text, including "Intervalo", reads the second date set.
+            If comboTempo.Text = "Hoje" Or comboTempo.Text = "Dia" Then
+                fim_Data = inicio_Data
+            Else
+                fim_Data = CDate(fimDia + "-" + fimMes + "-" + fimAno)
+            End If
+        Catch ex As InvalidCastException
+            MessageBox.Show("Data inválida.")
+            Exit Sub
+        End Try
 
         Dim frm As New F03RelatorioIndividualVendaServico
 
@@ -80,6 +87,7 @@ Public Class F03MenuRelatorioVendasServicos
         End If
 
         frm.ShowDialog()
+        frm.Dispose()
 
 
     End Sub
