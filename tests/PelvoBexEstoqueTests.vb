@@ -196,4 +196,26 @@ Public Class PelvoBexEstoqueTests
         FrmDefinidorDeTaxaDePrecos.GUARDAR_TAXA(St, 21.7391)
         Assert.Equal(21.7391, CDbl(Consultar(St, "SELECT DoubleDoMomento FROM VeriaveisDoMomento").Single()))
     End Sub
+
+    ' F03ProdutosExpirados (the product's batches, from the products menu): a batch still in date is
+    ' not removed as an expired one; the expired batch is emptied.
+    <Fact>
+    Public Sub SoOLoteExpiradoEhRemovido()
+        VendaOutrasTests.NaSessao(Sub(St)
+                                      Dim Codigo As String = VendaOutrasTests.Produto(St, "Arroz", 1000)
+                                      SplitFormsTests.Consultar(St, "DELETE FROM tb03LoteProdutos; INSERT INTO tb03LoteProdutos (CodigoLote, CodigoProduto, DataExpiracao, QuantidadeInicial, Existencia, NomeLote, DataRegistoDiario, DataCompra) VALUES " &
+                                                                    "('L1', '" & Codigo & "', '2020-06-30 00:00:00', 12, 5, 'Velho', '2020-03-01 00:00:00', '2020-03-01 00:00:00'), ('L2', '" & Codigo & "', '2099-06-30 00:00:00', 12, 10, 'Novo', '2026-03-01 00:00:00', '2026-03-01 00:00:00');")
+                                      Using Ecra As New F03ProdutosExpirados
+                                          Ecra.rodapeCodigoProduto.Text = Codigo
+                                          Ecra.rodapeExpira.Text = "True"
+                                          Ecra.Show()
+                                          For Each Lote In {"L2", "L1"}
+                                              Ecra.Tabela.ClearSelection()
+                                              Ecra.Tabela.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Single(Function(L) CStr(L.Cells(1).Value) = Lote).Selected = True
+                                              SplitFormsTests.FecharAvisosDurante(AddressOf Ecra.botaoRemover.PerformClick)
+                                          Next
+                                      End Using
+                                      Assert.Equal({0L, 10L}, Consultar(St, "SELECT Existencia FROM tb03LoteProdutos ORDER BY CodigoLote").Select(Function(E) CLng(E)))
+                                  End Sub)
+    End Sub
 End Class

@@ -92,6 +92,10 @@ Public Class F03ProdutosExpirados
       Dim NúmeroDeRegisto As Integer = Tabela.SelectedRows(0).Cells(6).Value
       Dim CódigoDolote2 As String = Tabela.SelectedRows(0).Cells(1).Value
       Dim estadoLote As String = UCase(Tabela.SelectedRows(0).Cells(7).Value)
+      If estadoLote <> "EXPIRADO" Then
+        MessageBox.Show("O Lote seleccionado não está expirado!", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Exit Sub
+      End If
       Dim CódigoDoproduto2 As String = rodapeCodigoProduto.Text
       Dim Operação2 As String = "Remoção de lote expirado"
       Dim resultado As Double = 0
