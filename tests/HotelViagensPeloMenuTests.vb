@@ -184,6 +184,26 @@ Public Class HotelViagensPeloMenuTests
                  End Sub)
     End Sub
 
+    ' AG. VIAGENS, "Autocarros", Novo: a bus named as one already there cannot be saved (Gravar stays
+    ' off) until its name changes.
+    <Fact>
+    Public Sub AutocarroComNomeRepetidoNaoSeGrava()
+        NaSessao(Viagem, Sub(St)
+                             Using Ecra As New F09Autocarros7777
+                                 Ecra.Show()
+                                 Ecra.botaoNovo.PerformClick()
+                                 Ecra.comboCategoria.SelectedItem = "Executivo"
+                                 Ecra.textoCodigoDeBarras.Text = "M2"
+                                 Ecra.comboCor.Text = "Verde"
+                                 Ecra.textoMatricula.Text = "LD-11-22-BB"
+                                 Ecra.textoDesignacao.Text = "Macon 1"
+                                 Assert.False(Ecra.botaoGravar.Enabled)
+                                 Ecra.textoDesignacao.Text = "Macon 2"
+                                 Assert.True(Ecra.botaoGravar.Enabled)
+                             End Using
+                         End Sub)
+    End Sub
+
     ''' <summary>The room's tile as the rooms panel (Fz02MenuQuartosBacana17) makes it, shown.</summary>
     Private Shared Function Tile() As FzMeuQuartosBacana17
         Dim Janela As New Form

@@ -62,6 +62,8 @@ Public Class F09Autocarros7777
         If clientes.Count = 1 Then
             comboPesquisa.Text = clientes(0)
             comboPesquisa.Enabled = False
+        Else
+            comboPesquisa.Enabled = True
         End If
     End Sub
     Private Sub LISTAR_ORES()
@@ -158,7 +160,7 @@ Public Class F09Autocarros7777
         Dim RR As Boolean
         Dim cc As New Autocaro(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 
-        RR = True
+        RR = False
         ' The name check excludes the bus named in the footer, so an edited bus does not clash
         ' with itself. In "Novo" mode every bus is compared.
         Dim EX As String = cc.EXISTE_UM_autocarro_COM_ESTE_NOME_ALEM_DESTE(textoDesignacao.Text, rodapeCodigoAutocarro.Text)
