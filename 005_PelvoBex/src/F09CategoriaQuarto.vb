@@ -72,8 +72,8 @@ Public Class F09CategoriaQuarto
     Private Sub GRAVAR()
         Dim COD As String = Me.rodapeCodigoCategoria.Text
         Dim DESCRICAO As String = Me.textoResumoParaLegenda.Text
-        ' Only an empty name or a single space is rejected. Other blank text passes.
-        If textoDesignacao.Text = "" Or textoDesignacao.Text = " " Then
+        ' An empty name or one made only of blank characters is rejected.
+        If textoDesignacao.Text.Trim() = "" Then
             '   EXIBINDO ALERTA DE VALIDCAO
             Dim mensagemDeEstado As String = EU2.Adjectivo + "Por favor inform o nome da categoria"
             MessageBox.Show(mensagemDeEstado, "Validação", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -189,7 +189,8 @@ Public Class F09CategoriaQuarto
     Private Sub PREPARAR_PARA_NOVO_REGISTO()
         MOSTRAR_ESCONDER(True)
         Me.textoDesignacao.Text = ""
-        ' "Novo" makes GRAVAR insert instead of update. The description box is not cleared here.
+        Me.textoResumoParaLegenda.Text = ""
+        ' "Novo" makes GRAVAR insert instead of update. The description box is cleared here too.
         Me.rodapeCodigoCategoria.Text = "Novo"
     End Sub
 
