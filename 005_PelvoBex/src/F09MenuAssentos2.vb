@@ -96,8 +96,7 @@ Public Class F09MenuAssentos2
         If VALIDAR_FORMULARIO() Then
 
             Dim Designacao As String = textoDesignacao.Text
-            ' State is fixed to "Bom" on both insert and update, so saving an edited seat sets its
-            ' state to "Bom".
+            ' State is fixed to "Bom" on insert. An update keeps the seat's stored state.
             Dim Estado As String = "Bom"
             Dim CodigoAutocarro As String = rodapeCodigoAutocarro.Text
             Dim EstadoNovo As String = "Bom"
@@ -133,6 +132,7 @@ Public Class F09MenuAssentos2
             Else
                 'ACTUALIZAR
                 CodigoAssento = rodapeCodigoAssento.Text
+                Estado = dd.BUSCAR_UM_ASSENTO_POR_CODIGO(CodigoAssento).Estado
                 If dd.ACTUALIZAR1(CodigoAssento, CodigoAutocarro, Designacao, Estado, EstadoNovo, EhParaDeficientes) Then
 
                     MessageBox.Show("Registo Gravado com sucesso", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
