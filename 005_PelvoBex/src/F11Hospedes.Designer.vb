@@ -538,7 +538,7 @@ Partial Class F11Hospedes
         Me.GroupBox3.Size = New System.Drawing.Size(277, 202)
         Me.GroupBox3.TabIndex = 144
         Me.GroupBox3.TabStop = False
-        Me.GroupBox3.Text = "Dados cronológicos"
+        Me.GroupBox3.Text = "Dados de pagamento"
         '
         'Panel3
         '
