@@ -25,9 +25,9 @@ Public Class F11Hospedes
             Nome99 = textoNome.Text
             BI99 = textoBi.Text
             Dim DataEntrada99, DataSaida99 As Date
-            ' Both stored dates are today's date, not the picker values.
-            DataEntrada99 = Now.Date
-            DataSaida99 = Now.Date
+            ' Both stored dates are taken from the entry and exit date fields.
+            DataEntrada99 = CDate(textoDataEntrada.Text)
+            DataSaida99 = CDate(textoDataSaida.Text)
             Codigo_da_Categoria99 = rodapeCodigoCategoriaHospede.Text
             Dim HoraEntrada99, HoraSaida99, MinutoEntrada99, MinutoSaida99 As String
             ' CInt throws on non-numeric text, and the value is stored back as a string, so "07"
@@ -115,7 +115,7 @@ Public Class F11Hospedes
         If comboUnidadeTempo.Text = "Dia" Then
             ' In day mode the exit date is the entry date plus N days, and the hour and minute
             ' fields are zeroed and locked.
-            DataDeSaida = DataDeEntrada.Date.AddDays(comboTempo.Text)
+            DataDeSaida = DataDeEntrada.Date.AddDays(Val(comboTempo.Text))
             textoHoraEntrada.Text = "0"
             textoHoraSaida.Text = "0"
             textoMinutoEntrada.Text = "0"
@@ -126,16 +126,15 @@ Public Class F11Hospedes
             textoMinutoSaida.Enabled = False
 
         ElseIf comboUnidadeTempo.Text = "Hora" Then
-            ' The exit date is midnight of the entry date plus N hours, so with the offered 1 to 4
-            ' hours it stays on the same day.
-            DataDeSaida = DataDeEntrada.Date.AddHours(comboTempo.Text)
-            ' The exit hour is taken from the entry hour before that field is reset to the current
-            ' time. Moving the reset above this line would change the result. For example, entry
+            ' The entry hour is reset to the current time first, then the exit is the entry date
+            ' and hour plus N hours, rolling to the next day when needed. For example, entry
             ' 14 with 3 hours gives exit 17.
-            textoHoraSaida.Text = CInt(textoHoraEntrada.Text) + CInt(comboTempo.Text)
-            textoMinutoSaida.Text = textoMinutoEntrada.Text
             textoHoraEntrada.Text = Now.Hour
             textoMinutoEntrada.Text = Now.Minute
+            DataDeSaida = DataDeEntrada.Date.AddHours(CInt(textoHoraEntrada.Text) + Val(comboTempo.Text))
+            textoHoraSaida.Text = DataDeSaida.Hour
+            DataDeSaida = DataDeSaida.Date
+            textoMinutoSaida.Text = textoMinutoEntrada.Text
             textoHoraEntrada.Enabled = True
             textoHoraSaida.Enabled = True
             textoMinutoEntrada.Enabled = True
@@ -178,7 +177,7 @@ Public Class F11Hospedes
         Dim custo51 As Double
         Dim Preco55769 As Double
         Dim desconto, Valor52, SalarioDeventendedor As Double
-        Dim PORCENTAGEN47 As Integer = comboTempo.Text
+        Dim PORCENTAGEN47 As Integer = CInt(Val(comboTempo.Text))
         Select Case comboUnidadeTempo.Text
             Case "Dia"
                 Preco55769 = quartoDetalhes.Preco_Dia
@@ -201,8 +200,8 @@ Public Class F11Hospedes
         rodapeVVenda.Text = Valor52
         '*----------------------------------------------------
         desconto = 0
-        If textoDesconto.Text <> "" Then
-            ' CInt rounds the discount to a whole number and throws on non-numeric text.
+        If IsNumeric(textoDesconto.Text) Then
+            ' CInt rounds the discount to a whole number; text that is not a number counts as none.
             desconto = CInt(textoDesconto.Text)
         End If
         '*-----------------------------------------------------
@@ -228,17 +227,18 @@ Public Class F11Hospedes
         Dim desconto98 As Double = 0
         ' rodapeVVenda holds the unformatted total written by CALCULAR_PRECOS, so it can be parsed
         ' back here. The formatted labels with " Kz" could not be parsed this way.
-        Dim rodapeVVenda98 As Double = CDbl(rodapeVVenda.Text)
+        Dim rodapeVVenda98 As Double = 0
+        Double.TryParse(rodapeVVenda.Text, rodapeVVenda98)
         If textoValorCaixa.Text <> "" Then
-            Valor_Caixa1 = CDbl(textoValorCaixa.Text)
+            Double.TryParse(textoValorCaixa.Text, Valor_Caixa1)
         End If
         If textoValorBanco.Text <> "" Then
-            Valor_Banco1 = textoValorBanco.Text
+            Double.TryParse(textoValorBanco.Text, Valor_Banco1)
         End If
         If textoValorCliente.Text <> "" Then
-            Valor_Cliente1 = textoValorCliente.Text
+            Double.TryParse(textoValorCliente.Text, Valor_Cliente1)
         End If
-        If textoDesconto.Text <> "" Then
+        If IsNumeric(textoDesconto.Text) Then
             desconto98 = textoDesconto.Text
         End If
 
