@@ -25,8 +25,8 @@ Public Class F14RelatorioFichaDetalhesProjecto
         ReportViewer1.LocalReport.EnableExternalImages = True
         ReportViewer1.LocalReport.ReportEmbeddedResource = "PelvoBex.RelatorioFichaDeProjectoCC01.rdlc"
 
-        Dim rptDS01 = New ReportDataSource("DsServicosdoProjecto01", ListaDeRelatorio01)
-        Dim rptDS02 = New ReportDataSource("DsMateriaisdoProjecto01", ListaDeRelatorio02)
+        Dim rptDS01 = New ReportDataSource("DsMateriaisdoProjecto01", ListaDeRelatorio01)
+        Dim rptDS02 = New ReportDataSource("DsServicosdoProjecto01", ListaDeRelatorio02)
 
         ReportViewer1.SetDisplayMode(DisplayMode.PrintLayout)
 
