@@ -176,9 +176,9 @@ Public Class F014Projectos
 
                 Dim negativa = "A acção falhou!" & vbNewLine & "Verifique os dados e tente novamnte"
                 MessageBox.Show(negativa, "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
-
+                Exit Sub
             End If
-            ' The update path closes the window whether or not the update succeeded.
+            ' The update path closes the window only when the update succeeded.
             Me.Close()
         End If
 

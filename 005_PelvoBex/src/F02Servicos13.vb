@@ -243,14 +243,15 @@ Public Class F02Servicos13
             ' service is excluded.
             If Not ss.EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE(textoDesignacao.Text, rodapeCodigoServico.Text, rodapeCodigoCategoria.Text) Then
                 Dim resultado As String = ss.ADICIONAR_SERVICO1(codigoServico, designacao, CodigoCategoria, descricao, preco, ValeIva, garantia, hasDiscount, Desconto_de_promocao, CodigoDoImpostoSige, CodigoDoImpostoAGT, nomeDoImposto, taxaDoImposto, codigoMotivo, motivoIsencao, codigoCategoriaIva, codigoBaspePartida, codigoBaseChegada, CodigoRetencao1)
-                ' On edit, success is only the literal "Sucesso". The form closes whether or not
-                ' the update succeeded.
+                ' On edit, success is only the literal "Sucesso". The form closes only when the
+                ' update succeeded.
                 If resultado = "Sucesso" Then
                     Dim mensagemSucesso = "DADOS ACTUALIZADOS COM SUCESSO!"
                     MessageBox.Show(mensagemSucesso, "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     Dim mensagemFalha = "A acção falhou!" & vbNewLine & "Verifique os dados e tente novamnte"
                     MessageBox.Show(mensagemFalha, "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
                 End If
                 Me.Close()
             Else

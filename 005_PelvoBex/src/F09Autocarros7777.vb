@@ -145,9 +145,10 @@ Public Class F09Autocarros7777
                 Else
                     Dim Msg As String = "A acção falhou!" & vbNewLine & "Verifique os dados e tente novamnte"
                     MessageBox.Show(Msg, "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
                 End If
-                ' An update attempt closes the whole screen whether it succeeded or not. An insert
-                ' leaves it open with the panel hidden.
+                ' A successful update closes the whole screen; a failed one leaves the panel open
+                ' for another try. An insert leaves it open with the panel hidden.
                 Me.Close()
             Else
                 MessageBox.Show("Este Servíço já existe no sistema!")

@@ -122,9 +122,10 @@ Public Class F17MenuOcupacaoDoQuarto
                     Dim dgh As String
                     dgh = "A acção falhou!" & vbNewLine & "Verifique os dados e tente novamnte"
                     MessageBox.Show(dgh, "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
                 End If
 
-                ' Runs after both the success and the failure message.
+                ' Runs after the success message only.
                 Me.Close()
 
             Else
