@@ -320,7 +320,7 @@ Public Class F17Quarto
     End Sub
 
     Private Sub comboPesquisa_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboPesquisa.SelectedIndexChanged
-        Dim tipo33 = comboCategoria.Text
+        Dim tipo33 = comboPesquisa.Text
         ' Single quotes are doubled so the name stays inside the SQL string literal, e.g. O'Neil
         ' becomes O''Neil.
         Dim Filtro_Estatico_com_espaco_e_AND50 = " and C.Designacao= " & "'" & tipo33.Replace("'", "''") & "'"
