@@ -218,4 +218,28 @@ Public Class PelvoBexEstoqueTests
                                       Assert.Equal({0L, 10L}, Consultar(St, "SELECT Existencia FROM tb03LoteProdutos ORDER BY CodigoLote").Select(Function(E) CLng(E)))
                                   End Sub)
     End Sub
+
+    ' F18AddMatPriNumPacote (a factory's batch, from FzPacotes): the raw material clicked is taken from
+    ' its lots; adding again without clicking a row takes nothing from the row the reloaded list selects.
+    <Fact>
+    Public Sub AMateriaPrimaSoEntraNoPacoteDepoisDeEscolhida()
+        VendaOutrasTests.NaSessao(Sub(St)
+                                      Dim Codigo As String = VendaOutrasTests.Produto(St, "Arroz", 1000)
+                                      SplitFormsTests.Consultar(St, "INSERT INTO tb18Fabricas (CodigoFabrica, Designacao, Conta, SubContaPai, Observacao, CodigoProduto) VALUES ('FB1', 'Descasque', 23, '23.1', '', '" & Codigo & "');" &
+                                          "INSERT INTO tb18Pacotes (CodigoPacote, CodigoFabrica, Designacao) VALUES ('PC1', 'FB1', 'Lote A');" &
+                                          "INSERT INTO tb14MateriaPrima (CodigoMateriaPrima, SubContaPai, Designacao, Observacao, SubContaFilho) VALUES ('MP1', '32.1', 'Arroz em casca', '', '32.1.1'), ('MP2', '32.1', 'Milho', '', '32.1.2');" &
+                                          "INSERT INTO tb18LoteMateriaPrima (CodigoLoteMatPri, CodigoMateriaPrima, PrecoCompra, QuantidadeInicial, Existencia) VALUES ('LM1', 'MP1', 80, 40, 25), ('LM2', 'MP2', 10, 5, 5);")
+                                      Using Ecra As New F18AddMatPriNumPacote
+                                          Ecra.rodapeCodigoPacote.Text = "PC1"
+                                          Ecra.Show()
+                                          Ecra.TabelaDeMatPri.ClearSelection()
+                                          Ecra.TabelaDeMatPri.Rows(1).Selected = True
+                                          GetType(Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ecra.TabelaDeMatPri, {New Windows.Forms.DataGridViewCellEventArgs(0, 1)})
+                                          Ecra.TextBox1.Text = "2"
+                                          SplitFormsTests.FecharAvisosDurante(AddressOf Ecra.Button4.PerformClick)
+                                          SplitFormsTests.FecharAvisosDurante(AddressOf Ecra.Button4.PerformClick)
+                                      End Using
+                                      Assert.Equal({25L, 3L}, Consultar(St, "SELECT Existencia FROM tb18LoteMateriaPrima ORDER BY CodigoLoteMatPri").Select(Function(E) CLng(E)))
+                                  End Sub)
+    End Sub
 End Class

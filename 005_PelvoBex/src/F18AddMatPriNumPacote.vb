@@ -42,8 +42,12 @@ Public Class F18AddMatPriNumPacote
     Private Sub ADICIOnar_mat_pri_na_producao()
         Dim Nome As String = TabelaDeMatPri.SelectedRows(0).Cells(0).Value
         Dim CODMP As String = mp.BUSCAR_CODIGO_DE_UMA_MAT_PRIMA_POR_NOME(Nome)
-        ' Implicit conversion throws if the text is not a whole number.
-        Dim QTD As Integer = TextBox1.Text
+        ' The quantity must be a whole number.
+        Dim QTD As Integer
+        If Not Integer.TryParse(TextBox1.Text, QTD) Then
+            MessageBox.Show("Por favor indique uma quantidade válida!", "Validação de dados", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim CBF As String = rodapeCodigoPacote.Text
         Dim VALOR As Double = est.DESCONTAR_MATERIA_PRIMA_NOS_LOTES_com_RETORNO(CODMP, CBF, QTD)
         Dim SUBDEBITADO As String = Me.rodapeContaDeMatPri.Text
@@ -55,6 +59,7 @@ Public Class F18AddMatPriNumPacote
         lu.UM_PARA_UM(SUBCRIDITADO, SUBDEBITADO, VALOR, HISTORICO, OK, USER_NAME)
         ' Reloads the grid so the reduced quantities show.
         CARREGAR_TODOS_DETALHES()
+        Me.rodapeContaDeMatPri.Text = "Vazio"
 
     End Sub
 
