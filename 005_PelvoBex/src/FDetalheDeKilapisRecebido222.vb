@@ -73,6 +73,7 @@ Public Class FDetalheDeKilapisRecebido222
         Dim RESUMO_DE_DETALHES As New FrDetalheDeUmKilapiRecebido
         RESUMO_DE_DETALHES.rodapeCodigoKilapi.Text = rodapeCodigoKilapi.Text
         RESUMO_DE_DETALHES.ShowDialog()
+        RESUMO_DE_DETALHES.Dispose()
 
         ' ShowDialog blocks, so this summary closes only after the detail window is dismissed.
         Me.Close()
