@@ -245,8 +245,9 @@ Public Class F11Hospedes
 
         ' The sale value is the gross total before discount, so the discount counts as part of the
         ' settlement. For example, a sale of 10,000 is balanced by cash 6,000, bank 3,000, client
-        ' 500 and discount 500. The comparison is exact equality on Double values.
-        If rodapeVVenda98 = Valor_Caixa1 + Valor_Banco1 + Valor_Cliente1 + desconto98 Then
+        ' 500 and discount 500. The comparison is made on Decimal values, so parts with cents that
+        ' add up match.
+        If CDec(rodapeVVenda98) = CDec(Valor_Caixa1 + Valor_Banco1 + Valor_Cliente1 + desconto98) Then
             'Se está equilibrado
             botaoCadastro.Enabled = True
             legendaEquilíbrio.Visible = False

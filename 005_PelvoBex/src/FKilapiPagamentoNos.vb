@@ -82,19 +82,25 @@ Public Class FKilapiPagamentoNos
         Dim valor As Double = rodapeDivida.Text
         Dim total As Double
 
-        If textoValorBanco.Text <> "" Then
-            valordesconto = CDbl(textoValorBanco.Text)
-        End If
+        Try
+            If textoValorBanco.Text <> "" Then
+                valordesconto = CDbl(textoValorBanco.Text)
+            End If
 
 
-        If textoValorCaixa.Text <> "" Then
-            valorcaixa = CDbl(textoValorCaixa.Text)
-        End If
+            If textoValorCaixa.Text <> "" Then
+                valorcaixa = CDbl(textoValorCaixa.Text)
+            End If
+        Catch ex As InvalidCastException
+            legendaValidacao.Visible = True
+            botaoGravar.Visible = False
+            Exit Sub
+        End Try
 
         total = valorcaixa + valordesconto
         ' Confirmation requires cash plus bank to equal the instalment exactly, e.g. due 1000 with
         ' cash 600 and bank 400 shows the button.
-        resultado = total = valor ' COMPARACAO DOS DOIS VALORES
+        resultado = CDec(total) = CDec(valor) ' COMPARACAO DOS DOIS VALORES
 
         If resultado = True Then
             legendaValidacao.Visible = False

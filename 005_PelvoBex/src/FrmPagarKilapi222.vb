@@ -98,9 +98,9 @@ Public Class FrmPagarKilapi222
 
 
         ''VALIDAÇÃO
-        combinacao = sobras = valorAPagar
-        ' Exact Double equality: 100 cash plus 50 bank shows the button for 150, but not for
-        ' 149.99.
+        combinacao = CDec(sobras) = CDec(valorAPagar)
+        ' Compared as Decimal, so parts with cents that add up match: 100 cash plus 50 bank shows
+        ' the button for 150, but not for 149.99.
         If combinacao = True Then
             legendaValidacao.Visible = False
             botaoGravar.Visible = True
