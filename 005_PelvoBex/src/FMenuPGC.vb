@@ -85,7 +85,7 @@ Public Class FMenuPGC
             Dim index As Integer = 0
             ' Collects the characters before the first "-" in the node text, which CARREGAR_CONTAS
             ' builds as code-name. For example, "31-Clientes" gives "31". Text with no "-" runs
-            ' past the end, throws, and ends in the message below.
+            ' past the end, throws, and is reported in the Catch below.
             Do While ee <> "-"
                 ee = t(index)
                 If (ee <> "-") Then
@@ -96,40 +96,50 @@ Public Class FMenuPGC
             legendaContaVisada.Text = t
             SELECCIONAR_CONTA_A_USAR(CInt(nivel), CStr(TT))
         Catch ex As Exception
-            MessageBox.Show("Não foi seleccionado alguma conta")
+            If TreeView1.SelectedNode Is Nothing Then
+                MessageBox.Show("Não foi seleccionado alguma conta")
+            Else
+                MessageBox.Show(ex.Message)
+            End If
         End Try
     End Sub
 
     Private Sub CARREGAR_CONTAS_DE_UMA_CLASSE(ByVal Classe50 As Integer)
         ' Clearing first keeps only one detail panel in Panel5 at a time.
-        Panel5.Controls.Clear()
+        LIMPAR_PAINEL_DE_DETALHES()
         Dim f16 As New FzContas
         f16.rodapeClasse.Text = CStr(Classe50)
         Panel5.Controls.Add(f16)
     End Sub
 
+    Private Sub LIMPAR_PAINEL_DE_DETALHES()
+        Do While Panel5.Controls.Count > 0
+            Panel5.Controls(0).Dispose()
+        Loop
+    End Sub
+
     Private Sub CARREGAR_SUB_CONTAS_PAI_DE_UMA_CONTA(ByVal Cnota50 As Integer)
-        Panel5.Controls.Clear()
+        LIMPAR_PAINEL_DE_DETALHES()
         Dim f16 As New FzSubContasPai
         f16.rodapeConta.Text = CStr(Cnota50)
         Panel5.Controls.Add(f16)
     End Sub
 
     Private Sub CARREGAR_SUB_CONTA_FILHO_DEU_UMA_SUB_CONTA_PAI(ByVal Sub_conta_Pai50 As String)
-        Panel5.Controls.Clear()
+        LIMPAR_PAINEL_DE_DETALHES()
         Dim f16 As New Fz09SubContasFilho
         f16.rodapeSubContaPai.Text = Sub_conta_Pai50
         Panel5.Controls.Add(f16)
     End Sub
     Private Sub CARREGAR_SUB_CONTAS_NETOS(ByVal Sub_Conta_Pai50 As String)
-        Panel5.Controls.Clear()
+        LIMPAR_PAINEL_DE_DETALHES()
         Dim f16 As New Fz09SubContasNeto
         f16.textoSubContaFilho.Text = CStr(Sub_Conta_Pai50)
         Panel5.Controls.Add(f16)
 
     End Sub
     Private Sub CARREGAR_SUB_CONTAS_BISNETO_PARANADA(ByVal Sub_Conta_Pai50 As String)
-        Panel5.Controls.Clear()
+        LIMPAR_PAINEL_DE_DETALHES()
         Dim f16 As New Fz09SubContasNeto
         f16.textoSubContaFilho.Text = CStr(Sub_Conta_Pai50)
         f16.tabelaProdutos.DataSource = Nothing
