@@ -54,15 +54,34 @@ Public Class F_CalculoDeIRT
 
     Private Sub textoSalarioBruto_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textoSalarioBruto.TextChanged
 
-        ' Any failure in CALCULAR only shows the warning. Labels already filled keep their earlier
-        ' values.
+        ' Non-numeric text shows the warning; any other failure in CALCULAR is reported. In both
+        ' cases the result labels are cleared.
         Try
             CALCULAR()
-        Catch ex As Exception
+        Catch ex As InvalidCastException
+            LimparResultados()
             legendaValidaValor.Visible = True
-
+        Catch ex As Exception
+            LimparResultados()
+            legendaValidaValor.Visible = False
+            MessageBox.Show(ex.Message)
         End Try
 
+    End Sub
+
+    Private Sub LimparResultados()
+        textoSalarioBruto2.Text = ""
+        textoMateriaColectavel.Text = ""
+        textoExcesso.Text = ""
+        textoTaxa.Text = ""
+        textoINSS.Text = ""
+        textoIRT.Text = ""
+        textoParcelaFixa.Text = ""
+        textoMinimo.Text = ""
+        textoMaximo.Text = ""
+        textoParcelaFixa2.Text = ""
+        textoTaxa2.Text = ""
+        textoExcesso2.Text = ""
     End Sub
 
     Private Sub botaoGravar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoGravar.Click
