@@ -84,4 +84,9 @@ Public Class F_Camera
         botaoCapturaFoto.Visible = False
         Me.Close()
     End Sub
+
+    Private Sub F_Camera_FormClosed(ByVal sender As System.Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        Timer1.Enabled = False
+        farenc.CurrentCamera = Nothing
+    End Sub
 End Class
