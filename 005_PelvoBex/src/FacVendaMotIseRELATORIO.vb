@@ -33,6 +33,8 @@ Public Class FacVendaMotIseRELATORIO
                 '--------------------------------------------
                 dalbenia.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
                 dalbenia.Open()
+                Dim jesus_cristo As OleDb.OleDbDataReader = Nothing
+                Try
 
                 Dim sql As String
                 Dim Campos As String = "MotivoDaIsensao, CodigoMotivo"
@@ -50,8 +52,6 @@ Public Class FacVendaMotIseRELATORIO
                 ' any further parameter must be added in the order of its placeholder.
                 timóteo.Parameters.AddWithValue("?", Codigo_da_Venda50)
                 '--------------------------------
-                Dim jesus_cristo As OleDb.OleDbDataReader
-
                 jesus_cristo = timóteo.ExecuteReader
 
 
@@ -85,7 +85,10 @@ Public Class FacVendaMotIseRELATORIO
                     '--------------------------------
                 End While
                 '--------------------------------
-                dalbenia.Close()
+                Finally
+                    If jesus_cristo IsNot Nothing Then jesus_cristo.Close()
+                    dalbenia.Close()
+                End Try
                 '--
             Else
                 Dim SaftPorExportarFacVendasMotIseOBJ As New FacVendaMotIseRELATORIO
