@@ -47,8 +47,9 @@ Public Class FacVendaProfMotIseRELATORIO
                 ' further parameter must follow its placeholder order.
                 timóteo.Parameters.AddWithValue("?", Codigo_da_Venda50)
                 '--------------------------------
-                Dim jesus_cristo As OleDb.OleDbDataReader
+                Dim jesus_cristo As OleDb.OleDbDataReader = Nothing
 
+                Try
                 jesus_cristo = timóteo.ExecuteReader
 
 
@@ -80,7 +81,10 @@ Public Class FacVendaProfMotIseRELATORIO
                     '--------------------------------
                 End While
                 '--------------------------------
-                dalbenia.Close()
+                Finally
+                    If jesus_cristo IsNot Nothing Then jesus_cristo.Close()
+                    dalbenia.Close()
+                End Try
                 '--
             Else
                 Dim SaftPorExportarFacVendasMotIseOBJ As New FacVendaProfMotIseRELATORIO
@@ -125,9 +129,10 @@ Public Class FacVendaProfMotIseRELATORIO
                 ValorSinalNegativo = ValorSinalNegativo + 1
                 Dim SaftPorExportarFacVendasMotIseOBJ As New FacVendaProfMotIseRELATORIO
                 '--
-                SaftPorExportarFacVendasMotIseOBJ.NumeroOrdem = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(ValorSinalNegativo, 3)
+                SaftPorExportarFacVendasMotIseOBJ.NumeroOrdem = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(ValorSinalNegativo, 2)
                 SaftPorExportarFacVendasMotIseOBJ.DescricaoDoMotivo = "Isento nos termos da alínea f) do nº1 do artigo 12.º do CIVA"
                 SaftPorExportarFacVendasMotIseOBJ.CodigoDoMotivo = "M15"
+                Numero_De_Elementos = Numero_De_Elementos + 1
                 '--
                 SaftPorExportarFacVendasMotIseOBJ.ObservacaoDoRegimeDoIva = "Regime Geral"
                 SaftPorExportarFacVendasMotIseOBJ.EhRegimeDeExlusaoEN = False
