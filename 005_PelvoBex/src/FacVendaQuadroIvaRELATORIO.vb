@@ -40,6 +40,7 @@ Public Class FacVendaQuadroIvaRELATORIO
 
             conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             conn.Open()
+            Try
 
             Dim Campos, Campo1, Campo2, Campo3, Campo4,
                 condicao2, Group1 As String
@@ -176,11 +177,14 @@ Public Class FacVendaQuadroIvaRELATORIO
 
             End While
 
-            conn.Close()
+            re1.Close()
 
 
             ' If the sale has no item records, the loop never runs and this list is empty.
             Return ListaDeProdutosDeUmaVenda
+            Finally
+                conn.Close()
+            End Try
         End If
 
 
