@@ -36,6 +36,8 @@ Public Class FactServicoFormPagmtoRELATORIO
             Dim Qry, Where, Coluna As String
             Conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             Conn.Open()
+            Dim vTaxaDeCambio As Double
+            Try
             Where = " WHeRE CodigoVendaServico = ?"
             Coluna = "FormasDePagamento, CodigoMoeda, TaxaDeCambio"
             '
@@ -49,15 +51,18 @@ Public Class FactServicoFormPagmtoRELATORIO
             Cmd.Parameters.AddWithValue("?", Codigo_da_Venda50)
 
             Reader = Cmd.ExecuteReader
-            Reader.Read()
+            If Not Reader.Read() Then Return New List(Of FactServicoFormPagmtoRELATORIO)
             '
             vFormasDePgmto = Reader(0)
             vCodigoMoeda = Reader(1)
             ' The rate is kept at 4 decimals because every stored amount below is divided by it.
-            Dim vTaxaDeCambio As Double = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Reader(2), 4)
+            vTaxaDeCambio = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Reader(2), 4)
             '
             '
-            Conn.Close()
+            Finally
+                If Reader IsNot Nothing Then Reader.Close()
+                Conn.Close()
+            End Try
             vFormasPagmtoList = New List(Of Lanrobex.ModoPgmtoConverter)
             '
             vFormasPagmtoList = Lanrobex.ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(vFormasDePgmto)
