@@ -37,6 +37,7 @@ Public Class FactServicoMotIseRELATORIO
                 Dim Qry, Where, Coluna As String
                 Conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
                 Conn.Open()
+                Try
                 '
                 Coluna = "MotivoDaIsensao, CodigoMotivo"
                 ' Only zero-rate lines carry a reason. DISTINCT lists each reason and code pair
@@ -66,7 +67,9 @@ Public Class FactServicoMotIseRELATORIO
                     Obj.ObservacaoDoRegimeDoIva = NAVEGANDO.NÓS_GOSTAMOS.DE_EMPRESA2.Regime_do_IVA
                     vListagem.Add(Obj)
                 Loop
+                Finally
                 Conn.Close()
+                End Try
             Else
                 ' No database read happens here. The reason and code stay empty, and the regime
                 ' text becomes the note.
