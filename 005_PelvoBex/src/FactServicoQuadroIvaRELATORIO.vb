@@ -49,6 +49,7 @@ Public Class FactServicoQuadroIvaRELATORIO
 
             conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             conn.Open()
+            Try
 
             Dim SelectQuery As String
             Dim Colunas As String
@@ -77,7 +78,7 @@ Public Class FactServicoQuadroIvaRELATORIO
             cmdRevisao.Parameters.AddWithValue("@CodigoVendaServico", Codigo_da_Venda50)
 
 
-            Dim reader As OleDb.OleDbDataReader = cmdRevisao.ExecuteReader
+            Using reader As OleDb.OleDbDataReader = cmdRevisao.ExecuteReader
 
 
             'Lista a devolver
@@ -171,9 +172,11 @@ Public Class FactServicoQuadroIvaRELATORIO
                 Lista.Add(ProductListVM)
             End While
 
-            conn.Close()
-
             Return Lista
+            End Using
+            Finally
+                conn.Close()
+            End Try
 
         Else
 
