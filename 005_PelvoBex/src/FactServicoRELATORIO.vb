@@ -578,6 +578,7 @@ Public Class FactServicoRELATORIO
             conexao.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
 
             conexao.Open()
+            Try
 
 
             Dim name01 As String
@@ -1104,8 +1105,8 @@ Public Class FactServicoRELATORIO
                 TotalNaoTributavelTextoIsentoTexto = Objecto_produto.PUnitarioComDescontoSemIc
                 ' Taxable versus non-taxable is decided by the unit consumption tax, not by
                 ' TaxaDoIVA. A line with 250 IC per unit counts its discounted total without IC as
-                ' taxable, e.g. 4 × 5000 = 20000. TotalTributavel accumulates across rows;
-                ' TotalNaoTributavel takes only the current row's value.
+                ' taxable, e.g. 4 × 5000 = 20000. TotalTributavel and TotalNaoTributavel both
+                ' accumulate across rows.
                 If Objecto_produto.ImpostoConsumoUnitario > 0 Then
 
                     somadortributavel5 = Objecto_produto.PTotalComDescontoSemIC
@@ -1118,7 +1119,7 @@ Public Class FactServicoRELATORIO
                 Objecto_produto.ValorNaoTributavel = somadorNao5
 
                 TotalTributavel = TotalTributavel + somadortributavel5
-                TotalNaoTributavel = somadorNao5
+                TotalNaoTributavel = TotalNaoTributavel + somadorNao5
 
                 Objecto_produto.TotalTributavel = TotalTributavel
                 Objecto_produto.TotalNaoTributavel = TotalNaoTributavel
@@ -1312,7 +1313,7 @@ Public Class FactServicoRELATORIO
                 ' part that is omitted therefore leaves no blank line.
                 InfoCliente = "Exmo (s) Sr.(s) " & vbNewLine & UCase(obj2.Nome_Cliente)
                 InfoClienteNIF = vbNewLine & "NIF: " & obj2.NifDoCliente
-                InfoClienteNIF1 = vbNewLine & "NIF: " & obj2.NifDoCliente
+                InfoClienteNIF1 = "NIF: " & obj2.NifDoCliente
                 InfoClienteTel = vbNewLine & "TEL: " & obj2.TelefoneDoCliente
 
 
@@ -1603,10 +1604,10 @@ Public Class FactServicoRELATORIO
             End While
 
 
-            conexao.Close()
-
-
             Return conjunto_produto
+            Finally
+                conexao.Close()
+            End Try
 
         Else
 
