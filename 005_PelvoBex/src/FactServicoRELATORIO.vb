@@ -1061,7 +1061,7 @@ Public Class FactServicoRELATORIO
                 ' "IVA" clears the code, the suffix, the composite and the reason. This runs after
                 ' MotivoIsencaoComposto and NomeServicoCoIsencao were built. The composite is
                 ' cleared here, but the service name with the bracketed code is left as it was.
-                If Objecto_produto.TaxaDoIVA > 0 Or UCase(Objecto_produto.CodigoDoMotIsencao) = "IVA" Or UCase(Objecto_produto.CodigoDoMotIsencao = "NENHUM") Then
+                If Objecto_produto.TaxaDoIVA > 0 Or UCase(Objecto_produto.CodigoDoMotIsencao) = "IVA" Or UCase(Objecto_produto.CodigoDoMotIsencao) = "NENHUM" Then
                     Objecto_produto.CodigoDoMotIsencao = ""
                     Objecto_produto.CodigoDoMotIsencaoSufixado = ""
                     Objecto_produto.MotivoIsencaoComposto = ""
@@ -1401,11 +1401,11 @@ Public Class FactServicoRELATORIO
                 Dim Produto4 As String
 
                 Produto1 = Objecto_produto.NomeServico & vbNewLine
-                ' The detailed name always says "(Un)". It shows the unit price with IC but the
-                ' line total without IC.
+                ' The detailed name always says "(Un)". It shows the unit price with IC and the
+                ' line total with IC.
                 Produto2 = Objecto_produto.QtdProduto & "(Un)" & " x " & Objecto_produto.PUintarioComDescontoComIcTexto
 
-                Produto3 = "      " & Objecto_produto.PTotalComDescontoSemIcTexto
+                Produto3 = "      " & Objecto_produto.PTotalComDescontoComIcTexto
 
 
                 Produto4 = Produto1 & Produto2 & Produto3

@@ -220,7 +220,8 @@ Public Class FactVendaProfRELATORIO
             ' OLE DB binds parameters by position to the "?" marks and ignores the name given
             ' here. Any new "?" must get its parameter added in the same order.
             Comando.Parameters.AddWithValue("@CodigoVenda", Codigo_da_Venda50)
-            Dim Leitor1 As OleDb.OleDbDataReader
+            Dim Leitor1 As OleDb.OleDbDataReader = Nothing
+            Try
             Leitor1 = Comando.ExecuteReader()
             Dim Venda_Detalhe_PROF_Relatorio As New List(Of FactVendaProfRELATORIO)
             Dim Numero_de_RESULTADO_NOS_GERAL As Integer = 0
@@ -463,7 +464,7 @@ Public Class FactVendaProfRELATORIO
                 ' other.
                 If UCase(_______VendaProfParaRelatorio555.CodigoDaMoedaDoDocumento) <> "AOA" Then
                     Dim TaxaDoDolarTexto As String = Converter.COLOCAR_NO_FORMATO_CLIENTE(FactVendasProfRELATORIOAux.CambioDoDolar, False, "", 4)
-                    Dim CambioCabecalho As String = "1,00 " & _______VendaProfParaRelatorio555.CodigoDaMoedaPadrao & " = " & TaxaDoDolarTexto & _______VendaProfParaRelatorio555.CodigoDaMoedaDoDocumento
+                    Dim CambioCabecalho As String = "1,00 " & _______VendaProfParaRelatorio555.CodigoDaMoedaDoDocumento & " = " & TaxaDoDolarTexto & _______VendaProfParaRelatorio555.CodigoDaMoedaPadrao
                     FactVendasProfRELATORIOAux.InfoDolarLegenda = "Moeda padrão:" & vbCrLf & "Moeda do documento:" & vbCrLf & "Câmbio da moeda:"
                     FactVendasProfRELATORIOAux.InfoDolarValor = "AOA" & vbCrLf & _______VendaProfParaRelatorio555.CodigoDaMoedaDoDocumento & vbCrLf & CambioCabecalho
 
@@ -553,7 +554,7 @@ Public Class FactVendaProfRELATORIO
                 ' A positive rate or the code "IVA" clears all exemption texts on this row. The
                 ' bracketed code already appended to NomeProduto is not removed here, so a taxed
                 ' row keeps it in its name.
-                If FactVendasProfRELATORIOAux.TaxaDoIVA > 0.0 Or UCase(FactVendasProfRELATORIOAux.CodigoDoMotIsencao) = "IVA" Or UCase(FactVendasProfRELATORIOAux.CodigoDoMotIsencao = "NENHUM") Then
+                If FactVendasProfRELATORIOAux.TaxaDoIVA > 0.0 Or UCase(FactVendasProfRELATORIOAux.CodigoDoMotIsencao) = "IVA" Or UCase(FactVendasProfRELATORIOAux.CodigoDoMotIsencao) = "NENHUM" Then
                     FactVendasProfRELATORIOAux.CodigoDoMotIsencao = ""
                     FactVendasProfRELATORIOAux.CodigoDoMotIsencaoSufixado = ""
                     FactVendasProfRELATORIOAux.MotivoIsencaoComposto = ""
@@ -764,7 +765,7 @@ Public Class FactVendaProfRELATORIO
                 FactVendasProfRELATORIOAux.InfDoClienteParaCabecalhoPequeno = "Cliente: " & _______VendaProfParaRelatorio555.Nome_Cliente & vbCrLf & _001_033
                 FactVendasProfRELATORIOAux.ObservacaoDoRegimeDoIva = NAVEGANDO.NÓS_GOSTAMOS.DE_EMPRESA2.Regime_do_IVA
                 FactVendasProfRELATORIOAux.NomeCliente = _______VendaProfParaRelatorio555.Nome_Cliente
-                If UCase(FactVendasProfRELATORIOAux.NomeCliente = "SN") Then
+                If UCase(FactVendasProfRELATORIOAux.NomeCliente) = "SN" Then
                     FactVendasProfRELATORIOAux.NomeCliente = "Consumidor Final"
                 End If
                 ' Appending "" turns a Nothing address into an empty string. EnderecoDeDescarga
@@ -783,10 +784,10 @@ Public Class FactVendaProfRELATORIO
                     FactVendasProfRELATORIOAux.TaxaDoIVAString = "0,00"
                 End If
                 Dim _001_11 As String = FactVendasProfRELATORIOAux.NomeProduto & vbCrLf
-                ' The line uses the unit price with tax but the row total without tax, and always
+                ' The line uses the unit price with tax and the row total with tax, and always
                 ' prints "(Un)".
                 Dim _001_12 As String = FactVendasProfRELATORIOAux.QtdProduto & "(Un)" & " x " & FactVendasProfRELATORIOAux.PUintarioComDescontoComIcTexto
-                Dim _011_13 As String = "      " & FactVendasProfRELATORIOAux.PTotalComDescontoSemIcTexto
+                Dim _011_13 As String = "      " & FactVendasProfRELATORIOAux.PTotalComDescontoComIcTexto
                 Dim _001_14 As String = _001_11 & _001_12 & _011_13
                 FactVendasProfRELATORIOAux.AuxNomeProdutoDetalhadoFP = _001_14
 
@@ -935,8 +936,13 @@ Public Class FactVendaProfRELATORIO
                 End If
                 Venda_Detalhe_PROF_Relatorio.Add(FactVendasProfRELATORIOAux)
             End While
-            Conexao.Close()
             Return Venda_Detalhe_PROF_Relatorio
+            Finally
+                If Leitor1 IsNot Nothing Then
+                    Leitor1.Close()
+                End If
+                Conexao.Close()
+            End Try
         Else
             Dim Venda_Detalhe_PROF_Relatorio As New List(Of FactVendaProfRELATORIO)
             ' Every argument is passed through unchanged, so the sample rows follow the same

@@ -631,7 +631,7 @@ Public Class FactVendaRELATORIO
                 'Codigo do motivo de isenção
                 'motivo de isenção
 
-                If Objeto.TaxaDoIVA > 0 Or UCase(Objeto.CodigoDoMotIsencao) = "IVA" Or UCase(Objeto.CodigoDoMotIsencao = "NENHUM") Then
+                If Objeto.TaxaDoIVA > 0 Or UCase(Objeto.CodigoDoMotIsencao) = "IVA" Or UCase(Objeto.CodigoDoMotIsencao) = "NENHUM" Then
                     Objeto.CodigoDoMotIsencao = ""
                     ' This is the only place CodigoDoMotIsencaoSufixado is set. Otherwise it stays
                     ' Nothing, which & joins as an empty string in FactPeqDescicao.
@@ -910,7 +910,7 @@ Public Class FactVendaRELATORIO
                 ''*******************************************************************************************************************
                 Dim Kit01_aux01 As String = Objeto.NomeProduto & vbCrLf
                 Dim Kit01_aux02 As String = Objeto.QtdProduto & "(Un) x " & Objeto.PUintarioComDescontoComIcTexto
-                Dim Kit01_aux03 As String = "      " & Objeto.PTotalComDescontoSemIcTexto
+                Dim Kit01_aux03 As String = "      " & Objeto.PTotalComDescontoComIcTexto
                 Dim aux_nome_produto As String
                 aux_nome_produto = Kit01_aux01 & Kit01_aux02 & Kit01_aux03
                 Objeto.AuxNomeProdutoDetalhadoFP = aux_nome_produto

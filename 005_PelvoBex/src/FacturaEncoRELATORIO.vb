@@ -594,7 +594,7 @@ Public Class FacturaEncoRELATORIO
 
                 ' Lines with a positive rate, or coded "IVA", print no exemption code or reason.
                 ' Only lines that fail this test keep the values read from the row.
-                If FactProd2.TaxaDoIVA > 0 Or UCase(FactProd2.CodigoDoMotIsencao) = "IVA" Or UCase(FactProd2.CodigoDoMotIsencao = "NENHUM") Then
+                If FactProd2.TaxaDoIVA > 0 Or UCase(FactProd2.CodigoDoMotIsencao) = "IVA" Or UCase(FactProd2.CodigoDoMotIsencao) = "NENHUM" Then
 
                     FactProd2.CodigoDoMotIsencao = ""
                     FactProd2.CodigoDoMotIsencaoSufixado = ""
@@ -880,7 +880,7 @@ Public Class FacturaEncoRELATORIO
                 Ctrl = FactProd2.NomeProduto & vbCrLf
                 ' The unit is always printed as "Un" here, whatever NomeUnidade holds.
                 QtdUnidadeEPUniDesconto = FactProd2.QtdProduto & "(" & "Un" & ") x " & FactProd2.PUintarioComDescontoComIcTexto
-                totSDesc = "      " & FactProd2.PTotalComDescontoSemIcTexto
+                totSDesc = "      " & FactProd2.PTotalComDescontoComIcTexto
                 FactProd2.AuxNomeProdutoDetalhadoFP = Ctrl + QtdUnidadeEPUniDesconto + totSDesc
 
 

@@ -732,7 +732,7 @@ Public Class FacturinhasBilheteRELATORIO
                 ' A line with VAT, or with code "IVA", has its exemption fields cleared. This runs
                 ' after NomeProdutoComIsencao and MotivoIsencaoComposto were built, so those keep
                 ' what was added above.
-                If TT01.TaxaDoIVA > 0 Or UCase(TT01.CodigoDoMotIsencao) = "IVA" Or UCase(TT01.CodigoDoMotIsencao = "NENHUM") Then
+                If TT01.TaxaDoIVA > 0 Or UCase(TT01.CodigoDoMotIsencao) = "IVA" Or UCase(TT01.CodigoDoMotIsencao) = "NENHUM" Then
 
                     TT01.CodigoDoMotIsencao = ""
                     TT01.CodigoDoMotIsencaoSufixado = ""  'sUFIXO A ADICIONAR
@@ -1046,7 +1046,7 @@ Public Class FacturinhasBilheteRELATORIO
 
                 Preco71 = TT01.QtdProduto & "(Un) x " + TT01.PUintarioComDescontoComIcTexto
 
-                Preco81 = "      " + TT01.PTotalComDescontoSemIcTexto
+                Preco81 = "      " + TT01.PTotalComDescontoComIcTexto
                 Dim CriandoDetalhe As String
                 CriandoDetalhe = nomeProduto11 + Preco71 + Preco81
 

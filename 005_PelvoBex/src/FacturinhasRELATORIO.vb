@@ -903,7 +903,7 @@ Public Class FacturinhasRELATORIO
 
                 Dim NomeDoProduto01 As String = tirR.NomeProduto & vbNewLine
                 Dim NomeDoProduto02 As String = tirR.QtdProduto & "(Un) x " & tirR.PUintarioComDescontoComIcTexto
-                Dim NomeDoProduto03 As String = "      " & tirR.PTotalComDescontoSemIcTexto
+                Dim NomeDoProduto03 As String = "      " & tirR.PTotalComDescontoComIcTexto
                 Dim Total02 As String = NomeDoProduto01 & NomeDoProduto02 & NomeDoProduto03
 
                 tirR.AuxNomeProdutoDetalhadoFP = Total02
@@ -1600,7 +1600,7 @@ Public Class FacturinhasRELATORIO
 
                 Dim NomeDoProduto01 As String = tirR.NomeProduto & vbNewLine
                 Dim NomeDoProduto02 As String = tirR.QtdProduto & "(Un) x " & tirR.PUintarioComDescontoComIcTexto
-                Dim NomeDoProduto03 As String = "      " & tirR.PTotalComDescontoSemIcTexto
+                Dim NomeDoProduto03 As String = "      " & tirR.PTotalComDescontoComIcTexto
                 Dim Total02 As String = NomeDoProduto01 & NomeDoProduto02 & NomeDoProduto03
 
                 tirR.AuxNomeProdutoDetalhadoFP = Total02

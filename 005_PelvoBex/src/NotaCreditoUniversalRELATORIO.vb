@@ -683,7 +683,7 @@ Public Class NotaCreditoUniversalRELATORIO
 
                 ' Lines with a positive tax rate or a motive of IVA print no exemption code or
                 ' reason. The bracketed code already added to NomeProduto is not removed here.
-                If IRC.TaxaDoImposto > 0 Or UCase(IRC.CodigoMotivo) = "IVA" Or UCase(IRC.CodigoMotivo = "NENHUM") Then
+                If IRC.TaxaDoImposto > 0 Or UCase(IRC.CodigoMotivo) = "IVA" Or UCase(IRC.CodigoMotivo) = "NENHUM" Then
                     IRC.CodigoMotivo = ""
                     IRC.MotivoIsencaoComposto = ""
                     IRC.MotivoIsencaoComposto = ""
