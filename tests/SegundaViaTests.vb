@@ -55,4 +55,21 @@ Public Class SegundaViaTests
         End Sub)
     End Sub
 
+    ' FACTURAS > Factura of the two products when both are exempt from VAT (M11): the invoice shown
+    ' carries as its non-taxable total the sum of its lines, 2 x 1000 + 3 x 500 = 3500.
+    <Fact>
+    Public Sub FacturaDeProdutosIsentosMostraOTotalNaoTributavelDasDuasLinhas()
+        VendasPeloMenuTests.NoPainel(Of Fz03MenuVendaAdinheiro)(AddressOf VendasPeloMenuTests.DasVendas, Sub(St, Painel)
+            SplitFormsTests.Consultar(St, "UPDATE tb03Produtos SET TaxaDoImposto = 0, CodigoDoImposto = 'IMP04', CodigoDoImpostoAGT = 'ISE', NomeDoImposto = 'Isento', CodigoMotivo = 'M11', DesignacaoDoMotivo = 'Isento nos termos da alínea b) do nº1 do artigo 12.º do CIVA'")
+            Dim Linhas As New List(Of FactVendaRELATORIO)
+            VendasPeloMenuTests.Conduzir(AddressOf Painel.botaoFactura.PerformClick,
+                Function(Janela)
+                    If Not TypeOf Janela Is FrmFacturaBig2023 Then Return VendasPeloMenuTests.ParaOCliente(Janela)
+                    Linhas.AddRange(VendasPeloMenuTests.Linhas(CType(Janela, FrmFacturaBig2023).ReportViewer1).Cast(Of FactVendaRELATORIO)())
+                    Return False
+                End Function)
+            Assert.Equal({0.0, 3500.0}, {Linhas.Last().TotalTributavel, Linhas.Last().TotalNaoTributavel})
+        End Sub)
+    End Sub
+
 End Class

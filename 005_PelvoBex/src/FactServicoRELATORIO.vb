@@ -911,7 +911,7 @@ Public Class FactServicoRELATORIO
                     Dim MontanteDoCAmbioPorExtenso As String = Converter.COLOCAR_NO_FORMATO_CLIENTE(Objecto_produto.CambioDoDolar, False, "", 4)
 
 
-                    Dim PrimeiroValor As String = "1,00 " & obj2.CodigoDaMoedaPadrao & " = " & MontanteDoCAmbioPorExtenso & obj2.CodigoDaMoedaDoDocumento
+                    Dim PrimeiroValor As String = "1,00 " & obj2.CodigoDaMoedaDoDocumento & " = " & MontanteDoCAmbioPorExtenso & obj2.CodigoDaMoedaPadrao
 
                     Dim PimeiraLinha As String = PrimeiroValor & vbCrLf
 
@@ -1371,7 +1371,7 @@ Public Class FactServicoRELATORIO
 
                 Objecto_produto.NomeCliente = obj2.Nome_Cliente
 
-                If UCase(Objecto_produto.NomeCliente = "SN") Then
+                If UCase(Objecto_produto.NomeCliente) = "SN" Then
                     Objecto_produto.NomeCliente = "Consumidor Final"
                 End If
 

@@ -216,8 +216,9 @@ Public Class FactVendaRELATORIO
             Dim ComandoAberto_verifica_se_existe_pontos As New OleDbCommand
             ConexãoAberta_verifica_se_existe_pontos.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             ' The connection must stay open for the whole While loop, because the reader streams
-            ' rows from it. It is closed only after the last row.
+            ' rows from it. It is closed when the loop ends or when an exception leaves it.
             ConexãoAberta_verifica_se_existe_pontos.Open()
+            Try
 
             CodigoSql1_verifica_se_existe_pontos = "CodigoProduto, PrecoUnitario,"
             CodigoSql2_verifica_se_existe_pontos = "Quantidade, ImpostoDeConsumo, TaxaDoImpostoDeConsumo, DesignacaoDoProduto, NomeUnidadeProduto,"
@@ -520,7 +521,7 @@ Public Class FactVendaRELATORIO
                 If UCase(venda.CodigoDaMoedaDoDocumento) <> "AOA" Then
                     ' O Documento será designado em Dolares
                     Dim Objeto_Auxiliar_do_Dolar As String = Converter.COLOCAR_NO_FORMATO_CLIENTE(Objeto.CambioDoDolar, False, "", 4)
-                    Dim Objeto_Auxiliar_Cambio As String = "1,00 " & venda.CodigoDaMoedaPadrao & " = " & Objeto_Auxiliar_do_Dolar & venda.CodigoDaMoedaDoDocumento
+                    Dim Objeto_Auxiliar_Cambio As String = "1,00 " & venda.CodigoDaMoedaDoDocumento & " = " & Objeto_Auxiliar_do_Dolar & venda.CodigoDaMoedaPadrao
                     Dim MOEDAS As String = Objeto_Auxiliar_Cambio & vbCrLf
                     Objeto.InfoDolarLegenda = "Moeda padrão:" & vbCrLf & "Moeda do documento:" & vbCrLf & "Câmbio da moeda:"
                     Objeto.InfoDolarValor = "AOA" & vbCrLf & venda.CodigoDaMoedaDoDocumento & vbCrLf & Objeto_Auxiliar_Cambio
@@ -683,7 +684,7 @@ Public Class FactVendaRELATORIO
                 Objeto.ValorNaoTributavel = ValorNaoTributavel
 
                 auxPtotalComdescontoEmQueDoidaTributavel += ValorTributavel
-                AuxPTotaComdescontoEmQueDoidaNaoTributavel = ValorNaoTributavel
+                AuxPTotaComdescontoEmQueDoidaNaoTributavel += ValorNaoTributavel
 
                 Objeto.TotalTributavel = auxPtotalComdescontoEmQueDoidaTributavel
                 Objeto.TotalNaoTributavel = AuxPTotaComdescontoEmQueDoidaNaoTributavel
@@ -882,7 +883,7 @@ Public Class FactVendaRELATORIO
 
 
                 Objeto.NomeCliente = venda.Nome_Cliente
-                If UCase(Objeto.NomeCliente = "SN") Then
+                If UCase(Objeto.NomeCliente) = "SN" Then
                     Objeto.NomeCliente = "Consumidor Final"
 
                 End If
@@ -1058,8 +1059,10 @@ Public Class FactVendaRELATORIO
                 End If
                 ListaDeDetalhe.Add(Objeto)
             End While
-            ConexãoAberta_verifica_se_existe_pontos.Close()
             Return ListaDeDetalhe
+            Finally
+                ConexãoAberta_verifica_se_existe_pontos.Close()
+            End Try
         Else
             Dim ListaDeDetalhe As New List(Of FactVendaRELATORIO)
             ListaDeDetalhe = LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA_TESTE(Codigo_da_Venda50, Via50, Numero_da_via50, Mostrar_Valor_por_Extenso50, Mostrar_Valor_Em_Dolar50,

@@ -508,7 +508,7 @@ Public Class FacturaEncoRELATORIO
                     Dim CambioDoDolar = COLOCAR_NO_FORMATO_CLIENTE(FactProd2.CambioDoDolar, ModoDuplo:=False, "", 4)
 
 
-                    Dim InfoDeCambio = "1,00 " & EE4.CodigoDaMoedaPadrao & " = " & CambioDoDolar & EE4.CodigoDaMoedaDoDocumento
+                    Dim InfoDeCambio = "1,00 " & EE4.CodigoDaMoedaDoDocumento & " = " & CambioDoDolar & EE4.CodigoDaMoedaPadrao
 
                     Dim InfoDeCambio90 As String = InfoDeCambio + vbCrLf : FactProd2.InfoDolarLegenda = "Moeda padrão:" & vbCrLf & "Moeda do documento:" & vbCrLf & "Câmbio da moeda:" : FactProd2.InfoDolarValor = "AOA" & vbCrLf & EE4.CodigoDaMoedaDoDocumento & vbCrLf & InfoDeCambio
                 Else
@@ -847,7 +847,7 @@ Public Class FacturaEncoRELATORIO
                 FactProd2.InfDoClienteParaCabecalhoPequeno = "Cliente: " & EE4.Nome_Cliente & vbCrLf & InfoClienteP2New
                 FactProd2.ObservacaoDoRegimeDoIva = NAVEGANDO.NÓS_GOSTAMOS.DE_EMPRESA2.Regime_do_IVA
                 FactProd2.NomeCliente = EE4.Nome_Cliente
-                If UCase(FactProd2.NomeCliente = "SN") Then FactProd2.NomeCliente = "Consumidor Final"
+                If UCase(FactProd2.NomeCliente) = "SN" Then FactProd2.NomeCliente = "Consumidor Final"
 
 
                 'Totalmente Datado

@@ -630,9 +630,9 @@ Public Class FacturinhasBilheteRELATORIO
 
                     Dim POTENCIANDO01 As String
 
-                    POTENCIANDO01 = "1,00 " + servicoParaRelatorio11.CodigoDaMoedaPadrao + " = "
+                    POTENCIANDO01 = "1,00 " + servicoParaRelatorio11.CodigoDaMoedaDoDocumento + " = "
                     Dim ExpressaoDaPotencia02 As String
-                    ExpressaoDaPotencia02 = POTENCIANDO01 + TAXA + servicoParaRelatorio11.CodigoDaMoedaDoDocumento
+                    ExpressaoDaPotencia02 = POTENCIANDO01 + TAXA + servicoParaRelatorio11.CodigoDaMoedaPadrao
 
 
                     TT01.InfoDolarLegenda = "Moeda padrão:" + vbNewLine + "Moeda do documento:" + vbNewLine + "Câmbio da moeda:"
@@ -785,10 +785,9 @@ Public Class FacturinhasBilheteRELATORIO
 
                 TT01.ValorTributavel = torotalTriburavel
                 TT01.ValorNaoTributavel = totalDoceasNAo
-                ' AuxTrib accumulates across rows, while AuxNAoTrib holds only the current row's
-                ' untaxed amount.
+                ' AuxTrib and AuxNAoTrib both accumulate across rows.
                 AuxTrib = AuxTrib + torotalTriburavel
-                AuxNAoTrib = totalDoceasNAo
+                AuxNAoTrib = AuxNAoTrib + totalDoceasNAo
 
                 TT01.TotalTributavel = AuxTrib
                 TT01.TotalNaoTributavel = AuxNAoTrib
@@ -1010,7 +1009,7 @@ Public Class FacturinhasBilheteRELATORIO
                 TT01.ObservacaoDoRegimeDoIva = NÓS_GOSTAMOS.DE_EMPRESA2.Regime_do_IVA
                 TT01.NomeCliente = servicoParaRelatorio11.Nome_Cliente
 
-                If UCase(TT01.NomeCliente = "SN") Then
+                If UCase(TT01.NomeCliente) = "SN" Then
                     TT01.NomeCliente = "Consumidor Final"
                 End If
 

@@ -563,7 +563,7 @@ Public Class FacturinhasRELATORIO
                     tirR.InfoDolarValor = "AOA" & vbNewLine & "AOA"
                 Else
                     Dim cambioAUXI As String = COLOCAR_NO_FORMATO_CLIENTE(tirR.CambioDoDolar, False, "", 4)
-                    Dim textoBase As String = "1,00 " & X1.CodigoDaMoedaPadrao & " = " & cambioAUXI & X1.CodigoDaMoedaDoDocumento
+                    Dim textoBase As String = "1,00 " & X1.CodigoDaMoedaDoDocumento & " = " & cambioAUXI & X1.CodigoDaMoedaPadrao
 
                     Dim TextoDoCambio As String = textoBase & vbNewLine
 
@@ -710,7 +710,7 @@ Public Class FacturinhasRELATORIO
                 tirR.ValorNaoTributavel = nAOtributaruduVAL
 
                 PTotalTributavelAteFinal += Tributario 'Tributario
-                PTotalNaoTributavelAte = nAOtributaruduVAL 'NaoTributario
+                PTotalNaoTributavelAte += nAOtributaruduVAL 'NaoTributario
                 tirR.TotalTributavel = PTotalTributavelAteFinal
                 tirR.TotalNaoTributavel = PTotalNaoTributavelAte
 
@@ -1313,7 +1313,7 @@ Public Class FacturinhasRELATORIO
                     tirR.InfoDolarValor = "AOA" & vbNewLine & "AOA"
                 Else
                     Dim cambioAUXI As String = COLOCAR_NO_FORMATO_CLIENTE(tirR.CambioDoDolar, False, "", 4)
-                    Dim textoBase As String = "1,00 " & X1.CodigoDaMoedaPadrao & " = " & cambioAUXI & X1.CodigoDaMoedaDoDocumento
+                    Dim textoBase As String = "1,00 " & X1.CodigoDaMoedaDoDocumento & " = " & cambioAUXI & X1.CodigoDaMoedaPadrao
 
                     Dim TextoDoCambio As String = textoBase & vbNewLine
 
@@ -1435,7 +1435,7 @@ Public Class FacturinhasRELATORIO
                 tirR.ValorNaoTributavel = nAOtributaruduVAL
 
                 PTotalTributavelAteFinal += Tributario 'Tributario
-                PTotalNaoTributavelAte = nAOtributaruduVAL 'NaoTributario
+                PTotalNaoTributavelAte += nAOtributaruduVAL 'NaoTributario
                 tirR.TotalTributavel = PTotalTributavelAteFinal
                 tirR.TotalNaoTributavel = PTotalNaoTributavelAte
 
