@@ -31,6 +31,7 @@ Public Class FacturaEncoFormPagmtoRELATORIO
 
             OleDbConnection1.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             OleDbConnection1.Open()
+            Try
             Dim Condicao As String
             Condicao = " WHeRE CodigoVenda = ?"
 
@@ -111,6 +112,9 @@ Public Class FacturaEncoFormPagmtoRELATORIO
                 FormaEncoFormPagmtoListA.Add(objForma)
             Next
             Return FormaEncoFormPagmtoListA
+            Finally
+                OleDbConnection1.Close()
+            End Try
 
         Else
 
