@@ -31,6 +31,8 @@ Public Class FacturaEncoMotIseRELATORIO
                     Dim OleDbCommand1 As New OleDb.OleDbCommand
 
                     OleDbConnection1.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
+                    Dim OleDbDataReader As OleDb.OleDbDataReader = Nothing
+                    Try
                     OleDbConnection1.Open()
                     ' Only detail lines with a zero consumption tax rate carry an exemption
                     ' reason. DISTINCT lists each reason and code pair once, however many lines
@@ -46,7 +48,7 @@ Public Class FacturaEncoMotIseRELATORIO
                     OleDbCommand1.Connection = OleDbConnection1
                     OleDbCommand1.Parameters.AddWithValue("@CodigoVenda", Codigo_da_Venda50)
 
-                    Dim OleDbDataReader As OleDb.OleDbDataReader = OleDbCommand1.ExecuteReader
+                    OleDbDataReader = OleDbCommand1.ExecuteReader
 
                     Dim i As Integer = 0
 
@@ -67,6 +69,11 @@ Public Class FacturaEncoMotIseRELATORIO
                         ListaDeMotivosDeIsencao.Add(objectoMotivoDeIsencao)
                     Loop
                     OleDbConnection1.Close()
+                    Finally
+                        If OleDbDataReader IsNot Nothing Then OleDbDataReader.Close()
+                        OleDbCommand1.Dispose()
+                        OleDbConnection1.Dispose()
+                    End Try
 
                 Case Else
                     Dim objectoMotivoDeIsencao As New FacturaEncoMotIseRELATORIO
