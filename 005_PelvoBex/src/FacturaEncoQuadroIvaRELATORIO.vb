@@ -40,6 +40,7 @@ Public Class FacturaEncoQuadroIvaRELATORIO
 
             Conexao.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             Conexao.Open()
+            Try
 
             Dim Parte1_Colunas As String
             Dim Parte2_Colunas As String
@@ -142,8 +143,11 @@ Public Class FacturaEncoQuadroIvaRELATORIO
                 Lista.Add(Obj_Model)
 
             End While
-            Conexao.Close()
             Return Lista
+            Finally
+                Conexao.Close()
+                Comando.Dispose()
+            End Try
 
             '--------------------------------------------------------------------------------------
 
