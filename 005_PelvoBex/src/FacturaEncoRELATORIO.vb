@@ -223,9 +223,10 @@ Public Class FacturaEncoRELATORIO
             Dim Cmd13 As New OleDb.OleDbCommand
 
             ' The connection stays open for the whole loop, because the reader needs it, and is
-            ' closed only after the last row.
+            ' closed when this block is left, after the last row or on an error.
             Con09.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             Con09.Open()
+            Try
 
             Dim a1, a2, a3, Mostrar As String
             a1 = "CodigoProduto, PrecoUnitario,"
@@ -643,7 +644,7 @@ Public Class FacturaEncoRELATORIO
                 FactProd2.ValorNaoTributavel = valor_nao_Tributavel54
 
                 TotalTributavel = TotalTributavel + valor_Tributavel90
-                TotalNaoTributavel = valor_nao_Tributavel54
+                TotalNaoTributavel = TotalNaoTributavel + valor_nao_Tributavel54
 
                 'Totalmente Datado
                 FactProd2.TotalTributavel = TotalTributavel
@@ -1033,8 +1034,11 @@ Public Class FacturaEncoRELATORIO
                 End If
                 Lista30.Add(FactProd2)
             Loop
-            Con09.Close()
+            Dr10.Close()
             Return Lista30
+            Finally
+            Con09.Close()
+            End Try
             'Fim Do Caso Verdadeiro
         Else
             ' Retornar Dados em Vazio
