@@ -692,7 +692,7 @@ Public Class FacturaProformaUniversalRELATORIO
                 NovaVendaRELATORIO.GlobalAdiantadoAdiantado = AuxilarVendaProduto.GlobalAdiantadoAdiantado
                 NovaVendaRELATORIO.GlobalAdiantadoAdiantadoTexto = AuxilarVendaProduto.GlobalAdiantadoAdiantadoTexto
                 NovaVendaRELATORIO.GlobalPagoAgora = AuxilarVendaProduto.GlobalPagoAgora
-                NovaVendaRELATORIO.GlobalPagoAgora = AuxilarVendaProduto.GlobalPagoAgora
+                NovaVendaRELATORIO.GlobalPagoAgoraTexto = AuxilarVendaProduto.GlobalPagoAgoraTexto
                 NovaVendaRELATORIO.GlobalAprazo = AuxilarVendaProduto.GlobalAprazo
                 NovaVendaRELATORIO.GlobalAprazoTexto = AuxilarVendaProduto.GlobalAprazoTexto
                 NovaVendaRELATORIO.GlobalPorExtensoTextoAOA = AuxilarVendaProduto.GlobalPorExtensoTextoAOA
