@@ -710,10 +710,6 @@ Public Class FacturaUniversalRELATORIO
                     TABELLA_temp.Clear()
                 End If
                 TABELLA_temp.Add(FFFFactServ)
-                ' The row is already in the list by reference, so this assignment changes the
-                ' returned row. Every row from the sale path reports "0" here, replacing the text
-                ' set earlier in the loop.
-                FFFFactServ.GlobalValorLiquidoDuploTexto = "0"
             Next
         End If
         Return TABELLA_temp
