@@ -85,6 +85,7 @@ Public Class FacturaVendaMercadoriaProFormaRELATORIO01
         Auxiliar_FOR = 0
 
         Dim TotalPorVendaV1 As Double = 0
+        Try
         Do While CarrinhoDeLeitura.Read = True
             Auxiliar_FOR = Auxiliar_FOR + 1
 
@@ -194,8 +195,10 @@ Public Class FacturaVendaMercadoriaProFormaRELATORIO01
 
             ListaDeTodosOsProdutosDeUmaVenda.Add(Registo)
         Loop
-
-        ConexaoCarrinho.Close()
+        Finally
+            CarrinhoDeLeitura.Close()
+            ConexaoCarrinho.Close()
+        End Try
 
         Return ListaDeTodosOsProdutosDeUmaVenda
 
