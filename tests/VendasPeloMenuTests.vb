@@ -220,6 +220,23 @@ Public Class VendasPeloMenuTests
         End Sub)
     End Sub
 
+    ' VENDAS e STOCK > Todos documentos de facturação (FrtFacturacaoHorizontal, as the menu opens it): the
+    ' FT of the two products is listed with its VAT, 2 x 140 + 3 x 70 = 490.
+    <Fact>
+    Public Sub FacturacaoDetalhadaMostraOIvaDaFactura()
+        NoPainel(Of Fz03MenuVendaAdinheiro)(AddressOf DasVendas, Sub(St, Painel)
+            Facturar(Painel)
+            Using Relatorio As New FrtFacturacaoHorizontal
+                Relatorio.rodapeActividade.Text = "Todas"
+                Relatorio.rodapeModelo.Text = "01"
+                Relatorio.rodapeCodigoCaixaIndividual.Text = "Vazio"
+                Relatorio.Show()
+                Dim Linha = Linhas(Relatorio.ReportViewer1).Cast(Of FacturacaoDetalhadoRELATORIO)().Single()
+                Assert.Equal({"FT " & Now.Year & "/1", "490"}, {Linha.CodigoVendaAGT, CStr(Linha.ValorDoIva)})
+            End Using
+        End Sub)
+    End Sub
+
     ''' <summary>Makes the FT (Facturar) and runs the panel's option on its row; the window of type J it opens gets the steps.</summary>
     Private Shared Function NaFactura(Of J As Form)(ByVal Painel As Fz03MenuVendaAdinheiro, ByVal Opcao As Action, ByVal Passos As Action(Of J)) As List(Of String)
         Facturar(Painel)

@@ -226,7 +226,6 @@ Public Class FacturacaoDetalhadoRELATORIO
             s.ValorLiquidoTexto = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(s.ValorLiquido, False, "AOA", 4)
             s.ValorDaVendaComIVATexto = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(s.ValorDaVendaComIva, False, "AOA", 4)
 
-            s.ValorDoIva = s.ValorLiquido * (NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.A1_Imposto_de_Selo / 100)
 
 
             Dim CALCULARESUMO As Lanrobex.VendasDetalhesCalcula = New Lanrobex.VendasDetalhesCalcula(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, s.CodigoVendaSige)
