@@ -26,6 +26,7 @@ Public Class FacturasPDFResumosAGT
         'ABRINDO O DOCUMENTO A SER MONTADO
         'SETANDO O NOME E O CAMINHO A SALVAR O PDF
         Dim arquivo As New FileStream(CaminhoDestino, FileMode.Create)
+        Try
 
         'Definimos o tamanho da pagina
         Dim documento As New Document()
@@ -346,6 +347,9 @@ Public Class FacturasPDFResumosAGT
         Process.Start(CaminhoDestino)
         Exit Sub
 
+        Finally
+            arquivo.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Builds the item table of one sale: a header row, one row per item numbered from 1, and a
