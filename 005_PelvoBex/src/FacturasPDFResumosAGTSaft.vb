@@ -31,6 +31,7 @@ Public Class FacturasPDFResumosAGTSaft
         Dim localizacao_de_escrita As New FileStream(Nome_e_caminho_do_ficheiro, FileMode.Create)
 
         Dim documento As Document = New Document()
+        Try
         documento.SetPageSize(PageSize.A4)
 
         ' The writer must be bound to the document and stream before Open, or nothing is written
@@ -352,6 +353,13 @@ Public Class FacturasPDFResumosAGTSaft
         ' viewer started earlier would see a truncated file.
         documento.Close()
         localizacao_de_escrita.Close()
+        Finally
+            Try
+                If documento.IsOpen() Then documento.Close()
+            Finally
+                localizacao_de_escrita.Close()
+            End Try
+        End Try
 
         ' The file opens with whatever program Windows associates with .pdf.
         Process.Start(Nome_e_caminho_do_ficheiro)
