@@ -68,7 +68,7 @@ Public Class DefinicoesPeloMenuTests
         Return Outras
     End Function
 
-    Private Shared Function Controlo(Of C As Control)(ByVal Janela As Control, ByVal Nome As String) As C
+    Friend Shared Function Controlo(Of C As Control)(ByVal Janela As Control, ByVal Nome As String) As C
         Return CType(Janela.Controls.Find(Nome, True).Single(), C)
     End Function
 

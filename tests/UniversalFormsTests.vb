@@ -98,21 +98,16 @@ Public Class UniversalFormsTests
         Assert.Equal(0.0, RetencaoNaFonte.BUSCAR_UMA_RETENCAO_POR_CODIGO(St, "NaoExiste").TaxaIPU)
     End Sub
 
-    ''' <summary>A control of a 003 screen by its name (the designer's fields are Friend).</summary>
-    Private Shared Function Campo(Of C As Control)(ByVal Ecra As Form, ByVal Nome As String) As C
-        Return CType(Ecra.Controls.Find(Nome, True).Single(), C)
-    End Function
-
     <Fact>
     Public Sub RetencaoGuardaATaxaComDecimaisPeloEcra()
         Dim St As String = Base("")
         Using Ecra As New FrmMenuRetencao
             Ecra.rodapeStringDeConexao.Text = St
             Ecra.Show()
-            Campo(Of Button)(Ecra, "botaoNovo").PerformClick()
-            Campo(Of TextBox)(Ecra, "textoDesignacao").Text = "Serviços"
-            Campo(Of TextBox)(Ecra, "textoTaxa").Text = (6.5).ToString()
-            SplitFormsTests.ClicarEFecharAviso(Campo(Of Button)(Ecra, "botaoGravar"))
+            DefinicoesPeloMenuTests.Controlo(Of Button)(Ecra, "botaoNovo").PerformClick()
+            DefinicoesPeloMenuTests.Controlo(Of TextBox)(Ecra, "textoDesignacao").Text = "Serviços"
+            DefinicoesPeloMenuTests.Controlo(Of TextBox)(Ecra, "textoTaxa").Text = (6.5).ToString()
+            SplitFormsTests.ClicarEFecharAviso(DefinicoesPeloMenuTests.Controlo(Of Button)(Ecra, "botaoGravar"))
         End Using
         Assert.Equal(6.5, RetencaoNaFonte.BUSCAR_TAXA_DE_UM_IPU_POR_NOME(St, "Serviços"))
     End Sub
@@ -124,15 +119,15 @@ Public Class UniversalFormsTests
         Using Ecra As New F03UnidadeProduto
             Ecra.rodapeStringDeConexao.Text = St
             Ecra.Show()
-            Campo(Of Button)(Ecra, "botaoAdd").PerformClick()
+            DefinicoesPeloMenuTests.Controlo(Of Button)(Ecra, "botaoAdd").PerformClick()
             ' Then the edit icon (column 4) of Caixa.
-            Dim Tabela As DataGridView = Campo(Of DataGridView)(Ecra, "Tabela")
+            Dim Tabela As DataGridView = DefinicoesPeloMenuTests.Controlo(Of DataGridView)(Ecra, "Tabela")
             Tabela.CurrentCell = Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(Linha) CStr(Linha.Cells(2).Value) = "Caixa").Cells(4)
             GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Tabela, {New DataGridViewCellEventArgs(4, Tabela.CurrentCell.RowIndex)})
-            Dim Nome As TextBox = Campo(Of TextBox)(Ecra, "textoDesignacao")
+            Dim Nome As TextBox = DefinicoesPeloMenuTests.Controlo(Of TextBox)(Ecra, "textoDesignacao")
             Assert.Equal("Caixa", Nome.Text)
             Nome.Text = "Caixa de 12"
-            SplitFormsTests.ClicarEFecharAviso(Campo(Of Button)(Ecra, "BunifuThinButton21"))
+            SplitFormsTests.ClicarEFecharAviso(DefinicoesPeloMenuTests.Controlo(Of Button)(Ecra, "BunifuThinButton21"))
         End Using
         Assert.Equal({"Caixa de 12", "Unidade"}, UnidadeProduto.Listar_Todas_Categorias(St).Select(Function(U) U.Designacao))
     End Sub
@@ -147,9 +142,9 @@ Public Class UniversalFormsTests
             Ecra.rodapeStringDeConexao.Text = St
             Ecra.rodapeCodigoMicroCategoria.Text = Codigo
             Ecra.Show()
-            Assert.Equal("Alimentos", Campo(Of ComboBox)(Ecra, "comboSuperCategoria").Text)
-            Assert.False(Campo(Of CheckBox)(Ecra, "selectorEspiracao").Checked)
-            SplitFormsTests.ClicarEFecharAviso(Campo(Of Button)(Ecra, "BunifuThinButton21"))
+            Assert.Equal("Alimentos", DefinicoesPeloMenuTests.Controlo(Of ComboBox)(Ecra, "comboSuperCategoria").Text)
+            Assert.False(DefinicoesPeloMenuTests.Controlo(Of CheckBox)(Ecra, "selectorEspiracao").Checked)
+            SplitFormsTests.ClicarEFecharAviso(DefinicoesPeloMenuTests.Controlo(Of Button)(Ecra, "BunifuThinButton21"))
         End Using
         Assert.False(Categoria.Busca_uma_Categoria(Codigo).Expira)
     End Sub
