@@ -20,6 +20,7 @@ Public Class FgCopiaDeSeguranca
                 Dim r As New CopiasSigenatica(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
                 r = rr.Buscar_uma_copia(Id)
                 Dim Caminho50 As String = VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_de_Copias & "/" & r.Nome_do_Ficheiro
+                rodapeCodigoCopia.Text = Id
                 BUSCAR_E_ESCREVER_UMA_COPIA_PARA_RESTAURO(Caminho50)
             Else
                 botaoBuscar.Visible = True
