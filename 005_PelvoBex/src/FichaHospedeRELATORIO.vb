@@ -63,6 +63,7 @@ Public Class FichaHospedeRELATORIO
         xConector.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
 
         xConector.Open() 'abrir a conexao
+        Try
 
         Dim xCampos, xCampos01, xCampos02, xCampos03, xCampos04, xCampos05, xSQL As String
 
@@ -101,8 +102,7 @@ Public Class FichaHospedeRELATORIO
         ' only parameter or keep the order of the marks.
         xCmd.Parameters.AddWithValue("@CodigoOcupacao", CodigoOcupacao50)
 
-        Dim R As OleDb.OleDbDataReader
-        R = xCmd.ExecuteReader()
+        Using R As OleDb.OleDbDataReader = xCmd.ExecuteReader()
 
         ''INICIALIZAR A MINHA LISTA DE EXPORTACAO
         Dim minhalista As New List(Of FichaHospedeRELATORIO)
@@ -204,9 +204,11 @@ Public Class FichaHospedeRELATORIO
 
             minhalista.Add(added)
         Loop
-
-        'fechar a conexao
-        xConector.Close()
         Return minhalista
+        End Using
+        Finally
+            'fechar a conexao
+            xConector.Close()
+        End Try
     End Function
 End Class
