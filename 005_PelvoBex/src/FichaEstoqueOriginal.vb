@@ -382,12 +382,16 @@ Public Class FichaEstoqueOriginal
 
             For Each Lote_novo_nao_vazio As LoteNaoVazio In Lista_de_Lotes_nao_Vazios
 
-                ' Each value here is prefixed with the separator, the first one too. The opening
-                ' row's remaining-stock cells therefore start with a line break, unlike the daily
-                ' rows.
-                string_da_existencia_de_lote_nao_vazio = string_da_existencia_de_lote_nao_vazio & separador & CStr(Lote_novo_nao_vazio.Existencia)
-                string_da_PU_de_lote_nao_vazio = string_da_PU_de_lote_nao_vazio & separador & Format(Lote_novo_nao_vazio.Preco_Compra, "###,##.00 Kz")
-                string_da_PT_de_lote_nao_vazio = string_da_PT_de_lote_nao_vazio & separador & Format(Lote_novo_nao_vazio.Total, "###,##.00 Kz")
+                ' As in the daily rows, the separator goes in only after the first lot.
+                If string_da_existencia_de_lote_nao_vazio = "" And string_da_PU_de_lote_nao_vazio = "" And string_da_PT_de_lote_nao_vazio = "" Then
+                    string_da_existencia_de_lote_nao_vazio = CStr(Lote_novo_nao_vazio.Existencia)
+                    string_da_PU_de_lote_nao_vazio = Format(Lote_novo_nao_vazio.Preco_Compra, "###,##.00 Kz")
+                    string_da_PT_de_lote_nao_vazio = Format(Lote_novo_nao_vazio.Total, "###,##.00 Kz")
+                Else
+                    string_da_existencia_de_lote_nao_vazio = string_da_existencia_de_lote_nao_vazio & separador & CStr(Lote_novo_nao_vazio.Existencia)
+                    string_da_PU_de_lote_nao_vazio = string_da_PU_de_lote_nao_vazio & separador & Format(Lote_novo_nao_vazio.Preco_Compra, "###,##.00 Kz")
+                    string_da_PT_de_lote_nao_vazio = string_da_PT_de_lote_nao_vazio & separador & Format(Lote_novo_nao_vazio.Total, "###,##.00 Kz")
+                End If
 
             Next
 

@@ -307,7 +307,7 @@ Public Class FichaStockSuperRELATORIO
             For Each obj_entrate As LoteEntranteSuper In Lista_de_entrantes
 
                 ' Unlike the daily rows, the separator is added before every item here, including
-                ' the first. Any saldo text in the opening row therefore starts with a line break.
+                ' the first. The saldo text in the opening row adds it only after the first lot.
                 Soma_QTD_Entrante &= Deminador_de_linha & obj_entrate.Quantidade_Entrante
                 Soma_PC_Entrante += Deminador_de_linha + Format(obj_entrate.Preco_de_Compra, "###,##.00 Kz")
                 Soma_TOTAL_Entrante += Deminador_de_linha + Format(obj_entrate.Total, "###,##.00 Kz")
@@ -345,9 +345,15 @@ Public Class FichaStockSuperRELATORIO
 
             'Abaixo calculamos os ESTOQUES DE SALDO ## aqui com todas as caracteristicas de apresentacao
             For Each lotesdeSaldo As LoteNaoVazioSuper In lista_SALDO
-                Soma_QTD_SALDO &= Deminador_de_linha & lotesdeSaldo.Existencia
-                Soma_PC_SALDO += Deminador_de_linha + Format(lotesdeSaldo.Preco_Compra, "###,##.00 Kz")
-                Soma_TOTAL_SALDO += Deminador_de_linha + Format(lotesdeSaldo.Total, "###,##.00 Kz")
+                If Soma_QTD_SALDO = "" And Soma_PC_SALDO = "" And Soma_TOTAL_SALDO = "" Then
+                    Soma_QTD_SALDO &= lotesdeSaldo.Existencia
+                    Soma_PC_SALDO += Format(lotesdeSaldo.Preco_Compra, "###,##.00 Kz")
+                    Soma_TOTAL_SALDO += Format(lotesdeSaldo.Total, "###,##.00 Kz")
+                Else
+                    Soma_QTD_SALDO &= Deminador_de_linha & lotesdeSaldo.Existencia
+                    Soma_PC_SALDO += Deminador_de_linha + Format(lotesdeSaldo.Preco_Compra, "###,##.00 Kz")
+                    Soma_TOTAL_SALDO += Deminador_de_linha + Format(lotesdeSaldo.Total, "###,##.00 Kz")
+                End If
 
 
             Next
