@@ -38,6 +38,7 @@ Public Class FolhaSalarialRELATORIO
         Conect.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
 
         Conect.Open()
+        Try
 
         ' Excluded members are left out, so order numbers and counts cover only the rows shown.
         CriterioSQLTXT = " WHERE CodigoProcSalarial = ? AND Excluido = False ORDER BY NomeFuncionario ASC"
@@ -123,8 +124,10 @@ Public Class FolhaSalarialRELATORIO
 
         Loop
 
-        Conect.Close()
         Return ListaDeFolhaDeSalario
+        Finally
+        Conect.Close()
+        End Try
 
     End Function
     ''' <summary>
@@ -153,6 +156,7 @@ Public Class FolhaSalarialRELATORIO
         Conect.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
 
         Conect.Open()
+        Try
 
         CamposTXT0 = "CodigoFuncionario, SalarioHora, SalarioDia,"
         CamposTXT = "SalarioBase, TotalFaltas, TotalFaltasJustificadas, TotalFaltasInjustificadas,"
@@ -317,8 +321,10 @@ Public Class FolhaSalarialRELATORIO
         ' The signature date uses the current system date, not Ano50 or Mes50, so a reprint shows
         ' the day it was printed.
         Vencimento.DataAssinatura = UCase(NÓS_SOMOS.City) & ", AOS " & DATAE & " DE " & Soldevan.BUSCAR_NOME_APARTIR_DO_NUMERO(Now.Month) & " DE " & Now.Date.Year
-        Conect.Close()
         Return Vencimento
+        Finally
+        Conect.Close()
+        End Try
 
     End Function
 
@@ -349,13 +355,14 @@ Public Class FolhaSalarialRELATORIO
         Conect.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
 
         Conect.Open()
+        Try
         CamposTXT = "F.CodigoFuncionario, F.Nome, F.CodigoFuncaoFuncionario, F.Escalao,"
         CamposTXT1 = "F.CodigoDoBanco, F.NumeroDeConta, F.Ibam, B.Designacao, B.Abreviatura"
         Dim Campos = CamposTXT + CamposTXT1
-        ' This is an inner join on the bank code. An employee without a matching row in tb12Bancos
-        ' returns no row, and the reads below then throw.
-        CriterioSQLTXT = " WHERE F.CodigoDoBanco = B.CodigoDoBanco and CodigoFuncionario = ?"
-        ComandosTXT = "SELECT " & Campos & " FROM tb02Funcionarios as F, tb12Bancos as B" & CriterioSQLTXT & ""
+        ' This is a left join on the bank code. An employee without a bank or without a matching
+        ' row in tb12Bancos still returns a row, with empty bank columns.
+        CriterioSQLTXT = " WHERE F.CodigoFuncionario = ?"
+        ComandosTXT = "SELECT " & Campos & " FROM tb02Funcionarios as F LEFT JOIN tb12Bancos as B ON F.CodigoDoBanco = B.CodigoDoBanco" & CriterioSQLTXT & ""
 
         Comando.CommandText = ComandosTXT
         Comando.CommandType = CommandType.Text
@@ -375,17 +382,17 @@ Public Class FolhaSalarialRELATORIO
         Dim FuncNomeBanco As String
         Dim FuncApelidoBanco As String
 
-        ' GetString and GetInt32 throw on DBNull, and GetInt32 needs an integer column, so every
-        ' selected column must be filled for the employee.
+        ' GetString and GetInt32 throw on DBNull, and GetInt32 needs an integer column, so the
+        ' first four columns must be filled. Empty bank, account and IBAN columns read as "".
         FuncId = DataReader.GetString(0)
         FuncNome = DataReader.GetString(1)
         FuncCodFuncao = DataReader.GetString(2)
         FuncEscalao = DataReader.GetInt32(3)
-        FuncCodBanco = DataReader.GetString(4)
-        FuncNumConta = DataReader.GetString(5)
-        FuncIbam = DataReader.GetString(6)
-        FuncNomeBanco = DataReader.GetString(7)
-        FuncApelidoBanco = DataReader.GetString(8)
+        FuncCodBanco = If(DataReader.IsDBNull(4), "", DataReader.GetString(4))
+        FuncNumConta = If(DataReader.IsDBNull(5), "", DataReader.GetString(5))
+        FuncIbam = If(DataReader.IsDBNull(6), "", DataReader.GetString(6))
+        FuncNomeBanco = If(DataReader.IsDBNull(7), "", DataReader.GetString(7))
+        FuncApelidoBanco = If(DataReader.IsDBNull(8), "", DataReader.GetString(8))
 
 
         Dim Vencimento As FolhaSalarialRELATORIO
@@ -472,8 +479,10 @@ Public Class FolhaSalarialRELATORIO
         DATAE = Numeros.CONVERTER_NUMERO_INTEIRO_EM_STRING_E_DEFINIR_O_COMPRIMENTO(Now.Day, 2)
         Vencimento.NomeDoChfeDoRH = NÓS_SOMOS.Gerente
         Vencimento.DataAssinatura = UCase(NÓS_SOMOS.City) & ", AOS " & DATAE & " DE " & Soldevan.BUSCAR_NOME_APARTIR_DO_NUMERO(Now.Month) & " DE " & Now.Date.Year
-        Conect.Close()
         Return Vencimento
+        Finally
+        Conect.Close()
+        End Try
 
     End Function
 
@@ -505,14 +514,16 @@ Public Class FolhaSalarialRELATORIO
         Comando.Connection = Conect
         Comando.Parameters.AddWithValue("@CodigoFuncionario", If(CodigoFuncionario50, ""))
 
+        Try
         Reader = Comando.ExecuteReader
 
         Reader.Read()
         DataNascimento = Reader(0)
         Idade = CInt(Nvuo.Calcula_idade(DataNascimento))
 
-
+        Finally
         Conect.Close()
+        End Try
 
         Return Idade
 
@@ -532,6 +543,7 @@ Public Class FolhaSalarialRELATORIO
         Conect.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
 
         Conect.Open()
+        Try
 
         Dim CriterioSQLTXT As String
         Dim Alt As String
@@ -573,9 +585,9 @@ Public Class FolhaSalarialRELATORIO
             NumeroDeMembrosFunc = NumeroDeMembrosFunc + 1
             NumeroDeMembrosMasc = NumeroDeMembrosMasc + 1
 
-            ' Unlike the processed list, this comparison is case-sensitive: only "M", "Masculino"
+            ' As in the processed list, this comparison is upper-cased: "M", "Masculino" in any case
             ' or an empty value count as male, and everything else counts as female.
-            If (Genero = "M") Or (Genero = "Masculino") Or (Genero = "") Then
+            If (UCase(Genero) = "M") Or (UCase(Genero) = "MASCULINO") Or (Genero = "") Then
                 No_da_Ordem_dos_funcionarios = No_da_Ordem_dos_funcionarios + 1
             Else
                 NumeroDeFeminino = NumeroDeFeminino + 1
@@ -593,8 +605,10 @@ Public Class FolhaSalarialRELATORIO
 
         Loop
 
-        Conect.Close()
         Return ListaDeFolhaDeSalario
+        Finally
+        Conect.Close()
+        End Try
     End Function
 
 
