@@ -11,10 +11,12 @@ Public Class Fotografia
 
         Dim Png As String = Pasta & "/" & Nome_sem_Extensao & ".png"
         If My.Computer.FileSystem.FileExists(Png) Then
-            ' The Bitmap keeps the file open while it lives, so that path cannot be overwritten
-            ' meanwhile.
-            Dim StringParaBitmap1 As New Bitmap(Png)
-            Quadro50.Image = StringParaBitmap1
+            ' A copy of the Bitmap is shown and the file is closed at once, so that path can be
+            ' overwritten meanwhile.
+            Using Arquivo As New Bitmap(Png)
+                Dim StringParaBitmap1 As New Bitmap(Arquivo)
+                Quadro50.Image = StringParaBitmap1
+            End Using
         Else
 
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "/100Foto.png") Then
