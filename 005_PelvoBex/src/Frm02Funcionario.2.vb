@@ -238,6 +238,7 @@ Partial Public Class Frm02Funcionario
             validaCategoria.Visible = False
         Else
             Total_de_Campos_Obrigatorios_Vazios += 1
+            CodigoCategoria80 = "Vazio"
             validaCategoria.Visible = True
         End If
         ' The function code is looked up here and used below for the subsidy.
@@ -246,6 +247,7 @@ Partial Public Class Frm02Funcionario
             validafuncao.Visible = False
         Else
             Total_de_Campos_Obrigatorios_Vazios += 1
+            CodigoFuncao80 = "Vazio"
             validafuncao.Visible = True
         End If
         If comboNivelAcademico.Text <> "" Then
