@@ -47,6 +47,7 @@ Public Class Frm02MapaDeProdutosEXP
             Lista_ObrigatorioDeRetorno = RelResumoGeralDetalhadoMODELO1.LISTAR_PRODUTOS_EXPIRADOS(selectorColorido)
         Else
             MessageBox.Show("Não foi informado o modelo correcto!")
+            varred_Modelo = "MODELO01"
             Lista_ObrigatorioDeRetorno = RelResumoGeralDetalhadoMODELO1.LISTAR_PRODUTOS_QUASE_A_EXPIRAR(DiasAlerta, selectorColorido)
         End If
 
