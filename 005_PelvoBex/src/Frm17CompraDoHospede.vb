@@ -31,9 +31,14 @@ Public Class Frm17CompraDoHospede
 		Dim cliente As String = (Me.rodapeCodigoCliente.Text)
 		Dim datentr As DateTime = (Me.textoDataEntrada.Value)
 		Dim datsai As DateTime = (Me.textoDataEntrada.Value)
-		' Until a service is picked the footer still reads "Vazio", and CDbl throws on it.
-		Dim val_total0 As Double = CDbl(Me.rodapeValorTotal.Text)
-		Dim val_total1 As Double = CDbl(Me.textoValorAdiantado.Text)
+		' Until a service is picked the footer still reads "Vazio", which is not a number.
+		Dim val_total0 As Double
+		If Not Double.TryParse(Me.rodapeValorTotal.Text, val_total0) Then
+			MessageBox.Show("Escolha um serviço!")
+			Exit Sub
+		End If
+		Dim val_total1 As Double = 0.0
+		Double.TryParse(Me.textoValorAdiantado.Text, val_total1)
 
 		sucessoOuInsucesso = rr.ADICIONAR_UMA_COMPRA(codigoOcupacao, val_total0, cliente, codigong, codigoDoServicoDoQuarto, codigoUtilizador)
 		' Any result longer than one character counts as success.
@@ -60,7 +65,7 @@ Public Class Frm17CompraDoHospede
 		Dim esteServicoDoQuarto As New ServicosDoQuarto(dalbenia.String_de_Conexao)
 		esteServicoDoQuarto = esteServicoDoQuarto80.BUSCAR_UM_SERVICO_DO_QUARTO_POR_CODIGO(esteServicoDoQuartoCode)
 		rodapeCodigoServicoDoQuarto.Text = esteServicoDoQuartoCode
-		' CStr and the later CDbl both use the current culture, so the price round-trips.
+		' CStr and the later Double.TryParse both use the current culture, so the price round-trips.
 		rodapeValorTotal.Text = CStr(esteServicoDoQuarto.PrecoDeVenda)
 
 	End Sub
