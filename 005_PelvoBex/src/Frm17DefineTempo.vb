@@ -29,7 +29,7 @@ Public Class Frm17DefineTempo
 
     ' Without a chosen service the prices and dates are left as they were, but the room check
     ' below still runs.
-    If Me.comboServico.Text.Length > 2 Then
+    If Me.comboServico.Text.Length > 2 AndAlso IsNumeric(Me.rodapeTempoEmHora.Text) Then
 
 
       Dim esteQuarto As String
@@ -40,7 +40,7 @@ Public Class Frm17DefineTempo
       Dim quantidade As Integer = 0
       Dim minutoAADANH As Integer = 0
       Dim dataComHoraSaida As DateTime
-      Dim precoUnitario As Integer = 0
+      Dim precoUnitario As Double = 0
       Dim precoUnitarioASTRING As String
       Dim precoTotal As Double = 0
       Dim precoTotalSTRING As String
@@ -89,7 +89,7 @@ Public Class Frm17DefineTempo
       ''
       ''DEFININDO PRECO UNITARIO E VALOR TOTAL
       ''
-      precoUnitario = Math.Round(CDbl(Me.rodapeprecounitario.Text))
+      precoUnitario = CDbl(Me.rodapeprecounitario.Text)
       ' Stay length is the service hours times the quantity, in hours. For example, a 24-hour
       ' service with quantity 3, entering at 10:00, leaves at 10:00 three days later.
       dataComHoraSaida = dataComHoraDeEntrada.AddHours(minutoNesteServicoNestaQuantidade)
