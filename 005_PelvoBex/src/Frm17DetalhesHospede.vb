@@ -65,5 +65,6 @@ Public Class Frm17DetalhesHospede
         obj.rodapeCodigoOcupacao.Text = rodapeCodigoOcupacao.Text
         obj.rodapeModelo.Text = "01"
         obj.ShowDialog()
+        obj.Dispose()
     End Sub
 End Class
