@@ -48,6 +48,28 @@ Public Class HotelViagensPeloMenuTests
                          End Sub)
     End Sub
 
+    ' The same reservation, its night chosen first and its entry day then moved three days on, the
+    ' advance cleared: it is saved for that day, with nothing paid in advance.
+    <Fact>
+    Public Sub ReservaParaOutroDiaSemAdiantamentoFicaNesseDia()
+        Dim Dia As Date = Now.Date.AddDays(3)
+        NaSessao(Quarto, Sub(St)
+                             Conduzir(Sub() Tile().opcaoReservarEsteQuarto.PerformClick(),
+                                      New Dictionary(Of Type, Action(Of Form)) From {
+                                          {GetType(FrmPreFactura), Sub(F) ClienteFinal(F)},
+                                          {GetType(Frm17Reserva), Sub(F)
+                                                                      Dim R = CType(F, Frm17Reserva)
+                                                                      R.comboServico.SelectedItem = "Noite"
+                                                                      R.textoDataEntrada.Value = Dia
+                                                                      R.textoValorAdiantado.Text = ""
+                                                                      R.botaoContinuar.PerformClick()
+                                                                  End Sub}})
+                             Dim Reserva As Object() = SplitFormsTests.Consultar(St, "SELECT DataHoraEntrada, DataHoraSaida, ValorTotal, ValorAdiantado FROM tb17Reservas")
+                             Assert.Equal({Dia, Dia.AddDays(1)}, {CDate(Reserva(0)).Date, CDate(Reserva(1)).Date})
+                             Assert.Equal({15000.0, 0.0}, {CDbl(Reserva(2)), CDbl(Reserva(3))})
+                         End Sub)
+    End Sub
+
     ' MEU HOTEL, a room's tile, "Adicionar Hóspede" > "Nova Factura Recibo": a category made on the
     ' way leaves the room in place; two nights go in through the stay's screen (Frm17DefineTempo),
     ' and the FR is confirmed, numbered, with its VAT at 14%; the room is taken for the stay.

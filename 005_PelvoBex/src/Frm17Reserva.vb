@@ -93,7 +93,10 @@ Public Class Frm17Reserva
         Dim codigoCliente As String = rodapeCodigoCliente.Text
         ' The price is one unit's (a night's); the reservation is worth all of them.
         Dim valorTotal As Double = CDbl(rodapeValorTotal.Text) * quantidade
-        Dim val As Double = CDbl(textoValorAdiantado.Text)
+        Dim val As Double = 0
+        If IsNumeric(textoValorAdiantado.Text) = True Then
+            val = CDbl(textoValorAdiantado.Text)
+        End If
         Dim resultado As String
         resultado = rr.ADICIONAR_UMA_RESERVA(codigoQuarto, codigoServicoDoQuarto, codigoCliente, tempoHoras, datainicioTotal, datafinalTotal, valorTotal, val, quantidade)
 
@@ -149,6 +152,10 @@ Public Class Frm17Reserva
     End Sub
 
     Private Sub textoQuantidade2_ValueChanged(sender As Object, e As EventArgs) Handles textoQuantidade2.ValueChanged
+        CALCULAR_DATAS()
+    End Sub
+
+    Private Sub textoDataEntrada_ValueChanged(sender As Object, e As EventArgs) Handles textoDataEntrada.ValueChanged
         CALCULAR_DATAS()
     End Sub
 
