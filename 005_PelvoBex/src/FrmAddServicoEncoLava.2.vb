@@ -32,10 +32,11 @@ Partial Public Class FrmAddServicoEncoLava
         Lista_de_Cores = Torvalor.UniversalForms.TabelaUniversalmente.LISTAR_TODOS_NOMES(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "Tb00Cores")
 
         comboCor.Items.Clear()
+        comboCor.AutoCompleteCustomSource.Clear()
         For Each Cor As String In Lista_de_Cores
             comboCor.Items.Add(Cor)
-            ' As with products, each reload appends the colour names to the autocomplete source
-            ' again.
+            ' Unlike products, the autocomplete source is cleared above, so each reload refills it
+            ' once.
             comboCor.AutoCompleteCustomSource.Add(Cor)
         Next
     End Sub
@@ -242,9 +243,10 @@ Partial Public Class FrmAddServicoEncoLava
             ' The quantity text is converted to Integer, rounding any fraction; empty text throws.
             v = TextBox1.Text
             ADICIONAR_PRODUTO_NO_CESTO(v)
-            ' The form closes even when ADICIONAR_PRODUTO_NO_CESTO showed a validation message and
-            ' added nothing.
-            Me.Close()
+            ' The form closes only when the quantity passed the check in ADICIONAR_PRODUTO_NO_CESTO.
+            If TextBox1.Text > 0 Then
+                Me.Close()
+            End If
 
         Else
             Dim MensagemDeAviso As String
