@@ -73,8 +73,8 @@ Public Class FrmAdesaoFE
 
     Private Sub botaoGravar_Click(sender As Object, e As EventArgs) Handles botaoGravar.Click
         Dim chavePrivima As String = textoChavePrivada.Text
-        ' Only the private key is checked; the public key is saved as typed, even when empty.
-        If ESTA_NO_FORMATO_PEM(chavePrivima) Then
+        ' Both the private and the public key must be in PEM format before saving.
+        If ESTA_NO_FORMATO_PEM(chavePrivima) AndAlso ESTA_NO_FORMATO_PEM(textoChavePublica.Text) Then
             GRAVAR_OS_DADOS()
         Else
             Dim Texto1 As String = "As chaves devem estar no formato PEM."
