@@ -14,8 +14,8 @@ Public Class FrmAniversariantes
 
             Dim dia_da_data_de_nasc = data_de_nascimento.Day
 
-            ' Only the day of the month is compared, never the month.
-            If (dia_da_data_de_nasc = Now.Day) Then
+            ' Both the day of the month and the month are compared.
+            If (dia_da_data_de_nasc = Now.Day AndAlso data_de_nascimento.Month = Now.Month) Then
                 cor_da_linha = Color.Blue
             Else
                 cor_da_linha = Color.Green
