@@ -61,9 +61,13 @@ Public Class FrmCadastroCustosAdd
         Dim Lote As String = rodapeCodigoLote.Text
         Dim servico As String = comboServico.Text
         Dim quantidade As Integer = 1
-        ' Converted from text under the current culture; empty or non-numeric text throws here,
+        ' Converted from text under the current culture; empty or non-numeric text stops here,
         ' before anything is saved.
-        Dim valor As Double = textoValor.Text
+        Dim valor As Double
+        If Not Double.TryParse(textoValor.Text, valor) Then
+            MessageBox.Show("Introduza um valor numérico válido.", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
         Dim custo_unitario As Double = 0
         ' Filled only when a service is picked; with none picked, "Vazio" is sent as the account
         ' code.
