@@ -72,9 +72,17 @@ Public Class FrmCadastroCustosAdd17
 
         ' Quantity is fixed at 1 and unit cost at 0, so the whole price goes in valor.
         qde = 1
-        ' The text converts implicitly to Double using the current culture, so empty or
-        ' non-numeric input throws here, before anything is saved.
-        valor = Me.textoValor.Text
+        ' The text is parsed as Double using the current culture; empty or non-numeric input
+        ' shows a message here, before anything is saved.
+        If Not Double.TryParse(Me.textoValor.Text, valor) Then
+            MessageBox.Show(
+               "Valor inválido!" & vbNewLine & "Introduza um número.",
+               "Notificação",
+               MessageBoxButtons.OK,
+               MessageBoxIcon.Error
+               )
+            Return
+        End If
         custoUnitario = 0
         codigoSubConta = Me.rodapeCodiDeConta.Text
 
