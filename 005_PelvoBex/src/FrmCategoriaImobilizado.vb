@@ -86,12 +86,17 @@ Public Class FrmCategoriaImobilizado
             Dim TextoCodigoCategoria As String = rodapeCodigoCategoria.Text
             Dim TextoDesignacao As String = Me.textoDesignacao.Text
 
-            ' Text that is not a number makes this conversion throw. The decimal separator follows
+            ' Text that is not a number stops the save with a notice. The decimal separator follows
             ' the current culture.
-            Dim TextoTaxa As Double = Me.textoTaxa.Text
+            Dim TextoTaxa As Double
+            Dim TempoLido As Double
+            If Not Double.TryParse(Me.textoTaxa.Text, TextoTaxa) OrElse Not Double.TryParse(textoTempo.Text, TempoLido) Then
+                MessageBox.Show("Por favor preencha correctamento o formulário", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
             ' CInt rounds to a whole number before widening to Double, with ties going to the even
             ' number: "5.5" gives 6 and "4.5" gives 4.
-            Dim TextoTempoVidaUtil As Double = CInt(textoTempo.Text)
+            Dim TextoTempoVidaUtil As Double = CInt(TempoLido)
             Dim TextoNotas As String = "Sem comentário"
             Dim TextoNatureza As String = comboNatureza.Text
             Dim TextoConta As String = Me.textoConta.Text
