@@ -73,7 +73,7 @@ Public Class FrmCliFornRapido
                                              "Nenhum",
                                              "M",
                                             comboTipoDeContabilidade.Text)
-        If executado.Length >= 0 Then
+        If executado.Length > 0 Then
             Dim mensagem As String = "REGISTO GRAVADO COM SUCESSO!"
 
             Dim ObjEndCli = New Lanrobex.EnderecosDeCliente(dalbenia.String_de_Conexao, rodapeEntidade.Text)
