@@ -16,7 +16,7 @@ Public Class FrmClienteTelaDeVenda
         tabela2.Rows.Clear()
         Dim LISTACLIENTE As New List(Of Cliente2)
         LISTACLIENTE = Cliente2.LISTAR_CLINTES(Entidade)
-        Dim Contador As Integer = 1
+        Dim Contador As Integer = 0
         For Each detalhe As Cliente2 In LISTACLIENTE
             Dim v1 As String = detalhe.Codigo_Cliente
             Dim Nome50 As String = detalhe.Nome_Cliente
@@ -39,7 +39,7 @@ Public Class FrmClienteTelaDeVenda
         tabela2.Rows.Clear()
         Dim LISTACLIENTE As New List(Of Cliente2)
         LISTACLIENTE = Cliente2.LISTAR_CLINTES_POR_NOME(Entidade, Nome50)
-        Dim Contador As Integer = 1
+        Dim Contador As Integer = 0
         For Each detalhe As Cliente2 In LISTACLIENTE
             Dim v1 As String = detalhe.Codigo_Cliente
             Dim Nome501 As String = detalhe.Nome_Cliente
