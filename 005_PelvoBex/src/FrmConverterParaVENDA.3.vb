@@ -290,7 +290,7 @@ Partial Public Class FrmConverterParaVENDA
             Dim moe As New Moeda(dalbenia.String_de_Conexao)
             ' Replaces the rate set from NÓS_MOEDAS just above. If the lookup throws, the earlier
             ' rate stays.
-            rodapeTaxaCambio.Text = moe.BUSCAR_TAXA_POR_CODIGO("USD")
+            rodapeTaxaCambio.Text = moe.BUSCAR_TAXA_POR_CODIGO(rodapeCodigoMoeda.Text)
         Catch ex As Exception
         End Try
         LISTAR_MOEDAS()
@@ -407,9 +407,8 @@ Partial Public Class FrmConverterParaVENDA
             CMV = produtoStk.CMV
             ''
             Dim necessidade1AKHONA2 As String
-            ' The item code is looked up with the pro-forma code on screen, not with
-            ' Codigo_Venda80.
-            necessidade1AKHONA2 = dv.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA(rodapeCodigoPreFactura.Text, Codigo_Produto50)
+            ' The item code is looked up with Codigo_Venda80, the code of this sale.
+            necessidade1AKHONA2 = dv.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA(Codigo_Venda80, Codigo_Produto50)
             dv.INCREMENTAR_QUANTIDADE(necessidade1AKHONA2, Codigo_Venda80, Codigo_Produto50, Quantidade50, CMV, li)
         End If
         Return Quantidade50
