@@ -85,8 +85,8 @@ Partial Public Class FrmConverterParaVENDA
         tabelaProdutos.Rows.Clear()
         ' Each row is laid out as: 0 line number, 1 item, 2 product, 3 description, 4 quantity, 5
         ' unit price, 6 unit discount, 7 discounted unit price, 8 total without VAT, 9 always 0,
-        ' 10 unit VAT, 11 VAT rate, 12 unit, 13 exemption reason, 14 tax code, 15 warranty, 16 tax
-        ' code again, 17 tax name, 18 tax category, 19 discount percent, 20 stock.
+        ' 10 unit VAT, 11 VAT rate, 12 unit, 13 exemption reason, 14 exemption code, 15 warranty, 16 tax
+        ' code, 17 tax name, 18 tax category, 19 discount percent, 20 stock.
         For Each LinhaVenda As EncomendaDetalhes444 In ListaTodosProdutosDeUmaVenda
             Contador += 1
             Dim CodigoItem As String = LinhaVenda.CodigoItem
@@ -114,7 +114,7 @@ Partial Public Class FrmConverterParaVENDA
             Dim EstoqueActualDoprduto As Integer = LinhaVenda.EstoqueActual
             '*O*COMECO*O*O*O*O*O
 
-            tabelaProdutos.Rows.Add(Contador, CodigoItem, CodigoProduto, DescritivoProduto, Quantidade, PUSemIVACMCSemDescontoString, DescontoUnitarioSemIVACMVString, PUSemIvaComDescontoString, TotalSemIvaDescontoString, PUSemIVACMCSemDescontoDouble, IVAUnitarioextraidodoprecoString, IVAUNitarioextraidoDoPrecoTaxa, UnidadeDeMedida, MotivoIse, CodigoImposto, TempoDaGarantia, CodigoImposto, NomeImposto, CodigoCatImposto, DesContoPercentual, EstoqueActualDoprduto)
+            tabelaProdutos.Rows.Add(Contador, CodigoItem, CodigoProduto, DescritivoProduto, Quantidade, PUSemIVACMCSemDescontoString, DescontoUnitarioSemIVACMVString, PUSemIvaComDescontoString, TotalSemIvaDescontoString, PUSemIVACMCSemDescontoDouble, IVAUnitarioextraidodoprecoString, IVAUNitarioextraidoDoPrecoTaxa, UnidadeDeMedida, MotivoIse, MotivoTaxa, TempoDaGarantia, CodigoImposto, NomeImposto, CodigoCatImposto, DesContoPercentual, EstoqueActualDoprduto)
         Next
         tabelaProdutos.ClearSelection()
 
@@ -224,7 +224,7 @@ Partial Public Class FrmConverterParaVENDA
             Dim EstoqueActualDoprduto As Integer = LinhaVenda.EstoqueActual
             '*O*COMECO*O*O*O*O*O
 
-            tabelaProdutos.Rows.Add(Contador, CodigoItem, CodigoProduto, DescritivoProduto, Quantidade, PUSemIVACMCSemDescontoString, DescontoUnitarioSemIVACMVString, PUSemIvaComDescontoString, TotalSemIvaDescontoString, PUSemIVACMCSemDescontoDouble, IVAUnitarioextraidodoprecoString, IVAUNitarioextraidoDoPrecoTaxa, UnidadeDeMedida, MotivoIse, CodigoImposto, TempoDaGarantia, CodigoImposto, NomeImposto, CodigoCatImposto, DesContoPercentual, EstoqueActualDoprduto)
+            tabelaProdutos.Rows.Add(Contador, CodigoItem, CodigoProduto, DescritivoProduto, Quantidade, PUSemIVACMCSemDescontoString, DescontoUnitarioSemIVACMVString, PUSemIvaComDescontoString, TotalSemIvaDescontoString, PUSemIVACMCSemDescontoDouble, IVAUnitarioextraidodoprecoString, IVAUNitarioextraidoDoPrecoTaxa, UnidadeDeMedida, MotivoIse, MotivoTaxa, TempoDaGarantia, CodigoImposto, NomeImposto, CodigoCatImposto, DesContoPercentual, EstoqueActualDoprduto)
         Next
         tabelaProdutos.ClearSelection()
 
@@ -309,8 +309,8 @@ Partial Public Class FrmConverterParaVENDA
 
 
             ' The argument order differs from the grid order. The discount percent (cell 19) comes
-            ' fourth, and the tax rate (cell 11) goes last as text. Cells 14 and 16 both carry
-            ' CodigoImposto. The stock in cell 20 is not saved.
+            ' fourth, and the tax rate (cell 11) goes last as text. Cell 14 carries the exemption
+            ' code and cell 16 CodigoImposto. The stock in cell 20 is not saved.
             ADICIONAR_UM_PRODUTO_NO_BANCO_DE_DADOS1(CodigoVenda80, CodigoDOIS, CodigoTRES, CodigoQUATRO, CodigoDEZANOVE, CodigoSEIS, CodigoDEZ, CodigoCINCO, CodigoDOZE, CodigoDEZOITO, CodigoDEZASSEIS, CodigoDEZASSETE, CodigoCATORZE, CodigoTRECE, CStr(CodigoONZE))
 
 
@@ -363,7 +363,7 @@ Partial Public Class FrmConverterParaVENDA
             End If
 
             ' A tax rate cell whose text begins with "A" marks the row. This check wins over the
-            ' tax code in cell 14, and both override the status colour.
+            ' code in cell 14, and both override the status colour.
             TaxaIVADecimal = ((Microsoft.VisualBasic.Left(UCase(tabelaProdutos.Rows(ColunasPintarVendas).Cells(11).Value), 1)) = "A")
 
             Codicao2 = UCase(tabelaProdutos.Rows(ColunasPintarVendas).Cells(14).Value)
