@@ -212,10 +212,10 @@ Partial Public Class FrmConvetePSProfParaReal
         End If
 
         'PASSO 4 DEFINIR A MOEDA E TAXA DE CAMBIO SEMPRE PARA A DEFAULT QUE ESTA BACANA.
+        LISTAR_MOEDAS()
         comboMoeda.Text = NÓS_MOEDAS.CodigoMoeda
         rodapeCodigoMoeda.Text = NÓS_MOEDAS.CodigoMoeda
         rodapeTaxaCambio.Text = NÓS_MOEDAS.TaxaDeCambio
-        LISTAR_MOEDAS()
 
         rodapeCAE.Text = NÓS_GOSTAMOS.DE_EMPRESA2.Codigo_CAE
     End Sub
@@ -334,7 +334,7 @@ Partial Public Class FrmConvetePSProfParaReal
         FacturaFinalizadaToShow_STEP_1.Dalbenia_NsabiYeto50 = dalbenia.NsabiYamePrivada
         FacturaFinalizadaToShow_STEP_1.TotalBrutoSemDescontoComercial = CDbl(rodapeTotalGeralSemDesconto.Text)
         FacturaFinalizadaToShow_STEP_1.TotalDescontoComercial = CDbl(DESConto_comercial)
-        FacturaFinalizadaToShow_STEP_1.TotalBrutoComDescontoComercial = CDbl(rodapeTotalGeralComImposto.Text)
+        FacturaFinalizadaToShow_STEP_1.TotalBrutoComDescontoComercial = CDbl(rodapeTotalGeralSemDesconto.Text) - CDbl(DESConto_comercial)
         FacturaFinalizadaToShow_STEP_1.TotalIVA = CDbl(rodapeTotalGeralIva.Text)
         FacturaFinalizadaToShow_STEP_1.TotalBrutoComIVA = CDbl(rodapeTotalGeralComImposto.Text)
         '-----------------------------------------------------------------------FINAL

@@ -348,7 +348,7 @@ Partial Public Class FrmTelaDeVendaPS23
          .Dalbenia_NsabiYeto50 = dalbenia.NsabiYamePrivada
          .TotalBrutoSemDescontoComercial = rodapeTotalGeralSemDesconto.Text
          .TotalDescontoComercial = DESCONTO_COMERCIAL
-         .TotalBrutoComDescontoComercial = rodapeTotalGeralComImposto.Text
+         .TotalBrutoComDescontoComercial = CDbl(rodapeTotalGeralSemDesconto.Text) - CDbl(DESCONTO_COMERCIAL)
          .TotalIVA = rodapeTotalGeralIva.Text
          .TotalBrutoComIVA = rodapeTotalGeralComImposto.Text
          .TotalDescontoFinanceiro = valorDescontoFinanceiro
