@@ -76,6 +76,38 @@ Public Class ServicosFeitosTests
         End Sub)
     End Sub
 
+    ' The same pro-forma, "Gerar FR", paid in cash: the FR keeps its payment (the default method, NU,
+    ' for the whole 17100), and its SAF-T record holds the net total (15000, before VAT) apart from the
+    ' gross (17100).
+    <Fact>
+    Public Sub AFacturaReciboDasProformasGuardaAFormaDePagamentoEOTotalSemIVA()
+        HotelViagensPeloMenuTests.NaSessao(Projecto, Sub(St)
+            Using Janela As New Form, Painel As New Fz02MenuServicos114
+                Janela.Controls.Add(Painel)
+                Janela.Show()
+                UmServicoComDoisServicosFeitos(Painel)
+            End Using
+            Dim Proforma As String = CStr(SplitFormsTests.Consultar(St, "SELECT CodigoVendaServicoProF FROM tb14ProJectosDeCC")(0))
+            Using Janela As New Form, Painel As New Fz013MenuPSUniversalPROF
+                Painel.rodapeEhProForma.Text = "True"
+                Painel.rodapeCodigoModulo.Text = "PS"
+                Janela.Controls.Add(Painel)
+                Janela.Show()
+                Painel.Tabela.ClearSelection()
+                Painel.Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(L) CStr(L.Cells(1).Value) = Proforma).Selected = True
+                Conduzir(AddressOf Painel.Button2.PerformClick, Sub(F As FrmConvetePSProfParaReal)
+                                                                    F.textoValorCaixa.Text = "17100"
+                                                                    F.botaoConfirmarSo.PerformClick()
+                                                                End Sub)
+            End Using
+            Dim Factura As Object() = SplitFormsTests.Consultar(St, "SELECT Confirmada, FormasDePagamento, CodigoDoDocumentoNoSaft FROM tb011VendasServicos WHERE TipoDeEmissao = 'FR'")
+            Assert.True(CBool(Factura(0)))
+            Assert.StartsWith("<Payment><PaymentMechanism>NU</PaymentMechanism><PaymentAmount>17100.00</PaymentAmount>", CStr(Factura(1)))
+            Dim Saft As Object() = SplitFormsTests.Consultar(St, "SELECT NetTotalEstatico, GrossTotalNoHash FROM tb100DocumentosSaft WHERE CodigoDocumento = '" & CStr(Factura(2)) & "'")
+            Assert.Equal({"15000.00", "17100.00"}, {CStr(Saft(0)), CStr(Saft(1))})
+        End Sub)
+    End Sub
+
     ' The services and client of ServicosPeloMenuTests, and a service (project) category.
     Friend Const Projecto As String = ServicosPeloMenuTests.Servicos & "INSERT INTO tb14CategoriaProjecto (Numeracao, CodigoCategoriaProjecto, Designacao, Comentario, Excluido) VALUES (1, 'CP1', 'Mecânica', '', 0);"
 

@@ -282,7 +282,7 @@ Partial Public Class FrmConvetePSProfParaReal
             FormaUsadaXML = ModoPgmtoConverter.DE_NUMEROS_PARA_XML_E_TOTAIS(ComboFormaDePagamento.Text, CodigoContaDePagamento, FormaSimples, N111caix)
 
 
-            rodapeFormasDePagamento.Text = FormaUsadaXML.Texto
+            TitulodasFormasdePagamn = FormaUsadaXML.Texto
         End If
 
 
@@ -351,6 +351,7 @@ Partial Public Class FrmConvetePSProfParaReal
         ' ShowDialog blocks until the agreement form closes, so the reload below runs only after
         ' it.
         Fa04.ShowDialog()
+        Fa04.Dispose()
 
         CARREGAR_TODOS_DETALHES_DA_VENDA()
 
@@ -561,6 +562,7 @@ Partial Public Class FrmConvetePSProfParaReal
         Dim EditarRes As New F02Servicos13
         EditarRes.rodapeCodigoServico.Text = rodapeCodigoServico.Text
         EditarRes.ShowDialog()
+        EditarRes.Dispose()
     End Sub
 
     ''' <summary>
