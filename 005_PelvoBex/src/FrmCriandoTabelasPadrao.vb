@@ -118,7 +118,11 @@ Public Class FrmCriandoTabelasPadrao
 
         Dim RESULT = b And c And d And e1 And f And g
 
-        MessageBox.Show("AS TABELAS FORAM CRIADAS COM SUCESSO!")
+        If RESULT = True Then
+            MessageBox.Show("AS TABELAS FORAM CRIADAS COM SUCESSO!")
+        Else
+            MessageBox.Show("Falha ao criar as tabelas!", "Instalação!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
 
         CARREGAR_TUDO()
 
