@@ -13,14 +13,15 @@ Public Class FrmDarBaixa
         Dim motivo As String = textoMotivo.Text
         ' verificando se o MOTIVO de anulação foi preenchido
         If textoMotivo.Text.Length > 6 Then
-            If IsNumeric(textoQuantidade.Text) Then
+            Dim qtdValida As Integer
+            If Integer.TryParse(textoQuantidade.Text, qtdValida) AndAlso qtdValida > 0 Then
                 Dim existente As Integer
                 ' The caller must set rodapeExistencia to a whole number before the form loads;
                 ' the designer's "Vazio" makes CInt throw.
                 existente = CInt(rodapeExistencia.Text)
 
                 Dim qtd As Integer
-                ' IsNumeric also accepts decimals, which CInt rounds, so 2.6 is deducted as 3.
+                ' Only whole positive quantities reach this point, so CInt does not round.
                 qtd = CInt(textoQuantidade.Text)
 
                 ' An equal quantity is allowed, so stock can reach zero.
