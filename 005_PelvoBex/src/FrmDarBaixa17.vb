@@ -11,11 +11,12 @@ Public Class FrmDarBaixa17
         Dim motivo As String = textoMotivo.Text
         ' A reason needs at least 7 characters; the box caps it at 100.
         If textoMotivo.Text.Length > 6 Then
-            If IsNumeric(textoQuantidade.Text) = True Then
+            Dim qtdPedida As Integer
+            If Integer.TryParse(textoQuantidade.Text, qtdPedida) AndAlso qtdPedida > 0 Then
                 ' The caller must set rodapeExistencia to a whole number first; the "Vazio"
                 ' default cannot convert to Integer.
                 Dim STK_EXIST As Integer = rodapeExistencia.Text
-                Dim STK_PEDIDO As Integer = textoQuantidade.Text
+                Dim STK_PEDIDO As Integer = qtdPedida
                 ' Equal is allowed, so stock may fall to exactly zero.
                 If STK_EXIST >= STK_PEDIDO Then
                     eeee.REDUZIR_PRODUTOS_NO_STOCK(CodigoPro, STK_PEDIDO, EU2.USER_NAME, motivo, True, Module1.cONTROLARsTOQUE)
@@ -24,6 +25,7 @@ Public Class FrmDarBaixa17
                     elecá.rodapeCodigoProduto.Text = CodigoPro
                     elecá.selectorTudo.Checked = False
                     elecá.ShowDialog()
+                    elecá.Dispose()
                     Me.Close()
 
                 Else
