@@ -113,6 +113,7 @@ Public Class FrmDepartamentos
             ' Cell 1 holds the Id. Cell 0 is only the running row number, so reordering the grid
             ' columns would send the wrong value.
             Dim CodigoRegisto As String = CStr(Tabela.SelectedRows(0).Cells(1).Value)
+            rodapeCodigoDepartamento.Text() = CodigoRegisto
             BUSCAR_E_ESCREVER(CodigoRegisto)
             MOSTRAR_ESCONDER(True)
         Else
@@ -146,6 +147,9 @@ Public Class FrmDepartamentos
     Private Sub PREPARAR_PARA_NOVO_REGISTO()
         MOSTRAR_ESCONDER(True)
         textoDesignacao.Text() = ""
+        comboArtigo.Text() = ""
+        textoNomeParaTitulo.Text() = ""
+        textoLocal.Text() = ""
         rodapeCodigoDepartamento.Text() = "Novo"
     End Sub
 
