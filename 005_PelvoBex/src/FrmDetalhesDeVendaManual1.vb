@@ -145,10 +145,10 @@ Public Class FrmDetalhesDeVendaManual1
     Private Sub ADICIONAR_PRODUTO_NO_CESTO()
         Dim Quantidade As Integer
         Dim Estoque As Integer
-        Quantidade = textoQuantidade.Text
         Estoque = rodapeEstoque.Text
         If comboProduto.Text <> "" Then
             If textoQuantidade.Text <> "" Then
+                Quantidade = textoQuantidade.Text
                 ' Only a positive stock is required here; the requested quantity is not compared
                 ' against it.
                 If Estoque > 0 Then
