@@ -132,7 +132,7 @@ Public Class FrmDocVencidosFTC
 
 
                 If RETORNO_DA_OPERACAO = True Then
-                    Dim msn As String = "" & "NOTIFICAÇÃO DESACTIVADA!" & ""
+                    Dim msn As String = "" & If(ACTIVAR, "NOTIFICAÇÃO ACTIVADA!", "NOTIFICAÇÃO DESACTIVADA!") & ""
                     MessageBox.Show(msn, "JALNEVAN/Validação", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                     ' Reloading rebuilds every row, so the button label and colours follow the
