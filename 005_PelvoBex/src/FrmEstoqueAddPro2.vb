@@ -454,11 +454,11 @@ Public Class FrmEstoqueAddPro2
 
         If comboFornecedor.Text <> "" Then
 
-            If textoQuantidade.Text <> "" Then
+            If IsNumeric(textoQuantidade.Text) Then
                 If textoPrecoCompra.Text <> "" Then
                     Dim Esta_expirado As Boolean
                     Dim data_expiracao, data_hoje As Date
-                    Esta_expirado = False
+                    Boolean.TryParse(rodapeExpira.Text, Esta_expirado)
 
                     data_expiracao = textoDataExpiracao.Value
                     ' Date only, so the day count starts at midnight today.
