@@ -13,7 +13,7 @@ Public Class FrmFacturaAuto
             TITULO_DO_FORMULARIO = "ANGO GESTÃO" + "/" + "Visualizando Factura Recibo[Venda de Produtos]"
             TITULO_DO_SUB_RELATORIO = "Visualizando a Factura (PS)"
         ElseIf UCase(Actividade80) = "PS" Or UCase(Actividade80) = "SERVICO" Or UCase(Actividade80) = "SERVICOS" Or UCase(Actividade80) = "SERVIÇOS" Then
-            TITULO_DO_FORMULARIO = "ANGO GESTÃO" + "/" + "Visualizando Factura Recibo[Venda de Produtos]"
+            TITULO_DO_FORMULARIO = "ANGO GESTÃO" + "/" + "Visualizando Factura Recibo[Prestação de Serviços]"
             TITULO_DO_SUB_RELATORIO = "Visualizando a Factura (PS)"
         Else
             MessageBox.Show("Actividade de teste: Não é venda, nem PS!")
