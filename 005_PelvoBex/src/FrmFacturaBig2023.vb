@@ -181,6 +181,7 @@ Public Class FrmFacturaBig2023
             _ReportDataSource_MotIse.Value = ListaDosProdutos_MotIse
             _ReportDataSource_FormPGTO.Value = ListaDosProdutos_FormPGTO
             ReportViewer1.RefreshReport()
+            DEFINIR_TITULO_DO_RELATORIO()
 
         End If
 
@@ -478,6 +479,7 @@ Public Class FrmFacturaBig2023
         editarComentario.rodapeEhProforma.Text = rodapeEhProforma.Text
         editarComentario.rodapeCodigoVenda.Text = rodapeCodigoFactura.Text
         editarComentario.ShowDialog()
+        editarComentario.Dispose()
         CARREGAR_FACUTA_MESMO()
     End Sub
 End Class
