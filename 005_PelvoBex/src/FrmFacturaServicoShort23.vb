@@ -42,6 +42,7 @@ Public Class FrmFacturaServicoShort23
 
         ' ShowDialog blocks until the A4 form is closed, and only then does this form close.
         FACTURA.ShowDialog()
+        FACTURA.Dispose()
         Me.Close()
     End Sub
 
