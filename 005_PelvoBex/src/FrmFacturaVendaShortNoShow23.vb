@@ -12,9 +12,9 @@ Public Class FrmFacturaVendaShortNoShow23
         Dim cabecalhoFormulario As String = ""
         If UCase(actividadeRodape) = "VD" Or UCase(actividadeRodape) = "VENDA" Or UCase(actividadeRodape) = "VENDAS" Then
             tituloFormulario = "ANGO GESTÃO/Visualizando Factura Recibo[Venda de Produtos]"
-            cabecalhoFormulario = "Visualizando a Factura (PS)"
+            cabecalhoFormulario = "Visualizando a Factura (VD)"
         ElseIf UCase(actividadeRodape) = "PS" Or UCase(actividadeRodape) = "SERVICO" Or UCase(actividadeRodape) = "SERVICOS" Or UCase(actividadeRodape) = "SERVIÇOS" Then
-            tituloFormulario = "ANGO GESTÃO/Visualizando Factura Recibo[Venda de Produtos]"
+            tituloFormulario = "ANGO GESTÃO/Visualizando Factura Recibo[Prestação de Serviços]"
             cabecalhoFormulario = "Visualizando a Factura (PS)"
         Else
             ' Loading still continues, with an empty title and header.
