@@ -27,7 +27,7 @@ Public Class FrmFtPsA04
         Dim Via As String = "1"
         Dim mostraCabecalho As Boolean = True
         Dim mostraRodapeTotais As Boolean = True
-        Dim EspacamentoLinhas As Integer = CBool(textoEspacamento.Text)
+        Dim EspacamentoLinhas As Integer = CInt(textoEspacamento.Value)
 
         Dim ListaDadosVenda As List(Of FactPsRELATORIO013)
         Dim A As String
