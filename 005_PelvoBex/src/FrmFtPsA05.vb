@@ -25,7 +25,7 @@ Public Class FrmFtPsA05
         CodigoDoProduto = "1" ''Passar 0 para para o relatório ir buscar todos os produdos da factura
         comFornecedor = True
         comTecnico = True
-        EspacamentoExtra = CBool(textoEspacamento.Text)
+        EspacamentoExtra = CInt(textoEspacamento.Value)
         Dim ListaDeResultadosDaQuery As New List(Of FactPsRELATORIO013)
         Dim DadosDaVIatura As String = "DADOS DA VIATURA"
         Dim Avaria As String = "AVARIA"
