@@ -38,7 +38,7 @@ Public Class FrmFtPsA07
         'Vamos armazenar o valor do espacamento antes de qualquer coisa 
         Dim OEspacamento As Integer
 
-        OEspacamento = CBool(Me.textoEspacamento.Text)
+        OEspacamento = CInt(Me.textoEspacamento.Text)
 
 
         Dim ListaNormal As New List(Of FactPsRELATORIO013)
@@ -100,6 +100,7 @@ Public Class FrmFtPsA07
         Me.Hide()
 
         frm.ShowDialog()
+        frm.Dispose()
         Me.Close()
 
 
