@@ -117,6 +117,7 @@ Public Class FrmFtPsA08
         Me.Hide()
 
         f.ShowDialog()
+        f.Dispose()
 
         Me.Close()
     End Sub
