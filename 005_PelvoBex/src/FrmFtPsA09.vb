@@ -17,7 +17,7 @@ Public Class FrmFtPsA09
 
         ' rodapeEhProforma must hold text that converts to Boolean, such as "True" or "False".
         Dim EhProforma As Boolean = rodapeEhProforma.Text
-        Dim Via = "1"
+        Dim Via = rodapeVia.Text
         Dim PapelTimbrado = True
         Dim limiteDeEscopos As Integer = CBool(textoEspacamento.Text)
 
