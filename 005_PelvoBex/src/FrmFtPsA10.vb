@@ -101,6 +101,7 @@ Public Class FrmFtPsA10
         Me.Hide()
 
         frmA4Novo.ShowDialog()
+        frmA4Novo.Dispose()
         Me.Close()
 
     End Sub
