@@ -56,13 +56,13 @@ Public Class FrmFtPsA4Horizontal
         '2ª Carregar os artigos duma dada venda em a listar
         If rodapeTipo.Text = "Teste" Then
 
-            lista_facturaItens12 = FactVenServRELATORIO013.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(codigoDeBarras_120, "1", Espacamento12, Modelo_da_Factura50, cabecalho013, produto_servico013, outros_dados013)
+            lista_facturaItens12 = FactVenServRELATORIO013.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(codigoDeBarras_120, Via50, Espacamento12, Modelo_da_Factura50, cabecalho013, produto_servico013, outros_dados013)
 
         Else
             '*****************************************************************************************
             '**********************************CONEXÃO REAL*******************************************
             '*****************************************************************************************
-            lista_facturaItens12 = FactVenServRELATORIO013.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(codigoDeBarras_120, "1", Espacamento12, Modelo_da_Factura50, cabecalho013, produto_servico013, outros_dados013)
+            lista_facturaItens12 = FactVenServRELATORIO013.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(codigoDeBarras_120, Via50, Espacamento12, Modelo_da_Factura50, cabecalho013, produto_servico013, outros_dados013)
 
             '*******************************************************************
         End If
