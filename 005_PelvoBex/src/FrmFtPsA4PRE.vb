@@ -6,6 +6,7 @@ Public Class FrmFtPsA4PRE
 
         ' Items are cleared first so that reloading after an add does not list names twice.
         comboCliente.Items.Clear()
+        comboCliente.AutoCompleteCustomSource.Clear()
         Dim lista As New List(Of String)
 
         Dim cliente As New Cliente(dalbenia.String_de_Conexao, "Cliente")
@@ -22,6 +23,7 @@ Public Class FrmFtPsA4PRE
     Private Sub LISTAR_CATEGORIA_DE_SERVOCOS()
 
         comboTipoServico.Items.Clear()
+        comboTipoServico.AutoCompleteCustomSource.Clear()
         Dim lista As New List(Of String)
 
         lista = cc.LISTAR_NOME_DE_CATEGORIA_Activas
@@ -77,6 +79,7 @@ Public Class FrmFtPsA4PRE
         frm.rodapeCodigoCliente.Text = "Novo"
         frm.rodapeEntidade.Text = "Cliente"
         frm.ShowDialog()
+        frm.Dispose()
 
         ' ShowDialog blocks, so this runs only after the new-customer dialog closes. The list is
         ' reloaded before the name is set, so the new customer is among the items.
@@ -90,6 +93,7 @@ Public Class FrmFtPsA4PRE
         Dim frm = New frmGeralCategoriaServico13()
         frm.rodapeCodigoCategoria.Text = "Novo"
         frm.ShowDialog()
+        frm.Dispose()
 
         ' The category list is reloaded after the dialog closes, before the new name is set.
         LISTAR_CATEGORIA_DE_SERVOCOS()
