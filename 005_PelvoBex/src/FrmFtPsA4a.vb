@@ -12,7 +12,7 @@ Public Class FrmFtPsA4a
 
         ' The label text must convert to a Boolean, such as "True" or "False".
         Dim eh_proforma As Boolean = rodapeEhProforma.Text
-        Dim via_factura As String = "1"
+        Dim via_factura As String = rodapeVia.Text
 
 
         Dim data_inicial As Boolean = True
