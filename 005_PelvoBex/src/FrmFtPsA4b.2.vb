@@ -97,7 +97,7 @@ Partial Public Class FrmFtPsA4b
         ' gives change 500 and cash 9,500.
         If TROCO > 0 Then
 
-            rodapeValorCaixa.Text = CStr(Kapita - TROCO)
+            rodapeValorCaixa.Text = CStr(Math.Max(0, Kapita - TROCO))
         Else
             rodapeValorCaixa.Text = CStr(Kapita)
 
@@ -105,8 +105,8 @@ Partial Public Class FrmFtPsA4b
 
 
         ' Runs after the branch above so it takes precedence: when cash alone covers the amount
-        ' due, the recorded cash is exactly the amount due.
-        If Kapita >= ValorTotalAPagar Then rodapeValorCaixa.Text = CStr(ValorTotalAPagar)
+        ' due and no bank amount is entered, the recorded cash is exactly the amount due.
+        If Kapita >= ValorTotalAPagar AndAlso Kamukolo = 0 Then rodapeValorCaixa.Text = CStr(ValorTotalAPagar)
         grupoAPazo.Text = "Valor à prazo: " & VALOR_ENTREGUE_MENOS_TOTAL.ToString("#,###.00 KZ")
         ' The credit group is shown only when some amount is left on credit.
         grupoAPazo.Visible = (VALOR_ENTREGUE_MENOS_TOTAL > 0)
