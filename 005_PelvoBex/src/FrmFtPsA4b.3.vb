@@ -79,7 +79,7 @@ Partial Public Class FrmFtPsA4b
     ''' </summary>
     Private Sub ACTUALIZAR_DADOS()
         'Preenchendo com os dados
-        Dim IsProForma As Boolean = False
+        Dim IsProForma As Boolean = CBool(Me.rodapeEhProForma.Text)
         Dim Codigo_da_fatura As String = Me.rodapeCodigoVenda.Text
         Dim Comentario1 As String = Me.textoComentarioZona1.Text
         Dim Comentario2 As String = Me.textoComentarioZona2.Text
