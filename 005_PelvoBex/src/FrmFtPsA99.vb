@@ -101,6 +101,7 @@ Public Class FrmFtPsA99
         ' ShowDialog blocks until the A4 form closes, so this hidden form closes only afterwards.
         Me.Hide()
         tela.ShowDialog()
+        tela.Dispose()
         Me.Close()
     End Sub
 End Class
