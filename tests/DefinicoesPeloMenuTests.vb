@@ -235,6 +235,28 @@ Public Class DefinicoesPeloMenuTests
         Assert.Equal(14.0, CDbl(Consultar(St, "SELECT TaxaDoImposto FROM tb100Impostos WHERE CodigoImposto = 'IMP01'")))
     End Sub
 
+    ' Painel 1 → Tabelas → Impostos: the 14 % rate picked and its value emptied; Gravar answers with a
+    ' message and the rate stays 14 %.
+    <Fact>
+    Public Sub ATaxaDoIvaApagadaNaoSeGrava()
+        Dim St As String = Base()
+        VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St}
+        NAVEGANDO.NÓS_GOSTAMOS = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Lanrobex.Preferencias)), Lanrobex.Preferencias)
+        NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
+        Dim Mensagens As List(Of String)
+        Using Painel As New FrmPainelDeControloM1
+            Mensagens = Conduzir(Of FrmImpostosSujeitos)(AddressOf Painel.itemTabelaImpostos.PerformClick,
+                Sub(Janela)
+                    Janela.Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(Linha) CStr(Linha.Cells(1).Value) = "IMP01").Selected = True
+                    Janela.itemEditar.PerformClick()
+                    Janela.textoTaxaOuMontante.Text = ""
+                    Janela.botaoAdicionar.PerformClick()
+                End Sub)
+        End Using
+        Assert.Equal({"MessageBoxForm"}, Mensagens)
+        Assert.Equal(14.0, CDbl(Consultar(St, "SELECT TaxaDoImposto FROM tb100Impostos WHERE CodigoImposto = 'IMP01'")))
+    End Sub
+
     ' The README's example of 001: a document of two lines and its JSON, printed (the test's output).
     <Fact>
     Public Sub ExemploDoLeiaMeImprimeOJsonDeUmDocumentoDeDuasLinhas()

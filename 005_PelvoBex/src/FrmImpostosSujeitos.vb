@@ -117,13 +117,20 @@ Public Class FrmImpostosSujeitos
         EhEstatico = rodapeEstatico.Text
         Dim IDIMposto As String = rodapeIdImposto.Text
 
+        Dim Valor As Double
+        ' Text is converted to Double with the current culture, and non-numeric text stops the
+        ' save here.
+        If Not Double.TryParse(textoTaxaOuMontante.Text, Valor) Then
+            MessageBox.Show("Por favor introduza um valor numérico!", "Validação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
+
+        ' Actualiar takes the rate third and the amount fifth, so a rate goes in Montante here.
         If EhEstatico = False Then
-            ' Text is converted to Double with the current culture, and non-numeric text throws
-            ' here.
-            Montante = textoTaxaOuMontante.Text
+            Montante = Valor
             Taxa = 0.0
         Else
-            Taxa = textoTaxaOuMontante.Text
+            Taxa = Valor
             Montante = 0.0
 
         End If
@@ -164,6 +171,7 @@ Public Class FrmImpostosSujeitos
 
     Private Sub EDITAR()
         ' A row must be selected, and cell 1 holds the tax code.
+        If Tabela.SelectedRows.Count = 0 Then Exit Sub
         Dim ID As String = Tabela.SelectedRows(0).Cells(1).Value
         Dim Imposto As New Imposto(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 
@@ -205,7 +213,7 @@ Public Class FrmImpostosSujeitos
     Private Sub itemExcluir_Click(sender As Object, e As EventArgs) Handles itemExcluir.Click
 
         Dim ID As String = Tabela.SelectedRows(0).Cells(1).Value
-        Dim Estado As Boolean = Tabela.SelectedRows(0).Cells(5).Value
+        Dim Estado As String = "Inactivo"
         If MessageBox.Show("Tem certeza de que deseja Desactivar este Imposto?", "Confirmação de activação", MessageBoxButtons.YesNo) = System.Windows.Forms.DialogResult.Yes Then
 
 

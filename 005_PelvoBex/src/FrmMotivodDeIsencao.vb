@@ -91,6 +91,7 @@ Public Class FrmMotivodDeIsencao
     End Sub
     Private Sub EDITAR()
         ' A row must be selected, because SelectedRows(0) has no row to return otherwise.
+        If Tabela.SelectedRows.Count = 0 Then Exit Sub
         Dim aa As String = Tabela.SelectedRows(0).Cells(1).Value
         Dim ll As New MotivoDeIsencao(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         ll = Me.dd.BUSCAR_UM_MOTIVO_POR_CODIGO(aa)
