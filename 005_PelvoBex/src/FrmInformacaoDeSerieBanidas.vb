@@ -52,6 +52,8 @@ Public Class FrmInformacaoDeSerieBanidas
                 Dim PrimeiraLinha As String = "Não foi possível criar novas séries!"
                 Dim cabecalho As String = String.Concat(PrimeiraLinha)
                 MessageBox.Show(cabecalho, "Validação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Me.ShowInTaskbar = True
+                Me.Visible = True
             End If
         Else
 
