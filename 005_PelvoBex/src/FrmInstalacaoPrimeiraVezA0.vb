@@ -172,6 +172,7 @@ Public Class FrmInstalacaoPrimeiraVezA0
     End Sub
 
     Private Sub botaoTentarNovamente_Click(sender As Object, e As EventArgs) Handles botaoTentarNovamente.Click
+        If buscadorDeBaseDeDados.IsBusy OrElse trabalhadorEscondido.IsBusy Then Return
         INICIAR_BUSCA_PELA_INTERNET()
     End Sub
 End Class
