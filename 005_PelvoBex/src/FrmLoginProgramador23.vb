@@ -10,7 +10,14 @@ Public Class FrmLoginProgramador23
     Private Sub FAZER_LOGIN()
 
         Select Case UCase(TextBox1.Text)
-            Case "EU", "CANCELAR"
+            Case "CANCELAR"
+
+                Estado_De_autorizacao_do_programador = "CANCELAR"
+
+                legendaSenhaErrada.Visible = False
+                Me.Close()
+
+            Case "EU"
 
                 Estado_De_autorizacao_do_programador = "SIM"
 
