@@ -233,6 +233,9 @@ Public Class FrmMenuReset
             ' reset after that.
             Dim gHC1 As Boolean = Aplicacao.ACTUALIZAR_UMA_VARIAVEL_STRING_DO_SISTEMA("Package", rodapeCodigoModulo.Text)
             Dim gHC2 As Boolean = ZERRAR_A_RAIZ()
+            If Not (gHC1 And gHC2) Then
+                MessageBox.Show("Não foi possível guardar o módulo ou zerrar as configurações da Raíz!", "JALNEVAN/Notificação para o programador", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End If
             CARREGAR_OURAS_DICAS()
         Else
             MessageBox.Show("Por favor, seleccione um módulo")
