@@ -246,6 +246,27 @@ Public Class RHPeloMenuTests
         End Using
     End Sub
 
+    ' Gestão de subsídios geral (FrmMenuSubssidios22): a taxable subsidy opened, its minimum typed and
+    ' the edit cancelled; a new subsidy typed with its name alone is saved not taxable, with no minimum.
+    <Fact>
+    Public Sub SubsidioNovoDepoisDeUmaEdicaoCanceladaNaoEhTributavel()
+        Using Menu As New frmMenuSoRH
+            Modais(AddressOf Menu.GestãoDeSubsídiosGeralToolStripMenuItem.PerformClick,
+                   Sub(Ecra)
+                       Dim Subsidios = TryCast(Ecra, FrmMenuSubssidios22)
+                       If Subsidios Is Nothing Then Return
+                       Subsidios.Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(L) CStr(L.Cells(1).Value) = "BOSS").Selected = True
+                       Subsidios.botaoEditar.PerformClick()
+                       Subsidios.textoValorMinimo.Text = "500"
+                       Subsidios.botaoCancelar.PerformClick()
+                       Subsidios.botaoNovo.PerformClick()
+                       Subsidios.textoDesignacao.Text = "Subsídio de férias"
+                       Subsidios.botaoGravar.PerformClick()
+                   End Sub)
+        End Using
+        Assert.Equal("False|0", Consultar("SELECT Impostavel || '|' || CAST(ValorMinimo AS INTEGER) FROM tb02CategoriasDeSubssidio WHERE Designacao = 'Subsídio de férias'"))
+    End Sub
+
 End Class
 
 ' The time clock (004) from its start: the sign-in (F000LOGIN) on the server folder, as its splash opens it.

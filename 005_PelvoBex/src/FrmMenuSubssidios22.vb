@@ -271,6 +271,8 @@ Public Class FrmMenuSubssidios22
     ''' </summary>
     Private Sub PREPARAR_PARA_NOVO_REGISTO()
         MOSTRAR_ESCONDER(True)
+        selectorDescontavel.Checked = False
+        textoValorMinimo.Text = ""
         textoDesignacao.Text = ""
         textoCodigoCategoria.Text = "Novo"
     End Sub
