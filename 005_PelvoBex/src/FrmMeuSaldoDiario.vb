@@ -37,6 +37,7 @@ Public Class FrmMeuSaldoDiario
         ShowSaldoDeHojeCaixaGERAL.rodapeModelo.Text = "01"
         ShowSaldoDeHojeCaixaGERAL.rodapeCodigoCaixaIndividual.Text = CodigoCaixaIndividual
         ShowSaldoDeHojeCaixaGERAL.ShowDialog()
+        ShowSaldoDeHojeCaixaGERAL.Dispose()
     End Sub
 
     Private Sub FrmMeuSaldoDiario_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
