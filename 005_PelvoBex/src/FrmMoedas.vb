@@ -8,13 +8,13 @@ Public Class FrmMoedas
             Dim valor_coluna As Integer
             Dim caixa_alta As String
 
-            valor_coluna = 5
+            valor_coluna = 4
             pintura = Color.Black
-            ' The colour depends only on the text of cell 5, upper-cased. Any value other than
-            ' "ACTIVO" paints the row red.
+            ' The colour depends only on the text of cell 4, upper-cased. Any value other than
+            ' "SIM" paints the row red.
             caixa_alta = UCase(Tabela.Rows(i).Cells(valor_coluna).Value)
 
-            If caixa_alta = "ACTIVO" Then
+            If caixa_alta = "SIM" Then
                 pintura = Color.Green
             Else
                 pintura = Color.Red
@@ -77,6 +77,7 @@ Public Class FrmMoedas
 
         ' Needs at least one selected row. Cell 1 is the hidden ID column, which holds the
         ' currency code.
+        If Tabela.SelectedRows.Count = 0 Then Exit Sub
         Dim codigo As String = Tabela.SelectedRows(0).Cells(1).Value
         Dim objecto As New Lanrobex.Moeda(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         objecto = gestao.BUSCAR_UM_IMPOSTO_POR_CODIGO(codigo)
