@@ -109,9 +109,8 @@ Public Class FrmMotivodDeIsencao
     End Sub
     Private Sub itemExcluir_Click(sender As System.Object, e As System.EventArgs) Handles itemExcluir.Click
         Dim aa As String = Tabela.SelectedRows(0).Cells(1).Value
-        Dim estado As Boolean = Tabela.SelectedRows(0).Cells(5).Value
         If MessageBox.Show("Tem certeza de que deseja Desactivar este Imposto?", "Confirmação de activação", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-            Dim k As Boolean = ii.DESACTIVAR(aa, CStr(estado))
+            Dim k As Boolean = dd.ACTUALIZAR_OU_DESACTIVAR(aa, False)
             If k = True Then
                 Dim r As String = "DADOS GRAVADOS COM SUCESSO!"
                 MessageBox.Show(r, "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
