@@ -226,9 +226,9 @@ Partial Public Class FrmNotaCredito10
         If rodapeCodigoContraVenda.Text <> "0" Then
             'Entendemos que deseja cancelar a NC. Vamos desvincular todos produtos
             DA_NOTA_PARA_VENDA_TUDO(rodapeActividade.Text)
-            ' The form closes only when no row of the note grid is selected after the release;
+            ' The form closes only when the note grid holds no rows after the release;
             ' otherwise it stays open with the message.
-            If tabelaProdutos.SelectedRows.Count <= 0 Then
+            If tabelaProdutos.Rows.Count <= 0 Then
                 Me.Close()
             Else
                 Dim MsgPadrao As String = "Não pode cancelar a emissão, porque há produtos na nota!" & vbNewLine
