@@ -4,7 +4,7 @@ Public Class FrmNotaDeDebito
 
     Dim dd As New NotaDeDebito(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim Valor_a_Descontar As Double = 200
+        Dim Valor_a_Descontar As Double = CType(rodapeValor.Text, Double)
         Dim Ponto_de_venda As String = NAVEGANDO.NÓS_A_NOSA_CAIXA.Codigo_Caixa
         Dim data As Date = Now
         ' Load must have replaced the designer's "Vazio" text first, because CType throws on
