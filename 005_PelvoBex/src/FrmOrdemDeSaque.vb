@@ -44,14 +44,21 @@ Public Class FrmOrdemDeSaque
 
     Private Sub ADICIONAR_OU_EDITAR()
         ' The footer mirrors textoValor through textoValor_TextChanged, so this starts from the
-        ' last typed text. The IsNumeric check below replaces it only when the box holds a number.
-        Dim valor_total As Double = rodapeValorTotal.Text
+        ' last typed text. The IsNumeric check below replaces it when the box holds a number and
+        ' otherwise reports the data as invalid.
+        Dim valor_total As Double = Val(rodapeValorTotal.Text)
 
 
         ' RECEBER VALOR DO SAQUE CASO FOR ACCTUALIZAR NÂO MUDAR NADA
         If IsNumeric(textoValor.Text) Then
             valor_total = textoValor.Text
         Else
+            MessageBox.Show(String.Concat("Os dados não foram gravados!",
+                                          vbNewLine,
+                                          "Verifique os dados e tente novamente"), "Notificação",
+                            MessageBoxButtons.OK,
+                            MessageBoxIcon.Error)
+            Exit Sub
         End If
 
         ' The time is dropped, and an update also overwrites the stored date with today's.
