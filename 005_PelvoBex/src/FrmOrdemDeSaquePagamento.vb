@@ -119,7 +119,7 @@ Public Class FrmOrdemDeSaquePagamento
 
         ' Saving needs cash plus bank to equal the total. For a total of 100, 60 plus 40 shows
         ' Gravar, but 60 plus 30 hides it and shows the warning.
-        If Not (senhores_somas = totalsaque) Then
+        If Not (CDec(senhores_somas) = CDec(totalsaque)) Then
             botaoGravar2.Visible = False
             Me.legendaValidaValores.Visible = True
         Else
