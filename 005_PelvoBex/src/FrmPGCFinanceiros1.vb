@@ -109,14 +109,24 @@ Public Class FrmPGCFinanceiros1
             SELECCIONAR_CONTA_A_USAR(nivel, texto)
 
         Catch ex As Exception
-            MessageBox.Show("Não foi seleccionado alguma conta")
+            If TreeView1.SelectedNode Is Nothing Then
+                MessageBox.Show("Não foi seleccionado alguma conta")
+            Else
+                MessageBox.Show(ex.Message)
+            End If
         End Try
 
     End Sub
 
+    Private Sub LIMPAR_PAINEL()
+        While Panel5.Controls.Count > 0
+            Panel5.Controls(0).Dispose()
+        End While
+    End Sub
+
     Private Sub CARREGAR_CONTAS_DE_UMA_CLASSE(ByVal Classe50 As Integer)
         ' Only one detail control is shown at a time; each selection replaces the previous one.
-        Panel5.Controls.Clear()
+        LIMPAR_PAINEL()
         Dim userControol As New FzContas
         userControol.rodapeClasse.Text = Classe50
         Panel5.Controls.Add(userControol)
@@ -124,7 +134,7 @@ Public Class FrmPGCFinanceiros1
     End Sub
 
     Private Sub CARREGAR_SUB_CONTAS_PAI_DE_UMA_CONTA(ByVal Cnota50 As Integer)
-        Panel5.Controls.Clear()
+        LIMPAR_PAINEL()
         Dim userControol As New FzSubContasPai
         userControol.rodapeConta.Text = Cnota50
         Panel5.Controls.Add(userControol)
@@ -132,7 +142,7 @@ Public Class FrmPGCFinanceiros1
     End Sub
 
     Private Sub CARREGAR_SUB_CONTA_FILHO_DEU_UMA_SUB_CONTA_PAI(ByVal Sub_conta_Pai50 As String)
-        Panel5.Controls.Clear()
+        LIMPAR_PAINEL()
         Dim userControol As New Fz09SubContasFilho
         userControol.rodapeSubContaPai.Text = Sub_conta_Pai50
         Panel5.Controls.Add(userControol)
@@ -140,7 +150,7 @@ Public Class FrmPGCFinanceiros1
     End Sub
 
     Private Sub CARREGAR_SUB_CONTAS_NETOS(ByVal Sub_Conta_Pai50 As String)
-        Panel5.Controls.Clear()
+        LIMPAR_PAINEL()
         Dim userControol As New Fz09SubContasNeto
         userControol.textoSubContaFilho.Text = Sub_Conta_Pai50
         Panel5.Controls.Add(userControol)
@@ -148,7 +158,7 @@ Public Class FrmPGCFinanceiros1
     End Sub
 
     Private Sub CARREGAR_SUB_CONTAS_BISNETO_PARANADA(ByVal Sub_Conta_Pai50 As String)
-        Panel5.Controls.Clear()
+        LIMPAR_PAINEL()
         Dim userControol As New Fz09SubContasNeto
         userControol.textoSubContaFilho.Text = Sub_Conta_Pai50
         userControol.tabelaProdutos.DataSource = Nothing
