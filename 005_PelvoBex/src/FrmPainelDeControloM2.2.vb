@@ -31,6 +31,15 @@ Partial Public Class FrmPainelDeControloM2
 
     End Sub
 
+    Private Sub LIMPAR_CONTENTOR_SALA()
+        Dim antigos(contentorSala.Controls.Count - 1) As Control
+        contentorSala.Controls.CopyTo(antigos, 0)
+        contentorSala.Controls.Clear()
+        For Each antigo As Control In antigos
+            antigo.Dispose()
+        Next
+    End Sub
+
 #Region "ROTINAS DE NAVEGACAO"
     ''' <summary>
     ''' Every navigation routine follows the same pattern: build a new screen, dock it to fill the
@@ -41,7 +50,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As Fz01ConfiguracoesRH
         frm = New Fz01ConfiguracoesRH
         frm.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "CONFIGURAÇÕES DE RECURSOS HUMANOS"
@@ -51,7 +60,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzConfigTesouraria
         frm = New FzConfigTesouraria
         frm.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "CONFIGURAÇÕES DE TESOURARIA"
@@ -61,7 +70,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzConfiguracaoDeSeguranca
         frm = New FzConfiguracaoDeSeguranca
         frm.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "CONFIGURAÇÕES DE SEGURANÇA"
@@ -71,7 +80,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As Fz00ConfiguracaoDeConstantes
         frm = New Fz00ConfiguracaoDeConstantes
         frm.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "DEFINIÇÕES DE PARÁMETROS DO ESTADO"
@@ -81,7 +90,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzConfigGerais1
         frm = New FzConfigGerais1
         frm.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "CONFIGURAÇÕES GERAIS"
@@ -94,7 +103,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzInicioDoPainelControlo
         frm = New FzInicioDoPainelControlo
         frm.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "PAINEL DE CONTROLO"
@@ -103,7 +112,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzConfigCtblGeral
         frm = New FzConfigCtblGeral
         frm.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "DEFINIÇÕES DE CONTABILIDADE"
@@ -114,7 +123,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzMenuFuncionarios2
         frm = New FzMenuFuncionarios2
         frm.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "FUNCIONÁRIOS"
@@ -192,7 +201,7 @@ Partial Public Class FrmPainelDeControloM2
     ''' title as it is.
     ''' </summary>
     Private Sub IR_PARA_PAGINA_INICIAL()
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
 
         Dim Fz00PaginaInicialGeral2 As Fz00PaginaInicialGeral
         Fz00PaginaInicialGeral2 = New Fz00PaginaInicialGeral
@@ -207,7 +216,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzConfigVendas
         frm = New FzConfigVendas
         frm.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(frm)
         Label1.Text = "CONFIGURAÇÕES COMERCIAIS (VENDA/PRESTAÇÃO DE SERVIÇOS)"
     End Sub
@@ -215,7 +224,7 @@ Partial Public Class FrmPainelDeControloM2
 
 
     Private Sub IR_PARA_NOTA_DE_CREDITO()
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim Frm As Fz03MenuDocumentosNC
         Frm = New Fz03MenuDocumentosNC
         Frm.Dock = DockStyle.Fill
@@ -237,7 +246,7 @@ Partial Public Class FrmPainelDeControloM2
         frm = New Fz02MenuClientes
         frm.Dock = DockStyle.Fill
         frm.rodapeEntidade.Text = Entidade50
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(frm)
 
         Dim novoTitulo As String
@@ -252,7 +261,7 @@ Partial Public Class FrmPainelDeControloM2
 
 
     Private Sub IR_PARA_CONTAS_A_PAGAR()
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim Frm As Fz02FornecedoresKilapieiros
         Frm = New Fz02FornecedoresKilapieiros
         Frm.Dock = DockStyle.Fill
@@ -261,7 +270,7 @@ Partial Public Class FrmPainelDeControloM2
         Label1.Text = "CONTAS À PAGAR"
     End Sub
     Private Sub IR_PARA_CONTAS_A_RECEBER()
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim Frm As Fz02MenuClientesKilapieiros
         Frm = New Fz02MenuClientesKilapieiros
         Frm.Dock = DockStyle.Fill
@@ -277,6 +286,7 @@ Partial Public Class FrmPainelDeControloM2
     Private Sub subMenuCalculadoraDeIVA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles subMenuCalculadoraDeIVA.Click
         Dim CALCULADORA_IVA As New FrmCalculadorIvaIndirecto
         CALCULADORA_IVA.ShowDialog()
+        CALCULADORA_IVA.Dispose()
 
 
     End Sub
@@ -289,13 +299,14 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As New PelvoBex.frmLucroDeVendas
         frm.ShowInTaskbar = False
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     ''' <summary>
     ''' The tax export screen replaces whatever is in the content area.
     ''' </summary>
     Private Sub itemSaft2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemSaft2.Click
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim Frm As Fz02MenuSaft
         Frm = New Fz02MenuSaft
         Frm.Dock = DockStyle.Fill
@@ -307,11 +318,13 @@ Partial Public Class FrmPainelDeControloM2
         Dim X As New fRM00MinhaSerie
         X.rodapeOrigem.Text = "P"
         X.ShowDialog()
+        X.Dispose()
     End Sub
 
     Private Sub BancosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemBancos.Click
         Dim FrmBanks As New FrmBancos
         FrmBanks.ShowDialog()
+        FrmBanks.Dispose()
     End Sub
 
     Private Sub itemCliente1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemCliente1.Click
