@@ -26,10 +26,17 @@ Partial Public Class FrmPainelDeControloM3
 
     End Sub
 
+    Private Sub LIMPAR_CONTENTOR_SALA()
+        For i As Integer = contentorSala.Controls.Count - 1 To 0 Step -1
+            contentorSala.Controls(i).Dispose()
+        Next
+        contentorSala.Controls.Clear()
+    End Sub
+
     Private Sub IR_PARA_pagina_inicial_do_painel()
         Dim NovoFormulario = New FzInicioDoPainelControlo()
         NovoFormulario.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(NovoFormulario)
         Panel5.Text = "PAINEL DE CONTROLO"
     End Sub
@@ -109,7 +116,7 @@ Partial Public Class FrmPainelDeControloM3
     ''' page inside it.
     ''' </summary>
     Private Sub IR_PARA_PAGINA_INICIAL()
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
 
         Dim UC As New Fz00PaginaInicialGeral()
         UC.Dock = DockStyle.Fill
@@ -155,7 +162,7 @@ Partial Public Class FrmPainelDeControloM3
         Dim UC As New fz02MenuRelatAdminEXPO()
         UC.rodapeActividade.Text = Actividade_Venda_ou_PS50
         UC.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(UC)
         Dim Titulo As String = "RELATÓRIO DE VENDAS (DE PRODUTOS)"
         If UCase(Actividade_Venda_ou_PS50) <> "VENDA" And UCase(Actividade_Venda_ou_PS50) <> "VD" Then Titulo = "RELATÓRIO DE PRESTAÇÃO DE SERVIÇOS"
@@ -170,7 +177,7 @@ Partial Public Class FrmPainelDeControloM3
         Dim UC As New Fz02Turnos()
 
         UC.Dock = DockStyle.Fill
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(UC)
         Dim Titulo As String = "LISTAGEM DE TURNOS"
 
@@ -184,7 +191,7 @@ Partial Public Class FrmPainelDeControloM3
     End Sub
 
     Private Sub OutrosDocumentosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutrosDocumentosToolStripMenuItem.Click
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
 
         Dim UC As New Fz03MenuDocVendas()
         UC.Dock = DockStyle.Fill
@@ -408,7 +415,7 @@ Partial Public Class FrmPainelDeControloM3
     ''' step.
     ''' </summary>
     Private Sub FicheiroSaftToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FicheiroSaftToolStripMenuItem.Click
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
 
 
         Dim UC As New Fz02MenuSaft()
@@ -417,7 +424,7 @@ Partial Public Class FrmPainelDeControloM3
     End Sub
 
     Private Sub RecibosEmitidosToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RecibosEmitidosToolStripMenuItem.Click
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
 
 
         Dim UC As New Fz03MenuRecibosProC()
@@ -512,7 +519,7 @@ Partial Public Class FrmPainelDeControloM3
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
 
 
         Dim UC As New Fz02MenuSaft()
