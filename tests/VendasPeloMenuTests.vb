@@ -220,6 +220,36 @@ Public Class VendasPeloMenuTests
         End Sub)
     End Sub
 
+
+    ' FACTURAS > Factura, a client registered on the pre-invoice screen's new-client tab: he is saved
+    ' with the country and province chosen there (Benguela), and the FT goes on to him.
+    <Fact>
+    Public Sub ClienteNovoDaPreFacturaFicaComAProvinciaEscolhida()
+        NoPainel(Of Fz03MenuVendaAdinheiro)(AddressOf DasVendas, Sub(St, Painel)
+            Dim Venda As Boolean = False
+            Conduzir(AddressOf Painel.botaoFactura.PerformClick,
+                     Function(Janela)
+                         If TypeOf Janela Is FrmTelaDeVenda2021_FR Then Venda = True : Return False
+                         Dim Escolha = TryCast(Janela, FrmPreFactura)
+                         If Escolha Is Nothing Then Return False
+                         Return Depois(Escolha, Sub()
+                                                    Escolha.TabControl1.SelectedTab = Escolha.paginaNooCliente
+                                                    Escolha.textoDesignacao.Text = "Carlos Lutete"
+                                                    Escolha.textoTelefone.Text = "923456789"
+                                                    Escolha.comboPais.SelectedItem = "Angola"
+                                                    Escolha.comboProvincia.SelectedItem = "Benguela"
+                                                    Escolha.comboCidade.SelectedIndex = 0
+                                                    Escolha.textoRua.Text = "Rua do Comércio"
+                                                    Escolha.textoPorta.Text = "12"
+                                                    Escolha.comboCategoria.SelectedItem = "Particulares"
+                                                    Escolha.textoLimiteDeCredito.Text = "50000"
+                                                    Escolha.Button2.PerformClick()
+                                                End Sub)
+                     End Function)
+            Assert.True(Venda)
+            Assert.Equal({"Angola", "Benguela"}, Ler(St, "SELECT CodigoPais, CodigoProvincia FROM tb01Clientes WHERE Designacao = 'Carlos Lutete'").Select(Function(V) CStr(V)))
+        End Sub)
+    End Sub
     ' VENDAS e STOCK > Todos documentos de facturação (FrtFacturacaoHorizontal, as the menu opens it): the
     ' FT of the two products is listed with its VAT, 2 x 140 + 3 x 70 = 490.
     <Fact>

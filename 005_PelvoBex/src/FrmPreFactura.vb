@@ -342,11 +342,11 @@ Public Class FrmPreFactura
 
         'DAQUI PARA BAIXO, CAMPOS AUXILIARES OBRIGATORIOS
 
-        Dim Provincia As String = NÓS_SOMOS.Provincia
+        Dim Provincia As String = comboProvincia.Text
         Dim NomeCidade As String = comboCidade.Text
-        ' Like Provincia above, the country comes from NÓS_SOMOS and not from the combos. Only the
-        ' city, street and door come from the form.
-        Dim Pais As String = NÓS_SOMOS.Country_Name
+        ' Like Provincia above, the country comes from its combo. The city, street and door also
+        ' come from the form.
+        Dim Pais As String = comboPais.Text
         Dim Rua As String = textoRua.Text
         Dim NumPorta As String = textoPorta.Text
 
@@ -382,7 +382,7 @@ Public Class FrmPreFactura
 
             Dim mensagem As String
 
-            If ID_DA_NOVA_EMPRESA.Length >= 0 Then
+            If Not String.IsNullOrEmpty(ID_DA_NOVA_EMPRESA) Then
                 rodapeCodigoCliente.Text = ID_DA_NOVA_EMPRESA
                 mensagem = "REGISTO GRAVADO COM SUCESSO!"
                 MessageBox.Show(mensagem, "SIGENTA/Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -392,6 +392,8 @@ Public Class FrmPreFactura
                 Dim CODIGO_DO_ENDERECO = Addr30.ADICIONAR(ID_DA_NOVA_EMPRESA, Pais, Provincia, Cidade, Rua, NumPorta, bairro, Rua_Porta_Cidade_EndFisica)
                 Addr30.PADRONIZAR(Pais, Provincia, NomeCidade, Cidade, Rua, NumPorta, bairro, ID_DA_NOVA_EMPRESA, CODIGO_DO_ENDERECO)
                 rodapeCodigoCliente.Text = ID_DA_NOVA_EMPRESA
+                rodapeVolumeCredito.Text = LIMITE_DE_CREDITO
+                rodapeCreditoClienteDisponivel.Text = LIMITE_DE_CREDITO
 
                 ' CONTINUAR reads the new ID from the footer, so it must be set first. "Vazio"
                 ' would stop it.
@@ -558,15 +560,15 @@ Public Class FrmPreFactura
         ' The save button stays disabled until VALIDAT_TUDO finds no errors.
         Button2.Enabled = False
 
-        ' In the title test below, the comparison happens inside UCase. Only exact upper-case "FT"
-        ' or "ENCO" match.
+        ' In the title test below, the footer type is upper-cased before it is compared with "FT"
+        ' or "ENCO".
         Listar_Categorias_de_Clientes()
 
 
         'Design dinamico
-        If UCase(rodapeCodigoTipoDocumento.Text = "FT") Then
+        If UCase(rodapeCodigoTipoDocumento.Text) = "FT" Then
             Me.Text = "JALNEVAN/Escolhendo cliente (Para emissão de factura)"
-        ElseIf UCase(rodapeCodigoTipoDocumento.Text = "ENCO") Then
+        ElseIf UCase(rodapeCodigoTipoDocumento.Text) = "ENCO" Then
             Me.Text = "JALNEVAN/Escolhendo cliente (Para Iniciar Encomenda)"
         Else
             Me.Text = "JALNEVAN/Escolhendo cliente (Documento genérico)"
@@ -862,8 +864,10 @@ Public Class FrmPreFactura
     Private Sub textoLimiteDeCredito_TextChanged(sender As Object, e As EventArgs) Handles textoLimiteDeCredito.TextChanged
         ' With no debt yet, a new client's available credit equals the typed limit. The text is
         ' copied as typed and may be non-numeric until validation passes.
-        rodapeVolumeCredito.Text = textoLimiteDeCredito.Text
-        rodapeCreditoClienteDisponivel.Text = textoLimiteDeCredito.Text
+        If UCase(rodapeCodigoCliente.Text) = "VAZIO" Then
+            rodapeVolumeCredito.Text = textoLimiteDeCredito.Text
+            rodapeCreditoClienteDisponivel.Text = textoLimiteDeCredito.Text
+        End If
         VALIDAT_TUDO()
     End Sub
 
