@@ -37,7 +37,7 @@ Public Class FrmPreRecibo
 
         ' "Vazio" is the footer's designer text, so it means no client code has been looked up
         ' yet.
-        If comboClientes.Text <> "" And rodapeCodigoCliente.Text <> "Vazio" Then
+        If comboClientes.Text <> "" And comboClientes.Text = CStr(comboClientes.SelectedItem) And rodapeCodigoCliente.Text <> "Vazio" Then
 
 
             Dim frmo As New FrmReciboPagamento23
