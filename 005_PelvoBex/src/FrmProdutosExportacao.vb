@@ -181,6 +181,7 @@ Public Class FrmProdutosExportacao
         Dim Resultado As Boolean = pp.EXCLUIR_POR_DESIGANACAO_PARA_RECICLAGEM(Causa)
         If Resultado = True Then
             MessageBox.Show("O produto existente foi excluído!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ESCOLHER_E_CARREGAR_UAMA_ENTIDADE("")
         Else
             MessageBox.Show("Não foi possível excluir o produto!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
