@@ -553,15 +553,16 @@ Public Class FrmProdutosImportacao
     Private Sub CARREGAR_DADOS1()
         Dim n_Caminho_Base_Excel50 As String = Torvalor.EmigracaoProdutos.EXPORTAR_DA_PLANILIA_PARA_O_DATA_GRID(Tabela)
         rodapeCaminhoDoExcel.Text = n_Caminho_Base_Excel50 '<-- Só para ajudar no controlo de formatação
-        ' Painting runs before the format check, so the fixed indexes up to 13 are read before the
-        ' column count is known.
-        PINTAR_TABELA_DO_MODELO_COMPLETO()
-        CONTROLAR_FORMATO()
+        ' Painting runs only when the grid has the columns read by the fixed indexes up to 13.
+        If Tabela.ColumnCount >= 14 Then
+            PINTAR_TABELA_DO_MODELO_COMPLETO()
+        End If
         ' This raises CheckedChanged only when the box was unchecked. The explicit call below
         ' sizes the columns even when it was already checked.
         selectorAjustarTabela.Checked = True
         Tabela.Visible = True
         textoValidaModeloDaTabela.Visible = False
+        CONTROLAR_FORMATO()
         Dim CCCC As Integer = Tabela.Rows.Count
 
         AJUSTAMENTO_DA_TABELA()
@@ -769,15 +770,15 @@ Public Class FrmProdutosImportacao
                             ' >>>------>FIM DO PESQUISA DA GENTE
                             If codigo_de_imposto_excel_44 = "ISE" Then
                                 Dim myMotivo As New Lanrobex.MotivoDeIsencao(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-                                ' In both branches the exemption reason comes from the default IVA
-                                ' reason, not from column 13 of the sheet.
-                                myMotivo = mm.BUSCAR_MOTIVO_PADRAO_do_iva
+                                ' Here the exemption reason comes from column 13 of the sheet; the
+                                ' other branch uses the default IVA reason.
+                                myMotivo = mm.BUSCAR_UM_MOTIVO_POR_CODIGO(codigo_AGT_excel_44)
                                 TAXA_DO_IVA11 = 0
                                 MOTIVO_Do_iva22 = myMotivo.Codigo_motivo
                                 NOMME_motivo_do_iva11 = myMotivo.DescricaoCompleta
-                                ' NOME_imposto22 is always read from the footer, even when the
-                                ' rest of the tax comes from the sheet.
-                                NOME_imposto22 = rodapeCodigoImpostoSige.Text
+                                ' NOME_imposto22 comes from the looked-up tax, like the rest of
+                                ' the tax taken from the sheet.
+                                NOME_imposto22 = pesquisador_33.CodigoDoImpostoJalnevan1
                                 improtado11 = pesquisador_33.DescricaoDoImposto
                                 CATEGOria_do_iva11 = codigo_de_imposto_excel_44
                                 AGT_do_iva11 = codigo_de_motivo_excel_44
@@ -789,7 +790,7 @@ Public Class FrmProdutosImportacao
                                 TAXA_DO_IVA11 = pesquisador_33.TaxaDoImposto
                                 MOTIVO_Do_iva22 = myMotivo.Codigo_motivo
                                 NOMME_motivo_do_iva11 = myMotivo.DescricaoCompleta
-                                NOME_imposto22 = rodapeCodigoImpostoSige.Text
+                                NOME_imposto22 = pesquisador_33.CodigoDoImpostoJalnevan1
                                 improtado11 = pesquisador_33.DescricaoDoImposto
                                 CATEGOria_do_iva11 = pesquisador_33.CodigoDoImpostoAGT1
                                 AGT_do_iva11 = pesquisador_33.CodigoCategoriaImposto
@@ -916,9 +917,9 @@ Public Class FrmProdutosImportacao
     Private Sub EXCLUIR_ESTE_PRODUTO_POR_DUPLICIDADE()
         Dim columnNumber22 As Integer = 0
 
-        columnNumber22 = 4
+        columnNumber22 = 5
         ' Needs a selected row; SelectedRows(0) throws when nothing is selected. The value sent is
-        ' the one in grid column 4.
+        ' the one in grid column 5, the product name.
         Dim nome_selecionado_para_exclusao As String = Tabela.SelectedRows(0).Cells(columnNumber22).Value
 
         Dim foi_eliminado As Boolean = cc.EXCLUIR_DEFINITIVAMENTE_POR_DESIGANACAO(nome_selecionado_para_exclusao)
@@ -944,7 +945,7 @@ Public Class FrmProdutosImportacao
         Dim eliminados5 As Integer = 0
 
         Dim columnNumber22 As Integer = 0
-        columnNumber22 = 4
+        columnNumber22 = 5
         ' Every grid row is sent for deletion, not only the rows painted red. The count covers
         ' only calls that returned True.
         For Each linha_da_tebela As DataGridViewRow In Tabela.Rows
@@ -1084,8 +1085,7 @@ Public Class FrmProdutosImportacao
     End Sub
     Private Sub botaoMudar_Click(sender As Object, e As EventArgs) Handles botaoMudar.Click
         Try
-            ' Any failure while loading or painting ends here, including a sheet with fewer
-            ' columns than the fixed indexes read.
+            ' Any failure while loading or painting ends here.
             CARREGAR_DADOS1()
         Catch ex As Exception
             Dim cont_desconhecido_01 As String = "Não foi possível carregar a tabela de produtos."
