@@ -441,6 +441,7 @@ Public Class FrmProformaView2023
         FRTC.rodapeCodigoVenda.Text = Me.rodapeCodigoFactura.Text
 
         FRTC.ShowDialog()
+        FRTC.Dispose()
 
         ' ShowDialog blocks until the note form closes, so this reload shows the edited note.
         Call CARREGAR_FACUTA_MESMO()
