@@ -135,9 +135,9 @@ Partial Public Class FrmQTelaDeVenda2021_FR
 
 
         Dim ValorDoUltimoPagamento2 As Double = 0
-        ' This call runs even when the sale confirmation above returned False. Only the check
+        ' This call runs only when the sale confirmation above returned True. Only the check
         ' below depends on both results.
-        Dim resultado_comparacao1 As Boolean = clientezinho.ACTUALIZAESTATISTICA_e_REGISTAR_MOVIMENTO_DEPOIS_DA_VENDA8888888(CodigoCliente,
+        Dim resultado_comparacao1 As Boolean = resultado_comparacao AndAlso clientezinho.ACTUALIZAESTATISTICA_e_REGISTAR_MOVIMENTO_DEPOIS_DA_VENDA8888888(CodigoCliente,
                                                   CDbl(TotalAPagar1), ValorDoUltimoPagamento2, Now.Date, NaoEhPedidoParaConsignar2, "V",
                                                   EU2.USER_NAME, CodigoDoTipoDeDocumento, Codigo_4digitos_ano, RazaoDeMovimento)
 
@@ -169,8 +169,8 @@ Partial Public Class FrmQTelaDeVenda2021_FR
                 End If
             End If
 
-            ' A4 paper or any FT document uses the large invoice form. Both branches below assign
-            ' the same FT model setting.
+            ' A4 paper or any FT document uses the large invoice form. FR uses the FR model setting
+            ' and other documents the FT model setting.
             If NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA = "A4" Or UCase(rodapeCodigoTipoDocumento.Text) = "FT" Then
 
                 Dim NovoAno As New FrmFacturaBig2023
@@ -179,7 +179,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
                 NovoAno.rodapeVia.Text = "1"
                 NovoAno.rodapeCodigoFactura.Text = CodigoDaFactura
                 If UCase(rodapeCodigoTipoDocumento.Text) = "FR" Then
-                    NovoAno.rodapeModelo.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FT_MERCADORIA
+                    NovoAno.rodapeModelo.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FR_MERCADORIA
                 Else
 
                     NovoAno.rodapeModelo.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FT_MERCADORIA
@@ -198,6 +198,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
                     NovoAno.ShowDialog()
 
                 End While
+                NovoAno.Dispose()
                 ' Only the A4/FT path closes this screen. The small-paper path below leaves it
                 ' open.
                 Me.Close()
@@ -277,9 +278,9 @@ Partial Public Class FrmQTelaDeVenda2021_FR
                 ' CType to Integer rounds a decimal entry with banker's rounding, so 2.5 becomes 2
                 ' and 3.5 becomes 4.
                 Dim quantidade_solicitada As Integer = CType(PrecoDaFomra, Integer)
-                ' Zero passes this check, unlike ADICIONAR_PRODUTO_NO_CESTO, which requires a
+                ' Like ADICIONAR_PRODUTO_NO_CESTO, this check requires a
                 ' quantity above zero.
-                If quantidade_solicitada >= 0 Then
+                If quantidade_solicitada > 0 Then
 
                     If estoqEactual >= quantidade_solicitada Then
                         Dim razaoDeCancelamento As String = "Cancelamento da venda nº " & rodapeCodigoFactura.Text & "], pelo utilizador [" & EU2.USER_NAME & "]"
