@@ -6,6 +6,7 @@
 Public Class FrmReciboPagamento23
 
     Dim Tamanho_do_Formulario80 As Integer
+    Dim Documento_AGT_registado As String = ""
     ''' <summary>
     ''' These data-access objects are created once per form with the shared connection string. rec
     ''' handles the receipt header and zzz its lines.
@@ -206,6 +207,7 @@ Public Class FrmReciboPagamento23
             rodapeCodigoForma.Text = "Múltiplas"
             rodapeValorEntregue.Text = "0"
             Dim troco As Double = 0 - CDbl(rodapeValorApagar.Text)
+            rodapeTroco.Text = troco
             If troco = 0 Then
                 legendaValorLiquido2.ForeColor = Color.Blue
             Else
@@ -520,8 +522,8 @@ Public Class FrmReciboPagamento23
     ''' <summary>
     ''' Confirmation runs only when the change is exactly 0. The order is: tax registration, AGT
     ''' origin code, receipt update, customer movement, line update, then print and close. The
-    ''' movement and the line update run whatever ACTUALIZAR11 returns; only printing and closing
-    ''' wait for its success.
+    ''' line update runs whatever ACTUALIZAR11 returns; the movement, printing and closing wait
+    ''' for its success.
     ''' </summary>
     Private Sub ACTUALIZAR_CONFIRMAND()
         Dim Troco As Double = rodapeTroco.Text
@@ -556,11 +558,14 @@ Public Class FrmReciboPagamento23
             ' Only a sale whose issue date is after the fixed cutoff is registered with the tax
             ' authority. For earlier ones the receipt keeps the local "RE serie/code" number built
             ' above.
-            If DateTime.Compare(nova_data_em, nova_data_lima) > 0 Then
+            If Documento_AGT_registado <> "" Then
+                fact = Documento_AGT_registado
+            ElseIf DateTime.Compare(nova_data_em, nova_data_lima) > 0 Then
                 ' The arguments go in this order: total = obrigacao, tax = 0, debit = 0, credit =
                 ' obrigacao. The returned document number replaces fact and is stored on the
                 ' receipt and the customer movement.
                 fact = REGISTAR_DOCUMENTO_NA_AGT1(Codigo_Recibo, obrigacao, credito_residual, residual, SUPER_CREDITO, Formas_de_Pagamento, codigo_moeda1, taxa_moeda2)
+                Documento_AGT_registado = fact
             End If
 
             Dim Designacao_do_cliente As String = rodapeNome.Text
@@ -587,9 +592,11 @@ Public Class FrmReciboPagamento23
             ' The movement is posted with type "RE" and the full amount due. Discount is passed as
             ' 0 here even though Desconto_total was read; the discount reaches the receipt only
             ' through ACTUALIZAR11.
-            Resultado_do_movimento = movimento_financeiro_da_divida.CRIAR_MOVIMENTO_FINANCEIRO_DO_CLIENTE88880(dalbenia.String_de_Conexao, Codigo_Cliente, Descricao, "RE", fact, obrigacao, Desconto_total80, EU2.USER_NAME)
+            If sucesso = True Then
+                Resultado_do_movimento = movimento_financeiro_da_divida.CRIAR_MOVIMENTO_FINANCEIRO_DO_CLIENTE88880(dalbenia.String_de_Conexao, Codigo_Cliente, Descricao, "RE", fact, obrigacao, Desconto_total80, EU2.USER_NAME)
+            End If
 
-            If Existe_factura_por_referenciar_na_AGT = True Then
+            If Existe_factura_por_referenciar_na_AGT = True AndAlso DateTime.Compare(nova_data_em, nova_data_lima) > 0 Then
                 Dim sucesso_linha As Boolean = gtgt.ACTUALIZAR_LINHA_DO_DOCUMENTO(Codigo_Recibo, fact, NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_NumeroProdutos_no_menu)
                 If sucesso_linha = True Then
 
@@ -627,7 +634,7 @@ Public Class FrmReciboPagamento23
             Dim Mensagem1, Mensagem2, Mensagem3, Mensagem4 As String
             Mensagem1 = "O Valor entregue não corresponde ao valor à pagar!" & vbNewLine
             Mensagem2 = "O valor à pagar é: " & obrigacao11.ToString("#,###.00").Replace(" ", ".") & "Kz" & vbNewLine
-            Mensagem3 = "Portanto, faltam " & Troco.ToString("#,###.00").Replace(" ", ".") & " Kz" & vbNewLine
+            Mensagem3 = "Portanto, faltam " & (-Troco).ToString("#,###.00").Replace(" ", ".") & " Kz" & vbNewLine
             If Troco > 0 Then
                 Mensagem3 = "Portanto, informou " & Troco.ToString("#,###.00").Replace(" ", ".") & " Kz" & " à mais" & vbNewLine
             End If

@@ -213,6 +213,7 @@ Partial Public Class FrmReciboPagamentos
             ' The amount still missing is the negated amount due. For example, 5000 due gives
             ' -5000, and the label is red unless nothing is due.
             Resto_da_factura = 0.0 - Valor_da_vendaaPagar_Independente_D_forma_D_pgmto
+            rodapeTroco.Text = Resto_da_factura
 
             If Resto_da_factura = 0.0 Then
                 legendaValorLiquido2.ForeColor = Color.Blue
