@@ -79,10 +79,10 @@ Partial Public Class FrmReciboPagamentos
                         Dim ID_NOVO_RECIBO As String = rec.ADD_INICIALIZADO(CodigoClientePago,
                                                                          NÓS_A_NOSA_CAIXA.Codigo_Caixa,
                                                                          codigoCaixaLocal, anoEconomico, EU2.USER_NAME, EU2.USER_NAME, eh_padrao)
-                        ' The label is overwritten before the result is checked. An empty ID means
-                        ' creation failed, yet client data and the debt summary below still load.
-                        rodapeCodigoRecibo.Text = ID_NOVO_RECIBO
+                        ' The label is written only after the result is checked. An empty ID means
+                        ' creation failed, and the form stops without loading client data.
                         If ID_NOVO_RECIBO.Length > 0 Then
+                            rodapeCodigoRecibo.Text = ID_NOVO_RECIBO
                             Dim codigoVendaStr As String = rodapeCodigoVenda.Text
                             ' "VAZIO" means there is no sale to attach, "0" means the default
                             ' sale, and any other value is the code of the specific sale being
@@ -99,6 +99,7 @@ Partial Public Class FrmReciboPagamentos
 
                         Else
                             MessageBox.Show("Falha ao adicionar!")
+                            Exit Sub
                         End If
 
                         CARREGAR_DADOS_DO_CLIENTE()
