@@ -11,6 +11,9 @@ Imports PelvoBex.NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS
 Partial Public Class FrmReciboPagamentos
     Inherits System.Windows.Forms.Form
 
+    Private Codigo_da_serie_registada As String = Nothing
+    Private Movimento_do_cliente_registado As Boolean = False
+
     ''' <summary>
     ''' Rebuilds the debt summary for the receipt's invoices: labels get formatted text, rodape
     ''' fields get raw numbers.
@@ -52,6 +55,7 @@ Partial Public Class FrmReciboPagamentos
 
         If Total_de_linhas_Adicionadas > 0 Then
             If Total_de_linhas_Adicionadas = 1 Then
+                Total_de_valor_que_pode_pagar = detalhecliente.Valor_da_Divida
                 INFO = "Existe uma factura para ser paga. Pode pagar até " & Total_de_valor_que_pode_pagar
             Else
                 INFO = "Existe uma factura pa ser paga. Pode pagar 100% de todas facturas "
@@ -255,7 +259,7 @@ Partial Public Class FrmReciboPagamentos
 
                 Dim Valor_da_diferença As String = ""
                 If Diferenca_entre_o_entregue_e_o_ser_devido > 0.0 Then
-                    legendaValorLiquido2.ForeColor = Color.Blue
+                    legendaValorLiquido2.ForeColor = Color.Red
                     Valor_da_diferença = Diferenca_entre_o_entregue_e_o_ser_devido.ToString("#,###.00").Replace(" ", ".") & " AOA"
                     Mensagem = "O valor informado é superior ao valor à pagar" & vbNewLine & "Reduza " & Valor_da_diferença
                 Else
@@ -672,7 +676,10 @@ Partial Public Class FrmReciboPagamentos
             Taxa_da_Moeda = ConversaoPARAELIMINAR.DEFINIR_PRECISAO_DECIMAL(rodapeTaxaCambio.Text, 4)
             ' The document must be registered before the updates below, since its returned series
             ' code is passed to them.
-            Codigo_da_serie_de_facturacao = REGISTAR_DOCUMENTO_NA_AGT1(Codigo_da_transacao_deste_recibo40, Valor_da_Parcela, Valor_Residual, Valor_Debito_do_Documento, Valor_Credito_do_Documento, Formas_de_Pagamento, Codigo_da_Moeda, Taxa_da_Moeda)
+            If String.IsNullOrEmpty(Codigo_da_serie_registada) Then
+                Codigo_da_serie_registada = REGISTAR_DOCUMENTO_NA_AGT1(Codigo_da_transacao_deste_recibo40, Valor_da_Parcela, Valor_Residual, Valor_Debito_do_Documento, Valor_Credito_do_Documento, Formas_de_Pagamento, Codigo_da_Moeda, Taxa_da_Moeda)
+            End If
+            Codigo_da_serie_de_facturacao = Codigo_da_serie_registada
             Nome = rodapeNome.Text
             Nif = rodapeNIF.Text
             Telefone = rodapeTelefone.Text
@@ -693,9 +700,12 @@ Partial Public Class FrmReciboPagamentos
             Dim Id_do_Movimento_no_caixa As String
             Dim Valor_Debito As Double = 0.0
 
-            ' The customer movement is created whatever ACTUALIZAR11 returned, with a debit of 0
-            ' and the installment as credit.
-            Id_do_Movimento_no_caixa = Movimento_no_caixa_1_seguranca.CRIAR_MOVIMENTO_FINANCEIRO_DO_CLIENTE88880(dalbenia.String_de_Conexao, Codigo_do_cliente, "Emissão de recibo", "RE", Codigo_da_transacao_deste_recibo40, Valor_da_Parcela, Valor_Debito, USER_NAME)
+            ' The customer movement is created once, whatever ACTUALIZAR11 returned, with a debit
+            ' of 0 and the installment as credit.
+            If Not Movimento_do_cliente_registado Then
+                Id_do_Movimento_no_caixa = Movimento_no_caixa_1_seguranca.CRIAR_MOVIMENTO_FINANCEIRO_DO_CLIENTE88880(dalbenia.String_de_Conexao, Codigo_do_cliente, "Emissão de recibo", "RE", Codigo_da_transacao_deste_recibo40, Valor_da_Parcela, Valor_Debito, USER_NAME)
+                Movimento_do_cliente_registado = True
+            End If
 
             ' Document lines are refreshed only for partly paid source documents. A failure here
             ' only warns and does not stop printing.
@@ -740,7 +750,7 @@ Partial Public Class FrmReciboPagamentos
             Dim VALOR_A_Pagar_nesta_dívida As Double = rodapeValorApagar.Text
             Dim MENSAGEM As String = "O Valor entregue não corresponde ao valor à pagar!" & vbNewLine
             Dim MENSAGEM2 As String = "O valor à pagar é: " & VALOR_A_Pagar_nesta_dívida.ToString("#,###.00").Replace(" ", ".") & "Kz" & vbNewLine
-            Dim COMPARACAO As String = "Portanto, faltam " & Troco.ToString("#,###.00").Replace(" ", ".") & " Kz" & vbNewLine
+            Dim COMPARACAO As String = "Portanto, faltam " & (-1 * Troco).ToString("#,###.00").Replace(" ", ".") & " Kz" & vbNewLine
             ' A positive difference means too much was entered, which switches the wording to "à
             ' mais".
             If Troco > 0.0 Then
