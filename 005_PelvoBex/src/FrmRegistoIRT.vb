@@ -143,6 +143,7 @@ Public Class FrmRegistoIRT
                     Dim msgInfo As String = Frase
                     MessageBox.Show(msgInfo, "JALNEVAN", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.MOSTRAR_ESCONDER(False)
+                    Me.CARREGAR_TABELA()
                 Else
                     Dim ErroUsuario As String = "Não foi possível registar o escalão!"
                     Dim ResultadoEsperado As String = "Reveja os dados e tente novamente"
@@ -158,6 +159,7 @@ Public Class FrmRegistoIRT
                     Dim msgInfo As String = Frase
                     MessageBox.Show(msgInfo, "JALNEVAN", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.MOSTRAR_ESCONDER(False)
+                    Me.CARREGAR_TABELA()
                 Else
                     Dim ErroUsuario As String = "Não foi possível actualizar o registo!"
                     Dim ResultadoEsperado As String = "Reveja os dados e tente novamente"
