@@ -54,7 +54,7 @@ Public Class FrmRelatProdEnco
         Try
             LISTAR_VENDAS_POR_CLIENTES()
         Catch ex As Exception
-
+            If Me.IsHandleCreated Then MessageBox.Show("Não foi possível recarregar o relatório." + vbCrLf + ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
