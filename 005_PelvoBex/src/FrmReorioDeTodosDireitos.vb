@@ -78,13 +78,14 @@ Public Class TodosDireitoRELATORIO01
         Dim Comando As New OleDbCommand
         Conexao.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Conexao.Open()
+        Try
         '######################################################################################################################
         '                                   CONSTRUCAO DO COMANDO DO CAMPO COM INNER JOIN
         '######################################################################################################################
 
         'gerar o comando
 
-        Dim Campos1 As String = "D.CodigoDireito, D.Designacao, D.Observacao, D.CodigoModulo, D.Designacao,"
+        Dim Campos1 As String = "D.CodigoDireito, D.Designacao, D.Observacao, D.CodigoModulo, M.Designacao,"
         Dim Campos2 As String = "M.Apelido"
         Dim Campos As String = Campos1 + Campos2
         Dim Juncao As String = " WHERE D.CodigoModulo = M.CodigoModulo"
@@ -96,7 +97,7 @@ Public Class TodosDireitoRELATORIO01
         Comando.CommandText = ComandoGeral
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
-        Dim DataReader As OleDbDataReader = Comando.ExecuteReader()
+        Using DataReader As OleDbDataReader = Comando.ExecuteReader()
         Dim lista As New List(Of TodosDireitoRELATORIO01)
         Dim i As Integer = 0
 
@@ -139,8 +140,11 @@ Public Class TodosDireitoRELATORIO01
             lista.Add(obj)
             i = i + 1
         End While
-        Conexao.Close()
         Return lista
+        End Using
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 
 End Class
