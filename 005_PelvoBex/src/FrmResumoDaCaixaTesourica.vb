@@ -53,7 +53,9 @@ Public Class FrmResumoDaCaixaTesourica
             MessageBox.Show("Não existe caixa!")
         End If
 
-        MessageBox.Show("SALDO de ontem: " & saldoInicial_total)
+        If NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste Then
+            MessageBox.Show("SALDO de ontem: " & saldoInicial_total)
+        End If
 
 
         ' The closing balance is the opening balance plus the day's net, e.g. 1000 + 250 = 1250.
@@ -85,13 +87,13 @@ Public Class FrmResumoDaCaixaTesourica
         End If
         ' FORMATADOOOR
 
-        legendaSaldoDeOntem.ButtonText = inicial.ToString("#,###.00, KZ")
-        ' "#" drops a zero integer part, so 0 shows as ".00" with no leading digit.
-        legendaSaldoDeHoje.ButtonText = hoje.ToString("#,###.00, KZ")
-        legendaSaldoDeAmanha.ButtonText = fin.ToString("#,###.00, KZ")
+        legendaSaldoDeOntem.ButtonText = inicial.ToString("#,##0.00, KZ")
+        ' "0" keeps a zero integer part, so 0 shows as "0.00" with a leading digit.
+        legendaSaldoDeHoje.ButtonText = hoje.ToString("#,##0.00, KZ")
+        legendaSaldoDeAmanha.ButtonText = fin.ToString("#,##0.00, KZ")
 
-        textoEntradas.ButtonText = entr.ToString("#,###.00, KZ")
-        textoSaidas.ButtonText = sai.ToString("#,###.00, KZ")
+        textoEntradas.ButtonText = entr.ToString("#,##0.00, KZ")
+        textoSaidas.ButtonText = sai.ToString("#,##0.00, KZ")
 
     End Sub
 
