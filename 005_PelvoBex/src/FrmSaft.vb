@@ -45,7 +45,10 @@ Public Class FrmSaft
         SaftPayment.ADICIONAR_TODOS(Data_Inicio50, Data_Fim50)
 
         SaftCabecalho.RENOMEAR_ATRIBUTO_DO_AUDITI_FILE(False)
-        Dim codigo_resultante As String = RegistoDeSaft.ADICIONAR1(Comentario_do_Cabecalho50, Data_Inicio50, Data_Fim50, Mes50, Ano_fiscal50, User50, UsuarioMesmo50)
+        Dim codigo_resultante As String = ""
+        If Criar_CABECALHO Then
+            codigo_resultante = RegistoDeSaft.ADICIONAR1(Comentario_do_Cabecalho50, Data_Inicio50, Data_Fim50, Mes50, Ano_fiscal50, User50, UsuarioMesmo50)
+        End If
 
         ' EXPORTAR reads the code back from this label, so it must be set before EXPORTAR runs.
         textoCodigo.Text = codigo_resultante
