@@ -20,8 +20,9 @@ Public Class FrmSaftMensal
         Dim Data_Final_actual As Date = Now.Date.Date
 
         Dim cabecalhoGerado As Boolean = SaftCabecalho.CRIAR_O_CABECALHO(Data_Inicio50, Data_Fim50, Data_Final_actual, Ano_fiscal50, Comentario_do_Cabecalho50)
+        If Not cabecalhoGerado Then Return False
         ' Progress steps add up to 100: 5 + 10 + 10 + 5 + 70.
-        Posicao_total80 = Posicao_total80 + 5
+        Posicao_total80 = 5
         BARRA_DE_PROGRESSO_ANDANDO()
 
 
@@ -81,7 +82,7 @@ Public Class FrmSaftMensal
         Return foiGerado
     End Function
     Private Sub BARRA_DE_PROGRESSO_ANDANDO()
-        ' Posicao_total80 is a form field that keeps its total between runs, and only values up to
+        ' Posicao_total80 is a form field that starts again at each run, and only values up to
         ' the bar maximum of 100 are shown.
         If Posicao_total80 <= 100 Then
 
