@@ -51,6 +51,7 @@ Public Class FrmSaldosResumo
         Messag.rodapeInicio.Text = rodapeDataInicio.Text
         Messag.rodapeFinal.Text = rodapedataFinal.Text
         Messag.ShowDialog()
+        Messag.Dispose()
     End Sub
 
     Private Sub botaoVerDespesas_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles botaoVerDespesas.LinkClicked
@@ -59,5 +60,6 @@ Public Class FrmSaldosResumo
         Messag.rodapeInicio.Text = rodapeDataInicio.Text
         Messag.rodapeFinal.Text = rodapedataFinal.Text
         Messag.ShowDialog()
+        Messag.Dispose()
     End Sub
 End Class
