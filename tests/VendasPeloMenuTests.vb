@@ -194,6 +194,28 @@ Public Class VendasPeloMenuTests
         End Sub)
     End Sub
 
+    ' FACTURAS > Fact/Recibo: with the quantity box emptied, Adicionar puts nothing in the basket and
+    ' asks for a valid quantity.
+    <Fact>
+    Public Sub QuantidadeVaziaPedeUmaQuantidadeValida()
+        NoPainel(Of Fz03MenuVendaAdinheiro)(AddressOf DasVendas, Sub(St, Painel)
+            Dim Cesto As Integer = -1
+            Dim Avisos = Conduzir(AddressOf Painel.botaoFacturaRecibo.PerformClick,
+                                  Function(Janela)
+                                      Dim Ecra = TryCast(Janela, FrmTelaDeVenda2021_FR)
+                                      If Ecra Is Nothing Then Return False
+                                      Return Depois(Ecra, Sub()
+                                                              Ecra.comboProduto.SelectedIndex = Ecra.comboProduto.Items.IndexOf("Sumo")
+                                                              Ecra.TextBox1.Controls.OfType(Of TextBox)().Single().Text = ""
+                                                              Ecra.botaoAddProduto.PerformClick()
+                                                              Cesto = Ecra.tabelaProdutos.Rows.Count
+                                                          End Sub)
+                                  End Function)
+            Assert.Contains(Avisos, Function(A) A.EndsWith("POR FAVOR INDIQUE UMA QUANTIDADE VÁLIDA"))
+            Assert.Equal(0, Cesto)
+        End Sub)
+    End Sub
+
     ''' <summary>FACTURAS > Factura: an FT of the two products to the client, through the pre-invoice screen; returns its messages.</summary>
     Private Shared Function Facturar(ByVal Painel As Fz03MenuVendaAdinheiro) As List(Of String)
         Return Conduzir(AddressOf Painel.botaoFactura.PerformClick, AddressOf ParaOCliente)

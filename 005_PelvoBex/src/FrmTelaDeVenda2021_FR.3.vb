@@ -303,9 +303,14 @@ Partial Public Class FrmTelaDeVenda2021_FR
 
         If Me.rodapeCodigoProduto.Text <> "Vazio" And (Me.comboProduto.Text.Length > 0 Or Me.textoPesquisaPorCodigo.Text.Length > 1) Then
 
-            Dim QUANT As Double = Me.TextBox1.Text
-            Dim NovoPreco As Double = Me.rodapePrecoSemDescontoSemImposto.Text
-            ADICIONAR_PRODUTO_NO_CESTO(NovoPreco, QUANT)
+            If IsNumeric(Me.TextBox1.Text) Then
+                Dim QUANT As Double = Me.TextBox1.Text
+                Dim NovoPreco As Double = Me.rodapePrecoSemDescontoSemImposto.Text
+                ADICIONAR_PRODUTO_NO_CESTO(NovoPreco, QUANT)
+            Else
+                Dim msgq As String = EU2.Adjectivo & "POR FAVOR INDIQUE UMA QUANTIDADE VÁLIDA"
+                MessageBox.Show(msgq, "Verificação", MessageBoxButtons.OK, MessageBoxIcon.Stop)
+            End If
 
         Else
 

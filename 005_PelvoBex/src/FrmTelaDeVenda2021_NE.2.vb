@@ -128,9 +128,13 @@ Dim xx1 As New Moeda(dalbenia.String_de_Conexao)
     ' discount and tax.
     Private Sub botaoAddProduto_Click(sender As System.Object, e As System.EventArgs) Handles botaoAddProduto.Click
         If Me.rodapeCodigoProduto.Text <> "Vazio" And (Me.comboProduto.Text.Length > 0 Or Me.textoPesquisaPorCodigo.Text.Length > 1) Then
-            Dim QUANT As Double = Me.TextBox1.Text
-            Dim NovoPreco As Double = Me.rodapePrecoSemDescontoSemImposto.Text
-            ADICIONAR_PRODUTO_NO_CESTO(NovoPreco, QUANT)
+            If IsNumeric(Me.TextBox1.Text) Then
+                Dim QUANT As Double = Me.TextBox1.Text
+                Dim NovoPreco As Double = Me.rodapePrecoSemDescontoSemImposto.Text
+                ADICIONAR_PRODUTO_NO_CESTO(NovoPreco, QUANT)
+            Else
+                MessageBox.Show(EU2.Adjectivo & "POR FAVOR INDIQUE UMA QUANTIDADE VÁLIDA", "Verificação", MessageBoxButtons.OK, MessageBoxIcon.Stop)
+            End If
         Else
             MessageBox.Show(EU2.Adjectivo & "POR FAVOR SELECCIONE UM PRODUTO", "Verificação", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End If
