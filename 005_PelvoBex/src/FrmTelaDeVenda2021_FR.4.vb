@@ -49,6 +49,7 @@ Partial Public Class FrmTelaDeVenda2021_FR
         popup.rodapeEhProforma.Text = "False"
         popup.rodapeCodigoVenda.Text = rodapeCodigoFactura.Text
         popup.ShowDialog()
+        popup.Dispose()
 
     End Sub
 
