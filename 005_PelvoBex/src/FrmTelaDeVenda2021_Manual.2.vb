@@ -248,10 +248,11 @@ Partial Public Class FrmTelaDeVenda2021_Manual
             '   //       CASO O DESCONTO ULTRAPASSE O TOTAL NOSSO CEXTO
             '       //-------------------------------------------------------------------
             validacaoCampoDesconto.Text = "O Valor máximo deve ser " & Total_Do_Noso_Cexto_Actualmente_Sem_Zabo_Financeiro.ToString("#,###.00")
-            ' In this branch rodapeTotalGeralDescontoFinanceiro is not updated and keeps its
-            ' previous value, while the total below is computed with zero discount.
+            ' In this branch rodapeTotalGeralDescontoFinanceiro is set to zero, matching the
+            ' total below, which is computed with zero discount.
             validacaoCampoDesconto.Visible = True
             Valor_Do_Zabo_Aplicado = 0
+            rodapeTotalGeralDescontoFinanceiro.Text = Valor_Do_Zabo_Aplicado
             legendaDescontoFinanceiro.Text = "Inválido"
             legendaDescontoFinanceiro.ForeColor = System.Drawing.Color.Red
             rodapeTotalFinal.ForeColor = System.Drawing.Color.Red
