@@ -625,6 +625,7 @@ Partial Public Class FrmTelaDeVendaBilhetes
             valor_banco = PAGAMENTO_MULTIPLO.Valor_Banco
             valor_a_prazo = PAGAMENTO_MULTIPLO.Valor_a_prazo
             texto20 = PAGAMENTO_MULTIPLO.Texto
+            rodapeFormasDePagamento.Text = PAGAMENTO_MULTIPLO.Texto
             ' ''-------
             If (valor_caixa + valor_banco) >= TOTAL_A_PAGAR50 Then
                 valor_a_prazo = 0

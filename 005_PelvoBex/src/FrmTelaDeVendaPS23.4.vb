@@ -205,6 +205,7 @@ Partial Public Class FrmTelaDeVendaPS23
             Valor_Banco = resumo.Valor_Banco
             Vvalor_prazo = resumo.Valor_a_prazo
             Txt = resumo.Texto
+            rodapeFormasDePagamento.Text = resumo.Texto
             ' Split of a multi-method payment: cash is used first, then bank, and only what both
             ' leave uncovered goes to credit. Example: total 100, cash 60, bank 50 gives cash 60,
             ' bank 40, credit 0. Cash 120 gives cash 100, bank 0. Cash 30 and bank 20 give credit

@@ -45,6 +45,7 @@ Partial Public Class FrmTelaDeVendaQuartoResumo
             TotalEmBanco = AQUI_SE_CARREGAM_OS_DADOS_DA_FATURA.Valor_Banco
             TotalAPrazo = AQUI_SE_CARREGAM_OS_DADOS_DA_FATURA.Valor_a_prazo
             Moeda = AQUI_SE_CARREGAM_OS_DADOS_DA_FATURA.Texto
+            rodapeFormasDePagamento.Text = AQUI_SE_CARREGAM_OS_DADOS_DA_FATURA.Texto
             ' When cash plus bank covers the total, nothing goes on credit and the surplus is
             ' taken off bank first. With a total of 100: cash 60 and bank 70 give cash 60 and bank
             ' 40, while cash 120 gives cash 100 and bank 0.
