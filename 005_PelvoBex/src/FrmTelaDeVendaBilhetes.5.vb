@@ -478,6 +478,9 @@ Public Class DetalheViagemParaRelatorio
         'DE ACESSO A BD)
         Conectar.Open()
 
+        Dim reader As OleDb.OleDbDataReader = Nothing
+        Try
+
         'DEFINIMOS O COMANDO
         Dim CampoNumeracao As String = "Numeracao, CodigoViagem, CodigoVendaServico, CodigoDetalheViagem, NomeDoAssento,"
         Dim Campo2 As String = "LinhaDaViagem, NomeAgenciaOrigem, NomeAgenciaChegada, DataPartida,"
@@ -497,7 +500,7 @@ Public Class DetalheViagemParaRelatorio
         ' so the parameter is never Nothing.
         comando.Parameters.AddWithValue("@CodigoVendaServico", If(CodigoVendaServico50, ""))
 
-        Dim reader As OleDb.OleDbDataReader = comando.ExecuteReader()
+        reader = comando.ExecuteReader()
 
 
         ' Only the first matching row is read. With no match, the Item calls below throw
@@ -530,6 +533,11 @@ Public Class DetalheViagemParaRelatorio
         Conectar.Close()
 
         Return NovoCliente
+
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            Conectar.Close()
+        End Try
 
     End Function
 
