@@ -57,6 +57,27 @@ Public Class OrcamentosTests
         Assert.Equal({"Revisão geral", "Troca de óleo"}, Linhas)
     End Sub
 
+    ' With a service saved: ORÇAMENTOS → Pró-Forma → the client → two services → Confirmar saves the
+    ' quote (OR), which is no purchase: the client's volume of purchases and current account move by
+    ' nothing.
+    <Fact>
+    Public Sub UmOrcamentoNaoContaNasComprasDoCliente()
+        UmServicoPeloPainel()
+        Using New MenataJuntoAoAnfitriao
+            NAVEGANDO.NÓS_GOSTAMOS = New Lanrobex.Preferencias(Servicos.St)
+            Using Janela As New Form, Painel As New Fz013MenuPSUniversalPROF
+                Painel.rodapeEhProForma.Text = "True"
+                Painel.rodapeCodigoModulo.Text = "PS"
+                Janela.Controls.Add(Painel)
+                Janela.Show()
+                VendasPeloMenuTests.Conduzir(AddressOf Painel.Button3.PerformClick, AddressOf Orcamento)
+            End Using
+        End Using
+        Assert.Equal("OR", CStr(SplitFormsTests.Consultar(Servicos.St, "SELECT TipoDeEmissao FROM tb011VendasServicosProf WHERE Confirmada = 1")(0)))
+        Assert.Equal(0.0, CDbl(SplitFormsTests.Consultar(Servicos.St, "SELECT VolumeDeCompras FROM tb01Clientes WHERE CodigoCliente = 'CL1'")(0)))
+        Assert.Equal(0.0, CDbl(SplitFormsTests.Consultar(Servicos.St, "SELECT TOTAL(ValorMovimento) FROM tb01MovimentosDoCliente WHERE CodigoCliente = 'CL1'")(0)))
+    End Sub
+
     ' A service's FT made from its pro-forma among the pro-formas (as SERVIÇOS → Criar documento → Factura
     ' makes it, VendaServicoMecanico013REAL on the pro-forma tables) is the open document until it is
     ' turned into an invoice and marked effectivated (ASSINAR_PROFORMA_EFECTIVADA, as Gerar FT does).

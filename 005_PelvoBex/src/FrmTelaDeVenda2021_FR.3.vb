@@ -983,7 +983,7 @@ Partial Public Class FrmTelaDeVenda2021_FR
         Dim Confirmada As Boolean = ssa.CONFIRMAR_VENDA_ACTUALIZANDO_A2(Venda, Assinatura.Codigo_do_documentoAgt, Assinatura.Quatro_caracteres)
         Dim PrimeiraCompra As Boolean = Not IsNumeric(rodapeNumeroDeCompras.Text) OrElse CInt(rodapeNumeroDeCompras.Text) = 0
         Dim Cliente As New Lanrobex.Cliente(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "Cliente")
-        Dim Movimentado As Boolean = Cliente.ACTUALIZAESTATISTICA_e_REGISTAR_MOVIMENTO_DEPOIS_DA_VENDA8888888(Venda.CodigoCliente, Venda.TotalPorPagar, 0, Now.Date,
+        Dim Movimentado As Boolean = Confirmada AndAlso Cliente.ACTUALIZAESTATISTICA_e_REGISTAR_MOVIMENTO_DEPOIS_DA_VENDA8888888(Venda.CodigoCliente, Venda.TotalPorPagar, 0, Now.Date,
                                         PrimeiraCompra, "V", EU2.USER_NAME, Venda.CodigoTipoDoc, Assinatura.Codigo_do_documentoAgt, "Compra de mercadoria (Produtos)")
         If Not (Confirmada And Movimentado) Then
             MessageBox.Show("Algumas operações falharam!", "TORVALOR/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)

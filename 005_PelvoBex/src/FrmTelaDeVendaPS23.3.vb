@@ -221,7 +221,7 @@ Partial Public Class FrmTelaDeVendaPS23
                   'Adicionar detalhes detalhados
                   If Not UCase(Numero_de_entrada_do_servico) = "VAZIO" And NÓS_GOSTAMOS.DE_FACTURAS_de_PS.PS_AddDestalhesDeTalhados Then
 
-                     Dim CodigoiTEM As String = tabelaProdutos.SelectedRows(0).Cells(7).Value
+                     Dim CodigoiTEM As String = If(tabelaProdutos.SelectedRows.Count > 0, tabelaProdutos.SelectedRows(0).Cells(7).Value, "")
                      ADICIONAR_DESCRICAO(Codigo_do_documento50, Codigo_do_servico50, Numero_de_entrada_do_servico, Servico_ESCOLHIDO)
 
                   End If
@@ -428,10 +428,10 @@ Partial Public Class FrmTelaDeVendaPS23
 
       Dim ValorPorSubtrair As Double = 0
 
-      ' This runs before Concluida is checked, so the client's statistics and movement are
-      ' recorded whether or not completion succeeded. The full TotalPorPagar is passed for every
-      ' document type.
-      Dim ClienteStatusActualizado As Boolean = LogicaDoCliente.ACTUALIZAESTATISTICA_e_REGISTAR_MOVIMENTO_DEPOIS_DA_VENDA8888888(VENDA50.CodigoCliente, VENDA50.TotalPorPagar, ValorPorSubtrair, Now.Date, CLIENTE_ESTA_COMPRANDO_PELA_PRIMEIRA_VEZ, "S", EU2.USER_NAME, rodapeCodigoTipoDocumento.Text, Codigo_do_documento50, TITULO_DO_DOCUMENTO)
+      ' The client's statistics and movement are recorded only when completion succeeded.
+      ' Proforma and order documents pass a zero amount.
+      Dim ClienteStatusActualizado As Boolean = False
+      If Concluida Then ClienteStatusActualizado = LogicaDoCliente.ACTUALIZAESTATISTICA_e_REGISTAR_MOVIMENTO_DEPOIS_DA_VENDA8888888(VENDA50.CodigoCliente, ValorAContar, ValorPorSubtrair, Now.Date, CLIENTE_ESTA_COMPRANDO_PELA_PRIMEIRA_VEZ, "S", EU2.USER_NAME, rodapeCodigoTipoDocumento.Text, Codigo_do_documento50, TITULO_DO_DOCUMENTO)
 
 
       Dim EnviarASEguinteMensagemDeEstadoDaVenda As String

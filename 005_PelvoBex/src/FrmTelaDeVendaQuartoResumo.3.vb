@@ -396,7 +396,7 @@ NODAR_ISSO_NO_FUTURO:
         Dim Confirmada As Boolean = LogicaDaVenda.ACTUALIZAR_CONCLUINDO_A_VENDA(Venda, Assinatura.Codigo_do_documentoAgt, Assinatura.Quatro_caracteres)
         Dim PrimeiraCompra As Boolean = Not IsNumeric(rodapeNumeroDeVendas1.Text) OrElse CInt(rodapeNumeroDeVendas1.Text) = 0
         Dim Cliente As New Cliente(dalbenia.String_de_Conexao, "Cliente")
-        Dim Movimentado As Boolean = Cliente.ACTUALIZAESTATISTICA_e_REGISTAR_MOVIMENTO_DEPOIS_DA_VENDA8888888(Venda.CodigoCliente, Venda.TotalPorPagar, 0, Now.Date,
+        Dim Movimentado As Boolean = Confirmada AndAlso Cliente.ACTUALIZAESTATISTICA_e_REGISTAR_MOVIMENTO_DEPOIS_DA_VENDA8888888(Venda.CodigoCliente, If(Venda.CodigoTipoDoc = "PP" Or Venda.CodigoTipoDoc = "OR", 0, Venda.TotalPorPagar), 0, Now.Date,
                                         PrimeiraCompra, "S", EU2.USER_NAME, Venda.CodigoTipoDoc, Assinatura.Codigo_do_documentoAgt, "Compra (de Serviços)")
         If Not (Confirmada AndAlso Movimentado) Then
             MessageBox.Show("Algumas operações falharam!", "TORVALOR/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
