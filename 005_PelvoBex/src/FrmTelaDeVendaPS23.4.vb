@@ -10,8 +10,11 @@ Partial Public Class FrmTelaDeVendaPS23
 #Region "Verbos activos que descrevem a manipulação desta tela"
 
     Private Sub ECLUIR_ITEM_DA_LISTA()
-        ' A row must be selected; SelectedRows(0) throws on an empty selection. Cells(5) holds the
-        ' item code.
+        ' A row must be selected. Cells(5) holds the item code.
+        If tabelaProdutos.SelectedRows.Count = 0 Then
+            MessageBox.Show("pOR FAVOR, SELECCIONE UM SERVIÇO!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim Codigo_Item As String = tabelaProdutos.SelectedRows(0).Cells(5).Value
         Dim Codigo_Venda As String = rodapeCodigoFactura.Text
         Dim stt As String = rodapeEhProforma.Text
@@ -174,7 +177,7 @@ Partial Public Class FrmTelaDeVendaPS23
         ' Setting this text fires TextChanged and so reruns ENTREGAR_VALOR. For FR without change
         ' handling, the cash field starts at the full total.
         If NÓS_GOSTAMOS.DE_EXPOSICAO.Gerir_troco_na_tela_de_venda = False And Tipo_do_documento = "FR" Then
-            textoValorCaixa.Text = Valor_Total
+            textoValorCaixa.Text = (CDbl(Valor_Total) / Taxa_De_Cambioo).ToString("R")
         Else
             textoValorCaixa.Text = ""
         End If

@@ -621,7 +621,7 @@ Partial Public Class FrmTelaDeVendaQuarto
         ' Setting the cash text reruns ENTREGAR_VALOR. For an FR without change handling, the
         ' cash field starts at the full total.
         If NÓS_GOSTAMOS.DE_EXPOSICAO.Gerir_troco_na_tela_de_venda = False And rodapeCodigoTipoDocumento.Text = "FR" Then
-            textoValorCaixa.Text = TOTAIS.Total_a_Pagar_KZ
+            textoValorCaixa.Text = TOTAIS.Total_a_Pagar_USD
         Else
             textoValorCaixa.Text = ""
         End If
