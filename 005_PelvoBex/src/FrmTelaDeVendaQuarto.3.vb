@@ -464,7 +464,11 @@ Partial Public Class FrmTelaDeVendaQuarto
 
         Dim ProformaBoleano As Boolean
 
-        ' At least one row must be selected, or SelectedRows(0) throws.
+        ' At least one row must be selected.
+        If tabelaProdutos.SelectedRows.Count = 0 Then
+            MessageBox.Show("POR FAVOR, SELECCIONE UM SERVIÇO!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         IdDoServicoRealizado = tabelaProdutos.SelectedRows(0).Cells(5).Value
         CodigoVenda = rodapeCodigoFactura.Text
         CodigoProforma = CBool(rodapeEhProforma.Text)
@@ -668,6 +672,7 @@ Partial Public Class FrmTelaDeVendaQuarto
             Resto = xml_do_pagmt.Valor_a_prazo
 
             SE_TROCARA = xml_do_pagmt.Texto
+            rodapeFormasDePagamento.Text = xml_do_pagmt.Texto
             ' When cash plus bank cover the total, nothing is deferred and the split is capped at
             ' the total. Example: total 100, cash 60, bank 70 gives cash 60, bank 40, deferred 0.
             If (Caixas + Bancos) >= NaoEfectuarPgmto Then

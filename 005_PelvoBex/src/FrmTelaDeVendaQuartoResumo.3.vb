@@ -564,11 +564,14 @@ NODAR_ISSO_NO_FUTURO:
     End Sub
 
     ''' <summary>
-    ''' At least one row must be selected, because SelectedRows(0) throws
-    ''' ArgumentOutOfRangeException when none is. Column 5 holds the item code, as in
+    ''' At least one row must be selected. Column 5 holds the item code, as in
     ''' LIMPAR_TODA_TABELA and EDITAR_SOMENTE_O_PRECO.
     ''' </summary>
     Private Sub ECLUIR_ITEM_DA_LISTA()
+        If tabelaProdutos.SelectedRows.Count = 0 Then
+            MessageBox.Show("pOR FAVOR, SELECCIONE UM SERVIÇO!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim CODIGO_DO_ITEM As String = tabelaProdutos.SelectedRows(0).Cells(5).Value
         Dim CODIGO_DA_VENDA As String = rodapeCodigoFactura.Text
 
