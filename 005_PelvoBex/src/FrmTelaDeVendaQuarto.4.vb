@@ -382,6 +382,7 @@ Partial Public Class FrmTelaDeVendaQuarto
     ''' </summary>
     Private Sub LISTAR_SERVICOS_DESTA_ACTEGORIA(ByVal CodigoCategoria50 As String)
         comboServico.Items.Clear()
+        comboServico.AutoCompleteCustomSource.Clear()
         For Each x As String In esteServicoDoQuarto80.LISTAR_TODOS_NOMES_DE_SERVICOS_DO_QUARTO_DESTA_CATEGORIA(CodigoCategoria50)
             comboServico.Items.Add(x)
             comboServico.AutoCompleteCustomSource.Add(x)

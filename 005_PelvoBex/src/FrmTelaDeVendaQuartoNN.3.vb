@@ -35,6 +35,7 @@ Partial Public Class FrmTelaDeVendaQuartoNN
 
         ' Items are cleared so that a repeated call lists only this category's services.
         comboServico.Items.Clear()
+        comboServico.AutoCompleteCustomSource.Clear()
 
         Dim Lista As New List(Of String)
 
