@@ -220,6 +220,10 @@ Partial Public Class FrmTelaDeVendaQuartoNN
     Private Sub ECLUIR_ITEM_DA_LISTA()
         ' Needs at least one selected row, and only the first selected row is removed. Cell 5
         ' holds the item code.
+        If Me.tabelaProdutos.SelectedRows.Count = 0 Then
+            MessageBox.Show("pOR FAVOR, SELECCIONE UM SERVIÇO!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim codigo_produto As String = Me.tabelaProdutos.SelectedRows.Item(0).Cells(5).Value
         Dim Codigo_venda As String = Me.rodapeCodigoFactura.Text
 
