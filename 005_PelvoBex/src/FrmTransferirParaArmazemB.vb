@@ -20,7 +20,7 @@ Public Class FrmTransferirParaArmazemB
         Dim convencao As String = EU2.USER_NAME
         codigoDoProduto = rodapeCodigoProduto.Text
 
-        If estoqueExistente >= quantidadeNecessaria Then
+        If quantidadeNecessaria > 0 AndAlso estoqueExistente >= quantidadeNecessaria Then
             Dim estoqueActualizocomSucesso As Boolean
             ' The move is recorded under the current user name.
             estoqueActualizocomSucesso = ControleEstoqueSuper.REDUZIR_PRODUTOS_NO_STOCK_TRANSFERINDO(codigoDoProduto, quantidadeNecessaria, convencao)
@@ -37,6 +37,7 @@ Public Class FrmTransferirParaArmazemB
                 ' The report is modal, so this form closes only after the report is dismissed. On
                 ' failure the form stays open for another try.
                 transf.ShowDialog()
+                transf.Dispose()
 
 
                 Me.Close()
