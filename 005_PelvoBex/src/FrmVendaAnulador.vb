@@ -23,14 +23,12 @@ Public Class FrmVendaAnulador
             Dim falhou As Boolean = aaa.ANULAR_COMPLETAMENTE_A_VENDA(id_venda, id_doc_AGT, motivo, USER_NAME, USER_NAME, Module1.cONTROLARsTOQUE, rodapeCodigoTipoDocumento.Text)
 
 
-            ' This runs before the result is tested, so on the sale path the customer movement is
-            ' voided whether or not the sale void succeeded. The other paths call it only on
-            ' success.
-            EXCLUIR_MOVIMENTO_DO_CLIENTE()
+            ' As on the other paths, the customer movement is voided only on success.
             ' A True result from the controller is treated as success. The treasury posting,
             ' reprint and close run only then, and False shows the failure message.
             If falhou = True Then
 
+                EXCLUIR_MOVIMENTO_DO_CLIENTE()
                 LANCAR_ANULAMENTO_NA_TESOURARIA("Venda")
 
                 'Agora Recuperando a venda
@@ -518,8 +516,8 @@ Public Class FrmVendaAnulador
         ' Codes are upper-cased so the comparisons below ignore case.
         Dim Codigo_pattern As String = UCase(rodapeCodigoTipoDocumento.Text)
 
-        ' The activity label must read "VENDA" for the sale paths. Any other value, including the
-        ' default "Vazio", takes the PS path.
+        ' The activity label must read "VENDA" or "VD" for the sale paths. Any other value,
+        ' including the default "Vazio", takes the PS path.
         Dim Codigo_actividade As String = UCase(rodapeActividade.Text)
 
         ' Routing by type code: FT/FR go to invoice voiding, PP/OR to pro-forma voiding, NC to the
@@ -527,14 +525,14 @@ Public Class FrmVendaAnulador
         ' message.
         If Codigo_pattern = "FT" Or Codigo_pattern = "FR" Then
 
-            If Codigo_actividade = "VENDA" Or Codigo_pattern = "VD" Then
+            If Codigo_actividade = "VENDA" Or Codigo_actividade = "VD" Then
                 ANULAR_FACTURA_FT_OU_FR_DE_VENDA()
             Else
                 ANULAR_FACTURA_FT_OU_FR_DE_ps()
             End If
         ElseIf Codigo_pattern = "PP" Or Codigo_pattern = "OR" Then
 
-            If Codigo_actividade = "VENDA" Or Codigo_pattern = "VD" Then
+            If Codigo_actividade = "VENDA" Or Codigo_actividade = "VD" Then
                 ANULAR_PROFORMA_DE_VENDA()
             Else
                 ANULAR_PROFORMA_DE_PS()
