@@ -267,6 +267,7 @@ Public Class FrmVerProformaPS
         ' ShowDialog blocks, so the report reloads only after the child form has closed, picking
         ' up whatever it added.
         x.ShowDialog()
+        x.Dispose()
         IR_PARA_RELATORIO_VERTICAL()
     End Sub
     Private Sub botaoPecas_Click(sender As Object, e As EventArgs) Handles botaoPecas.Click
@@ -282,6 +283,7 @@ Public Class FrmVerProformaPS
         x.rodapeEhProForma.Text = rodapeEhProforma.Text
         x.rodapeCodigoFactura.Text = CodPS
         x.ShowDialog()
+        x.Dispose()
         IR_PARA_RELATORIO_VERTICAL()
     End Sub
     Private Sub botaoServicos_Click(sender As Object, e As EventArgs) Handles botaoServicos.Click
