@@ -152,7 +152,7 @@ Public Class FrtContasReceberAndPagar
         Try
             CARREGAR_DADOS_COM_FILTRO()
         Catch ex As Exception
-
+            If Me.IsHandleCreated Then MessageBox.Show(ex.Message)
         End Try
     End Sub
 
