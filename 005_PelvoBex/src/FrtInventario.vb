@@ -115,7 +115,7 @@ Public Class FrtInventario
     End Sub
 
     Private Sub botaoVisualizar_Click(sender As Object, e As EventArgs) Handles botaoVisualizar.Click
-        CARREGAR_RELATORIO(1)
+        combomModeloInventario_SelectedIndexChanged(sender, e)
     End Sub
 
     Private Sub botaoCancelar_Click(sender As Object, e As EventArgs) Handles botaoCancelar.Click
