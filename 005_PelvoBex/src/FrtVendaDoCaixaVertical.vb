@@ -115,13 +115,13 @@ Public Class FrtVendaDoCaixaVertical
 
     ''' <summary>
     ''' Changing the selection raises this on both radio buttons, so the report loads twice; any
-    ''' error is swallowed here.
+    ''' error is shown to the user once the form's handle exists.
     ''' </summary>
     Private Sub radioResumido_CheckedChanged(sender As Object, e As EventArgs) Handles radioResumido.CheckedChanged
         Try
             CARREGAR_O_RELATORIO()
         Catch ex As Exception
-
+            If Me.IsHandleCreated Then MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -129,7 +129,7 @@ Public Class FrtVendaDoCaixaVertical
         Try
             CARREGAR_O_RELATORIO()
         Catch ex As Exception
-
+            If Me.IsHandleCreated Then MessageBox.Show(ex.Message)
         End Try
     End Sub
 
