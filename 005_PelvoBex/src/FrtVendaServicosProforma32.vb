@@ -67,7 +67,11 @@ Public Class FrtVendaServicosProforma32
             Dim Data_Inicio As DateTime = CDate(rodapeInicio.Text)
             Dim Data_Fim As DateTime = CDate(rodapeFim.Text)
 
-            Carrega_Relatorio_Detalhado(Data_Inicio, Data_Fim, Username, Dias_Prazos, Colorido)
+            Try
+                Carrega_Relatorio_Detalhado(Data_Inicio, Data_Fim, Username, Dias_Prazos, Colorido)
+            Catch exCarga As Exception
+                MessageBox.Show(exCarga.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
         Catch ex As Exception
 
         End Try
