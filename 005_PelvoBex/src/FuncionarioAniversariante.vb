@@ -59,6 +59,7 @@ Public Class FuncionarioAniversariante
         Dim CM As New OleDbCommand
         CS.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         CS.Open()
+        Try
 
         Dim String_do_Mes As String
         Dim String_do_Dia As String
@@ -129,16 +130,21 @@ Public Class FuncionarioAniversariante
             FuncionarioNiver.AnoNascimento = FuncionarioNiver.DataNascimento.Year
 
             ''CALCULAGEM DOS DIAS RESTANTES
-            FuncionarioNiver.DiasRestantes = FuncionarioNiver.DiaNascimento - DiaDoNiver
+            Dim ProximoNiver As Date = FuncionarioNiver.DataNascimento.Date.AddYears(DataActual.Year - FuncionarioNiver.AnoNascimento)
+            If ProximoNiver < DataActual Then ProximoNiver = FuncionarioNiver.DataNascimento.Date.AddYears(DataActual.Year + 1 - FuncionarioNiver.AnoNascimento)
+            FuncionarioNiver.DiasRestantes = (ProximoNiver - DataActual).Days
             ''Agora Adicinamos na lista
             Lista_do_Fundo_FTC.Add(FuncionarioNiver)
         Loop
 
-        ''Fechamos a CONECTOR com a Base de Dados
-        CS.Close()
+        AdaptadorDados.Close()
 
         ''DEvolvemos ao comando
         Return Lista_do_Fundo_FTC
+        Finally
+        ''Fechamos a CONECTOR com a Base de Dados
+        CS.Close()
+        End Try
 
     End Function
 
