@@ -53,6 +53,8 @@ Public Class FuncionarioListaMODELO1
 
         Conn.ConnectionString = Me.String_de_conexao_local80
         Conn.Open()
+        Dim Rd As System.Data.OleDb.OleDbDataReader = Nothing
+        Try
 
         JoinTabela = "tb12Bancos as B"
         ' This implicit join drops any employee whose bank code has no row in tb12Bancos, so the
@@ -70,7 +72,6 @@ Public Class FuncionarioListaMODELO1
         Cmd.CommandType = System.Data.CommandType.Text
         Cmd.Connection = Conn
 
-        Dim Rd As System.Data.OleDb.OleDbDataReader
         Rd = Cmd.ExecuteReader()
 
         Dim ColecçãoDeObjectos As New List(Of FuncionarioListaMODELO1)
@@ -147,8 +148,11 @@ Public Class FuncionarioListaMODELO1
             ColecçãoDeObjectos.Add(ObjFuncionario)
         End While
 
-        Conn.Close()
         Return ColecçãoDeObjectos
+        Finally
+            If Rd IsNot Nothing Then Rd.Close()
+            Conn.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -166,6 +170,8 @@ Public Class FuncionarioListaMODELO1
 
         Conn.ConnectionString = Me.String_de_conexao_local80
         Conn.Open()
+        Dim Rd As System.Data.OleDb.OleDbDataReader = Nothing
+        Try
 
         ' This query has no bank join, so employees without a bank record still appear here.
         Criterio = " WHERE Excluido = False ORDER BY Nome"
@@ -177,7 +183,6 @@ Public Class FuncionarioListaMODELO1
         Cmd.CommandType = System.Data.CommandType.Text
         Cmd.Connection = Conn
 
-        Dim Rd As System.Data.OleDb.OleDbDataReader
         Rd = Cmd.ExecuteReader()
 
         Dim ColecçãoDeObjectos As New List(Of FuncionarioListaMODELO1)
@@ -260,8 +265,11 @@ Public Class FuncionarioListaMODELO1
             ColecçãoDeObjectos.Add(ObjFuncionario)
         End While
 
-        Conn.Close()
         Return ColecçãoDeObjectos
+        Finally
+            If Rd IsNot Nothing Then Rd.Close()
+            Conn.Close()
+        End Try
     End Function
 
 End Class
