@@ -98,9 +98,9 @@ Public Class Fz013MenuPSMecanica
             Dim Hora As String = ZeroPositivo & "H" & ZeroDaData
             Dim ValorResumido As Double = Venda.Valor_Liquido
             ' Separators follow the current culture; only a plain space used as group separator
-            ' becomes a dot. Because of the # placeholders, 0.5 gives ".50 Kz" and 0 gives ".00
-            ' Kz".
-            Dim Valor = ValorResumido.ToString("#,###.00").Replace(" ", ".") & " Kz"
+            ' becomes a dot. The 0 placeholder keeps the leading zero, so 0.5 gives "0,50 Kz" or
+            ' "0.50 Kz" and 0 gives "0,00 Kz" or "0.00 Kz", depending on the culture.
+            Dim Valor = ValorResumido.ToString("#,##0.00").Replace(" ", ".") & " Kz"
 
             ' The other methods read these cells by position: 1 is Id_Venda, 8 goes under the
             ' client name header, 9 is "Sim"/"Não", 10 is Id_do_Cliente, 11 is the cancelled flag
