@@ -1503,6 +1503,11 @@ Public Class Fz013MenuPSUniversal777
         If ModuloExposicao.VERIFICAR_E_VALIDAR_CAIXA() Then
 
             'VALIDAÇÃO
+            If Tabela.SelectedRows.Count <> 1 Then
+                Dim MensagemSeleccao As String = EU2.Adjectivo & "Por favor seleccione um documento!"
+                MessageBox.Show(MensagemSeleccao, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             Dim Tipo_de_Documento2 As String = UCase(Tabela.SelectedRows(0).Cells(13).Value)
 
             ' Every type other than FR, not only FT, may open the collection notice. The module
