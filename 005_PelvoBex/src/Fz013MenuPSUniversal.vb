@@ -811,7 +811,7 @@ Public Class Fz013MenuPSUniversal
         End If
     End Sub
     Private Sub opcaoNovaFactura_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opcaoNovaFactura.Click
-        EMITIR_NOVA_FACTURA_RECIBO()
+        Button4_Click(sender, e)
     End Sub
     Private Sub EMITIR_RECIBO()
         Dim CaixaAberto As Boolean = ModuloExposicao.VERIFICAR_E_VALIDAR_CAIXA()
@@ -1373,16 +1373,12 @@ Public Class Fz013MenuPSUniversal
 
     End Sub
 
-    ''' <summary>
-    ''' The context-menu items call the emitting routines directly, without the AderiuNaFE check
-    ''' that the toolbar buttons make.
-    ''' </summary>
     Private Sub NofaFacturaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NofaFacturaToolStripMenuItem.Click
-        EMITIR_NOVA_FACTURA()
+        Button3_Click(sender, e)
     End Sub
 
     Private Sub NovaNotaDeCréditoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NovaNotaDeCréditoToolStripMenuItem.Click
-        EMITIR_NOTA_DE_CREDITO()
+        Button5_Click(sender, e)
     End Sub
 
     Private Sub EmitirReciboToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmitirReciboToolStripMenuItem.Click

@@ -474,7 +474,7 @@ Public Class Fz013MenuPSUniversalPROF
     End Sub
 
     Private Sub opcaoNovaFactura_Click(sender As Object, e As EventArgs) Handles opcaoNovaFactura.Click
-        EMITIR_NOVA_FACTURA()
+        Button3_Click(sender, e)
     End Sub
 
     Private Sub botaoSegundaVia_Click(sender As Object, e As EventArgs) Handles botaoSegundaVia.Click
@@ -785,11 +785,11 @@ Public Class Fz013MenuPSUniversalPROF
     End Sub
 
     Private Sub GerarFacturaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GerarFacturaToolStripMenuItem.Click
-        CONVERTER_FACTURA("FT")
+        Button1_Click(sender, e)
     End Sub
 
     Private Sub GerarFactraReciboToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GerarFactraReciboToolStripMenuItem.Click
-        CONVERTER_FACTURA("FR")
+        Button2_Click(sender, e)
     End Sub
 
     ''' <summary>
