@@ -127,10 +127,19 @@ Public Class Fz013MenuPsLavandaria
             campoDivida = COLOCAR_NO_FORMATO_CLIENTE(facturaUnica.Divida, False)
 
 
-            ' Uses the same positional layout as Carregar_Tabela, but only 15 values are passed.
-            ' The payment status cell in column 15 stays empty for rows loaded by this search.
+            Dim TotalDoEstado As String = "TP"
+            If facturaUnica.Divida > 0 Then
+                If facturaUnica.Valor_Liquido = facturaUnica.Divida Then
+                    TotalDoEstado = "NP"
+                Else
+                    TotalDoEstado = "PP"
+                End If
+            End If
+
+            ' Uses the same positional layout as Carregar_Tabela, including the payment status
+            ' in column 15.
             Tabela.Rows.Add(ContadorFactura_Actual, campoid, campoNumero_do_Cliente, campoFACTURA, CA_Data, CA_nova_hor,
-                            campoValor, campoDivida, campoNome, TELEFONE, NIFCLIENTE, MORADA, CampoCONFIRMADO, CampoESTADO, Tesour)
+                            campoValor, campoDivida, campoNome, TELEFONE, NIFCLIENTE, MORADA, CampoCONFIRMADO, CampoESTADO, Tesour, TotalDoEstado)
 
 
         Next
@@ -299,7 +308,7 @@ Public Class Fz013MenuPsLavandaria
             Dim EsT As String
             EsT = Tabela.SelectedRows(0).Cells(6).Value
             Dim DOCUMENTO_ANULADO As String
-            DOCUMENTO_ANULADO = UCase(Tabela.SelectedRows(0).Cells(8).Value) = "N"
+            DOCUMENTO_ANULADO = CBool(Tabela.SelectedRows(0).Cells(13).Value)
 
 
 
