@@ -192,6 +192,19 @@ Public Class RHPeloMenuTests
         Assert.Equal({"08H00", "17H00", "Salário Fixo"}, Vistos)
     End Sub
 
+    ' The HR settings refuse an exit time whose minutes pass 59 (17H75): the day saved stays 17H00.
+    <Fact>
+    Public Sub UmaSaidaComMinutosAlemDe59NaoSeGrava()
+        Using Menata As New MenataJuntoAoAnfitriao, Janela As New Form, Definicoes As New Fz01ConfiguracoesRH
+            Janela.Controls.Add(Definicoes)
+            Janela.Show()
+            Definicoes.textoHoraSaida1.Text = "17H75"
+            Assert.Equal({"MessageBoxForm"}, Modais(AddressOf Definicoes.botaoGravar1.PerformClick))
+        End Using
+        Dim Dia = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+        Assert.Equal({17, 0}, {Dia.Hora_de_Saida, Dia.Minuto_de_Saida})
+    End Sub
+
     ' Liv. de Pontos (Fz01LivroDePontos): the day's page rubricated, every employee put on it, and a click
     ' on Rui's edit image marks him Presente for the first run's day, 08H00 to 17H00: 540 minutes worked,
     ' none wasted.

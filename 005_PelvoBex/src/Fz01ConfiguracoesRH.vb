@@ -56,9 +56,7 @@ Public Class Fz01ConfiguracoesRH
     Private Sub ACTUALIZAR()
         ' Validation must run first because it writes the hour and minute labels that are read
         ' below. When it fails, those labels hold "Vazio" and are never converted.
-        If VALIDAR_HORA_DE_ENTRADA() = True Then
-            ' The rate text must convert to a number, or the implicit conversion throws before
-            ' anything is saved.
+        If VALIDAR_HORA_DE_ENTRADA() = True And IsNumeric(textoINSS.Text) And IsNumeric(textoInss2.Text) Then
             Dim INSSfuncionario As Double = textoINSS.Text
             Dim INSSEmpresa As Double = textoInss2.Text
             Dim subsidio As Boolean = selectorTributarSubssidioDaFuncao.Checked
@@ -116,7 +114,7 @@ Public Class Fz01ConfiguracoesRH
             ' returns False.
             Dim this_Found_Minuto As String = Separador_de_hora(1)
             If IsNumeric(this_Found_hora) = True And IsNumeric(this_Found_Minuto) = True Then
-                If CType(this_Found_hora, Integer) < 24 Then
+                If CType(this_Found_hora, Integer) < 24 And CType(this_Found_Minuto, Integer) < 60 Then
                     rodapeHoraEntrada.Text = this_Found_hora
                     rodapeMinutoEntrada.Text = this_Found_Minuto
                     validacaoHoraEntrada.Visible = False
@@ -141,8 +139,8 @@ Public Class Fz01ConfiguracoesRH
             Dim this_Found_Minuto_Saida As String = separador_de_hora_saida(1)
             If IsNumeric(this_Found_hora_saida) = True And IsNumeric(this_Found_Minuto_Saida) = True Then
                 ' Only hours are compared, so entry 08H00 and exit 08H30 is rejected. Minutes need
-                ' only be numeric.
-                If CType(this_Found_hora_saida, Integer) < 24 And CType(this_Found_hora_saida, Integer) > CType(this_Found_hora, Integer) Then
+                ' only be below 60.
+                If CType(this_Found_hora_saida, Integer) < 24 And CType(this_Found_Minuto_Saida, Integer) < 60 And CType(this_Found_hora_saida, Integer) > CType(this_Found_hora, Integer) Then
                     rodapeHoraSaida.Text = this_Found_hora_saida
                     rodapeMinutoSaida.Text = this_Found_Minuto_Saida
                     validacaoHoraSaida.Visible = False
