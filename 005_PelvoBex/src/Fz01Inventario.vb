@@ -216,8 +216,12 @@ Public Class Fz01Inventario
                 Dim codigoIInventario As String = Tabela_Funcionario.SelectedRows(0).Cells(1).Value
                 Dim vv As New Inventario(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
                 Dim testeEX2 As Boolean = vv.EXCLUIRDEFINITIVAMENTE(codigoIInventario)
-                Dim notificacao2 As String = "O Inventário foi anulado!"
-                MessageBox.Show(notificacao2, "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If testeEX2 Then
+                    Dim notificacao2 As String = "O Inventário foi anulado!"
+                    MessageBox.Show(notificacao2, "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Else
+                    MessageBox.Show("Não foi possível anular o inventário!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
                 CARREGAR_TABELA()
             End If
         Else
