@@ -154,6 +154,7 @@ Public Class Fz01LivroDePontos
 
         ' Rows are read back from the grid: column 1 is the hidden employee code and column 5 is
         ' the status text. Every row is saved with the same picker date and page.
+        Dim FALHAS As Integer = 0
         For Each row As DataGridViewRow In Me.Tabela_Funcionario.Rows
             Dim A As Integer = row.Index
             Dim CodigoF As String = Me.Tabela_Funcionario.Rows(A).Cells(1).Value
@@ -177,8 +178,16 @@ Public Class Fz01LivroDePontos
 
             Dim FACE As New AssinaturaDoLivroDePontos(dalbenia.String_de_Conexao)
             Dim EXECUTOU_COM_SUCESSO As Boolean = FACE.ASSINAR_SAIDA_DO_FUNCIONARIO_PELO_ADMIN(CodigoF, Codigo_Pagina_Livro50, Assinatura, Me.textoData.Text, H_Norm_Ent, H_Norm_Sai, M_Norm_Ent, M_Norm_Sai, OBSERVACAO20, CONVERTER_HORA_ENTRADA, CONVERTER_HORA_SAIDA, UtilizarHoraExtraAutomatica)
+            ' An employee on holiday gets no write by design, which is no failure.
+            If EXECUTOU_COM_SUCESSO = False And Assinatura <> "De férias" Then
+                FALHAS = FALHAS + 1
+            End If
         Next
-        MessageBox.Show("CHAMADA CONCLUÍDA COM SUCESSO!", "Chamada no L. de pontos", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If FALHAS = 0 Then
+            MessageBox.Show("CHAMADA CONCLUÍDA COM SUCESSO!", "Chamada no L. de pontos", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+            MessageBox.Show("Não foi possível gravar (" & FALHAS & ") registo(s)!", "Chamada no L. de pontos", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
         Call CARREGAR_TABELA(Me.rodapeCodigoPagina.Text)
     End Sub
     Private Sub BUSCAR_PAGINA_ACTUAL(ByVal Data50 As Date)
