@@ -219,7 +219,7 @@ Public Class Fz01SalarioProcessa30
                     Dim QEPGE As Boolean = PreGastos_X.EXCLUIR_PARA_DEFINITIVAMENTE1(CodPreGasto)
                     ' Fim da remocao do pre-gasto
 
-                    If WWW = True Then
+                    If QEPGE = True Or CodPreGasto = "" Then
                         msg1 = "O Processamento de salário foi Anulado!"
                         MessageBox.Show(msg1, "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         CARREGAR_TABELA()
