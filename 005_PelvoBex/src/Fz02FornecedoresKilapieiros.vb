@@ -42,9 +42,9 @@ Public Class Fz02FornecedoresKilapieiros
         Dim id_fornecedor As String = Tabela2.SelectedRows(0).Cells(1).Value.ToString
         Dim F As New FDetalheDeKilapisRecebidos()
         F.rodapeCodigoKilapi.Text = id_fornecedor
-        F.Show()
-        ' Show is non-modal, so this reload runs at once, before the details window is closed, and
-        ' does not wait for changes made there.
+        F.ShowDialog()
+        ' ShowDialog blocks, so this reload runs after the details window is closed and shows the
+        ' changes made there.
         CARREGAR_TABELA_COMPLETA()
     End Sub
     Private Sub CARREGAR_TABELA_COMPLETA()
@@ -58,10 +58,10 @@ Public Class Fz02FornecedoresKilapieiros
             contador += 1
             Dim ID_KILAPIRECEBIDO As String = kil.Id_kIL
             Dim NOME_DO_FORNECEDOR As String = kil.NOME_CLI
-            ' The "#" digits drop a leading zero, so 1234.5 gives "1,234.50 KZ" but 0.5 gives ".50
+            ' The "0" digit keeps a leading zero, so 1234.5 gives "1,234.50 KZ" and 0.5 gives "0.50
             ' KZ". Separators follow the current culture.
-            Dim VALOR_DO_FORNECEDOR As String = kil.DIVIDA.ToString("#,###.00 KZ")
-            Dim Vl_residual As String = kil.Vl_Residual.ToString("#,###.00 KZ")
+            Dim VALOR_DO_FORNECEDOR As String = kil.DIVIDA.ToString("#,##0.00 KZ")
+            Dim Vl_residual As String = kil.Vl_Residual.ToString("#,##0.00 KZ")
             Dim FX As String = CStr(kil.DATA_REC)
             Dim ESTADO As String = kil.Estado()
 
