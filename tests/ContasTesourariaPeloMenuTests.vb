@@ -181,4 +181,31 @@ Public Class ContasTesourariaPeloMenuTests
             End Sub)
     End Sub
 
+    ' TESOURARIA > Tesouraria (Fz02MenuGastos) filtered by a category: an expense already reversed
+    ' (its opposite entry booked, as FrmGastosExtorno books it) is not reversed a second time.
+    <Fact>
+    Public Sub UmLancamentoJaExtornadoNaoSeExtornaDeNovoNaCategoria()
+        VendaOutrasTests.NaSessao(
+            Sub(St)
+                NAVEGANDO.NÓS_A_MINHA_CAIXA.EstaAberto = True
+                Dim Registos As New Lanrobex.Gastos(St)
+                Dim Despesa As String = Registos.ADICIONAR("CX1", "CXI1", "0", "SN", 1500, Now.Date, "admin", 0, 1500, "Renda", "ODS", "Despesa", False, True, "0")
+                Assert.True(Registos.FAZER_EXTORNO("CX1", "CXI1", "admin", Despesa, "Engano", True))
+                Dim Abertas As New List(Of String)
+                Using Janela As New Form, Lancamentos As New Fz02MenuGastos
+                    Janela.Controls.Add(Lancamentos)
+                    Janela.Show()
+                    Lancamentos.comboCategoria.SelectedIndex = Lancamentos.comboCategoria.Items.IndexOf("Ordens de saque")
+                    Lancamentos.tabelaProdutos.Rows.Cast(Of DataGridViewRow)().Single(Function(L) CStr(L.Cells(1).Value) = Despesa).Selected = True
+                    Durante(AddressOf Lancamentos.EfectuarExtornoDaOperaçãoToolStripMenuItem.PerformClick,
+                            Function(Janela2)
+                                Abertas.Add(Janela2.GetType().Name)
+                                Return False
+                            End Function)
+                End Using
+                Assert.Equal({"MessageBoxForm"}, Abertas)
+                Assert.Equal("2", CStr(SplitFormsTests.Consultar(St, "SELECT COUNT(*) FROM tb08Gastos")(0)))
+            End Sub)
+    End Sub
+
 End Class

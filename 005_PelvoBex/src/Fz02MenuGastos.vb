@@ -24,9 +24,7 @@ Public Class Fz02MenuGastos
             Dim CorExtornado_NomeDaRubrica As Color = Color.Black
 
             TIPO = UCase(tabelaProdutos.Rows(i).Cells(CODIGO_COLUNA).Value)
-            ' Cell 8 holds FoiExtornado only when rows come from CARREGAR_TABELA_GERAL. The
-            ' category view adds eight values, so this cell is empty there, reads as False, and no
-            ' row in that view is painted as reversed.
+            ' Cell 8 holds FoiExtornado, which both loaders fill in.
             FoiExtornado = tabelaProdutos.Rows(i).Cells(8).Value
 
 
@@ -163,7 +161,7 @@ Public Class Fz02MenuGastos
                     TotalDespesas = TotalDespesas + G.Valor
                 End If
 
-                tabelaProdutos.Rows.Add(cont2, codigoGasto, DataPagamento, MeioPgto, TipoOperacao, Descricao, Quem_lancou, NomeRubrica)
+                tabelaProdutos.Rows.Add(cont2, codigoGasto, DataPagamento, MeioPgto, TipoOperacao, Descricao, Quem_lancou, NomeRubrica, G.FoiExtornado, G.CodigoExtorno)
 
             Next
             legendaTotalEntradas.Text = TotalReceitas.ToString("#,###.00, AOA")
@@ -192,9 +190,9 @@ Public Class Fz02MenuGastos
                 If Now.Date.Date = DataLancamento Then
                     If Quem_lancou = "MANUAL" Then
                         'Agora carrega a rubrica desse código ja descoberto
-                        Dim OperacaoDDT As String = tabelaProdutos.SelectedRows(0).Cells(6).Value
+                        Dim OperacaoDDT As String = tabelaProdutos.SelectedRows(0).Cells(4).Value
                         Dim ENTITY As String = ""
-                        If UCase(OperacaoDDT) = "ENTRADA" Or UCase(OperacaoDDT) = "E" Then
+                        If UCase(OperacaoDDT) = "ENTRADA" Or UCase(OperacaoDDT) = "RECEITA" Or UCase(OperacaoDDT) = "E" Then
                             ENTITY = "Cliente"
                         Else
                             ENTITY = "Fornecedor"
@@ -244,9 +242,9 @@ Public Class Fz02MenuGastos
 
             If Quem_lancou = "MANUAL" Then
                 'Agora carrega a rubrica desse código ja descoberto
-                Dim OperacaoDDT As String = tabelaProdutos.SelectedRows(0).Cells(6).Value
+                Dim OperacaoDDT As String = tabelaProdutos.SelectedRows(0).Cells(4).Value
                 Dim ENTITY As String = ""
-                If UCase(OperacaoDDT) = "ENTRADA" Or UCase(OperacaoDDT) = "E" Then
+                If UCase(OperacaoDDT) = "ENTRADA" Or UCase(OperacaoDDT) = "RECEITA" Or UCase(OperacaoDDT) = "E" Then
                     ENTITY = "Cliente"
                 Else
                     ENTITY = "Fornecedor"
@@ -520,8 +518,7 @@ Public Class Fz02MenuGastos
             If tabelaProdutos.SelectedRows.Count = 1 Then
                 'Possível codigo compra
                 Dim CodigoCompra As String = tabelaProdutos.SelectedRows(0).Cells(1).Value
-                ' In the category view cell 8 is empty, and CBool of an empty value gives False,
-                ' so those rows pass this check.
+                ' Cell 8 holds the reversed flag, which both loaders fill in.
                 Dim FoiExtornado As String = CBool(tabelaProdutos.SelectedRows(0).Cells(8).Value)
                 If FoiExtornado = False Then
                     Dim F = New FrmGastosExtorno
