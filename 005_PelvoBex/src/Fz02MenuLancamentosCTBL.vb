@@ -117,7 +117,7 @@ Public Class Fz02MenuLancamentosCTBL
                 Dim TIPO_DE_PESSOA As String
 
                 COD_COMPRA_EDITAR = Me.tabelaProdutos.SelectedRows(0).Cells(1).Value
-                TIPO1 = UCase(tabelaProdutos.SelectedRows(0).Cells(6).Value)
+                TIPO1 = UCase(tabelaProdutos.SelectedRows(0).Cells(5).Value)
 
                 dataABRIR_CAIXA = Now().Date
                 ' The row date is compared with midnight today, so it matches only when the cell
@@ -130,7 +130,7 @@ Public Class Fz02MenuLancamentosCTBL
 
                         Dim op As String
                         Dim novacom As frmCompras
-                        op = tabelaProdutos.SelectedRows(0).Cells(6).Value
+                        op = tabelaProdutos.SelectedRows(0).Cells(4).Value
                         TIPO_DE_PESSOA = "" 'defini-lo como vazio para inicializar a variavel
                         ' "ENTRADA" or "E", in any case, edits the entry as a client one. Every
                         ' other value, including empty, edits it as a supplier one.
@@ -191,14 +191,14 @@ Public Class Fz02MenuLancamentosCTBL
             Dim TIPO_DE_PESSOA As String
             Dim dia As Date
             COD_COMPRA_EDITAR = Me.tabelaProdutos.SelectedRows(0).Cells(1).Value
-            TIPO1 = UCase(tabelaProdutos.SelectedRows(0).Cells(6).Value)
+            TIPO1 = UCase(tabelaProdutos.SelectedRows(0).Cells(5).Value)
             dia = Me.tabelaProdutos.SelectedRows(0).Cells(2).Value
 
             If TIPO1 = "MANUAL" Then
 
                 Dim op As String
                 Dim novacom As frmCompras
-                op = tabelaProdutos.SelectedRows(0).Cells(6).Value
+                op = tabelaProdutos.SelectedRows(0).Cells(4).Value
                 TIPO_DE_PESSOA = "" 'defini-lo como vazio para inicializar a variavel
                 If UCase(op) = "ENTRADA" Or UCase(op) = "E" Then : TIPO_DE_PESSOA = "Cliente"
                 Else : TIPO_DE_PESSOA = "Fornecedor"
@@ -248,7 +248,7 @@ Public Class Fz02MenuLancamentosCTBL
                 Dim COD_COMPRA_EDITAR, TIPO1, pergunta40 As String
                 Dim resultado As Boolean
                 COD_COMPRA_EDITAR = Me.tabelaProdutos.SelectedRows(0).Cells(1).Value
-                TIPO1 = UCase(tabelaProdutos.SelectedRows(0).Cells(6).Value)
+                TIPO1 = UCase(tabelaProdutos.SelectedRows(0).Cells(5).Value)
 
                 If TIPO1 = "MANUAL" Then
                     Dim dia2, dia As Date
@@ -376,6 +376,7 @@ Public Class Fz02MenuLancamentosCTBL
             novacom.Label6.Text = op2
 
             novacom.ShowDialog()
+            novacom.Dispose()
             ' The grid reloads whether the dialog saved or was cancelled.
             CARREGAR_TABELA_GERAL()
 
