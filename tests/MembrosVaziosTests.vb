@@ -60,6 +60,28 @@ Public Class MembrosVaziosTests
             End Sub)
     End Sub
 
+    ' ADMINISTRAÇÃO > Orçamentos mensais (Fz02MenuOrcamento99): two months' budgets add up in the
+    ' legends' planned revenue and expenses, and Editar opens a budget still open in its form.
+    <Fact>
+    Public Sub OsOrcamentosSomamOsPrevistosEAbremParaEditar()
+        VendaOutrasTests.NaSessao(
+            Sub(St)
+                PelvoBex.NAVEGANDO.NÓS_A_MINHA_CAIXA.EstaAberto = True
+                Dim Orcamentos As New Lanrobex.OrcamentoMensal99(St)
+                Orcamentos.ADICIONAR14(Now.Year, 1, "admin", 1000, 800)
+                Orcamentos.ADICIONAR14(Now.Year, 2, "admin", 500, 300)
+                Using Janela As New Windows.Forms.Form, Painel As New PelvoBex.Fz02MenuOrcamento99
+                    Janela.Controls.Add(Painel)
+                    Janela.Show()
+                    Assert.Equal({Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(1500.0, True, "AOA", 4), Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(1100.0, True, "AOA", 4)},
+                                 {Painel.legendaReceitas.Text, Painel.legendaDespesas.Text})
+                    Painel.tabelaProdutos.Rows(0).Selected = True
+                    GetType(Windows.Forms.DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Painel.tabelaProdutos, {New Windows.Forms.DataGridViewCellEventArgs(2, 0)})
+                    Assert.Equal({"FrmOrcamentoCadastro99"}, RHPeloMenuTests.Modais(AddressOf Painel.botaoEditar.PerformClick))
+                End Using
+            End Sub)
+    End Sub
+
     ' G. PATRIMONIAL > Abrir Mega Menu (frmMenuIntegrado): the HR items open their screens as the HR
     ' menu (frmMenuSoRH) opens them, the price table as the sales menu does, the company's parameters
     ' as the control panel does; TESOURARIA > Definições > Gerais opens the company's parameters too.

@@ -22,6 +22,7 @@ Public Class Fz02MenuOrcamento99
         Dim natureza As String = comboNatureza.Text
         Dim QtdDespesasPrevistas As Double
         Dim QtdDespesasRealizadas As Double
+        Dim QtdReceitasPrevistas As Double
 
         ' UCase makes the match case-insensitive. The combo is editable, so typed text that is
         ' neither "Receitas" nor "Despesas" falls through to "Todas".
@@ -66,6 +67,8 @@ Public Class Fz02MenuOrcamento99
             EstadoPT = item.EstadoPT
             NomeMes = item.NomeMes
             Dim A As String = item.AnoFiscal
+            QtdDespesasPrevistas = QtdDespesasPrevistas + CDbl(item.DespesasPrevistas)
+            QtdReceitasPrevistas = QtdReceitasPrevistas + CDbl(item.ReceitasPrevistas)
 
             ' The argument order must match the designer column order, indices 0 to 9: Nº, Id,
             ' DESCRIÇÃO, MÊS, ANO, receitas and despesas previstas, the two hidden realizadas
@@ -80,7 +83,7 @@ Public Class Fz02MenuOrcamento99
 
         Next
         legendaDespesas.Text = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(QtdDespesasPrevistas, True, "AOA", 4)
-        legendaReceitas.Text = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(QtdDespesasRealizadas, True, "AOA", 4)
+        legendaReceitas.Text = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(QtdReceitasPrevistas, True, "AOA", 4)
 
         PINTAR_TABELA_INSERCAO()
         ' The selection is cleared after every load, so the next call leaves edit and delete
@@ -114,12 +117,12 @@ Public Class Fz02MenuOrcamento99
                 Dim EstadoGasto As String
 
                 Dim Descricao As String = tabelaProdutos.SelectedRows(0).Cells(1).Value
-                Dim EstadoGastoPT As String = UCase(tabelaProdutos.SelectedRows(0).Cells(7).Value)
 
                 EstadoGasto = CType(tabelaProdutos.SelectedRows(0).Cells(9).Value, Boolean)
 
                 If EstadoGasto = False Then
-                    If EstadoGastoPT = "EM CURSO" Then
+                    ' The grid holds no status, so the budget's own concluded flag decides.
+                    If ObjListaOrcamentos.BUSCAR_UMA_VENDA(Descricao).EstaConcluido = False Then
                         Dim Natureza As String = tabelaProdutos.SelectedRows(0).Cells(6).Value
                         VariavelDaApresentacao = ""
                         If UCase(Natureza) = "ENTRADA" Or UCase(Natureza) = "E" Then
@@ -131,6 +134,7 @@ Public Class Fz02MenuOrcamento99
                         FormEditarGastoOperacional.rodapeCodigoCompra.Text = Descricao
 
                         FormEditarGastoOperacional.ShowDialog()
+                        FormEditarGastoOperacional.Dispose()
                     Else
                         Dim mensagem1 As String = "Não é possível editar este registo."
                         Dim mensagem2 As String = "Porque este gasto já foi autorizado."
@@ -268,6 +272,7 @@ Public Class Fz02MenuOrcamento99
             Dim FormAdd As New FrmOrcamentoCadastro99
             FormAdd.rodapeCodigoCompra.Text = "Novo"
             FormAdd.ShowDialog()
+            FormAdd.Dispose()
             CARREGAR_TABELA_GERAL()
         End If
     End Sub
@@ -305,6 +310,7 @@ Public Class Fz02MenuOrcamento99
     Private Sub botaoCotegoria_Click(sender As Object, e As EventArgs) Handles botaoCotegoria.Click
         Dim Form1 As New F00MenuCategoriaGasto
         Form1.ShowDialog()
+        Form1.Dispose()
     End Sub
 
     Private Sub botaoRelatorios_Click(sender As Object, e As EventArgs) Handles botaoRelatorios.Click
@@ -325,6 +331,7 @@ Public Class Fz02MenuOrcamento99
     End Sub
 
     Private Sub comboAno_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboAno.SelectedIndexChanged
+        rodapeAno.Text = comboAno.Text
 
         CARREGAR_TABELA_GERAL()
 
@@ -363,6 +370,7 @@ Public Class Fz02MenuOrcamento99
             Form1.rodapeEtapa.Text = "Inicio"
             Form1.rodapeModelo.Text = Modelo50
             Form1.ShowDialog()
+            Form1.Dispose()
 
         Else
             Dim mensagem3 As String = "Por favor seleccione um Orçamento para Pré-visualizar!"
@@ -379,6 +387,7 @@ Public Class Fz02MenuOrcamento99
             Form1.rodapeEtapa.Text = "Final"
             Form1.rodapeModelo.Text = Modelo50
             Form1.ShowDialog()
+            Form1.Dispose()
 
         Else
             Dim mensagem3 As String = "Por favor seleccione um Orçamento para Pré-visualizar!"
@@ -395,6 +404,7 @@ Public Class Fz02MenuOrcamento99
             Form1.rodapeEtapa.Text = "Geral"
             Form1.rodapeModelo.Text = Modelo50
             Form1.ShowDialog()
+            Form1.Dispose()
 
         Else
             Dim mensagem3 As String = "Por favor seleccione um Orçamento para Pré-visualizar!"
@@ -414,6 +424,7 @@ Public Class Fz02MenuOrcamento99
                 Dim Form1 As New FrmTodasRubricas99
                 Form1.rodapeCodigoOrcamento.Text = CODIGO_COMPRA
                 Form1.ShowDialog()
+                Form1.Dispose()
                 CARREGAR_TABELA_GERAL()
             Else
                 Dim mensagem3 As String = "Por favor seleccione um Orçamento para abrir!"
