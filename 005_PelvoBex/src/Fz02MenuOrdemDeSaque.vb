@@ -75,6 +75,7 @@ Public Class Fz02MenuOrdemDeSaque
                 Saque.rodapeSaque.Text = CodigoOrdemSaque
 
                 Saque.ShowDialog()
+                Saque.Dispose()
                 ' Reloads whatever the dialog's outcome, so edits or cancellations show up at
                 ' once.
                 Me.CARREGAR_TABELA_GERAL()
@@ -95,6 +96,7 @@ Public Class Fz02MenuOrdemDeSaque
         Dim Saque As New FrmOrdemDeSaque
         Saque.rodapeSaque.Text = "Novo"
         Saque.ShowDialog()
+        Saque.Dispose()
         Me.CARREGAR_TABELA_GERAL()
     End Sub
 
@@ -279,6 +281,7 @@ Public Class Fz02MenuOrdemDeSaque
     Private Sub botaoRelatorios_Click(sender As System.Object, e As System.EventArgs) Handles botaoRelatorios.Click
         Dim frm As New FrtSaqueMapa
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub selectorAjustarTela_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles selectorAjustarTela.CheckedChanged
@@ -299,15 +302,15 @@ Public Class Fz02MenuOrdemDeSaque
 
     Private Sub comboMes_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles comboMes.SelectedIndexChanged
 
-        ' If the month name is not recognised, the exception is swallowed and the footer and grid
-        ' keep the previous month. The same happens to any error raised while reloading.
+        ' A name that is not a month gives 0, the whole year. An error raised while reloading is
+        ' shown.
         Try
             Dim numeroDoMes As Integer = Soldevan.BUSCAR_NUMERO_APARTIR_DO_NOME(comboMes.Text)
             rodapeMes.Text = numeroDoMes
             CARREGAR_TABELA_GERAL()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Resposta", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -337,6 +340,7 @@ Public Class Fz02MenuOrdemDeSaque
             Dim TalaoSaque As New FrtOrdemSaqueFicha
             TalaoSaque.rodapeCodigoSaque.Text = CodigoOrdemSaque
             TalaoSaque.ShowDialog()
+            TalaoSaque.Dispose()
         End If
 
     End Sub
@@ -353,6 +357,7 @@ Public Class Fz02MenuOrdemDeSaque
                 Dim Pagar As New FrmOrdemDeSaquePagamento
                 Pagar.rodapeCodigoOrdemSaque.Text = CodigoOrdemSaque
                 Pagar.ShowDialog()
+                Pagar.Dispose()
                 Me.CARREGAR_TABELA_GERAL()
             Else
                 Dim MenssagemDeTitulo As String = "ANTENÇÃO!" & vbNewLine & vbNewLine
