@@ -26,6 +26,9 @@ Public Class Fz02MenuPaca
 
         Dim lista As New List(Of Material)
         lista = Controle.LISTAR_CATEGORIAS_DE_CLIENTES()
+        If Filtro_Estatico_com_espaco_e_AND50 <> "" Then
+            lista = lista.FindAll(Function(m) m.Designacao IsNot Nothing AndAlso m.Designacao.IndexOf(textoPesquisa.Text, StringComparison.OrdinalIgnoreCase) >= 0)
+        End If
 
         'remover todos os registos da "tabelaProdutos"
         tabelaProdutos.Rows.Clear()
