@@ -120,7 +120,7 @@ Public Class Fz02MenuPreGastos
             Dim FoiGeradoAuto As String = CBool(tabelaProdutos.SelectedRows(0).Cells(9).Value)
             If FoiGeradoAuto = False Then
                 If EstadoGasto = "EM CURSO" Then
-                    Dim DESTINO As String = tabelaProdutos.SelectedRows(0).Cells(6).Value
+                    Dim DESTINO As String = tabelaProdutos.SelectedRows(0).Cells(4).Value
                     Dim Entidade As String = ""
 
                     If UCase(DESTINO) = "ENTRADA" Or UCase(DESTINO) = "E" Then
@@ -333,15 +333,18 @@ Public Class Fz02MenuPreGastos
     End Sub
 
     ''' <summary>
-    ''' Any exception while mapping the month name is swallowed. In that case the footer month and
-    ''' the grid keep their previous values.
+    ''' Any exception while mapping the month name or reloading the grid is shown to the user. In
+    ''' that case the footer month keeps its previous value.
     ''' </summary>
     Private Sub comboMes_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles comboMes.SelectedIndexChanged
+        Dim mesAnterior As String = rodapeMes.Text
         Try
             Dim mesNumero As Integer = BUSCAR_NUMERO_APARTIR_DO_NOME(comboMes.Text)
             rodapeMes.Text = mesNumero
             CARREGAR_TABELA_GERAL()
         Catch ex As Exception
+            rodapeMes.Text = mesAnterior
+            MessageBox.Show(ex.Message, "Resposta", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
