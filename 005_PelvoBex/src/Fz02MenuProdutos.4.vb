@@ -26,6 +26,10 @@ Partial Public Class Fz02MenuProdutos
     End Sub
 
     Private Sub COLOCAR_EM_PROMOCAO()
+        If tabelaProdutos.SelectedRows.Count <> 1 Then
+            MessageBox.Show("Por favor, seleccione um produto!", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim estado As Boolean = UCase(tabelaProdutos.SelectedRows(0).Cells(11).Value) = "SIM"
         Dim CodigoProduto As String = tabelaProdutos.SelectedRows(0).Cells(1).Value
         Dim Confirmacao As Boolean
@@ -58,7 +62,7 @@ Partial Public Class Fz02MenuProdutos
                     If TaxaPromocao > 0 And TaxaPromocao <= 100 Then
 
                         precoPost = pp.BUSCAR_PRECO_DE_VENDA_DE_UM_PRODUTO(CodigoProduto, False)
-                        If precoPost > TaxaPromocao Then
+                        If precoPost * TaxaPromocao / 100 <= precoPost Then
                             Dim confirmacao2 As Boolean
                             Dim mensagem2 As String
                             confirmacao2 = pp.COLOCAR_NO_ESTADO_DE_PROMOCAO(CodigoProduto, True, CStr(TaxaPromocao), "%")
@@ -298,6 +302,10 @@ Partial Public Class Fz02MenuProdutos
     End Sub
 
     Private Sub botaoEstadoDeVencimento_Click(sender As Object, e As EventArgs) Handles botaoEstadoDeVencimento.Click
+        If tabelaProdutos.SelectedRows.Count <> 1 Then
+            MessageBox.Show("Por favor, seleccione um produto!", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim CodigoDoProduto As String = tabelaProdutos.SelectedRows(0).Cells(1).Value.ToString
         Dim Expira As Boolean = CBool(tabelaProdutos.SelectedRows(0).Cells(12).Value)
         Dim fmp As New F03ProdutosExpirados()
@@ -401,6 +409,10 @@ Partial Public Class Fz02MenuProdutos
     End Sub
 
     Private Sub VerLotesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VerLotesToolStripMenuItem.Click
+        If tabelaProdutos.SelectedRows.Count <> 1 Then
+            MessageBox.Show("Por favor, seleccione um produto!", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim CodigoDoProduto As String = tabelaProdutos.SelectedRows(0).Cells(1).Value.ToString
         Dim Expira As Boolean = CBool(tabelaProdutos.SelectedRows(0).Cells(12).Value)
         Dim fmp As New FDetalheLoteamento()
