@@ -326,6 +326,7 @@ Partial Public Class Fz02MenuProdutos17
 
             CARREGAR_TABELA_GERAL12(FILTRO, ORDENACAO)
         Catch ex As Exception
+            If Me.IsHandleCreated Then MessageBox.Show(ex.Message, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -338,6 +339,7 @@ Partial Public Class Fz02MenuProdutos17
             Dim ORDENACAO As String = "P.CodigoProduto ASC"
             CARREGAR_TABELA_GERAL12(FILTRO, ORDENACAO)
         Catch ex As Exception
+            If Me.IsHandleCreated Then MessageBox.Show(ex.Message, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -362,7 +364,7 @@ Partial Public Class Fz02MenuProdutos17
 
         ' BETWEEN includes both ends, so with a minimum of 10 and a maximum of 50, products priced
         ' exactly 10 or 50 are listed.
-        Dim FILTRO As String = "P.PrecoDeVenda BETWEEN " & minimo & " AND " & MAXIMO & ""
+        Dim FILTRO As String = "P.PrecoDeVenda BETWEEN " & minimo.ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND " & MAXIMO.ToString(System.Globalization.CultureInfo.InvariantCulture) & ""
 
         CARREGAR_TABELA_GERAL12(FILTRO, ORDENACAO)
 
@@ -457,6 +459,7 @@ Partial Public Class Fz02MenuProdutos17
 
 
         Catch ex As Exception
+            If Me.IsHandleCreated Then MessageBox.Show(ex.Message, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
