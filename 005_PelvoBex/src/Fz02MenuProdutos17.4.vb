@@ -23,6 +23,7 @@ Partial Public Class Fz02MenuProdutos17
                     telaTransferir.rodapeCodigoProduto.Text = codigo_produto
                     ' ShowDialog blocks until the transfer window closes.
                     telaTransferir.ShowDialog()
+                    telaTransferir.Dispose()
                     ' The list reloads after the dialog closes, even when it was closed without
                     ' transferring.
                     CARREGAR_TABELA_GERAL12("", "")
@@ -52,6 +53,7 @@ Partial Public Class Fz02MenuProdutos17
                     Dim telaTransferir As New FrmTransferirParaArmazemA
                     telaTransferir.rodapeCodigoProduto.Text = codigo_produto
                     telaTransferir.ShowDialog()
+                    telaTransferir.Dispose()
                     CARREGAR_TABELA_GERAL12("", "")
                 Else
                     Dim mensagem As String = "" & "Por favor, seleccione um produto!"
