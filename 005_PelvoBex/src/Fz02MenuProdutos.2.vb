@@ -28,10 +28,8 @@ Partial Public Class Fz02MenuProdutos
         ' Zero or several selected rows both disable the product actions, so each action can
         ' assume a single selected row.
         If tabelaProdutos.SelectedRows.Count = 1 Then
-            ' Column 10 is read as the promotion flag, and the menu text follows it. Column 10 is
-            ' hidden outside test mode, but a hidden column still holds its values, so this read
-            ' works either way.
-            Dim EM_PROMOCAO = CType(tabelaProdutos.SelectedRows(0).Cells(10).Value, Boolean)
+            ' Column 11 holds the promotion text ("Sim" or "Não"), and the menu text follows it.
+            Dim EM_PROMOCAO = UCase(tabelaProdutos.SelectedRows(0).Cells(11).Value) = "SIM"
             If EM_PROMOCAO Then
                 botaoPromocao.Text = "Terminar promoção"
             Else
@@ -75,8 +73,7 @@ Partial Public Class Fz02MenuProdutos
 
     Private Sub CONTROLAR_COLUNAS_DA_TABELA()
         ' Columns are hidden by position, so adding or reordering grid columns changes which ones
-        ' these lines hide. Column 10 must stay the promotion flag read when a product is
-        ' selected.
+        ' these lines hide.
         If NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste = False Then
             tabelaProdutos.Columns(1).Visible = False
             tabelaProdutos.Columns(10).Visible = False

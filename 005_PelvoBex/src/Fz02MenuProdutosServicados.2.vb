@@ -24,9 +24,8 @@ Partial Public Class Fz02MenuProdutosServicados
         ' Only a single selected row enables the product actions; no selection or a multi-row
         ' selection disables them all.
         If (tabelaProdutos.SelectedRows.Count = 1) Then
-            ' Column 10 holds the promotion flag. It is hidden outside test mode but still read
-            ' here, so it must stay in the table.
-            Dim selecionadoPromocao As Boolean = tabelaProdutos.SelectedRows(0).Cells(10).Value
+            ' Column 11 holds the promotion text ("Sim" or "Não"), as COLOCAR_EM_PROMOCAO reads it.
+            Dim selecionadoPromocao As Boolean = (UCase(tabelaProdutos.SelectedRows(0).Cells(11).Value) = "SIM")
             If selecionadoPromocao = True Then
                 botaoPromocao.Text = "Terminar promoção"
             Else
@@ -55,8 +54,7 @@ Partial Public Class Fz02MenuProdutosServicados
     Private Sub CONTROLAR_COLUNAS_DA_TABELA()
 
         If NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste = False Then
-            ' Hiding columns 1 and 10 only affects display; the colouring and selection logic
-            ' still read column 10.
+            ' Hiding columns 1 and 10 only affects display; the colouring still reads column 10.
             tabelaProdutos.Columns(1).Visible = False
             tabelaProdutos.Columns(10).Visible = False
         End If
