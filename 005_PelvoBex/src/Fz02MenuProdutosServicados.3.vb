@@ -312,6 +312,7 @@ Partial Public Class Fz02MenuProdutosServicados
             End If
             CARREGAR_TABELA_GERAL12(filtro, ordenar)
         Catch ex As Exception
+            If Me.IsHandleCreated Then MessageBox.Show("Não foi possível carregar a lista de produtos!" & vbNewLine & ex.Message, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -331,7 +332,7 @@ Partial Public Class Fz02MenuProdutosServicados
             ordenado = "P.PrecoDeVenda DESC"
         End If
         ' BETWEEN is inclusive at both ends, so 10 and 50 list products priced exactly 10 or 50.
-        Dim filtro = "P.PrecoDeVenda BETWEEN " & precoMIn & " AND " & precoMAx & ""
+        Dim filtro = "P.PrecoDeVenda BETWEEN " & precoMIn.ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND " & precoMAx.ToString(System.Globalization.CultureInfo.InvariantCulture) & ""
         CARREGAR_TABELA_GERAL12(filtro, ordenado)
     End Sub
 
@@ -384,9 +385,9 @@ Partial Public Class Fz02MenuProdutosServicados
                     If VALOR_DE_DESCONTO > 0 And VALOR_DE_DESCONTO <= 100 Then
 
                         Dim pre = pp.BUSCAR_PRECO_DE_VENDA_DE_UM_PRODUTO(codigo, False)
-                        ' The sale price must be strictly greater than the entered rate, e.g. a
-                        ' price of 5 with a rate of 10 is refused.
-                        If pre > VALOR_DE_DESCONTO Then
+                        ' The discount amount, the entered rate applied to the sale price, must
+                        ' not be greater than the sale price.
+                        If pre >= pre * VALOR_DE_DESCONTO / 100 Then
 
                             Dim pp6 = pp.COLOCAR_NO_ESTADO_DE_PROMOCAO(codigo, True, VALOR_DE_DESCONTO, "%")
                             If pp6 = True Then
@@ -449,7 +450,7 @@ Partial Public Class Fz02MenuProdutosServicados
             Dim FIL As String = ""
             Me.CARREGAR_TABELA_GERAL12(FIL, ordenacao)
         Catch ex As Exception
-
+            If Me.IsHandleCreated Then MessageBox.Show("Não foi possível carregar a lista de produtos!" & vbNewLine & ex.Message, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
