@@ -19,7 +19,7 @@ Public Class Fz02MenuSaftDocument
         'CABECALHO
         Dim ESTADO_DA_OPERACAO_CABECALHO As Boolean = SaftCabecalho.CRIAR_O_CABECALHO(Data_Inicio50, Data_Fim50, dataCriacao50, Ano_fiscal50, Comentario_do_Cabecalho50)
         ' Progress steps add up to 5 + 10 + 10 + 5 + 70 = 100, the bar's MaximumValue.
-        Posicao_total80 += 5
+        Posicao_total80 = 5
         BARRA_DE_PROGRESSO_ANDANDO()
 
 
@@ -81,8 +81,7 @@ Public Class Fz02MenuSaftDocument
         CRIAR_SAFT = ESTADO_DA_OPERACAO_CABECALHO And ESTADO_DA_OPERACAO_CLIENTES And ESTADO_DA_OPERACAO_IMPOSTOS And ESTADO_DA_OPERACAO_DOCUMENTOS_DE_VENDA And ESTADO_DE_CRIACAO_DO_Registo
     End Function
     Private Sub BARRA_DE_PROGRESSO_ANDANDO()
-        ' Keeps the bar within its MaximumValue of 100, because Posicao_total80 is only ever added
-        ' to.
+        ' Keeps the bar within its MaximumValue of 100.
         If Posicao_total80 <= 100 Then
             BarraDeProgessoGrande.Value = Posicao_total80
         End If
@@ -152,8 +151,13 @@ Public Class Fz02MenuSaftDocument
     End Sub
     Private Sub EXECUTAR_PROCESSO_DO_SAFT(ByVal User50 As String, ByVal UsuarioMesmo50 As String)
         BarraDeProgessoGrande.Visible = True
-        ' Implicit conversion: empty or non-numeric combo text throws here.
-        Dim ano_Fiscal As Integer = COMBOAnoFiscal.Text
+        ' Empty or non-numeric combo text stops the export with a message.
+        Dim ano_Fiscal As Integer
+        If Not Integer.TryParse(COMBOAnoFiscal.Text, ano_Fiscal) Then
+            BarraDeProgessoGrande.Visible = False
+            MessageBox.Show("Por favor, indique um ano fiscal válido!", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         ' The month is today's month, not one taken from the chosen period.
         Dim mes As Integer = Now.Month
         Dim comentario As String = "Sem comentários"
