@@ -17,7 +17,7 @@ Public Class ProjectoFacturaTests
                 Janela.Show()
                 ServicosFeitosTests.UmServicoComDoisServicosFeitos(Painel)
                 Painel.tabelaProdutos.Rows(0).Selected = True
-                Painel.FacturaToolStripMenuItem1.PerformClick()
+                SplitFormsTests.FecharAvisosDurante(AddressOf Painel.FacturaToolStripMenuItem1.PerformClick)
             End Using
             Dim Factura As String = CStr(SplitFormsTests.Consultar(St, "SELECT CodigoVendaServico FROM tb011VendasServicosProf WHERE TipoDeEmissao = 'FT'")(0))
             ServicosFeitosTests.GerarFT(Factura, Sub(F)

@@ -38,6 +38,21 @@ Public Class ProjectosServicosTests
         End Sub)
     End Sub
 
+    ' A project's "Mão de obra" answered with Cancel (no value) saves nothing and leaves the panel at work.
+    <Fact>
+    Public Sub AMaoDeObraCanceladaNaoGravaNada()
+        HotelViagensPeloMenuTests.NaSessao(ServicosFeitosTests.Projecto, Sub(St)
+            Using Janela As New Form, Painel As New Fz02MenuServicos114
+                Janela.Controls.Add(Painel)
+                Janela.Show()
+                ServicosFeitosTests.UmServico(Painel)
+                Painel.tabelaProdutos.Rows(0).Selected = True
+                SplitFormsTests.FecharAvisosDurante(AddressOf Painel.Button3.PerformClick)
+            End Using
+            Assert.Equal(0.0, CDbl(SplitFormsTests.Consultar(St, "SELECT P.MaoDeObra FROM tb011VendasServicosProf P, tb14ProJectosDeCC J WHERE P.CodigoVendaServico = J.CodigoVendaServicoProF")(0)))
+        End Sub)
+    End Sub
+
     ' A project's services done, its pro-forma turned into an FT (PRÓ-FORMAS → Gerar FT, confirmed): the
     ' project names the FT, and its edit (a double click on its row) is refused with the panel's message.
     <Fact>

@@ -402,10 +402,11 @@ Public Class Fz02MenuServicos114
         If CodigoVendaReal = "0" Then
             If tabelaProdutos.SelectedRows.Count = 1 Then
                 Dim novoValor As Double
-                ' Cancel or an empty answer returns "", and converting "" to Double throws
-                ' InvalidCastException, so nothing is saved. The decimal separator follows the
-                ' current culture.
-                novoValor = InputBox("Valor da mão de obra", "Pegando a mão de obra")
+                ' Cancel or an empty answer returns "", which leaves without saving anything.
+                ' The decimal separator follows the current culture.
+                Dim textoValor As String = InputBox("Valor da mão de obra", "Pegando a mão de obra")
+                If textoValor = "" Then Exit Sub
+                novoValor = textoValor
                 Dim CodigoVendaPro50 As String = tabelaProdutos.SelectedRows.Item(0).Cells(9).Value ''codigo da venda
                 Dim novaVendaProjecto As New VendaServicoMecanico013PROF(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
                 Dim registOK As Boolean = novaVendaProjecto.ACTUALIZAR_SO_Mao_de_obra(CodigoVendaPro50, novoValor)
@@ -433,9 +434,10 @@ Public Class Fz02MenuServicos114
         ' This action does not check the real sale code, so the rate can be changed on an invoiced
         ' project too. It is keyed by the project code in cell 1, not the pro-forma code.
         If tabelaProdutos.SelectedRows.Count = 1 Then
-            ' Same rule as for labour: an empty or cancelled answer throws on the Double
-            ' conversion.
-            Dim Taxa50 As Double = InputBox("Taxa de execussão:", "Pegando taxa de execussão")
+            ' Same rule as for labour: an empty or cancelled answer leaves without saving.
+            Dim textoTaxa As String = InputBox("Taxa de execussão:", "Pegando taxa de execussão")
+            If textoTaxa = "" Then Exit Sub
+            Dim Taxa50 As Double = textoTaxa
             Dim CodigoVendaProjecto As String = tabelaProdutos.SelectedRows.Item(0).Cells(1).Value ''codigo venda 'e nome
             Dim ProJ50 As New Projecto(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
             Dim Registo_arctualizado As Boolean = ProJ50.ACTUALIZAR_TAXA(CodigoVendaProjecto, Taxa50)
@@ -451,8 +453,11 @@ Public Class Fz02MenuServicos114
     End Sub
 
     Private Sub REsumidaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles REsumidaToolStripMenuItem.Click
-        ' Requires a selected row. With none, SelectedRows.Item(0) throws
-        ' ArgumentOutOfRangeException, because these menu items are not disabled by selection.
+        ' Requires a selected row, because these menu items are not disabled by selection.
+        If tabelaProdutos.SelectedRows.Count <> 1 Then
+            MessageBox.Show("Por favor seleccione um registo!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim CodigoVendaProjecto As String = tabelaProdutos.SelectedRows.Item(0).Cells(1).Value
         Dim VisualizarRelatorio As New F14RelatorioFichaDeProjecto
         VisualizarRelatorio.rodapeCodigoProjecto.Text = CodigoVendaProjecto
@@ -460,6 +465,10 @@ Public Class Fz02MenuServicos114
     End Sub
 
     Private Sub DetalhadaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DetalhadaToolStripMenuItem.Click
+        If tabelaProdutos.SelectedRows.Count <> 1 Then
+            MessageBox.Show("Por favor seleccione um registo!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim CodigoVendaProjecto As String = tabelaProdutos.SelectedRows.Item(0).Cells(1).Value
         Dim VisualizarRelatorio As New F14RelatorioFichaDetalhesProjecto
         VisualizarRelatorio.rodapeCodigoProjecto.Text = CodigoVendaProjecto
@@ -516,7 +525,9 @@ Public Class Fz02MenuServicos114
                 ' codes, and the row colouring and payment history views read them.
                 Dim DeProformaParaReal As String = NovtaEstaVendaReal.CONVERTER_PROFORMA_PARA_NORMAL(CodigoClienteNomeCliente, CodigoDaVenda50, Data50, CodigoUtilizador, UserNameUtilizador, NomeCompletoUtilizador, CodigoVendaProFormaProjecto, CodigoTipoDoc80)
                 Dim MenssagemCompleta As String = "Venda de serviço registado com sucesso" & vbCrLf & "Côdigo da Venda: " & DeProformaParaReal
+                MessageBox.Show(MenssagemCompleta, "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 IR_PARA_FACTURA(CodigoTipoDoc80, DeProformaParaReal)
+                CARREGAR_TABELA_GERAL("")
             Else
                 MessageBox.Show("Por favor seleccione um registo!", "Norificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
@@ -529,9 +540,13 @@ Public Class Fz02MenuServicos114
         End If
     End Sub
     Private Sub FacturaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FacturaToolStripMenuItem.Click
+        If tabelaProdutos.SelectedRows.Count <> 1 Then
+            MessageBox.Show("Por favor seleccione um registo!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim CodigoVendaReal As String = tabelaProdutos.SelectedRows.Item(0).Cells(10).Value
         ' Cell 10 holds the real sale code, and "0" means no invoice yet. A selected row is
-        ' required, as Item(0) throws when none is selected.
+        ' required, so the selection is checked first.
         If CodigoVendaReal <> "0" Then
             Dim CodigoVendaServicoMecanico As String = tabelaProdutos.SelectedRows.Item(0).Cells(10).Value
             IR_PARA_FACTURA("FT", CodigoVendaServicoMecanico)
@@ -619,7 +634,11 @@ Public Class Fz02MenuServicos114
     End Sub
 
     Private Sub PRE_VISUALIZAR_DETALHES_FINANCEIROS()
-        ' Same checks as VER_DETALHES but without the selection guard, so it needs a selected row.
+        ' Same checks as VER_DETALHES, the selected row first.
+        If tabelaProdutos.SelectedRows.Count <> 1 Then
+            MessageBox.Show("Por favor seleccione um registo!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim CodigoVendaReal As String = tabelaProdutos.SelectedRows.Item(0).Cells(10).Value
         Dim CodigoTipoDocumento As String = tabelaProdutos.SelectedRows.Item(0).Cells(12).Value
         If CodigoVendaReal <> "0" Then
@@ -651,8 +670,11 @@ Public Class Fz02MenuServicos114
 
     Private Sub EMITIR_UM_RECIBO()
         Dim EhProforma As Boolean = rodapeEhProforma.Text ''vem do estado operacional
-        ' Requires a selected row. Button6 is never disabled, so with no selection Item(0) throws
-        ' ArgumentOutOfRangeException.
+        ' Requires a selected row. Button6 is never disabled, so the selection is checked here.
+        If tabelaProdutos.SelectedRows.Count <> 1 Then
+            MessageBox.Show("Por favor seleccione um registo!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim CodigoVendaReal As String = tabelaProdutos.SelectedRows.Item(0).Cells(10).Value
 
         ' A receipt needs an issued invoice. The document type is not checked here, so FR projects
