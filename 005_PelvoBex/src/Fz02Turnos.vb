@@ -127,7 +127,9 @@ Public Class Fz02Turnos
 
             CARREGAR_TABELA()
         Catch ex As Exception
-
+            If Me.comboNomes.Items.Count > 0 Then
+                MessageBox.Show(ex.Message, "JALNEVAN/Erro", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         End Try
     End Sub
 
