@@ -12,9 +12,9 @@ Public Class Fz03MenuDocVendas
             Dim N_max_de_colunas As Integer = 6
             Dim colore_a_nova_linha As Color = Color.Black
             Dim Estado_de_pagamento As String = UCase(Tabela.Rows(indiceLinha).Cells(8).Value)
-            Dim Estado_de_documento As String = UCase(Tabela.Rows(indiceLinha).Cells(11).Value)
-            ' Rows whose cell 11 reads PP or NP, in any case, are drawn red and all others black.
-            ' After Carregar_Tabela, cell 11 holds Id_Venda.
+            Dim Estado_de_documento As String = UCase(Tabela.Rows(indiceLinha).Cells(10).Value)
+            ' Rows whose cell 10 reads PP or NP, in any case, are drawn red and all others black.
+            ' After Carregar_Tabela, cell 10 holds Estado_de_pagamento.
             If (Estado_de_documento = "PP" Or Estado_de_documento = "NP") Then
                 colore_a_nova_linha = Color.Red
             Else
@@ -80,8 +80,8 @@ Public Class Fz03MenuDocVendas
         Next
         'PINTA A TABELA DE ACORDO COM O ID ANTERIOR
         Tabela.ClearSelection()
-        ' Runs right after ClearSelection, when no row is selected, so the buttons keep whatever
-        ' state they had before the reload.
+        ' Runs right after ClearSelection, when no row is selected, so the buttons stay disabled
+        ' until a row is picked.
         PREPARAR_VISIBILIDADE_DOS_BOTOES()
         PINTAR_TABELA_INSERCAO()
     End Sub
@@ -113,8 +113,16 @@ Public Class Fz03MenuDocVendas
                 Estado = "Sim"
             End If
             Dim CodigoEncomenda As String = item.Codigo_Encomenda
+            Dim Cod_Doc_Saft As String = item.Cod_Doc_Saft
+            Dim AntesId_Tipo_Doc As String = item.Id_TipoDoc
+            Dim Tipo_De_Documento As String = item.Nome_TipoDoc
+            Dim ValorEmdivida As String = item.Valor_em_Kilapi.ToString("#,###.00") + " Kz"
+            Dim ValorEmdividaAux As Double = item.Valor_Liquido - item.Valor_em_Kilapi
+            Dim Valor_restante As String = ValorEmdividaAux.ToString("#,###.00") + " Kz"
             'PREENCHER A TABELA
-            Me.Tabela.Rows.Add(NumeroDeLinha, Id_Venda, Nome_Cliente, ValorTotalFormatado, DataFormatada, HoraFormatada, NomeFuncionario, Estado, CodigoEncomenda)
+            Me.Tabela.Rows.Add(NumeroDeLinha, Cod_Doc_Saft, Nome_Cliente,
+                               ValorTotalFormatado, DataFormatada, Valor_restante, ValorEmdivida,
+                               item.Estado_do_Documento, Tipo_De_Documento, CodigoEncomenda, item.Estado_de_pagamento, Id_Venda, AntesId_Tipo_Doc, Estado)
         Next
         'PINTA A TABELA DE ACORDO COM O ID ANTERIOR
         Tabela.ClearSelection()
@@ -151,6 +159,9 @@ Public Class Fz03MenuDocVendas
                 Me.botaoRecibo.Enabled = False
                 Me.botaoNotaDeCobranca.Enabled = False
             End If
+        Else
+            Me.botaoRecibo.Enabled = False
+            Me.botaoNotaDeCobranca.Enabled = False
         End If
     End Sub
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -160,8 +171,7 @@ Public Class Fz03MenuDocVendas
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Sub FACTURA_SEGUNDA_VIA()
         If Me.Tabela.SelectedRows.Count = 1 Then
-            ' Cell 1 holds Cod_Doc_Saft after Carregar_Tabela but Id_Venda after a name search, so
-            ' the code passed on depends on which loader filled the grid.
+            ' Cell 1 holds Cod_Doc_Saft after either loader.
             Dim Codigo_registado As String = CStr(Me.Tabela.SelectedRows.Item(0).Cells(1).Value)
             Dim Janela_Prop_Impressao As New FrmFacturaBig2023
             Janela_Prop_Impressao.rodapeActividade.Text = "VD"
@@ -216,26 +226,38 @@ Public Class Fz03MenuDocVendas
     End Sub
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Sub botaoRecibo_Click(sender As Object, e As EventArgs) Handles botaoRecibo.Click
+        If Me.Tabela.SelectedRows.Count <> 1 Then
+            MessageBox.Show("Seleccione um registo!")
+            Exit Sub
+        End If
         Dim Fm As New PelvoBex.FrmReciboPagamento23
         Fm.ShowInTaskbar = False
-        Fm.rodapeCodigoVenda.Text = "001"
+        Fm.rodapeCodigoVenda.Text = CStr(Me.Tabela.SelectedRows.Item(0).Cells(11).Value)
         Fm.ShowDialog()
         ' ShowDialog blocks, so the reload runs only after the receipt form is closed.
         Carregar_Tabela()
     End Sub
     Private Sub botaoNotaCredito_Click(sender As Object, e As EventArgs) Handles botaoNotaCredito.Click
+        If Me.Tabela.SelectedRows.Count <> 1 Then
+            MessageBox.Show("Seleccione um registo!")
+            Exit Sub
+        End If
         Dim Fm As New PelvoBex.FrmNotaDeCredito
         Fm.ShowInTaskbar = False
-        Fm.rodapeFacturaaCobrar.Text = "001"
+        Fm.rodapeFacturaaCobrar.Text = CStr(Me.Tabela.SelectedRows.Item(0).Cells(1).Value)
         Fm.rodapeActividadeDeOrigem.Text = "Venda"
         Fm.ShowDialog()
         Carregar_Tabela()
     End Sub
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Sub notaoNotaDebito_Click(sender As Object, e As EventArgs) Handles notaoNotaDebito.Click
+        If Me.Tabela.SelectedRows.Count <> 1 Then
+            MessageBox.Show("Seleccione um registo!")
+            Exit Sub
+        End If
         Dim Fm As New PelvoBex.FrmNotaDeDebito
         Fm.ShowInTaskbar = False
-        Fm.rodapeFacturaaCobrar.Text = "001"
+        Fm.rodapeFacturaaCobrar.Text = CStr(Me.Tabela.SelectedRows.Item(0).Cells(1).Value)
         Fm.rodapeActividadeDeOrigem.Text = "Venda"
         Fm.ShowDialog()
         Carregar_Tabela()
