@@ -97,7 +97,8 @@ Public Class Fz03MenuDocumentosNC
             Tabela.Rows(index).Cells(10).Style.BackColor = colorBackgorund
             Tabela.Rows(index).Cells(11).Style.BackColor = colorBackgorund
             Tabela.Rows(index).Cells(12).Style.BackColor = colorBackgorund
-            Tabela.Rows(index).Cells(13).Style.ForeColor = colorBackgorund
+            Tabela.Rows(index).Cells(13).Style.ForeColor = colorStrip
+            Tabela.Rows(index).Cells(13).Style.BackColor = colorBackgorund
         Next
     End Sub
 
