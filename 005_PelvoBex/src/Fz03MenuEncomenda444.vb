@@ -187,7 +187,7 @@ Public Class Fz03MenuEncomenda444
 
             Dim DiaVencimento As String = Extrair_data_do_tempo(p.DataVencimento)
 
-            Dim Retrasado As Integer = Dias_Restantes_desta_data_para_aquela_data(p.Data_da_Venda, p.DataVencimento)
+            Dim Retrasado As Integer = Dias_Restantes_desta_data_para_aquela_data(Now.Date, p.DataVencimento)
 
 
             If p.FoiEfectivada = True Then
