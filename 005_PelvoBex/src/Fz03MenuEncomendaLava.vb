@@ -182,7 +182,7 @@ Public Class Fz03MenuEncomendaLava
             Dim DiasRestantes As Integer
 
             DataVencimentoSemHora = Torvalor.Tempo.Extrair_data_do_tempo(ITEM.DataVencimento)
-            DiasRestantes = Torvalor.Tempo.Dias_Restantes_desta_data_para_aquela_data(ITEM.Data_da_Venda, ITEM.DataVencimento)
+            DiasRestantes = Torvalor.Tempo.Dias_Restantes_desta_data_para_aquela_data(Now.Date, ITEM.DataVencimento)
 
             If ITEM.FoiEfectivada Then
                 EfectivadaEmString = "Efectivada"
@@ -388,7 +388,7 @@ Public Class Fz03MenuEncomendaLava
     Private Sub FACTURA_SEGUNDA_VIA()
         If Tabela.SelectedRows.Count = 1 Then
             Dim D As String = Tabela.SelectedRows(0).Cells(1).Value
-            Dim Tipo_De_documento As String = Tabela.SelectedRows(0).Cells(8).Value
+            Dim Tipo_De_documento As String = Tabela.SelectedRows(0).Cells(10).Value
             Dim Modelo As String = "Nenhum"
 
             Modelo = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_NE_MERCADORIA
