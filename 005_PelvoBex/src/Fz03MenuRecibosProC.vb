@@ -59,7 +59,7 @@ Public Class Fz03MenuRecibosProC
             ' Only the state "A" (any case) is hidden while the box is unchecked. POSICAO advances
             ' only for rows actually added, so the listed rows are numbered 1, 2, 3… with no gaps
             ' left by hidden ones.
-            If UCase(EstadoDocumento) <> "A" Or selectorMostrarAnulados.Checked Then
+            If (UCase(EstadoDocumento) <> "A" Or selectorMostrarAnulados.Checked) AndAlso CDate(m.DataRegistoDiario).Date >= DataInicio AndAlso CDate(m.DataRegistoDiario).Date <= DataFim Then
                 POSICAO += 1
                 ' The argument order must match the grid's column order. The hidden ID column (1)
                 ' gets CodigoRecibo, 2 the AGT code, 7 the state, 8 the document type and 9 the
