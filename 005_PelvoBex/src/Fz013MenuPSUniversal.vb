@@ -1145,9 +1145,8 @@ Public Class Fz013MenuPSUniversal
                 Dim ESCOLHA_DO_USER As Boolean = MessageBox.Show("O caixa ainda não foi aberto. Deseja abrir agora?", "Controlo do caixa!", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes
                 If ESCOLHA_DO_USER = True Then
                     Dim frm1 As New FrmResumoDaCaixaTesourica
-                    ' Data50 is used only here, as the first 10 characters of its text, for the
-                    ' till form's date.
-                    frm1.rodapeData.Text = Microsoft.VisualBasic.Left(Data50, 10)
+                    ' Data50 is used only here, as its short date text, for the till form's date.
+                    frm1.rodapeData.Text = Data50.ToShortDateString()
                     frm1.rodapeId.Text = "Novo"
                     frm1.ShowDialog()
 

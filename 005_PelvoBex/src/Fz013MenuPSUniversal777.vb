@@ -1297,7 +1297,7 @@ Public Class Fz013MenuPSUniversal777
                 If questionarCaixa = Windows.Forms.DialogResult.Yes Then
 
                     Dim AbrirCaixaViewForm As New FrmResumoDaCaixaTesourica
-                    AbrirCaixaViewForm.rodapeData.Text = Microsoft.VisualBasic.Left(Data50, 10)
+                    AbrirCaixaViewForm.rodapeData.Text = Data50.ToShortDateString()
                     AbrirCaixaViewForm.rodapeId.Text = "Novo"
                     AbrirCaixaViewForm.ShowDialog()
                 Else

@@ -77,9 +77,9 @@ Partial Public Class Fz03MenuVendaAdinheiro
             Dim minuto As String = Lanrobex.ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(dadosProVendaResumo.Minuto, 2)
             HorasMinutos = hora & "H" & minuto
             ' The custom format gives thousands grouping and two decimals with the current
-            ' culture's separators; for example, 1234.5 becomes "1,234.50 KZ" under en-US. Because
-            ' no integer digit is required, 0.5 shows as ".50 KZ" and 0 as ".00 KZ".
-            valorVenda = dadosProVendaResumo.Valor_Liquido.ToString("#,###.00") & " KZ"
+            ' culture's separators; for example, 1234.5 becomes "1,234.50 KZ" under en-US. One
+            ' integer digit is always shown, so 0.5 shows as "0.50 KZ" and 0 as "0.00 KZ".
+            valorVenda = dadosProVendaResumo.Valor_Liquido.ToString("#,##0.00") & " KZ"
 
             'Variavies de comparacao com o combobox
             codeEncomendaFact = dadosProVendaResumo.Codigo_Encomenda
@@ -142,9 +142,10 @@ Partial Public Class Fz03MenuVendaAdinheiro
                         Tabela.Rows.Add(codigoDespachoNumero, codigoDaFacturaJalnevan, nomeTipoDocumento, clienteNome, valorVenda, data, codigoVenda, codeEncomendaFact, estadoPagamento, CodigoTipoDocumento, clienteId, estadoDocumento, estadoListadoBox, CodigoOrigemEstoque, estadoDErectificacao, estadoDErectificacao, estadoDocumento, venciFact, facturavencida, diasVencimento, lancadoNaTesouraria, lancadoNaContabilidade, dadosProVendaResumo.Username)
                     End If
                 Case Else
-                    ' Any other combo text adds no rows and shows this message once for every sale
-                    ' returned. With an empty result no message appears.
+                    ' Any other combo text adds no rows and shows this message once, then leaves
+                    ' the loop. With an empty result no message appears.
                     MessageBox.Show("Seleccione um estado correcto da venda!")
+                    Exit For
             End Select
         Next
         ' The selection is cleared after filling so that no row appears selected.
@@ -220,7 +221,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
             Dim hora As String = Lanrobex.ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(dadosProVendaResumo.Hora, 2)
             Dim minuto As String = Lanrobex.ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(dadosProVendaResumo.Minuto, 2)
             HorasMinutos = hora & "H" & minuto
-            valorVenda = dadosProVendaResumo.Valor_Liquido.ToString("#,###.00") & " KZ"
+            valorVenda = dadosProVendaResumo.Valor_Liquido.ToString("#,##0.00") & " KZ"
 
             'Variavies de comparacao com o combobox
             codeEncomendaFact = dadosProVendaResumo.Codigo_Encomenda
@@ -273,6 +274,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
                     End If
                 Case Else
                     MessageBox.Show("Seleccione um estado correcto da venda!")
+                    Exit For
             End Select
         Next
         Tabela.ClearSelection()
@@ -344,7 +346,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
             Dim hora As String = Lanrobex.ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(dadosPorVenda.Hora, 2)
             Dim minuto As String = Lanrobex.ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(dadosPorVenda.Minuto, 2)
             HorasMinutos = hora & "H" & minuto
-            valorVenda = dadosPorVenda.Valor_Liquido.ToString("#,###.00") & " KZ"
+            valorVenda = dadosPorVenda.Valor_Liquido.ToString("#,##0.00") & " KZ"
 
             'Variavies de comparacao com o combobox
             codeEncomendaFact = dadosPorVenda.Codigo_Encomenda
@@ -397,6 +399,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
                     End If
                 Case Else
                     MessageBox.Show("Seleccione um estado correcto da venda!")
+                    Exit For
             End Select
         Next
         Tabela.ClearSelection()
@@ -473,11 +476,9 @@ Partial Public Class Fz03MenuVendaAdinheiro
                 If MessageBox.Show("O caixa ainda não foi aberto. Deseja abrir agora?", "Controlo do caixa!", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                     'No caso de aceitar a resumo da caixa abrir
                     Dim ii As New FrmResumoDaCaixaTesourica
-                    ' Data50 is turned into text with the current culture's date and time format
-                    ' and cut to 10 characters. This keeps exactly the date only when the short
-                    ' date is 10 characters long. A shorter one lets part of the time into the
-                    ' label, and a longer one is cut off.
-                    ii.rodapeData.Text = Microsoft.VisualBasic.Left(Data50, 10)
+                    ' Data50 is turned into text with the current culture's short date format,
+                    ' without any part of the time.
+                    ii.rodapeData.Text = Data50.ToShortDateString()
                     ii.rodapeId.Text = "Novo"
                     ' No pre-invoice follows this dialog, and the grid is not reloaded.
                     ii.ShowDialog()

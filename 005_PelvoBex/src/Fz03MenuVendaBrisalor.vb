@@ -283,7 +283,7 @@ Public Class Fz03MenuVendaBrisalor
             If MessageBox.Show("O caixa ainda não foi aberto. Deseja abrir agora?", "Controlo do caixa!", MessageBoxButtons.YesNo) = DialogResult.Yes Then
 
                 Dim gg As New FrmResumoDaCaixaTesourica
-                gg.rodapeData.Text = Microsoft.VisualBasic.Left(Data50, 10)
+                gg.rodapeData.Text = Data50.ToShortDateString()
                 gg.rodapeId.Text = "Novo"
                 gg.ShowDialog()
             End If
