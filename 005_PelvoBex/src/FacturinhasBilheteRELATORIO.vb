@@ -278,6 +278,7 @@ Public Class FacturinhasBilheteRELATORIO
 
             Conexao01.ConnectionString = dalbenia.String_de_Conexao
             Conexao01.Open()
+            Try
             Dim Campos_Produtos_ja_registrados As String
             Dim Campos_Produtos_ja_registrados2 As String
             Dim Campos_Produtos_ja_registrados3 As String
@@ -383,9 +384,9 @@ Public Class FacturinhasBilheteRELATORIO
                 Dim IdUnidade As String
                 Dim NomeUnidade11 As String = ""
 
-                ' Index 7 is MotivoDaIsensao and index 8 is CodigoMotivo. Column 6 is not read, so
-                ' NomeUnidade11 keeps its empty initial value and NomeUnidade stays empty on these
-                ' rows.
+                ' Index 7 is MotivoDaIsensao and index 8 is CodigoMotivo. Column 6 holds the unit
+                ' name; an empty column leaves NomeUnidade11 empty.
+                NomeUnidade11 = responce01(6).ToString()
                 Unidade11 = responce01(7)
 
                 CodigoDaMoedaPadrao = responce01(8)
@@ -1253,8 +1254,10 @@ Public Class FacturinhasBilheteRELATORIO
 
             End While
 
-            Conexao01.Close()
             Return Lista01
+            Finally
+            Conexao01.Close()
+            End Try
 
 
         Else

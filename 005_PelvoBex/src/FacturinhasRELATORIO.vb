@@ -1061,7 +1061,7 @@ Public Class FacturinhasRELATORIO
 
     ''' <summary>
     ''' Same layout as the product method, with these differences: lines come from the service
-    ''' detail table; the unit is empty; the minimum NIF length is 4; the line text has its own
+    ''' detail table; the unit is the stored one; the minimum NIF length is 4; the line text has its own
     ''' layout; the user comes from the session values; and no advance note is written.
     ''' </summary>
     Private Shared Function LISTAR_SERVICOS_DE_UMA_VENDA(Codigo_da_Venda50 As String, Via50 As String, Numero_da_via50 As Integer, Mostrar_Valor_por_Extenso50 As Boolean, Mostrar_Valor_Em_Dolar50 As Boolean, Motrar_Expressao_de_segunda_via50 As Boolean, Modelo_da_factura50 As String, CodigoDaMoedaPadrao50 As String, Optional Mostrar_texto_de_garantia50 As Boolean = False) As List(Of FacturinhasRELATORIO)
@@ -1142,9 +1142,8 @@ Public Class FacturinhasRELATORIO
                 Dim ImpostoDeConsumoAUXI As Double = reader1.Item(3)
                 Dim TaxaDoImpostoDeConsumoAUXI As Double = reader1.Item(4)
                 Dim DesignacaoDoServicoAUXI As String = reader1.Item(5)
-                ' Service lines always have an empty unit, so the line text shows "()" after the
-                ' quantity.
-                Dim NomeUnidadeProdutoAUXI As String = ""
+                ' Column 6 holds the service's unit name; an empty column leaves the unit empty.
+                Dim NomeUnidadeProdutoAUXI As String = reader1.Item(6).ToString()
                 Dim MotivoDaIsensaoAUXI As String = reader1.Item(7)
                 Dim CodigoDoMotivoAUXI As String = reader1.Item(8)
                 Dim DescontoComercialAUXI As Double = reader1.Item(9)
