@@ -264,6 +264,7 @@ Public Class FacturinhasRELATORIO
 
             connection.ConnectionString = String_de_Conexao
             connection.Open()
+            Try
 
             Dim ComTaxaIsencao As String = "CodigoProduto, PrecoUnitario,"
             Dim ComTaxa As String = "Quantidade, ImpostoDeConsumo, TaxaDoImpostoDeConsumo, DesignacaoDoProduto, NomeUnidadeProduto,"
@@ -1046,8 +1047,10 @@ Public Class FacturinhasRELATORIO
                 ' reader order.
                 XOpening.Add(tirR)
             End While
-            connection.Close()
             Return XOpening
+            Finally
+                connection.Close()
+            End Try
         Else
             'Sem código de venda: fornece a factura de TESTE
             Dim GestaoDeTeste As New List(Of FacturinhasRELATORIO)
@@ -1081,6 +1084,7 @@ Public Class FacturinhasRELATORIO
 
             connection.ConnectionString = String_de_Conexao
             connection.Open()
+            Try
 
             Dim ComTaxaIsencao As String = "CodigoServico, PrecoUnitario,"
             Dim ComTaxa As String = "Quantidade, ImpostoDeConsumo, TaxaDoImpostoDeConsumo, DesignacaoDoServico, NomeUnidadeProduto,"
@@ -1719,8 +1723,10 @@ Public Class FacturinhasRELATORIO
 
             End While
 
-            connection.Close()
             Return XOpening
+            Finally
+                connection.Close()
+            End Try
 
         Else
             'Sem código de venda: fornece a factura de TESTE
