@@ -211,7 +211,7 @@ Public Class HotelViagensPeloMenuTests
     <Fact>
     Public Sub AutocarroComNomeRepetidoNaoSeGrava()
         NaSessao(Viagem, Sub(St)
-                             Using Ecra As New F09Autocarros7777
+                             Using Menata As New MenataJuntoAoAnfitriao, Ecra As New F09Autocarros7777
                                  Ecra.Show()
                                  Ecra.botaoNovo.PerformClick()
                                  Ecra.comboCategoria.SelectedItem = "Executivo"

@@ -116,7 +116,7 @@ Public Class UniversalFormsTests
     Public Sub UnidadeEditadaDepoisDeAdicionarEhActualizadaPeloEcra()
         Dim St As String = Base("")
         Assert.True(UnidadeProduto.ADICIONAR(St, "Caixa", "Sem comentário", "cx"))
-        Using Ecra As New F03UnidadeProduto
+        Using Menata As New MenataJuntoAoAnfitriao, Ecra As New F03UnidadeProduto
             Ecra.rodapeStringDeConexao.Text = St
             Ecra.Show()
             DefinicoesPeloMenuTests.Controlo(Of Button)(Ecra, "botaoAdd").PerformClick()
