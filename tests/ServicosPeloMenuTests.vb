@@ -214,10 +214,12 @@ Public Class ServicosPeloMenuTests
         Dim Nomes As New List(Of String)
         Dim Feito As Boolean
         Dim Falha As Exception = Nothing
+        ' A box still closing at the next tick is counted once.
+        Dim Fechados As New HashSet(Of Form)
         Using Relogio As New Timer With {.Interval = 200}
             AddHandler Relogio.Tick, Sub()
                                          For Each Aviso As Form In Application.OpenForms.Cast(Of Form)().Where(Function(F) F.Modal AndAlso Not TypeOf F Is T).ToList()
-                                             If Aviso.GetType().Name = "MessageBoxForm" Then Nomes.Add(Aviso.GetType().Name) : Aviso.Close()
+                                             If Aviso.GetType().Name = "MessageBoxForm" AndAlso Fechados.Add(Aviso) Then Nomes.Add(Aviso.GetType().Name) : Aviso.Close()
                                          Next
                                          Dim Ecra As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
                                          If Ecra Is Nothing OrElse Not Ecra.Visible OrElse Feito Then Return
