@@ -127,14 +127,7 @@ Public Class Fz013MenuPsLavandaria
             campoDivida = COLOCAR_NO_FORMATO_CLIENTE(facturaUnica.Divida, False)
 
 
-            Dim TotalDoEstado As String = "TP"
-            If facturaUnica.Divida > 0 Then
-                If facturaUnica.Valor_Liquido = facturaUnica.Divida Then
-                    TotalDoEstado = "NP"
-                Else
-                    TotalDoEstado = "PP"
-                End If
-            End If
+            Dim TotalDoEstado As String = ESTADO_DO_PAGAMENTO(facturaUnica)
 
             ' Uses the same positional layout as Carregar_Tabela, including the payment status
             ' in column 15.
@@ -148,6 +141,23 @@ Public Class Fz013MenuPsLavandaria
         PREPARAR_VISIBILIDADE_DOS_BOTOES()
         PINTAR_TABELA_INSERCAO()
     End Sub
+
+    ''' <summary>
+    ''' Payment status comes from the debt. No debt gives TP, debt equal to the net value gives NP,
+    ''' and anything in between gives PP. With a net value of 5000, a debt of 5000 gives NP, 2000
+    ''' gives PP and 0 gives TP. EMITIR_RECIBO only opens the payment dialog for NP and PP.
+    ''' </summary>
+    Private Shared Function ESTADO_DO_PAGAMENTO(ByVal Factura As VerVendasServicoRESUMO013REAL) As String
+        ESTADO_DO_PAGAMENTO = "TP"
+        If Factura.Divida > 0 Then
+            If Factura.Valor_Liquido = Factura.Divida Then
+                ESTADO_DO_PAGAMENTO = "NP"
+            Else
+                ESTADO_DO_PAGAMENTO = "PP"
+            End If
+        End If
+    End Function
+
     Private Sub Carregar_Tabela()
         Dim EhProforma As Boolean = rodapeEhProForma.Text
         Dim DataInicio As Date = textoDataInicio.Value.Date
@@ -216,18 +226,7 @@ Public Class Fz013MenuPsLavandaria
             campoDivida = COLOCAR_NO_FORMATO_CLIENTE(facturaUnica.Divida, False)
 
 
-            ' Payment status comes from the debt. No debt gives TP, debt equal to the net value
-            ' gives NP, and anything in between gives PP. With a net value of 5000, a debt of 5000
-            ' gives NP, 2000 gives PP and 0 gives TP. EMITIR_RECIBO only opens the payment dialog
-            ' for NP and PP.
-            TotalDoEstado = "TP"
-            If facturaUnica.Divida > 0 Then
-                If facturaUnica.Valor_Liquido = facturaUnica.Divida Then
-                    TotalDoEstado = "NP"
-                Else
-                    TotalDoEstado = "PP"
-                End If
-            End If
+            TotalDoEstado = ESTADO_DO_PAGAMENTO(facturaUnica)
 
 
             ' Values are positional and must follow the designer column order: 0 row number, 1
