@@ -26,7 +26,7 @@ Public Class F000021_CONTABILIDADEG23
     Private Sub IR_PARA_COMPRA_DE_MERCADORIAS()
         Dim ComprasEfectuadas1 As New Fz45ComparaMercadoria
         ComprasEfectuadas1.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(ComprasEfectuadas1)
     End Sub
 
@@ -43,14 +43,14 @@ Public Class F000021_CONTABILIDADEG23
     Private Sub IR_PARA_COMPRA_DE_SERVICOS()
         Dim Servicos As New Fz45ServicoTerceirosNovo
         Servicos.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(Servicos)
 
     End Sub
     Private Sub IR_PARA_VENDA_DE_MERCADORIAS()
         Dim VendASComprovativo As New Fz45VendaDeMercadoria
         VendASComprovativo.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(VendASComprovativo)
 
     End Sub
@@ -59,7 +59,7 @@ Public Class F000021_CONTABILIDADEG23
     Private Sub IR_PARA_VENDA_DE_SERVICOS()
         Dim VendASdeSERVICOS As New Fz45VendaDeServicos
         VendASdeSERVICOS.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(VendASdeSERVICOS)
     End Sub
 
@@ -87,16 +87,8 @@ Public Class F000021_CONTABILIDADEG23
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         IR_PARA_LANCAMENTOS_DIVERCOS()
     End Sub
-    Private Sub LIMPAR_CONTENTOR()
-        Dim antigos(contentorSala.Controls.Count - 1) As Control
-        contentorSala.Controls.CopyTo(antigos, 0)
-        contentorSala.Controls.Clear()
-        For Each c As Control In antigos
-            c.Dispose()
-        Next
-    End Sub
     Private Sub IR_PARA_REGISTOS()
-        LIMPAR_CONTENTOR()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim Form2 As New Fz02MenuLancamentosCTBL
 
         Form2.Dock = DockStyle.Fill

@@ -79,18 +79,13 @@ Public Class F000021_CONVERSAO444
     Private Sub IR_PARA_MENU_VENDAS()
 
         ' Each switch builds a new menu, so nothing typed in the previous one is kept.
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim menu_vendas As New Fz03MenuVendaAdinheiro
         menu_vendas.Dock = DockStyle.Fill
         contentorSala.Controls.Add(menu_vendas)
 
     End Sub
 
-    Private Sub LIMPAR_CONTENTOR_SALA()
-        While contentorSala.Controls.Count > 0
-            contentorSala.Controls(0).Dispose()
-        End While
-    End Sub
 #End Region
 
     Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
@@ -103,7 +98,7 @@ Public Class F000021_CONVERSAO444
 #Region "IR PARA MENU PRODUTO"
     Private Sub MENU_PRODUTO()
 
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim menu_produtos As New Fz02MenuProdutos
         menu_produtos.Dock = DockStyle.Fill
         contentorSala.Controls.Add(menu_produtos)
@@ -115,7 +110,7 @@ Public Class F000021_CONVERSAO444
     Private Sub IR_PARA_MENU_VENDAS_PRO_FORMA()
 
 
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim menu_vendas As New Fz03MenuProforma
         menu_vendas.Dock = DockStyle.Fill
         contentorSala.Controls.Add(menu_vendas)
@@ -127,7 +122,7 @@ Public Class F000021_CONVERSAO444
 #Region "IR PARA MENU VENDAS"
     Private Sub IR_PARA_MENU_VENDAS_ENCOMENDA()
 
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim menu_vendas As New Fz03MenuEncomenda444
         menu_vendas.Dock = DockStyle.Fill
         contentorSala.Controls.Add(menu_vendas)

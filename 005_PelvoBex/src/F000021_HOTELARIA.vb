@@ -69,18 +69,12 @@ Public Class F000021_HOTELARIA
     End Sub
 
     Private Sub CARREGAR_TODOS_DOCUMENTOS()
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim _Fz02MenuSaftDocument_1 As New Fz02MenuSaftDocument
         _Fz02MenuSaftDocument_1.Dock = DockStyle.Fill
         Me.contentorSala.Controls.Add(_Fz02MenuSaftDocument_1)
     End Sub
 
-    Private Sub LIMPAR_CONTENTOR_SALA()
-        For i As Integer = Me.contentorSala.Controls.Count - 1 To 0 Step -1
-            Me.contentorSala.Controls(i).Dispose()
-        Next
-        Me.contentorSala.Controls.Clear()
-    End Sub
 
 
     Private Sub Button31_Click(sender As System.Object, e As System.EventArgs) Handles Button31.Click
@@ -94,14 +88,14 @@ Public Class F000021_HOTELARIA
     ''' Each panel method clears contentorSala first, so only one panel fills the area at a time.
     ''' </summary>
     Private Sub IR_PARA_MENU_quartos_bacana()
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim _Fz02MenuQuartosBacana1 As New Fz02MenuQuartosBacana17
         _Fz02MenuQuartosBacana1.Dock = DockStyle.Fill
         Me.contentorSala.Controls.Add(_Fz02MenuQuartosBacana1)
 
     End Sub
     Private Sub IR_PARA_MENU_RESERVAS()
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim _Fz02MenuReservas_1 As New Fz02MenuReservas
         _Fz02MenuReservas_1.Dock = DockStyle.Fill
         Me.contentorSala.Controls.Add(_Fz02MenuReservas_1)
@@ -112,7 +106,7 @@ Public Class F000021_HOTELARIA
     ''' when the panel is shown.
     ''' </summary>
     Private Sub IR_PARA_MENU_COMPRAS_DO_HOSPEDE(ByVal IdOcupacao50 As String)
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim _Fz02MenuComprasDoHospede_1 As New Fz02MenuComprasDoHospede
         _Fz02MenuComprasDoHospede_1.rodapeCodigoOcupacao.Text = IdOcupacao50
         _Fz02MenuComprasDoHospede_1.Dock = DockStyle.Fill
@@ -120,7 +114,7 @@ Public Class F000021_HOTELARIA
 
     End Sub
     Private Sub IR_PARA_MENU_VIAGENS()
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim _Fz02MenuQuartosDepreciando_1 As New Fz02MenuQuartosDepreciando
         _Fz02MenuQuartosDepreciando_1.Dock = DockStyle.Fill
         Me.contentorSala.Controls.Add(_Fz02MenuQuartosDepreciando_1)

@@ -79,21 +79,13 @@ Public Class F000021_RECURSOS_HUMANOS
 
     End Sub
 
-    Private Sub LIMPAR_CONTENTOR_SALA()
-        Dim antigos(contentorSala.Controls.Count - 1) As Control
-        contentorSala.Controls.CopyTo(antigos, 0)
-        contentorSala.Controls.Clear()
-        For Each antigo As Control In antigos
-            antigo.Dispose()
-        Next
-    End Sub
 
     Private Sub IR_PARA_VARIAVEIS_DO_PROGRAMADOR()
         Dim MENU_RECURSOS_HUMANOS As New FzConfigSIGENATICAS
         MENU_RECURSOS_HUMANOS.Dock = DockStyle.Fill
         ' contentorSala holds one screen at a time. The previous screen is detached and disposed
         ' before the new one is added and docked to fill the top area.
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(MENU_RECURSOS_HUMANOS)
     End Sub
     ''' <summary>
@@ -103,20 +95,20 @@ Public Class F000021_RECURSOS_HUMANOS
     Private Sub IR_PARA_Livros()
         Dim NAVEGADOR As New Fz01SalarioProcessa30
         NAVEGADOR.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(NAVEGADOR)
     End Sub
 
     Private Sub IR_PARA_LIVRO_DE_PONTOS()
         Dim NAVEGADOR As New Fz01LivroDePontos
         NAVEGADOR.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(NAVEGADOR)
     End Sub
     Private Sub IR_PARA_funcionarios()
         Dim MENU_FUNCIONARIO As New FzMenuFuncionarios2
         MENU_FUNCIONARIO.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(MENU_FUNCIONARIO)
     End Sub
 
@@ -213,14 +205,14 @@ Public Class F000021_RECURSOS_HUMANOS
     Private Sub IR_PARA_RECURSOS_HUMANOS()
         Dim MENU_RECURSOS_HUMANOS As New Fz01ConfiguracoesRH
         MENU_RECURSOS_HUMANOS.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(MENU_RECURSOS_HUMANOS)
     End Sub
 
     Private Sub IR_PARA_CANDIDATOS()
         Dim MENU_RECURSOS_HUMANOS As New Fz01MenuCandidato
         MENU_RECURSOS_HUMANOS.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(MENU_RECURSOS_HUMANOS)
     End Sub
 

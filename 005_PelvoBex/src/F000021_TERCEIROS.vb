@@ -63,18 +63,10 @@ Public Class F000021_TERCEIROS
     Private Sub MENU_CLIENTE_PARA_MARKETING()
         Dim menu As New Fz02MenuClientesMarketing
         menu.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(menu)
     End Sub
 
-    Private Sub LIMPAR_CONTENTOR_SALA()
-        Dim antigos(contentorSala.Controls.Count - 1) As Control
-        contentorSala.Controls.CopyTo(antigos, 0)
-        contentorSala.Controls.Clear()
-        For Each c As Control In antigos
-            c.Dispose()
-        Next
-    End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim frmcliente As New F001CliForne
@@ -142,7 +134,7 @@ Public Class F000021_TERCEIROS
         menu.Dock = DockStyle.Fill
 
         menu.rodapeEntidade.Text = rodapeEntidade.Text
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(menu)
     End Sub
 
@@ -153,7 +145,7 @@ Public Class F000021_TERCEIROS
         ' Same menu as Button9, switched to suppliers through its footer text.
         menu.rodapeEntidade.Text = "Fornecedor"
 
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(menu)
     End Sub
 

@@ -25,12 +25,7 @@ Public Class FrmMenuSoGraficos
 
         ' Clearing also removes the rodape4 and rodapeAccess strips that the designer placed in
         ' contentorSala, so they are gone after the first choice.
-        Dim anteriores(contentorSala.Controls.Count - 1) As Control
-        contentorSala.Controls.CopyTo(anteriores, 0)
-        contentorSala.Controls.Clear()
-        For Each anterior As Control In anteriores
-            anterior.Dispose()
-        Next
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(frm)
 
         ' The criterion comes in singular and an S is appended, so "Cidade" gives "ESTATÍSTICA DE

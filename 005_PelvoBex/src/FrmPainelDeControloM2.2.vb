@@ -31,14 +31,6 @@ Partial Public Class FrmPainelDeControloM2
 
     End Sub
 
-    Private Sub LIMPAR_CONTENTOR_SALA()
-        Dim antigos(contentorSala.Controls.Count - 1) As Control
-        contentorSala.Controls.CopyTo(antigos, 0)
-        contentorSala.Controls.Clear()
-        For Each antigo As Control In antigos
-            antigo.Dispose()
-        Next
-    End Sub
 
 #Region "ROTINAS DE NAVEGACAO"
     ''' <summary>
@@ -50,7 +42,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As Fz01ConfiguracoesRH
         frm = New Fz01ConfiguracoesRH
         frm.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "CONFIGURAÇÕES DE RECURSOS HUMANOS"
@@ -60,7 +52,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzConfigTesouraria
         frm = New FzConfigTesouraria
         frm.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "CONFIGURAÇÕES DE TESOURARIA"
@@ -70,7 +62,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzConfiguracaoDeSeguranca
         frm = New FzConfiguracaoDeSeguranca
         frm.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "CONFIGURAÇÕES DE SEGURANÇA"
@@ -80,7 +72,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As Fz00ConfiguracaoDeConstantes
         frm = New Fz00ConfiguracaoDeConstantes
         frm.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "DEFINIÇÕES DE PARÁMETROS DO ESTADO"
@@ -90,7 +82,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzConfigGerais1
         frm = New FzConfigGerais1
         frm.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "CONFIGURAÇÕES GERAIS"
@@ -103,7 +95,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzInicioDoPainelControlo
         frm = New FzInicioDoPainelControlo
         frm.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "PAINEL DE CONTROLO"
@@ -112,7 +104,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzConfigCtblGeral
         frm = New FzConfigCtblGeral
         frm.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "DEFINIÇÕES DE CONTABILIDADE"
@@ -123,7 +115,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzMenuFuncionarios2
         frm = New FzMenuFuncionarios2
         frm.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(frm)
 
         Label1.Text = "FUNCIONÁRIOS"
@@ -201,7 +193,7 @@ Partial Public Class FrmPainelDeControloM2
     ''' title as it is.
     ''' </summary>
     Private Sub IR_PARA_PAGINA_INICIAL()
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
 
         Dim Fz00PaginaInicialGeral2 As Fz00PaginaInicialGeral
         Fz00PaginaInicialGeral2 = New Fz00PaginaInicialGeral
@@ -216,7 +208,7 @@ Partial Public Class FrmPainelDeControloM2
         Dim frm As FzConfigVendas
         frm = New FzConfigVendas
         frm.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(frm)
         Label1.Text = "CONFIGURAÇÕES COMERCIAIS (VENDA/PRESTAÇÃO DE SERVIÇOS)"
     End Sub
@@ -224,7 +216,7 @@ Partial Public Class FrmPainelDeControloM2
 
 
     Private Sub IR_PARA_NOTA_DE_CREDITO()
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim Frm As Fz03MenuDocumentosNC
         Frm = New Fz03MenuDocumentosNC
         Frm.Dock = DockStyle.Fill
@@ -246,7 +238,7 @@ Partial Public Class FrmPainelDeControloM2
         frm = New Fz02MenuClientes
         frm.Dock = DockStyle.Fill
         frm.rodapeEntidade.Text = Entidade50
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(frm)
 
         Dim novoTitulo As String
@@ -261,7 +253,7 @@ Partial Public Class FrmPainelDeControloM2
 
 
     Private Sub IR_PARA_CONTAS_A_PAGAR()
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim Frm As Fz02FornecedoresKilapieiros
         Frm = New Fz02FornecedoresKilapieiros
         Frm.Dock = DockStyle.Fill
@@ -270,7 +262,7 @@ Partial Public Class FrmPainelDeControloM2
         Label1.Text = "CONTAS À PAGAR"
     End Sub
     Private Sub IR_PARA_CONTAS_A_RECEBER()
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim Frm As Fz02MenuClientesKilapieiros
         Frm = New Fz02MenuClientesKilapieiros
         Frm.Dock = DockStyle.Fill
@@ -306,7 +298,7 @@ Partial Public Class FrmPainelDeControloM2
     ''' The tax export screen replaces whatever is in the content area.
     ''' </summary>
     Private Sub itemSaft2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemSaft2.Click
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim Frm As Fz02MenuSaft
         Frm = New Fz02MenuSaft
         Frm.Dock = DockStyle.Fill

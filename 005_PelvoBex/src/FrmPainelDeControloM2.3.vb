@@ -173,7 +173,7 @@ Partial Public Class FrmPainelDeControloM2
 
     Private Sub OutrosDocumentosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutrosDocumentosToolStripMenuItem.Click
         ' Clear before Add so the new sales-documents panel replaces whatever was embedded.
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim MenuVendas = New Fz03MenuDocVendas
         With MenuVendas
             ' Dock Fill makes the embedded panel take the whole container and resize with it.
@@ -226,7 +226,7 @@ Partial Public Class FrmPainelDeControloM2
 
 
     Private Sub IR_PARA_USUARIOS_ONE_LINE()
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim FormVerUtilizadores = New Fz00VerEstadoDeConectividade
 
         With FormVerUtilizadores
@@ -379,7 +379,7 @@ Partial Public Class FrmPainelDeControloM2
 
         With Modulo_Venda
             .Dock = Windows.Forms.DockStyle.Fill
-            LIMPAR_CONTENTOR_SALA()
+            LIMPAR_CONTENTOR(contentorSala)
             contentorSala.Controls.Add(Modulo_Venda)
         End With
     End Sub
@@ -439,7 +439,7 @@ Partial Public Class FrmPainelDeControloM2
     End Sub
 
     Private Sub MENU_PRODUTO_ARMAZEM()
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
 
         Dim Form_Menu_Produto = New Fz02MenuProdutos17
 
@@ -470,7 +470,7 @@ Partial Public Class FrmPainelDeControloM2
 
 
     Private Sub IR_PARA_RECIBOS()
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
 
         Dim MenuDeRecibos = New Fz03MenuRecibosProC
         With MenuDeRecibos
@@ -576,7 +576,7 @@ Partial Public Class FrmPainelDeControloM2
 
     End Sub
     Private Sub IR_PARA_NOTA_DE_COBRANCA()
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
 
         Dim MenuNotaCobranca = New Fz03MenuNotaCobranca
         With MenuNotaCobranca
@@ -602,7 +602,7 @@ Partial Public Class FrmPainelDeControloM2
 
         With MENU_MARKETING
             .Dock = Windows.Forms.DockStyle.Fill
-            LIMPAR_CONTENTOR_SALA()
+            LIMPAR_CONTENTOR(contentorSala)
             contentorSala.Controls.Add(MENU_MARKETING)
             Label1.Text = "RELACIONAMENTO COM CLIENTES"
         End With
@@ -619,7 +619,7 @@ Partial Public Class FrmPainelDeControloM2
     ''' unchanged.
     ''' </summary>
     Private Sub TodosDocumentosDeVendaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TodosDocumentosDeVendaToolStripMenuItem.Click
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim MenuVendas = New Fz03MenuDocVendas
         With MenuVendas
             .Dock = Windows.Forms.DockStyle.Fill
@@ -703,7 +703,7 @@ Partial Public Class FrmPainelDeControloM2
     ''' </summary>
     Private Sub TOP_DE_CLIENTES(ByVal TipoValor50 As String, ByVal Tipo_0Produto_1Servico50 As Integer)
         ' Clearing first keeps only one embedded panel in contentorSala at a time.
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim Form_da_VendasDoCaixa = New FzMenuRankingVendas
 
         With Form_da_VendasDoCaixa
@@ -727,7 +727,7 @@ Partial Public Class FrmPainelDeControloM2
         ' This entry preselects index 0 in ComboBox1. The other best-sellers entry below uses 1,
         ' and both share the same title.
         Dim Tipo_Produto_0Categoria_1Sub_2 As Integer = 0
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim Form_da_VendasDoCaixa = New FzMenuRankingProdutos
         With Form_da_VendasDoCaixa
             .Dock = Windows.Forms.DockStyle.Fill
@@ -834,7 +834,7 @@ Partial Public Class FrmPainelDeControloM2
     Private Sub MaisVendidosToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaisVendidosToolStripMenuItem.Click
         ' This entry preselects index 1, the only difference from the handler that uses 0.
         Dim Tipo_Produto_0Categoria_1Sub_2 As Integer = 1
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim Form_da_VendasDoCaixa = New FzMenuRankingProdutos
         With Form_da_VendasDoCaixa
             .Dock = Windows.Forms.DockStyle.Fill

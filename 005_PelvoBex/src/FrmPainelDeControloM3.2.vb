@@ -26,17 +26,11 @@ Partial Public Class FrmPainelDeControloM3
 
     End Sub
 
-    Private Sub LIMPAR_CONTENTOR_SALA()
-        For i As Integer = contentorSala.Controls.Count - 1 To 0 Step -1
-            contentorSala.Controls(i).Dispose()
-        Next
-        contentorSala.Controls.Clear()
-    End Sub
 
     Private Sub IR_PARA_pagina_inicial_do_painel()
         Dim NovoFormulario = New FzInicioDoPainelControlo()
         NovoFormulario.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(NovoFormulario)
         Panel5.Text = "PAINEL DE CONTROLO"
     End Sub
@@ -116,7 +110,7 @@ Partial Public Class FrmPainelDeControloM3
     ''' page inside it.
     ''' </summary>
     Private Sub IR_PARA_PAGINA_INICIAL()
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
 
         Dim UC As New Fz00PaginaInicialGeral()
         UC.Dock = DockStyle.Fill
@@ -162,7 +156,7 @@ Partial Public Class FrmPainelDeControloM3
         Dim UC As New fz02MenuRelatAdminEXPO()
         UC.rodapeActividade.Text = Actividade_Venda_ou_PS50
         UC.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(UC)
         Dim Titulo As String = "RELATÓRIO DE VENDAS (DE PRODUTOS)"
         If UCase(Actividade_Venda_ou_PS50) <> "VENDA" And UCase(Actividade_Venda_ou_PS50) <> "VD" Then Titulo = "RELATÓRIO DE PRESTAÇÃO DE SERVIÇOS"
@@ -177,7 +171,7 @@ Partial Public Class FrmPainelDeControloM3
         Dim UC As New Fz02Turnos()
 
         UC.Dock = DockStyle.Fill
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(UC)
         Dim Titulo As String = "LISTAGEM DE TURNOS"
 
@@ -191,7 +185,7 @@ Partial Public Class FrmPainelDeControloM3
     End Sub
 
     Private Sub OutrosDocumentosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OutrosDocumentosToolStripMenuItem.Click
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
 
         Dim UC As New Fz03MenuDocVendas()
         UC.Dock = DockStyle.Fill
@@ -415,7 +409,7 @@ Partial Public Class FrmPainelDeControloM3
     ''' step.
     ''' </summary>
     Private Sub FicheiroSaftToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FicheiroSaftToolStripMenuItem.Click
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
 
 
         Dim UC As New Fz02MenuSaft()
@@ -424,7 +418,7 @@ Partial Public Class FrmPainelDeControloM3
     End Sub
 
     Private Sub RecibosEmitidosToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RecibosEmitidosToolStripMenuItem.Click
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
 
 
         Dim UC As New Fz03MenuRecibosProC()
@@ -519,7 +513,7 @@ Partial Public Class FrmPainelDeControloM3
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
 
 
         Dim UC As New Fz02MenuSaft()

@@ -75,7 +75,7 @@ Partial Public Class FrmPainelDeControloM3
         ' Fill makes the view resize with the panel.
         INVENTARIO.Dock = DockStyle.Fill
         ' Clearing first keeps only one view in the panel at a time.
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(INVENTARIO)
     End Sub
 

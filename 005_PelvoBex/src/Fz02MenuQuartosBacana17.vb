@@ -52,12 +52,7 @@ Public Class Fz02MenuQuartosBacana17
         lista = ss.LISTAR_TODOS_QUARTOS("", "")
         ' Clearing before adding means a reload shows each room once rather than appending to the
         ' earlier tiles.
-        Dim antigos(painelCaixaDeQuartos.Controls.Count - 1) As Control
-        painelCaixaDeQuartos.Controls.CopyTo(antigos, 0)
-        painelCaixaDeQuartos.Controls.Clear()
-        For Each antigo As Control In antigos
-            antigo.Dispose()
-        Next
+        LIMPAR_CONTENTOR(painelCaixaDeQuartos)
         Dim contador As Integer = 0
         Dim total As Double = 0
         ' Tiles appear in the order the list is returned, and each one carries its room code in

@@ -22,4 +22,13 @@ Module ModuloAbreFormulario
         Dim ADM_FORMULARIO As New frmMenuIntegrado
         ADM_FORMULARIO.ShowDialog()
     End Sub
+    ''' <summary>
+    ''' Empties a container that hosts menu screens and releases the screens it held.
+    ''' </summary>
+    Public Sub LIMPAR_CONTENTOR(ByVal Contentor As Control)
+        For i As Integer = Contentor.Controls.Count - 1 To 0 Step -1
+            Contentor.Controls(i).Dispose()
+        Next
+        Contentor.Controls.Clear()
+    End Sub
 End Module
