@@ -62,6 +62,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
                                 .rodaeIdDocAGT.Text = IdDOCAGT
                                 .rodapeCodigoTipoDocumento.Text = IdTipoDoc
                                 .ShowDialog()
+                                .Dispose()
 
                             End With
                             ' The grid reloads whether or not the dialog cancelled anything, so
@@ -117,6 +118,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
                         With New F02TelaDeVendaMBrisalor
                             .ShowInTaskbar = False
                             .ShowDialog()
+                            .Dispose()
                             CARREGAR_TABELA_GERAL()
                         End With
                     Case Else
@@ -133,6 +135,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
                                 .rodapeCodigoModulo.Text = rodapeCodigoModulo.Text
                                 .rodapeUsername2.Text = rodapeUsuario2.Text
                                 .ShowDialog()
+                                .Dispose()
                             End With
                         Else
                             MessageBox.Show("Nenhma opção válida foi seleccionada")
@@ -429,13 +432,14 @@ Partial Public Class Fz03MenuVendaAdinheiro
 
 
     ''' <summary>
-    ''' Any error while reloading is discarded. The grid then keeps whatever it showed before.
+    ''' Any error while reloading is shown to the user once the screen is up (the designer's Text
+    ''' already fires this). The grid then keeps whatever it showed before.
     ''' </summary>
     Private Sub comboTipoDeVenda_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboTipoDeVenda.SelectedIndexChanged
         Try
             CARREGAR_TABELA_GERAL()
         Catch ex As Exception
-
+            If Me.IsHandleCreated Then MessageBox.Show(ex.Message, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -443,7 +447,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
         Try
             Call CARREGAR_TABELA_GERAL()
         Catch ex As Exception
-
+            If Me.IsHandleCreated Then MessageBox.Show(ex.Message, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
