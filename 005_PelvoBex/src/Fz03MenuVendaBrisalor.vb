@@ -369,6 +369,7 @@ Public Class Fz03MenuVendaBrisalor
                     Cia5.RodapeNumeroDaDuplicidade.Text = Fn7
                     Cia5.ShowDialog()
                 Loop
+                Cia5.Dispose()
             Else
                 Cia4 = New FrmFacturaVendaShortNoShow23
                 Cia4.rodapeCodigoFactura.Text = Fn1
@@ -381,6 +382,7 @@ Public Class Fz03MenuVendaBrisalor
                     Cia4.rodapeDuplicidade.Text = Fn7
                     Cia4.ShowDialog()
                 Loop
+                Cia4.Dispose()
             End If
         Else
             lixo2 = EU2.Adjectivo & "Por favor seleccione um documento!"
