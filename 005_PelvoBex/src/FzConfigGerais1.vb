@@ -54,14 +54,25 @@ Public Class FzConfigGerais1
         Dim M1_Comentar_Produtos_no_cadastro As Boolean = selectorComentarProdutosNoCadastro.Checked 'CAMPO 001
         Dim M1_Metodo_de_Custeio_Padrão As String = comboMetodoCusteio.Text 'CAMPO 002
         Dim Onservacao_de_proformidade As String = textoOBSProformidade.Text 'CAMPO 003
-        ' Empty or non-numeric text throws InvalidCastException here, before anything is saved.
-        Dim Limite_De_credito_da_empresa As Double = textoLimiteDeCreditoDaEmpresa.Text 'CAMPO 004
+        ' Empty or non-numeric text throws InvalidCastException here, before anything is saved;
+        ' it is caught below and the warning is shown instead.
+        Dim Limite_De_credito_da_empresa As Double 'CAMPO 004
 
         ' CInt rounds halves to even, so "2.5" gives 2 and "3.5" gives 4; non-numeric text throws
         ' as above.
-        Dim Tempo_de_Vencimendo_da_factura As Double = CInt(textoTempoDeVencimentoFactura.Text) 'CAMPO 006
-        Dim Tempo_de_Vencimendo_da_Proforma As Double = CInt(textoTempoDeVencimentoProForma.Text) 'CAMPO 006
-        Dim Tempo_ContactoAoCliente As Double = CInt(textoTempoDeContactoCliente.Text)
+        Dim Tempo_de_Vencimendo_da_factura As Double 'CAMPO 006
+        Dim Tempo_de_Vencimendo_da_Proforma As Double 'CAMPO 006
+        Dim Tempo_ContactoAoCliente As Double
+        Try
+            Limite_De_credito_da_empresa = textoLimiteDeCreditoDaEmpresa.Text
+            Tempo_de_Vencimendo_da_factura = CInt(textoTempoDeVencimentoFactura.Text)
+            Tempo_de_Vencimendo_da_Proforma = CInt(textoTempoDeVencimentoProForma.Text)
+            Tempo_ContactoAoCliente = CInt(textoTempoDeContactoCliente.Text)
+        Catch ex As InvalidCastException
+            Dim notificErro As String = "Algumas constantes não foram actualizadas!" & vbNewLine & "Por favor, revê os dados e tente novamente."
+            MessageBox.Show(notificErro, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End Try
         Dim ModoDeUsoDoJALNEVAN As String = comboModoDeUso.Text 'CAMPO 007
         Dim NotaDeGarantia As Object = textoNotaDeGarantiaGeral.Text '008
         Dim ComentarioRodapeFactura As Object = textoRodapeFactura1.Text '009
