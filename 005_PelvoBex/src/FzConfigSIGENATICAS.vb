@@ -36,6 +36,11 @@ Public Class FzConfigSIGENATICAS
     End Sub
     Private Sub ACTUALIZAR()
         If textoCertificado.Text.Length > 0 Then
+            Dim AnoValidacaoLido As Integer
+            If Not Integer.TryParse(textoAnoValidacao.Text, AnoValidacaoLido) Then
+                MessageBox.Show("Por favor, informe um ano de validação numérico", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
             Dim SIGE_Estamos_em_teste As Boolean = selectorEstamosEmTeste.Checked
             Dim NifDoCompradorEhoDoConsumidorFinal As Boolean = selectorIgualarNIF.Checked
             Dim SIGE_NumeroCertificadoAGT As String = textoCertificado.Text
@@ -60,7 +65,7 @@ Public Class FzConfigSIGENATICAS
             Dim SIGE_NIF_da_empresa As String = textoNifEmpresa.Text
             Dim SIGE_EmailDaEmpresa As String = textoEmailEmpresa.Text
             Dim SIGE_TelefoneDaEmpresa As String = textoTelefoneEmpresa.Text
-            Dim SIGE_AnoDeValidacao As Integer = textoAnoValidacao.Text
+            Dim SIGE_AnoDeValidacao As Integer = AnoValidacaoLido
             Dim SIGE_EnderecoDaEmpresa As String = textoEndereco.Text
             Dim SIGE_InformacaoBancaria As Object = textoInformacaoBancaria.Text
             Dim SIGE_TituloDaMessageBoxPadrao As String = textoMensagemPadrao.Text
