@@ -121,7 +121,8 @@ Module ControladorDeCaixa
             Else
                 ' The parts are not zero-padded. Day 5 of month 3 gives "AutoBackUp_5_3_" plus the
                 ' year, so every exit on the same day reuses this name.
-                Dim MeuBkUp As String = "AutoBackUp_" & Now.Day & "_" & Now.Month & "_" & Now.Year
+                Dim MomentoDaCopia As Date = Now
+                Dim MeuBkUp As String = "AutoBackUp_" & MomentoDaCopia.Day & "_" & MomentoDaCopia.Month & "_" & MomentoDaCopia.Year
                 cp1.EXECTAR_UM_BACK_UP_DO_SERVIDOR33(MeuBkUp, False, False, USER_NAME, dalbenia.Caminho_Completo_do_Banco, dalbenia.Pasta_de_Copias, NÓS_GOSTAMOS.DE_ESTADO.Local_do_BackUp_Secundario)
                 Dim MensagemNormal As String
                 MensagemNormal = "Acabamos de efectuar a cópia de segurança." & vbCrLf & "Agora o sistema será encerrado!"

@@ -58,12 +58,14 @@ Public Class FzConfigUsusrios
     Private Sub ACTUALIZAR()
 
         '1. Verificar se os dados estao de acordo;
-        If VALIDAT_CAMPOS() Then
-            ' These implicit conversions throw on empty or non-numeric text, because
-            ' VALIDAT_CAMPOS checks only the backup location.
-            Dim U1_Limite_de_tentativas_de_login As Integer = textoLimiteDeTentativas.Text
-            Dim U1_Tempo_da_senha As Integer = textoTempoDaSenha.Text
-            Dim U1_Tempo_da_Back_up As Integer = textoTempoDeCopia.Text
+        ' VALIDAT_CAMPOS checks only the backup location; the numeric fields are parsed here.
+        Dim U1_Limite_de_tentativas_de_login As Integer
+        Dim U1_Tempo_da_senha As Integer
+        Dim U1_Tempo_da_Back_up As Integer
+        If VALIDAT_CAMPOS() AndAlso
+           Integer.TryParse(textoLimiteDeTentativas.Text, U1_Limite_de_tentativas_de_login) AndAlso
+           Integer.TryParse(textoTempoDaSenha.Text, U1_Tempo_da_senha) AndAlso
+           Integer.TryParse(textoTempoDeCopia.Text, U1_Tempo_da_Back_up) Then
             Dim Local_do_BackUp_Secundario As String = textoLocal.Text
 
             '2. Actualizar
@@ -133,7 +135,7 @@ Public Class FzConfigUsusrios
                 textoLocal.Text = "Sistema"
             End If
         Else
-            textoLocal.Text = "Sistema"
+            If Not My.Computer.FileSystem.DirectoryExists(textoLocal.Text) Then textoLocal.Text = "Sistema"
         End If
     End Sub
 
@@ -171,9 +173,10 @@ Public Class FzConfigUsusrios
         Dim sem_back_up_local_hoje As Boolean = Not VERIFICADOR_DE_BACK_UP_LOCAL.ja_houve_back_up_hoje(Now.Date)
 
 
-        ' No zero padding: day 5 of month 3 gives "_5_3_" before the year. Now is read three
-        ' times, so parts may come from different days near midnight.
-        Dim NOME_DO_BANCO = "AutoBackUp_" + Now.Day.ToString + "_" + Now.Month.ToString + "_" + Now.Year.ToString
+        ' No zero padding: day 5 of month 3 gives "_5_3_" before the year. Now is read once, so
+        ' all parts come from the same date.
+        Dim AGORA As Date = Now
+        Dim NOME_DO_BANCO = "AutoBackUp_" + AGORA.Day.ToString + "_" + AGORA.Month.ToString + "_" + AGORA.Year.ToString
 
         Dim FOI_FEITO_O_BACK_UP_LOCAL As Boolean = VERIFICADOR_DE_BACK_UP.EXECTAR_UM_BACK_UP_DO_SERVIDOR33(NOME_DO_BANCO,
                                                        False,

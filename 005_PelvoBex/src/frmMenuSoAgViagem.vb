@@ -36,7 +36,8 @@ Public Class frmMenuSoAgViagem
         If foiFeito2 = True Then
             ' Day and month are not zero-padded, so day 5 of month 3 gives "AutoBackUp_5_3_"
             ' followed by the year.
-            Dim nomeDoAuto3 As String = "AutoBackUp_" & Now.Day & "_" & Now.Month & "_" & Now.Year
+            Dim MomentoDaCopia As Date = Now
+            Dim nomeDoAuto3 As String = "AutoBackUp_" & MomentoDaCopia.Day & "_" & MomentoDaCopia.Month & "_" & MomentoDaCopia.Year
             ' The backup goes through the field BBB, not cpSig3; both are built from the local
             ' connection string. A False result shows the unavailable-server notice, and startup
             ' carries on.

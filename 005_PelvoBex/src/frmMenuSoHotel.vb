@@ -28,7 +28,8 @@ Public Class frmMenuSoHotel
         Dim backUp_automatico_efectuado As Boolean
         If Deve_fazer_backup_automatico = True Then
             Dim NOME_AUTO_NAME As String
-            NOME_AUTO_NAME = "AutoBackUp_" & Now.Day & "_" & Now.Month & "_" & Now.Year
+            Dim MomentoDaCopia As Date = Now
+            NOME_AUTO_NAME = "AutoBackUp_" & MomentoDaCopia.Day & "_" & MomentoDaCopia.Month & "_" & MomentoDaCopia.Year
             backUp_automatico_efectuado = BBB.EXECTAR_UM_BACK_UP_DO_SERVIDOR33(NOME_AUTO_NAME, False, False, EU2.USER_NAME, dalbenia.Caminho_Completo_do_Banco, dalbenia.Pasta_de_Copias, NÓS_GOSTAMOS.DE_ESTADO.Local_do_BackUp_Secundario)
             If backUp_automatico_efectuado = True Then
                 Dim PrimeiraSaudacao = "Bem vindo(a), " & EU2.Adjectivo & vbNewLine

@@ -71,7 +71,8 @@ Public Class frmMenuSoLavandariaMesmo
 
             ' Date parts are not zero-padded. Day 5 of month 3 gives "AutoBackUp_5_3_" followed by
             ' the four-digit year, so these names do not sort by date.
-            Dim NOME_DO_FICHEIRO As String = "AutoBackUp_" & Now.Day & "_" & Now.Month & "_" & Now.Year
+            Dim MomentoDaCopia As Date = Now
+            Dim NOME_DO_FICHEIRO As String = "AutoBackUp_" & MomentoDaCopia.Day & "_" & MomentoDaCopia.Month & "_" & MomentoDaCopia.Year
             Dim CONSEGUIR_OBETER_O_BACKUP As Boolean = BBB.EXECTAR_UM_BACK_UP_DO_SERVIDOR33(NOME_DO_FICHEIRO, False, False, EU2.USER_NAME, VARIAVEIS_DE_CONEXAO.dalbenia.Caminho_Completo_do_Banco, VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_de_Copias, NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.Local_do_BackUp_Secundario)
             If CONSEGUIR_OBETER_O_BACKUP Then
                 Dim Mensagem1 As String = "Bem vindo(a), " & EU2.Adjectivo & vbCrLf

@@ -82,7 +82,8 @@ Public Class frmMenuSoServicos23
 
             ' Day and month are not zero-padded, so day 5 of month 3 gives "AutoBackUp_5_3_"
             ' followed by the four-digit year.
-            Dim EEEXX As String = "AutoBackUp_" & Now.Day & "_" & Now.Month & "_" & Now.Year
+            Dim MomentoDaCopia As Date = Now
+            Dim EEEXX As String = "AutoBackUp_" & MomentoDaCopia.Day & "_" & MomentoDaCopia.Month & "_" & MomentoDaCopia.Year
             Dim RRR As Boolean = BBB.EXECTAR_UM_BACK_UP_DO_SERVIDOR33(EEEXX, False, False, EU2.USER_NAME, VARIAVEIS_DE_CONEXAO.dalbenia.Caminho_Completo_do_Banco, VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_de_Copias, NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.Local_do_BackUp_Secundario)
 
             ' A failed backup only shows a message, and loading continues with the remaining

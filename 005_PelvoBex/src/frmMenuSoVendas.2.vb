@@ -124,7 +124,8 @@ Partial Public Class frmMenuSoVendas
             ' Day and month are not zero-padded, so day 5 of month 3 gives a name ending in _5_3_
             ' followed by the year. The name only changes once a day, which matches the once-a-day
             ' check.
-            Dim nome_propio_do_backup As String = "AutoBackUp_" + Now.Day.ToString + "_" + Now.Month.ToString + "_" + Now.Year.ToString
+            Dim MomentoDaCopia As Date = Now
+            Dim nome_propio_do_backup As String = "AutoBackUp_" + MomentoDaCopia.Day.ToString + "_" + MomentoDaCopia.Month.ToString + "_" + MomentoDaCopia.Year.ToString
             ' The main database path, the copies folder and the secondary backup location are
             ' passed on. Success or failure comes back only as this Boolean.
             Dim NEXECOTU_UMA_BACIA_DE_DADOS As Boolean = BBB.EXECTAR_UM_BACK_UP_DO_SERVIDOR33(nome_propio_do_backup, False, False, EU2.USER_NAME, VARIAVEIS_DE_CONEXAO.dalbenia.Caminho_Completo_do_Banco, VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_de_Copias, NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.Local_do_BackUp_Secundario)

@@ -14,7 +14,8 @@ Partial Public Class frmMenuSoVendasSimples
             Dim NomeDaCopiaAuto As String
             ' Day and month are not zero-padded. For example, day 5 of month 3 gives
             ' "AutoBackUp_5_3_" followed by the year.
-            NomeDaCopiaAuto = "AutoBackUp_" & Now.Day & "_" & Now.Month & "_" & Now.Year
+            Dim MomentoDaCopia As Date = Now
+            NomeDaCopiaAuto = "AutoBackUp_" & MomentoDaCopia.Day & "_" & MomentoDaCopia.Month & "_" & MomentoDaCopia.Year
             u.EXECTAR_UM_BACK_UP_DO_SERVIDOR33(NomeDaCopiaAuto, False, False, EU2.USER_NAME, VARIAVEIS_DE_CONEXAO.dalbenia.Caminho_Completo_do_Banco, VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_de_Copias, NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.Local_do_BackUp_Secundario)
             Dim trat As String = "Bem vindo(a), " & EU2.Adjectivo & vbNewLine
             Dim main_message As String = "Para gantir a segurança dos dados" & vbNewLine & "Efectuamos uma cópia de segurança automática."
