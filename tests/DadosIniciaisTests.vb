@@ -34,6 +34,29 @@ Public Class DadosIniciaisTests
         End Try
     End Sub
 
+    ' Gravar with the menu's product count emptied warns and saves nothing, not the sizes alone.
+    <Fact>
+    Public Sub ConfiguracaoDeVendasSemNumeroNoMenuNaoGravaMetade()
+        Dim Antes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Dim Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS
+        Dim Menata As New MenataJuntoAoAnfitriao
+        Try
+            Dim St As String = VendaFRTests.AbrirCaixa()
+            Dim Tamanho As String = New Lanrobex.PreferenciasDeFacturas(St).BUSCAR_TODAS().TAMANHO_FR_MERCADORIA
+            Using Janela As New Form, Ecra As New FzConfigVendas
+                Janela.Controls.Add(Ecra)
+                Janela.Show()
+                Ecra.comboTamanhoFRVendaMercadoria.SelectedItem = If(Tamanho = "A4", "AG08", "A4")
+                Ecra.textoNumProdNoMenu.Text = ""
+                SplitFormsTests.FecharAvisosDurante(Sub() HotelViagensPeloMenuTests.Clicar(Ecra.BOTAOsALVAR))
+            End Using
+            Assert.Equal(Tamanho, New Lanrobex.PreferenciasDeFacturas(St).BUSCAR_TODAS().TAMANHO_FR_MERCADORIA)
+        Finally
+            VendaFRTests.FecharCaixa(Gostos, Antes)
+            Menata.Dispose()
+        End Try
+    End Sub
+
     ' A sale with no client chosen goes to the final consumer, client '0'; on A4 its FR prints in the
     ' model the first run leaves (FrmFacturaBig2023 reads the FR's model for an FR).
     <Fact>

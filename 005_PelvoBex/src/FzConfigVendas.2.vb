@@ -57,9 +57,6 @@ Partial Public Class FzConfigVendas
         comboCartaDeGarantiaVD.Text = preferencia.MODELO_DE_NG_MERCADORIA
         comboCartaDeGarantiaPS.Text = preferencia.MODELO_DE_NG_SERVICO
 
-        ' comboNotaDeCobranca was already set from MODELO_DE_CB above. This later assignment wins,
-        ' so the combo ends up showing MODELO_DE_AC_GERAL.
-        comboNotaDeCobranca.Text = preferencia.MODELO_DE_AC_GERAL
 
         selectorUsarLeitor.Checked = preferencia.PRODUTO_USAR_LEITOR_DE_CODIGO_DE_BARRAS
         ComboLadoDoPainel.Text = preferencia.LADO_DO_PAINEL_NA_TELA_DE_VENDAS
@@ -188,28 +185,32 @@ Partial Public Class FzConfigVendas
             doc_ng = comboCartaDeGarantiaVD.Text
             doc_ng_ps = comboCartaDeGarantiaPS.Text
 
-            ' These first two writes run before any copy count is converted. If a CInt below
-            ' throws on empty or non-numeric text, these values are already saved and the later
-            ' writes never run.
+            ' CInt throws InvalidCastException on empty or non-numeric text. It rounds decimal
+            ' text to the nearest integer, with halves going to even, so "2.5" becomes 2 under a
+            ' culture that uses "." as the decimal separator.
+            Try
+                trococasaFactura = CInt(TextoCopiasDaFactura.Text)
+                trococasaEncomenda = CInt(TextoCopiasDaEncomenda.Text)
+                trococasaNCND = CInt(TextoCopiasDaNCND.Text)
+                trococasaRecibo = CInt(TextoCopiasDoRecibo.Text)
+                trococasaProforma = CInt(TextoCopiasDaProForma.Text)
+                txtcopiasDaNotaCobranca = CInt(TextoCopiasDaNotaCobranca.Text)
+
+                txtnumProdNoMenu = CInt(textoNumProdNoMenu.Text)
+                txtnumVendaNoMenu = CInt(textoNumVendasNoMenu.Text)
+                txtTempoDeAlertaDoVencimento = CInt(textoTempoDeAlertaDoVencimento.Text)
+                txtNiveisDeCategorias = CInt(textoNiveisDeCategorias.Text)
+            Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+                MessageBox.Show("Por favor, introduza números válidos nas cópias e nos números do menu.", "JALNEVAN/Validação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End Try
+
+            ' These first two writes run only after every copy count has been converted.
             preferencia_actualizada_negada = kk.ACTUALIZAR_PREFERENCIA_DA_FACTURA(preco_modificavel, prefixoFacturaNormal, prefixoFacturaProforma, area_de_servico, nome_da_proforma, obrigar_descricao)
             ' The last argument repeats doc_cb, since both come from comboNotaDeCobranca.Text.
             preferencia_de_tamanho_actualizada_nagada = ff.ACTUALIZAR_TEXTO_CURTO(tm_doc07, tm_doc1, tm_doc10, tm_doc17, tm_doc04, tm_doc05, tm_doc06, tm_doc12, doc_ft_vd, doc_ft_ps, doc_fr_vd, doc_fr_ps,
                                                                                   doc_re, doc_ac, doc_nc, doc_nd, doc_cb, doc_ne_vd, doc_pp_vd, doc_pp_ps, doc_pp09_vd, doc_pp11_ps, ladoDoPainel, simplicidadeDoMenu,
                                                                                   doc_gr_vd, doc_gr_ps, doc_ng, doc_ng_ps, comboNotaDeCobranca.Text)
-            ' CInt throws InvalidCastException on empty or non-numeric text. It rounds decimal
-            ' text to the nearest integer, with halves going to even, so "2.5" becomes 2 under a
-            ' culture that uses "." as the decimal separator.
-            trococasaFactura = CInt(TextoCopiasDaFactura.Text)
-            trococasaEncomenda = CInt(TextoCopiasDaEncomenda.Text)
-            trococasaNCND = CInt(TextoCopiasDaNCND.Text)
-            trococasaRecibo = CInt(TextoCopiasDoRecibo.Text)
-            trococasaProforma = CInt(TextoCopiasDaProForma.Text)
-            txtcopiasDaNotaCobranca = CInt(TextoCopiasDaNotaCobranca.Text)
-
-            txtnumProdNoMenu = CInt(textoNumProdNoMenu.Text)
-            txtnumVendaNoMenu = CInt(textoNumVendasNoMenu.Text)
-            txtTempoDeAlertaDoVencimento = CInt(textoTempoDeAlertaDoVencimento.Text)
-            txtNiveisDeCategorias = CInt(textoNiveisDeCategorias.Text)
 
             ' The menu sales count is passed as text through CStr. The other values go in as
             ' integers.
@@ -266,10 +267,11 @@ Partial Public Class FzConfigVendas
 
     ''' <summary>
     ''' Previews a goods invoice with code "0" in the chosen model. The copy count only gates the
-    ''' preview, and CInt throws if the copies box is empty or non-numeric.
+    ''' preview; text that is not a number counts as zero.
     ''' </summary>
     Private Sub VER_FACTURA_DE_VENDA_DE_MERCADORIA()
-        Dim numcatas As Integer = CInt(TextoCopiasDaFactura.Text)
+        Dim numcatas As Integer
+        Integer.TryParse(TextoCopiasDaFactura.Text, numcatas)
         ' Zero or a negative count shows the copies message and opens nothing.
         If numcatas > 0 Then
             Dim duplicidade As Integer = 0
@@ -294,6 +296,7 @@ Partial Public Class FzConfigVendas
                     FORM.RodapeNumeroDaDuplicidade.Text = duplicidade
                     FORM.ShowDialog()
                 End While
+                FORM.Dispose()
             Else
                 ' The small path always asks for one copy and via 1, whatever count is in the
                 ' copies box.
@@ -317,7 +320,8 @@ Partial Public Class FzConfigVendas
     ''' Same flow as the goods preview, using the service size and model and activity "PS".
     ''' </summary>
     Private Sub VER_FACTURA_DE_VENDA_DE_SERVICO()
-        Dim numcatas As Integer = CInt(TextoCopiasDaFactura.Text)
+        Dim numcatas As Integer
+        Integer.TryParse(TextoCopiasDaFactura.Text, numcatas)
         If numcatas > 0 Then
             Dim duplicidade As Integer = 0
             If comboTamanhoFTVendaServico.Text = "A4" Then
@@ -360,7 +364,8 @@ Partial Public Class FzConfigVendas
     ''' pro-forma copies box.
     ''' </summary>
     Private Sub VER_FACTURA_PROFORMA_MERCADORIA()
-        Dim numcatas As Integer = CInt(TextoCopiasDaFactura.Text)
+        Dim numcatas As Integer
+        Integer.TryParse(TextoCopiasDaFactura.Text, numcatas)
         If numcatas > 0 Then
             Dim duplicidade As Integer = 0
             ' Only "A4" has a pro-forma form. Any other size shows a message and previews nothing.
@@ -395,7 +400,8 @@ Partial Public Class FzConfigVendas
     ''' taken from the invoice copies box.
     ''' </summary>
     Private Sub VER_FACTURA_PROFORMA_SERVICO()
-        Dim numcatas As Integer = CInt(TextoCopiasDaFactura.Text)
+        Dim numcatas As Integer
+        Integer.TryParse(TextoCopiasDaFactura.Text, numcatas)
         If numcatas > 0 Then
             Dim duplicidade As Integer = 0
             ' Any size other than "A4" previews nothing.
@@ -407,7 +413,6 @@ Partial Public Class FzConfigVendas
                 FORM.rodapeVia.Text = "1"
                 '----- moda nova patria livre
                 FORM.rodapeModelo.Text = comboModeloPPPs.Text
-                MessageBox.Show(FORM.rodapeModelo.Text)
                 '---------------------------------------------
                 FORM.rodapeCodigoTipoDocumento.Text = "PP"
 
