@@ -5,11 +5,12 @@ Partial Public Class FzConfigVendas
 
     ''' <summary>
     ''' Previews or prints the invoice-receipt for goods. The copy count is read first and gates
-    ''' both layouts. CInt raises an exception for text that is not a number, so only a count of
-    ''' zero or below reaches the message at the end.
+    ''' both layouts. Text that is not a number is read as zero, so it reaches the message at the
+    ''' end together with any count of zero or below.
     ''' </summary>
     Private Sub VER_FACTURA_RECIBO_DE_VENDA_DE_MERCADORIA()
-        Dim nrDeCopias As Integer = CInt(TextoCopiasDaFactura.Text)
+        Dim nrDeCopias As Integer
+        Integer.TryParse(TextoCopiasDaFactura.Text, nrDeCopias)
         If nrDeCopias > 0 Then
             Dim nr_de_imp As Integer
             nr_de_imp = 0
@@ -36,6 +37,7 @@ Partial Public Class FzConfigVendas
                     frc.RodapeNumeroDaDuplicidade.Text = nr_de_imp
                     frc.ShowDialog()
                 Loop
+                frc.Dispose()
 
             Else
 
@@ -69,7 +71,8 @@ Partial Public Class FzConfigVendas
     ''' rules as the goods version above.
     ''' </summary>
     Private Sub VER_FACTURA_RECIBO_DE_VENDA_DE_SERVICOS()
-        Dim nrDeCopias As Integer = CInt(TextoCopiasDaFactura.Text)
+        Dim nrDeCopias As Integer
+        Integer.TryParse(TextoCopiasDaFactura.Text, nrDeCopias)
         If nrDeCopias > 0 Then
             If comboTamanhoFRVendaServico.Text = "A4" Then
 
@@ -98,7 +101,7 @@ Partial Public Class FzConfigVendas
 
                 ' The module path takes its activity and document-type codes from these literals,
                 ' not from the footer values set in the A4 branch.
-                Dim actividade As String = "VD"
+                Dim actividade As String = "PS"
                 Dim codigoFactura As String = "0"
                 Dim tamanho As String = comboTamanhoFRVendaServico.Text
                 Dim modelo As String = comboModeloFRVendaServico.Text
@@ -159,7 +162,8 @@ Partial Public Class FzConfigVendas
     ''' and A4 split as the invoice-receipts, but with its own form and module.
     ''' </summary>
     Private Sub VER_FACTURA_DE_ENCOMENDA()
-        Dim nrDeCopias As Integer = CInt(TextoCopiasDaFactura.Text)
+        Dim nrDeCopias As Integer
+        Integer.TryParse(TextoCopiasDaFactura.Text, nrDeCopias)
         If nrDeCopias > 0 Then
             Dim nr_de_imp As Integer
             nr_de_imp = 0
