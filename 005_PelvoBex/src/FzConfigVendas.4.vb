@@ -126,6 +126,7 @@ Partial Public Class FzConfigVendas
         ' ShowDialog blocks this panel until FrmFormasPgmto is closed.
         Dim tela As New FrmFormasPgmto
         tela.ShowDialog()
+        tela.Dispose()
     End Sub
 
     Private Sub LinkLabel1_LinkClicked_1(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
@@ -213,6 +214,7 @@ Partial Public Class FzConfigVendas
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.rodapeTestando.Text = "Teste"
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.rodapeModelo.Text = comboNotaDeCobranca.Text
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.ShowDialog()
+        OBJECTO_LOCAL_PARA_VIZUALIZACAO.Dispose()
 
     End Sub
 
@@ -231,6 +233,7 @@ Partial Public Class FzConfigVendas
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.rodapeCodigoTipoDocumento.Text = "SNE"
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.rodapeModelo.Text = comboNotaDeEntregaVD.Text
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.ShowDialog()
+        OBJECTO_LOCAL_PARA_VIZUALIZACAO.Dispose()
 
     End Sub
 
@@ -242,6 +245,7 @@ Partial Public Class FzConfigVendas
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.rodapeCodigoTipoDocumento.Text = "SNG"
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.rodapeModelo.Text = comboCartaDeGarantiaVD.Text
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.ShowDialog()
+        OBJECTO_LOCAL_PARA_VIZUALIZACAO.Dispose()
     End Sub
 
     Private Sub LinkLabel11_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel11.LinkClicked
@@ -252,6 +256,7 @@ Partial Public Class FzConfigVendas
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.rodapeCodigoTipoDocumento.Text = "SNE"
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.rodapeModelo.Text = comboNotaDeEntregaPS.Text
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.ShowDialog()
+        OBJECTO_LOCAL_PARA_VIZUALIZACAO.Dispose()
 
     End Sub
 
@@ -263,6 +268,7 @@ Partial Public Class FzConfigVendas
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.rodapeCodigoTipoDocumento.Text = "SNG"
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.rodapeModelo.Text = comboCartaDeGarantiaPS.Text
         OBJECTO_LOCAL_PARA_VIZUALIZACAO.ShowDialog()
+        OBJECTO_LOCAL_PARA_VIZUALIZACAO.Dispose()
     End Sub
 
     Private Sub comboCartaDeGarantiaVD_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboCartaDeGarantiaVD.SelectedIndexChanged
