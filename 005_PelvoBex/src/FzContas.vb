@@ -6,9 +6,8 @@ Public Class FzContas
     Private Function Validar_Conta(ByVal Conta As Object) As Boolean
 
 
-        ' Only the length is checked, so any two characters pass, and the CInt calls below throw
-        ' on text such as "1a".
-        If Me.textoConta.Text.Length = 2 Then
+        ' The account must be exactly two digits, so the CInt calls below can convert it.
+        If Me.textoConta.Text.Length = 2 AndAlso Me.textoConta.Text Like "##" Then
             Return True
         Else
             Return False
@@ -94,6 +93,7 @@ Public Class FzContas
     Private Sub tabelaProdutos_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles tabelaProdutos.CellClick
         ' Column 1 is read as the account number; FullRowSelect makes the clicked row the selected
         ' one.
+        If Me.tabelaProdutos.SelectedRows.Count = 0 Then Return
         Dim x As String = CStr(Me.tabelaProdutos.SelectedRows(0).Cells(1).Value)
         Dim todasContas As New Conta(PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 
