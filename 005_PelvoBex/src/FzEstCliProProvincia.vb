@@ -61,6 +61,7 @@ Public Class FzEstCliProProvincia
         Try
             CARREGAR_GRAFICO()
         Catch ex As Exception
+            If Me.IsHandleCreated Then System.Windows.Forms.MessageBox.Show("Erro ao carregar o gráfico: " & ex.Message)
         End Try
     End Sub
 
@@ -68,6 +69,7 @@ Public Class FzEstCliProProvincia
         Try
             CARREGAR_GRAFICO()
         Catch ex As Exception
+            If Me.IsHandleCreated Then System.Windows.Forms.MessageBox.Show("Erro ao carregar o gráfico: " & ex.Message)
         End Try
     End Sub
 End Class
