@@ -36,7 +36,7 @@ Public Class FzEstatisticaCcEstados
             Next
 
         Catch ex As Exception
-
+            If Me.IsHandleCreated Then MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     '==================================================================================================================================================
