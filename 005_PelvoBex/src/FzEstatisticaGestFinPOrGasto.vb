@@ -13,6 +13,7 @@ Public Class FzEstatisticaGestFinPOrGasto
                 graficoResultado.Series("Resultados").Points.AddXY(Item.NomeClasse, New Object() {Item.Valor})
             Next
         Catch ex As Exception
+            If Me.IsHandleCreated Then MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
