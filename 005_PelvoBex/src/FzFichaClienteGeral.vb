@@ -156,6 +156,7 @@ Public Class FzFichaClienteGeral
             ' title stays the default.
             Case Else
                 Dim mensagem As String = "Não seleccionou um tipo de documento correcto [" & TIPO_RELATORIO & "]"
+                MsgBox(mensagem, MsgBoxStyle.Exclamation)
         End Select
 
         ' The title is set after loading, so it reflects the branch taken even when the
