@@ -13,6 +13,7 @@ Public Class FzLancamentoDiversos
         VISUALIZAR_DOSIER.rodapeContaRequerente.Text = Letra50.ToString
 
         VISUALIZAR_DOSIER.ShowDialog()
+        VISUALIZAR_DOSIER.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -148,6 +149,7 @@ Public Class FzLancamentoDiversos
 
         ' This must match the label text set by the toggle handlers exactly. Any other text makes
         ' the credit box the one that is read.
+        Try
         If (legendaOperacaoA.Text = "Débito") Then
             ' CDbl parses with the current culture's decimal separator. It throws on empty or
             ' non-numeric text, and then nothing is posted.
@@ -174,6 +176,10 @@ Public Class FzLancamentoDiversos
         Else
             valorD = CDbl(textoCreditoD.Text)
         End If
+        Catch ex As InvalidCastException
+            MessageBox.Show("Valor inválido.")
+            Exit Sub
+        End Try
 
         ' All four lines go out in one call, in A, B, C, D order, with each line's side passed as
         ' its label text.
