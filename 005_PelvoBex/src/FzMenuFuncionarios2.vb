@@ -227,7 +227,7 @@ Public Class FzMenuFuncionarios2
         If cod = "0" Then
             MessageBox.Show("Este é um funcionário PADRÃO" & vbNewLine & "Não pode ser excluído", "Validação", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
-            If Not TABELA2.SelectedRows(0).Cells(1).Value = "Excluído" Then
+            If Not TABELA2.SelectedRows(0).Cells(8).Value = "Excluído" Then
                 If MessageBox.Show("Tem certeza de que deseja excluir este Funcionário?", "JALNEVAN/Notificação", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
 
                     Dim resultado As Boolean
@@ -344,6 +344,10 @@ Public Class FzMenuFuncionarios2
     End Sub
 
     Private Sub RessetarSemhaDoLivroToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RessetarSemhaDoLivroToolStripMenuItem.Click
+        If TABELA2.SelectedRows.Count <> 1 Then
+            MessageBox.Show("Por favor seleccione um funcionário!", "Validação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim cod As String = TABELA2.SelectedRows(0).Cells(1).Value.ToString
         ' The new signing code is the employee ID itself, which the success message then shows.
         Dim criar As Boolean = ff.EDITAR_SO_O_CODIGO_DE_ASSINATURA(cod, cod)
@@ -382,6 +386,10 @@ Public Class FzMenuFuncionarios2
     End Sub
 
     Private Sub JustificarFaltasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JustificarFaltasToolStripMenuItem.Click
+        If TABELA2.SelectedRows.Count <> 1 Then
+            MessageBox.Show("Por favor seleccione um funcionário!", "Validação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim codigoFuncionario As String = TABELA2.SelectedRows(0).Cells(1).Value.ToString
         Dim f As New LivroDePontosJalnevanEP.F02JustificacaoDeFaltas2
         f.rodapeCodigoFuncionario.Text = codigoFuncionario
