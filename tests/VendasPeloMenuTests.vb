@@ -414,4 +414,15 @@ Public Class VendasPeloMenuTests
         End Sub)
     End Sub
 
+    ' Top dos produtos mais vendidos (FzMenuRankingProdutos, as the sales menu sets it): the count box
+    ' emptied and Recarregar asks for a number of rows instead of failing, and the panel opens silent.
+    <Fact>
+    Public Sub RankingDeProdutosSemContagemPedeUmNumero()
+        Dim Avisos = Conduzir(Sub() NoPainel(Of FzMenuRankingProdutos)(Sub(Painel) Painel.ComboBox1.SelectedIndex = 0, Sub(St, Painel)
+            Painel.textoTotalaMostrar.Text = ""
+            Painel.botaoAdicionar.PerformClick()
+        End Sub))
+        Assert.Equal({"Por favor, indique um número de linhas válido"}, Avisos)
+    End Sub
+
 End Class

@@ -23,13 +23,19 @@ Public Class FzMenuRankingProdutos
 
         DATAFIM = Torvalor.Tempo.CRIAR_DATA_COMPLETA_COM_UMA_DATA(textoDataFim.Value.Date, 23, 59, 59)
 
-        ' CInt overwrites this 1 and throws on empty or non-numeric text, which ends the reload.
-        ' Only the ComboBox handler catches that.
+        ' CInt overwrites this 1. On empty or non-numeric text a message is shown and the reload
+        ' ends, leaving the grid as it was. While the designer builds the panel (ComboBox1's text
+        ' is set before this box's), the reload just ends.
         Dim Linhas As Integer
         Linhas = 1
 
         'obtem o valor de linhas que devera mostar na tabela
-        Linhas = CInt(textoTotalaMostrar.Text)
+        Try
+            Linhas = CInt(textoTotalaMostrar.Text)
+        Catch ex As Exception
+            If Me.IsHandleCreated Then MessageBox.Show("Por favor, indique um número de linhas válido")
+            Exit Sub
+        End Try
 
 
         Dim TEXTO_CONDICAO_SQL As String
@@ -162,7 +168,7 @@ Public Class FzMenuRankingProdutos
         Try
             LISTAR_VENDAS_POR_CLIENTES()
         Catch ex As Exception
-
+            If Me.IsHandleCreated Then MessageBox.Show(ex.Message)
         End Try
     End Sub
 
