@@ -23,9 +23,16 @@ Public Class FzMenuRankingVendas
         ' .Date drops the time of day so that both ends are whole days.
         Dim inicio As Date = textoDataInicio.Value.Date
         Dim fim As Date = textoDataFim.Value.Date
-        ' CInt throws on empty or non-numeric text. Only the category handler catches that
-        ' exception.
-        Dim totalMostrar As Integer = CInt(textoTotalaMostrar.Text)
+        ' CInt throws on empty or non-numeric text. A validation message is then shown and the
+        ' grid is left as it was.
+        Dim totalMostrar As Integer
+        Try
+            totalMostrar = CInt(textoTotalaMostrar.Text)
+        Catch ex As Exception
+            MessageBox.Show("Por favor indique um total válido!", "Validação",
+                     MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
         ' The sort order is the footer label's text ("DESC" by default) and is passed on as is.
         Dim Ordenacao As String = rodapeOrdenacaoSQL.Text
 
@@ -60,7 +67,14 @@ Public Class FzMenuRankingVendas
         Dim MOSTRAR_ZEROS As Boolean = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Dim inicio As Date = textoDataInicio.Value.Date
         Dim fim As Date = textoDataFim.Value.Date
-        Dim totalMostrar As Integer = CInt(textoTotalaMostrar.Text)
+        Dim totalMostrar As Integer
+        Try
+            totalMostrar = CInt(textoTotalaMostrar.Text)
+        Catch ex As Exception
+            MessageBox.Show("Por favor indique um total válido!", "Validação",
+                     MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
         Dim Ordenacao As String = rodapeOrdenacaoSQL.Text
 
         Me.TABELA2.Rows.Clear()
@@ -164,7 +178,8 @@ Public Class FzMenuRankingVendas
         Try
             LISTAR_VENDAS_POR_CLIENTES()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Erro",
+                     MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
