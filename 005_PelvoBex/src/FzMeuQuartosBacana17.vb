@@ -119,12 +119,14 @@ Public Class FzMeuQuartosBacana17
                 Ff.rodapeCodigoCategoriaQuarto.Text = Me.rodapeCategoriaQuarto.Text
                 Ff.rodapeCodigoQuarto.Text = Me.rodapeCodigoQuarto.Text
                 Ff.ShowDialog()
+                Ff.Dispose()
 
             Case "R", "RESERVADO"
 
                 DD = New Frm17DetalhesHospedeReserva
                 DD.rodapeCodigoQuarto.Text = Me.rodapeCodigoQuarto.Text
                 DD.ShowDialog()
+                DD.Dispose()
 
             Case Else
 
@@ -173,6 +175,7 @@ Public Class FzMeuQuartosBacana17
         Factura__.rodapeReurente.Text = "HT"
 
         Factura__.ShowDialog()
+        Factura__.Dispose()
 
         Me.PREPARA()
 
@@ -192,6 +195,7 @@ Public Class FzMeuQuartosBacana17
         Reserva.rodapeReurente.Text = "RHT"
 
         Reserva.ShowDialog()
+        Reserva.Dispose()
         Me.PREPARA()
 
     End Sub
@@ -208,6 +212,7 @@ Public Class FzMeuQuartosBacana17
         VerHistoricoDoQuarto.rodapeModelo.Text = "01"
         VerHistoricoDoQuarto.rodapeCodigoQuarto.Text = Me.rodapeCodigoQuarto.Text
         VerHistoricoDoQuarto.ShowDialog()
+        VerHistoricoDoQuarto.Dispose()
 
     End Sub
     Private Sub VER_FICHA_DO_HOSPEDE()
@@ -216,6 +221,7 @@ Public Class FzMeuQuartosBacana17
         VerFichaDoHospede.rodapeCodigoOcupacao.Text = Me.rodapeCodigoOcupacao.Text
         VerFichaDoHospede.rodapeModelo.Text = "01"
         VerFichaDoHospede.ShowDialog()
+        VerFichaDoHospede.Dispose()
 
     End Sub
     Private Sub opcaoVerDetalhes_Click(sender As System.Object, e As System.EventArgs) Handles opcaoVerDetalhes.Click
