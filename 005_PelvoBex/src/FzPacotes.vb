@@ -27,7 +27,7 @@ Public Class FzPacotes
         ' emptied.
         For Each Pacote As String In LISTA
             ListaDeLotes.Items.Add(Pacote, 0)
-            ListaDeLotes.Items.Item(0).ForeColor = Color.Red
+            ListaDeLotes.Items.Item(ListaDeLotes.Items.Count - 1).ForeColor = Color.Red
         Next
         ' If a state lookup throws, the remaining items keep the red color set above and the error
         ' is not shown.
