@@ -32,7 +32,7 @@ Public Class FzPrivRecHumanos
                 MessageBox.Show(texto_de_apresentacao, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Else
-            rodapeHouveAlteracao.Text = "False"
+            rodapeHouveAlteracao.Text = "True"
             Dim texto_de_apresentacao As String = "Não foi possível actualizar os privilégios de venda!"
             MessageBox.Show(texto_de_apresentacao, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
