@@ -52,6 +52,7 @@ Public Class FzSubContasPai
         Dim SubContapai As Lanrobex.SubContaPAI
         ' FullRowSelect makes the clicked row the selected one. The second column holds the code
         ' used for the lookup.
+        If Me.tabelaProdutos.SelectedRows.Count = 0 Then Exit Sub
         Dim FIRST_SUB_CONTA As String = Me.tabelaProdutos.SelectedRows(0).Cells(1).Value
         Dim SubContaPai2 As New Lanrobex.SubContaPAI(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         SubContapai = New Lanrobex.SubContaPAI(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
