@@ -106,6 +106,7 @@ Public Class GastosDeTesourariaRELATORIO01
 
         Conector_Local50.ConnectionString = String_de_conexao_local80
         Conector_Local50.Open()
+        Try
 
 
         Dim CLAUSULA_WHERE As String
@@ -171,21 +172,21 @@ Public Class GastosDeTesourariaRELATORIO01
 
             ' The numbering starts at 1 and counts only the rows read in this call.
             EU201.Numeracao = ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(I, 3)
-            ' Each column is read with a typed getter, so a NULL in any of them throws and stops
-            ' the whole report.
+            ' Each column except the closing ones is read with a typed getter, so a NULL in any of
+            ' them throws and stops the whole report.
             CodigoCaixa = MeuLEitorDeRegistos.GetString(0)
             ' The date goes into a String property, so it is stored as text in the current
             ' culture's format.
             EU201.DataRegisto = MeuLEitorDeRegistos.GetDateTime(1)
             Username = MeuLEitorDeRegistos.GetString(2)
             Turno = MeuLEitorDeRegistos.GetString(3)
-            EU201.DataFecho = MeuLEitorDeRegistos.GetDateTime(4)
+            EU201.DataFecho = If(MeuLEitorDeRegistos.IsDBNull(4), "", CStr(MeuLEitorDeRegistos.GetDateTime(4)))
             HoraAbertura = MeuLEitorDeRegistos.GetString(5)
-            HoraFechamento = MeuLEitorDeRegistos.GetString(6)
+            HoraFechamento = If(MeuLEitorDeRegistos.IsDBNull(6), "", MeuLEitorDeRegistos.GetString(6))
             SaldoInicialNaCaixa = MeuLEitorDeRegistos.GetDouble(7)
             SaldoInicialNoBanco = MeuLEitorDeRegistos.GetDouble(8)
             EstaAberto = MeuLEitorDeRegistos.GetBoolean(9)
-            UsernameFechamento = MeuLEitorDeRegistos.GetString(10)
+            UsernameFechamento = If(MeuLEitorDeRegistos.IsDBNull(10), "", MeuLEitorDeRegistos.GetString(10))
             SaldoDoDiaNaCaixa = MeuLEitorDeRegistos.GetDouble(11)
             SaldoDoDiaNoBanco = MeuLEitorDeRegistos.GetDouble(12)
             EhCaxaCentral = MeuLEitorDeRegistos.GetBoolean(13)
@@ -365,9 +366,11 @@ Public Class GastosDeTesourariaRELATORIO01
 
         End While
 
-        ' Closing the connection also ends the open reader.
-        Conector_Local50.Close()
-        Return OsItensDestaVenda_local10
+            Return OsItensDestaVenda_local10
+        Finally
+            ' Closing the connection also ends the open reader.
+            Conector_Local50.Close()
+        End Try
 
 
     End Function
