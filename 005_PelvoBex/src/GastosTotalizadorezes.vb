@@ -10,6 +10,7 @@ Public Class GastosTotalizadorezes
         Dim COMANDO01 As New OleDb.OleDbCommand
         Conn1.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Conn1.Open()
+        Try
 
         'DEFINO OS CAMPOS QUE VOU QUERER
         Dim Campos As String = "ValorGasto, ValorCaixa, ValorBanco, Operacao, CodigoCaixa"
@@ -51,7 +52,7 @@ Public Class GastosTotalizadorezes
 
             ' UCase makes the match case-insensitive, so "entrada" also counts as incoming.
             Dim Operacao As String = UCase(READER1.Item(3))
-            Dim codigo_caixa As String = READER1.Item(4)
+            Dim codigo_caixa As String = READER1.Item(4).ToString()
 
             Select Case Operacao
                 Case "ENTRADA"
@@ -90,6 +91,9 @@ Public Class GastosTotalizadorezes
 
         End With
         Return GastosCaucionados
+        Finally
+            Conn1.Close()
+        End Try
 
     End Function
 
@@ -102,6 +106,7 @@ Public Class GastosTotalizadorezes
         Dim COMANDO01 As New OleDb.OleDbCommand
         Conn1.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Conn1.Open()
+        Try
 
         'DEFINO OS CAMPOS QUE VOU QUERER
         Dim Campos As String = "ValorGasto, ValorCaixa, ValorBanco, Operacao, CodigoCaixa"
@@ -173,6 +178,9 @@ Public Class GastosTotalizadorezes
 
         End With
         Return GastosCaucionados
+        Finally
+            Conn1.Close()
+        End Try
 
     End Function
 
