@@ -41,7 +41,7 @@ Public Class GrupoDeGastoRELATORIO
     Public Function LISTAR_PRODUTOS(ByVal CodigoGrupo50 As String) As List(Of GrupoDeGastoRELATORIO)
         Dim M_MOEDA As String = NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.ApelidoDaMoeda
 
-        Dim cn As New OleDbConnection
+        Using cn As New OleDbConnection
         Dim vm As New OleDbCommand
         cn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         cn.Open()
@@ -62,13 +62,14 @@ Public Class GrupoDeGastoRELATORIO
             ' The single positional ? is bound here, and Nothing is replaced so a string value is
             ' always bound.
             .Parameters.AddWithValue("?", If(CodigoGrupo50, ""))
-            Dim dr As OleDbDataReader = .ExecuteReader
+            Using dr As OleDbDataReader = .ExecuteReader
             Dim Ct As Double = 0
             Dim Lista As New List(Of GrupoDeGastoRELATORIO)
             Dim c As Integer = 0
+            ' This counter is the NumeroOrdem of the calling instance, restarted on every call so
+            ' that a second call on the same instance numbers from one again.
+            NumeroOrdem = 0
             While dr.Read
-                ' This counter is the NumeroOrdem of the calling instance and is never reset, so a
-                ' second call on the same instance continues the numbering.
                 NumeroOrdem += 1
 
                 Dim GrupoDeGasto01 As New GrupoDeGastoRELATORIO
@@ -94,7 +95,7 @@ Public Class GrupoDeGastoRELATORIO
                 GrupoDeGasto01.DataDoDocumento = Torvalor.Converter.FORMATAR_DATA_DD_MM_AAAA_SEPARADOR_TRACO(GrupoDeGasto.DataRegisto)
                 ' ValorDocumento holds the database value as text and is converted back to Double
                 ' here, so it must be numeric.
-                GrupoDeGasto01.ValorDocumentoTexto = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(CDbl(GrupoDeGasto01.ValorDocumento), False, "AOA", 4)
+                GrupoDeGasto01.ValorDocumentoTexto = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(CDbl(GrupoDeGasto01.ValorDocumento), False, M_MOEDA, 4)
 
                 GrupoDeGasto01.NifdaEmpresa = NAVEGANDO.NÓS_SOMOS.Contribuinte
                 GrupoDeGasto01.EmailEmpresa = NAVEGANDO.NÓS_SOMOS.Email
@@ -126,10 +127,12 @@ Public Class GrupoDeGastoRELATORIO
 
                 Lista.Add(GrupoDeGasto01)
             End While
-            ' The connection closes only after every row has been read.
+            ' The connection closes after every row has been read, or when reading fails.
             cn.Close()
             Return Lista
+            End Using
         End With
+        End Using
     End Function
 
 
