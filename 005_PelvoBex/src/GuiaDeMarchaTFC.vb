@@ -44,6 +44,7 @@ Public Class GuiaDeMarchaTFC
         Dim DESTINO As String = "GUIA" & germanos.Nome & ".pdf"
         Dim fs As New FileStream(DESTINO, FileMode.Create)
         Dim doc As New Document()
+        Try
         Dim w As PdfWriter = PdfWriter.GetInstance(doc, fs)
 
         doc.Open()
@@ -202,8 +203,13 @@ Public Class GuiaDeMarchaTFC
 
         ' Closing the document writes the PDF trailer. It must happen before the viewer opens the
         ' file, or the file is incomplete.
-        doc.Close()
-        fs.Close()
+        Finally
+            Try
+                If doc.IsOpen() Then doc.Close()
+            Finally
+                fs.Close()
+            End Try
+        End Try
 
         MessageBox.Show("Documento emitido com sucesso!", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
         ' Opens the PDF with whatever program Windows associates with the file type.
