@@ -42,6 +42,7 @@ Public Class ImobilizadoRELATORIOLISTA01
         Dim CMD As New OleDb.OleDbCommand
         Conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Conn.Open()
+        Try
         Dim CAMPOS As String = "CodigoCategoriaImobilizado, " &
                                "CodigoImobilizado, " &
                                "Designacao, " &
@@ -120,9 +121,11 @@ Public Class ImobilizadoRELATORIOLISTA01
             Numero += 1
 
         End While
-        Conn.Close()
 
         Return lista
+        Finally
+            Conn.Close()
+        End Try
     End Function
 
 End Class
