@@ -69,6 +69,7 @@ Public Class ImprimirBemENTRADAS
         Dim ComandoIE As New OleDb.OleDbCommand
         ConexaoIE.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         ConexaoIE.Open()
+        Try
         Dim LeitorIE As OleDb.OleDbDataReader
         ' Each part ends with a comma and the parts are joined without separators. Values are read
         ' below by position, so reordering these fields changes what each property receives.
@@ -95,12 +96,11 @@ Public Class ImprimirBemENTRADAS
 
         Dim Contador As Integer = 0
         While LeitorIE.Read
-            ' The counter is this instance's own NumeroOrdem, not a local, so a second call on the
-            ' same object continues from where the previous one stopped.
-            NumeroOrdem = NumeroOrdem + 1
+            ' The counter is local, so each call numbers its rows starting again at one.
+            Contador = Contador + 1
             ImobilizadoNaEntrada = New ImprimirBemENTRADAS 'LINHA DA LISTA
             ' The order number is converted to text with a length of 3.
-            ImobilizadoNaEntrada.NumeroOrdem = Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(NumeroOrdem, 3)
+            ImobilizadoNaEntrada.NumeroOrdem = Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Contador, 3)
 
             ImobilizadoNaEntrada.CodigoTipoImobilizado = LeitorIE.Item(0)
             ImobilizadoNaEntrada.CodigoCategoriaImobilizado = LeitorIE.Item(1)
@@ -148,8 +148,10 @@ Public Class ImprimirBemENTRADAS
             ListaDeProduto.Add(ImobilizadoNaEntrada) 'LINHA DA LISTA
 
         End While
-        ConexaoIE.Close() 'Encerra a conexão
         Return ListaDeProduto
+        Finally
+        ConexaoIE.Close() 'Encerra a conexão
+        End Try
     End Function
 #Region "FIM"
 
