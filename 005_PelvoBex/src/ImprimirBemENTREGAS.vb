@@ -56,6 +56,7 @@ Public Class ImprimirBemENTREGAS
         Dim CMD As New OleDb.OleDbCommand
         CONN.ConnectionString = Variaveis_de_Conexao.dalbenia.String_de_Conexao
         CONN.Open()
+        Try
         Dim READER As OleDb.OleDbDataReader
         Dim CAMPOS1 = "D.CodigoSaidaImobilizadoNasSaidas, D.CodigoSaidaImobilizadoDetalhe, D.Quantidade,"
         Dim CAMPOS2 = "D.CodigoImobilizadoNosDetalhesSaida,"
@@ -77,10 +78,11 @@ Public Class ImprimirBemENTREGAS
         Dim VALOR = 0.0
         Dim Lista As New List(Of ImprimirBemENTREGAS)
         Dim I = 0
+        ' This counter lives on the calling instance and is restarted here, so repeated calls on
+        ' the same instance each number from one.
+        NumeroOrdem = 0
         Do While READER.Read
 
-            ' This counter lives on the calling instance, not on a local variable, so repeated
-            ' calls on the same instance keep counting upward.
             NumeroOrdem = NumeroOrdem + 1
             Dim X As New ImprimirBemENTREGAS
             X.NumeroOrdem = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(NumeroOrdem, 3)
@@ -149,8 +151,10 @@ Public Class ImprimirBemENTREGAS
             Lista.Add(X)
         Loop
 
-        CONN.Close()
         Return Lista
+        Finally
+            CONN.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Expects the department to exist. Only the first row is read, and with no row GetString
@@ -161,6 +165,7 @@ Public Class ImprimirBemENTREGAS
         Dim CMD As New System.Data.OleDb.OleDbCommand
         CONN.ConnectionString = St50
         CONN.Open()
+        Try
         Dim READER As System.Data.OleDb.OleDbDataReader
         Dim T As String
         T = "SELECT ArtigoParaCabecalho, NomeDepartamentoParaCabecalho FROM tb02Departamentos WHERE CodigoDepartamento = ?"
@@ -177,7 +182,9 @@ Public Class ImprimirBemENTREGAS
         Dep = READER.GetString(1)
         Dim DepRecebedor = Art & vbCrLf & Dep
 
-        CONN.Close()
         Return DepRecebedor
+        Finally
+            CONN.Close()
+        End Try
     End Function
 End Class
