@@ -64,6 +64,7 @@ Public Class ImprimirBemSAIDAS
         Dim cmd As New OleDb.OleDbCommand
         con.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         con.Open()
+        Try
 
         Dim reader As OleDb.OleDbDataReader
         Dim selecao0 = "S.CodigoSaidaImobilizadoNasSaidas, S.CodigoDepartamentoNasSaidas, S.UsernameEntrega,"
@@ -74,7 +75,7 @@ Public Class ImprimirBemSAIDAS
         ' comma.
         Dim selecao = selecao0 & selecao1 & selecao2 & selecao3
         Dim selecao_e_condicao_e_ordenacao As String
-        selecao_e_condicao_e_ordenacao = Filtrar_por & ordenacao
+        selecao_e_condicao_e_ordenacao = Filtrar_por & " AND S.CodigoSaidaImobilizadoNasSaidas = I.CodigoSaidaImobilizado" & ordenacao
 
         ' No space follows the alias "I", so the filter text must keep its leading space.
         Dim SQL_para_DadosDaTabela As String = _
@@ -92,6 +93,8 @@ Public Class ImprimirBemSAIDAS
         Dim ContadorDosProdutosEncontrados As Double = 0
         Dim LISTA_DE_PRODUTOS As New List(Of ImprimirBemSAIDAS)
         Dim loopCounter50 As Integer = 0
+        ' Restarted on every call, so a second listing on the same instance numbers from one again.
+        NumeroOrdem = 0
         While reader.Read()
             'O "NumeroOrdem" deve ser incrementado aqui
             NumeroOrdem = NumeroOrdem + 1
@@ -153,8 +156,10 @@ Public Class ImprimirBemSAIDAS
 
         End While
 
-        con.Close()
         Return LISTA_DE_PRODUTOS
+        Finally
+            con.Close()
+        End Try
     End Function
 
 End Class
