@@ -378,7 +378,8 @@ Public Class ImprimirIMOBILIZADO
         Dim CAIXA_SELECT As New OleDb.OleDbCommand
         CAIXA.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         CAIXA.Open()
-        Dim HISTORIAL As OleDb.OleDbDataReader
+        Dim HISTORIAL As OleDb.OleDbDataReader = Nothing
+        Try
 
         Dim CampoTipoImobilizado, CampoCategoriaImobilizado, CampoCodigoImobilizado, CampoDesignacao As String
         Dim CampoPreco, CampoDataCompra As String
@@ -417,11 +418,12 @@ Public Class ImprimirIMOBILIZADO
         Dim Lista As New List(Of ImprimirIMOBILIZADO)
         Dim NumeroDeFacturas As Integer
         NumeroDeFacturas = 0
+        ' The counter lives in this instance's NumeroOrdem, not in a local, and is restarted here,
+        ' so a second call on the same instance numbers from one again.
+        NumeroOrdem = 0
 
         While HISTORIAL.Read
 
-            ' The counter lives in this instance's NumeroOrdem, not in a local. A second call on
-            ' the same instance therefore continues numbering from where the first one stopped.
             NumeroOrdem = NumeroOrdem + 1
             Dim Imprimir As New ImprimirIMOBILIZADO
 
@@ -497,11 +499,13 @@ Public Class ImprimirIMOBILIZADO
 
             Lista.Add(Imprimir)
         End While
-        ' Close runs only after the loop ends normally. No Try/Finally wraps the query or the row
-        ' reads.
-        CAIXA.Close()
 
         Return Lista
+        Finally
+            ' The reader and the connection are closed whether the loop ends normally or not.
+            If HISTORIAL IsNot Nothing Then HISTORIAL.Close()
+            CAIXA.Close()
+        End Try
 
     End Function
 
