@@ -188,14 +188,15 @@ Public Class Instalacao0
 #Region "=== ESVAZIAR"
 
     ''' <summary>
-    ''' Runs general tables, then default tables, then preferences. It always returns True whatever
-    ''' the individual results.
+    ''' Runs general tables, then default tables, then preferences. It returns True only if the
+    ''' default tables and preferences steps succeeded; the general tables' count is not checked,
+    ''' since one of its tables (tb00HistoricoLicenciamentos) is not in the database.
     ''' </summary>
     Public Shared Function ESVAZIAR_TODA_BD11(ByVal St50 As String) As Boolean
         Dim X As Integer = ESVAZIAR_TABELAS_GERAIS(St50)
         Dim Y As Boolean = ESVAZIAR_TABELAS_PADRAO(St50)
         Dim Z As Boolean = ESVAZIAR_VARIAVEIS(St50)
-        Return True
+        Return Y AndAlso Z
     End Function
 
     Private Shared Function EXECUTAR(ByVal St50 As String, ByVal CodigoSQL50 As String) As Boolean
