@@ -50,6 +50,7 @@ Public Class InventarioManualMapaRELATORIO
         ' This connection uses the global connection string, not the one passed to the
         ' constructor. The stored string is only handed on to each row.
         TorsaVan_de_conexao_local10.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
+        Try
         TorsaVan_de_conexao_local10.Open()
         Dim TorsaVan_de_conexao_local30 As String = ""
         ' The trailing comma joins this list to the next part. The reader indexes 0 to 10 below
@@ -124,5 +125,9 @@ Public Class InventarioManualMapaRELATORIO
         TorsaVan_de_conexao_local10.Close()
 
         Return TorsaVan_de_conexao_local90
+        Finally
+            TorsaVan_de_conexao_local20.Dispose()
+            TorsaVan_de_conexao_local10.Dispose()
+        End Try
     End Function
 End Class
