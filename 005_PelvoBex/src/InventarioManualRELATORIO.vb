@@ -52,6 +52,7 @@ Public Class InventarioManualRELATORIO
         ' only passed on to each row object.
         Conexao.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Conexao.Open()
+        Try
         Dim frase_filtro As String = " WHERE CodigoInventario = ?"
         ' When set, only items with Confirmado = True are listed, and numbering then counts only
         ' those rows.
@@ -96,8 +97,8 @@ Public Class InventarioManualRELATORIO
             LinhaCabecalho.QuantidadeDiminuida = Leitor.Item(5)
             LinhaCabecalho.QuantidadeNova = Leitor.Item(6)
             LinhaCabecalho.Confirmada = Leitor.Item(7)
-            LinhaCabecalho.DataHoraConfirmacao = Leitor.Item(8)
-            LinhaCabecalho.UsernameConfirmacao = Leitor.Item(9)
+            LinhaCabecalho.DataHoraConfirmacao = If(IsDBNull(Leitor.Item(8)), "", Leitor.Item(8))
+            LinhaCabecalho.UsernameConfirmacao = If(IsDBNull(Leitor.Item(9)), "", Leitor.Item(9))
             LinhaCabecalho.PrecoCompra = Leitor.Item(10)
             LinhaCabecalho.DataExpiracao = Leitor.Item(11)
 
@@ -154,7 +155,9 @@ Public Class InventarioManualRELATORIO
             LinhaCabecalho.DataAssinatura = UCase(NAVEGANDO.NÓS_SOMOS.City) & ", AOS " & DiadaMes & " DE " & MesExtenso & " DE " & Now.Year
             Lista.Add(LinhaCabecalho)
         End While
-        Conexao.Close()
         Return Lista
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 End Class
