@@ -42,6 +42,7 @@ Public Class KilapiRecebidoDetalheRELATORIO01
         Dim cmd As New OleDb.OleDbCommand
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
+        Try
         '---------------------------------------
         Dim Campo1 As String = "CodigoKilapiRecebidoPgmto, CodigoKilapiRecebido, CodigoCaeNata,"
         Dim Campo2 As String = "CodigoFornecedor, ValorDaPrestacao, DescontoDaPrestacao,"
@@ -171,8 +172,10 @@ Public Class KilapiRecebidoDetalheRELATORIO01
         End While
 
 
-        conn.Close()
         Return Lista_Clientes1
+        Finally
+            conn.Close()
+        End Try
     End Function
 #End Region
 
