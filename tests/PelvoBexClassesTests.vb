@@ -99,6 +99,16 @@ Public Class PelvoBexClassesTests
         Assert.Equal(1200.0, Saldo.ValorFinal)
     End Sub
 
+    ' The billing listing (Todos documentos de facturação) shows a service sale's commercial and
+    ' financial discounts each in its own column.
+    <Fact>
+    Public Sub ListaDeFacturacaoMostraCadaDescontoDaVendaDeServicos()
+        Base("INSERT INTO tb011VendasServicos (CodigoVendaServico, CodigoCliente, NomeCliente, ValorVenda, DataRegistoDiario, UsuarioMesmo, ValorCliente, ValorCaixa, ValorBanco, DescontoComercial, DescontoFinanceiro, ImpostoDeConsumo, EstadoDoDocumento, CodigoDoDocumentoNoSaft, CaeNata, TipoDeEmissao, CodigoCaixaIndividual) " &
+             "VALUES ('S1', 'C1', 'Ana', 1000, '2026-12-14 00:00:00', 'joao', 0, 930, 0, 50, 20, 0, 'N', 'FR A/1', 'CN', 'FR', 'CI1');")
+        Dim Servico As ListaDocumentoFacturacao = ListaDocumentoFacturacao.LISTAR_TODOS_DOCUMENTOS(Today, Today, "Todos", "CI1").Single()
+        Assert.Equal({50.0, 20.0}, {Servico.DescontoComercial, Servico.DescontoFinanceiro})
+    End Sub
+
     <Fact>
     Public Sub MeiosDePagamentoDoReciboEDaVendaNaMoedaDoDocumento()
         Dim Formas As String = "<FormasdePagamento><Forma><Codigo>NU</Codigo><Nome>Numerário</Nome><Valor>1000</Valor></Forma><Forma><Codigo>TB</Codigo><Nome>Transferência</Nome><Valor>500</Valor></Forma></FormasdePagamento>"

@@ -108,6 +108,7 @@ Public Class ListaDocumentoFacturacao
 
         CONEXAO.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         CONEXAO.Open()
+        Try
 
         Dim sql As String
         If Username50 = "Todos" Then
@@ -201,8 +202,10 @@ Public Class ListaDocumentoFacturacao
         End While
 
 
-        CONEXAO.Close()
         Return Lista
+        Finally
+            CONEXAO.Close()
+        End Try
 
     End Function
 
@@ -216,6 +219,7 @@ Public Class ListaDocumentoFacturacao
 
         CONEXAO.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         CONEXAO.Open()
+        Try
 
         Dim sql As String
         If Username50 = "Todos" Then
@@ -266,7 +270,7 @@ Public Class ListaDocumentoFacturacao
             obj.ValorPagoNaCaixa = dr_produto(7)
             obj.ValorPagoNoBanco = dr_produto(8)
             obj.DescontoComercial = dr_produto(9)
-            obj.DescontoComercial = dr_produto(10)
+            obj.DescontoFinanceiro = dr_produto(10)
             obj.ImpostoDeConsumo = dr_produto(11)
             obj.EstadoDoDocumento = dr_produto(12)
             obj.CodigoDocumentoAGT = dr_produto(13)
@@ -292,8 +296,10 @@ Public Class ListaDocumentoFacturacao
         End While
 
 
-        CONEXAO.Close()
         Return Lista
+        Finally
+            CONEXAO.Close()
+        End Try
 
     End Function
 
@@ -308,6 +314,7 @@ Public Class ListaDocumentoFacturacao
 
         CONEXAO.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         CONEXAO.Open()
+        Try
 
         Dim sql As String
         If Username50 = "Todos" Then
@@ -359,7 +366,7 @@ Public Class ListaDocumentoFacturacao
             obj.ValorPagoNaCaixa = dr_produto(7)
             obj.ValorPagoNoBanco = dr_produto(8)
             obj.DescontoComercial = dr_produto(9)
-            obj.DescontoComercial = dr_produto(10)
+            obj.DescontoFinanceiro = dr_produto(10)
             obj.ImpostoDeConsumo = dr_produto(11)
             obj.EstadoDoDocumento = dr_produto(12)
             obj.CodigoDocumentoAGT = dr_produto(13)
@@ -404,8 +411,10 @@ Public Class ListaDocumentoFacturacao
         End While
 
 
-        CONEXAO.Close()
         Return Lista
+        Finally
+            CONEXAO.Close()
+        End Try
 
     End Function
 
@@ -420,6 +429,7 @@ Public Class ListaDocumentoFacturacao
 
         CONEXAO.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         CONEXAO.Open()
+        Try
 
         Dim sql As String
         If Username50 = "Todos" Then
@@ -470,7 +480,7 @@ Public Class ListaDocumentoFacturacao
             obj.ValorPagoNaCaixa = dr_produto(7)
             obj.ValorPagoNoBanco = dr_produto(8)
             obj.DescontoComercial = dr_produto(9)
-            obj.DescontoComercial = dr_produto(10)
+            obj.DescontoFinanceiro = dr_produto(10)
             obj.ImpostoDeConsumo = dr_produto(11)
             obj.EstadoDoDocumento = dr_produto(12)
             obj.CodigoDocumentoAGT = dr_produto(13)
@@ -498,8 +508,10 @@ Public Class ListaDocumentoFacturacao
         End While
 
 
-        CONEXAO.Close()
         Return Lista
+        Finally
+            CONEXAO.Close()
+        End Try
 
     End Function
 
@@ -515,6 +527,7 @@ Public Class ListaDocumentoFacturacao
 
         CONEXAO.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         CONEXAO.Open()
+        Try
 
         Dim sql As String
         If Username50 = "Todos" Then
@@ -566,7 +579,7 @@ Public Class ListaDocumentoFacturacao
             obj.ValorPagoNaCaixa = dr_produto(7)
             obj.ValorPagoNoBanco = dr_produto(8)
             obj.DescontoComercial = dr_produto(9)
-            obj.DescontoComercial = dr_produto(10)
+            obj.DescontoFinanceiro = dr_produto(10)
             ' No tax column is selected for receipts, so it is set to zero to keep the row shape
             ' filled.
             obj.ImpostoDeConsumo = 0
@@ -598,8 +611,10 @@ Public Class ListaDocumentoFacturacao
         End While
 
 
-        CONEXAO.Close()
         Return Lista
+        Finally
+            CONEXAO.Close()
+        End Try
 
     End Function
 
@@ -614,6 +629,7 @@ Public Class ListaDocumentoFacturacao
 
         CONEXAO.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         CONEXAO.Open()
+        Try
 
         Dim sql As String
         If Username50 = "Todos" Then
@@ -664,7 +680,7 @@ Public Class ListaDocumentoFacturacao
             obj.ValorPagoNaCaixa = dr_produto(7)
             obj.ValorPagoNoBanco = dr_produto(8)
             obj.DescontoComercial = dr_produto(9)
-            obj.DescontoComercial = dr_produto(10)
+            obj.DescontoFinanceiro = dr_produto(10)
             obj.ImpostoDeConsumo = dr_produto(11)
             obj.EstadoDoDocumento = dr_produto(12)
             obj.CodigoDocumentoAGT = dr_produto(13)
@@ -695,8 +711,10 @@ Public Class ListaDocumentoFacturacao
         End While
 
 
-        CONEXAO.Close()
         Return Lista
+        Finally
+            CONEXAO.Close()
+        End Try
 
     End Function
     ''' <summary>
@@ -710,6 +728,7 @@ Public Class ListaDocumentoFacturacao
 
         CONEXAO.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         CONEXAO.Open()
+        Try
 
         Dim sql As String
         If Username50 = "Todos" Then
@@ -760,7 +779,7 @@ Public Class ListaDocumentoFacturacao
             obj.ValorPagoNaCaixa = dr_produto(7)
             obj.ValorPagoNoBanco = dr_produto(8)
             obj.DescontoComercial = dr_produto(9)
-            obj.DescontoComercial = dr_produto(10)
+            obj.DescontoFinanceiro = dr_produto(10)
             obj.ImpostoDeConsumo = dr_produto(11)
             obj.EstadoDoDocumento = dr_produto(12)
             obj.CodigoDocumentoAGT = dr_produto(13)
@@ -789,8 +808,10 @@ Public Class ListaDocumentoFacturacao
         End While
 
 
-        CONEXAO.Close()
         Return Lista
+        Finally
+            CONEXAO.Close()
+        End Try
 
     End Function
 
