@@ -51,7 +51,7 @@ Public Class LucroDeVendasRELATORIO01
     ''' </summary>
     Public Function LISTAR_VENDAS_DESTE_USUARIO_DURANTE_UM_PERIODO(ByVal Data_Inicio50 As Date,
                                                                    ByVal Data_Fim50 As Date) As List(Of LucroDeVendasRELATORIO01)
-        Dim Ligacao10 As New OleDbConnection
+        Using Ligacao10 As New OleDbConnection
         Dim Comando10 As New OleDbCommand
         Ligacao10.ConnectionString = String_de_conexao_local80
         Ligacao10.Open()
@@ -81,13 +81,13 @@ Public Class LucroDeVendasRELATORIO01
         Comando10.CommandType = CommandType.Text
         Comando10.Connection = Ligacao10
 
-        Dim DADOTABELA As OleDbDataReader = Comando10.ExecuteReader()
+        Dim CAMPODADOS As List(Of LucroDeVendasRELATORIO01) = New List(Of LucroDeVendasRELATORIO01)
+        Using DADOTABELA As OleDbDataReader = Comando10.ExecuteReader()
 
         Dim ValorVenda, DescontoComercial, VendaTotal As Double
         ValorVenda = 0
         VendaTotal = 0
         DescontoComercial = 0
-        Dim CAMPODADOS As List(Of LucroDeVendasRELATORIO01) = New List(Of LucroDeVendasRELATORIO01)
         Dim indice As Integer
         indice = 0
         Do While DADOTABELA.Read
@@ -191,8 +191,10 @@ Public Class LucroDeVendasRELATORIO01
             OBT13.DataAssinatura = UCase(NÓS_SOMOS.Provincia) & ", AOS " & TIM_1 & " DE " & MONT_1 & " DE " & Now.Year
             CAMPODADOS.Add(OBT13)
         Loop
+        End Using
         Ligacao10.Close()
         Return CAMPODADOS
+        End Using
     End Function
 
 
