@@ -53,6 +53,8 @@ Public Class LucroVendasRELATORIO01
         Dim comando As OleDbCommand = New OleDbCommand
         conexao.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conexao.Open()
+        Dim registro As OleDbDataReader = Nothing
+        Try
         ' Column order here must match the Item(0) to Item(5) reads in the loop below. Adding or
         ' reordering a field shifts every index.
         Dim campos As String = "V.CodigoVenda, V.ValorVenda, V.DescontoComercial,V.CMV, V.ImpostoDeConsumo, V.CodigoDoDocumentoNoSaft"
@@ -63,7 +65,7 @@ Public Class LucroVendasRELATORIO01
         comando.CommandText = sql
         comando.CommandType = CommandType.Text
         comando.Connection = conexao
-        Dim registro As OleDbDataReader = comando.ExecuteReader
+        registro = comando.ExecuteReader
         Dim ValorTotal As Double = 0
         Dim _listaDeProdutos As List(Of LucroVendasRELATORIO01) = New List(Of LucroVendasRELATORIO01)
         Dim i As Integer = 0
@@ -91,9 +93,9 @@ Public Class LucroVendasRELATORIO01
             ' The base is gross profit before the discount, not LucroLiquido. For example, a rate
             ' of 25 on 400 gives 100.
             p.ImpostoIndustrial = ipl_base * (NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.A2_Imposto_Industrial / 100)
-            ' Net revenue removes only the consumption tax. The discount and stamp duty are not
-            ' subtracted.
-            p.VendaLiquida = p.ValorDaVenda - p.ImpostoDeConsumo
+            ' The sale value already excludes the consumption tax, so it is the net revenue. The
+            ' discount and stamp duty are not subtracted.
+            p.VendaLiquida = p.ValorDaVenda
             p.NIF = NAVEGANDO.NÓS_SOMOS.Contribuinte
             p.EMAIL = NAVEGANDO.NÓS_SOMOS.Email
             p.TELEFONE = NAVEGANDO.NÓS_SOMOS.Telefones
@@ -124,8 +126,12 @@ Public Class LucroVendasRELATORIO01
 
             i += 1
         End While
-        conexao.Close()
         Return _listaDeProdutos
+        Finally
+            If registro IsNot Nothing Then registro.Close()
+            conexao.Close()
+            conexao.Dispose()
+        End Try
 
     End Function
 
@@ -161,7 +167,7 @@ Public Class LucroVendasRELATORIO01
         Dim ipl_base As Double = p.LucroNaVenda
         p.ImpostoDeSelo = p.ValorDaVenda * (NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.A1_Imposto_de_Selo / 100)
         p.ImpostoIndustrial = ipl_base * (NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.A2_Imposto_Industrial / 100)
-        p.VendaLiquida = p.ValorDaVenda - p.ImpostoDeConsumo
+        p.VendaLiquida = p.ValorDaVenda
 
         p.NIF = NAVEGANDO.NÓS_SOMOS.Contribuinte
         p.EMAIL = NAVEGANDO.NÓS_SOMOS.Email
