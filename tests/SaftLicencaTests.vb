@@ -72,6 +72,20 @@ Public Class SaftLicencaTests
         End Try
     End Sub
 
+    ' The month's SAF-T exported again onto the file picked the first time (the save dialog has asked
+    ' to replace it): the file is written anew with the record's current content, and nothing fails.
+    <Fact>
+    Public Sub OSaftExportadoDeNovoParaOMesmoFicheiroSubstituiOAnterior()
+        Dim Pasta As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        Dim Destino As String = Path.Combine(Pasta, "Exportado.xml")
+        VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.Pasta_do_Saft = Pasta}
+        File.WriteAllText(Path.Combine(Pasta, "Saft001.xml"), "<AuditFile>1</AuditFile>")
+        SplitFormsTests.FecharAvisosDurante(Sub() MODULOSAFT.EXPORTAR_SAFT("001", Destino, True))
+        File.WriteAllText(Path.Combine(Pasta, "Saft001.xml"), "<AuditFile>2</AuditFile>")
+        SplitFormsTests.FecharAvisosDurante(Sub() MODULOSAFT.EXPORTAR_SAFT("001", Destino, True))
+        Assert.Equal("<AuditFile>2</AuditFile>", File.ReadAllText(Destino))
+    End Sub
+
     ' Programador → Registo de módulos (F00MenuModulos) → Registar agora on the sales module: a made-up
     ' serial is refused with a message and the module's row stays in demonstration as it was.
     <Fact>

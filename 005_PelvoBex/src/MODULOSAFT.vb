@@ -68,9 +68,9 @@ Module MODULOSAFT
         Caminho_do_saft_a_exportar = VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_do_Saft & "/Saft" & cODIGO_DO_sAFT50 & ".xml"
         Dim Existe As Boolean = My.Computer.FileSystem.FileExists(Caminho_do_saft_a_exportar)
         If Existe = True Then
-            ' CopyFile without the overwrite flag throws if the target already exists, for example
+            ' CopyFile with the overwrite flag replaces a target that already exists, for example
             ' a full path given twice.
-            My.Computer.FileSystem.CopyFile(Caminho_do_saft_a_exportar, Caminho_VARIAZWL)
+            My.Computer.FileSystem.CopyFile(Caminho_do_saft_a_exportar, Caminho_VARIAZWL, True)
 
             Dim Msg50 As String = "O SAFT-AO FOI EXPORTADO COM SUCESSO"
             MessageBox.Show(Msg50, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -120,7 +120,7 @@ Module MODULOSAFT
         Caminho_do_saft_a_exportar = VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_do_Saft & "/Saft" & cODIGO_DO_sAFT50 & ".xml"
         Dim Existe As Boolean = My.Computer.FileSystem.FileExists(Caminho_do_saft_a_exportar)
         If Existe = True Then
-            My.Computer.FileSystem.CopyFile(Caminho_do_saft_a_exportar, Caminho_VARIAZWL)
+            My.Computer.FileSystem.CopyFile(Caminho_do_saft_a_exportar, Caminho_VARIAZWL, True)
 
             Dim Msg50 As String = "O SAFT-AO FOI EXPORTADO COM SUCESSO"
             MessageBox.Show(Msg50, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)

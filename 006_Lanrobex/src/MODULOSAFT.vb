@@ -74,9 +74,8 @@ Module MODULOSAFT
             FileExists(CAMINHO_DA_PASTA_DE_ORIGEM_INTERNA_SAFTS)
 
         If VERIFICAR_SE_EXISTE = True Then
-            ' CopyFile without an overwrite argument throws if the destination file already
-            ' exists, instead of reaching the warning branch.
-            My.Computer.FileSystem.CopyFile(CAMINHO_DA_PASTA_DE_ORIGEM_INTERNA_SAFTS, CAMINHO_COMPLETO_DO_FICHEIRO_SAFT)
+            ' CopyFile with the overwrite flag replaces a destination file that already exists.
+            My.Computer.FileSystem.CopyFile(CAMINHO_DA_PASTA_DE_ORIGEM_INTERNA_SAFTS, CAMINHO_COMPLETO_DO_FICHEIRO_SAFT, True)
             MENSAGEM_DE_SUCESSO = "O SAFT-AO FOI EXPORTADO COM SUCESSO"
             MessageBox.Show(MENSAGEM_DE_SUCESSO, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
