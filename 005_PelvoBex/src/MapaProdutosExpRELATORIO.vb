@@ -55,6 +55,7 @@ Public Class MapaProdutosExpRELATORIO
         Dim comando As New OleDb.OleDbCommand
         Conn.ConnectionString = dalbenia.String_de_Conexao
         Conn.Open()
+        Try
 
         Dim Campos_A_Mostrar_Da_Direita_PARA_Esquerda_1 As String = "CodigoProduto, Designacao, PrecoDeVenda,"
         Dim Campos_A_Mostrar_Da_Direita_PARA_Esquerda_2 As String = "MetodoCusteio,"
@@ -151,9 +152,10 @@ Public Class MapaProdutosExpRELATORIO
 
         End While
 
-        Conn.Close()
-
         Return ListaDeProduto
+        Finally
+            Conn.Close()
+        End Try
 
     End Function
 
@@ -175,6 +177,7 @@ Public Class MapaProdutosExpRELATORIO
         Dim comando As New OleDb.OleDbCommand
         Conn.ConnectionString = dalbenia.String_de_Conexao
         Conn.Open()
+        Try
 
         Dim Campos_A_Mostrar_Da_Direita_PARA_Esquerda_1 As String = "CodigoProduto, Designacao, PrecoDeVenda,"
         Dim Campos_A_Mostrar_Da_Direita_PARA_Esquerda_2 As String = "MetodoCusteio,"
@@ -279,9 +282,10 @@ Public Class MapaProdutosExpRELATORIO
 
         End While
 
-        Conn.Close()
-
         Return ListaDeProduto
+        Finally
+            Conn.Close()
+        End Try
 
     End Function
 End Class
