@@ -91,6 +91,8 @@ Public Class MapaProdutosRELATORIO
 
         Common.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Common.Open()
+        Dim Dr As OleDbDataReader = Nothing
+        Try
 
         '############ AQUI MONTMAMOS ISS#################
         Dim EMPRESA As String = "CodigoProduto, Designacao, StockMinimo, StockMaximo, PrecoDeVenda,"
@@ -110,7 +112,7 @@ Public Class MapaProdutosRELATORIO
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Common
 
-        Dim Dr As OleDbDataReader = Cmd.ExecuteReader
+        Dr = Cmd.ExecuteReader
         Dim Custo_Real_De_Produtos_vendidos As Double = 0
         Dim Lista As New List(Of MapaProdutosRELATORIO)
         Dim I As Integer = 0
@@ -132,10 +134,14 @@ Public Class MapaProdutosRELATORIO
             SAIDA_01.LimitePreventivo = Dr.GetInt32(5)
             SAIDA_01.MetodoDeCusteio = Dr.GetString(6)
             SAIDA_01.PrecoDeCompra = Dr.Item(7)
-            SAIDA_01.CodigoProdutoManual = Dr.Item(8)
+            SAIDA_01.CodigoProdutoManual = Dr.Item(8).ToString()
             SAIDA_01.EstoqueExistente = Dr.Item(9)
-            SAIDA_01.DataExpiracao = Dr.Item(10)
-            SAIDA_01.DataExpiracaoTexto = CStr(SAIDA_01.DataExpiracao)
+            If Not IsDBNull(Dr.Item(10)) Then
+                SAIDA_01.DataExpiracao = Dr.Item(10)
+                SAIDA_01.DataExpiracaoTexto = CStr(SAIDA_01.DataExpiracao)
+            Else
+                SAIDA_01.DataExpiracaoTexto = ""
+            End If
             'Ja temos o estoque minimo, maximo e existente
 
             SAIDA_01.EstoqueIdealMedio = 0
@@ -174,8 +180,8 @@ Public Class MapaProdutosRELATORIO
                 SAIDA_01.CorDoEstado = "Black"
             End If
             SAIDA_01.MundoEhColorido = OMundoEhColorido50
-            SAIDA_01.PrecoDeCompraTexto = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(SAIDA_01.PrecoDeCompra, False, "AOA", 4)
-            SAIDA_01.PrecoDeVendaTexto = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(SAIDA_01.PrecoDeVenda, False, "AOA", 4)
+            SAIDA_01.PrecoDeCompraTexto = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(SAIDA_01.PrecoDeCompra, False, UsaVistasSQL, 4)
+            SAIDA_01.PrecoDeVendaTexto = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(SAIDA_01.PrecoDeVenda, False, UsaVistasSQL, 4)
             SAIDA_01.QuantidadesVendidas = ProdutoRelatorioAjuda.QUANTAS_UNIDADES_DE_PRODUTO_JA_FORAM_VENDIDAS_CONTANDO_OS_DEVOLVIDO(SAIDA_01.CodigoProduto)
             SAIDA_01.NifdaEmpresa = NAVEGANDO.NÓS_SOMOS.Contribuinte
             SAIDA_01.EmailEmpresa = NAVEGANDO.NÓS_SOMOS.Email
@@ -205,8 +211,11 @@ Public Class MapaProdutosRELATORIO
 
             Lista.Add(SAIDA_01)
         Loop
-        Common.Close()
 
         Return Lista
+        Finally
+            If Dr IsNot Nothing Then Dr.Close()
+            Common.Close()
+        End Try
     End Function
 End Class
