@@ -33,6 +33,7 @@ Public Class MaterialPsListaRELATORIO1
         Dim CMD As New OleDb.OleDbCommand
         Conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Conn.Open()
+        Try
         Dim CAMPOS As String = "CodigoMaterialDePS, " &
                                "Designacao, " &
                                "PrecoDeVenda, " &
@@ -49,6 +50,7 @@ Public Class MaterialPsListaRELATORIO1
 
         Dim Leitor As OleDb.OleDbDataReader
         Leitor = CMD.ExecuteReader
+        Try
         Dim LISTA As New List(Of MaterialPsListaRELATORIO1)
         Dim SOMA_TOTAL_DOS_PRECOS As Double = 0
         Dim Numeracao As Integer = 0
@@ -97,9 +99,14 @@ Public Class MaterialPsListaRELATORIO1
             LISTA.Add(ITEM)
             Numeracao += 1
         End While
-        Conn.Close()
 
         Return LISTA
+        Finally
+            Leitor.Close()
+        End Try
+        Finally
+            Conn.Close()
+        End Try
     End Function
 
 End Class
