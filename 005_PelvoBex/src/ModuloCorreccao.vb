@@ -62,6 +62,7 @@ Module ModuloCorreccao
 
         Dim cont As Integer = 0
         Dim cont_s As Integer = 0
+        Try
         While leitor.Read = True
             Dim recd1 As New ReciboEmitidoDetalhe(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
             cont = cont + 1
@@ -123,7 +124,10 @@ Module ModuloCorreccao
 
             lista.Add(recd1)
         End While
+        Finally
+        leitor.Close()
         conex1.Close()
+        End Try
         ' The total counts corrected lines, not lines read.
         MessageBox.Show(cont_s & " PROBLEMAS FORAM RESOLVIDOS!")
     End Sub
