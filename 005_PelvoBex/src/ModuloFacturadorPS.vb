@@ -72,7 +72,7 @@ Module ModuloFacturadorPS
 
             IdActividade = "PS"
             CodigoVenda = CodigoVenda50
-            CodigoModeloFactura2 = 1
+            CodigoModeloFactura2 = Copias50
 
             ModuloFACTURINHA.CARREGAR_FACTURA(IdActividade, IdTipoDocumentoDaVenda, CodigoVenda, Via50, TamanhoQueQueroNessaFatura, CodigoModeloFactura, CodigoModeloFactura2)
         End If
