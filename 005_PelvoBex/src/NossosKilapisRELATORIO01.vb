@@ -43,6 +43,7 @@ Public Class NossosKilapisRELATORIO01
         Dim cmd As New System.Data.OleDb.OleDbCommand
         Conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Conn.Open()
+        Try
 
         Dim CampoDaDevida1 As String =
                                           "AnoEconomico, CodigoKilapiRecebido, CodigoCategoria, Historico, CodigoFornecedor,"
@@ -61,8 +62,7 @@ Public Class NossosKilapisRELATORIO01
         cmd.CommandText = CamposDaTabela
         cmd.CommandType = CommandType.Text
         cmd.Connection = Conn
-        Dim Leitor As OleDb.OleDbDataReader
-        Leitor = cmd.ExecuteReader
+        Using Leitor As OleDb.OleDbDataReader = cmd.ExecuteReader
         Dim contador As Integer
         Dim produtos As New List(Of PelvoBex.NossosKilapisRELATORIO01)
 
@@ -183,8 +183,11 @@ Public Class NossosKilapisRELATORIO01
             produtos.Add(RelatorioDeDividas)
 
         Loop
-        Conn.Close()
         Return produtos
+        End Using
+        Finally
+        Conn.Close()
+        End Try
 
 
     End Function
