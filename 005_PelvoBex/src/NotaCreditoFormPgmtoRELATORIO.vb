@@ -38,6 +38,10 @@ Public Class NotaCreditoFormPgmtoRELATORIO
                 .Open()
             End With
 
+            Dim Forma_de_Pgmto_EM_XML As String
+
+            Try
+
             Dim SelectFields As String = "FormasDePagamento"
 
             Dim WhereClause As String = _
@@ -52,19 +56,23 @@ Public Class NotaCreditoFormPgmtoRELATORIO
                 .Parameters.AddWithValue("@CodigoContraVenda", Codigo_da_Venda50)
             End With
 
-            Dim X_Cliente_Result As OleDbDataReader = X_Cliente_OleDbCommand.ExecuteReader
+            Using X_Cliente_Result As OleDbDataReader = X_Cliente_OleDbCommand.ExecuteReader
 
-            ' Only the first matching row is used. The result of Read is not checked, so if no row
-            ' matches or the column is null, GetString(0) throws.
-            X_Cliente_Result.Read()
-
-            Dim Forma_de_Pgmto_EM_XML As String
+            ' Only the first matching row is used. If no row matches or the column is null,
+            ' no payment rows are listed.
+            If Not X_Cliente_Result.Read() OrElse X_Cliente_Result.IsDBNull(0) Then
+                Return Produtos_de_ID_Venda
+            End If
 
             Forma_de_Pgmto_EM_XML = X_Cliente_Result.GetString(0)
 
+            End Using
+
             ' The XML is already held in a local string, so the connection can close before
             ' parsing.
+            Finally
             X_Cliente_OleDbConnection.Close()
+            End Try
 
 
             Dim Kilapi_Daddo_off As New List(Of Lanrobex.ModoPgmtoConverter)
