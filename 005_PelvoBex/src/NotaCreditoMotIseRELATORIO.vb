@@ -38,7 +38,9 @@ Public Class NotaCreditoMotIseRELATORIO
 
                 Dim X_Cliente_OleDbConnection As New OleDbConnection
                 Dim X_Cliente_OleDbCommand As New OleDbCommand
+                Dim X_Cliente_Result As OleDbDataReader = Nothing
 
+                Try
                 'Create and open Cnn with Database
                 With X_Cliente_OleDbConnection
                     .ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
@@ -63,7 +65,7 @@ Public Class NotaCreditoMotIseRELATORIO
                     .Parameters.AddWithValue("@CodigoContraVenda", Codigo_da_Venda50)
                 End With
 
-                Dim X_Cliente_Result As OleDbDataReader = X_Cliente_OleDbCommand.ExecuteReader
+                X_Cliente_Result = X_Cliente_OleDbCommand.ExecuteReader
 
                 Dim Index As Integer = 0
 
@@ -94,7 +96,10 @@ Public Class NotaCreditoMotIseRELATORIO
 
                 Loop
 
+                Finally
+                If X_Cliente_Result IsNot Nothing Then X_Cliente_Result.Close()
                 X_Cliente_OleDbConnection.Close()
+                End Try
 
             Else
 
