@@ -171,7 +171,10 @@ Public Class FactVenServQuadroIvaRELATORIO13
                 .ValorDoImposto = ValorDoImposto
                 .ValorDoImpostoTexto = .ValorDoImposto.ToString("#,###.00").Replace(" ", ".")
                 ' The "#,###.00" pattern prints no digit before the decimal separator for zero, so
-                ' zero rates and zero amounts get a fixed text.
+                ' zero bases, zero rates and zero amounts get a fixed text.
+                If IncidenciaDoImposto = 0 Then
+                    .IncidenciaDoImpostoTexto = "0,00"
+                End If
                 If TaxaDoImposto = 0 Then
                     .TaxaDoImpostoTexto = "0,00 %"
                 End If

@@ -105,7 +105,8 @@ Public Class FacVendaProfQuadroIvaRELATORIO
                 ObjectoLinha.ValorDoImpostoTexto = ObjectoLinha.ValorDoImposto.ToString("#,###.00").Replace(" ", ".")
 
                 ' "#,###.00" leaves no integer digit, so zero would print as only ",00" or ".00".
-                ' A zero rate or tax amount is written as "0,00" instead.
+                ' A zero base, rate or tax amount is written as "0,00" instead.
+                If Base_Total = 0 Then : ObjectoLinha.IncidenciaDoImpostoTexto = "0,00" : End If
                 If TaxaDoImposto = 0 Then : ObjectoLinha.TaxaDoImpostoTexto = "0,00" : End If
                 If Valor_do_Iva = 0 Then : ObjectoLinha.ValorDoImpostoTexto = "0,00" : End If
 

@@ -136,6 +136,13 @@ Public Class FacVendaQuadroIvaRELATORIO
 
                 End If
 
+                ' And to the base.
+                If TotalLiquido = 0 Then
+
+                    ItemDaLista.IncidenciaDoImpostoTexto = "0,00"
+
+                End If
+
                 Dim ZulaEspacoLigacao As String
 
                 ZulaEspacoLigacao = ""

@@ -130,7 +130,10 @@ Public Class FactServicoQuadroIvaRELATORIO
 
 
                 ' Zero is set to a fixed 0,00 because the format would show only the decimal part.
-                ' Zero incidence is not replaced.
+                If IncidenciaTotal = 0 Then
+                    ProductListVM.IncidenciaDoImpostoTexto = "0,00"
+                End If
+
                 If TaxaDoImposto = 0 Then
                     ProductListVM.TaxaDoImpostoTexto = "0,00"
                 End If

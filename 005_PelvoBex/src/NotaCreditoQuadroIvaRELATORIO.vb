@@ -27,6 +27,7 @@ Public Class NotaCreditoQuadroIvaRELATORIO
             Dim cmd As New OleDbCommand
             Conn.ConnectionString = dalbenia.String_de_Conexao
             Conn.Open()
+            Try
 
             Dim Sql As String
             ' The column order here fixes the reader indexes Dr(0) to Dr(4) below. MIN picks one
@@ -48,8 +49,8 @@ Public Class NotaCreditoQuadroIvaRELATORIO
             cmd.CommandType = CommandType.Text
             cmd.Connection = Conn
             cmd.Parameters.AddWithValue("@CodigoContraVenda", Codigo_da_Venda50)
-            Dim Dr As OleDbDataReader = cmd.ExecuteReader
             Dim ListofVendas As New List(Of NotaCreditoQuadroIvaRELATORIO)
+            Using Dr As OleDbDataReader = cmd.ExecuteReader
 
             Dim Contagem As Integer = 0
 
@@ -88,8 +89,11 @@ Public Class NotaCreditoQuadroIvaRELATORIO
                 Linha_do_Documento.ValorDoImposto = impostodeconsumooo
                 Linha_do_Documento.ValorDoImpostoTexto = Linha_do_Documento.ValorDoImposto.ToString("#,###.00").Replace(" ", ".")
 
-                ' With this format, zero prints as only the decimal separator and "00". Rate and
-                ' tax are forced to a literal "0,00", but the base is not.
+                ' With this format, zero prints as only the decimal separator and "00". Base, rate
+                ' and tax are forced to a literal "0,00".
+                If Incidencia = 0 Then
+                    Linha_do_Documento.IncidenciaDoImpostoTexto = "0,00"
+                End If
                 If taxaaa = 0 Then
                     Linha_do_Documento.TaxaDoImpostoTexto = "0,00"
                 End If
@@ -119,9 +123,12 @@ Public Class NotaCreditoQuadroIvaRELATORIO
 
                 ListofVendas.Add(Linha_do_Documento)
             End While
+            End Using
 
-            Conn.Close()
             Return (ListofVendas)
+            Finally
+                Conn.Close()
+            End Try
         Else
             Dim ListofVendas As New List(Of NotaCreditoQuadroIvaRELATORIO)
             ListofVendas = LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA_TESTE(Codigo_da_Venda50)

@@ -239,7 +239,8 @@ Public Class FactPsQuadroIvaRELATORIO13
             LinhaRegisto.ValorDoImpostoTexto = LinhaRegisto.ValorDoImposto.ToString("#,###.00").Replace(" ", ".")
 
             ' A zero value would print as ".00" with this format, so fixed text is used for zero
-            ' rate and zero tax.
+            ' rate and zero tax, and for a zero base.
+            If ValorLiquido = 0 Then LinhaRegisto.IncidenciaDoImpostoTexto = "0,00"
             If SiglaLoc_taxaDoImposto = 0 Then LinhaRegisto.TaxaDoImpostoTexto = "0,00 %"
             If SiglaLoc_valorDoImposto = 0 Then LinhaRegisto.ValorDoImpostoTexto = "0,00"
 
