@@ -44,6 +44,7 @@ Partial Public Class NotaCreditoRELATORIO
             Ligacao2.ConnectionString = StringDeConexao
             ' The connection must be open before ExecuteReader at 302.
             Ligacao2.Open()
+            Try
 
             Dim CampoPequeno, CampoLongo, Campo_condicional, Campo_Composto, Sql_final As String
             CampoPequeno = "CodigoContraVenda, CodigoProduto, PrecoUnitario,"
@@ -525,8 +526,10 @@ Partial Public Class NotaCreditoRELATORIO
 
             ' The reader is read to the end before the connection is closed and the list is
             ' returned.
-            Ligacao2.Close()
             Return LISTA_DE_RECIBOS
+            Finally
+                Ligacao2.Close()
+            End Try
         Else
 
             ' The preview path ignores the database lines and returns exactly one sample row.
