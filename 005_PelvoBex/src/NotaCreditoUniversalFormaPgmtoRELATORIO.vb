@@ -21,8 +21,7 @@ Public Class NotaCreditoUniversalFormaPgmtoRELATORIO
         If Codigo_da_Venda50 <> "0" And Codigo_da_Venda50 <> "" And UCase(Codigo_da_Venda50) <> "VAZIO" Then
 
             Dim ModoPgmto As String
-            Dim Conexao As New OleDb.OleDbConnection
-            Dim Comando As New OleDb.OleDbCommand
+            Using Conexao As New OleDb.OleDbConnection, Comando As New OleDb.OleDbCommand
             Conexao.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             Conexao.Open()
 
@@ -39,18 +38,21 @@ Public Class NotaCreditoUniversalFormaPgmtoRELATORIO
             ' the order matters.
             Comando.Parameters.AddWithValue("@CodigoContraVenda", Codigo_da_Venda50)
 
-            Dim LeitorDetalheMovimento As OleDb.OleDbDataReader
-            LeitorDetalheMovimento = Comando.ExecuteReader
+            Using LeitorDetalheMovimento As OleDb.OleDbDataReader = Comando.ExecuteReader
 
-            LeitorDetalheMovimento.Read()
+            If Not LeitorDetalheMovimento.Read() OrElse LeitorDetalheMovimento.IsDBNull(0) Then
+                Return New List(Of NotaCreditoUniversalFormaPgmtoRELATORIO)
+            End If
 
             ' The whole list of payment methods is stored as one text value in this column and is
             ' parsed below.
             ModoPgmto = LeitorDetalheMovimento.GetString(0)
+            End Using
 
             ' The value is read before the connection is closed. The parsing after this point does
             ' not use the database.
             Conexao.Close()
+            End Using
 
             Dim ModoPgmtoUm As New List(Of Lanrobex.ModoPgmtoConverter)
 
