@@ -39,6 +39,7 @@ Public Class NotaCreditoUniversalMotIseRELATORIO
                 Dim Comando As New OleDb.OleDbCommand
                 Conexao.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
                 Conexao.Open()
+                Try
 
                 'Iniciando Importação
 
@@ -91,8 +92,11 @@ Public Class NotaCreditoUniversalMotIseRELATORIO
 
                 End While
 
+                Finally
                 ' Closed only after the loop, because the reader needs an open connection.
                 Conexao.Close()
+                Comando.Dispose()
+                End Try
 
                 'No tempo que se venda para o regime geral também deve se identificar o produto como
                 'sendo de exclusão ou não
