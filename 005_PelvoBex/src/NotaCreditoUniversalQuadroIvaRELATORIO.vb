@@ -51,8 +51,7 @@ Public Class NotaCreditoUniversalQuadroIvaRELATORIO
 
             Dim imposto = New Imposto(dalbenia.String_de_Conexao)
 
-            Dim CONEXAO As New OleDbConnection
-            Dim COMANDO As New OleDbCommand
+            Using CONEXAO As New OleDbConnection, COMANDO As New OleDbCommand
 
             CONEXAO.ConnectionString = dalbenia.String_de_Conexao
             CONEXAO.Open()
@@ -81,7 +80,7 @@ Public Class NotaCreditoUniversalQuadroIvaRELATORIO
             ' Add matters.
             COMANDO.Parameters.AddWithValue("@CodigoContraVenda", Codigo_da_Venda50)
 
-            Dim LEITOR As OleDbDataReader = COMANDO.ExecuteReader
+            Using LEITOR As OleDbDataReader = COMANDO.ExecuteReader
 
             Dim TodasAsTaxas As New List(Of NotaCreditoUniversalQuadroIvaRELATORIO)
 
@@ -127,8 +126,9 @@ Public Class NotaCreditoUniversalQuadroIvaRELATORIO
                 AVerdadeAMamasIsso.ValorDoImposto = ValorDoImposto
                 AVerdadeAMamasIsso.ValorDoImpostoTexto = AVerdadeAMamasIsso.ValorDoImposto.ToString("#,###.00").Replace(" ", ".")
 
-                ' "#,###.00" prints zero with no leading digit, so zero rate and zero tax are
-                ' forced to "0,00".
+                ' "#,###.00" prints zero with no leading digit, so zero base, zero rate and zero
+                ' tax are forced to "0,00".
+                If IncidenciaDoImposto = 0 Then AVerdadeAMamasIsso.IncidenciaDoImpostoTexto = "0,00"
                 If TaxaDoImpostoDeConsumo = 0 Then AVerdadeAMamasIsso.TaxaDoImpostoTexto = "0,00"
                 If ValorDoImposto = 0 Then AVerdadeAMamasIsso.ValorDoImpostoTexto = "0,00"
 
@@ -168,6 +168,9 @@ Public Class NotaCreditoUniversalQuadroIvaRELATORIO
             CONEXAO.Close()
 
             Return TodasAsTaxas
+
+            End Using
+            End Using
 
         Else
 
