@@ -222,9 +222,11 @@ Public Class NotaCreditoUniversalRELATORIO
             Cmd1B.Parameters.AddWithValue("CodigoContraVenda", IdContraVenda50)
 
             Con1B.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
+            Dim Obj_Reader As OleDbDataReader = Nothing
+            Try
             Con1B.Open()
 
-            Dim Obj_Reader As OleDbDataReader = Cmd1B.ExecuteReader()
+            Obj_Reader = Cmd1B.ExecuteReader()
 
             Dim Lista_de_registos_de_todas_contra_vendas As New List(Of NotaCreditoUniversalRELATORIO)
             Dim Contador As Integer = 0
@@ -776,10 +778,15 @@ Public Class NotaCreditoUniversalRELATORIO
                 Lista_de_registos_de_todas_contra_vendas.Add(IRC)
 
             End While
-            ' The connection is closed only after the last row has been read, and the reader stays
-            ' open until then.
-            Con1B.Close()
+            ' The reader and the connection are closed after the last row has been read, or when
+            ' reading stops with an error.
             Return Lista_de_registos_de_todas_contra_vendas
+            Finally
+                If Obj_Reader IsNot Nothing Then Obj_Reader.Close()
+                Con1B.Close()
+                Cmd1B.Dispose()
+                Con1B.Dispose()
+            End Try
         Else
             ' No sale was given, so the single sample line is returned instead.
             Dim Lista_de_registos_de_todas_contra_vendas As New List(Of NotaCreditoUniversalRELATORIO)
