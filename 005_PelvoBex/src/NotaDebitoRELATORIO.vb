@@ -56,6 +56,7 @@ Public Class NotaDebitoRELATORIO
     'a base Dados
     ConnectioN.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
     ConnectioN.Open()
+    Try
     '
     Dim Campos1 As String = "CodigoNotaDebito,"
     Dim Campos2 As String = "CodigoCaeNata, IdDocumentoDeOrigem, CodigoTipoDocumento, ValorDaNota, DataRegistoDiario,"
@@ -92,8 +93,7 @@ Public Class NotaDebitoRELATORIO
       Contador += 1
       td = New NotaDebitoRELATORIO
       td.NumeroOrdem = CInt(ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Contador, 2))
-      td.NumeroOrdem = 1
-      td.AnoFiscal = CInt(read(0))
+      td.AnoFiscal = CInt(read("AnoFiscal"))
       Encapsulador = New Torvalor.NumeroPorExtenso
       td.NarrativaDaNota = Narrativa
 
@@ -176,8 +176,10 @@ Public Class NotaDebitoRELATORIO
     End While
    
 
-    ConnectioN.Close()
     Return Lista
+    Finally
+      ConnectioN.Close()
+    End Try
   End Function
 
 
