@@ -222,7 +222,7 @@ Public Class FacturaUniversalRELATORIO
         If UCase(Actividade_VD_PS50) <> "VD" And UCase(Actividade_VD_PS50) <> "VENDA" Then
             Dim DireitoCarbon As New List(Of FactServicoRELATORIO)
             ' The first argument is always False, since that local is never reassigned in this
-            ' function. Via50 is passed on only here; the sale source does not receive it.
+            ' function.
             DireitoCarbon = FactServicoRELATORIO.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Vai_aparecer_o_nome, Codigo_da_Venda50, Via50, Numero_da_via50, Mostrar_Valor_por_Extenso50, Mostrar_Valor_Em_Dolar50, Motrar_Expressao_de_segunda_via50, Modelo_da_factura50, CodigoDaMoedaPadrao50, Mostrar_texto_de_garantia50)
             ' The counter and all running columns start empty on each call, so numbering and
             ' column text do not carry over from a previous invoice.
@@ -483,7 +483,7 @@ Public Class FacturaUniversalRELATORIO
         Else 'Actividade Venda
 
             Dim Caixpaixx As New List(Of FactVendaRELATORIO)
-            Caixpaixx = FactVendaRELATORIO.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Codigo_da_Venda50, Numero_da_via50, Numero_da_via50, Mostrar_Valor_por_Extenso50, Mostrar_Valor_Em_Dolar50, Motrar_Expressao_de_segunda_via50, Modelo_da_factura50, CodigoDaMoedaPadrao50, Mostrar_texto_de_garantia50)
+            Caixpaixx = FactVendaRELATORIO.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Codigo_da_Venda50, Via50, Numero_da_via50, Mostrar_Valor_por_Extenso50, Mostrar_Valor_Em_Dolar50, Motrar_Expressao_de_segunda_via50, Modelo_da_factura50, CodigoDaMoedaPadrao50, Mostrar_texto_de_garantia50)
 
             Dim TodosNomesx As String = ""
             Dim TodasQuantidadesx As String = ""

@@ -521,7 +521,7 @@ Public Class NotaEntregaUniversalRELATORIO
             Dim Torvalor75 As New List(Of FactVendaRELATORIO)
             ' The source rows come from the sale invoice listing. The flags and the currency code
             ' are passed through unchanged.
-            Torvalor75 = FactVendaRELATORIO.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Codigo_da_Venda50, Numero_da_via50, Numero_da_via50, Mostrar_Valor_por_Extenso50, Mostrar_Valor_Em_Dolar50, Motrar_Expressao_de_segunda_via50, Modelo_da_factura50, CodigoDaMoedaPadrao50, Mostrar_texto_de_garantia50)
+            Torvalor75 = FactVendaRELATORIO.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Codigo_da_Venda50, Via50, Numero_da_via50, Mostrar_Valor_por_Extenso50, Mostrar_Valor_Em_Dolar50, Motrar_Expressao_de_segunda_via50, Modelo_da_factura50, CodigoDaMoedaPadrao50, Mostrar_texto_de_garantia50)
             Dim TodosNomes_str As String = ""
             Dim TodasQuantidades_str As String = ""
             Dim TodosDescontos_str As String = ""
