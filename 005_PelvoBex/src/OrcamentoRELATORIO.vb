@@ -83,6 +83,7 @@ Public Class OrcamentoRELATORIO
         Dim Comando As New OleDb.OleDbCommand
         Conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Conex.Open()
+        Try
 
         CAMPO01 = "CodigoRubricaOrcamento, CodigoCategoriaGasto, NomeCategoriaGasto, ApelidoDaCategoria,"
         CAMPO02 = "DataRegistoDiario, Nomedeusuario, ValorPrevisto, ValorRealizado,"
@@ -198,7 +199,7 @@ Public Class OrcamentoRELATORIO
                 novo.GlobalCorObsOrcamento = "Green"
             ElseIf novo.GlobalReceitas < novo.GlobalDespesas Then
                 novo.GlobalObsOrcamento = "Orçamento Deficitário"
-                novo.GlobalCorObsOrcamento = "Green"
+                novo.GlobalCorObsOrcamento = "Red"
             Else
                 novo.GlobalObsOrcamento = "Orçamento Nulo"
                 novo.GlobalCorObsOrcamento = "Black"
@@ -280,9 +281,12 @@ Public Class OrcamentoRELATORIO
             novo.TituloDoRelatorio = UCase(FinalOrcamento)
             Lista.Add(novo)
         Loop
-        Conex.Close()
+        Resultado.Close()
 
         Return Lista
+        Finally
+            Conex.Close()
+        End Try
     End Function
 
 End Class
