@@ -40,6 +40,7 @@ Public Class OrdemDeSaqueListaRELAT01
         Dim COMANDO As New OleDb.OleDbCommand
         CONN.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         CONN.Open()
+        Try
 
         ' The reader takes values by index 0 to 20, so this column order must match the
         ' LEITOR.Item indices below; adding or moving a column shifts every read.
@@ -60,7 +61,7 @@ Public Class OrdemDeSaqueListaRELAT01
         COMANDO.Parameters.Add("@DataInicio", OleDb.OleDbType.Date).Value = DataInicio50
         COMANDO.Parameters.Add("@DataFim", OleDb.OleDbType.Date).Value = DataFim50
         COMANDO.Connection = CONN
-        Dim LEITOR As OleDb.OleDbDataReader = COMANDO.ExecuteReader
+        Using LEITOR As OleDb.OleDbDataReader = COMANDO.ExecuteReader
 
         Dim varLista As New List(Of OrdemDeSaqueListaRELAT01)
         Dim totalLNT As Integer = 0
@@ -164,8 +165,11 @@ Public Class OrdemDeSaqueListaRELAT01
             varLista.Add(QLinha)
 
         End While
-        CONN.Close()
         Return varLista
+        End Using
+        Finally
+            CONN.Close()
+        End Try
     End Function
 
 End Class
