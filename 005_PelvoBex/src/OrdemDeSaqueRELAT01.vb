@@ -43,7 +43,7 @@ Public Class OrdemDeSaqueRELAT01
     ''' </summary>
     Public Shared Function CRIAR_UMA_FICHA(CodigoSaque50 As String) As List(Of OrdemDeSaqueRELAT01)
         Dim CampoB, CampoC, CampoD, CampoE, ExtensaoDoCampos, NossoVerdadeiroComando, Condicoes, OrdemPreferida As String
-        Dim DR2001 As OleDbDataReader
+        Dim DR2001 As OleDbDataReader = Nothing
         Dim CONTADOR As Integer
 
         Dim CampoA, ComentarioIntroducao1, ComentarioIntroducao2, ComentarioIntroducao3, Massema, Moredema, Contacto01, Contacto02, Contacto03, NIFDaEmpresa, EnderecoDaEmpresa, DataDaAssinatura, MesDaAssinatura, Titulo02, CodigoDaOrdem, PreparadoPor, InstituicaoFinanceira, NumeroDaConta As String
@@ -62,6 +62,7 @@ Public Class OrdemDeSaqueRELAT01
         Dim Comando As New OleDbCommand
         Conexao.ConnectionString = dalbenia.String_de_Conexao
         Conexao.Open()
+        Try
 
         CampoA = "CodigoOrdemSaque, TipoEntidade, CodigoEntidade, NomeEntidade,"
         CampoB = "ValordoSaque, DataRegistoDiario, Username, UsuarioMesmo, ContaBancariaDaEntidade, IbanDaEntidade,"
@@ -180,7 +181,10 @@ Public Class OrdemDeSaqueRELAT01
         Loop
         ' The connection stays open until every row has been read, because the reader needs it
         ' throughout.
-        Conexao.Close()
         Return LimNossa
+        Finally
+            If DR2001 IsNot Nothing Then DR2001.Close()
+            Conexao.Close()
+        End Try
     End Function
 End Class
