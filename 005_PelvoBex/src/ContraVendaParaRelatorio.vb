@@ -215,8 +215,8 @@ Public Class ContraVendaParaRelatorio
         NovaVenda.Valor_JaLiquidado = NovaVenda.Valor_Entregue - NovaVenda.Valor_Troco
 
         Dim Extenso As New NumeroPorExtenso
-        ' The amount in words comes from the total with tax before discounts.
-        NovaVenda.Valor_Liquido_Extenso = Extenso.CONVERTER_PARA_EXTENSO_AOA(NovaVenda.Valor_Total_Com_imposto)
+        ' The amount in words comes from the net total with tax, after discounts.
+        NovaVenda.Valor_Liquido_Extenso = Extenso.CONVERTER_PARA_EXTENSO_AOA(NovaVenda.Valor_Liquido_Com_imposto)
         Return NovaVenda
         Finally
             If Leitor IsNot Nothing Then Leitor.Close()
@@ -320,7 +320,7 @@ Public Class ContraVendaParaRelatorio
         NovaVenda.Valor_JaLiquidado = NovaVenda.Valor_Entregue - NovaVenda.Valor_Troco
 
         Dim Extenso As New NumeroPorExtenso
-        NovaVenda.Valor_Liquido_Extenso = Extenso.CONVERTER_PARA_EXTENSO_AOA(NovaVenda.Valor_Total_Com_imposto)
+        NovaVenda.Valor_Liquido_Extenso = Extenso.CONVERTER_PARA_EXTENSO_AOA(NovaVenda.Valor_Liquido_Com_imposto)
         Return NovaVenda
     End Function
 

@@ -63,6 +63,7 @@ Public Class PSParaRelatorio
 
         conexao.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conexao.Open()
+        Try
 
         ' The reader is indexed by position, so the order of names across these five strings must
         ' match the indices 0 to 34 used below. Every piece but the last must end with a comma.
@@ -195,10 +196,12 @@ Public Class PSParaRelatorio
         ps.Valor_JaLiquidado = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(ps.ValorEntregueAOA - ps.ValorTrocoEmMoedaNacional, 4)
 
         Dim extenso As New Torvalor.NumeroPorExtenso
-        ps.Valor_Liquido_Extenso = extenso.CONVERTER_PARA_EXTENSO_AOA(CDec(ps.Valor_Total_Com_imposto))
+        ps.Valor_Liquido_Extenso = extenso.CONVERTER_PARA_EXTENSO_AOA(CDec(ps.Valor_Liquido_Com_imposto))
 
-        conexao.Close()
         Return ps
+        Finally
+            conexao.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Builds a fixed sample sale for test invoices without touching the database. It returns

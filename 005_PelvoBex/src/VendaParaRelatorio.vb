@@ -359,7 +359,7 @@ Public Class VendaParaRelatorio
             VendaXX.Valor_JaLiquidado = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(VendaXX.ValorEntregueAOA - VendaXX.ValorTrocoEmMoedaNacional, 4)
 
             Dim NumeroExtenso As New Torvalor.NumeroPorExtenso
-            VendaXX.Valor_Liquido_Extenso = NumeroExtenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(CDec(VendaXX.Valor_Total_Com_imposto), VendaXX.CodigoDaMoedaDoDocumento)
+            VendaXX.Valor_Liquido_Extenso = NumeroExtenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(CDec(VendaXX.Valor_Liquido_Com_imposto), VendaXX.CodigoDaMoedaDoDocumento)
 
             Conexao_com_a_Base_de_Dados.Close()
             Return VendaXX
@@ -447,7 +447,7 @@ Public Class VendaParaRelatorio
             VendaXX.Valor_JaLiquidado = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(VendaXX.ValorEntregueAOA - VendaXX.ValorTrocoEmMoedaNacional, 4)
 
             Dim NumeroExtenso As New Torvalor.NumeroPorExtenso
-            VendaXX.Valor_Liquido_Extenso = NumeroExtenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(CDec(VendaXX.Valor_Total_Com_imposto), VendaXX.CodigoDaMoedaDoDocumento)
+            VendaXX.Valor_Liquido_Extenso = NumeroExtenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(CDec(VendaXX.Valor_Liquido_Com_imposto), VendaXX.CodigoDaMoedaDoDocumento)
 
             Return VendaXX
         End If

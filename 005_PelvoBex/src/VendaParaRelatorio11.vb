@@ -236,9 +236,9 @@ Public Class VendaParaRelatorio11
 
             Dim Conversor As New NumeroPorExtensoRELATORIO
 
-            ' The words are built from the total with tax before discounts, in the document's
-            ' currency, not from the net total.
-            venda.Valor_Liquido_Extenso = Conversor.CONVERTER_PARA_EXTENSO(venda.Valor_Total_Com_imposto, venda.CodigoDaMoedaDoDocumento)
+            ' The words are built from the net total with tax, after discounts, in the document's
+            ' currency.
+            venda.Valor_Liquido_Extenso = Conversor.CONVERTER_PARA_EXTENSO(venda.Valor_Liquido_Com_imposto, venda.CodigoDaMoedaDoDocumento)
 
             CONEXAO.Close()
 
@@ -338,7 +338,7 @@ Public Class VendaParaRelatorio11
 
             Dim Conversor As New NumeroPorExtensoRELATORIO
 
-            venda.Valor_Liquido_Extenso = Conversor.CONVERTER_PARA_EXTENSO(venda.Valor_Total_Com_imposto, venda.CodigoDaMoedaDoDocumento)
+            venda.Valor_Liquido_Extenso = Conversor.CONVERTER_PARA_EXTENSO(venda.Valor_Liquido_Com_imposto, venda.CodigoDaMoedaDoDocumento)
 
             Return venda
 

@@ -278,9 +278,9 @@ Public Class VendaProfParaRelatorio555
             ' delivered. With the sample data, 20 - (-2070) = 2090.
             RETORNO.Valor_JaLiquidado = Converter.DEFINIR_PRECISAO_DECIMAL(RETORNO.ValorEntregueAOA - RETORNO.ValorTrocoEmMoedaNacional, 4)
             Dim Extenso As New NumeroPorExtenso
-            ' The words are built from the total with tax before discounts, in the document's
+            ' The words are built from the net total with tax, after discounts, in the document's
             ' currency.
-            RETORNO.Valor_Liquido_Extenso = Extenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(RETORNO.Valor_Total_Com_imposto, RETORNO.CodigoDaMoedaDoDocumento)
+            RETORNO.Valor_Liquido_Extenso = Extenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(RETORNO.Valor_Liquido_Com_imposto, RETORNO.CodigoDaMoedaDoDocumento)
 
 
             Conexao20.Close()
@@ -392,7 +392,7 @@ Public Class VendaProfParaRelatorio555
         RETORNO.Valor_JaLiquidado = Converter.DEFINIR_PRECISAO_DECIMAL(RETORNO.ValorEntregueAOA - RETORNO.ValorTrocoEmMoedaNacional, 4)
 
         Dim Extenso As New NumeroPorExtenso
-        RETORNO.Valor_Liquido_Extenso = Extenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(RETORNO.Valor_Total_Com_imposto, RETORNO.CodigoDaMoedaDoDocumento)
+        RETORNO.Valor_Liquido_Extenso = Extenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(RETORNO.Valor_Liquido_Com_imposto, RETORNO.CodigoDaMoedaDoDocumento)
 
         Return RETORNO
     End Function

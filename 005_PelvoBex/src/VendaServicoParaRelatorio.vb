@@ -328,7 +328,7 @@ Public Class VendaServicoParaRelatorio
             ' (received − net) = net. With the sample, 20 − (−2070) = 2090.
             Venda.Valor_JaLiquidado = DEFINIR_PRECISAO_DECIMAL(Venda.ValorEntregueAOA - Venda.ValorTrocoEmMoedaNacional, 4)
             Dim Meunumero As New NumeroPorExtenso
-            Venda.Valor_Liquido_Extenso = Meunumero.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(Venda.Valor_Total_Com_imposto, Venda.CodigoDaMoedaDoDocumento)
+            Venda.Valor_Liquido_Extenso = Meunumero.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(Venda.Valor_Liquido_Com_imposto, Venda.CodigoDaMoedaDoDocumento)
 
             '6. fechar a leitura;
             'FECHAR A CONEXAO COM O BASE DE DADOS
@@ -405,7 +405,7 @@ Public Class VendaServicoParaRelatorio
             Venda.ValorTrocoEmMoedaNacional = DEFINIR_PRECISAO_DECIMAL(Venda.ValorEntregueAOA - Venda.Valor_Liquido_Com_imposto, 4)
             Venda.Valor_JaLiquidado = DEFINIR_PRECISAO_DECIMAL(Venda.ValorEntregueAOA - Venda.ValorTrocoEmMoedaNacional, 4)
             Dim Meunumero As New NumeroPorExtenso
-            Venda.Valor_Liquido_Extenso = Meunumero.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(Venda.Valor_Total_Com_imposto, Venda.CodigoDaMoedaDoDocumento)
+            Venda.Valor_Liquido_Extenso = Meunumero.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(Venda.Valor_Liquido_Com_imposto, Venda.CodigoDaMoedaDoDocumento)
 
             Return Venda
         End If

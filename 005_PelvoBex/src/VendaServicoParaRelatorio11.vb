@@ -271,9 +271,9 @@ Public Class VendaServicoParaRelatorio11
             objViasPrePrintadas.Valor_JaLiquidado = DEFINIR_PRECISAO_DECIMAL(objViasPrePrintadas.ValorEntregueAOA - objViasPrePrintadas.ValorTrocoEmMoedaNacional, 4)
 
             Dim NumeroPorExtensoRELATORIOs As New NumeroPorExtensoRELATORIO
-            ' The words are built from Valor_Total_Com_imposto, which is before discounts, in the
+            ' The words are built from Valor_Liquido_Com_imposto, which is after discounts, in the
             ' document currency.
-            objViasPrePrintadas.Valor_Liquido_Extenso = NumeroPorExtensoRELATORIOs.CONVERTER_PARA_EXTENSO(objViasPrePrintadas.Valor_Total_Com_imposto, objViasPrePrintadas.CodigoDaMoedaDoDocumento)
+            objViasPrePrintadas.Valor_Liquido_Extenso = NumeroPorExtensoRELATORIOs.CONVERTER_PARA_EXTENSO(objViasPrePrintadas.Valor_Liquido_Com_imposto, objViasPrePrintadas.CodigoDaMoedaDoDocumento)
 
 
             conexao1.Close()
@@ -386,7 +386,7 @@ Public Class VendaServicoParaRelatorio11
         p1.Valor_JaLiquidado = DEFINIR_PRECISAO_DECIMAL(p1.ValorEntregueAOA - p1.ValorTrocoEmMoedaNacional, 4)
 
         Dim NumeroPorExtensoRELATORIOs2 As New NumeroPorExtensoRELATORIO
-        p1.Valor_Liquido_Extenso = NumeroPorExtensoRELATORIOs2.CONVERTER_PARA_EXTENSO(p1.Valor_Total_Com_imposto, p1.CodigoDaMoedaDoDocumento)
+        p1.Valor_Liquido_Extenso = NumeroPorExtensoRELATORIOs2.CONVERTER_PARA_EXTENSO(p1.Valor_Liquido_Com_imposto, p1.CodigoDaMoedaDoDocumento)
 
         Return p1
     End Function

@@ -266,9 +266,9 @@ Public Class VendaServicoParaRelatorioBILHETE
 
             conversor_numero_por_extenso = New NumeroPorExtensoRELATORIO
 
-            ' The words are built from the total with tax before discounts, in the document's
+            ' The words are built from the net total with tax, after discounts, in the document's
             ' currency code.
-            Svd.Valor_Liquido_Extenso = conversor_numero_por_extenso.CONVERTER_PARA_EXTENSO(Svd.Valor_Total_Com_imposto, Svd.CodigoDaMoedaDoDocumento)
+            Svd.Valor_Liquido_Extenso = conversor_numero_por_extenso.CONVERTER_PARA_EXTENSO(Svd.Valor_Liquido_Com_imposto, Svd.CodigoDaMoedaDoDocumento)
 
             Conexao_com_o_banco.Close()
             Return Svd
@@ -362,7 +362,7 @@ Public Class VendaServicoParaRelatorioBILHETE
 
             Dim Conversor_de_numero As New NumeroPorExtensoRELATORIO
 
-            Svd.Valor_Liquido_Extenso = Conversor_de_numero.CONVERTER_PARA_EXTENSO(Svd.Valor_Total_Com_imposto, Svd.CodigoDaMoedaDoDocumento)
+            Svd.Valor_Liquido_Extenso = Conversor_de_numero.CONVERTER_PARA_EXTENSO(Svd.Valor_Liquido_Com_imposto, Svd.CodigoDaMoedaDoDocumento)
 
             Return Svd
 
