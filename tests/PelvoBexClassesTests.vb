@@ -169,4 +169,37 @@ Public Class PelvoBexClassesTests
         Assert.Equal("Luz", EntradaSaidaJustificaRELATORIO.LISTAR("Despesa", Inicio, Fim).Single().Comentario)
     End Sub
 
+    ' A receipt (RC) that pays two invoices: every printed line carries the receipt's whole total, as
+    ' the report reads its header from any line.
+    <Fact>
+    Public Sub ReciboDeDuasFacturasLevaOTotalEmCadaLinha()
+        Base(PelvoBexScreensTests.Clientes &
+             "INSERT INTO tb100RecibosDePagamento (Numeracao, CodigoCliente, CodigoRecibo, CodigoTipoDocumento, ValorRecibo, DataRegistoDiario, Username, AnoFiscal, EstadoDoDocumento, DataHoraEstadoDoc, MotivoDaAlteracao, QuatroDigitosDoHash, FormasDePagamento, IdentificacaoTransacao, OrigemDoDocumento, CodigoDocAGT, CodigoVendaOuPs, NomeDoCliente, NifDoCliente, TelefoneCliente, CodigoMoeda, TaxaDeCambio) " &
+             "VALUES (1, 'CLX1', 'R9', 'RC', 150, '2026-12-10 00:00:00', 'admin', 2026, 'N', '2026-12-10 00:00:00', '', 'AbCd', '', '', 'P', 'RC A/9', 'FT A/1', 'Ana Kiala', '5417', '923', 'AOA', 1);" &
+             "INSERT INTO tb100RecibosDePagamentoDetalhes (Numeracao, CodigoReciboDetalhe, CodigoRecibo, CodigoCaeNata, IdInvoiceDeOrigemAGT, DataDocOrigem, DescricaoDaLinha, ValorDaDivida, ValorPagoDestaVez, DataRegistoDiario, CodigoDaVendaOuPS, CodigoTipoDocumento, NumeroDaPrestacao, CodigoDoKilapiDado) VALUES " &
+             "(1, 'RD1', 'R9', 'C1', 'FT A/1', '2026-11-02 00:00:00', 'FT A/1', 100, 100, '2026-12-10 00:00:00', 'V1', 'FT', 1, 'K1'), (2, 'RD2', 'R9', 'C1', 'FT A/2', '2026-11-03 00:00:00', 'FT A/2', 50, 50, '2026-12-10 00:00:00', 'V2', 'FT', 1, 'K2');")
+        Dim St As String = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
+        Dim Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS
+        Dim Somos As Lanrobex.Parametros = NAVEGANDO.NÓS_SOMOS
+        Dim Moedas As Lanrobex.Moeda = NAVEGANDO.NÓS_MOEDAS
+        Dim Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
+        Try
+            ' The groups of the session the receipt's print screen reads.
+            NAVEGANDO.NÓS_GOSTAMOS = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Lanrobex.Preferencias)), Lanrobex.Preferencias)
+            NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR = New Lanrobex.ConstantesSIGENATICAS(St).BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
+            NAVEGANDO.NÓS_GOSTAMOS.DE_EXPOSICAO = New Lanrobex.ConstantesExpostas(St).BUSCAR_VARIAVEIS_DE_ECRA()
+            NAVEGANDO.NÓS_GOSTAMOS.DE_BANCOS = New Lanrobex.ContaBancariaINF(St).buscar()
+            NAVEGANDO.NÓS_SOMOS = New Lanrobex.Parametros(St)
+            NAVEGANDO.NÓS_MOEDAS = New Lanrobex.Moeda(St) With {.CodigoMoeda = "AOA", .TaxaDeCambio = 1}
+            Dim Linhas As List(Of PagamentosRELATORIO) = New PagamentosRELATORIO(St).LISTAR_TODOS_KILAPI_DADOS("R9", "RE01", 1, 1)
+            Assert.Equal({150.0, 150.0}, Linhas.Select(Function(L) L.GlobalValorTotalDasFacturas))
+        Finally
+            NAVEGANDO.NÓS_GOSTAMOS = Gostos
+            NAVEGANDO.NÓS_SOMOS = Somos
+            NAVEGANDO.NÓS_MOEDAS = Moedas
+            Threading.Thread.CurrentThread.CurrentCulture = Cultura
+        End Try
+    End Sub
+
 End Class

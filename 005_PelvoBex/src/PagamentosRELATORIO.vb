@@ -128,6 +128,7 @@ Public Class PagamentosRELATORIO
 
             sqlconnection1.ConnectionString = dalbenia.String_de_Conexao
             sqlconnection1.Open()
+            Try
 
             Dim sql01Config As String
             Dim Select01 As String = "CodigoReciboDetalhe, CodigoRecibo, CodigoCaeNata, IdInvoiceDeOrigemAGT,"
@@ -193,9 +194,8 @@ Public Class PagamentosRELATORIO
                 ' of 200 with 150 paid leaves 50.
                 Detalhes.ValorResidual = (Detalhes.ValorDaDivida - Detalhes.ValorPago)
 
-                ' Each row holds the running total of ValorPago up to and including itself, not
-                ' the receipt total. With payments of 100 and 50 the rows carry 100 and 150, so
-                ' only the last row holds the full sum.
+                ' This sums ValorPago over the rows. After the loop every row gets the full sum,
+                ' so the header totals can be read from any row.
                 GlobalValorTotalDasFacturas = GlobalValorTotalDasFacturas + Detalhes.ValorPago
 
                 ' Line amounts are always labelled AOA, while the totals below use the receipt's
@@ -214,7 +214,7 @@ Public Class PagamentosRELATORIO
                 End If
 
 
-                ' Tax is fixed at zero here, so GlobalValorFinal always equals the running total.
+                ' Tax is fixed at zero here, so GlobalValorFinal always equals GlobalValorTotalDasFacturas.
                 Detalhes.GlobalValorImposto = 0
 
                 Detalhes.GlobalValorTotalDasFacturas = GlobalValorTotalDasFacturas
@@ -227,7 +227,7 @@ Public Class PagamentosRELATORIO
                 Detalhes.GlobalValorFinalTexto = COLOCAR_NO_FORMATO_CLIENTE(Detalhes.GlobalValorFinal, True, Detalhes.CodigoMoedaDoDcmto, 4)
                 Detalhes.GlobalValorImpostoTexto = COLOCAR_NO_FORMATO_CLIENTE(Detalhes.GlobalValorImposto, True, Detalhes.CodigoMoedaDoDcmto, 4)
                 Detalhes.GlobalValorTotalDasFacturasTexto = COLOCAR_NO_FORMATO_CLIENTE(Detalhes.GlobalValorTotalDasFacturas, True, Detalhes.CodigoMoedaDoDcmto, 4)
-                Detalhes.GlobalValorFinalUSDTexto = COLOCAR_NO_FORMATO_CLIENTE(Detalhes.GlobalValorFinalUSD, True, Detalhes.CodigoMoedaDoDcmto, 4)
+                Detalhes.GlobalValorFinalUSDTexto = COLOCAR_NO_FORMATO_CLIENTE(Detalhes.GlobalValorFinalUSD, True, "USD", 4)
 
                 Dim SimboloDaMoeda As String = ""
                 ' Tax per line is formatted with an empty currency symbol.
@@ -283,7 +283,7 @@ Public Class PagamentosRELATORIO
 
                 Detalhes.TotalLiquidoExtensoComIC = input1.CONVERTER_PARA_EXTENSO_AOA(Detalhes.TotalValorPago)
 
-                ' The figure is this row's running total in the receipt currency, while the words
+                ' The figure is the receipt total in the receipt currency, while the words
                 ' in brackets come from the receipt's ValorRecibo. The two come from different
                 ' sources.
                 Dim D001 As String = "Recebemos de " + UCase(Detalhes.NomeCliente) + " a importância de " + Detalhes.GlobalValorFinalTexto + " (" + Detalhes.TotalLiquidoExtensoComIC + "), "
@@ -384,10 +384,9 @@ Public Class PagamentosRELATORIO
                     Detalhes.TextoModeloRecibo = ""
                 End If
                 Detalhes.NomeCliente = Vendas_do_Recibo.NomeCliente
-                ' This runs after CabecalhoDoRelatorio has been built with the company phone. The
-                ' header keeps the company number, but DadoTelefonico ends up holding the
-                ' customer's phone.
-                Detalhes.DadoTelefonico = Vendas_do_Recibo.Telefone
+                ' This runs after CabecalhoDoRelatorio has been built with the company phone.
+                ' DadoTelefonico keeps the same company number as the header.
+                Detalhes.DadoTelefonico = Tel01
                 Detalhes.InfoCertificadoAGT = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_InfoRodapeAGT
 
                 Dim InfCliente As String = EnderecoAGT.CRIAR_ENDERECO_DETALHADO(Dados_do_cliente.NumeroDaPorta, Dados_do_cliente.NomeDaRua, Dados_do_cliente.Cidade, "")
@@ -411,9 +410,22 @@ Public Class PagamentosRELATORIO
 
             End While
 
-            sqlconnection1.Close()
+            For Each Linha As PagamentosRELATORIO In ListaDeDetalhes
+                Linha.GlobalValorTotalDasFacturas = GlobalValorTotalDasFacturas
+                Linha.GlobalValorFinal = Linha.GlobalValorTotalDasFacturas - Linha.GlobalValorImposto
+                Linha.GlobalValorFinalUSD = DEFINIR_PRECISAO_DECIMAL(Linha.GlobalValorFinal / Linha.CambioDoDolar, 2)
+                Linha.GlobalValorFinalTexto = COLOCAR_NO_FORMATO_CLIENTE(Linha.GlobalValorFinal, True, Linha.CodigoMoedaDoDcmto, 4)
+                Linha.GlobalValorTotalDasFacturasTexto = COLOCAR_NO_FORMATO_CLIENTE(Linha.GlobalValorTotalDasFacturas, True, Linha.CodigoMoedaDoDcmto, 4)
+                Linha.GlobalValorFinalUSDTexto = COLOCAR_NO_FORMATO_CLIENTE(Linha.GlobalValorFinalUSD, True, "USD", 4)
+                Linha.NarrativaDaFactura = "Recebemos de " + UCase(Linha.NomeCliente) + " a importância de " + Linha.GlobalValorFinalTexto + " (" + Linha.TotalLiquidoExtensoComIC + "), " + "referente ao pagamento dos seguintes documentos:"
+            Next
+
+            DR01.Close()
 
             Return ListaDeDetalhes
+            Finally
+                sqlconnection1.Close()
+            End Try
         Else
             Dim ListaDeDetalhes As New List(Of PagamentosRELATORIO)
 
@@ -494,7 +506,7 @@ Public Class PagamentosRELATORIO
             Detalhes.GlobalValorFinalTexto = COLOCAR_NO_FORMATO_CLIENTE(Detalhes.GlobalValorFinal, True, Detalhes.CodigoMoedaDoDcmto, 4)
             Detalhes.GlobalValorImpostoTexto = COLOCAR_NO_FORMATO_CLIENTE(Detalhes.GlobalValorImposto, True, Detalhes.CodigoMoedaDoDcmto, 4)
             Detalhes.GlobalValorTotalDasFacturasTexto = COLOCAR_NO_FORMATO_CLIENTE(Detalhes.GlobalValorTotalDasFacturas, True, Detalhes.CodigoMoedaDoDcmto, 4)
-            Detalhes.GlobalValorFinalUSDTexto = COLOCAR_NO_FORMATO_CLIENTE(Detalhes.GlobalValorFinalUSD, True, Detalhes.CodigoMoedaDoDcmto, 4)
+            Detalhes.GlobalValorFinalUSDTexto = COLOCAR_NO_FORMATO_CLIENTE(Detalhes.GlobalValorFinalUSD, True, "USD", 4)
 
             Dim SimboloDaMoeda As String = ""
             Detalhes.ValorImpostolTexto = COLOCAR_NO_FORMATO_CLIENTE(Detalhes.ValorImposto, False, SimboloDaMoeda, 4)
@@ -609,7 +621,7 @@ Public Class PagamentosRELATORIO
                 Detalhes.TextoModeloRecibo = ""
             End If
             Detalhes.NomeCliente = Vendas_do_Recibo.NomeCliente
-            Detalhes.DadoTelefonico = Vendas_do_Recibo.Telefone
+            Detalhes.DadoTelefonico = Tel01
             Detalhes.InfoCertificadoAGT = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_InfoRodapeAGT
 
             Dim zz1 As String = ""
