@@ -32,6 +32,7 @@ Public Class PaginaDoLivroGeralR01
         Dim cmd As New OleDb.OleDbCommand
         Conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Conn.Open()
+        Try
         Dim cmp1 As String = "A.CodigoPaginaLivro, A.CodigoFuncionario, A.Assinatura, DataRegisto, A.Username, A.FaltaJustificada,"
         Dim cmp2 As String = "A.ComentarioJustificacao, A.HoraEntrada, A.MinutoEntrada, A.HoraSaida, A.MinutoSaida,"
         Dim cmp3 As String = "A.UsernameDoAssinante, F.Nome"
@@ -112,7 +113,9 @@ Public Class PaginaDoLivroGeralR01
             PagLivro.RodapePublicidadeJALNEVAN = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_InfoRodapeSIGE
             Registos.Add(PagLivro)
         End While
-        Conn.Close()
         Return Registos
+        Finally
+            Conn.Close()
+        End Try
     End Function
 End Class
