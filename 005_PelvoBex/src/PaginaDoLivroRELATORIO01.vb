@@ -38,6 +38,8 @@ Public Class PaginaDoLivroRELATORIO01
         Dim Conect001 As New OleDb.OleDbConnection
         Dim Cmd001 As New OleDb.OleDbCommand
         Conect001.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
+        Dim dataread001 As OleDb.OleDbDataReader = Nothing
+        Try
         Conect001.Open()
         Dim CodigoPagina09 As String = "A.CodigoPaginaLivro, A.CodigoFuncionario, A.Assinatura, A.DataRegisto, A.Username, A.FaltaJustificada,"
         Dim FuncaoAssinatura09 As String = "A.ComentarioJustificacao, A.HoraEntrada, A.MinutoEntrada, A.HoraSaida,"
@@ -62,7 +64,7 @@ Public Class PaginaDoLivroRELATORIO01
         ' A Nothing id is sent as an empty string rather than a null.
         Cmd001.Parameters.AddWithValue("@CodigoFuncionario", If(Id_Func50, ""))
         'Executar comando SQL
-        Dim dataread001 As OleDb.OleDbDataReader = Cmd001.ExecuteReader
+        dataread001 = Cmd001.ExecuteReader
         Dim MinhaLista001 As New List(Of PaginaDoLivroRELATORIO01)
         Dim i As Integer = 0
 
@@ -135,6 +137,11 @@ Public Class PaginaDoLivroRELATORIO01
         End While
         Conect001.Close()
         Return MinhaLista001
+        Finally
+            If dataread001 IsNot Nothing Then dataread001.Close()
+            Cmd001.Dispose()
+            Conect001.Dispose()
+        End Try
 
     End Function
 End Class
