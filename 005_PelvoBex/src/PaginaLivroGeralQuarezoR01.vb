@@ -113,6 +113,7 @@ Public Class PaginaLivroGeralQuarezoR01
         Dim cmd_Get_Sessao = New Data.OleDb.OleDbCommand
         sessao_Controle_de_acesso.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         sessao_Controle_de_acesso.Open()
+        Try
 
         'CAMPOS DA TABELA QUE SERÃO REGATADOS NA BASE DE DADOS 
         Dim Campos As String = "CodigoFuncionario, Nome"
@@ -270,9 +271,11 @@ Public Class PaginaLivroGeralQuarezoR01
             lista_Relatorio.Add(pagina)
 
         End While
-        'FECHAR A CONEXÃO
-        sessao_Controle_de_acesso.Close()
         Return lista_Relatorio
+        Finally
+            'FECHAR A CONEXÃO
+            sessao_Controle_de_acesso.Close()
+        End Try
     End Function
 End Class
 
@@ -303,6 +306,7 @@ Public Class CalculadoraDeHorasDeTrabalho
         Dim cmd_Get_Sessao = New Data.OleDb.OleDbCommand
         Sessao.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Sessao.Open()
+        Try
 
         'AS COlUNAS 
         Dim Campos_1 As String = "A.Assinatura, A.FaltaJustificada, A.HoraEntrada, A.MinutoEntrada,"
@@ -373,6 +377,9 @@ Public Class CalculadoraDeHorasDeTrabalho
         MinutosAdicionais = MinutosTrabalhados - MinutosParaTrabalho
 
         DiasTotaisDeTrabalho = Contador_de_dias_de_trabalho
+        Finally
+            Sessao.Close()
+        End Try
     End Sub
 
     ''' <summary>
