@@ -159,6 +159,18 @@ Public Class PelvoBexClassesTests
         Assert.Equal("C1", CliForneListaRELATORIO.LISTAR_PRODUTOS("Cliente", "Todas", "Luanda").Single().Codigo)
     End Sub
 
+    ' frm013RelatorioDoAdmin, summary of the services sold: one row a user, the last with the period's grand total.
+    <Fact>
+    Public Sub ResumoDosServicosVendidosLevaOTotalGeralDoPeriodo()
+        VendaOutrasTests.NaSessao(Sub(St)
+                                      SplitFormsTests.Consultar(St, "INSERT INTO tb07VendasServicos (CodigoVendaServico, DataRegistoDiario, Username, ValorVendaServico, ValorCaixa, ValorBanco, ValorCliente) VALUES " &
+                                          "('S1', '2026-12-10 08:00:00', 'joao', 1000, 1000, 0, 0), ('S2', '2026-12-11 09:00:00', 'joao', 500, 0, 500, 0), ('S3', '2026-12-11 10:00:00', 'maria', 300, 0, 0, 300);")
+                                      Dim Resumo As List(Of PrServicoAllUsersSinteticoRELATORIO01) = PrServicoAllUsersSinteticoRELATORIO01.LISTAR_VENDAS_DESTE_USUARIO_DURANTE_UM_DIAxxx(New Date(2026, 12, 10), New Date(2026, 12, 11, 23, 59, 59), "Todos")
+                                      Assert.Equal({1500.0, 300.0}, Resumo.Select(Function(L) L.Valor_Total_da_Venda).OrderByDescending(Function(V) V))
+                                      Assert.Equal(1800.0, Resumo.Last().TOTAL_GERAL)
+                                  End Sub)
+    End Sub
+
     <Fact>
     Public Sub EntradasESaidasDoPeriodoPelaNatureza()
         Base("INSERT INTO tb08Gastos (DataRegistoDiario, Operacao, Comentario, ValorGasto, Excluido) VALUES ('2026-12-10 08:00:00', 'Receita', 'Aluguer', 100, 0), ('2026-12-11 17:00:00', 'Entrada', 'Juros', 50, 0)," &

@@ -76,6 +76,7 @@ Public Class PrServicoAllUsersSinteticoRELATORIO01
                 VendaTabela.Valor_Pago_na_Caixa = TApenasDeste.TOTAL_CAIXA
                 VendaTabela.Valor_Pago_no_Banco = TApenasDeste.TOTAL_BANCO
 
+                SomaTotalDespesa += VendaTabela.Valor_Total_da_Venda
                 VendaTabela.TOTAL_GERAL = SomaTotalDespesa
 
                 VendaTabela.NOME_DO_RESPONSAVEL = "xxxxxxxxxxxxxxxxxxxxxxxxxxxxx"
