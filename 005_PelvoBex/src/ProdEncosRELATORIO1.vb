@@ -70,6 +70,7 @@ Public Class ProdEncosRELATORIO1
 
         Dim rd As OleDb.OleDbDataReader = cmd.ExecuteReader
         Dim ResultadoDefinitivo As List(Of ProdEncosRELATORIO1) = New List(Of ProdEncosRELATORIO1)
+        Try
 
         Dim Contador As Integer = 0
         While rd.Read
@@ -136,7 +137,10 @@ Public Class ProdEncosRELATORIO1
 
             ResultadoDefinitivo.Add(Linha)
         End While
-        cn.Close()
+        Finally
+            rd.Close()
+            cn.Close()
+        End Try
 
         Return ResultadoDefinitivo
     End Function
