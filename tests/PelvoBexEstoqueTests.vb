@@ -107,6 +107,20 @@ Public Class PelvoBexEstoqueTests
         Assert.Equal({"LM1", "40", "25"}, {Materia.Id_Lote, CStr(Materia.Existencia_Inicial), CStr(Materia.Existencia_Actual)})
     End Sub
 
+    ' Frm02DetalhePrdutoVendido: the lot of 10 sold in two sales, of 3 and 5 at 400 (tax 56 a unit); each row's
+    ' tax is its sale's, and the last row carries the totals of cost, revenue and tax.
+    <Fact>
+    Public Sub ReceitasDeUmProdutoVendidoSomamCustoReceitaEImposto()
+        VendaOutrasTests.NaSessao(Sub(St)
+                                      SplitFormsTests.Consultar(St, Produto &
+                                          "INSERT INTO tb03DetalheLoteadoDoItemDeVenda (CodigoItemVenda, CodigoLote, Quantidade, PrecoCompra, CodigoProduto) VALUES ('I1', 'L1', 3, 250, 'P1'), ('I2', 'L1', 5, 250, 'P1');" &
+                                          "INSERT INTO tb03DetalheVendaMercadorias (CodigoItemVenda, CodigoProduto, PrecoUnitario, Quantidade, CMV, ImpostoDeConsumo, TaxaDoImpostoDeConsumo, NomeUnidadeProduto) VALUES ('I1', 'P1', 400, 3, 750, 56, 14, 'Un'), ('I2', 'P1', 400, 5, 1250, 56, 14, 'Un');")
+                                      Dim Linhas As List(Of ProdutoVendidoRELATORIO) = New ProdutoVendidoRELATORIO().LISTAR_PRODUTOS2("P1", True)
+                                      Assert.Equal({168.0, 280.0}, Linhas.Select(Function(L) L.IvaTotal).OrderBy(Function(V) V))
+                                      Assert.Equal({"2.000,0000", "3.200,0000", "448,0000"}, {Linhas.Last().GlobalCMmvTexto, Linhas.Last().GlobalRecitaBrutatexto, Linhas.Last().GlobalIvaTexto})
+                                  End Sub)
+    End Sub
+
     ' FzMenuFabricas2 and Fz02MenuMateriaPrima: the factories, with the product each makes, and the raw
     ' materials, with their category.
     <Fact>

@@ -169,9 +169,9 @@ Public Class ProdutoVendidoRELATORIO
             Objecto_ProdutoVendido.PrecoTotalVenda = CMV.PrecoDeVendaTotal
             Objecto_ProdutoVendido.PrecoTotalVendaTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(Objecto_ProdutoVendido.PrecoTotalVenda, False, "AOA", 4)
 
-            Objecto_ProdutoVendido.IvaUnitario = CMV.TaxaIva
+            Objecto_ProdutoVendido.IvaUnitario = ivaAte
             Objecto_ProdutoVendido.IvaUnitarioTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(Objecto_ProdutoVendido.IvaUnitario, False, "AOA", 4)
-            Objecto_ProdutoVendido.IvaTotal = Objecto_ProdutoVendido.IvaUnitario * QuantasVendaFoiFeita1
+            Objecto_ProdutoVendido.IvaTotal = CMV.ImpostoTotal
             Objecto_ProdutoVendido.IvaTotalTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(Objecto_ProdutoVendido.IvaTotal, False, "AOA", 4)
 
 
@@ -187,6 +187,8 @@ Public Class ProdutoVendidoRELATORIO
 
             ' These are running sums, so each row shows the totals up to and including itself.
             ' Sorting or filtering the list after it is built makes them no longer cumulative.
+            TotalCMV += Objecto_ProdutoVendido.PrecoTotalCompra
+            RecitaBruta += Objecto_ProdutoVendido.PrecoTotalVenda
             TotalIva += Objecto_ProdutoVendido.IvaTotal
             TotalLucro += Objecto_ProdutoVendido.LucroTotal
 
