@@ -139,6 +139,7 @@ Public Class ProdutosEntradosHojeRELATORIO
 
         ' The reader keeps the connection busy until the loop ends, so the connection is closed
         ' only after all rows are built.
+        Try
         Do While leitor.Read
 
             '"Num", "Produto", "Antigo", "Entrante", "Novo","Preco"
@@ -242,6 +243,10 @@ Public Class ProdutosEntradosHojeRELATORIO
 
             LISTA.Add(Ligacao)
         Loop
+        Finally
+            leitor.Close()
+            connection.Close()
+        End Try
 
 
         '###ACABAMENTO###
