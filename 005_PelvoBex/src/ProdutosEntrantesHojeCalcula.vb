@@ -73,6 +73,9 @@ Public Class ProdutosEntrantesHojeCalcula
 
         Loop
 
+        myreader222.Close()
+        myconnect222.Close()
+
         Dim CustoMedioTotal_DBL As Double = 0
 
         ' With no counted batches the average stays 0, which avoids dividing by zero.
