@@ -87,6 +87,7 @@ Public Class ProdutosExcluidosRELATORIO
         'String de Conexão
         SQL_CON.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         SQL_CON.Open()
+        Try
         CriterioDeOrdenacao = " ORDER BY Designacao ASC"
 
         'SQL
@@ -129,9 +130,9 @@ Public Class ProdutosExcluidosRELATORIO
 
             LinhaActiva = New ProdutosExcluidosRELATORIO
 
-            ' The order number comes from this instance's NumeroOrdem and is increased after each
-            ' row. A second call therefore continues counting from where the first stopped.
-            LinhaActiva.NumeroOrdem = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(CInt(NumeroOrdem), 3)
+            ' The order number comes from the local counter Numero and is increased after each
+            ' row, so every call starts counting again from 001.
+            LinhaActiva.NumeroOrdem = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Numero + 1, 3)
 
             ' The reader indexes follow the order of CAMPOS_BASE, so reordering the fields shifts
             ' every assignment below. A null column cannot be assigned to these typed properties.
@@ -139,10 +140,10 @@ Public Class ProdutosExcluidosRELATORIO
             LinhaActiva.NomeDoProduto = SQL_RD(1)
             LinhaActiva.PrecoDeVenda = SQL_RD(2)
 
-            LinhaActiva.MotivoDaExclusao = SQL_RD(3)
+            LinhaActiva.MotivoDaExclusao = SQL_RD(3).ToString()
             LinhaActiva.PrecoDeCompra = SQL_RD(4)
 
-            LinhaActiva.CodigoProdutoManual = SQL_RD(5)
+            LinhaActiva.CodigoProdutoManual = SQL_RD(5).ToString()
             LinhaActiva.EstoqueExistente = SQL_RD(6)
 
             LinhaActiva.DataExpiracao = SQL_RD(7)
@@ -150,9 +151,9 @@ Public Class ProdutosExcluidosRELATORIO
             ' culture.
             LinhaActiva.DataExpiracaoTexto = LinhaActiva.DataExpiracao
 
-            ' The currency code is fixed here rather than taken from the session.
-            LinhaActiva.PrecoDeCompraTexto = COLOCAR_NO_FORMATO_CLIENTE(LinhaActiva.PrecoDeCompra, False, "AOA", 4)
-            LinhaActiva.PrecoDeVendaTexto = COLOCAR_NO_FORMATO_CLIENTE(LinhaActiva.PrecoDeVenda, False, "AOA", 4)
+            ' The currency code is taken from the session.
+            LinhaActiva.PrecoDeCompraTexto = COLOCAR_NO_FORMATO_CLIENTE(LinhaActiva.PrecoDeCompra, False, Moeda__, 4)
+            LinhaActiva.PrecoDeVendaTexto = COLOCAR_NO_FORMATO_CLIENTE(LinhaActiva.PrecoDeVenda, False, Moeda__, 4)
 
             LinhaActiva.QuantidadesVendidas = ProdutoRelatorioAjuda.QUANTAS_UNIDADES_DE_PRODUTO_JA_FORAM_VENDIDAS_CONTANDO_OS_DEVOLVIDO(LinhaActiva.CodigoProduto)
 
@@ -199,14 +200,15 @@ Public Class ProdutosExcluidosRELATORIO
 
             FolhaActiva.Add(LinhaActiva)
  
-            NumeroOrdem = NumeroOrdem + 1
+            Numero = Numero + 1
         End While
-
-        'Desligar / Fechar Conexão
-        SQL_CON.Close()
 
         'Devolver
         Return FolhaActiva
+        Finally
+        'Desligar / Fechar Conexão
+        SQL_CON.Close()
+        End Try
 
     End Function
 
