@@ -62,6 +62,7 @@ Public Class ProdutosInventarioRELATORIO
         lnovoComando = New OleDb.OleDbCommand
         laminhaConexao.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         laminhaConexao.Open()
+        Try
 
         Dim Codigos_produto As String = "CodigoProduto, Designacao, StockMinimo, StockMaximo,"
 
@@ -193,8 +194,11 @@ Public Class ProdutosInventarioRELATORIO
 
 
         End While
-        laminhaConexao.Close()
+        lmeuLeitor.Close()
         Return LISTA_DE_PRODUTOS
+        Finally
+            laminhaConexao.Close()
+        End Try
     End Function
 
 End Class
