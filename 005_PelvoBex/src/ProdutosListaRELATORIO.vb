@@ -91,6 +91,7 @@ Public Class ProdutosListaRELATORIO
 
 
         ACESSOBASEMAIN.Open()
+        Try
 
         ' The reader below reads these 15 columns by position 0 to 14, so their order must not
         ' change. Each piece ends with a comma except the last, so they join into one list.
@@ -135,8 +136,8 @@ Public Class ProdutosListaRELATORIO
             Dim PRODUTO As New ProdutosListaRELATORIO
             PRODUTO.Numeracao = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Numeracao, 3)
 
-            ' These typed reads throw on a null column, and the reads by Item fail to convert one,
-            ' so a single product with an empty field stops the whole listing.
+            ' The optional text columns are read with ToString, so an empty one gives an empty
+            ' string; the other typed reads still need a value in the column.
             PRODUTO.CodigoProduto = LEITOR.GetString(0)
 
 
@@ -145,14 +146,14 @@ Public Class ProdutosListaRELATORIO
             PRODUTO.EstoqueMaximo = LEITOR.GetInt32(3)
             PRODUTO.PrecoArbitrarioDeVenda = LEITOR.GetDouble(4)
             PRODUTO.LimitePreventivo = LEITOR.GetInt32(5)
-            PRODUTO.MetodoDeCusteiio = LEITOR.GetString(6)
-            Dim A As String = LEITOR.GetString(7)
-            Dim B As String = LEITOR.GetString(8)
+            PRODUTO.MetodoDeCusteiio = LEITOR.Item(6).ToString()
+            Dim A As String = LEITOR.Item(7).ToString()
+            Dim B As String = LEITOR.Item(8).ToString()
 
             PRODUTO.ValeIVA = LEITOR.Item(9)
 
 
-            Dim AATaxaDeLucro As String = LEITOR.Item(10)
+            Dim AATaxaDeLucro As String = LEITOR.Item(10).ToString()
 
 
             PRODUTO.TaxaDeLucro = LEITOR.Item(11)
@@ -164,7 +165,7 @@ Public Class ProdutosListaRELATORIO
             PRODUTO.TaxaImposto = LEITOR.Item(13)
 
 
-            PRODUTO.CodigoProdutoManual = LEITOR.Item(14)
+            PRODUTO.CodigoProdutoManual = LEITOR.Item(14).ToString()
 
             PRODUTO.EstoqueExistente = AAA.BUSCAR_QUANTIDADE_EXISTENTE_NO_ESTOQUE_DESTE_PRODUTO_AGORA(PRODUTO.CodigoProduto)
 
@@ -179,12 +180,13 @@ Public Class ProdutosListaRELATORIO
             Dim DifrençaAfavorDoCliente = PRODUTO.PrecoArbitrarioDeVenda - PRODUTO.PrecoSemImposto
 
 
-            ' The tax was already worked out on the cost-plus-margin price, so raising the pre-tax
-            ' price here leaves ImpostoDeConsumo as it was. For example, with cost 100, margin 20
-            ' and tax 14, the pre-tax price is 120 and the tax 16.8. A stored sale price of 120.5
-            ' is 0.5 above, so the pre-tax price becomes 120.5 and the price with tax 137.3.
+            ' When the pre-tax price is raised here, ImpostoDeConsumo is worked out again on the
+            ' new price. For example, with cost 100, margin 20 and tax 14, the pre-tax price is
+            ' 120 and the tax 16.8. A stored sale price of 120.5 is 0.5 above, so the pre-tax
+            ' price becomes 120.5, the tax 16.87 and the price with tax 137.37.
             If PRODUTO.PrecoArbitrarioDeVenda > PRODUTO.PrecoSemImposto And DifrençaAfavorDoCliente < 1 Then
                 PRODUTO.PrecoSemImposto = PRODUTO.PrecoArbitrarioDeVenda
+                PRODUTO.ImpostoDeConsumo = PRODUTO.PrecoSemImposto * (PRODUTO.TaxaImposto / 100)
 
 
             End If
@@ -257,7 +259,9 @@ Public Class ProdutosListaRELATORIO
 
 
         Loop
+        Finally
         ACESSOBASEMAIN.Close()
+        End Try
 
     End Function
 End Class
