@@ -150,6 +150,7 @@ Public Class ProdutosListaRELATORIOml
         cnnn = New OleDb.OleDbConnection
         comm = New OleDb.OleDbCommand
 
+        Try
         With cnnn
             .ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             .Open()
@@ -185,29 +186,28 @@ Public Class ProdutosListaRELATORIOml
 
         While leitor.Read
 
-            ' The counter is this instance's own NumeroOrdem property, not a local, so numbering
-            ' continues from whatever value that property already holds when the method is called.
-            NumeroOrdem = NumeroOrdem + 1
+            ' The counter is a local, so numbering restarts at one on every call.
+            Numero_da_ordem = Numero_da_ordem + 1
 
             o_produto = New ProdutosListaRELATORIOml
 
-            o_produto.NumeroOrdem = Lanrobex.ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(CInt(NumeroOrdem), 3)
-            ' A NULL in any of these eleven columns throws, because neither GetString, GetDouble
-            ' nor the implicit conversions accept DBNull. GetDouble also needs PrecoDeVenda stored
-            ' as a Double column.
+            o_produto.NumeroOrdem = Lanrobex.ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Numero_da_ordem, 3)
+            ' The optional text columns 3, 4 and 10 are read with ToString, so an empty one gives an
+            ' empty string; a NULL in any other column still throws. GetDouble also needs PrecoDeVenda
+            ' stored as a Double column.
             o_produto.CodigoProduto = leitor.GetString(0)
             o_produto.NomeDoProduto = leitor.GetString(1)
             o_produto.PUSemImpostoBD = leitor.GetDouble(2)
 
-            Criterio_do_Preco = leitor.GetString(3)
-            CodigoCriterioDoPreco = leitor.GetString(4)
+            Criterio_do_Preco = leitor.Item(3).ToString()
+            CodigoCriterioDoPreco = leitor.Item(4).ToString()
 
             o_produto.ValeIVA = leitor.Item(5)
             Lote_em_aberto = leitor.Item(6)
             o_produto.TaxaDeLucro = leitor.Item(7)
             o_produto.PrecoDeCompra = leitor.Item(8)
             o_produto.TaxaImposto = leitor.Item(9)
-            o_produto.CodigoProdutoManual = leitor.Item(10)
+            o_produto.CodigoProdutoManual = leitor.Item(10).ToString()
 
             ' numm is fixed at 1, so PrecoDeCustoTotal always equals PrecoDeCustoUnitario.
             Dim numm As Integer = 1
@@ -309,7 +309,11 @@ Public Class ProdutosListaRELATORIOml
 
             Lista_de_Produtos.Add(o_produto)
         End While
-        cnnn.Close()
+        Finally
+            If leitor IsNot Nothing Then leitor.Close()
+            comm.Dispose()
+            cnnn.Close()
+        End Try
 
         Return Lista_de_Produtos
     End Function
