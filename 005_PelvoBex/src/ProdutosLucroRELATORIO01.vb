@@ -55,6 +55,7 @@ Public Class ProdutosLucroRELATORIO01
         Dim Condicao_de_Filtragem As String
         cnn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         cnn.Open()
+        Try
         Cadeia_de_Consulta = "CodigoProduto, Designacao"
         Condicao_de_Filtragem = " WHERE Excluido = False"
 
@@ -121,6 +122,7 @@ Public Class ProdutosLucroRELATORIO01
                 ' The sum is converted to Integer here, so a fractional total quantity is rounded.
                 obj.QuantidadeVendida = reader1.Item(3)
             End If
+            reader1.Close()
 
             ' Tax is added on top of the net revenue, e.g. 1000 + 140 = 1140.
             obj.ReceitaComIVA = obj.ReceitaSemIVA + obj.ImpostoDeConsumo
@@ -173,6 +175,9 @@ Public Class ProdutosLucroRELATORIO01
         '_______________________________________________________________
         '_______________________________________________________________
         Return LISTA
+        Finally
+            cnn.Close()
+        End Try
     End Function
 
 
@@ -252,6 +257,7 @@ Public Class ProdutosLucroRELATORIO01
             Else
                 obj.QuantidadeVendida = reader1.Item(3)
             End If
+            reader1.Close()
 
             obj.ReceitaComIVA = obj.ReceitaSemIVA + obj.ImpostoDeConsumo
             obj.LucroTotal = obj.ReceitaSemIVA - obj.CustoTotal
@@ -399,8 +405,10 @@ Public Class ProdutosLucroRELATORIO01
                 Else
                     SomaQtdProdutosDaCategoria += reader1.Item(3)
                 End If
+                reader1.Close()
 
             End While
+            readerSumario.Close()
             obj.ImpostoDeConsumo = SomaImpostoProdutosDaCategoria
             obj.CustoTotal = SomaCMVProdudosDaCategoria
             ' CInt rounds to the nearest whole number, with halves going to the even number, e.g.
