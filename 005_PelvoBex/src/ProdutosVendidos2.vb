@@ -45,6 +45,8 @@ Public Class ProdutosVendidos2
 
         ConnectionString10.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         ConnectionString10.Open()
+        Dim Resultado20 As OleDb.OleDbDataReader = Nothing
+        Try
 
         StringSQL35 = "D.PrecoUnitario, D.Quantidade, D.CMV, D.ImpostoDeConsumo,"
         StringSQL42 = "D.TaxaDoImpostoDeConsumo, D.ValorDesconto, D.DescontoComercial,"
@@ -64,7 +66,7 @@ Public Class ProdutosVendidos2
         If FiltrarUsername Then
             CommandString10.Parameters.AddWithValue("@Username", Username50)
         End If
-        Dim Resultado20 As OleDb.OleDbDataReader = CommandString10.ExecuteReader
+        Resultado20 = CommandString10.ExecuteReader
 
         Dim Quantidade As Integer
         Dim PUCompra, Cmv, IconsCompra, IconsVenda, DescontoComercial, SubTotal, SubTotal100, SubTotal200, SubTotal300 As Double
@@ -136,6 +138,10 @@ Public Class ProdutosVendidos2
         ' Example: gross 315, discount 20 and CMV 200 give net 295 and profit 95.
         Me.ValorVendidoLiquido = Me.ReceitaBruta - Me.ValorDesconto
         Me.ValorLucro = Me.ValorVendidoLiquido - Me.ValorCMV
+        Finally
+            If Resultado20 IsNot Nothing Then Resultado20.Close()
+            ConnectionString10.Close()
+        End Try
 
     End Sub
 
