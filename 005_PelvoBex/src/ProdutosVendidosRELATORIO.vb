@@ -50,7 +50,7 @@ Public Class ProdutosVendidosRELATORIO
         'Agora formamos a string que iremos acrescenatrar na pesquisa. Eis o poder do SQL Marca ó
         Dim StringDeOrdenamento As String = " ORDER BY " + NomeDaColunaDaPesquisa + " " + O_Texto_Como_Ordenar
         'Agora, preparemos a conexão e o comando a ser enviado ao Banco de Dados
-        Dim Conexão As New OleDbConnection
+        Using Conexão As New OleDbConnection
         Dim Comando As New OleDbCommand
         'Vamos dizer a conexão onde?
         Conexão.ConnectionString = dalbenia.String_de_Conexao
@@ -75,22 +75,19 @@ Public Class ProdutosVendidosRELATORIO
         'Dizemos onde se deve enviar o comando
         Comando.Connection = Conexão
         'Agora vamos enviar o comando para o Banco de Dados
-        Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader
+        Dim ListaDeProdutos As New List(Of ProdutosVendidosRELATORIO)
+        Using Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader
         'Enquanto Temos coisas para ler....
         Dim TOTAL_VALOR_UNITÁRIO_DE_COMPRA As Double = 0
         Dim TOTAL_RECEITA_BRUTA As Double = 0
         Dim TOTAL_IVA As Double = 0
         Dim TOTAL_LUCRO As Double = 0
         Dim TOTAL_Decontos As Double = 0
-        Dim ListaDeProdutos As New List(Of ProdutosVendidosRELATORIO)
         Dim NumeroDeOrdem As Integer = 0
         While Leitor.Read
-            ' The count lives on the instance, not on the returned rows, so a second call on the
-            ' same object keeps counting from where the first stopped. Every product read is
-            ' counted, including those left out at 169, so the listed numbers can skip.
-            Me.NumeroOrdem = Me.NumeroOrdem + 1
+            ' The count is local to this call and only grows for rows that are kept in the list.
             Dim Produto As New ProdutosVendidosRELATORIO
-            Produto.NumeroOrdem = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Me.NumeroOrdem, 3)
+            Produto.NumeroOrdem = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(NumeroDeOrdem + 1, 3)
             ' GetString and GetDouble throw on a NULL value or a column of another type. Item(3)
             ' and Item(4) return the value as it is.
             Produto.CodigoProduto = Leitor.GetString(0)
@@ -191,12 +188,15 @@ Public Class ProdutosVendidosRELATORIO
             Produto.FotoDados = dalbenia.Pasta_de_Fotos_da_Empresa + "/Logo.png"
             ' When hiding unsold products, only those with a positive quantity sold are kept.
             If Produto.QuantidadeVendida > 0 Or OcultarNaoVendidos0 = False Then
+                NumeroDeOrdem = NumeroDeOrdem + 1
                 ListaDeProdutos.Add(Produto)
             End If
         End While
+        End Using
         Conexão.Close()
         'retornamos a lista completa
         Return ListaDeProdutos
+        End Using
     End Function
     'PROPRIEDADES
     Public Property NumeroOrdem As String
