@@ -115,6 +115,7 @@ Public Class ProjectoFichaRELATORIO01
         ' empty code.
         Command49.Parameters.AddWithValue("?", If(CodiProj50, ""))
         Dim Leitor47 As OleDbDataReader = Command49.ExecuteReader
+        Try
         Dim Lista_de_Funcionarios_a_retornar15 As New List(Of ProjectoFichaRELATORIO01)
 
         Dim Contador8 As Integer = 0
@@ -284,8 +285,11 @@ Public Class ProjectoFichaRELATORIO01
 
         End While
 
-        Connection8.Close()
         Return Lista_de_Funcionarios_a_retornar15
+        Finally
+            Leitor47.Close()
+            Connection8.Close()
+        End Try
     End Function
 
 End Class
