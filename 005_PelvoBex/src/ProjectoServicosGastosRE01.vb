@@ -94,7 +94,10 @@ Public Class ProjectoServicosGastosRE01
         Objecto_de_conexao_local.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         ' This connection uses the global connection string, not the one given to the constructor.
         ' That stored string only goes to each row object and to the totals calculator.
+        Dim _listaVendaDirecta As New List(Of ProjectoServicosGastosRE01)
+
         Objecto_de_conexao_local.Open()
+        Try
 
 
         ' OLE DB parameters are positional, so the name given in AddWithValue is ignored and only
@@ -130,9 +133,7 @@ Public Class ProjectoServicosGastosRE01
         Const ValorDescoto99 As Integer = 9
         Const TempoDeGarantia90 As Integer = 10
 
-        Dim Leitor_dos_dados As System.Data.OleDb.OleDbDataReader = Objecto_de_comando_local.ExecuteReader
-
-        Dim _listaVendaDirecta As New List(Of ProjectoServicosGastosRE01)
+        Using Leitor_dos_dados As System.Data.OleDb.OleDbDataReader = Objecto_de_comando_local.ExecuteReader
 
         Dim contador01 As Integer = 0
 
@@ -268,8 +269,11 @@ Public Class ProjectoServicosGastosRE01
             _listaVendaDirecta.Add(ProductoVendido)
 
         End While
+        End Using
 
-        Objecto_de_conexao_local.Close()
+        Finally
+            Objecto_de_conexao_local.Close()
+        End Try
 
         Return _listaVendaDirecta
 
