@@ -73,6 +73,8 @@ Public Class ProjectosCcRELATORIO01
         ' constructor is only passed on to each row object.
         GestorFinanceiroBase14.ConnectionString = String_de_Conexao
         GestorFinanceiroBase14.Open()
+        Dim Ordem_de_Operador9 As OleDbDataReader = Nothing
+        Try
 
         Dim texquery, AS_VENDAS_LOCAIS As String
 
@@ -105,7 +107,6 @@ Public Class ProjectosCcRELATORIO01
         AS_VENDAS_LOCAIS = "SELECT " & ObterCategoriaProjecto & ObterCodigoMunicipio & ObterDataRegisto & ObterCodigoProjecto & ObterDesignacao & _
         " FROM tb14ProJectosDeCC WHERE " & texquery & ""
 
-        Dim Ordem_de_Operador9 As OleDbDataReader
         Operador12.CommandText = AS_VENDAS_LOCAIS
         Operador12.CommandType = CommandType.Text
         Operador12.Connection = GestorFinanceiroBase14
@@ -141,10 +142,11 @@ Public Class ProjectosCcRELATORIO01
             Reg.CodigoCliente = Ordem_de_Operador9.Item(12)
             ' By select order, items 13 to 16 are PrecoDoProjecto, Comentario,
             ' CodigoVendaServicoProF and CodigoVendaServicoReal.
-            Dim CodigoVendaServicoProForma As String = Ordem_de_Operador9.Item(13)
-            Dim CodigoVendaServicoReal As String = Ordem_de_Operador9.Item(14)
-            Dim Comentario As String = Ordem_de_Operador9.Item(15)
-            Dim UsuarioMesmo As String = Ordem_de_Operador9.Item(16)
+            Dim CodigoVendaServicoProForma As String = Convert.ToString(Ordem_de_Operador9.Item(15))
+            Dim CodigoVendaServicoReal As String = Convert.ToString(Ordem_de_Operador9.Item(16))
+            Dim Comentario As String = Convert.ToString(Ordem_de_Operador9.Item(14))
+            Dim UsuarioMesmo As String = Convert.ToString(Ordem_de_Operador9.Item(17))
+            Reg.CodigoVendaServicoSige = CodigoVendaServicoReal
             ' Item 17 is the UsuarioMesmo column.
             Reg.NomeDeUsuario = Ordem_de_Operador9.Item(17)
             Reg.TaxaDeExecucao = Ordem_de_Operador9.Item(18)
@@ -160,6 +162,7 @@ Public Class ProjectosCcRELATORIO01
 
             Dim VendasDetalhesCalculaControler As New VendasDetalhesCalcula(String_de_Conexao, Reg.CodigoVendaServicoSige)
             Dim ValorTotalIVA As Double = VendasDetalhesCalculaControler.Valor_Total_do_IVA
+            Reg.ValorImpostoTotal = ValorTotalIVA
 
             Dim ClienteControler14 As New Cliente(String_de_Conexao, "Cliente")
             Reg.NomeCliente = ClienteControler14.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(Reg.CodigoCliente)
@@ -257,7 +260,10 @@ Public Class ProjectosCcRELATORIO01
             Lista_de_ProjectosCC.Add(Reg)
         End While
 
-        GestorFinanceiroBase14.Close()
         Return Lista_de_ProjectosCC
+        Finally
+            If Ordem_de_Operador9 IsNot Nothing Then Ordem_de_Operador9.Close()
+            GestorFinanceiroBase14.Close()
+        End Try
     End Function
 End Class
