@@ -70,6 +70,16 @@ Public Class HotelViagensPeloMenuTests
                          End Sub)
     End Sub
 
+    ' MEU HOTEL, RELATÓRIOS > Lista de Quartos: the room's row names its category, and the
+    ' category's legend goes apart.
+    <Fact>
+    Public Sub ListaDeQuartosNomeiaACategoriaDoQuarto()
+        NaSessao(Quarto & "UPDATE tb17CategoriaQuartos SET DescricaoParaLegenda = 'Duas camas';", Sub(St)
+                             Dim Q As QuartosRELATORIO = QuartosRELATORIO.LISTAR_QUARTOS(False).Single()
+                             Assert.Equal({"Duplo", "Duas camas"}, {Q.NomeCategoria, Q.DescricaoCategoria})
+                         End Sub)
+    End Sub
+
     ' MEU HOTEL, a room's tile, "Adicionar Hóspede" > "Nova Factura Recibo": a category made on the
     ' way leaves the room in place; two nights go in through the stay's screen (Frm17DefineTempo),
     ' and the FR is confirmed, numbered, with its VAT at 14%; the room is taken for the stay.

@@ -85,6 +85,7 @@ COL00_ + COL01_ + COL02_ + COL03_ + COL04_
 
         Dim leitor = comando.ExecuteReader
         Dim LISTA = New List(Of QuartosRELATORIO)
+        Try
 
         ' A 1-based counter in read order. It feeds NumeroOrdem, padded to length 3 by the
         ' converter.
@@ -109,8 +110,8 @@ COL00_ + COL01_ + COL02_ + COL03_ + COL04_
             REGISTO_RETORNADO.EstadoPT = leitor(6)
             REGISTO_RETORNADO.DataHoraEstaraLivre = leitor(7)
             REGISTO_RETORNADO.CodigoCliente = leitor(8)
-            REGISTO_RETORNADO.DescricaoCategoria = leitor(9)
-            Dim NomeCategoria1 As String = leitor(10)
+            REGISTO_RETORNADO.NomeCategoria = leitor(9)
+            REGISTO_RETORNADO.DescricaoCategoria = leitor(10)
             REGISTO_RETORNADO.NomeCliente = leitor(11)
             ' Black is the default colour. It is kept for every row when UsarCor50 is False.
             REGISTO_RETORNADO.CorDoEstado = "Black"
@@ -180,7 +181,10 @@ NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_InfoRodapeSIGE + "  [MÓDULO - GEST�
             LISTA.Add(REGISTO_RETORNADO)
         Loop
 
-        conexao.Close()
+        Finally
+            leitor.Close()
+            conexao.Close()
+        End Try
 
         Return LISTA
     End Function
