@@ -90,9 +90,11 @@ Public Class QuartosReservaRELATORIO
         Cmd.CommandText = ComandoSQL & addCampo6 & WHERE_ & ""
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Conn
-        Dim readerDosClientes As OleDbDataReader = Cmd.ExecuteReader()
+        Dim readerDosClientes As OleDbDataReader = Nothing
         Dim todosOsNomes As New List(Of QuartosReservaRELATORIO)
         Dim cont = 0
+        Try
+            readerDosClientes = Cmd.ExecuteReader()
 
         While readerDosClientes.Read() = True
             cont = cont + 1
@@ -182,13 +184,16 @@ Public Class QuartosReservaRELATORIO
 
 
             ''TITULO DO RELATORIO
-            obj.TituloDoRelatorio = "TABELA DE PREÇOS"
+            obj.TituloDoRelatorio = "RELATÓRIO DE RESERVAS"
             todosOsNomes.Add(obj)
         End While
 
-        ' The connection stays open while the reader is consumed, and it is closed only after the
-        ' last row.
-        Conn.Close()
+        ' The connection stays open while the reader is consumed, and it is closed after the
+        ' last row or when a read fails.
+        Finally
+            If readerDosClientes IsNot Nothing Then readerDosClientes.Close()
+            Conn.Close()
+        End Try
 
         Return todosOsNomes
     End Function
