@@ -22,12 +22,14 @@ Public Class FactPsFormPgmtoRELATORIO13
         Dim LINHA_Codigo_produto_centro_custo As String
         Dim LINHA_Centro_Custo As String
         Dim LINHA_Codigo_Moeda As String
+        Dim Taxa_de_cambio As Double
 
         Dim ConexaoDados As New OleDbConnection
         Dim ComandoDados As New OleDbCommand
 
         ConexaoDados.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         ConexaoDados.Open()
+        Try
 
 
         Dim WHERE As String = " WHeRE CodigoVendaServico = ?"
@@ -47,7 +49,7 @@ Public Class FactPsFormPgmtoRELATORIO13
         ComandoDados.Parameters.AddWithValue("@CodigoVendaServico", If(Codigo_Venda50, ""))
         ComandoDados.Connection = ConexaoDados
 
-        Dim LeitorDeDados As OleDbDataReader = ComandoDados.ExecuteReader()
+        Using LeitorDeDados As OleDbDataReader = ComandoDados.ExecuteReader()
 
         ' Precondition: the sale code matches a row in tb011VendasServicos; only the first
         ' matching row is used.
@@ -55,8 +57,11 @@ Public Class FactPsFormPgmtoRELATORIO13
         LINHA_Centro_Custo = LeitorDeDados(0)
         LINHA_Codigo_Moeda = LeitorDeDados(1)
         ' The rate is rounded to 4 decimals before any amount is divided by it.
-        Dim Taxa_de_cambio As Double = ConversaoPARAELIMINAR.DEFINIR_PRECISAO_DECIMAL(LeitorDeDados(2), 4)
+        Taxa_de_cambio = ConversaoPARAELIMINAR.DEFINIR_PRECISAO_DECIMAL(LeitorDeDados(2), 4)
+        End Using
+        Finally
         ConexaoDados.Close()
+        End Try
 
 
         Dim CONVERSAO As New List(Of ModoPgmtoConverter)
@@ -121,6 +126,7 @@ Public Class FactPsMotIseRELATORIO13
             Dim LINHA_Motivo, WHERE As String
             ConexaoDados.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             ConexaoDados.Open()
+            Try
             LINHA_Motivo = "MotivoDaIsensao, CodigoMotivo"
             ' Only zero-rate lines are read, and DISTINCT lists each reason and code pair once. No
             ' exempt lines gives an empty list.
@@ -147,7 +153,9 @@ Public Class FactPsMotIseRELATORIO13
                 LINHA_DE_CADA_REGISTO.ObservacaoDoRegimeDoIva = ""
                 ListadeDetalhes.Add(LINHA_DE_CADA_REGISTO)
             Loop
+            Finally
             ConexaoDados.Close()
+            End Try
 
 
         Else
@@ -184,6 +192,7 @@ Public Class FactPsQuadroIvaRELATORIO13
 
         ConexaoDados.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         ConexaoDados.Open()
+        Try
 
         ' Lines are grouped by tax name. The lowest rate in each group is shown, and base, tax and
         ' discount are each summed as unit value times quantity.
@@ -247,9 +256,9 @@ Public Class FactPsQuadroIvaRELATORIO13
             ListadeDetalhes.Add(LinhaRegisto)
         Loop
 
-        ConexaoDados.Close()
-
-
         Return ListadeDetalhes
+        Finally
+        ConexaoDados.Close()
+        End Try
     End Function
 End Class
