@@ -130,12 +130,16 @@ Public Class Rapido
         cmd.CommandType = CommandType.Text
         cmd.Connection = cn
         cmd.Parameters.AddWithValue("@NomeDeUsuario", If(Username50, ""))
-        reader = cmd.ExecuteReader()
-        ' With no matching user Read returns False and GetString throws; a NULL CaminhoDaFoto also
-        ' throws.
-        reader.Read()
-        CaminhoDaFoto = reader.GetString(0)
-        cn.Close()
+        Try
+            reader = cmd.ExecuteReader()
+            ' With no matching user Read returns False and GetString throws; a NULL CaminhoDaFoto also
+            ' throws.
+            reader.Read()
+            CaminhoDaFoto = reader.GetString(0)
+            reader.Close()
+        Finally
+            cn.Close()
+        End Try
         Return CaminhoDaFoto
 
     End Function
