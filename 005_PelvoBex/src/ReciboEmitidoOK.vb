@@ -91,6 +91,7 @@ Public Class ReciboEmitidoOK
         Dim Total_do_Recibo As Double = 0
         ' Only the first matching row is read. If no receipt has this code, the Item reads below
         ' throw an exception instead of returning Nothing.
+        Try
         Sql_Todas_Tabelas.Read()
         DS_Pagamento = New ReciboEmitidoOK
         ' Each field is converted implicitly from the reader value, so a DBNull in any column
@@ -133,7 +134,10 @@ Public Class ReciboEmitidoOK
         DS_Pagamento.ValorCliente = 0
         ' Net value is the receipt value less the total discount, for example 1000 - 50 = 950.
         DS_Pagamento.ValorLiquido = DS_Pagamento.ValorRecibo - DS_Pagamento.ValorDescontoTotal
-        Conexao_Com_A_Base_de_Dados.Close()
+        Finally
+            Sql_Todas_Tabelas.Close()
+            Conexao_Com_A_Base_de_Dados.Close()
+        End Try
         Return DS_Pagamento
     End Function
     ''' <summary>
