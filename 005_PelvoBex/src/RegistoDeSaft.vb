@@ -152,17 +152,18 @@ Public Class RegistoDeSaft
 
 
         objConex.Open()
+        Try
         Dim WhereClause As String = " WHERE CodigoSaft = ?"
 
         Dim P1, P2, P3 As String
         P1 = "Numeracao, CodigoSaft, DataRegistoDiario, DataHoraRegistoDiario,"
         P2 = "DataInicio, DataFim, Username, Descricao,  Mes, AnoFiscal, Excluido"
-        P3 = "CodigoSaft"
+        P3 = P1 + P2
 
         Dim TableName As String
         TableName = "tb100FicheiroDeAuditoriaFiscal"
 
-        strSQL = "SELECT " & P3 & " FROM" & TableName & "" & WhereClause & ""
+        strSQL = "SELECT " & P3 & " FROM " & TableName & "" & WhereClause & ""
 
         objCommand.CommandText = strSQL
         objCommand.CommandType = CommandType.Text
@@ -174,22 +175,23 @@ Public Class RegistoDeSaft
         objResult.Read()
         Dim n As New RegistoDeSaft
 
-        n.Numeracao = objResult.GetString(0)
-        n.Codigo_Saft = objResult.GetString(1)
-        n.DataRegisto = objResult.GetString(2)
-        n.DataHoraRegisto = objResult.GetString(3)
-        n.DataInicio = objResult.GetInt32(4)
-        n.DataFim = objResult.GetInt32(5)
-        n.NomeDeUsuario = objResult.GetInt32(6)
+        n.Numeracao = objResult(0)
+        n.Codigo_Saft = objResult(1)
+        n.DataRegisto = objResult(2)
+        n.DataHoraRegisto = objResult(3)
+        n.DataInicio = objResult(4)
+        n.DataFim = objResult(5)
+        n.NomeDeUsuario = objResult(6)
         n.NomeDoUsuario = "xxxxxxxxxxxxxxxxxxxxxxxxxxxxx"
-        n.Comentario = objResult.GetString(7)
-        n.Mes = objResult.GetString(8)
-        n.Ano = objResult.GetString(9)
-        n.eXCLUIDO = objResult.GetString(10)
-
-        objConex.Close()
+        n.Comentario = objResult(7)
+        n.Mes = objResult(8)
+        n.Ano = objResult(9)
+        n.eXCLUIDO = objResult(10)
 
         Return n
+        Finally
+            objConex.Close()
+        End Try
 
     End Function
     ''' <summary>
@@ -287,6 +289,7 @@ Public Class RegistoDeSaft
 
         objConex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         objConex.Open()
+        Try
 
         Dim strSQL = "SELECT Designacao FROM tb100FicheiroDeAuditoriaFiscal WHERE CodigoSaft = ?"
 
@@ -299,7 +302,9 @@ Public Class RegistoDeSaft
         objResult.Read()
 
         Descricao = objResult.GetString(0)
-        objConex.Close()
+        Finally
+            objConex.Close()
+        End Try
 
         Return Descricao
 
@@ -323,9 +328,9 @@ Public Class RegistoDeSaft
             objConex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             objConex.Open()
 
-            OrderBy = " Order BY Nomeracao DESC"
+            OrderBy = " Order BY Numeracao DESC"
             M0 = "DataFim"
-            strSQL = "SELECT DataFim FROM tb100FicheiroDeAuditoriaFiscal WHERE Excluido = False"
+            strSQL = "SELECT DataFim FROM tb100FicheiroDeAuditoriaFiscal WHERE Excluido = False" & OrderBy
 
             objCommand.CommandText = strSQL
             objCommand.CommandType = CommandType.Text
