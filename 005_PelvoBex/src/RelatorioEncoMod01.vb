@@ -59,6 +59,9 @@ Public Class RelatorioEncoMod01
 
         minhaconexao.ConnectionString = String_de_conexao_local80
 
+        Dim Leitor As OleDb.OleDbDataReader = Nothing
+        Try
+
         minhaconexao.Open()
 
         Dim outrocomando As String
@@ -102,7 +105,7 @@ Public Class RelatorioEncoMod01
 
         meucomando.Connection = minhaconexao
 
-        Dim Leitor As OleDb.OleDbDataReader = meucomando.ExecuteReader
+        Leitor = meucomando.ExecuteReader
         Dim MinhaListagem1 As New List(Of RelatorioEncoMod01)
 
         Dim TOTAL_GERAL As Double = 0
@@ -217,8 +220,12 @@ Public Class RelatorioEncoMod01
             MinhaListagem1.Add(RRS)
 
         End While
-        minhaconexao.Close()
         Return MinhaListagem1
+
+        Finally
+            If Leitor IsNot Nothing Then Leitor.Close()
+            minhaconexao.Close()
+        End Try
     End Function
 
 
