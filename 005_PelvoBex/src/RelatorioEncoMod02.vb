@@ -40,8 +40,9 @@ Public Class RelatorioEncoMod02
         Dim sql60 As String
         Dim cn60 As New OleDb.OleDbConnection
         Dim cmd60 As New OleDb.OleDbCommand
-        Dim dr60 As OleDb.OleDbDataReader
+        Dim dr60 As OleDb.OleDbDataReader = Nothing
         cn60.ConnectionString = String_de_conexao_local80
+        Try
         cn60.Open()
 
         If Username50 = "Todos" Then
@@ -85,6 +86,7 @@ Public Class RelatorioEncoMod02
             Cliente_Individual70.TaxaImpostoDeConsumo = 1
             Cliente_Individual70.TaxaImpostoDeSelo = NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.A1_Imposto_de_Selo
             Cliente_Individual70.ApelidoDoImpostoDeConsumo = "---"
+            TOTAL_GERAL60 += Cliente_Individual70.ValorTotalPagoPeloCliente
             Cliente_Individual70.TOTAL_GERAL = TOTAL_GERAL60
             Cliente_Individual70.TOTAL_GERAL_PAGO_JA = 8888
             Cliente_Individual70.TOTAL_GERAL_EM_DIVIDA = 8888
@@ -109,9 +111,15 @@ Public Class RelatorioEncoMod02
             Cliente_Individual70.DATA_ASSINATURA = UCase(NAVEGANDO.NÓS_SOMOS.Provincia) & ", AOS " & DiaAtual & " DE " & MesAtual & " DE " & Now.Year
             Lista_juntao70.Add(Cliente_Individual70)
         End While
-        cn60.Close()
+        For Each Item70 As RelatorioEncoMod02 In Lista_juntao70
+            Item70.TOTAL_GERAL = TOTAL_GERAL60
+        Next
 
         Return Lista_juntao70
+        Finally
+            If dr60 IsNot Nothing Then dr60.Close()
+            cn60.Close()
+        End Try
     End Function
 
 End Class
