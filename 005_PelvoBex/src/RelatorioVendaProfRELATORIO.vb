@@ -40,6 +40,7 @@ Public Class RelatorioVendaProfRELATORIO
         cn50.ConnectionString = String_de_conexao_local80
 
         cn50.Open()
+        Try
 
         Dim STRCondicao50 As String
         ' OLE DB parameters bind by position, so this test and the one below must agree: the third
@@ -136,9 +137,10 @@ Public Class RelatorioVendaProfRELATORIO
         Loop
 
 
-        cn50.Close()
-
         Return LISTAR50
+        Finally
+            cn50.Close()
+        End Try
 
 
     End Function
