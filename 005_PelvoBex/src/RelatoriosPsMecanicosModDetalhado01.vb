@@ -93,6 +93,7 @@ Public Class RelatoriosPsMecanicosModDetalhado01
         ' the constructor.
         conec.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conec.Open()
+        Try
 
         If UsuarioMesmo50 = "Todos" Then
             strCriterio = "CDATE(DataRegistoDiario) BETWEEN CDATE('" & Data_Inicio50 & "') AND CDATE('" & Data_Fim50 & "')"
@@ -242,8 +243,10 @@ Public Class RelatoriosPsMecanicosModDetalhado01
 
         End While
 
-        conec.Close()
         Return BD_Lista
+        Finally
+            conec.Close()
+        End Try
     End Function
 
 
