@@ -64,6 +64,7 @@ Public Class RelatoriosPsMecanicosModSintetico01
         Dim cmd78 = New OleDbCommand()
         conn78.ConnectionString = String_de_conexao_local80
         conn78.Open()
+        Try
         Dim condicao_final As String = ""
 
         ' OleDb binds parameters by position, so the single ? in the user branch takes the one
@@ -151,8 +152,9 @@ Public Class RelatoriosPsMecanicosModSintetico01
         Loop
 
         ' The connection stays open until every row is read, because the reader depends on it.
-        conn78.Close()
-
         Return ListaDeVendas
+        Finally
+            conn78.Close()
+        End Try
     End Function
 End Class
