@@ -11,6 +11,7 @@ Public Class Repositorios
         Dim Instrucao As String
 
         Conectar_Com_A_Base_de_Dados.ConnectionString = db
+        Try
         Conectar_Com_A_Base_de_Dados.Open()
         ' Doubling "]" keeps the table name inside the bracketed identifier. The company code goes
         ' in as a positional "?" parameter because OleDb binds by order, not by name.
@@ -24,9 +25,13 @@ Public Class Repositorios
         Comando.Parameters.AddWithValue("@CodigoEmpresa", Codigo_da_Empresa50)
 
         Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader()
+        Leitor.Close()
 
         MessageBox.Show("ADICIONADA COM SUCESSO")
+        Finally
         Conectar_Com_A_Base_de_Dados.Close()
+        Comando.Dispose()
+        End Try
 
     End Sub
 
