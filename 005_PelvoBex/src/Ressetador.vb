@@ -36,6 +36,7 @@ Public Class Ressetador
         ConexaoOLEDB1.Open()
 
 
+        Try
         Dim Colunas1 As String = "Numeracao, CodigoRecet, TableName, PrimaryKeyName, Designacao, Padrao, Padronizavel"
         Dim Condicao1 As String = " WHERE CodigoRecet = ?"
 
@@ -116,8 +117,10 @@ Public Class Ressetador
                 ResetEscolhido1.MensagemDeErro = "Não é padrão, mas tem registos"
             End If
         End If
-        ConexaoOLEDB1.Close()
         Return ResetEscolhido1
+        Finally
+            ConexaoOLEDB1.Close()
+        End Try
     End Function
 
 #Region "Ressetação"
@@ -149,6 +152,7 @@ Public Class Ressetador
         ConexaoOLEDB1.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         ConexaoOLEDB1.Open()
 
+        Try
         Comando1.CommandText = "DELETE FROM " & NomeTabela12 & "" & SQL_Resset & ""
         Comando1.CommandType = CommandType.Text
         Comando1.Connection = ConexaoOLEDB1
@@ -158,8 +162,10 @@ Public Class Ressetador
         Leitor1 = Comando1.ExecuteReader
 
         Dim AffCount2 As Integer = Leitor1.RecordsAffected
-        ConexaoOLEDB1.Close()
         Return AffCount2
+        Finally
+            ConexaoOLEDB1.Close()
+        End Try
     End Function ' Como está o outro é para tabelas normais
     ''' <summary>
     ''' Deletes every row of tb05Diario, whatever table the argument names.
@@ -215,6 +221,7 @@ Public Class Ressetador
         Dim ContadorTotalGeral As Integer = 0
         Dim ContadorTotal2 As Integer = 0
 
+        Try
         While Leitor1.Read
             ContadorTotalGeral += 1
             CodigoResset10 = Leitor1(0)
@@ -254,7 +261,10 @@ Public Class Ressetador
                 ContadorTotal2 += 1
             End If
         End While
-        ConexaoOLEDB1.Close()
+        Finally
+            Leitor1.Close()
+            ConexaoOLEDB1.Close()
+        End Try
 
         If ContadorTotalGeral = ContadorTotal2 Then
             Return True
