@@ -180,6 +180,7 @@ Public Class RestauroSigenatico
         Comando = New OleDbCommand
         Conexao.ConnectionString = String_de_Conexao80
         Conexao.Open()
+        Try
 
         Select_Completo1 = "CodigoRestauro, CodigoCopia, Descricao, DataRestauro, HoraRestauro, MinutoRestauro,"
         Select_Completo2 = "SegundoRestauro, Username, EmExecussao, CaminhoDoFicheiro"
@@ -206,12 +207,14 @@ Public Class RestauroSigenatico
         ResultadoSelect.Username_restauro = LeitorOdbc(7)
         ResultadoSelect.Em_execussao = LeitorOdbc(8)
         ResultadoSelect.Caminho_do_ficheiro = LeitorOdbc(9)
-        ResultadoSelect.Tempo_completo = COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(ResultadoSelect.DataRestauro, ResultadoSelect.Hora, ResultadoSelect.Minuto, ResultadoSelect.Minuto)
+        ResultadoSelect.Tempo_completo = COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(ResultadoSelect.DataRestauro, ResultadoSelect.Hora, ResultadoSelect.Minuto, ResultadoSelect.Segundo)
 
         ' Este_restauro_existe is a String, so this stores the text "True".
         ResultadoSelect.Este_restauro_existe = True
 
+        Finally
         Conexao.Close()
+        End Try
 
         Return ResultadoSelect
 
@@ -261,7 +264,7 @@ Public Class RestauroSigenatico
             ResultadoSelect.Username_restauro = LeitorOdbc(7)
             ResultadoSelect.Em_execussao = LeitorOdbc(8)
             ResultadoSelect.Caminho_do_ficheiro = LeitorOdbc(9)
-            ResultadoSelect.Tempo_completo = COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(ResultadoSelect.DataRestauro, ResultadoSelect.Hora, ResultadoSelect.Minuto, ResultadoSelect.Minuto)
+            ResultadoSelect.Tempo_completo = COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(ResultadoSelect.DataRestauro, ResultadoSelect.Hora, ResultadoSelect.Minuto, ResultadoSelect.Segundo)
 
             ResultadoSelect.Este_restauro_existe = True
 
@@ -308,6 +311,7 @@ Public Class RestauroSigenatico
         Comando = New OleDbCommand
         Conexao.ConnectionString = String_de_Conexao80
         Conexao.Open()
+        Try
 
         Select_Completo1 = "CodigoRestauro, CodigoCopia, Descricao, DataRestauro, HoraRestauro, MinutoRestauro,"
         Select_Completo2 = "SegundoRestauro, Username, EmExecussao, CaminhoDoFicheiro"
@@ -333,11 +337,13 @@ Public Class RestauroSigenatico
         ResultadoSelect.Username_restauro = LeitorOdbc(7)
         ResultadoSelect.Em_execussao = LeitorOdbc(8)
         ResultadoSelect.Caminho_do_ficheiro = LeitorOdbc(9)
-        ResultadoSelect.Tempo_completo = COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(ResultadoSelect.DataRestauro, ResultadoSelect.Hora, ResultadoSelect.Minuto, ResultadoSelect.Minuto)
+        ResultadoSelect.Tempo_completo = COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(ResultadoSelect.DataRestauro, ResultadoSelect.Hora, ResultadoSelect.Minuto, ResultadoSelect.Segundo)
 
         ResultadoSelect.Este_restauro_existe = True
 
+        Finally
         Conexao.Close()
+        End Try
 
         Return ResultadoSelect
 
@@ -380,7 +386,7 @@ Public Class RestauroSigenatico
             RESTOURES_BACKUP.Em_execussao = LEITOR_ODBC(8)
             RESTOURES_BACKUP.Caminho_do_ficheiro = LEITOR_ODBC(9)
 
-            RESTOURES_BACKUP.Tempo_completo = COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(RESTOURES_BACKUP.DataRestauro, RESTOURES_BACKUP.Hora, RESTOURES_BACKUP.Minuto, RESTOURES_BACKUP.Minuto)
+            RESTOURES_BACKUP.Tempo_completo = COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(RESTOURES_BACKUP.DataRestauro, RESTOURES_BACKUP.Hora, RESTOURES_BACKUP.Minuto, RESTOURES_BACKUP.Segundo)
             RESTOURES_BACKUP.Este_restauro_existe = True
             LISTA_QUE_VAI_ENCHER.Add(RESTOURES_BACKUP)
 
