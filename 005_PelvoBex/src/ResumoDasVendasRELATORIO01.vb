@@ -69,6 +69,7 @@ Public Class ResumoDasVendasRELATORIO01
         Dim ValorADEP42 As Double
         Dim ValorASerPago42 As Double ''ESTE VALOR EM PARTICULAR JÁ TEM DEDUÇÕES DOS ADIANTAMENTOS
         Dim Valor As Double
+        Try
 
         If UCase(Username50) = "TODOS" Then
             '
@@ -157,8 +158,11 @@ Public Class ResumoDasVendasRELATORIO01
             '
             ListaDeResumo10.Add(ResumoUmDia)
         End While
-        IHM_conexao10.Close()
         Return ListaDeResumo10
+        Finally
+            If myReader10 IsNot Nothing Then myReader10.Close()
+            IHM_conexao10.Close()
+        End Try
 
     End Function
 
