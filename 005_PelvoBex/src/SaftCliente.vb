@@ -73,6 +73,7 @@ Public Class SaftCliente
 
         Dim lista As New List(Of SaftCliente)
         Dim i As Integer = 0
+        Try
         While reader1.Read
             i = i + 1
             Dim clienteCorrente As New SaftCliente
@@ -156,8 +157,10 @@ Public Class SaftCliente
             lista.Add(clienteCorrente)
 
         End While
-
-        conn.Close()
+        Finally
+            reader1.Close()
+            conn.Close()
+        End Try
 
         Return lista
 
