@@ -80,7 +80,9 @@ Public Class SaftImposto
         "<TaxType>" + TextoXml(imposto.TaxTypeAGT) + "</TaxType>" +
         "<TaxCode>" + TextoXml(imposto.TaxCodeAGT) + "</TaxCode>" +
         "<Description>" + TextoXml(imposto.DescriptionAGT) + "</Description>" +
-        "<TaxPercentage>" + TextoXml(imposto.TaxPercentageAGT) + "</TaxPercentage>" +
+        If(imposto.Eh_Estatico,
+           "<TaxAmount>" + TextoXml(imposto.TaxAmountAGT) + "</TaxAmount>",
+           "<TaxPercentage>" + TextoXml(imposto.TaxPercentageAGT) + "</TaxPercentage>") +
          "</TaxTableEntry>"
 
             xml_string += seg
