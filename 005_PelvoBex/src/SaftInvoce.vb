@@ -99,13 +99,14 @@ Public Class SaftInvoce
         CmDSAf_VENDASS.Parameters.Add("@DataFim", OleDbType.Date).Value = Data_Fim50
 
         Dim DRrSAF_VENDASS As OleDbDataReader
+        Dim lista As New List(Of SaftInvoce)
         DRrSAF_VENDASS = CmDSAf_VENDASS.ExecuteReader()
+        Try
 
         Dim i As Double = 0
         Dim EntryDate As Date
 
 
-        Dim lista As New List(Of SaftInvoce)
 
         Dim netToal, impost As Double
 
@@ -185,7 +186,10 @@ Public Class SaftInvoce
         End While
 
 
-        ConSAF_VENDAS.Close()
+        Finally
+            DRrSAF_VENDASS.Close()
+            ConSAF_VENDAS.Close()
+        End Try
         Return lista
 
     End Function
@@ -288,15 +292,15 @@ Public Class SaftInvoce
                 forma_peamneto = i.Forma_de_pgamentoXML_AGT
 
             End If
-            ' Values are joined without escaping. The item list, currency, agreements and payments
+            ' Plain-text values are escaped. The item list, currency, agreements and payments
             ' go in as ready-made XML, so each must already be valid XML text. The first SourceID
             ' holds the last modifier, the second the issuer.
             node = doc.CreateElement("Invoice")
-            str = "<InvoiceNo>" & i.InvoiceNo & "</InvoiceNo>" & _
+            str = "<InvoiceNo>" & System.Security.SecurityElement.Escape(i.InvoiceNo) & "</InvoiceNo>" & _
                                         "<DocumentStatus>" & _
                                             "<InvoiceStatus>" & "" & i.InvoiceStatus & "" & "</InvoiceStatus>" & _
                                             "<InvoiceStatusDate>" & "" & i.InvoiceStatusDate & "" & "</InvoiceStatusDate>" & _
-                                            "<SourceID>" & "" & i.SourceID_1_Modificador & "" & "</SourceID>" & _
+                                            "<SourceID>" & "" & System.Security.SecurityElement.Escape(i.SourceID_1_Modificador) & "" & "</SourceID>" & _
                                             "<SourceBilling>" & "" & i.SourceBilling & "" & "</SourceBilling>" & _
                                          "</DocumentStatus>" & _
                                          "<Hash>" & "" & i.Hash10 & "" & "</Hash>" & _
@@ -309,22 +313,22 @@ Public Class SaftInvoce
                                              "<CashVATSchemeIndicator>" & "" & i.CashVATSchemeIndicator & "" & "</CashVATSchemeIndicator>" & _
                                              "<ThirdPartiesBillingIndicator>" & "" & i.ThirdPartiesBillingIndicator & "" & "</ThirdPartiesBillingIndicator>" & _
                                          "</SpecialRegimes>" & _
-                                         "<SourceID>" & "" & i.SourceID_2_Criador & "" & "</SourceID>" & _
+                                         "<SourceID>" & "" & System.Security.SecurityElement.Escape(i.SourceID_2_Criador) & "" & "</SourceID>" & _
                                          "<EACCode>" & "" & i.EACCode & "" & "</EACCode>" & _
                                          "<SystemEntryDate>" & "" & i.SystemEntryDate & "" & "</SystemEntryDate>" & _
-                                         "<CustomerID>" & "" & i.CustomerID & "" & "</CustomerID>" & _
+                                         "<CustomerID>" & "" & System.Security.SecurityElement.Escape(i.CustomerID) & "" & "</CustomerID>" & _
                                           "<ShipTo>" & _
                                               "<Address>" & _
-                                                   "<AddressDetail>" & "" & i.EnderecoDeDescargaAGT.EnderecoCompleto & "" & "</AddressDetail>" & _
-                                                   "<City>" & "" & i.EnderecoDeDescargaAGT.Cidade & "" & "</City>" & _
-                                                   "<Country>" & "" & i.EnderecoDeDescargaAGT.CodigoPais & "" & "</Country>" & _
+                                                   "<AddressDetail>" & "" & System.Security.SecurityElement.Escape(i.EnderecoDeDescargaAGT.EnderecoCompleto) & "" & "</AddressDetail>" & _
+                                                   "<City>" & "" & System.Security.SecurityElement.Escape(i.EnderecoDeDescargaAGT.Cidade) & "" & "</City>" & _
+                                                   "<Country>" & "" & System.Security.SecurityElement.Escape(i.EnderecoDeDescargaAGT.CodigoPais) & "" & "</Country>" & _
                                               "</Address>" & _
                                           "</ShipTo>" & _
                                           "<ShipFrom>" & _
                                               "<Address>" & _
-                                                  "<AddressDetail>" & "" & i.EnderecoDeCargaAGT.EnderecoCompleto & "" & "</AddressDetail>" & _
-                                                  "<City>" & "" & i.EnderecoDeCargaAGT.Cidade & "" & "</City>" & _
-                                                  "<Country>" & "" & i.EnderecoDeCargaAGT.CodigoPais & "" & "</Country>" & _
+                                                  "<AddressDetail>" & "" & System.Security.SecurityElement.Escape(i.EnderecoDeCargaAGT.EnderecoCompleto) & "" & "</AddressDetail>" & _
+                                                  "<City>" & "" & System.Security.SecurityElement.Escape(i.EnderecoDeCargaAGT.Cidade) & "" & "</City>" & _
+                                                  "<Country>" & "" & System.Security.SecurityElement.Escape(i.EnderecoDeCargaAGT.CodigoPais) & "" & "</Country>" & _
                                               "</Address>" & _
                                         "</ShipFrom>" & i.LISTA_DE_ITENS & _
                                         "<DocumentTotals>" & _
