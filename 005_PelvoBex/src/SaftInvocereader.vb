@@ -81,6 +81,7 @@ Public Class SaftInvocereader
             Dim QUERY = ""
             CONEXAO.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             CONEXAO.Open()
+            Try
 
             Dim nome_da_tabela As String = "tb100DocumentosSaft", condicao_where As String
             ' OLE DB binds the ? markers by position, not by name, so the parameters must be added
@@ -108,11 +109,14 @@ Public Class SaftInvocereader
 
             READER.Read()
 
-            Dim X_READER As String = CStr(READER(0))
+            Dim X_READER As String = If(IsDBNull(READER(0)), "", CStr(READER(0)))
 
             BUSCRA_ASSINATURA_DO_DOCUMENTO_ANTERIOE = X_READER
 
             CONEXAO.Close()
+            Finally
+                CONEXAO.Close()
+            End Try
         Else
 
         End If
@@ -131,6 +135,7 @@ Public Class SaftInvocereader
         Dim QUERY = ""
         CONEXAO.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         CONEXAO.Open()
+        Try
 
         Dim condicao_where As String
         condicao_where = " WHERE CodigoTipoDocumento = ? and "
@@ -156,6 +161,9 @@ Public Class SaftInvocereader
         CONEXAO.Close()
 
         Return CDbl(X_READER) > 0
+        Finally
+            CONEXAO.Close()
+        End Try
     End Function
 
 
@@ -170,6 +178,7 @@ Public Class SaftInvocereader
         Dim QUERY = ""
         CONEXAO.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         CONEXAO.Open()
+        Try
 
         Dim nome_da_tabela As String = "tb100DocumentosSaft", condicao_where As String
         condicao_where = " WHERE CodigoDocumento = ? and "
@@ -196,6 +205,9 @@ Public Class SaftInvocereader
         CONEXAO.Close()
 
         Return X_READER
+        Finally
+            CONEXAO.Close()
+        End Try
     End Function
 
 
@@ -238,7 +250,7 @@ Public Class SaftInvocereader
         Dim ChavePublica = "Chave Pública: " & Chave_Publica50
 
         Dim Text_to_plot = TextoOriginal_I & vbCrLf & vbCrLf & Hash_EndCripy & vbCrLf & vbCrLf & ChavePublica
-        MessageBox.Show(Text_to_plot)
+        If Mostrar_SMS50 = True Then MessageBox.Show(Text_to_plot)
 
         Dim Verificacao = Torvalor.AssinaturaDIgital.VERIFICAR_ASSINATURA(TEXTO_ORIGINAL_COMPLET, Hash50, Chave_Publica50)
 
