@@ -20,18 +20,17 @@ Public Class SaftProduto
     Public Shared Function LISTAR_TODOS_PRODUTOS_DO_BANCO_SIM(Data_Inicio50 As Date, Data_Fim50 As Date) As List(Of SaftProduto)
         Dim conn As New OleDb.OleDbConnection()
         Dim sql As New OleDb.OleDbCommand()
-        Dim reader As OleDb.OleDbDataReader
+        Dim reader As OleDb.OleDbDataReader = Nothing
         Dim strSQL As String
 
 
-        ' BETWEEN includes both ends, so the end date is moved to 23:59 of that day to take in
-        ' sales recorded during it. Example: an end of 31/01 00:00 becomes 31/01 23:59:00, and
-        ' records after that minute fall outside the range.
-        Dim Data_Fim As Date = Data_Fim50.AddHours(23)
-        Data_Fim = Data_Fim.AddMinutes(59)
+        ' The range excludes its upper end, so the end date is moved to the start of the next day
+        ' to take in sales recorded during it. Example: an end of 31/01 00:00 becomes 01/02 00:00,
+        ' and records from that moment on fall outside the range.
+        Dim Data_Fim As Date = Data_Fim50.AddDays(1)
 
         '--- PERIODO SIM ---
-        Dim Criterio_de_Filtragem As String = "CDATE(D.DataRegistoDiario) BETWEEN ? AND ? "
+        Dim Criterio_de_Filtragem As String = "CDATE(D.DataRegistoDiario) >= ? AND CDATE(D.DataRegistoDiario) < ? "
         '--- JUNCAO ---
         Dim Juncao As String = "AND D.CodigoProduto = P.CodigoProduto AND P.CodigoMicroCategoriaProduto = MC.CodigoMicroCategoriaProduto"
         '--- COMBINACAO ---
@@ -48,6 +47,7 @@ Public Class SaftProduto
 
         '--- MONTANDO A QUERY ---
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
+        Try
         conn.Open()
         sql.CommandText = strSQL
         sql.CommandType = CommandType.Text
@@ -88,9 +88,11 @@ Public Class SaftProduto
             lista_de_SaftProduto.Add(SaftProduto)
         End While
 
-        conn.Close()
-
         Return lista_de_SaftProduto 'retorna o produto
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            conn.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -100,15 +102,14 @@ Public Class SaftProduto
     Public Shared Function LISTAR_TODOS_SERVICOS_DO_BANCO_SIM(Data_Inicio50 As Date, Data_Fim50 As Date) As List(Of SaftProduto)
         Dim conn As New OleDb.OleDbConnection()
         Dim sql As New OleDb.OleDbCommand()
-        Dim reader As OleDb.OleDbDataReader
+        Dim reader As OleDb.OleDbDataReader = Nothing
         Dim strSQL As String
 
 
-        Dim Data_Fim As Date = Data_Fim50.AddHours(23)
-        Data_Fim = Data_Fim.AddMinutes(59)
+        Dim Data_Fim As Date = Data_Fim50.AddDays(1)
 
         '--- PERIODO SIM ---
-        Dim Criterio_de_Filtragem As String = "CDATE(D.DataRegistoDiario) BETWEEN ? AND ? "
+        Dim Criterio_de_Filtragem As String = "CDATE(D.DataRegistoDiario) >= ? AND CDATE(D.DataRegistoDiario) < ? "
         '--- JUNCAO ---
         Dim Juncao As String = "AND D.CodigoServico = P.CodigoServico AND P.CodigoCategoriaServico = MC.CodigoCategoriaServico"
         '--- COMBINACAO ---
@@ -125,6 +126,7 @@ Public Class SaftProduto
 
         '--- MONTANDO A QUERY ---
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
+        Try
         conn.Open()
         sql.CommandText = strSQL
         sql.CommandType = CommandType.Text
@@ -162,9 +164,11 @@ Public Class SaftProduto
             lista_de_SaftProduto.Add(SaftProduto)
         End While
 
-        conn.Close()
-
         Return lista_de_SaftProduto 'retorna o produto
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            conn.Close()
+        End Try
     End Function
 
     ''' <summary>
