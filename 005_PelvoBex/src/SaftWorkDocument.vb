@@ -1,7 +1,7 @@
 ''' <summary>
 ''' One WorkDocument entry, shaped like the stock movement but with WorkStatus, WorkDate, WorkType,
-''' EACCode and TaxPointDate, and without ShipFrom or MovementStartTime. Each field's default is
-''' written unchanged unless the caller overwrites it.
+''' EACCode and TaxPointDate, and without ShipTo (its schema has none), ShipFrom or
+''' MovementStartTime. Each field's default is written unchanged unless the caller overwrites it.
 ''' </summary>
 Public Class SaftWorkDocument
 
@@ -69,7 +69,7 @@ Public Class SaftWorkDocument
         Dim InnerTextStockMovement As String = "<DocumentNumber>" & oo.DocumentNumber & "</DocumentNumber>" &
                                                 "<DocumentStatus><WorkStatus>" & oo.WorkStatus & "</WorkStatus>" &
                                                 "<WorkStatusDate>" & oo.WorkStatusDate & "</WorkStatusDate>" &
-                                                "<SourceID>" & oo.SourceID1 & " </SourceID>" &
+                                                "<SourceID>" & oo.SourceID1 & "</SourceID>" &
                                                 "<SourceBilling>" & oo.SourceBilling & "</SourceBilling></DocumentStatus>" &
                                                 "<Hash>" & oo.Hash10 & "</Hash>" &
                                                 "<HashControl>" & oo.HashControl10 & "</HashControl>" &
