@@ -45,6 +45,7 @@ Public Class ServicosInventarioRELATORIO1
 
         _Conn_.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         _Conn_.Open()
+        Try
 
         ' Fields are read back by position (0 to 5), so this list must keep the same order as the
         ' reads below.
@@ -139,7 +140,9 @@ Public Class ServicosInventarioRELATORIO1
 
         End While
 
-        _Conn_.Close()
         Return _G
+        Finally
+        _Conn_.Close()
+        End Try
     End Function
 End Class
