@@ -14,10 +14,10 @@ Public Class ProdutosVendidos2
     Property ValorLucro As Double
     Property ValorVendidoLiquido As Double
     Sub New(CodigoProduto50 As String, DataInicio50 As Date, DataFim50 As Date, Username50 As String)
-        ' The date's text form is cut to ten characters to drop the time part. Its day and month
-        ' order comes from the current culture and must be one Access CDATE reads the same way.
-        Dim DataInicio100 As String = Microsoft.VisualBasic.Left(DataInicio50, 10)
-        Dim DataFim100 As String = Microsoft.VisualBasic.Left(DataFim50, 10)
+        ' The date's short text form drops the time part. Its day and month order comes from the
+        ' current culture and must be one Access CDATE reads the same way.
+        Dim DataInicio100 As String = DataInicio50.ToShortDateString()
+        Dim DataFim100 As String = DataFim50.ToShortDateString()
 
         Dim StringSQL20, StringSQL30, StringSQL40, StringSQL35, StringSQL42, StringSQL45, StringSQL50, StringSQL100 As String
 

@@ -17,10 +17,9 @@ Public Class ServicosVendidos2
 
     Public Sub New(ByVal CodigoProduto50 As String, ByVal DataInicio50 As Date,
                    ByVal DataFim50 As Date, ByVal Username50 As String)
-        ' The Date becomes text and is cut to 10 characters. For a format such as dd/MM/yyyy this
-        ' keeps the date and drops the time.
-        Dim DataInicio51 As String = Microsoft.VisualBasic.Left(DataInicio50, 10)
-        Dim DataFim51 As String = Microsoft.VisualBasic.Left(DataFim50, 10)
+        ' The Date becomes text in the short date format, which keeps the date and drops the time.
+        Dim DataInicio51 As String = DataInicio50.ToShortDateString()
+        Dim DataFim51 As String = DataFim50.ToShortDateString()
         Dim FromSql32 As String = "tb011VendasServicos AS V, tb011DetalheServicosRealizados as D"
         Dim WhereSql31 As String = " WHERE D.CodigoServico = ?" &
             " and UsadoNaNc = False"
@@ -43,6 +42,7 @@ Public Class ServicosVendidos2
         Dim cmdREGISTO As New OleDb.OleDbCommand
         cnREGISTO.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         cnREGISTO.Open()
+        Try
         linROW = "SELECT " & JointSQLrows & " FROM " & FromSql32 & "" & WhereSql30 & ""
         cmdREGISTO.CommandText = linROW
         cmdREGISTO.CommandType = CommandType.Text
@@ -97,6 +97,9 @@ Public Class ServicosVendidos2
         ImpostoDeConsumo = ValorTotalImposto
         ValorDesconto = ValorDeDesconto
         ValorVendidoLiquido = ReceitaBruta - ValorDesconto
+        Finally
+            cnREGISTO.Close()
+        End Try
 
     End Sub
 
