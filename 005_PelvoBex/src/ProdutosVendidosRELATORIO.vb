@@ -110,8 +110,8 @@ Public Class ProdutosVendidosRELATORIO
             If OMundoEhColorido50 = False Then
                 Produto.CorDoEstado = "Black"
             End If
-            Produto.PrecoDeCompraTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.PrecoDeCompra, False, "AOA", 4)
-            Produto.PrecoDeVendaTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.PrecoDeVenda, False, "AOA", 4)
+            Produto.PrecoDeCompraTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.PrecoDeCompra, False, ApelidoDaMoedaLocal, 4)
+            Produto.PrecoDeVendaTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.PrecoDeVenda, False, ApelidoDaMoedaLocal, 4)
             'Agora temos que calcular a quatidade de unidades vendidas por este Produto
             Dim ProdutoVendido2 As New ProdutosVendidos2(Produto.CodigoProduto, DataInicio50, DataFim50, Username80)
             Produto.QuantidadeVendida = ProdutoVendido2.QuantidadeVendida
@@ -126,16 +126,16 @@ Public Class ProdutosVendidosRELATORIO
             'Admitimos que aquilo que foi vendido foi a pronta pronta, ou seja, o valor bruto com decontos, iva e a maralha toda de Ngola
             Produto.ReceitaBruta = ProdutoVendido2.PrecoUnitarioDeCompra
             Produto.ReceitaBrutaTotal = ProdutoVendido2.ReceitaBruta
-            Produto.ReceitaBrutaTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.ReceitaBruta, False, "AOA", 4)
-            Produto.ReceitaBrutaTotalTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.ReceitaBrutaTotal, False, "AOA", 4)
+            Produto.ReceitaBrutaTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.ReceitaBruta, False, ApelidoDaMoedaLocal, 4)
+            Produto.ReceitaBrutaTotalTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.ReceitaBrutaTotal, False, ApelidoDaMoedaLocal, 4)
             Produto.CustoDaMercadoria = ProdutoVendido2.ValorCMV
-            Produto.CustoDaMercadoriaTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.CustoDaMercadoria, False, "AOA", 4)
+            Produto.CustoDaMercadoriaTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.CustoDaMercadoria, False, ApelidoDaMoedaLocal, 4)
             Produto.LucroTotal = ProdutoVendido2.ValorLucro
-            Produto.LucroTotalTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.LucroTotal, False, "AOA", 4)
+            Produto.LucroTotalTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.LucroTotal, False, ApelidoDaMoedaLocal, 4)
             Produto.DecontoTotal = ProdutoVendido2.ValorDesconto
-            Produto.DecontoTotalTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.DecontoTotal, False, "AOA", 4)
+            Produto.DecontoTotalTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.DecontoTotal, False, ApelidoDaMoedaLocal, 4)
             Produto.IvaTotal = ProdutoVendido2.ImpostoDeConsumo
-            Produto.IvaTotalTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.IvaTotal, False, "AOA", 4)
+            Produto.IvaTotalTexto = COLOCAR_NO_FORMATO_CLIENTE(Produto.IvaTotal, False, ApelidoDaMoedaLocal, 4)
             ' The totals grow for every product read, before the filter at 169, so hidden products
             ' still count.
             TOTAL_VALOR_UNITÁRIO_DE_COMPRA += Produto.CustoDaMercadoria
@@ -148,10 +148,10 @@ Public Class ProdutosVendidosRELATORIO
             Dim Global_ReceitaBruta As Double = DEFINIR_PRECISAO_DECIMAL(TOTAL_RECEITA_BRUTA, 2)
             Dim Global_Iva As Double = DEFINIR_PRECISAO_DECIMAL(TOTAL_IVA, 2)
             Dim Global_Lucro As Double = DEFINIR_PRECISAO_DECIMAL(TOTAL_LUCRO, 2)
-            Produto.GlobalCMmvTexto = COLOCAR_NO_FORMATO_CLIENTE(Global_CMV, False, "AOA", 4)
-            Produto.GlobalRecitaBrutatexto = COLOCAR_NO_FORMATO_CLIENTE(Global_ReceitaBruta, False, "AOA", 4)
-            Produto.GlobalIvaTexto = COLOCAR_NO_FORMATO_CLIENTE(Global_Iva, False, "AOA", 4)
-            Produto.GlobalLucroTexto = COLOCAR_NO_FORMATO_CLIENTE(Global_Lucro, False, "AOA", 4)
+            Produto.GlobalCMmvTexto = COLOCAR_NO_FORMATO_CLIENTE(Global_CMV, False, ApelidoDaMoedaLocal, 4)
+            Produto.GlobalRecitaBrutatexto = COLOCAR_NO_FORMATO_CLIENTE(Global_ReceitaBruta, False, ApelidoDaMoedaLocal, 4)
+            Produto.GlobalIvaTexto = COLOCAR_NO_FORMATO_CLIENTE(Global_Iva, False, ApelidoDaMoedaLocal, 4)
+            Produto.GlobalLucroTexto = COLOCAR_NO_FORMATO_CLIENTE(Global_Lucro, False, ApelidoDaMoedaLocal, 4)
             'Agora vamos ver se o Período é apenas de um dia ou vários dias
             If DataInicio50 = DataFim50 Then
                 Produto.PeriodoDoRelatorio = DataInicio50

@@ -91,15 +91,14 @@ Public Class ServicosVendidosRELATORIO
         Dim Resultado2 As New List(Of ServicosVendidosRELATORIO)
         Dim Contador As Integer = 0
 
+        Try
         Do While Ler_Informacoes.Read
-            ' Counted on this instance before the filter below, so hidden rows still use up an
-            ' order number.
-            NumeroOrdem += 1
+            ' Numbered from 1 on each call; Contador counts only the rows that are kept.
 
 
             Dim PorAdicionar As New ServicosVendidosRELATORIO
 
-            PorAdicionar.NumeroOrdem = ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(NumeroOrdem, 3)
+            PorAdicionar.NumeroOrdem = ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Contador + 1, 3)
             PorAdicionar.CodigoServico = Ler_Informacoes.Item(0)
             PorAdicionar.NomeDoServico = Ler_Informacoes.Item(1)
             PorAdicionar.PrecoDeVenda = Ler_Informacoes.Item(2)
@@ -111,7 +110,7 @@ Public Class ServicosVendidosRELATORIO
             ' In colour mode CorDoEstado is left unset.
             If OMundoEhColorido50 = False Then PorAdicionar.CorDoEstado = "Black"
 
-            PorAdicionar.PrecoDeVendaTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(PorAdicionar.PrecoDeVenda, False, "AOA")
+            PorAdicionar.PrecoDeVendaTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(PorAdicionar.PrecoDeVenda, False, Apelido)
 
             ' Sold quantity, unit price, revenue, discount and VAT come from this service's sales
             ' within the given dates and seller.
@@ -122,12 +121,12 @@ Public Class ServicosVendidosRELATORIO
             PorAdicionar.PrecoVendaUnitario = ServicoVendido2.PrecoUnitarioDeCompra
 
             PorAdicionar.PrecoVendaTotal = ServicoVendido2.ReceitaBruta
-            PorAdicionar.PrecoVendaUnitarioTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(PorAdicionar.PrecoVendaUnitario, False, "AOA")
-            PorAdicionar.PrecoVendaTotalTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(PorAdicionar.PrecoVendaTotal, False, "AOA")
+            PorAdicionar.PrecoVendaUnitarioTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(PorAdicionar.PrecoVendaUnitario, False, Apelido)
+            PorAdicionar.PrecoVendaTotalTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(PorAdicionar.PrecoVendaTotal, False, Apelido)
             PorAdicionar.DecontoTotal = ServicoVendido2.ValorDesconto
-            PorAdicionar.DecontoTotalTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(PorAdicionar.DecontoTotal, False, "AOA")
+            PorAdicionar.DecontoTotalTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(PorAdicionar.DecontoTotal, False, Apelido)
             PorAdicionar.IvaTotal = ServicoVendido2.ImpostoDeConsumo
-            PorAdicionar.IvaTotalTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(PorAdicionar.IvaTotal, False, "AOA")
+            PorAdicionar.IvaTotalTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(PorAdicionar.IvaTotal, False, Apelido)
 
             ' Totals are added before the filter, so hidden rows still count. Each row shows the
             ' running total up to itself, and the last row holds the grand total.
@@ -140,8 +139,8 @@ Public Class ServicosVendidosRELATORIO
             Dim GlobalRecita As Double = Converter.DEFINIR_PRECISAO_DECIMAL(GlobalReceitaBruta, 2)
             Dim GlobalIiva As Double = Converter.DEFINIR_PRECISAO_DECIMAL(GlobalIva, 2)
 
-            PorAdicionar.GlobalRecitaBrutatexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(GlobalRecita, False, "AOA")
-            PorAdicionar.GlobalIvaTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(GlobalIiva, False, "AOA")
+            PorAdicionar.GlobalRecitaBrutatexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(GlobalRecita, False, Apelido)
+            PorAdicionar.GlobalIvaTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(GlobalIiva, False, Apelido)
 
             ' A one-day period shows a single date instead of a range.
             If CDate(DataInicio50) = CDate(DataFim50) Then
@@ -191,12 +190,16 @@ Public Class ServicosVendidosRELATORIO
 
             ' A row with quantity 0 is kept only when hiding is switched off.
             If PorAdicionar.QuantidadeVendida > 0 Or OcultarNaoVendidos0 = False Then
+                Contador += 1
                 Resultado2.Add(PorAdicionar)
             End If
 
 
         Loop
-        CriarConexao.Close()
+        Finally
+            Ler_Informacoes.Close()
+            CriarConexao.Close()
+        End Try
 
         Return Resultado2
     End Function
