@@ -56,7 +56,7 @@ Public Class TerritoriosRELATORIO1
             Descricao501 = "DIVISÃO ADMINISTRACTIVO DO APÍS"
         End If
 
-        Dim con As New OleDbConnection
+        Using con As New OleDbConnection
         Dim cmd As New OleDbCommand
         con.ConnectionString = String_de_conexao_local80
         con.Open()
@@ -81,7 +81,7 @@ Public Class TerritoriosRELATORIO1
             cmd.Parameters.AddWithValue("@CodigoProvincia", If(IdProvincia50, ""))
         End If
 
-        Dim leitor1 As OleDbDataReader = cmd.ExecuteReader()
+        Using leitor1 As OleDbDataReader = cmd.ExecuteReader()
         Dim listaDeObjectos As New List(Of TerritoriosRELATORIO1)
 
         Dim contador As Integer = 0
@@ -176,6 +176,8 @@ Public Class TerritoriosRELATORIO1
         End While
         con.Close()
         Return listaDeObjectos
+        End Using
+        End Using
     End Function
 
 End Class
