@@ -56,6 +56,7 @@ Public Class TopCompradoresAJUDA
         Dim Com_BaseDados As New OleDb.OleDbCommand
         Connection_To_DB.ConnectionString = String_de_conexao_local80
         Connection_To_DB.Open()                                       'Conexão aberta.
+        Try
         '*************************************************************************************************************************
 
         'Terceiro *** CRIAR A CLAUSULA if DA QUERRY (WHERE....).*****************************************************************
@@ -129,6 +130,9 @@ Public Class TopCompradoresAJUDA
 
         'sétimo *** RETORNAR A LISTA DE CLIENTES ENCONTRADOS *********************************************************************
         Return List_Top_Compradores
+        Finally
+            Connection_To_DB.Close()
+        End Try
 
 
     End Function
@@ -161,6 +165,7 @@ Public Class TopCompradoresAJUDA
         Dim Com_BaseDados As New OleDb.OleDbCommand
         Connection_To_DB.ConnectionString = String_de_conexao_local80
         Connection_To_DB.Open()                                       'Conexão aberta.
+        Try
         '*************************************************************************************************************************
 
         'Terceiro *** CRIAR A CLAUSULA if DA QUERRY (WHERE....).*****************************************************************
@@ -221,6 +226,9 @@ Public Class TopCompradoresAJUDA
 
         'sétimo *** RETORNAR A LISTA DE CLIENTES ENCONTRADOS *********************************************************************
         Return List_Top_Compradores
+        Finally
+            Connection_To_DB.Close()
+        End Try
 
 
     End Function
