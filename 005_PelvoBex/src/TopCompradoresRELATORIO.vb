@@ -64,6 +64,7 @@ Public Class TopCompradoresRELATORIO
 
         Cn1.ConnectionString = Me.String_de_conexao_local80
         Cn1.Open()
+        Try
 
         Condicao1 = "CDATE(DataRegistoDiario) BETWEEN ? AND ?"
         ' Rows with EstadoDoDocumento 'A' never count toward a client's total.
@@ -156,10 +157,11 @@ Public Class TopCompradoresRELATORIO
 
         End While
 
-        Cn1.Close()
-
-
         Return lis
+        Finally
+            If Leitor1 IsNot Nothing Then Leitor1.Close()
+            Cn1.Close()
+        End Try
 
     End Function
     ''' <summary>
@@ -186,6 +188,7 @@ Public Class TopCompradoresRELATORIO
 
         Cn1.ConnectionString = Me.String_de_conexao_local80
         Cn1.Open()
+        Try
 
         Condicao1 = "CDATE(DataRegistoDiario) BETWEEN ? AND ?"
         Condicao2 = " AND EstadoDoDocumento <> 'A'"
@@ -267,10 +270,11 @@ Public Class TopCompradoresRELATORIO
 
         End While
 
-        Cn1.Close()
-
-
         Return lis
+        Finally
+            If Leitor1 IsNot Nothing Then Leitor1.Close()
+            Cn1.Close()
+        End Try
 
     End Function
 
