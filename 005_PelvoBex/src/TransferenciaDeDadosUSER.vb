@@ -48,6 +48,7 @@ Public Class TransferenciaDeDadosUSER
         Dim ContadorDestino As Integer = 0
 
         ' An empty source table skips the loop, leaves both counters at 0 and returns True.
+        Try
         Do While MyReadera.Read = True
             ContadorOrigem += 1
 
@@ -68,6 +69,7 @@ Public Class TransferenciaDeDadosUSER
             ' A new destination connection is opened and closed for every row. A failure to open
             ' it escapes this function.
             MyConnectionb.Open()
+            Try
 
             'Construir os Campos
             Dim CamposStringb As String
@@ -95,15 +97,19 @@ Public Class TransferenciaDeDadosUSER
             ' The INSERT runs through ExecuteReader and the returned reader is never read. The row
             ' counts as written as soon as the call returns without an exception.
             Dim MyReaderb As OleDbDataReader = MyCommandb.ExecuteReader
+            Finally
             MyConnectionb.Close()
+            End Try
 
-            ' This function has no Try, so any failed row throws out of it. If it returns at all,
+            ' This function has no Catch, so any failed row throws out of it. If it returns at all,
             ' the two counters are equal and the result is True.
             ContadorDestino += 1
         Loop
-
+        Finally
         'Fechar Ligaçao
+        MyReadera.Close()
         MyConnectiona.Close()
+        End Try
 
         'Criar o Ponto de Verificaçao
         Dim On_OK As Boolean = ContadorOrigem = ContadorDestino
@@ -160,13 +166,13 @@ Public Class TransferenciaDeDadosUSER
             'Apelido
             'Excluido
             Dim Str_Numeracao As Integer = MyReadera(0)
-            ' As in the other steps, a NULL here (for example in Observacao or Apelido) throws
-            ' before the Try and is not caught by it.
+            ' As in the other steps, a NULL in the remaining columns throws before the Try and is
+            ' not caught by it. Observacao and Apelido are kept as read, so a NULL there is copied.
             Dim Str_CodigoDireito As String = MyReadera(1)
             Dim Str_Designacao As String = MyReadera(2)
-            Dim Str_Observacao As String = MyReadera(3)
+            Dim Str_Observacao As Object = MyReadera(3)
             Dim Str_CodigoModulo As String = MyReadera(4)
-            Dim Str_Apelido As String = MyReadera(5)
+            Dim Str_Apelido As Object = MyReadera(5)
             Dim Boo_Excluido As Boolean = MyReadera(6)
 
 
@@ -179,6 +185,7 @@ Public Class TransferenciaDeDadosUSER
                 Dim MyCommandb As New OleDbCommand
                 MyConnectionb.ConnectionString = sTb50
                 MyConnectionb.Open()
+                Try
 
                 'Construir os Campos
                 Dim CamposStringb As String
@@ -208,7 +215,9 @@ Public Class TransferenciaDeDadosUSER
                 MyCommandb.CommandType = Data.CommandType.Text
                 MyCommandb.Connection = MyConnectionb
                 Dim MyReaderb As OleDbDataReader = MyCommandb.ExecuteReader
+                Finally
                 MyConnectionb.Close()
+                End Try
 
                 ' This is reached only when the insert did not throw.
                 ContadorDestino += 1
@@ -288,6 +297,7 @@ Public Class TransferenciaDeDadosUSER
                 Dim MyCommandb As New OleDbCommand
                 MyConnectionb.ConnectionString = sTb50
                 MyConnectionb.Open()
+                Try
 
                 'Construir os Campos
                 Dim CamposStringb As String
@@ -315,7 +325,9 @@ Public Class TransferenciaDeDadosUSER
                 MyCommandb.CommandType = Data.CommandType.Text
                 MyCommandb.Connection = MyConnectionb
                 Dim MyReaderb As OleDbDataReader = MyCommandb.ExecuteReader
+                Finally
                 MyConnectionb.Close()
+                End Try
 
                 ContadorDestino += 1
 
@@ -372,6 +384,7 @@ Public Class TransferenciaDeDadosUSER
         Dim ContadorOrigem As Integer = 0
         Dim ContadorDestino As Integer = 0
 
+        Try
         Do While MyReadera.Read = True
             ContadorOrigem += 1
 
@@ -394,9 +407,9 @@ Public Class TransferenciaDeDadosUSER
             Dim Str_Genero As String = MyReadera(4)
             Dim Boo_Conectado As Boolean = MyReadera(5)
             Dim Str_Estado As String = MyReadera(6)
-            ' A NULL in either date column, or in TentativasRestantes, throws here and stops the
-            ' transfer.
-            Dim DTime_LastLoginDate As Date = MyReadera(7)
+            ' A NULL in NextUpDateDate or in TentativasRestantes throws here and stops the
+            ' transfer. A NULL LastLoginDate is kept as read and copied as NULL.
+            Dim DTime_LastLoginDate As Object = MyReadera(7)
             Dim Int_TentativasRestantes As Integer = MyReadera(8)
             Dim DTime_NextUpDateDate As Date = MyReadera(9)
 
@@ -404,9 +417,10 @@ Public Class TransferenciaDeDadosUSER
             Dim MyConnectionb As New OleDbConnection
             Dim MyCommandb As New OleDbCommand
             MyConnectionb.ConnectionString = sTb50
-            ' There is no Try in this step, so one failed user insert aborts this function and
+            ' There is no Catch in this step, so one failed user insert aborts this function and
             ' every step after it.
             MyConnectionb.Open()
+            Try
 
             'Construir os Campos
             Dim CamposStringb As String
@@ -445,14 +459,18 @@ Public Class TransferenciaDeDadosUSER
             MyCommandb.CommandType = Data.CommandType.Text
             MyCommandb.Connection = MyConnectionb
             Dim MyReaderb As OleDbDataReader = MyCommandb.ExecuteReader
+            Finally
             MyConnectionb.Close()
+            End Try
 
             ContadorDestino += 1
 
         Loop
-
+        Finally
         'Fechar Ligaçao
+        MyReadera.Close()
         MyConnectiona.Close()
+        End Try
 
         'Criar o Ponto de Verificaçao
         Dim On_OK As Boolean = ContadorOrigem = ContadorDestino
