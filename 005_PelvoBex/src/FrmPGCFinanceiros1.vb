@@ -118,15 +118,9 @@ Public Class FrmPGCFinanceiros1
 
     End Sub
 
-    Private Sub LIMPAR_PAINEL()
-        While Panel5.Controls.Count > 0
-            Panel5.Controls(0).Dispose()
-        End While
-    End Sub
-
     Private Sub CARREGAR_CONTAS_DE_UMA_CLASSE(ByVal Classe50 As Integer)
         ' Only one detail control is shown at a time; each selection replaces the previous one.
-        LIMPAR_PAINEL()
+        LIMPAR_CONTENTOR(Panel5)
         Dim userControol As New FzContas
         userControol.rodapeClasse.Text = Classe50
         Panel5.Controls.Add(userControol)
@@ -134,7 +128,7 @@ Public Class FrmPGCFinanceiros1
     End Sub
 
     Private Sub CARREGAR_SUB_CONTAS_PAI_DE_UMA_CONTA(ByVal Cnota50 As Integer)
-        LIMPAR_PAINEL()
+        LIMPAR_CONTENTOR(Panel5)
         Dim userControol As New FzSubContasPai
         userControol.rodapeConta.Text = Cnota50
         Panel5.Controls.Add(userControol)
@@ -142,7 +136,7 @@ Public Class FrmPGCFinanceiros1
     End Sub
 
     Private Sub CARREGAR_SUB_CONTA_FILHO_DEU_UMA_SUB_CONTA_PAI(ByVal Sub_conta_Pai50 As String)
-        LIMPAR_PAINEL()
+        LIMPAR_CONTENTOR(Panel5)
         Dim userControol As New Fz09SubContasFilho
         userControol.rodapeSubContaPai.Text = Sub_conta_Pai50
         Panel5.Controls.Add(userControol)
@@ -150,7 +144,7 @@ Public Class FrmPGCFinanceiros1
     End Sub
 
     Private Sub CARREGAR_SUB_CONTAS_NETOS(ByVal Sub_Conta_Pai50 As String)
-        LIMPAR_PAINEL()
+        LIMPAR_CONTENTOR(Panel5)
         Dim userControol As New Fz09SubContasNeto
         userControol.textoSubContaFilho.Text = Sub_Conta_Pai50
         Panel5.Controls.Add(userControol)
@@ -158,7 +152,7 @@ Public Class FrmPGCFinanceiros1
     End Sub
 
     Private Sub CARREGAR_SUB_CONTAS_BISNETO_PARANADA(ByVal Sub_Conta_Pai50 As String)
-        LIMPAR_PAINEL()
+        LIMPAR_CONTENTOR(Panel5)
         Dim userControol As New Fz09SubContasNeto
         userControol.textoSubContaFilho.Text = Sub_Conta_Pai50
         userControol.tabelaProdutos.DataSource = Nothing
