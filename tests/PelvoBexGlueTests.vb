@@ -44,4 +44,29 @@ Public Class PelvoBexGlueTests
         End Try
     End Sub
 
+    ' The catalogue copy (TransferenciaProdutoseServicos): a super-category with no comment, ordinary data,
+    ' is copied with its comment left empty (NULL) and the copy reports every row written.
+    <Fact>
+    Public Sub ACopiaDasSuperCategoriasLevaUmaLinhaSemComentario()
+        Dim Origem As String = Base("DELETE FROM tb03SuperCategoriaProdutos;" &
+            "INSERT INTO tb03SuperCategoriaProdutos (Numeracao, CodigoSuperCategoriaProduto, Designacao, Comentario, Expira, Excluido) VALUES (7, 'SC7', 'Bebidas', NULL, 0, 0);")
+        Dim Destino As String = Base("DELETE FROM tb03SuperCategoriaProdutos;")
+        Try
+            Assert.True(TransferenciaProdutoseServicos.TRANSFERIR_SUPER_CATEGORIAS(Origem, Destino))
+            Using Conexao As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Destino.Split("'"c)(3))
+                Conexao.Open()
+                Using Leitor = New Mono.Data.Sqlite.SqliteCommand("SELECT Numeracao, Designacao, Comentario FROM tb03SuperCategoriaProdutos", Conexao).ExecuteReader()
+                    Assert.True(Leitor.Read())
+                    Assert.Equal(7L, CLng(Leitor(0)))
+                    Assert.Equal("Bebidas", CStr(Leitor(1)))
+                    Assert.True(Leitor.IsDBNull(2))
+                    Assert.False(Leitor.Read())
+                End Using
+            End Using
+        Finally
+            File.Delete(Origem.Split("'"c)(3))
+            File.Delete(Destino.Split("'"c)(3))
+        End Try
+    End Sub
+
 End Class

@@ -21,7 +21,7 @@ Public Class TransferenciaProdutoseServicos
 
         'Transfere TODAS as SUPER CATEGORIAS de PRODUTOS da TORVALOR 2000 para o STOCK ou VICE VERSA
 
-        Dim Con_Origem As New OleDbConnection
+        Using Con_Origem As New OleDbConnection
         Dim Cmd_Origem As New OleDbCommand()
 
 
@@ -45,7 +45,7 @@ Public Class TransferenciaProdutoseServicos
         Dim X As Integer = 0
         Dim Y As Integer = 0
         Dim Numeracao As Integer
-        Dim CodigoSuper, Designacao, Comentario As String
+        Dim CodigoSuper, Designacao, Comentario As Object
         Dim Expira, Excluido As Boolean
 
 
@@ -54,8 +54,8 @@ Public Class TransferenciaProdutoseServicos
             X = X + 1
 
 
-            ' Items are assigned to String and Boolean variables. A DBNull in any of these columns
-            ' makes the conversion throw and stops the copy at that row.
+            ' Text items are kept as Object, so a DBNull passes through to the insert. A DBNull in
+            ' Numeracao, Expira or Excluido makes the conversion throw and stops the copy at that row.
             Numeracao = Rd2.Item(0) 'Numeracao
             CodigoSuper = Rd2.Item(1) 'CodigoSuperCategoriaProduto
             Designacao = Rd2.Item(2) 'Designacao
@@ -66,7 +66,7 @@ Public Class TransferenciaProdutoseServicos
 
             ' Inserts go through a second connection because the reader still holds the source
             ' connection open. It is opened and closed for every row.
-            Dim Con_Destino5 As New OleDbConnection
+            Using Con_Destino5 As New OleDbConnection
             Dim Cmd_Destino5 As New OleDbCommand()
 
 
@@ -101,6 +101,7 @@ Public Class TransferenciaProdutoseServicos
             Rd5 = Cmd_Destino5.ExecuteReader
             Con_Destino5.Close()
             Y = Y + 1
+            End Using
 
         End While
 
@@ -109,6 +110,7 @@ Public Class TransferenciaProdutoseServicos
         ' The second = is a comparison, not an assignment. An empty source table gives 0 = 0 and
         ' returns True.
         TRANSFERIR_SUPER_CATEGORIAS = X = Y
+        End Using
 
 
     End Function
@@ -122,7 +124,7 @@ Public Class TransferenciaProdutoseServicos
 
         'Transfere TODAS as CATEGORIAS de PRODUTOS da TORVALOR 2000 para o STOCK ou VICE VERSA
 
-        Dim Con_Origem As New OleDbConnection
+        Using Con_Origem As New OleDbConnection
         Dim Cmd_Origem As New OleDbCommand()
 
 
@@ -142,7 +144,7 @@ Public Class TransferenciaProdutoseServicos
         Dim X As Integer = 0
         Dim Y As Integer = 0
         Dim Numeracao As Integer
-        Dim CodigoCategoria, Designacao, Comentario, CodigoSuperCategoriaProduto As String
+        Dim CodigoCategoria, Designacao, Comentario, CodigoSuperCategoriaProduto As Object
         Dim Expira, Excluido As Boolean
 
 
@@ -159,7 +161,7 @@ Public Class TransferenciaProdutoseServicos
             Excluido = Rd2.Item(5)
             CodigoSuperCategoriaProduto = Rd2.Item(6)
 
-            Dim Con_Destino5 As New OleDbConnection
+            Using Con_Destino5 As New OleDbConnection
             Dim Cmd_Destino5 As New OleDbCommand()
 
 
@@ -193,12 +195,14 @@ Public Class TransferenciaProdutoseServicos
             Rd5 = Cmd_Destino5.ExecuteReader
             Con_Destino5.Close()
             Y = Y + 1
+            End Using
 
         End While
 
 
         Con_Origem.Close()
         TRANSFERIR_CATEGORIAS1 = X = Y
+        End Using
 
 
     End Function
@@ -211,7 +215,7 @@ Public Class TransferenciaProdutoseServicos
 
         'Transfere TODAS as MICRO CATEGORIAS de PRODUTOS da TORVALOR 2000 para o STOCK ou VICE VERSA
 
-        Dim Con_Origem As New OleDbConnection
+        Using Con_Origem As New OleDbConnection
         Dim Cmd_Origem As New OleDbCommand()
 
 
@@ -231,7 +235,7 @@ Public Class TransferenciaProdutoseServicos
         Dim X As Integer = 0
         Dim Y As Integer = 0
         Dim Numeracao As Integer
-        Dim CodigoMicroCategoria, Designacao, Comentario, CodigoSuperCategoriaProduto As String
+        Dim CodigoMicroCategoria, Designacao, Comentario, CodigoSuperCategoriaProduto As Object
         Dim Expira, Excluido As Boolean
 
 
@@ -251,7 +255,7 @@ Public Class TransferenciaProdutoseServicos
             ' column below.
             CodigoSuperCategoriaProduto = Rd2.Item(6)
 
-            Dim Con_Destino5 As New OleDbConnection
+            Using Con_Destino5 As New OleDbConnection
             Dim Cmd_Destino5 As New OleDbCommand()
 
 
@@ -283,12 +287,14 @@ Public Class TransferenciaProdutoseServicos
             Rd5 = Cmd_Destino5.ExecuteReader
             Con_Destino5.Close()
             Y = Y + 1
+            End Using
 
         End While
 
 
         Con_Origem.Close()
         TRANSFERIR_micro_CATEGORIAS1 = X = Y
+        End Using
 
 
     End Function
@@ -300,7 +306,7 @@ Public Class TransferenciaProdutoseServicos
 
         'Transfere TODAS as CATEGORIAS de SERVICOS da TORVALOR 2000 para o STOCK ou VICE VERSA
 
-        Dim Con_Origem As New OleDbConnection
+        Using Con_Origem As New OleDbConnection
         Dim Cmd_Origem As New OleDbCommand()
 
 
@@ -320,7 +326,7 @@ Public Class TransferenciaProdutoseServicos
         Dim X As Integer = 0
         Dim Y As Integer = 0
         Dim Numeracao As Integer
-        Dim CodigoCategoriaServico, Designacao, Comentario As String
+        Dim CodigoCategoriaServico, Designacao, Comentario As Object
         Dim Excluido As Boolean
 
 
@@ -336,7 +342,7 @@ Public Class TransferenciaProdutoseServicos
             Excluido = Rd2.Item(4)
 
 
-            Dim Con_Destino5 As New OleDbConnection
+            Using Con_Destino5 As New OleDbConnection
             Dim Cmd_Destino5 As New OleDbCommand()
 
 
@@ -367,12 +373,14 @@ Public Class TransferenciaProdutoseServicos
             Rd5 = Cmd_Destino5.ExecuteReader
             Con_Destino5.Close()
             Y = Y + 1
+            End Using
 
         End While
 
 
         Con_Origem.Close()
         TRANSFERIR_CATEGORIAS_SERVICO1 = X = Y
+        End Using
 
 
     End Function
@@ -385,7 +393,7 @@ Public Class TransferenciaProdutoseServicos
 
         'Transfere TODAS as UNIDADES de PRODUTOS da TORVALOR 2000 para o STOCK ou VICE VERSA
 
-        Dim Con_Origem As New OleDbConnection
+        Using Con_Origem As New OleDbConnection
         Dim Cmd_Origem As New OleDbCommand()
 
 
@@ -405,7 +413,7 @@ Public Class TransferenciaProdutoseServicos
         Dim X As Integer = 0
         Dim Y As Integer = 0
         Dim Numeracao As Integer
-        Dim CodigoUnidade, Designacao, Comentario, Abreviatura As String
+        Dim CodigoUnidade, Designacao, Comentario, Abreviatura As Object
         Dim Excluido As Boolean
 
 
@@ -421,7 +429,7 @@ Public Class TransferenciaProdutoseServicos
             Excluido = Rd2.Item(4)
             Abreviatura = Rd2.Item(5)
 
-            Dim Con_Destino5 As New OleDbConnection
+            Using Con_Destino5 As New OleDbConnection
             Dim Cmd_Destino5 As New OleDbCommand()
 
 
@@ -452,12 +460,14 @@ Public Class TransferenciaProdutoseServicos
             Rd5 = Cmd_Destino5.ExecuteReader
             Con_Destino5.Close()
             Y = Y + 1
+            End Using
 
         End While
 
 
         Con_Origem.Close()
         TRANSFERIR_UNIDADES = X = Y
+        End Using
 
 
     End Function

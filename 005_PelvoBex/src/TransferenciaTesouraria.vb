@@ -41,19 +41,20 @@ Public Class TransferenciaTesouraria
             TotalDeRegistros += 1
 
 
-            ' Item indexes follow the SELECT column order in Campos. A DBNull in any column fails
-            ' the implicit conversion and throws, ending the whole copy.
+            ' Item indexes follow the SELECT column order in Campos. The optional text columns are
+            ' kept as Object, so a DBNull there passes through to the insert; a DBNull in any other
+            ' column fails the implicit conversion and throws, ending the whole copy.
             Dim Numeracao As Integer = Reader.Item(0)
             Dim CodigoClasseGasto As String = Reader.Item(1)
             Dim Designacao As String = Reader.Item(2)
-            Dim Comentario As String = Reader.Item(3)
+            Dim Comentario As Object = Reader.Item(3)
             Dim Natureza As String = Reader.Item(4)
             Dim Ehpadrao As Boolean = Reader.Item(5)
             Dim Excluido As Boolean = Reader.Item(6)
             Dim Classe As Integer = Reader.Item(7)
             Dim Conta As Integer = Reader.Item(8)
-            Dim SubContaPai As String = Reader.Item(9)
-            Dim Apelido As String = Reader.Item(10)
+            Dim SubContaPai As Object = Reader.Item(9)
+            Dim Apelido As Object = Reader.Item(10)
 
             'TABELA DE CLASSE DE GASTOS DESTINO ONDE SE VAI INSERIR OS DADOS
             Dim Conexao_Base_Dados_2 As New OleDb.OleDbConnection
@@ -143,14 +144,14 @@ Public Class TransferenciaTesouraria
             Dim Numeracao As Integer = Reader_4.Item(0)
             Dim CodigoCategoriaGasto As String = Reader_4.Item(1)
             Dim Designacao As String = Reader_4.Item(2)
-            Dim Comentario As String = Reader_4.Item(3)
+            Dim Comentario As Object = Reader_4.Item(3)
             Dim Natureza As String = Reader_4.Item(4)
             Dim Ehpadrao As Boolean = Reader_4.Item(5)
             Dim Classe As Integer = Reader_4.Item(6)
             Dim Conta As Integer = Reader_4.Item(7)
-            Dim SubContaPai As String = Reader_4.Item(8)
-            Dim Apelido As String = Reader_4.Item(9)
-            Dim CodigoClasseGasto As String = Reader_4.Item(10)
+            Dim SubContaPai As Object = Reader_4.Item(8)
+            Dim Apelido As Object = Reader_4.Item(9)
+            Dim CodigoClasseGasto As Object = Reader_4.Item(10)
             Dim Excluido As Boolean = Reader_4.Item(11)
 
             'TABELA DE CATEGORIA DE GASTOS DESTINO ONDE SE VAI INSERIR OS DADOS
