@@ -20,6 +20,7 @@ Public Class TransferenciaTabelasAGT
         Dim Cmd50 As New OleDbCommand
         CN50.ConnectionString = StCon_Origem50
         CN50.Open()
+        Try
 
         Dim Campos50 As String = "CodigoDaActividadeEconomica, Designacao, Excluido"
         Dim Valores50 As String = ""
@@ -67,11 +68,13 @@ Public Class TransferenciaTabelasAGT
             CmdDestino50.CommandText = StrCmdInsert50
             CmdDestino50.CommandType = CommandType.Text
             CmdDestino50.Connection = CNDestino50
+            Try
             Dim drDestino50 As OleDbDataReader = CmdDestino50.ExecuteReader
+            Finally
             CNDestino50.Close()
+            End Try
             QuantidadeTransferidaComSucesso50 += 1
         End While
-        CN50.Close()
 
         ' Both counters rise once in every pass, so they end equal whenever the loop finishes.
         ' A failing Open or insert ends the method with an exception instead of reaching this
@@ -79,6 +82,9 @@ Public Class TransferenciaTabelasAGT
         Dim Resultado50 As Boolean = QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
 
         Return Resultado50
+        Finally
+            CN50.Close()
+        End Try
     End Function
 
 
@@ -165,7 +171,7 @@ Public Class TransferenciaTabelasAGT
             Dim CodigoForma50 As String = dr50.Item(1)
             Dim Designacao50 As String = dr50.Item(2)
             Dim EhPadrao50 As Boolean = dr50.Item(3)
-            Dim Comentario50 As String = dr50.Item(4)
+            Dim Comentario50 As String = If(IsDBNull(dr50.Item(4)), Nothing, CStr(dr50.Item(4)))
 
             Dim VamosUsar50 As Boolean = dr50.Item(5)
             Dim Conta50 As String = dr50.Item(6)
@@ -183,7 +189,7 @@ Public Class TransferenciaTabelasAGT
             Dim ValoreCampos50 As String = "" & Numeracao50 & ", '" & Replace(CodigoForma50, "'", "''") & "', '" & Replace(Designacao50, "'", "''") & "', " & EhPadrao50 & ","
             ' TaxaDesconto is turned into text with the current culture and then quoted, so
             ' 0.5 becomes '0.5' or '0,5'. The destination must convert that text to a number.
-            Dim ValoreCampos50_2 As String = "'" & Replace(Comentario50, "'", "''") & "', " & VamosUsar50 & ", '" & Replace(Conta50, "'", "''") & "', '" & TaxaDesconto50 & "'"
+            Dim ValoreCampos50_2 As String = If(Comentario50 Is Nothing, "NULL", "'" & Replace(Comentario50, "'", "''") & "'") & ", " & VamosUsar50 & ", '" & Replace(Conta50, "'", "''") & "', '" & TaxaDesconto50 & "'"
             Dim ValoreCampos50_Final As String = ValoreCampos50 + ValoreCampos50_2
             Dim StrCmdInsert50 As String = "INSERT INTO tb100FormasDePgmto (" & NomeCamposDestino50 & ") VALUES (" & ValoreCampos50_Final & ")"
             CmdDestino50.CommandText = StrCmdInsert50
@@ -234,9 +240,9 @@ Public Class TransferenciaTabelasAGT
             Dim CodigoImpostoAGT50 As String = dr50.Item(4)
             Dim DescricaoDoImposto50 As String = dr50.Item(5)
 
-            ' A NULL date cannot convert to Date and throws here, like a NULL in any other
-            ' column.
-            Dim DataDeFimDeVigencia50 As Date = dr50.Item(6)
+            ' A NULL date is kept as an empty value here and written as NULL below; a NULL in
+            ' any other column still throws.
+            Dim DataDeFimDeVigencia50 As Date? = If(IsDBNull(dr50.Item(6)), CType(Nothing, Date?), CDate(dr50.Item(6)))
             Dim EhEstatico50 As Boolean = dr50.Item(7)
             Dim TaxaDoImposto50 As Double = dr50.Item(8)
             Dim MontanteDoImposto50 As Double = dr50.Item(9)
@@ -259,7 +265,7 @@ Public Class TransferenciaTabelasAGT
             Dim ValoreCampos50 As String = "" & Numeracao50 & ", '" & Replace(CodigoCategoriaImposto50, "'", "''") & "', '" & Replace(CodigoImposto50, "'", "''") & "', '" & Replace(PaisDoImposto50, "'", "''") & "', '" & Replace(CodigoImpostoAGT50, "'", "''") & "',"
             ' The end-of-validity date is written as text in the current culture's date
             ' format, inside quotes. The destination must parse that format back into a date.
-            Dim ValoreCampos50_2 As String = "'" & Replace(DescricaoDoImposto50, "'", "''") & "', '" & DataDeFimDeVigencia50 & "', " & EhEstatico50 & ","
+            Dim ValoreCampos50_2 As String = "'" & Replace(DescricaoDoImposto50, "'", "''") & "', " & If(DataDeFimDeVigencia50.HasValue, "'" & DataDeFimDeVigencia50.Value & "'", "NULL") & ", " & EhEstatico50 & ","
             ' The rate and the amount are Doubles formatted with the current culture and sent
             ' as quoted text. For example, 14.5 becomes '14.5' or '14,5' depending on the
             ' culture.
