@@ -15,6 +15,7 @@ Public Class TransferenciaTesouraria
         Dim Conexao_Base_Dados As New OleDb.OleDbConnection
         Conexao_Base_Dados.ConnectionString = StCon_Origem50
         Conexao_Base_Dados.Open()
+        Try
 
         Dim Cmd As New OleDb.OleDbCommand
 
@@ -61,6 +62,7 @@ Public Class TransferenciaTesouraria
             Dim Cmd_2 As New OleDb.OleDbCommand
             Conexao_Base_Dados_2.ConnectionString = StCon_Destino50
             Conexao_Base_Dados_2.Open()
+            Try
 
             'Insert dos dados
 
@@ -96,16 +98,19 @@ Public Class TransferenciaTesouraria
             Cmd_2.Parameters.AddWithValue("?", Apelido)
             ' The INSERT runs at this call; the returned reader is not read.
             Dim Reader_2 As OleDb.OleDbDataReader = Cmd_2.ExecuteReader()
-            Conexao_Base_Dados_2.Close()
+            Finally
+                Conexao_Base_Dados_2.Close()
+            End Try
 
             TotalDeRegistrosTranferidos += 1
         End While
-        Conexao_Base_Dados.Close()
-
         ' Both counters rise together after each insert, and an insert that throws leaves the
         ' method by exception, so this comparison is reached only when every row read was
         ' inserted. An empty source table gives 0 = 0 and returns True.
         Return TotalDeRegistros = TotalDeRegistrosTranferidos
+        Finally
+            Conexao_Base_Dados.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -117,6 +122,7 @@ Public Class TransferenciaTesouraria
         Dim Conexao_Base_Dados_4 As New OleDb.OleDbConnection
         Conexao_Base_Dados_4.ConnectionString = StCon_Origem50
         Conexao_Base_Dados_4.Open()
+        Try
 
         Dim Cmd_4 As New OleDb.OleDbCommand
 
@@ -159,6 +165,7 @@ Public Class TransferenciaTesouraria
             Dim Cmd_5 As New OleDb.OleDbCommand
             Conexao_Base_Dados_5.ConnectionString = StCon_Destino50
             Conexao_Base_Dados_5.Open()
+            Try
 
             'Insert dos dados
 
@@ -191,13 +198,17 @@ Public Class TransferenciaTesouraria
             Cmd_5.Parameters.AddWithValue("?", CodigoClasseGasto)
             Cmd_5.Parameters.AddWithValue("?", Excluido)
             Dim Reader_5 As OleDb.OleDbDataReader = Cmd_5.ExecuteReader()
-            Conexao_Base_Dados_5.Close()
+            Finally
+                Conexao_Base_Dados_5.Close()
+            End Try
 
             TotalDeRegistrosTranferidos_4 += 1
         End While
-        Conexao_Base_Dados_4.Close()
 
         Return TotalDeRegistros_4 = TotalDeRegistrosTranferidos_4
+        Finally
+            Conexao_Base_Dados_4.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -209,6 +220,7 @@ Public Class TransferenciaTesouraria
         Dim Conexao_Base_Dados_4 As New OleDb.OleDbConnection
         Conexao_Base_Dados_4.ConnectionString = StCon_Origem50
         Conexao_Base_Dados_4.Open()
+        Try
 
         Dim Cmd_4 As New OleDb.OleDbCommand
 
@@ -244,6 +256,7 @@ Public Class TransferenciaTesouraria
             Dim Cmd_5 As New OleDb.OleDbCommand
             Conexao_Base_Dados_5.ConnectionString = StCon_Destino50
             Conexao_Base_Dados_5.Open()
+            Try
 
             'Insert dos dados
 
@@ -268,13 +281,17 @@ Public Class TransferenciaTesouraria
             Cmd_5.Parameters.AddWithValue("?", Designacao)
             Cmd_5.Parameters.AddWithValue("?", Excluido)
             Dim Reader_5 As OleDb.OleDbDataReader = Cmd_5.ExecuteReader()
-            Conexao_Base_Dados_5.Close()
+            Finally
+                Conexao_Base_Dados_5.Close()
+            End Try
 
             TotalDeRegistrosTranferidos_4 += 1
         End While
-        Conexao_Base_Dados_4.Close()
 
         Return TotalDeRegistros_4 = TotalDeRegistrosTranferidos_4
+        Finally
+            Conexao_Base_Dados_4.Close()
+        End Try
     End Function
 
     ''' <summary>
