@@ -69,4 +69,24 @@ Public Class PelvoBexGlueTests
         End Try
     End Sub
 
+    ' The master-data copy (TransferenciaUNIVERSAL): each customer keeps its own number (Numeracao), from
+    ' which the program draws the next one, rather than all arriving as 1.
+    <Fact>
+    Public Sub ACopiaDosClientesGuardaONumeroDeCadaUm()
+        Dim Clientes As String = "INSERT INTO tb01Clientes (Numeracao, CodigoCliente, Designacao, CodigoCategoriaCliente, Excluido, LimiteDeCredito, NumeroComprasDeProduto, NumeroComprasDeServicos, VolumeDeCompras, SaldoContacorrente, DataDaPrimeiraCompra, DataDaUltimaCompra, DataRegisto, Endereco, Telefone1, Telefone2, Email, Site, Contribuinte, Comentario, CodigoDeContas, NomeCidade, CodigoPostal, NumeroDoFax, IdAutoFacturacao, EnderecoDeExpedicao, EnderecoDeFacturacao, CodigoProvincia, CodigoMunicipio, CodigoPais, NomeDaRua, NumeroDaPorta, NomeDeContactoNaEmpresa, CompanyName, EnderecoPadraoXML, CanalDeNotificacao, GeneroDoCliente, TipoDeContabilidade) " &
+            "SELECT 4, 'CLX1', 'Ana Kiala', '0', 0, 0, 0, 0, 0, 0, '2026-01-05', '2026-01-05', '2026-01-05', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '' UNION ALL SELECT 5, 'CLX2', 'Bento Nzau', '0', 0, 0, 0, 0, 0, 0, '2026-01-05', '2026-01-05', '2026-01-05', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '';"
+        Dim Origem As String = Base("DELETE FROM tb01Clientes;" & Clientes)
+        Dim Destino As String = Base("DELETE FROM tb01Clientes;")
+        Try
+            Assert.True(TransferenciaUNIVERSAL.B1_TRANSFERIR_CLIENTES(Origem, Destino))
+            Using Conexao As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Destino.Split("'"c)(3))
+                Conexao.Open()
+                Assert.Equal("CLX1=4;CLX2=5", CStr(New Mono.Data.Sqlite.SqliteCommand("SELECT group_concat(CodigoCliente || '=' || Numeracao, ';') FROM (SELECT CodigoCliente, Numeracao FROM tb01Clientes ORDER BY CodigoCliente)", Conexao).ExecuteScalar()))
+            End Using
+        Finally
+            File.Delete(Origem.Split("'"c)(3))
+            File.Delete(Destino.Split("'"c)(3))
+        End Try
+    End Sub
+
 End Class

@@ -20,7 +20,7 @@ Public Class TransferenciaUNIVERSAL
         Dim CD1 As OleDbConnection = New OleDbConnection()
         Dim CMD1 As OleDbCommand = New OleDbCommand()
 
-        Dim CD2 As OleDbConnection
+        Dim CD2 As OleDbConnection = Nothing
         Dim CMD2 As OleDbCommand
 
         Dim sT0 As String
@@ -61,6 +61,7 @@ Public Class TransferenciaUNIVERSAL
 
         ' Each row is inserted and committed on its own, with no transaction around the loop. If
         ' the loop stops part-way, the rows already inserted stay in the target.
+        Try
         While LeitorBD.Read()
             i = i + 1
             ' Item returns Object and is converted on assignment. A NULL in any of these columns
@@ -99,8 +100,11 @@ Public Class TransferenciaUNIVERSAL
 
             k = k + 1
         End While
-
-        CD1.Close()
+        Finally
+            LeitorBD.Close()
+            CD1.Close()
+            If CD2 IsNot Nothing Then CD2.Close()
+        End Try
 
         ' i counts rows read and k counts inserts that returned. For example, 3 rows read and 3
         ' inserted gives True. An empty source table gives i = k = 0, which also returns True.
@@ -112,7 +116,7 @@ Public Class TransferenciaUNIVERSAL
     End Function
 
     ''' <summary>
-    ''' Copies customers joined to their category. All 35 selected columns are read by position, so
+    ''' Copies customers joined to their category. All 36 selected columns are read by position, so
     ''' the SELECT list and the reads below must stay in the same order.
     ''' </summary>
     Public Shared Function B1_TRANSFERIR_CLIENTES(ByVal sTa50 As String, ByVal sTb50 As String) As Boolean
@@ -154,7 +158,7 @@ Public Class TransferenciaUNIVERSAL
         sT06 = " E.CodigoMunicipio, E.CodigoPais, E.NomeDaRua, E.NumeroDaPorta,"
         sT07 = " E.NomeDeContactoNaEmpresa, E.LimiteDeCredito, E.CompanyName, E.EnderecoPadraoXML,"
         sT08 = " E.NumeroComprasDeProduto, E.NumeroComprasDeServicos, E.VolumeDeCompras, E.DataDaPrimeiraCompra,"
-        sT09 = " E.DataDaUltimaCompra,E.SaldoContacorrente, E.CanalDeNotificacao, C.Designacao"
+        sT09 = " E.DataDaUltimaCompra,E.SaldoContacorrente, E.CanalDeNotificacao, C.Designacao, E.Numeracao"
         sT0 = sT01 & sT02 & sT03 & sT04 & sT05 & sT06 & sT07 & sT08 & sT09
         sT00 = " WHERE E.CodigoCategoriaCliente = C.CodigoCategoriaCliente"
         ' This is an inner join with the categories table. A customer whose CodigoCategoriaCliente
@@ -187,7 +191,7 @@ Public Class TransferenciaUNIVERSAL
         While LeitorBD.Read()
             i = i + 1
 
-            Numeracao = 1
+            Numeracao = LeitorBD.Item(35)
             ' GetString requires the column to be text and not NULL. A NULL here throws and ends
             ' the copy.
             CodigoCliente = LeitorBD.GetString(0)
@@ -273,7 +277,7 @@ Public Class TransferenciaUNIVERSAL
             Dim sT0_07 As String
             Dim sT0_08 As String
 
-            ' Numeracao is written from the local variable, not from a source column.
+            ' Numeracao is written from the source column E.Numeracao, read last.
             sT0_01 = "" & Numeracao & ", '" & SqlTexto(CodigoCliente) & "','" & SqlTexto(Designacao) & "', '" & SqlTexto(CodigoCategoria) & "',"
             sT0_02 = "'" & SqlTexto(Endereco) & "','" & SqlTexto(Telefone1) & "', '" & SqlTexto(Telefone2) & "', '" & SqlTexto(Email) & "',"
             sT0_03 = "'" & SqlTexto(Site1) & "', '" & SqlTexto(Contribuinte) & "', '" & SqlTexto(Comentario) & "', " & Excluido & ","
@@ -357,7 +361,7 @@ Public Class TransferenciaUNIVERSAL
         sT06 = " E.CodigoMunicipio, E.CodigoPais, E.NomeDaRua, E.NumeroDaPorta,"
         sT07 = " E.NomeDeContactoNaEmpresa, E.LimiteDeCredito, E.CompanyName, E.EnderecoPadraoXML,"
         sT08 = " E.NumeroComprasDeProduto, E.NumeroComprasDeServicos, E.VolumeDeCompras, E.DataDaPrimeiraCompra,"
-        sT09 = " E.DataDaUltimaCompra,E.SaldoContacorrente, E.CanalDeNotificacao, C.Designacao"
+        sT09 = " E.DataDaUltimaCompra,E.SaldoContacorrente, E.CanalDeNotificacao, C.Designacao, E.Numeracao"
         sT0 = sT01 & sT02 & sT03 & sT04 & sT05 & sT06 & sT07 & sT08 & sT09
         sT00 = " WHERE E.CodigoCategoriaFornecedor = C.CodigoCategoriaFornecedor"
         ' This is an inner join with the supplier categories table. A supplier whose category code
@@ -390,7 +394,7 @@ Public Class TransferenciaUNIVERSAL
         While LeitorBD.Read()
             i = i + 1
 
-            Numeracao = 1
+            Numeracao = LeitorBD.Item(35)
             CodigoCliente = LeitorBD.GetString(0)
             Designacao = LeitorBD.GetString(1)
             CodigoCategoria = LeitorBD.GetString(2)
