@@ -17,6 +17,7 @@ Public Class TransferenciaVARIAVEIS
 
         db.ConnectionString = sTa50
         db.Open()
+        Try
         '--Campos Da Tabela tbConfVariveisInteiras
         ' 1 Grupo 
         ' 2 Nome 
@@ -55,6 +56,7 @@ Public Class TransferenciaVARIAVEIS
             Dim commandB As New System.Data.OleDb.OleDbCommand()
             dbB.ConnectionString = sTb50
             dbB.Open()
+            Try
             Dim O_Campos As String = "Grupo, Nome, Valor, DescricaoDoGrupo"
             Dim O_Valores As String = "?, ?, ?, ?"
             Dim SQLB As String = "INSERT INTO tbConfVariveisInteiras (" & O_Campos & ") VALUES (" & O_Valores & ")"
@@ -71,6 +73,9 @@ Public Class TransferenciaVARIAVEIS
             ' The INSERT runs through ExecuteReader; it returns no rows and readerB is never read.
             Dim readerB As System.Data.OleDb.OleDbDataReader = commandB.ExecuteReader
             dbB.Close()
+            Finally
+                dbB.Close()
+            End Try
             JJ += 1
         End While
         ' The source connection stays open for the whole loop and is closed only after the last
@@ -78,6 +83,9 @@ Public Class TransferenciaVARIAVEIS
         db.Close()
 
         T1_TRANSFERIR_VARIAVEIS_INTEIRAS = (II = JJ)
+        Finally
+            db.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Copies tbConfVariaveisstring and then stamps the program version into the destination copy.
@@ -218,6 +226,7 @@ Public Class TransferenciaVARIAVEIS
 
         db.ConnectionString = sTa50
         db.Open()
+        Try
         '--Campos Da Tabela tb00PreferenciasGerais
         ' 1 ----------
         '----------
@@ -267,6 +276,9 @@ Public Class TransferenciaVARIAVEIS
         db.Close()
 
         T4_TRANSFERIR_VARIAVEIS_DOUBLE = (II = JJ)
+        Finally
+            db.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Copies tbConfVariveisBoleanas; Valor goes through Boolean, so a null source value throws.
@@ -489,6 +501,7 @@ Public Class TransferenciaVARIAVEIS
 
         db.ConnectionString = sTa50
         db.Open()
+        Try
         '--Campos Da Tabela tb00ParametrosEmpresa
         ' 1 Designacao 
         ' 2 Contribuinte 
@@ -584,6 +597,9 @@ Public Class TransferenciaVARIAVEIS
         db.Close()
 
         T8_PARAMETROS_DA_EMPRESA_DA_EMPRESA = (II = JJ)
+        Finally
+            db.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Copies the document signers in tbConfVariaveisAssinantes, seven columns per row; NumeroOrdem
@@ -677,6 +693,7 @@ Public Class TransferenciaVARIAVEIS
         Dim commandB As New System.Data.OleDb.OleDbCommand()
         dbB.ConnectionString = sTa50
         dbB.Open()
+        Try
         ' The row name is fixed in the SQL text; only the version text is passed as a parameter.
         SQL = "UPDATE tbConfVariaveisstring SET Valor = ? WHERE Nome = 'JALNEVAN_Versao'"
         commandB.CommandText = SQL
@@ -685,6 +702,9 @@ Public Class TransferenciaVARIAVEIS
         commandB.Parameters.AddWithValue("@Valor", VERSAO)
         Dim readerB As System.Data.OleDb.OleDbDataReader = commandB.ExecuteReader
         dbB.Close()
+        Finally
+            dbB.Close()
+        End Try
         Return True
         '--
 
