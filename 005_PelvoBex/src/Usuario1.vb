@@ -11,7 +11,7 @@ Public Class Usuario1
     ''' CodigoFuncionario. A null username is sent as an empty string.
     ''' </summary>
     Public Shared Function BUSCAR(ByVal Username50 As String) As Usuario1
-        Dim Ligacao10 As New OleDbConnection
+        Using Ligacao10 As New OleDbConnection
         Dim Comando10 As New OleDbCommand
         Ligacao10.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Ligacao10.Open()
@@ -29,7 +29,7 @@ Public Class Usuario1
         ' OLE DB binds parameters by position, so this value fills the single "?" whatever name it
         ' is given.
         Comando10.Parameters.AddWithValue("@Username", If(Username50, ""))
-        Dim dr10 As OleDbDataReader = Comando10.ExecuteReader()
+        Using dr10 As OleDbDataReader = Comando10.ExecuteReader()
         ' Only the first matching row is used. If no row matches, the GetString calls below raise
         ' an exception.
         dr10.Read()
@@ -38,5 +38,7 @@ Public Class Usuario1
         obt10.CODIGO = dr10.GetString(1)
         obt10.NOME = dr10.GetString(2)
         Return obt10
+        End Using
+        End Using
     End Function
 End Class
