@@ -18,7 +18,7 @@ Public Class VendaDoCaixaDetalhadissimo
     ''' PrecoTotalProdutoDouble stays numeric.
     ''' </summary>
     Public Overloads Shared Function BUSCAR_DE_UMA_ACTIVIDADE(ByVal St50 As String, ByVal IdVenda50 As String) As List(Of VendaDoCaixaDetalhadissimo)
-        Dim Conn50 As New OleDb.OleDbConnection
+        Using Conn50 As New OleDb.OleDbConnection
         Dim Cmd50 As New OleDb.OleDbCommand
         Conn50.ConnectionString = St50
         Conn50.Open()
@@ -39,9 +39,7 @@ Public Class VendaDoCaixaDetalhadissimo
         ' the order they appear in the SQL.
         Cmd50.Parameters.AddWithValue("?", If(IdVenda50, ""))
 
-        Dim DReader50 As OleDb.OleDbDataReader
-
-        DReader50 = Cmd50.ExecuteReader()
+        Using DReader50 As OleDb.OleDbDataReader = Cmd50.ExecuteReader()
         Dim ListaTemp50 As New List(Of VendaDoCaixaDetalhadissimo)
         Dim TempCliente50 As VendaDoCaixaDetalhadissimo
         Do While DReader50.Read
@@ -58,6 +56,8 @@ Public Class VendaDoCaixaDetalhadissimo
         Loop
         Conn50.Close()
         Return ListaTemp50
+        End Using
+        End Using
     End Function
 
 End Class
