@@ -111,6 +111,7 @@ Public Sub New(String_de_conexao_local50 As String)
 
         DbConn1.ConnectionString = String_de_conexao_local80
         DbConn1.Open()
+        Try
 
 
         Dim SQLConstruirCriterio As String
@@ -127,7 +128,7 @@ Public Sub New(String_de_conexao_local50 As String)
         Dim LinhaDeColunasParaTbBarraDoProjecto03 As String = "DescontoFinanceiro, ImpostoDeConsumo, EstadoDoDocumento, CodigoDoDocumentoNoSaft, CaeNata, Username, EstadoDoDocumento, TipoDeEmissao"
         Dim LinhaDeColunasParaTbBarraDoProjecto As String = LinhaDeColunasParaTbBarraDoProjecto01 & LinhaDeColunasParaTbBarraDoProjecto02 & LinhaDeColunasParaTbBarraDoProjecto03
 
-        Dim strSql1 As String = "SELECT " & LinhaDeColunasParaTbBarraDoProjecto & " FROM tb03VendasMercadoria WHERE " & SQLConstruirCriterio & ""
+        Dim strSql1 As String = "SELECT " & LinhaDeColunasParaTbBarraDoProjecto & " FROM tb03VendasMercadoria WHERE " & SQLConstruirCriterio & SQLOrdenacaoDestaBusca
 
         DbCmd1.CommandText = strSql1
         DbCmd1.CommandType = CommandType.Text
@@ -386,10 +387,11 @@ Public Sub New(String_de_conexao_local50 As String)
 
         End While
 
-        ' The connection is closed only after all sales and their product lines have been read.
-        DbConn1.Close()
-
         Return ListaActividade01
+        Finally
+            ' The connection is closed after all sales and their product lines have been read, or when reading fails.
+            DbConn1.Close()
+        End Try
     End Function
 
 
