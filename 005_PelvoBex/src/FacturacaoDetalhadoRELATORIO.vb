@@ -209,7 +209,7 @@ Public Class FacturacaoDetalhadoRELATORIO
 
 
             s.TaxaImpostoSelo = NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.A1_Imposto_de_Selo
-            s.TaxaImpostoSeloTexto = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(s.TaxaImpostoSelo, False, "AOA", 4)
+            s.TaxaImpostoSeloTexto = s.TaxaImpostoSelo
 
             ' The rate is a percentage of the amount with IVA. For example, 1% of 1083 gives
             ' 10.83. It is computed first and then zeroed for annulled documents.

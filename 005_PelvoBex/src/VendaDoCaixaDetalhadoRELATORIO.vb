@@ -193,6 +193,9 @@ Public Class VendaDoCaixaDetalhadoRELATORIO
         cnn.ConnectionString = String_de_conexao_local80
         cnn.Open()
 
+        Dim dr As OleDbDataReader = Nothing
+        Try
+
         Dim str_condicao As String
 
         ' Only a named user adds the positional ? parameter. OLE DB matches parameters by order,
@@ -241,7 +244,6 @@ Public Class VendaDoCaixaDetalhadoRELATORIO
         cmd.CommandType = CommandType.Text
         cmd.Connection = cnn
 
-        Dim dr As OleDbDataReader
         dr = cmd.ExecuteReader
 
         Dim linha As Integer
@@ -338,8 +340,7 @@ Public Class VendaDoCaixaDetalhadoRELATORIO
             ' The rate is read from global state for each row, so every row carries the rate in
             ' force when the query ran.
             caixaVendaIndividual_No_Relatorio.TaxaImpostoSelo = NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.A1_Imposto_de_Selo
-            caixaVendaIndividual_No_Relatorio.TaxaImpostoSeloTexto = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(
-                                        caixaVendaIndividual_No_Relatorio.TaxaImpostoSelo, False, "AOA", 4)
+            caixaVendaIndividual_No_Relatorio.TaxaImpostoSeloTexto = caixaVendaIndividual_No_Relatorio.TaxaImpostoSelo
 
             ' Stamp duty is charged on the value with VAT. At a rate of 1, 10830 gives 108.30. It
             ' is zeroed for cancelled rows because the value with VAT is not zeroed for them.
@@ -508,9 +509,11 @@ Public Class VendaDoCaixaDetalhadoRELATORIO
             lista.Add(caixaVendaIndividual_No_Relatorio)
         Loop
 
-        cnn.Close()
-
         Return lista
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cnn.Close()
+        End Try
 
     End Function
 
