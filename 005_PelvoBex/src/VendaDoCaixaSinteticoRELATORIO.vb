@@ -88,6 +88,8 @@ Public Class VendaDoCaixaSinteticoRELATORIO
 
         oleDbConnection1.ConnectionString = String_de_conexao_local80
         oleDbConnection1.Open()
+        Dim reader As OleDbDataReader = Nothing
+        Try
 
         Dim Condição As String
         Dim Campo_a_Listar As String
@@ -113,7 +115,6 @@ Public Class VendaDoCaixaSinteticoRELATORIO
         oleDbCommand1.CommandType = CommandType.Text
         oleDbCommand1.Connection = oleDbConnection1
 
-        Dim reader As OleDbDataReader
         reader = oleDbCommand1.ExecuteReader()
         Dim VendaLiquido As Double = 0.0
         Dim VendaCaixa As Double = 0.0
@@ -269,8 +270,11 @@ Public Class VendaDoCaixaSinteticoRELATORIO
         End While
 
 
-        oleDbConnection1.Close()
         Return Lista
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            oleDbConnection1.Close()
+        End Try
     End Function
 
 #End Region
