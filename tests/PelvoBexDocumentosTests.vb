@@ -144,3 +144,29 @@ Public Class PelvoBexDocumentosTests
         Assert.False(Series.EXISTE_UMA_SERIE_PADRAO_EM_DIA23("P"))
     End Sub
 End Class
+
+' 005's sales documents read as one uniform record (VendaUniversalOK, for the period's report), on a copy
+' of the built jalnevan database made the run's database; they share it with the other tests of 005's
+' session, so they run in the collection Sessao005.
+<Collection("Sessao005")>
+Public Class PelvoBexDocumentosDaVendaTests
+
+    ' A sale with a commercial discount of 10 and a financial one of 5 keeps each in its own field and
+    ' 15 as the total; confirmed and not rectified, it reads back as confirmed.
+    <Fact>
+    Public Sub VendaDeMercadoriaGuardaCadaDescontoEAConfirmacao()
+        PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao = Base(
+            "INSERT INTO tb03VendasMercadoria (CodigoVenda, CodigoCliente, NomeCliente, ValorVenda, DataRegistoDiario, Username, ValorCaixa, DescontoComercial, DescontoFinanceiro, Confirmada, ImpostoDeConsumo, " &
+            "EstadoDoDocumento, CodigoEncomenda, DataDaUltimaModificacao, MotivoDaAlteracaoDoEstado, UsernameDoModificador, CodigoDeBarrasDaVenda, TipoDeEmissao, NifDoCliente, TelefoneDoCliente, " &
+            "CodigoDoDocumentoNoSaft, DataEnvioDaMercadoria, EnderecoDeCargaXML, EnderecoDeDescargaXML, MoradaDoCliente, OrigemDoDocumento, CodigoActividadeEconomicaAGT, CaeNata, EstadoDeRectificacaoPorNC) " &
+            "VALUES ('VX1', '0', 'Consumidor final', 1000, '2026-12-10 00:00:00', 'admin', 1125, 10, 5, 1, 140, " &
+            "'N', 'Vazio', '2026-12-10 00:00:00', 'Vazio', 'admin', 'Vazio', 'FR', '999999999', '0', " &
+            "'FR A/1', '2026-12-10 00:00:00', 'Vazio', 'Vazio', 'Vazio', 'P', '47190', 'CN', 'N');")
+
+        Dim Venda As PelvoBex.VendaUniversalOK = PelvoBex.VendaUniversalOK.CONVERTER_DOCUMENTO_PARA_VENDA_UNIVERSAL("VX1", "VD")
+        Assert.Equal({10.0, 5.0, 15.0}, {Venda.ValorDescontoComercial, Venda.ValorDescontoFinanceiro, Venda.ValorDescontoTotal})
+        Dim Lida As PelvoBex.VendaOK = PelvoBex.VendaOK.BUSCAR_UMA_VENDA_DE_MERCADORIA23("VX1")
+        Assert.True(Lida.Foi_Confirmada)
+        Assert.False(Lida.Foi_Rectificada)
+    End Sub
+End Class

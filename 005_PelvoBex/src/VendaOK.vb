@@ -86,6 +86,7 @@ Public Class VendaOK
 
         Conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Conex.Open()
+        Try
 
         ' The reader indices below follow this column order, so inserting or moving a column
         ' shifts every index after it. Each piece ends with a comma so that joined they form one
@@ -136,9 +137,9 @@ Public Class VendaOK
         Universal.ValorBanco = Reader(10)
         Universal.ValorDescontoComercial = Reader(11)
         Universal.ValorDescontoFinanceiro = Reader(12)
-        ' From here ValorDescontoFinanceiro holds commercial plus financial discount, e.g. 10 + 5
-        ' = 15. ValorDescontoTotal is left at 0.
-        Universal.ValorDescontoFinanceiro = Universal.ValorDescontoComercial + Universal.ValorDescontoFinanceiro
+        ' ValorDescontoTotal holds commercial plus financial discount, e.g. 10 + 5
+        ' = 15.
+        Universal.ValorDescontoTotal = Universal.ValorDescontoComercial + Universal.ValorDescontoFinanceiro
         Universal.AnoEconomico = Reader(13)
         Pago = Reader(14)
         NYCX = Reader(15)
@@ -185,15 +186,17 @@ Public Class VendaOK
         ' FoiAnulado is a String, so it receives "True" or "False" here, from status "A" in any
         ' case.
         Universal.FoiAnulado = UCase(Universal.Estado_do_documento) = "A"
-        ' This replaces the Confirmada value read from column 17 with the rectification status
+        ' Foi_Rectificada is set from the rectification status
         ' test.
-        Universal.Foi_Confirmada = UCase(Universal.EstadoDeRectificacao) = "T"
+        Universal.Foi_Rectificada = UCase(Universal.EstadoDeRectificacao) = "T"
 
         Valorcliente = Pago - Universal.ValorLiquido
         Dim num = New Torvalor.NumeroPorExtenso
 
-        Conex.Close()
         Return Universal
+        Finally
+            Conex.Close()
+        End Try
 
     End Function
 
@@ -211,6 +214,7 @@ Public Class VendaOK
 
         Conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Conex.Open()
+        Try
 
         ColunasTb00 = "CodigoVenda"
 
@@ -238,8 +242,10 @@ Public Class VendaOK
 
         End While
 
-        Conex.Close()
         Return Lista
+        Finally
+            Conex.Close()
+        End Try
 
     End Function
 
