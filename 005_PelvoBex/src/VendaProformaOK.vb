@@ -49,6 +49,7 @@ Public Class VendaProformaOK
 
         Connect.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Connect.Open()
+        Try
 
 
         Dim Campos1 As String
@@ -147,8 +148,10 @@ Public Class VendaProformaOK
             End If
         End If
         Venda_final.Nome_TipoDoc = "Pró-Forma"
-        Connect.Close()
         Return Venda_final
+        Finally
+            Connect.Close()
+        End Try
     End Function
 
     ''' <summary>
