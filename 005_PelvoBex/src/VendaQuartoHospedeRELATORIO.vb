@@ -63,6 +63,7 @@ Public Class VendaQuartoHospedeRELATORIO
         Dim Comando2 As New OleDbCommand
         Conexao2.ConnectionString = dalbenia.String_de_Conexao
         Conexao2.Open()
+        Try
 
         Dim Vista1, Vista2, Vista3, Vista4, Vista5 As String
         Vista1 = "O.CodigoQuarto, O.CodigoServicoQuarto, O.CodigoOcupacaoQuarto,"
@@ -190,9 +191,11 @@ Public Class VendaQuartoHospedeRELATORIO
 
             Lista2.Add(OperadorQueRegistou)
         Loop
-        Conexao2.Close()
 
         Return Lista2
+        Finally
+        Conexao2.Close()
+        End Try
 
     End Function
 
