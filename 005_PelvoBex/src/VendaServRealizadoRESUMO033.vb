@@ -50,7 +50,20 @@ Public Class VendaServRealizadoRESUMO033
         Dim i As Integer
         Dim Con As New OleDbConnection
         Con.ConnectionString = String_de_conexao_local80
+        Dim ListaDeItens As New List(Of VendaDeServicodMecanicosDetalheResumo33)
+        Dim SomaPrecoUnitario As Double = 0
+        Dim SomaTotalSemDesconto As Double = 0
+        Dim SomaDescontoComercial As Double = 0
+        Dim SomaTotalImposto As Double = 0
+        Dim SomaTotalComDesconto As Double = 0
+        Dim SomaTotalNaoTributavel As Double = 0
+        Dim Desconto_Financeiro As Double = 0
+        Dim Valor_Adiantado As Double = 0
+        Dim DataCriacaoFatura As DateTime = Now.Date
+
+        Dim AcordosXML As Object = ""
         Con.Open()
+        Try
 
         '*** SELECIONAR DETALHE DA VENDA P/ MOSTRAR NA DATAGRID
 
@@ -78,18 +91,6 @@ Public Class VendaServRealizadoRESUMO033
         n = Cmd.ExecuteReader
         i = 0
 
-        Dim ListaDeItens As New List(Of VendaDeServicodMecanicosDetalheResumo33)
-        Dim SomaPrecoUnitario As Double = 0
-        Dim SomaTotalSemDesconto As Double = 0
-        Dim SomaDescontoComercial As Double = 0
-        Dim SomaTotalImposto As Double = 0
-        Dim SomaTotalComDesconto As Double = 0
-        Dim SomaTotalNaoTributavel As Double = 0
-        Dim Desconto_Financeiro As Double = 0
-        Dim Valor_Adiantado As Double = 0
-        Dim DataCriacaoFatura As DateTime = Now.Date
-
-        Dim AcordosXML As Object = ""
 
         ' With no rows, all totals stay zero, DataRegisto is today's date and AcordosXML is an
         ' empty string.
@@ -156,7 +157,11 @@ Public Class VendaServRealizadoRESUMO033
             ListaDeItens.Add(Venda001Detalhe)
         Loop
 
-        Con.Close()
+        Finally
+            If n IsNot Nothing Then n.Close()
+            Cmd.Dispose()
+            Con.Close()
+        End Try
 
         TotalSemDescontos = DEFINIR_PRECISAO_DECIMAL(SomaTotalSemDesconto, 4)
         TotalDescontoComercial = DEFINIR_PRECISAO_DECIMAL(SomaDescontoComercial, 4)
