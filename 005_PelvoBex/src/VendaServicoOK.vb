@@ -43,6 +43,7 @@ Public Class VendaServicoOK
         LigacaoBD.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
 
         LigacaoBD.Open()
+        Try
 
         'Agora vamos criar a instrucao SQL
         StringDosCampos1 = "CodigoVendaServico, CodigoCliente, NomeCliente, ValorVenda, ValorTributaval,"
@@ -221,7 +222,9 @@ Public Class VendaServicoOK
         ValorRestante = ValorDoOrcamento - VendaBuscada.ValorLiquido
         ObjectoNumeroPorExtenso = New Torvalor.NumeroPorExtenso
 
-        LigacaoBD.Close()
+        Finally
+            LigacaoBD.Close()
+        End Try
 
         Return VendaBuscada
 
@@ -245,6 +248,7 @@ Public Class VendaServicoOK
         'O primeiro passo e' criar um objecto da Classe de Ligacao
         LigacaoBD.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         LigacaoBD.Open()
+        Try
 
         'Agora vamos criar a instrucao SQL
         StringDosCampos1 = "CodigoVendaServico"
@@ -277,7 +281,9 @@ Public Class VendaServicoOK
             CodigosDasVendas.Add(VendaBuscada)
 
         End While
-        LigacaoBD.Close()
+        Finally
+            LigacaoBD.Close()
+        End Try
 
         Return CodigosDasVendas
 
