@@ -35,17 +35,19 @@ Public Class VendaServicoauxiliarPROF
         ' Appending "" turns Nothing into an empty string, so the parameter never carries Nothing.
         cmd.Parameters.AddWithValue("@CodigoVendaServico", Codigo_Servico50 & "")
         Dim leitor As System.Data.OleDb.OleDbDataReader
-        leitor = cmd.ExecuteReader
-        leitor.Read()
-        Dim Bas As New VendaServicoauxiliarPROF
-        Bas.Codigo_Venda = leitor.GetString(0)
-        Bas.Comentario1 = leitor.GetString(1)
-        Bas.Comentario2 = leitor.GetString(2)
-        Bas.Comentario3 = leitor.GetString(3)
+        Try
+            leitor = cmd.ExecuteReader
+            leitor.Read()
+            Dim Bas As New VendaServicoauxiliarPROF
+            Bas.Codigo_Venda = leitor.GetString(0)
+            Bas.Comentario1 = leitor.GetString(1)
+            Bas.Comentario2 = leitor.GetString(2)
+            Bas.Comentario3 = leitor.GetString(3)
 
-        conex.Close()
-
-        Return Bas
+            Return Bas
+        Finally
+            conex.Close()
+        End Try
     End Function
 
     ''' <summary>
