@@ -48,6 +48,7 @@ Public Class VendaServicoauxiliarREAL
 
         Dim leitor As OleDb.OleDbDataReader
 
+        Try
         leitor = Comando.ExecuteReader()
 
         leitor.Read()
@@ -61,9 +62,10 @@ Public Class VendaServicoauxiliarREAL
         VendaServicoauxiliarREALSelect.Comentario3 = leitor.GetString(3)
 
 
-        Conexao.Close()
-
         Return VendaServicoauxiliarREALSelect
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 
     Public Shared Function ACTUALIZAR_COMENTARIO1(ByVal EhProforma50 As Boolean, _
