@@ -101,7 +101,7 @@ Public Class VendaServicopROFORMAOK
 
         Dim CODIGO_SQL_X As String
 
-        CODIGO_SQL_X = "SELECT " & TODOS_CAMPOS & " FROM tb011VendasServicosProf as VS, tb01Clientes as C, tb011CategoriaServicos as F" & ONDE & ""
+        CODIGO_SQL_X = "SELECT " & TODOS_CAMPOS & " FROM tb011VendasServicosProf as VS, tb01Clientes as C" & ONDE & ""
 
         CODIGO_DE_CONSULTA_B4.CommandText = CODIGO_SQL_X
         CODIGO_DE_CONSULTA_B4.CommandType = CommandType.Text
@@ -110,6 +110,7 @@ Public Class VendaServicopROFORMAOK
         ' value.
         CODIGO_DE_CONSULTA_B4.Parameters.AddWithValue("?", If(CodigoVenda50, String.Empty))
         Dim LEITOR_B4 As OleDbDataReader
+        Try
 
 
         LEITOR_B4 = CODIGO_DE_CONSULTA_B4.ExecuteReader
@@ -267,9 +268,10 @@ Public Class VendaServicopROFORMAOK
 
         ' All fields are copied into Resultado before the connection closes, so the returned
         ' object no longer depends on the reader.
-        CON_E.Close()
-
         Return Resultado
+        Finally
+            CON_E.Close()
+        End Try
 
     End Function
 

@@ -185,7 +185,7 @@ Public Class VendaServicoMecanico013REAL23
 
 
         Dim Comando As String = "SELECT " & TodosOsCampos &
-                             " FROM " & NomeDaTabela23 & " as VS, tb01Clientes as C, tb011CategoriaServicos as F" & Criterio11 & ""
+                             " FROM " & NomeDaTabela23 & " as VS, tb01Clientes as C" & Criterio11 & ""
 
         Comando1.CommandText = Comando
         Comando1.CommandType = CommandType.Text
