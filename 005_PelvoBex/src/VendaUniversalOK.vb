@@ -140,7 +140,7 @@ Public Class VendaUniversalOK
             ' The client name is never looked up; every branch fills in the same placeholder.
             myVU_OK.NomeCliente = "----"
             Return myVU_OK
-        ElseIf (UCase(Actividade50) = "PS" Or UCase(Actividade50) = "SERVIÇO") Then
+        ElseIf (UCase(Actividade50) = "PS" Or UCase(Actividade50) = "SERVIÇO" Or UCase(Actividade50) = "SERVICO") Then
             Dim VD As New VendaServicoOK
             VD = VendaServicoOK.BUSCAR_UMA_VENDA_DE_SERVICO23(Codigo50)
             Dim myVU_OK As New VendaUniversalOK
