@@ -168,7 +168,7 @@ Public Class VendaUniversalRELATORIO
             OBJ_RELATORIO_CONSTRUIDO.ValorDescontoCom = ITEM_EM_ITERACAO.ValorDescontoComercial
             OBJ_RELATORIO_CONSTRUIDO.ValorDescontoFin = ITEM_EM_ITERACAO.ValorDescontoFinanceiro
 
-            OBJ_RELATORIO_CONSTRUIDO.ValorDoIVA = ITEM_EM_ITERACAO.ValorDescontoTotal
+            OBJ_RELATORIO_CONSTRUIDO.ValorDoIVA = ITEM_EM_ITERACAO.ValorImposto
 
             Dim ValorDaVendaComDesconto = (OBJ_RELATORIO_CONSTRUIDO.ValorDescontoCom + OBJ_RELATORIO_CONSTRUIDO.ValorDescontoFin)
 
