@@ -262,9 +262,11 @@ Public Class VendasFE
         MyCommando.Parameters.AddWithValue("@DocumentoJSON", CStr(DocumentoJSON50 & ""))
         MyCommando.Parameters.AddWithValue("@CodigoDocumentoNaFE", If(IdVendaSige60, ""))
         ' The INSERT runs through ExecuteReader, and its affected-row count is not read.
-        Dim aaa As OleDb.OleDbDataReader = MyCommando.ExecuteReader()
-
-        MyConexao.Close()
+        Try
+            Dim aaa As OleDb.OleDbDataReader = MyCommando.ExecuteReader()
+        Finally
+            MyConexao.Close()
+        End Try
 
 
         Return IdVendaAGT50
@@ -567,12 +569,14 @@ Public Class VendasFE
         MyCommando.CommandType = CommandType.Text
         MyCommando.Connection = MyConexao
         MyCommando.Parameters.AddWithValue("@CodigoDocumentoElectronico", If(IdFacturaElectronica50, ""))
-        Dim MyReader8 As OleDb.OleDbDataReader = MyCommando.ExecuteReader()
-        MyReader8.Read()
-        Dim DataDaUltimaPrestacaoDeServico As String = MyReader8.Item(0)
-
-
-        MyConexao.Close()
+        Dim DataDaUltimaPrestacaoDeServico As String
+        Try
+            Dim MyReader8 As OleDb.OleDbDataReader = MyCommando.ExecuteReader()
+            MyReader8.Read()
+            DataDaUltimaPrestacaoDeServico = MyReader8.Item(0)
+        Finally
+            MyConexao.Close()
+        End Try
         Return DataDaUltimaPrestacaoDeServico
 
     End Function
