@@ -17,6 +17,7 @@ Public Class VendasServicosDoUsuario
         ObjetoDaConexao.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
 
         'Abrir a Conexão e Prosseguir
+        Try
         ObjetoDaConexao.Open()
 
         'Defenir a Query
@@ -103,6 +104,9 @@ Public Class VendasServicosDoUsuario
 
         'Retornar o Caixa
         Return ObjDoUsuario
+        Finally
+            ObjetoDaConexao.Close()
+        End Try
     End Function
 
 End Class
