@@ -42,6 +42,7 @@ Public Class VerVendasServicoRESUMO013PROF
         Dim cmd As New System.Data.OleDb.OleDbCommand
         conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conex.Open()
+        Try
         Dim Campos, Campos1, Campos2, Campos3, Campos4, Campos5, Sql, ondição, Condição_de_Usuario As String
 
         Campos1 = "V.CodigoVendaServico, V.CodigoCliente, V.NomeCliente, V.DataRegistoDiario,"
@@ -106,7 +107,7 @@ Public Class VerVendasServicoRESUMO013PROF
             Bas.TELEFONE_do_Cliente = leitor.Item(13) 'telefone do cliente
             Bas.NIF_do_Cliente = leitor.Item(14) 'NIF do cliente
             ' The address is stored as XML, and only its Bairro is kept as Morada_do_Cliente.
-            Dim Endreco_EM_XML_1 As String = leitor.Item(15) 'Endereco do cliente
+            Dim Endreco_EM_XML_1 As String = leitor.Item(15) & "" 'Endereco do cliente
             'Precisa converter o Endereco do cliente
             Dim Endereco As New Lanrobex.EnderecoAGT
             Endereco = Lanrobex.EnderecoAGT.CONVERTER_DE_XML_PARA_AGT(Endreco_EM_XML_1)
@@ -140,9 +141,13 @@ Public Class VerVendasServicoRESUMO013PROF
             Lista_de_vendas_servicos.Add(Bas)
         Loop
 
-        conex.Close()
+        leitor.Close()
 
         Return Lista_de_vendas_servicos 'retorna a lista com um objeecto do tipo Vendas de servicos
+        Finally
+            cmd.Dispose()
+            conex.Close()
+        End Try
 
     End Function
 
@@ -160,6 +165,7 @@ Public Class VerVendasServicoRESUMO013PROF
         Dim cmd As New System.Data.OleDb.OleDbCommand
         conex.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conex.Open()
+        Try
         Dim Campos, Campos1, Campos2, Campos3, Campos4, Campos5, Sql, ondição As String
 
         Campos1 = "V.CodigoVendaServico, V.CodigoCliente, V.NomeCliente, V.DataRegistoDiario,"
@@ -218,7 +224,7 @@ Public Class VerVendasServicoRESUMO013PROF
             Bas.TELEFONE_do_Cliente = leitor.Item(13) 'telefone do cliente
             Bas.NIF_do_Cliente = leitor.Item(14) 'NIF do cliente
             ' Here the address is kept as read, without the XML conversion done in LISTAR_VENDAS.
-            Bas.Morada_do_Cliente = leitor.Item(15) 'Morada do cliente
+            Bas.Morada_do_Cliente = leitor.Item(15) & "" 'Morada do cliente
 
 
             Dim Auxiliar As New VendaServicoauxiliarPROF
@@ -243,9 +249,13 @@ Public Class VerVendasServicoRESUMO013PROF
             Lista_de_vendas_servicos.Add(Bas)
         Loop
 
-        conex.Close()
+        leitor.Close()
 
         Return Lista_de_vendas_servicos 'retorna a lista com um objeecto do tipo Vendas de servicos
+        Finally
+            cmd.Dispose()
+            conex.Close()
+        End Try
 
     End Function
 

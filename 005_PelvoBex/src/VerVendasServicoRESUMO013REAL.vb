@@ -114,7 +114,7 @@ Public Class VerVendasServicoRESUMO013REAL
             ' Row number in read order, starting at 1, passed with length 2.
             cont.Nº = Lanrobex.ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(contador, 2)
             ' Each value is converted straight to the property type. A NULL in any selected column
-            ' throws here and stops the whole listing.
+            ' but the address throws here and stops the whole listing.
             cont.Id_Venda = dr(0)
             cont.Id_do_Cliente = dr(1)
             cont.None_do_Cliente = dr(2)
@@ -134,7 +134,7 @@ Public Class VerVendasServicoRESUMO013REAL
             cont.FacturaAGT = dr(16)
             cont.TELEFONE_do_Cliente = dr(17)
             cont.NIF_do_Cliente = dr(18)
-            Dim EnderecoXml As String = dr(19)
+            Dim EnderecoXml As String = dr(19) & ""
             cont.CodigoTipoDocumento = dr(20)
             cont.EstadoDeRectificacaoPorNC = dr(21)
             Dim vendapadrao As Boolean = dr(22)
@@ -284,7 +284,7 @@ Public Class VerVendasServicoRESUMO013REAL
             cont.FacturaAGT = dr(16)
             cont.TELEFONE_do_Cliente = dr(17)
             cont.NIF_do_Cliente = dr(18)
-            Dim EnderecoXml As String = dr(19)
+            Dim EnderecoXml As String = dr(19) & ""
             cont.CodigoTipoDocumento = dr(20)
             cont.EstadoDeRectificacaoPorNC = dr(21)
             Dim vendapadrao As Boolean = dr(22)
@@ -402,7 +402,7 @@ Public Class VerVendasServicoRESUMO013REAL
             cont.FacturaAGT = dr(16)
             cont.TELEFONE_do_Cliente = dr(17)
             cont.NIF_do_Cliente = dr(18)
-            Dim EnderecoXml As String = dr(19)
+            Dim EnderecoXml As String = dr(19) & ""
             cont.CodigoTipoDocumento = dr(20)
             cont.EstadoDeRectificacaoPorNC = dr(21)
             Dim vendapadrao As Boolean = dr(22)
