@@ -64,6 +64,7 @@ Public Class VerVendasServicoRESUMO013REAL
         Dim cmd As New OleDbCommand
         sql.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         sql.Open()
+        Try
         Dim valores_1 = "V.CodigoVendaServico, V.CodigoCliente, V.NomeCliente, ValorVenda, V.DataRegistoDiario, PrazoEmDias,"
         Dim valores_2 = "V.Username, V.DescontoComercial, V.DescontoFinanceiro, V.Confirmada, V.ImpostoDeConsumo, V.Hora,"
         Dim valores_3 = "V.Minuto, V.EstadoDoDocumento,"
@@ -207,8 +208,10 @@ Public Class VerVendasServicoRESUMO013REAL
             Lista_de_vendas.Add(cont)
 
         End While
-        sql.Close()
-        Return Lista_de_vendas
+            Return Lista_de_vendas
+        Finally
+            sql.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Same as LISTAR_VENDAS, with an added contains-match on the client name.
@@ -234,6 +237,7 @@ Public Class VerVendasServicoRESUMO013REAL
         Dim cmd As New OleDbCommand
         sql.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         sql.Open()
+        Try
         Dim valores_1 = "V.CodigoVendaServico, V.CodigoCliente, V.NomeCliente, ValorVenda, V.DataRegistoDiario, PrazoEmDias,"
         Dim valores_2 = "V.UsuarioMesmo, V.DescontoComercial, V.DescontoFinanceiro, V.Confirmada, V.ImpostoDeConsumo, V.Hora,"
         Dim valores_3 = "V.Minuto, V.EstadoDoDocumento,"
@@ -339,8 +343,10 @@ Public Class VerVendasServicoRESUMO013REAL
             cont.Matricula_da_Viatura = "Matricula não definida"
             Lista_de_vendas.Add(cont)
         End While
-        sql.Close()
-        Return Lista_de_vendas
+            Return Lista_de_vendas
+        Finally
+            sql.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Finds documents by internal code or SAF-T code, with no date or user filter. EstadoGeral is
@@ -357,6 +363,7 @@ Public Class VerVendasServicoRESUMO013REAL
         Dim cmd As New OleDbCommand
         sql.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         sql.Open()
+        Try
         Dim valores_1 = "V.CodigoVendaServico, V.CodigoCliente, V.NomeCliente, ValorVenda, V.DataRegistoDiario, PrazoEmDias,"
         Dim valores_2 = "V.UsuarioMesmo, V.DescontoComercial, V.DescontoFinanceiro, V.Confirmada, V.ImpostoDeConsumo, V.Hora,"
         Dim valores_3 = "V.Minuto, V.EstadoDoDocumento,"
@@ -447,7 +454,9 @@ Public Class VerVendasServicoRESUMO013REAL
             cont.Matricula_da_Viatura = "Matricula não definida"
             Lista_de_vendas.Add(cont)
         End While
-        sql.Close()
-        Return Lista_de_vendas
+            Return Lista_de_vendas
+        Finally
+            sql.Close()
+        End Try
     End Function
 End Class
