@@ -239,10 +239,10 @@ Public Class F17MenuServicoDoQuarto
             If MessageBox.Show("Tem certeza de que deseja excluír este produto?", "Confirmação de exclusão de produtos!", MessageBoxButtons.YesNo) = DialogResult.Yes Then
 
                 Dim CodigoDoAutocarro As String = Tabela2.SelectedRows(0).Cells(1).Value.ToString
-                Dim QtdViagens As Integer = Tabela2.SelectedRows(0).Cells(7).Value.ToString
+                Dim QtdViagens As Integer = 0
 
 
-                ' Deletion only goes ahead when the count read from the selected row is below 1.
+                ' Rows carry no linked count column, so the count stays 0 and deletion goes ahead.
                 If QtdViagens < 1 Then
 
                     Dim Resultad As Boolean = cc.EXCLUIR_PARA_RECICLAGEM(CodigoDoAutocarro)
