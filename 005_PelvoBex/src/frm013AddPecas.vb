@@ -136,8 +136,8 @@ Public Class frm013AddPecas
         ' Desconto Unitário
 
         Dim desconto_Unita As Double = 0
-        ' An empty box counts as zero discount; text that is not a number fails to convert.
-        If textoDescontoUnitario.Text <> "" Then
+        ' An empty box, or text that is not a number, counts as zero discount.
+        If IsNumeric(textoDescontoUnitario.Text) Then
             desconto_Unita = textoDescontoUnitario.Text
         End If
 
@@ -168,7 +168,7 @@ Public Class frm013AddPecas
 
         Dim Quantidade00 As Integer
         If textoQuantidade.Text <> "" Then
-            If textoQuantidade.Text > 0 Then
+            If IsNumeric(textoQuantidade.Text) AndAlso CInt(textoQuantidade.Text) > 0 Then
                 ADICIONAR_PRODUTO_NA_TABELA(rodapeCodigoProduto.Text, textoQuantidade.Text)
             Else
                 MessageBox.Show("A quantidade deve ser maior que zero!")
