@@ -181,8 +181,8 @@ Public Class frm013TelaDePagamento
         If CAIXA_Calculado >= TOTAL_Calculado Then
             ' This runs after the change adjustment and overrides it. Example: total 9,500, cash
             ' 10,000 and bank 1,000 give change 1,500; the branch above records 8,500 and this
-            ' line records 9,500.
-            rodapeValorCaixa.Text = TOTAL_Calculado
+            ' line records 8,500 as well.
+            rodapeValorCaixa.Text = TOTAL_Calculado - BANCO_Calculado
         End If
 
 
@@ -202,15 +202,17 @@ Public Class frm013TelaDePagamento
 
         ' --- FAZENDO O AJUSTE DOS TEXTOS DE APRESENTACAO DO TROCO
 
-        If TROCO_Calculado < 0 Then
-            ' Negative change is shown as zero, and the shortfall is reported as the credit amount
-            ' instead.
+        Dim PRAZO_Calculado As Double = Math.Max(0, TOTAL_Calculado - (CAIXA_Calculado + BANCO_Calculado))
+
+        If PRAZO_Calculado > 0 Then
+            ' While credit is due, change is shown as zero, and the shortfall is reported as the
+            ' credit amount instead.
             rodapeValorTroco.Text = "0"
             legendaTroco.Text = "0, 0 KZ"
-            legendaValidaTroco.Text = "(" & CLIENTE_Calculado.ToString("#,###.00 KZ") & ") será pago à prazo"
+            legendaValidaTroco.Text = "(" & PRAZO_Calculado.ToString("#,###.00 KZ") & ") será pago à prazo"
             legendaValidaTroco.ForeColor = System.Drawing.Color.Red
         Else
-            legendaValidaTroco.Text = "Todo valor (" & CLIENTE_Calculado.ToString("#,###.00 KZ") & ") será pago à vista"
+            legendaValidaTroco.Text = "Todo valor (" & TOTAL_Calculado.ToString("#,###.00 KZ") & ") será pago à vista"
             legendaValidaTroco.ForeColor = System.Drawing.Color.Green
 
         End If
