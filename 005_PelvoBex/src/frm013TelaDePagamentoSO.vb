@@ -24,16 +24,16 @@ Public Class frm013TelaDePagamentoSO
         'INICIANDO O DESCONTO A VALOR NUMÉRICO
         Dim valorDesconto As Double = 0
         ' Empty text counts as 0. CDbl throws on text that is not a number in the current culture,
-        ' and the cash and bank boxes below behave the same way.
+        ' and the cash and bank boxes below count text that is not a number as 0.
         If rodapeDesconto.Text <> "" Then valorDesconto = CDbl(rodapeDesconto.Text)
 
         'Pegando o valor entregue pelo cliente
         Dim valorEntregueCaixa As Double = 0.0
-        If textoValorCaixa.Text <> "" Then valorEntregueCaixa = CDbl(textoValorCaixa.Text)
+        If textoValorCaixa.Text <> "" AndAlso Not Double.TryParse(textoValorCaixa.Text, valorEntregueCaixa) Then valorEntregueCaixa = 0.0
 
         'Pegando o valor entregue pelo Banco
         Dim valorEntregueBanco As Double = 0.0
-        If textoValorBanco.Text <> "" Then valorEntregueBanco = CDbl(textoValorBanco.Text)
+        If textoValorBanco.Text <> "" AndAlso Not Double.TryParse(textoValorBanco.Text, valorEntregueBanco) Then valorEntregueBanco = 0.0
 
         '=========================================================================================
         'PEGANDO E CALCULANDO PARA ITENS A PAGAMENTO COM DESCONTO QUANDO NECESSÁRIO
@@ -72,7 +72,7 @@ Public Class frm013TelaDePagamentoSO
         If valorTroco > 0 Then rodapeValorCaixa.Text = CStr(valorEntregueCaixa - valorTroco) Else rodapeValorCaixa.Text = CStr(valorEntregueCaixa)
         ' This overrides the line above when cash alone covers the amount due. With 9000 due and
         ' 10000 in cash, the cash recorded is 9000.
-        If valorEntregueCaixa >= valorApagar Then rodapeValorCaixa.Text = CStr(valorApagar)
+        If valorEntregueCaixa >= valorApagar Then rodapeValorCaixa.Text = CStr(Math.Max(valorApagar - valorEntregueBanco, 0))
         grupoAPazo.Text = "Valor à prazo: " & valorAPrazo.ToString("#,###.00 KZ")
         ' The term choices appear only when part of the amount stays on credit.
         grupoAPazo.Visible = valorAPrazo > 0
