@@ -150,5 +150,37 @@ Public Class PelvoBexScreensTests
         Assert.DoesNotContain(Codigo, Categorias.LISTAR_TUDO().Select(Function(C) C.Codigo_Categoria_Funcionario))
     End Sub
 
+    ' TESOURARIA > Receita (frmCompras) with the budget kept strictly: a receipt needs no budget room,
+    ' so the 20000 received from a client, typed before its category is picked, is recorded.
+    <Fact>
+    Public Sub ReceitaComOrcamentoRigorosoEhRegistada()
+        VendaOutrasTests.NaSessao(
+            Sub(St)
+                SplitFormsTests.Consultar(St, Clientes & "INSERT INTO tb00CategoriasGastos (Numeracao, CodigoCategoriaGasto, Designacao, Natureza, Excluido) VALUES (92, 'CG2', 'Serviços', 'Receita', 0);")
+                PelvoBex.EU2.USER_NAME = "admin"
+                Dim Tesouraria = PelvoBex.NAVEGANDO.NÓS_GOSTAMOS.DE_TESOURARIA, Rigor As Boolean = Tesouraria.Rigor_na_execussao_do_orcamento
+                Tesouraria.Rigor_na_execussao_do_orcamento = True
+                Try
+                    Using Entrada As New PelvoBex.frmCompras
+                        Entrada.rodapeCodigoCompra.Text = "Novo"
+                        Entrada.rodapeOperacao.Text = "Receita"
+                        Entrada.rodapeEntidade.Text = "Cliente"
+                        VendasPeloMenuTests.Conduzir(Sub() Entrada.ShowDialog(),
+                                                     Function(Janela) Janela Is Entrada AndAlso VendasPeloMenuTests.Depois(Entrada, Sub()
+                                                                                                                                         Entrada.combCliForne.SelectedIndex = Entrada.combCliForne.Items.IndexOf("Ana Kiala")
+                                                                                                                                         Entrada.textoPrecoCompra.Text = "20000"
+                                                                                                                                         Entrada.comboCategoria.SelectedIndex = Entrada.comboCategoria.Items.IndexOf("Serviços")
+                                                                                                                                         Entrada.botaoGravar2.PerformClick()
+                                                                                                                                     End Sub))
+                    End Using
+                Finally
+                    Tesouraria.Rigor_na_execussao_do_orcamento = Rigor
+                End Try
+                Dim Receita = SplitFormsTests.Consultar(St, "SELECT ValorGasto, CodigoCategoriaGasto FROM tb08Gastos WHERE Operacao = 'Receita'")
+                Assert.NotNull(Receita)
+                Assert.Equal({"20000", "CG2"}, {CStr(CDbl(Receita(0))), CStr(Receita(1))})
+            End Sub)
+    End Sub
+
 End Class
 

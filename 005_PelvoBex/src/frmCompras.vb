@@ -223,9 +223,9 @@ Public Class frmCompras
             ValorDisponivelNoOrcamento = rodapeValorDisponível.Text
         End If
 
-        ' Recording is allowed when the budget covers the value or strict budget mode is off.
-        ' rodapePode carries the result to botaoGravar2_Click.
-        If ValorDisponivelNoOrcamento >= valorAReceber Or rigorNoOrcamento = False Then
+        ' Recording is allowed when the budget covers the value, strict budget mode is off, or
+        ' the entry is income. rodapePode carries the result to botaoGravar2_Click.
+        If ValorDisponivelNoOrcamento >= valorAReceber Or rigorNoOrcamento = False Or UCase(rodapeOperacao.Text) = "ENTRADA" Or UCase(rodapeOperacao.Text) = "RECEITA" Then
             textoPrecoCompra.ForeColor = Color.Black
             rodapePode.Text = "True"
         Else
@@ -275,6 +275,9 @@ Public Class frmCompras
         CONTROLADOR_DE_CAMPOS()
         BUSCAR_E_ESCREVER()
         BUSCAR_E_ESCREVER_ORCAMENTO_DESTE_MES()
+        If rodapeCodigoCompra.Text <> "Novo" Then
+            BUSCAR_LIMITE_DE_TRANSACAO()
+        End If
         LISTAR_CATEGORIAS()
         LISTAR_CLIENTES_OU_FORNECEDORES()
         INICIALIZAR()
@@ -350,7 +353,10 @@ Public Class frmCompras
 
             Else
                 Dim valorDisponivelDouble, ValorPedidoDouble As Double
-                valorDisponivelDouble = rodapeValorDisponível.Text
+                valorDisponivelDouble = 0
+                If IsNumeric(rodapeValorDisponível.Text) Then
+                    valorDisponivelDouble = rodapeValorDisponível.Text
+                End If
                 ValorPedidoDouble = rodapeValorTotal.Text
                 Dim ValorDisponivel, valorPedido As String
                 ValorDisponivel = Converter.COLOCAR_NO_FORMATO_CLIENTE(valorDisponivelDouble, True, "AOA", 4)
@@ -514,7 +520,7 @@ Public Class frmCompras
                 LabelVarDisponiel.Visible = False
             End If
 
-            legendaValorDisponivel.Visible = True
+            legendaValorDisponivel.Visible = LabelVarDisponiel.Visible
         Catch ex As Exception
             ' If any budget lookup throws, the available amount is set to 1000000000. The value
             ' check in ORGANIZAR_VALORES then passes for any amount below that.
