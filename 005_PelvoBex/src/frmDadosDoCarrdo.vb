@@ -112,6 +112,7 @@ Public Class frmDadosDoCarrdo
         Cadastrar_Cliente.rodapeEntidade.Text = "Cliente"
 
         Cadastrar_Cliente.ShowDialog()
+        Cadastrar_Cliente.Dispose()
 
         LISTAR_CLIENTES()
 
@@ -128,6 +129,7 @@ Public Class frmDadosDoCarrdo
 
         Cadastrar_categoria_de_servico.rodapeCodigoCategoria.Text = "Novo"
         Cadastrar_categoria_de_servico.ShowDialog()
+        Cadastrar_categoria_de_servico.Dispose()
 
 
         LISTAR_CATEGORIA_DE_SERVOCOS()
