@@ -254,7 +254,7 @@ Public Class frmDividaConcebida222
                 End If
 
             Else
-                mensagem = "Por favor seleccione o " & caixa_seleccionada
+                mensagem = "Por favor seleccione a categoria"
                 MessageBox.Show(mensagem, "Validação", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
