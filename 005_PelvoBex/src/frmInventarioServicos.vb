@@ -106,7 +106,8 @@ Public Class frmInventarioServicos
 
 
     ''' <summary>
-    ''' Also raised on uncheck, so one switch runs both handlers; any exception is discarded.
+    ''' Also raised on uncheck, so one switch runs both handlers; any exception is shown to the
+    ''' user once the form has a window (the designer's Checked = True raises it before).
     ''' </summary>
     Private Sub radioModelo1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles radioModelo1.CheckedChanged
 
@@ -118,7 +119,7 @@ Public Class frmInventarioServicos
             CARREGAR_RELATORIO(Modelo50)
 
         Catch ex As Exception
-
+            If Me.IsHandleCreated Then MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -133,7 +134,7 @@ Public Class frmInventarioServicos
             CARREGAR_RELATORIO(Modelo50)
 
         Catch ex As Exception
-
+            If Me.IsHandleCreated Then MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
