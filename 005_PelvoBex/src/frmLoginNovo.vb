@@ -231,7 +231,7 @@ Public Class frmLoginNovo
 
         versaoDoAplicativo = CStr(Lanrobex.programador.VersaoDoAplicativoINTEIRO)
         versao_id = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("JALNEVAN_Versao")
-        legendaVersao.Text = "Versão " & versao & " [ID: " & versao_id & "]"
+        legendaVersao.Text = "Versão " & versaoDoAplicativo & " [ID: " & versao_id & "]"
     End Sub
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
