@@ -316,6 +316,8 @@ Public Class frmMenuIntegrado3
             ecn.rodapeCodigoFuncionario.Text = rodapeCodigoFuncionario.Text
             ecn.rodapeNomeFuncionario.Text = rodapeNomeFuncionario.Text
             ecn.ShowDialog()
+            Me.ShowInTaskbar = True
+            Me.Show()
         Else
             Dim abb As String = Microsoft.VisualBasic.Left(rodapeDataOntem.Text, 10)
             Dim msg01 As String = "Não é possível continuar, porque a caixa " & vbCrLf
@@ -346,6 +348,8 @@ Public Class frmMenuIntegrado3
             ecn.rodapeCodigoFuncionario.Text = rodapeCodigoFuncionario.Text
             ecn.rodapeNomeFuncionario.Text = rodapeNomeFuncionario.Text
             ecn.ShowDialog()
+            Me.ShowInTaskbar = True
+            Me.Show()
         Else
             Dim abb As String = Microsoft.VisualBasic.Left(rodapeDataOntem.Text, 10)
             Dim msg01 As String = "Não é possível continuar, porque a caixa " & vbCrLf
@@ -369,6 +373,8 @@ Public Class frmMenuIntegrado3
             ecn.rodapeCodigoFuncionario.Text = rodapeCodigoFuncionario.Text
             ecn.rodapeNomeFuncionario.Text = rodapeNomeFuncionario.Text
             ecn.ShowDialog()
+            Me.ShowInTaskbar = True
+            Me.Show()
         Else
             Dim abb As String = Microsoft.VisualBasic.Left(rodapeDataOntem.Text, 10)
             Dim msg01 As String = "Não é possível continuar, porque a caixa " & vbCrLf
@@ -409,6 +415,8 @@ Public Class frmMenuIntegrado3
             ecn.rodapeNomeFuncionario.Text = rodapeNomeFuncionario.Text
 
             ecn.ShowDialog()
+            Me.ShowInTaskbar = True
+            Me.Show()
         Else
             Dim abb As String = Microsoft.VisualBasic.Left(rodapeDataOntem.Text, 10)
             Dim msg01 As String = "Não é possível continuar, porque a caixa " & vbCrLf
