@@ -96,7 +96,7 @@ Public Class FrmMenuPacoteABC
                     fvenda.rodapeCodigoFuncionario.Text = rodapeCodigoFuncionario.Text
                     fvenda.rodapeNomeFuncionario.Text = rodapeNomeFuncionario.Text
                     fvenda.ShowDialog()
-                    Me.Hide()
+                    Me.Close()
                 Else
                     MessageBox.Show("O módulo de venda seleccionado é inválido!")
                 End If
