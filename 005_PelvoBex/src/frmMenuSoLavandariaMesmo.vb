@@ -129,7 +129,7 @@ Public Class frmMenuSoLavandariaMesmo
     ''' Load order matters. The cash footers are filled before CARREGAMENTO_INICIAL, and
     ''' VENDER_REALMENTE_PROF runs the series check on every start. ir_para_inicio then clears
     ''' contentorSala back to the home page and highlights INÍCIO, so the room always ends on the
-    ''' home page. The heading text set along the way is left as it was.
+    ''' home page. The heading is set back to INÍCIO as well.
     ''' </summary>
     Private Sub frmMenuSoVendas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -363,6 +363,7 @@ Public Class frmMenuSoLavandariaMesmo
         Me.botaoInicio.BackColor = CorDoFundoSeleccionado80
         CONTROLO_DE_CAIXA1()
         preparar_ambiente_de_trabalho()
+        Me.legendaCabecalho.Text = "INÍCIO"
 
     End Sub
 
@@ -532,7 +533,7 @@ Public Class frmMenuSoLavandariaMesmo
     Private Sub OrçamentosEmitidosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OrçamentosEmitidosToolStripMenuItem.Click
 
         Dim Frm2 As New FrtVendaServicosProforma32
-        Frm2.rodapeInicio.Text = Now.Date.AddMonths(1)
+        Frm2.rodapeInicio.Text = Now.Date.AddMonths(-1)
         Frm2.rodapeFim.Text = Now.Date
         Frm2.rodapeActividade.Text = "PSMecanica"
         Frm2.rodapeUsuarioMesmo.Text = EU2.USER_NAME
