@@ -107,4 +107,26 @@ Public Class VendasTurnoTests
         End Using
     End Sub
 
+    ' SERVIÇOS, LAVANDARIA and AG. VIAGENS > Mapa de Orçamentos: the map opens on the month up to today
+    ' (start a month back, end today), not on a start a month after its end, which lists nothing.
+    <Fact>
+    Public Sub MapaDeOrcamentosAbreNoMesAteHoje()
+        VendaOutrasTests.NaSessao(
+            Sub(St)
+                Dim Periodos As New List(Of String)
+                Using Servicos As New frmMenuSoServicos23, Lavandaria As New frmMenuSoLavandariaMesmo, Viagens As New frmMenuSoAgViagem
+                    For Each Item In {Servicos.OrçamentosEmitidosToolStripMenuItem, Lavandaria.OrçamentosEmitidosToolStripMenuItem, Viagens.OrçamentosEmitidosToolStripMenuItem}
+                        VendasPeloMenuTests.Conduzir(AddressOf Item.PerformClick,
+                                                     Function(Janela)
+                                                         Dim Mapa = TryCast(Janela, FrtVendaServicosProforma32)
+                                                         If Mapa IsNot Nothing Then Periodos.Add(CDate(Mapa.rodapeInicio.Text).ToString("dd-MM-yyyy") & " - " & CDate(Mapa.rodapeFim.Text).ToString("dd-MM-yyyy"))
+                                                         Return False
+                                                     End Function)
+                    Next
+                End Using
+                Dim Esperado As String = Now.Date.AddMonths(-1).ToString("dd-MM-yyyy") & " - " & Now.Date.ToString("dd-MM-yyyy")
+                Assert.Equal({Esperado, Esperado, Esperado}, Periodos)
+            End Sub)
+    End Sub
+
 End Class

@@ -389,7 +389,7 @@ Public Class frmMenuSoAgViagem
     End Sub
     Private Sub OrçamentosEmitidosToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OrçamentosEmitidosToolStripMenuItem.Click
         Dim ppp4 As New FrtVendaServicosProforma32
-        ppp4.rodapeInicio.Text = Now.Date.AddMonths(1)
+        ppp4.rodapeInicio.Text = Now.Date.AddMonths(-1)
         ppp4.rodapeFim.Text = Now.Date
         ppp4.rodapeActividade.Text = "PSMecanica"
         ppp4.rodapeUsuarioMesmo.Text = EU2.USER_NAME

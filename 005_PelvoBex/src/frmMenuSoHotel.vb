@@ -267,7 +267,7 @@ Public Class frmMenuSoHotel
     End Sub
 
     Private Sub frmMenuSoVendas_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
-        If e.KeyCode = Keys.F5 Then
+        If e.KeyCode = Keys.F5 AndAlso botaoVendas.Enabled AndAlso Lanrobex.Seriedor.TODAS_AS_SERIES_ESTAO_EM_DIAS(dalbenia.String_de_Conexao) Then
             EMITIR_NOVA_FACTURA_RECIBO()
             VENDER_REALMENTE()
         End If

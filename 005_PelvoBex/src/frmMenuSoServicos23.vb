@@ -234,10 +234,16 @@ Public Class frmMenuSoServicos23
 
 #Region "CONTROLO DE FUNCIONS"
 
+    Private Sub LIMPAR_CONTENTOR_SALA()
+        While contentorSala.Controls.Count > 0
+            contentorSala.Controls(0).Dispose()
+        End While
+    End Sub
+
     Private Sub IR_PARA_MENU_VENDAS_PRO_FORMA()
 
 
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim tudoAqui As New Fz03MenuProforma
         tudoAqui.Dock = DockStyle.Fill
         contentorSala.Controls.Add(tudoAqui)
@@ -271,7 +277,7 @@ Public Class frmMenuSoServicos23
 
     Private Sub IR_PARA_PAGINA_INICIAL()
 
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim tudoAqui As New Fz00PaginaInicialGeral
         tudoAqui.Dock = DockStyle.Fill
         contentorSala.Controls.Add(tudoAqui)
@@ -281,7 +287,7 @@ Public Class frmMenuSoServicos23
     Private Sub IR_PARA_MENU_VENDAS()
 
 
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim tudoAqui As New Fz013MenuPSUniversal
 
         ' The views read their module and mode from these footer texts: "PS" and "False" here,
@@ -299,7 +305,7 @@ Public Class frmMenuSoServicos23
     Private Sub IR_PARA_MENU_VENDAS_PROF23()
 
 
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim tudoAqui As New Fz013MenuPSUniversalPROF
 
         tudoAqui.rodapeCodigoModulo.Text = "PS"
@@ -314,7 +320,7 @@ Public Class frmMenuSoServicos23
 
     Private Sub IR_PARA_MENU_PRODUTOS()
 
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         Dim Wx2 As New Fz02MenuServicos114
         Wx2.Dock = DockStyle.Fill
         contentorSala.Controls.Add(Wx2)
@@ -449,7 +455,7 @@ Public Class frmMenuSoServicos23
         Dim Wx3 As New Fz02MenuClientes
         Wx3.Dock = DockStyle.Fill
         Wx3.rodapeEntidade.Text = Entidade50
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR_SALA()
         contentorSala.Controls.Add(Wx3)
 
         ' "Cliente" gives "NOSSOS CLIENTES". "Fornecedor" becomes "Fornecedore" before the "S" is
@@ -567,7 +573,7 @@ Public Class frmMenuSoServicos23
     ''' </summary>
     Private Sub frmMenuSoVendas_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
-        If e.KeyCode = Keys.F5 Then
+        If e.KeyCode = Keys.F5 AndAlso botaoVendas.Enabled AndAlso Lanrobex.Seriedor.TODAS_AS_SERIES_ESTAO_EM_DIAS(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao) Then
             ModuloVendas.EMITIR_NOVA_FACTURA_RECIBO()
             VENDER_REALMENTE()
         End If
@@ -781,7 +787,7 @@ Public Class frmMenuSoServicos23
     Private Sub OrçamentosEmitidosToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OrçamentosEmitidosToolStripMenuItem.Click
 
         Dim D33 As New FrtVendaServicosProforma32
-        D33.rodapeInicio.Text = Now.Date.AddMonths(1)
+        D33.rodapeInicio.Text = Now.Date.AddMonths(-1)
         D33.rodapeFim.Text = Now.Date
         D33.rodapeActividade.Text = "PSMecanica"
         D33.rodapeUsuarioMesmo.Text = EU2.USER_NAME

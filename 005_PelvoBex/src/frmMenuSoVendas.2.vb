@@ -593,7 +593,7 @@ Partial Public Class frmMenuSoVendas
     ''' The form only receives this while a child control has focus if KeyPreview is on.
     ''' </summary>
     Private Sub frmMenuSoVendas_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.F5 Then
+        If e.KeyCode = Keys.F5 AndAlso botaoVendas.Enabled Then
             ' A new invoice-receipt is issued first, then the sales panel is opened.
             ModuloVendas.EMITIR_NOVA_FACTURA_RECIBO()
             VENDER_REALMENTE()
