@@ -129,4 +129,21 @@ Public Class VendasTurnoTests
             End Sub)
     End Sub
 
+    ' VENDAS (simples) > Fechar caixa on the user's open shift: it is closed with its message, and the menu
+    ' then holds it as closed (footer False), so a second Fechar says it is already closed.
+    <Fact>
+    Public Sub FecharCaixaNoMenuSimplesDeixaOTurnoFechado()
+        VendaOutrasTests.NaSessao(
+            Sub(St)
+                Dim Turnos As New Lanrobex.CaixaIndividual(St)
+                NAVEGANDO.NÓS_A_MINHA_CAIXA = Turnos.BUSCAR_CAIXA_POR_CODIGO_CAIXA_INDIVIDUAL(Turnos.ADICIONAR1(0, Now.Date, "CX1", "admin"))
+                Using Menu As New frmMenuSoVendasSimples
+                    Dim Avisos = VendasPeloMenuTests.Conduzir(AddressOf Menu.FecharCaixaToolStripMenuItem.PerformClick)
+                    Assert.Equal("False", Menu.rodpeEstadoMinhaCaixa.Text)
+                    Avisos.AddRange(VendasPeloMenuTests.Conduzir(AddressOf Menu.FecharCaixaToolStripMenuItem.PerformClick))
+                    Assert.Equal({"A caixa foi fechada com sucesso!", "A caixa já se encontra fechada! Esta notificação só aparece na fase de testes"}, Avisos)
+                End Using
+            End Sub)
+    End Sub
+
 End Class

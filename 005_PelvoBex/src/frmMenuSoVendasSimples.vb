@@ -476,7 +476,18 @@ Partial Public Class frmMenuSoVendasSimples
     Private Sub FecharCaixaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles FecharCaixaToolStripMenuItem.Click
         If NAVEGANDO.NÓS_A_MINHA_CAIXA.Existe Then
             If NAVEGANDO.NÓS_A_MINHA_CAIXA.EstaAberto Then
-                Dim FOI_FECHADO As Boolean = rr.FECHAR_MINHA_CAIXA(NAVEGANDO.NÓS_A_MINHA_CAIXA.Codigo_Caixa)
+                Dim FOI_FECHADO As Boolean = rr.FECHAR_MINHA_CAIXA(NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual)
+                If FOI_FECHADO Then
+                    Dim DMS As String
+                    DMS = "A caixa foi fechada com sucesso!"
+                    MessageBox.Show(DMS, Lanrobex.programador.TituloDoMessageBoxPadrao, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    NAVEGANDO.NÓS_A_MINHA_CAIXA.EstaAberto = False
+                    CONTROLO_DE_CAIXA1()
+                Else
+                    Dim DMS As String
+                    DMS = "Não foi possível fechar a caixa!"
+                    MessageBox.Show(DMS, Lanrobex.programador.TituloDoMessageBoxPadrao, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
             Else
                 Dim DMS As String
                 DMS = "A caixa já se encontra fechada! Esta notificação só aparece na fase de testes"
