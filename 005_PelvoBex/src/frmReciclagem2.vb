@@ -9,11 +9,20 @@ Imports System.Windows.Forms
 ''' </summary>
 Public Class frmReciclagem2
 
+    Private Sub LimparContentorSala()
+        Dim antigos(ContentorSala.Controls.Count - 1) As Control
+        ContentorSala.Controls.CopyTo(antigos, 0)
+        ContentorSala.Controls.Clear()
+        For Each c As Control In antigos
+            c.Dispose()
+        Next
+    End Sub
+
     Private Sub RECICLAGEM_DE_SERVICOS()
         ' Clearing first keeps only one panel in ContentorSala. The first selection also removes
         ' the PictureBox placed there by the designer, and nothing puts it back while the form
         ' stays open.
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         ' A new panel is built on every selection, so nothing set for a previous kind carries
         ' over.
         Dim F As New FzReciclagem2
@@ -28,7 +37,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_CATEGORIA_DE_SERVICOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Tipos de Servíços"
         F.rodapeNomeTabela.Text = "tb011CategoriaServicos"
@@ -40,7 +49,7 @@ Public Class frmReciclagem2
     End Sub
     'Pecas>PS
     Private Sub RECICLAGEM_DE_PECAS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Materiais/Peças"
         F.rodapeNomeTabela.Text = "tb011MateriaisPS"
@@ -52,7 +61,7 @@ Public Class frmReciclagem2
 
     'Clientes>TERCEIROS
     Private Sub RECICLAGEM_DE_CLIENTES()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Clientes"
         F.rodapeNomeTabela.Text = "tb01Clientes"
@@ -62,7 +71,7 @@ Public Class frmReciclagem2
         ContentorSala.Controls.Add(F)
     End Sub
     Private Sub RECICLAGEM_DE_FORNECEDORES()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Fornecedores"
         F.rodapeNomeTabela.Text = "tb01Fornecedores"
@@ -73,7 +82,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_categoria_de_cliente()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Clientes"
         F.rodapeNomeTabela.Text = "tb01CategoriaClientes"
@@ -84,7 +93,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_categoria_de_fornecedor()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Fornecedores"
         F.rodapeNomeTabela.Text = "tb01CategoriaFornecedores"
@@ -94,7 +103,7 @@ Public Class frmReciclagem2
         ContentorSala.Controls.Add(F)
     End Sub
     Private Sub RECICLAGEM_DE_categoria_de_gASTOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Tipos de Gastos/Receitas"
         F.rodapeNomeTabela.Text = "tb00CategoriasGastos"
@@ -105,7 +114,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_UNIDADES_DE_PRODUTOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Unidades de produtos"
         F.rodapeNomeTabela.Text = "tb03UnidadeProdutos"
@@ -116,7 +125,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_PRODUTOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Produtos"
         F.rodapeNomeTabela.Text = "tb03Produtos"
@@ -128,7 +137,7 @@ Public Class frmReciclagem2
 
 
     Private Sub RECICLAGEM_DE_MICRO_CATEGORIA_DE_PRODUTOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Tipos de produtos"
         F.rodapeNomeTabela.Text = "tb03MicroCategoriaProdutos"
@@ -139,7 +148,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_SUPER_CATEGORIA_DE_PRODUTOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Tipos de produtos"
         F.rodapeNomeTabela.Text = "tb03SuperCategoriaProdutos"
@@ -150,7 +159,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_CATEGORIA_DE_PRODUTOS1()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Tipos de produtos"
         F.rodapeNomeTabela.Text = "tb03CategoriaProdutos"
@@ -161,7 +170,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_USUARIOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Utilizadores"
         F.rodapeNomeTabela.Text = "Tb00Utilizadores"
@@ -174,7 +183,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_CATEGORIA_DE_USUARIOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Tipos de Utilizadores"
         F.rodapeNomeTabela.Text = "Tb00TiposDeUtilizadores"
@@ -186,7 +195,7 @@ Public Class frmReciclagem2
 
 
     Private Sub RECICLAGEM_DE_CANDIDATOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Candidatos"
         F.rodapeNomeTabela.Text = "tb02Candidatos"
@@ -198,7 +207,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_FUNCIONARIOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Funcionários"
         F.rodapeNomeTabela.Text = "tb02Funcionarios"
@@ -210,7 +219,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_CATEGORIA_DE_FUNCIONARIOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Categorias de funcionários"
         F.rodapeNomeTabela.Text = "tb02CategoriaFuncionario"
@@ -221,7 +230,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_FUNCOES_DE_FUNCIONARIOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Funções de funcionários"
         F.rodapeNomeTabela.Text = "tb02FuncoesParaFuncionario"
@@ -231,7 +240,7 @@ Public Class frmReciclagem2
         ContentorSala.Controls.Add(F)
     End Sub
     Private Sub RECICLAGEM_DE_CATEGORIA_DE_SUBSSIDIOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Categoria de subssídios"
         F.rodapeNomeTabela.Text = "tb02CategoriasDeSubssidio"
@@ -243,7 +252,7 @@ Public Class frmReciclagem2
 
 
     Private Sub RECICLAGEM_DE_CATEGORIA_DE_DESLOCACOES()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Deslocação"
         F.rodapeNomeTabela.Text = "tb02CategoriaDeslocacoes"
@@ -255,7 +264,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_BANCOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Bancos"
         F.rodapeNomeTabela.Text = "tb12Bancos"
@@ -266,7 +275,7 @@ Public Class frmReciclagem2
 
     End Sub
     Private Sub CONTAS_BANCARIA()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Contas bancárias"
         F.rodapeNomeTabela.Text = "tb12ContasBancarias"
@@ -278,7 +287,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_ANO_ECONOMICO()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Anos económicos"
         F.rodapeNomeTabela.Text = "tb00AnoEconomico"
@@ -291,7 +300,7 @@ Public Class frmReciclagem2
 
     End Sub
     Private Sub RECICLAGEM_DE_GASTOS()
-        ContentorSala.Controls.Clear()
+        LimparContentorSala()
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Entrada/Saída de valores"
         F.rodapeNomeTabela.Text = "tb08Gastos"
