@@ -74,13 +74,15 @@ Public Class frmRelatorioGastosGeraisM1
 
     ''' <summary>
     ''' A switch raises CheckedChanged on both the cleared and the newly chosen button, so each
-    ''' change reloads twice. Errors are swallowed here but not on the button or menu reloads.
+    ''' change reloads twice. An error hides the viewer and is shown once, by the handler of the
+    ''' button that became checked; the button and menu reloads let it through.
     ''' </summary>
     Private Sub selectorTodos_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles selectorTodos.CheckedChanged
         Try
             CARREGAR_FACUTA_MESMO()
         Catch ex As Exception
-
+            ReportViewer1.Visible = False
+            If Me.IsHandleCreated AndAlso CType(sender, RadioButton).Checked Then MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -89,7 +91,8 @@ Public Class frmRelatorioGastosGeraisM1
         Try
             CARREGAR_FACUTA_MESMO()
         Catch ex As Exception
-
+            ReportViewer1.Visible = False
+            If Me.IsHandleCreated AndAlso CType(sender, RadioButton).Checked Then MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -97,7 +100,8 @@ Public Class frmRelatorioGastosGeraisM1
         Try
             CARREGAR_FACUTA_MESMO()
         Catch ex As Exception
-
+            ReportViewer1.Visible = False
+            If Me.IsHandleCreated AndAlso CType(sender, RadioButton).Checked Then MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
