@@ -150,6 +150,32 @@ Public Class PelvoBexScreensTests
         Assert.DoesNotContain(Codigo, Categorias.LISTAR_TUDO().Select(Function(C) C.Codigo_Categoria_Funcionario))
     End Sub
 
+    ' TESOURARIA > Fechar caixa (frmVendasNaoLancadasNaTeso): a shift opened with 5000 that took 3000
+    ' in cash and 2000 by bank closes with 8000 in the till, the cash balance the screen shows; the
+    ' bank takings are not in the till.
+    <Fact>
+    Public Sub FechoDoTurnoComBancoGuardaSoODinheiroDaCaixa()
+        VendaOutrasTests.NaSessao(
+            Sub(St)
+                Dim Turnos As New Lanrobex.CaixaIndividual(St)
+                Dim Turno As String = Turnos.ADICIONAR1(5000, Now.Date, "CX1", "admin")
+                PelvoBex.NAVEGANDO.NÓS_A_MINHA_CAIXA = Turnos.BUSCAR_CAIXA_POR_CODIGO_CAIXA_INDIVIDUAL(Turno)
+                PelvoBex.EU2.USER_NAME = "admin"
+                SplitFormsTests.Consultar(St, "INSERT INTO tb03VendasMercadoria (CodigoVenda, CodigoCaixa, ValorVenda, ValorCaixa, ValorBanco, ValorCliente, EstadoDoDocumento, LancadaNaTesouraria, CodigoCaixaIndividual) VALUES ('VD01', 'CX1', 5000, 3000, 2000, 0, 'N', 0, '" & Turno & "')")
+                VendasPeloMenuTests.Conduzir(AddressOf PelvoBex.ModuloCAIXA.IR_FECHAR_A_CAIXA_DE_HOJE,
+                                             Function(Janela)
+                                                 Dim Fecho = TryCast(Janela, PelvoBex.frmVendasNaoLancadasNaTeso)
+                                                 Return Fecho IsNot Nothing AndAlso VendasPeloMenuTests.Depois(Fecho, Sub()
+                                                                                                                       Fecho.selectorMostrarRelatorio.Checked = False
+                                                                                                                       Fecho.selectorFecharApp.Checked = False
+                                                                                                                       Fecho.botaoLancarPS.PerformClick()
+                                                                                                                   End Sub)
+                                             End Function)
+                Dim Fechado = SplitFormsTests.Consultar(St, "SELECT ValorFinal, EstaAberto FROM tb05CaixasIndividual WHERE CodigoCaixaIndividual = '" & Turno & "'")
+                Assert.Equal({8000.0, 0.0}, {CDbl(Fechado(0)), CDbl(Fechado(1))})
+            End Sub)
+    End Sub
+
     ' TESOURARIA > Receita (frmCompras) with the budget kept strictly: a receipt needs no budget room,
     ' so the 20000 received from a client, typed before its category is picked, is recorded.
     <Fact>
@@ -183,4 +209,3 @@ Public Class PelvoBexScreensTests
     End Sub
 
 End Class
-

@@ -300,7 +300,7 @@ Public Class frmVendasNaoLancadasNaTeso
 
         ' totalDisponivel includes bank. saldoFinal, shown to the cashier, includes only cash.
         totalDisponivel = totalDaCaixa + totalDoBanco
-        ValorFinalDaCaixa = ValorInicialDaCaixa + totalDisponivel
+        ValorFinalDaCaixa = ValorInicialDaCaixa + totalDaCaixa
         saldoFinal = ValorInicialDaCaixa + totalDaCaixa
 
         Me.rodapeValorFinal.Text = ValorFinalDaCaixa
@@ -434,9 +434,9 @@ Public Class frmVendasNaoLancadasNaTeso
         End If
 
 
-        ' By this point rodapeValorFinal holds the initial value plus cash plus bank, written by
-        ' LISTAR_NA_TABELA. That sum is what closes the register. For example, 5000 + 20000 +
-        ' 10000 gives 35000, while legendaValorFinalCaixa showed 25000.
+        ' By this point rodapeValorFinal holds the initial value plus cash, written by
+        ' LISTAR_NA_TABELA. That sum is what closes the register. For example, 5000 + 20000
+        ' gives 25000, the same as legendaValorFinalCaixa showed.
         Dim ValorFinalCaixa As Double = Me.rodapeValorFinal.Text
 
         Dim caixa As New CaixaIndividual(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
