@@ -49,6 +49,7 @@ Public Class frmVerificadorCaixaOntemProg
         f.rodapeIdActividade.Text = Moduloteste.Id_Actividade_Venda
 
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub botaoLancarPS_Click(sender As System.Object, e As System.EventArgs) Handles botaoLancarPS.Click
@@ -57,6 +58,7 @@ Public Class frmVerificadorCaixaOntemProg
         f.rodapeIdActividade.Text = Moduloteste.Id_Actividade_PS
 
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub botaoSair_Click(sender As System.Object, e As System.EventArgs) Handles botaoSair.Click
