@@ -604,11 +604,12 @@ Partial Public Class Fz02MenuProdutos
             Else
                 ordenacao = "P.Designacao DESC"
             End If
-            ' Any exception from building the filter or loading the list is swallowed with no
-            ' message.
+            ' Any exception from building the filter or loading the list is reported to the user
+            ' in a message, once the screen has a window (the designer's Checked = True of the
+            ' sort option runs this before).
             CARREGAR_TABELA_GERAL12(Filtro2, ordenacao)
         Catch ex As Exception
-
+            If Me.IsHandleCreated Then MessageBox.Show("Não foi possível carregar a lista de produtos!" & vbCrLf & ex.Message, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -624,7 +625,7 @@ Partial Public Class Fz02MenuProdutos
 
             CARREGAR_TABELA_GERAL12(Filtro2, ordenacao)
         Catch ex As Exception
-
+            MessageBox.Show("Não foi possível carregar a lista de produtos!" & vbCrLf & ex.Message, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
