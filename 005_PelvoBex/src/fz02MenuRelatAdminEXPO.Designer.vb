@@ -373,7 +373,7 @@ Partial Class fz02MenuRelatAdminEXPO
         '
         Me.textoAno2.Font = New System.Drawing.Font("Century Gothic", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.textoAno2.FormattingEnabled = True
-        Me.textoAno2.Items.AddRange(New Object() {"2016"})
+        Me.textoAno2.Items.AddRange(New Object() {"2019", "2020", "2021"})
         Me.textoAno2.Location = New System.Drawing.Point(727, 156)
         Me.textoAno2.Name = "textoAno2"
         Me.textoAno2.Size = New System.Drawing.Size(89, 30)
