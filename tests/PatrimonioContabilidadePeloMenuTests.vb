@@ -120,14 +120,18 @@ Public Class PatrimonioContabilidadePeloMenuTests
             Bens.Dock = DockStyle.Fill
             Janela.Controls.Add(Bens)
             Janela.Show()
-            Bens.botaoAdicionar.PerformClick()
-            Using Ficha = Application.OpenForms.OfType(Of F14Imobilizados)().Single()
-                Ficha.comboCategoria.SelectedItem = "Equipamento informático"
-                Ficha.textoDesignacao.Text = "Computador portátil"
-                Ficha.textoPreco.Text = "240000"
-                Ficha.dataCompra.Value = Now.Date.AddDays(-730)
-                Avisado(AddressOf Ficha.botaoGuardar.PerformClick)
-            End Using
+            Conduzir(AddressOf Bens.botaoAdicionar.PerformClick,
+                     Function(Aberta)
+                         Dim Ficha = TryCast(Aberta, F14Imobilizados)
+                         If Ficha Is Nothing Then Return False
+                         Ficha.comboCategoria.SelectedItem = "Equipamento informático"
+                         Ficha.textoDesignacao.Text = "Computador portátil"
+                         Ficha.textoPreco.Text = "240000"
+                         Ficha.dataCompra.Value = Now.Date.AddDays(-730)
+                         Avisado(AddressOf Ficha.botaoGuardar.PerformClick)
+                         Return True
+                     End Function)
+            Assert.Equal({"Computador portátil"}, Coluna(Bens.Tabela, 2))
         End Using
         Dim Valores As New List(Of String)
         Using Janela As New Form, Bens As New fzMenuImobilizados1

@@ -26,13 +26,15 @@ Public Class PatrimonioCopiasTests
             Janela.Controls.Add(Bens)
             Janela.Show()
             For Each Nome As String In {"Computador portátil", "Impressora"}
-                Bens.botaoAdicionar.PerformClick()
-                Using Ficha = Application.OpenForms.OfType(Of F14Imobilizados)().Single()
-                    Ficha.comboCategoria.SelectedItem = "Equipamento informático"
-                    Ficha.textoDesignacao.Text = Nome
-                    Ficha.textoPreco.Text = "240000"
-                    RHPeloMenuTests.Modais(AddressOf Ficha.botaoGuardar.PerformClick)
-                End Using
+                RHPeloMenuTests.Modais(AddressOf Bens.botaoAdicionar.PerformClick,
+                                       Sub(Aberta)
+                                           Dim Ficha = TryCast(Aberta, F14Imobilizados)
+                                           If Ficha Is Nothing Then Return
+                                           Ficha.comboCategoria.SelectedItem = "Equipamento informático"
+                                           Ficha.textoDesignacao.Text = Nome
+                                           Ficha.textoPreco.Text = "240000"
+                                           Ficha.botaoGuardar.PerformClick()
+                                       End Sub)
             Next
             RHPeloMenuTests.Modais(AddressOf Bens.Button1.PerformClick,
                                    Sub(Aberta)

@@ -63,7 +63,7 @@ Public Class fzMenuImobilizados1
         Dim FItem As New F14Imobilizados
 
         FItem.rodapeCodigoImobilizado.Text = "Novo"
-        FItem.Show()
+        FItem.ShowDialog()
         CARREGAR_TABELA()
     End Sub
 
@@ -75,7 +75,7 @@ Public Class fzMenuImobilizados1
             emp.rodapeCodigoImobilizado.Text = cod
             emp.botaoGuardar.Text = "Salvar alterações e sair"
 
-            emp.Show()
+            emp.ShowDialog()
 
             CARREGAR_TABELA()
         Else
