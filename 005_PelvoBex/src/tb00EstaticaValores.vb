@@ -43,6 +43,7 @@ Public Class MapaEstrategico
         Dim ValorMapaEstrategico_Lido As OleDbDataReader
         Conexao.ConnectionString = Me.String_de_conexao_local80
         Conexao.Open()
+        Try
         SQL_query = _
                         "SELECT " & _
                         "CodigoValor, NomeValor, Descricao, Excluido " & _
@@ -56,7 +57,7 @@ Public Class MapaEstrategico
         ' order of the ? marks. A Nothing code is sent as an empty string.
         Comando.Parameters.AddWithValue("@CodigoValor", If(Codigo_Banco50, ""))
         ValorMapaEstrategico_Lido = Comando.ExecuteReader
-        ValorMapaEstrategico_Lido.Read()
+        If Not ValorMapaEstrategico_Lido.Read() Then Return Nothing
 
         Dim ValorMapaEstrategico_Para_Retornar As New ValorMapaEstrategico
         ValorMapaEstrategico_Para_Retornar.CodigoValor = ValorMapaEstrategico_Lido.GetString(0)
@@ -64,8 +65,10 @@ Public Class MapaEstrategico
         ValorMapaEstrategico_Para_Retornar.Descricao = ValorMapaEstrategico_Lido.GetString(2)
         ValorMapaEstrategico_Para_Retornar.Excluido = ValorMapaEstrategico_Lido.GetBoolean(3)
 
-        Conexao.Close()
         Return ValorMapaEstrategico_Para_Retornar
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -80,6 +83,7 @@ Public Class MapaEstrategico
         Dim ValorMapaEstrategico_Lido As OleDbDataReader
         Conexao.ConnectionString = Me.String_de_conexao_local80
         Conexao.Open()
+        Try
         SQL_query = _
                         "SELECT " & _
                         "CodigoValor " & _
@@ -97,8 +101,10 @@ Public Class MapaEstrategico
             ValorMapaEstrategico_a_Adicionar = BUSCAR_UM_VALOR(ValorMapaEstrategico_Lido.GetString(0))
             ValorMapaEstrategico_para_Retornar.Add(ValorMapaEstrategico_a_Adicionar)
         Loop
-        Conexao.Close()
         Return ValorMapaEstrategico_para_Retornar
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -123,7 +129,10 @@ Public Class MapaEstrategico
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("@CodigoProduto", If(Codigo_Banco50, ""))
         ProdutoMapaEstrategico_Lido = Comando.ExecuteReader
-        ProdutoMapaEstrategico_Lido.Read()
+        If Not ProdutoMapaEstrategico_Lido.Read() Then
+            Conexao.Close()
+            Return Nothing
+        End If
 
         Dim ProdutoMapaEstrategico_Para_Retornar As New ProdutoMapaEstrategico
         ProdutoMapaEstrategico_Para_Retornar.CodigoProduto = ProdutoMapaEstrategico_Lido.GetString(0)
