@@ -57,6 +57,7 @@ Public Class VerVendasGerenteRESUMO
 
         cn.ConnectionString = StringDeConexao
         cn.Open()
+        Try
 
         Dim StrCampos1 As String
         Dim StrCampos2 As String
@@ -210,9 +211,11 @@ Public Class VerVendasGerenteRESUMO
         End While
 
 
-        ' The connection is closed only after the reader has been read to the end.
-        cn.Close()
         Return ListaVendas
+        Finally
+            ' The connection is closed when the listing ends, whether the read completed or not.
+            cn.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Like LISTAR_VENDAS, but also requires the client name to contain Nome50 anywhere.
@@ -227,6 +230,7 @@ Public Class VerVendasGerenteRESUMO
 
         cn.ConnectionString = StringDeConexao
         cn.Open()
+        Try
 
         Dim StrCampos1 As String
         Dim StrCampos2 As String
@@ -352,8 +356,10 @@ Public Class VerVendasGerenteRESUMO
         End While
 
 
-        cn.Close()
         Return ListaVendas
+        Finally
+            cn.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -370,6 +376,7 @@ Public Class VerVendasGerenteRESUMO
 
         cn.ConnectionString = StringDeConexao
         cn.Open()
+        Try
 
         Dim StrCampos1 As String
         Dim StrCampos2 As String
@@ -497,7 +504,9 @@ Public Class VerVendasGerenteRESUMO
         End While
 
 
-        cn.Close()
         Return ListaVendas
+        Finally
+            cn.Close()
+        End Try
     End Function
 End Class
