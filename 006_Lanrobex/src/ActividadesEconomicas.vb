@@ -42,8 +42,11 @@ Public Class ActividadesEconomicas
         cmd15.Parameters.AddWithValue("@Designacao", If(Designacao50, ""))
         cmd15.Connection = connection14
         Dim dr16 As OleDb.OleDbDataReader
-        dr16 = cmd15.ExecuteReader
-        connection14.Close()
+        Try
+            dr16 = cmd15.ExecuteReader
+        Finally
+            connection14.Close()
+        End Try
         Return True
     End Function
 
@@ -71,6 +74,7 @@ Public Class ActividadesEconomicas
         cmd15.Connection = connection14
         dr16 = cmd15.ExecuteReader
         id_gravado = dr16.RecordsAffected
+        connection14.Close()
         If id_gravado = 1 Then
             Return True
         Else
@@ -100,6 +104,7 @@ Public Class ActividadesEconomicas
         cmd15.Connection = connection14
         dr16 = cmd15.ExecuteReader
         id_gravado = dr16.RecordsAffected
+        connection14.Close()
         If id_gravado = 1 Then
             Return True
         Else
@@ -152,12 +157,15 @@ Public Class ActividadesEconomicas
         cmd15.Connection = connection14
         Dim dr16 As OleDb.OleDbDataReader
         dr16 = cmd15.ExecuteReader
-        dr16.Read()
-        resultado = New ActividadesEconomicas(Me.String_de_conexao_local80)
-        resultado.Codigo_CAE = Codigo50
-        resultado.Designacao = dr16.GetString(0)
-        resultado.Foi_excluido = dr16.GetBoolean(1)
-        connection14.Close()
+        Try
+            dr16.Read()
+            resultado = New ActividadesEconomicas(Me.String_de_conexao_local80)
+            resultado.Codigo_CAE = Codigo50
+            resultado.Designacao = dr16.GetString(0)
+            resultado.Foi_excluido = dr16.GetBoolean(1)
+        Finally
+            connection14.Close()
+        End Try
         Return resultado
     End Function
     ''' <summary>
@@ -242,9 +250,12 @@ Public Class ActividadesEconomicas
         cmd15.Connection = connection14
         Dim dr16 As OleDb.OleDbDataReader
         dr16 = cmd15.ExecuteReader
-        dr16.Read()
-        resultado = dr16.GetString(0)
-        connection14.Close()
+        Try
+            dr16.Read()
+            resultado = dr16.GetString(0)
+        Finally
+            connection14.Close()
+        End Try
         Return resultado
     End Function
 
@@ -265,9 +276,12 @@ Public Class ActividadesEconomicas
         cmd15.Connection = connection14
         Dim dr16 As OleDb.OleDbDataReader
         dr16 = cmd15.ExecuteReader
-        dr16.Read()
-        resultado = dr16.GetString(0)
-        connection14.Close()
+        Try
+            dr16.Read()
+            resultado = dr16.GetString(0)
+        Finally
+            connection14.Close()
+        End Try
         Return resultado
     End Function
 
