@@ -163,6 +163,7 @@ Public Class Ajuda80
         '
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
+        Try
         Dim Campos80 As String = "Codigo, Conta, Operacao, Debito, Credito"
         Consulta = "SELECT " & Campos80 & " FROM tbAjudaLancamentoContabil WHERE Codigo = ?"
         '
@@ -173,7 +174,7 @@ Public Class Ajuda80
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("@Codigo", If(Id50, ""))
         Leitor = Comando.ExecuteReader()
-        Leitor.Read()
+        If Not Leitor.Read() Then Return Nothing
         '
         Dim Resultado As New Ajuda80(String_de_conexao_local80)
         Resultado.Id = Leitor.GetString(0)
@@ -185,8 +186,10 @@ Public Class Ajuda80
         ' Designacao comes from a separate lookup through Conta, made while this connection is
         ' still open.
         Resultado.Designacao = Conta.BUSCAR_DESIGNACAO_DE_UMA_CONTA_de_qualquer_nivel_POR_CONTA(Resultado.Conta_)
-        Conexao.Close()
         Return Resultado
+        Finally
+            Conexao.Close()
+        End Try
         '
     End Function
     ''' <summary>
