@@ -146,4 +146,13 @@ Public Class LanrobexTests
         Assert.Equal(20500.0, SemINSS.IRT, 6)
         Assert.Equal(0.0, New IRT(Ligacao, 100000, True).IRT)
     End Sub
+
+    <Fact>
+    Public Sub ContarTodosAnosContaTambemOsQueNaoSaoPadrao()
+        ' The build's database holds this year as the default; a year added takes its place.
+        Dim Anos As New AnoEconomico(Base())
+        Assert.Equal(2091, Anos.ADICIONAR23(2091))
+        Assert.Equal(1, Anos.CONTAR_ANOS_PADRAO1())
+        Assert.Equal(2, Anos.CONTAR_TODOS_ANOS())
+    End Sub
 End Class

@@ -149,7 +149,7 @@ Public Class AnoEconomico
         If TotarResults = 1 Then
             Return True
         Else
-            Return True
+            Return False
         End If
     End Function
 
@@ -307,7 +307,7 @@ Public Class AnoEconomico
 
         Dim Comando_sql As String
 
-        Comando_sql = "SELECT COUNT(AnoEconomico) FROM tb00AnoEconomico WHERE Padrao = True"
+        Comando_sql = "SELECT COUNT(AnoEconomico) FROM tb00AnoEconomico"
 
         CM.CommandText = Comando_sql
         CM.CommandType = CommandType.Text
