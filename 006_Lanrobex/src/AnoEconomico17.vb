@@ -127,8 +127,8 @@ Public Class AnoEconomico17
         End If
 
 
-        ' True is returned whether or not a row changed.
-        Return True
+        ' False is returned when no row changed.
+        Return False
 
     End Function
 
@@ -176,23 +176,25 @@ Public Class AnoEconomico17
         _CamposCriterio = "SELECT " & _CamposRetornar & " FROM tb00AnoEconomico" & " " & _CamposCriterio & ""
 
         _OleDbConnection.Open()
+        Try
 
-        _OleDbcComando.CommandText = _CamposCriterio
-        _OleDbcComando.CommandType = CommandType.Text
-        _OleDbcComando.Connection = _OleDbConnection
+            _OleDbcComando.CommandText = _CamposCriterio
+            _OleDbcComando.CommandType = CommandType.Text
+            _OleDbcComando.Connection = _OleDbConnection
 
-        Dim _OleDbDataReaderRetorno As OleDb.OleDbDataReader = _OleDbcComando.ExecuteReader()
-        _OleDbDataReaderRetorno.Read()
+            Dim _OleDbDataReaderRetorno As OleDb.OleDbDataReader = _OleDbcComando.ExecuteReader()
+            _OleDbDataReaderRetorno.Read()
 
-        Dim Fornecedor As New AnoEconomico17(Me.String_de_conexao_local80)
+            Dim Fornecedor As New AnoEconomico17(Me.String_de_conexao_local80)
 
-        Fornecedor.AnoEc = _OleDbDataReaderRetorno.GetInt32(0)
-        Fornecedor.Designacao = _OleDbDataReaderRetorno.GetString(1)
-        Fornecedor.Eh_Padrao = _OleDbDataReaderRetorno.GetBoolean(2)
+            Fornecedor.AnoEc = _OleDbDataReaderRetorno.GetInt32(0)
+            Fornecedor.Designacao = _OleDbDataReaderRetorno.GetString(1)
+            Fornecedor.Eh_Padrao = _OleDbDataReaderRetorno.GetBoolean(2)
 
-        _OleDbConnection.Close()
-
-        Return Fornecedor
+            Return Fornecedor
+        Finally
+            _OleDbConnection.Close()
+        End Try
 
     End Function
 
@@ -318,7 +320,7 @@ Public Class AnoEconomico17
         _OleDbConnection1.ConnectionString = Me.String_de_conexao_local80
 
         Dim _CamposSumarizar As String = Nothing
-        _CamposSumarizar = "SELECT COUNT(AnoEconomico) FROM tb00AnoEconomico WHERE Padrao = True"
+        _CamposSumarizar = "SELECT COUNT(AnoEconomico) FROM tb00AnoEconomico"
 
         _OleDbConnection1.Open()
 
