@@ -49,7 +49,7 @@ Public Class ApppConfig
         V.ServidorDeRegistos = MS
 
 
-        V.Estamos_em_programacao = False
+        V.Estamos_em_programacao = Estamosemprogramacao
         ' The existence flags are only recorded; every path below is built even when the folder or
         ' file is missing.
         V.O_Servidor_Existe_Mesmo = My.Computer.FileSystem.DirectoryExists(V.Servidor)
