@@ -72,6 +72,7 @@ Public Class AssentoDaViagem
         '....................................................................................
         Conexao01.ConnectionString = String_de_conexao_local80
         Conexao01.Open()
+        Try
         '....................................................................................
         Dim Campos As String = "A.CodigoAutocarro, A.CodigoAssento, A.CodigoViagem, A.CodigoAssentoViagem, A.ApelidoAssento, A.EstaOcupado, A.Comentario, A.Excluido, A.CodigoCliente, A.CodigoVendaSige, A.CodigoVendaAGT, A.EhParaDeficientes, A.EstaComCrianca, A.EstaComBagagem, V.Designacao, C.Designacao"
         ' The trip and client tables are joined in the WHERE clause. A seat is found only when its
@@ -149,9 +150,10 @@ Public Class AssentoDaViagem
         Instancia_da_classe.NomeAutocarro = Instancia_do_assento.NomeAutocarro
         Instancia_da_classe.NomeViagem = NomeViagem
         '.......................................................................................
-        Conexao01.Close()
-        '......................................................................
         Return Instancia_da_classe
+        Finally
+            Conexao01.Close()
+        End Try
         '......................................................................
     End Function
     '-----------------------------------------------------------------------------------------------------------------------------
@@ -378,13 +380,16 @@ Public Class AssentoDaViagem
         Comando01.Connection = Conexao01
         Comando01.Parameters.AddWithValue("?", If(CodigoViagem50, ""))
         Comando01.Parameters.AddWithValue("?", If(NomeOuApelidoAssento50, ""))
-        Dim Leitor01 As OleDbDataReader = Comando01.ExecuteReader
-        Leitor01.Read()
-        Dim Codigo01 As String = Leitor01.GetString(0)
+        Try
+            Dim Leitor01 As OleDbDataReader = Comando01.ExecuteReader
+            Leitor01.Read()
+            Dim Codigo01 As String = Leitor01.GetString(0)
+            '....................................................................................
+            Return Codigo01
+        Finally
+            Conexao01.Close()
+        End Try
         '....................................................................................
-        Conexao01.Close()
-        '....................................................................................
-        Return Codigo01
         '-----------------------------------------------------------------------------------------------------------------------------
     End Function
     Public Function ESTE_ASSENTO_JA_EXISTExxxxxxxxxxxxxxxxxxxxxxxxx(Nome_do_Produto50 As String) As Boolean
