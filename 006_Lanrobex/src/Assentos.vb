@@ -46,9 +46,11 @@ Public Class Assentos
 
         Leitor_da_coluna1 = SQL_Command_local1.ExecuteReader()
 
-        ' The result of Read is not checked. When no seat has this code, the Item calls below
-        ' throw instead of returning Nothing.
-        Leitor_da_coluna1.Read()
+        ' When no seat has this code, the connection is closed and Nothing is returned.
+        If Not Leitor_da_coluna1.Read() Then
+            Conexao1.Close()
+            Return Nothing
+        End If
 
         Assento1 = New Assentos(String_de_conexao_local80)
         ' CStr and CBool throw on DBNull, so every selected column, including Comentario, must
