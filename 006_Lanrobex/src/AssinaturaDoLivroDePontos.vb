@@ -53,6 +53,7 @@ Public Class AssinaturaDoLivroDePontos
         ' becomes an empty string, so AddWithValue never receives a null.
         Command.Parameters.AddWithValue("@CodigoPaginaLivro", If(Codigo_Pagina_Livro50, ""))
         Command.Parameters.AddWithValue("@CodigoFuncionario", If(Codigo_Funcionario50, ""))
+        Try
         Dim Reader As OleDb.OleDbDataReader = Command.ExecuteReader()
         Dim pOS10 As Integer = 0
         Reader.Read()
@@ -121,7 +122,9 @@ Public Class AssinaturaDoLivroDePontos
         If FuncAssinante60.EstaDeFeria = True Then
             FuncAssinante60.Assinatura = "De férias"
         End If
-        Connection.Close()
+        Finally
+            Connection.Close()
+        End Try
         Return FuncAssinante60
     End Function
 
@@ -312,8 +315,11 @@ Public Class AssinaturaDoLivroDePontos
         Command50.Parameters.AddWithValue("@Username", If(Username50, ""))
         Command50.Parameters.AddWithValue("@UsernameDoAssinante", If(Username50, ""))
         Command50.Parameters.AddWithValue("@UsuarioMesmo", If(UsuarioMesmo50, ""))
-        Reader50 = Command50.ExecuteReader()
-        Connection50.Close()
+        Try
+            Reader50 = Command50.ExecuteReader()
+        Finally
+            Connection50.Close()
+        End Try
         Return True
     End Function
 
@@ -347,10 +353,8 @@ Public Class AssinaturaDoLivroDePontos
 
 
     ''' <summary>
-    ''' Unlike the method above, this does not look for an existing row, so every listed employee
-    ''' gets a new row on each run. A second call on the same page leaves two rows per employee.
-    ''' After that, the update methods here change both rows and return False, because they expect
-    ''' exactly one.
+    ''' Like the method above, this adds a row only for listed employees that have none on this
+    ''' page, so a second call on the same page adds nothing and each employee keeps one row.
     ''' </summary>
     Public Function ADICIONAR_TODAS_ASSINATURAS_QUE_NAO_TINHAM_ENTRADO(ByVal Codigo_da_Pagina_do_Livro50 As String, ByVal Data_Actual50 As DateTime, ByVal HoraSaidaEp50 As Integer, ByVal MinutoSaidaEp50 As Integer, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal ColectarINSS50 As Boolean, ByVal TipoCalculoSalarial50 As String) As Integer
         Dim HoraEntrada70 = 0
@@ -364,8 +368,10 @@ Public Class AssinaturaDoLivroDePontos
         NumeroTotal = Funcionario60.LISTAR_TODOS_FUNCIONARIOS_COM_TODOS_ATRIBUTOS(ColectarINSS50, TipoCalculoSalarial50)
 
         For Each FuncionarioFill In NumeroTotal
-            ADICIONAR_ASSINATURA(FuncionarioFill.Codigo_Funcionario, FuncionarioFill.CodigoCategoria, Codigo_da_Pagina_do_Livro50, Data_Actual50, Username50, UsuarioMesmo50, HoraEntrada70, HoraSaida70, MinutoEntrada70, MinutoSaida70)
-            TotalDeAssinados += 1
+            If Not ESTE_FUNCIONARIO_TEM_ASSINATURA_NESTA_PAGINA(Codigo_da_Pagina_do_Livro50, FuncionarioFill.Codigo_Funcionario) Then
+                ADICIONAR_ASSINATURA(FuncionarioFill.Codigo_Funcionario, FuncionarioFill.CodigoCategoria, Codigo_da_Pagina_do_Livro50, Data_Actual50, Username50, UsuarioMesmo50, HoraEntrada70, HoraSaida70, MinutoEntrada70, MinutoSaida70)
+                TotalDeAssinados += 1
+            End If
         Next
         Return TotalDeAssinados
     End Function
@@ -537,9 +543,13 @@ Public Class AssinaturaDoLivroDePontos
         Command50.Parameters.AddWithValue("@CodigoFuncionario", If(Codigo_Funcionario50, ""))
         Reader50 = Command50.ExecuteReader()
         Dim Zero50 As Integer = 0
-        Reader50.Read()
-        Dim Data_Hora_da_entrada60 As Date = Reader50(0)
-        Connection50.Close()
+        Dim Data_Hora_da_entrada60 As Date
+        Try
+            Reader50.Read()
+            Data_Hora_da_entrada60 = Reader50(0)
+        Finally
+            Connection50.Close()
+        End Try
         Return Data_Hora_da_entrada60
     End Function
 
