@@ -63,6 +63,7 @@ Public Class AssinaturaDoLivroDePontosAUX
         Comando.Parameters.AddWithValue("@DataRegisto", CStr(DataRegisto50))
         Comando.Parameters.AddWithValue("@Username", If(Username50, ""))
         Leitor = Comando.ExecuteReader()
+        Conexao.Close()
         '
         Return True
         '
@@ -204,6 +205,7 @@ Public Class AssinaturaDoLivroDePontosAUX
         '
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
+        Try
         '
         Dim Condicao80 As String = "F.CodigoFuncionario = A.CodigoFuncionario AND CodigoPaginaLivro = ?"
         Dim Campos_e_valores80 As String = Condicao80
@@ -228,7 +230,9 @@ Public Class AssinaturaDoLivroDePontosAUX
             Contador = Contador + 1 'nao precisa mas agrada ver o contador
         Loop
         '
-        Conexao.Close()
+        Finally
+            Conexao.Close()
+        End Try
         '
         Return ListaDeFuncionariosAssinate01
         '
