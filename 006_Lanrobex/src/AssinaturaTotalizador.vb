@@ -120,17 +120,17 @@ Public Class AssinaturaTotalizador
         Filds4 = "I.DescricaoInicial, I.DescricaoFinal, I.Excluido, I.CodigoPaginaLivro"
         Filds = Filds1 & Filds2 & Filds3 & Filds4
         Dim Where1 As String = " WHERE I.CodigoFuncionario = ?"
-        ' The record date goes into the SQL as text in the current culture's format. Only the
-        ' employee code is a parameter, so there is just one placeholder.
-        Dim Where2 As String = " and CDATE(I.DataRegisto) = '" & DataRegisto50 & "'"
+        ' The record date goes in as a date parameter, so there are two placeholders: the
+        ' employee code and then the record date.
+        Dim Where2 As String = " and CDATE(I.DataRegisto) = ?"
         Dim Where As String = Where1 & Where2
         Dim Order As String = " ORDER BY I.DataRegisto  ASC"
         Dim Tabela As String = "tb02IntervalosDoFuncionario as I"
         ConsultaSQL = "SELECT " & Filds & " FROM " & Tabela & "" & Where & "" & Order & ""
         cmd.CommandText = ConsultaSQL : cmd.CommandType = CommandType.Text : cmd.Connection = cn
         cmd.Parameters.AddWithValue("@CodigoFuncionario", If(IdFuncionario50, String.Empty))
-        Dim dr As OleDbDataReader
-        dr = cmd.ExecuteReader()
+        cmd.Parameters.Add("@DataRegisto", OleDbType.Date).Value = DataRegisto50
+        Dim dr As OleDbDataReader = Nothing
 
         'TABELA DE INTERVALTO
         Dim Lista As New List(Of IntervalosDoFuncionario)
@@ -142,15 +142,17 @@ Public Class AssinaturaTotalizador
         Dim DescontoFinal As Integer = 0
         Dim MinutosDeIntervalo As Integer
         Dim TotalIntervalotempasso As Integer = 0
+        Try
+        dr = cmd.ExecuteReader()
         While dr.Read()
             MyIntervalo = New IntervalosDoFuncionario(String_de_conexao_local)
 
             'PASSO 1=
             CodigoCt = dr(0) : CodigoFun = dr(1) : CodigoInt = dr(2)
-            DataEPagina = dr(3) : Começo = dr(4) : Termino = dr(5)
+            DataEPagina = dr(3) : Começo = dr(4) : Termino = If(IsDBNull(dr(5)), DateTime.MinValue, CDate(dr(5)))
             TempoDecorrido = dr(6) : TempoMin = dr(7) : TempoMax = dr(8)
             Abriu = dr(9) : Fechou = dr(10) : Desconta = dr(11)
-            Desc_fim = dr(12) : Desc_inic = dr(13) : Excluido = dr(14)
+            Desc_fim = dr(12).ToString() : Desc_inic = dr(13).ToString() : Excluido = dr(14)
             CodigoPa = dr(15)
 
             ' Every break counts towards the total. Only the part beyond the category maximum
@@ -169,7 +171,10 @@ Public Class AssinaturaTotalizador
             MyIntervalo = CostrutorDeIntervaloDoFuncionario.BUSCAR_UM_INTERVALO(CodigoInt)
             Lista.Add(MyIntervalo)
         End While
-        cn.Close()
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
+        End Try
 
         Dim SSSS As Integer = 777
 
