@@ -21,6 +21,7 @@ Public Class AssistentedeFuncionario
         CMD = New OleDb.OleDbCommand
         C.ConnectionString = String_de_conexao_local80
         C.Open()
+        Try
         ' Today's date with no time part. It fills birth, BI and admission dates until the record
         ' is edited.
         Data_de_hoje = Now.Date.Date
@@ -39,8 +40,11 @@ Public Class AssistentedeFuncionario
         CMD.Parameters.Add("?", OleDb.OleDbType.Date).Value = Data_de_hoje
         CMD.Parameters.Add("?", OleDb.OleDbType.Date).Value = Data_de_hoje
         R = CMD.ExecuteReader
+        R.Close()
         MessageBox.Show("FUNCIONARIO INICIALIZADO")
+        Finally
         C.Close()
+        End Try
         Return Codigo
     End Function
 
