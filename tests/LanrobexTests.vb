@@ -155,4 +155,14 @@ Public Class LanrobexTests
         Assert.Equal(1, Anos.CONTAR_ANOS_PADRAO1())
         Assert.Equal(2, Anos.CONTAR_TODOS_ANOS())
     End Sub
+
+    <Fact>
+    Public Sub AutocarroDaMesmaCategoriaComOMesmoNomeEhEncontrado()
+        Dim Autocarros As New Autocaro(Base(
+            "INSERT INTO tb09Autocarros (Numeracao, CodigoCategoriaAutocarro, CodigoAutocarro, Designacao, Excluido) VALUES " &
+            "(1, 'CA1', 'AUTO1', 'Expresso', 0), (2, 'CA1', 'AUTO2', 'Rapido', 0);"))
+        ' Renaming AUTO2 to the name AUTO1 holds in the same category is a duplicate.
+        Assert.True(Autocarros.EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE("Expresso", "AUTO2", "CA1"))
+        Assert.False(Autocarros.EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE("Expresso", "AUTO1", "CA1"))
+    End Sub
 End Class

@@ -21,7 +21,7 @@ Public Class Autocaro
         Dim S_S3 As String
         Dim S_S4 As String
 
-        Dim Conexao_local90 As New OleDb.OleDbConnection
+        Using Conexao_local90 As New OleDb.OleDbConnection
         Dim Comando_local90 As New OleDb.OleDbCommand
 
         Conexao_local90.ConnectionString = String_de_conexao_local80
@@ -43,7 +43,7 @@ Public Class Autocaro
         Dim Leitor_local90 As OleDb.OleDbDataReader
 
         Leitor_local90 = Comando_local90.ExecuteReader
-        Leitor_local90.Read()
+        If Not Leitor_local90.Read() Then Return Nothing
 
         Dim Autocarro_RESULTADO As New Autocaro(String_de_conexao_local80)
         Autocarro_RESULTADO.CodigoCategoria = Leitor_local90(0)
@@ -60,6 +60,7 @@ Public Class Autocaro
         Conexao_local90.Close()
 
         Return Autocarro_RESULTADO
+        End Using
 
     End Function
 
@@ -381,8 +382,7 @@ Public Class Autocaro
         CMD.Parameters.AddWithValue("?", If(Nome_Produto50, ""))
 
         query = CMD.ExecuteReader()
-        query.Read()
-        Resultado = query.GetString(0)
+        Resultado = If(query.Read(), query.GetString(0), Nothing)
         Conn.Close()
 
         Return Resultado
@@ -452,8 +452,7 @@ Public Class Autocaro
         CMD.Parameters.AddWithValue("?", If(IdAutocarro50, ""))
 
         query = CMD.ExecuteReader()
-        query.Read()
-        Resultado = query(0)
+        Resultado = If(query.Read(), query(0), 0)
         Conn.Close()
 
         Return Resultado
@@ -593,7 +592,7 @@ Public Class Autocaro
 
         Conexao_local90.Open()
 
-        Dim String_SQL_local90 As String = "SELECT COUNT(CodigoAutocarro) FROM tb09Autocarros WHERE Designacao = ? AND CodigoAutocarro <> ? AND CodigoCategoriaAutocarro <> ?"
+        Dim String_SQL_local90 As String = "SELECT COUNT(CodigoAutocarro) FROM tb09Autocarros WHERE Designacao = ? AND CodigoAutocarro <> ? AND CodigoCategoriaAutocarro = ?"
 
         Comando_local90.CommandText = String_SQL_local90
         Comando_local90.CommandType = CommandType.Text
@@ -629,10 +628,9 @@ Public Class Autocaro
         Comando_local90.Parameters.AddWithValue("?", If(Codigo_Servico50, ""))
 
         Leitor_local90 = Comando_local90.ExecuteReader()
-        Leitor_local90.Read()
 
         Dim Nome_do_autocarro_local80 As String
-        Nome_do_autocarro_local80 = Leitor_local90.GetString(0)
+        Nome_do_autocarro_local80 = If(Leitor_local90.Read(), Leitor_local90.GetString(0), Nothing)
         Conexao_local90.Close()
 
         Return Nome_do_autocarro_local80
