@@ -159,15 +159,18 @@ Public Class Banco
         Comando.Connection = Conexão
         Comando.Parameters.AddWithValue("@CodigoDoBanco", If(Codigo_Banco50, ""))
 
-        Leitor = Comando.ExecuteReader()
-        Leitor.Read()
+        Try
+            Leitor = Comando.ExecuteReader()
+            Leitor.Read()
 
-        Resultado.Codigo_Categoria = Leitor.GetString(0)
-        Resultado.Designacao = Leitor.GetString(1)
-        Resultado.Abreviatura = Leitor.GetString(2)
+            Resultado.Codigo_Categoria = Leitor.GetString(0)
+            Resultado.Designacao = Leitor.GetString(1)
+            Resultado.Abreviatura = Leitor.GetString(2)
 
 
-        Conexão.Close()
+        Finally
+            Conexão.Close()
+        End Try
 
         Return Resultado
 
@@ -195,13 +198,16 @@ Public Class Banco
         Comando.Connection = Conexão
         Comando.Parameters.AddWithValue("@CodigoDoBanco", If(Codigo_Banco50, ""))
 
-        Leitor = Comando.ExecuteReader()
-        Leitor.Read()
+        Try
+            Leitor = Comando.ExecuteReader()
+            Leitor.Read()
 
 
-        Resposta = Leitor.GetString(0)
+            Resposta = Leitor.GetString(0)
 
-        Conexão.Close()
+        Finally
+            Conexão.Close()
+        End Try
 
         Return Resposta
 
@@ -231,13 +237,16 @@ Public Class Banco
         Comando.Connection = Conexão
         Comando.Parameters.AddWithValue("@Designacao", If(DesignacaoCategoria50, ""))
 
-        Leitor = Comando.ExecuteReader()
-        Leitor.Read()
+        Try
+            Leitor = Comando.ExecuteReader()
+            Leitor.Read()
 
 
-        Resposta = Leitor.GetString(0)
+            Resposta = Leitor.GetString(0)
 
-        Conexão.Close()
+        Finally
+            Conexão.Close()
+        End Try
 
         Return Resposta
 
