@@ -63,4 +63,14 @@ Public Class LanrobexMembrosTests
         Assert.False(Candidatos.EXISTE_ALGUEM_COM_ESTE_BI_ALEM_DESTE(Codigo, "000111222LA033"))
     End Sub
 
+    ' Diario / FrmResumoDaCaixaTesourica: yesterday's register is the latest one dated before the
+    ' day asked, even when a later register (today's, or one after a corrected day) stands in the table.
+    <Fact>
+    Public Sub CaixaDeOntemEhAUltimaAntesDoDia()
+        Dim Caixas As New Lanrobex.Caixa(Base("INSERT INTO tb05Caixas (Numeracao, CodigoCaixa, DataRegistoDiario) VALUES" &
+            " (1, 'CX1', '2026-03-01 00:00:00'), (2, 'CX2', '2026-03-02 00:00:00'), (3, 'CX3', '2026-03-10 00:00:00');"))
+        Assert.Equal("CX1", Caixas.BUSCAR_CODIGO_DA_CAIXA_DE_ONTEM(New Date(2026, 3, 2)))
+        Assert.Equal("CX2", Caixas.BUSCAR_CODIGO_DA_CAIXA_DE_ONTEM(New Date(2026, 3, 5)))
+    End Sub
+
 End Class

@@ -735,13 +735,17 @@ Public Class Caixa
         Meucomando.Connection = MinhaConexao
         Meucomando.Parameters.AddWithValue("?", If(Codigo_Caixa50, ""))
 
-        Dim DR As OleDb.OleDbDataReader = Meucomando.ExecuteReader
+        Dim Resultado As Boolean
 
-        DR.Read()
+        Try
+            Dim DR As OleDb.OleDbDataReader = Meucomando.ExecuteReader
 
-        Dim Resultado As Boolean = DR.GetBoolean(0)
+            DR.Read()
 
-        MinhaConexao.Close()
+            Resultado = DR.GetBoolean(0)
+        Finally
+            MinhaConexao.Close()
+        End Try
 
         Return Resultado
 
@@ -1072,16 +1076,16 @@ Public Class Caixa
             MinhaConexao.ConnectionString = String_de_conexao_local80
             MinhaConexao.Open()
 
-            ' This picks the row with the highest Numeracao in the whole table, not the latest row
-            ' before Data_de_Hoje50. The guard above only requires that some register predates
-            ' that date.
-            Dim SeleccionarUltimaCaixa As String = "(SELECT MAX(Numeracao) from tb05Caixas)"
+            ' This picks the latest row dated before Data_de_Hoje50, using the same date filter as
+            ' the guard above, so at least one row always matches.
+            Dim SeleccionarUltimaCaixa As String = " WHERE DataRegistoDiario < cdate(?) ORDER BY DataRegistoDiario DESC, Numeracao DESC"
 
-            Dim SQL As String = "SELECT CodigoCaixa FROM tb05Caixas WHERE Numeracao =" & SeleccionarUltimaCaixa & ""
+            Dim SQL As String = "SELECT TOP 1 CodigoCaixa FROM tb05Caixas" & SeleccionarUltimaCaixa & ""
 
             Meucomando.CommandText = SQL
             Meucomando.CommandType = CommandType.Text
             Meucomando.Connection = MinhaConexao
+            Meucomando.Parameters.AddWithValue("?", Left(Data_de_Hoje50, 10))
 
             Dim DR As OleDb.OleDbDataReader = Meucomando.ExecuteReader
 
