@@ -73,4 +73,17 @@ Public Class LanrobexMembrosTests
         Assert.Equal("CX2", Caixas.BUSCAR_CODIGO_DA_CAIXA_DE_ONTEM(New Date(2026, 3, 5)))
     End Sub
 
+    ' frmVendasNaoLancadasNaTeso: closing a user's second shift of the day saves its own final value
+    ' and leaves the first shift's as it was closed.
+    <Fact>
+    Public Sub FechoDoTurnoNaoMexeNoOutroTurnoDoDia()
+        Dim St As String = Base()
+        Dim Turnos As New Lanrobex.CaixaIndividual(St)
+        Dim Primeiro As String = Turnos.ADICIONAR1(5000, Now.Date, "CX1", "admin")
+        Assert.True(Turnos.ENCERRAR_CAIXA_E_ACTUALIZAR_SALDO("admin", Now.Date, Primeiro, "7000"))
+        Dim Segundo As String = Turnos.ADICIONAR1(7000, Now.Date, "CX1", "admin")
+        Assert.True(Turnos.ENCERRAR_CAIXA_E_ACTUALIZAR_SALDO("admin", Now.Date, Segundo, "9000"))
+        Assert.Equal({7000.0, 9000.0}, {Turnos.BUSCAR_CAIXA_POR_CODIGO_CAIXA_INDIVIDUAL(Primeiro).ValorFinal, Turnos.BUSCAR_CAIXA_POR_CODIGO_CAIXA_INDIVIDUAL(Segundo).ValorFinal})
+    End Sub
+
 End Class

@@ -104,6 +104,8 @@ Public Class CaixaIndividual
             CaixaIndividual00.EstaAberto = rdata(8)
             CaixaIndividual00.DataHoraFechamento = rdata(9)
             CaixaIndividual00.Existe = True
+            rdata.Close()
+            ConexaoDB.Close()
 
             Return CaixaIndividual00
         Else
@@ -166,6 +168,8 @@ Public Class CaixaIndividual
             CaixaIndividual00.EstaAberto = rdata(8)
             CaixaIndividual00.DataHoraFechamento = rdata(9)
             CaixaIndividual00.Existe = True
+            rdata.Close()
+            ConexaoDB.Close()
             Return CaixaIndividual00
         Else
             Dim CaixaIndividual00 As New CaixaIndividual(String_de_conexao_local80)
@@ -446,9 +450,7 @@ Public Class CaixaIndividual
         Dim set_up As String = "ValorFinal = ?, EstaAberto = False, DataHoraFechamento = CDATE('" & data_bonita & "')"
 
 
-        Dim filtro As String = " WHERE CodigoCaixaIndividual = ?" _
-                               & " or " _
-                               & "(DataRegistoDiario = CDATE('" & DataRegistoDiario80 & "') AND Username = ?)"
+        Dim filtro As String = " WHERE CodigoCaixaIndividual = ?"
 
         Dim query As String = "UPDATE tb05CaixasIndividual SET " & set_up & "" & filtro & ""
 
@@ -457,7 +459,6 @@ Public Class CaixaIndividual
         ComandoConecado.Connection = ConexaoDB
         ComandoConecado.Parameters.AddWithValue("?", If(Valor50, ""))
         ComandoConecado.Parameters.AddWithValue("?", If(CodigoCaixaIndividual50, ""))
-        ComandoConecado.Parameters.AddWithValue("?", If(Username50, ""))
 
         Dim rdata As OleDb.OleDbDataReader = ComandoConecado.ExecuteReader()
         Dim linhas_afectadas As Integer = rdata.RecordsAffected
