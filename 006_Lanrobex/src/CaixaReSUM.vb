@@ -30,6 +30,7 @@ Public Class CaixaReSUM
             '
             Conexao80.ConnectionString = String_de_conexao_local80
             Conexao80.Open()
+            Try
             '
             Dim Campos_e_valores80 As String = "CodigoCaixa, DataRegistoDiario, EstaAberto"
             ' Both sides go through CDATE because the column and the parameter are text. "<"
@@ -37,7 +38,7 @@ Public Class CaixaReSUM
             Dim Ordenar_por80 As String = " WHERE cdate(DataRegistoDiario) < cdate(?)"
             ' Descending date order puts the latest session before Data50 in the first row. Only
             ' that row is read.
-            Consulta80 = "SELECT " & Campos_e_valores80 & " FROM tb05Caixas" & Ordenar_por80 & " ORDER BY DataRegistoDiario Desc"
+            Consulta80 = "SELECT " & Campos_e_valores80 & " FROM tb05Caixas" & Ordenar_por80 & " ORDER BY cdate(DataRegistoDiario) Desc"
             '
             Comando80.CommandText = Consulta80
             Comando80.CommandType = CommandType.Text
@@ -56,7 +57,9 @@ Public Class CaixaReSUM
             Else
                 CaixaRetorno80.EstadoEmPortugues = "Fechado"
             End If
-            Conexao80.Close()
+            Finally
+                Conexao80.Close()
+            End Try
         Else
             CaixaRetorno80.Codigo_Caixa = "Vazio"
             CaixaRetorno80.Data_Abertura = Now.Date
@@ -71,9 +74,9 @@ Public Class CaixaReSUM
         '
         Dim UltimaCaixa80 As New CaixaReSUM(String_de_conexao_local80)
         Dim CaixaRetorno80 As New CaixaReSUM(String_de_conexao_local80)
-        ' This guard checks for any session dated before today, whatever Data50 is. The query
+        ' This guard checks for any session dated on or before Data50. The query
         ' below then looks for an exact match on Data50.
-        Dim ExisteCaixaAntesDeHoje As Boolean = UltimaCaixa80.EXISTE_CAIXA_ANTES_DE_HOJE(Now.Date)
+        Dim ExisteCaixaAntesDeHoje As Boolean = UltimaCaixa80.EXISTE_CAIXA_ANTES_DE_HOJE(Data50.AddDays(1))
         If ExisteCaixaAntesDeHoje Then
             ' Há uma caixa
             Dim Conexao80 As OleDb.OleDbConnection = New OleDb.OleDbConnection
@@ -83,6 +86,7 @@ Public Class CaixaReSUM
             '
             Conexao80.ConnectionString = String_de_conexao_local80
             Conexao80.Open()
+            Try
             '
             Dim Campos_e_valores80 As String = "CodigoCaixa, DataRegistoDiario, EstaAberto"
             Dim Ordenar_por80 As String = " WHERE cdate(DataRegistoDiario) = cdate(?)"
@@ -94,16 +98,24 @@ Public Class CaixaReSUM
             Comando80.Parameters.AddWithValue("@Data", CStr(Data50))
             Leitor80 = Comando80.ExecuteReader()
             '
-            Leitor80.Read()
-            CaixaRetorno80.Codigo_Caixa = CStr(Leitor80(0))
-            CaixaRetorno80.Data_Abertura = CDate(Leitor80(1))
-            CaixaRetorno80.Aberto_bOOLEANO = CBool(Leitor80(2))
-            If CaixaRetorno80.Aberto_bOOLEANO Then
-                CaixaRetorno80.EstadoEmPortugues = "Aberto"
+            If Leitor80.Read() Then
+                CaixaRetorno80.Codigo_Caixa = CStr(Leitor80(0))
+                CaixaRetorno80.Data_Abertura = CDate(Leitor80(1))
+                CaixaRetorno80.Aberto_bOOLEANO = CBool(Leitor80(2))
+                If CaixaRetorno80.Aberto_bOOLEANO Then
+                    CaixaRetorno80.EstadoEmPortugues = "Aberto"
+                Else
+                    CaixaRetorno80.EstadoEmPortugues = "Fechado"
+                End If
             Else
-                CaixaRetorno80.EstadoEmPortugues = "Fechado"
+                CaixaRetorno80.Codigo_Caixa = "Vazio"
+                CaixaRetorno80.Data_Abertura = Now.Date
+                CaixaRetorno80.Aberto_bOOLEANO = False
+                CaixaRetorno80.EstadoEmPortugues = "Vazio"
             End If
-            Conexao80.Close()
+            Finally
+                Conexao80.Close()
+            End Try
         Else
             CaixaRetorno80.Codigo_Caixa = "Vazio"
             CaixaRetorno80.Data_Abertura = Now.Date
@@ -123,6 +135,7 @@ Public Class CaixaReSUM
         '
         Conexao80.ConnectionString = String_de_conexao_local80
         Conexao80.Open()
+        Try
         Dim Ordenar_por80 As String = " WHERE cdate(DataRegistoDiario) < cdate(?)"
         ' COUNT always yields one row, so this Read always has a row. The method returns True when
         ' at least one session is dated strictly before Data_Hoje50.
@@ -137,9 +150,10 @@ Public Class CaixaReSUM
         Leitor80.Read()
         Dim Resultado80 As Integer = Leitor80.GetInt32(0)
         '
-        Conexao80.Close()
-        '
         Return Resultado80 >= 1
+        Finally
+            Conexao80.Close()
+        End Try
     End Function
     '
 End Class
