@@ -25,6 +25,7 @@ Public Class CalculadoraDeLucroDeProdutos
         Dim Executar_comando As New OleDb.OleDbCommand
         Conexao_Base_de_dados.ConnectionString = String_de_conexao_local80
         Conexao_Base_de_dados.Open()
+        Try
         Dim Sql, SQL_com_where, Seleccionar, sql_com_campos, Ler_campos As String
         Sql = ""
         ' OleDb uses positional "?" placeholders, so the single parameter added below fills this
@@ -72,8 +73,10 @@ Public Class CalculadoraDeLucroDeProdutos
 
             Total_lista_De_vendas.Add(prod)
         End While
-        Conexao_Base_de_dados.Close()
         Return Total_lista_De_vendas
+        Finally
+            Conexao_Base_de_dados.Close()
+        End Try
     End Function
     Public Function BUSCAR_CMV_TOTAL_DESTE_PRODUTO(ByVal Codigo_Produto50 As String) As Double
         ' fazer ligação a base de dados e abrir essa ligação
@@ -81,6 +84,7 @@ Public Class CalculadoraDeLucroDeProdutos
         Dim Executar_comando As New OleDb.OleDbCommand
         Conexao_Base_de_dados.ConnectionString = String_de_conexao_local80
         Conexao_Base_de_dados.Open()
+        Try
         Dim SQL_com_where, Seleccionar, sql_com_campos, Ler_campos As String
         SQL_com_where = " WHERE DV.CodigoProduto = ?"
         ' UCase of Nothing gives an empty string, so a null code keeps the filter and is matched
@@ -111,9 +115,11 @@ Public Class CalculadoraDeLucroDeProdutos
         Dim CMV As Double
         ' An aggregate without GROUP BY returns exactly one row, so one Read is enough.
         Ler_os_kampos_da_Base_de_dados.Read()
-        CMV = Ler_os_kampos_da_Base_de_dados.Item(0)
-        Conexao_Base_de_dados.Close()
+        CMV = If(Ler_os_kampos_da_Base_de_dados.IsDBNull(0), 0, Ler_os_kampos_da_Base_de_dados.Item(0))
         Return CMV
+        Finally
+            Conexao_Base_de_dados.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Gross profit for a product or for all lines: revenue without tax minus CMV.
@@ -124,6 +130,7 @@ Public Class CalculadoraDeLucroDeProdutos
         Dim Executar_comando As New OleDb.OleDbCommand
         Conexao_Base_de_dados.ConnectionString = String_de_conexao_local80
         Conexao_Base_de_dados.Open()
+        Try
         Dim SQL_com_where, Seleccionar, sql_com_campos, Ler_campos As String
         SQL_com_where = " WHERE DV.CodigoProduto = ?"
         If UCase(Codigo_Produto50) = "TODOS" Or UCase(Codigo_Produto50) = "TUDO" Then
@@ -153,10 +160,12 @@ Public Class CalculadoraDeLucroDeProdutos
 
 
         Ler_os_kampos_da_Base_de_dados.Read()
-        Receita = Ler_os_kampos_da_Base_de_dados.Item(0)
+        Receita = If(Ler_os_kampos_da_Base_de_dados.IsDBNull(0), 0, Ler_os_kampos_da_Base_de_dados.Item(0))
 
-        Conexao_Base_de_dados.Close()
         Return Receita
+        Finally
+            Conexao_Base_de_dados.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Revenue before tax for a product or for all lines.
@@ -167,6 +176,7 @@ Public Class CalculadoraDeLucroDeProdutos
         Dim Executar_comando As New OleDb.OleDbCommand
         Conexao_Base_de_dados.ConnectionString = String_de_conexao_local80
         Conexao_Base_de_dados.Open()
+        Try
         Dim SQL_com_where, Seleccionar, sql_com_campos, Ler_campos As String
         SQL_com_where = " WHERE DV.CodigoProduto = ?"
         If UCase(Codigo_Produto50) = "TODOS" Or UCase(Codigo_Produto50) = "TUDO" Then
@@ -194,9 +204,11 @@ Public Class CalculadoraDeLucroDeProdutos
         Dim Receita As Double
 
         Ler_os_kampos_da_Base_de_dados.Read()
-        Receita = Ler_os_kampos_da_Base_de_dados.Item(0)
-        Conexao_Base_de_dados.Close()
+        Receita = If(Ler_os_kampos_da_Base_de_dados.IsDBNull(0), 0, Ler_os_kampos_da_Base_de_dados.Item(0))
         Return Receita
+        Finally
+            Conexao_Base_de_dados.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Total consumption tax for a product or for all lines.
@@ -207,6 +219,7 @@ Public Class CalculadoraDeLucroDeProdutos
         Dim Executar_comando As New OleDb.OleDbCommand
         Conexao_Base_de_dados.ConnectionString = String_de_conexao_local80
         Conexao_Base_de_dados.Open()
+        Try
         Dim SQL_com_where, Seleccionar, sql_com_campos, Ler_campos As String
         SQL_com_where = " WHERE DV.CodigoProduto = ?"
         If UCase(Codigo_Produto50) = "TODOS" Or UCase(Codigo_Produto50) = "TUDO" Then
@@ -234,9 +247,11 @@ Public Class CalculadoraDeLucroDeProdutos
         Dim IVA As Double
 
         Ler_os_kampos_da_Base_de_dados.Read()
-        IVA = Ler_os_kampos_da_Base_de_dados.Item(0)
-        Conexao_Base_de_dados.Close()
+        IVA = If(Ler_os_kampos_da_Base_de_dados.IsDBNull(0), 0, Ler_os_kampos_da_Base_de_dados.Item(0))
         Return IVA
+        Finally
+            Conexao_Base_de_dados.Close()
+        End Try
     End Function
 
 End Class
