@@ -28,7 +28,7 @@ Public Class CalculadoraDeLucroDeVendas
     Public Function Listar() As List(Of CalculadoraDeLucroDeVendas)
 
         ' fazer ligação a base de dados e abrir essa ligação
-        Dim Conexao_Base_de_dados As New OleDb.OleDbConnection
+        Using Conexao_Base_de_dados As New OleDb.OleDbConnection
         Dim Executar_comando As New OleDb.OleDbCommand
         Conexao_Base_de_dados.ConnectionString = String_de_conexao_local80
         Conexao_Base_de_dados.Open()
@@ -85,13 +85,14 @@ Public Class CalculadoraDeLucroDeVendas
         End While
         Conexao_Base_de_dados.Close()
         Return Total_lista_De_vendas
+        End Using
     End Function
     ''' <summary>
     ''' Sum of CMV over all sales.
     ''' </summary>
     Public Function BUSCAR_CMV() As Double
         ' fazer ligação a base de dados e abrir essa ligação
-        Dim Conexao_Base_de_dados As New OleDb.OleDbConnection
+        Using Conexao_Base_de_dados As New OleDb.OleDbConnection
         Dim Executar_comando As New OleDb.OleDbCommand
         Conexao_Base_de_dados.ConnectionString = String_de_conexao_local80
         Conexao_Base_de_dados.Open()
@@ -121,10 +122,11 @@ Public Class CalculadoraDeLucroDeVendas
         End If
         Conexao_Base_de_dados.Close()
         Return CMV
+        End Using
     End Function
     Public Function BUSCAR_IVA() As Double
         ' fazer ligação a base de dados e abrir essa ligação
-        Dim Conexao_Base_de_dados As New OleDb.OleDbConnection
+        Using Conexao_Base_de_dados As New OleDb.OleDbConnection
         Dim Executar_comando As New OleDb.OleDbCommand
         Conexao_Base_de_dados.ConnectionString = String_de_conexao_local80
         Conexao_Base_de_dados.Open()
@@ -151,6 +153,7 @@ Public Class CalculadoraDeLucroDeVendas
         End If
         Conexao_Base_de_dados.Close()
         Return IVA
+        End Using
     End Function
 
     ''' <summary>
@@ -158,7 +161,7 @@ Public Class CalculadoraDeLucroDeVendas
     ''' </summary>
     Public Function BUSCAR_VENDA_TOTAL_SEM_IVA() As Double
         ' fazer ligação a base de dados e abrir essa ligação
-        Dim Conexao_Base_de_dados As New OleDb.OleDbConnection
+        Using Conexao_Base_de_dados As New OleDb.OleDbConnection
         Dim Executar_comando As New OleDb.OleDbCommand
         Conexao_Base_de_dados.ConnectionString = String_de_conexao_local80
         Conexao_Base_de_dados.Open()
@@ -185,13 +188,14 @@ Public Class CalculadoraDeLucroDeVendas
         End If
         Conexao_Base_de_dados.Close()
         Return Venda_Total_sem_IVA
+        End Using
     End Function
     ''' <summary>
     ''' Sum of commercial discounts over all sales.
     ''' </summary>
     Public Function BUSCAR_TOTAL_DESCONTOS() As Double
         ' fazer ligação a base de dados e abrir essa ligação
-        Dim Conexao_Base_de_dados As New OleDb.OleDbConnection
+        Using Conexao_Base_de_dados As New OleDb.OleDbConnection
         Dim Executar_comando As New OleDb.OleDbCommand
         Conexao_Base_de_dados.ConnectionString = String_de_conexao_local80
         Conexao_Base_de_dados.Open()
@@ -218,13 +222,14 @@ Public Class CalculadoraDeLucroDeVendas
         End If
         Conexao_Base_de_dados.Close()
         Return Total_Desconto
+        End Using
     End Function
     ''' <summary>
     ''' Profit over all sales as sale value minus CMV. Discounts are not subtracted.
     ''' </summary>
     Public Function BUSCAR_lucro() As Double
         ' fazer ligação a base de dados e abrir essa ligação
-        Dim Conexao_Base_de_dados As New OleDb.OleDbConnection
+        Using Conexao_Base_de_dados As New OleDb.OleDbConnection
         Dim Executar_comando As New OleDb.OleDbCommand
         Conexao_Base_de_dados.ConnectionString = String_de_conexao_local80
         Conexao_Base_de_dados.Open()
@@ -253,5 +258,6 @@ Public Class CalculadoraDeLucroDeVendas
         End If
         Conexao_Base_de_dados.Close()
         Return lucro
+        End Using
     End Function
 End Class
