@@ -237,6 +237,8 @@ Public Class Candidato
         Dim linhas6 As OleDb.OleDbDataReader = Comando6.ExecuteReader
         Dim numeroDElinhas6 As Integer = linhas6.RecordsAffected
 
+        Conexao6.Close()
+
         ' Returns True only when exactly one row changed. An unknown code gives 0 rows and returns
         ' False.
         If numeroDElinhas6 = 1 Then
@@ -426,6 +428,7 @@ Public Class Candidato
         AdicionarParametro(Comando6, Codigo_do_Funcionario50)
 
         Dim linhas6 As OleDb.OleDbDataReader = Comando6.ExecuteReader
+        Try
         linhas6.Read()
 
         Dim Func As New Candidato(String_de_conexao_local80)
@@ -468,10 +471,10 @@ Public Class Candidato
 
         Func.Salario = 0
 
-
-        Conexao6.Close()
-
         Return Func
+        Finally
+        Conexao6.Close()
+        End Try
     End Function
     Public Function LISTAR_TODOS_CANDIDATO_COM_TODOS_ATRIBUTOS(Optional Nome50 As String = "Todos") As List(Of Candidato)
         '#2 Quando nome50 não for passado, então o valor defeito será Todos. E quando for Todos então, listar todos contribuintes sem verificação alguma de nome;
