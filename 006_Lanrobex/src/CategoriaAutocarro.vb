@@ -159,19 +159,21 @@ Public Class CategoriaAutocarro
 
         Dim leitor_de_resultado As OleDb.OleDbDataReader
 
-        leitor_de_resultado = objecto_de_comando.ExecuteReader()
-
-        leitor_de_resultado.Read()
-
         Dim NovaCategoria As New CategoriaAutocarro(Me.String_de_conexao_local80)
-        NovaCategoria.Codigo_Categoria = leitor_de_resultado.GetString(0)
-        NovaCategoria.Designacao = leitor_de_resultado.GetString(1)
-        NovaCategoria.TipoDeTransporte = leitor_de_resultado.GetString(2)
-        NovaCategoria.Comentario = leitor_de_resultado.GetString(3)
-        ' EstadoServico holds the Excluido flag, so True means the category is retired.
-        NovaCategoria.EstadoServico = leitor_de_resultado.GetBoolean(4)
+        Try
+            leitor_de_resultado = objecto_de_comando.ExecuteReader()
 
-        objecto_de_conexao.Close()
+            leitor_de_resultado.Read()
+
+            NovaCategoria.Codigo_Categoria = leitor_de_resultado.GetString(0)
+            NovaCategoria.Designacao = leitor_de_resultado.GetString(1)
+            NovaCategoria.TipoDeTransporte = leitor_de_resultado.GetString(2)
+            NovaCategoria.Comentario = leitor_de_resultado.GetString(3)
+            ' EstadoServico holds the Excluido flag, so True means the category is retired.
+            NovaCategoria.EstadoServico = leitor_de_resultado.GetBoolean(4)
+        Finally
+            objecto_de_conexao.Close()
+        End Try
 
         Return NovaCategoria
 
@@ -197,13 +199,16 @@ Public Class CategoriaAutocarro
 
         Dim leitor_de_resultado As OleDb.OleDbDataReader
 
-        leitor_de_resultado = objecto_de_comando.ExecuteReader()
+        Dim NOvaCategoriaNome As String = Nothing
+        Try
+            leitor_de_resultado = objecto_de_comando.ExecuteReader()
 
-        leitor_de_resultado.Read()
+            leitor_de_resultado.Read()
 
-        Dim NOvaCategoriaNome As String = leitor_de_resultado.GetString(0)
-
-        objecto_de_conexao.Close()
+            NOvaCategoriaNome = leitor_de_resultado.GetString(0)
+        Finally
+            objecto_de_conexao.Close()
+        End Try
 
         Return NOvaCategoriaNome
 
@@ -230,13 +235,16 @@ Public Class CategoriaAutocarro
 
         Dim leitor_de_resultado As OleDb.OleDbDataReader
 
-        leitor_de_resultado = objecto_de_comando.ExecuteReader()
+        Dim NOvoCodigoCategoria As String = Nothing
+        Try
+            leitor_de_resultado = objecto_de_comando.ExecuteReader()
 
-        leitor_de_resultado.Read()
+            leitor_de_resultado.Read()
 
-        Dim NOvoCodigoCategoria As String = leitor_de_resultado.GetString(0)
-
-        objecto_de_conexao.Close()
+            NOvoCodigoCategoria = leitor_de_resultado.GetString(0)
+        Finally
+            objecto_de_conexao.Close()
+        End Try
 
         Return NOvoCodigoCategoria
 
