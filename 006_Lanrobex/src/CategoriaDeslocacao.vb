@@ -45,6 +45,7 @@ Public Class CategoriaDeslocacao
 
             ObjConexaoSQL.ConnectionString = String_de_conexao_local80
             ObjConexaoSQL.Open()
+            Try
 
             Dim StringSQL_cat, Campos, ConteudoaCampos As String
             Dim ValidadeDeInsercao As Boolean = False
@@ -77,7 +78,9 @@ Public Class CategoriaDeslocacao
             ObjCommandoSQL.Parameters.AddWithValue("?", Valor50)
             Dim ObjDataReader As OleDbDataReader = ObjCommandoSQL.ExecuteReader
 
+            Finally
             ObjConexaoSQL.Close()
+            End Try
 
 
         End If
@@ -188,6 +191,7 @@ Public Class CategoriaDeslocacao
 
         ' Deleted rows are not filtered here. With no match, Read returns False and the GetString
         ' calls below throw. A NULL in any column also throws.
+        Try
         ObjDataReader.Read()
 
 
@@ -199,9 +203,10 @@ Public Class CategoriaDeslocacao
         Categoria.Valor = ObjDataReader.GetDouble(3)
 
 
-        ObjConexaoSQL.Close()
-
         Return Categoria
+        Finally
+        ObjConexaoSQL.Close()
+        End Try
 
 
     End Function
@@ -229,13 +234,15 @@ Public Class CategoriaDeslocacao
         Dim ObjDataReader1 As OleDbDataReader = ObjCommandoSQL.ExecuteReader()
 
         ' If no row matches, Read returns False and GetString throws instead of returning Nothing.
+        Try
         ObjDataReader1.Read()
         Dim Nome_de_Categoria As String = ObjDataReader1.GetString(0)
 
 
-        ObjConexaoSQL.Close()
-
         BUSCAR_NOME_DE_CATEGORIA = Nome_de_Categoria
+        Finally
+        ObjConexaoSQL.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -262,13 +269,15 @@ Public Class CategoriaDeslocacao
         ObjCommandoSQL.Parameters.AddWithValue("?", If(CodigoCategoria50, ""))
         Dim ObjDataReader1 As OleDbDataReader = ObjCommandoSQL.ExecuteReader()
 
+        Try
         ObjDataReader1.Read()
         Dim Deslocacao As String = ObjDataReader1.GetDouble(0)
 
 
-        ObjConexaoSQL.Close()
-
         BUSCAR_VALOR_POR_DESLOCACAO_DA_CATEGORIA = Deslocacao
+        Finally
+        ObjConexaoSQL.Close()
+        End Try
     End Function
 
     Public Function BUSCAR_CODIGO_DE_CATEGORIA_POR_DESIGNACAO(DesignacaoCategoria50 As String) As String
@@ -294,13 +303,15 @@ Public Class CategoriaDeslocacao
         ObjCommandoSQL.Parameters.AddWithValue("?", If(DesignacaoCategoria50, ""))
         Dim ObjDataReader1 As OleDbDataReader = ObjCommandoSQL.ExecuteReader()
 
+        Try
         ObjDataReader1.Read()
         Dim Codigo_de_Categoria As String = ObjDataReader1.GetString(0)
 
 
-        ObjConexaoSQL.Close()
-
         BUSCAR_CODIGO_DE_CATEGORIA_POR_DESIGNACAO = Codigo_de_Categoria
+        Finally
+        ObjConexaoSQL.Close()
+        End Try
     End Function
 
     Public Function Listar_Todas_Categorias_Resumido() As List(Of CategoriaDeslocacaoRESUMO1)
@@ -424,10 +435,11 @@ Public Class CategoriaDeslocacao
 
             objCatDeslocacao = New CategoriaDeslocacaoRESUMO1()
 
-            ' Valor is not selected, so each item keeps 0 for it.
+            ' Valor is read from the third selected column.
             objCatDeslocacao.Numeracao = Numeracao
             objCatDeslocacao.Designacao = ObjDataReader.GetString(0)
             objCatDeslocacao.Comentario = ObjDataReader.GetString(1)
+            objCatDeslocacao.Valor = ObjDataReader.GetDouble(2)
 
 
             Numeracao = Numeracao + 1
