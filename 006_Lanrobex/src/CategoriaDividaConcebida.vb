@@ -137,16 +137,17 @@ Public Class CategoriaDividaConcebida
         comand.Parameters.AddWithValue("@CodigoCategoria", If(CodigoMoeda50, ""))
         comand.Connection = conect
 
-        Dim reader As OleDb.OleDbDataReader = comand.ExecuteReader
-        ' The result of Read is not checked; with no matching code, reading reader(0) throws.
-        reader.Read()
-
         Dim Ramo As New CategoriaDividaConcebida(Me.String_de_conexao_local80)
+        Try
+            Dim reader As OleDb.OleDbDataReader = comand.ExecuteReader
+            ' The result of Read is not checked; with no matching code, reading reader(0) throws.
+            reader.Read()
 
-        Ramo.CodigoCategoria = reader(0)
-        Ramo.NomeCategoria = reader(1)
-
-        conect.Close()
+            Ramo.CodigoCategoria = reader(0)
+            Ramo.NomeCategoria = reader(1)
+        Finally
+            conect.Close()
+        End Try
 
         Return Ramo
 
@@ -230,11 +231,15 @@ Public Class CategoriaDividaConcebida
         comand.Parameters.AddWithValue("@CodigoCategoria", If(cODIGO50, ""))
         comand.Connection = conect
 
-        Dim reader As OleDb.OleDbDataReader = comand.ExecuteReader
-        ' With no matching code, GetString below throws.
-        reader.Read()
-        Dim RetValue As String = reader.GetString(0)
-        conect.Close()
+        Dim RetValue As String = Nothing
+        Try
+            Dim reader As OleDb.OleDbDataReader = comand.ExecuteReader
+            ' With no matching code, GetString below throws.
+            reader.Read()
+            RetValue = reader.GetString(0)
+        Finally
+            conect.Close()
+        End Try
         Return RetValue
     End Function
 
@@ -252,12 +257,16 @@ Public Class CategoriaDividaConcebida
         comand.Parameters.AddWithValue("@Designacao", If(Nome50, ""))
         comand.Connection = conect
 
-        Dim reader As OleDb.OleDbDataReader = comand.ExecuteReader
-        ' With no matching name this throws; with duplicate names the row returned is whichever
-        ' the database yields first, deleted rows included.
-        reader.Read()
-        Dim RetValue As String = reader.GetString(0)
-        conect.Close()
+        Dim RetValue As String = Nothing
+        Try
+            Dim reader As OleDb.OleDbDataReader = comand.ExecuteReader
+            ' With no matching name this throws; with duplicate names the row returned is whichever
+            ' the database yields first, deleted rows included.
+            reader.Read()
+            RetValue = reader.GetString(0)
+        Finally
+            conect.Close()
+        End Try
         Return RetValue
     End Function
 End Class
