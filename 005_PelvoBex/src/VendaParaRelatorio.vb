@@ -150,15 +150,18 @@ Public Class VendaParaRelatorio
         Comando_SQL.Parameters.AddWithValue("?", If(IdVenda50, ""))
 
         Dim Reader As OleDb.OleDbDataReader
-
+        Dim Texto1 As String
+        Try
         Reader = Comando_SQL.ExecuteReader()
 
         Reader.Read()
 
         ' This throws when no row matches or when the column is DBNull.
-        Dim Texto1 As String = Reader.Item(0)
+        Texto1 = Reader.Item(0)
 
-        Conexao_com_a_Base_de_Dados.Close()
+        Finally
+            Conexao_com_a_Base_de_Dados.Close()
+        End Try
         Return Texto1
 
     End Function
@@ -238,6 +241,7 @@ Public Class VendaParaRelatorio
             Comando_SQL.Parameters.AddWithValue("?", Codigo_da_Venda50)
 
             Dim Reader As OleDb.OleDbDataReader
+            Try
             Reader = Comando_SQL.ExecuteReader()
 
             ' When no sale matches, Read returns False and the first Reader.Item call throws. A
@@ -361,8 +365,10 @@ Public Class VendaParaRelatorio
             Dim NumeroExtenso As New Torvalor.NumeroPorExtenso
             VendaXX.Valor_Liquido_Extenso = NumeroExtenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(CDec(VendaXX.Valor_Liquido_Com_imposto), VendaXX.CodigoDaMoedaDoDocumento)
 
-            Conexao_com_a_Base_de_Dados.Close()
             Return VendaXX
+            Finally
+                Conexao_com_a_Base_de_Dados.Close()
+            End Try
         Else
             ' The sample path opens no connection and returns fixed values.
             Dim VendaXX As New VendaParaRelatorio
