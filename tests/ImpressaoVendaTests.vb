@@ -31,6 +31,20 @@ Public Class ImpressaoVendaTests
         Assert.Equal(280.0, Assert.Single(CType(Fontes(1).Value, List(Of FacVendaQuadroIvaRELATORIO))).ValorDoImposto)
     End Sub
 
+    ' An FT is paid later: nothing is handed over at the sale, so its print settles nothing yet; an
+    ' FR handed 3000 against 2280 settles 2280.
+    <Fact>
+    Public Sub FacturaAPagarDepoisNaoSaiComoLiquidada()
+        Dim Venda As String = "INSERT INTO tb03VendasMercadoria (CodigoVenda, TipoDeEmissao, ValorLiquidoEntregue, ValorCliente, ValorCaixa, ValorVenda, ImpostoDeConsumo, CodigoCliente, NomeCliente, " &
+            "DataRegistoDiario, Username, EstadoDoDocumento, DataDaUltimaModificacao, MotivoDaAlteracaoDoEstado, UsernameDoModificador, NifDoCliente, TelefoneDoCliente, CodigoDoDocumentoNoSaft, " &
+            "NomeCompletoDoUtilizador, MotivoDaIsencao, QuatroDigitosDoHash, DataDaEntrega, EnderecoDeDescargaXML, MoradaDoCliente, OrigemDoDocumento, CodigoMoeda, TaxaDeCambio, LocalDeEntregaDosprodutos, Observaca1, Observaca2) " &
+            "SELECT *, 2000, 280, 'CLX1', 'Ana Kiala', '2026-05-01 00:00:00', 'admin', 'N', '2026-05-01 00:00:00', 'Vazio', 'admin', '999999999', '923000000', 'X', 'Admin', 'NENHUM', 'abcd', " &
+            "'2026-05-01 00:00:00', 'Vazio', 'Vazio', 'P', 'AOA', 1, 'Aqui', 'Vazio', 'Vazio' FROM (SELECT 'VFT', 'FT', 0, 2280, 0 UNION ALL SELECT 'VFR', 'FR', 3000, 0, 2280);"
+        VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao = BancoDeTeste.Base(Venda)
+        Assert.Equal(0.0, VendaParaRelatorio.BUSCAR_UMA_VENDA("VFT").Valor_JaLiquidado)
+        Assert.Equal(2280.0, VendaParaRelatorio.BUSCAR_UMA_VENDA("VFR").Valor_JaLiquidado)
+    End Sub
+
     ''' <summary>
     ''' Sells two of the first product for 3000 in cash on the FR sale screen as a document of the type,
     ''' one copy, to the client (none: the screen's own choice) on the FR's paper size if one is given;

@@ -358,9 +358,9 @@ Public Class VendaParaRelatorio
             ' 100 = 110; net with tax 2090; net without tax 1890; delivered 20 AOA gives change 20
             ' - 2090 = -2070. Change is negative whenever less is delivered than is due.
             VendaXX.ValorTrocoEmMoedaNacional = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(VendaXX.ValorEntregueAOA - VendaXX.Valor_Liquido_Com_imposto, 4)
-            ' This equals the net amount with tax, up to rounding. In the example, 20 - (-2070) =
-            ' 2090.
-            VendaXX.Valor_JaLiquidado = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(VendaXX.ValorEntregueAOA - VendaXX.ValorTrocoEmMoedaNacional, 4)
+            ' Delivered minus the change given back: when less was delivered (an FT paid later),
+            ' only what was delivered is settled. In the example, 20 - 0 = 20.
+            VendaXX.Valor_JaLiquidado = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(VendaXX.ValorEntregueAOA - Math.Max(VendaXX.ValorTrocoEmMoedaNacional, 0), 4)
 
             Dim NumeroExtenso As New Torvalor.NumeroPorExtenso
             VendaXX.Valor_Liquido_Extenso = NumeroExtenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(CDec(VendaXX.Valor_Liquido_Com_imposto), VendaXX.CodigoDaMoedaDoDocumento)
@@ -450,7 +450,7 @@ Public Class VendaParaRelatorio
             VendaXX.Valor_Liquido_sem_imposto = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(VendaXX.Valor_Total_Sem_imposto - VendaXX.Valor_Desconto_Global, 4)
 
             VendaXX.ValorTrocoEmMoedaNacional = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(VendaXX.ValorEntregueAOA - VendaXX.Valor_Liquido_Com_imposto, 4)
-            VendaXX.Valor_JaLiquidado = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(VendaXX.ValorEntregueAOA - VendaXX.ValorTrocoEmMoedaNacional, 4)
+            VendaXX.Valor_JaLiquidado = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(VendaXX.ValorEntregueAOA - Math.Max(VendaXX.ValorTrocoEmMoedaNacional, 0), 4)
 
             Dim NumeroExtenso As New Torvalor.NumeroPorExtenso
             VendaXX.Valor_Liquido_Extenso = NumeroExtenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(CDec(VendaXX.Valor_Liquido_Com_imposto), VendaXX.CodigoDaMoedaDoDocumento)

@@ -90,6 +90,7 @@ Public Class VendaParaRelatorio11
 
             CONEXAO.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             CONEXAO.Open()
+            Try
 
 
             ' The reader is read by position, so the order of this list fixes the DADOS(n) indices
@@ -229,9 +230,9 @@ Public Class VendaParaRelatorio11
             ' Change is the AOA amount handed minus the net total with tax, and it goes negative
             ' when too little was handed. In the sample sale, 20 - 2090 = -2070.
             venda.ValorTrocoEmMoedaNacional = Converter.DEFINIR_PRECISAO_DECIMAL(venda.ValorEntregueAOA - venda.Valor_Liquido_Com_imposto, 4)
-            ' Handed minus change equals the net total with tax, apart from precision. In the
-            ' sample sale, 20 - (-2070) = 2090, whatever amount was handed.
-            venda.Valor_JaLiquidado = Converter.DEFINIR_PRECISAO_DECIMAL((venda.ValorEntregueAOA - venda.ValorTrocoEmMoedaNacional), 4)
+            ' Handed minus the change given back: when less than the net total was handed (an FT
+            ' paid later), only what was handed is settled, e.g. 20 handed against 2090 settles 20.
+            venda.Valor_JaLiquidado = Converter.DEFINIR_PRECISAO_DECIMAL((venda.ValorEntregueAOA - Math.Max(venda.ValorTrocoEmMoedaNacional, 0)), 4)
 
 
             Dim Conversor As New NumeroPorExtensoRELATORIO
@@ -240,9 +241,11 @@ Public Class VendaParaRelatorio11
             ' currency.
             venda.Valor_Liquido_Extenso = Conversor.CONVERTER_PARA_EXTENSO(venda.Valor_Liquido_Com_imposto, venda.CodigoDaMoedaDoDocumento)
 
-            CONEXAO.Close()
-
             Return venda
+
+            Finally
+                CONEXAO.Close()
+            End Try
 
         Else
 
@@ -333,7 +336,7 @@ Public Class VendaParaRelatorio11
             venda.Valor_Liquido_Com_imposto = Converter.DEFINIR_PRECISAO_DECIMAL(venda.Valor_Total_Com_imposto - venda.Valor_Desconto_Global, 4)
             venda.Valor_Liquido_sem_imposto = Converter.DEFINIR_PRECISAO_DECIMAL(venda.Valor_Total_Sem_imposto - venda.Valor_Desconto_Global, 4)
             venda.ValorTrocoEmMoedaNacional = Converter.DEFINIR_PRECISAO_DECIMAL(venda.ValorEntregueAOA - venda.Valor_Liquido_Com_imposto, 4)
-            venda.Valor_JaLiquidado = Converter.DEFINIR_PRECISAO_DECIMAL((venda.ValorEntregueAOA - venda.ValorTrocoEmMoedaNacional), 4)
+            venda.Valor_JaLiquidado = Converter.DEFINIR_PRECISAO_DECIMAL((venda.ValorEntregueAOA - Math.Max(venda.ValorTrocoEmMoedaNacional, 0)), 4)
 
 
             Dim Conversor As New NumeroPorExtensoRELATORIO

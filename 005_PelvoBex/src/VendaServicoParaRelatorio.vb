@@ -324,9 +324,9 @@ Public Class VendaServicoParaRelatorio
             ' Change is negative when less than the net total was received. With the sample
             ' values, 20 − 2090 = −2070.
             Venda.ValorTrocoEmMoedaNacional = DEFINIR_PRECISAO_DECIMAL(Venda.ValorEntregueAOA - Venda.Valor_Liquido_Com_imposto, 4)
-            ' This always works out to the net total with tax, whatever was received: received −
-            ' (received − net) = net. With the sample, 20 − (−2070) = 2090.
-            Venda.Valor_JaLiquidado = DEFINIR_PRECISAO_DECIMAL(Venda.ValorEntregueAOA - Venda.ValorTrocoEmMoedaNacional, 4)
+            ' Received minus the change given back: when less than the net total was received (an
+            ' FT paid later), only what was received is settled, e.g. 20 against 2090 settles 20.
+            Venda.Valor_JaLiquidado = DEFINIR_PRECISAO_DECIMAL(Venda.ValorEntregueAOA - Math.Max(Venda.ValorTrocoEmMoedaNacional, 0), 4)
             Dim Meunumero As New NumeroPorExtenso
             Venda.Valor_Liquido_Extenso = Meunumero.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(Venda.Valor_Liquido_Com_imposto, Venda.CodigoDaMoedaDoDocumento)
 
@@ -403,7 +403,7 @@ Public Class VendaServicoParaRelatorio
             Venda.Valor_Liquido_Com_imposto = DEFINIR_PRECISAO_DECIMAL(Venda.Valor_Total_Com_imposto - Venda.Valor_Desconto_Global, 4)
             Venda.Valor_Liquido_sem_imposto = DEFINIR_PRECISAO_DECIMAL(Venda.Valor_Total_Sem_imposto - Venda.Valor_Desconto_Global, 4)
             Venda.ValorTrocoEmMoedaNacional = DEFINIR_PRECISAO_DECIMAL(Venda.ValorEntregueAOA - Venda.Valor_Liquido_Com_imposto, 4)
-            Venda.Valor_JaLiquidado = DEFINIR_PRECISAO_DECIMAL(Venda.ValorEntregueAOA - Venda.ValorTrocoEmMoedaNacional, 4)
+            Venda.Valor_JaLiquidado = DEFINIR_PRECISAO_DECIMAL(Venda.ValorEntregueAOA - Math.Max(Venda.ValorTrocoEmMoedaNacional, 0), 4)
             Dim Meunumero As New NumeroPorExtenso
             Venda.Valor_Liquido_Extenso = Meunumero.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(Venda.Valor_Liquido_Com_imposto, Venda.CodigoDaMoedaDoDocumento)
 

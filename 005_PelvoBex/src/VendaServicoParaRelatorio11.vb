@@ -266,9 +266,9 @@ Public Class VendaServicoParaRelatorio11
             ' Change is the amount handed over in AOA minus the net total with tax. It is negative
             ' when less was handed over: in the sample data, 20 - 2090 = -2070.
             objViasPrePrintadas.ValorTrocoEmMoedaNacional = DEFINIR_PRECISAO_DECIMAL(objViasPrePrintadas.ValorEntregueAOA - objViasPrePrintadas.Valor_Liquido_Com_imposto, 4)
-            ' This is the handed-over amount minus the change, which comes back to the net total
-            ' with tax: 20 - (-2070) = 2090.
-            objViasPrePrintadas.Valor_JaLiquidado = DEFINIR_PRECISAO_DECIMAL(objViasPrePrintadas.ValorEntregueAOA - objViasPrePrintadas.ValorTrocoEmMoedaNacional, 4)
+            ' This is the handed-over amount minus the change given back, at most the net total
+            ' with tax: 20 handed against 2090 settles 20.
+            objViasPrePrintadas.Valor_JaLiquidado = DEFINIR_PRECISAO_DECIMAL(objViasPrePrintadas.ValorEntregueAOA - Math.Max(objViasPrePrintadas.ValorTrocoEmMoedaNacional, 0), 4)
 
             Dim NumeroPorExtensoRELATORIOs As New NumeroPorExtensoRELATORIO
             ' The words are built from Valor_Liquido_Com_imposto, which is after discounts, in the
@@ -383,7 +383,7 @@ Public Class VendaServicoParaRelatorio11
 
 
         p1.ValorTrocoEmMoedaNacional = DEFINIR_PRECISAO_DECIMAL(p1.ValorEntregueAOA - p1.Valor_Liquido_Com_imposto, 4)
-        p1.Valor_JaLiquidado = DEFINIR_PRECISAO_DECIMAL(p1.ValorEntregueAOA - p1.ValorTrocoEmMoedaNacional, 4)
+        p1.Valor_JaLiquidado = DEFINIR_PRECISAO_DECIMAL(p1.ValorEntregueAOA - Math.Max(p1.ValorTrocoEmMoedaNacional, 0), 4)
 
         Dim NumeroPorExtensoRELATORIOs2 As New NumeroPorExtensoRELATORIO
         p1.Valor_Liquido_Extenso = NumeroPorExtensoRELATORIOs2.CONVERTER_PARA_EXTENSO(p1.Valor_Liquido_Com_imposto, p1.CodigoDaMoedaDoDocumento)

@@ -260,9 +260,9 @@ Public Class VendaServicoParaRelatorioBILHETE
             ' is 20 - 2090 = -2070.
             Svd.ValorTrocoEmMoedaNacional = Converter.DEFINIR_PRECISAO_DECIMAL((Svd.ValorEntregueAOA - Svd.Valor_Liquido_Com_imposto), 4)
 
-            ' Delivered minus change always equals Valor_Liquido_Com_imposto, whatever amount was
-            ' delivered. In the sample this is 20 - (-2070) = 2090.
-            Svd.Valor_JaLiquidado = Converter.DEFINIR_PRECISAO_DECIMAL((Svd.ValorEntregueAOA - Svd.ValorTrocoEmMoedaNacional), 4)
+            ' Delivered minus the change given back: when less than the net total was delivered,
+            ' only what was delivered is settled. In the sample this is 20 - 0 = 20.
+            Svd.Valor_JaLiquidado = Converter.DEFINIR_PRECISAO_DECIMAL((Svd.ValorEntregueAOA - Math.Max(Svd.ValorTrocoEmMoedaNacional, 0)), 4)
 
             conversor_numero_por_extenso = New NumeroPorExtensoRELATORIO
 
@@ -358,7 +358,7 @@ Public Class VendaServicoParaRelatorioBILHETE
 
             Svd.ValorTrocoEmMoedaNacional = Converter.DEFINIR_PRECISAO_DECIMAL((Svd.ValorEntregueAOA - Svd.Valor_Liquido_Com_imposto), 4)
 
-            Svd.Valor_JaLiquidado = Converter.DEFINIR_PRECISAO_DECIMAL((Svd.ValorEntregueAOA - Svd.ValorTrocoEmMoedaNacional), 4)
+            Svd.Valor_JaLiquidado = Converter.DEFINIR_PRECISAO_DECIMAL((Svd.ValorEntregueAOA - Math.Max(Svd.ValorTrocoEmMoedaNacional, 0)), 4)
 
             Dim Conversor_de_numero As New NumeroPorExtensoRELATORIO
 
