@@ -81,12 +81,15 @@ Public Class VendaProfParaRelatorio555
         comando20.Connection = Conexao20
         ' A Nothing sale code is sent as an empty string so the parameter always has a value.
         comando20.Parameters.AddWithValue("?", If(IdVenda50, ""))
+        Try
         Dim DR20 As OleDbDataReader = comando20.ExecuteReader()
-        DR20.Read()
-        ' Reads the first column of the first row and converts it to String.
-        Dim Resultado As String = DR20.Item(0)
-        Conexao20.Close()
+        ' Reads the first column of the first row and converts it to String; a missing row or a
+        ' NULL value gives an empty string.
+        Dim Resultado As String = If(DR20.Read() AndAlso Not IsDBNull(DR20.Item(0)), DR20.Item(0), "")
         Return Resultado
+        Finally
+            Conexao20.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -150,6 +153,7 @@ Public Class VendaProfParaRelatorio555
             comando20.CommandType = CommandType.Text
             comando20.Connection = Conexao20
             comando20.Parameters.AddWithValue("?", Codigo_da_Venda50)
+            Try
             Dim DR20 As OleDbDataReader = comando20.ExecuteReader()
             ' Only the first matching row is read.
             DR20.Read()
@@ -274,17 +278,19 @@ Public Class VendaProfParaRelatorio555
             ' Change is negative when less than the net total was delivered. With the sample data,
             ' 20 - 2090 = -2070.
             RETORNO.ValorTrocoEmMoedaNacional = Converter.DEFINIR_PRECISAO_DECIMAL(RETORNO.ValorEntregueAOA - RETORNO.Valor_Liquido_Com_imposto, 4)
-            ' Delivered minus change always comes back to the net total with tax, whatever was
-            ' delivered. With the sample data, 20 - (-2070) = 2090.
-            RETORNO.Valor_JaLiquidado = Converter.DEFINIR_PRECISAO_DECIMAL(RETORNO.ValorEntregueAOA - RETORNO.ValorTrocoEmMoedaNacional, 4)
+            ' Delivered minus the change given back: when less than the net total was delivered,
+            ' only what was delivered is settled, e.g. 20 delivered against 2090 settles 20.
+            RETORNO.Valor_JaLiquidado = Converter.DEFINIR_PRECISAO_DECIMAL(RETORNO.ValorEntregueAOA - Math.Max(RETORNO.ValorTrocoEmMoedaNacional, 0), 4)
             Dim Extenso As New NumeroPorExtenso
             ' The words are built from the net total with tax, after discounts, in the document's
             ' currency.
             RETORNO.Valor_Liquido_Extenso = Extenso.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(RETORNO.Valor_Liquido_Com_imposto, RETORNO.CodigoDaMoedaDoDocumento)
 
 
-            Conexao20.Close()
             Return RETORNO
+            Finally
+                Conexao20.Close()
+            End Try
         Else
             Dim RetornoTeste As New VendaProfParaRelatorio555
             RetornoTeste = BUSCAR_UMA_VENDA_TESTE(Codigo_da_Venda50)
