@@ -97,14 +97,17 @@ Public Class VendaServicoParaRelatorio
         cmdSelect.Connection = conec
         ' A Nothing id is sent as "".
         cmdSelect.Parameters.AddWithValue("?", If(IdVenda50, ""))
+        Dim ValorFinal As String
+        Try
         Dim leitor As OleDb.OleDbDataReader = cmdSelect.ExecuteReader
         ' The result of Read is not checked, so when no row matches, reading Item(0) throws.
         leitor.Read()
         ' 4. aceder aos registos;
-        Dim ValorFinal As String
         ValorFinal = leitor.Item(0)
-        'FECHAR A CONEXAO COM O BASE DE DADOS
-        conec.Close()
+        Finally
+            'FECHAR A CONEXAO COM O BASE DE DADOS
+            conec.Close()
+        End Try
 
         Return ValorFinal
 
@@ -144,10 +147,13 @@ Public Class VendaServicoParaRelatorio
         cmdSelect.Parameters.AddWithValue("?", If(IdVenda50, ""))
 
         '4.Executar a instrução SQL
-        Dim leitor As OleDbDataReader = cmdSelect.ExecuteReader
         Dim QuantidadeDeRegistosAfectados50 As Integer
+        Try
+        Dim leitor As OleDbDataReader = cmdSelect.ExecuteReader
         QuantidadeDeRegistosAfectados50 = leitor.RecordsAffected
-        conec.Close()
+        Finally
+            conec.Close()
+        End Try
         ' True only when exactly one row changed. An unknown id (0 rows) or a duplicated id
         ' (several rows) gives False.
         If QuantidadeDeRegistosAfectados50 = 1 Then Return True Else Return False
@@ -217,6 +223,7 @@ Public Class VendaServicoParaRelatorio
 
 
             ' 4. aceder aos registos;
+            Try
             Dim leitor As OleDb.OleDbDataReader = cmdSelect.ExecuteReader
             ' If the code matches no row, the first Item read below throws, because Read's result
             ' is not checked.
@@ -330,11 +337,12 @@ Public Class VendaServicoParaRelatorio
             Dim Meunumero As New NumeroPorExtenso
             Venda.Valor_Liquido_Extenso = Meunumero.CONVERTER_PARA_EXTENSO_AOA_USD_EUR(Venda.Valor_Liquido_Com_imposto, Venda.CodigoDaMoedaDoDocumento)
 
-            '6. fechar a leitura;
-            'FECHAR A CONEXAO COM O BASE DE DADOS
-            conec.Close()
-
             Return Venda
+            Finally
+                '6. fechar a leitura;
+                'FECHAR A CONEXAO COM O BASE DE DADOS
+                conec.Close()
+            End Try
         Else
             ' Sample invoice used when no sale code is given. It repeats the derivation steps of
             ' the branch above, so any change to those steps must be made here too to keep the
