@@ -116,6 +116,7 @@ Public Class VendaServicoParaRelatorio11
 
             conexao1.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             conexao1.Open()
+            Try
 
             comando1.CommandText = script_de_busca
             comando1.CommandType = CommandType.Text
@@ -276,9 +277,10 @@ Public Class VendaServicoParaRelatorio11
             objViasPrePrintadas.Valor_Liquido_Extenso = NumeroPorExtensoRELATORIOs.CONVERTER_PARA_EXTENSO(objViasPrePrintadas.Valor_Liquido_Com_imposto, objViasPrePrintadas.CodigoDaMoedaDoDocumento)
 
 
-            conexao1.Close()
-
             Return objViasPrePrintadas
+            Finally
+                conexao1.Close()
+            End Try
 
         End If
 
