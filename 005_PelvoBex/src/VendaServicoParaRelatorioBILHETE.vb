@@ -90,6 +90,7 @@ Public Class VendaServicoParaRelatorioBILHETE
             Objecto = New OleDb.OleDbCommand
             Conexao_com_o_banco.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             Conexao_com_o_banco.Open()
+            Try
 
             ' Every field below is read by position, so Reader(0) to Reader(39) follow this list
             ' in order. Inserting or removing a column here shifts every later index.
@@ -270,8 +271,10 @@ Public Class VendaServicoParaRelatorioBILHETE
             ' currency code.
             Svd.Valor_Liquido_Extenso = conversor_numero_por_extenso.CONVERTER_PARA_EXTENSO(Svd.Valor_Liquido_Com_imposto, Svd.CodigoDaMoedaDoDocumento)
 
-            Conexao_com_o_banco.Close()
             Return Svd
+            Finally
+                Conexao_com_o_banco.Close()
+            End Try
 
         Else
 
