@@ -102,6 +102,7 @@ Public Class fz02MenuRelatAdminEXPO
                 OV.rodapeFim.Text = DataFinal2
                 OV.rodapeUsername.Text = "Todos"
                 OV.ShowDialog()
+                OV.Dispose()
 
             Else
                 O.rodapeTipo.Text = rodapeTipo.Text
@@ -119,6 +120,7 @@ Public Class fz02MenuRelatAdminEXPO
                 O.ShowDialog()
 
             End If
+            O.Dispose()
 
         Else
             MessageBox.Show("POR FAVOR SELECCIONE UM MODELO DE RELATÓRIO")
@@ -252,8 +254,9 @@ Public Class fz02MenuRelatAdminEXPO
         Dim DD As String = Application.StartupPath
         If CheckBox1.Checked Then
             Dim D As New FolderBrowserDialog
-            D.ShowDialog()
-            DD = D.SelectedPath
+            If D.ShowDialog() = DialogResult.OK Then
+                DD = D.SelectedPath
+            End If
         End If
 
         Dim ZXZ As New FacturasPDFResumosAGT
