@@ -234,16 +234,10 @@ Public Class frmMenuSoServicos23
 
 #Region "CONTROLO DE FUNCIONS"
 
-    Private Sub LIMPAR_CONTENTOR_SALA()
-        While contentorSala.Controls.Count > 0
-            contentorSala.Controls(0).Dispose()
-        End While
-    End Sub
-
     Private Sub IR_PARA_MENU_VENDAS_PRO_FORMA()
 
 
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim tudoAqui As New Fz03MenuProforma
         tudoAqui.Dock = DockStyle.Fill
         contentorSala.Controls.Add(tudoAqui)
@@ -277,7 +271,7 @@ Public Class frmMenuSoServicos23
 
     Private Sub IR_PARA_PAGINA_INICIAL()
 
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim tudoAqui As New Fz00PaginaInicialGeral
         tudoAqui.Dock = DockStyle.Fill
         contentorSala.Controls.Add(tudoAqui)
@@ -287,7 +281,7 @@ Public Class frmMenuSoServicos23
     Private Sub IR_PARA_MENU_VENDAS()
 
 
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim tudoAqui As New Fz013MenuPSUniversal
 
         ' The views read their module and mode from these footer texts: "PS" and "False" here,
@@ -305,7 +299,7 @@ Public Class frmMenuSoServicos23
     Private Sub IR_PARA_MENU_VENDAS_PROF23()
 
 
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim tudoAqui As New Fz013MenuPSUniversalPROF
 
         tudoAqui.rodapeCodigoModulo.Text = "PS"
@@ -320,7 +314,7 @@ Public Class frmMenuSoServicos23
 
     Private Sub IR_PARA_MENU_PRODUTOS()
 
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim Wx2 As New Fz02MenuServicos114
         Wx2.Dock = DockStyle.Fill
         contentorSala.Controls.Add(Wx2)
@@ -455,7 +449,7 @@ Public Class frmMenuSoServicos23
         Dim Wx3 As New Fz02MenuClientes
         Wx3.Dock = DockStyle.Fill
         Wx3.rodapeEntidade.Text = Entidade50
-        LIMPAR_CONTENTOR_SALA()
+        LIMPAR_CONTENTOR(contentorSala)
         contentorSala.Controls.Add(Wx3)
 
         ' "Cliente" gives "NOSSOS CLIENTES". "Fornecedor" becomes "Fornecedore" before the "S" is

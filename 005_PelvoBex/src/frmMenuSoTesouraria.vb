@@ -66,10 +66,7 @@ Public Class frmMenuSoTesouraria
 #Region "GERENCIAMENTO DE PAINEIS"
     Private Sub IR_PARA_PAGINA_INICIAL()
 
-        Do While contentorSala.Controls.Count > 0
-            contentorSala.Controls(0).Dispose()
-        Loop
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim sala As New Fz00PaginaInicialGeral
         sala.Dock = DockStyle.Fill
         contentorSala.Controls.Add(sala)

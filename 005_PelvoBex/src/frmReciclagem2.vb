@@ -9,20 +9,11 @@ Imports System.Windows.Forms
 ''' </summary>
 Public Class frmReciclagem2
 
-    Private Sub LimparContentorSala()
-        Dim antigos(ContentorSala.Controls.Count - 1) As Control
-        ContentorSala.Controls.CopyTo(antigos, 0)
-        ContentorSala.Controls.Clear()
-        For Each c As Control In antigos
-            c.Dispose()
-        Next
-    End Sub
-
     Private Sub RECICLAGEM_DE_SERVICOS()
         ' Clearing first keeps only one panel in ContentorSala. The first selection also removes
         ' the PictureBox placed there by the designer, and nothing puts it back while the form
         ' stays open.
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         ' A new panel is built on every selection, so nothing set for a previous kind carries
         ' over.
         Dim F As New FzReciclagem2
@@ -37,7 +28,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_CATEGORIA_DE_SERVICOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Tipos de Servíços"
         F.rodapeNomeTabela.Text = "tb011CategoriaServicos"
@@ -49,7 +40,7 @@ Public Class frmReciclagem2
     End Sub
     'Pecas>PS
     Private Sub RECICLAGEM_DE_PECAS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Materiais/Peças"
         F.rodapeNomeTabela.Text = "tb011MateriaisPS"
@@ -61,7 +52,7 @@ Public Class frmReciclagem2
 
     'Clientes>TERCEIROS
     Private Sub RECICLAGEM_DE_CLIENTES()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Clientes"
         F.rodapeNomeTabela.Text = "tb01Clientes"
@@ -71,7 +62,7 @@ Public Class frmReciclagem2
         ContentorSala.Controls.Add(F)
     End Sub
     Private Sub RECICLAGEM_DE_FORNECEDORES()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Fornecedores"
         F.rodapeNomeTabela.Text = "tb01Fornecedores"
@@ -82,7 +73,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_categoria_de_cliente()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Clientes"
         F.rodapeNomeTabela.Text = "tb01CategoriaClientes"
@@ -93,7 +84,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_categoria_de_fornecedor()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Fornecedores"
         F.rodapeNomeTabela.Text = "tb01CategoriaFornecedores"
@@ -103,7 +94,7 @@ Public Class frmReciclagem2
         ContentorSala.Controls.Add(F)
     End Sub
     Private Sub RECICLAGEM_DE_categoria_de_gASTOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Tipos de Gastos/Receitas"
         F.rodapeNomeTabela.Text = "tb00CategoriasGastos"
@@ -114,7 +105,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_UNIDADES_DE_PRODUTOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Unidades de produtos"
         F.rodapeNomeTabela.Text = "tb03UnidadeProdutos"
@@ -125,7 +116,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_PRODUTOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Produtos"
         F.rodapeNomeTabela.Text = "tb03Produtos"
@@ -137,7 +128,7 @@ Public Class frmReciclagem2
 
 
     Private Sub RECICLAGEM_DE_MICRO_CATEGORIA_DE_PRODUTOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Tipos de produtos"
         F.rodapeNomeTabela.Text = "tb03MicroCategoriaProdutos"
@@ -148,7 +139,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_SUPER_CATEGORIA_DE_PRODUTOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Tipos de produtos"
         F.rodapeNomeTabela.Text = "tb03SuperCategoriaProdutos"
@@ -159,7 +150,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_CATEGORIA_DE_PRODUTOS1()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Tipos de produtos"
         F.rodapeNomeTabela.Text = "tb03CategoriaProdutos"
@@ -170,7 +161,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_USUARIOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Utilizadores"
         F.rodapeNomeTabela.Text = "Tb00Utilizadores"
@@ -183,7 +174,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_CATEGORIA_DE_USUARIOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Tipos de Utilizadores"
         F.rodapeNomeTabela.Text = "Tb00TiposDeUtilizadores"
@@ -195,7 +186,7 @@ Public Class frmReciclagem2
 
 
     Private Sub RECICLAGEM_DE_CANDIDATOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Candidatos"
         F.rodapeNomeTabela.Text = "tb02Candidatos"
@@ -207,7 +198,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_FUNCIONARIOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Funcionários"
         F.rodapeNomeTabela.Text = "tb02Funcionarios"
@@ -219,7 +210,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_CATEGORIA_DE_FUNCIONARIOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Categorias de funcionários"
         F.rodapeNomeTabela.Text = "tb02CategoriaFuncionario"
@@ -230,7 +221,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_FUNCOES_DE_FUNCIONARIOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Funções de funcionários"
         F.rodapeNomeTabela.Text = "tb02FuncoesParaFuncionario"
@@ -240,7 +231,7 @@ Public Class frmReciclagem2
         ContentorSala.Controls.Add(F)
     End Sub
     Private Sub RECICLAGEM_DE_CATEGORIA_DE_SUBSSIDIOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Categoria de subssídios"
         F.rodapeNomeTabela.Text = "tb02CategoriasDeSubssidio"
@@ -252,7 +243,7 @@ Public Class frmReciclagem2
 
 
     Private Sub RECICLAGEM_DE_CATEGORIA_DE_DESLOCACOES()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Deslocação"
         F.rodapeNomeTabela.Text = "tb02CategoriaDeslocacoes"
@@ -264,7 +255,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_BANCOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Bancos"
         F.rodapeNomeTabela.Text = "tb12Bancos"
@@ -275,7 +266,7 @@ Public Class frmReciclagem2
 
     End Sub
     Private Sub CONTAS_BANCARIA()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Contas bancárias"
         F.rodapeNomeTabela.Text = "tb12ContasBancarias"
@@ -287,7 +278,7 @@ Public Class frmReciclagem2
     End Sub
 
     Private Sub RECICLAGEM_DE_ANO_ECONOMICO()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Anos económicos"
         F.rodapeNomeTabela.Text = "tb00AnoEconomico"
@@ -300,7 +291,7 @@ Public Class frmReciclagem2
 
     End Sub
     Private Sub RECICLAGEM_DE_GASTOS()
-        LimparContentorSala()
+        LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Entrada/Saída de valores"
         F.rodapeNomeTabela.Text = "tb08Gastos"

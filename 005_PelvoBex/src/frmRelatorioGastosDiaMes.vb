@@ -19,12 +19,7 @@ Public Class frmRelatorioGastosDiaMes
         rex.rodapeMostrarMoeda.Text = selectorMostrarMoeda.Checked
         rex.rodapeGerirBancos.Text = gerirbancos
         'limpar sala
-        Dim antigos(ContentorSala.Controls.Count - 1) As Control
-        ContentorSala.Controls.CopyTo(antigos, 0)
-        ContentorSala.Controls.Clear()
-        For Each antigo As Control In antigos
-            antigo.Dispose()
-        Next
+        LIMPAR_CONTENTOR(ContentorSala)
         ContentorSala.Controls.Add(rex)
         If gerirbancos = True Then
             Me.selectorSepararBancoeCaixa.Enabled = True
