@@ -235,6 +235,7 @@ Public Class CategoriaFuncionario
 
         Dim resposta = Consulta.ExecuteReader
         Dim CategoriaFuncionario_resultado As CategoriaFuncionario
+        Try
         resposta.Read()
         CategoriaFuncionario_resultado = New CategoriaFuncionario(String_de_conexao_local80)
 
@@ -265,7 +266,9 @@ Public Class CategoriaFuncionario
         CategoriaFuncionario_resultado.SalarioDiaEscalao1 = CategoriaFuncionario_resultado.SalarioHoraEscalao1 * CategoriaFuncionario_resultado.HorasPorDia
         CategoriaFuncionario_resultado.SalarioMesEscalao1 = CategoriaFuncionario_resultado.SalarioDiaEscalao1 * CategoriaFuncionario_resultado.DiasPorMes
 
-        Chabun.Close()
+        Finally
+            Chabun.Close()
+        End Try
 
         Return CategoriaFuncionario_resultado
     End Function
@@ -294,6 +297,7 @@ Public Class CategoriaFuncionario
 
         Dim resposta = Consulta.ExecuteReader
         Dim CategoriaFuncionario_resultado As CategoriaFuncionario
+        Try
         resposta.Read()
         CategoriaFuncionario_resultado = New CategoriaFuncionario(String_de_conexao_local80)
         CategoriaFuncionario_resultado.Numero = 0
@@ -303,7 +307,9 @@ Public Class CategoriaFuncionario
         ' If no row has this designation, Read returns False and this GetString throws.
         CategoriaFuncionario_resultado = BUSCAR_UMA_CATEGORIA_POR_CODIGO(resposta.GetString(0))
 
-        Chabun.Close()
+        Finally
+            Chabun.Close()
+        End Try
         Return CategoriaFuncionario_resultado
     End Function
 
@@ -408,6 +414,7 @@ Public Class CategoriaFuncionario
         Consulta.Connection = Chabun
         Consulta.Parameters.AddWithValue("?", If(Codigo_Funcionario50, ""))
 
+        Try
         Dim Resposta = Consulta.ExecuteReader
         Resposta.Read()
 
@@ -416,8 +423,10 @@ Public Class CategoriaFuncionario
         Dim diasTrabalho As Integer = Resposta.GetInt32(2)
         Dim SalarioDia As Double = SalarioHora * horasTrabalho
         Dim SalarioMensal As Double = SalarioDia * diasTrabalho
-        Chabun.Close()
         Return SalarioMensal
+        Finally
+            Chabun.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -563,10 +572,13 @@ Public Class CategoriaFuncionario
         Consulta.Parameters.AddWithValue("?", If(Codigo_Categoria_Funcionario50, ""))
 
         Dim Resposta As OleDbDataReader = Consulta.ExecuteReader
-        Resposta.Read()
-        Dim Nome_Categoria_Funcionario As String = Resposta.GetString(0)
-        Chabun.Close()
-        Return Nome_Categoria_Funcionario
+        Try
+            Resposta.Read()
+            Dim Nome_Categoria_Funcionario As String = Resposta.GetString(0)
+            Return Nome_Categoria_Funcionario
+        Finally
+            Chabun.Close()
+        End Try
     End Function
     ''' <summary>
     ''' This is the same hour × hours per day × days per month product, read straight from the
@@ -679,10 +691,13 @@ Public Class CategoriaFuncionario
         Consulta.Parameters.AddWithValue("?", If(Nome_Categoria_Funcionario50, ""))
 
         Dim Resposta As OleDbDataReader = Consulta.ExecuteReader
-        Resposta.Read()
-        Dim Codigo_Categoria_Funcionario As String = Resposta.GetString(0) 'o Cursor se mexe com o read
-        Chabun.Close()
-        Return Codigo_Categoria_Funcionario
+        Try
+            Resposta.Read()
+            Dim Codigo_Categoria_Funcionario As String = Resposta.GetString(0) 'o Cursor se mexe com o read
+            Return Codigo_Categoria_Funcionario
+        Finally
+            Chabun.Close()
+        End Try
     End Function
 
     ''' <summary>
