@@ -22,6 +22,7 @@ Public Class CategoriaFuncionarioResumo
         '------------------------------------------------------------
         conexao.ConnectionString = String_de_conexao_local80
         conexao.Open()
+        Try
         Dim Campos_STR As String
         Dim Campos_STR2 As String
         Dim Campos_STR_ALL As String
@@ -63,9 +64,12 @@ Public Class CategoriaFuncionarioResumo
             Lista_resultado_resumo.Add(recebido)
             IndexCat = IndexCat + 1
         Loop
-        conexao.Close()
 
         Return Lista_resultado_resumo
+        Finally
+            If CONJUNTO_DE_REGISTOS IsNot Nothing Then CONJUNTO_DE_REGISTOS.Close()
+            conexao.Close()
+        End Try
 
     End Function
 End Class
