@@ -187,6 +187,7 @@ Public Class CategoriaGasto
         ' The result of Read is not checked. An unknown code, or one whose class row is absent
         ' from the inner join, gives no row, and the first field read then throws
         ' InvalidOperationException.
+        Try
         Resultado_Aplicado20.Read()
         Dim CategoriaTemporaria30 As New CategoriaGasto(String_de_conexao_local80)
 
@@ -208,8 +209,10 @@ Public Class CategoriaGasto
         ' This holds the parent subaccount code, not a looked-up name.
         CategoriaTemporaria30.NomeSubContaPai = CategoriaTemporaria30.CodigoSubContaPai
 
-        CONEXAO20.Close()
         Return CategoriaTemporaria30
+        Finally
+            CONEXAO20.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Returns the listed categories joined with their class names, ordered by designation.
@@ -418,8 +421,11 @@ Public Class CategoriaGasto
         Dim Resultado_Aplicado20 As OleDbDataReader
         Resultado_Aplicado20 = Codigo20.ExecuteReader
         ' With several categories of the same designation, the code comes from the first row the
-        ' reader returns. With none, GetString throws.
-        Resultado_Aplicado20.Read()
+        ' reader returns. With none, the connection is closed and an empty string is returned.
+        If Not Resultado_Aplicado20.Read() Then
+            CONEXAO20.Close()
+            Return ""
+        End If
         Dim Resultado_Filtrado30 As String = Resultado_Aplicado20.GetString(0)
         CONEXAO20.Close()
         Return Resultado_Filtrado30
