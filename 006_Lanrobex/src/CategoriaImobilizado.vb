@@ -163,6 +163,7 @@ Public Class CategoriaImobilizado
         'Executar o comando
         Dim Conjunto_de_Registos As OleDbDataReader = Comando.ExecuteReader()
         Dim Linhas_Afectadas As Integer = Conjunto_de_Registos.RecordsAffected
+        Conexao.Close()
 
         ' Zero rows, when the code does not exist, and more than one row, when codes are
         ' duplicated, both count as failure. The Boolean is returned through a String, so callers
@@ -204,6 +205,7 @@ Public Class CategoriaImobilizado
         'Executar o comando
         Dim Conjunto_de_Registos As OleDbDataReader = Comando.ExecuteReader()
         Dim Linhas_Afectadas As Integer = Conjunto_de_Registos.RecordsAffected
+        Conexao.Close()
 
         ' As in EDITAR, the result is "True" only when exactly one row carried the code.
         If Linhas_Afectadas = 1 Then
@@ -312,9 +314,12 @@ Public Class CategoriaImobilizado
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("?", If(Codigo_Tipo_Imobilizado50, ""))
         Dim Conjunto_de_Registos As OleDbDataReader = Comando.ExecuteReader()
-        Conjunto_de_Registos.Read()
+        If Not Conjunto_de_Registos.Read() Then
+            Conexao.Close()
+            Return ""
+        End If
         ' The value comes back exactly as stored. An unknown code makes the Read above return
-        ' False, and this call throws.
+        ' False, and an empty string is returned.
         Dim Designacao = Conjunto_de_Registos.GetString(0)
         Conexao.Close()
         Return Designacao
