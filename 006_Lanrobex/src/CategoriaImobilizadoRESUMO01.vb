@@ -23,6 +23,7 @@ Public Class CategoriaImobilizadoRESUMO01
 
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
+        Try
         ' The reader below reads columns by position 0 to 5, so this order must match the Get
         ' calls. Anything put in Campos_extra lands after Observacao and needs its own leading
         ' comma.
@@ -62,13 +63,16 @@ Public Class CategoriaImobilizadoRESUMO01
             '*****************************************************************************************************
             '*****************    Adicionar a estructura as linhas continuas  ************************************
             '*****************************************************************************************************
+            Non_list_Categoria_Imobilizado.Numeracao = contador_de_estrutura
             Lista_Categoria_Imobilizados.Add(Non_list_Categoria_Imobilizado)
             contador_de_estrutura = contador_de_estrutura + 1
         End While
         '*************************************************************************
-        Conexao.Close()
         '*************************************************************************
         Return Lista_Categoria_Imobilizados
+        Finally
+            Conexao.Close()
+        End Try
 
     End Function
 
