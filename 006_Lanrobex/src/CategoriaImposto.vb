@@ -35,10 +35,13 @@ Public Class CategoriaImposto
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
         Dim Dados As System.Data.OleDb.OleDbDataReader = Comando.ExecuteReader
-        Dados.Read()
-        Dim Codigo_da_categoria As String = Dados.GetString(0)
-        Conexao.Close()
-        Return Codigo_da_categoria
+        Try
+            Dados.Read()
+            Dim Codigo_da_categoria As String = Dados.GetString(0)
+            Return Codigo_da_categoria
+        Finally
+            Conexao.Close()
+        End Try
     End Function
     '*****************************************************
     '*****************************************************
