@@ -40,16 +40,19 @@ Public Class CategoriaIntervalo
         cmd.Connection = cn
         Dim dr As OleDbDataReader
         dr = cmd.ExecuteReader()
-        dr.Read()
         Dim MyRetorno As New CategoriaIntervalo(String_de_conexao_local)
-        MyRetorno.Codigo = dr.GetString(0)
-        MyRetorno.Designacao = dr.GetString(1)
-        MyRetorno.TempoMinimo = CType(dr(2), Integer)
-        ' The maximum is read as Double, while the minimum and the values written by ADICIONAR11
-        ' and ACTUALIZAR are whole minutes.
-        MyRetorno.TempoMaximo = CType(dr(3), Double)
-        MyRetorno.EhDescontavel = CType(dr(4), Boolean)
-        cn.Close()
+        Try
+            dr.Read()
+            MyRetorno.Codigo = dr.GetString(0)
+            MyRetorno.Designacao = dr.GetString(1)
+            MyRetorno.TempoMinimo = CType(dr(2), Integer)
+            ' The maximum is read as Double, while the minimum and the values written by ADICIONAR11
+            ' and ACTUALIZAR are whole minutes.
+            MyRetorno.TempoMaximo = CType(dr(3), Double)
+            MyRetorno.EhDescontavel = CType(dr(4), Boolean)
+        Finally
+            cn.Close()
+        End Try
         Return MyRetorno
     End Function
     Public Function ADICIONAR11(ByVal Designacao50 As String, ByVal Minimo50 As Integer, ByVal Maximo50 As Integer, ByVal Desconta50 As Boolean) As String
@@ -203,9 +206,12 @@ Public Class CategoriaIntervalo
         cmd.CommandType = CommandType.Text : cmd.Connection = cn
         Dim dr As OleDbDataReader
         dr = cmd.ExecuteReader()
-        dr.Read()
-        CodigoCategoria = dr.GetString(0)
-        cn.Close()
+        Try
+            dr.Read()
+            CodigoCategoria = dr.GetString(0)
+        Finally
+            cn.Close()
+        End Try
         Return CodigoCategoria
     End Function
     ''' <summary>
@@ -224,9 +230,12 @@ Public Class CategoriaIntervalo
         cmd.CommandType = CommandType.Text : cmd.Connection = cn
         Dim dr As OleDbDataReader
         dr = cmd.ExecuteReader()
-        dr.Read()
-        Designacao = dr.GetString(0)
-        cn.Close()
+        Try
+            dr.Read()
+            Designacao = dr.GetString(0)
+        Finally
+            cn.Close()
+        End Try
         Return Designacao
     End Function
 End Class
