@@ -182,6 +182,7 @@ Public Class CategoriaProjecto
 
         ' There is no filter on Excluido. If the code is absent, Read returns False and the reads
         ' below throw. A NULL Comentario also throws.
+        Try
         ObjDataReader.Read()
 
 
@@ -192,10 +193,10 @@ Public Class CategoriaProjecto
         Categoria.Comentario = ObjDataReader.GetString(2)
         Categoria.EstadoServico = ObjDataReader.GetBoolean(3)
 
-
-        ObjConexaoSQL.Close()
-
         Return Categoria
+        Finally
+        ObjConexaoSQL.Close()
+        End Try
 
     End Function
     Public Function BUSCAR_NOME_DE_CATEGORIA(CodigoCategoria50 As String) As String
@@ -221,14 +222,16 @@ Public Class CategoriaProjecto
 
 
         'guardando o valor 
+        Try
         ObjDataReader1.Read()
         ' This throws when no row matches, since Read found nothing. Deleted categories are still
         ' found.
         Dim Nome_de_Categoria As String = ObjDataReader1.GetString(0)
 
-        ObjConexaoSQL.Close()
-
         BUSCAR_NOME_DE_CATEGORIA = Nome_de_Categoria
+        Finally
+        ObjConexaoSQL.Close()
+        End Try
     End Function
     Public Function BUSCAR_CODIGO_DE_CATEGORIA(DesignacaoCategoria50 As String) As String
 
@@ -253,14 +256,16 @@ Public Class CategoriaProjecto
 
 
         'guardando o valor 
+        Try
         ObjDataReader1.Read()
         ' Nothing here keeps Designacao unique. With duplicates, one of the matching codes is
         ' returned in no set order. Deleted rows can match.
         Dim Codigo_de_Categoria As String = ObjDataReader1.GetString(0)
 
-        ObjConexaoSQL.Close()
-
         BUSCAR_CODIGO_DE_CATEGORIA = Codigo_de_Categoria
+        Finally
+        ObjConexaoSQL.Close()
+        End Try
     End Function
 
     ''' <summary>
