@@ -184,6 +184,7 @@ Public Class CategoriaQuarto7
 
         ' The return value of Read is not checked. If no row matches, the GetString calls throw
         ' instead of returning Nothing.
+        Try
         registo.Read()
         Dim Categoria_encontrada As New CategoriaQuarto7(String_de_conexao_local80)
 
@@ -195,8 +196,10 @@ Public Class CategoriaQuarto7
         Categoria_encontrada.EstadoServico = registo.GetBoolean(4)
 
 
-        conexao.Close()
         Return Categoria_encontrada
+        Finally
+            conexao.Close()
+        End Try
 
     End Function
 
@@ -220,13 +223,16 @@ Public Class CategoriaQuarto7
 
 
         ' If no row matches the code, GetString throws instead of returning an empty name.
+        Try
         registo.Read()
         Dim Numeclatura_Encontrada As String
         Numeclatura_Encontrada = registo.GetString(0)
 
 
-        conexao.Close()
         Return Numeclatura_Encontrada
+        Finally
+            conexao.Close()
+        End Try
 
     End Function
 
@@ -252,13 +258,16 @@ Public Class CategoriaQuarto7
         ' Nothing makes Designacao unique and there is no ORDER BY. If several rows share the
         ' name, this returns the code of whichever row is read first. If no row matches, the read
         ' throws.
+        Try
         registo.Read()
         Dim CodigoNumeclatura_Encontrada As String
         CodigoNumeclatura_Encontrada = registo.GetString(0)
 
 
-        conexao.Close()
         Return CodigoNumeclatura_Encontrada
+        Finally
+            conexao.Close()
+        End Try
 
     End Function
 
