@@ -192,6 +192,7 @@ Public Class CategoriaServico
 
         ' When no row has this code, Read returns False and the GetString calls below throw
         ' InvalidOperationException. A null Comentario in the row also makes GetString throw.
+        Try
         Objecto_para_ler_dados.Read()
 
 
@@ -204,7 +205,9 @@ Public Class CategoriaServico
         ' EstadoServico is filled from Excluido, so True means the category was soft-deleted.
         ' Numeracao is not read and stays 0.
         Categoria_de_servico.EstadoServico = Objecto_para_ler_dados.GetBoolean(3)
+        Finally
         Objecto_de_conexao.Close()
+        End Try
         Return Categoria_de_servico
 
     End Function
@@ -234,12 +237,15 @@ Public Class CategoriaServico
             Objecto_para_ler_dados = .ExecuteReader
         End With
 
+        Try
         Objecto_para_ler_dados.Read()
 
 
         Nome_categoria = Objecto_para_ler_dados.GetString(0)
 
+        Finally
         Objecto_de_conexao.Close()
+        End Try
         Return Nome_categoria
 
     End Function
@@ -271,12 +277,15 @@ Public Class CategoriaServico
             Objecto_para_ler_dados = .ExecuteReader
         End With
 
+        Try
         Objecto_para_ler_dados.Read()
 
 
         Codigo_de_categoria = Objecto_para_ler_dados.GetString(0)
 
+        Finally
         Objecto_de_conexao.Close()
+        End Try
         Return Codigo_de_categoria
 
     End Function
