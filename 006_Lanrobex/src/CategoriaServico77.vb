@@ -149,18 +149,20 @@ Public Class CategoriaServico77
 
         Dim leitor_de_resultado As OleDb.OleDbDataReader
 
-        leitor_de_resultado = objecto_de_comando.ExecuteReader()
-
-        leitor_de_resultado.Read()
-
         Dim NovaCategoria As New CategoriaServico77(Me.String_de_conexao_local80)
-        NovaCategoria.Codigo_Categoria = leitor_de_resultado.GetString(0)
-        NovaCategoria.Designacao = leitor_de_resultado.GetString(1)
-        NovaCategoria.Comentario = leitor_de_resultado.GetString(2)
-        ' EstadoServico receives Excluido here, so True means retired, not in service.
-        NovaCategoria.EstadoServico = leitor_de_resultado.GetBoolean(3)
+        Try
+            leitor_de_resultado = objecto_de_comando.ExecuteReader()
 
-        objecto_de_conexao.Close()
+            leitor_de_resultado.Read()
+
+            NovaCategoria.Codigo_Categoria = leitor_de_resultado.GetString(0)
+            NovaCategoria.Designacao = leitor_de_resultado.GetString(1)
+            NovaCategoria.Comentario = leitor_de_resultado.GetString(2)
+            ' EstadoServico receives Excluido here, so True means retired, not in service.
+            NovaCategoria.EstadoServico = leitor_de_resultado.GetBoolean(3)
+        Finally
+            objecto_de_conexao.Close()
+        End Try
 
         Return NovaCategoria
 
