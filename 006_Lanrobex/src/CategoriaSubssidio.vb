@@ -69,9 +69,11 @@ Public Class CategoriaSubssidio
         Comando.Parameters.AddWithValue("@Comentario", If(Comentario50, ""))
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
-        Dim trabalhadores As System.Data.OleDb.OleDbDataReader = Comando.ExecuteReader
-
-        Conexao.Close()
+        Try
+            Dim trabalhadores As System.Data.OleDb.OleDbDataReader = Comando.ExecuteReader
+        Finally
+            Conexao.Close()
+        End Try
         Return Codigo_AGT
     End Function
 
