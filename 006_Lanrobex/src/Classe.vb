@@ -25,6 +25,7 @@ Public Class Classe
         Dim ComandoSQL80 As String
         varContaConn80.ConnectionString = Me.String_de_conexao_local80
         varContaConn80.Open()
+        Try
 
         ComandoSQL80 = "SELECT Designacao FROM tb09Classes WHERE Classe = " & Classe50 & ""
 
@@ -42,9 +43,10 @@ Public Class Classe
         Dim Codigo_da_conta_do_banco80 As String
         Codigo_da_conta_do_banco80 = varContaDataReader80.GetString(0)
 
-        varContaConn80.Close()
-
         Return Codigo_da_conta_do_banco80
+        Finally
+        varContaConn80.Close()
+        End Try
 
     End Function
 
@@ -62,6 +64,7 @@ Public Class Classe
         Dim ComandoSQL80 As String
         varContaConn80.ConnectionString = Me.String_de_conexao_local80
         varContaConn80.Open()
+        Try
 
         ComandoSQL80 = "SELECT Classe FROM tb09Classes WHERE Designacao = ?"
 
@@ -81,9 +84,10 @@ Public Class Classe
         Dim Codigo_da_conta_do_banco80 As String
         Codigo_da_conta_do_banco80 = varContaDataReader80.GetInt32(0)
 
-        varContaConn80.Close()
-
         Return Codigo_da_conta_do_banco80
+        Finally
+        varContaConn80.Close()
+        End Try
 
     End Function
 
@@ -138,6 +142,7 @@ Public Class Classe
         Dim ComandoSQL80 As String
         varContaConn80.ConnectionString = Me.String_de_conexao_local80
         varContaConn80.Open()
+        Try
 
         ComandoSQL80 = "SELECT Designacao FROM tb09Classes ORDER BY CLASSE"
 
@@ -159,9 +164,10 @@ Public Class Classe
 
         End While
 
-        varContaConn80.Close()
-
         Return Lista_de_classes80
+        Finally
+        varContaConn80.Close()
+        End Try
 
     End Function
 
