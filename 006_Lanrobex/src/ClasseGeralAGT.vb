@@ -28,14 +28,17 @@ Public Class ClasseGeralAGT
         ObjCommandoSQL.Connection = ObjConexaoSQL
         Dim ObjDataReader As OleDbDataReader = ObjCommandoSQL.ExecuteReader()
 
-        ' If no row matches, Read returns False and the next line throws instead of returning a
-        ' default date.
-        ObjDataReader.Read()
-
         Dim Ultima_Data As Date
-        Ultima_Data = ObjDataReader.Item(0)
+        Try
+            ' If no row matches, Read returns False and the next line throws instead of returning a
+            ' default date.
+            ObjDataReader.Read()
 
-        ObjConexaoSQL.Close()
+            Ultima_Data = ObjDataReader.Item(0)
+
+        Finally
+            ObjConexaoSQL.Close()
+        End Try
         BUSCAR_DATA_DO_ULTIMO_DOCUMENTO = Ultima_Data
 
 
