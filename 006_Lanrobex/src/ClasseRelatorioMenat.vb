@@ -2,9 +2,9 @@
 ''' All figures are computed once in the constructor from the lines of one budget code.
 ''' </summary>
 Public Class RubricaEstatisticamente99
-    Public Property Total_Receitas_Previstas As Integer
+    Public Property Total_Receitas_Previstas As Double
     Public Property Total_Despesas_Previstas As String
-    Public Property Total_Receitas_Executadas As Integer
+    Public Property Total_Receitas_Executadas As Double
     Public Property Total_Despesas_Executadas As String
     Public Property ObservacaoTipoDeOrcamento As String
     Public Property Numero_de_Despesas As String
@@ -103,20 +103,21 @@ Public Class RubricaEstatisticamente99
 
 
         End While
+        Leitor.Close()
+        Con.Close()
 
-        ' CInt rounds half to even, so 2.5 becomes 2 and 3.5 becomes 4.
-        Me.Total_Receitas_Previstas = CInt(Ttotal_Receitas_Previstas)
+        Me.Total_Receitas_Previstas = Ttotal_Receitas_Previstas
         Me.Total_Despesas_Previstas = Total_Despesas_Previstas
-        Me.Total_Receitas_Executadas = CInt(Ttotal_Receitas_Executadas)
+        Me.Total_Receitas_Executadas = Ttotal_Receitas_Executadas
         Me.Total_Despesas_Executadas = Total_Despesas_Executadas
         Me.Numero_de_Despesas = Numero_de_Despesas
         Me.Numero_de_Receitas = Numero_de_Receitas
         Me.Saldo_nas_recitas = Saldo_sobre_Recitas
         Me.Saldo_nas_Despesas = Saldo_sobre_Despesas
 
-        ' Uses the already rounded receipt total, so executed receipts of 1000.4 and expenses of
-        ' 250.5 give 1000 - 250.5 = 749.5.
-        Me.Saldo_do_Orcamento = Me.Total_Receitas_Executadas - Me.Total_Despesas_Executadas
+        ' Uses the unrounded receipt total, so executed receipts of 1000.4 and expenses of
+        ' 250.5 give 1000.4 - 250.5 = 749.9.
+        Me.Saldo_do_Orcamento = Ttotal_Receitas_Executadas - Total_Despesas_Executadas
 
         Me.ObservacaoTipoDeOrcamento = 0
 
@@ -188,9 +189,9 @@ Public Class Saldo
         Con.Close()
 
         'Acerto
-        Valor = Credito - Debito
+        Valor = Debito - Credito
 
-        If Valor > 0 Then Natureza = "Devedor" Else If Valor < 0 Then Natureza = "Cedor"
+        If Valor > 0 Then Natureza = "Devedor" Else If Valor < 0 Then Natureza = "Credor"
 
         ' The result carries the same connection string, so it can run the query again.
         Dim Saldo As New Saldo(String_de_conexao_local80)
