@@ -31,6 +31,7 @@ Public Class PrivilegiosDaTerceiros
         oleDbConnection_1.Open()
         Dim TERMO, Sql As String
 
+        Try
         ' The column order here fixes the reader ordinals: D01 is 0, D02 is 1 and D03 is 2.
         ' Reordering this list means changing the GetBoolean indexes to match.
         TERMO = "D01, D02, D03"
@@ -45,14 +46,14 @@ Public Class PrivilegiosDaTerceiros
 
         Dim lector_1 As OleDbDataReader = oleDbCommand_1.ExecuteReader()
 
-        lector_1.Read()
-
         Dim Permition_1 As New PrivilegiosDaTerceiros(String_de_conexao_local)
+        If lector_1.Read() Then
         ' GetBoolean throws on a null column, so every right column must hold a value for the
         ' user.
         Permition_1.D01_Gerir_Clientes = lector_1.GetBoolean(0)
         Permition_1.D02_Gerir_Fornecedores = lector_1.GetBoolean(1)
         Permition_1.D03_Gerir_Terceiros_avancado = lector_1.GetBoolean(2)
+        End If
         oleDbConnection_1.Close()
 
         ' FULL is True only when all three rights are True. NONE is True only when all three are
@@ -64,6 +65,9 @@ Public Class PrivilegiosDaTerceiros
         Permition_1.D00_NONE = Not (Permition_1.D01_Gerir_Clientes Or Permition_1.D02_Gerir_Fornecedores Or
                                     Permition_1.D03_Gerir_Terceiros_avancado)
         Return Permition_1
+        Finally
+            oleDbConnection_1.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Overwrites all three rights for the username. Returns True only when exactly one row
@@ -142,6 +146,7 @@ Public Class PrivilegiosDaVenda
         oleDbConnection_1.Open()
         Dim TERMO, Sql As String
 
+        Try
         ' Columns A01 to A14 map to ordinals 0 to 13 in this order. The GetBoolean indexes below
         ' depend on it.
         TERMO = "A01, A02, A03, A04, A05, A06, A07, A08, A09, A10, A11, A12, A13, A14"
@@ -154,9 +159,8 @@ Public Class PrivilegiosDaVenda
 
         Dim lector_1 As OleDbDataReader = oleDbCommand_1.ExecuteReader()
 
-        lector_1.Read()
-
         Dim Permition_1 As New PrivilegiosDaVenda(String_de_conexao_local)
+        If lector_1.Read() Then
         Permition_1.A01_Emitir_VD = lector_1.GetBoolean(0)
         Permition_1.A02_Emitir_FR = lector_1.GetBoolean(1)
         Permition_1.A03_Emitir_FT = lector_1.GetBoolean(2)
@@ -171,6 +175,7 @@ Public Class PrivilegiosDaVenda
         Permition_1.A12_Exposicao1 = lector_1.GetBoolean(11)
         Permition_1.A13_Exposicao2 = lector_1.GetBoolean(12)
         Permition_1.A14_Exposicao3 = lector_1.GetBoolean(13)
+        End If
         oleDbConnection_1.Close()
 
         ' True only when all fourteen sales rights are True. A single False right makes it False.
@@ -190,6 +195,9 @@ Public Class PrivilegiosDaVenda
                                           And Permition_1.A14_Exposicao3
 
         Return Permition_1
+        Finally
+            oleDbConnection_1.Close()
+        End Try
     End Function
     Public Function ACTUALIZAR(Username50 As String, A1 As Boolean, A2 As Boolean, A3 As Boolean, A4 As Boolean,
                                A5 As Boolean, A6 As Boolean, A7 As Boolean, A8 As Boolean, A9 As Boolean, A10 As Boolean,
@@ -262,6 +270,7 @@ Public Class PrivilegiosDeRh
         oleDbConnection_1.Open()
         Dim TERMO, Sql As String
 
+        Try
         ' Columns B01 to B07 map to ordinals 0 to 6, and so to properties A01 to A07 in that
         ' order.
         TERMO = "B01, B02, B03, B04, B05, B06, B07"
@@ -274,9 +283,8 @@ Public Class PrivilegiosDeRh
 
         Dim lector_1 As OleDbDataReader = oleDbCommand_1.ExecuteReader()
 
-        lector_1.Read()
-
         Dim Permition_1 As New PrivilegiosDeRh(String_de_conexao_local)
+        If lector_1.Read() Then
         Permition_1.A01_Gerir_candidatos = lector_1.GetBoolean(0)
         Permition_1.A02_Registar_Funcionarios = lector_1.GetBoolean(1)
         Permition_1.A03_Fazer_chamada = lector_1.GetBoolean(2)
@@ -284,6 +292,7 @@ Public Class PrivilegiosDeRh
         Permition_1.A05_Processar_salarios = lector_1.GetBoolean(4)
         Permition_1.A06_Gerir_Usuarios = lector_1.GetBoolean(5)
         Permition_1.A07_Exposicao3 = lector_1.GetBoolean(6)
+        End If
         oleDbConnection_1.Close()
 
         ' Only the first five rights count toward RH_FULL. A06_Gerir_Usuarios and A07_Exposicao3
@@ -294,6 +303,9 @@ Public Class PrivilegiosDeRh
                                           And Permition_1.A04_Opcoes_avancadas _
                                           And Permition_1.A05_Processar_salarios
         Return Permition_1
+        Finally
+            oleDbConnection_1.Close()
+        End Try
     End Function
 
     ''' <summary>
