@@ -227,6 +227,7 @@ Public Class Cliente
         ' empty string.
         MyCommand.Parameters.AddWithValue("?", If(Codigo_da_Entidade50, ""))
         Dim MyReader As Data.OleDb.OleDbDataReader
+        Try
         MyReader = MyCommand.ExecuteReader()
 
         ' The result of Read is not checked. When no row matches the code, the first GetString
@@ -341,10 +342,12 @@ Public Class Cliente
             MinhaFicha.TipoContabilidade = "CONTABILIDADE NÃO ORGANIZADA"
         End If
 
-        ' Closing the connection also ends the open reader. The returned object holds no database
-        ' resources.
-        MyConn.Close()
         Return MinhaFicha
+        Finally
+            ' Closing the connection also ends the open reader. The returned object holds no database
+            ' resources.
+            MyConn.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -725,8 +728,8 @@ Public Class Cliente
             MinhaFicha.SaldoCorrente = MyReader.Item(32)
             MinhaFicha.CanalDeNotificacao = MyReader.Item(33)
             MinhaFicha.DataRegisto = MyReader.Item(34)
-            MinhaFicha.Genero = MyReader.Item(35)
-            MinhaFicha.TipoContabilidade = MyReader.Item(36)
+            MinhaFicha.Genero = If(IsDBNull(MyReader.Item(35)), "M", MyReader.Item(35).ToString())
+            MinhaFicha.TipoContabilidade = If(IsDBNull(MyReader.Item(36)), "D", MyReader.Item(36).ToString())
             MinhaFicha.Nome_Categoria = MyReader.GetString(37)
 
             '-------------------------------------------Local 3/5---------------------------------------------For: Depois-------------------------
@@ -1384,7 +1387,7 @@ Public Class Cliente
 
         ' ADICIONAR takes 27 positional arguments. Each value here lands in the column of its
         ' position in that signature, so the order of this list decides what is stored where.
-        Dim IdCliente As String = ADICIONAR(IdCatategoria80, Designacao80, Endereco80, Email80, Site80, Telefone180, Telefone280, Contribuinte50, Numero_do_FAX80, Codigo_de_Contas50, Municipio50, Id_AUTO_FF_80, Rua50, Endereco_Exp80, postal50, AdicionalP280, AdicionalP380, Provincia50, Municipio50, CodigoDoPais50, Numero_da_Porta50, Designacao80, SaldoCorrente, "Desconhecido", Gener_80, "M", "Contabilidade Organizada")
+        Dim IdCliente As String = ADICIONAR(IdCatategoria80, Designacao80, Endereco80, Telefone180, Telefone280, Email80, Site80, Contribuinte50, AdicionalP280, Codigo_de_Contas50, Municipio50, postal50, Numero_do_FAX80, Id_AUTO_FF_80, Endereco_Exp80, AdicionalP380, Provincia50, Municipio50, CodigoDoPais50, Rua50, Numero_da_Porta50, Designacao80, SaldoCorrente, "Desconhecido", Gener_80, "M", "Contabilidade Organizada")
 
 
         If IdCliente.Length >= 0 Then
@@ -1471,7 +1474,7 @@ Public Class Cliente
         If IND = 1 Then
             Return True
         Else
-            Return True
+            Return False
         End If
     End Function
 
@@ -1698,7 +1701,7 @@ Public Class Cliente
         Dim NIF_VAZIO As String = ""
         ' Rows whose Contribuinte equals NIF_VAZIO are left out of the count, so records without a
         ' tax number never clash with each other. Deleted records are still counted.
-        Dim strCmdText As String = "SELECT COUNT(Contribuinte) FROM " & NOME_DA_TABELA_ENTIDADE & " WHERE Contribuinte = ? AND Contribuinte <> '" & NIF_VAZIO & "' AND CodigoCliente <> ?"
+        Dim strCmdText As String = "SELECT COUNT(Contribuinte) FROM " & NOME_DA_TABELA_ENTIDADE & " WHERE Contribuinte = ? AND Contribuinte <> '" & NIF_VAZIO & "' AND " & NOME_DO_CODIGO_DA_ENTIDADE & " <> ?"
         MyCommand.CommandText = strCmdText
         MyCommand.CommandType = CommandType.Text
         MyCommand.Connection = MyConn
