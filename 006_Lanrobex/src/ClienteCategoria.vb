@@ -169,7 +169,7 @@ Public Class ClienteCategoria
         If _VAR_RETORNO_POSIO_ = 1 Then
             ACTUALIZAR1 = True
         Else
-            ACTUALIZAR1 = True
+            ACTUALIZAR1 = False
             Exit Function
         End If
 
@@ -224,7 +224,7 @@ Public Class ClienteCategoria
         If _RECORDSAFFECTED_ = 1 Then
             EXCLUIR11 = True
         Else
-            EXCLUIR11 = True
+            EXCLUIR11 = False
             Exit Function
         End If
 
@@ -269,15 +269,17 @@ Public Class ClienteCategoria
         _Reader_.Read()
 
         Dim _CLIENTE_TEMP_ As New ClienteCategoria(String_de_conexao_local80, NOME_ENTIDADE)
-        ' Numero is the position in a listing, and a single lookup has none, so it is set to 0
-        ' (stored as "0", since Numero is a String).
-        _CLIENTE_TEMP_.Numero = 0
-        _CLIENTE_TEMP_.Codigo_Categoria = _Reader_.GetString(0)
-        _CLIENTE_TEMP_.Designacao = _Reader_.GetString(1)
-        _CLIENTE_TEMP_.Comentario = _Reader_.GetString(2)
-        '*-------------------------------------------------------
-
-        _GetLocal_Connection_.Close()
+        Try
+            ' Numero is the position in a listing, and a single lookup has none, so it is set to 0
+            ' (stored as "0", since Numero is a String).
+            _CLIENTE_TEMP_.Numero = 0
+            _CLIENTE_TEMP_.Codigo_Categoria = _Reader_.GetString(0)
+            _CLIENTE_TEMP_.Designacao = _Reader_.GetString(1)
+            _CLIENTE_TEMP_.Comentario = _Reader_.GetString(2)
+            '*-------------------------------------------------------
+        Finally
+            _GetLocal_Connection_.Close()
+        End Try
 
         BUSCAR_UM_TIMPO_DE_CLIENTE = _CLIENTE_TEMP_
 
@@ -322,8 +324,12 @@ Public Class ClienteCategoria
 
         _Reader_.Read()
 
-        Dim _CATEGORIA_ As String = _Reader_.GetString(0)
-        _GetLocal_Connection_.Close()
+        Dim _CATEGORIA_ As String = Nothing
+        Try
+            _CATEGORIA_ = _Reader_.GetString(0)
+        Finally
+            _GetLocal_Connection_.Close()
+        End Try
 
         BUSCAR_CODIGO_DE_UMA_CATEGORIA_DE_CLIENTES = _CATEGORIA_
 
@@ -365,8 +371,12 @@ Public Class ClienteCategoria
 
         _Reader_.Read()
 
-        Dim _CATEGORIA_ As String = _Reader_.GetString(0)
-        _GetLocal_Connection_.Close()
+        Dim _CATEGORIA_ As String = Nothing
+        Try
+            _CATEGORIA_ = _Reader_.GetString(0)
+        Finally
+            _GetLocal_Connection_.Close()
+        End Try
 
         BUSCAR_NOME_DE_UMA_CATEGORIA_DE_CLIENTES = _CATEGORIA_
 
@@ -465,7 +475,7 @@ Public Class ClienteCategoria
         _Codigo_ = _Reader_.GetInt32(0)
 
         _GetLocal_Connection_.Close()
-        EXISTE_JA_UMA_CATEGORIA_ALEM_DESTA = _Codigo_ > 1
+        EXISTE_JA_UMA_CATEGORIA_ALEM_DESTA = _Codigo_ > 0
 
     End Function
     ''' <summary>
