@@ -19,12 +19,11 @@ Public Class ClienteDetlheDetalhado22
     End Sub
 
     ''' <summary>
-    ''' _newobject_temp_ is created before the connection string is replaced. The invoice count and
-    ''' total are therefore read with the string this object already had, while the two dates use
-    ''' String_de_conexao_local50.
+    ''' _newobject_temp_ is created with String_de_conexao_local50, so the invoice count and total
+    ''' are read from the same database as the two dates.
     ''' </summary>
     Public Function BUSCAR_UM_TIMPO_DE_CLIENTE(ByVal String_de_conexao_local50 As String, ByVal IdCliente50 As String) As ClienteDetlheDetalhado22
-        Dim _newobject_temp_ As New ClienteDetlheDetalhado22(String_de_conexao_local80)
+        Dim _newobject_temp_ As New ClienteDetlheDetalhado22(String_de_conexao_local50)
         String_de_conexao_local80 = String_de_conexao_local50
         Dim _newobject_ As New ClienteDetlheDetalhado22(String_de_conexao_local80)
         _newobject_.Data_Ultima_Compra = BUSCAR_DATA_DA_ULTIMA_VENDA(IdCliente50)
@@ -33,7 +32,7 @@ Public Class ClienteDetlheDetalhado22
         _newobject_.Numero_de_Facturas = _newobject_temp_.BUSCAR_NUMERO_DE_FACTURAS(IdCliente50)
         _newobject_.Total_facturado = _newobject_temp_.BUSCAR_TOTAL_DE_FACTURADO(IdCliente50)
         '---
-        _newobject_.Tempo_sem_comprar = _newobject_.Data_Ultima_Compra.Subtract(Now.Date).Days
+        _newobject_.Tempo_sem_comprar = Now.Date.Subtract(_newobject_.Data_Ultima_Compra).Days
         Dim _DIAS_ As Integer
         _DIAS_ = _newobject_.Data_Ultima_Compra.Subtract(_newobject_.Data_primeira_Compra).Days()
         Dim _Meses_ As Integer
@@ -63,7 +62,7 @@ Public Class ClienteDetlheDetalhado22
         'Componente | Entrada | Objectivo
         'BUSCAR_DATA_DA_ULTIMA_VENDA | IdCliente50 String  | buscar a data da ultima compra deste cliente
         '-------------------------------------------------- 
-        Dim _GetLocal_Connection_ As New OleDbConnection
+        Using _GetLocal_Connection_ As New OleDbConnection
         Dim _Command_ As New OleDbCommand
         _GetLocal_Connection_.ConnectionString = String_de_conexao_local80
         _GetLocal_Connection_.Open()
@@ -91,6 +90,7 @@ Public Class ClienteDetlheDetalhado22
         _GetLocal_Connection_.Close()
 
         Return _Data_
+        End Using
     End Function
     ''' <summary>
     ''' Oldest DataRegistoDiario first, so the first row read is the first purchase. The same
@@ -196,9 +196,8 @@ Public Class ClienteDetlheDetalhado22
         _Reader_ = _Command_.ExecuteReader
         Dim _TOTAL_ As Double
         _Reader_.Read()
-        ' With no sales, SUM returns NULL, and CDbl of DBNull.Value throws InvalidCastException
-        ' instead of returning 0.
-        _TOTAL_ = CDbl(_Reader_.GetValue(0))
+        ' With no sales, SUM returns NULL, which is read as 0.
+        _TOTAL_ = If(_Reader_.IsDBNull(0), 0.0, CDbl(_Reader_.GetValue(0)))
         _GetLocal_Connection_.Close()
 
         Return _TOTAL_
