@@ -43,6 +43,7 @@ Public Class ClienteMarketing
 
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
+        Try
         '
         '
         Dim ChaveSelecao As String = "CodigoCliente, Designacao, Telefone1"
@@ -94,9 +95,10 @@ Public Class ClienteMarketing
             End If
         End With
 
-        Conexao.Close()
-
-        Return cliente
+            Return cliente
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -114,6 +116,7 @@ Public Class ClienteMarketing
         '
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
+        Try
         '
         '
         Dim ChaveSelecao As String = ""
@@ -142,7 +145,9 @@ Public Class ClienteMarketing
             '
         End While
         '
-        Conexao.Close()
+        Finally
+            Conexao.Close()
+        End Try
         '
         Return Lista
         '
