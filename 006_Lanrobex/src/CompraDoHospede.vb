@@ -45,6 +45,7 @@ Public Class CompraDoHospede
         Conexao.ConnectionString = String_de_conexao_local80
 
         Conexao.Open()
+        Try
 
         Dim A, B, C, D, E, F, G, I, J As String
 
@@ -79,8 +80,8 @@ Public Class CompraDoHospede
 
         Dim Leitor As OleDb.OleDbDataReader = Controle.ExecuteReader()
 
-        ' The result of Read is not checked, so the code is expected to match a row.
-        Leitor.Read()
+        ' When no row matches the code, Nothing is returned.
+        If Not Leitor.Read() Then Return Nothing
 
         Dim minha_compra As New CompraDoHospede(String_de_conexao_local80)
 
@@ -107,9 +108,10 @@ Public Class CompraDoHospede
         ' The client's name is the Designacao column of tb01Clientes.
         minha_compra.NomeCliente = CStr(Leitor(18))
 
-        Conexao.Close()
-
         Return minha_compra
+        Finally
+            Conexao.Close()
+        End Try
 
     End Function
 
@@ -125,6 +127,7 @@ Public Class CompraDoHospede
         Conexao.ConnectionString = String_de_conexao_local80
 
         Conexao.Open()
+        Try
 
         Dim A, E, J As String
 
@@ -157,10 +160,12 @@ Public Class CompraDoHospede
 
             K = Leitor.GetString(0)
             Uma_compra = BUSCAR_UMA_COMPRA_DO_HOSPEDE(K)
-            Todas_compras.Add(Uma_compra)
+            If Uma_compra IsNot Nothing Then Todas_compras.Add(Uma_compra)
         End While
-        Conexao.Close()
         Return Todas_compras
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -199,6 +204,7 @@ Public Class CompraDoHospede
         Conexao.ConnectionString = String_de_conexao_local80
 
         Conexao.Open()
+        Try
 
         Dim Elec As Integer = 1
         Dim Caixa As String = "Vazio"
@@ -216,11 +222,11 @@ Public Class CompraDoHospede
         ' this line must stay before the reassignment.
         J = B & C & D & E & F
 
-        ' The number, code, date, time and amounts are written straight into the SQL text. The ids
-        ' and username go in as parameters.
-        G = "" & Novo_Numero & ", ?, '" & Novo_codigo & "', '" & Data_Registo & "',"
-        H = "'" & Hora_Registo & "', '" & ValorCompra50 & "', '" & ValorSemImposto50 & "', '" & ValorSemImposto50 & "',"
-        I = "'" & ValorSemImposto50 & "', '" & ValorSemImposto50 & "', '" & ValorCompra50 & "',"
+        ' The number and code are written straight into the SQL text. The ids, username, date,
+        ' time and amounts go in as parameters.
+        G = "" & Novo_Numero & ", ?, '" & Novo_codigo & "', ?,"
+        H = "?, ?, ?, ?,"
+        I = "?, ?, ?,"
 
         ' CodigoVendaAGT starts as "Vazio", and both EstadoDoDocumentoAGT and
         ' EstadoDaCompraJalnevan start as "N".
@@ -232,9 +238,17 @@ Public Class CompraDoHospede
         Comentario = "INSERT INTO tb17ComprasDohospede (" & J & ") VALUES (" & A & ")"
 
         Controle.CommandText = Comentario
-        ' These five parameters must be added in this order to match the "?" marks: stay, client,
-        ' room, room service, attendant.
+        ' These parameters must be added in this order to match the "?" marks: stay, date, time,
+        ' amounts, client, room, room service, attendant.
         Controle.Parameters.AddWithValue("?", If(IdOcupacao50, ""))
+        Controle.Parameters.Add("?", System.Data.OleDb.OleDbType.Date).Value = Data_Registo
+        Controle.Parameters.Add("?", System.Data.OleDb.OleDbType.Date).Value = Hora_Registo
+        Controle.Parameters.AddWithValue("?", ValorCompra50)
+        Controle.Parameters.AddWithValue("?", ValorSemImposto50)
+        Controle.Parameters.AddWithValue("?", ValorSemImposto50)
+        Controle.Parameters.AddWithValue("?", ValorSemImposto50)
+        Controle.Parameters.AddWithValue("?", ValorSemImposto50)
+        Controle.Parameters.AddWithValue("?", ValorCompra50)
         Controle.Parameters.AddWithValue("?", If(IdCliente50, ""))
         Controle.Parameters.AddWithValue("?", If(IdQuarto50, ""))
         Controle.Parameters.AddWithValue("?", If(IdServicoQuarto50, ""))
@@ -245,7 +259,9 @@ Public Class CompraDoHospede
 
         Dim Leitor As OleDb.OleDbDataReader = Controle.ExecuteReader()
 
-        Conexao.Close()
+        Finally
+            Conexao.Close()
+        End Try
 
         Return Novo_codigo ' retornar o codigo para uso posterior
     End Function
