@@ -132,7 +132,7 @@ Public Class ConstantesExpostas
     ''' Saves only the two keys that BUSCAR_VARIAVEIS_DE_ECRA loads into MissaoDaEmpresa and
     ''' VisaoDaEmpresa. The result is True only if both writes succeed.
     ''' </summary>
-    Public Function ACTUALIZAR_VARIAVEIS_DE_MAPA_ESTRATEGICO(ByVal Missao50 As Boolean, ByVal Visao50 As String) As Boolean
+    Public Function ACTUALIZAR_VARIAVEIS_DE_MAPA_ESTRATEGICO(ByVal Missao50 As String, ByVal Visao50 As String) As Boolean
 
         Dim _ProcuradorDePreferencias As New ProcuradorDePreferencias(String_de_conexao_local80)
         Dim resultado1, resultado2, resultado_geral As Boolean
