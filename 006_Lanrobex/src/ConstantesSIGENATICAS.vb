@@ -139,9 +139,9 @@ Public Class ConstantesSIGENATICAS
         RodapeAGTStr = PP.ACTUALIZAR_PREFERENCIA_STRING("JALNEVAN_InfoRodapeAGT", InfoRodapeAGT50)
         LemaSTR = PP.ACTUALIZAR_PREFERENCIA_STRING("JALNEVAN_Lema", Lema50)
 
-        ' Fixed at True so they leave the combined result unchanged.
-        PrivadaXMLOBJ = True
-        PublicaXMLOBJ = True
+        ' Written with the _BIG method, as JALNEVAN_InfoBancaria is in ACTUALIZAR_PARTE2.
+        PrivadaXMLOBJ = PP.ACTUALIZAR_PREFERENCIA_STRING_BIG("QuebraPrivadaXML", PrivadaXML50)
+        PublicaXMLOBJ = PP.ACTUALIZAR_PREFERENCIA_STRING_BIG("QuebraPublicaXML", PublicaXML50)
 
         NifCompradorFactura = PP.ACTUALIZAR_PREFERENCIA_STRING("AGT_NifConsumidorFinalFactura", NifCompradorFactura50)
         NifCompradorSaft = PP.ACTUALIZAR_PREFERENCIA_STRING("AGT_NifConsumidorFinalSaft", NifompradorSaft50)
@@ -153,7 +153,7 @@ Public Class ConstantesSIGENATICAS
         Total = Em_testeBOOL And Num_CertificadoStr And
             PrivadaXMLOBJ And PublicaXMLOBJ And NomeStr And
             VersaoSTR And RodapePublicidadStr And RodapeAGTStr And LemaSTR And NifCompradorFactura And NifCompradorSaft And
-            MostrarMotivoIsencao And DocManual And DocIntegrado
+            IgualarNifCompradorCOnsumidorFinal And MostrarMotivoIsencao And CambiarFactura And DocManual And DocIntegrado
 
         Return Total
     End Function
