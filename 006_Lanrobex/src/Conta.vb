@@ -115,15 +115,18 @@ Public Class Conta
         ' The result of Read is not checked, so a missing Conta makes the next Get call throw
         ' instead of returning Nothing. GetString also throws when Designacao or Natureza is
         ' DBNull.
-        leitor.Read()
-        Dim pf As New Conta(String_de_conexao_local80)
-        ' Classe_ is a String; the integer column is converted on assignment.
-        pf.Classe_ = leitor.GetInt32(0)
-        pf.Conta_ = leitor.GetInt32(1)
-        pf.Designacao = leitor.GetString(2)
-        pf.Natureza = leitor.GetString(3)
-        conexao.Close()
-        Return pf
+        Try
+            leitor.Read()
+            Dim pf As New Conta(String_de_conexao_local80)
+            ' Classe_ is a String; the integer column is converted on assignment.
+            pf.Classe_ = leitor.GetInt32(0)
+            pf.Conta_ = leitor.GetInt32(1)
+            pf.Designacao = leitor.GetString(2)
+            pf.Natureza = leitor.GetString(3)
+            Return pf
+        Finally
+            conexao.Close()
+        End Try
     End Function
 
     Public Function BUSCAR_CONTA_DE_UMA_CONTA_POR_DESIGNACAO(ByVal DESIGNACAO50 As String) As Integer
@@ -141,13 +144,16 @@ Public Class Conta
         Comando.Connection = conexao
         Comando.Parameters.AddWithValue("?", If(DESIGNACAO50, ""))
         Dim leitor As OleDbDataReader = Comando.ExecuteReader
-        leitor.Read()
-        Dim pf As New Conta(String_de_conexao_local80)
-        Dim NumeroDaConta As Integer
-        NumeroDaConta = leitor.GetInt32(0)
+        Try
+            leitor.Read()
+            Dim pf As New Conta(String_de_conexao_local80)
+            Dim NumeroDaConta As Integer
+            NumeroDaConta = leitor.GetInt32(0)
 
-        conexao.Close()
-        Return NumeroDaConta
+            Return NumeroDaConta
+        Finally
+            conexao.Close()
+        End Try
     End Function
     Public Function BUSCAR_DESIGNACAO_DE_UMA_CONTA_POR_CONTA(ByVal Conta50 As Integer) As String
         Dim SQL As String
