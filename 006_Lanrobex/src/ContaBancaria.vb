@@ -159,6 +159,8 @@ Public Class ContaBancaria
         cmd2.Parameters.AddWithValue("?", If(Codigo_Conta_Bancaria50, ""))
         Dim ReadBD As OleDbDataReader = cmd2.ExecuteReader
         Dim LinhasAfectadas As Integer = ReadBD.RecordsAffected
+        ReadBD.Close()
+        Con_3_tb_pedidos.Close()
 
         If LinhasAfectadas = 1 Then
             Return True
@@ -202,6 +204,7 @@ Public Class ContaBancaria
         cmd2.Parameters.AddWithValue("?", If(CodigoContaBancaria50, ""))
         Dim ReadBD As OleDbDataReader = cmd2.ExecuteReader
 
+        Try
         ReadBD.Read()
 
         Dim Objecto_Cliente As New ContaBancaria(String_de_conexao_local80)
@@ -226,10 +229,11 @@ Public Class ContaBancaria
         End If
 
 
-        'fecha conexão
-        Con_3_tb_pedidos.Close()
-
-        Return Objecto_Cliente
+            Return Objecto_Cliente
+        Finally
+            'fecha conexão
+            Con_3_tb_pedidos.Close()
+        End Try
 
     End Function
 
