@@ -40,6 +40,7 @@ Public Class ContaBancariaINF
         'instruçao em OleDb
 
         'neste caso eu, só devo trazer aquele que já pus activos
+        Try
         Dim Comando_FieldS As String = "CB.CodigoDoBanco, CB.NumeroDeConta, CB.Iban, CB.ApareceNaFactura, B.Designacao, B.Abreviatura"
         Dim Condic55 As String = "CB.CodigoDoBanco = B.CodigoDoBanco and CB.ApareceNaFactura = True and CB.Excluido = False"
         Dim Comando55 As String = "SELECT " & Comando_FieldS & " FROM tb12ContasBancarias as CB,tb12Bancos B where " & Condic55 & ""
@@ -74,8 +75,10 @@ Public Class ContaBancariaINF
         End While
 
         'fecha conexão
-        Con_5_.Close()
         Return DadosDas_Contas88
+        Finally
+        Con_5_.Close()
+        End Try
         'fim
 
     End Function
@@ -95,6 +98,7 @@ Public Class ContaBancariaINF
         'instruçao em OleDb
 
         'neste caso eu, só devo trazer aquele que já pus activos
+        Try
         Dim Comando_FieldS1 As String = "CB.CodigoDoBanco, CB.NumeroDeConta, CB.Iban, CB.ApareceNaFactura,"
         Dim Comando_FieldS2 As String = "B.Designacao, B.Abreviatura"
         Dim Comando_FieldS As String = Comando_FieldS1 & Comando_FieldS2
@@ -153,8 +157,10 @@ Public Class ContaBancariaINF
         End While
         Obj_model5.DadosDasContas = Banco_string
         'fecha conexão
-        Con_5_.Close()
         Return Obj_model5
+        Finally
+        Con_5_.Close()
+        End Try
         'fim
 
     End Function
