@@ -38,6 +38,8 @@ Public Class ContraVendaVerVendasGerenteRESUMO
         Dim Comando As New OleDbCommand
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
+        Dim Dr As OleDbDataReader = Nothing
+        Try
         Dim VendasCAMPOS1 As String = "CodigoContraVenda, CodigoCliente, NomeCliente, ValorVenda, DataRegistoDiario,"
         Dim VendasCAMPOS2 As String = "Username, DescontoComercial, DescontoFinanceiro, ImpostoDeConsumo, Hora, Minuto,"
         Dim VendasCAMPOS3 As String = "EstadoDoDocumento, LancadaNaTesouraria, LancadaNaContabilidade, CodigoEncomenda, TipoDeEmissao, ValorAindaNaoLiquidado, CodigoDoDocumentoNoSaft,"
@@ -56,7 +58,7 @@ Public Class ContraVendaVerVendasGerenteRESUMO
         If Mostrar_de_Todos_Usuarios50 = False Then
             Comando.Parameters.AddWithValue("@Username", If(Username50, ""))
         End If
-        Dim Dr As OleDbDataReader = Comando.ExecuteReader
+        Dr = Comando.ExecuteReader
         Dim Valor_Liquido_total As Double = 0
         Dim ListaDeVendas As New List(Of ContraVendaVerVendasGerenteRESUMO)
         Dim Contador As Integer = 0
@@ -110,14 +112,19 @@ Public Class ContraVendaVerVendasGerenteRESUMO
             End If
             ListaDeVendas.Add(Venda)
         End While
-        Conexao.Close()
         Return ListaDeVendas
+        Finally
+            If Dr IsNot Nothing Then Dr.Close()
+            Conexao.Close()
+        End Try
     End Function
     Public Function LISTAR_VENDAS_POR_N(Data_Inicio50 As Date, Data_Fim50 As Date, Mostrar_de_Todos_Usuarios50 As Boolean, Nome50 As String, TopoDeVendas50 As Integer, Username50 As String) As List(Of ContraVendaVerVendasGerenteRESUMO)
         Dim Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
+        Dim Dr As OleDbDataReader = Nothing
+        Try
         Dim VendasCAMPOS1 As String = "CodigoContraVenda, CodigoCliente, NomeCliente, ValorVenda, DataRegistoDiario,"
         Dim VendasCAMPOS2 As String = "Username, DescontoComercial, DescontoFinanceiro, ImpostoDeConsumo, Hora, Minuto,"
         Dim VendasCAMPOS3 As String = "EstadoDoDocumento, LancadaNaTesouraria, LancadaNaContabilidade, CodigoEncomenda, TipoDeEmissao, ValorAindaNaoLiquidado, CodigoDoDocumentoNoSaft,"
@@ -138,7 +145,7 @@ Public Class ContraVendaVerVendasGerenteRESUMO
         If Mostrar_de_Todos_Usuarios50 = False Then
             Comando.Parameters.AddWithValue("@Username", If(Username50, ""))
         End If
-        Dim Dr As OleDbDataReader = Comando.ExecuteReader
+        Dr = Comando.ExecuteReader
         Dim Valor_Liquido_total As Double = 0
         Dim ListaDeVendas As New List(Of ContraVendaVerVendasGerenteRESUMO)
         Dim Contador As Integer = 0
@@ -187,12 +194,17 @@ Public Class ContraVendaVerVendasGerenteRESUMO
                 Venda.Nome_TipoDoc = "Factura/Recibo"
             ElseIf Venda.Id_TipoDoc = "VD" Then
                 Venda.Nome_TipoDoc = "Venda à Dinheiro"
+            ElseIf Venda.Id_TipoDoc = "NC" Then
+                Venda.Nome_TipoDoc = "Nota de Crédito"
             Else
                 Venda.Nome_TipoDoc = "Outro"
             End If
             ListaDeVendas.Add(Venda)
         End While
-        Conexao.Close()
         Return ListaDeVendas
+        Finally
+            If Dr IsNot Nothing Then Dr.Close()
+            Conexao.Close()
+        End Try
     End Function
 End Class
