@@ -182,11 +182,12 @@ Public Class CopiasSigenatica
 
         Dim reader As System.Data.OleDb.OleDbDataReader
 
-        reader = Db_Jalnevan_Command.ExecuteReader()
-
-        'fechar a conexao
-
-        Db_Jalnevan_Connection.Close()
+        Try
+            reader = Db_Jalnevan_Command.ExecuteReader()
+        Finally
+            'fechar a conexao
+            Db_Jalnevan_Connection.Close()
+        End Try
 
         'retorna o feedback
 
@@ -295,6 +296,7 @@ Public Class CopiasSigenatica
 
         'cria um reader
 
+        Try
         Dim reader As System.Data.OleDb.OleDbDataReader = Db_Jalnevan_Command.ExecuteReader()
 
         'fazer a leitura da base de dados
@@ -328,8 +330,10 @@ Public Class CopiasSigenatica
         Copia_para_devolucao.Eh_Externo = CInt(reader.GetBoolean(8))
 
 
+        Finally
         'fecha a connexao com a base de dados
         Db_Jalnevan_Connection.Close()
+        End Try
 
         'rtorna
 
@@ -586,6 +590,7 @@ Public Class CopiasSigenatica
 
         lista_para_devolucao = New List(Of CopiasSigenatica)
 
+        Try
         Do While reader.Read()
 
 
@@ -616,8 +621,10 @@ Public Class CopiasSigenatica
 
         Loop
 
+        Finally
         'fechar a connexao
         Db_Jalnevan_Connection.Close()
+        End Try
 
         'rtorna
 
