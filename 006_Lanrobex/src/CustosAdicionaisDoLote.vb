@@ -21,8 +21,7 @@ Public Class CustosAdicionaisDoLote
     Public Property Designacao As String
     Public Property Preco_Unitario As Double
     ''' <summary>
-    ''' Set by LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA as unit price times quantity, with no discount
-    ''' applied.
+    ''' Set by LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA as unit price times quantity, less the discount.
     ''' </summary>
     Public Property Preco_Total As Double
     Public Property Desconto As Double
@@ -49,10 +48,9 @@ Public Class CustosAdicionaisDoLote
         Dim Reader As OleDbDataReader
 
         QueryValores = ""
-        ' These locals, not the properties of the same name, supply the values written, so every
-        ' row gets Numeracao 0 and an empty CodigoCustoDoLote.
-        Dim CodigoCustoDoLote As String = ""
-        Dim Numeracao As Integer = 0
+        ' These locals, not the properties of the same name, supply the values written.
+        Dim Numeracao As Integer = Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb03OutrosCustosDeUmLote", "Numeracao")
+        Dim CodigoCustoDoLote As String = CStr(Numeracao)
 
         ConexaoOleDb = New OleDbConnection
         CommandT = New OleDbCommand
@@ -274,7 +272,7 @@ Public Class CustosAdicionaisDoLote
             Obj.Numero_da_factura = Reader.Item(7)
             Obj.Comentario = Reader.Item(8)
 
-            Obj.Preco_Total = Obj.Preco_Unitario * Obj.Quantidade
+            Obj.Preco_Total = Obj.Preco_Unitario * Obj.Quantidade - Obj.Desconto
 
             Lista.Add(Obj)
             Ctr += 1

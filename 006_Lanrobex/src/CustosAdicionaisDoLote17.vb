@@ -22,8 +22,8 @@ Public Class CustosAdicionaisDoLote17
     End Sub
     Public Function ADICIONAR(ByVal Codigo_Lote50 As String, ByVal Designacao50 As String, ByVal PU50 As Double, ByVal Quantidade50 As Integer, ByVal Desconto50 As Double,
                               ByVal Codigo_de_contas50 As String, ByVal Numero_Factura50 As String, ByVal Comentario50 As String) As Boolean
-        Dim CodigoCustoDoLote As String = ""
-        Dim Numeracao As Integer = 0
+        Dim Numeracao As Integer = Torvalor.Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb03OutrosCustosDeUmLote", "Numeracao")
+        Dim CodigoCustoDoLote As String = CStr(Numeracao)
         Dim String_de_consulta_principal As String
         Dim String_de_consulta_principal_campos_1 As String
         Dim String_de_consulta_principal_campos_2 As String
@@ -154,8 +154,8 @@ Public Class CustosAdicionaisDoLote17
             _InstanciaDeCusto.Codigo_de_contas = DR(6)
             _InstanciaDeCusto.Numero_da_factura = DR(7)
             _InstanciaDeCusto.Comentario = DR(8)
-            ' Line total ignores the discount, for example 12.5 * 4 = 50 even when Desconto is 5.
-            _InstanciaDeCusto.Preco_Total = (_InstanciaDeCusto.Preco_Unitario * _InstanciaDeCusto.Quantidade)
+            ' Desconto is an amount per line, as in BUSCAR_CUSTO_ADICIONAL_TOTAL: 12.5 * 4 - 5 = 45.
+            _InstanciaDeCusto.Preco_Total = (_InstanciaDeCusto.Preco_Unitario * _InstanciaDeCusto.Quantidade) - _InstanciaDeCusto.Desconto
             _CustosAdicionaisCadastrados.Add(_InstanciaDeCusto)
             I += 1
         End While

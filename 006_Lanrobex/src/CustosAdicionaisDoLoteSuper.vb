@@ -44,7 +44,8 @@ Public Class CustosAdicionaisDoLoteSuper
         Dim C_local01 As New OleDb.OleDbConnection
         Dim ComandosSQL_local01 As New OleDb.OleDbCommand
 
-        Numeracao = 0
+        Numeracao = BUSCAR_NOVA_NUMERACAO(Me.String_de_conexao_local80, "tb03OutrosCustosDeUmLoteSUPER", "Numeracao")
+        CodigoCustoDoLote = CStr(Numeracao)
         C_local01.ConnectionString = Me.String_de_conexao_local80 'DEFINIR A STRING DE CONEXAO 
         C_local01.Open() 'ABRIR A CONEXAO
 
@@ -80,8 +81,12 @@ Public Class CustosAdicionaisDoLoteSuper
         ComandosSQL_local01.Connection = C_local01 ' A CONEXÃO
 
         'EXECUTAR A INSERÇÃO DOS DADOS 
-        tabela = ComandosSQL_local01.ExecuteReader 'EXECUTA A QUERY
-        C_local01.Close() 'FECHAR A CONEXÃO
+        Try
+            tabela = ComandosSQL_local01.ExecuteReader 'EXECUTA A QUERY
+        Finally
+            C_local01.Close() 'FECHAR A CONEXÃO
+            ComandosSQL_local01.Dispose()
+        End Try
 
         ' True is returned whenever no exception is thrown. A failed insert surfaces as an
         ' exception, never as False.
@@ -245,7 +250,7 @@ Public Class CustosAdicionaisDoLoteSuper
             FacturacaoTemp.Numero_da_factura = tabela.Item(7)
             FacturacaoTemp.Comentario = tabela.Item(8)
             ''CAMPOS CALCULADOS
-            FacturacaoTemp.Preco_Total = (FacturacaoTemp.Preco_Unitario * FacturacaoTemp.Quantidade)
+            FacturacaoTemp.Preco_Total = (FacturacaoTemp.Preco_Unitario * FacturacaoTemp.Quantidade) - FacturacaoTemp.Desconto
 
             Lista.Add(FacturacaoTemp)
             Cont += 1

@@ -1617,7 +1617,7 @@ CREATE TABLE tb03OutrosCustosDeUmLote (
   Comentario TEXT COLLATE NOCASE
 );
 CREATE TABLE tb03OutrosCustosDeUmLoteSUPER (
-  Numeracao TEXT COLLATE NOCASE,
+  Numeracao INTEGER DEFAULT 0,
   CodigoLote TEXT COLLATE NOCASE,
   CodigoCustoDoLote TEXT COLLATE NOCASE,
   Designacao TEXT COLLATE NOCASE,
