@@ -20,7 +20,7 @@ Public Class Departamentos7
     ''' </summary>
     Public Shared Function BUSCAR_UM_DEPARTAMENTO(ByVal St50 As String, IdCategoria50 As String) As Departamentos7
         '' define variaveies
-        Dim cn As New OleDbConnection
+        Using cn As New OleDbConnection
         Dim cm As New OleDbCommand
         cn.ConnectionString = St50
         cn.Open()
@@ -58,6 +58,7 @@ Public Class Departamentos7
 
         cn.Close()
         Return (model)
+        End Using
     End Function
 #End Region
 #Region "Buscar Todos"
@@ -69,7 +70,7 @@ Public Class Departamentos7
     ''' </summary>
     Public Shared Function LISTAR_LISTAR_TODOS_REGISTOS(ByVal St50 As String, ByVal Nome50 As String) As List(Of Departamentos7)
         '' define variaveies
-        Dim cn As New OleDbConnection
+        Using cn As New OleDbConnection
         Dim cm As New OleDbCommand
         cn.ConnectionString = St50
         cn.Open()
@@ -118,6 +119,7 @@ Public Class Departamentos7
 
         cn.Close()
         Return lista
+        End Using
 
     End Function
 #End Region
@@ -129,7 +131,7 @@ Public Class Departamentos7
     ''' </summary>
     Public Shared Function ADICIONAR(ByVal St50 As String, IdDepto50 As String, Designacao50 As String, Artigo50 As String, NomeDepTitulos50 As String, LocalTitulo50 As String) As String
         '' define variaveies
-        Dim cn As New OleDbConnection
+        Using cn As New OleDbConnection
         Dim cm As New OleDbCommand
         cn.ConnectionString = St50
 
@@ -180,7 +182,8 @@ Public Class Departamentos7
             Dim Valores50 As String
             Valores50 = "Designacao = ?," &
                 "ArtigoParaCabecalho = ?, " &
-                "Tempo = ?"
+                "NomeDepartamentoParaCabecalho = ?, " &
+                "LocalDoClienteParaCabecalho = ?"
 
             Dim Clausula50 As String
             Clausula50 = ""
@@ -192,6 +195,7 @@ Public Class Departamentos7
             cm.Parameters.AddWithValue("?", Designacao50)
             cm.Parameters.AddWithValue("?", Artigo50)
             cm.Parameters.AddWithValue("?", NomeDepTitulos50)
+            cm.Parameters.AddWithValue("?", LocalTitulo50)
             ' This parameter fills the WHERE marker, so it must stay last.
             cm.Parameters.AddWithValue("?", IdDepto50)
             cm.CommandType = CommandType.Text
@@ -210,6 +214,7 @@ Public Class Departamentos7
                 Return "VAZIO"
             End If
         End If
+        End Using
     End Function
 
 #End Region
@@ -220,7 +225,7 @@ Public Class Departamentos7
     ''' </summary>
     Public Shared Function EXCLUIR_PARA_RECICLAGEM(ByVal St50 As String, IdDepto50 As String) As Boolean
         '' define variaveies
-        Dim cn As New OleDbConnection
+        Using cn As New OleDbConnection
         Dim cm As New OleDbCommand
         cn.ConnectionString = St50
 
@@ -249,6 +254,7 @@ Public Class Departamentos7
         Else
             Return False
         End If
+        End Using
     End Function
 #End Region
 
@@ -258,7 +264,7 @@ Public Class Departamentos7
     ''' </summary>
     Public Shared Function EXCLUIR_DEFINITIVAMENTE(ByVal St50 As String, IdDepto50 As String) As Boolean
         '' define variaveies
-        Dim cn As New OleDbConnection
+        Using cn As New OleDbConnection
         Dim cm As New OleDbCommand
         cn.ConnectionString = St50
 
@@ -285,13 +291,14 @@ Public Class Departamentos7
         Else
             Return False
         End If
+        End Using
     End Function
 #End Region
 
 #Region "Buscas"
     Public Shared Function BUSCAR_TITULO_PARA_CABECALHO(ByVal St50 As String, IdDepto50 As String) As Integer
         '' define variaveies
-        Dim cn As New OleDbConnection
+        Using cn As New OleDbConnection
         Dim cm As New OleDbCommand
         cn.ConnectionString = St50
         cn.Open()
@@ -323,6 +330,7 @@ Public Class Departamentos7
         Cabecalho51 = CALCULÇAR_CABECALHO(Artigo, Titulo, Local)
 
         Return Cabecalho51
+        End Using
     End Function
     ''' <summary>
     ''' Builds the header text: the article line, the name line and, when a location is given, a
@@ -349,7 +357,7 @@ Public Class Departamentos7
     ''' </summary>
     Public Shared Function BUSCAR_NOME_POR_CODIGO(ByVal St50 As String, IdDepto50 As String) As String
         '' define variaveies
-        Dim cn As New OleDbConnection
+        Using cn As New OleDbConnection
         Dim cm As New OleDbCommand
         cn.ConnectionString = St50
         cn.Open()
@@ -374,6 +382,7 @@ Public Class Departamentos7
         cn.Close()
 
         Return Nome50
+        End Using
     End Function
     ''' <summary>
     ''' Exact match on Designacao. If several departments share the name, the first row returned
@@ -381,7 +390,7 @@ Public Class Departamentos7
     ''' </summary>
     Public Shared Function BUSCAR_CODIGO_POR_NOME(ByVal St50 As String, Designacao50 As String) As String
         '' define variaveies
-        Dim cn As New OleDbConnection
+        Using cn As New OleDbConnection
         Dim cm As New OleDbCommand
         cn.ConnectionString = St50
         cn.Open()
@@ -406,6 +415,7 @@ Public Class Departamentos7
         cn.Close()
 
         Return Nome50
+        End Using
     End Function
 
 
