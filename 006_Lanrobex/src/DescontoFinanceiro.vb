@@ -142,6 +142,7 @@ Public Class DescontoFinanceiro
 
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
+        Try
         '
         '
         '
@@ -154,16 +155,18 @@ Public Class DescontoFinanceiro
         '
         Dim Resultado As OleDbDataReader = Comando.ExecuteReader()
 
-        Resultado.Read()
+        If Not Resultado.Read() Then Return "Vazio"
 
         Dim AcordosXML As Object
 
         AcordosXML = Resultado(0)
         '
-        Conexao.Close()
         '
         '
         Return AcordosXML
+        Finally
+        Conexao.Close()
+        End Try
 
     End Function
 
