@@ -36,6 +36,7 @@ Public Class Deslocacao
         Dim OleDbCommand1 As New OleDbCommand
         OleDbConnection1.ConnectionString = String_de_conexao_local80
         OleDbConnection1.Open()
+        Try
 
         Dim ODcategoriaDeslocacao As CategoriaDeslocacao
 
@@ -79,7 +80,9 @@ Public Class Deslocacao
         ODeslocacao.NomeCategoria = ODcategoriaDeslocacao.BUSCAR_NOME_DE_CATEGORIA(ODeslocacao.CodigoCAT)
 
 
-        OleDbConnection1.Close()
+        Finally
+            OleDbConnection1.Close()
+        End Try
         Return ODeslocacao
     End Function
 
