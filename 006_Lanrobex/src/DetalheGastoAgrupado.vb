@@ -30,6 +30,7 @@ Public Class DetalheGastoAgrupado
         Dim OleDbCommand1 As New OleDbCommand
         OleDbConnection1.ConnectionString = String_de_conexao_local80
         OleDbConnection1.Open()
+        Try
 
         Camposx = "CodigoGrupoDeGasto, NumeroFactura, IdActividade, ValorCaixa, ValorBanco, ValorCliente, ValorDaVenda"
         ' The four amounts are quoted as text in the current culture's format, so 12.5 becomes
@@ -47,7 +48,9 @@ Public Class DetalheGastoAgrupado
         OleDbCommand1.Parameters.AddWithValue("@IdActividade", If(Actividade50, ""))
 
         Dim OleDbDataReader1 As OleDbDataReader = OleDbCommand1.ExecuteReader()
-        OleDbConnection1.Close()
+        Finally
+            OleDbConnection1.Close()
+        End Try
         adicionado1 = True
 
         Return adicionado1
@@ -64,7 +67,7 @@ Public Class DetalheGastoAgrupado
         OleDbConnection1.Open()
 
         Dim campos1, campos2 As String
-        campos1 = "CodigoGrupoDeGasto, NumeroFactura, Actividade, ValorCaixa, ValorBanco, ValorCliente, ValorDaVenda"
+        campos1 = "CodigoGrupoDeGasto, NumeroFactura, IdActividade, ValorCaixa, ValorBanco, ValorCliente, ValorDaVenda"
         campos2 = " where CodigoGrupoDeGasto = ?"
 
         OleDbCommand1.CommandText = "SELECT " & campos1 & " FROM tb08DetalhesGrupoGasto" & campos2 & ""
@@ -111,7 +114,7 @@ Public Class DetalheGastoAgrupado
         OleDbConnection1.ConnectionString = String_de_conexao_local80
         OleDbConnection1.Open()
         Campos = "CodigoGrupoDeGasto, NumeroFactura, IdActividade, ValorCaixa, ValorBanco, ValorCliente, ValorDaVenda"
-        Campos1 = " where CodigoGrupoDeGasto = ? and NumeroFactura = ? and Actividade = ?"
+        Campos1 = " where CodigoGrupoDeGasto = ? and NumeroFactura = ? and IdActividade = ?"
         Campos2 = ""
         OleDbCommand1.CommandText = "SELECT " & Campos & " FROM tb08DetalhesGrupoGasto" & Campos1 & Campos2 & ""
 
