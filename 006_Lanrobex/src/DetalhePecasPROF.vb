@@ -55,6 +55,7 @@ Public Class DetalhePecasPROF
 
         Objecto_de_conexao.ConnectionString = String_de_conexao_local80
         Objecto_de_conexao.Open()
+        Try
         ' The reader indexes below follow this column order. Adding or moving a column shifts
         ' every index after it.
         Campos_de_encomenda = "DM.CodigoVendaServico, DM.CodigoMaterialDePS, DM.PrecoUnitario," _
@@ -122,10 +123,11 @@ Public Class DetalhePecasPROF
             linha = linha + 1
         End While
 
-
-        Objecto_de_conexao.Close()
-
         Return lista_de_encomedas_por_vendas
+        Finally
+            If Objecto_para_ler_dados IsNot Nothing Then Objecto_para_ler_dados.Close()
+            Objecto_de_conexao.Close()
+        End Try
     End Function
 
     Public Function LISTAR_TODOS_SERVICOS1(ByVal Codigo_da_Venda50 As String, ByVal Eh_Proforma50 As Boolean) As List(Of DetalhePecasPROF)
@@ -156,6 +158,7 @@ Public Class DetalhePecasPROF
 
         Objecto_de_conexao.ConnectionString = String_de_conexao_local80
         Objecto_de_conexao.Open()
+        Try
 
         Campos_de_encomenda = "DV.CodigoVendaServico, DV.CodigoServico, DV.PrecoUnitario,"
 
@@ -229,10 +232,11 @@ Public Class DetalhePecasPROF
             linha = linha + 1
         End While
 
-
-        Objecto_de_conexao.Close()
-
         Return lista_de_encomedas_por_vendas
+        Finally
+            If Objecto_para_ler_dados IsNot Nothing Then Objecto_para_ler_dados.Close()
+            Objecto_de_conexao.Close()
+        End Try
     End Function
 
 End Class
