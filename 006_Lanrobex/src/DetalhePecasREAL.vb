@@ -58,6 +58,7 @@ Public Class DetalhePecasREAL
         Dim PrecoOfertado As Double
         Dim contagem_total As Int32
         Conn.ConnectionString = String_de_conexao_local80
+        Try
         Conn.Open()
         D1 = "DM.CodigoVendaServico, DM.CodigoMaterialDePS, DM.PrecoUnitario, DM.Quantidade, DM.DescontoUnitario,"
         D2 = "M.Designacao"
@@ -108,8 +109,10 @@ Public Class DetalhePecasREAL
             Lista.Add(Nova_peca)
             contagem_total = contagem_total + 1
         End While
-        Conn.Close()
         Return Lista
+        Finally
+            Conn.Close()
+        End Try
     End Function
     '--------------------------------------------------------------------
     Public Function LISTAR_TODOS_SERVICOS1(Codigo_da_Venda50 As String) As List(Of DetalhePecasREAL)
@@ -134,6 +137,7 @@ Public Class DetalhePecasREAL
         Dim PrecoOfertado As Double
         Dim contagem_total As Int32
         Conn.ConnectionString = String_de_conexao_local80
+        Try
         Conn.Open()
         D1 = "DV.CodigoVendaServico, DV.CodigoServico, DV.PrecoUnitario,"
         D2 = "DV.Quantidade, DV.TaxaDoImpostoDeConsumo, DV.DescontoComercial, S.Designacao"
@@ -143,7 +147,7 @@ Public Class DetalhePecasREAL
         ' The trailing space keeps "?" apart from the "and" of the join conditions appended next.
         Condicao = "WHERE DV.CodigoVendaServico = ? "
         CondicaoLigacaoTabela = Condicao & CondicaoLigacaoTabela
-        Tabela = "tb011DetalheServicosRealizados as DV, tb011VendasServicos as VS, tb011Servicos as S"
+        Tabela = NomeDaTabela23 & " as DV, " & VendaDB.NomeDaTabela23 & " as VS, tb011Servicos as S"
         BaseDeDados = "SELECT " & Campos & " FROM " & Tabela & " " & CondicaoLigacaoTabela & ""
         cmd.CommandText = BaseDeDados
         cmd.CommandType = CommandType.Text
@@ -184,9 +188,11 @@ Public Class DetalhePecasREAL
             Lista.Add(Nova_peca)
             contagem_total = contagem_total + 1
         End While
-        ' Closing the connection also ends the open reader, so this must stay after the loop.
-        Conn.Close()
         Return Lista
+        Finally
+            ' Closing the connection also ends the open reader, so this must stay after the loop.
+            Conn.Close()
+        End Try
     End Function
     '--------------------------------------------------------------------
 
