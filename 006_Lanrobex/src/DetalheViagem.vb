@@ -59,6 +59,7 @@ Public Class DetalheViagem
         Comando0.CommandType = CommandType.Text
         Comando0.Connection = Comandos_a_Executar0
 
+        Try
         Dim resultado0 As OleDbDataReader = Comando0.ExecuteReader()
         ' Expects a matching row. Read's result is not checked, so when no row matches, the column
         ' reads below throw.
@@ -86,8 +87,10 @@ Public Class DetalheViagem
         R.BilheteIdentidade = resultado0(15)
         R.NomePassangeiro = resultado0(16)
 
-        Comandos_a_Executar0.Close()
         Return R
+        Finally
+            Comandos_a_Executar0.Close()
+        End Try
     End Function
     Public Function ADICIONAR(IdVenda50 As String, IdViagem50 As String,
                               NomePassangeiro50 As String, NomeAssento50 As String,
@@ -216,7 +219,7 @@ Public Class DetalheViagem
 
         ' Soft delete: the row stays and only Excluido is set. The listings below skip such rows
         ' with Excluido = False.
-        Dim ComandoSQL1 As String = "UPDATE tb09DetalhesDaViagem SET Excluido = True WHERE CodigoAgencia = ?"
+        Dim ComandoSQL1 As String = "UPDATE tb09DetalhesDaViagem SET Excluido = True WHERE CodigoDetalheViagem = ?"
         Comando0.CommandText = ComandoSQL1
         Comando0.Parameters.AddWithValue("@CodigoAgencia", If(CodigoAgencia50, ""))
         Comando0.CommandType = CommandType.Text
@@ -328,7 +331,7 @@ Public Class DetalheViagem
 
         Dim condicao0 = " WHERE Excluido = False"
 
-        Dim Campos1 = "CodigoAgencia"
+        Dim Campos1 = "CodigoDetalheViagem"
 
         Dim ComandoSQL1 As String = "SELECT " & Campos1 & " FROM tb09DetalhesDaViagem" & condicao0 & " ORDER BY Designacao"
         Comando0.CommandText = ComandoSQL1
@@ -362,7 +365,7 @@ Public Class DetalheViagem
 
         Dim condicao0 = " WHERE Excluido = False and Designacao Like ?"
 
-        Dim Campos1 = "CodigoAgencia"
+        Dim Campos1 = "CodigoDetalheViagem"
 
         Dim ComandoSQL1 As String = "SELECT " & Campos1 & " FROM tb09DetalhesDaViagem" & condicao0 & "  ORDER BY Designacao"
         Comando0.CommandText = ComandoSQL1
