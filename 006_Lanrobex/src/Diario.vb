@@ -67,13 +67,14 @@ Public Class Diario
         '
         '
         Dim Desabilitar_registo As Boolean
-        Desabilitar_registo = EXISTE_UM_E_UM_SO_DIARIO_PARA_HOHE1(Data50)
+        Desabilitar_registo = EXISTE_UM_E_UM_SO_DIARIO_PARA_HOHE1(Data50) OrElse LISTAR_DATAS_EM_QUE_HOUVE_DIARIO(Data50, Data50).Count > 0
         '
         If Desabilitar_registo = False Then
             Dim Conexao As New OleDbConnection
             Dim Comando As New OleDbCommand
             '
             Conexao.ConnectionString = String_de_conexao_local80
+            Try
             Conexao.Open()
             '
             Dim Chaves As String
@@ -101,7 +102,9 @@ Public Class Diario
             Dim Result As OleDbDataReader = Comando.ExecuteReader
             '
             '
-            Conexao.Close()
+            Finally
+                Conexao.Close()
+            End Try
             '
 
             Dim RegistoAdjuntoFoiFeita As Boolean
