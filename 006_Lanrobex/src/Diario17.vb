@@ -69,6 +69,11 @@ Public Class Diario17
         eXISTE_UM_E_UM_SO_DIARIO_PARA_HOJE = EXISTE_UM_E_UM_SO_DIARIO_PARA_HOHE1(Data50)
         If eXISTE_UM_E_UM_SO_DIARIO_PARA_HOJE = False Then
 
+            Dim Ano_Padrao_17 As New AnoEconomico17(String_de_conexao_local80)
+            If Ano_Padrao_17.BUSCAR_ANO_PADRAO() = 0 Then
+                Return False
+            End If
+
             Dim conn As New OleDb.OleDbConnection
             Dim cmd As New OleDbCommand()
             Dim resp As OleDbDataReader
@@ -99,9 +104,8 @@ Public Class Diario17
             conn.Close()
 
 
-            ' The journal row is already stored at this point. If no default fiscal year is set,
-            ' this returns False and the method reports failure without removing that row, and the
-            ' register below is still created.
+            ' The journal row is already stored at this point. The default fiscal year was checked
+            ' before the insert, so this writes the companion row.
             aa = ADICIONAR_ADJUNTO(Data50)
 
 
@@ -400,6 +404,7 @@ Public Class Diario17
 
         ' Numero is the 1-based position in read order, not a stored key. A null Designacao or
         ' UsuarioMesmo makes GetString throw.
+        Try
         Do While resp.Read
             contador = contador + 1
             Dim Po As New Diario17(String_de_conexao_local80)
@@ -410,8 +415,9 @@ Public Class Diario17
 
             Lista.Add(Po)
         Loop
-
+        Finally
         conn.Close()
+        End Try
 
         Return Lista
     End Function
