@@ -49,6 +49,7 @@ Public Class DocumentosRh
 
         Dim Leitor_abs_80 As OleDb.OleDbDataReader = Comando_abs_80.ExecuteReader
 
+        Try
         Leitor_abs_80.Read()
 
         Dim EssaDoc_50 As New DocumentosRh(String_de_conexao_local80)
@@ -75,6 +76,10 @@ Public Class DocumentosRh
 
 
         Return EssaDoc_50
+        Finally
+            Leitor_abs_80.Close()
+            ConexaoAbs_80.Close()
+        End Try
 
     End Function
     Function ADICIONAR_DOCUMENTO(ByVal CodFunc50 As String, ByVal CodigoTipoDocumento50 As String, ByVal Efeito50 As String) As Integer
@@ -125,12 +130,13 @@ Public Class DocumentosRh
         ConexaoAbs_80.ConnectionString = String_de_conexao_local80
         ConexaoAbs_80.Open()
 
-        Dim Condicao_80 As String = " WHERE CodigoTipoDocumentoRH = '" & IdTipoDoc50 & "' and AnoEconomico = " & Ano50 & ""
-        Dim SQL_80 As String = "SELECT " & "MAX(NumeroOrdem)" & " FROM tb02DocumentosRhEmitidos"
+        Dim Condicao_80 As String = " WHERE CodigoTipoDocumentoRH = ? and AnoEconomico = " & Ano50 & ""
+        Dim SQL_80 As String = "SELECT " & "MAX(NumeroOrdem)" & " FROM tb02DocumentosRhEmitidos" & Condicao_80
 
         ComandoAbs_80.CommandText = SQL_80
         ComandoAbs_80.CommandType = CommandType.Text
         ComandoAbs_80.Connection = ConexaoAbs_80
+        ComandoAbs_80.Parameters.AddWithValue("?", If(IdTipoDoc50, ""))
 
         Dim Leitor_abs_80 As OleDb.OleDbDataReader = ComandoAbs_80.ExecuteReader
 
@@ -209,12 +215,15 @@ Public Class DocumentosRh
 
         Dim Leitor_abs_80 As OleDb.OleDbDataReader = ComandoAbs_80.ExecuteReader
 
-        Leitor_abs_80.Read()
-        ' GetDouble does no conversion, so the column must hold a Double. It throws when no row
-        ' matched.
-        Dim Saida_80 As String = Leitor_abs_80.GetDouble(0)
-        ConexaoAbs_80.Close()
-        Return Saida_80
+        Try
+            Leitor_abs_80.Read()
+            ' GetDouble does no conversion, so the column must hold a Double. It throws when no row
+            ' matched.
+            Dim Saida_80 As String = Leitor_abs_80.GetDouble(0)
+            Return Saida_80
+        Finally
+            ConexaoAbs_80.Close()
+        End Try
     End Function
 
     Function BUSCAR_SUBSSIDIO_MENSAL_DESTA_FUNCAO_Por_Codigo_Funcao(ByVal Codigo_Funcao50 As String) As Double
@@ -436,12 +445,15 @@ Public Class DocumentosRh
         Comando.Parameters.AddWithValue("?", CodigoDoc50)
 
         Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader
-        Leitor.Read()
+        Try
+            Leitor.Read()
 
-        Dim Saida As Integer = Leitor(0)
+            Dim Saida As Integer = Leitor(0)
 
-        CodigoAbs.Close()
-        Return Saida
+            Return Saida
+        Finally
+            CodigoAbs.Close()
+        End Try
 
     End Function
 
