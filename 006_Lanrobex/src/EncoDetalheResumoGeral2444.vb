@@ -91,6 +91,7 @@ Public Class EncoDetalheResumoGeral2444
         DataRegistoAtual = Now.Date
         'Percorrer a linhas do registo de vendas conforme o codigo da venda passado
         AcordosXMLLido = "" 
+        Try
         While leitor1.Read()
             ItemMomentaneo = New EncomendaDetalheResumo444
             contador = contador +  1
@@ -152,8 +153,10 @@ Public Class EncoDetalheResumoGeral2444
             TotalDeItens.Add(ItemMomentaneo)
 
         End While
-
+        Finally
+        leitor1.Close()
         Conex.Close()
+        End Try
 
 
         'Calcular os Totais dos Campos
@@ -256,6 +259,7 @@ Public Class EncoDetalheResumoGeral2444
         DataRegistoAtual = Now.Date
         'Percorrer a linhas do registo de vendas conforme o codigo da venda passado
         AcordosXMLLido = "" 
+        Try
         While leitor1.Read()
             ItemMomentaneo = New EncomendaDetalheResumo444
             contador = contador +  1
@@ -307,8 +311,10 @@ Public Class EncoDetalheResumoGeral2444
             TotalDeItens.Add(ItemMomentaneo)
 
         End While
-
+        Finally
+        leitor1.Close()
         Conex.Close()
+        End Try
 
 
         'Calcular os Totais dos Campos
