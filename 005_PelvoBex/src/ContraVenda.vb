@@ -496,7 +496,7 @@ Public Class ContraVenda
         Dim seCAO03 As String
         seCAO03 = "ValorBanco = '" & Valor_pago_no_Banco50 & "', DescontoComercial = '" & Desconto_Comercial50 & "', DescontoFinanceiro = '" & Desconto_financeiro50 & "', ValorLiquidoEntregue = '" & Valor_Entregue50 & "',"
         Dim seCAO04 As String
-        seCAO04 = "TaxaJuros = " & Taxa_de_Juros50 & ", NumeroDePrestacoes = " & Numero_de_prestacoes50 & ", "
+        seCAO04 = "TaxaJuros = '" & Taxa_de_Juros50 & "', NumeroDePrestacoes = " & Numero_de_prestacoes50 & ", "
         Dim seCAO05 As String
         seCAO05 = "Confirmada = True, CMV = '" & CMV50 & "', ImpostoDeConsumo = '" & Imposto_de_consumo50 & "', Hora = " & Hora50 & ","
         Dim seCAO06 As String

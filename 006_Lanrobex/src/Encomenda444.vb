@@ -164,7 +164,7 @@ Public Class Encomenda444
         ' NomeCompletoDoUtilizador, the carga, descarga and client address XML, OrigemDoDocumento,
         ' CodigoActividadeEconomicaAGT, LocalDeEntregaDosprodutos, UsuarioMesmo and
         ' CodigoCaixaIndividual.
-        values = values & "?, ?, '" & Codigo_da_factura_AGT50 & "', ?, '" & Motivo_da_Isencao50 & "', '" & Quatro_digitos_da_Assinatura_AGT50 & "', '" & DataDaUltimaModificacao50 & "', 'Vazio', '" & DataDaUltimaModificacao50 & "', ?, ?, ?, ?, 'Vazio', 'Vazio', 'Vazio', ?, ?, 'N', " & Foi_Efectivada & ", ?, False, 'Vazio', 'Vazio', 'Vazio', 'Vazio', ?, False"
+        values = values & "?, ?, '" & Codigo_da_factura_AGT50 & "', ?, '" & Motivo_da_Isencao50 & "', '" & Quatro_digitos_da_Assinatura_AGT50 & "', '" & DataDaUltimaModificacao50 & "', 'Vazio', '" & DataDaUltimaModificacao50 & "', ?, ?, ?, ?, 'Vazio', 'Vazio', 'Vazio', ?, ?, 'N', " & Foi_Efectivada & ", ?, " & Foi_Efectivada & ", 'Vazio', 'Vazio', 'Vazio', 'Vazio', ?, False"
         SQLCOMAND = CommandDataString & CommandDataString2 & CommandDataString3 & CommandDataString4 & CommandDataString5 & CommandDataString6 & CommandDataString7 & CommandDataString8
         Dim USERNAMESTRING50 As String = "INSERT INTO tb03Encomendas (" & SQLCOMAND & ") VALUES (" & values & ")"
         Command1_1.CommandText = USERNAMESTRING50
@@ -259,7 +259,7 @@ Public Class Encomenda444
         CommandDataString = "CodigoCliente = ?, NomeCliente = ?, ValorVenda = '" & Valor_da_Venda50 & "', ValorTributaval = '" & Valor_Tributavel50 & "', PrazoEmDias = " & Prazo_Pagamento50 & ","
         CommandDataString2 = "ValorCliente = '" & Valor_a_pagar_a_Prazo50 & "', ValorCaixa = '" & Valor_pago_na_Caixa50 & "',"
         CommandDataString3 = "ValorBanco = '" & Valor_pago_no_Banco50 & "', DescontoComercial = '" & Desconto_Comercial50 & "', DescontoFinanceiro = '" & Desconto_financeiro50 & "', ValorLiquidoEntregue = '" & Valor_Entregue50 & "',"
-        CommandDataString4 = "TaxaJuros = " & Taxa_de_Juros50 & ", NumeroDePrestacoes = " & Numero_de_prestacoes50 & ", "
+        CommandDataString4 = "TaxaJuros = '" & Taxa_de_Juros50 & "', NumeroDePrestacoes = " & Numero_de_prestacoes50 & ", "
         CommandDataString5 = "Confirmada = True, CMV = '" & CMV50 & "', ImpostoDeConsumo = '" & Imposto_de_consumo50 & "', Hora = " & Hora & ","
         CommandDataString6 = "Minuto = " & Minuto & ", ValorAdiantado = '" & Valor_adiantar50 & "', DataDaUltimaModificacao = '" & DataDaUltimaModificacao80 & "',"
         CommandDataString7 = "MotivoDaAlteracaoDoEstado = '" & Motivo & "', UsernameDoModificador = ?,"
@@ -415,11 +415,15 @@ Public Class Encomenda444
         Command1.Connection = Conect1
         Command1.Parameters.AddWithValue("?", "" & Codigo_Venda50)
         Dr1 = Command1.ExecuteReader()
-        Dr1.Read()
-        ' The value is returned as Object and can be DBNull.Value. When no row matches, the read
-        ' throws.
-        Dim ACTOR_80 As Object = Dr1(0)
-        Conect1.Close()
+        Dim ACTOR_80 As Object = Nothing
+        Try
+            Dr1.Read()
+            ' The value is returned as Object and can be DBNull.Value. When no row matches, the read
+            ' throws.
+            ACTOR_80 = Dr1(0)
+        Finally
+            Conect1.Close()
+        End Try
         Return ACTOR_80
     End Function
 
@@ -693,6 +697,7 @@ Public Class Encomenda444
         Command1.Parameters.AddWithValue("?", "" & Codigo_da_Venda50)
         Dim Encomenda70 As OleDb.OleDbDataReader
         Encomenda70 = Command1.ExecuteReader()
+        Try
         Encomenda70.Read()
 
         Dim Encomenda71 As New Encomenda444(String_de_conexao_local80)
@@ -756,12 +761,15 @@ Public Class Encomenda444
         ' This replaces the value read from Confirmada at index 17. The returned Foi_Confirmada is
         ' True only when EstadoDeRectificacaoPorNC, upper-cased, is "T".
         Encomenda71.Foi_Confirmada = UCase(Encomenda71.EstadoDeRectificacao) = "T"
+        Encomenda71.Valor_Liquido = Encomenda71.Valor_a_caixa + Encomenda71.Valor_a_banco
         Encomenda71.Valor_Troco = Encomenda71.Valor_Entregue - Encomenda71.Valor_Liquido
         Dim numeropleno1 As New Torvalor.NumeroPorExtenso
         Encomenda71.Valor_Liquido_Extenso = numeropleno1.CONVERTER_PARA_EXTENSO_AOA(Encomenda71.Valor_Total_Com_imposto)
-        Conecta1.Close()
 
         Return Encomenda71
+        Finally
+            Conecta1.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -791,8 +799,11 @@ Public Class Encomenda444
         Dim Encomenda70 As OleDb.OleDbDataReader
         Encomenda70 = Command1.ExecuteReader()
         ' Without ORDER BY, only the first unconfirmed row the engine returns is read. When there
-        ' is none, Read returns False and the first column access throws.
-        Encomenda70.Read()
+        ' is none, the connection is closed and an InvalidOperationException is thrown.
+        If Not Encomenda70.Read() Then
+            Conecta1.Close()
+            Throw New InvalidOperationException("Nenhuma venda aberta.")
+        End If
 
         Dim Encomenda71 As New Encomenda444(String_de_conexao_local80)
         Encomenda71.Numero_venda = 1
@@ -844,6 +855,7 @@ Public Class Encomenda444
         Encomenda71.CodigoCAE = Encomenda70(44)
         Encomenda71.EstadoDeRectificacao = UCase(Encomenda70(45))
         Encomenda71.Foi_Confirmada = UCase(Encomenda71.EstadoDeRectificacao) = "T"
+        Encomenda71.Valor_Liquido = Encomenda71.Valor_a_caixa + Encomenda71.Valor_a_banco
         Encomenda71.Valor_Troco = Encomenda71.Valor_Entregue - Encomenda71.Valor_Liquido
         Dim numeropleno1 As New Torvalor.NumeroPorExtenso
         Encomenda71.Valor_Liquido_Extenso = numeropleno1.CONVERTER_PARA_EXTENSO_AOA(Encomenda71.Valor_Total_Com_imposto)
@@ -933,6 +945,7 @@ Public Class Encomenda444
             Encomenda1_1.CodigoCAE = Dr_1(44)
             Encomenda1_1.EstadoDeRectificacao = UCase(Dr_1(45))
             Encomenda1_1.Foi_Confirmada = UCase(Encomenda1_1.EstadoDeRectificacao) = "T"
+            Encomenda1_1.Valor_Liquido = Encomenda1_1.Valor_a_caixa + Encomenda1_1.Valor_a_banco
             Encomenda1_1.Valor_Troco = Encomenda1_1.Valor_Entregue - Encomenda1_1.Valor_Liquido
             Dim numeropleno1_1 As New Torvalor.NumeroPorExtenso
             Encomenda1_1.Valor_Liquido_Extenso = numeropleno1_1.CONVERTER_PARA_EXTENSO_AOA(Encomenda1_1.Valor_Total_Com_imposto)
@@ -1089,6 +1102,7 @@ Public Class Encomenda444
             Encomenda71.CodigoCAE = Encomenda70(44)
             Encomenda71.EstadoDeRectificacao = UCase(Encomenda70(45))
             Encomenda71.Foi_Confirmada = UCase(Encomenda71.EstadoDeRectificacao) = "T"
+            Encomenda71.Valor_Liquido = Encomenda71.Valor_a_caixa + Encomenda71.Valor_a_banco
             Encomenda71.Valor_Troco = Encomenda71.Valor_Entregue - Encomenda71.Valor_Liquido
             Dim numeropleno1 As New Torvalor.NumeroPorExtenso
             Encomenda71.Valor_Liquido_Extenso = numeropleno1.CONVERTER_PARA_EXTENSO_AOA(Encomenda71.Valor_Total_Com_imposto)
@@ -1163,8 +1177,12 @@ Public Class Encomenda444
         Command1.Connection = Conect1
         Dr1 = Command1.ExecuteReader()
         Dr1.Read()
-        Dim CodigoDaVendaAberta As String = Dr1.GetString(0)
-        Conect1.Close()
+        Dim CodigoDaVendaAberta As String = Nothing
+        Try
+            CodigoDaVendaAberta = Dr1.GetString(0)
+        Finally
+            Conect1.Close()
+        End Try
         Return CodigoDaVendaAberta
     End Function
 

@@ -249,7 +249,7 @@ Public Class Venda
         StringDeActualizacaoDeCliente = "CodigoCliente = ?, NomeCliente = ?, ValorVenda = '" & Venda50.TotalBrutoSemDescontoComercial & "', ValorTributaval = '" & Venda50.Valortributavel & "', PrazoEmDias = " & Venda50.PrazoEmDias & ","
         StrDosValoresDoCliente = "ValorCliente = '" & Venda50.ValorCliente & "', ValorCaixa = '" & Venda50.ValorCaixa & "',"
         StrDosDescontos = "ValorBanco = '" & Venda50.ValorBanco & "', DescontoComercial = '" & Venda50.TotalDescontoComercial & "', DescontoFinanceiro = '" & Venda50.TotalDescontoFinanceiro & "', ValorLiquidoEntregue = '" & Venda50.ValorEntregue & "',"
-        StrDosJuros = "TaxaJuros = " & Venda50.TaxaJuros & ", NumeroDePrestacoes = " & Venda50.NumeroPrestacoes & ", "
+        StrDosJuros = "TaxaJuros = '" & Venda50.TaxaJuros & "', NumeroDePrestacoes = " & Venda50.NumeroPrestacoes & ", "
         ' Confirmada becomes True here. This takes the sale out of the Confirmada = False lookups
         ' used for the open sale.
         StrDaConfirmacao = "Confirmada = True, CMV = '" & Venda50.CMV & "', ImpostoDeConsumo = '" & Venda50.TotalIVA & "', Hora = " & HoraAgora & ","

@@ -394,7 +394,7 @@ Public Class VendaProf555
         ' DIMINUIR_VALOR_RESIDUAL lowers it as payments arrive.
         metade_Comando_de_confirmacao_2 = "ValorCliente = '" & Valor_a_pagar_a_Prazo50 & "', ValorCaixa = '" & Valor_pago_na_Caixa50 & "',"
         metade_Comando_de_confirmacao_3 = "ValorBanco = '" & Valor_pago_no_Banco50 & "', DescontoComercial = '" & Desconto_Comercial50 & "', DescontoFinanceiro = '" & Desconto_financeiro50 & "', ValorLiquidoEntregue = '" & Valor_Entregue50 & "',"
-        metade_Comando_de_confirmacao_7 = "TaxaJuros = " & Taxa_de_Juros50 & ", NumeroDePrestacoes = " & Numero_de_prestacoes50 & ", "
+        metade_Comando_de_confirmacao_7 = "TaxaJuros = '" & Taxa_de_Juros50 & "', NumeroDePrestacoes = " & Numero_de_prestacoes50 & ", "
         metade_Comando_de_confirmacao_10 = "Confirmada = True, CMV = '" & CMV50 & "', ImpostoDeConsumo = '" & Imposto_de_consumo50 & "', Hora = " & Hora & ","
         ' DataDaUltimaModificacao receives DataSaft from
         ' Converter.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT, not the plain date text used when
