@@ -194,6 +194,7 @@ Public Class EncomendaAGT444
         DBPsaft.ConnectionString = String_de_conexao_local80
 
         DBPsaft.Open()
+        Try
 
 
         'Aqui estou a escrever o documento em formato SAFT
@@ -240,7 +241,9 @@ Public Class EncomendaAGT444
 
         Dim DRsaft As OleDbDataReader
         DRsaft = CMDsaft.ExecuteReader
-        DBPsaft.Close()
+        Finally
+            DBPsaft.Close()
+        End Try
 
         ' The last-document date moves forward in the database and in MODULOSAFT only after the
         ' insert, and it uses the sale time rather than the signing time.
