@@ -91,11 +91,12 @@ Public Class EncomendaConversao2
         ' later linked through that code.
         Numeracao = BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb03VendasMercadoria", "Numeracao")
         Codigo_De_Venda = "0" & Numeracao
-        ' Date, hour and minute are stored in separate columns, each read from its own call to
+        ' Date, hour and minute are stored in separate columns, all read from a single call to
         ' Now.
-        Data_De_Registo = Now.Date
-        Minuto = Now.Minute
-        Hora = Now.Hour
+        Dim Agora As Date = Now
+        Data_De_Registo = Agora.Date
+        Minuto = Agora.Minute
+        Hora = Agora.Hour
         Conecta10 = New OleDb.OleDbConnection
         Comando10 = New OleDb.OleDbCommand
         Conecta10.ConnectionString = String_de_conexao_local80
@@ -176,8 +177,13 @@ Public Class EncomendaConversao2
         Comando10.Parameters.AddWithValue("@ValorAdiantado", Encomenda.Valor_Adiantado)
         Dim Executor5 As OleDb.OleDbDataReader
         ' The header is inserted before any item, because the item rows carry this sale code.
-        Executor5 = Comando10.ExecuteReader
-        Conecta10.Close()
+        Try
+            Executor5 = Comando10.ExecuteReader
+            Executor5.Close()
+        Finally
+            Conecta10.Close()
+            Comando10.Dispose()
+        End Try
 
         Quantidade_Fornecimentos = Encomenda.lISTA_DE_PRODUTOS.Count
         Lista_de_itens = 0
