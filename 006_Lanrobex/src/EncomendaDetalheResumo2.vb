@@ -19,6 +19,7 @@ Public Class EncomendaDetalheResumo2
         Dim Comando As New OleDb.OleDbCommand
         Ligacao.ConnectionString = String_de_conexao_local80
         Ligacao.Open()
+        Try
         ' The column order here must match the ordinal reads in the loop: 0 is the discount, 1 the
         ' product name, and so on up to 8, the effected quantity.
         Dim Linha_de_Comando_1 As String = "V.DescontoFinanceiro, P.Designacao, D.CodigoItemEncomenda, D.CodigoProduto, D.PrecoUnitario, D.Quantidade, D.CMV, D.ImpostoDeConsumo, QuantidadeEfectivada"
@@ -34,7 +35,7 @@ Public Class EncomendaDetalheResumo2
         ' A Nothing code is sent as an empty string. The query then matches no rows, so the list
         ' is empty and every total stays 0.
         Comando.Parameters.AddWithValue("?", If(Codigo_da_Venda50, String.Empty))
-        Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader
+        Using Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader
         Dim Lista_de_Itens As New List(Of EncomendaDetalheResumo00)
         Dim Total_da_Cmv As Double = 0
         Dim rowscount As Integer = Nothing
@@ -94,6 +95,10 @@ Public Class EncomendaDetalheResumo2
         Total_Imp_de_Consumo = Aux
         Total_Imp_de_selo1 = Valor_Total_ja_com_desconto_de_produtos * (0 / 100)
         Me.Lista_de_Itens = Lista_de_Itens
+        End Using
+        Finally
+            Ligacao.Close()
+        End Try
     End Sub
 
 End Class
