@@ -67,7 +67,7 @@ Public Class EncomendaDetalheResumo3
             encomendadetalhe = New EncomendaDetalheResumo3(String_de_conexao_local80)
             encomendadetalhe.Codigo_Produto_Prod = registo.Item(0)
             Dim Quantidade_Necessaria As Object
-            ' This is kept as Object because the SUM type comes from the provider. The subtraction
+            ' This is kept as Object because the SUM type comes from the provider. The assignment
             ' below converts it through late binding.
             Quantidade_Necessaria = registo.Item(1)
             Dim Quantidade_em_Stock As Integer
@@ -77,9 +77,9 @@ Public Class EncomendaDetalheResumo3
             ' One product lookup is made for each grouped row.
             produto_encontrado = objeto_produto.BUSCAR_UM_PRODUTO_POR_CODIGO_PRODUTO(encomendadetalhe.Codigo_Produto_Prod, UsarLimiteMaximoNoProduto50)
             encomendadetalhe.Nome_Produto = produto_encontrado.Designacao
-            ' This subtracts the local Quantidade_em_Stock, not produto_encontrado.STOCK, which
+            ' This holds the ordered total; produto_encontrado.STOCK
             ' goes to Qtd_Disponivel instead.
-            encomendadetalhe.Qtd_necessaria = Quantidade_Necessaria - Quantidade_em_Stock
+            encomendadetalhe.Qtd_necessaria = Quantidade_Necessaria
             encomendadetalhe.Qtd_Disponivel = produto_encontrado.STOCK
             encomendadetalhe.Preco_de_venda = produto_encontrado.Preco_de_Venda_Com_Desconto_Com_Imposto
             lista.Add(encomendadetalhe)
