@@ -73,6 +73,7 @@ Public Class EncomendaDetalhes444
         where = (Where_coluna & where_texto)
         Conex.ConnectionString = String_de_conexao_local80
         Conex.Open()
+        Try
 
         sql = ("SELECT " & Colunas & " FROM tb03DetalheEncomendas" & (where) & (""))
         Comando.CommandText = sql
@@ -128,8 +129,10 @@ Public Class EncomendaDetalhes444
             Lista_de_Encomendas.Add(NovoItem)
             a = (a + 1)
         End While
-        Conex.Close()
         Return Lista_de_Encomendas
+        Finally
+        Conex.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -348,7 +351,7 @@ Public Class EncomendaDetalhes444
             Return True
         Else
             MessageBox.Show("Falha ao tentar Incrementar!")
-            Return True
+            Return False
         End If
 
 

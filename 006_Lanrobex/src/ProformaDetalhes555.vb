@@ -726,7 +726,7 @@ Public Class ProformaDetalhes555
             Return True
         Else
             MessageBox.Show("Falha ao tentar Incrementar!")
-            Return True
+            Return False
 
         End If
 
