@@ -22,6 +22,7 @@ Public Class EncomendaDetalhesCalcula
         Dim comando As New OleDbCommand
         conexao.ConnectionString = Me.String_de_conexao_local80
         conexao.Open()
+        Try
 
 
         Dim campos As String
@@ -100,6 +101,10 @@ Public Class EncomendaDetalhesCalcula
         Me.Valor_Total_da_Venda_Sem_Imposto = Valor_Total_da_Venda_Sem_Imposto
         Me.Valor_Total_do_IVA = Valor_Total_do_IVA
         Me.Valor_Total_da_Venda_Com_Imposto = Valor_Total_da_Venda_Com_Imposto
+        Finally
+            If registo IsNot Nothing Then registo.Close()
+            conexao.Close()
+        End Try
 
     End Sub
 
