@@ -16,6 +16,7 @@ Public Class EncomendaDetalhesCalcula444
 
         OleDbConnection1p.ConnectionString = String_de_conexao_local80
         OleDbConnection1p.Open()
+        Try
 
         '-- Fazer seleção das encomendas.
         ' Isto pode dar tambem o mesmo numero varias vezes.
@@ -110,6 +111,9 @@ Public Class EncomendaDetalhesCalcula444
         Valor_Total_da_Venda_Sem_Imposto = Valor_Total_da_Venda_Sem_Imposto1
         Valor_Total_do_IVA = VALOR_TOTAL_DO_IVA1
         Valor_Total_da_Venda_Com_Imposto = VALOR_TOTAL_DA_VENDA_COM_IMOPOSTO
+        Finally
+            OleDbConnection1p.Close()
+        End Try
 
     End Sub
 End Class
