@@ -28,6 +28,7 @@ Public Class EncomendaDoUsuario
         Dim comando1 As New OleDbCommand
         conexao1.ConnectionString = Me.String_de_conexao_local80
         conexao1.Open()
+        Try
         Dim condicao_username As String
 
         If Username50 = "Todos" Then
@@ -87,8 +88,10 @@ Public Class EncomendaDoUsuario
         objecto2.TOTAL_CAIXA = VCa
         objecto2.TOTAL_BANCO = VBa
         objecto2.TOTAL_DESCONTO = VD
-        conexao1.Close()
         Return objecto2
+        Finally
+            conexao1.Close()
+        End Try
 
     End Function
 
