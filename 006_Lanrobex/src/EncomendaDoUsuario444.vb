@@ -33,6 +33,7 @@ Public Class EncomendaDoUsuario444
 
         OleDbConnection1p.ConnectionString = String_de_conexao_local80
         OleDbConnection1p.Open()
+        Try
 
         '-- Fazer seleção das encomendas.
         ' Isto pode dar tambem o mesmo numero varias vezes.
@@ -144,5 +145,8 @@ Public Class EncomendaDoUsuario444
 
         OleDbConnection1p.Close()
         Return Encomenda30
+        Finally
+            OleDbConnection1p.Close()
+        End Try
     End Function
 End Class
