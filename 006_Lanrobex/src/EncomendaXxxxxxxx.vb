@@ -359,9 +359,9 @@ Public Class EncomendaXxxxxxxx
 
             Dim QuantidadeNoEstoque As Integer = X.BUSCAR_QUANTIDADE_EXISTENTE_NO_ESTOQUE_DESTE_PRODUTO_AGORA(CodigoProduto)
 
-            ' Stock must be strictly greater than the missing quantity, so 5 in stock against 5
-            ' missing counts as lacking.
-            If QuantidadeNoEstoque > QuantidadeFaltante Then
+            ' Stock must be at least the missing quantity, so 5 in stock against 5
+            ' missing counts as available.
+            If QuantidadeNoEstoque >= QuantidadeFaltante Then
                 Produto_Que_Tem_Estoquem += 1
             Else
                 Produto_Que_Nao_Tem_Estoquem += 1
@@ -425,6 +425,7 @@ Public Class EncomendaXxxxxxxx
         Dim leitor = comando.ExecuteReader()
 
         Dim Numero_de_linhas_actualizadas As Integer = leitor.RecordsAffected ' Retorna o numero de linhas onde foram feitas alteraçoes
+        conexao.Close()
         If Numero_de_linhas_actualizadas = 1 Then
             Return True
         Else
@@ -515,10 +516,10 @@ Public Class EncomendaXxxxxxxx
         ' was handed over.
         VendaActual.Valor_Total_Com_imposto1 = VendaActual.Valor_Total_Sem_imposto1 + VendaActual.Valor_Imposto1
         VendaActual.Valor_Liquido1 = VendaActual.Valor_Total_Com_imposto1 - VendaActual.Valor_Desconto1
-        ' The value read at index 10 is overwritten with the balance still owed: the total with
-        ' tax minus what was paid at the till and bank. Example: 10000 without tax plus 1400 tax
-        ' gives 11400; with 6000 at the till and 2000 at the bank the client still owes 3400.
-        VendaActual.Valor_adiantado_Cliente = VendaActual.Valor_Total_Com_imposto1 - VendaActual.Valor_Adiantado_Total
+        ' The value read at index 10 is overwritten with the balance still owed: the net value
+        ' after discount minus what was paid at the till and bank. Example: 10000 without tax plus
+        ' 1400 tax gives 11400; with no discount, 6000 at the till and 2000 at the bank the client still owes 3400.
+        VendaActual.Valor_adiantado_Cliente = VendaActual.Valor_Liquido1 - VendaActual.Valor_Adiantado_Total
         VendaActual.Valor_Troco1 = VendaActual.Valor_Entregue1 - VendaActual.Valor_Liquido1
         Dim Numero_por_extenso01 = New NumeroPorExtenso
         VendaActual.Valor_Liquido_Extenso = Numero_por_extenso01.CONVERTER_PARA_EXTENSO_AOA(VendaActual.Valor_Liquido1)
