@@ -35,7 +35,7 @@ Public Class EnderecoAGT
 
         ' The country is passed in as a name and stored as the code returned by
         ' Converter.BUSCAR_CODIGO_ISO_DO_PAIS_PELO_NOME.
-        Dim XmlX5 As String = "<Endereco><CodigoPais>" & Converter.BUSCAR_CODIGO_ISO_DO_PAIS_PELO_NOME(NomeDoPais50) & "</CodigoPais><Provincia>" & Provincia505 & "</Provincia><Municipio>" & Municipio505 & "</Municipio><Cidade>" & Cidade505 & "</Cidade><Bairro>" & Bairro50 & "</Bairro><NomeDaRua>" & Rua505 & "</NomeDaRua><NumeroDaPorta>" & Porta505 & "</NumeroDaPorta><Referencia>" & Referencia50 & "</Referencia><CodigoPostal>" & CodigoPostal505 & "</CodigoPostal></Endereco>"
+        Dim XmlX5 As String = "<Endereco><CodigoPais>" & Converter.BUSCAR_CODIGO_ISO_DO_PAIS_PELO_NOME(NomeDoPais50) & "</CodigoPais><Provincia>" & System.Security.SecurityElement.Escape(Provincia505) & "</Provincia><Municipio>" & System.Security.SecurityElement.Escape(Municipio505) & "</Municipio><Cidade>" & System.Security.SecurityElement.Escape(Cidade505) & "</Cidade><Bairro>" & System.Security.SecurityElement.Escape(Bairro50) & "</Bairro><NomeDaRua>" & System.Security.SecurityElement.Escape(Rua505) & "</NomeDaRua><NumeroDaPorta>" & System.Security.SecurityElement.Escape(Porta505) & "</NumeroDaPorta><Referencia>" & System.Security.SecurityElement.Escape(Referencia50) & "</Referencia><CodigoPostal>" & System.Security.SecurityElement.Escape(CodigoPostal505) & "</CodigoPostal></Endereco>"
         Return XmlX5
     End Function
 
@@ -163,6 +163,7 @@ Public Class EnderecoAGT
                 x.EhMesmoEndereco = True
                 Return x
             Catch ex As Exception
+                Return x
             End Try
         Else
             x.Porta = ""
@@ -205,7 +206,7 @@ Public Class EnderecoAGT
             Dim RUA4 = RUA3.Replace("RUA ", "")
             ' The door appears only inside this street branch, so a door without a street is never
             ' printed.
-            RuaEndereco = ", Rua " & EnderecoAgt.Rua & Porta5xxx
+            RuaEndereco = ", Rua " & RUA4.Trim() & Porta5xxx
         End If
         CidadeEndereco = EnderecoAgt.Cidade
 
