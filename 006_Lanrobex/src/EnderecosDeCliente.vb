@@ -348,10 +348,10 @@ Public Class EnderecosDeCliente
         Conexao_Local20.ConnectionString = String_de_conexao_local80
         Conexao_Local20.Open()
         Condicao_20 = "" & CampoPai10 & " = ?"
-        ' This is a soft delete: the row stays and only Excluido is set. Padrao is not cleared, so
-        ' a deleted default still counts in EXISTE_UM_ENDERECO_PADRAO_DESTE_CLIENTE and
+        ' This is a soft delete: the row stays, Excluido is set and Padrao is cleared, so a
+        ' deleted default no longer counts in EXISTE_UM_ENDERECO_PADRAO_DESTE_CLIENTE and
         ' BUSCAR_ENDERECO_PADRAO.
-        Ordem_SQL = "UPDATE " & Tabela10 & " SET Excluido = True WHERE " & Condicao_20 & ""
+        Ordem_SQL = "UPDATE " & Tabela10 & " SET Excluido = True, Padrao = False WHERE " & Condicao_20 & ""
         Comando_Local20.CommandText = Ordem_SQL
         Comando_Local20.CommandType = CommandType.Text
         Comando_Local20.Connection = Conexao_Local20
@@ -430,6 +430,7 @@ Public Class EnderecosDeCliente
         '================================
         Conexao_Local10.ConnectionString = String_de_conexao_local80
         Conexao_Local10.Open()
+        Try
         '================================
         '   Montando-se, neste passo, a Ordem de SQL
         '------------------------------
@@ -500,6 +501,9 @@ Public Class EnderecosDeCliente
 
         Conexao_Local10.Close()
         Return ENDERECO_DO_CLIENTE_10
+        Finally
+            Conexao_Local10.Close()
+        End Try
     End Function
     'BUSCA O ENDERECO DO XML DO CLIENTE PEL CODIGO DA ENTIDADE(ENDERECO PADRAO)- VIA O CODIGO DO CLIENTE
     Public Function BUSCAR_XML_PADRAO(Codigo_da_Entidade50 As String) As Object
@@ -683,8 +687,11 @@ Public Class EnderecosDeCliente
         Comando_Local10.Parameters.AddWithValue("?", If(Codigo_do_Cliente50, ""))
         Leitura_Dados_Fornecedor10 = Comando_Local10.ExecuteReader
 
-        Leitura_Dados_Fornecedor10.Read()
-        VAL = Leitura_Dados_Fornecedor10(0)
+        If Leitura_Dados_Fornecedor10.Read() Then
+            VAL = Leitura_Dados_Fornecedor10(0)
+        Else
+            VAL = ""
+        End If
         Conexao_Local10.Close()
 
         Return VAL
