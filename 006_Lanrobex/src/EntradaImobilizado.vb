@@ -29,6 +29,7 @@ Public Class EntradaImobilizado
         Dim cm As New OleDbCommand
         cn.ConnectionString = St50
         cn.Open()
+        Try
         Dim dr As OleDbDataReader
 
         Dim Campos50 As String
@@ -59,20 +60,22 @@ Public Class EntradaImobilizado
 
         Dim resultado As New EntradaImobilizado
 
-        resultado.CodigoFuncionarioRecebe = dr.GetString(0)
-        resultado.CodigoFornecedorNoImobilizadoEntrada = dr.GetString(1)
-        resultado.Username = dr.GetString(2)
-        resultado.CodigoImobilizado = dr.GetDouble(3)
-        resultado.CodigoEntrada = dr.GetDateTime(4)
-        resultado.DataEntrada = dr.GetDateTime(5)
-        resultado.DataHoraEntrada = dr.GetDateTime(6)
-        resultado.DataCompra = dr.Item(7)
-        resultado.QuantidadeAnterior = dr.Item(8)
-        resultado.QuantidadeEntrada = dr.Item(9)
-        resultado.QuantidadePosterior = dr.Item(10)
+        resultado.CodigoFuncionarioRecebe = dr.GetString(1)
+        resultado.CodigoFornecedorNoImobilizadoEntrada = dr.GetString(2)
+        resultado.Username = dr.GetString(3)
+        resultado.CodigoImobilizado = dr.GetString(4)
+        resultado.CodigoEntrada = dr.GetString(5)
+        resultado.DataEntrada = dr.GetDateTime(6)
+        resultado.DataHoraEntrada = dr.GetDateTime(7)
+        resultado.DataCompra = dr.Item(8)
+        resultado.QuantidadeAnterior = dr.Item(9)
+        resultado.QuantidadeEntrada = dr.Item(10)
+        resultado.QuantidadePosterior = dr.Item(11)
 
-        cn.Close()
         Return (resultado)
+        Finally
+            cn.Close()
+        End Try
     End Function
 
 
@@ -149,9 +152,8 @@ Public Class EntradaImobilizado
         Dim DataEntrada = Now.Date
         Dim HoraEntrada = Now
         Dim QuantidadeAnterior = 0
-        ' Held as Integer, so a fractional quantity is rounded to the nearest even whole number:
-        ' 2.5 stores 2, and 3.5 stores 4.
-        Dim QuantidadePosterior As Integer = QuantidadeAnterior + Quantidade50
+        ' Held as Double, so a fractional quantity is kept as received.
+        Dim QuantidadePosterior As Double = QuantidadeAnterior + Quantidade50
 
         Campos50 = "Numeracao, CodigoFuncionarioRecebe, CodigoFornecedorNoImobilizadoEntrada," &
      "UsernameRecebe, CodigoImobilizadoNasEntradas, CodigoEntradaImobilizado," &
