@@ -106,11 +106,14 @@ Public Class Estoque
         Comando.CommandType = CommandType.Text
         Comando.Connection = Ligacao
         Comando.Parameters.AddWithValue("?", If(CodigoProduto50, String.Empty))
-        Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader
         Dim Numero As Integer
-        Leitor.Read()
-        Numero = Leitor.GetInt32(0)
-        Ligacao.Close()
+        Try
+            Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader
+            Leitor.Read()
+            Numero = Leitor.GetInt32(0)
+        Finally
+            Ligacao.Close()
+        End Try
         Return Numero
     End Function
     ''' <summary>
@@ -128,11 +131,14 @@ Public Class Estoque
         Comando.CommandType = CommandType.Text
         Comando.Connection = Ligacao
         Comando.Parameters.AddWithValue("?", If(CodigoProduto50, String.Empty))
-        Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader
         Dim Numero As Integer
-        Leitor.Read()
-        Numero = Leitor.GetInt32(0)
-        Ligacao.Close()
+        Try
+            Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader
+            Leitor.Read()
+            Numero = Leitor.GetInt32(0)
+        Finally
+            Ligacao.Close()
+        End Try
         Return Numero
     End Function
     ''' <summary>
@@ -150,11 +156,14 @@ Public Class Estoque
         Comando.CommandType = CommandType.Text
         Comando.Connection = Ligacao
         Comando.Parameters.AddWithValue("?", If(CodigoProduto50, String.Empty))
-        Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader
         Dim Numero As Integer
-        Leitor.Read()
-        Numero = Leitor.GetInt32(0)
-        Ligacao.Close()
+        Try
+            Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader
+            Leitor.Read()
+            Numero = Leitor.GetInt32(0)
+        Finally
+            Ligacao.Close()
+        End Try
         Return Numero
     End Function
     ''' <summary>
@@ -172,11 +181,14 @@ Public Class Estoque
         Comando.CommandType = CommandType.Text
         Comando.Connection = Ligacao
         Comando.Parameters.AddWithValue("?", If(CodigoProduto50, String.Empty))
-        Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader
         Dim Numero As Integer
-        Leitor.Read()
-        Numero = Leitor.GetInt32(0)
-        Ligacao.Close()
+        Try
+            Dim Leitor As OleDb.OleDbDataReader = Comando.ExecuteReader
+            Leitor.Read()
+            Numero = Leitor.GetInt32(0)
+        Finally
+            Ligacao.Close()
+        End Try
         Return Numero
     End Function
     'Esta fucao cria as entradas do produto torvalor
@@ -330,6 +342,7 @@ Public Class Estoque
         ' The file is created in the current working directory and overwritten each time. Windows
         ' file names ignore case, so the "TORVALOR.pdf" opened at the end is this same file.
         Dim ficheiro_pdf1 As New FileStream("Torvalor.pdf", FileMode.Create)
+        Try
         Dim doc1 As New Document()
         doc1.SetPageSize(PageSize.A4.Rotate())
         Dim writer1 As PdfWriter = PdfWriter.GetInstance(doc1, ficheiro_pdf1)
@@ -374,7 +387,9 @@ Public Class Estoque
         ' The document is closed before the viewer is started, so the finished file is complete on
         ' disk when it opens.
         doc1.Close()
-        ficheiro_pdf1.Close()
+        Finally
+            ficheiro_pdf1.Close()
+        End Try
         System.Windows.Forms.MessageBox.Show("RELATÓRIO GERADO COM SUCESSO!")
         System.Diagnostics.Process.Start("TORVALOR.pdf")
 
