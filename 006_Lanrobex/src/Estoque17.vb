@@ -92,7 +92,7 @@ Public Class Estoque17
 
     Public Shared Function Ha_entrada_Hoje(ByVal StCon50 As String, ByVal Data50 As Date) As Boolean
         Dim Sql10 As String
-        Dim Conn10 As New OleDb.OleDbConnection
+        Using Conn10 As New OleDb.OleDbConnection
 
         Dim Comando10 As New OleDb.OleDbCommand
         Conn10.ConnectionString = StCon50
@@ -121,12 +121,13 @@ Public Class Estoque17
         Conn10.Close()
 
         Return Resposta10
+        End Using
     End Function
 
 
     Public Shared Function BUSCAR_VALOR_DO_STOCK_MAXIMO(ByVal StCon50 As String, ByVal CodigoProduto50 As String) As Integer
         Dim Sql10 As String
-        Dim Conn10 As New OleDb.OleDbConnection
+        Using Conn10 As New OleDb.OleDbConnection
 
         Dim Comando10 As New OleDb.OleDbCommand
         Conn10.ConnectionString = StCon50
@@ -150,11 +151,12 @@ Public Class Estoque17
         Conn10.Close()
 
         Return Resposta10
+        End Using
 
     End Function
     Public Shared Function BUSCAR_QUANTIDADE_DE_ESTOQUE_VIRTUAL(ByVal StCon50 As String, ByVal CodigoProduto50 As String) As Integer
         Dim Sql10 As String
-        Dim Conn10 As New OleDb.OleDbConnection
+        Using Conn10 As New OleDb.OleDbConnection
 
         Dim Comando10 As New OleDb.OleDbCommand
         Conn10.ConnectionString = StCon50
@@ -175,13 +177,14 @@ Public Class Estoque17
         Conn10.Close()
 
         Return Resposta10
+        End Using
 
     End Function
 
 
     Public Shared Function BUSCAR_VALOR_DO_STOCK_MINIMO(ByVal StCon50 As String, ByVal CodigoProduto50 As String) As Integer
         Dim Sql10 As String
-        Dim Conn10 As New OleDb.OleDbConnection
+        Using Conn10 As New OleDb.OleDbConnection
 
         Dim Comando10 As New OleDb.OleDbCommand
         Conn10.ConnectionString = StCon50
@@ -202,12 +205,13 @@ Public Class Estoque17
         Conn10.Close()
 
         Return Resposta10
+        End Using
 
     End Function
 
     Public Shared Function BUSCAR_VALOR_DO_LIMITE_PREVENTIVO(ByVal StCon50 As String, ByVal CodigoProduto50 As String) As Integer
         Dim Sql10 As String
-        Dim Conn10 As New OleDb.OleDbConnection
+        Using Conn10 As New OleDb.OleDbConnection
 
         Dim Comando10 As New OleDb.OleDbCommand
         Conn10.ConnectionString = StCon50
@@ -228,6 +232,7 @@ Public Class Estoque17
         Conn10.Close()
 
         Return Resposta10
+        End Using
 
     End Function
 
