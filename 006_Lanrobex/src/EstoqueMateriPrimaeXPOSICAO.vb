@@ -19,6 +19,7 @@ Public Class EstoqueMateriPrimaeXPOSICAO
         Dim MeuComando As New OleDbCommand
         Minhaconexao.ConnectionString = String_de_conexao_local
         Minhaconexao.Open()
+        Try
         Dim Campos_a_pesquisar As String = "CodigoLoteMatPri, Existencia"
         ' This filter is not limited to one raw material, so any lot with positive stock can be
         ' drawn from. Empty lots are never read, so they never get an update.
@@ -57,8 +58,10 @@ Public Class EstoqueMateriPrimaeXPOSICAO
             End If
             '------------------------------------------------------------------------------- 
         Loop
+        Finally
         '--------- Fechar um após a utilização de qualquer evento ----
         Minhaconexao.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Subtracts inside the database (Existencia = Existencia - ?), so the result depends on the
@@ -75,6 +78,7 @@ Public Class EstoqueMateriPrimaeXPOSICAO
 
         Minhaconexao.ConnectionString = String_de_conexao_local
         Minhaconexao.Open()
+        Try
 
         Dim UrlData As String
         Dim UrlDataZ As String
@@ -102,8 +106,10 @@ Public Class EstoqueMateriPrimaeXPOSICAO
         Else
             MessageBox.Show("Falha ao tentar Actualizar!")
         End If
+        Finally
         '--------- Fechar um após a utilização de qualquer evento ----
         Minhaconexao.Close()
+        End Try
 
     End Sub
 End Class
