@@ -20,6 +20,7 @@ Public Class EstoqueOperacoes
         Dim MeuComando As New OleDbCommand
         Minhaconexao.ConnectionString = String_de_conexao_local
         Minhaconexao.Open()
+        Try
         Dim Campos_a_pesquisar As String = "CodigoLoteMatPri, Existencia"
         ' The only parameter of this query. It is bound by position to the single placeholder.
         Dim Where As String = "Existencia > 0 and CodigoMateriaPrima = ?"
@@ -79,7 +80,9 @@ Public Class EstoqueOperacoes
             Adicionar_Gasto_de_materia_prima.ADICIONAR(Id_do_Lote_seleccionado, Id_da_Materia_Prima50, Codigo_Pacote50, CInt(Desconto_por_lote_temp))
         Loop
         '--------- Fechar um após a utilização de qualquer evento ----
+        Finally
         Minhaconexao.Close()
+        End Try
         '_________________________________________________
     End Sub
     '_______________ COM RETORNO DE VALORES _______________________
@@ -90,6 +93,7 @@ Public Class EstoqueOperacoes
         Dim MeuComando As New OleDbCommand
         Minhaconexao.ConnectionString = String_de_conexao_local
         Minhaconexao.Open()
+        Try
         Dim Campos_a_pesquisar As String = "CodigoLoteMatPri, Existencia"
         Dim Where As String = "Existencia > 0 and CodigoMateriaPrima = ?"
         MeuComando.Parameters.AddWithValue("@CodigoMateriaPrima", If(Id_da_Materia_Prima50, ""))
@@ -152,9 +156,11 @@ Public Class EstoqueOperacoes
             Adicionar_Gasto_de_materia_prima.ADICIONAR(Id_do_Lote_seleccionado, Id_da_Materia_Prima50, Codigo_Pacote50, CInt(Desconto_por_lote_temp))
         Loop
         '--------- Fechar um após a utilização de qualquer evento ----
-        Minhaconexao.Close()
         ' Returns 0 when no lot of this raw material has stock.
         Return Valor_final_do_Lote
+        Finally
+        Minhaconexao.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -171,6 +177,7 @@ Public Class EstoqueOperacoes
 
         Minhaconexao.ConnectionString = String_de_conexao_local
         Minhaconexao.Open()
+        Try
 
         Dim UrlData As String
         Dim UrlDataZ As String
@@ -199,7 +206,9 @@ Public Class EstoqueOperacoes
             MessageBox.Show("Falha ao tentar Actualizar!")
         End If
         '--------- Fechar um após a utilização de qualquer evento ----
+        Finally
         Minhaconexao.Close()
+        End Try
 
     End Sub
 
