@@ -37,6 +37,7 @@ Public Class Estoque17
         Dim Quantidade_Subtraida80 As Integer = 0
         Dim Custo_de_prduto As Double = 0.0
         Dim Lista_de_itens_detalhado As New List(Of ItemDetalheSuper)
+        Dim Transferencia_ok As Boolean = True
 
         ''Listar OS lOTES QUE NÃO estão vazios 
         For Each Lote In Lotes_Nao_Vazio80.LISTAR_TODOS_LOTES_ORIGINAIS_NAO_VAZIOS_AGORA(Codigo_do_Prodto50)
@@ -68,6 +69,10 @@ Public Class Estoque17
                 Dim membro_do_armazem_grande_de_Estoque As New LoteEstoque17(String_de_conexao_local80)
 
                 Dim Transferindo2 = membro_do_armazem_grande_de_Estoque.TRANSFERIR_PRODUTOS_DE_UM_LOTE2(Lote.Id_Lote, Disponivel_no_Lote_Original, Username50)
+                If Transferindo2 = False Then
+                    Transferencia_ok = False
+                    Exit For
+                End If
 
             End If
         Next
@@ -84,9 +89,9 @@ Public Class Estoque17
 
         End If
 
-        ' True on every path that reaches here, even when the batches held less than the requested
-        ' quantity.
-        Return True
+        ' True unless a transfer to the other side fails, even when the batches held less than the
+        ' requested quantity.
+        Return Transferencia_ok
     End Function
 
 

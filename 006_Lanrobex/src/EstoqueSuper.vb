@@ -112,6 +112,7 @@ Public Class EstoqueSuper
         Dim Quantidade_Subtraida80 As Integer = 0
         Dim Custo_de_prduto As Double = 0.0
         Dim Lista_de_itens_detalhado As New List(Of ItemDetalheSuper)
+        Dim Transferencia_ok As Boolean = True
 
         ''Listar OS lOTES QUE NÃO estão vazios 
         For Each Lote In Lotes_Nao_Vazio80.LISTAR_TODOS_LOTES_ORIGINAIS_NAO_VAZIOS_AGORA(Codigo_do_Prodto50)
@@ -140,6 +141,10 @@ Public Class EstoqueSuper
 
                 ' Called after the source batch is reduced, with the same batch id and quantity.
                 Dim Transferindo2 = membro_do_armazem_grande_de_Estoque.TRANSFERIR_PRODUTOS_DE_UM_LOTE(Lote.Id_Lote, Disponivel_no_Lote_Original, Username50)
+                If Transferindo2 = False Then
+                    Transferencia_ok = False
+                    Exit For
+                End If
 
                 ' Actruis o item_em_bao_fecahdo
                 Dim item_em_bao_fecahdo80 As New ItemDetalheSuper(String_de_conexao_local80)
@@ -161,8 +166,8 @@ Public Class EstoqueSuper
 
         End If
 
-        ' True whenever no exception occurs, whatever quantity the batches could supply.
-        Return True
+        ' True unless a transfer to the other side fails, whatever quantity the batches could supply.
+        Return Transferencia_ok
     End Function
 
 
@@ -216,12 +221,15 @@ Public Class EstoqueSuper
         Comando10.Parameters.AddWithValue("?", CodigoProduto50)
         Comando10.Connection = Conn10
 
-        Dim Reader10 As OleDbDataReader = Comando10.ExecuteReader()
-        Reader10.Read()
+        Dim Resposta10 As Integer = 0
+        Try
+            Dim Reader10 As OleDbDataReader = Comando10.ExecuteReader()
+            Reader10.Read()
 
-        Dim Resposta10 As Integer = Reader10.GetInt32(0)
-
-        Conn10.Close()
+            Resposta10 = Reader10.GetInt32(0)
+        Finally
+            Conn10.Close()
+        End Try
 
         Return Resposta10
 
@@ -241,12 +249,15 @@ Public Class EstoqueSuper
         Comando10.Parameters.AddWithValue("?", CodigoProduto50)
         Comando10.Connection = Conn10
 
-        Dim Reader10 As OleDbDataReader = Comando10.ExecuteReader()
-        Reader10.Read()
+        Dim Resposta10 As Integer = 0
+        Try
+            Dim Reader10 As OleDbDataReader = Comando10.ExecuteReader()
+            Reader10.Read()
 
-        Dim Resposta10 As Integer = Reader10.GetInt32(0)
-
-        Conn10.Close()
+            Resposta10 = Reader10.GetInt32(0)
+        Finally
+            Conn10.Close()
+        End Try
 
         Return Resposta10
 
@@ -268,12 +279,15 @@ Public Class EstoqueSuper
         Comando10.Parameters.AddWithValue("?", CodigoProduto50)
         Comando10.Connection = Conn10
 
-        Dim Reader10 As OleDbDataReader = Comando10.ExecuteReader()
-        Reader10.Read()
+        Dim Resposta10 As Integer = 0
+        Try
+            Dim Reader10 As OleDbDataReader = Comando10.ExecuteReader()
+            Reader10.Read()
 
-        Dim Resposta10 As Integer = Reader10.GetInt32(0)
-
-        Conn10.Close()
+            Resposta10 = Reader10.GetInt32(0)
+        Finally
+            Conn10.Close()
+        End Try
 
         Return Resposta10
 
@@ -294,12 +308,15 @@ Public Class EstoqueSuper
         Comando10.Parameters.AddWithValue("?", CodigoProduto50)
         Comando10.Connection = Conn10
 
-        Dim Reader10 As OleDbDataReader = Comando10.ExecuteReader()
-        Reader10.Read()
+        Dim Resposta10 As Integer = 0
+        Try
+            Dim Reader10 As OleDbDataReader = Comando10.ExecuteReader()
+            Reader10.Read()
 
-        Dim Resposta10 As Integer = Reader10.GetInt32(0)
-
-        Conn10.Close()
+            Resposta10 = Reader10.GetInt32(0)
+        Finally
+            Conn10.Close()
+        End Try
 
         Return Resposta10
 
@@ -530,7 +547,7 @@ Public Class EstoqueSuper
         Dim Tipo_de_fonte As iTextSharp.text.Font = iTextSharp.text.FontFactory.GetFont("Consolas", 12, Cor_da_fonte)
 
 
-        Dim Titulo As iTextSharp.text.Phrase = New iTextSharp.text.Phrase("FICHA DE STOCK AO PERIODO DE (01-08-2016 à 30-08-2016)", Tipo_de_fonte3)
+        Dim Titulo As iTextSharp.text.Phrase = New iTextSharp.text.Phrase("FICHA DE STOCK AO PERIODO DE (" & Data1.ToString("dd-MM-yyyy") & " à " & data2.ToString("dd-MM-yyyy") & ")", Tipo_de_fonte3)
         Dim TituloParagraph As New iTextSharp.text.Paragraph
         TituloParagraph.Add(Titulo)
         TituloParagraph.SpacingAfter = 10
@@ -552,7 +569,7 @@ Public Class EstoqueSuper
         ' With LockedWidth, TotalWidth applies and WidthPercentage is ignored.
         tbl.LockedWidth = True
 
-        Dim Stock_existente99 As New iTextSharp.text.Phrase("Stock: " & 777, Tipo_de_fonte3)
+        Dim Stock_existente99 As New iTextSharp.text.Phrase("Stock: " & Total_Existente_no_Estoque80, Tipo_de_fonte3)
         Dim Stock_existenteParagraph99 As New iTextSharp.text.Paragraph
         Stock_existenteParagraph99.Add(Stock_existente99)
 
