@@ -150,21 +150,24 @@ Public Class Fabrica
         MeuComando.CommandType = CommandType.Text
         MeuComando.Connection = Minhaconexao
         Dim MeuReader As OleDbDataReader
-        MeuReader = MeuComando.ExecuteReader
-        MeuReader.Read()
-        Dim Um_item_de_Fabrica As New Fabrica(Me.String_de_conexao_local)
-        Um_item_de_Fabrica.Codigo_Fabrica = MeuReader.GetString(0)
-        Um_item_de_Fabrica.Designacao = MeuReader.GetString(1)
-        Um_item_de_Fabrica.conta_ = MeuReader.GetInt32(2)
-        Um_item_de_Fabrica.SubContaPai = MeuReader.GetString(3)
-        Um_item_de_Fabrica.Observacao = MeuReader.GetString(4)
-        Um_item_de_Fabrica.Codigo_Produto = MeuReader.GetString(5)
-        ' The product name comes from a separate lookup through Produto rather than from a join.
-        Um_item_de_Fabrica.Nome_Produto = Produto_Buscar.BUSCAR_NOME_DE_UM_PRODUTO_POR_CODIGO_OU_BARCODE(Um_item_de_Fabrica.Codigo_Produto)
-        '-------------------------------------------------------
-        Minhaconexao.Close()
+        Try
+            MeuReader = MeuComando.ExecuteReader
+            MeuReader.Read()
+            Dim Um_item_de_Fabrica As New Fabrica(Me.String_de_conexao_local)
+            Um_item_de_Fabrica.Codigo_Fabrica = MeuReader.GetString(0)
+            Um_item_de_Fabrica.Designacao = MeuReader.GetString(1)
+            Um_item_de_Fabrica.conta_ = MeuReader.GetInt32(2)
+            Um_item_de_Fabrica.SubContaPai = MeuReader.GetString(3)
+            Um_item_de_Fabrica.Observacao = MeuReader.GetString(4)
+            Um_item_de_Fabrica.Codigo_Produto = MeuReader.GetString(5)
+            ' The product name comes from a separate lookup through Produto rather than from a join.
+            Um_item_de_Fabrica.Nome_Produto = Produto_Buscar.BUSCAR_NOME_DE_UM_PRODUTO_POR_CODIGO_OU_BARCODE(Um_item_de_Fabrica.Codigo_Produto)
+            '-------------------------------------------------------
+            Return Um_item_de_Fabrica
+        Finally
+            Minhaconexao.Close()
+        End Try
         '---------------------------------------------
-        Return Um_item_de_Fabrica
         '_____________________ Contendo só um item_________
     End Function
     ''' <summary>
@@ -205,12 +208,15 @@ Public Class Fabrica
         MeuComando.CommandType = CommandType.Text
         MeuComando.Connection = Minhaconexao
         Dim MeuReader As OleDbDataReader
-        MeuReader = MeuComando.ExecuteReader
-        MeuReader.Read()
-        Dim Codigo_da_Fabrica As String
-        Codigo_da_Fabrica = MeuReader.GetString(0)
-        Minhaconexao.Close()
-        Return Codigo_da_Fabrica
+        Try
+            MeuReader = MeuComando.ExecuteReader
+            MeuReader.Read()
+            Dim Codigo_da_Fabrica As String
+            Codigo_da_Fabrica = MeuReader.GetString(0)
+            Return Codigo_da_Fabrica
+        Finally
+            Minhaconexao.Close()
+        End Try
     End Function
     '____ Retorna apenas o que for para edição 
     Public Function BUSCAR_CODIGO(ByVal Designacao50 As String) As String
@@ -227,12 +233,15 @@ Public Class Fabrica
         MeuComando.CommandType = CommandType.Text
         MeuComando.Connection = Minhaconexao
         Dim MeuReader As OleDbDataReader
-        MeuReader = MeuComando.ExecuteReader
-        MeuReader.Read()
-        Dim CFabrica As String
-        CFabrica = MeuReader.GetString(0)
-        Minhaconexao.Close()
-        Return CFabrica
+        Try
+            MeuReader = MeuComando.ExecuteReader
+            MeuReader.Read()
+            Dim CFabrica As String
+            CFabrica = MeuReader.GetString(0)
+            Return CFabrica
+        Finally
+            Minhaconexao.Close()
+        End Try
     End Function
     '________ Retornando o nome do produto em tb03Produtos______
     Public Function BUSCAR_NOME_DO_PRODUTO_AQUI_FEITO(ByVal Codigo_da_Fabrica50 As String) As String
@@ -249,12 +258,15 @@ Public Class Fabrica
         MeuComando.CommandType = CommandType.Text
         MeuComando.Connection = Minhaconexao
         Dim MeuReader As OleDbDataReader
-        MeuReader = MeuComando.ExecuteReader
-        MeuReader.Read()
-        Dim Codigo_Produto_aqui_feito As String
-        Codigo_Produto_aqui_feito = MeuReader.GetString(0)
-        Minhaconexao.Close()
-        Return Codigo_Produto_aqui_feito
+        Try
+            MeuReader = MeuComando.ExecuteReader
+            MeuReader.Read()
+            Dim Codigo_Produto_aqui_feito As String
+            Codigo_Produto_aqui_feito = MeuReader.GetString(0)
+            Return Codigo_Produto_aqui_feito
+        Finally
+            Minhaconexao.Close()
+        End Try
     End Function
 
     Public Function BUSCAR_CODIGO_DO_PRODUTO_AQUI_FEITO(ByVal Codigo_da_Fabrica50 As String) As String
@@ -269,12 +281,15 @@ Public Class Fabrica
         MeuComando.CommandType = CommandType.Text
         MeuComando.Connection = Minhaconexao
         Dim MeuReader As OleDbDataReader
-        MeuReader = MeuComando.ExecuteReader
-        MeuReader.Read()
-        Dim Codigo_Produto_aqui_feito As String
-        Codigo_Produto_aqui_feito = MeuReader.GetString(0)
-        Minhaconexao.Close()
-        Return Codigo_Produto_aqui_feito
+        Try
+            MeuReader = MeuComando.ExecuteReader
+            MeuReader.Read()
+            Dim Codigo_Produto_aqui_feito As String
+            Codigo_Produto_aqui_feito = MeuReader.GetString(0)
+            Return Codigo_Produto_aqui_feito
+        Finally
+            Minhaconexao.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -293,12 +308,15 @@ Public Class Fabrica
         MeuComando.CommandType = CommandType.Text
         MeuComando.Connection = Minhaconexao
         Dim MeuReader As OleDbDataReader
-        MeuReader = MeuComando.ExecuteReader
-        MeuReader.Read()
-        Dim NFabrica As String
-        NFabrica = MeuReader.GetString(0)
-        Minhaconexao.Close()
-        Return NFabrica
+        Try
+            MeuReader = MeuComando.ExecuteReader
+            MeuReader.Read()
+            Dim NFabrica As String
+            NFabrica = MeuReader.GetString(0)
+            Return NFabrica
+        Finally
+            Minhaconexao.Close()
+        End Try
     End Function
     ' Retorna a Lista de Codigos de Produtos ja Existentes no sistema 
     Public Function LISTAR_NOMES() As List(Of String)
