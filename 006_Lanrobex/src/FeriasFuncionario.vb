@@ -34,6 +34,7 @@ Public Class FeriasFuncionario
         Dim Cmd1 As OleDb.OleDbCommand = New OleDb.OleDbCommand
         Con1.ConnectionString = String_de_conexao_local80
         Con1.Open()
+        Try
 
         Dim suspensa As Boolean
         suspensa = False
@@ -42,8 +43,7 @@ Public Class FeriasFuncionario
         Nomes_dos_campos_em_Sql = "Numeracao, CodigoFeria, CodigoFuncionario, DataInicio, DataFim, Comentario, Username, Suspensa, UsuarioMesmo"
 
 
-        Dim Antes_do_valores As String = "" & Nova_numeracao & ", '" & Codigo_Feria & "', ?, '" & Data_Inicio50 & "', '" &
-                       Data_Fim50 & "', "
+        Dim Antes_do_valores As String = "" & Nova_numeracao & ", '" & Codigo_Feria & "', ?, ?, ?, "
 
         Dim Depois_do_valores As String = "?, ?, " & suspensa & ", ?"
 
@@ -54,15 +54,19 @@ Public Class FeriasFuncionario
         Cmd1.CommandText = The_Sql
         Cmd1.CommandType = CommandType.Text
         Cmd1.Connection = Con1
-        ' OLE DB binds ? markers by position, not by name, so these four calls must keep the order
-        ' of the markers in VALUES: employee code, comment, username, UsuarioMesmo. A Nothing
-        ' argument is sent as an empty string.
+        ' OLE DB binds ? markers by position, not by name, so these six calls must keep the order
+        ' of the markers in VALUES: employee code, start date, end date, comment, username,
+        ' UsuarioMesmo. A Nothing string argument is sent as an empty string.
         Cmd1.Parameters.AddWithValue("?", If(CodigoFuncionario50, ""))
+        Cmd1.Parameters.Add("?", OleDb.OleDbType.Date).Value = Data_Inicio50
+        Cmd1.Parameters.Add("?", OleDb.OleDbType.Date).Value = Data_Fim50
         Cmd1.Parameters.AddWithValue("?", If(Comentario50, ""))
         Cmd1.Parameters.AddWithValue("?", If(username50, ""))
         Cmd1.Parameters.AddWithValue("?", If(UsuarioMesmo50, ""))
         Dim Dr1 As OleDb.OleDbDataReader = Cmd1.ExecuteReader
+        Finally
         Con1.Close()
+        End Try
 
 
         Return Codigo_Feria
@@ -192,7 +196,10 @@ Public Class FeriasFuncionario
         Cmd1.Connection = Con1
         Cmd1.Parameters.AddWithValue("?", If(Codigo_Funcao_Funcionario50, ""))
         Dim Dr1 As OleDb.OleDbDataReader = Cmd1.ExecuteReader
-        Dr1.Read()
+        If Not Dr1.Read() Then
+            Con1.Close()
+            Return Nothing
+        End If
 
         Dim Ferias As New FeriasFuncionario(String_de_conexao_local80)
         ' Nothing assigned to an Integer gives 0.
