@@ -33,7 +33,7 @@ Public Class FeriasFuncionario17
     ''' </summary>
     Public Function ACTUALIZAR(ByVal Codigo_Feria50 As String, ByVal Data_Inicio50 As Date, ByVal Data_Fim50 As Date, ByVal Comentario50 As String, ByVal username50 As String) As Boolean
 
-        Dim conexaoActualizar As New OleDbConnection
+        Using conexaoActualizar As New OleDbConnection
         Dim ComandoActualizar As New OleDbCommand
 
         conexaoActualizar.ConnectionString = String_de_conexao_local80
@@ -76,6 +76,7 @@ Public Class FeriasFuncionario17
         Else
             Return False
         End If
+        End Using
     End Function
 
     Public Function ACTUALIZAR_Estado_De_suspensao(ByVal Codigo_Feria50 As String, ByVal Suspender50 As Boolean) As Boolean
@@ -150,7 +151,7 @@ Public Class FeriasFuncionario17
     Public Function ESTE_FUNCIONARIO_ESTA_DE_FERIA_HOJE(ByVal Codigo_Funcao_Funcionario50 As String, ByVal Data_Actual50 As Date) As Boolean
 
 
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -187,6 +188,7 @@ Public Class FeriasFuncionario17
         Else
             Return True
         End If
+        End Using
     End Function
 
 End Class
