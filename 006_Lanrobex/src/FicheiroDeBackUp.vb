@@ -14,6 +14,10 @@ Public Class FicheiroDeBackUp
         Lista_de_directorios = Listar_Ficheiros(Rl)
     End Sub
 
+    Private Sub New()
+        Lista_de_directorios = New List(Of FicheiroDeBackUp)
+    End Sub
+
     ''' <summary>
     ''' Returns names only, not full paths. The Directory flag adds folders to plain files rather
     ''' than filtering to folders, so file names can appear too.
@@ -48,7 +52,7 @@ Public Class FicheiroDeBackUp
     End Function
 
     Private Function Converter_String_em_ficheiro(Descricao_geral50 As String) As FicheiroDeBackUp
-        Dim FicheiroDeBackUp As New FicheiroDeBackUp(Descricao_geral50)
+        Dim FicheiroDeBackUp As New FicheiroDeBackUp()
         FicheiroDeBackUp.Descricao = "Descrião"
         FicheiroDeBackUp.Data = "10-10-2019"
         FicheiroDeBackUp.Hora = "10: 20"
