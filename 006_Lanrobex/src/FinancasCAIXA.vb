@@ -53,6 +53,7 @@ Public Class FluxoDeCaixa
         Cmd.CommandText = CONSULTING
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = conn
+        Try
         leitor = Cmd.ExecuteReader()
 
         Dim Debito As Double = 0
@@ -80,6 +81,10 @@ Public Class FluxoDeCaixa
         RESUMO01.Debito = Debito
 
         Return RESUMO01
+        Finally
+            If leitor IsNot Nothing Then leitor.Close()
+            conn.Close()
+        End Try
 
     End Function
 
@@ -119,6 +124,7 @@ Public Class FluxoDeCaixa
         Cmd.CommandText = CONSULTING
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = conn
+        Try
         leitor = Cmd.ExecuteReader()
 
         Dim Debito As Double = 0
@@ -143,6 +149,10 @@ Public Class FluxoDeCaixa
         RESUMO01.Debito = Debito
 
         Return RESUMO01
+        Finally
+            If leitor IsNot Nothing Then leitor.Close()
+            conn.Close()
+        End Try
 
     End Function
 
