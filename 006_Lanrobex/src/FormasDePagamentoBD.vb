@@ -82,6 +82,7 @@ Public Class FormasDePagamentoBD
 
         Comando_local50.Connection = Conexao_local50
 
+        Try
         Dim Leitor_local As OleDb.OleDbDataReader = Comando_local50.ExecuteReader()
 
         Dim Lista_de_Formas_local As New List(Of FormasDePagamentoBD)
@@ -130,9 +131,10 @@ Public Class FormasDePagamentoBD
 
         End While
 
-        Conexao_local50.Close()
-
         Return Lista_de_Formas_local
+        Finally
+            Conexao_local50.Close()
+        End Try
 
     End Function
 
@@ -217,6 +219,7 @@ Public Class FormasDePagamentoBD
 
         Comando_local50.Connection = Conexao_local50
 
+        Try
         Dim Leitor_local As OleDb.OleDbDataReader = Comando_local50.ExecuteReader()
 
         ' If several rows share the name, only the first one returned is used.
@@ -253,9 +256,10 @@ Public Class FormasDePagamentoBD
             Uma_Forma_local.EhPadraoPortugues = "Não"
         End If
 
-        Conexao_local50.Close()
-
         Return Uma_Forma_local
+        Finally
+            Conexao_local50.Close()
+        End Try
 
     End Function
 
@@ -291,6 +295,7 @@ Public Class FormasDePagamentoBD
 
         Comando_local50.Connection = Conexao_local50
 
+        Try
         Dim Leitor_local As OleDb.OleDbDataReader = Comando_local50.ExecuteReader()
 
         Leitor_local.Read()
@@ -326,9 +331,10 @@ Public Class FormasDePagamentoBD
             Uma_Forma_local.EhPadraoPortugues = "Não"
         End If
 
-        Conexao_local50.Close()
-
         Return Uma_Forma_local
+        Finally
+            Conexao_local50.Close()
+        End Try
 
     End Function
 
@@ -356,6 +362,7 @@ Public Class FormasDePagamentoBD
 
         Comando_local50.Connection = Conexao_local50
 
+        Try
         Dim Leitor_local As OleDb.OleDbDataReader = Comando_local50.ExecuteReader()
 
         ' With no matching row, reading column 0 throws.
@@ -363,9 +370,10 @@ Public Class FormasDePagamentoBD
 
         Dim Valor_Extraido = Leitor_local(0)
 
-        Conexao_local50.Close()
-
         Return Valor_Extraido
+        Finally
+            Conexao_local50.Close()
+        End Try
 
     End Function
 
@@ -438,6 +446,7 @@ Public Class FormasDePagamentoBD
 
         Comando_local50.Connection = Conexao_local50
 
+        Try
         Dim Leitor_local As OleDb.OleDbDataReader = Comando_local50.ExecuteReader()
 
         ' A row with this code must exist. If codes repeat, the first one returned is used.
@@ -445,9 +454,10 @@ Public Class FormasDePagamentoBD
 
         Dim Valor_Extraido = Leitor_local(0)
 
-        Conexao_local50.Close()
-
         Return Valor_Extraido
+        Finally
+            Conexao_local50.Close()
+        End Try
 
     End Function
 
