@@ -137,6 +137,7 @@ Public Class FuncaoFuncionario
         Dim ComandoX As New OleDbCommand
         ConexaoX.ConnectionString = String_de_conexao_local80
         ConexaoX.Open()
+        Try
         Dim CAMPOS_PARTE1 As String = "CodigoFuncaoFuncionario, Designacao,TempoMinimoDeTrabalho, IdadeMinima, IdadeMaxima, SubssidioMensalDaFuncao, Comentario"
         Dim CAMPOS_PARTE2 As String = ""
         Dim CAMPOS As String = CAMPOS_PARTE1 & CAMPOS_PARTE2
@@ -160,8 +161,10 @@ Public Class FuncaoFuncionario
         FuncaoFuncionarioX.IdadeMaxima = DR.GetInt32(4)
         FuncaoFuncionarioX.SubssidioMensal = DR.GetDouble(5)
         FuncaoFuncionarioX.Comentario = DR.GetString(6)
-        ConexaoX.Close()
         Return FuncaoFuncionarioX
+        Finally
+        ConexaoX.Close()
+        End Try
     End Function
     Public Function BUSCAR_UMA_FUNCAO_POR_nome1(ByVal Nome50 As String) As FuncaoFuncionario
         Dim ConexaoX As New OleDbConnection
