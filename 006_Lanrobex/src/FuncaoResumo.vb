@@ -29,6 +29,7 @@ Public Class FuncaoResumo
 
         objecto_de_conexao_local70.ConnectionString = String_de_conexao_local80 'aponta para a base de dados local
         objecto_de_conexao_local70.Open()
+        Try
 
         Dim str_data1 As String
         Dim str_data3 As String = ""
@@ -49,8 +50,7 @@ Public Class FuncaoResumo
         objecto_de_comando_local70.CommandText = str_query_local80
         objecto_de_comando_local70.CommandType = CommandType.Text
         objecto_de_comando_local70.Connection = objecto_de_conexao_local70
-        Dim objecto_data_reader_local70 As OleDb.OleDbDataReader
-        objecto_data_reader_local70 = objecto_de_comando_local70.ExecuteReader()
+        Using objecto_data_reader_local70 As OleDb.OleDbDataReader = objecto_de_comando_local70.ExecuteReader()
 
 
         Dim lista_de_FuncaoResumos_local80 As New List(Of FuncaoResumo)
@@ -75,9 +75,11 @@ Public Class FuncaoResumo
             lista_de_FuncaoResumos_local80.Add(FuncaoResumo_de_retorno)
         End While
 
-        objecto_de_conexao_local70.Close()
-
         Return lista_de_FuncaoResumos_local80
+        End Using
+        Finally
+        objecto_de_conexao_local70.Close()
+        End Try
     End Function
 
 End Class
