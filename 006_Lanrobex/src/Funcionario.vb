@@ -78,6 +78,7 @@ Public Class Funcionario
 
         Conexao.ConnectionString = Me.String_de_conexao_local
         Conexao.Open()
+        Try
 
 
         campo_id_Funcionario = "CodigoFuncionario, Nome, NomePai, NomeMae, Genero,"
@@ -171,7 +172,9 @@ Public Class Funcionario
         Calculo_do_Mes = OBJ_Calc_salarial.CRIAR_UM_CALCULO_SALARIAL1(Funcionario.Codigo_Funcionario, Now.Month, Now.Year, Colectar_INSS50, TipoDeCalculoSalarial50)
         Funcionario.SalarioLiquido = Calculo_do_Mes.SalarioLiquido
 
-        Conexao.Close()
+        Finally
+            Conexao.Close()
+        End Try
 
 
         Return Funcionario
@@ -363,7 +366,7 @@ Public Class Funcionario
         valores = valores & " '" & Now.Date & "', 'Não Informado', 'Não Informado', 'Não Informado', 'Não Informado',"
         valores = valores & "'Não Informado', 'Não Informado', 'Não Informada', '" & Now.Date & "',"
         valores = valores & "?, 'Não Informada', '0', '0',"
-        valores = valores & "1, 'Não Informado', '900000000', ?, 'Regular', 'Não Informado', "
+        valores = valores & "1, 'Não Informado', ?, 'Não Informado', 'Regular', 'Não Informado', "
         valores = valores & "'0', '0000000000', '0000.0000.00000.0000.0000.0', False, '" & Codigo_da_Funcionario & "', ?, '" & Codigo_da_Funcionario & "'"
 
         Dim VALORES_FIXADOS_DO_FUNCIONARIO_PADRAO As String = ""
@@ -750,11 +753,13 @@ Public Class Funcionario
         Tabela_Funcionario.CommandType = System.Data.CommandType.Text
         Tabela_Funcionario.Connection = Conexao
         Adicionar_Parametro(Tabela_Funcionario, Nome_Funcionario50)
-        Leitor = Tabela_Funcionario.ExecuteReader
-        Leitor.Read()
-        Codigo_Retornado = Leitor.GetString(0)
-
-        Conexao.Close()
+        Try
+            Leitor = Tabela_Funcionario.ExecuteReader
+            Leitor.Read()
+            Codigo_Retornado = Leitor.GetString(0)
+        Finally
+            Conexao.Close()
+        End Try
 
 
         Return Codigo_Retornado
@@ -976,10 +981,13 @@ Public Class Funcionario
         Tabela_Funcionario.CommandType = System.Data.CommandType.Text
         Tabela_Funcionario.Connection = Conexao
         Adicionar_Parametro(Tabela_Funcionario, Id_Funcionario50)
-        Leitor = Tabela_Funcionario.ExecuteReader
-        Leitor.Read()
-        Resultado = Leitor.GetDouble(0)
-        Conexao.Close()
+        Try
+            Leitor = Tabela_Funcionario.ExecuteReader
+            Leitor.Read()
+            Resultado = Leitor.GetDouble(0)
+        Finally
+            Conexao.Close()
+        End Try
 
         Return Resultado
 
@@ -1014,6 +1022,7 @@ Public Class Funcionario
         TabelaFuncionarios.Connection = Conexao
         Adicionar_Parametro(TabelaFuncionarios, "%" & Nome_do_Funcionario50 & "%")
 
+        Try
         resultados = TabelaFuncionarios.ExecuteReader
 
         resultados.Read()
@@ -1023,10 +1032,11 @@ Public Class Funcionario
         ' connection while this reader is still open.
         Funcionario_encontrado = Funcionario.Busca_um_Funcionario_por_Codigo1(Codigo_do_Funcionario, Colectar_INSS50, TipoDeCalculoSalarial50)
 
-        Conexao.Close()
 
-
-        Return Funcionario_encontrado
+            Return Funcionario_encontrado
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -1091,21 +1101,22 @@ Public Class Funcionario
         Conexao.Open()
 
         Dim Juncao_de_tabelas_por_campo As String = "tb02Funcionarios.CodigoCategoriaFuncionario = tb02CategoriaFuncionario.CodigoCategoriaFuncionario"
-        Dim Condição_de_Codigo_de_Funcionario As String = " AND tb02Funcionarios.CodigoFuncionario = '" & CFuncionario50 & "'"
+        Dim Condição_de_Codigo_de_Funcionario As String = " AND tb02Funcionarios.CodigoFuncionario = ?"
         Dim Condição_de_Esc As String = " AND tb02CategoriaFuncionario.Escalao = (SELECT Escalao FROM tb02Funcionarios WHERE CodigoFuncionario = '" & CFuncionario50 & "')"
-        CONDIÇÕES = Condição_de_Codigo_de_Funcionario & Condição_de_Esc
+        CONDIÇÕES = Condição_de_Codigo_de_Funcionario
 
         Dim campos_salario_hora_por_escalao As String = "tb02CategoriaFuncionario.SalarioHoraEscalao" & EscalaoNumerico50 & ","
         Dim Campos_Horas_de_Trabalho_diario_e_Dias_do_Mes As String = "tb02CategoriaFuncionario.HorasDeTrabalhoDia, tb02CategoriaFuncionario.DiasDeTrabalhoPorMes"
         tabelas = Juncao_de_tabelas_por_campo & CONDIÇÕES
         Campos = campos_salario_hora_por_escalao & Campos_Horas_de_Trabalho_diario_e_Dias_do_Mes
-        SQL = "SELECT " & Campos & " FROM tb02Funcionarios, tb02CategoriaFuncionario" & " WHERE " & Juncao_de_tabelas_por_campo & ""
+        SQL = "SELECT " & Campos & " FROM tb02Funcionarios, tb02CategoriaFuncionario" & " WHERE " & tabelas & ""
         SQL = SQL
 
 
         Tabela_Funcionario.CommandText = SQL
         Tabela_Funcionario.CommandType = System.Data.CommandType.Text
         Tabela_Funcionario.Connection = Conexao
+        Adicionar_Parametro(Tabela_Funcionario, CFuncionario50)
         Leitor = Tabela_Funcionario.ExecuteReader
         Leitor.Read()
         Salario_por_Unidade_Tempo_deste_profissional = Leitor.GetDouble(0)
