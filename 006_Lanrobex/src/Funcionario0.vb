@@ -20,7 +20,7 @@ Public Class Funcionario0
     ''' codes also give False, even though every matching row was updated.
     ''' </summary>
     Public Function ACTUALIZA_Nome_Pai_Mae_e_Genero(CodigoFuncionario50 As String, Nome50 As String, Pai50 As String, Mae50 As String, Genero50 As String) As Boolean 'altera o estado da informacao
-        Dim objecto_de_conexao_local70 As New OleDb.OleDbConnection()
+        Using objecto_de_conexao_local70 As New OleDb.OleDbConnection()
         Dim objecto_de_comando_local70 As New OleDb.OleDbCommand
 
         objecto_de_conexao_local70.ConnectionString = String_de_conexao_local80 'aponta para a base de dados local
@@ -59,12 +59,13 @@ Public Class Funcionario0
         objecto_de_conexao_local70.Close() 'vai fechada a conexao
 
         Return numero_de_registos_afectados_local80 = 1
+        End Using
     End Function
     ''' <summary>
     ''' Same return rule as ACTUALIZA_Nome_Pai_Mae_e_Genero: True only for exactly one changed row.
     ''' </summary>
     Public Function ACTUALIZA_Estado_Civil_data_e_Geografia(CodigoFuncionario50 As String, Estado_Civil50 As String, Data_Nasc50 As Date, Naturalidade50 As String, Nacionalidade50 As String, Municipio50 As String, Provincia50 As String, Morada50 As String) As Boolean 'altera o estado da informacao
-        Dim objecto_de_conexao_local70 As New OleDb.OleDbConnection()
+        Using objecto_de_conexao_local70 As New OleDb.OleDbConnection()
         Dim objecto_de_comando_local70 As New OleDb.OleDbCommand
 
         objecto_de_conexao_local70.ConnectionString = String_de_conexao_local80 'aponta para a base de dados local
@@ -93,9 +94,9 @@ Public Class Funcionario0
         objecto_de_comando_local70.CommandType = CommandType.Text
         objecto_de_comando_local70.Connection = objecto_de_conexao_local70
         objecto_de_comando_local70.Parameters.AddWithValue("?", If(Estado_Civil50, ""))
-        ' The date is sent as the text CStr makes of it, which follows the current culture's short
-        ' date format. The stored value therefore depends on the machine's regional settings.
-        objecto_de_comando_local70.Parameters.AddWithValue("?", CStr(Data_Nasc50))
+        ' The date is bound as a Date value, so the stored value does not depend on the
+        ' machine's regional settings.
+        objecto_de_comando_local70.Parameters.Add("?", OleDb.OleDbType.Date).Value = Data_Nasc50
         objecto_de_comando_local70.Parameters.AddWithValue("?", If(Naturalidade50, ""))
         objecto_de_comando_local70.Parameters.AddWithValue("?", If(Nacionalidade50, ""))
         objecto_de_comando_local70.Parameters.AddWithValue("?", If(Municipio50, ""))
@@ -112,12 +113,13 @@ Public Class Funcionario0
         objecto_de_conexao_local70.Close() 'vai fechada a conexao
 
         Return numero_de_registos_afectados_local80 = 1
+        End Using
     End Function
     ''' <summary>
     ''' True only when exactly one row changed; the same rule as the other updates.
     ''' </summary>
     Public Function ACTUALIZA_Formacao_e_Categoria(CodigoFuncionario50 As String, Area_Formacao50 As String, Nivel_Academico50 As String, Id_Categoria50 As String, Id_Funcao50 As String, Escalao50 As Integer) As Boolean 'altera o estado da informacao
-        Dim objecto_de_conexao_local70 As New OleDb.OleDbConnection()
+        Using objecto_de_conexao_local70 As New OleDb.OleDbConnection()
         Dim objecto_de_comando_local70 As New OleDb.OleDbCommand
 
         objecto_de_conexao_local70.ConnectionString = String_de_conexao_local80 'aponta para a base de dados local
@@ -161,12 +163,13 @@ Public Class Funcionario0
         objecto_de_conexao_local70.Close() 'vai fechada a conexao
 
         Return numero_de_registos_afectados_local80 = 1
+        End Using
     End Function
     ''' <summary>
     ''' Updates the BI number, date and place; True only when exactly one row changed.
     ''' </summary>
     Public Function ACTUALIZA_BI(CodigoFuncionario50 As String, Bi50 As String, Data_Bi50 As Date, Local_Bi50 As String) As Boolean 'altera o estado da informacao
-        Dim objecto_de_conexao_local70 As New OleDb.OleDbConnection()
+        Using objecto_de_conexao_local70 As New OleDb.OleDbConnection()
         Dim objecto_de_comando_local70 As New OleDb.OleDbCommand
 
         objecto_de_conexao_local70.ConnectionString = String_de_conexao_local80 'aponta para a base de dados local
@@ -186,8 +189,8 @@ Public Class Funcionario0
         objecto_de_comando_local70.CommandType = CommandType.Text
         objecto_de_comando_local70.Connection = objecto_de_conexao_local70
         objecto_de_comando_local70.Parameters.AddWithValue("?", If(Bi50, ""))
-        ' Same text conversion of the date as in ACTUALIZA_Estado_Civil_data_e_Geografia.
-        objecto_de_comando_local70.Parameters.AddWithValue("?", CStr(Data_Bi50))
+        ' Same Date binding as in ACTUALIZA_Estado_Civil_data_e_Geografia.
+        objecto_de_comando_local70.Parameters.Add("?", OleDb.OleDbType.Date).Value = Data_Bi50
         objecto_de_comando_local70.Parameters.AddWithValue("?", If(Local_Bi50, ""))
         objecto_de_comando_local70.Parameters.AddWithValue("?", If(CodigoFuncionario50, ""))
         Dim objecto_data_reader_local70 As OleDb.OleDbDataReader
@@ -200,12 +203,13 @@ Public Class Funcionario0
         objecto_de_conexao_local70.Close() 'vai fechada a conexao
 
         Return numero_de_registos_afectados_local80 = 1
+        End Using
     End Function
     ''' <summary>
     ''' Updates telephone and email; True only when exactly one row changed.
     ''' </summary>
     Public Function ACTUALIZA_CONTACTO_E_OUTROS_DADOS(CodigoFuncionario50 As String, Telefone50 As String, Email50 As String) As Boolean 'altera o estado da informacao
-        Dim objecto_de_conexao_local70 As New OleDb.OleDbConnection()
+        Using objecto_de_conexao_local70 As New OleDb.OleDbConnection()
         Dim objecto_de_comando_local70 As New OleDb.OleDbCommand
 
         objecto_de_conexao_local70.ConnectionString = String_de_conexao_local80 'aponta para a base de dados local
@@ -237,6 +241,7 @@ Public Class Funcionario0
         objecto_de_conexao_local70.Close() 'vai fechada a conexao
 
         Return numero_de_registos_afectados_local80 = 1
+        End Using
     End Function
 
 End Class
