@@ -130,6 +130,7 @@ Public Class FuncionarioAssinante
 
         Dim LISTA As New List(Of FuncionarioAssinante)
 
+        Try
         While LEITOR.Read
             ' Each item receives the same connection string, so it can run these queries itself.
             Dim ITEM As New FuncionarioAssinante(String_de_conexao_local80)
@@ -209,8 +210,11 @@ Public Class FuncionarioAssinante
 
             LISTA.Add(ITEM)
         End While
-
-        Conexao.Close()
+        Finally
+            LEITOR.Close()
+            CMD.Dispose()
+            Conexao.Close()
+        End Try
         Return LISTA
     End Function
 
