@@ -18,6 +18,7 @@ Public Class FuncionarioExtrangeiro
 
         objecto_de_conexao_local70.ConnectionString = String_de_conexao_local80 'aponta para a base de dados local
         objecto_de_conexao_local70.Open()
+        Try
 
         Dim str_coluna_primeira_parte As String
         ' The step picks the column: 3 gives C.SalarioHoraEscalao3. A step with no such column
@@ -65,9 +66,10 @@ Public Class FuncionarioExtrangeiro
 
         valor_do_salario_mensal_calculado_local80 = valor_do_salario_hora_com_escalao_local00 * Horas_de_trabalho_por_dia_local00 * dias_de_trabalho_por_mes_local00
 
-        objecto_de_conexao_local70.Close()
-
         Return valor_do_salario_mensal_calculado_local80
+        Finally
+            objecto_de_conexao_local70.Close()
+        End Try
     End Function
 
 
