@@ -75,6 +75,7 @@ Public Class FuncionarioListaDeFaltas01
         Cmd.Connection = Conn
         Conn.ConnectionString = String_de_conexao_local80
         Conn.Open()
+        Try
         Dim Reader As OleDbDataReader = Cmd.ExecuteReader()
         ' The page and employee pair must match a row. Reading fields after a Read that found
         ' nothing throws.
@@ -99,7 +100,7 @@ Public Class FuncionarioListaDeFaltas01
         Entidade.HoraSaida = Reader(9)
         Entidade.MinutoSaida = Reader(10)
         '-------------------
-        Entidade.UsernameSsinante = Reader(1)
+        Entidade.UsernameSsinante = Reader(11)
         Entidade.Assinoutrada = Reader(12)
         Entidade.AssinouSaida = Reader(13)
         '--------
@@ -142,8 +143,10 @@ Public Class FuncionarioListaDeFaltas01
         Else
             Entidade.EstadoPT2 = "Não Justificada"
         End If
-        Conn.Close()
         Return Entidade
+        Finally
+            Conn.Close()
+        End Try
     End Function
     Function LISTAR_FALTAS_POR_JUSTIFICAR(Cod_Func50 As String, Mes50 As Integer, Ano50 As Integer, SoAsComJustificacaoPendente50 As Boolean) As List(Of FuncionarioListaDeFaltas01)
         Dim Conn As New OleDbConnection
@@ -175,6 +178,7 @@ Public Class FuncionarioListaDeFaltas01
         Cmd.Connection = Conn
         Conn.ConnectionString = String_de_conexao_local80
         Conn.Open()
+        Try
         Dim Reader As OleDbDataReader = Cmd.ExecuteReader()
         '-------
         Dim Entidade As New List(Of FuncionarioListaDeFaltas01)
@@ -197,8 +201,10 @@ Public Class FuncionarioListaDeFaltas01
             LinhaDaTabela.Nº = ContadorDeRegistos
             Entidade.Add(LinhaDaTabela)
         End While
-        Conn.Close()
         Return Entidade
+        Finally
+            Conn.Close()
+        End Try
     End Function
     Function QUANTOS_PEDIDOS(Mes50 As Integer, Ano50 As Integer) As Integer
         Dim Conn As New OleDbConnection
