@@ -30,6 +30,7 @@ Public Class FuncionarioPESQUISA
 
         objecto_de_conexao_local70.ConnectionString = String_de_conexao_local80 'aponta para a base de dados local
         objecto_de_conexao_local70.Open()
+        Try
 
         Dim str_query_local70 As String
         str_query_local70 = "SELECT CodigoFuncionario, Nome, Genero, CodigoCategoriaFuncionario, CodigoFuncaoFuncionario, Morada FROM tb02Funcionarios"
@@ -64,9 +65,11 @@ Public Class FuncionarioPESQUISA
             lista_de_FuncionarioPESQUISAS_local80.Add(FuncionarioPESQUISA_de_retorno)
         End While
 
-        objecto_de_conexao_local70.Close()
-
         Return lista_de_FuncionarioPESQUISAS_local80
+        Finally
+            objecto_de_conexao_local70.Close()
+            objecto_de_comando_local70.Dispose()
+        End Try
     End Function
     ''' <summary>
     ''' Searches for rows where the named column equals the value. Only the value is bound; the
@@ -79,6 +82,7 @@ Public Class FuncionarioPESQUISA
 
         objecto_de_conexao_local70.ConnectionString = String_de_conexao_local80 'aponta para a base de dados local
         objecto_de_conexao_local70.Open()
+        Try
 
         Dim str_query_local70 As String
         Dim str_Condicao_local50 As String
@@ -117,9 +121,11 @@ Public Class FuncionarioPESQUISA
             lista_de_FuncionarioPESQUISAS_local80.Add(FuncionarioPESQUISA_de_retorno)
         End While
 
-        objecto_de_conexao_local70.Close()
-
         Return lista_de_FuncionarioPESQUISAS_local80
+        Finally
+            objecto_de_conexao_local70.Close()
+            objecto_de_comando_local70.Dispose()
+        End Try
     End Function
 
     ''' <summary>
