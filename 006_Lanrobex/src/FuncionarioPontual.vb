@@ -17,6 +17,7 @@ Public Class FuncionarioPontual
 
         objecto_de_conexao_local70.ConnectionString = String_de_conexao_local80 'aponta para a base de dados local
         objecto_de_conexao_local70.Open()
+        Try
 
         Dim Predicador_Faltoso_local50 As String
         Dim str_mes_local00 As String
@@ -75,5 +76,8 @@ Public Class FuncionarioPontual
         Faltas_Totais = numero_total_de_registos
         Faltas_Justificadas = numero_de_registos_justificados
         Faltas_Nao_justificadas = numero_de_registos_nao_justificados
+        Finally
+            objecto_de_conexao_local70.Close()
+        End Try
     End Sub
 End Class
