@@ -64,6 +64,7 @@ Public Class FuncionarioProcessados30
         Dim conn As OleDbConnection = New OleDbConnection()
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
 
         Dim Selectcmds1 As String = "M.CodigoProcSalarial, M.CodigoFuncionario, M.SalarioHora, M.SalarioDia,"
@@ -148,13 +149,15 @@ Public Class FuncionarioProcessados30
         Resultado.CodigoCategoria = FuncionarioEcontrado.CodigoCategoria
 
 
-        Resultado.ValorInssTotal = Resultado.ValorInssEmpresa
-        ' The sum uses only the company share. For example, net 100000 + IRT 8000 + company INSS
-        ' 8000 gives 116000.
+        Resultado.ValorInssTotal = Resultado.ValorInssEmpresa + Resultado.ValorInssFuncionario
+        ' The sum uses the company and the employee shares. For example, net 100000 + IRT 8000 +
+        ' employee INSS 3000 + company INSS 8000 gives 119000.
         Resultado.DespesaTotal = Resultado.SalarioLiquido + Resultado.ValorIRT + Resultado.ValorInssTotal
 
-        conn.Close()
         Return Resultado
+        Finally
+            conn.Close()
+        End Try
     End Function
 
 
@@ -202,7 +205,7 @@ Public Class FuncionarioProcessados30
         INSS3 = Calculo_salarial.INSS3
         INSS8 = Calculo_salarial.INSS8
 
-        NovaNumeracao = Torvalor.Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb02ProcessamentoSalarial", "Numeracao")
+        NovaNumeracao = Torvalor.Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb02MembrosDaFolhaSalarial", "Numeracao")
 
         Achor1 = ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(NovaNumeracao, 3)
 
@@ -212,6 +215,7 @@ Public Class FuncionarioProcessados30
         Dim cmd As OleDbCommand = New OleDbCommand()
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
         Dim e_funcionario_cujo_salario_processou As New Funcionario(String_de_conexao_local80)
 
 
@@ -271,7 +275,9 @@ Public Class FuncionarioProcessados30
         Dim reader As OleDbDataReader = cmd.ExecuteReader()
 
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
         ' Returns the padded numbering, which ADICIONAR_TODOS_FUNCIONARIOS tests by length.
         Return Achor1
     End Function
@@ -313,6 +319,7 @@ Public Class FuncionarioProcessados30
         Dim conn As OleDbConnection = New OleDbConnection()
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim Selectcmds As String = "CodigoFuncionario"
         Dim Paragrafo1 As String = "CodigoProcSalarial = ?"
@@ -336,8 +343,10 @@ Public Class FuncionarioProcessados30
             Associado30 = BUSCAR_FUNCIONARIOS_DO_PROCESSAMENTO(IdProcessamento50, IdFuncionario80, ColectarINSS50, TipoDeCalculoSalarial50)
             Lista.Add(Associado30)
         End While
-        conn.Close()
         Return Lista
+        Finally
+            conn.Close()
+        End Try
     End Function
 
     ''' <summary>
