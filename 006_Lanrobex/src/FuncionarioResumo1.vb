@@ -30,6 +30,7 @@ Public Class FuncionarioResumo1
         Dim Comm As New OleDb.OleDbCommand
         Conect.ConnectionString = String_de_conexao_local80
         Conect.Open()
+        Try
 
         Dim Linha_da_Condição As String = " Where Excluido = False"
 
@@ -68,8 +69,10 @@ Public Class FuncionarioResumo1
             Funcinarios1.Esta_de_Feria = Funcionario.ESTE_FUNCIONARIO_ESTA_DE_FERIA_HOJE(Funcinarios1.ID, Now.Date.Date)
             TodosFuncionarios.Add(Funcinarios1)
         Loop
-        Conect.Close()
         Return TodosFuncionarios
+        Finally
+            Conect.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Name search is a contains match: "ana" becomes "%ana%", and an empty search matches every
@@ -84,6 +87,7 @@ Public Class FuncionarioResumo1
         Dim Comm As New OleDb.OleDbCommand
         Conect.ConnectionString = String_de_conexao_local80
         Conect.Open()
+        Try
 
         Dim Campos_de_Selecção As String = "CodigoFuncionario, Nome, Genero, Bi, CodigoCategoriaFuncionario, CodigoFuncaoFuncionario, Morada, Telefone, Email, EstadoSalarial"
 
@@ -124,7 +128,9 @@ Public Class FuncionarioResumo1
             TodosFuncionarios.Add(Funcinarios1)
 
         Loop
-        Conect.Close()
         Return TodosFuncionarios
+        Finally
+            Conect.Close()
+        End Try
     End Function
 End Class
