@@ -28,7 +28,8 @@ Public Class FuncionarioResumo2
         Comm.CommandText = "SELECT CodigoFuncionario, Nome, Genero, CodigoCategoriaFuncionario, CodigoFuncaoFuncionario FROM tb02Funcionarios"
         Comm.CommandType = CommandType.Text
         Comm.Connection = Conect
-        Dim Funcionarios_DT As OleDb.OleDbDataReader
+        Dim Funcionarios_DT As OleDb.OleDbDataReader = Nothing
+        Try
         Funcionarios_DT = Comm.ExecuteReader
         Dim Viatura = New Deslocacao(String_de_conexao_local80)
         Dim Todos_Funcionarios_Resumo As New List(Of FuncionarioResumo2)
@@ -55,8 +56,11 @@ Public Class FuncionarioResumo2
             Funcinarios1.Deslocacoes = Viatura.CONTA_DESLOCACOES_DE_UM_MES(Funcinarios1.ID, Mes50, Ano50)
             Todos_Funcionarios_Resumo.Add(Funcinarios1)
         Loop
-        Conect.Close()
         Return Todos_Funcionarios_Resumo
+        Finally
+            If Funcionarios_DT IsNot Nothing Then Funcionarios_DT.Close()
+            Conect.Close()
+        End Try
 
     End Function
 
