@@ -143,6 +143,19 @@ Public Class PelvoBexDocumentosTests
         Series.DESCONTINUAR_UMA_SERIE("2091Z")
         Assert.False(Series.EXISTE_UMA_SERIE_PADRAO_EM_DIA23("P"))
     End Sub
+
+    ' FrmTodasRubricas99: a budget's executed receipts of 1000.4 and expenses of 250.5 give a receipt
+    ' total and a balance with their cents.
+    <Fact>
+    Public Sub ReceitasExecutadasComCentimosNoTotalENoSaldo()
+        Dim St As String = Base("")
+        Dim Codigo As String = New Lanrobex.OrcamentoMensal99(St).ADICIONAR14(2091, 3, "admin", 1000, 800)
+        SplitFormsTests.Consultar(St, "INSERT INTO tb08RubricasDoOrcamento (CodigoRubricaOrcamento, CodigoCategoriaGasto, CodigoOrcamento, ValorPrevisto, ValorRealizado, Natureza) VALUES " &
+                                      "('0091', 'CGX1', '" & Codigo & "', 1000, 1000.4, 'Receita'), ('0092', 'CGX2', '" & Codigo & "', 800, 250.5, 'Despesa');")
+        Dim Estatistica As New Lanrobex.RubricaEstatisticamente99(St, Codigo)
+        Assert.Equal(1000.4, Estatistica.Total_Receitas_Executadas, 6)
+        Assert.Equal(749.9, Estatistica.Saldo_do_Orcamento, 6)
+    End Sub
 End Class
 
 ' 005's sales documents read as one uniform record (VendaUniversalOK, for the period's report), on a copy

@@ -208,4 +208,23 @@ Public Class PelvoBexScreensTests
             End Sub)
     End Sub
 
+    ' Fz02MenuClientes: the name search lists a client whose gender and accounting type are Null, as
+    ' the data transfer (TransferenciaUNIVERSAL) writes the clients it brings; the type reads as "D".
+    <Fact>
+    Public Sub PesquisaPorNomeListaClienteSemGeneroNemContabilidade()
+        Dim St As String = Base(Clientes & "UPDATE tb01Clientes SET GeneroDoCliente = NULL, TipoDeContabilidade = NULL WHERE CodigoCliente = 'CLX2';")
+        Dim Lista = New Lanrobex.Cliente(St, "Cliente").LISTAR_CLINTES_POR_NOME_LIKE("Cliente", "nzau")
+        Assert.Equal({"CLX2"}, Lista.Select(Function(C) C.Codigo_Cliente))
+        Assert.Equal("D", Lista(0).TipoContabilidade)
+    End Sub
+
+    ' F001CliForneCatMenu: a new category (footer code "Novo") named as one that exists is refused;
+    ' the category itself keeps its name on an edit.
+    <Fact>
+    Public Sub CategoriaNovaComONomeDeOutraEhRecusada()
+        Dim Categorias As New Lanrobex.ClienteCategoria(Base(Clientes), "Cliente")
+        Assert.True(Categorias.EXISTE_JA_UMA_CATEGORIA_ALEM_DESTA("Cliente", "Novo", "Particulares"))
+        Assert.False(Categorias.EXISTE_JA_UMA_CATEGORIA_ALEM_DESTA("Cliente", "CATX", "Particulares"))
+    End Sub
+
 End Class
