@@ -272,6 +272,16 @@ Public Class DefinicoesPeloMenuTests
         Assert.Equal("228", Lido.<documents>.<item>.<documentTotals>.<grossTotal>.Value)
     End Sub
 
+    ' The programmer's settings (FzConfigSIGENATICAS) saved with new XML keys: the save succeeds and the
+    ' settings read again hold the keys typed.
+    <Fact>
+    Public Sub AsChavesXmlGravadasNasDefinicoesDoProgramadorVoltam()
+        Dim Definicoes As New Lanrobex.ConstantesSIGENATICAS(BancoDeTeste.Base())
+        Assert.True(Definicoes.ACTUALIZAR_PARTE1(False, "123/AGT/2026", "<Privada/>", "<Publica/>", "JALNEVAN", "1.0", "Rodapé", "Certificado", "Lema", "999999999", "999999999", False, False, False, False, True))
+        Dim Lidas As Lanrobex.ConstantesSIGENATICAS = Definicoes.BUSCAR_VARIAVEIS_DO_PROGRAMADOR()
+        Assert.Equal({"<Privada/>", "<Publica/>"}, {CStr(Lidas.Chave_privadaXML), CStr(Lidas.Chave_publicaXML)})
+    End Sub
+
     Private Shared Function Consultar(ByVal St As String, ByVal Sql As String) As Object
         Using Base As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & St.Split("'"c)(3)), Comando As New Mono.Data.Sqlite.SqliteCommand(Sql, Base)
             Base.Open()

@@ -256,4 +256,25 @@ Public Class PelvoBexEstoqueTests
                                       Assert.Equal({25L, 3L}, Consultar(St, "SELECT Existencia FROM tb18LoteMateriaPrima ORDER BY CodigoLoteMatPri").Select(Function(E) CLng(E)))
                                   End Sub)
     End Sub
+
+    ' Super Armazém's stock entry (FrmEstoqueAddPro17): two costs added to the lot as FrmCadastroCustosAdd17
+    ' adds them, then the first removed with the "-" by the code the list shows: the other cost stays.
+    <Fact>
+    Public Sub CustoRemovidoDoLoteSuperDeixaOOutro()
+        Dim Custos As New CustosAdicionaisDoLoteSuper(Base(""))
+        Custos.ADICIONAR("Lt01", "Transporte", 1500, 1, 0, "75.2.1", "FT 7", "Sem comentários")
+        Custos.ADICIONAR("Lt01", "Descarga", 500, 1, 0, "75.2.2", "FT 8", "Sem comentários")
+        Assert.True(Custos.EXCLUIR_ITEM(Custos.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA("Lt01")(0).CodigoCustoDoLote))
+        Assert.Equal({"Descarga"}, Custos.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA("Lt01").Select(Function(C) C.Designacao))
+    End Sub
+
+    ' The products' stock entry (FrmEstoqueAddPro2): the same with the costs FrmCadastroCustosAdd adds.
+    <Fact>
+    Public Sub CustoRemovidoDoLoteDeixaOOutro()
+        Dim Custos As New CustosAdicionaisDoLote(Base(""))
+        Custos.ADICIONAR("Lt01", "Transporte", 1500, 1, 0, "75.2.1", "FT 7", "Sem comentários")
+        Custos.ADICIONAR("Lt01", "Descarga", 500, 1, 0, "75.2.2", "FT 8", "Sem comentários")
+        Assert.True(Custos.EXCLUIR_ITEM(Custos.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA("Lt01")(0).CodigoCustoDoLote))
+        Assert.Equal({"Descarga"}, Custos.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA("Lt01").Select(Function(C) C.Designacao))
+    End Sub
 End Class
