@@ -41,4 +41,24 @@ Public Class PelvoBexStartTests
         Assert.Equal("nova", File.ReadAllText(Path.Combine(Pasta, "Logo.png")))
     End Sub
 
+    ' The start opens today's journal when EXISTE_UM_E_UM_SO_DIARIO_PARA_HOHE1 finds not exactly one: with
+    ' two already there (a repeated open), the open is refused and no third journal or register is added.
+    <Fact>
+    Public Sub ComDoisDiariosDeHojeNaoSeAbreUmTerceiro()
+        Dim Antes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
+        Try
+            Dim Hoje As String = Now.Date.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+            Dim St As String = Base("INSERT INTO tb05Diario (DataRegistoDiario, Username, AnoFiscal, UsuarioMesmo) VALUES ('" & Hoje & "', 'admin', " & Now.Year & ", 'admin'), ('" & Hoje & "', 'admin', " & Now.Year & ", 'admin');")
+            Dim Diario As New Lanrobex.Diario(St)
+            Assert.False(Diario.EXISTE_UM_E_UM_SO_DIARIO_PARA_HOHE1(Now.Date))
+            Dim Aberto As Boolean = True
+            RHPeloMenuTests.Modais(Sub() Aberto = Diario.ADICIONAR_DIARIO_INCLUIR_CAIXA_GERAL(Now.Date, False, "admin"))
+            Assert.False(Aberto)
+            Assert.Equal({2L, 0L}, {CLng(SplitFormsTests.Consultar(St, "SELECT COUNT(*) FROM tb05Diario")(0)), CLng(SplitFormsTests.Consultar(St, "SELECT COUNT(*) FROM tb05Caixas")(0))})
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Antes
+        End Try
+    End Sub
+
 End Class

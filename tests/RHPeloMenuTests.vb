@@ -280,6 +280,17 @@ Public Class RHPeloMenuTests
         Assert.Equal("False|0", Consultar("SELECT Impostavel || '|' || CAST(ValorMinimo AS INTEGER) FROM tb02CategoriasDeSubssidio WHERE Designacao = 'Subsídio de férias'"))
     End Sub
 
+    ' Funcionários → Guia de marcha after a Declaração de serviço: the order number runs per document type
+    ' and year, so the first travel order is 001 as the declaration was (ADICIONAR_DOCUMENTO with the
+    ' arguments the two documents pass).
+    <Fact>
+    Public Sub AGuiaDeMarchaTemANumeracaoDoSeuTipo()
+        Dim Documentos As New Lanrobex.DocumentosRh(St)
+        Assert.Equal(1, Documentos.ADICIONAR_DOCUMENTO(Rui, "DS", "Banco"))
+        Assert.Equal(1, Documentos.ADICIONAR_DOCUMENTO(Rui, "GM", "Guia"))
+        Assert.Equal(2, Documentos.ADICIONAR_DOCUMENTO(Rui, "DS", "Escola"))
+    End Sub
+
 End Class
 
 ' The time clock (004) from its start: the sign-in (F000LOGIN) on the server folder, as its splash opens it.
