@@ -165,4 +165,14 @@ Public Class LanrobexTests
         Assert.True(Autocarros.EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE("Expresso", "AUTO2", "CA1"))
         Assert.False(Autocarros.EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE("Expresso", "AUTO1", "CA1"))
     End Sub
+
+    ' The client's address form (F001EnderecoDeClientes) stores a street typed as "Rua ..." with an
+    ' ampersand; made the default, that XML heads the client's invoices with the street once.
+    <Fact>
+    Public Sub EnderecoComERuaNoNomeSaiInteiroNoCabecalho()
+        Dim Enderecos As New EnderecosDeCliente(Base(), "Cliente")
+        Dim Codigo As String = Enderecos.ADICIONAR("Cli1", "Angola", "Luanda", "Luanda", "Rua Direita & Filhos", "12", "", "Vazio")
+        Dim Cabecalho As String = EnderecoAGT.CONVERTER_DE_XML_PARA_CABECALHO_DO_RELATORIO(Enderecos.BUSCAR_XML_POR_CODIGO(Codigo))
+        Assert.Equal("Luanda, Rua Direita & Filhos, 12", Cabecalho.Split({vbCrLf}, StringSplitOptions.None)(0))
+    End Sub
 End Class
