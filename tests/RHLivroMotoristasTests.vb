@@ -101,4 +101,27 @@ Public Class RHLivroMotoristasTests
         Return Chamados
     End Function
 
+    ' Issue 53: a driver saved with his phone (Novo, name, phone, Gravar) is listed with that phone, as
+    ' his Telefone holds it, not a fixed number.
+    <Fact>
+    Public Sub OMotoristaGravadoEhListadoComOSeuTelefone()
+        VendaOutrasTests.NaSessao(
+            Sub(St)
+                Dim Telefone As String = Nothing
+                Using Menu As New frmMenuSoAgViagem
+                    RHPeloMenuTests.Modais(AddressOf Menu.GERIRMOTORISTASToolStripMenuItem.PerformClick,
+                                           Sub(Ecra)
+                                               Dim Motoristas = TryCast(Ecra, F01MenuFuncionariosZ)
+                                               If Motoristas Is Nothing Then Return
+                                               Motoristas.botaoNovo.PerformClick()
+                                               Motoristas.textoNome.Text = "Carlos Mateus"
+                                               Motoristas.textoTelefone.Text = "923456789"
+                                               Motoristas.botaoGravar.PerformClick()
+                                               Telefone = CStr(Motoristas.Tabela2.Rows(0).Cells(3).Value)
+                                           End Sub)
+                End Using
+                Assert.Equal("923456789", Telefone)
+            End Sub)
+    End Sub
+
 End Class

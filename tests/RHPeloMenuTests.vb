@@ -291,6 +291,19 @@ Public Class RHPeloMenuTests
         Assert.Equal(2, Documentos.ADICIONAR_DOCUMENTO(Rui, "DS", "Escola"))
     End Sub
 
+    ' The run's expense total is what the two employees cost, each net 154 905 (the member keeps
+    ' it whole) + IRT 15 815,20 + the worker's INSS 5 280 + the employer's INSS 14 080 (8 %).
+    <Fact>
+    Public Sub ADespesaDoProcessamentoIncluiOINSSDoFuncionario()
+        Using Janela As New Form With {.Size = New Drawing.Size(1200, 700)}, Lista As New Fz01SalarioProcessa30 With {.Dock = DockStyle.Fill}
+            Janela.Controls.Add(Lista)
+            Janela.Show()
+            Dim Despesa As String = Nothing
+            Modais(AddressOf Lista.botaoRubricar2.PerformClick, Sub(Ecra) If TypeOf Ecra Is FrmSalarioProcessa30 Then Despesa = CType(Ecra, FrmSalarioProcessa30).rodapeDespesaTotal.Text)
+            Assert.Equal(2 * (154905 + 15815.2 + 5280 + 14080), CDbl(Despesa), 2)
+        End Using
+    End Sub
+
 End Class
 
 ' The time clock (004) from its start: the sign-in (F000LOGIN) on the server folder, as its splash opens it.
