@@ -67,7 +67,7 @@ Public Class Diario
         '
         '
         Dim Desabilitar_registo As Boolean
-        Desabilitar_registo = EXISTE_UM_E_UM_SO_DIARIO_PARA_HOHE1(Data50) OrElse LISTAR_DATAS_EM_QUE_HOUVE_DIARIO(Data50, Data50).Count > 0
+        Desabilitar_registo = LISTAR_DATAS_EM_QUE_HOUVE_DIARIO(Data50, Data50).Count > 0
         '
         If Desabilitar_registo = False Then
             Dim Conexao As New OleDbConnection

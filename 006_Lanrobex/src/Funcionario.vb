@@ -1102,7 +1102,6 @@ Public Class Funcionario
 
         Dim Juncao_de_tabelas_por_campo As String = "tb02Funcionarios.CodigoCategoriaFuncionario = tb02CategoriaFuncionario.CodigoCategoriaFuncionario"
         Dim Condição_de_Codigo_de_Funcionario As String = " AND tb02Funcionarios.CodigoFuncionario = ?"
-        Dim Condição_de_Esc As String = " AND tb02CategoriaFuncionario.Escalao = (SELECT Escalao FROM tb02Funcionarios WHERE CodigoFuncionario = '" & CFuncionario50 & "')"
         CONDIÇÕES = Condição_de_Codigo_de_Funcionario
 
         Dim campos_salario_hora_por_escalao As String = "tb02CategoriaFuncionario.SalarioHoraEscalao" & EscalaoNumerico50 & ","
