@@ -123,9 +123,12 @@ Public Class Gastos
         ADICIONAR_PARAMETRO(cmdj, Username50)
         ADICIONAR_PARAMETRO(cmdj, CodigoGrupoDeGastos50)
         ADICIONAR_PARAMETRO(cmdj, CodigoCaixaIndividual50)
+        Try
         readerj = cmdj.ExecuteReader()
 
-        cntj.Close()
+        Finally
+            cntj.Close()
+        End Try
 
         Return Codigo_Gasto50
     End Function
@@ -167,12 +170,15 @@ Public Class Gastos
         ADICIONAR_PARAMETRO(cmd, Codigo_Gasto50)
         ' ExecuteReader is used for the UPDATE so that RecordsAffected gives the number of rows
         ' changed.
+        Try
         reader = cmd.ExecuteReader()
 
         'Verificar se o registo foi guardado
         RecordsAffected50 = reader.RecordsAffected
 
-        cnt.Close()
+        Finally
+            cnt.Close()
+        End Try
 
         ' True only when exactly one row matched the code. An unknown code gives 0 and returns
         ' False.
@@ -208,12 +214,15 @@ Public Class Gastos
         cmd.CommandType = CommandType.Text
         cmd.Connection = cnt
         ADICIONAR_PARAMETRO(cmd, Codigo_Gasto50)
+        Try
         reader = cmd.ExecuteReader()
 
         'Verificar se o registo foi guardado
         RecordsAffected50 = reader.RecordsAffected
 
-        cnt.Close()
+        Finally
+            cnt.Close()
+        End Try
 
         If RecordsAffected50 = 1 Then
             Return True
@@ -248,12 +257,15 @@ Public Class Gastos
         cmd.Connection = cnt
         ADICIONAR_PARAMETRO(cmd, CodigoExtorno50)
         ADICIONAR_PARAMETRO(cmd, Codigo_Gasto50)
+        Try
         reader = cmd.ExecuteReader()
 
         'Verificar se o registo foi guardado
         RecordsAffected50 = reader.RecordsAffected
 
-        cnt.Close()
+        Finally
+            cnt.Close()
+        End Try
 
         If RecordsAffected50 = 1 Then
             Return True
@@ -272,7 +284,7 @@ Public Class Gastos
         cnt.ConnectionString = String_de_conexao_local80
         cnt.Open()
 
-        Dim Condicao50 As String = " WHERE CodigoCategoriaGasto = ?"
+        Dim Condicao50 As String = " WHERE CodigoGasto = ?"
         sql50 = "SELECT LancadoManualmente FROM tb08Gastos" & Condicao50 & ""
 
         cmd.CommandText = sql50
@@ -280,15 +292,18 @@ Public Class Gastos
         cmd.Connection = cnt
         ADICIONAR_PARAMETRO(cmd, CodigoCompra50)
 
+        Try
         Dim reader As OleDb.OleDbDataReader
         reader = cmd.ExecuteReader()
 
         reader.Read()
 
         Dim LancadoManualmente As Boolean = reader.Item(0)
-        cnt.Close()
 
         Return LancadoManualmente
+        Finally
+            cnt.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -400,6 +415,7 @@ Public Class Gastos
         cmd.Connection = cnt
         ADICIONAR_PARAMETRO(cmd, CodigoCompra50)
 
+        Try
         Dim reader As OleDb.OleDbDataReader
         reader = cmd.ExecuteReader()
 
@@ -445,8 +461,10 @@ Public Class Gastos
             Gasto50.Nome_Fornecedor_OU_cLIENTE = Gasto50.Codigo_Fornecedor
         End If
 
-        cnt.Close()
         Return Gasto50
+        Finally
+            cnt.Close()
+        End Try
     End Function
 
     Public Function QUANTO_ENTROU_NESTA_RUBRICA_NESTE_MES(ByVal CodigoRubrica50 As String, ByVal Ano50 As Integer, ByVal Mes50 As Integer) As Double
@@ -468,21 +486,24 @@ Public Class Gastos
         Dim Condicao50 As String
         Condicao50 = Condicao350 & Condicao_Ano
 
-        ' SUM over no matching rows gives NULL, not 0. This total also counts soft-deleted
-        ' entries, since it has no Excluido filter.
+        ' SUM over no matching rows gives NULL, read below as 0. This total also counts
+        ' soft-deleted entries, since it has no Excluido filter.
         sql17 = "SELECT SUM(ValorGasto) FROM tb08Gastos" & Condicao50 & ""
         cmd.CommandText = sql17
         cmd.CommandType = CommandType.Text
         cmd.Connection = cnt
         ADICIONAR_PARAMETRO(cmd, CodigoRubrica50)
 
+        Try
         Dim reader As OleDb.OleDbDataReader
         reader = cmd.ExecuteReader()
         reader.Read()
-        Dim Valor50 As Double = reader.Item(0)
+        Dim Valor50 As Double = If(IsDBNull(reader.Item(0)), 0, reader.Item(0))
 
-        cnt.Close()
         Return Valor50
+        Finally
+            cnt.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -511,13 +532,16 @@ Public Class Gastos
         ADICIONAR_PARAMETRO(cmd, CodigoRubrica50)
         ADICIONAR_PARAMETRO(cmd, iDoRC50)
 
+        Try
         Dim reader As OleDb.OleDbDataReader
         reader = cmd.ExecuteReader()
         reader.Read()
-        Dim Valor50 As Double = reader.Item(0)
+        Dim Valor50 As Double = If(IsDBNull(reader.Item(0)), 0, reader.Item(0))
 
-        cnt.Close()
         Return Valor50
+        Finally
+            cnt.Close()
+        End Try
     End Function
 
     Public Function EXISTE_ENTRADA_NESTA_RUBRICA_ESTE_MES(ByVal CodigoRubrica50 As String, ByVal Ano50 As Integer, ByVal Mes50 As Integer) As Boolean
@@ -545,13 +569,16 @@ Public Class Gastos
         cmd.Connection = cnt
         ADICIONAR_PARAMETRO(cmd, CodigoRubrica50)
 
+        Try
         Dim reader As OleDb.OleDbDataReader
         reader = cmd.ExecuteReader()
         reader.Read()
         Dim Total_Lancamentos50 As Integer = reader.Item(0)
 
-        cnt.Close()
         Return Total_Lancamentos50 > 0
+        Finally
+            cnt.Close()
+        End Try
     End Function
 
     Public Function EXISTE_ENTRADA_NESTA_NATUREZA(ByVal Natureza50 As String, ByVal Ano50 As Integer, ByVal Mes50 As Integer) As Boolean
@@ -591,13 +618,16 @@ Public Class Gastos
         cmd.Connection = cnt
         ADICIONAR_PARAMETRO(cmd, Natureza50)
 
+        Try
         Dim reader As OleDb.OleDbDataReader
         reader = cmd.ExecuteReader()
         reader.Read()
         Dim Total_Lancamentos50 As Integer = reader.Item(0)
 
-        cnt.Close()
         Return Total_Lancamentos50 > 0
+        Finally
+            cnt.Close()
+        End Try
     End Function
 
     Public Function QUANTO_ENTROU_NESTA_NATUREZA(ByVal Natureza50 As String, ByVal Ano50 As Integer, ByVal Mes50 As Integer) As Double
@@ -629,13 +659,16 @@ Public Class Gastos
         cmd.Connection = cnt
         ADICIONAR_PARAMETRO(cmd, Natureza50)
 
+        Try
         Dim reader As OleDb.OleDbDataReader
         reader = cmd.ExecuteReader()
         reader.Read()
-        Dim Valor50 As Double = reader.Item(0)
+        Dim Valor50 As Double = If(IsDBNull(reader.Item(0)), 0, reader.Item(0))
 
-        cnt.Close()
         Return Valor50
+        Finally
+            cnt.Close()
+        End Try
     End Function
 
 
@@ -684,6 +717,7 @@ Public Class Gastos
         cmd.Connection = cnt
         If Filtrar_Operacao50 Then ADICIONAR_PARAMETRO(cmd, Operacao50)
 
+        Try
         Dim reader As OleDb.OleDbDataReader
         reader = cmd.ExecuteReader()
 
@@ -717,9 +751,9 @@ Public Class Gastos
             Gasto50.Apelido_Categoria = reader.GetString(15)
 
 
-            If Gasto50.Codigo_Fornecedor = "Diversos" Then
+            If Gasto50.Codigo_Fornecedor <> "Diversos" Then
                 Try
-                    Dim fornecedor50 As New Cliente(String_de_conexao_local80, "Cliente")
+                    Dim fornecedor50 As New Cliente(String_de_conexao_local80, "Fornecedor")
                     Gasto50.Nome_Fornecedor_OU_cLIENTE = fornecedor50.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(Gasto50.Codigo_Fornecedor)
                 Catch ex As Exception
                     Try
@@ -735,8 +769,10 @@ Public Class Gastos
 
             list_de_gastos50.Add(Gasto50)
         End While
-        cnt.Close()
         Return list_de_gastos50
+        Finally
+            cnt.Close()
+        End Try
     End Function
 
     Public Function LISTAR_TODOS_GASTOS_DESTA_CATEGORIA(ByVal NomeCategoria50 As String, ByVal Data_Inicio50 As Date, ByVal Data_Fim50 As Date) As List(Of Gastos)
@@ -781,6 +817,7 @@ Public Class Gastos
         ' The only placeholder in this query is the category code.
         ADICIONAR_PARAMETRO(cmd, CodigoCategoria50)
 
+        Try
         Dim reader As OleDb.OleDbDataReader
         reader = cmd.ExecuteReader()
 
@@ -811,9 +848,9 @@ Public Class Gastos
 
             Gasto50.Nome_Categoria = reader.GetString(14)
 
-            If Gasto50.Codigo_Fornecedor = "Diversos" Then
+            If Gasto50.Codigo_Fornecedor <> "Diversos" Then
                 Try
-                    Dim fornecedor50 As New Cliente(String_de_conexao_local80, "Cliente")
+                    Dim fornecedor50 As New Cliente(String_de_conexao_local80, "Fornecedor")
                     Gasto50.Nome_Fornecedor_OU_cLIENTE = fornecedor50.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(Gasto50.Codigo_Fornecedor)
                 Catch ex As Exception
                     Try
@@ -829,8 +866,10 @@ Public Class Gastos
 
             list_de_gastos50.Add(Gasto50)
         End While
-        cnt.Close()
         Return list_de_gastos50
+        Finally
+            cnt.Close()
+        End Try
     End Function
 
 End Class

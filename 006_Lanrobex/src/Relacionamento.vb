@@ -212,8 +212,7 @@ Public Class Relacionamento
   End Function
   'BUSCOES BASICAS___________________________ 
   Public Function ESTE_GASTO_FOI_LANCADO_MANUALMENTE(CodigoCompra50 As String) As Boolean
-    ' Looks up by CodigoCategoriaGasto, and the first matching row alone decides the result. At
-    ' least one row must match, or reading field 0 throws.
+    ' Looks up the entry by its code. The entry must exist, or reading field 0 throws.
     Dim Sql As String
     Dim Conexao As New OleDb.OleDbConnection
     Dim Comando As New OleDb.OleDbCommand
@@ -223,7 +222,7 @@ Public Class Relacionamento
     Conexao.Open()
     '________TB08Gastos___________
 
-    Dim CMD As String = " WHERE CodigoCategoriaGasto = ?"
+    Dim CMD As String = " WHERE CodigoGasto = ?"
     Sql = "SELECT LancadoManualmente FROM tb08Gastos" & CMD & ""
     Comando.CommandText = Sql
     Comando.CommandType = CommandType.Text
@@ -263,9 +262,8 @@ Public Class Relacionamento
 
     LeitorDeDados = Comando.ExecuteReader   'Cria o objecto LeitorDeDados através do comando "ExecuteReader" 
     LeitorDeDados.Read()
-    ' SUM over no matching rows gives Null. EXISTE_ENTRADA_NESTA_RUBRICA_ESTE_MES applies the same
-    ' filter and can tell first whether any row exists.
-    Dim Quantidade As Double = LeitorDeDados(0)
+    ' SUM over no matching rows gives Null, read here as 0.
+    Dim Quantidade As Double = If(IsDBNull(LeitorDeDados(0)), 0, LeitorDeDados(0))
     Conexao.Close()    'Feecha a ligação
     Return Quantidade
   End Function
@@ -291,7 +289,7 @@ Public Class Relacionamento
 
     LeitorDeDados = Comando.ExecuteReader   'Cria o objecto LeitorDeDados através do comando "ExecuteReader" 
     LeitorDeDados.Read()
-    Dim Quantidade As Double = LeitorDeDados(0)
+    Dim Quantidade As Double = If(IsDBNull(LeitorDeDados(0)), 0, LeitorDeDados(0))
     Conexao.Close()    'Feecha a ligação
     Return Quantidade
   End Function
@@ -395,9 +393,8 @@ Public Class Relacionamento
 
     LeitorDeDados = Comando.ExecuteReader   'Cria o objecto LeitorDeDados através do comando "ExecuteReader" 
     LeitorDeDados.Read()
-    ' When the filter matches no row, SUM returns Null. EXISTE_ENTRADA_NESTA_NATUREZA with the
-    ' same arguments reports whether any row matches.
-    Dim Quantidade As Double = LeitorDeDados(0)
+    ' When the filter matches no row, SUM returns Null, read here as 0.
+    Dim Quantidade As Double = If(IsDBNull(LeitorDeDados(0)), 0, LeitorDeDados(0))
     Conexao.Close()    'Feecha a ligação
     Return Quantidade
   End Function
