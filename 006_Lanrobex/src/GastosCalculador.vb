@@ -26,7 +26,7 @@ Public Class GastosCalculador
     ''' </summary>
     Public Function BUSCA_SALDO_DE_HOJE(ByVal Data_Diario50 As String) As GastosCalculador
         'INICIA O OLEDDBCONTION'''''''''''''''''''''''''''''''''''''''''''''''''
-        Dim Conexao_local50 As New OleDbConnection
+        Using Conexao_local50 As New OleDbConnection
         Dim Coando_local50 As New OleDbCommand
         Conexao_local50.ConnectionString = Me.String_de_conexao_local80
         Conexao_local50.Open()
@@ -92,6 +92,7 @@ Public Class GastosCalculador
         ' With no matching rows every field is 0.
         Obj.Saldo_Total = Obj.Entradas_Tatais - Obj.Saidas_Totais
         Return Obj
+        End Using
     End Function
 
 
@@ -101,7 +102,7 @@ Public Class GastosCalculador
     ''' </summary>
     Public Function BUSCA_SALDO_DESTA_CAIXA(ByVal Codigo_Caixa50 As String) As GastosCalculador
         'INICIA O OLEDDBCONTION'''''''''''''''''''''''''''''''''''''''''''''''''
-        Dim Conexao_local50 As New OleDbConnection
+        Using Conexao_local50 As New OleDbConnection
         Dim Coando_local50 As New OleDbCommand
         Conexao_local50.ConnectionString = Me.String_de_conexao_local80
         Conexao_local50.Open()
@@ -157,6 +158,7 @@ Public Class GastosCalculador
         Obj.Saidas_Totais = Obj.Saidas_Caixa + Obj.Saidas_Banco
         Obj.Saldo_Total = Obj.Entradas_Tatais - Obj.Saidas_Totais
         Return Obj
+        End Using
     End Function
 
 
