@@ -45,6 +45,7 @@ Public Class GastosDeMatPriDoPacote
         Conexao_local50.ConnectionString = Me.String_de_conexao_local80
         'ABRIR A CONEXAO
         Conexao_local50.Open()
+        Try
 
         '3-PASSAR OS VALORES AOS QUTROS DOIS OBJETOS
         Dim Campos_local50 As String = "Numeracao, CodigoDetalhePacote, CodigoPacote, CodigoMateriaPrima, CodigoLoteMatPri, Quantidade"
@@ -75,8 +76,10 @@ Public Class GastosDeMatPriDoPacote
         Dim LEITOR_DE_DADOS_DO_COMANDO As OleDbDataReader = Comando_local50.ExecuteReader
         'informar caso tenha adicionado
         MessageBox.Show("Adicionado com sucesso!")
+        Finally
         'fechar o OLDBCONNECTION para nao deixar muitas connexoes abertas
         Conexao_local50.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -147,7 +150,8 @@ Public Class GastosDeMatPriDoPacote
         Comando_local50.Connection = Conexao_local50
 
         'RECECOES DE DADOS------------------------------------------------------------------------------------------------------
-        Dim Resultados_local50 As OleDbDataReader = Comando_local50.ExecuteReader
+        Try
+        Using Resultados_local50 As OleDbDataReader = Comando_local50.ExecuteReader
         'PASSAR PARA VARIAVES ESTES REGISTOS
         Resultados_local50.Read()
         Objecto_local50 = New GastosDeMatPriDoPacote(Me.String_de_conexao_local80)
@@ -169,8 +173,11 @@ Public Class GastosDeMatPriDoPacote
         Objecto_local50.Nome_Mat_Prima = MATERIA_PRIMA_Local50.BUSCAR_NOME_DE_UMA_MAT_PRIMA_POR_CODIGO(Objecto_local50.Codigo_da_Materia_Prima)
         'TERMINOU
         Objecto_local50.Nome_Pacote = OBJ_PACOTE_Local50.BUSCAR_nome(Objecto_local50.Codigo_do_Pacote)
+        End Using
+        Finally
         'fECHAR A CONEXAO
         Conexao_local50.Close()
+        End Try
         Return Objecto_local50
     End Function
 
