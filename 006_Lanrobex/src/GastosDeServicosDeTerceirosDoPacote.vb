@@ -38,19 +38,19 @@ Public Class GastosDeServicosDeTerceirosDoPacote
         '3-PASSAR OS VALORES AOS QUTROS DOIS OBJETOS
         Dim Campos_local50 As String = "Numeracao, CodigoGastoDoPacote, Designacao, CodigoPacote, Valor, Historico"
 
-        ' Valor is written into the SQL text between the second and third "?", so it takes no
-        ' parameter.
-        Dim Valores_local50 As String = "" & Novo_Numeracacao_para_este_meno_local50 & ", '" & Novo_Codigo_De_Gasto_deste_Pacote_local50 & "', ?, ?, '" & Valor50 & "', ?"
+        ' Valor is the third "?", so it is passed as a parameter like the other values.
+        Dim Valores_local50 As String = "" & Novo_Numeracacao_para_este_meno_local50 & ", '" & Novo_Codigo_De_Gasto_deste_Pacote_local50 & "', ?, ?, ?, ?"
 
         'PASSAR OS VALORES PARA DOE PARA O OBJETO COMANDO
         Dim STRING_CMD_local50 As String = "INSERT INTO tb18ServicosDeTerceirosDoPacote (" & Campos_local50 & ") VALUES (" & Valores_local50 & ")"
         'passar pata a proprieade comando text do objeto comando
         Comando_local50.CommandText = STRING_CMD_local50
         ' Parameters are bound by position and fill the "?" marks in order: Designacao,
-        ' CodigoPacote, then Historico. Adding them in another order puts values into the wrong
+        ' CodigoPacote, Valor, then Historico. Adding them in another order puts values into the wrong
         ' columns.
         Comando_local50.Parameters.AddWithValue("?", If(Designacao50, ""))
         Comando_local50.Parameters.AddWithValue("?", If(Codigo_Pacote50, ""))
+        Comando_local50.Parameters.AddWithValue("?", Valor50)
         Comando_local50.Parameters.AddWithValue("?", If(Historico50, ""))
 
         Comando_local50.CommandType = CommandType.Text
@@ -84,6 +84,7 @@ Public Class GastosDeServicosDeTerceirosDoPacote
         Conexao_local50.ConnectionString = Me.String_de_conexao_local80
         'ABRIR A CONEXAO-----------------------------------------------------------------------------------------------
         Conexao_local50.Open()
+        Try
         'O ARIAVLE limitador
         Dim limit_local50 As String = "CodigoGastoDoPacote = ?"
         'PANTILHA SQL OBTIDA COM O VACOMPS E O NOEM DA TABADO
@@ -108,8 +109,10 @@ Public Class GastosDeServicosDeTerceirosDoPacote
         Objecto_local50.Historico = Resultados_local50.GetString(4)
 
 
-        Conexao_local50.Close()
         Return Objecto_local50
+        Finally
+        Conexao_local50.Close()
+        End Try
     End Function
 
 
