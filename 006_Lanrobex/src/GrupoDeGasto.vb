@@ -114,7 +114,7 @@ Public Class GrupoDeGasto
         ' OLE DB binds ? by position, not by name. The order of these four adds must match the
         ' order of the placeholders. A null string is sent as an empty string.
         Comando_SQL_local.Parameters.AddWithValue("@IdActividade", If(Actividade50, ""))
-        Comando_SQL_local.Parameters.AddWithValue("@Comentario", If(Comentario50, ""))
+        Comando_SQL_local.Parameters.AddWithValue("@Comentario", ComentarioDoGrupo)
         Comando_SQL_local.Parameters.AddWithValue("@CodigoCaixa", If(Codigo_Caixa50, ""))
         Comando_SQL_local.Parameters.AddWithValue("@CodigoCaixaIndividual", If(CodigoCaixaIndividual50, ""))
         Comando_SQL_local.CommandType = CommandType.Text
@@ -359,6 +359,7 @@ Public Class GrupoDeGasto
 
         Dim RESULTADO As OleDb.OleDbDataReader
 
+        Try
         RESULTADO = BUSCA_CATEGORIA_COMANDO.ExecuteReader
         ' The result of Read is not checked; a missing row surfaces as an exception on Item(0).
         RESULTADO.Read()
@@ -379,8 +380,10 @@ Public Class GrupoDeGasto
         ListaNumeracao.Valor_Banco = RESULTADO.Item(11)
         ListaNumeracao.Valor_Cliente = RESULTADO.Item(12)
 
-        LIGACAO_A_TABELA_CATEGORIAS_DE_GASTOS.Close()
         Return ListaNumeracao
+        Finally
+            LIGACAO_A_TABELA_CATEGORIAS_DE_GASTOS.Close()
+        End Try
 
     End Function
 
