@@ -36,18 +36,22 @@ Public Class HoraExtra
         leitor = Comandobd.ExecuteReader
         ' The Read result is not checked, so a missing record makes the reads below throw, as does
         ' a DBNull in a String or Date column.
-        leitor.Read()
-        Dim c As New HoraExtra(String_de_conexao_local)
-        c.Codigo_Funcionario = leitor.Item(0)
-        c.Codigo_Hora_Extra = leitor.Item(1)
-        c.Data_Trabalho = leitor.Item(2)
-        c.Data_Registo = leitor.Item(3)
-        c.Comentario = leitor.Item(4)
-        Dim Nome As String = leitor.Item(5)
-        c.Quantidade = leitor(6)
-        c.Username2 = leitor.Item(7)
-        ConexaoBD.Close()
-        Return c
+        Try
+            leitor.Read()
+            Dim c As New HoraExtra(String_de_conexao_local)
+            c.Codigo_Funcionario = leitor.Item(0)
+            c.Codigo_Hora_Extra = leitor.Item(1)
+            c.Data_Trabalho = leitor.Item(2)
+            c.Data_Registo = leitor.Item(3)
+            c.Comentario = leitor.Item(4)
+            Dim Nome As String = leitor.Item(5)
+            c.Quantidade = leitor(6)
+            c.Username2 = leitor.Item(7)
+            Return c
+        Finally
+            leitor.Close()
+            ConexaoBD.Close()
+        End Try
     End Function
     Public Sub ADICIONAR_HORA_EXTRA(CodigoFuncionario50 As String, Data_Trabalho50 As Date,
  Data_Registo50 As Date, Comentario50 As String, Username50 As String,
