@@ -59,6 +59,7 @@ Public Class Hospedaria_Hospede
         Dim cmd17 As New OleDbCommand
         con69.ConnectionString = String_de_conexao_local80
         con69.Open()
+        Try
         Dim CAMPO As String = "Numeracao, CodigoCategoriaHospede, CodigoHospede, CodigoCaixa, Nome, BI, DataEntrada, DataSaida, HoraEntrada, HoraSaida, MinutoEntrada, MinutoSaida, Comentario, Username, CodigoQuarto, CodigoCliente, Estado"
         Dim VALORES As String
         ' Six plus eleven placeholders make seventeen, one for each column in CAMPO. A new column
@@ -94,7 +95,9 @@ Public Class Hospedaria_Hospede
         ' The INSERT runs here. The reader carries no rows.
         Dim reader8 As OleDbDataReader = cmd17.ExecuteReader()
         MessageBox.Show("ADICIONADA COM SUCESSO")
-        con69.Close()
+        Finally
+            con69.Close()
+        End Try
     End Sub
 
 
@@ -133,6 +136,7 @@ Public Class Hospedaria_Hospede
         Dim cmd17 As New OleDbCommand
         con69.ConnectionString = String_de_conexao_local80
         con69.Open()
+        Try
         Dim CONDICAO As String = "CodigoHospede = ?"
 
         Dim CAMPO1 As String = "CodigoCategoriaHospede, CodigoHospede, Nome, BI, DataEntrada, "
@@ -161,8 +165,10 @@ Public Class Hospedaria_Hospede
         pegar.MinutoEntrada = reader8.GetInt32(8)
         pegar.MinutoSaida = reader8.GetInt32(9)
         pegar.Comentario = reader8.GetString(10)
-        con69.Close()
         Return pegar
+        Finally
+            con69.Close()
+        End Try
     End Function
 
     ''' <summary>
