@@ -58,6 +58,7 @@ Public Class Hospedaria_Hospede_Resumo_Geri
         Dim cmdText As String = "SELECT " & CAMPO & " FROM tb04Hospedes" & " WHERE " & CONDICAO & ""
 
         Dim Quarto_Ref As String
+        Try
         cmdText = cmdText
         cmd17.CommandText = cmdText : cmd17.CommandType = CommandType.Text : cmd17.Connection = con69
         cmd17.Parameters.AddWithValue("@CodigoHospede", If(Codigo_Categoria_Cliente50, ""))
@@ -88,8 +89,10 @@ Public Class Hospedaria_Hospede_Resumo_Geri
         ' The room lookup runs while this reader is still open on con69.
         pegar.Quarto = P_Quarto.BUSCAR_NOME_DE_UM_QUARTO(Quarto_Ref)
 
-        con69.Close()
         Return pegar
+        Finally
+        con69.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Lists every stay. Nº counts rows from 1 in read order, so the third row read gets "3". There
@@ -108,6 +111,7 @@ Public Class Hospedaria_Hospede_Resumo_Geri
 
         Dim CAMPO As String = CAMPO1 & CAMPO2 & CAMPO3
         Dim cmdText As String = "SELECT " & CAMPO & " FROM tb04Hospedes"
+        Try
         cmdText = cmdText
         cmd17.CommandText = cmdText
         cmd17.CommandType = CommandType.Text
@@ -147,8 +151,10 @@ Public Class Hospedaria_Hospede_Resumo_Geri
             ListaDestaTabela.Add(pegar)
         End While
 
-        con69.Close()
         Return ListaDestaTabela
+        Finally
+        con69.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Matches the name anywhere because of the % on both sides. For example, "ana" finds
