@@ -22,7 +22,7 @@ Public Class Hotel_CategoriaQuarto
         String_de_conexao_local80 = String_de_conexao_local50
     End Sub
     Public Sub ADICIONAR(Designacao50 As String, Numero_Quartos50 As Integer, Preco_Hora50 As Double, Preco_Dia50 As Double, ByVal Comentario50 As String, CustoMercadoriaHora50 As Double, CustoMercadoriaDia50 As Double)
-        Dim Novo As Integer = Torvalor.Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "Hospedaria_CategoriaQuartos", "Numeracao")
+        Dim Novo As Integer = Torvalor.Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb04CategoriaQuartos", "Numeracao")
         ' The code is "Q0" followed by the new number, so 7 gives "Q07" and 12 gives "Q012".
         Dim Novo_Codigo As String = "Q0" & Novo
         'ABRIR CONECÇĂO COM A BANCO
@@ -117,6 +117,7 @@ Public Class Hotel_CategoriaQuarto
         Dim Quarto70 As Hotel_CategoriaQuarto
 
         Quarto70 = New Hotel_CategoriaQuarto(String_de_conexao_local80)
+        Try
         ' Numero receives the stored Numeracao value, converted to text.
         Quarto70.Numero = READER.GetInt32(0)
         Quarto70.Codigo_Quarto = READER.GetString(1)
@@ -128,6 +129,10 @@ Public Class Hotel_CategoriaQuarto
         Quarto70.Comentario = READER.GetString(6)
         Quarto70.CMV_Hora = READER.GetDouble(7)
         Quarto70.CMV_Dia = READER.GetDouble(8)
+        Catch
+            CONEXAO.Close()
+            Throw
+        End Try
 
 
         CONEXAO.Close()
@@ -157,7 +162,12 @@ Public Class Hotel_CategoriaQuarto
         READER = COMANDO.ExecuteReader
         READER.Read()
         Dim Resposta As String
-        Resposta = (READER.GetString(0))
+        Try
+            Resposta = (READER.GetString(0))
+        Catch
+            CONEXAO.Close()
+            Throw
+        End Try
         CONEXAO.Close()
         Return Resposta
     End Function
@@ -183,7 +193,12 @@ Public Class Hotel_CategoriaQuarto
         READER = COMANDO.ExecuteReader
         READER.Read()
         Dim Resposta As String
-        Resposta = (READER.GetString(0))
+        Try
+            Resposta = (READER.GetString(0))
+        Catch
+            CONEXAO.Close()
+            Throw
+        End Try
         CONEXAO.Close()
         Return Resposta
     End Function

@@ -27,9 +27,6 @@ CREATE TABLE Empresa (
   SenhaDoAdmin TEXT COLLATE NOCASE,
   Apelido TEXT COLLATE NOCASE
 );
-CREATE TABLE Hospedaria_CategoriaQuartos (
-  Numeracao INTEGER DEFAULT 0
-);
 CREATE TABLE Hospedaria_Hospedes (
   BI TEXT COLLATE NOCASE,
   CodigoCategoriaHospede TEXT COLLATE NOCASE,
