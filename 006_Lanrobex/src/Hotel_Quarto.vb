@@ -218,6 +218,7 @@ Public Class Hotel_Quarto
         OleDbCommand.Connection = OleDbConnection
         OleDbCommand.Parameters.AddWithValue("@CodigoQuarto", If(Codigo_Quarto50, ""))
 
+        Try
         Dim OleDbDataReader As OleDb.OleDbDataReader = OleDbCommand.ExecuteReader()
         ' Only the first matching row is read. If no row matches, Read returns False and the
         ' GetString calls below throw. A NULL column also makes GetString throw.
@@ -232,9 +233,10 @@ Public Class Hotel_Quarto
         Hotel_Quarto.Estado = OleDbDataReader.GetString(3)
         Hotel_Quarto.Comentario = OleDbDataReader.GetString(4)
 
-        OleDbConnection.Close()
-
         Return Hotel_Quarto
+        Finally
+            OleDbConnection.Close()
+        End Try
 
     End Function
 
@@ -258,6 +260,7 @@ Public Class Hotel_Quarto
         OleDbCommand.Connection = OleDbConnection
         OleDbCommand.Parameters.AddWithValue("@Designacao", If(Designacao50, ""))
 
+        Try
         Dim OleDbDataReader As OleDb.OleDbDataReader = OleDbCommand.ExecuteReader()
         ' If no room has that name, Read returns False and GetString throws.
         OleDbDataReader.Read()
@@ -266,9 +269,10 @@ Public Class Hotel_Quarto
         Codigo_Quarto = OleDbDataReader.GetString(0)
 
 
-        OleDbConnection.Close()
-
         Return Codigo_Quarto
+        Finally
+            OleDbConnection.Close()
+        End Try
 
     End Function
 
@@ -291,6 +295,7 @@ Public Class Hotel_Quarto
         OleDbCommand.Connection = OleDbConnection
         OleDbCommand.Parameters.AddWithValue("@Designacao", If(Designacao50, ""))
 
+        Try
         Dim OleDbDataReader As OleDb.OleDbDataReader = OleDbCommand.ExecuteReader()
         OleDbDataReader.Read()
 
@@ -298,9 +303,10 @@ Public Class Hotel_Quarto
         Codigo_Quarto = OleDbDataReader.GetString(0)
 
 
-        OleDbConnection.Close()
-
         Return Codigo_Quarto
+        Finally
+            OleDbConnection.Close()
+        End Try
     End Function
 
     Public Function BUSCAR_NOME_DE_UM_QUARTO(ByVal Codigo_Quarto50 As String) As String
@@ -319,15 +325,17 @@ Public Class Hotel_Quarto
         OleDbCommand.Connection = OleDbConnection
         OleDbCommand.Parameters.AddWithValue("@CodigoQuarto", If(Codigo_Quarto50, ""))
 
+        Try
         Dim OleDbDataReader As OleDb.OleDbDataReader = OleDbCommand.ExecuteReader()
         OleDbDataReader.Read()
 
         Dim Designacao As String
         Designacao = OleDbDataReader.GetString(0)
 
-        OleDbConnection.Close()
-
         Return Designacao
+        Finally
+            OleDbConnection.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -365,6 +373,7 @@ Public Class Hotel_Quarto
         OleDbCommand.Connection = OleDbConnection
         OleDbCommand.Parameters.AddWithValue("@CodigoQuarto", If(Codigo_Quarto50, ""))
 
+        Try
         Dim OleDbDataReader As OleDb.OleDbDataReader = OleDbCommand.ExecuteReader()
 
         OleDbDataReader.Read()
@@ -378,9 +387,10 @@ Public Class Hotel_Quarto
         Hospedaria_Detalhes_Quarto.Custo_M_V_Hora = OleDbDataReader.GetDouble(2)
         Hospedaria_Detalhes_Quarto.Custo_M_V_Dia = OleDbDataReader.GetDouble(3)
 
-        OleDbConnection.Close()
-
         Return Hospedaria_Detalhes_Quarto
+        Finally
+            OleDbConnection.Close()
+        End Try
 
     End Function
 
