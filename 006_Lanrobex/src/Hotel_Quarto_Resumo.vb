@@ -40,8 +40,9 @@ Public Class Hotel_Quarto_Resumo
         OleDbCommand.Connection = OleDbConnection
         OleDbCommand.Parameters.AddWithValue("@CodigoCategoriaQuarto", If(Codigo_Categoria_Quarto50, ""))
 
-        Dim OleDbDataReader As OleDb.OleDbDataReader = OleDbCommand.ExecuteReader()
         Dim ListadeQuartos As New List(Of Hotel_Quarto_Resumo)
+        Try
+        Using OleDbDataReader As OleDb.OleDbDataReader = OleDbCommand.ExecuteReader()
 
         While OleDbDataReader.Read
 
@@ -54,8 +55,10 @@ Public Class Hotel_Quarto_Resumo
             ListadeQuartos.Add(Hotel_Quarto_Resumo)
 
         End While
-
-        OleDbConnection.Close()
+        End Using
+        Finally
+            OleDbConnection.Close()
+        End Try
 
         Return ListadeQuartos
     End Function
