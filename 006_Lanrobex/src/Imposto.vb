@@ -144,6 +144,7 @@ Public Class Imposto
         Dim Read As OleDbDataReader
         Conn.ConnectionString = String_de_conexao_local80
         Conn.Open()
+        Try
 
         Cmd.CommandText = Queri
         Cmd.CommandType = CommandType.Text
@@ -169,8 +170,10 @@ Public Class Imposto
         Imposto.Excluido = CStr(Read(9))
         Imposto.Estado = CStr(Read(10))
         Imposto.Nome_Categoria = CStr(Read(11))
-        Conn.Close()
         Return Imposto
+        Finally
+            Conn.Close()
+        End Try
     End Function
 
     Public Function BUSCAR_UM_IMPOSTO_POR_CODIGO(Codigo_do_Imposto50 As String) As Imposto
@@ -190,6 +193,7 @@ Public Class Imposto
         Dim Read As OleDbDataReader
         Conn.ConnectionString = String_de_conexao_local80
         Conn.Open()
+        Try
 
         Cmd.CommandText = Queri
         Cmd.CommandType = CommandType.Text
@@ -212,8 +216,10 @@ Public Class Imposto
         Imposto.Excluido = CStr(Read(9))
         Imposto.Estado = CStr(Read(10))
         Imposto.Nome_Categoria = CStr(Read(11))
-        Conn.Close()
         Return Imposto
+        Finally
+            Conn.Close()
+        End Try
     End Function
 
     Public Function BUSCAR_UM_IMPOSTO_POR_CODIGO_DA_CATEGORIA_E_CODIGO_IMPOSTO_AGT(Codigo_Categoria50 As String, ByVal Codigo_Imposto_AGT50 As String) As Imposto
@@ -235,6 +241,7 @@ Public Class Imposto
         Dim Read As OleDbDataReader
         Conn.ConnectionString = String_de_conexao_local80
         Conn.Open()
+        Try
 
         Cmd.CommandText = Queri
         Cmd.CommandType = CommandType.Text
@@ -257,8 +264,10 @@ Public Class Imposto
         Imposto.Excluido = CStr(Read(9))
         Imposto.Estado = CStr(Read(10))
         Imposto.Nome_Categoria = CStr(Read(11))
-        Conn.Close()
         Return Imposto
+        Finally
+            Conn.Close()
+        End Try
     End Function
 
     Public Function BUSCAR_UM_IMPOSTO_PADRAO(Codigo_Categoria50 As String, ByVal Codigo_Imposto_AGT50 As String) As Imposto
@@ -429,6 +438,7 @@ Public Class Imposto
         Dim Read As OleDbDataReader
         Conn.ConnectionString = String_de_conexao_local80
         Conn.Open()
+        Try
 
         ' Looks up by CodigoImposto. An unknown code makes GetString throw because Read found no
         ' row.
@@ -440,7 +450,9 @@ Public Class Imposto
         Read = Cmd.ExecuteReader
         Read.Read()
         nOME = Read.GetString(0)
-        Conn.Close()
+        Finally
+            Conn.Close()
+        End Try
         Return nOME
     End Function
 
