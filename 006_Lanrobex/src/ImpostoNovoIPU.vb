@@ -26,6 +26,7 @@ Public Class ImpostoNovoIPU
         Conn.ConnectionString = String_de_conexao_local50
 
         Conn.Open()
+        Try
         Dim Colunas1 As String = "CodigoTipoRetencao, PossuiRetencaoNaFonte,"
         Dim Colunas2 As String = "TaxaRetencaoNaFonte"
         Dim Colunas As String = Colunas1 & Colunas2
@@ -50,8 +51,10 @@ Public Class ImpostoNovoIPU
         IPU_Alvo.PossuiRetencao = If(IsDBNull(Reader.Item("PossuiRetencaoNaFonte")), False, Reader.Item("PossuiRetencaoNaFonte").ToString)
         IPU_Alvo.TaxaRetencao = If(IsDBNull(Reader.Item("TaxaRetencaoNaFonte")), 0, Reader.Item("TaxaRetencaoNaFonte").ToString)
 
-        Conn.Close()
         Return IPU_Alvo
+        Finally
+            Conn.Close()
+        End Try
     End Function
 
 
@@ -66,6 +69,7 @@ Public Class ImpostoNovoIPU
         Conn.ConnectionString = String_de_conexao_local50
 
         Conn.Open()
+        Try
         Dim Colunas As String = "PrecoUnitario, Quantidade, DescontoComercial, ValorUnitarioRetencao"
 
         Dim sql As String = "SELECT " & Colunas & " FROM tb011DetalheServicosRealizados WHERE CodigoVendaServico = ?"
@@ -95,8 +99,10 @@ Public Class ImpostoNovoIPU
         End While
 
 
-        Conn.Close()
         Return Total
+        Finally
+            Conn.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -110,6 +116,7 @@ Public Class ImpostoNovoIPU
         Conn.ConnectionString = String_de_conexao_local50
 
         Conn.Open()
+        Try
         Dim Colunas As String = "PrecoUnitario, Quantidade, DescontoComercial, ValorUnitarioRetencao"
 
         Dim sql As String = "SELECT " & Colunas & " FROM tb011DetalheServicosRealizados WHERE CodigoVendaServico = ?"
@@ -138,8 +145,10 @@ Public Class ImpostoNovoIPU
         End While
 
 
-        Conn.Close()
         Return Total
+        Finally
+            Conn.Close()
+        End Try
     End Function
 
 End Class
