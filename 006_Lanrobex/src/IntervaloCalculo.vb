@@ -25,24 +25,24 @@ Public Class IntervaloCalculo
         Dim subestrativo_Minutos_trabalhados As Integer = 0
         'BUSCA DIRECTAMENTE NA BASE DE DADOS
 
-        Dim cn As New OleDbConnection
-        Dim cmd As New OleDbCommand
+        Using cn As New OleDbConnection
+        Using cmd As New OleDbCommand
         cn.ConnectionString = String_de_conexao_local
         cn.Open()
         Dim Filds1 As String
         Dim ConsultaSQL As String
         Filds1 = "CodigoIntervaloDoFuncionario"
-        ' The date is written into the SQL as text in the current culture's format. The two
-        ' positional parameters must be added in this order: category, then employee.
-        Dim WHERE As String = " WHERE Excluido = False AND CDATE(DataRegisto) = CDATE('" & Data50 & "')" &
+        ' The date is passed as a parameter. The three
+        ' positional parameters must be added in this order: date, category, then employee.
+        Dim WHERE As String = " WHERE Excluido = False AND CDATE(DataRegisto) = ?" &
                                     " AND CodigoCategoriaIntervalo = ? AND CodigoFuncionario = ?"
         Dim FILD As String = Filds1
         ConsultaSQL = "SELECT " & FILD & " FROM tb02IntervalosDoFuncionario" & WHERE & "" : ConsultaSQL = ConsultaSQL
         cmd.CommandText = ConsultaSQL : cmd.CommandType = CommandType.Text : cmd.Connection = cn
+        cmd.Parameters.Add("@DataRegisto", OleDbType.Date).Value = Data50.Date
         cmd.Parameters.AddWithValue("@CodigoCategoria", If(iDcATEGORIA50, String.Empty))
         cmd.Parameters.AddWithValue("@CodigoFuncionario", If(iDfUNC50, String.Empty))
-        Dim dr As OleDbDataReader
-        dr = cmd.ExecuteReader()
+        Using dr As OleDbDataReader = cmd.ExecuteReader()
         Dim ListaInterval As New List(Of IntervalosDoFuncionario)
         While dr.Read()
             Dim MyIntervaloE As New IntervalosDoFuncionario(String_de_conexao_local)
@@ -51,7 +51,10 @@ Public Class IntervaloCalculo
             TotalTempoIntervalo = TotalTempoIntervalo + MyIntervaloAcompanhado.TempoDecorrido
             ListaInterval.Add(MyIntervaloAcompanhado)
         End While
+        End Using
+        End Using
         cn.Close()
+        End Using
         ' The difference is floored at 0, so TotalExcessoDeIntrvalos is never negative.
         Dim Analise As Integer = TotalTempoIntervalo - TempoMaximoCalculado
         If Analise > 0 Then
