@@ -139,6 +139,7 @@ Public Class Inventario
         cmd80.Connection = pgcn80
         cmd80.Parameters.AddWithValue("@CodigoInventario", If(IdProcessamento50, ""))
 
+        Try
         sql80 = cmd80.ExecuteReader()
 
         sql80.Read()
@@ -156,8 +157,9 @@ Public Class Inventario
         Vigentes80.TotalErros = sql80(8)
         Vigentes80.Confirmado = sql80(9)
         Vigentes80.TaxaExecussao = sql80(10)
-
-        pgcn80.Close()
+        Finally
+            pgcn80.Close()
+        End Try
         Return Vigentes80
     End Function
 
@@ -242,9 +244,9 @@ Public Class Inventario
 
 
         Try
-            ' With TotalProdutos50 = 0 this Double division does not throw. It yields NaN or
-            ' Infinity, and that value is written.
-            TaxaExecussao80 = (TotalProcessados50 / TotalProdutos50) * 100
+            ' With TotalProdutos50 = 0 this Double division does not throw, so it is skipped
+            ' and the rate stays 0.
+            If TotalProdutos50 <> 0 Then TaxaExecussao80 = (TotalProcessados50 / TotalProdutos50) * 100
         Catch ex As Exception
 
         End Try
@@ -317,7 +319,7 @@ Public Class Inventario
 
 
         Try
-            TaxaExecussao80 = (TotalProcessados50 / TotalProdutos50) * 100
+            If TotalProdutos50 <> 0 Then TaxaExecussao80 = (TotalProcessados50 / TotalProdutos50) * 100
         Catch ex As Exception
 
         End Try
