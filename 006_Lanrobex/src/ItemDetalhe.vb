@@ -420,6 +420,7 @@ Public Class ItemDetalhe
 
         RectangleCabinetsRows65 = 0
 
+        Try
         While Leitor.Read
             RectangleCabinetsRows65 = RectangleCabinetsRows65 + 1
             Cursor_Cabinets80 = New ItemDetalhe(Me.String_de_conexao_local80)
@@ -427,12 +428,15 @@ Public Class ItemDetalhe
             Cursor_Cabinets80.Codigo_Lote = Leitor.GetString(1)
             Cursor_Cabinets80.Quantidade = Leitor.GetInt32(2)
             Cursor_Cabinets80.Preco_Compra = Leitor.GetDouble(3)
-            Cursor_Cabinets80.CodigoProduto = Leitor.GetDouble(4)
+            Cursor_Cabinets80.CodigoProduto = Leitor.GetString(4)
 
             Lista50.Add(Cursor_Cabinets80)
         End While
 
-        Conexao_com_Banco_de_Dados.Close()
+        Finally
+            Leitor.Close()
+            Conexao_com_Banco_de_Dados.Close()
+        End Try
         Return Lista50
 
     End Function
