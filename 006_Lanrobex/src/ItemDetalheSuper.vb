@@ -248,6 +248,7 @@ Public Class ItemDetalheSuper
         LeitorDeDados = Comando.ExecuteReader
         Dim ListaDeItensDeDetalhe As New List(Of ItemDetalheSuper)
         Dim numero As Integer = 0
+        Try
         While LeitorDeDados.Read
             numero += 1
             Dim ItemDoCexto As New ItemDetalheSuper(String_de_conexao_local80)
@@ -257,10 +258,12 @@ Public Class ItemDetalheSuper
             ItemDoCexto.Codigo_Lote = LeitorDeDados.GetString(1)
             ItemDoCexto.Quantidade = LeitorDeDados.GetInt32(2)
             ItemDoCexto.Preco_Compra = LeitorDeDados.GetDouble(3)
-            ItemDoCexto.CodigoProduto = LeitorDeDados.GetDouble(4)
+            ItemDoCexto.CodigoProduto = LeitorDeDados.GetString(4)
             ListaDeItensDeDetalhe.Add(ItemDoCexto)
         End While
+        Finally
         Conexao.Close()
+        End Try
         Return ListaDeItensDeDetalhe
     End Function
 
