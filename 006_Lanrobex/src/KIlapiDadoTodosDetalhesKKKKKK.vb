@@ -26,6 +26,7 @@ Public Class KIlapiDadoTodosDetalhesKKKKKK
         Dim Comando As New OleDb.OleDbCommand
         Conexao.ConnectionString = Me.String_de_conexao_local80
         Conexao.Open()
+        Try
         Campos_da_tabela_principal = "ValorDaPrestacao, RegistoAnulado"
         Condicao = " where CodigoKilapiDado = ?"
         Sql_comand = "SELECT " & Campos_da_tabela_principal & " FROM tb08KilapiDadoPgmto" & Condicao & ""
@@ -70,6 +71,9 @@ Public Class KIlapiDadoTodosDetalhesKKKKKK
         Objecto_kilapi_detalhado.Valor_ja_Pago = Valor_Acumulado
         Objecto_kilapi_detalhado.Valor_Faltante = Valor_que_falta_Pagar
         Return Objecto_kilapi_detalhado
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 
 End Class
