@@ -28,7 +28,7 @@ Public Class KIlapiRecebidoTodosDetalhes
     ''' </summary>
     Public Function LISTAR_TODOS_KILAPI_DADOS11(ByVal Codigo_do_Kilapi50 As String) As List(Of KIlapiRecebidoTodosDetalhes)
         Dim Comando_Local As OleDbCommand = New OleDbCommand
-        Dim Conexao_Local As OleDbConnection = New OleDbConnection
+        Using Conexao_Local As OleDbConnection = New OleDbConnection
         Conexao_Local.ConnectionString = String_de_conexao_local80
         Conexao_Local.Open()
         Dim coldetails As String = "CodigoKilapiRecebidoPgmto"
@@ -40,7 +40,7 @@ Public Class KIlapiRecebidoTodosDetalhes
         ' OLE DB binds "?" by position and ignores the parameter name, so the order of
         ' AddWithValue calls must follow the placeholders.
         Comando_Local.Parameters.AddWithValue("@CodigoKilapiRecebido", If(Codigo_do_Kilapi50, ""))
-        Dim Leitor_Local As OleDbDataReader = Comando_Local.ExecuteReader
+        Using Leitor_Local As OleDbDataReader = Comando_Local.ExecuteReader
         Dim Lista As List(Of KIlapiRecebidoTodosDetalhes) = New List(Of KIlapiRecebidoTodosDetalhes)
         Dim Numeros As Integer
         Numeros = 0
@@ -55,6 +55,8 @@ Public Class KIlapiRecebidoTodosDetalhes
         Conexao_Local.Close()
 
         Return Lista
+        End Using
+        End Using
 
     End Function
     ''' <summary>
@@ -64,7 +66,7 @@ Public Class KIlapiRecebidoTodosDetalhes
     Public Function BUSCAR_ESTADO_DE_UM_KILAPI(ByVal Codigo_do_Kilapi50 As String) As KIlapiRecebidoTodosDetalhes
 
         Dim Comando_Local As OleDbCommand = New OleDbCommand
-        Dim Conexao_Local As OleDbConnection = New OleDbConnection
+        Using Conexao_Local As OleDbConnection = New OleDbConnection
         Conexao_Local.ConnectionString = String_de_conexao_local80
         Conexao_Local.Open()
 
@@ -78,7 +80,7 @@ Public Class KIlapiRecebidoTodosDetalhes
         Comando_Local.CommandType = CommandType.Text
         Comando_Local.Connection = Conexao_Local
         Comando_Local.Parameters.AddWithValue("@CodigoKilapiRecebido", If(Codigo_do_Kilapi50, ""))
-        Dim Leitor_Local As OleDbDataReader = Comando_Local.ExecuteReader
+        Using Leitor_Local As OleDbDataReader = Comando_Local.ExecuteReader
 
         Dim LocalK222 As KilapiRecebido222 = New KilapiRecebido222(String_de_conexao_local80)
         Dim LocalK22222 As KilapiRecebido222 = New KilapiRecebido222(String_de_conexao_local80)
@@ -122,6 +124,8 @@ Public Class KIlapiRecebidoTodosDetalhes
         KilapiRec22.Valor_ja_Pago = Valor_PagoJ
         KilapiRec22.Valor_Faltante = Valor_do_kILAPI_por_Pagar
         Return KilapiRec22
+        End Using
+        End Using
 
     End Function
 
