@@ -28,6 +28,9 @@ Public Class KIlapiRecebidoTodosDetalhesKKKKKK222
         Dim Comando_Local As OleDbCommand = New OleDbCommand
         Dim Conexao_Local As OleDbConnection = New OleDbConnection
         Conexao_Local.ConnectionString = String_de_conexao_local80
+        Dim Valor_PagoJ As Double = 0
+        Dim LocalK22222 As KilapiRecebido222 = New KilapiRecebido222(String_de_conexao_local80)
+        Try
         Conexao_Local.Open()
 
         Dim pc As String = "ValorDaPrestacao, RegistoAnulado"
@@ -37,13 +40,9 @@ Public Class KIlapiRecebidoTodosDetalhesKKKKKK222
         Comando_Local.CommandType = CommandType.Text
         Comando_Local.Connection = Conexao_Local
         Comando_Local.Parameters.AddWithValue("@CodigoKilapiRecebido", If(Codigo_do_Kilapi50, ""))
-        Dim Leitor_Local As OleDbDataReader = Comando_Local.ExecuteReader
-
-        Dim LocalK22222 As KilapiRecebido222 = New KilapiRecebido222(String_de_conexao_local80)
-
+        Using Leitor_Local As OleDbDataReader = Comando_Local.ExecuteReader
 
         LocalK22222 = LocalK222.BUSCAR_UM_KILAPI_POR_CODIGO_KILAPI(Codigo_do_Kilapi50)
-        Dim Valor_PagoJ As Double = 0
 
         While Leitor_Local.Read
 
@@ -55,7 +54,10 @@ Public Class KIlapiRecebidoTodosDetalhesKKKKKK222
             If Estado_Anulado22 = False Then Valor_PagoJ = Valor_PagoJ + Valor_PPPPPPPPPPP
 
         End While
+        End Using
+        Finally
         Conexao_Local.Close()
+        End Try
 
         Dim Valor_do_kILAPI_por_Pagar As Double = LocalK22222.ValorKilapi() - Valor_PagoJ
 
