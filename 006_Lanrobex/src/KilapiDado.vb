@@ -303,8 +303,8 @@ Public Class KilapiDado
         Dim Campos As String
 
         ' A client is listed once if any of their debts still has a positive stored ValorResidual.
-        ' Annulled debts are not excluded by this filter.
-        Depois_de_WHERE = " WHERE C.CodigoCliente = K.CodigoCliente AND K.ValorResidual > 0"
+        ' Annulled debts are excluded by this filter.
+        Depois_de_WHERE = " WHERE C.CodigoCliente = K.CodigoCliente AND K.ValorResidual > 0 AND K.Anulado = False"
         Tabelas = "tb08KilapiDado as K, tb01Clientes as C"
         COLUNA1 = "C.Designacao"
         Campos = COLUNA1
@@ -453,10 +453,9 @@ Public Class KilapiDado
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
         Dim Leitor As OleDbDataReader = Comando.ExecuteReader
-        ' A sale with no debt throws here, because GetString runs without checking the result of
-        ' Read.
-        Leitor.Read()
-        Dim Codigo As String = Leitor.GetString(0)
+        ' A sale with no debt returns an empty string.
+        Dim Codigo As String = ""
+        If Leitor.Read() Then Codigo = Leitor.GetString(0)
         Conexao.Close()
         Return Codigo
     End Function

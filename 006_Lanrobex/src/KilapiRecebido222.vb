@@ -330,8 +330,8 @@ Public Class KilapiRecebido222
         Conn.Open()
         Dim Criterio As String
         ' This joins tb08KilapiDado, not tb08KilapiRecebido. Only clients with a positive
-        ' ValorResidual there are listed, once each by DISTINCT, in name order.
-        Criterio = " WHERE C.CodigoFornecedor = K.CodigoFornecedor AND K.ValorResidual > 0"
+        ' ValorResidual on a debt not annulled there are listed, once each by DISTINCT, in name order.
+        Criterio = " WHERE C.CodigoFornecedor = K.CodigoFornecedor AND K.ValorResidual > 0 AND K.Anulado = False"
         Dim Tabela, Colunas_1, SQLTotal As String
         Tabela = "tb08KilapiDado as K, tb01Clientes as C"
         Colunas_1 = "C.Designacao"
