@@ -122,6 +122,7 @@ Public Class KilapiDadoKKKKKK
         DBCOMANDANTE = New OleDbCommand
         DBCONEXAO.ConnectionString = Me.String_de_conexao_local80
         DBCONEXAO.Open()
+        Try
 
         Dim COLUNAS50 As String
         Dim COLUNAS80 As String
@@ -149,7 +150,7 @@ Public Class KilapiDadoKKKKKK
         Dim Resultado As OleDbDataReader
         Resultado = DBCOMANDANTE.ExecuteReader
         ' Only the first matching row is read, even when several rows share the code.
-        Resultado.Read()
+        If Not Resultado.Read() Then Return Nothing
 
         Dim Kilapi As KilapiDadoKKKKKK
         Kilapi = New KilapiDadoKKKKKK(String_de_conexao_local80)
@@ -175,6 +176,9 @@ Public Class KilapiDadoKKKKKK
 
         DBCONEXAO.Close()
         Return Kilapi
+        Finally
+            DBCONEXAO.Close()
+        End Try
     End Function
 
     Function DIMINUIR_VALOR_RESIDUAL(ByVal Codigo_kILAPI50 As String, ByVal Valor_pago_agora50 As Double) As Boolean
@@ -296,9 +300,8 @@ Public Class KilapiDadoKKKKKK
         Dim Resultado As OleDbDataReader
         Resultado = DBCOMANDANTE.ExecuteReader
         ' The type comes from the first row with this credit code.
-        Resultado.Read()
-        Dim tipo As String
-        tipo = Resultado.GetString(0)
+        Dim tipo As String = ""
+        If Resultado.Read() Then tipo = Resultado.GetString(0)
         DBCONEXAO.Close()
         Return tipo
     End Function
@@ -324,9 +327,8 @@ Public Class KilapiDadoKKKKKK
         Dim Resultado As OleDbDataReader
         Resultado = DBCOMANDANTE.ExecuteReader
         ' The credit code comes from the first row with this document code.
-        Resultado.Read()
-        Dim tipo As String
-        tipo = Resultado.GetString(0)
+        Dim tipo As String = ""
+        If Resultado.Read() Then tipo = Resultado.GetString(0)
         DBCONEXAO.Close()
         Return tipo
     End Function
