@@ -36,6 +36,7 @@ Public Class KilapiDadoPgmto
         Dim Ler_Tabela_tb08KilapiDadoPgmto As OleDbDataReader
         Conn.ConnectionString = String_de_conexao_local80
         Conn.Open()
+        Try
         ' Pieces 1 and 2 end with a comma because the three parts are joined with no separator.
         ' The Item indexes below follow this column order.
         Campos_kilapidadopgmto1 = "CodigoKilapiDadoPgmto, CodigoKilapiDado, CodigoCaeNata, CodigoCliente,"
@@ -75,8 +76,10 @@ Public Class KilapiDadoPgmto
 
             Sql_Lista_De_kilapidadopgmto.Add(objSql_kilapidadopgmto)
         Loop
-        Conn.Close()
         Return Sql_Lista_De_kilapidadopgmto
+        Finally
+        Conn.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -162,10 +165,10 @@ Public Class KilapiDadoPgmto
             Conn.Close()
 
             Ok_Kilapi_Dime_E_Adiciona_Os_Pontos = False
-            ' This is True only when the amount exactly equals the residual read before the
-            ' insert. For example, with a residual of 5000, a payment of 5000 passes True and a
+            ' This is True when the amount covers the residual read before the insert, compared
+            ' to the cent. For example, with a residual of 5000, a payment of 5000 passes True and a
             ' payment of 4999.99 passes False.
-            Dim Se_pagou_tudo_muda_para_nao_activa_na_venda As Boolean = (Objkilapi_Original.Valor_residual_novo1 = Valor50)
+            Dim Se_pagou_tudo_muda_para_nao_activa_na_venda As Boolean = (Math.Round(Objkilapi_Original.Valor_residual_novo1 - Valor50, 2) <= 0)
 
             ' The comparison ignores case, so "ps" and "Ps" also take the service path. Any other
             ' value, including an empty one, reduces the residual on Venda.
@@ -182,13 +185,16 @@ Public Class KilapiDadoPgmto
               Dados_Kilapi.DIMINUIR_VALOR_RESIDUAL1(Id_Kilapi50, Valor50)
 
 
-            ' Only the sale or service update is reported to the user. The result of the debt
-            ' update is not checked, and the function still returns True.
+            ' Both updates are reported to the user. The function returns the result of the debt
+            ' update.
             If Ok_Kilapi_Dime_E_Adiciona_Os_Pontos = False Then
                 MessageBox.Show("O valor residual da venda não foi actualizado")
             End If
+            If Ok_Adiciona_Os_Valores_Da_Prestac_Novo = False Then
+                MessageBox.Show("O valor residual da dívida não foi actualizado")
+            End If
 
-            ADICIONAR_UMA_PRESTACAO11 = True
+            ADICIONAR_UMA_PRESTACAO11 = Ok_Adiciona_Os_Valores_Da_Prestac_Novo
         Else
             ADICIONAR_UMA_PRESTACAO11 = False
         End If
