@@ -70,6 +70,7 @@ Public Class KilapiRecebido222
         Dim Leitor As OleDbDataReader
         Leitor = Comm.ExecuteReader
         Dim Entidade As New KilapiRecebido222(String_de_conexao_local80)
+        Try
         ' With no row for the code, the reads below throw rather than returning an empty entity.
         Leitor.Read()
         ' A single lookup is always numbered 1.
@@ -99,7 +100,9 @@ Public Class KilapiRecebido222
             Entidade.NomeFornecedor = ClienteAccess.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(Entidade.CodigoFornecedor)
         End If
 
-        Conn.Close()
+        Finally
+            Conn.Close()
+        End Try
 
         Return Entidade
 
@@ -141,6 +144,7 @@ Public Class KilapiRecebido222
         Dim Lista As New List(Of Lanrobex.KilapiRecebido222)
         Dim Numero_Ordem As Integer
         Numero_Ordem = 0
+        Try
         While Leitor.Read
             Numero_Ordem += 1
             Dim Entidade As New KilapiRecebido222(String_de_conexao_local80)
@@ -178,7 +182,9 @@ Public Class KilapiRecebido222
             Entidade.ValorResidualCalculado = Entidade.ValorResidualEstatico
             Lista.Add(Entidade)
         End While
-        Conn.Close()
+        Finally
+            Conn.Close()
+        End Try
         Return Lista
     End Function
     ''' <summary>
@@ -393,6 +399,7 @@ Public Class KilapiRecebido222
         Comm.Parameters.AddWithValue("@CodigoDocumentoAGT", If(IdDocGerador_Exemplo_NC50, ""))
         Dim Leitor As OleDbDataReader
         Leitor = Comm.ExecuteReader
+        Try
         ' With no entry for the document, reading column 0 below throws instead of returning
         ' False.
         Leitor.Read()
@@ -404,8 +411,10 @@ Public Class KilapiRecebido222
         ' example, 1000 with 600 left gives True, and 1000 with 1000 left gives False. Only the
         ' first matching row is checked.
         If VKilapi > VResidual Then Resultado = True Else Resultado = False
-        Conn.Close()
         Return Resultado
+        Finally
+            Conn.Close()
+        End Try
     End Function
     ''' <summary>
     ''' True when any entry, cancelled or not, carries this document code.
@@ -476,12 +485,14 @@ Public Class KilapiRecebido222
         Comm.Parameters.AddWithValue("@CodigoVendaOuPS", If(IdVendaOuPS50, ""))
         Dim Leitor As OleDbDataReader
         Leitor = Comm.ExecuteReader
-        ' Only the first matching entry's code is returned. With no match, GetString throws.
-        Leitor.Read()
-        Dim Codigo As String
-        Codigo = Leitor.GetString(0)
-        Conn.Close()
+        Try
+        ' Only the first matching entry's code is returned. With no match, an empty string.
+        Dim Codigo As String = ""
+        If Leitor.Read() Then Codigo = Leitor.GetString(0)
         Return Codigo
+        Finally
+            Conn.Close()
+        End Try
     End Function
 
 
