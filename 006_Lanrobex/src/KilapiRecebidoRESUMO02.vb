@@ -28,7 +28,7 @@ Public Class KilapiRecebidoRESUMO02
         ' top of the main query.
         Dim Lista_Kilapis_RESUMO1 As KilapiRecebidoRESUMO02
         Dim SQL, CO222, Nome_Coluna_a_Listar As String
-        Dim BaseDados50 As New OleDb.OleDbConnection
+        Using BaseDados50 As New OleDb.OleDbConnection
         Dim CommandSQL As New OleDb.OleDbCommand
         BaseDados50.ConnectionString = Me.String_de_conexao_local80
         BaseDados50.Open()
@@ -41,10 +41,9 @@ Public Class KilapiRecebidoRESUMO02
 
         CommandSQL.CommandType = CommandType.Text
         CommandSQL.Connection = BaseDados50
-        Dim Reader_SQL As OleDb.OleDbDataReader
-        Reader_SQL = CommandSQL.ExecuteReader()
-
         Dim Lista_Kilapis_RESUMO As New List(Of KilapiRecebidoRESUMO02)
+        Using Reader_SQL As OleDb.OleDbDataReader = CommandSQL.ExecuteReader()
+
         Dim Posicao2 As Integer = 0
         While Reader_SQL.Read()
             ' Nº is a 1-based position in read order, not a stored key.
@@ -96,8 +95,10 @@ Public Class KilapiRecebidoRESUMO02
             Lista_Kilapis_RESUMO.Add(Lista_Kilapis_RESUMO1)
             Lista_Kilapis_RESUMO1 = Nothing
         End While
+        End Using
         BaseDados50.Close()
         Return Lista_Kilapis_RESUMO
+        End Using
     End Function
 
 End Class
