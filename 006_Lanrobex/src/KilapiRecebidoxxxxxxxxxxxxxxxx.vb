@@ -46,6 +46,7 @@ Public Class KilapiRecebidoxxxxxxxxxxxxxxxx
             Dim Conexao_Local As OleDbConnection = New OleDbConnection
             Conexao_Local.ConnectionString = String_de_conexao_local80
             Conexao_Local.Open()
+            Try
 
 
             Dim Nomes_De_Colunas_local1 As String = "Numeracao, AnoEconomico, CodigoKilapiRecebido, "
@@ -71,7 +72,9 @@ Public Class KilapiRecebidoxxxxxxxxxxxxxxxx
             Comando_Local.Parameters.AddWithValue("@CodigoDaActividade", If(Codigo_da_Actividade50, ""))
             Comando_Local.Parameters.AddWithValue("@Username", If(Username50, ""))
             Dim Leitor_Local As OleDbDataReader = Comando_Local.ExecuteReader
-            Conexao_Local.Close()
+            Finally
+                Conexao_Local.Close()
+            End Try
 
 
             Dim nova_prestaca As PrestacoesDePagamentosNossosKilapi = New PrestacoesDePagamentosNossosKilapi(String_de_conexao_local80)
@@ -96,8 +99,9 @@ Public Class KilapiRecebidoxxxxxxxxxxxxxxxx
         Dim Conexao_Local As OleDbConnection = New OleDbConnection
         Conexao_Local.ConnectionString = String_de_conexao_local80
         Conexao_Local.Open()
+        Try
         Dim ytt As String = "CodigoKilapiRecebido, Historico, TipoActividade, CodigoFornecedor, ValorKilapi,"
-        Dim NSS As String = "TaxaJuros, PrazoEmDias, DataRegistoDiario, NumeroPrestacoes, Codigocategoria"
+        Dim NSS As String = "TaxaJuros, PrazoEmDias, DataRegistoDiario, NumeroPrestacoes, Codigocategoria, CodigoDaActividade"
         Dim coldetails As String = ytt & NSS
         Dim todos As String = "CodigoKilapiRecebido = ?"
         Dim texto_de_pesquisa_local As String = "SELECT " & coldetails & " FROM tb13KilapiRecebido WHERE " & todos & ""
@@ -113,9 +117,8 @@ Public Class KilapiRecebidoxxxxxxxxxxxxxxxx
         kilapi22222.Codigo_Kilapi = Leitor_Local.GetString(0)
 
 
-        ' Ordinal 1 is Historico, so Codigo_Actividade receives Historico rather than
-        ' CodigoDaActividade.
-        kilapi22222.Codigo_Actividade = Leitor_Local.GetString(1)
+        ' Ordinal 10 is CodigoDaActividade, which Codigo_Actividade receives.
+        kilapi22222.Codigo_Actividade = Leitor_Local.GetString(10)
         kilapi22222.Tipo_Actividade = Leitor_Local.GetString(2)
         kilapi22222.Codigo_Fornecedor = Leitor_Local.GetString(3)
         ' Total_Divida is a String, so the Double read here is stored as its text form.
@@ -139,8 +142,10 @@ Public Class KilapiRecebidoxxxxxxxxxxxxxxxx
         End If
 
 
-        Conexao_Local.Close()
         Return kilapi22222
+        Finally
+            Conexao_Local.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Returns TipoActividade of the first row matching the debt code.
@@ -150,6 +155,7 @@ Public Class KilapiRecebidoxxxxxxxxxxxxxxxx
         Dim Conexao_Local As OleDbConnection = New OleDbConnection
         Conexao_Local.ConnectionString = String_de_conexao_local80
         Conexao_Local.Open()
+        Try
         Dim todos As String = "CodigoKilapiRecebido = ?"
         Dim texto_de_pesquisa_local As String = "SELECT TipoActividade FROM tb13KilapiRecebido WHERE " & todos & ""
         Comando_Local.CommandText = texto_de_pesquisa_local
@@ -157,10 +163,12 @@ Public Class KilapiRecebidoxxxxxxxxxxxxxxxx
         Comando_Local.Connection = Conexao_Local
         Comando_Local.Parameters.AddWithValue("@CodigoKilapiRecebido", If(Codigo_kILAPI50, ""))
         Dim Leitor_Local As OleDbDataReader = Comando_Local.ExecuteReader
-        Leitor_Local.Read()
-        Dim rgte As String = Leitor_Local.GetString(0)
-        Conexao_Local.Close()
+        Dim rgte As String = ""
+        If Leitor_Local.Read() Then rgte = Leitor_Local.GetString(0)
         Return rgte
+        Finally
+            Conexao_Local.Close()
+        End Try
     End Function
 
 End Class
