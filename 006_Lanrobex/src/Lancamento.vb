@@ -51,6 +51,7 @@ Public Class Lancamento
             Dim Comando_SQL As New OleDbCommand
             Conexao_SQL.ConnectionString = String_de_conexao_local80
             Conexao_SQL.Open()
+            Try
 
             'DEPOIS INSIRO ISTO NO LANCAMENTO
             Comando_SQL_INSERT_INTO = "Numeracao, CodigoMovimento, CodigoLancamento, CodigoConta, Debito, Credito, DataRegistoDiario"
@@ -88,8 +89,10 @@ Public Class Lancamento
 
             Dim resultado As OleDbDataReader = Comando_SQL.ExecuteReader
 
+            Finally
             'Fechaste na sexta-feira 08 de agosto de 2014
             Conexao_SQL.Close()
+            End Try
 
         End If
     End Sub
@@ -100,6 +103,8 @@ Public Class Lancamento
         Dim Comando_SQL As New OleDbCommand
         Conexao_SQL.ConnectionString = String_de_conexao_local80
         Conexao_SQL.Open()
+        Dim Resultado As OleDbDataReader = Nothing
+        Try
 
         Dim Condicao As String = "CodigoMovimento = ?"
         Dim Campos_distintos As String = "CodigoLancamento, CodigoConta, Debito, Credito"
@@ -110,7 +115,7 @@ Public Class Lancamento
         Comando_SQL.Parameters.AddWithValue("?", If(Codigo_do_Movimento50, String.Empty))
         Comando_SQL.CommandType = CommandType.Text
         Comando_SQL.Connection = Conexao_SQL
-        Dim Resultado As OleDbDataReader = Comando_SQL.ExecuteReader
+        Resultado = Comando_SQL.ExecuteReader
 
         Dim LISTA As New List(Of Lancamento)
         While Resultado.Read = True
@@ -128,9 +133,12 @@ Public Class Lancamento
             LISTA.Add(Temp_lancamento)
 
         End While
-        Conexao_SQL.Close()
 
         Return LISTA
+        Finally
+            If Resultado IsNot Nothing Then Resultado.Close()
+            Conexao_SQL.Close()
+        End Try
     End Function
     
 End Class
