@@ -61,7 +61,7 @@ Public Class LancamentoDeCompra
         M_Lancamento.LANCAR_VALOR_NUMA_CONTA("45", Id_movimento, 0, Valor_da_Caixa50)
         M_Lancamento.LANCAR_VALOR_NUMA_CONTA("43", Id_movimento, 0, Valor_do_Banco50)
         M_Lancamento.LANCAR_VALOR_NUMA_CONTA("32", Id_movimento, 0, Valor_do_Fornecedor50)
-
+        Return Id_movimento
 
     End Function
 End Class
