@@ -12,7 +12,7 @@ Public Class LancamentoDeEntregaDeDivida
 
     ''' <summary>
     ''' Receives a customer amount: cash and bank are credited and 32 is debited with the debt
-    ''' value. Nothing checks that cash plus bank equals the debt.
+    ''' value. Nothing is posted unless cash plus bank equals the debt.
     ''' </summary>
     Public Function RECEBER_UM_DIREITO_DO_CLIENTE(ByVal Actividade50 As String, ByVal Historico50 As String, ByVal V_Divida50 As Double, ByVal V_Caixa50 As Double, ByVal V_Banco50 As Double, ByVal Mostrar_Balancete50 As Boolean, ByVal Username50 As String)
 
@@ -25,6 +25,11 @@ Public Class LancamentoDeEntregaDeDivida
         Dim M_Lancamento_50 = New Lancamento(String_de_conexao_local)
         Dim Validado As Boolean = True
 
+        If CDec(V_Caixa50) + CDec(V_Banco50) <> CDec(V_Divida50) Then
+            Validado = False
+            Return Validado
+        End If
+
         ' The movement total is the debt value.
         Dim Id_movimento = M_Movimento.ADICIONAR_UM_MOVIMENTO(Data_Movimento, Historico50, V_Divida50, Username50, Actividade50)
 
@@ -32,7 +37,7 @@ Public Class LancamentoDeEntregaDeDivida
         M_Lancamento.LANCAR_VALOR_NUMA_CONTA("43", Id_movimento, 0, V_Banco50)
         M_Lancamento.LANCAR_VALOR_NUMA_CONTA("32", Id_movimento, V_Divida50, 0)
 
-
+        Return Validado
 
     End Function
 
