@@ -61,8 +61,8 @@ Public Class LancamentoCompraDeMaterialDeDesgasteRapido
             '--------------AQUI DEBITO O VALOR RESIDUAL DO EQUIPAMENTO ( Moveis e utensilios enquanto o activo corrente)----------------|
             Objecto_lancamento.LANCAR_VALOR_NUMA_CONTA("11", codigo_do_movimento_lancado, 0, Valor_Residual_do_Equipamento50)
 
-            '--------------AQUI DEBITO O VALOR RESIDUAL DO EQUIPAMENTO ( Material de desgaste rapido)----------------|
-            Objecto_lancamento.LANCAR_VALOR_NUMA_CONTA("61", codigo_do_movimento_lancado, 0, Valor_Residual_do_Equipamento50)
+            '--------------AQUI CREDITO O GANHO: O VALOR RECEBIDO MENOS O VALOR RESIDUAL----------------|
+            Objecto_lancamento.LANCAR_VALOR_NUMA_CONTA("61", codigo_do_movimento_lancado, 0, Valor_a_Caixa50 + Valor_ao_Banco50 + Valor_ao_Cliente50 - Valor_Residual_do_Equipamento50)
 
 
             '------------------------------------------------------a sociedade debito o banco e a caixa----------------------------------|
@@ -124,17 +124,17 @@ Public Class LancamentoCompraDeMaterialDeDesgasteRapido
             'faco o lancamento das mercadorias compradas
             Objecto_lancamento.LANCAR_VALOR_NUMA_CONTA("11", codigo_do_movimento_lancado, Valor_da_Compra50, Nothing)
 
-            '------------------------------------------------------a sociedade debito o banco e a caixa---------------------------------
+            '------------------------------------------------------a sociedade credita o banco e a caixa---------------------------------
 
-            Objecto_lancamento.LANCAR_VALOR_NUMA_CONTA("43", codigo_do_movimento_lancado, Valor_ao_Banco50, Nothing)
+            Objecto_lancamento.LANCAR_VALOR_NUMA_CONTA("43", codigo_do_movimento_lancado, Nothing, Valor_ao_Banco50)
             ' Zero amounts are skipped by LANCAR_VALOR_NUMA_CONTA, so a purchase paid only by bank
             ' writes no cash line.
-            Objecto_lancamento.LANCAR_VALOR_NUMA_CONTA("45", codigo_do_movimento_lancado, Valor_a_Caixa50, Nothing)
+            Objecto_lancamento.LANCAR_VALOR_NUMA_CONTA("45", codigo_do_movimento_lancado, Nothing, Valor_a_Caixa50)
 
 
             '---------agora vou credita o fornecedor e estabelecer os valores a pagar---------
             'verfica se as contas que estão a debitar possuem valores
-            Objecto_lancamento.LANCAR_VALOR_NUMA_CONTA("43", codigo_do_movimento_lancado, Valor_ao_Fornecedor50, Nothing)
+            Objecto_lancamento.LANCAR_VALOR_NUMA_CONTA("32", codigo_do_movimento_lancado, Nothing, Valor_ao_Fornecedor50)
 
             MessageBox.Show("Movimento Lançado com sucesso!")
 

@@ -41,7 +41,7 @@ Public Class LancamentoDeImobilizados
 
             ' The discount only takes part in the check above. None of the postings below uses it.
             M_Lancamento_50.LANCAR_VALOR_NUMA_CONTA("11", Id_movimento, 0, Valor_Residual_do_Equipamento50)
-            M_Lancamento_50.LANCAR_VALOR_NUMA_CONTA("61", Id_movimento, 0, Valor_Residual_do_Equipamento50)
+            M_Lancamento_50.LANCAR_VALOR_NUMA_CONTA("61", Id_movimento, 0, Valor_a_Caixa50 + Valor_ao_Banco50 + Valor_ao_Cliente50 - Valor_Residual_do_Equipamento50)
             M_Lancamento_50.LANCAR_VALOR_NUMA_CONTA("43", Id_movimento, Valor_ao_Banco50, 0)
             M_Lancamento_50.LANCAR_VALOR_NUMA_CONTA("45", Id_movimento, Valor_a_Caixa50, 0)
             M_Lancamento_50.LANCAR_VALOR_NUMA_CONTA("31", Id_movimento, Valor_ao_Cliente50, 0)
@@ -80,9 +80,9 @@ Public Class LancamentoDeImobilizados
 
             ' The full purchase value is debited to 11.
             M_Lancamento_50.LANCAR_VALOR_NUMA_CONTA("11", Id_movimento, Valor_da_Compra50, 0)
-            M_Lancamento_50.LANCAR_VALOR_NUMA_CONTA("43", Id_movimento, Valor_ao_Banco50, 0)
-            M_Lancamento_50.LANCAR_VALOR_NUMA_CONTA("45", Id_movimento, Valor_a_Caixa50, 0)
-            M_Lancamento_50.LANCAR_VALOR_NUMA_CONTA("43", Id_movimento, Valor_ao_Fornecedor50, 0)
+            M_Lancamento_50.LANCAR_VALOR_NUMA_CONTA("43", Id_movimento, 0, Valor_ao_Banco50)
+            M_Lancamento_50.LANCAR_VALOR_NUMA_CONTA("45", Id_movimento, 0, Valor_a_Caixa50)
+            M_Lancamento_50.LANCAR_VALOR_NUMA_CONTA("32", Id_movimento, 0, Valor_ao_Fornecedor50)
 
             MessageBox.Show("Movimento Lançado com sucesso!")
         Else

@@ -51,9 +51,8 @@ Public Class LancamentoPrestacaoDeServicos
             Dim Numero_do_movimento80 = Movimento80.ADICIONAR_UM_MOVIMENTO(Data80, Historico50, Valor_da_Venda50, Username50, Actividade50)
             'Creditar na conta dos equipamentos vendidos um valor temporário:
             Lancamento80.LANCAR_VALOR_NUMA_CONTA("11", Numero_do_movimento80, 0, Valor_Residual_do_Equipamento50)
-            'Creditar o valor residual não tendo a certeza absoluta do valor que realmente deve ser creditado,
-            ' uma vez que é lançado a título de estimativa.
-            Lancamento80.LANCAR_VALOR_NUMA_CONTA("61", Numero_do_movimento80, 0, Valor_Residual_do_Equipamento50)
+            'Creditar o ganho: o valor recebido menos o valor residual.
+            Lancamento80.LANCAR_VALOR_NUMA_CONTA("61", Numero_do_movimento80, 0, Valor_a_Caixa50 + Valor_ao_Banco50 + Valor_ao_Cliente50 - Valor_Residual_do_Equipamento50)
             'Lançamento do tipo movimento bancário
             Lancamento80.LANCAR_VALOR_NUMA_CONTA("43", Numero_do_movimento80, Valor_ao_Banco50, 0)
             'Lançamento do tipo movimento de caixa.
