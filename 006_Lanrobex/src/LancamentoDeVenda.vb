@@ -85,12 +85,12 @@ Public Class LancamentoDeVenda
 
         L.LANCAR_VALOR_NUMA_CONTA("61",
                                   Id,
-                                  V_Imposto_Selo50,
-                                  0)
-        L.LANCAR_VALOR_NUMA_CONTA("75.3.1.1",
-                                  Id,
                                   0,
                                   V_Imposto_Selo50)
+        L.LANCAR_VALOR_NUMA_CONTA("75.3.1.1",
+                                  Id,
+                                  V_Imposto_Selo50,
+                                  0)
     End Sub
 
     ''' <summary>
