@@ -100,11 +100,11 @@ Public Class LancamentoPrestacaoDeServicos
             'Debitar na conta da compra
             Lancamento80.LANCAR_VALOR_NUMA_CONTA("11", Numero_do_movimento80, Valor_da_Compra50, 0)
             'Movimento bancário
-            Lancamento80.LANCAR_VALOR_NUMA_CONTA("43", Numero_do_movimento80, Valor_ao_Banco50, 0)
+            Lancamento80.LANCAR_VALOR_NUMA_CONTA("43", Numero_do_movimento80, 0, Valor_ao_Banco50)
             'Movimento de caixa.
-            Lancamento80.LANCAR_VALOR_NUMA_CONTA("45", Numero_do_movimento80, Valor_a_Caixa50, 0)
+            Lancamento80.LANCAR_VALOR_NUMA_CONTA("45", Numero_do_movimento80, 0, Valor_a_Caixa50)
             'Valor dos Fornecedores.
-            Lancamento80.LANCAR_VALOR_NUMA_CONTA("43", Numero_do_movimento80, Valor_ao_Fornecedor50, 0)
+            Lancamento80.LANCAR_VALOR_NUMA_CONTA("32", Numero_do_movimento80, 0, Valor_ao_Fornecedor50)
             MessageBox.Show("Movimento Lançado com sucesso!")
         Else
             MessageBox.Show("Os valores a debitar não corresponde ao valor da venda!")
