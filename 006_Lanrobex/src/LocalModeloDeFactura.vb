@@ -60,9 +60,11 @@ Public Class LocalModeloDeFactura
 
         Dim vregisto As OleDbDataReader
 
+        Try
         vregisto = vcmd.ExecuteReader
-
+        Finally
         vKon.Close()
+        End Try
 
         ' Returns True whenever the insert did not throw. Nothing checks the affected-row count.
         Return True
@@ -206,14 +208,14 @@ Public Class LocalModeloDeFactura
         vcmd.Parameters.AddWithValue("@CodigoModelo", If(CodigoModelo50, ""))
 
         Dim vregisto As OleDbDataReader
+        Dim vModeloDeFacturaEncontrado As New LocalModeloDeFactura
 
+        Try
         vregisto = vcmd.ExecuteReader
 
         ' The result of Read is not checked. With no matching row, reading the columns below
         ' throws.
         vregisto.Read()
-
-        Dim vModeloDeFacturaEncontrado As New LocalModeloDeFactura
 
         vModeloDeFacturaEncontrado.CodigoTamanho = vregisto(0)
         vModeloDeFacturaEncontrado.CodigoTipo = vregisto(1)
@@ -226,7 +228,9 @@ Public Class LocalModeloDeFactura
         vModeloDeFacturaEncontrado.NomeTamanho = LocalTamanhoDeFactura.BUSCAR_NOME_POR_CODIGO(vModeloDeFacturaEncontrado.CodigoTamanho)
         vModeloDeFacturaEncontrado.NomeTipo = LocalTipoDeFactura.BUSCAR_NOME_POR_CODIGO(vModeloDeFacturaEncontrado.CodigoTipo)
 
+        Finally
         vKon.Close()
+        End Try
 
         Return vModeloDeFacturaEncontrado
 
@@ -595,6 +599,7 @@ Public Class LocalModeloDeFactura
 
         Dim vregisto As OleDbDataReader
 
+        Try
         vregisto = vcmd.ExecuteReader
 
         ' No matching row, or a size code missing from TbTamanhos, makes GetString below throw.
@@ -602,7 +607,9 @@ Public Class LocalModeloDeFactura
 
         vCodigo = vregisto.GetString(0)
 
+        Finally
         vKon.Close()
+        End Try
 
         Return vCodigo
     End Function
