@@ -46,7 +46,7 @@ Public Class Lote
         ' The quantity goes into the SQL text itself, so only the lot code is bound to the single
         ' "?" placeholder. OLE DB binds parameters by position, so the "@CodigoLote" name is not
         ' used.
-        Colunas = "Existencia = Existencia + " & Quantidade_a_Adicionar50 & ""
+        Colunas = "Existencia = Existencia + " & Quantidade_a_Adicionar50.ToString(System.Globalization.CultureInfo.InvariantCulture) & ""
         Dim O_Que_tu_Mexeste As String = "CodigoLote = ?"
         'Query
         Comando_sql = "UPDATE tb03LoteProdutos SET " & Colunas & " WHERE " & O_Que_tu_Mexeste & ""
@@ -102,7 +102,7 @@ Public Class Lote
         BaseDados.ConnectionString = String_de_conexao_local80
         BaseDados.Open()
 
-        Colunas = "Existencia = Existencia - " & Qtd_a_Reduzir50 & ""
+        Colunas = "Existencia = Existencia - " & Qtd_a_Reduzir50.ToString(System.Globalization.CultureInfo.InvariantCulture) & ""
         Dim O_Que_tu_Mexeste As String = "CodigoLote = ?"
         'Query
         Comando_sql = "UPDATE tb03LoteProdutos SET " & Colunas & " WHERE " & O_Que_tu_Mexeste & ""
@@ -162,7 +162,7 @@ Public Class Lote
         BaseDados.ConnectionString = String_de_conexao_local80
         BaseDados.Open()
 
-        Colunas = "Existencia = Existencia + " & Quantidade_a_Reduzir50 & ""
+        Colunas = "Existencia = Existencia + " & Quantidade_a_Reduzir50.ToString(System.Globalization.CultureInfo.InvariantCulture) & ""
 
         Dim O_Que_tu_Mexeste As String = "CodigoLote = ?"
         'Query
@@ -560,7 +560,7 @@ Public Class LoteEstoqueMatPri10
         Dim Fem_Cadadastro As OleDbDataReader = Comando.ExecuteReader
 
         'sets dos valores reais
-        Dim Valor_Real_da_MAtPri As Integer = 0
+        Dim Valor_Real_da_MAtPri As Double = 0
         Dim Existencia_real As Double = 0
 
         'Vou ler o writereader
