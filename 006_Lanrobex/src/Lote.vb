@@ -71,7 +71,7 @@ Public Class Lote
             ' The balance is read again after the UPDATE, so the history records the new quantity,
             ' not the old one.
             Dim Total_actual As Integer = Bosta.BUSCA_QUANTIDADE_EXISTENTE_NUM_LOTE_AGORA(Codigo_Lote50)
-            HISTORICO.ADICIONAR_HISTORICO_DE_REDUCAO_NO_STOCK1(Codigo_Lote50, Total_actual, Quantidade_a_Adicionar50, Now.Date, Username50, UsuarioMesmo50, Codigo_do_produto50, Historico50, Eh_baixa50)
+            HISTORICO.ADICIONAR_HISTORICO_DE_REDUCAO_NO_STOCK1(Codigo_Lote50, Total_actual, -Quantidade_a_Adicionar50, Now.Date, Username50, UsuarioMesmo50, Codigo_do_produto50, Historico50, Eh_baixa50)
 
         Else
 
@@ -186,8 +186,8 @@ Public Class Lote
             OutroLote = Pequi_Lote.BUSCA_DETALHES_DE_UM_LOTE(Codigo_Lote50)
 
             Dim Momento_actual_existe As Integer = OutroLote.Existencia_Actual
-            ' The history gets the quantity negated. Adding 5 units is logged as -5, while
-            ' ADICIONAR_PRODUTO_NUM_LOTE logs the same kind of change as +5.
+            ' The history gets the quantity negated, as in ADICIONAR_PRODUTO_NUM_LOTE: adding 5
+            ' units is logged as -5.
             HISTORICO.ADICIONAR_HISTORICO_DE_REDUCAO_NO_STOCK1(Codigo_Lote50, Momento_actual_existe, -Quantidade_a_Reduzir50, Now.Date, Username50, UsuarioMesmo50, OutroLote.Codigo_Produto, Historico50, Eh_baixa50)
 
         Else

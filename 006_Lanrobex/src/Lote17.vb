@@ -22,8 +22,9 @@ Public Class Lote17
         Dim new_inst As New LoteHistorico(String_de_conexao_local80)
         Dim Connecao As New OleDb.OleDbConnection : Dim comando As New OleDb.OleDbCommand
         Connecao.ConnectionString = String_de_conexao_local80 : Connecao.Open()
+        Try
         Dim novatabela As String = ""
-        novatabela = "Existencia = Existencia + " & Quantidade_a_Adicionar50 & ""
+        novatabela = "Existencia = Existencia + " & Quantidade_a_Adicionar50.ToString(System.Globalization.CultureInfo.InvariantCulture) & ""
         Dim condicao1 As String = "CodigoLote = ?" 'criando condicao 
         Dim sqlProduto As String : sqlProduto = "UPDATE tb03LoteProdutos SET " & novatabela & " WHERE " & condicao1 & "" : comando.CommandText = sqlProduto
         comando.CommandType = CommandType.Text : comando.Connection = Connecao                                                                    'criando conecao 
@@ -40,12 +41,14 @@ Public Class Lote17
             Dim Qntdd_existente = INSTANCIA.BUSCA_QUANTIDADE_EXISTENTE_NUM_LOTE_AGORA(Codigo_Lote50)
             ' CInt rounds to the nearest even number on .5, so 2.5 units is logged as 2 and 3.5 as
             ' 4.
-            new_inst.ADICIONAR_HISTORICO_DE_REDUCAO_NO_STOCK1(Codigo_Lote50, Qntdd_existente, CInt(Quantidade_a_Adicionar50), CStr(Now.Date), Username50, UsuarioMesmo50, Codigo_do_produto50, Historico50, Eh_baixa50)
+            new_inst.ADICIONAR_HISTORICO_DE_REDUCAO_NO_STOCK1(Codigo_Lote50, Qntdd_existente, CInt(-Quantidade_a_Adicionar50), CStr(Now.Date), Username50, UsuarioMesmo50, Codigo_do_produto50, Historico50, Eh_baixa50)
         Else
             MessageBox.Show("Falha ao tentar Actualizar!")
         End If
 
-        Connecao.Close()
+        Finally
+            Connecao.Close()
+        End Try
 
     End Sub
     ''' <summary>
@@ -59,8 +62,9 @@ Public Class Lote17
 
         Dim Connecao As New OleDb.OleDbConnection : Dim comando As New OleDb.OleDbCommand
         Connecao.ConnectionString = String_de_conexao_local80 : Connecao.Open()
+        Try
         Dim novatabela As String = ""
-        novatabela = "Existencia = Existencia - " & Qtd_a_Reduzir50 & ""
+        novatabela = "Existencia = Existencia - " & Qtd_a_Reduzir50.ToString(System.Globalization.CultureInfo.InvariantCulture) & ""
         Dim condicao1 As String = "CodigoLote = ?" 'criando condicao 
         Dim sqlProduto As String : sqlProduto = "UPDATE tb03LoteProdutos SET " & novatabela & " WHERE " & condicao1 & "" : comando.CommandText = sqlProduto
         comando.CommandType = CommandType.Text : comando.Connection = Connecao                                                                    'criando conecao 
@@ -83,6 +87,9 @@ Public Class Lote17
         Else
             MessageBox.Show("Falha ao tentar Actualizar!") : Return 0
         End If
+        Finally
+            Connecao.Close()
+        End Try
 
     End Function
 
@@ -97,8 +104,9 @@ Public Class Lote17
 
         Dim Connecao As New OleDb.OleDbConnection : Dim comando As New OleDb.OleDbCommand
         Connecao.ConnectionString = String_de_conexao_local80 : Connecao.Open()
+        Try
         Dim novatabela As String = ""
-        novatabela = "Existencia = Existencia + " & Quantidade_a_Reduzir50 & ""
+        novatabela = "Existencia = Existencia + " & Quantidade_a_Reduzir50.ToString(System.Globalization.CultureInfo.InvariantCulture) & ""
         Dim condicao1 As String = "CodigoLote = ?" 'criando condicao 
         Dim sqlProduto As String : sqlProduto = "UPDATE tb03LoteProdutos SET " & novatabela & " WHERE " & condicao1 & "" : comando.CommandText = sqlProduto
         comando.CommandType = CommandType.Text : comando.Connection = Connecao                                                                    'criando conecao 
@@ -117,6 +125,9 @@ Public Class Lote17
         Else
             MessageBox.Show("Falha ao tentar Actualizar!") : Return 0
         End If
+        Finally
+            Connecao.Close()
+        End Try
 
     End Function
 
@@ -128,6 +139,7 @@ Public Class Lote17
 
         Dim Connecao As New OleDb.OleDbConnection : Dim comando As New OleDb.OleDbCommand
         Connecao.ConnectionString = String_de_conexao_local80 : Connecao.Open()
+        Try
         Dim novatabela As String = ""
         ' The second column is the sum of two cost columns, read below as one Double.
         novatabela = "CodigoProduto, PrecoCompraUnitario + CustoAdicionalUnitario, DataExpiracao, QuantidadeInicial, Existencia"
@@ -143,36 +155,44 @@ Public Class Lote17
         dados.Data_Expiracao = leitor.GetDateTime(2)
         dados.Existencia_Inicial = leitor.GetInt32(3)
         dados.Existencia_Actual = leitor.GetInt32(4)
-        Connecao.Close()
         Return dados
+        Finally
+            Connecao.Close()
+        End Try
     End Function
 
     Public Function BUSCA_QUANTIDADE_INICIAL_DO_LOTE(ByVal Codigo_do_Lote50 As String) As Integer
 
         Dim Connecao As New OleDb.OleDbConnection : Dim comando As New OleDb.OleDbCommand
         Connecao.ConnectionString = String_de_conexao_local80 : Connecao.Open()
+        Try
         Dim SQL As String = "SELECT QuantidadeInicial FROM tb03LoteProdutos where CodigoLote = ?" : comando.CommandText = SQL
         comando.CommandType = CommandType.Text : comando.Connection = Connecao
         comando.Parameters.AddWithValue("@CodigoLote", Codigo_do_Lote50)
         Dim leitor As OleDb.OleDbDataReader = comando.ExecuteReader : Dim Numerlen As Integer = 0 : leitor.Read()
         ' Numerlen starts at 0, so this is just the first matching row's value.
         Numerlen = Numerlen + leitor.GetInt32(0)
-        Connecao.Close()
 
         Return Numerlen
+        Finally
+            Connecao.Close()
+        End Try
     End Function
     Public Function BUSCA_QUANTIDADE_EXISTENTE_NUM_LOTE_AGORA(ByVal Codigo_do_Lote50 As String) As Integer
 
         Dim Connecao As New OleDb.OleDbConnection : Dim comando As New OleDb.OleDbCommand
         Connecao.ConnectionString = String_de_conexao_local80 : Connecao.Open()
+        Try
         Dim SQL As String = "SELECT Existencia FROM tb03LoteProdutos where CodigoLote = ?" : comando.CommandText = SQL
         comando.CommandType = CommandType.Text : comando.Connection = Connecao
         comando.Parameters.AddWithValue("@CodigoLote", Codigo_do_Lote50)
         Dim leitor As OleDb.OleDbDataReader = comando.ExecuteReader : Dim Numerlen As Integer = 0 : leitor.Read()
         Numerlen = Numerlen + leitor.GetInt32(0)
-        Connecao.Close()
 
         Return Numerlen
+        Finally
+            Connecao.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Quantity on a day is the initial quantity minus what LoteSainte17 reports as gone out by
