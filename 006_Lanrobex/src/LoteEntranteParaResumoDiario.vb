@@ -27,6 +27,7 @@ Public Class LoteEntranteParaResumoDiario
 
         Conexao10.ConnectionString = String_de_conexao_local80
         Conexao10.Open()
+        Try
         ' Column 1 adds the additional unit cost to the unit purchase price, so Preco_de_Compra
         ' already includes it.
         Sql_columns = "CodigoLote, PrecoCompraUnitario + CustoAdicionalUnitario, DataExpiracao, QuantidadeInicial,"
@@ -86,5 +87,8 @@ Public Class LoteEntranteParaResumoDiario
         End If
 
         Return Lista20
+        Finally
+            Conexao10.Close()
+        End Try
     End Function
 End Class
