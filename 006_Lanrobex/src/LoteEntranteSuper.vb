@@ -17,6 +17,7 @@ Public Class LoteEntranteSuper
     ''' </summary>
     Public Function LISTAR_TODOS_LOTES_ORIGINAIS_ENTRADOS_HOJE11(ByVal Codigo_Produto50 As String, ByVal Data_Entrada_Diario50 As Date) As List(Of LoteEntranteSuper)
         Dim Connecao As New OleDbConnection : Dim comando As New OleDbCommand : Connecao.ConnectionString = String_de_conexao_local80 : Connecao.Open()
+        Try
         Dim novatabela As String = ""
         novatabela = "CodigoLote, PrecoCompraUnitario + CustoAdicionalUnitario, DataExpiracao, QuantidadeInicial,"
         Dim novatabela2 As String = ""
@@ -63,6 +64,9 @@ Public Class LoteEntranteSuper
         End If
         ' When nothing matches, the result is an empty list, never Nothing.
         Return Lista
+        Finally
+            Connecao.Close()
+        End Try
 
     End Function
 End Class
