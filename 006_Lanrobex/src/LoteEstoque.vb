@@ -147,7 +147,7 @@ Public Class LoteEstoque
         SELECT_string60 = "L.DataCompra, L.PrecoCompraTotal, L.CustoAdicionalTotal, L.CustoAdicionalUnitario,"
         SELECT_string70 = "L.NumeroDaFactura, L.CustosGeraisTotal, L.CustosDeArmazemTotal, L.UsuarioMesmo"
 
-        tabelas10 = "tb03LoteProdutos as L, tb03DetalheLoteadoDoItemDeVendaas K"
+        tabelas10 = "tb03LoteProdutos as L, tb03DetalheLoteadoDoItemDeVenda as K"
         ' This starts with " AND", so it only works when appended after the product condition.
         filtros20 = " AND L.CodigoLote = K.CodigoLote"
 
@@ -216,10 +216,14 @@ Public Class LoteEstoque
         OleDbCommandLoca4l.CommandType = CommandType.Text
         OleDbCommandLoca4l.Connection = OleDbConnectionLocalSql
         OleDbCommandLoca4l.Parameters.AddWithValue("?", If(CodigoLote50, ""))
-        Dim oleDB90 As OleDbDataReader = OleDbCommandLoca4l.ExecuteReader
-        oleDB90.Read()
-        Dim nome50 As String = oleDB90.Item(0)
-        OleDbConnectionLocalSql.Close()
+        Dim nome50 As String = Nothing
+        Try
+            Dim oleDB90 As OleDbDataReader = OleDbCommandLoca4l.ExecuteReader
+            oleDB90.Read()
+            nome50 = oleDB90.Item(0)
+        Finally
+            OleDbConnectionLocalSql.Close()
+        End Try
         Return nome50
     End Function
 
@@ -254,12 +258,11 @@ Public Class LoteEstoque
         PrimeraParte50 = "CustoAdicionalUnitario, NumeroDaFactura, CustosGeraisTotal, CustosDeArmazemTotal, UsuarioMesmo"
         nome_das_colunas50 = PrimeraParte10 & PrimeraParte20 & PrimeraParte30 & PrimeraParte40 & PrimeraParte50
 
-        ' PrecoCompraTotal is stored as Preco_Compra_Total50 multiplied by the quantity; for
-        ' example, 50 and 10 give 500.
-        Dim precoCompra_MATh10 As Double = Preco_Compra_Total50 * Quantidade50
+        ' PrecoCompraTotal is stored as Preco_Compra_Total50, as given by the caller.
+        Dim precoCompra_MATh10 As Double = Preco_Compra_Total50
         Dim custo_Geral_MATh10, custo_Armazem_MATh10 As Double
-        custo_Geral_MATh10 = 0
-        custo_Armazem_MATh10 = 0
+        custo_Geral_MATh10 = Custo_Adicional_Total50
+        custo_Armazem_MATh10 = Custo_Adicional_Unitario50
 
         Dim SecundariaParte10, SecundariaParte20, SecundariaParte30, SecundariaParte40, SecundariaParte50, secunda_parte_String50 As String
         SecundariaParte10 = "" & ProximaNumeracao10 & ",  '" &
@@ -278,8 +281,8 @@ Public Class LoteEstoque
 
         ' The VALUES pieces map one to one, in order, to the 21 columns in nome_das_colunas50.
         ' CustoAdicionalTotal receives custo_Geral_MATh10 and CustoAdicionalUnitario receives
-        ' custo_Armazem_MATh10, both 0. CustosGeraisTotal and CustosDeArmazemTotal receive the
-        ' literal '0'.
+        ' custo_Armazem_MATh10, the caller's additional total and unit costs. CustosGeraisTotal
+        ' and CustosDeArmazemTotal receive the literal '0'.
         secunda_parte_String50 = SecundariaParte10 & SecundariaParte20 & SecundariaParte30 & SecundariaParte40 & SecundariaParte50 & Quarta_parte90
         string_de_conexao80 = "INSERT INTO tb03LoteProdutos (" & nome_das_colunas50 & ") VALUES (" & secunda_parte_String50 & ")"
 
@@ -366,9 +369,9 @@ Public Class LoteEstoque
 
         Dim parte_10, parte_20, parte_30, parte_40, parte_50, parte_60, SETITEMS_string10, string_de_conexao70 As String
         parte_10 = "PrecoCompraUnitario = ?, DataExpiracao = '" & Data_Expiracao50 & "',"
-        ' Existencia is overwritten with the new quantity as well. Editing a lot therefore resets
-        ' its current stock to the full quantity, and any amount already taken from it is lost.
-        parte_20 = "QuantidadeInicial = " & Quantidade50 & ", Existencia = " & Quantidade50 & ","
+        ' Existencia moves by the change in quantity, so any amount already taken from the lot is
+        ' kept. It is set before QuantidadeInicial so that it reads the old initial quantity.
+        parte_20 = "Existencia = Existencia + " & Quantidade50 & " - QuantidadeInicial, QuantidadeInicial = " & Quantidade50 & ","
         parte_30 = "Historico = ?, CodigoFornecedor = ?,"
         parte_40 = "PrecoCompraTotal = '" & Preco_total_de_Compra50 & "',"
         parte_50 = "CustoAdicionalTotal = '" & Custo_Adicional_total50 & "',"
@@ -411,7 +414,7 @@ Public Class LoteEstoque
         OleDbConnectionLocalSql.ConnectionString = String_de_conexao_local80
         OleDbConnectionLocalSql.Open()
         Dim AtualizadorNumerico10, AtualizadorNumerico20, linha_actualizadora50, string_de_conexao70 As String
-        AtualizadorNumerico10 = "CustoAdicionalTotal = " & Custo_Adicional_total50 & ","
+        AtualizadorNumerico10 = "CustoAdicionalTotal = '" & Custo_Adicional_total50 & "',"
         AtualizadorNumerico20 = "CustoAdicionalUnitario = '" & Custo_Adicional_unitario50 & "'"
         linha_actualizadora50 = AtualizadorNumerico10 & AtualizadorNumerico20
         string_de_conexao70 = "UPDATE tb03LoteProdutos SET " & linha_actualizadora50 & " WHERE CodigoLote = ?"
@@ -457,7 +460,7 @@ Public Class LoteEstoque
         OleDbConnectionLocalSql.ConnectionString = String_de_conexao_local80
         OleDbConnectionLocalSql.Open()
         Dim parte_10, parte_20, parte_30, SETITEMS_string10, string_de_conexao70 As String
-        parte_10 = "CodigoLote, PrecoCompra, DataExpiracao, QuantidadeInicial, Existencia, LetraDoLote"
+        parte_10 = "CodigoLote, PrecoCompraUnitario, DataExpiracao, QuantidadeInicial, Existencia"
         parte_20 = ""
 
         SETITEMS_string10 = parte_10 & parte_20
@@ -498,7 +501,7 @@ Public Class LoteEstoque
         OleDbConnectionLocalSql.ConnectionString = String_de_conexao_local80
         OleDbConnectionLocalSql.Open()
         Dim parte_10, parte_20, parte_30, SETITEMS_string10, string_de_conexao70 As String
-        parte_10 = "CodigoLote, PrecoCompra, DataExpiracao, QuantidadeInicial, Existencia, LetraDoLote"
+        parte_10 = "CodigoLote, PrecoCompraUnitario, DataExpiracao, QuantidadeInicial, Existencia"
         parte_20 = ""
         Dim filtro70 As String = " ORDER BY DataExpiracao ASC"
         SETITEMS_string10 = parte_10 & parte_20

@@ -510,7 +510,7 @@ Public Class LoteEstoque17
         Dim SqlTextOfselectAndList_11 As String
         Dim MyContadoDeServicos_29 As String
 
-        SqlTextOfselectAndList_11 = "CodigoLote, PrecoCompra, DataExpiracao, QuantidadeInicial, Existencia, LetraDoLote"
+        SqlTextOfselectAndList_11 = "CodigoLote, PrecoCompraUnitario, DataExpiracao, QuantidadeInicial, Existencia"
         MyContadoDeServicos_29 = ""
         Dim SqlTextOfselectAndList_75 As String = SqlTextOfselectAndList_11 & MyContadoDeServicos_29
 
@@ -556,7 +556,7 @@ Public Class LoteEstoque17
         Dim SqlTextOfselectAndList_11 As String
         Dim MyContadoDeServicos_29 As String
 
-        SqlTextOfselectAndList_11 = "CodigoLote, PrecoCompra, DataExpiracao, QuantidadeInicial, Existencia, LetraDoLote"
+        SqlTextOfselectAndList_11 = "CodigoLote, PrecoCompraUnitario, DataExpiracao, QuantidadeInicial, Existencia"
         MyContadoDeServicos_29 = ""
         Dim SqlTextOfselectAndList_75 As String = SqlTextOfselectAndList_11 & MyContadoDeServicos_29
 

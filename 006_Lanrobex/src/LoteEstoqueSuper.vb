@@ -695,7 +695,7 @@ Public Class LoteEstoqueSuper
         Conexao9.ConnectionString = Me.String_de_conexao_local80
         Conexao9.Open()
 
-        Dim Colunas1 As String = "CodigoLote, PrecoCompra, DataExpiracao, QuantidadeInicial, Existencia, LetraDoLote"
+        Dim Colunas1 As String = "CodigoLote, PrecoCompraUnitario, DataExpiracao, QuantidadeInicial, Existencia"
         Dim Colunas2 As String = ""
         Dim Colunas11 As String = Colunas1 & Colunas2
         Dim Linhas1 As String = "CodigoProduto = ?"
@@ -739,7 +739,7 @@ Public Class LoteEstoqueSuper
         Conexao9.ConnectionString = Me.String_de_conexao_local80
         Conexao9.Open()
 
-        Dim Colunas1 As String = "CodigoLote, PrecoCompra, DataExpiracao, QuantidadeInicial, Existencia, LetraDoLote"
+        Dim Colunas1 As String = "CodigoLote, PrecoCompraUnitario, DataExpiracao, QuantidadeInicial, Existencia"
         Dim Colunas2 As String = ""
         Dim Colunas11 As String = Colunas1 & Colunas2
         Dim Linhas1 As String = "CodigoProduto = ? AND Existencia > 0"

@@ -1340,9 +1340,6 @@ CREATE TABLE tb03DetalheLoteadoDoItemDeVenda (
   PrecoCompra DOUBLE DEFAULT 0,
   CodigoProduto TEXT COLLATE NOCASE
 );
-CREATE TABLE tb03DetalheLoteadoDoItemDeVendaas (
-  CodigoLote TEXT COLLATE NOCASE
-);
 CREATE TABLE tb03DetalheVendaMercadorias (
   Numeracao INTEGER DEFAULT 0,
   CodigoItemVenda TEXT COLLATE NOCASE,
