@@ -130,6 +130,7 @@ Public Class LoteEstoque17
         ' placeholder order.
         myCMD.Parameters.AddWithValue("@CodigoLote", If(CodigolOTE50, ""))
 
+        Try
         Dim myReader As OleDb.OleDbDataReader = myCMD.ExecuteReader()
         ' The result of Read is not checked. With no matching batch, the first column access below
         ' throws.
@@ -163,8 +164,10 @@ Public Class LoteEstoque17
 
         myLotinho.NomeProduto = myProdDest.BUSCAR_NOME_DE_UM_PRODUTO_POR_CODIGO(myLotinho.CodigoProduto)
         myLotinho.NomeFornecedor = myCliente_de_venda.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(myLotinho.CodigoFornecedor)
-        myCNN_99.Close()
         Return myLotinho
+        Finally
+            myCNN_99.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Lists every batch of the product, including batches with zero or negative stock.
@@ -545,8 +548,8 @@ Public Class LoteEstoque17
 
     End Function
     ''' <summary>
-    ''' Returns the first batch with stock above zero. Because of ORDER BY DataExpiracao DESC, that
-    ''' is the one with the latest expiry date.
+    ''' Returns the first batch with stock above zero. Because of ORDER BY DataExpiracao ASC, that
+    ''' is the one with the earliest expiry date.
     ''' </summary>
     Public Function BUSCAR_LOTE_MAIS_ANTIGO_NAO_VAZIO(ByVal Codigo_Produto50 As String) As LoteEstoque17
         Dim myCNN_99 As New OleDb.OleDbConnection
@@ -561,7 +564,7 @@ Public Class LoteEstoque17
         Dim SqlTextOfselectAndList_75 As String = SqlTextOfselectAndList_11 & MyContadoDeServicos_29
 
         Dim myCriteriProvisorio34 As String = "CodigoProduto = ? AND Existencia > 0"
-        Dim myComplemento_de_query_16 As String = " ORDER BY DataExpiracao DESC"
+        Dim myComplemento_de_query_16 As String = " ORDER BY DataExpiracao ASC"
         Dim myComplemento_de_query_18 As String
 
         myComplemento_de_query_18 = "SELECT " & SqlTextOfselectAndList_75 & " FROM tb03LoteProdutos WHERE " & myCriteriProvisorio34 & "" & myComplemento_de_query_16 & ""
@@ -570,6 +573,7 @@ Public Class LoteEstoque17
         myCMD.Connection = myCNN_99
         myCMD.Parameters.AddWithValue("@CodigoProduto", If(Codigo_Produto50, ""))
 
+        Try
         Dim myReader As OleDb.OleDbDataReader = myCMD.ExecuteReader()
         Dim Coleccao As New List(Of LoteEstoque17)
         Dim Numero_da_copia = 0
@@ -586,8 +590,10 @@ Public Class LoteEstoque17
 
         Coleccao.Add(Unidade)
 
-        myCNN_99.Close()
         Return Unidade
+        Finally
+            myCNN_99.Close()
+        End Try
 
     End Function
     ''' <summary>
