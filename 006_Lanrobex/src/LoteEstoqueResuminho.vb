@@ -61,6 +61,7 @@ Public Class LoteEstoqueResuminho
         Dim st As String = String_de_conexao_local80
         CNN.ConnectionString = st
         CNN.Open()
+        Try
         Dim NOME_TABELA_CLInte = "tb03DetalheLoteadoDoItemDeVenda"
         Dim wehre = "CodigoLote = ?"
         Dim sql = "SELECT SUM(Quantidade) FROM " & NOME_TABELA_CLInte & " WHERE " & wehre
@@ -69,13 +70,15 @@ Public Class LoteEstoqueResuminho
         CMD.Connection = CNN
         CMD.Parameters.AddWithValue("CodigoLote", If(CodigoLote50, ""))
         Dim leitor As OleDbDataReader = CMD.ExecuteReader
-        ' If no rows match, SUM returns NULL, and NULL cannot be converted to Double.
+        ' If no rows match, SUM returns NULL, which is read as zero.
         leitor.Read()
         Dim cmv As Double
-        cmv = leitor.Item(0)
-        CNN.Close()
+        If Not IsDBNull(leitor.Item(0)) Then cmv = leitor.Item(0)
         Dim cmvreturn = cmv
         Return cmvreturn
+        Finally
+            CNN.Close()
+        End Try
 
     End Function
 
@@ -89,6 +92,7 @@ Public Class LoteEstoqueResuminho
         Dim st As String = String_de_conexao_local80
         CNN.ConnectionString = st
         CNN.Open()
+        Try
         Dim NOME_TABELA_CLInte = "tb03DetalheVendaMercadorias"
         Dim wehre = "CodigoProduto = ? AND CodigoItemVenda = ?"
         Dim sql = "SELECT CMV FROM " & NOME_TABELA_CLInte & " WHERE " & wehre
@@ -102,9 +106,11 @@ Public Class LoteEstoqueResuminho
         leitor.Read()
         Dim cmv As String
         cmv = leitor.Item(0)
-        CNN.Close()
         Dim cmvreturn = cmv
         Return cmvreturn
+        Finally
+            CNN.Close()
+        End Try
     End Function
 
 
@@ -118,6 +124,7 @@ Public Class LoteEstoqueResuminho
         Dim st As String = ST50
         CNN.ConnectionString = st
         CNN.Open()
+        Try
 
         Dim CAMPOS1 As String = "PrecoUnitario, Quantidade, CMV, ImpostoDeConsumo, TaxaDoImpostoDeConsumo,"
         Dim CAMPOS2 As String = "ValorDesconto, NomeUnidadeProduto, DescontoComercial, TaxaDoDesconto, UsadoNaNc"
@@ -134,7 +141,9 @@ Public Class LoteEstoqueResuminho
         Dim UnidadeNome As String
         Dim taxaImposto As Double
         Dim leitor As OleDbDataReader = CMD.ExecuteReader
-        leitor.Read()
+        Dim taxaIva As Double
+        Dim isUtilizadoNoNc As Boolean = True
+        If leitor.Read() Then
         preco = leitor.Item(0)
         quantidae = leitor.Item(1)
         cmv = leitor.Item(2)
@@ -143,8 +152,9 @@ Public Class LoteEstoqueResuminho
         desconto = leitor.Item(5)
         UnidadeNome = leitor.Item(6)
         taxaDesconto = leitor.Item(7)
-        Dim taxaIva As Double = leitor.Item(8)
-        Dim isUtilizadoNoNc As Boolean = leitor.Item(9)
+        taxaIva = leitor.Item(8)
+        isUtilizadoNoNc = leitor.Item(9)
+        End If
         ' Every column is copied into locals before the connection is closed, because the reader
         ' cannot be used after that.
         CNN.Close()
@@ -185,6 +195,9 @@ Public Class LoteEstoqueResuminho
 
 
         Return lote
+        Finally
+            CNN.Close()
+        End Try
 
     End Function
 
