@@ -189,7 +189,7 @@ Public Class LoteEstoqueSuper
 
     Public Function BUSCAR_UM_LOTE_POR_CODIGO_LOTE1(ByVal CodigolOTE50 As String) As LoteEstoqueSuper
 
-        Dim Conexao19 As New OleDb.OleDbConnection()
+        Using Conexao19 As New OleDb.OleDbConnection()
         Dim Comando19 As New OleDb.OleDbCommand
 
         Conexao19.ConnectionString = Me.String_de_conexao_local80
@@ -260,6 +260,7 @@ Public Class LoteEstoqueSuper
         Conexao19.Close()
 
         Return LoteEstoque21
+        End Using
 
     End Function
 
@@ -269,7 +270,7 @@ Public Class LoteEstoqueSuper
     ''' empty when none match.
     ''' </summary>
     Public Function LISTAR_LOTES_DESTE_PRODUTO(ByVal Codigo_Produto50 As String) As List(Of LoteEstoqueSuper)
-        Dim Conexao19 As New OleDb.OleDbConnection()
+        Using Conexao19 As New OleDb.OleDbConnection()
         Dim Comando19 As New OleDb.OleDbCommand
 
         Conexao19.ConnectionString = Me.String_de_conexao_local80
@@ -334,10 +335,11 @@ Public Class LoteEstoqueSuper
         Conexao19.Close()
 
         Return Lotes19
+        End Using
 
     End Function
     Public Function LISTAR_LOTES_JA_VENDIDOS_DESTE_PRODUTO12(ByVal Codigo_Produto50 As String) As List(Of LoteEstoqueSuper)
-        Dim Conexao19 As New OleDb.OleDbConnection()
+        Using Conexao19 As New OleDb.OleDbConnection()
         Dim Comando19 As New OleDb.OleDbCommand
 
         Conexao19.ConnectionString = Me.String_de_conexao_local80
@@ -408,13 +410,14 @@ Public Class LoteEstoqueSuper
         Conexao19.Close()
 
         Return Lotes19
+        End Using
 
     End Function
     ''' <summary>
     ''' Only the first matching row is read. When no batch has this code, the Item access throws.
     ''' </summary>
     Public Function BUSCAR_NOME_DO_LOTE(ByVal St50 As String, ByVal CodigoLote50 As String) As String
-        Dim Conexao19 As New OleDb.OleDbConnection()
+        Using Conexao19 As New OleDb.OleDbConnection()
         Dim Comando19 As New OleDb.OleDbCommand
 
         Conexao19.ConnectionString = Me.String_de_conexao_local80
@@ -439,6 +442,7 @@ Public Class LoteEstoqueSuper
         Conexao19.Close()
 
         Return NomeLote61
+        End Using
 
     End Function
 
@@ -463,7 +467,7 @@ Public Class LoteEstoqueSuper
         Dim CodigoLote41 As String = "Lt0" & NumeroDesteLote50
         Dim NomeLote41 As String = "Ltote nº " & NumeroDesteLote50
 
-        Dim Conexao9 As New OleDb.OleDbConnection()
+        Using Conexao9 As New OleDb.OleDbConnection()
         Dim Comando9 As New OleDb.OleDbCommand
 
         Conexao9.ConnectionString = Me.String_de_conexao_local80
@@ -490,12 +494,12 @@ Public Class LoteEstoqueSuper
         ' "Lt07" and 123 gives "Lt0123", so sorting the codes as text does not follow the numbers:
         ' "Lt010" sorts before "Lt02".
         Dim row_11 As String = "" & NumeroDesteLote50 & ",  '" & CodigoLote41 & "', ?, ?,"
-        ' The dates and numbers joined into the text use the current culture's format. For
+        ' The numbers joined into the text use the current culture's format. For
         ' example, 2.5 may become "2,5", so the database has to accept that format. Existencia
         ' starts equal to QuantidadeInicial.
-        Dim row_22 As String = " '" & Data_Expiracao50 & "', ?, '" & Quantidade50 & "', '" & Quantidade50 & "',"
-        Dim row_33 As String = "?, '" & CDate(Data_Registo50) & "', 'Não', ?,"
-        Dim row_44 As String = " '" & NomeLote41 & "', '" & CDate(Data_Compra50) & "', '" & Preco_Compra_Total20 & "', '" & Custo_Adicional_Total20 & "',"
+        Dim row_22 As String = " ?, ?, '" & Quantidade50 & "', '" & Quantidade50 & "',"
+        Dim row_33 As String = "?, ?, 'Não', ?,"
+        Dim row_44 As String = " '" & NomeLote41 & "', ?, '" & Preco_Compra_Total20 & "', '" & Custo_Adicional_Total20 & "',"
         ' The 21 values line up with the 21 columns. The value here fills CustoAdicionalUnitario,
         ' and CustoAdicionalTotal, CustosGeraisTotal and CustosDeArmazemTotal also get zero, so
         ' every new batch starts with no extra costs whatever cost arguments are passed.
@@ -515,19 +519,24 @@ Public Class LoteEstoqueSuper
         Comando9.Connection = Conexao9
         Comando9.Parameters.AddWithValue("?", If(Codigo_Produto50, ""))
         Comando9.Parameters.AddWithValue("?", If(Preco_Compra50, ""))
+        Comando9.Parameters.Add("?", OleDbType.Date).Value = Data_Expiracao50
         Comando9.Parameters.AddWithValue("?", If(username50, ""))
         Comando9.Parameters.AddWithValue("?", If(Comentario50, ""))
+        Comando9.Parameters.Add("?", OleDbType.Date).Value = CDate(Data_Registo50)
         Comando9.Parameters.AddWithValue("?", If(Codigo_do_fornecedor50, ""))
+        Comando9.Parameters.Add("?", OleDbType.Date).Value = CDate(Data_Compra50)
         Comando9.Parameters.AddWithValue("?", If(Numero_Factura80, ""))
         Comando9.Parameters.AddWithValue("?", If(username50, ""))
         ' The "?" markers are positional. Their order in the VALUES text is CodigoProduto,
-        ' PrecoCompraUnitario, Username, Historico, CodigoFornecedor, NumeroDaFactura,
-        ' UsuarioMesmo, and the AddWithValue calls above must follow that order. Moving a column
+        ' PrecoCompraUnitario, DataExpiracao, Username, Historico, DataRegistoDiario,
+        ' CodigoFornecedor, DataCompra, NumeroDaFactura, UsuarioMesmo, and the parameter
+        ' calls above must follow that order. Moving a column
         ' in col_1 to col_5 means moving its value in row_11 to row_55, and moving its parameter
         ' if it is a "?".
         Dim Resultados8 As OleDb.OleDbDataReader = Comando9.ExecuteReader
 
         Conexao9.Close()
+        End Using
 
         Dim LoteEstoque21 As New LoteEstoqueSuper(String_de_conexao_local80)
         ' The nearest expiry is refreshed after the connection closes so the new batch is counted.
@@ -547,7 +556,7 @@ Public Class LoteEstoqueSuper
     ''' column is null, because the sum is then null, or if the provider does not return a Double.
     ''' </summary>
     Public Function BUSCAR_PRECO_DE_COMPRA_DO_PRODUTO_DE_UM_LOTE(ByVal Codigo_LOTE50 As String) As Integer
-        Dim Conexao9 As New OleDb.OleDbConnection()
+        Using Conexao9 As New OleDb.OleDbConnection()
         Dim Comando9 As New OleDb.OleDbCommand
 
         Conexao9.ConnectionString = Me.String_de_conexao_local80
@@ -570,6 +579,7 @@ Public Class LoteEstoqueSuper
         Conexao9.Close()
 
         Return Preco_compra_Unitario_DESTE_PRODUTO_DESTE_LOTE
+        End Using
 
     End Function
 
@@ -587,20 +597,20 @@ Public Class LoteEstoqueSuper
                                     ByVal Custos_GeraisXML50 As Object,
                                     ByVal Custo_de_armazem80 As Double) As Boolean
 
-        Dim Conexao10 As New OleDb.OleDbConnection()
+        Using Conexao10 As New OleDb.OleDbConnection()
         Dim Comando10 As New OleDb.OleDbCommand
 
         Conexao10.ConnectionString = Me.String_de_conexao_local80
         Conexao10.Open()
 
-        Dim Row_1 As String = "PrecoCompraUnitario = ?, DataExpiracao = '" & Data_Expiracao50 & "',"
-        ' Existencia is overwritten with the new quantity, not adjusted. Any stock already taken
-        ' from this batch is reset to the full quantity.
-        Dim Row_2 As String = "QuantidadeInicial = " & Quantidade50 & ", Existencia = " & Quantidade50 & ","
+        Dim Row_1 As String = "PrecoCompraUnitario = ?, DataExpiracao = ?,"
+        ' Existencia moves by the change in the initial quantity, so stock already taken
+        ' from this batch stays taken.
+        Dim Row_2 As String = "Existencia = Existencia + " & Quantidade50 & " - QuantidadeInicial, QuantidadeInicial = " & Quantidade50 & ","
         Dim Row_3 As String = "Historico = ?, CodigoFornecedor = ?,"
-        Dim Row_4 As String = "PrecoCompraTotal = '" & Preco_total_de_Compra50 & "',"
-        Dim Row_5 As String = "CustoAdicionalTotal = '" & Custo_Adicional_total50 & "',"
-        Dim Row_6 As String = "CustoAdicionalUnitario = '" & Custo_Adicional_unitario50 & "', NumeroDaFactura = ?, CustosGeraisTotal = ?, CustosDeArmazemTotal = '" & Custo_de_armazem80 & "'"
+        Dim Row_4 As String = "PrecoCompraTotal = ?,"
+        Dim Row_5 As String = "CustoAdicionalTotal = ?,"
+        Dim Row_6 As String = "CustoAdicionalUnitario = ?, NumeroDaFactura = ?, CustosGeraisTotal = ?, CustosDeArmazemTotal = ?"
 
         Dim to_row As String = Row_1 &
                                 Row_2 &
@@ -614,14 +624,20 @@ Public Class LoteEstoqueSuper
         Comando10.CommandText = Unico_Comando_SQL
         Comando10.CommandType = CommandType.Text
         Comando10.Connection = Conexao10
-        ' This is also positional. The order is PrecoCompraUnitario, Historico, CodigoFornecedor,
-        ' NumeroDaFactura, CustosGeraisTotal and last CodigoLote for the WHERE. Convert.ToString
-        ' turns a Nothing Custos_GeraisXML50 into an empty string.
+        ' This is also positional. The order is PrecoCompraUnitario, DataExpiracao, Historico,
+        ' CodigoFornecedor, PrecoCompraTotal, CustoAdicionalTotal, CustoAdicionalUnitario,
+        ' NumeroDaFactura, CustosGeraisTotal, CustosDeArmazemTotal and last CodigoLote for the
+        ' WHERE. Convert.ToString turns a Nothing Custos_GeraisXML50 into an empty string.
         Comando10.Parameters.AddWithValue("?", If(Preco_Compra_Unitario50, ""))
+        Comando10.Parameters.Add("?", OleDbType.Date).Value = Data_Expiracao50
         Comando10.Parameters.AddWithValue("?", If(Historico50, ""))
         Comando10.Parameters.AddWithValue("?", If(Codigo_Fornecedor50, ""))
+        Comando10.Parameters.AddWithValue("?", Preco_total_de_Compra50)
+        Comando10.Parameters.AddWithValue("?", Custo_Adicional_total50)
+        Comando10.Parameters.AddWithValue("?", Custo_Adicional_unitario50)
         Comando10.Parameters.AddWithValue("?", If(Numero_Factura50, ""))
         Comando10.Parameters.AddWithValue("?", Convert.ToString(Custos_GeraisXML50))
+        Comando10.Parameters.AddWithValue("?", Custo_de_armazem80)
         Comando10.Parameters.AddWithValue("?", If(Codigo_Lote50, ""))
 
         Dim Resultados7 As OleDb.OleDbDataReader = Comando10.ExecuteReader
@@ -640,6 +656,7 @@ Public Class LoteEstoqueSuper
         Else
             Return False
         End If
+        End Using
 
 
 
@@ -650,7 +667,7 @@ Public Class LoteEstoqueSuper
     ''' </summary>
     Public Function ACTUALIZAR_SO_CUSTOS_ADICIONAIS_DO_LOTE(ByVal Codigo_Lote50 As String, ByVal Custo_Adicional_unitario50 As Double, ByVal Custo_Adicional_total50 As Double) As Boolean
 
-        Dim Conexao10 As New OleDb.OleDbConnection()
+        Using Conexao10 As New OleDb.OleDbConnection()
         Dim Comando10 As New OleDb.OleDbCommand
 
         Conexao10.ConnectionString = Me.String_de_conexao_local80
@@ -683,13 +700,14 @@ Public Class LoteEstoqueSuper
         Else
             Return False
         End If
+        End Using
 
 
 
     End Function
 
     Public Function LISTAR_TODOS_LOTES_ORIGINAIS(ByVal Codigo_Produto50 As String) As List(Of LoteEstoqueSuper)
-        Dim Conexao9 As New OleDb.OleDbConnection()
+        Using Conexao9 As New OleDb.OleDbConnection()
         Dim Comando9 As New OleDb.OleDbCommand
 
         Conexao9.ConnectionString = Me.String_de_conexao_local80
@@ -728,12 +746,13 @@ Public Class LoteEstoqueSuper
         Conexao9.Close()
 
         Return lotes20
+        End Using
 
     End Function
 
 
     Public Function BUSCAR_LOTE_MAIS_ANTIGO_NAO_VAZIO1(ByVal Codigo_Produto50 As String) As LoteEstoqueSuper
-        Dim Conexao9 As New OleDb.OleDbConnection()
+        Using Conexao9 As New OleDb.OleDbConnection()
         Dim Comando9 As New OleDb.OleDbCommand
 
         Conexao9.ConnectionString = Me.String_de_conexao_local80
@@ -776,6 +795,7 @@ Public Class LoteEstoqueSuper
         Conexao9.Close()
 
         Return LoteEstoque3
+        End Using
 
     End Function
 
@@ -806,7 +826,7 @@ Public Class LoteEstoqueSuper
         'verificar se existe pelo menos um lote nao vazio
         If EXISTE_Lote_NAO_VAZIO20 = True Then
             'se existir um lote nao vazio devemos buscar pelo lote mais antigo e pegar a sua data de expiracao
-            Dim Conexao9 As New OleDb.OleDbConnection()
+            Using Conexao9 As New OleDb.OleDbConnection()
             Dim Comando9 As New OleDb.OleDbCommand
 
             Conexao9.ConnectionString = Me.String_de_conexao_local80
@@ -834,6 +854,7 @@ Public Class LoteEstoqueSuper
             Conexao9.Close()
 
             Return Data_expiracao81
+            End Using
         Else
             'se nao existir, signfica que os lotes estao vazios deve ser colocado uma data de expiracao bem Elevado, por exemplo 90 dias
             Dim DataExpiracaoMarcadaPorNaoaHaLoteNaoVazio22 As Date = Now.Date.AddDays(90)
@@ -846,7 +867,7 @@ Public Class LoteEstoqueSuper
     ''' This is true when at least one batch of the product has Existencia above zero.
     ''' </summary>
     Public Function EXISTE_LOTE_NAO_VAZIO(ByVal CodigoProduto50 As String) As Boolean
-        Dim Conexao9 As New OleDb.OleDbConnection()
+        Using Conexao9 As New OleDb.OleDbConnection()
         Dim Comando9 As New OleDb.OleDbCommand
 
         Conexao9.ConnectionString = Me.String_de_conexao_local80
@@ -873,10 +894,11 @@ Public Class LoteEstoqueSuper
             Return False
 
         End If
+        End Using
     End Function
 
     Public Function EXCLUIR_ESTE_LOTE(ByVal Codigo_Lote50 As String) As Boolean
-        Dim Conexao As New OleDb.OleDbConnection()
+        Using Conexao As New OleDb.OleDbConnection()
         Dim Comando As New OleDb.OleDbCommand
 
         Conexao.ConnectionString = Me.String_de_conexao_local80
@@ -902,6 +924,7 @@ Public Class LoteEstoqueSuper
         Else
             Return False
         End If
+        End Using
     End Function
 
     ''' <summary>
@@ -909,7 +932,7 @@ Public Class LoteEstoqueSuper
     ''' matching rows give 0. GetInt32 needs an Int32 column.
     ''' </summary>
     Public Function BUSCAR_QUANTIDADE_EXISTENTE_NO_ESTOQUE_DESTE_PRODUTO_AGORA(ByVal Codigo_Produto50 As String) As Integer
-        Dim Conexao9 As New OleDb.OleDbConnection()
+        Using Conexao9 As New OleDb.OleDbConnection()
         Dim Comando9 As New OleDb.OleDbCommand
 
         Conexao9.ConnectionString = Me.String_de_conexao_local80
@@ -938,6 +961,7 @@ Public Class LoteEstoqueSuper
         Conexao9.Close()
 
         Return TotalExistencia45
+        End Using
 
     End Function
 
@@ -945,7 +969,7 @@ Public Class LoteEstoqueSuper
     ''' This counts every batch of the product, including empty ones.
     ''' </summary>
     Public Function JA_HOUVE_ENTRADA_DESTE_PRODUTO(ByVal Codigo_Produto50 As String) As Boolean
-        Dim Conexao9 As New OleDb.OleDbConnection()
+        Using Conexao9 As New OleDb.OleDbConnection()
         Dim Comando9 As New OleDb.OleDbCommand
 
         Conexao9.ConnectionString = Me.String_de_conexao_local80
@@ -970,6 +994,7 @@ Public Class LoteEstoqueSuper
         Else
             Return False
         End If
+        End Using
     End Function
 
     Public Function BUSCAR_DATA_DA_ULTIMA_ENTRADA(ByVal Codigo_Produto50 As String) As String
@@ -978,7 +1003,7 @@ Public Class LoteEstoqueSuper
 
         If JA_HOUVE_ENTRADA_DESTE_PRODUTOTT = True Then
 
-            Dim Conexao13 As New OleDb.OleDbConnection()
+            Using Conexao13 As New OleDb.OleDbConnection()
             Dim Comando13 As New OleDb.OleDbCommand
 
             Conexao13.ConnectionString = Me.String_de_conexao_local80
@@ -1003,6 +1028,7 @@ Public Class LoteEstoqueSuper
             Conexao13.Close()
 
             Return ResultadoDaBusca10
+            End Using
         Else
             Return "Sem entradas"
         End If
@@ -1039,7 +1065,7 @@ Public Class LoteEstoqueSuper
             '                de (max, min ou med)
 
             If Not MAX_MIN20 = "Vazio" Then
-                Dim Conexao13 As New OleDb.OleDbConnection()
+                Using Conexao13 As New OleDb.OleDbConnection()
                 Dim Comando13 As New OleDb.OleDbCommand
 
                 Conexao13.ConnectionString = Me.String_de_conexao_local80
@@ -1064,6 +1090,7 @@ Public Class LoteEstoqueSuper
 
 
                 Return ResultadoDaBusca10
+                End Using
             Else
                 Return 0.0
             End If
