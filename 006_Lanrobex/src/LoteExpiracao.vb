@@ -25,7 +25,7 @@ Public Class LoteExpiracao
     Public Function LISTAR(ByVal Codigo_Produto50 As String) As List(Of LoteExpiracao)
         Dim ST As String = String_de_conexao_local80
         Dim Data_atuala As Date = Now.Date.Date
-        Dim CNN As New OleDbConnection
+        Using CNN As New OleDbConnection
         Dim CMD As New OleDbCommand
         CNN.ConnectionString = ST
         CNN.Open()
@@ -42,7 +42,7 @@ Public Class LoteExpiracao
         ' OLE DB matches "?" placeholders by position, not by name. A Nothing product code becomes
         ' an empty string.
         CMD.Parameters.AddWithValue("CodigoProduto", If(Codigo_Produto50, ""))
-        Dim leitor As OleDbDataReader = CMD.ExecuteReader
+        Using leitor As OleDbDataReader = CMD.ExecuteReader
         Dim lista As New List(Of LoteExpiracao)
         Dim i = 0
         While leitor.Read
@@ -65,6 +65,8 @@ Public Class LoteExpiracao
         End While
         CNN.Close()
         Return lista
+        End Using
+        End Using
 
     End Function
 
