@@ -30,6 +30,7 @@ Public Class LoteHistorico
         'sql preparation
         conexao.ConnectionString = String_de_conexao_local80
         conexao.Open()
+        Try
 
 
         'Parametros necessários para o historico = numeracao,CodigoLote, CodigoOperacao, ExistenciaAnterior, Descontado , Existencia actual, Username, Data
@@ -88,8 +89,10 @@ Public Class LoteHistorico
         Dim reader_1 As OleDb.OleDbDataReader
         ' The row is written when the command executes. Nothing is read back.
         reader_1 = comando.ExecuteReader
+        Finally
         'fechar a ligacao
         conexao.Close()
+        End Try
     End Sub
 
     '    -----------------------------------------------------------------------------
@@ -116,6 +119,7 @@ Public Class LoteHistorico
 
         conexao.ConnectionString = String_de_conexao_local80
         conexao.Open()
+        Try
 
 
         Parte1_das_Colunas = "CodigoLote, CodigoOperacao, ExistenciaAnterior, Descontado, ExistenciaActual,"
@@ -161,6 +165,9 @@ Public Class LoteHistorico
 
         'retornar lista de objectos encontrados
         Return Lista_de_objectos_tb03LoteHistorico
+        Finally
+        conexao.Close()
+        End Try
     End Function
     '----------------------------------------------------------------------------------------------------------------
     Public Function JA_HOUVE_SAIDA_DESTE_PRODUTO(ByVal Codigo_Produto50 As String) As Boolean
