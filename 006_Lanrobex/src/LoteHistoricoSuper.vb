@@ -31,6 +31,7 @@ Public Class LoteHistoricoSuper
 
         cn.ConnectionString = String_de_conexao_local80
         cn.Open()
+        Try
         ' Example: Valor_Actual50 40 and 10 deducted store ExistenciaAnterior 50, Descontado 10
         ' and ExistenciaActual 40.
         Dim Existecia_Anterior As Integer = Valor_Actual50 + Quantidade_Descontada50
@@ -58,7 +59,9 @@ Public Class LoteHistoricoSuper
         cm.Parameters.AddWithValue("@Historico", If(Comentario50, ""))
         cm.Parameters.AddWithValue("@UsuarioMesmo", If(UsuarioMesmo50, ""))
         Dim Leitor As OleDb.OleDbDataReader = cm.ExecuteReader()
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     ''' <summary>
