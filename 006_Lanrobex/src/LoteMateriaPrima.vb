@@ -70,9 +70,12 @@ Public Class LoteMateriaPrima
         comando.CommandType = CommandType.Text
         comando.Connection = conexao
         Dim reader_1 As OleDb.OleDbDataReader
-        reader_1 = comando.ExecuteReader
-        'fechar a ligacao
-        conexao.Close()
+        Try
+            reader_1 = comando.ExecuteReader
+        Finally
+            'fechar a ligacao
+            conexao.Close()
+        End Try
         ' This is returned whenever no exception occurred. Failures surface as exceptions, not as
         ' a different return text.
         Return "SUCESSO!"
@@ -100,16 +103,17 @@ Public Class LoteMateriaPrima
         comando.Connection = conexao
         Dim reader As OleDb.OleDbDataReader
         reader = comando.ExecuteReader
-        ' If no lot has this code, Read returns False and GetDouble throws
-        ' InvalidOperationException.
-        reader.Read()
-
         Dim PrecoCompra_L As Integer
+        Try
+            ' If no lot has this code, Read returns False and GetDouble throws
+            ' InvalidOperationException.
+            reader.Read()
 
-        PrecoCompra_L = reader.GetDouble(0)
-
-        'fechar a ligacao
-        conexao.Close()
+            PrecoCompra_L = reader.GetDouble(0)
+        Finally
+            'fechar a ligacao
+            conexao.Close()
+        End Try
 
         'retornar lista de objectos encontrados
         Return PrecoCompra_L
@@ -138,14 +142,16 @@ Public Class LoteMateriaPrima
         comando.Connection = conexao
         Dim reader As OleDb.OleDbDataReader
         reader = comando.ExecuteReader
-        reader.Read()
-
         Dim Codigo_Lote2 As String
-        ' This throws when no lot matches, because Read returned False.
-        Codigo_Lote2 = reader.GetString(0)
+        Try
+            reader.Read()
 
-        'fechar a ligacao
-        conexao.Close()
+            ' This throws when no lot matches, because Read returned False.
+            Codigo_Lote2 = reader.GetString(0)
+        Finally
+            'fechar a ligacao
+            conexao.Close()
+        End Try
         Return Codigo_Lote2
 
     End Function
@@ -170,13 +176,15 @@ Public Class LoteMateriaPrima
         comando.Connection = conexao
         Dim reader As OleDb.OleDbDataReader
         reader = comando.ExecuteReader
-        reader.Read()
         Dim Designacao As String
-        ' This throws when the code matches no lot, or when Designacao is NULL.
-        Designacao = reader.GetString(0)
-
-        'fechar a ligacao
-        conexao.Close()
+        Try
+            reader.Read()
+            ' This throws when the code matches no lot, or when Designacao is NULL.
+            Designacao = reader.GetString(0)
+        Finally
+            'fechar a ligacao
+            conexao.Close()
+        End Try
         Return Designacao
 
     End Function
