@@ -48,6 +48,7 @@ Public Class LoteMateriaPrimaDetalhado
 
         Dim LEITOR As OleDb.OleDbDataReader = Comando_String_de_conexao_local.ExecuteReader()
 
+        Try
         LEITOR.Read()
 
 
@@ -65,9 +66,10 @@ Public Class LoteMateriaPrimaDetalhado
         Dim cliente_fornecedor As Cliente = New Cliente(Me.String_de_conexao_local80, "Fornecedor")
         lm.Nome_Fornecedor = cliente_fornecedor.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(lm.Id_Fornecedor)
 
-        Adaptador_String_de_conexao_local.Close()
-
-        Return lm
+            Return lm
+        Finally
+            Adaptador_String_de_conexao_local.Close()
+        End Try
 
     End Function
 End Class
