@@ -81,9 +81,8 @@ Public Class LoteNaoVazio
                 ' becomes 12 and 12.6 becomes 13.
                 Lote_Produto.Preco_Compra = CInt(LEITOR.GetDouble(1))
                 Lote_Produto.Existencia = I
-                ' The value uses the rounded price: a price of 12.4 is stored as 12, and 12 × 70
-                ' gives 840.
-                Lote_Produto.Total = (Lote_Produto.Preco_Compra * Lote_Produto.Existencia)
+                ' The value uses the unrounded price: a price of 12.4 and 70 left give 868.
+                Lote_Produto.Total = (LEITOR.GetDouble(1) * Lote_Produto.Existencia)
                 Lista_Todos_Lotes_Do_Produto_Nao_Vazios.Add(Lote_Produto)
             End If
 

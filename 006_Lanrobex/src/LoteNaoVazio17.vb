@@ -56,7 +56,7 @@ Public Class LoteNaoVazio17
                 Loteb.Preco_Compra = Leitor.GetDouble(1)
                 Loteb.Existencia = Existenciab
                 ' Example: unit cost 8 and 20 left give a Total of 160.
-                Loteb.Total = Loteb.Preco_Compra * Loteb.Existencia
+                Loteb.Total = Leitor.GetDouble(1) * Loteb.Existencia
                 ListaDeLotes.Add(Loteb)
             End If
 
