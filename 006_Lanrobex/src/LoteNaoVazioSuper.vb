@@ -26,6 +26,7 @@ Public Class LoteNaoVazioSuper
         Dim cm As New OleDb.OleDbCommand
         cn.ConnectionString = String_de_conexao_local80
         cn.Open()
+        Try
         ' The reader indexes below depend on this column order: 0 code, 1 unit cost, 2 expiry, 3
         ' initial quantity.
         Dim Colunas1 As String = "CodigoLote, PrecoCompraUnitario + CustoAdicionalUnitario, DataExpiracao, QuantidadeInicial"
@@ -60,13 +61,15 @@ Public Class LoteNaoVazioSuper
                 Loteb.Preco_Compra = Leitor.GetDouble(1)
                 Loteb.Existencia = Existenciab
                 ' Example: unit cost 12 and 70 left give a Total of 840.
-                Loteb.Total = Loteb.Preco_Compra * Loteb.Existencia
+                Loteb.Total = Leitor.GetDouble(1) * Loteb.Existencia
                 ListaDeLotes.Add(Loteb)
             End If
 
         End While
-        cn.Close()
         Return ListaDeLotes
+        Finally
+        cn.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Current stock comes from the stored Existencia column and is not recomputed. FIFO returns
