@@ -24,7 +24,7 @@ Public Class LoteSainte
     ''' </summary>
     Public Function LISTAR_LOTES_FORNECEDORES_DESTE_DIA(Data_Alvo50 As Date, Codigo_Produto50 As String) As List(Of LoteSainte)
 
-        Dim Adaptador_String_de_conexao_local As New OleDb.OleDbConnection
+        Using Adaptador_String_de_conexao_local As New OleDb.OleDbConnection
         Dim Comando_String_de_conexao_local As New OleDb.OleDbCommand
 
         Adaptador_String_de_conexao_local.ConnectionString = Me.String_de_conexao_local80
@@ -87,6 +87,7 @@ Public Class LoteSainte
         Adaptador_String_de_conexao_local.Close()
 
         Return Lista_Todos_Lotes_Que_Sairam_De_Hoje
+        End Using
 
     End Function
 
@@ -96,7 +97,7 @@ Public Class LoteSainte
     ''' </summary>
     Public Function BUSCAR_QUANTIDADE_QUE_SAIU_DESTE_LOTE_HOJE(Data_Entrada_Diario50 As Date, Codigo_do_Lote50 As String) As Integer
 
-        Dim Adaptador_String_de_conexao_local As New OleDb.OleDbConnection
+        Using Adaptador_String_de_conexao_local As New OleDb.OleDbConnection
         Dim Comando_String_de_conexao_local As New OleDb.OleDbCommand
 
         Adaptador_String_de_conexao_local.ConnectionString = Me.String_de_conexao_local80
@@ -134,6 +135,7 @@ Public Class LoteSainte
         Adaptador_String_de_conexao_local.Close()
 
         Return quantidade_total_de_descontados
+        End Using
 
     End Function
 
@@ -143,7 +145,7 @@ Public Class LoteSainte
     ''' </summary>
     Public Function BUSCAR_QUANTIDADE_QUE_SAIU_DESTE_LOTE_DESDE_QUE_ENTROU_NO_ARMAZEM(Data_Alvo50 As Date, Codigo_do_Lote50 As String) As Integer
 
-        Dim Adaptador_String_de_conexao_local As New OleDb.OleDbConnection
+        Using Adaptador_String_de_conexao_local As New OleDb.OleDbConnection
         Dim Comando_String_de_conexao_local As New OleDb.OleDbCommand
 
         Adaptador_String_de_conexao_local.ConnectionString = Me.String_de_conexao_local80
@@ -179,6 +181,7 @@ Public Class LoteSainte
         Adaptador_String_de_conexao_local.Close()
 
         Return quantidade_total_de_descontados
+        End Using
 
     End Function
 
@@ -188,7 +191,7 @@ Public Class LoteSainte
     ''' </summary>
     Public Function LISTAR_DIFERENTES_CODIGOS_DE_LOTES_ONDE_SAIU_PRODUTOS_HOJE(Data_Entrada_Diario50 As Date) As List(Of String)
 
-        Dim Adaptador_String_de_conexao_local As New OleDb.OleDbConnection
+        Using Adaptador_String_de_conexao_local As New OleDb.OleDbConnection
         Dim Comando_String_de_conexao_local As New OleDb.OleDbCommand
 
         Adaptador_String_de_conexao_local.ConnectionString = Me.String_de_conexao_local80
@@ -225,6 +228,7 @@ Public Class LoteSainte
         Adaptador_String_de_conexao_local.Close()
 
         Return Lista_de_todos_Codigos_de_Produtos_Descontados
+        End Using
 
     End Function
 
