@@ -61,6 +61,7 @@ Public Class LoteSainte17
         ' 
         Conex.ConnectionString = String_de_conexao_local80
         Conex.Open()
+        Try
 
 
         '
@@ -197,11 +198,12 @@ Public Class LoteSainte17
         End While
 
 
-        ' FECHA A CONEXAO
-        Conex.Close()
-
         ' Returns an empty list, never Nothing, when no batch qualifies.
         Return ListaDeVolta
+        Finally
+        ' FECHA A CONEXAO
+        Conex.Close()
+        End Try
 
     End Function
 
@@ -224,6 +226,7 @@ Public Class LoteSainte17
         Dim Comando = New OleDbCommand
         Conex.ConnectionString = String_de_conexao_local80
         Conex.Open()
+        Try
 
 
         '
@@ -284,10 +287,11 @@ Public Class LoteSainte17
             Quantidade_que_Saiu50 = (Quantidade_que_Saiu50 + reader.GetInt32(0))
         End While
 
+        Return Quantidade_que_Saiu50
+        Finally
         ' FECHA A CONEXAO
         Conex.Close()
-
-        Return Quantidade_que_Saiu50
+        End Try
 
     End Function
 
