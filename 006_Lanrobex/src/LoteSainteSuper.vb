@@ -53,7 +53,7 @@ Public Class LoteSainteSuper
         ' 
         ' DECLARA CLASSES
         ' 
-        Dim Conex = New OleDbConnection
+        Using Conex = New OleDbConnection
         Dim Comando = New OleDbCommand
 
         ' 
@@ -198,6 +198,7 @@ Public Class LoteSainteSuper
 
         ' Returns an empty list, never Nothing, when no batch qualifies.
         Return ListaDeVolta
+        End Using
 
     End Function
 
@@ -214,7 +215,7 @@ Public Class LoteSainteSuper
         ' DECLARA CLASSES
         ' CRIA CONEXAO
         ' 
-        Dim Conex = New OleDbConnection
+        Using Conex = New OleDbConnection
         ' Sums Descontado for one batch on one date in the SUPER table. Returns 0 when no row
         ' matches.
         Dim Comando = New OleDbCommand
@@ -284,6 +285,7 @@ Public Class LoteSainteSuper
         Conex.Close()
 
         Return Quantidade_que_Saiu50
+        End Using
 
     End Function
 
@@ -300,7 +302,7 @@ Public Class LoteSainteSuper
         ' DECLARA CLASSES
         ' CRIA CONEXAO
         ' 
-        Dim Conex = New OleDbConnection
+        Using Conex = New OleDbConnection
         ' With <= this adds every row up to and including Data_Alvo50. The result is the batch's
         ' cumulative outflow up to that date.
         Dim Comando = New OleDbCommand
@@ -368,6 +370,7 @@ Public Class LoteSainteSuper
         Conex.Close()
 
         Return Quantidade_que_Saiu50
+        End Using
 
     End Function
 
@@ -384,7 +387,7 @@ Public Class LoteSainteSuper
         ' DECLARA CLASSES
         ' CRIA CONEXAO
         ' 
-        Dim Conex = New OleDbConnection
+        Using Conex = New OleDbConnection
         ' Lists each distinct CodigoLote moved on the given date, across all products. There is no
         ' ORDER BY, so order follows the provider.
         Dim Comando = New OleDbCommand
@@ -462,6 +465,7 @@ Public Class LoteSainteSuper
 
         ' Returns an empty list, never Nothing, when the date has no movements.
         Return ListaDeVolta
+        End Using
 
     End Function
 
