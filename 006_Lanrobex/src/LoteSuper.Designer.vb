@@ -61,6 +61,8 @@ Public Class LoteSuper
         Dim RecordsAffected As Integer
 
         RecordsAffected = DataReader.RecordsAffected
+        DataReader.Close()
+        oledbConnection.Close()
 
         If RecordsAffected = 1 Then
 
@@ -70,7 +72,7 @@ Public Class LoteSuper
             Dim Existencia_Actual = LOTE.BUSCA_QUANTIDADE_EXISTENTE_NUM_LOTE_AGORA(Codigo_Lote50)
             HISTORICO_LOTE.ADICIONAR_HISTORICO_DE_REDUCAO_NO_STOCK(Codigo_Lote50,
                                                                Existencia_Actual,
-                                                               Quantidade_a_Adicionar50,
+                                                               -1 * Quantidade_a_Adicionar50,
                                                                Now.Date,
                                                                Username50,
                                                                UsuarioMesmo50,
@@ -241,7 +243,7 @@ Public Class LoteSuper
                                                                LOTE.Codigo_Produto,
                                                                Historico50,
                                                                Eh_baixa50)
-
+            Return LOTE.Preco_Compra * Quantidade_a_Reduzir50
         Else
             MessageBox.Show("Falha ao tentar Actualizar!")
             Return 0
@@ -271,6 +273,7 @@ Public Class LoteSuper
         oledbCommand.Connection = oledbConnection
 
         Dim dataReader As OleDbDataReader
+        Try
         dataReader = oledbCommand.ExecuteReader()
 
         Dim Contador = 0
@@ -282,9 +285,11 @@ Public Class LoteSuper
         LOTE.Data_Expiracao = dataReader.GetDateTime(2)
         LOTE.Existencia_Inicial = dataReader.GetInt32(3)
         LOTE.Existencia_Actual = dataReader.GetInt32(4)
-        oledbConnection.Close()
 
         Return LOTE
+        Finally
+            oledbConnection.Close()
+        End Try
 
     End Function
 
