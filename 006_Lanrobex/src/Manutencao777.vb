@@ -51,6 +51,7 @@ Public Class Manutencao777
 
         dr.Read()
         Dim MeuManutencao As New Manutencao777(String_de_conexao_local80)
+        Try
 
         ' The indexes 0 to 8 follow the column order in StringP_Parametros, so both must change
         ' together.
@@ -70,7 +71,9 @@ Public Class Manutencao777
         Dim umFuncionario As New Funcionario(String_de_conexao_local80)
         MeuManutencao.NomeFuncionarioTecnico = umFuncionario.BUSCAR_NOME_DE_UM_FUNCIONARIO_por_codigo_funcionario(MeuManutencao.CodigoFuncionarioTecnico)
 
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
 
         Return MeuManutencao
     End Function
@@ -302,9 +305,13 @@ Public Class Manutencao777
         Dim dr As OleDbDataReader = cm.ExecuteReader
 
 
-        dr.Read()
-        Dim NomeCategoria As String = dr.GetString(0)
-        cn.Close()
+        Dim NomeCategoria As String = Nothing
+        Try
+            dr.Read()
+            NomeCategoria = dr.GetString(0)
+        Finally
+            cn.Close()
+        End Try
         Return NomeCategoria
     End Function
     ''' <summary>
@@ -327,9 +334,13 @@ Public Class Manutencao777
         Dim dr As OleDbDataReader = cm.ExecuteReader
 
 
-        dr.Read()
-        Dim CodigoCategoria As String = dr.GetString(0)
-        cn.Close()
+        Dim CodigoCategoria As String = Nothing
+        Try
+            dr.Read()
+            CodigoCategoria = dr.GetString(0)
+        Finally
+            cn.Close()
+        End Try
         Return CodigoCategoria
     End Function
     ''' <summary>
