@@ -35,6 +35,7 @@ Public Class ManutencaoDoBem
         Dim Comando_SQL As New OleDbCommand
         Conexao_SQL.ConnectionString = String_de_conexao_local80
         Conexao_SQL.Open()
+        Try
 
         ' The trailing comma after DataRegisto is what separates the two halves once they are
         ' joined. The positions 0 to 7 read below follow this order.
@@ -74,9 +75,11 @@ Public Class ManutencaoDoBem
         M_do_bem.NomeImobilizado = "kkkkkkkkkkkk"
         M_do_bem.NomeFuncionario = Objecto_Funcionario.BUSCAR_NOME_DE_UM_FUNCIONARIO_por_codigo_funcionario(M_do_bem.CodigoFuncionario)
 
-        'APOS o fim fecho a conexao com a base de dados
-        Conexao_SQL.Close()
-        Return M_do_bem
+            Return M_do_bem
+        Finally
+            'APOS o fim fecho a conexao com a base de dados
+            Conexao_SQL.Close()
+        End Try
     End Function
 
     '--------------------------------------FUNCAO LISTAR AS MANUTENCOES DE UM BEM------------------------|
@@ -273,9 +276,8 @@ Public Class ManutencaoDoBem
     Public Function QUANDO_FOI_A_ULTIMA_MANUTENCA(ByVal CodigoImobilizado50 As String) As Date
 
         ' Counts first so that a query runs only when the asset has maintenances. With none, the
-        ' result stays the default Date, 1 January of year 1 at midnight. With several, the first
-        ' row the reader yields is used; there is no ORDER BY, so which row that is is not fixed
-        ' by the query.
+        ' result stays the default Date, 1 January of year 1 at midnight. With several, the rows
+        ' come newest DataManutencao first and the first one is used.
         Dim Numero_de_iteracoes As Integer
         Dim CAMPOS_para_a_BUSCA As String
         Dim Sql_final As String
@@ -289,7 +291,7 @@ Public Class ManutencaoDoBem
             Dim Comando_SQL As New OleDbCommand
             Conexao_SQL.ConnectionString = String_de_conexao_local80
             Conexao_SQL.Open()
-            CAMPOS_para_a_BUSCA = "SELECT DataultimaManutencao FROM tb06Manutencao WHERE CodigoImobilizado = ?"
+            CAMPOS_para_a_BUSCA = "SELECT DataManutencao FROM tb06Manutencao WHERE CodigoImobilizado = ? ORDER BY DataManutencao DESC"
             Sql_final = "" & CAMPOS_para_a_BUSCA & ""
 
             Comando_SQL.CommandText = Sql_final
@@ -298,7 +300,7 @@ Public Class ManutencaoDoBem
             Comando_SQL.Connection = Conexao_SQL
             Dim Resultado As OleDbDataReader = Comando_SQL.ExecuteReader
             Resultado.Read()
-            ultima_data = Resultado.GetString(0)
+            ultima_data = Resultado.GetDateTime(0)
             'APOS o fim fecho a conexao com a base de dados
             Conexao_SQL.Close()
 
