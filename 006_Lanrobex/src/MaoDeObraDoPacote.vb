@@ -59,11 +59,14 @@ Public Class MaoDeObraDoPacote
         Comando.Parameters.AddWithValue("?", Valor50)
         Comando.Parameters.AddWithValue("?", If(Historico50, ""))
 
-        Dim Leitor As OleDbDataReader = Comando.ExecuteReader
+        Try
+            Dim Leitor As OleDbDataReader = Comando.ExecuteReader
 
-        MessageBox.Show("Gasto adicionada com sucesso!")
+            MessageBox.Show("Gasto adicionada com sucesso!")
 
-        Coneccao.Close()
+        Finally
+            Coneccao.Close()
+        End Try
 
     End Sub
 
@@ -89,20 +92,23 @@ Public Class MaoDeObraDoPacote
         Comando.Connection = Coneccao
         Comando.Parameters.AddWithValue("?", If(Codigo_Gasto50, ""))
 
-        Dim Leitor As OleDbDataReader = Comando.ExecuteReader
+        Try
+            Dim Leitor As OleDbDataReader = Comando.ExecuteReader
 
-        Leitor.Read()
-        Dim Objecto_Gasto As New MaoDeObraDoPacote(Me.String_de_conexao_local80)
-        Objecto_Gasto.Codigo_Gasto = Leitor.GetString(0)
-        ' Id_Cliente receives CodigoFuncionario.
-        Objecto_Gasto.Id_Cliente = Leitor.GetString(1)
-        Objecto_Gasto.Id_Pacote = Leitor.GetString(2)
-        Objecto_Gasto.Id_Movimento = Leitor.GetString(3)
-        Objecto_Gasto.Valor = Leitor.GetDouble(4)
-        Objecto_Gasto.Historico = Leitor.GetString(5)
-        Coneccao.Close()
+            Leitor.Read()
+            Dim Objecto_Gasto As New MaoDeObraDoPacote(Me.String_de_conexao_local80)
+            Objecto_Gasto.Codigo_Gasto = Leitor.GetString(0)
+            ' Id_Cliente receives CodigoFuncionario.
+            Objecto_Gasto.Id_Cliente = Leitor.GetString(1)
+            Objecto_Gasto.Id_Pacote = Leitor.GetString(2)
+            Objecto_Gasto.Id_Movimento = Leitor.GetString(3)
+            Objecto_Gasto.Valor = Leitor.GetDouble(4)
+            Objecto_Gasto.Historico = Leitor.GetString(5)
 
-        Return Objecto_Gasto
+            Return Objecto_Gasto
+        Finally
+            Coneccao.Close()
+        End Try
 
     End Function
 
@@ -125,13 +131,18 @@ Public Class MaoDeObraDoPacote
         Comando.Parameters.AddWithValue("?", If(Id_Gasto50, ""))
 
 
-        Dim Leitor As OleDbDataReader = Comando.ExecuteReader
+        Dim Resultado_Codigo_Vinculo As String = Nothing
 
-        Leitor.Read()
+        Try
+            Dim Leitor As OleDbDataReader = Comando.ExecuteReader
 
-        Dim Resultado_Codigo_Vinculo As String = Leitor.GetString(0)
+            Leitor.Read()
 
-        Coneccao.Close()
+            Resultado_Codigo_Vinculo = Leitor.GetString(0)
+
+        Finally
+            Coneccao.Close()
+        End Try
 
 
 
