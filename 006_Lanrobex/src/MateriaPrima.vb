@@ -60,9 +60,12 @@ Public Class MateriaPrima
         Dim DataReader_OleDbDataReader As OleDb.OleDbDataReader
         ' ExecuteReader runs the INSERT. A database error is raised here, before the success
         ' message is shown.
-        DataReader_OleDbDataReader = comando_OleDbCommand.ExecuteReader
-        MessageBox.Show("Tipo de Matéria-prima adicionado com sucesso", "Inserção de dados", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        ligacao_OleDbConnection.Close()
+        Try
+            DataReader_OleDbDataReader = comando_OleDbCommand.ExecuteReader
+            MessageBox.Show("Tipo de Matéria-prima adicionado com sucesso", "Inserção de dados", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Finally
+            ligacao_OleDbConnection.Close()
+        End Try
 
     End Sub
 
@@ -160,6 +163,7 @@ Public Class MateriaPrima
         Dim DataReader_OleDbDataReader As OleDb.OleDbDataReader
         DataReader_OleDbDataReader = comando_OleDbCommand01.ExecuteReader
         'PASSO 6-----------------------------------------------------
+        Try
         DataReader_OleDbDataReader.Read()
         Dim MatPrima_Object01 As New Lanrobex.MateriaPrima(String_de_conexao_local80)
         ' The ordinals follow the order of Campos. GetString throws on a null column.
@@ -173,8 +177,10 @@ Public Class MateriaPrima
         Dim SubContaPAI_object As New SubContaPAI(String_de_conexao_local80)
         ' The category name is not in this table; it is fetched from the parent sub-account code.
         MatPrima_Object01.Categoria_Mat = SubContaPAI_object.BUSCAR_DESIGNACAO_DA_CONTA_POR_CONTA(MatPrima_Object01.Sub_Conta_pai_da_Categoria)
-        ligacao_OleDbConnection01.Close()
         Return MatPrima_Object01
+        Finally
+            ligacao_OleDbConnection01.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -199,11 +205,14 @@ Public Class MateriaPrima
         Dim DataReader_OleDbDataReader As OleDb.OleDbDataReader
         DataReader_OleDbDataReader = comando_OleDbCommand01.ExecuteReader
         'PASSO 6
-        DataReader_OleDbDataReader.Read()
-        Dim Mat_Pri As String = DataReader_OleDbDataReader.GetString(0)
+        Try
+            DataReader_OleDbDataReader.Read()
+            Dim Mat_Pri As String = DataReader_OleDbDataReader.GetString(0)
 
-        ligacao_OleDbConnection01.Close()
-        Return Mat_Pri
+            Return Mat_Pri
+        Finally
+            ligacao_OleDbConnection01.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -228,11 +237,14 @@ Public Class MateriaPrima
         Dim DataReader_OleDbDataReader As OleDb.OleDbDataReader
         DataReader_OleDbDataReader = comando_OleDbCommand01.ExecuteReader
         'PASSO 6
-        DataReader_OleDbDataReader.Read()
-        Dim Conta_De_uma_Mat_Pri As String = DataReader_OleDbDataReader.GetString(0)
+        Try
+            DataReader_OleDbDataReader.Read()
+            Dim Conta_De_uma_Mat_Pri As String = DataReader_OleDbDataReader.GetString(0)
 
-        ligacao_OleDbConnection01.Close()
-        Return Conta_De_uma_Mat_Pri
+            Return Conta_De_uma_Mat_Pri
+        Finally
+            ligacao_OleDbConnection01.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -256,11 +268,14 @@ Public Class MateriaPrima
         Dim DataReader_OleDbDataReader As OleDb.OleDbDataReader
         DataReader_OleDbDataReader = comando_OleDbCommand01.ExecuteReader
         'PASSO 6
-        DataReader_OleDbDataReader.Read()
-        Dim Mat_Pri As String = DataReader_OleDbDataReader.GetString(0)
+        Try
+            DataReader_OleDbDataReader.Read()
+            Dim Mat_Pri As String = DataReader_OleDbDataReader.GetString(0)
 
-        ligacao_OleDbConnection01.Close()
-        Return Mat_Pri
+            Return Mat_Pri
+        Finally
+            ligacao_OleDbConnection01.Close()
+        End Try
     End Function
 
     ''' <summary>
