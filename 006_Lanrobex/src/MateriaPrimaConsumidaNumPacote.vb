@@ -28,6 +28,7 @@ Public Class MateriaPrimaConsumidaNumPacote
         Dim comando_OleDbCommand01 As New OleDb.OleDbCommand
         ligacao_OleDbConnection01.ConnectionString = String_de_conexao_local80
         ligacao_OleDbConnection01.Open()
+        Try
         'PASSO 4
         Dim Campos_A_Seleccionar As String = "CodigoDetalhePacote, CodigoPacote, CodigoMateriaPrima, CodigoLoteMatPri"
         Dim Condicao As String = "CodigoPacote = ? and CodigoMateriaPrima = ?"
@@ -58,8 +59,10 @@ Public Class MateriaPrimaConsumidaNumPacote
         Dim aux01 As New MateriaPrimaConsumidaNumPacoteAJUDA(String_de_conexao_local80, Id_do_Pacote50, MateriaPrimaConsumidaNumPacote_object01.Id_Mat_Pri)
         MateriaPrimaConsumidaNumPacote_object01.Quantidade = aux01.Quantidade
         MateriaPrimaConsumidaNumPacote_object01.Valor = aux01.Valor
-        ligacao_OleDbConnection01.Close()
         Return MateriaPrimaConsumidaNumPacote_object01
+        Finally
+            ligacao_OleDbConnection01.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -72,6 +75,7 @@ Public Class MateriaPrimaConsumidaNumPacote
         Dim comando_OleDbCommand01 As New OleDb.OleDbCommand
         ligacao_OleDbConnection01.ConnectionString = String_de_conexao_local80
         ligacao_OleDbConnection01.Open()
+        Try
         'PASSO 4
         Dim Condicao As String = "CodigoPacote = ?"
         Dim String_SQL As String = "SELECT DISTINCT CodigoMateriaPrima FROM tb18GastosDeMatPriDoPacote WHERE " & Condicao & ""
@@ -96,8 +100,10 @@ Public Class MateriaPrimaConsumidaNumPacote
             List.Add(object_02)
         End While
 
-        ligacao_OleDbConnection01.Close()
         Return List
+        Finally
+            ligacao_OleDbConnection01.Close()
+        End Try
     End Function
 End Class
 
@@ -120,6 +126,7 @@ Public Class MateriaPrimaConsumidaNumPacoteAJUDA
         Dim comando_OleDbCommand01 As New OleDb.OleDbCommand
         ligacao_OleDbConnection01.ConnectionString = String_de_conexao_local80
         ligacao_OleDbConnection01.Open()
+        Try
         'PASSO 4
         Dim Campos_A_Seleccionar As String = "Quantidade"
         Dim Condicao As String = "CodigoMateriaPrima = ? and CodigoPacote = ?"
@@ -151,8 +158,10 @@ Public Class MateriaPrimaConsumidaNumPacoteAJUDA
             soma += quant01
             resultado += valor01
         End While
-        ligacao_OleDbConnection01.Close()
         Me.Quantidade = soma
         Me.Valor = resultado
+        Finally
+            ligacao_OleDbConnection01.Close()
+        End Try
     End Sub
 End Class
