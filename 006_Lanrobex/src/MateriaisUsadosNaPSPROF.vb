@@ -110,6 +110,7 @@ Public Class MateriaisUsadosNaPSPROF
 
         conexao.ConnectionString = Me.String_de_conexao_local80
         conexao.Open()
+        Try
 
         ' campos1 ends with a comma so that joining it with campos2 forms one valid column list.
         campos1 = "DV.CodigoMaterialDePS, DV.CodigoVendaServico, DV.PrecoUnitario, DV.Quantidade, DV.CMV,"
@@ -156,8 +157,11 @@ Public Class MateriaisUsadosNaPSPROF
             contador = contador + 1
         End While
 
-        conexao.Close()
         Return Itens_na_Venda
+        Finally
+            If resultados IsNot Nothing Then resultados.Close()
+            conexao.Close()
+        End Try
     End Function
 
     Public Function JA_EXISTE_ESTE_PRODUTO_NO_SEXTO(CodigoVenda50 As String, Codigo_Produto50 As String, Eh_Proforma50 As Boolean) As Boolean
