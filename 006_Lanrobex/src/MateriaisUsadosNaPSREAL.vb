@@ -45,6 +45,7 @@ Public Class MateriaisUsadosNaPSREAL
         Dim Query, Conjunto_de_Campos, Conjunto_de_Valores As String
         conexao.ConnectionString = Me.String_de_conexao_local80
         conexao.Open()
+        Try
 
         Conjunto_de_Campos = "CodigoVendaServico, CodigoMaterialDePS, PrecoUnitario, Quantidade, DescontoUnitario"
         ' OleDb binds "?" placeholders by position. The Add calls must follow the order of
@@ -65,7 +66,9 @@ Public Class MateriaisUsadosNaPSREAL
         Comando.Parameters.AddWithValue("@DescontoUnitario", Desconto_Unitario50)
 
         Resultados = Comando.ExecuteReader()
-        conexao.Close()
+        Finally
+            conexao.Close()
+        End Try
     End Sub
 
     Public Shared Function EXCLUIR_ITEM(Codigo_Venda50 As String, Codigo_do_Produto50 As String) As Boolean
@@ -121,6 +124,7 @@ Public Class MateriaisUsadosNaPSREAL
 
         conexao.ConnectionString = Me.String_de_conexao_local80
         conexao.Open()
+        Try
 
         ' The trailing comma in campos1 is needed so that campos1 & campos2 forms one valid list.
         campos1 = "DV.CodigoMaterialDePS, DV.CodigoVendaServico, DV.PrecoUnitario, DV.Quantidade, DV.CMV,"
@@ -167,8 +171,10 @@ Public Class MateriaisUsadosNaPSREAL
             contador = contador + 1
         End While
 
-        conexao.Close()
-        Return Itens_na_Venda
+            Return Itens_na_Venda
+        Finally
+            conexao.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -215,6 +221,7 @@ Public Class MateriaisUsadosNaPSREAL
 
         conexao.ConnectionString = Me.String_de_conexao_local80
         conexao.Open()
+        Try
 
         conjunto_de_campos = "PrecoUnitario, Quantidade, DescontoUnitario"
         Query = "SELECT " & conjunto_de_campos & " FROM " & Me.NomeDaTabela23 & " WHERE CodigoVendaServico = ?"
@@ -239,7 +246,9 @@ Public Class MateriaisUsadosNaPSREAL
             BUSCAR_PRECO_TOTAL_DE_UMA_VENDA = BUSCAR_PRECO_TOTAL_DE_UMA_VENDA + PrecoTotalComDesconto
         End While
 
-        conexao.Close()
+        Finally
+            conexao.Close()
+        End Try
     End Function
 
     ''' <summary>
