@@ -68,10 +68,10 @@ Public Class Material
         Dim Sql_Codigos As String = Sql_c & Sql_A & Sql_V
 
         ' The values list must match the nine columns one by one. OLE DB binds "?" by position, so
-        ' the parameters below must stay in the order Designacao, Comentario, PrecoDeVenda.
+        ' the parameters below must stay in the order Designacao, Comentario, EhNosso, PrecoDeVenda.
         Dim Sql_Valores11 As String = "" & Numeracao_Final & ", '" & Codigo_Final & "', ?, ?,"
-        ' New rows start with Excluido False, EhNosso True and EstoqueActual 0.
-        Dim Sql_Valores12 As String = "False, '" & Valor & "', True, ?, " & 0
+        ' New rows start with Excluido False, EhNosso as given and EstoqueActual 0.
+        Dim Sql_Valores12 As String = "False, '" & Valor & "', ?, ?, " & 0
         Dim Sql_Valores13 As String = ""
 
         Dim Sql_Valores As String = Sql_Valores11 & Sql_Valores12 & Sql_Valores13
@@ -83,6 +83,7 @@ Public Class Material
         Comando.Connection = Coneccao
         Comando.Parameters.AddWithValue("?", If(Designacao50, ""))
         Comando.Parameters.AddWithValue("?", If(Comentario50, ""))
+        Comando.Parameters.AddWithValue("?", Eh_Nosso50)
         Comando.Parameters.AddWithValue("?", Preco_Venda50)
 
         Dim Leitor As OleDbDataReader = Comando.ExecuteReader
@@ -240,6 +241,7 @@ Public Class Material
         '-------------------------------Criando um novo objecto--------------------------------------------
 
         Dim Objecto_Material As New Material(Me.String_de_conexao_local80)
+        Try
         Objecto_Material.Nº = 0
         ' Codigo_Categoria receives the material code, CodigoMaterialDePS.
         Objecto_Material.Codigo_Categoria = Leitor(0)
@@ -247,8 +249,9 @@ Public Class Material
         Objecto_Material.Comentario = Leitor(2)
         Objecto_Material.Preco_de_Venda = Leitor(3)
         Objecto_Material.Estoque_Actual = Leitor(4)
-
-        Coneccao.Close()
+        Finally
+            Coneccao.Close()
+        End Try
 
         Return Objecto_Material
 
@@ -281,9 +284,11 @@ Public Class Material
         Leitor.Read()
 
         Dim Codigo As String
-        Codigo = Leitor.GetString(0)
-
-        Coneccao.Close()
+        Try
+            Codigo = Leitor.GetString(0)
+        Finally
+            Coneccao.Close()
+        End Try
         Return Codigo
 
     End Function
@@ -314,9 +319,11 @@ Public Class Material
         Leitor.Read()
 
         Dim Designacao As String
-        Designacao = Leitor.GetString(0)
-
-        Coneccao.Close()
+        Try
+            Designacao = Leitor.GetString(0)
+        Finally
+            Coneccao.Close()
+        End Try
         Return Designacao
 
     End Function
