@@ -290,9 +290,13 @@ Public Class Membro30
         objcomando.Parameters.AddWithValue("?", If(Comentario_Justificacao50, ""))
         objcomando.Parameters.AddWithValue("?", If(CodigoFuncionario50, ""))
         objcomando.Parameters.AddWithValue("?", If(Codigo_Pagina_Assinatura50, ""))
-        Dim objReader As OleDb.OleDbDataReader = objcomando.ExecuteReader()
         Dim record_accecionadas As Integer
-        record_accecionadas = objReader.RecordsAffected
+        Try
+            Dim objReader As OleDb.OleDbDataReader = objcomando.ExecuteReader()
+            record_accecionadas = objReader.RecordsAffected
+        Finally
+            objLigacao.Close()
+        End Try
 
         ' The user is told the outcome through a message box. A missing or duplicated row shows
         ' the failure message.
@@ -305,9 +309,7 @@ Public Class Membro30
         Else
             MessageBox.Show("Falha ao tentar Actualizar!")
         End If
-        ' The connection is closed only after the message box is dismissed, so it stays open while
-        ' the message is on screen.
-        objLigacao.Close()
+        ' The connection is already closed before the message box is shown.
 
     End Sub
 
