@@ -37,6 +37,7 @@ Public Class VendaServDetalheResumoGeral013PROF
 
         Conexao_local80.ConnectionString = String_de_conexao_local80
         Conexao_local80.Open()
+        Try
         Dim Colunas80 As String
         Dim Colunas80_2 As String = "P.Designacao, D.CodigoMaterialDePS, D.PrecoUnitario, D.Quantidade, D.DescontoUnitario"
         Colunas80 = Colunas80_2
@@ -91,10 +92,12 @@ Public Class VendaServDetalheResumoGeral013PROF
             Total_de_Itens = Total_de_Itens + Item_da_Venda.Total
             Lista_de_Itens_vendidos.Add(Item_da_Venda)
         End While
-        Conexao_local80.Close()
         ' With no matching rows, the list is empty and Valor_das_Pecas is 0.
         Valor_das_Pecas = Total_de_Itens
         Lista_de_Itens = Lista_de_Itens_vendidos
+        Finally
+            Conexao_local80.Close()
+        End Try
     End Sub
 
 End Class
@@ -118,6 +121,7 @@ Public Class VendaServDetalheResumoGeral013REAL
 
         Conexao_local80.ConnectionString = String_de_conexao_local80
         Conexao_local80.Open()
+        Try
         Dim Colunas80 As String
         Dim Colunas80_2 As String = "P.Designacao, D.CodigoMaterialDePS, D.PrecoUnitario, D.Quantidade, D.DescontoUnitario"
         Colunas80 = Colunas80_2
@@ -162,9 +166,11 @@ Public Class VendaServDetalheResumoGeral013REAL
             Total_de_Itens = Total_de_Itens + Item_da_Venda.Total
             Lista_de_Itens_vendidos.Add(Item_da_Venda)
         End While
-        Conexao_local80.Close()
         Valor_das_Pecas = Total_de_Itens
         Lista_de_Itens = Lista_de_Itens_vendidos
+        Finally
+            Conexao_local80.Close()
+        End Try
     End Sub
 
 End Class
@@ -203,6 +209,7 @@ Public Class VendaServicoCLIENTADOPROF
         ''string de ligacao
         Conexao_local50.ConnectionString = String_de_conexao_local80
         Conexao_local50.Open()
+        Try
         Dim String_Nome_de_Tabela50 As String = "tb011VendasServicosProf as SV, tb01Clientes as C"
         Dim Colunas50 As String = "SV.CodigoCliente, SV.NomeCliente, C.Designacao"
         Dim Condicoes50 As String = " WHERE SV.CodigoCliente = C.CodigoCliente and SV.CodigoVendaServico = ?"
@@ -216,14 +223,17 @@ Public Class VendaServicoCLIENTADOPROF
         Dim Reader_local50 As OleDbDataReader
         Reader_local50 = Comando_local50.ExecuteReader()
         ' Only the first matching row is read. If the sale has no row, or its client code has no
-        ' match in tb01Clientes, Read returns False and the GetString calls below throw.
-        Reader_local50.Read()
-        Codigo_Cliente = Reader_local50.GetString(0)
-        ' Apelido_Cliente takes the name stored on the sale (SV.NomeCliente); Nome_Cliente takes
-        ' the registered name (C.Designacao).
-        Apelido_Cliente = Reader_local50.GetString(1)
-        Nome_Cliente = Reader_local50.GetString(2)
-        Conexao_local50.Close()
+        ' match in tb01Clientes, the three properties stay Nothing.
+        If Reader_local50.Read() Then
+            Codigo_Cliente = Reader_local50.GetString(0)
+            ' Apelido_Cliente takes the name stored on the sale (SV.NomeCliente); Nome_Cliente takes
+            ' the registered name (C.Designacao).
+            Apelido_Cliente = Reader_local50.GetString(1)
+            Nome_Cliente = Reader_local50.GetString(2)
+        End If
+        Finally
+            Conexao_local50.Close()
+        End Try
     End Sub
 
 End Class
@@ -246,6 +256,7 @@ Public Class VendaServicoCLIENTADOREAL
         ''string de ligacao
         Conexao_local50.ConnectionString = String_de_conexao_local80
         Conexao_local50.Open()
+        Try
         Dim String_Nome_de_Tabela50 As String = "tb011VendasServicosProf as SV, tb01Clientes as C"
         Dim Colunas50 As String = "SV.CodigoCliente, SV.NomeCliente, C.Designacao"
         Dim Condicoes50 As String = " WHERE SV.CodigoCliente = C.CodigoCliente and SV.CodigoVendaServico = ?"
@@ -258,11 +269,14 @@ Public Class VendaServicoCLIENTADOREAL
         ''ler o primeiro resultado
         Dim Reader_local50 As OleDbDataReader
         Reader_local50 = Comando_local50.ExecuteReader()
-        Reader_local50.Read()
-        Codigo_Cliente = Reader_local50.GetString(0)
-        Apelido_Cliente = Reader_local50.GetString(1)
-        Nome_Cliente = Reader_local50.GetString(2)
-        Conexao_local50.Close()
+        If Reader_local50.Read() Then
+            Codigo_Cliente = Reader_local50.GetString(0)
+            Apelido_Cliente = Reader_local50.GetString(1)
+            Nome_Cliente = Reader_local50.GetString(2)
+        End If
+        Finally
+            Conexao_local50.Close()
+        End Try
     End Sub
 
 End Class
