@@ -29,7 +29,7 @@ Public Class ModoPgmtoConverter
                 ' CStr uses the current culture, so 1234.5 may be written as "1234,5". The readers
                 ' below parse it back with CDbl under the same culture, so writing and reading
                 ' must run with matching settings.
-                Dim Cabecalho As String = "<Codigo>" & Codigo & "</Codigo><Nome>" & Designacao & "</Nome><Valor>" & CStr(Valor_p_F) & "</Valor>"
+                Dim Cabecalho As String = "<Codigo>" & System.Security.SecurityElement.Escape(Codigo) & "</Codigo><Nome>" & System.Security.SecurityElement.Escape(Designacao) & "</Nome><Valor>" & CStr(Valor_p_F) & "</Valor>"
                 Novo_Filho.InnerXml = Cabecalho
 
                 Mensagem_XML_de_retorno.DocumentElement().AppendChild(Novo_Filho)
@@ -57,7 +57,7 @@ Public Class ModoPgmtoConverter
             If Valor_p_F > 0 Then
                 Dim Novo_Filho As Xml.XmlElement
                 Novo_Filho = Mensagem_XML_de_retorno.CreateElement("Forma")
-                Dim Cabecalho As String = "<Codigo>" & Codigo & "</Codigo><Nome>" & Designacao & "</Nome><Valor>" & CStr(Valor_p_F) & "</Valor>"
+                Dim Cabecalho As String = "<Codigo>" & System.Security.SecurityElement.Escape(Codigo) & "</Codigo><Nome>" & System.Security.SecurityElement.Escape(Designacao) & "</Nome><Valor>" & CStr(Valor_p_F) & "</Valor>"
                 Novo_Filho.InnerXml = Cabecalho
 
                 Mensagem_XML_de_retorno.DocumentElement().AppendChild(Novo_Filho)
@@ -89,7 +89,7 @@ Public Class ModoPgmtoConverter
     ''' </summary>
     Shared Function DE_NUMEROS_PARA_XML_E_TOTAIS(ByVal Nome_da_Forma50 As String, ByVal Codigo_da_Forma50 As String, ByVal Conta50 As String, ByVal Valor50 As Double) As FormaDePgmtDaFacturaresumo
         If Valor50 > 0.0 Then
-            Dim Mensagem_de_retorno = "<FormasdePagamento><Forma><Codigo>" & Codigo_da_Forma50 & "</Codigo><Nome>" & Nome_da_Forma50 & "</Nome><Valor>" & Valor50 & "</Valor></Forma></FormasdePagamento>"
+            Dim Mensagem_de_retorno = "<FormasdePagamento><Forma><Codigo>" & System.Security.SecurityElement.Escape(Codigo_da_Forma50) & "</Codigo><Nome>" & System.Security.SecurityElement.Escape(Nome_da_Forma50) & "</Nome><Valor>" & Valor50 & "</Valor></Forma></FormasdePagamento>"
             Dim Descricao_da_Conta = UCase(Conta50)
             Dim Total_Caixa, Total_Banco, Total_A_prazo As Double
             Select Case UCase(Conta50)
