@@ -147,31 +147,32 @@ Public Class MotivoDeIsencao
 
         comm.Connection = conex
 
-        'Ferificar se eistem resposta
-        Dim leitor As OleDbDataReader = comm.ExecuteReader()
+        Try
+            'Ferificar se eistem resposta
+            Dim leitor As OleDbDataReader = comm.ExecuteReader()
 
-        'Se existia alguma detalhe
-        leitor.Read()
+            'Se existia alguma detalhe
+            leitor.Read()
 
-        'Se o motivoexistir ir ser a partir deste que vamos devolver a resposta
-        Dim motivo As MotivoDeIsencao = New MotivoDeIsencao(String_de_conexao_local80)
+            'Se o motivoexistir ir ser a partir deste que vamos devolver a resposta
+            Dim motivo As MotivoDeIsencao = New MotivoDeIsencao(String_de_conexao_local80)
 
-        '0-CodigoCategoria; 1-CodigoMotivo; 2-Designacao; 3-DescricaoSaft; 4-Lei; 5-Estado 6-na da categoria 
-        motivo.CodigoCategoriaImposto = CStr(leitor.Item(0))
-        motivo.Codigo_motivo = CStr(leitor.Item(1))
-        motivo.Designacao1 = CStr(leitor.Item(2))
-        motivo.DescricaoCompleta = CStr(leitor.Item(3))
-        motivo.LeiConcernente = CStr(leitor.Item(4))
-        motivo.Esta_Activo = CBool(leitor.Item(5))
-        ' Column 6 is C.Designacao, the name from the category table.
-        motivo.Nome_da_Categoria = CStr(leitor.Item(6))
+            '0-CodigoCategoria; 1-CodigoMotivo; 2-Designacao; 3-DescricaoSaft; 4-Lei; 5-Estado 6-na da categoria 
+            motivo.CodigoCategoriaImposto = CStr(leitor.Item(0))
+            motivo.Codigo_motivo = CStr(leitor.Item(1))
+            motivo.Designacao1 = CStr(leitor.Item(2))
+            motivo.DescricaoCompleta = CStr(leitor.Item(3))
+            motivo.LeiConcernente = CStr(leitor.Item(4))
+            motivo.Esta_Activo = CBool(leitor.Item(5))
+            ' Column 6 is C.Designacao, the name from the category table.
+            motivo.Nome_da_Categoria = CStr(leitor.Item(6))
 
-
-        'fechar a ligacao
-        conex.Close()
-
-        'Devolver o resultado
-        Return motivo
+            'Devolver o resultado
+            Return motivo
+        Finally
+            'fechar a ligacao
+            conex.Close()
+        End Try
     End Function
 
 
@@ -315,20 +316,22 @@ Public Class MotivoDeIsencao
 
         comm.Connection = conex
 
-        'Ferificar se eistem resposta
-        Dim leitor As OleDbDataReader = comm.ExecuteReader()
+        Try
+            'Ferificar se eistem resposta
+            Dim leitor As OleDbDataReader = comm.ExecuteReader()
 
-        'Se existia alguma detalhe
-        leitor.Read()
+            'Se existia alguma detalhe
+            leitor.Read()
 
-        'Se o motivo existir ir ser a partir deste que vamos devolvero codigo do motivo
-        Dim codigo As String = leitor.GetString(0)
+            'Se o motivo existir ir ser a partir deste que vamos devolvero codigo do motivo
+            Dim codigo As String = leitor.GetString(0)
 
-        'fechar a ligacao
-        conex.Close()
-
-        'Devolver o resultado
-        Return codigo
+            'Devolver o resultado
+            Return codigo
+        Finally
+            'fechar a ligacao
+            conex.Close()
+        End Try
     End Function
 
 
@@ -358,21 +361,23 @@ Public Class MotivoDeIsencao
 
         comm.Connection = conex
 
-        'Ferificar se eistem resposta
-        Dim leitor As OleDbDataReader = comm.ExecuteReader()
+        Try
+            'Ferificar se eistem resposta
+            Dim leitor As OleDbDataReader = comm.ExecuteReader()
 
-        'Se existia alguma detalhe
-        leitor.Read()
+            'Se existia alguma detalhe
+            leitor.Read()
 
-        'Se o motivo existir ir ser a partir deste que vamos devolvero codigo do motivo
-        Dim codigo As String = leitor.GetString(0)
+            'Se o motivo existir ir ser a partir deste que vamos devolvero codigo do motivo
+            Dim codigo As String = leitor.GetString(0)
 
-        'fechar a ligacao
-        conex.Close()
-
-        'Devolver o resultado
-        Return codigo
-        'Isto supoe que o codigo seja unico o que é verdade
+            'Devolver o resultado
+            Return codigo
+            'Isto supoe que o codigo seja unico o que é verdade
+        Finally
+            'fechar a ligacao
+            conex.Close()
+        End Try
     End Function
 
 
@@ -402,20 +407,22 @@ Public Class MotivoDeIsencao
 
         comm.Connection = conex
 
-        'Ferificar se eistem resposta
-        Dim leitor As OleDbDataReader = comm.ExecuteReader()
+        Try
+            'Ferificar se eistem resposta
+            Dim leitor As OleDbDataReader = comm.ExecuteReader()
 
-        'Se existia alguma detalhe
-        leitor.Read()
+            'Se existia alguma detalhe
+            leitor.Read()
 
-        'Se o motivo existir ir ser a partir deste que vamos devolvero codigo do motivo
-        Dim codigo As String = leitor.GetString(0)
+            'Se o motivo existir ir ser a partir deste que vamos devolvero codigo do motivo
+            Dim codigo As String = leitor.GetString(0)
 
-        'fechar a ligacao
-        conex.Close()
-
-        'Devolver oresultado
-        Return codigo
+            'Devolver oresultado
+            Return codigo
+        Finally
+            'fechar a ligacao
+            conex.Close()
+        End Try
     End Function
 
 
@@ -441,8 +448,8 @@ Public Class MotivoDeIsencao
         Dim comm As OleDbCommand = New OleDbCommand
 
         'Preparar o coamndo
-        Dim atributos As String = "CodigoCategoriaImposto, CodigoMotivo, Designacao, DescricaoAGT, Lei, Designacao"
-        Dim sql As String = "SELECT " & atributos & " FROM tb100MotivosDeIsencao where CodigoMotivo = 'IVA'"
+        Dim atributos As String = "M.CodigoCategoriaImposto, M.CodigoMotivo, M.Designacao, M.DescricaoAGT, M.Lei, C.Designacao"
+        Dim sql As String = "SELECT " & atributos & " FROM tb100MotivosDeIsencao as M, tb100CategoriaImpostos as C where M.CodigoCategoriaImposto = C.CodigoCategoriaImposto And M.CodigoMotivo = 'IVA'"
 
         comm.CommandText = sql
         comm.CommandType = CommandType.Text
@@ -505,30 +512,32 @@ Public Class MotivoDeIsencao
 
         comm.Connection = conex
 
-        'Ferificar se eistem resposta
-        Dim leitor As OleDbDataReader = comm.ExecuteReader()
+        Try
+            'Ferificar se eistem resposta
+            Dim leitor As OleDbDataReader = comm.ExecuteReader()
 
-        'Se existia alguma detalhe
-        leitor.Read()
+            'Se existia alguma detalhe
+            leitor.Read()
 
-        'Se o motivoexistir ir ser a partir deste que vamos devolver a resposta
-        Dim motivo As MotivoDeIsencao = New MotivoDeIsencao(String_de_conexao_local80)
-        '0-CodigoCategoria; 1-CodigoMotivo; 2-Designacao; 3-DescricaoSaft; 4-Lei; 5-naCategoria
+            'Se o motivoexistir ir ser a partir deste que vamos devolver a resposta
+            Dim motivo As MotivoDeIsencao = New MotivoDeIsencao(String_de_conexao_local80)
+            '0-CodigoCategoria; 1-CodigoMotivo; 2-Designacao; 3-DescricaoSaft; 4-Lei; 5-naCategoria
 
-        motivo.CodigoCategoriaImposto = CStr(leitor.Item(0))
-        motivo.Codigo_motivo = CStr(leitor.Item(1))
-        motivo.Designacao1 = CStr(leitor.Item(2))
-        motivo.DescricaoCompleta = CStr(leitor.Item(3))
-        motivo.LeiConcernente = CStr(leitor.Item(4))
-        ' Column 5 here is DescricaoSigenatica, so Nome_da_Categoria holds that text rather than a
-        ' category name.
-        motivo.Nome_da_Categoria = CStr(leitor.Item(5))
+            motivo.CodigoCategoriaImposto = CStr(leitor.Item(0))
+            motivo.Codigo_motivo = CStr(leitor.Item(1))
+            motivo.Designacao1 = CStr(leitor.Item(2))
+            motivo.DescricaoCompleta = CStr(leitor.Item(3))
+            motivo.LeiConcernente = CStr(leitor.Item(4))
+            ' Column 5 here is DescricaoSigenatica, so Nome_da_Categoria holds that text rather than a
+            ' category name.
+            motivo.Nome_da_Categoria = CStr(leitor.Item(5))
 
-        'fechar a ligacao
-        conex.Close()
-
-        'Devolver o resultado
-        Return motivo
+            'Devolver o resultado
+            Return motivo
+        Finally
+            'fechar a ligacao
+            conex.Close()
+        End Try
     End Function
 
 
