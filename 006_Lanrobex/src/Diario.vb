@@ -233,7 +233,7 @@ Public Class Diario
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
         '
-        Dim ParamTrosDePesquizaX As String = "CDATE(DataRegistoDiario) = '" & Data_do_Diario_Alvo50 & "'"
+        Dim ParamTrosDePesquizaX As String = "CDATE(DataRegistoDiario) = cdate('" & Data_do_Diario_Alvo50 & "')"
         '
         Dim SQL As String = "SELECT COUNT(*) FROM tb05Diario WHERE " & ParamTrosDePesquizaX & ""
         '

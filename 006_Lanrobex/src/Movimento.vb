@@ -57,8 +57,11 @@ Public Class Movimento
         ' UsuarioMesmo receives the same value as Username.
         Comando_local.Parameters.AddWithValue("?", If(Username50, ""))
 
-        Dim Registo_Da_Tabela As OleDb.OleDbDataReader = Comando_local.ExecuteReader
-        Conexao_Local_Geral.Close()
+        Try
+            Dim Registo_Da_Tabela As OleDb.OleDbDataReader = Comando_local.ExecuteReader
+        Finally
+            Conexao_Local_Geral.Close()
+        End Try
 
         Return Codigo_Movimento
 
@@ -79,7 +82,7 @@ Public Class Movimento
 
 
         ' CDATE turns the stored value into a date before the comparison.
-        Dim Filtro As String = "CDATE(DataRegistoDiario) = '" & DataRegisto50 & "'"
+        Dim Filtro As String = "CDATE(DataRegistoDiario) = cdate('" & DataRegisto50 & "')"
 
         Dim Selecao As String = "CodigoMovimento, DataRegistoDiario, Historico, Valor"
 
@@ -182,11 +185,14 @@ Public Class Movimento
 
         ' With no matching row Read returns False and the GetString below throws instead of
         ' returning a value.
-        Registo_Da_Tabela.Read()
+        Dim Historico_retorno As String
+        Try
+            Registo_Da_Tabela.Read()
 
-        Dim Historico_retorno As String = Registo_Da_Tabela.GetString(0)
-
-        Conexao_Local_Geral.Close()
+            Historico_retorno = Registo_Da_Tabela.GetString(0)
+        Finally
+            Conexao_Local_Geral.Close()
+        End Try
 
         Return Historico_retorno
     End Function
@@ -215,11 +221,14 @@ Public Class Movimento
         Comando_temporario.Parameters.AddWithValue("?", If(Codigo_Movimento50, ""))
         Dim Registo_Da_Tabela As OleDb.OleDbDataReader = Comando_temporario.ExecuteReader
 
-        Registo_Da_Tabela.Read()
+        Dim Data_movimento_retorno As String
+        Try
+            Registo_Da_Tabela.Read()
 
-        Dim Data_movimento_retorno As String = Registo_Da_Tabela.GetDateTime(0)
-
-        Conexao_Local_Geral.Close()
+            Data_movimento_retorno = Registo_Da_Tabela.GetDateTime(0)
+        Finally
+            Conexao_Local_Geral.Close()
+        End Try
 
         Return Data_movimento_retorno
     End Function
