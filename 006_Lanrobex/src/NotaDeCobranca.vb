@@ -52,6 +52,7 @@ Public Class NotaDeCobranca
         Dim reader As OleDbDataReader
 
 
+        Try
         TopVendasNoMenu = TopVendasNoMenu50
 
 
@@ -70,7 +71,9 @@ Public Class NotaDeCobranca
         comd.Parameters.AddWithValue("?", If(IdNota50, ""))
         reader = comd.ExecuteReader()
 
-        reader.Read()
+        If Not reader.Read() Then
+            Return Nothing
+        End If
         NotanCobranca = New NotaDeCobranca(String_de_conexao_local80)
 
         ' CodigoRecibo receives CodigoNotaCobranca, the key that ADD_INICIALIZADO returns and that
@@ -90,8 +93,10 @@ Public Class NotaDeCobranca
         NotanCobranca.NifDoCliente = reader(10)
         NotanCobranca.TelefoneDoCliente = reader(11)
 
-        Conexao.Close()
         Return NotanCobranca
+        Finally
+            Conexao.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Returns at most TopVendasNoMenu50 notes, numbered in the order the reader yields them.
@@ -233,6 +238,7 @@ Public Class NotaDeCobranca
         Dim comd1 As New OleDbCommand
         conexao1.ConnectionString = String_de_conexao_local80
         conexao1.Open()
+        Try
 
         Num3 = "0"
         ValorZero = 0
@@ -270,7 +276,9 @@ Public Class NotaDeCobranca
 
         Dim reader As OleDbDataReader
         reader = comd1.ExecuteReader()
-        conexao1.Close()
+        Finally
+            conexao1.Close()
+        End Try
 
         Return Codigo1
     End Function
