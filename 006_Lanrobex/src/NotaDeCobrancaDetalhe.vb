@@ -26,7 +26,7 @@ Public Class NotaDeCobrancaDetalhe
     ''' </summary>
     Public Function LISTAR_ITENS(ByVal Codigo_Pagamento50 As String, ByVal TopVendasNoMenu50 As Integer) As List(Of Lanrobex.NotaDeCobrancaDetalhe)
 
-        Dim Conexao_Local_Geral As New OleDb.OleDbConnection
+        Using Conexao_Local_Geral As New OleDb.OleDbConnection
         Dim Comando_local As New OleDb.OleDbCommand
 
         Conexao_Local_Geral.ConnectionString = Me.String_de_conexao_local80
@@ -85,6 +85,7 @@ Public Class NotaDeCobrancaDetalhe
         Conexao_Local_Geral.Close()
 
         Return Lista_Parcial
+        End Using
     End Function
 
 
@@ -150,10 +151,10 @@ Public Class NotaDeCobrancaDetalhe
         Dim Campos_final_inicial As String = "Numeracao, CodigoNotaCobrancaDetalhe, CodigoNotaCobranca, CodigoCaeNata, IdDocumentoDeOrigem,"
         Dim Campos_final_medio As String = "CodigoTipoDocumento, ValorDaDivida, DataRegistoDiario, CodigoDaVendaOuPS, DescontoFinanceiro"
 
-        ' Five "?" placeholders in total: note code, CAE code, origin document, value and sale
-        ' code, bound in that order below.
+        ' Six "?" placeholders in total: note code, CAE code, origin document, document type,
+        ' value and sale code, bound in that order below.
         Dim Valores_final_inicial As String = "" & NUMERO_temporario & ", '" & CodigoNotaCobrancaDetalhe & "', ?, ?,"
-        Dim Valores_final_medio As String = "?, '" & XCodigoTipoNota & "', ?,"
+        Dim Valores_final_medio As String = "?, ?, ?,"
         ' DescontoFinanceiro is always written as 0 on insert.
         Dim Valores_final_final As String = "'" & Data_do_Docuemto50 & "', ?, 0"
         Dim Valores_final As String = ""
@@ -162,7 +163,7 @@ Public Class NotaDeCobrancaDetalhe
         Dim Campos As String = Campos_final_inicial & Campos_final_medio
         Dim Valores As String = Valores_final_inicial & Valores_final_medio & Valores_final_final & Valores_final
 
-        Dim Conexao_Local_Geral As New OleDb.OleDbConnection
+        Using Conexao_Local_Geral As New OleDb.OleDbConnection
         Dim Comando_local As New OleDb.OleDbCommand
 
         Conexao_Local_Geral.ConnectionString = Me.String_de_conexao_local80
@@ -175,6 +176,7 @@ Public Class NotaDeCobrancaDetalhe
         Comando_local.Parameters.AddWithValue("?", If(Codigo_do_Recibo50, ""))
         Comando_local.Parameters.AddWithValue("?", If(Codigo_Cae_Nata50, ""))
         Comando_local.Parameters.AddWithValue("?", If(Id_Doc_Origem_AGT50, ""))
+        Comando_local.Parameters.AddWithValue("?", If(CodigoTipoDoc50, ""))
         Comando_local.Parameters.AddWithValue("?", If(Valor50, ""))
         Comando_local.Parameters.AddWithValue("?", If(Cod_venda_ou_PS50, ""))
         Dim Registo_Da_Tabela As OleDb.OleDbDataReader = Comando_local.ExecuteReader
@@ -182,6 +184,7 @@ Public Class NotaDeCobrancaDetalhe
         Conexao_Local_Geral.Close()
 
         Return CodigoNotaCobrancaDetalhe
+        End Using
 
     End Function
     ''' <summary>
@@ -191,7 +194,7 @@ Public Class NotaDeCobrancaDetalhe
                                                ByVal Id_Recibo50 As String) As Boolean
 
 
-        Dim Conexao_Local_Geral As New OleDb.OleDbConnection
+        Using Conexao_Local_Geral As New OleDb.OleDbConnection
         Dim Comando_local As New OleDb.OleDbCommand
 
         Conexao_Local_Geral.ConnectionString = Me.String_de_conexao_local80
@@ -214,8 +217,8 @@ Public Class NotaDeCobrancaDetalhe
         Dim Contador As Integer = Registo_Da_Tabela.GetInt32(0)
 
         Dim Resultado As Boolean
-        ' Only a count of exactly 1 gives True; a count of 2 or more gives False.
-        If Contador = 1 Then
+        ' Any count of 1 or more gives True; a count of 0 gives False.
+        If Contador >= 1 Then
             Resultado = True
         Else
             Resultado = False
@@ -225,6 +228,7 @@ Public Class NotaDeCobrancaDetalhe
         Conexao_Local_Geral.Close()
 
         Return Resultado
+        End Using
 
     End Function
 End Class

@@ -442,9 +442,8 @@ Public Class ReciboEmitidoDetalhe
 
         Numero_de_registos_retornados20 = Conjunto_de_Registos_que_a_BDD_respondeu.GetInt32(0)
 
-        ' Only a count of exactly 1 gives True. If the same invoice appears twice on the receipt,
-        ' the count is 2 and the result is False.
-        If Numero_de_registos_retornados20 = 1 Then
+        ' Any count of 1 or more gives True; a count of 0 gives False.
+        If Numero_de_registos_retornados20 >= 1 Then
             ESTA_FACTURA_JA_ESTA_NESTE_RECIBO = True
         Else
             ESTA_FACTURA_JA_ESTA_NESTE_RECIBO = False
