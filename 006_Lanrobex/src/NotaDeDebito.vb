@@ -40,6 +40,7 @@ Public Class NotaDeDebito
 
         NotaDeDebito_Ligacao80.ConnectionString = String_de_conexao_local80
         NotaDeDebito_Ligacao80.Open()
+        Try
 
         Dim Campos80 As String
         Dim Valores80 As String
@@ -91,9 +92,11 @@ Public Class NotaDeDebito
         Loop
 
 
-        ' The connection is closed only after the reader has finished.
-        NotaDeDebito_Ligacao80.Close()
         Return ListaNotadecredito_And_DocOrigem80
+        Finally
+            ' The connection is closed only after the reader has finished, or when reading fails.
+            NotaDeDebito_Ligacao80.Close()
+        End Try
 
     End Function
     ''' <summary>
@@ -131,6 +134,7 @@ Public Class NotaDeDebito
         Dim MENATAcmd80 As New System.Data.OleDb.OleDbCommand
         MENATALigacao80.ConnectionString = String_de_conexao_local80
         MENATALigacao80.Open()
+        Try
         Dim Peso_form80 As String
         Peso_form80 = "0"
         Dim Total_lable_formatada80 As Double
@@ -168,7 +172,9 @@ Public Class NotaDeDebito
         MENATAcmd80.Parameters.AddWithValue("@Username", If(User50, ""))
         ' Executing the reader runs the INSERT.
         s80 = MENATAcmd80.ExecuteReader
-        MENATALigacao80.Close()
+        Finally
+            MENATALigacao80.Close()
+        End Try
 
         Return Num_fact_org80
     End Function
