@@ -40,6 +40,7 @@ Public Class NotaDecredito
 
         NotaDecredito_Ligacao80.ConnectionString = String_de_conexao_local80
         NotaDecredito_Ligacao80.Open()
+        Try
 
         Dim Campos80 As String
         Dim Valores80 As String
@@ -95,9 +96,11 @@ Public Class NotaDecredito
         Loop
 
 
-        ' The connection stays open until every row has been read, because the reader needs it.
-        NotaDecredito_Ligacao80.Close()
         Return ListaNotadecredito_And_DocOrigem80
+        Finally
+            ' The connection stays open until every row has been read, because the reader needs it.
+            NotaDecredito_Ligacao80.Close()
+        End Try
 
     End Function
     ''' <summary>
@@ -135,6 +138,7 @@ Public Class NotaDecredito
         Dim MENATAcmd80 As New System.Data.OleDb.OleDbCommand
         MENATALigacao80.ConnectionString = String_de_conexao_local80
         MENATALigacao80.Open()
+        Try
         Dim Peso_form80 As String
         Peso_form80 = "0"
         Dim Total_lable_formatada80 As Double
@@ -172,7 +176,9 @@ Public Class NotaDecredito
         MENATAcmd80.Parameters.AddWithValue("@Username", If(Username50, ""))
         ' The INSERT is carried out when the reader executes it.
         s80 = MENATAcmd80.ExecuteReader
-        MENATALigacao80.Close()
+        Finally
+            MENATALigacao80.Close()
+        End Try
 
         Return Num_fact_org80
     End Function
