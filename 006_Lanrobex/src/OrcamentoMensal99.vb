@@ -76,6 +76,7 @@ Public Class OrcamentoMensal99
         ComandoL10.Connection = ConexaoBaseL10
         ComandoL10.Parameters.AddWithValue("?", If(CodigoOrcamento50, ""))
 
+        Try
         Dim TratorDeLeituraL10 As OleDbDataReader = ComandoL10.ExecuteReader()
         TratorDeLeituraL10.Read()
 
@@ -101,8 +102,10 @@ Public Class OrcamentoMensal99
         ' loaded.
         OrcamentoL10.NomeMes = Torvalor.Soldevan.BUSCAR_NOME_APARTIR_DO_NUMERO(OrcamentoL10.CodigoMes)
 
-        ConexaoBaseL10.Close()
         Return OrcamentoL10
+        Finally
+            ConexaoBaseL10.Close()
+        End Try
     End Function
 
     Public Function LISTAR_TODOS_GASTOS(ByVal Operacao50 As String, ByVal Ano50 As Integer, ByVal Mes50 As Integer) As List(Of OrcamentoMensal99)
@@ -340,7 +343,7 @@ Public Class OrcamentoMensal99
         'define os nomes dos campos a actualizar
         Dim ParteDaFrase_1 As String = "Excluido = True"
         Dim TotalDeFrasesParaActualizar As String = ParteDaFrase_1
-        Dim FraseDoWhere As String = " WHERE CodigoGasto = ?"
+        Dim FraseDoWhere As String = " WHERE CodigoOrcamento = ?"
 
         'Define o comando de actualizacao
         Dim StringComandoDeAtualizacao As String = "UPDATE tb08orcamentosMensais SET " & TotalDeFrasesParaActualizar & "" & FraseDoWhere & ""
