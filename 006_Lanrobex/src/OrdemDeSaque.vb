@@ -68,6 +68,7 @@ Public Class OrdemDeSaque
         Dim MDadosRecebidos As OleDbDataReader
         MDadosRecebidos = Executor_De_SQL.ExecuteReader
 
+        Try
         MDadosRecebidos.Read()
         Dim OrdemDeSaque80 As New OrdemDeSaque(String_de_conexao_local80)
 
@@ -106,9 +107,10 @@ Public Class OrdemDeSaque
             OrdemDeSaque80.Estado = "Em curso"
         End If
 
-        Conexao_Com_Banco.Close()
-
         Return OrdemDeSaque80
+        Finally
+            Conexao_Com_Banco.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -433,13 +435,15 @@ Public Class OrdemDeSaque
         Executor_De_SQL.Parameters.AddWithValue("@CodigoCategoriaGasto", "" & CodigoCompra50)
         Dim MDadosRecebidos As OleDbDataReader
         MDadosRecebidos = Executor_De_SQL.ExecuteReader
+        Try
         MDadosRecebidos.Read()
 
         Dim ED As Boolean = MDadosRecebidos(0)
 
-        Conexao_Com_Banco.Close()
-
         Return ED
+        Finally
+            Conexao_Com_Banco.Close()
+        End Try
     End Function
 
 
