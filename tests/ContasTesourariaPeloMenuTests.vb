@@ -208,4 +208,22 @@ Public Class ContasTesourariaPeloMenuTests
             End Sub)
     End Sub
 
+    ' TESOURARIA > Saldos (FrmSaldosResumo): the year's only receipt, deleted in the treasury's list
+    ' (Fz02MenuGastos' Excluir keeps the row, marked), counts as nothing coming in; a 1500 expense goes out.
+    <Fact>
+    Public Sub SaldosDoAnoComAUnicaReceitaExcluida()
+        VendaOutrasTests.NaSessao(
+            Sub(St)
+                Dim Registos As New Lanrobex.Gastos(St)
+                Dim Receita As String = Registos.ADICIONAR("CX1", "CXI1", "0", "FR1", 3000, Now.Date, "admin", 0, 3000, "Vendas", "0", "Receita", False, True, "0")
+                Assert.True(Registos.EXCLUIR_PARA_RECICLAGEM(Receita))
+                Registos.ADICIONAR("CX1", "CXI1", "0", "SN", 1500, Now.Date, "admin", 0, 1500, "Água", "0", "Despesa", False, True, "0")
+                Using Saldos As New FrmSaldosResumo
+                    Saldos.Show()
+                    Assert.Equal(Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(0.0, True, "AOA", 4), Saldos.textoEntradas.ButtonText)
+                    Assert.Equal(Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(1500.0, True, "AOA", 4), Saldos.textoSaidas.ButtonText)
+                End Using
+            End Sub)
+    End Sub
+
 End Class
