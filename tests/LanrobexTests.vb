@@ -175,4 +175,10 @@ Public Class LanrobexTests
         Dim Cabecalho As String = EnderecoAGT.CONVERTER_DE_XML_PARA_CABECALHO_DO_RELATORIO(Enderecos.BUSCAR_XML_POR_CODIGO(Codigo))
         Assert.Equal("Luanda, Rua Direita & Filhos, 12", Cabecalho.Split({vbCrLf}, StringSplitOptions.None)(0))
     End Sub
+
+    ' The employee and candidate screens show Nvuo's age: 3900 days are 10 whole years, not 11.
+    <Fact>
+    Public Sub IdadeContaSoOsAnosCompletos()
+        Assert.Equal(10, CInt(Nvuo.Calcula_idade(Now.Date.AddDays(-3900))))
+    End Sub
 End Class
