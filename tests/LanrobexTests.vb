@@ -181,4 +181,15 @@ Public Class LanrobexTests
     Public Sub IdadeContaSoOsAnosCompletos()
         Assert.Equal(10, CInt(Nvuo.Calcula_idade(Now.Date.AddDays(-3900))))
     End Sub
+
+    ' A payment method named with an ampersand (tb100FormasDePgmto's Designacao), paid in full as the
+    ' room and conversion screens pay, becomes the sale's payment text and reads back whole.
+    <Fact>
+    Public Sub FormaDePagamentoComEComercialNoNomeEhLidaDeVolta()
+        Dim Resumo As FormaDePgmtDaFacturaresumo = ModoPgmtoConverter.DE_NUMEROS_PARA_XML_E_TOTAIS("Cheque & Transferência", "TB", "Banco", 500)
+        Assert.Equal(500.0, Resumo.Valor_Banco)
+        Dim Forma As ModoPgmtoConverter = ModoPgmtoConverter.DE_TEXTO_PARA_LISTA(Resumo.Texto).Single()
+        Assert.Equal({"TB", "Cheque & Transferência"}, {Forma.CodigoAGT, Forma.Designacao})
+        Assert.Equal(500.0, Forma.Valor)
+    End Sub
 End Class
