@@ -192,4 +192,30 @@ Public Class LanrobexTests
         Assert.Equal({"TB", "Cheque & Transferência"}, {Forma.CodigoAGT, Forma.Designacao})
         Assert.Equal(500.0, Forma.Valor)
     End Sub
+
+    ' A cancelled invoice's debt keeps its residual: its client is no longer listed as owing, and a
+    ' sale with no debt has no debt code.
+    <Fact>
+    Public Sub DividaAnuladaNaoListaOClienteEVendaSemDividaNaoTemCodigo()
+        Dim Dividas As New KilapiDado(Base(
+            "INSERT INTO tb01Clientes (CodigoCliente, Designacao) VALUES ('Cli1', 'Ana'), ('Cli2', 'Bruno');" &
+            "INSERT INTO tb08KilapiDado (Numeracao, CodigoKilapiDado, CodigoCliente, CodigoVendaOuPS, ValorKilapi, ValorResidual, Anulado) VALUES " &
+            "(1, 'Kp01', 'Cli1', 'V1', 500, 500, 1), (2, 'Kp02', 'Cli2', 'V2', 300, 300, 0);"))
+        Assert.Equal({"Bruno"}, Dividas.LISTAR_NOMES_DE_CLINTES())
+        Assert.Equal("Kp02", Dividas.BUSCAR_CODIGO_DO_ILAPI_DESTA_VENDA23("V2"))
+        Assert.Equal("", Dividas.BUSCAR_CODIGO_DO_ILAPI_DESTA_VENDA23("V3"))
+    End Sub
+
+    ' A debt of 2280.30 paid with 1000.10 and then 1280.20 is paid in full: its sale stops being
+    ' notified as due.
+    <Fact>
+    Public Sub UltimaPrestacaoComCentimosDesligaANotificacaoDaVenda()
+        Dim Ligacao As String = Base(
+            "INSERT INTO tb03VendasMercadoria (CodigoVenda, ValorAindaNaoLiquidado, NotificarVencimento) VALUES ('V1', 1280.2, 1);" &
+            "INSERT INTO tb08KilapiDado (Numeracao, CodigoKilapiDado, Historico, CodigoCaeNata, CodigoCliente, ValorKilapi, TaxaJuros, PrazoEmDias, DataRegistoDiario, CodigoVendaOuPS, CodigoDocumentoAGT, Username, ValorResidual) " &
+            "VALUES (1, 'Kp01', 'Venda de mercadoria', 'Venda', 'Cli1', 2280.3, 0, 30, '2026-03-10 00:00:00', 'V1', 'FT A/1', 'admin', 1280.2);" &
+            "INSERT INTO tb08KilapiDadoPgmto (Numeracao, CodigoKilapiDadoPgmto, CodigoKilapiDado, ValorDaPrestacao, RegistoAnulado) VALUES (1, 'Kp01', 'Kp01', 1000.1, 0);")
+        Assert.True(New KilapiDadoPgmto(Ligacao).ADICIONAR_UMA_PRESTACAO11("Kp01", "R1", "RC A/1", "Venda", 1280.2, "0", New Date(2026, 4, 10), 2, "admin", "admin"))
+        Assert.False(CBool(Valor(Ligacao, "SELECT NotificarVencimento FROM tb03VendasMercadoria WHERE CodigoVenda = 'V1'")))
+    End Sub
 End Class
