@@ -187,6 +187,17 @@ Public Class PelvoBexEstoqueTests
         Assert.Equal(0, Inventarios.QUANTOS_INVENTARIOS_NAO_CONFIRMADOS_EXISTEM())
     End Sub
 
+    ' FrmCriarInventario with no product in stock: concluding the empty inventory keeps a rate of 0,
+    ' which the list (Fz01Inventario) reads back.
+    <Fact>
+    Public Sub InventarioSemProdutosConcluiComTaxaZero()
+        Dim St As String = Base("")
+        Dim Inventarios As New Inventario(St)
+        Dim Codigo As String = Inventarios.ADICIONAR23(New Date(2026, 3, 10), "Loja nova", "Inventário", "joao")
+        Assert.True(Inventarios.ACTUALIZAR_CONFIRMANDO(Codigo, 0, 0))
+        Assert.Equal(0.0, Inventarios.LISTAR23(False).Single().TaxaExecussao)
+    End Sub
+
     ' FrmTransferirParaArmazemA: units go back from the shop's batches to the warehouse.
     <Fact>
     Public Sub TransferenciaDaLojaParaOArmazemMoveOEstoque()
