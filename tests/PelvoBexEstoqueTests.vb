@@ -207,6 +207,16 @@ Public Class PelvoBexEstoqueTests
         Assert.Equal(4, New EstoqueSuper(St).BUSCAR_ESTOQUE_DINAMICO_DOS_LOTES("P1"))
     End Sub
 
+    ' FichaStockSuperRELATORIO and FichaEstoqueOriginal (the stock cards): a batch costing 12 plus 0.5
+    ' a unit, 70 left, is worth 875 in the balance.
+    <Fact>
+    Public Sub LoteComCentimosValeOCustoExacto()
+        Dim St As String = Base("INSERT INTO tb03LoteProdutosSUPER (CodigoLote, CodigoProduto, PrecoCompraUnitario, CustoAdicionalUnitario, DataExpiracao, QuantidadeInicial, Existencia, DataRegistoDiario) VALUES ('LS1', 'P1', '12', 0.5, '2027-06-30 00:00:00', 70, 70, '2026-03-01 00:00:00');" &
+                                "INSERT INTO tb03LoteProdutos (CodigoLote, CodigoProduto, PrecoCompraUnitario, CustoAdicionalUnitario, DataExpiracao, QuantidadeInicial, Existencia, DataRegistoDiario) VALUES ('L1', 'P1', 12, 0.5, '2027-06-30 00:00:00', 70, 70, '2026-03-01 00:00:00');")
+        Assert.Equal(875.0, New FichaSuper(St, #3/2/2026#, "P1").Lotes_Não_Vazios.Single().Total)
+        Assert.Equal(875.0, New Ficha(St, #3/2/2026#, "P1").Lotes_Não_Vazios.Single().Total)
+    End Sub
+
     ' FrmDefinidorDeTaxaDePrecos and FrmArredondamentoDePrecos: the margin that gives the price typed in
     ' or rounded up reaches the product through VeriaveisDoMomento.
     <Fact>
