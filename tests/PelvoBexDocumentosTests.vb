@@ -50,6 +50,14 @@ Public Class PelvoBexDocumentosTests
         Assert.Equal(3000.0, Pecas.BUSCAR_UM_MATERIAL(Codigo).Preco_de_Venda)
     End Sub
 
+    ' frm013PecaMecanica: a new part not ticked as ours is stored as not ours.
+    <Fact>
+    Public Sub PecaNovaQueNaoEhNossaFicaGuardadaAssim()
+        Dim St As String = Base("")
+        Dim Codigo As String = New Lanrobex.Material(St).ADICIONAR_MATERIAL1("Filtro de óleo", "", False, 2500)
+        Assert.False(CBool(SplitFormsTests.Consultar(St, "SELECT EhNosso FROM tb011MateriaisPS WHERE CodigoMaterialDePS = '" & Codigo & "'")(0)))
+    End Sub
+
     ' frmGeralCategoriaServico13: a new service category is found by its name (as the services screens
     ' pick it), and a renamed one under the new name.
     <Fact>
@@ -78,6 +86,15 @@ Public Class PelvoBexDocumentosTests
         Assert.Equal(15000.0, Nota.Valor_recibo)
         Assert.Equal("FT 2026/7", New Lanrobex.NotaDeCobrancaDetalhe(St).LISTAR_ITENS(Codigo, 100).Single().CodigoDocOrigemAGT)
         Assert.False(Notas.APAGAR_MESMO(Codigo))
+    End Sub
+
+    ' FrmNotaDeCobranca: the notice's line keeps the type of the invoice it collects.
+    <Fact>
+    Public Sub LinhaDoAvisoDeCobrancaGuardaOTipoDaFactura()
+        Dim St As String = Base(Categoria)
+        Dim Codigo As String = New Lanrobex.NotaDeCobranca(St).ADD_INICIALIZADO("CX1", 2026, UmCliente(St), "admin", "Administrador")
+        Call New Lanrobex.NotaDeCobrancaDetalhe(St).ADD1(Codigo, "0", "FT 2026/7", "FT", "15000", Now.Date, "VDX7", "admin")
+        Assert.Equal("FT", New Lanrobex.NotaDeCobrancaDetalhe(St).LISTAR_ITENS(Codigo, 100).Single().CodigoTipoDocumento)
     End Sub
 
     ' F02RelatorioMapaDeNC: a credit note of today is in today's map, with its document and value.
