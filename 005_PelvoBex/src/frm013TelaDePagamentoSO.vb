@@ -29,11 +29,11 @@ Public Class frm013TelaDePagamentoSO
 
         'Pegando o valor entregue pelo cliente
         Dim valorEntregueCaixa As Double = 0.0
-        If textoValorCaixa.Text <> "" AndAlso Not Double.TryParse(textoValorCaixa.Text, valorEntregueCaixa) Then valorEntregueCaixa = 0.0
+        Double.TryParse(textoValorCaixa.Text, valorEntregueCaixa)
 
         'Pegando o valor entregue pelo Banco
         Dim valorEntregueBanco As Double = 0.0
-        If textoValorBanco.Text <> "" AndAlso Not Double.TryParse(textoValorBanco.Text, valorEntregueBanco) Then valorEntregueBanco = 0.0
+        Double.TryParse(textoValorBanco.Text, valorEntregueBanco)
 
         '=========================================================================================
         'PEGANDO E CALCULANDO PARA ITENS A PAGAMENTO COM DESCONTO QUANDO NECESSÁRIO

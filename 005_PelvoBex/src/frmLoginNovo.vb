@@ -227,7 +227,6 @@ Public Class frmLoginNovo
     Private Sub ESCREVER_DADOS_DA_VESAO()
         Dim versao_id As String
         Dim versaoDoAplicativo As String
-        Dim versao As String = "1.0.0.58"
 
         versaoDoAplicativo = CStr(Lanrobex.programador.VersaoDoAplicativoINTEIRO)
         versao_id = New Lanrobex.ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).BUSCAR_VALO_DE_UMA_PREFERENCIA_STRING("JALNEVAN_Versao")

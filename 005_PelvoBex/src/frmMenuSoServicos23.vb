@@ -562,8 +562,8 @@ Public Class frmMenuSoServicos23
 
     ''' <summary>
     ''' This handler receives keys from any child control because KeyPreview is True in the
-    ''' designer. F5 issues a new receipt-invoice and then opens the sales view, which still goes
-    ''' through the series check.
+    ''' designer. F5, when sales are enabled and every series is valid, issues a new receipt-invoice
+    ''' and then opens the sales view.
     ''' </summary>
     Private Sub frmMenuSoVendas_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 

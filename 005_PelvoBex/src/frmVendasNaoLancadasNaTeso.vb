@@ -293,17 +293,15 @@ Public Class frmVendasNaoLancadasNaTeso
 
 
 
-        Dim ValorInicialDaCaixa, ValorFinalDaCaixa, totalDisponivel, saldoFinal As Double
+        Dim ValorInicialDaCaixa, saldoFinal As Double
         ' CDbl throws if the text is not numeric. This relies on BUSCAR_E_ESCREVER having written
         ' C1.ValorInicial first.
         ValorInicialDaCaixa = CDbl(Me.rodapeValorInicial.Text)
 
-        ' totalDisponivel includes bank. saldoFinal, shown to the cashier, includes only cash.
-        totalDisponivel = totalDaCaixa + totalDoBanco
-        ValorFinalDaCaixa = ValorInicialDaCaixa + totalDaCaixa
+        ' saldoFinal, shown to the cashier and closing the register, includes only cash.
         saldoFinal = ValorInicialDaCaixa + totalDaCaixa
 
-        Me.rodapeValorFinal.Text = ValorFinalDaCaixa
+        Me.rodapeValorFinal.Text = saldoFinal
 
 
         Me.legendaValorInicialCaixa.Text = Converter.COLOCAR_NO_FORMATO_CLIENTE(ValorInicialDaCaixa, True)

@@ -1066,40 +1066,30 @@ Public Class Caixa
     ''' </summary>
     Public Function BUSCAR_CODIGO_DA_CAIXA_DE_ONTEM(ByVal Data_de_Hoje50 As Date) As String
 
-        If EXISTE_PELO_MENOS_UMA_CAIXA_ANTES_DE_HOJE(Data_de_Hoje50) = True Then
+        Dim MinhaConexao As New OleDb.OleDbConnection
+        Dim Meucomando As New OleDb.OleDbCommand
 
-            Dim Resultado As String
+        MinhaConexao.ConnectionString = String_de_conexao_local80
+        MinhaConexao.Open()
 
-            Dim MinhaConexao As New OleDb.OleDbConnection
-            Dim Meucomando As New OleDb.OleDbCommand
+        ' This picks the latest row dated before Data_de_Hoje50, with the date filter of
+        ' EXISTE_PELO_MENOS_UMA_CAIXA_ANTES_DE_HOJE; no such row gives "Vazio".
+        Dim SeleccionarUltimaCaixa As String = " WHERE DataRegistoDiario < cdate(?) ORDER BY DataRegistoDiario DESC, Numeracao DESC"
 
-            MinhaConexao.ConnectionString = String_de_conexao_local80
-            MinhaConexao.Open()
+        Dim SQL As String = "SELECT TOP 1 CodigoCaixa FROM tb05Caixas" & SeleccionarUltimaCaixa & ""
 
-            ' This picks the latest row dated before Data_de_Hoje50, using the same date filter as
-            ' the guard above, so at least one row always matches.
-            Dim SeleccionarUltimaCaixa As String = " WHERE DataRegistoDiario < cdate(?) ORDER BY DataRegistoDiario DESC, Numeracao DESC"
+        Meucomando.CommandText = SQL
+        Meucomando.CommandType = CommandType.Text
+        Meucomando.Connection = MinhaConexao
+        Meucomando.Parameters.AddWithValue("?", Left(Data_de_Hoje50, 10))
 
-            Dim SQL As String = "SELECT TOP 1 CodigoCaixa FROM tb05Caixas" & SeleccionarUltimaCaixa & ""
+        Dim DR As OleDb.OleDbDataReader = Meucomando.ExecuteReader
 
-            Meucomando.CommandText = SQL
-            Meucomando.CommandType = CommandType.Text
-            Meucomando.Connection = MinhaConexao
-            Meucomando.Parameters.AddWithValue("?", Left(Data_de_Hoje50, 10))
+        Dim Resultado As String = If(DR.Read(), DR.GetString(0), "Vazio")
 
-            Dim DR As OleDb.OleDbDataReader = Meucomando.ExecuteReader
+        MinhaConexao.Close()
 
-            DR.Read()
-
-            Resultado = DR.GetString(0)
-
-            MinhaConexao.Close()
-
-            Return Resultado
-
-        Else
-            Return "Vazio"
-        End If
+        Return Resultado
 
     End Function
 

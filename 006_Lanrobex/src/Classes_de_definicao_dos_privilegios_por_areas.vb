@@ -54,7 +54,6 @@ Public Class PrivilegiosDaTerceiros
         Permition_1.D02_Gerir_Fornecedores = lector_1.GetBoolean(1)
         Permition_1.D03_Gerir_Terceiros_avancado = lector_1.GetBoolean(2)
         End If
-        oleDbConnection_1.Close()
 
         ' FULL is True only when all three rights are True. NONE is True only when all three are
         ' False. For example, True, False, False gives FULL False and NONE False.
@@ -176,7 +175,6 @@ Public Class PrivilegiosDaVenda
         Permition_1.A13_Exposicao2 = lector_1.GetBoolean(12)
         Permition_1.A14_Exposicao3 = lector_1.GetBoolean(13)
         End If
-        oleDbConnection_1.Close()
 
         ' True only when all fourteen sales rights are True. A single False right makes it False.
         Permition_1.A00_VENDA_FULL = Permition_1.A01_Emitir_VD _
@@ -293,7 +291,6 @@ Public Class PrivilegiosDeRh
         Permition_1.A06_Gerir_Usuarios = lector_1.GetBoolean(5)
         Permition_1.A07_Exposicao3 = lector_1.GetBoolean(6)
         End If
-        oleDbConnection_1.Close()
 
         ' Only the first five rights count toward RH_FULL. A06_Gerir_Usuarios and A07_Exposicao3
         ' do not. For example, all True except A06 still gives RH_FULL True.

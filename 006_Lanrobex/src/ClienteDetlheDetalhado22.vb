@@ -19,18 +19,17 @@ Public Class ClienteDetlheDetalhado22
     End Sub
 
     ''' <summary>
-    ''' _newobject_temp_ is created with String_de_conexao_local50, so the invoice count and total
-    ''' are read from the same database as the two dates.
+    ''' The connection string is replaced by String_de_conexao_local50 first, so the two dates,
+    ''' the invoice count and the total are all read from that database.
     ''' </summary>
     Public Function BUSCAR_UM_TIMPO_DE_CLIENTE(ByVal String_de_conexao_local50 As String, ByVal IdCliente50 As String) As ClienteDetlheDetalhado22
-        Dim _newobject_temp_ As New ClienteDetlheDetalhado22(String_de_conexao_local50)
         String_de_conexao_local80 = String_de_conexao_local50
         Dim _newobject_ As New ClienteDetlheDetalhado22(String_de_conexao_local80)
         _newobject_.Data_Ultima_Compra = BUSCAR_DATA_DA_ULTIMA_VENDA(IdCliente50)
         _newobject_.Data_primeira_Compra = BUSCAR_DATA_DA_PRIMEIRA_VENDA(IdCliente50)
         '------------------------------------------------
-        _newobject_.Numero_de_Facturas = _newobject_temp_.BUSCAR_NUMERO_DE_FACTURAS(IdCliente50)
-        _newobject_.Total_facturado = _newobject_temp_.BUSCAR_TOTAL_DE_FACTURADO(IdCliente50)
+        _newobject_.Numero_de_Facturas = BUSCAR_NUMERO_DE_FACTURAS(IdCliente50)
+        _newobject_.Total_facturado = BUSCAR_TOTAL_DE_FACTURADO(IdCliente50)
         '---
         _newobject_.Tempo_sem_comprar = Now.Date.Subtract(_newobject_.Data_Ultima_Compra).Days
         Dim _DIAS_ As Integer

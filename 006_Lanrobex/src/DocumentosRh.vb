@@ -69,8 +69,6 @@ Public Class DocumentosRh
         ' The type name is mapped locally from the code and needs no database access.
         EssaDoc_50.NomeTipoDocumento = BUSCAR_NOME_POR_CODIGO(EssaDoc_50.CodigoTipoDocumento)
 
-        ConexaoAbs_80.Close()
-
         ' EfeitoFormatado carries the same text as Efeito.
         EssaDoc_50.EfeitoFormatado = EssaDoc_50.Efeito
 

@@ -86,7 +86,6 @@ Public Class EncomendaDetalheResumo2
             Aux = Aux + (Impostoo * Obj.Qtd_neces)
             Lista_de_Itens.Add(Obj)
         End While
-        Ligacao.Close()
         Desconto_dos_produto = C
         Total_CMV = Total_da_Cmv
         Valor_Total_da_Venda = Valor_Total_da_Venda_00

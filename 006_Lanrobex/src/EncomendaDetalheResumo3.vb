@@ -70,8 +70,6 @@ Public Class EncomendaDetalheResumo3
             ' This is kept as Object because the SUM type comes from the provider. The assignment
             ' below converts it through late binding.
             Quantidade_Necessaria = registo.Item(1)
-            Dim Quantidade_em_Stock As Integer
-            Quantidade_em_Stock = 777
             Dim produto_encontrado As Produto
             produto_encontrado = New Produto(String_de_conexao_local80)
             ' One product lookup is made for each grouped row.

@@ -95,7 +95,6 @@ Public Class EncomendaDetalhesCalcula
 
         End While
         ' When the order has no detail lines, all three totals stay 0.
-        conexao.Close()
 
         Me.CodigoVenda = CodigoVenda50
         Me.Valor_Total_da_Venda_Sem_Imposto = Valor_Total_da_Venda_Sem_Imposto

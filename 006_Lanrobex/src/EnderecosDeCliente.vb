@@ -499,7 +499,6 @@ Public Class EnderecosDeCliente
         ' and postal code are left out of it.
         ENDERECO_DO_CLIENTE_10.EnderecoCompletoCALCULADO = EnderecoAGT.CRIAR_ENDERECO_DETALHADO(ENDERECO_DO_CLIENTE_10.Porta, ENDERECO_DO_CLIENTE_10.Rua, ENDERECO_DO_CLIENTE_10.Cidade, ENDERECO_DO_CLIENTE_10.PontoDeReferencia)
 
-        Conexao_Local10.Close()
         Return ENDERECO_DO_CLIENTE_10
         Finally
             Conexao_Local10.Close()

@@ -73,7 +73,6 @@ Public Class FluxoDeCaixa
         Loop
 
 
-        conn.Close()
 
         Dim RESUMO01 As New FluxoRESUMO01
 
@@ -141,7 +140,6 @@ Public Class FluxoDeCaixa
         Loop
 
 
-        conn.Close()
 
         Dim RESUMO01 As New FluxoRESUMO01
 

@@ -443,23 +443,7 @@ Public Class Gastos
         Gasto50.Nome_Categoria = reader.GetString(14)
         Gasto50.Apelido_Categoria = reader.GetString(15)
 
-        ' "Diversos" is shown as the name itself. Other codes are looked up as a supplier first,
-        ' then as a client, and show "-----" if both lookups throw.
-        If Gasto50.Codigo_Fornecedor <> "Diversos" Then
-            Try
-                Dim fornecedor50 As New Cliente(String_de_conexao_local80, "Fornecedor")
-                Gasto50.Nome_Fornecedor_OU_cLIENTE = fornecedor50.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(Gasto50.Codigo_Fornecedor)
-            Catch ex As Exception
-                Try
-                    Dim cliente50 As New Cliente(String_de_conexao_local80, "Cliente")
-                    Gasto50.Nome_Fornecedor_OU_cLIENTE = cliente50.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(Gasto50.Codigo_Fornecedor)
-                Catch ex1 As Exception
-                    Gasto50.Nome_Fornecedor_OU_cLIENTE = "-----"
-                End Try
-            End Try
-        Else
-            Gasto50.Nome_Fornecedor_OU_cLIENTE = Gasto50.Codigo_Fornecedor
-        End If
+        Gasto50.Nome_Fornecedor_OU_cLIENTE = NOME_DO_FORNECEDOR_OU_CLIENTE(Gasto50.Codigo_Fornecedor)
 
         Return Gasto50
         Finally
@@ -751,21 +735,7 @@ Public Class Gastos
             Gasto50.Apelido_Categoria = reader.GetString(15)
 
 
-            If Gasto50.Codigo_Fornecedor <> "Diversos" Then
-                Try
-                    Dim fornecedor50 As New Cliente(String_de_conexao_local80, "Fornecedor")
-                    Gasto50.Nome_Fornecedor_OU_cLIENTE = fornecedor50.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(Gasto50.Codigo_Fornecedor)
-                Catch ex As Exception
-                    Try
-                        Dim cliente50 As New Cliente(String_de_conexao_local80, "Cliente")
-                        Gasto50.Nome_Fornecedor_OU_cLIENTE = cliente50.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(Gasto50.Codigo_Fornecedor)
-                    Catch ex1 As Exception
-                        Gasto50.Nome_Fornecedor_OU_cLIENTE = "-----"
-                    End Try
-                End Try
-            Else
-                Gasto50.Nome_Fornecedor_OU_cLIENTE = Gasto50.Codigo_Fornecedor
-            End If
+            Gasto50.Nome_Fornecedor_OU_cLIENTE = NOME_DO_FORNECEDOR_OU_CLIENTE(Gasto50.Codigo_Fornecedor)
 
             list_de_gastos50.Add(Gasto50)
         End While
@@ -848,21 +818,7 @@ Public Class Gastos
 
             Gasto50.Nome_Categoria = reader.GetString(14)
 
-            If Gasto50.Codigo_Fornecedor <> "Diversos" Then
-                Try
-                    Dim fornecedor50 As New Cliente(String_de_conexao_local80, "Fornecedor")
-                    Gasto50.Nome_Fornecedor_OU_cLIENTE = fornecedor50.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(Gasto50.Codigo_Fornecedor)
-                Catch ex As Exception
-                    Try
-                        Dim cliente50 As New Cliente(String_de_conexao_local80, "Cliente")
-                        Gasto50.Nome_Fornecedor_OU_cLIENTE = cliente50.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(Gasto50.Codigo_Fornecedor)
-                    Catch ex1 As Exception
-                        Gasto50.Nome_Fornecedor_OU_cLIENTE = "-----"
-                    End Try
-                End Try
-            Else
-                Gasto50.Nome_Fornecedor_OU_cLIENTE = Gasto50.Codigo_Fornecedor
-            End If
+            Gasto50.Nome_Fornecedor_OU_cLIENTE = NOME_DO_FORNECEDOR_OU_CLIENTE(Gasto50.Codigo_Fornecedor)
 
             list_de_gastos50.Add(Gasto50)
         End While
@@ -872,4 +828,22 @@ Public Class Gastos
         End Try
     End Function
 
+    ''' <summary>
+    ''' "Diversos" is shown as the name itself. Other codes are looked up as a supplier first,
+    ''' then as a client, and show "-----" if both lookups throw.
+    ''' </summary>
+    Private Function NOME_DO_FORNECEDOR_OU_CLIENTE(ByVal Codigo50 As String) As String
+        If Codigo50 = "Diversos" Then
+            Return Codigo50
+        End If
+        Try
+            Return New Cliente(String_de_conexao_local80, "Fornecedor").BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(Codigo50)
+        Catch ex As Exception
+            Try
+                Return New Cliente(String_de_conexao_local80, "Cliente").BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(Codigo50)
+            Catch ex1 As Exception
+                Return "-----"
+            End Try
+        End Try
+    End Function
 End Class

@@ -129,14 +129,9 @@ Public Class Hotel_CategoriaQuarto
         Quarto70.Comentario = READER.GetString(6)
         Quarto70.CMV_Hora = READER.GetDouble(7)
         Quarto70.CMV_Dia = READER.GetDouble(8)
-        Catch
+        Finally
             CONEXAO.Close()
-            Throw
         End Try
-
-
-        CONEXAO.Close()
-
 
         Return Quarto70
 
@@ -164,11 +159,9 @@ Public Class Hotel_CategoriaQuarto
         Dim Resposta As String
         Try
             Resposta = (READER.GetString(0))
-        Catch
+        Finally
             CONEXAO.Close()
-            Throw
         End Try
-        CONEXAO.Close()
         Return Resposta
     End Function
     ''' <summary>
@@ -195,11 +188,9 @@ Public Class Hotel_CategoriaQuarto
         Dim Resposta As String
         Try
             Resposta = (READER.GetString(0))
-        Catch
+        Finally
             CONEXAO.Close()
-            Throw
         End Try
-        CONEXAO.Close()
         Return Resposta
     End Function
     ''' <summary>

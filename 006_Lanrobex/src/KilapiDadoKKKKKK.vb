@@ -174,7 +174,6 @@ Public Class KilapiDadoKKKKKK
         Kilapi.Valor_residual = Resultado(12)
         Kilapi.Nome_Cliente = Resultado(13)
 
-        DBCONEXAO.Close()
         Return Kilapi
         Finally
             DBCONEXAO.Close()

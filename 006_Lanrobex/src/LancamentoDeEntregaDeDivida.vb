@@ -23,11 +23,9 @@ Public Class LancamentoDeEntregaDeDivida
         Dim Data_Movimento As Date = Now.Date
 
         Dim M_Lancamento_50 = New Lancamento(String_de_conexao_local)
-        Dim Validado As Boolean = True
 
         If CDec(V_Caixa50) + CDec(V_Banco50) <> CDec(V_Divida50) Then
-            Validado = False
-            Return Validado
+            Return False
         End If
 
         ' The movement total is the debt value.
@@ -37,7 +35,7 @@ Public Class LancamentoDeEntregaDeDivida
         M_Lancamento.LANCAR_VALOR_NUMA_CONTA("43", Id_movimento, 0, V_Banco50)
         M_Lancamento.LANCAR_VALOR_NUMA_CONTA("32", Id_movimento, V_Divida50, 0)
 
-        Return Validado
+        Return True
 
     End Function
 

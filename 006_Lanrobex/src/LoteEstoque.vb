@@ -258,12 +258,6 @@ Public Class LoteEstoque
         PrimeraParte50 = "CustoAdicionalUnitario, NumeroDaFactura, CustosGeraisTotal, CustosDeArmazemTotal, UsuarioMesmo"
         nome_das_colunas50 = PrimeraParte10 & PrimeraParte20 & PrimeraParte30 & PrimeraParte40 & PrimeraParte50
 
-        ' PrecoCompraTotal is stored as Preco_Compra_Total50, as given by the caller.
-        Dim precoCompra_MATh10 As Double = Preco_Compra_Total50
-        Dim custo_Geral_MATh10, custo_Armazem_MATh10 As Double
-        custo_Geral_MATh10 = Custo_Adicional_Total50
-        custo_Armazem_MATh10 = Custo_Adicional_Unitario50
-
         Dim SecundariaParte10, SecundariaParte20, SecundariaParte30, SecundariaParte40, SecundariaParte50, secunda_parte_String50 As String
         SecundariaParte10 = "" & ProximaNumeracao10 & ",  '" &
         CodigoLote20 & "', ?, ?,"
@@ -274,15 +268,15 @@ Public Class LoteEstoque
         ' New lots are always stored with LotePadrao 'Não'. CDate throws if Data_Registo50 or
         ' Data_Compra50 is not a date in the current culture.
         SecundariaParte30 = "?, '" & CDate(Data_Registo50) & "', 'Não', ?,"
-        SecundariaParte40 = " '" & nome_Lote20 & "', '" & CDate(Data_Compra50) & "', '" & precoCompra_MATh10 & "', '" & custo_Geral_MATh10 & "',"
-        SecundariaParte50 = "'" & custo_Armazem_MATh10 & "', ?,'0', '0', ?"
+        SecundariaParte40 = " '" & nome_Lote20 & "', '" & CDate(Data_Compra50) & "', '" & Preco_Compra_Total50 & "', '" & Custo_Adicional_Total50 & "',"
+        SecundariaParte50 = "'" & Custo_Adicional_Unitario50 & "', ?,'0', '0', ?"
         Dim Quarta_parte90 As String
         Quarta_parte90 = ""
 
         ' The VALUES pieces map one to one, in order, to the 21 columns in nome_das_colunas50.
-        ' CustoAdicionalTotal receives custo_Geral_MATh10 and CustoAdicionalUnitario receives
-        ' custo_Armazem_MATh10, the caller's additional total and unit costs. CustosGeraisTotal
-        ' and CustosDeArmazemTotal receive the literal '0'.
+        ' PrecoCompraTotal, CustoAdicionalTotal and CustoAdicionalUnitario receive the caller's
+        ' Preco_Compra_Total50, Custo_Adicional_Total50 and Custo_Adicional_Unitario50.
+        ' CustosGeraisTotal and CustosDeArmazemTotal receive the literal '0'.
         secunda_parte_String50 = SecundariaParte10 & SecundariaParte20 & SecundariaParte30 & SecundariaParte40 & SecundariaParte50 & Quarta_parte90
         string_de_conexao80 = "INSERT INTO tb03LoteProdutos (" & nome_das_colunas50 & ") VALUES (" & secunda_parte_String50 & ")"
 

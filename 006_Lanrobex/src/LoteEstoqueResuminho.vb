@@ -155,9 +155,6 @@ Public Class LoteEstoqueResuminho
         taxaIva = leitor.Item(8)
         isUtilizadoNoNc = leitor.Item(9)
         End If
-        ' Every column is copied into locals before the connection is closed, because the reader
-        ' cannot be used after that.
-        CNN.Close()
         Dim lote As New LoteEstoqueResuminho2
 
         ' Lines flagged UsadoNaNc return zeros instead of their stored figures.

@@ -83,8 +83,6 @@ Public Class LoteSuper
             MessageBox.Show("Falha ao tentar Actualizar!")
         End If
 
-        oledbConnection.Close()
-
     End Sub
     Public Function REDUIR_PRODUTO_NUM_LOTE(ByVal Codigo_Lote50 As String,
                                          ByVal Qtd_a_Reduzir50 As Double,

@@ -144,7 +144,6 @@ Public Class NotaDeCobrancaDetalhe
         Dim CONCTABILIZADO As Boolean = False
         Dim FOIIMPRESSO As Boolean = False
 
-        Dim XCodigoTipoNota As String = "RE"
         Dim XEstado As String = "0"
         Dim XValorJaPago As Double = 0
 
