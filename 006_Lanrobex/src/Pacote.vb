@@ -26,8 +26,8 @@ Public Class Pacote
     Function ADICIONAR_OU_COMPRAR(ByVal Codigo_Fabrica50 As String, ByVal Quantidade50 As Double, ByVal Data50 As String, ByVal Observacao50 As String) As Boolean
         Dim numeracao80 As Integer = Torvalor.Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb18Pacotes", "Numeracao")
         Dim codigo_de_pacote80 As String = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(numeracao80, 3)
-        ' This value is written to the Designacao column, not to Estado. Estado is not set by this
-        ' insert.
+        ' This value is written to the Designacao column, not to Estado. Estado is set to an empty
+        ' string by this insert.
         Dim estado80 As String = codigo_de_pacote80
 
         Dim conecta80 As New OleDb.OleDbConnection
@@ -36,11 +36,11 @@ Public Class Pacote
         conecta80.ConnectionString = String_de_conexao_local80
         conecta80.Open()
 
-        Dim colunaas80 As String = "Numeracao, CodigoPacote, CodigoFabrica, Designacao, Quantidade, DataAbertura, Observacao"
+        Dim colunaas80 As String = "Numeracao, CodigoPacote, CodigoFabrica, Designacao, Quantidade, DataAbertura, Observacao, Estado"
         ' Designacao is filled with the generated code, so a new batch's name starts out equal to
         ' its CodigoPacote. The three ? markers bind in order to CodigoFabrica, DataAbertura and
         ' Observacao.
-        Dim valores80 As String = "" & numeracao80 & ", '" & codigo_de_pacote80 & "', ?, '" & estado80 & "', '" & Quantidade50 & "', ?, ?"
+        Dim valores80 As String = "" & numeracao80 & ", '" & codigo_de_pacote80 & "', ?, '" & estado80 & "', '" & Quantidade50 & "', ?, ?, ''"
 
         Dim comandoSql80 As String = "INSERT INTO tb18Pacotes (" & colunaas80 & ") VALUES (" & valores80 & ")"
 
@@ -227,7 +227,7 @@ Public Class Pacote
         registo80.Read()
         Dim pacote80 As New Pacote(String_de_conexao_local80)
         ' GetString and GetInt32 throw on a DBNull column, so every selected column must hold a
-        ' value. This includes Estado, which ADICIONAR_OU_COMPRAR leaves unset.
+        ' value. This includes Estado, which ADICIONAR_OU_COMPRAR sets to an empty string.
         pacote80.Codigo_Pacote = registo80.GetString(0)
         pacote80.Codigo_Fabrica = registo80.GetString(1)
         pacote80.Designacao = registo80.GetString(2)
@@ -265,12 +265,15 @@ Public Class Pacote
         ' in the WHERE clause.
         comando80.Parameters.AddWithValue("@Designacao", If(Designacao50, ""))
         comando80.Parameters.AddWithValue("@CodigoFabrica", If(Codigo_da_Fabrica50, ""))
-        Dim registo80 As OleDb.OleDbDataReader = comando80.ExecuteReader
-        registo80.Read()
+        Try
+            Dim registo80 As OleDb.OleDbDataReader = comando80.ExecuteReader
+            registo80.Read()
 
-        Dim codigoLote80 As String = registo80.GetString(0)
-        conecta80.Close()
-        Return codigoLote80
+            Dim codigoLote80 As String = registo80.GetString(0)
+            Return codigoLote80
+        Finally
+            conecta80.Close()
+        End Try
     End Function
 
 
@@ -287,12 +290,15 @@ Public Class Pacote
         comando80.Connection = conecta80
         comando80.Parameters.AddWithValue("@Designacao", If(Designacao50, ""))
         comando80.Parameters.AddWithValue("@CodigoFabrica", If(Codigo_da_Fabrica50, ""))
-        Dim registo80 As OleDb.OleDbDataReader = comando80.ExecuteReader
-        registo80.Read()
+        Try
+            Dim registo80 As OleDb.OleDbDataReader = comando80.ExecuteReader
+            registo80.Read()
 
-        Dim codigoEstado80 As String = registo80.GetString(0)
-        conecta80.Close()
-        Return codigoEstado80
+            Dim codigoEstado80 As String = registo80.GetString(0)
+            Return codigoEstado80
+        Finally
+            conecta80.Close()
+        End Try
     End Function
 
     Function ESTE_LOTE_NA_ESTA_ESVAZIADO(ByVal Codigo_do_Pacote50 As String) As Boolean
@@ -399,9 +405,8 @@ Public Class Pacote
 
         Dim esvaziadpo80 As String = ""
         If Esconder_os_Lotes_Vazios50 = True Then
-            ' In SQL, a row whose Estado is NULL also fails <> and is hidden, not only rows marked
-            ' 'Esvaziado'.
-            esvaziadpo80 = " where Estado <> 'Esvaziado'"
+            ' A row whose Estado is NULL is kept; only rows marked 'Esvaziado' are hidden.
+            esvaziadpo80 = " where (Estado <> 'Esvaziado' or Estado is null)"
         End If
 
         Dim nome_de_colunas80 As String = "Designacao"
@@ -436,7 +441,7 @@ Public Class Pacote
         ' below fits either one.
         Dim esvaziadpo80 As String = " where CodigoFabrica = ?"
         If Esconder_os_Lotes_Vazios50 = True Then
-            esvaziadpo80 = " where CodigoFabrica = ? and Estado <> 'Esvaziado'"
+            esvaziadpo80 = " where CodigoFabrica = ? and (Estado <> 'Esvaziado' or Estado is null)"
         End If
 
         Dim nome_de_colunas80 As String = "Designacao"
