@@ -186,6 +186,7 @@ Public Class PacotesDeInstalacao
         Dim objcmd As New OleDb.OleDbCommand
         objconex.ConnectionString = Lanrobex.ModuloAplicacao.Criar_stringde_conexao_Local()
         objconex.Open()
+        Try
         Dim Colunas1 = "Serial, DataInstalacao, DataUltimaActualizacao, DataRegisto,"
         Dim Colunas2 = "CodigoDoModulo, NomeDoModulo, NomeDoComputador, EstadoDeActividade"
         Dim Colunas = Colunas1 + Colunas2
@@ -217,8 +218,10 @@ Public Class PacotesDeInstalacao
                 Lista.EstaLicenciadoPT = "Não"
             End If
         End With
-        objconex.Close()
         Return Lista
+        Finally
+        objconex.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Expects the name to exist. When names repeat, the first row read wins.
