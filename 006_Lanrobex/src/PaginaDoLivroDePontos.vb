@@ -182,14 +182,17 @@ Public Class PaginaDoLivroDePontos
         Dim myReader1 As OleDbDataReader = Command1.ExecuteReader()
         ' The result of Read is not checked. If no page has this date, the reads below throw.
         ' If several match, only the first row is used.
-        myReader1.Read()
-
         Dim objeto As New PaginaDoLivroDePontos(String_de_conexao_local80)
-        objeto.NumeroOrdem = myReader1.GetInt32(0) ' Devolve o valor que esta no index 0 da ligação
-        objeto.Codigo_Pagina = myReader1.GetString(1)
-        objeto.Data = myReader1.GetDateTime(2)
-        objeto.Username_Responsavel = myReader1.GetString(3)
-        Connection1.Close() ' Fecha a ligacao
+        Try
+            myReader1.Read()
+
+            objeto.NumeroOrdem = myReader1.GetInt32(0) ' Devolve o valor que esta no index 0 da ligação
+            objeto.Codigo_Pagina = myReader1.GetString(1)
+            objeto.Data = myReader1.GetDateTime(2)
+            objeto.Username_Responsavel = myReader1.GetString(3)
+        Finally
+            Connection1.Close() ' Fecha a ligacao
+        End Try
         Return (objeto)
     End Function
     Function LISTAR_PAGINAS_DESTE_PERIODO(ByVal Data_Inicial50 As Date, ByVal Data_Final50 As Date) As List(Of PaginaDoLivroDePontos) 'funcao
