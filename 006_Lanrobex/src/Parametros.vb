@@ -68,6 +68,7 @@ Public Class Parametros
         Dim cmd As New OleDb.OleDbCommand
         cn.ConnectionString = String_de_conexao_local80
         cn.Open()
+        Try
         ' The column order here fixes the GetString indices below. Inserting or moving a column
         ' shifts every later index.
         Dim strsql20 As String = "Designacao, Contribuinte, Sede, Tipo, Tamanho, Gerente, "
@@ -137,7 +138,9 @@ Public Class Parametros
                                                                 , Bairro _
                                                                 , POntoDeReferencia)
 
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Writes all sixteen fields to every row. Returns False when no row changed, for example on an
@@ -252,11 +255,10 @@ Public Class Parametros
             Mensagem9 = "" & "Aconselhamos a reiniciar a aplicação!" & ""
 
             Dim Mensagem As String = Mensagem5 & Chr(13) & Chr(10) & Mensagem7 & Chr(13) & Chr(10) & Chr(13) & Chr(10) & Mensagem9
-            MessageBox.Show(Mensagem, "ANGOGESTÃO/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Mensagem, "ANGOGESTÃO/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return True
         Else
 
-            Windows.Forms.MessageBox.Show("")
             Dim Mensagem5 = "" & "Não foi possível activar a substituiçã do logotipo!" & ""
             Dim Mensagem7 = "" & "" & ""
             Dim Mensagem As String = Mensagem5 & Chr(13) & Chr(10) & Mensagem7 & Chr(13) & Chr(10) & Chr(13) & Chr(10)
