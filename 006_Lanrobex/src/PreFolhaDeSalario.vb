@@ -27,8 +27,8 @@ Public Class PreFolhaDeSalario
     ''' </summary>
     Public Function LISTAR_FUNCIONARIOS_COM_PROCESSAMENTO_DE_SALARIOS(ByVal Ano50 As Integer, ByVal Mes50 As Integer) As List(Of PreFolhaDeSalario)
 
-        Dim conex = New OleDb.OleDbConnection
-        Dim cmd = New OleDb.OleDbCommand
+        Using conex = New OleDb.OleDbConnection
+        Using cmd = New OleDb.OleDbCommand
 
         conex.ConnectionString = String_de_conexao_local80
         conex.Open()
@@ -37,7 +37,7 @@ Public Class PreFolhaDeSalario
         cmd.CommandType = CommandType.Text
         cmd.Connection = conex
 
-        Dim leitor_ = cmd.ExecuteReader
+        Using leitor_ = cmd.ExecuteReader
 
         Dim Folhas_De_Salario = New List(Of PreFolhaDeSalario)
 
@@ -66,6 +66,9 @@ Public Class PreFolhaDeSalario
 
 
         Return Folhas_De_Salario
+        End Using
+        End Using
+        End Using
 
     End Function
 
