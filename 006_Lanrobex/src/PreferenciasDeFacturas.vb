@@ -211,7 +211,7 @@ Public Class PreferenciasDeFacturas
         ' Every write has already run by this point, so one failed write never stops the others.
         ' Nothing is rolled back, so a False result can mean some settings were saved and others
         ' were not.
-        resultado_Geral = resultado_MostrarValorEmDolar And resultado_LimMin And resultado_LimMax And resultadoEncoDecInic And resultadoEncoDecFinal And resultadoPrevisualizarFactura And resultadoPrevisualizarFacturinha And resultadoCxFazDesconto And resultadoIdManual
+        resultado_Geral = resultado_MostrarValorEmDolar And resultado_LimMin And resultado_LimMax And resultadoEncoDecInic And resultadoEncoDecFinal And resultadoPrevisualizarFactura And resultadoPrevisualizarFacturinha And resultadoCxFazDesconto And resultadoIdManual And resultadoUsarBarCode
 
 
         Return resultado_Geral
