@@ -135,7 +135,7 @@ Public Class PreferenciasDeFacturas444
         ' With And, one False flag makes the whole result False. For example, if only the
         ' VENDA_PrevisualizarFactura write fails, the method returns False while the other keys
         ' keep their new values.
-        Dim retornando As Boolean = A And B And D And E And F And G And Z
+        Dim retornando As Boolean = A And B And D And E And F And G And Z And H
         '' resultando .: tem que ser todos True para Retornar True
 
         Return retornando
