@@ -136,7 +136,7 @@ Public Class PreferenciasDeFacturas555
 
         ' Only writes whose result appears in this expression can turn the return value to False.
         Dim resultado As Boolean = ComUsarLimiteMinimo50 And ComUsarLimiteMaximo50 And ENCOPermitirDescontoInicial50 And ENCOPermitirDescontoFinal50 And _
-        VENDAPrevisualizarFactura50 And OCaixaPodeFazerDescCom50 And UsarCodigoManual445
+        VENDAPrevisualizarFactura50 And OCaixaPodeFazerDescCom50 And UsarCodigoManual445 And VENDAUsarLeitorDeBarras50
 
         Return resultado
 
