@@ -38,6 +38,8 @@ Public Class PreferenciasModulares
 
         conex.ConnectionString = Criar_stringde_conexao_Local()
         conex.Open()
+        Dim leitor_ As OleDb.OleDbDataReader = Nothing
+        Try
 
         Dim Campos As String
         Dim Sql As String
@@ -52,7 +54,7 @@ Public Class PreferenciasModulares
         cmd.CommandType = CommandType.Text
         cmd.Connection = conex
 
-        Dim leitor_ = cmd.ExecuteReader
+        leitor_ = cmd.ExecuteReader
 
         While leitor_.Read
             Dim Menu_Novo_ = New PacotesDeInstalacao()
@@ -88,7 +90,10 @@ Public Class PreferenciasModulares
 
         End While
 
-        conex.Close()
+        Finally
+            If leitor_ IsNot Nothing Then leitor_.Close()
+            conex.Close()
+        End Try
 
         ' MODULO_TS_ACTIVO is always True, whatever the table holds.
         ModulosInstalados = True
