@@ -39,6 +39,7 @@ Public Class PrestacaoDeKilapi
         Dim comando_local As New OleDbCommand
         ligacao_local.ConnectionString = Me.String_de_conexao_local80
         ligacao_local.Open()
+        Dim transaccao_local As OleDbTransaction = ligacao_local.BeginTransaction()
         ' OLE DB binds "?" placeholders by position, so the amount must be added before the
         ' document id, as below.
         accao = "ValorResidual = ValorResidual - ?"
@@ -46,14 +47,28 @@ Public Class PrestacaoDeKilapi
         comando_local.CommandText = Comando_local50
         comando_local.CommandType = CommandType.Text
         comando_local.Connection = ligacao_local
+        comando_local.Transaction = transaccao_local
         comando_local.Parameters.AddWithValue("?", Valor_pago_agora50)
         comando_local.Parameters.AddWithValue("?", Id_Documento50)
         Dim Leitor_local As OleDbDataReader = comando_local.ExecuteReader
         Dim Registo_afectado As Integer = Leitor_local.RecordsAffected
-        ligacao_local.Close()
+        Leitor_local.Close()
         ' Zero matching rows or more than one both return False without touching the sale.
         If Registo_afectado = 1 Then
-            Dim VR_diminuido_da_prestacao As Boolean = Venda1.DIMINUIR_VALOR_RESIDUAL(Id_Documento50, Valor_pago_agora50, EhPagamentoCompleto50)
+            ' The sale is updated on its own connection, so this one must not hold its write open.
+            transaccao_local.Commit()
+            comando_local.Transaction = Nothing
+            Dim VR_diminuido_da_prestacao As Boolean
+            Try
+                VR_diminuido_da_prestacao = Venda1.DIMINUIR_VALOR_RESIDUAL(Id_Documento50, Valor_pago_agora50, EhPagamentoCompleto50)
+            Finally
+                ' When the sale is not lowered, the instalment gets the amount back.
+                If VR_diminuido_da_prestacao = False Then
+                    comando_local.CommandText = "UPDATE tb08KilapiDado SET ValorResidual = ValorResidual + ? WHERE IdDocumento = ?"
+                    comando_local.ExecuteNonQuery()
+                End If
+                ligacao_local.Close()
+            End Try
             If VR_diminuido_da_prestacao = True Then
                 Return True
             Else
@@ -61,6 +76,8 @@ Public Class PrestacaoDeKilapi
                 Return False
             End If
         Else
+            transaccao_local.Rollback()
+            ligacao_local.Close()
             MessageBox.Show("Não foi possível diminuir o valor residual da prestação")
             Return False
         End If
@@ -94,6 +111,7 @@ Public Class PrestacaoDeKilapi
         Dim Leitor_local As OleDbDataReader = comando_local.ExecuteReader
         Dim Lista_de_prestacoes_de_Kilapi As New List(Of PrestacaoDeKilapi)
         Dim prestacao1 As PrestacaoDeKilapi
+        Try
         While Leitor_local.Read
             prestacao1 = New PrestacaoDeKilapi(String_de_conexao_local80)
             ' Set to 1 for every row, not a running count.
@@ -117,7 +135,9 @@ Public Class PrestacaoDeKilapi
             prestacao1.NumeroDaPrestacao = Leitor_local.Item(14)
             Lista_de_prestacoes_de_Kilapi.Add(prestacao1)
         End While
+        Finally
         ligacao_local.Close()
+        End Try
         Return Lista_de_prestacoes_de_Kilapi
     End Function
 
