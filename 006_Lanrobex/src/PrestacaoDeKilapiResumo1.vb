@@ -42,7 +42,7 @@ Public Class PrestacaoDeKilapiResumo1
     End Function
     ''' <summary>
     ''' Splits the total into equal instalments. For 1000 over 30 days in 4 parts, each is 250 and
-    ''' CInt(7.5) = 8 days, so due dates fall at days 8, 16, 24 and 32, past the 30-day term. Zero
+    ''' due dates fall at days 8, 15, 22 and 30, so the last one ends on the 30-day term. Zero
     ''' instalments makes CInt throw an overflow.
     ''' </summary>
     Function CRIAR_LISTA_DESDE_OS_VALORES(Valor_total50 As Double, Data_Inicio50 As Date, Prazo50 As Integer, Prestacoes50 As Integer, Taxa50 As Double) As List(Of PrestacaoDeKilapiResumo1)
@@ -57,8 +57,8 @@ Public Class PrestacaoDeKilapiResumo1
             Dim prestacao1 As New PrestacaoDeKilapiResumo1(Me.String_de_conexao_local80)
             prestacao1.NumeroDaPrestacao = Contador_de_ciclo
             prestacao1.ValorDaPrestacao = Valor_de_cada_prestacoes
-            prestacao1.PrazoEmDias = Prazo_de_cada_prestacoes
-            Contador_de_Prazo_total += Prazo_de_cada_prestacoes
+            prestacao1.PrazoEmDias = CInt(Contador_de_ciclo * (Prazo50 / Prestacoes50)) - Contador_de_Prazo_total
+            Contador_de_Prazo_total += prestacao1.PrazoEmDias
             ' Due dates count from the start date, not from the previous instalment.
             prestacao1.DataFinal = Data_Inicio50.AddDays(Contador_de_Prazo_total)
             prestacao1.TaxaDeJuros = Taxa50
@@ -85,8 +85,8 @@ Public Class PrestacaoDeKilapiResumo1
             Dim prestacao1 As New PrestacaoDeKilapiResumo1(Me.String_de_conexao_local80)
             prestacao1.NumeroDaPrestacao = Contador_de_ciclo
             prestacao1.ValorDaPrestacao = Valor_de_cada_prestacoes
-            prestacao1.PrazoEmDias = Prazo_de_cada_prestacoes
-            Contador_de_Prazo_total += Prazo_de_cada_prestacoes
+            prestacao1.PrazoEmDias = CInt(Contador_de_ciclo * (Prazo50 / Prestacoes50)) - Contador_de_Prazo_total
+            Contador_de_Prazo_total += prestacao1.PrazoEmDias
             prestacao1.DataFinal = Data_Inicio50.AddDays(Contador_de_Prazo_total)
             prestacao1.TaxaDeJuros = Taxa50
             Tabela50.Rows.Add(prestacao1.NumeroDaPrestacao, prestacao1.ValorDaPrestacao, prestacao1.PrazoEmDias, prestacao1.DataFinal, prestacao1.TaxaDeJuros)
