@@ -48,6 +48,7 @@ Public Class PrestacoesDePagamentosNossosKilapi
         ComandoDb.Parameters.AddWithValue("@CodigoPrestacao", If(Codigo_da_Prestacao50, ""))
         Dim RegistoLido As OleDbDataReader = ComandoDb.ExecuteReader
 
+        Try
         RegistoLido.Read()
         prestacaoParaRetornar = New PrestacoesDePagamentosNossosKilapi(String_de_conexao_local80)
         prestacaoParaRetornar.Id_Prestacao = RegistoLido.GetString(0)
@@ -55,9 +56,12 @@ Public Class PrestacoesDePagamentosNossosKilapi
         prestacaoParaRetornar.Codigo_Fornecedor = RegistoLido.GetString(2)
         prestacaoParaRetornar.ValorDaPrestacao = RegistoLido.GetDouble(3)
         prestacaoParaRetornar.Esta_Pago = RegistoLido.GetBoolean(4)
-        Dim usernameReceptor As String = RegistoLido.GetString(5)
-        prestacaoParaRetornar.Data_Inicio = RegistoLido.GetDateTime(6)
-        prestacaoParaRetornar.Data_Fim = RegistoLido.GetDateTime(7)
+        Dim usernameReceptor As String = If(RegistoLido.IsDBNull(5), Nothing, RegistoLido.GetString(5))
+        prestacaoParaRetornar.Data_Inicio = RegistoLido.GetDateTime(7)
+        prestacaoParaRetornar.Data_Fim = RegistoLido.GetDateTime(8)
+        Finally
+            ConexaoDb.Close()
+        End Try
 
         ' Looks the code up as a supplier first and, only if that throws, looks it up again as a
         ' client.
@@ -197,6 +201,8 @@ Public Class PrestacoesDePagamentosNossosKilapi
             ComandoDb.Parameters.AddWithValue("@CodigoPrestacao", If(Codigo_Prestacao50, ""))
             ObjectoDeLeituaDbseReader = ComandoDb.ExecuteReader
             QuantasLinhasForamMudadas = ObjectoDeLeituaDbseReader.RecordsAffected
+            ObjectoDeLeituaDbseReader.Close()
+            ConexaoDb.Close()
 
             If QuantasLinhasForamMudadas = 1 Then
                 Return True
