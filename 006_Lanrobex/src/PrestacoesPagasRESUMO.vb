@@ -29,6 +29,7 @@ Public Class PrestacoesPagasRESUMO
         Dim ComandoDb As New OleDbCommand
         ConexaoDb.ConnectionString = String_de_conexao_local80
         ConexaoDb.Open()
+        Try
         '///////////////////////////////////SELECT COMMAND///////////////////////////////////////
         strsklNoRow = "CodigoKilapiDadoPgmto, CodigoKilapiDado, ValorDaPrestacao, DataRegistoDiario, UsernameRecebe, RegistoAnulado"
         Dim StringApartirDeOnde As String = " where CodigoKilapiDado = ?"
@@ -37,7 +38,7 @@ Public Class PrestacoesPagasRESUMO
         ComandoDb.CommandType = CommandType.Text
         ComandoDb.Connection = ConexaoDb
         ComandoDb.Parameters.AddWithValue("@CodigoKilapiDado", If(Codigo_do_Kilapi50, ""))
-        Dim RegistoLido As OleDbDataReader = ComandoDb.ExecuteReader
+        Using RegistoLido As OleDbDataReader = ComandoDb.ExecuteReader
 
         Dim ListDasPrestacoesResumo = New List(Of PrestacoesPagasRESUMO)
         Dim contador_PrestacaoResumo As Integer = 0
@@ -73,8 +74,11 @@ Public Class PrestacoesPagasRESUMO
             ListDasPrestacoesResumo.Add(PrestacaoTemporaria)
         End While
 
-        ConexaoDb.Close()
         Return ListDasPrestacoesResumo
+        End Using
+        Finally
+            ConexaoDb.Close()
+        End Try
     End Function
 
 End Class
