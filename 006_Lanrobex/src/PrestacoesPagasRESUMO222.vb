@@ -36,6 +36,7 @@ Public Class PrestacoesPagasRESUMO222
         ComandoDb.CommandType = CommandType.Text
         ComandoDb.Connection = ConexaoDb
         ComandoDb.Parameters.AddWithValue("@CodigoKilapiRecebido", If(Codigo_do_Kilapi50, ""))
+        Try
         Dim RegistoLido As OleDbDataReader = ComandoDb.ExecuteReader
 
         Dim ListDasPrestacoesResumo = New List(Of PrestacoesPagasRESUMO222)
@@ -71,7 +72,9 @@ Public Class PrestacoesPagasRESUMO222
             ListDasPrestacoesResumo.Add(PrestacaoTemporaria)
         End While
 
-        ConexaoDb.Close()
         Return ListDasPrestacoesResumo
+        Finally
+        ConexaoDb.Close()
+        End Try
     End Function
 End Class
