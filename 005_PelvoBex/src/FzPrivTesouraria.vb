@@ -36,12 +36,14 @@ Public Class FzPrivTesouraria
         Dim Preencher_privilegios50 As New Lanrobex.PrivilegiosDeTesouraria(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         Preencher_privilegios50 = Privilegio_50.BUSCAR_POR_USERNAME(Username50)
 
-        ' Only these three flags are read back; B04 to B06 keep their current checkbox state, yet
-        ' all six are written on save. Field names do not follow checkbox order, so keep this
-        ' mapping.
+        ' All six flags are read back, as all six are written on save. Field names do not follow
+        ' checkbox order, so keep this mapping.
         Me.selectorB01.Checked = Preencher_privilegios50.A05_Opcoes_avancadas
         Me.SelectorB02.Checked = Preencher_privilegios50.A01_Registar
         Me.selectorB03.Checked = Preencher_privilegios50.A04_Ver_relatorio
+        Me.selectorB04.Checked = Preencher_privilegios50.A02_Exposicao5
+        Me.selectorB05.Checked = Preencher_privilegios50.A03_Exposicao
+        Me.selectorB06.Checked = Preencher_privilegios50.A06_Exposicao2
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -33,14 +33,18 @@ Public Class PrivilegiosDeTesouraria
         OleComando10.Parameters.AddWithValue("?", If(Username50, String.Empty))
 
         Dim Ler10Leitor As OleDb.OleDbDataReader = OleComando10.ExecuteReader
-        Ler10Leitor.Read()
+        Dim Tem_registo As Boolean = Ler10Leitor.Read()
 
         Dim Privi As New PrivilegiosDeTesouraria(String_de_conexao_local80)
 
         ' Reader indexes follow the SELECT order: 0 is C01 into A05_Opcoes_avancadas, 1 is C02
         ' into A01_Registar, 2 is C03 into A04_Ver_relatorio.
-        Privi.A05_Opcoes_avancadas = Ler10Leitor.GetBoolean(0) : Privi.A01_Registar = Ler10Leitor.GetBoolean(1)
-        Privi.A04_Ver_relatorio = Ler10Leitor.GetBoolean(2)
+        If Tem_registo Then
+            Privi.A05_Opcoes_avancadas = Ler10Leitor.GetBoolean(0) : Privi.A01_Registar = Ler10Leitor.GetBoolean(1)
+            Privi.A04_Ver_relatorio = Ler10Leitor.GetBoolean(2)
+            Privi.A02_Exposicao5 = Ler10Leitor.GetBoolean(3) : Privi.A03_Exposicao = Ler10Leitor.GetBoolean(4)
+            Privi.A06_Exposicao2 = Ler10Leitor.GetBoolean(5)
+        End If
 
         Conexao10.Close()
 
