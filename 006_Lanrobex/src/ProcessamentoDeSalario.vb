@@ -34,6 +34,7 @@ Public Class ProcessamentoDeSalario
             Dim cmd As New OleDbCommand
             con.ConnectionString = String_de_conexao_local80
             con.Open()
+            Try
 
             Dim campos As String = "Numeracao, CodigoProcessamentoSalarialBruto, AnoEconomico, Mes, DataProcessamento, Comentario, Username, SalarioLiquido, INSS11, IRT"
             Dim values1 As String = "" & cod_o & ", '" & codigo & "', " & Ano50 & " , " & Mes50 & ", '" & Data_Processamento50 & "', "
@@ -57,7 +58,9 @@ Public Class ProcessamentoDeSalario
             LS1.PROCESSAR_SALARIO(Salario_Liquido50, INSSS_11_Porc50, IRT50, Mostrar_Detalhes_do_lancamento50, User50)
 
             MessageBox.Show("TODOS SALÁRIOS FORAM PROCESSADOS COM SUCESSO!")
-            con.Close()
+            Finally
+                con.Close()
+            End Try
         Else
             MessageBox.Show("O salário deste mês já foi processado!")
         End If
@@ -100,7 +103,7 @@ Public Class ProcessamentoDeSalario
         End If
     End Sub
     ''' <summary>
-    ''' There is no FoiAnulado filter, so the first matching row is returned whether or not it was
+    ''' There is no FoiAnulado filter, so the newest matching row (highest Numeracao) is returned whether or not it was
     ''' cancelled. If nothing matches, Read returns False and the first GetString call throws.
     ''' </summary>
     Function BUSCAR_UM_PROCESSAMENTO_SALARIAL(Ano50 As String, Mes50 As Integer) As ProcessamentoDeSalario
@@ -114,7 +117,7 @@ Public Class ProcessamentoDeSalario
         con.ConnectionString = String_de_conexao_local80
         con.Open()
         
-        Dim selectSQL As String = "SELECT " & ConjuntoDeCampos & " FROM tb02ProcessamentoDeSalarios WHERE AnoEconomico = ? and Mes = ?"
+        Dim selectSQL As String = "SELECT " & ConjuntoDeCampos & " FROM tb02ProcessamentoDeSalarios WHERE AnoEconomico = ? and Mes = ? ORDER BY Numeracao DESC"
         selectSQL = selectSQL
         cmd.CommandText = selectSQL
         cmd.Parameters.AddWithValue("?", Ano50)
@@ -170,6 +173,7 @@ Public Class ProcessamentoDeSalario
             P1.Mes = dr.GetInt32(2)
             P1.Data_Processamento = dr.GetDateTime(3)
             lista.Add(P1)
+            numeracao += 1
         End While
         'FECHAR A LISTA
         con.Close()
