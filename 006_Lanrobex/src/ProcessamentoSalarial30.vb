@@ -66,6 +66,7 @@ Public Class ProcessamentoSalarial30
         Comando.Connection = Conexao
         ' A null code becomes an empty string, which only matches a run stored with an empty code.
         Comando.Parameters.AddWithValue("@CodigoProcSalarial", If(IdProcessamento50, ""))
+        Try
         Dim Leitor As OleDbDataReader = Comando.ExecuteReader
         ' If no run has this code, Read returns False and reading the first item throws. A null in
         ' any column also throws when it is assigned to these typed properties.
@@ -94,8 +95,10 @@ Public Class ProcessamentoSalarial30
         NovoProcessamento.INSS = Leitor.Item(18)
         NovoProcessamento.SalarioLiquido = Leitor.Item(19)
         NovoProcessamento.SalarioTotal = Leitor.Item(20)
-        Conexao.Close()
         Return NovoProcessamento
+        Finally
+        Conexao.Close()
+        End Try
     End Function
     ''' <summary>
     ''' One query reads every code, then each run is loaded by BUSCAR_UM_PROCESSAMENTO_SALARIAL on
