@@ -70,10 +70,15 @@ Public Class ProcessamentoSalarialPessoal
         conexao.ConnectionString = String_de_conexao_local80
         conexao.Open()
 
-        Dim strSQL As String = "DELETE FROM tb02ProcessamentoSalarialPessoal"
+        Dim strSQL As String = "DELETE FROM tb02ProcessamentoSalarialPessoal WHERE CodigoProcessamentoSalarialBruto IN " _
+            & "(SELECT CodigoProcessamentoSalarialBruto " _
+            & "FROM tb02ProcessamentoSalarialBruto " _
+            & "WHERE AnoEconomico = ? AND Mes = ?)"
         comando.CommandText = strSQL
         comando.CommandType = CommandType.Text
         comando.Connection = conexao
+        comando.Parameters.AddWithValue("?", Ano50)
+        comando.Parameters.AddWithValue("?", Mes50)
         Dim leitor As OleDb.OleDbDataReader = comando.ExecuteReader()
         MessageBox.Show("Conta Excluída")
         conexao.Close()
@@ -170,6 +175,7 @@ Public Class ProcessamentoSalarialPessoal
             Objecto_M.Funcionário = Classe_funcionario.BUSCAR_NOME_DE_UM_FUNCIONARIO_por_codigo_funcionario(Codigo_Funcionario)
             Objecto_M.Data_Processamento = leitor.GetDateTime(3)
             Lista.Add(Objecto_M)
+            n += 1
         End While
         conexao.Close()
         Return (Lista)
