@@ -119,9 +119,9 @@ Public Class ProcuradorDePreferencias
         Cmd.Connection = Cnn
         Dim READER As OleDbDataReader = Cmd.ExecuteReader()
         READER.Read()
-        ' Valor is a String, so the field goes through its text form, such as "True", and is
-        ' converted back to Boolean on return.
-        Dim Valor As String = False
+        ' The field is converted to Boolean inside the Try, so text such as "True" is accepted and
+        ' a value that cannot be converted gives False.
+        Dim Valor As Boolean = False
         Try
             Valor = READER(0)
         Catch ex As Exception
