@@ -102,6 +102,7 @@ Public Class Produto
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("?", If(Codigo_Produto50, ""))
+        Try
         Leitor = Comando.ExecuteReader()
         Leitor.Read()
 
@@ -138,7 +139,7 @@ Public Class Produto
         Produto1.DescontoDePromocaoUnidade1 = UCase(Leitor(24))
         If Produto1.DescontoDePromocaoUnidade1 <> "%" Then
             Produto1.Desconto_Comercial_de_Promocao = DescontoDePromocao1
-            Produto1.TaxaDesconto_de_Promocao = Converter.DEFINIR_PRECISAO_DECIMAL(DescontoDePromocao1 / PrecoDeVenda1, 4)
+            Produto1.TaxaDesconto_de_Promocao = Converter.DEFINIR_PRECISAO_DECIMAL(DescontoDePromocao1 * 100 / PrecoDeVenda1, 4)
             If PrecoDeVenda1 <= 0 Then Produto1.TaxaDesconto_de_Promocao = 0
         Else
             Produto1.TaxaDesconto_de_Promocao = DescontoDePromocao1
@@ -183,8 +184,10 @@ Public Class Produto
 
         If UsarLimiteMaximo50 = False Then Produto1.StockMaximo = 500000
 
-        Conexao.Close()
         Return Produto1
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 
     Public Function LISTAR_TODOS_PRODUTOS(ByVal UsarLimiteMaxio50 As Boolean, ByVal topDeprodutosNoMenu50 As Integer, Optional ByVal Filtro_SEM_where_sem_pre_espaco50 As String = "", Optional ByVal Ordenacao_Atributo_e_Ordem50 As String = "") As List(Of Produto)
@@ -298,7 +301,7 @@ Public Class Produto
             Produto1.CodigoIPU = If(IsDBNull(Leitor.Item("CodigoTipoRetencao")), "Padrao", Leitor.Item("CodigoTipoRetencao").ToString())
             Produto1.TaxaIPU = If(IsDBNull(Leitor.Item("TaxaRetencaoNaFonte")), 0, Leitor.Item("TaxaRetencaoNaFonte").ToString())
 
-            Produto1.TaxaRetencao = Leitor(44)
+            Produto1.TaxaRetencao = Produto1.TaxaIPU
             Produto1.PossuiRetencao = Produto1.TaxaIPU <> 0
 
             Produto1.Existe_Expirados = DateAndTime.Now.Date >= Produto1.DataExpiracao
@@ -646,7 +649,8 @@ Public Class Produto
         Dim PrecoSemDesconto As Double = PrecoDeVenda - Desconto_de_promocao
         Dim Imposto_de_Consumo As Double = Converter.DEFINIR_PRECISAO_DECIMAL(PrecoSemDesconto * (Taxa / 100), 4)
         Dim PrecoTotal As Double = Converter.DEFINIR_PRECISAO_DECIMAL(PrecoSemDesconto + Imposto_de_Consumo, 4)
-        Dim PrecoTotalSemImposto As Double = Converter.DEFINIR_PRECISAO_DECIMAL(PrecoTotal - Desconto_de_promocao, 4)
+        Dim PrecoTotalSemImposto As Double = Converter.DEFINIR_PRECISAO_DECIMAL(PrecoSemDesconto, 4)
+        If Com_Imposto50 Then Return PrecoTotal
         Return PrecoTotalSemImposto
     End Function
 
@@ -1102,7 +1106,7 @@ Public Class Produto
         Dim Comando As OleDbCommand = New OleDbCommand
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
-        Atributos = "EstoqueVirtual = EstoqueVirtual + " + CStr(Quantidade50) + ""
+        Atributos = "EstoqueVirtual = EstoqueVirtual - " + CStr(Quantidade50) + ""
         ComandoSQL = "UPDATE tb03Produtos SET " + Atributos + " WHERE CodigoProduto = ?"
         Comando.CommandText = ComandoSQL
         Comando.CommandType = CommandType.Text
