@@ -72,6 +72,7 @@ Public Class Produto17
         Dim Command As New OleDbCommand
         Connection.ConnectionString = String_de_conexao_local80
         Connection.Open()
+        Try
         Dim Query_de_Ordencao As String = " ORDER BY P.Designacao"
         Dim Filtro_SEm_WHERE As String = " WHERE P.CodigoMicroCategoriaProduto = CP.CodigoMicroCategoriaProduto and P.CodigoUnidadeProduto = UP.CodigoUnidadeProduto"
         Dim Filtro_parte_livre_usada_pelo_Utilizador As String = " and P.CodigoProduto = ?"
@@ -134,7 +135,7 @@ Public Class Produto17
         ''Determinar o tipo do desconto: Se é percentual ou kwanza
         If Produto.DescontoDePromocaoUnidade1 <> "%" Then
             Produto.Desconto_Comercial_de_Promocao = Desconto_De_Promocao
-            Produto.TaxaDesconto_de_Promocao = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Desconto_De_Promocao / Preco_de_Venda, 4)
+            Produto.TaxaDesconto_de_Promocao = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Desconto_De_Promocao / Preco_de_Venda * 100, 4)
             If Preco_de_Venda <= 0 Then
                 Produto.TaxaDesconto_de_Promocao = 0
             End If
@@ -177,8 +178,10 @@ Public Class Produto17
         If UsarLimiteMaximo50 = False Then
             Produto.StockMaximo = 500000
         End If
-        Connection.Close()
         Return Produto
+        Finally
+            Connection.Close()
+        End Try
     End Function
 
     Public Function LISTAR_TODOS_PRODUTOS(ByVal UsarLimiteMaxio50 As Boolean, ByVal topDeprodutosNoMenu50 As Integer, Optional ByVal Filtro_SEM_where_sem_pre_espaco50 As String = "", Optional ByVal Ordenacao_Atributo_e_Ordem50 As String = "") As List(Of Produto17)
@@ -217,7 +220,7 @@ Public Class Produto17
         Dim Campo17 As String = ""
         Campos = Campo1 & Campo3 & Campo4 & Campo5 & Campo6 & Campo10 & Campo11 & Campo13 & Campo14 & Campo15 & Campo16 & Campo17
         Dim Tabelas As String = " tb03Produtos as P, tb03MicroCategoriaProdutos as CP, tb03UnidadeProdutos as UP "
-        Dim Query As String = "SELECT " & Campos & " FROM" & Tabelas & "" & Filtro_retirado_da_Listagem_Grelha & "" & Query_de_Ordencao & ""
+        Dim Query As String = "SELECT " & If(top_de_produtos_noMenu > 0, "TOP " & top_de_produtos_noMenu & " ", "") & Campos & " FROM" & Tabelas & "" & Filtro_retirado_da_Listagem_Grelha & "" & Query_de_Ordencao & ""
         Command.CommandText = Query
         Command.CommandType = CommandType.Text
         Command.Connection = Connection
@@ -262,7 +265,7 @@ Public Class Produto17
             ''Determinar o tipo do desconto: Se é percentual ou kwanza
             If Produto.DescontoDePromocaoUnidade1 <> "%" Then
                 Produto.Desconto_Comercial_de_Promocao = Desconto_De_Promocao
-                Produto.TaxaDesconto_de_Promocao = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Desconto_De_Promocao / Preco_de_Venda, 4)
+                Produto.TaxaDesconto_de_Promocao = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Desconto_De_Promocao / Preco_de_Venda * 100, 4)
                 If Preco_de_Venda <= 0 Then
                     Produto.TaxaDesconto_de_Promocao = 0
                 End If
@@ -1040,7 +1043,7 @@ Public Class Produto17
         Dim Preco_de_Venda_sem_iva As Double = PrecoDeVenda - VALORDescontoKZ
         Dim Imposto As Double = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Preco_de_Venda_sem_iva * (TaxaDoImposto / 100), 4)
         Dim Precoo_de_Venda_com_Iva As Double = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Preco_de_Venda_sem_iva + Imposto, 4)
-        Dim A_VERDADEIRA_RESPOSTA As Double = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Precoo_de_Venda_com_Iva - VALORDescontoKZ, 4)
+        Dim A_VERDADEIRA_RESPOSTA As Double = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Precoo_de_Venda_com_Iva, 4)
         Return A_VERDADEIRA_RESPOSTA
     End Function
 
