@@ -74,10 +74,14 @@ Public Class ProdutoAuxiliar
         Comando.Parameters.AddWithValue("@Designacao", If(Designacao50, ""))
         Comando.Parameters.AddWithValue("@PrecoFixoDeCompra", If(Preco_Fixo_de_Compra50, ""))
         Comando.Parameters.AddWithValue("@CodigoProduto", If(CodigoProduto50, ""))
-        Dim rs As OleDb.OleDbDataReader = Comando.ExecuteReader
+        Dim Numero_de_linhas_afectadas As Integer
+        Try
+            Dim rs As OleDb.OleDbDataReader = Comando.ExecuteReader
 
-        Dim Numero_de_linhas_afectadas As Integer = rs.RecordsAffected
-        ConexaoAccess.Close()
+            Numero_de_linhas_afectadas = rs.RecordsAffected
+        Finally
+            ConexaoAccess.Close()
+        End Try
 
         If Numero_de_linhas_afectadas = 1 Then
             Return True
@@ -179,9 +183,11 @@ Public Class ProdutoAuxiliar
         Comando.Parameters.AddWithValue("@Designacao", If(Designacao, ""))
         Comando.Parameters.AddWithValue("@TaxaDeLucro", If(TaxaDeLucro, ""))
         Comando.Parameters.AddWithValue("@PrecoFixoDeCompra", If(PrecoFixoDeCompra, ""))
-        Dim rs As OleDb.OleDbDataReader = Comando.ExecuteReader
-
-        ConexaoAccess.Close()
+        Try
+            Dim rs As OleDb.OleDbDataReader = Comando.ExecuteReader
+        Finally
+            ConexaoAccess.Close()
+        End Try
 
         Return CodigoNovoProduto
 
