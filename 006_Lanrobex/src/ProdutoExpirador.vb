@@ -49,6 +49,7 @@ Public Class ProdutoExpirador
 
         Conexao_com_Banco_de_Dados.ConnectionString = Me.String_de_conexao_local80
         Conexao_com_Banco_de_Dados.Open()
+        Try
 
         ' The cutoff Date is put into the SQL as text in the current culture's date format,
         ' and CDATE reads it back. The day and month order therefore has to be read the same
@@ -112,7 +113,9 @@ Public Class ProdutoExpirador
             Lista50.Add(Cursor_Cabinets80)
         End While
 
-        Conexao_com_Banco_de_Dados.Close()
+        Finally
+            Conexao_com_Banco_de_Dados.Close()
+        End Try
 
         Return Lista50
 
@@ -174,9 +177,9 @@ Public Class ProdutoExpirador
         Conexao_com_Banco_de_Dados.ConnectionString = Me.String_de_conexao_local80
         Conexao_com_Banco_de_Dados.Open()
 
-        Chave_e_valor50 = " WHERE EstoqueActual > 0 AND EssaCategoriaExpira = True AND Excluido = False AND DataExpiracao <= '" & Now.Date & "'"
+        Chave_e_valor50 = " WHERE EstoqueActual > 0 AND EssaCategoriaExpira = True AND Excluido = False AND CDATE(DataExpiracao) <= CDATE('" & Now.Date & "')"
 
-        Option31 = "SELECT EstoqueActual FROM tb03Produtos"
+        Option31 = "SELECT COUNT(DataExpiracao) FROM tb03Produtos" & Chave_e_valor50 & ""
 
         Query_SQL50 = Option31
 
