@@ -117,7 +117,7 @@ Public Class ProdutoOuServico
         '****************************************
 
         Codigo_motivo = "M04"
-        ' These starting codes stay in force only when the regime is not 0, 1 or 2.
+        ' These starting codes are replaced for every accepted regime (0, 1 or 2).
         Codigo_Do_imposto_AGT = "I001"
 
         Codigo_Cat_imposto = "NOR"
@@ -138,9 +138,9 @@ Public Class ProdutoOuServico
             Codigo_Cat_imposto = "IVA"
             Vale_IVA_ou_ISE = False
         Else
-            ' The warning does not stop the function, so the update still runs with the starting
-            ' codes set above.
+            ' After the warning the function returns without updating any row.
             MessageBox.Show("Não seleccionou um regime correcto!")
+            Return False
         End If
 
         '****************************************
@@ -178,6 +178,7 @@ Public Class ProdutoOuServico
 
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
+        Try
 
 
         Campos_norm_CodImp_Cod_Cat = "CodigoDoImposto = ?, CodigoDoImpostoAGT = ?,"
@@ -215,7 +216,10 @@ Public Class ProdutoOuServico
         rs = Comando1.ExecuteReader()
         ' For an UPDATE, RecordsAffected gives the number of rows changed.
         linhasAfectadas1 = rs.RecordsAffected
-        Conexao.Close()
+        Finally
+            If rs IsNot Nothing Then rs.Close()
+            Conexao.Close()
+        End Try
 
         ' An empty table gives zero rows, so the function returns False.
         If linhasAfectadas1 > 0 Then
