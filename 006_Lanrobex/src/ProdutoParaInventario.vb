@@ -9,8 +9,8 @@ Public Class ProdutoParaInventario
     Public Property Estoque As Integer
     Public Property PrecoCompra As Double
     ''' <summary>
-    ''' Filled from the reader through a String conversion, so a null expiry date in the table makes
-    ''' loading throw.
+    ''' Filled from the reader through a String conversion. A null expiry date in the table leaves it
+    ''' as Nothing.
     ''' </summary>
     Public Property DataExpiracao As String
     Private Property String_de_conexao_local80 As String
@@ -73,7 +73,7 @@ Public Class ProdutoParaInventario
         ProdutoParaInventario.Designacao = reader(1)
         ProdutoParaInventario.PrecoCompra = reader(2)
         ProdutoParaInventario.Estoque = reader(3)
-        ProdutoParaInventario.DataExpiracao = reader(4)
+        ProdutoParaInventario.DataExpiracao = If(IsDBNull(reader(4)), Nothing, CStr(reader(4)))
         Cnn.Close()
         Return ProdutoParaInventario
 
@@ -102,15 +102,19 @@ Public Class ProdutoParaInventario
 
         Dim Lista As New List(Of ProdutoParaInventario)
         Dim fi As ProdutoParaInventario
-        While reader.Read
-            fi = New ProdutoParaInventario(String_de_conexao_local80)
-            fi.CodigoProduto = reader(0)
-            fi.Designacao = reader(1)
-            fi.PrecoCompra = reader(2)
-            fi.DataExpiracao = reader(3)
-            Lista.Add(fi)
-        End While
-        Cnn.Close()
+        Try
+            While reader.Read
+                fi = New ProdutoParaInventario(String_de_conexao_local80)
+                fi.CodigoProduto = reader(0)
+                fi.Designacao = reader(1)
+                fi.PrecoCompra = reader(2)
+                fi.DataExpiracao = If(IsDBNull(reader(3)), Nothing, CStr(reader(3)))
+                Lista.Add(fi)
+            End While
+        Finally
+            reader.Close()
+            Cnn.Close()
+        End Try
         Return Lista
     End Function
     Public Function QUANTOS_PRODUTOS_EXISTEM_NO_SISTEMA() As Integer
