@@ -312,7 +312,8 @@ Public Class Produto
             Produto1.Imposto_de_Consumo = Converter.DEFINIR_PRECISAO_DECIMAL(Produto1.Preco_de_Venda_com_Desconto_Sem_Imposto * (Produto1.Taxa_do_IVA / 100), 4)
             Produto1.Preco_de_Venda_Com_Desconto_Com_Imposto = Converter.DEFINIR_PRECISAO_DECIMAL(Produto1.Preco_de_Venda_com_Desconto_Sem_Imposto + Produto1.Imposto_de_Consumo, 4)
 
-            Produto1.Numero_de_Ordem = 1
+            Numero = Numero + 1
+            Produto1.Numero_de_Ordem = Numero
 
 
             If UsarLimiteMaxio50 = False Then Produto1.StockMaximo = 500000

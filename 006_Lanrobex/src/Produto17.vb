@@ -308,7 +308,8 @@ Public Class Produto17
             ''a Preço_de_Venda_Com_Desconto_Com_Imposto
             Produto.Preco_de_Venda_Com_Desconto_Com_Imposto = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Produto.Preco_de_Venda_com_Desconto_Sem_Imposto + Produto.Imposto_de_Consumo, 4)
 
-            Produto.Numero_de_Ordem = 1
+            Numeroordem = Numeroordem + 1
+            Produto.Numero_de_Ordem = Numeroordem
             If UsarLimiteMaxio50 = False Then
                 Produto.StockMaximo = 500000
             End If

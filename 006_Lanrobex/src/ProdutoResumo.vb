@@ -99,6 +99,7 @@ Public Class ProdutoResumo
 
         Dim Numero_de_Ordem As Integer = 0      '###################################
 
+        Try
         While Lista_de_Resultado.Read
 
             Dim ProdSelecionadoParaCobrancaResumo As New ProdutoResumo(Me.String_de_conexao_local80)
@@ -159,14 +160,18 @@ Public Class ProdutoResumo
 
             ProdSelecionadoParaCobrancaResumo.Preco_de_Venda_Com_Desconto_Com_Imposto = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(ProdSelecionadoParaCobrancaResumo.Preco_de_Venda_com_Desconto_Sem_Imposto + ProdSelecionadoParaCobrancaResumo.Imposto_de_Consumo, 4)
 
-            ProdSelecionadoParaCobrancaResumo.Numero_de_Ordem = 1
+            Numero_de_Ordem = Numero_de_Ordem + 1
+            ProdSelecionadoParaCobrancaResumo.Numero_de_Ordem = Numero_de_Ordem
             If Not UsarLimiteMaxio50 Then
                 ProdSelecionadoParaCobrancaResumo.StockMaximo = 500000
             End If
             '-----add
             Lista.Add(ProdSelecionadoParaCobrancaResumo)
         End While
-        conexao.Close()
+        Finally
+            Lista_de_Resultado.Close()
+            conexao.Close()
+        End Try
         Return Lista
     End Function
 
