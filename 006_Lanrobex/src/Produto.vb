@@ -225,7 +225,7 @@ Public Class Produto
         AtributosNecessarios = Atributos00 + Atributos01 + Atributos02 + Atributos03 + Atributos04 + Atributos05 + Atributos06 + Atributos07 + Atributos08 + Atributos09 + Atributos10 + Atributos11
         TabelasNecessarias = " tb03Produtos as P, tb03MicroCategoriaProdutos as CP, tb03UnidadeProdutos as UP "
 
-        ComandoSQL = "SELECT " + AtributosNecessarios + " FROM" + TabelasNecessarias + "" + Restricoes + "" + Ordenacao + ""
+        ComandoSQL = "SELECT " + If(topDeprodutosNoMenu > 0, "TOP " + CStr(topDeprodutosNoMenu) + " ", "") + AtributosNecessarios + " FROM" + TabelasNecessarias + "" + Restricoes + "" + Ordenacao + ""
         Comando.CommandText = ComandoSQL
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
@@ -270,7 +270,7 @@ Public Class Produto
             Produto1.DescontoDePromocaoUnidade1 = UCase(Leitor(24))
             If Produto1.DescontoDePromocaoUnidade1 <> "%" Then
                 Produto1.Desconto_Comercial_de_Promocao = DescontoDePromocao1
-                Produto1.TaxaDesconto_de_Promocao = Converter.DEFINIR_PRECISAO_DECIMAL(DescontoDePromocao1 / PrecoDeVenda1, 4)
+                Produto1.TaxaDesconto_de_Promocao = Converter.DEFINIR_PRECISAO_DECIMAL(DescontoDePromocao1 * 100 / PrecoDeVenda1, 4)
                 If PrecoDeVenda1 <= 0 Then Produto1.TaxaDesconto_de_Promocao = 0
             Else
                 Produto1.TaxaDesconto_de_Promocao = DescontoDePromocao1

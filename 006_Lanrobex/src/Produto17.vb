@@ -766,7 +766,7 @@ Public Class Produto17
         Dim Command As New OleDbCommand
         Connection.ConnectionString = String_de_conexao_local80
         Connection.Open()
-        Dim campos As String = "EstoqueVirtual = EstoqueVirtual + " & Quantidade50 & ""
+        Dim campos As String = "EstoqueVirtual = EstoqueVirtual - " & Quantidade50 & ""
         Dim Query As String = "UPDATE tb03Produtos SET " & campos & " WHERE CodigoProduto = ?"
         Command.CommandText = Query
         Command.CommandType = CommandType.Text
@@ -1044,7 +1044,7 @@ Public Class Produto17
         Dim Preco_de_Venda_sem_iva As Double = PrecoDeVenda - VALORDescontoKZ
         Dim Imposto As Double = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Preco_de_Venda_sem_iva * (TaxaDoImposto / 100), 4)
         Dim Precoo_de_Venda_com_Iva As Double = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Preco_de_Venda_sem_iva + Imposto, 4)
-        Dim A_VERDADEIRA_RESPOSTA As Double = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Precoo_de_Venda_com_Iva, 4)
+        Dim A_VERDADEIRA_RESPOSTA As Double = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(If(Com_Imposto50, Precoo_de_Venda_com_Iva, Preco_de_Venda_sem_iva), 4)
         Return A_VERDADEIRA_RESPOSTA
     End Function
 

@@ -86,7 +86,7 @@ Public Class ProdutoResumo
         Dim tabela As String = " tb03Produtos"
 
         '-----------------------------------------------------4parte
-        sql_ = "SELECT " & campos_lista & " FROM" & tabela & "" & condicao_Excluido & "" & Ordenacao & ""
+        sql_ = "SELECT " & If(top > 0, "TOP " & top & " ", "") & campos_lista & " FROM" & tabela & "" & condicao_Excluido & "" & Ordenacao & ""
 
         'Lista de resutados
         comando.CommandText = sql_
@@ -128,7 +128,7 @@ Public Class ProdutoResumo
             ProdSelecionadoParaCobrancaResumo.DescontoDePromocaoUnidade1 = UCase(Lista_de_Resultado(13))
             If ProdSelecionadoParaCobrancaResumo.DescontoDePromocaoUnidade1 <> "%" Then
                 ProdSelecionadoParaCobrancaResumo.Desconto_Comercial_de_Promocao = Desconto_Comercial_de_Promocao_campo
-                ProdSelecionadoParaCobrancaResumo.TaxaDesconto_de_Promocao = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Desconto_Comercial_de_Promocao_campo / (Preco_de_Venda_Produto), 4)
+                ProdSelecionadoParaCobrancaResumo.TaxaDesconto_de_Promocao = Torvalor.Converter.DEFINIR_PRECISAO_DECIMAL(Desconto_Comercial_de_Promocao_campo * 100 / (Preco_de_Venda_Produto), 4)
                 If Preco_de_Venda_Produto <= 0 Then
                     ProdSelecionadoParaCobrancaResumo.TaxaDesconto_de_Promocao = 0
                 End If

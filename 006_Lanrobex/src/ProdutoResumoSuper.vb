@@ -52,6 +52,7 @@ Public Class ProdutoResumoSuper
 
         cnn.ConnectionString = Me.String_de_conexao_local80
         cnn.Open()
+        Try
         Dim ordenarPor As String = " ORDER BY Designacao"
         Dim ASTABELAS_3_CONCATENADAS As String
 
@@ -70,7 +71,7 @@ Public Class ProdutoResumoSuper
         Dim PARTE_1_DA_CONSULTA As String = ATRIBUTOS_PARTE_1 & ATRIBUTOS_PARTE_2 & ATRIBUTOS_PARTE_3 & ATRIBUTOS_PARTE_4 & ATRIBUTOS_PARTE_5 & ATRIBUTOS_PARTE_6
         Dim PARTE_2_DA_CONSULTA As String = " tb03Produtos"
 
-        ASTABELAS_3_CONCATENADAS = "SELECT " & _
+        ASTABELAS_3_CONCATENADAS = "SELECT " & If(topDeprodutosNoMenu51 > 0, "TOP " & topDeprodutosNoMenu51 & " ", "") & _
                             PARTE_1_DA_CONSULTA & _
                             " FROM" & PARTE_2_DA_CONSULTA & _
                             "" & CONDICAO & _
@@ -131,7 +132,7 @@ Public Class ProdutoResumoSuper
             If NOVO_PRODUTO.DescontoDePromocaoUnidade1 <> "%" Then
 
                 NOVO_PRODUTO.Desconto_Comercial_de_Promocao = DESONTO_DE_PROMOCAO_Unidade1
-                NOVO_PRODUTO.TaxaDesconto_de_Promocao = Converter.DEFINIR_PRECISAO_DECIMAL(DESONTO_DE_PROMOCAO_Unidade1 /
+                NOVO_PRODUTO.TaxaDesconto_de_Promocao = Converter.DEFINIR_PRECISAO_DECIMAL(DESONTO_DE_PROMOCAO_Unidade1 * 100 /
                                                                                            preco_de_venda_equivalente_ultima_semana, 4)
                 If preco_de_venda_equivalente_ultima_semana <= 0 Then NOVO_PRODUTO.TaxaDesconto_de_Promocao = 0.0
 
@@ -170,7 +171,8 @@ Public Class ProdutoResumoSuper
         Converter.DEFINIR_PRECISAO_DECIMAL(NOVO_PRODUTO.Preco_de_Venda_com_Desconto_Sem_Imposto + NOVO_PRODUTO.Imposto_de_Consumo, 4)
 
 
-            NOVO_PRODUTO.Numero_de_Ordem = 1
+            Contador += 1
+            NOVO_PRODUTO.Numero_de_Ordem = Contador
 
             If UsarLimiteMaxio50 = False Then
                 NOVO_PRODUTO.StockMaximo = 500000 'preciso definir algum limite
@@ -180,8 +182,10 @@ Public Class ProdutoResumoSuper
             Lista_de_produtosBraco.Add(NOVO_PRODUTO)
 
         End While
-        cnn.Close()
         Return Lista_de_produtosBraco
+        Finally
+            cnn.Close()
+        End Try
 
 
     End Function
