@@ -35,7 +35,7 @@ Public Class ProdutoVencimento
         If estoque > 0 Then
 
 
-            Dim _OleDbConnection1 As New OleDbConnection
+            Using _OleDbConnection1 As New OleDbConnection
             Dim _OleDbcComando As New OleDbCommand
 
             _OleDbConnection1.ConnectionString = Me.String_de_conexao_local80
@@ -69,7 +69,7 @@ Public Class ProdutoVencimento
             ' in placeholder order. A Nothing code is sent as an empty string.
             _OleDbcComando.Parameters.AddWithValue("@CodigoProduto", If(Codigo_Produto50, ""))
 
-            Dim _OleDbDataReaderRetorno As OleDb.OleDbDataReader = _OleDbcComando.ExecuteReader()
+            Using _OleDbDataReaderRetorno As OleDb.OleDbDataReader = _OleDbcComando.ExecuteReader()
             _OleDbDataReaderRetorno.Read()
 
             Dim PVencimento As New ProdutoVencimento(Me.String_de_conexao_local80)
@@ -119,6 +119,8 @@ Public Class ProdutoVencimento
             _OleDbConnection1.Close()
 
             Return PVencimento
+            End Using
+            End Using
 
 
         Else
