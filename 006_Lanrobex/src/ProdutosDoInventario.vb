@@ -156,6 +156,7 @@ Public Class ProdutosDoInventario
         Dim ItenDetalhe_local16 As ProdutosDoInventario
         conexao_local142.ConnectionString = Me.String_de_conexao_local80
         conexao_local142.Open()
+        Try
 
         '*************************************************17
         extencaoNome_local1 = "M.CodigoInventario, M.CodigoProduto, M.CodigoItemInventario, M.NomeProduto, M.EstoqueAnterior, M.QuantidadeAlterada,"
@@ -176,8 +177,8 @@ Public Class ProdutosDoInventario
         ' With several rows, only the first is used.
         leitor_local16.Read()
         ItenDetalhe_local16 = New ProdutosDoInventario(Me.String_de_conexao_local80)
-        ' Column indexes follow the SELECT list above. A DBNull in a String or Date column makes
-        ' the assignment throw.
+        ' Column indexes follow the SELECT list above. A DBNull in a String column makes the
+        ' assignment throw; a null expiry date leaves Dataexpiracao empty.
         ItenDetalhe_local16.CodigoInventario = leitor_local16.Item(0)
         ItenDetalhe_local16.CodigoProduto = leitor_local16.Item(1)
         ItenDetalhe_local16.CodigoItemDoInventario = leitor_local16.Item(2)
@@ -189,8 +190,10 @@ Public Class ProdutosDoInventario
         ItenDetalhe_local16.DataHoraConfirmacao = leitor_local16.Item(8)
         ItenDetalhe_local16.UsernameConfimacao = leitor_local16.Item(9)
         ItenDetalhe_local16.PrecoDeCompra = leitor_local16.Item(10)
-        ItenDetalhe_local16.Dataexpiracao = leitor_local16.Item(11)
-        conexao_local142.Close()
+        ItenDetalhe_local16.Dataexpiracao = If(IsDBNull(leitor_local16.Item(11)), Nothing, leitor_local16.Item(11))
+        Finally
+            conexao_local142.Close()
+        End Try
         Return ItenDetalhe_local16
     End Function
 
@@ -302,11 +305,12 @@ Public Class ProdutosDoInventario
             ConfirmarRegisto_local167 = New LoteEstoque(Me.String_de_conexao_local80)
             DadosAtualizados_local167 = ConfirmarRegisto_local167.ACTUALIZAR_DADOS_DO_LOTE11(IdProduto50, UltimoCodigoInserido_local, PrecoCompra50, DataHoratualDeEntrada_local44, QuantidadeASerAdicionada_local40, Mjustificacao, NomeFornecedor_local19, PrecoCompraFinal_local21, valorDeEmtrada_local128, valorDeSaida_local30, DataEntrContaCorrente_local34, ValorOutrasDespesasPorUniade1, EstoqueFInal_local)
             ' The returned string is converted to Boolean here, so it must hold a value that
-            ' converts. After the message, execution goes on and the line is still marked
-            ' confirmed.
+            ' converts. After the message, the function returns False and the line is not
+            ' marked confirmed.
             If DadosAtualizados_local167 Then
             Else
                 MessageBox.Show("Os dados não foram gravados!", "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return False
             End If
         End If
 
@@ -337,7 +341,7 @@ Public Class ProdutosDoInventario
         If registosManipulados_local8 = 1 Then
             Return True
         Else
-            Return True
+            Return False
         End If
 
     End Function
@@ -431,7 +435,7 @@ Public Class ProdutosDoInventario
         If registosEliminado_local3 = 1 Then
             Return True
         Else
-            Return True
+            Return False
         End If
 
     End Function
