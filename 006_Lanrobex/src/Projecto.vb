@@ -43,7 +43,7 @@ Public Class Projecto
     End Sub
 
     Function BUSCAR_UM_SERVICO_POR_CODIGO(ByVal Codigo_do_Servico50 As String) As Projecto
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -86,6 +86,7 @@ Public Class Projecto
         Servico.Nome_Categoria = Meu_Leitor(20)
         Minha_Conexao.Close()
         Return Servico
+        End Using
     End Function
     Function ADICIONAR_SERVICO1(ByVal IdCaixa50 As String, ByVal Designacao50 As String, ByVal IdCatProj50 As String, ByVal IdFunc50 As String, ByVal idCli50 As String, ByVal DataEntrada50 As Date, ByVal DataPrevista50 As Date, ByVal IdProvincia50 As String, ByVal IdMunicipio50 As String, ByVal EnderecoDetalhado50 As String, ByVal Preco50 As String, ByVal Estado50 As String, ByVal IdCateServ50 As String, ByVal Cae50 As String, ByVal CaeNata50 As String, ByVal IdTipoDoc50 As String, ByVal NossoEndereco50 As String, ByVal PrefixoDaFactura50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal NomeDoUtilizador50 As String, ByVal CodigoModulo50 As String, ByVal VendaServicoProFormaMae50 As String, ByVal VendaServicoProFormaMaeAGT50 As String, ByVal CodigoProjecto50 As String) As String
         Dim VendaServico As New VendaServicoMecanico013PROF(String_de_conexao_local80)
@@ -123,7 +124,7 @@ Public Class Projecto
         Dim Contar As Integer = Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb14ProJectosDeCC", "Numeracao")
         Dim NovoCodigo1 As String = Numeros.CONVERTER_NUMERO_INTEIRO_EM_STRING_E_DEFINIR_O_COMPRIMENTO(Contar, 3)
         CodigoProjecto = "PJ" & NovoCodigo1 & "/" & Right(Ano50, 2)
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -196,9 +197,10 @@ Public Class Projecto
         Minha_Conexao.Close()
         VendaServico.ACTUALIZAR_DADOS_DO_PROJECTO(CodigoVenda50, CodigoModulo50, CodigoProjecto)
         Return CodigoProjecto
+        End Using
     End Function
     Function Actualiar(ByVal Codigo50 As String, ByVal Designacao50 As String, ByVal IdCatProj50 As String, ByVal IdFunc50 As String, ByVal idCli50 As String, ByVal DataEntrada50 As Date, ByVal DataPrevista50 As Date, ByVal IdProvincia50 As String, ByVal IdMunicipio50 As String, ByVal EnderecoDetalhado50 As String, ByVal Preco50 As String, ByVal Estado50 As String) As Boolean
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -233,9 +235,10 @@ Public Class Projecto
         Else
             Return False
         End If
+        End Using
     End Function
     Function EXCLUIR(ByVal Codigo_Servico50 As String) As Boolean
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -254,9 +257,10 @@ Public Class Projecto
         Else
             Return False
         End If
+        End Using
     End Function
     Function ACTUALIZAR_TAXA(ByVal CodigopROJECTO50 As String, ByVal nOVAtAXA50 As Double) As Boolean
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -276,9 +280,10 @@ Public Class Projecto
         Else
             Return False
         End If
+        End Using
     End Function
     Function LISTAR_TODOS_SERVICOS(ByVal Filtro_Estatico_Aliase_S_com_espaco_e_AND50 As String, ByVal Ordenaca50 As String) As List(Of Projecto)
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -308,9 +313,10 @@ Public Class Projecto
         End While
         Minha_Conexao.Close() 'Fecha a conexão com o banco
         Return Produto
+        End Using
     End Function
     Function BUSCAR_CODIGO_DE_UM_SERVICO_POR_NOME(ByVal Nome_Produto50 As String) As String
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -330,16 +336,17 @@ Public Class Projecto
         Minha_Conexao.Close()
         Return Codigo
 
+        End Using
     End Function
 
     Function BUSCAR_PRECO_DE_UM_SERVICO(ByVal Codigo_do_Produto50 As String) As Double
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
 
         Dim S1 As String
-        S1 = "SELECT CodigoProjecto FROM tb14ProJectosDeCC WHERE PrecoEstatico = ?"
+        S1 = "SELECT PrecoEstatico FROM tb14ProJectosDeCC WHERE CodigoProjecto = ?"
         Meu_Comando.CommandText = S1
         Meu_Comando.CommandType = CommandType.Text
 
@@ -353,9 +360,10 @@ Public Class Projecto
         Minha_Conexao.Close()
         Return Preco
 
+        End Using
     End Function
     Function QUANTOS_SERVICOS_DESTA_ATEGORIA_ESTAO_SENDO_USADOS(ByVal Codigo_Cat_Servico50 As String) As Integer
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -375,17 +383,18 @@ Public Class Projecto
         Dim Nrs As Integer = Meu_Leitor.GetInt32(0)
         Minha_Conexao.Close()
         Return Nrs
+        End Using
     End Function
 
     Function EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE(ByVal Nome_do_Produto50 As String, ByVal cODIGO_DO_pRODUTO50 As String, ByVal cODIGO_cATEGORIA50 As String) As Boolean
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
 
         Dim S1 As String
         S1 = "SELECT COUNT(CodigoProjecto) FROM tb14ProJectosDeCC WHERE Designacao = ?" & _
-        " AND Codigoservico <> ? AND CodigoCategoriaServico <> ?"
+        " AND Codigoservico <> ? AND CodigoCategoriaServico = ?"
         Meu_Comando.CommandText = S1
         Meu_Comando.CommandType = CommandType.Text
 
@@ -403,10 +412,11 @@ Public Class Projecto
         Minha_Conexao.Close()
         Return Nr > 0
 
+        End Using
     End Function
 
     Function ESTE_PRODUTO_VALE_IVA1(ByVal cODIGO_DO_pRODUTO50 As String) As Boolean
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -427,10 +437,11 @@ Public Class Projecto
         Minha_Conexao.Close()
         Return Resultado
 
+        End Using
     End Function
 
     Function BUSCAR_NOME_DE_UM_SERVICO(ByVal Codigo_Servico50 As String) As String
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -449,10 +460,11 @@ Public Class Projecto
         Dim Nome As String = Meu_Leitor.GetString(0)
         Minha_Conexao.Close()
         Return Nome
+        End Using
     End Function
 
     Function LISTAR_TODOS_NOMES_DO_SERVICOS() As List(Of String)
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -478,9 +490,10 @@ Public Class Projecto
         Minha_Conexao.Close() 'Fecha a conexão com o banco
         Return Produto
 
+        End Using
     End Function
     Function LISTAR_TODOS_CODIGOS_DOS_SERVICOS() As List(Of String)
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -504,9 +517,10 @@ Public Class Projecto
         End While
         Minha_Conexao.Close() 'Fecha a conexão com o banco
         Return Produto
+        End Using
     End Function
     Function ACTUALIZAR_DADOS_DA_VENDA_NESTE_PROJECTO1(ByVal IdProjecto50 As String, ByVal CodigoVendaServico50 As String, ByVal IdTipoDocumento50 As String) As Boolean
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -531,6 +545,7 @@ Public Class Projecto
         Else
             Return False
         End If
+        End Using
     End Function
     Function ACTUALIZAR_CUSTO_POR_CODIGO_VENDA_PRO_FORMA1(ByVal IdvENDApROFORMA50 As String) As Boolean
         Dim S2 As VendaServicoPRODUTIZADOPROF
@@ -539,7 +554,7 @@ Public Class Projecto
 
         Dim S3 As VendaServicoMecanico013PROF
         S3 = New VendaServicoMecanico013PROF(String_de_conexao_local80)
-        Dim Minha_Conexao As New OleDbConnection
+        Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
         Minha_Conexao.Open()
@@ -563,6 +578,7 @@ Public Class Projecto
         Else
             Return False
         End If
+        End Using
     End Function
 
 End Class
