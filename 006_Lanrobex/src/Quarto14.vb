@@ -23,7 +23,7 @@ Public Class Quarto14
         Comando50.Parameters.AddWithValue("?", If(Valor50, ""))
     End Sub
     Function BUSCAR_UM_QUARTO_POR_CODIGO(ByVal IdAutocarro50 As String) As Quarto14
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -61,12 +61,13 @@ Public Class Quarto14
         End With
         Conexao.Close()
         Return UmQuarto50
+        End Using
 
     End Function
     Function ADICIONAR_AUTOCARRO(ByVal IdCategoria50 As String, ByVal Designacao50 As String, ByVal BarCode50 As String, ByVal NumCamas50 As Integer, ByVal Comentario50 As String) As String
         Dim Numeracao As Integer = Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb17Quartos", "Numeracao")
         Dim IdAutocarro50 As String = "QT" & Numeracao
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -97,11 +98,12 @@ Public Class Quarto14
         Registro = Comando.ExecuteReader
         Conexao.Close()
         Return IdAutocarro50
+        End Using
 
     End Function
     Function ACTUALIZAR_AUTOCARRO(ByVal IdQuarto50 As String, ByVal IdCategoria50 As String, ByVal Designacao50 As String, ByVal BarCode50 As String, ByVal NumCamas50 As Integer, ByVal Comentario50 As String) As Boolean
 
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -130,6 +132,7 @@ Public Class Quarto14
         Else
             Return False
         End If
+        End Using
     End Function
     Function ASSINALAR_OCUPACAO1(ByVal IdQuarto50 As String, ByVal IdCliente50 As String, ByVal DataHoraFim_da_Ocupacao50 As Date, ByVal Estado_Livre__Ocupado_ou_Reservado50 As String) As Boolean
         Dim EstaOcupadoeSimOuNao As Boolean
@@ -138,7 +141,7 @@ Public Class Quarto14
         Else
             EstaOcupadoeSimOuNao = False
         End If
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
@@ -161,9 +164,10 @@ Public Class Quarto14
         Else
             Return False
         End If
+        End Using
     End Function
     Function ASSINALAR_DESOCUPACAO(ByVal IdQuarto50 As String) As Boolean
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
@@ -185,10 +189,11 @@ Public Class Quarto14
         Else
             Return False
         End If
+        End Using
     End Function
     Function EXCLUIR_PARA_RECICLAGEM(ByVal IdAutocarro50 As String) As Boolean
 
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -208,11 +213,12 @@ Public Class Quarto14
         Else
             Return False
         End If
+        End Using
 
     End Function
     Function EXCLUIR_DEFINITIVAMENTE_POR_CODIGO(ByVal IdAutocarro50 As String) As Boolean
 
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -232,13 +238,14 @@ Public Class Quarto14
         Else
             Return False
         End If
+        End Using
 
     End Function
     Function EXCLUIR_DEFINITIVAMENTE_TODOS() As Boolean
         Dim Numero_de_Produtos_validos_fora_da_reciclagem As Integer
         Numero_de_Produtos_validos_fora_da_reciclagem = QUANTOS_autocarros_EXISTEM(-1) ' O PARAMATROS DEVE SER  -1 QUER DIZER VERDADEIRO, MAS PARA QUE FIQUE MAIS CLARO FOI MELHOR USAR UM INTEIRO
 
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -257,13 +264,14 @@ Public Class Quarto14
         Else
             Return False
         End If
+        End Using
 
     End Function
     Function EXCLUIR_DEFINITIVAMENTE_TODOS_que_estao_na_reciclagem() As Boolean
         Dim Numero_de_Produtos_reciclados As Integer
         Numero_de_Produtos_reciclados = QUANTOS_autocarros_EXISTEM_NA_RECICLAGEM()
 
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -282,19 +290,20 @@ Public Class Quarto14
         Else
             Return False
         End If
+        End Using
 
     End Function
 
     Function EXISTE_UM_AUTOCARRO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal cODIGOpRODUTO50 As String, ByVal Codigo_de_Barras50 As String) As Boolean
 
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
 
         Dim SqlCCl As String = " WHERE CodigoDeBarras = ? AND CodigoQuarto <> ?"
-        Dim Texto_do_SQL As String = "SELECT COUNT(CodigoServico) FROM tb17Quartos" & SqlCCl & ""
+        Dim Texto_do_SQL As String = "SELECT COUNT(CodigoQuarto) FROM tb17Quartos" & SqlCCl & ""
         Comando.CommandText = Texto_do_SQL
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
@@ -306,10 +315,11 @@ Public Class Quarto14
         Dim Numero_de_registos_Encontrados As Integer = Registro.GetInt32(0)
         Conexao.Close()
         Return Numero_de_registos_Encontrados > 0
+        End Using
 
     End Function
     Function JA_EXISTE_UM_AUTOCARRO_COM_ESTE_nome_Realmente1(ByVal NomeAutocarro50 As String) As String
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -327,12 +337,13 @@ Public Class Quarto14
         Dim Numero_de_registos_Encontrados As Integer = Registro.GetInt32(0)
         Conexao.Close()
         Return Numero_de_registos_Encontrados > 0
+        End Using
 
     End Function
 
 
     Function BUSCAR_CODIGO_DE_UM_QUARTO_POR_NOME(ByVal Nome_Produto50 As String) As String
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -349,10 +360,11 @@ Public Class Quarto14
         Dim Codigo_Servico_encontrado50 As String = Registro.GetString(0)
         Conexao.Close()
         Return Codigo_Servico_encontrado50
+        End Using
 
     End Function
     Function BUSCAR_CODIGO_CATEGORIA_DE_UM_QUARTO_POR_CODIGO(ByVal IdQuarto50 As String) As String
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -369,10 +381,11 @@ Public Class Quarto14
         Dim CodigoCategoria_encontrado50 As String = Registro.GetString(0)
         Conexao.Close()
         Return CodigoCategoria_encontrado50
+        End Using
 
     End Function
     Function LISTAR_TODOS_QUARTOS(ByVal Filtro_Estatico_Aliase_S_com_espaco_e_AND50 As String, ByVal Ordenaca50 As String) As List(Of Quarto14)
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -404,16 +417,17 @@ Public Class Quarto14
         Conexao.Close()
 
         Return Lista_de_Autocarros50
+        End Using
     End Function
 
     Function BUSCAR_lotacao_DE_UM_autocarro(ByVal IdAutocarro50 As String) As Integer
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
 
-        Dim Texto_do_SQL As String = "SELECT CodigoQuarto FROM tb17Quartos WHERE NumeroDeAssentos = ?"
+        Dim Texto_do_SQL As String = "SELECT NumeroDeCamas FROM tb17Quartos WHERE CodigoQuarto = ?"
         Comando.CommandText = Texto_do_SQL
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
@@ -424,9 +438,10 @@ Public Class Quarto14
         Dim Lotacao_Encontrado50 As Integer = Registro(0)
         Conexao.Close()
         Return Lotacao_Encontrado50
+        End Using
     End Function
     Function QUANTOS_autocarros_EXISTEM(ByVal IncluindoExcluidos50 As Integer) As Integer
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -445,9 +460,10 @@ Public Class Quarto14
         Dim Numero_de_registos_Encontrados As Integer = Registro.GetInt32(0)
         Conexao.Close()
         Return Numero_de_registos_Encontrados
+        End Using
     End Function
     Function QUANTOS_autocarros_EXISTEM_NA_RECICLAGEM() As Integer
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -463,11 +479,12 @@ Public Class Quarto14
         Dim Numero_de_registos_Encontrados As Integer = Registro.GetInt32(0)
         Conexao.Close()
         Return Numero_de_registos_Encontrados
+        End Using
     End Function
 
     Function EXISTE_UM_autocarro_COM_ESTE_NOME_ALEM_DESTE(ByVal NomeAutocarro50 As String, ByVal IdAutocarro50 As String) As Boolean
 
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -486,10 +503,11 @@ Public Class Quarto14
         Dim Numero_de_registos_Encontrados As Integer = Registro.GetInt32(0)
         Conexao.Close()
         Return Numero_de_registos_Encontrados > 0
+        End Using
 
     End Function
     Function EXISTE_UM_QUARTO_COM_ESTE_NOME_MAS_NAO_EH_ESTE(ByVal NomeQUarto50 As String, ByVal IdQuarto50 As String) As Boolean
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -507,10 +525,11 @@ Public Class Quarto14
         Dim Numero_de_registos_Encontrados As Integer = Registro.GetInt32(0)
         Conexao.Close()
         Return Numero_de_registos_Encontrados > 0
+        End Using
     End Function
     Function BUSCAR_NOME_DE_UM_autocarro(ByVal Codigo_Servico50 As String) As String
 
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -527,12 +546,13 @@ Public Class Quarto14
         Dim Codigo_Servico_encontrado50 As String = Registro.GetString(0)
         Conexao.Close()
         Return Codigo_Servico_encontrado50
+        End Using
 
     End Function
 
     Function LISTAR_TODOS_NOMES_DE_QUARTOS() As List(Of String)
 
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -553,17 +573,18 @@ Public Class Quarto14
         Conexao.Close()
 
         Return Lista50
+        End Using
     End Function
 
 
     Function LISTAR_TODOS_CODIGOS_DOS_autocarro() As List(Of String)
 
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
-        Dim Texto_do_SQL As String = "SELECT CodigoAutocarro FROM tb17Quartos"
+        Dim Texto_do_SQL As String = "SELECT CodigoQuarto FROM tb17Quartos"
         Comando.CommandText = Texto_do_SQL
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
@@ -579,6 +600,7 @@ Public Class Quarto14
         Conexao.Close()
 
         Return Lista50
+        End Using
     End Function
 
 End Class
