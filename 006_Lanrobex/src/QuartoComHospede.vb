@@ -48,6 +48,8 @@ Public Class QuartoComHospede
         Dim TheCommand As New OleDb.OleDbCommand
         LigacaoA_BaseDados.ConnectionString = Me.String_de_conexao_local80
         LigacaoA_BaseDados.Open()
+        Dim TheReader As OleDb.OleDbDataReader = Nothing
+        Try
 
         '#####################################################################################################################
         '============================ quartos ============================================================================================
@@ -90,7 +92,7 @@ Public Class QuartoComHospede
 
         TheCommand.CommandType = CommandType.Text
         TheCommand.Connection = LigacaoA_BaseDados
-        Dim TheReader As OleDb.OleDbDataReader = TheCommand.ExecuteReader()
+        TheReader = TheCommand.ExecuteReader()
 
         ' Only the first row is read; the room code is expected to match a row, because the Item
         ' calls below need one.
@@ -106,8 +108,8 @@ Public Class QuartoComHospede
         Me.EstadoOcupado = TheReader.Item(5)
         Me.EstadoPT = TheReader.Item(6)
         Me.DataHoraLivreBD = TheReader.Item(7)
-        Me.CodigoCliente = TheReader.Item(8)
-        Me.CComentario = TheReader.Item(9)
+        Me.CodigoCliente = TheReader.Item(8).ToString()
+        Me.CComentario = TheReader.Item(9).ToString()
         Me.Excluido = TheReader.Item(10)
         Me.NomeCategoriaQuarto = TheReader.Item(11)
         Me.DescricaoResumoLegenda = TheReader.Item(12)
@@ -143,7 +145,10 @@ Public Class QuartoComHospede
         End If
 
 
-        LigacaoA_BaseDados.Close()
+        Finally
+            If TheReader IsNot Nothing Then TheReader.Close()
+            LigacaoA_BaseDados.Close()
+        End Try
 
 
     End Sub
