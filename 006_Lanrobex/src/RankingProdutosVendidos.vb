@@ -29,6 +29,8 @@ Public Class RankingProdutosVendidos
         Dim Comando As New OleDb.OleDbCommand
         Conexao.ConnectionString = Me.String_de_conexao_local80
         Conexao.Open()
+        Dim LeitorBaseDeDados As OleDbDataReader = Nothing
+        Try
         ' A row matches if it falls inside either range. The first uses the dates as passed, with
         ' their times, and the second uses them cut to midnight. BETWEEN includes both ends.
         Dim Condicao_de_data_1 = "CDATE(DataRegistoDiario) BETWEEN ? AND ?"
@@ -53,7 +55,7 @@ Public Class RankingProdutosVendidos
         Comando.Parameters.Add("?", OleDbType.Date).Value = DataF50
         Comando.Parameters.Add("?", OleDbType.Date).Value = DataI
         Comando.Parameters.Add("?", OleDbType.Date).Value = DataF
-        Dim LeitorBaseDeDados = Comando.ExecuteReader()
+        LeitorBaseDeDados = Comando.ExecuteReader()
         Dim Lista_registos As New List(Of RankingProdutosVendidos)
 
         While LeitorBaseDeDados.Read()
@@ -65,8 +67,11 @@ Public Class RankingProdutosVendidos
             Ranking_est_pro.Nome_Produto = Objecto_produto.BUSCAR_NOME_DE_UM_PRODUTO_POR_CODIGO_OU_BARCODE(Ranking_est_pro.Codigo_Produto)
             Lista_registos.Add(Ranking_est_pro)
         End While
-        Conexao.Close()
         Return Lista_registos
+        Finally
+            If LeitorBaseDeDados IsNot Nothing Then LeitorBaseDeDados.Close()
+            Conexao.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -83,6 +88,8 @@ Public Class RankingProdutosVendidos
         Dim Comando As New OleDb.OleDbCommand
         Conexao.ConnectionString = Me.String_de_conexao_local80
         Conexao.Open()
+        Dim LeitorBaseDeDados As OleDbDataReader = Nothing
+        Try
         Dim Condicao_de_data_1 = "CDATE(DataRegistoDiario) BETWEEN ? AND ?"
         Dim Condicao_de_data_2 = " OR CDATE(DataRegistoDiario) BETWEEN ? AND ?"
         Dim Condicao_de_estado = ""
@@ -104,7 +111,7 @@ Public Class RankingProdutosVendidos
         Comando.Parameters.Add("?", OleDbType.Date).Value = DataF50
         Comando.Parameters.Add("?", OleDbType.Date).Value = DataI
         Comando.Parameters.Add("?", OleDbType.Date).Value = DataF
-        Dim LeitorBaseDeDados = Comando.ExecuteReader()
+        LeitorBaseDeDados = Comando.ExecuteReader()
         Dim Lista_registos As New List(Of RankingProdutosVendidos)
 
         While LeitorBaseDeDados.Read()
@@ -116,7 +123,10 @@ Public Class RankingProdutosVendidos
             Ranking_est_pro.Nome_Produto = Objecto_servico.BUSCAR_NOME_DE_UM_SERVICO(Ranking_est_pro.Codigo_Produto)
             Lista_registos.Add(Ranking_est_pro)
         End While
-        Conexao.Close()
         Return Lista_registos
+        Finally
+            If LeitorBaseDeDados IsNot Nothing Then LeitorBaseDeDados.Close()
+            Conexao.Close()
+        End Try
     End Function
 End Class
