@@ -81,6 +81,7 @@ Public Class ReciboEmitido
         cmdLocal.Parameters.AddWithValue("?", If(cODIGO_rECIBO50, ""))
         cmdLocal.CommandType = CommandType.Text
         cmdLocal.Connection = ConnLocal
+        Try
         Dim drLocal As OleDbDataReader = cmdLocal.ExecuteReader()
         TXTsoma = 0
         ' The result of Read is not checked, so at least one matching row must exist or the Item
@@ -119,8 +120,10 @@ Public Class ReciboEmitido
         Aux.CodigoMoeda = drLocal.Item(25)
         Aux.TaxaCambio = drLocal.Item(26)
 
-        ConnLocal.Close()
         Return Aux
+        Finally
+            ConnLocal.Close()
+        End Try
 
     End Function
 
@@ -556,9 +559,8 @@ Public Class ReciboEmitido
 
         '------------------------- OPERAÇÕES AS BD'S RELACIONADOS --------------------------
         objecto_jalnevan_local = New ReciboEmitido(String_de_conexao_local80)
-        ' The treasury entry is written whatever the update count above was, because
-        ' N_de_linhas_Afectadas is only checked further down.
-        If TodoPagamentoSeralancado50 = True Then
+        ' The treasury entry is written only when exactly one receipt row was updated.
+        If TodoPagamentoSeralancado50 = True AndAlso N_de_linhas_Afectadas = 1 Then
             '(1) Escrever na tesouraria da Sigënata
             Dim Codigo_Cli = Codigo_Cli50
             Dim Origem_Gasto = "Venda"
