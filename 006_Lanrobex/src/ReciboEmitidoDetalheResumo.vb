@@ -27,10 +27,12 @@ Public Class ReciboEmitidoDetalheResumo
         Dim Valor_Desconto50 As Double
 
         Dim Condição = " where CodigoRecibo = ?"
+        Dim contador As Integer = 0
 
 
         Conexao_local.ConnectionString = String_de_conexao_local80
 
+        Try
         Conexao_local.Open()
 
         Instrução_sql = "SELECT " & Lista_de_campos & " FROM tb100RecibosDePagamentoDetalhes" & Condição & ""
@@ -44,8 +46,6 @@ Public Class ReciboEmitidoDetalheResumo
         Dr = comand_local.ExecuteReader
         Valor_da_divida50 = 0.0
         Valor_Desconto50 = 0.0
-        Dim contador As Integer = 0
-
         Do While Dr.Read
             contador = contador + 1
             Dim Valor_Desconto_linha As Double = CDbl(Dr(0))
@@ -54,7 +54,10 @@ Public Class ReciboEmitidoDetalheResumo
             Valor_da_divida50 = Valor_da_divida50 + Valor_da_Divida
         Loop
 
-        Conexao_local.Close()
+        Finally
+            If Dr IsNot Nothing Then Dr.Close()
+            Conexao_local.Close()
+        End Try
 
         Me.Valor_da_Divida = Valor_da_divida50
 
@@ -71,7 +74,9 @@ Public Class ReciboEmitidoDetalheResumo
             Me.Valor_da_parcela = Taxa_da_parcela_ou_Valor50
 
             ' A debt of 2000 and an amount of 500 give a rate of 25.00, rounded to two decimals.
-            Me.Taxa_da_parcela = FormatNumber((Me.Valor_da_parcela / Me.Valor_da_Divida) * 100, 2)
+            If Me.Valor_da_Divida <> 0 Then
+                Me.Taxa_da_parcela = FormatNumber((Me.Valor_da_parcela / Me.Valor_da_Divida) * 100, 2)
+            End If
         End If
 
         Me.Numero_de_facturas = contador
