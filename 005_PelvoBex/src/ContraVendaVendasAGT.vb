@@ -448,7 +448,8 @@ Public Class ContraVendaVendasAGT
         Dim cmd As New OleDb.OleDbCommand
 
 
-        Dim Data_da_conversao_textocompleto As String = ConversaoPARAELIMINAR.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Now.Date.Date, Now.Hour, Now.Minute, Now.Second)
+        Dim Agora As Date = Now
+        Dim Data_da_conversao_textocompleto As String = ConversaoPARAELIMINAR.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Agora.Date, Agora.Hour, Agora.Minute, Agora.Second)
         conn.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         conn.Open()
         Try

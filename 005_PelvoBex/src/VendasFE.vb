@@ -507,7 +507,8 @@ Public Class VendasFE
     Public Function ANULAR_VENDA_NO_SAFT(ByVal IdDocAGT50 As String, ByVal Novo_Estado50 As String, _
                                      ByVal Motivo50 As String, ByVal Username50 As String) As Boolean
 
-        Dim DataDaUltimaModificacao22 As String = Torvalor.Converter.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Now.Date, Now.Hour, Now.Minute, Now.Second)
+        Dim Agora As Date = Now
+        Dim DataDaUltimaModificacao22 As String = Torvalor.Converter.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Agora.Date, Agora.Hour, Agora.Minute, Agora.Second)
 
         Dim MyConexao As OleDb.OleDbConnection = New OleDb.OleDbConnection
         Dim MyCommando As OleDb.OleDbCommand = New OleDb.OleDbCommand

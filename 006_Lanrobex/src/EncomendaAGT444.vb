@@ -506,7 +506,8 @@ Public Class EncomendaAGT444
     ''' </summary>
     Public Function ANULAR_VENDA_NO_SAFT(IdDocAGT50 As String, Novo_Estado50 As String, Motivo50 As String, Username50 As String) As Boolean
 
-        Dim AgoraParaHash As String = COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Now.Date.Date, Now.Hour, Now.Minute, Now.Second)
+        Dim Agora As Date = Now
+        Dim AgoraParaHash As String = COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Agora.Date, Agora.Hour, Agora.Minute, Agora.Second)
 
 
         'Esta função visa anular um documento de venda no SAFT

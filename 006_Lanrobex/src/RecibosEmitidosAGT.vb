@@ -158,6 +158,7 @@ Public Class RecibosEmitidosAGT
         ' into an empty string.
         Cmd_sql.Parameters.AddWithValue("@CodigoPagamento", cODIGO_rECIBO50 & "")
         Dim Dta_sql As System.Data.OleDb.OleDbDataReader
+        Try
         Dta_sql = Cmd_sql.ExecuteReader
         Dim Saldo_Estoque_do_Cliente As Double = 0
         ' The result of Read is not checked. If no row has this code, the first field access
@@ -187,8 +188,10 @@ Public Class RecibosEmitidosAGT
         new_Client.OrigemDoDocumento = CStr(Dta_sql(18))
         new_Client.CodigoMoeda = CStr(Dta_sql(19))
         new_Client.TaxaMoeda = CDbl(Dta_sql(20))
-        Cn_sql.Close()
         Return new_Client
+        Finally
+        Cn_sql.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -339,9 +342,9 @@ Public Class RecibosEmitidosAGT
 
         Dim Condicao40 As String = " ORDER BY DataRegistoDiario DESC"
         Dim Linha_de_nulo50, PrimeiraParte As String
-        ' The subquery takes its maximum from tb100DocumentosSaft, but the rows come from
+        ' The subquery takes its maximum from tb100Payments, and the rows come from
         ' tb100Payments. Only a payment registered at that exact value is returned.
-        Linha_de_nulo50 = " WHERE DataRegistoDiario = (SELECT MAX(DataRegistoDiario) FROM tb100DocumentosSaft)"
+        Linha_de_nulo50 = " WHERE DataRegistoDiario = (SELECT MAX(DataRegistoDiario) FROM tb100Payments)"
         PrimeiraParte = "SELECT DataRegistoDiario FROM tb100Payments" & Linha_de_nulo50 & "" & "" & Condicao40 & ""
 
         Cmd_sql.CommandText = PrimeiraParte
@@ -411,7 +414,8 @@ Public Class RecibosEmitidosAGT
     Public Function ACTUALIZAR_E_ANULAR_RECIBO_NA_AGT(Codigo_Documento50 As String, Motivo50 As String, Username50 As String) As Boolean
 
         ' The timestamp is built from Now as separate date, hour, minute and second parts.
-        Dim Data_da_mudanca As String = Torvalor.Converter.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Now.Date.Date, Now.Hour, Now.Minute, Now.Second)
+        Dim Agora As Date = Now
+        Dim Data_da_mudanca As String = Torvalor.Converter.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Agora.Date, Agora.Hour, Agora.Minute, Agora.Second)
 
         Dim Fornecedor As String = Username50
         ' The status is built as "A" with the change time, the reason and the user as the author.

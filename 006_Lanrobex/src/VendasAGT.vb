@@ -612,7 +612,8 @@ Public Class VendasAGT
         Dim Condicao As String
         Dim Codigo_SQL As String
 
-        Data_da_ultima_modificacao_AGT = Converter.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Now.Date.Date, Now.Hour, Now.Minute, Now.Second)
+        Dim Agora As Date = Now
+        Data_da_ultima_modificacao_AGT = Converter.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Agora.Date, Agora.Hour, Agora.Minute, Agora.Second)
 
         Dim Conexao As New OleDbConnection
         Dim Comando_a_executar As New OleDbCommand

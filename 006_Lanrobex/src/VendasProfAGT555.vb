@@ -492,7 +492,8 @@ Public Class VendasProfAGT555
     ''' </summary>
     Public Function ANULAR_VENDA_NO_SAFT(IdDocAGT50 As String, Novo_Estado50 As String, Motivo50 As String, Username50 As String) As Boolean
 
-        Dim DataDaUltimaModificacaoAGT As String = Torvalor.Converter.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Now.Date.Date, Now.Hour, Now.Minute, Now.Second)
+        Dim Agora As Date = Now
+        Dim DataDaUltimaModificacaoAGT As String = Torvalor.Converter.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Agora.Date, Agora.Hour, Agora.Minute, Agora.Second)
 
 
         Dim Ole_conexao_local As New System.Data.OleDb.OleDbConnection
