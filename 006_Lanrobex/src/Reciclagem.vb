@@ -28,6 +28,7 @@ Public Class Reciclagem
             Dim Condicao As String
             Conexao.ConnectionString = Me.String_de_conexao_local80
             Conexao.Open()
+            Try
 
             Condicao = " WHERE " & Nome_Campo_Chave50 & " = ?"
             Selecao = "UPDATE " & Tabela50 & " SET Excluido = False" & Condicao & ""
@@ -40,12 +41,14 @@ Public Class Reciclagem
             ' RecordsAffected on the reader gives the number of rows the UPDATE changed.
             Dim Dr = Comand.ExecuteReader()
             Dim N = Dr.RecordsAffected
-            Conexao.Close()
             If N = 1 Then
                 Return True
             Else
                 Return False
             End If
+            Finally
+                Conexao.Close()
+            End Try
         Else
             ' Treasury records must be re-entered or reversed instead, so the user is warned and
             ' nothing is changed.
@@ -71,6 +74,7 @@ Public Class Reciclagem
             Dim Condicao As String
             Conexao.ConnectionString = Me.String_de_conexao_local80
             Conexao.Open()
+            Try
 
             Condicao = " WHERE " & Nome_Campo_Chave50 & " = ?"
             Selecao = "DELETE FROM " & Tabela50 & Condicao & ""
@@ -81,12 +85,14 @@ Public Class Reciclagem
             Comand.Connection = Conexao
             Dim Dr = Comand.ExecuteReader()
             Dim N = Dr.RecordsAffected
-            Conexao.Close()
             If N = 1 Then
                 Return True
             Else
                 Return False
             End If
+            Finally
+                Conexao.Close()
+            End Try
         Else
             Dim Msg As String = "O registos de tesouraria não podem ser reciclados!" & vbNewLine & "Faça novo registo ou efectue um Estorno."
             MessageBox.Show(Msg, "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -104,6 +110,7 @@ Public Class Reciclagem
         Dim Comand = New OleDbCommand
         Conexao.ConnectionString = Me.String_de_conexao_local80
         Conexao.Open()
+        Try
         Dim Selecao As String
         Dim CAMPOS As String
         Dim Condicao As String
@@ -121,14 +128,16 @@ Public Class Reciclagem
         While Dr.Read
             Valor += 1
             Dim Raw = New Reciclagem(Me.String_de_conexao_local80)
-            Raw.Codigo = Dr(0)
-            Raw.Nome = Dr(1)
+            Raw.Codigo = If(IsDBNull(Dr(0)), "", CStr(Dr(0)))
+            Raw.Nome = If(IsDBNull(Dr(1)), "", CStr(Dr(1)))
 
             Raw.Numero = Valor
             List.Add(Raw)
         End While
-        Conexao.Close()
         Return List
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 
 End Class
