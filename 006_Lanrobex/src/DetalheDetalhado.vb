@@ -102,7 +102,7 @@ Public Class DetalheDetalhado
         Resultado = "<DocumentStatus>" &
                                  "<PaymentStatus>" & Estado50 & "</PaymentStatus>" &
                                  "<PaymentStatusDate>" & Data_Estado_Comprida_AGT50 & "</PaymentStatusDate>" &
-                                 "<Reason>" & Razao50 & "</Reason>" &
+                                 "<Reason>" & System.Security.SecurityElement.Escape(Razao50) & "</Reason>" &
                                  "<SourceID>" & Username50 & "</SourceID>" &
                                  "<SourcePayment>" & Origem_do_Docomento50 & "</SourcePayment>" &
                               "</DocumentStatus>"

@@ -12,7 +12,7 @@ Public Class ReferenciasAGT
             For Each Re In Referencias50
                 Dim Parte As Object = "<References>" &
                                   "<Reference>" & Re.NumeroDocumentoOrigemAGT & "</Reference>" &
-                                  "<Reason>" & Re.MotivoDaEmissaoAGT & "</Reason>" &
+                                  "<Reason>" & System.Security.SecurityElement.Escape(Re.MotivoDaEmissaoAGT) & "</Reason>" &
                               "</References>"
 
                 Xml = Xml & Parte
