@@ -52,7 +52,7 @@ Public Class DetalheDetalhado
                 "<SourceDocumentID>" &
                     "<OriginatingON>" & RED.IdInvoiceDeOrigemAGT & "</OriginatingON>" &
                     "<InvoiceDate>" & Torvalor.Converter.FORMATAR_DATA_AAAA_MM_DD(RED.DataDocOrigem) & "</InvoiceDate>" &
-                    "<Description>" & RED.DescricaoDaLinha & "</Description>" &
+                    "<Description>" & System.Security.SecurityElement.Escape(RED.DescricaoDaLinha) & "</Description>" &
                 "</SourceDocumentID>" &
                 "<SettlementAmount>" & Torvalor.Converter.COLOCAR_NO_FORMATO_AGT(RED.DescontoFinanceiro) & "</SettlementAmount>" &
                 "<CreditAmount>" & Pagamento_Creditado & "</CreditAmount>" &

@@ -14,7 +14,7 @@ Public Class ReferenciasaOrigemDoReciboAGT
                 Dim Parte As Object = "<SourceDocumentID>" &
                                      "<OriginationON>" & Re.NumeroDocumentoOrigemAGT & "</OriginationON>" &
                                      "<InvoiceDate>" & Torvalor.Converter.FORMATAR_DATA_AAAA_MM_DD(Re.DataDocumentoOrigemAGT) & "</InvoiceDate>" &
-                                     "<Description>" & Re.DescricaoDaLinha & "</Description>" &
+                                     "<Description>" & System.Security.SecurityElement.Escape(Re.DescricaoDaLinha) & "</Description>" &
                                   "</SourceDocumentID>"
 
                 Xml = Xml & Parte
