@@ -184,35 +184,38 @@ Public Class RegistoDeSaft
 
         Dim NomeTabela As String = "tb100FicheiroDeAuditoriaFiscal"
 
-        Dim sql As String = "SELECT " & ColunaPrincipal & " FROM" & NomeTabela & "" & Condicao & ""
+        Dim sql As String = "SELECT " & ColunasNaBase1 & ColunasNaBase2 & " FROM " & NomeTabela & "" & Condicao & ""
 
         oledbcomando.CommandText = sql
         oledbcomando.CommandType = CommandType.Text
         oledbcomando.Connection = oledbconexao
         oledbcomando.Parameters.AddWithValue("@CodigoSaft", If(Codigo50, ""))
 
+        Try
         Dim oledbreader As OleDbDataReader = oledbcomando.ExecuteReader()
 
         oledbreader.Read()
         Dim produto As New RegistoDeSaft(String_de_conexao_local80) '#new class
 
-        produto.Numeracao = oledbreader.GetString(0)
-        produto.Codigo_Saft = oledbreader.GetString(1)
-        produto.DataRegisto = oledbreader.GetString(2)
-        produto.DataHoraRegisto = oledbreader.GetString(3)
-        produto.DataInicio = oledbreader.GetInt32(4)
-        produto.DataFim = oledbreader.GetInt32(5)
-        produto.NomeDeUsuario = oledbreader.GetInt32(6)
+        produto.Numeracao = oledbreader(0)
+        produto.Codigo_Saft = oledbreader(1)
+        produto.DataRegisto = oledbreader(2)
+        produto.DataHoraRegisto = oledbreader(3)
+        produto.DataInicio = oledbreader(4)
+        produto.DataFim = oledbreader(5)
+        produto.NomeDeUsuario = oledbreader(6)
         produto.NomeDoUsuario = "-----------"
-        produto.Comentario = oledbreader.GetString(7)
-        produto.Mes = oledbreader.GetString(8)
-        produto.Ano = oledbreader.GetString(9)
-        produto.eXCLUIDO = oledbreader.GetString(10)
+        produto.Comentario = oledbreader(7)
+        produto.Mes = oledbreader(8)
+        produto.Ano = oledbreader(9)
+        produto.eXCLUIDO = oledbreader(10)
 
-        oledbconexao.Close()
+        Return produto
+        Finally
+            oledbconexao.Close()
+        End Try
         '-----------------------------------------------------------------------------------------------------------------------}
         'DESCONECTAR DO LOCAL 1
-        Return produto
     End Function
     ''' <summary>
     ''' Returns the row with the highest Numeracao, whether deleted or not. On an empty table Read
@@ -322,13 +325,15 @@ Public Class RegistoDeSaft
         oledbcomando.Connection = oledbconexao
         oledbcomando.Parameters.AddWithValue("@CodigoSaft", If(Codigo50, ""))
 
-        Dim oledbreader As OleDbDataReader = oledbcomando.ExecuteReader()
+        Try
+            Dim oledbreader As OleDbDataReader = oledbcomando.ExecuteReader()
 
-        oledbreader.Read()
+            oledbreader.Read()
 
-        Descricao50 = oledbreader.GetString(0)
-
-        oledbconexao.Close()
+            Descricao50 = oledbreader.GetString(0)
+        Finally
+            oledbconexao.Close()
+        End Try
 
 
         Return Descricao50
