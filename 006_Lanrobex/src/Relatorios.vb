@@ -45,8 +45,8 @@ Public Class FluxoCaixaResumoDiarioPoOperacaoRELATORIO01
                                     ByVal NossaProvincia50 As String) As List(Of FluxoCaixaResumoDiarioPoOperacaoRELATORIO01)
         Dim objMovimento As New Movimento(String_de_conexao_local80)
 
-        ' Builds the text in day-month-year order, which CDate reads using the current culture.
-        Dim Data_do_Dia As Date = CDate(Dia50 & "-" & Mes50 & "-" & Ano50)
+        ' Builds the date directly from year, month and day, independent of the current culture.
+        Dim Data_do_Dia As Date = New Date(Ano50, Mes50, Dia50)
 
         Dim lista_de_fluxos As New List(Of FluxoCaixaResumoDiarioPoOperacaoRELATORIO01)
         Dim lista_movimentos As New List(Of String)
@@ -186,11 +186,13 @@ Public Class Hospedaria_CategoriaCliente
         Cmd.Parameters.AddWithValue("@Designacao", If(Designacao50, String.Empty))
         Cmd.Parameters.AddWithValue("@Comentario", Comentario50)
 
-        RS = Cmd.ExecuteReader()
+        Try
+            RS = Cmd.ExecuteReader()
 
-        MessageBox.Show("ADICIONADA COM SUCESSO")
-
-        Con.Close()
+            MessageBox.Show("ADICIONADA COM SUCESSO")
+        Finally
+            Con.Close()
+        End Try
 
     End Sub
 
@@ -277,22 +279,24 @@ Public Class Hospedaria_CategoriaCliente
         Cmd.Connection = Con
         Cmd.Parameters.AddWithValue("@CodigoCategoriaHospede", If(Codigo_Categoria_Cliente50, String.Empty))
 
-        RS = Cmd.ExecuteReader()
+        Try
+            RS = Cmd.ExecuteReader()
 
-        RS.Read()
+            RS.Read()
 
-        Dim objetoHospedaria_CategoriaCliente As New Hospedaria_CategoriaCliente(String_de_conexao_local80)
+            Dim objetoHospedaria_CategoriaCliente As New Hospedaria_CategoriaCliente(String_de_conexao_local80)
 
-        ' A single lookup has no list position, so Numero is "0".
-        objetoHospedaria_CategoriaCliente.Numero = CStr(0)
+            ' A single lookup has no list position, so Numero is "0".
+            objetoHospedaria_CategoriaCliente.Numero = CStr(0)
 
-        objetoHospedaria_CategoriaCliente.Codigo_Categoria = RS.GetString(0)
-        objetoHospedaria_CategoriaCliente.Designacao = RS.GetString(1)
-        objetoHospedaria_CategoriaCliente.Comentario = RS.GetString(2)
+            objetoHospedaria_CategoriaCliente.Codigo_Categoria = RS.GetString(0)
+            objetoHospedaria_CategoriaCliente.Designacao = RS.GetString(1)
+            objetoHospedaria_CategoriaCliente.Comentario = RS.GetString(2)
 
-        Con.Close()
-
-        Return objetoHospedaria_CategoriaCliente
+            Return objetoHospedaria_CategoriaCliente
+        Finally
+            Con.Close()
+        End Try
 
     End Function
 
@@ -320,15 +324,17 @@ Public Class Hospedaria_CategoriaCliente
         Cmd.Connection = Con
         Cmd.Parameters.AddWithValue("@Designacao", If(Designacao50, String.Empty))
 
-        RS = Cmd.ExecuteReader()
+        Try
+            RS = Cmd.ExecuteReader()
 
-        RS.Read()
+            RS.Read()
 
-        Dim CodigoCategoria_CLiente As String = RS.GetString(0)
+            Dim CodigoCategoria_CLiente As String = RS.GetString(0)
 
-        Con.Close()
-
-        Return CodigoCategoria_CLiente
+            Return CodigoCategoria_CLiente
+        Finally
+            Con.Close()
+        End Try
 
     End Function
 
