@@ -45,6 +45,7 @@ Public Class Reserva
 
         _OleDbConnection.ConnectionString = Me.String_de_conexao_local80
         _OleDbConnection.Open()
+        Try
 
         Dim select_1 As String
         Dim select_2 As String
@@ -126,8 +127,10 @@ Public Class Reserva
             Reserva.EstadoFormatadoPT = "Expirado"
         End If
 
-        _OleDbConnection.Close()
         Return Reserva
+        Finally
+            _OleDbConnection.Close()
+        End Try
 
     End Function
 
@@ -138,7 +141,7 @@ Public Class Reserva
         where_1 = " WHERE Excluido = False AND CodigoQuarto = ?"
         If UCase(IdQuarto50) = "" Or UCase(IdQuarto50) = "TODOS" Or UCase(IdQuarto50) = "TUDO" Then where_1 = " WHERE Excluido = False"
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
 
         Dim select_1 As String
@@ -165,6 +168,7 @@ Public Class Reserva
         Return lista1
 
 
+        End Using
     End Function
 
     Public Function ADICIONAR_UMA_RESERVA(IdQuarto50 As String, IdIdServicoDoQuarto50 As String, _
@@ -179,7 +183,7 @@ Public Class Reserva
         Dim Pro_Codigo As String = "RSV" & Pro_02
 
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
 
         Dim Comando As String
@@ -239,12 +243,13 @@ Public Class Reserva
 
 
         Return Pro_Codigo
+        End Using
     End Function
 
     Public Function ACTUALIZAR_AUTOCARRO(IdCatAutocarro50 As String, IdAutocarro50 As String, Designacao50 As String, NumeroAssentos50 As String, Barcode50 As String, _
                                  Cor50 As String, Matricula50 As String, Comentario50 As String) As Boolean
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Pro_01 As String
         Dim Pro_02 As String
@@ -284,11 +289,12 @@ Public Class Reserva
         If Contador = 1 Then Return True
         Return False
 
+        End Using
     End Function
 
     Public Function EXCLUIR_PARA_RECICLAGEM(IdReserva50 As String) As Boolean
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando As String
 
@@ -310,18 +316,19 @@ Public Class Reserva
         If Contador = 1 Then Return True
         Return False
 
+        End Using
     End Function
 
     Public Function EXCLUIR_DEFINITIVAMENTE_POR_CODIGOxxxxx(IdAutocarro50 As String) As Boolean
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando As String
 
         _OleDbConnection.ConnectionString = Me.String_de_conexao_local80
         _OleDbConnection.Open()
 
-        Comando = "DELETE FROM tb17Reservas WHERE CodigoQuarto = ?"
+        Comando = "DELETE FROM tb17Reservas WHERE CodigoReserva = ?"
         _OleDbCommand.CommandText = Comando
         _OleDbCommand.CommandType = CommandType.Text
         _OleDbCommand.Connection = _OleDbConnection
@@ -336,6 +343,7 @@ Public Class Reserva
         If Contador = 1 Then Return True
         Return False
 
+        End Using
     End Function
 
     Public Function EXCLUIR_DEFINITIVAMENTE_TODOS() As Boolean
@@ -343,7 +351,7 @@ Public Class Reserva
         'VAI AUXILIAR NA VERIFICAÇÃO DA ELIMINAÇÃO
         Dim NumeroneDeAutocarros_A_EXCLUIR As Integer = QUANTOS_autocarros_EXISTEM(-1)
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando As String
 
@@ -364,6 +372,7 @@ Public Class Reserva
         If Contador = NumeroneDeAutocarros_A_EXCLUIR Then Return True
         Return False
 
+        End Using
     End Function
 
     Public Function EXCLUIR_DEFINITIVAMENTE_TODOS_que_estao_na_reciclagem() As Boolean
@@ -371,7 +380,7 @@ Public Class Reserva
         'VAI AUXILIAR NA VERIFICAÇÃO DA ELIMINAÇÃO
         Dim NumeroneDeAutocarros_A_EXCLUIR As Integer = QUANTOS_autocarros_EXISTEM_NA_RECICLAGEM()
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando As String
 
@@ -392,11 +401,12 @@ Public Class Reserva
         If Contador = NumeroneDeAutocarros_A_EXCLUIR Then Return True
         Return False
 
+        End Using
     End Function
 
     Public Function EXISTE_UM_AUTOCARRO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(cODIGOpRODUTO50 As String, Codigo_de_Barras50 As String) As Boolean
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando As String
 
@@ -424,11 +434,12 @@ Public Class Reserva
         Return Return1
 
 
+        End Using
     End Function
 
     Public Function JA_EXISTE_UM_AUTOCARRO_COM_ESTE_nome_Realmente1(NomeAutocarro50 As String) As String
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando As String
 
@@ -451,11 +462,12 @@ Public Class Reserva
 
         Return Contador > 0
 
+        End Using
     End Function
 
     Public Function BUSCAR_CODIGO_DE_UM_autocarro_POR_NOME(Nome_Produto50 As String) As String
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando_SQL As String
 
@@ -475,11 +487,12 @@ Public Class Reserva
 
         Return Codigo_autocarro
 
+        End Using
     End Function
 
     Public Function BUSCAR_lotacao_DE_UM_autocarro(IdAutocarro50 As String) As Integer
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando_SQL As String
 
@@ -499,11 +512,12 @@ Public Class Reserva
 
         Return Codigo_autocarro
 
+        End Using
     End Function
 
     Public Function QUANTOS_CARROS_TEM_ESTA_CATEGORIA(IdCategoria50 As String) As Integer
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando As String
 
@@ -526,11 +540,12 @@ Public Class Reserva
 
         Return Contador
 
+        End Using
     End Function
 
     Public Function QUANTOS_autocarros_EXISTEM(IncluindoExcluidos50 As Integer) As Integer
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando As String
 
@@ -538,7 +553,7 @@ Public Class Reserva
         _OleDbConnection.Open()
         Dim Where_1 As String
         Where_1 = " where Excluido = False" : If IncluindoExcluidos50 = -1 Then Where_1 = ""
-        Comando = "SELECT Count(CodigoCategoriaQuarto) FROM tb17Reservas" & Where_1 & ""
+        Comando = "SELECT Count(CodigoReserva) FROM tb17Reservas" & Where_1 & ""
         Comando = Comando
         _OleDbCommand.CommandText = Comando
         _OleDbCommand.CommandType = CommandType.Text
@@ -554,11 +569,12 @@ Public Class Reserva
 
         Return Contador
 
+        End Using
     End Function
 
     Public Function QUANTOS_autocarros_EXISTEM_NA_RECICLAGEM() As Integer
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando As String
 
@@ -582,12 +598,13 @@ Public Class Reserva
 
         Return Contador
 
+        End Using
     End Function
 
     Public Function EXISTE_UM_autocarro_COM_ESTE_NOME_ALEM_DESTE(NomeAutocarro50 As String, _
                                                                  IdAutocarro50 As String) As Boolean
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando As String
 
@@ -610,6 +627,7 @@ Public Class Reserva
 
         Return Contador > 0
 
+        End Using
     End Function
 
     Public Function EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE( _
@@ -617,7 +635,7 @@ Public Class Reserva
                                             IdAutocarro50 As String, _
                                             IdCategoria50 As String) As Boolean
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando As String
 
@@ -625,7 +643,7 @@ Public Class Reserva
         _OleDbConnection.Open()
         Dim _OleDbDataReader As OleDb.OleDbDataReader
         Comando = "SELECT COUNT(CodigoReserva) FROM tb17Reservas WHERE Designacao = ? " & _
-                  "AND CodigoQuarto <> ? AND CodigoCategoriaQuarto <> ?"
+                  "AND CodigoQuarto <> ? AND CodigoCategoriaQuarto = ?"
         _OleDbCommand.CommandText = Comando
         _OleDbCommand.CommandType = CommandType.Text
         _OleDbCommand.Connection = _OleDbConnection
@@ -640,12 +658,13 @@ Public Class Reserva
 
         Return Contador > 0
 
+        End Using
     End Function
 
 
-    Public Function BUSCAR_UMA_RESERVA_RESUMIDA(Filtro_aliase_R_50 As String) As ReservaComDetalhes
+    Public Function BUSCAR_UMA_RESERVA_RESUMIDA(Filtro_aliase_R_50 As String, ParamArray Valores50() As Object) As ReservaComDetalhes
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
 
         _OleDbConnection.ConnectionString = Me.String_de_conexao_local80
@@ -679,6 +698,7 @@ Public Class Reserva
         _OleDbCommand.CommandText = _select_9
         _OleDbCommand.CommandType = CommandType.Text
         _OleDbCommand.Connection = _OleDbConnection
+        For Each Valor50 As Object In Valores50 : _OleDbCommand.Parameters.AddWithValue("?", Valor50) : Next
         Dim _OleDbDataReader As OleDb.OleDbDataReader
         _OleDbDataReader = _OleDbCommand.ExecuteReader
         _OleDbDataReader.Read()
@@ -688,10 +708,12 @@ Public Class Reserva
         Reserva.CodigoCliente = _OleDbDataReader.Item(0)
         Reserva.DataHoraInicio = _OleDbDataReader.Item(1)
         Reserva.DataHoraFim = _OleDbDataReader.Item(2)
+        Reserva.NomeCliente = _OleDbDataReader.Item(3)
 
         _OleDbConnection.Close()
         Return Reserva
 
+        End Using
     End Function
 
     Public Function EXISTE_UMA_SERERVA_NESTA_DATA(IdQuarto50 As String, DataHorainicio50 As Date, DataHoraFim50 As Date) As ReservaComDetalhes
@@ -704,7 +726,7 @@ Public Class Reserva
         Dim DataFim As Date
         DataFim = DataHoraFim50.AddMinutes(-1)
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
 
         _OleDbConnection.ConnectionString = Me.String_de_conexao_local80
@@ -717,8 +739,8 @@ Public Class Reserva
 
         where_1 = " WHERE R.CodigoQuarto = ?"
 
-        where_2 = " AND (CDATE('" & DataInicio & "') BETWEEN CDATE(R.DataHoraEntrada) AND CDATE(R.DataHoraSaida)"
-        where_3 = " OR CDATE('" & DataFim & "') BETWEEN CDATE(R.DataHoraEntrada) AND CDATE(R.DataHoraSaida))"
+        where_2 = " AND R.Excluido = False AND R.EstadoDaReserva <> 'C' AND (CDATE('" & DataInicio & "') BETWEEN CDATE(R.DataHoraEntrada) AND CDATE(R.DataHoraSaida)"
+        where_3 = " OR CDATE('" & DataFim & "') BETWEEN CDATE(R.DataHoraEntrada) AND CDATE(R.DataHoraSaida) OR CDATE(R.DataHoraEntrada) BETWEEN CDATE(?) AND CDATE(?))"
         where_4 = where_1 & where_2 & where_3
 
         _select_9 = "SELECT COUNT(CodigoReserva) FROM tb17Reservas as R" & where_4 & ""
@@ -726,6 +748,8 @@ Public Class Reserva
         _OleDbCommand.CommandType = CommandType.Text
         _OleDbCommand.Connection = _OleDbConnection
         _OleDbCommand.Parameters.AddWithValue("?", IdQuarto50)
+        _OleDbCommand.Parameters.AddWithValue("?", DataInicio)
+        _OleDbCommand.Parameters.AddWithValue("?", DataFim)
         Dim _OleDbDataReader As OleDb.OleDbDataReader
         _OleDbDataReader = _OleDbCommand.ExecuteReader
         _OleDbDataReader.Read()
@@ -738,10 +762,10 @@ Public Class Reserva
 
             Dim WhereDerivado As String
 
-            WhereDerivado = where_2 & where_3
+            WhereDerivado = " AND R.CodigoQuarto = ?" & where_2 & where_3
 
             Dim ReservaAuxiliar As New ReservaComDetalhes
-            ReservaAuxiliar = BUSCAR_UMA_RESERVA_RESUMIDA(WhereDerivado)
+            ReservaAuxiliar = BUSCAR_UMA_RESERVA_RESUMIDA(WhereDerivado, IdQuarto50, DataInicio, DataFim)
             Reserva.DataHoraInicio = ReservaAuxiliar.DataHoraInicio
             Reserva.DataHoraFim = ReservaAuxiliar.DataHoraFim
             Reserva.CodigoCliente = ReservaAuxiliar.CodigoCliente
@@ -752,7 +776,7 @@ Public Class Reserva
             Reserva.DataHoraInicio = Now
             Reserva.DataHoraFim = Now
             Reserva.CodigoCliente = "0"
-            Reserva.CodigoCliente = "Nenhum"
+            Reserva.NomeCliente = "Nenhum"
             Reserva.EstaOcupadoNesteMomento = False
             Reserva.MensagemDeOcupacao = "Ninguém reservou nesta hora!"
         End If
@@ -760,6 +784,7 @@ Public Class Reserva
 
         Return Reserva
 
+        End Using
     End Function
 
     Public Function EXISTE_UMA_SERERVA_NESTA_DATA_CPOIA(IdQuarto50 As String, DataHorainicio50 As Date, DataHoraFim50 As Date) As ReservaComDetalhes
@@ -768,7 +793,7 @@ Public Class Reserva
 
     Public Function BUSCAR_NOME_DE_UM_autocarro(Codigo_Servico50 As String) As String
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         Dim Comando_SQL As String
         Dim Nome_autocarro As String
@@ -787,11 +812,12 @@ Public Class Reserva
 
         Return Nome_autocarro
 
+        End Using
     End Function
 
     Public Function LISTAR_TODOS_NOMES_DO_autocarro() As List(Of String)
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         _OleDbConnection.ConnectionString = Me.String_de_conexao_local80
         _OleDbConnection.Open()
@@ -811,11 +837,12 @@ Public Class Reserva
         _OleDbConnection.Close()
         Return lista1
 
+        End Using
     End Function
 
     Public Function LISTAR_TODOS_CODIGOS_DOS_autocarro() As List(Of String)
 
-        Dim _OleDbConnection As New OleDb.OleDbConnection
+        Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
         _OleDbConnection.ConnectionString = Me.String_de_conexao_local80
         _OleDbConnection.Open()
@@ -835,5 +862,6 @@ Public Class Reserva
         Loop
         _OleDbConnection.Close()
         Return lista1
+        End Using
     End Function
 End Class
