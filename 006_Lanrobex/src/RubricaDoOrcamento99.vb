@@ -39,6 +39,7 @@ Public Class RubricaDoOrcamento99
       Dim Meu_comando_local As New System.Data.OleDb.OleDbCommand
       Minha_conexa_local.ConnectionString = String_de_conexao_local80
       Minha_conexa_local.Open()
+      Try
 
       Dim Campos_tabela_00_local As String
       Dim Campos_tabela_00_01_local As String
@@ -114,9 +115,10 @@ Public Class RubricaDoOrcamento99
          Rubrica99_local.EstadoPT = "NULO"
       End If
 
-      Minha_conexa_local.Close()
-
       Return Rubrica99_local
+      Finally
+         Minha_conexa_local.Close()
+      End Try
    End Function
 
    Function LISTAR_RUBRICAS_DESTE_ORCAMENTO(ByVal CodigoOrcamento50 As String, ByVal Natureza80 As String) As List(Of RubricaDoOrcamento99)
@@ -160,6 +162,7 @@ Public Class RubricaDoOrcamento99
 
       Dim Linha As Integer = 0
 
+      Try
       ' Each row calls BUSCAR_UMA_RUBRICA_ORCAMENTAL, which opens a second connection and runs its
       ' own query while this reader is still open. That means one extra query per line.
       While (_56_OneBlock.Read())
@@ -171,8 +174,9 @@ Public Class RubricaDoOrcamento99
          Rubrica99 = BUSCAR_UMA_RUBRICA_ORCAMENTAL(Id_da_Rubrica_Orcamental)
          _03_Vermelho.Add(Rubrica99)
       End While
-
-      Minha_conexa_local.Close()
+      Finally
+         Minha_conexa_local.Close()
+      End Try
 
       Return _03_Vermelho
    End Function
@@ -222,6 +226,7 @@ Public Class RubricaDoOrcamento99
 
       Dim Linha As Integer = 0
 
+      Try
       While (_56_OneBlock.Read())
          Linha = Linha + 1
          Dim Id_da_Rubrica_Orcamental As String
@@ -230,8 +235,9 @@ Public Class RubricaDoOrcamento99
          Rubrica99 = BUSCAR_UMA_RUBRICA_ORCAMENTAL(Id_da_Rubrica_Orcamental)
          _03_Vermelho.Add(Rubrica99)
       End While
-
-      Minha_conexa_local.Close()
+      Finally
+         Minha_conexa_local.Close()
+      End Try
 
       Return _03_Vermelho
    End Function
