@@ -48,12 +48,15 @@ Public Class SerieDeDocumento
         Comando.Parameters.AddWithValue("?", If(Origem_P_ou_I_ou_M, ""))
         Dim Ler_Dados As OleDbDataReader = Comando.ExecuteReader
 
-        Ler_Dados.Read()
+        Dim Resultado As String
+        Try
+            Ler_Dados.Read()
 
-        Dim Resultado As String = Ler_Dados.GetString(0)
-
-        'Fechar ligacao
-        Conexao.Close()
+            Resultado = Ler_Dados.GetString(0)
+        Finally
+            'Fechar ligacao
+            Conexao.Close()
+        End Try
 
         Return Resultado
     End Function
@@ -225,9 +228,9 @@ Public Class SerieDeDocumento
 
         Dim SerieDoc As New SerieDeDocumento(String_de_conexao_local80)
 
-        ' The check uses the name as given, before any "F" prefix is added, so a training series
-        ' is checked under its unprefixed code.
-        If SerieDoc.ESTA_SERIE_AINDA_NAO_EXISTE(Designacao50) = True Then
+        ' The check uses the code that is stored, so a training series is checked under its
+        ' "F"-prefixed code.
+        If SerieDoc.ESTA_SERIE_AINDA_NAO_EXISTE(If(UCase(Modo_de_Uso50) = "FORMAÇÃO", "F" & Designacao50, Designacao50)) = True Then
 
             'BUSCAR NUMERACAO
             '=========================
@@ -322,10 +325,9 @@ Public Class SerieDeDocumento
         'Definir nome da serie
         '-----------------------------
         Dim NomeDaSerie As String = Now.Year & Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Numeracao, 2)
-        ' The origin character is appended only while the plain year-plus-number code is unused.
-        ' When that code is already taken, the plain code is kept and inserted as it is, and
-        ' nothing checks the suffixed code either.
-        If SerieDoc.ESTA_SERIE_AINDA_NAO_EXISTE(NomeDaSerie) = True Then
+        ' The origin character is appended whenever the suffixed code is unused, whether or not
+        ' the plain year-plus-number code is taken.
+        If SerieDoc.ESTA_SERIE_AINDA_NAO_EXISTE(NomeDaSerie & Origem_P_ou_M_I50) = True Then
             NomeDaSerie = Now.Year & Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Numeracao, 2) & Origem_P_ou_M_I50
         End If
 
@@ -432,16 +434,32 @@ Public Class SerieDeDocumento
         Return True
 
     End Function
+
+    Private Function DESPADRONIZAR_SERIES_DA_MESMA_ORIGEM(ByVal CodigoSerie50 As String) As Boolean
+        Dim Conexao As New OleDbConnection
+        Dim Comando As New OleDbCommand
+        Conexao.ConnectionString = String_de_conexao_local80
+        Conexao.Open()
+
+        Dim Filtro As String = " WHERE OrigemDoDocumento IN (SELECT OrigemDoDocumento FROM tb100SerieDeDocumentos WHERE CodigoSerie = ?)"
+        Comando.CommandText = "UPDATE tb100SerieDeDocumentos SET EhPadrao = False" & Filtro
+        Comando.CommandType = CommandType.Text
+        Comando.Connection = Conexao
+        Comando.Parameters.AddWithValue("?", If(CodigoSerie50, ""))
+        Comando.ExecuteNonQuery()
+        Conexao.Close()
+
+        Return True
+    End Function
     ''' <summary>
-    ''' Clears EhPadrao on every series of every origin, then sets it on this code. After success
-    ''' exactly one row in the table is default, so BUSCAR_NOME_DASERIE_PADRAO23 finds a row only
-    ''' for this series' origin. The two updates run separately, so if the code matches no row, no
-    ''' series is left as default.
+    ''' Clears EhPadrao on every series of this code's origin, then sets it on this code. After
+    ''' success exactly one series of that origin is default, and defaults of other origins are
+    ''' kept. The two updates run separately, so if the code matches no row, no series is changed.
     ''' </summary>
     Function PADRONIZAR_UMA_SERIE(ByVal CodigoSerie50 As String) As Boolean
 
 
-        Dim DespadronizarTodasSeries = DESPADRONIZAR_TODAS_SERIES()
+        Dim DespadronizarSeriesDaOrigem = DESPADRONIZAR_SERIES_DA_MESMA_ORIGEM(CodigoSerie50)
 
 
         Dim Conexao As New OleDbConnection
@@ -529,22 +547,24 @@ Public Class SerieDeDocumento
 
         'Fazer as atribuicoes
         '====================================================================
-        Ler_Dados.Read()
         Dim SerieResultante As New SerieDeDocumento(String_de_conexao_local80)
-        SerieResultante.Numeracao = 0
-        SerieResultante.Codigo_Serie = Ler_Dados.GetString(0)
-        SerieResultante.Comentarios = Ler_Dados.GetString(1)
-        SerieResultante.Foi_excluido = Ler_Dados.GetBoolean(2)
-        SerieResultante.Periodicidade = Ler_Dados(3)
-        SerieResultante.Data_Inicio = Ler_Dados(4)
-        SerieResultante.Data_Fim = Ler_Dados(5)
-        SerieResultante.Modo_de_uso = Ler_Dados(6)
-        SerieResultante.Foi_descontinuado = Ler_Dados(7)
-        ' Runs on a second connection while this reader is still open.
-        SerieResultante.Ligacoes = QUANTOS_IPOS_DE_DOC_ESTAO_LIGADOS(SerieResultante.Codigo_Serie)
-
-        'Fechar ligacao
-        Conexao.Close()
+        Try
+            Ler_Dados.Read()
+            SerieResultante.Numeracao = 0
+            SerieResultante.Codigo_Serie = Ler_Dados.GetString(0)
+            SerieResultante.Comentarios = Ler_Dados.GetString(1)
+            SerieResultante.Foi_excluido = Ler_Dados.GetBoolean(2)
+            SerieResultante.Periodicidade = Ler_Dados(3)
+            SerieResultante.Data_Inicio = Ler_Dados(4)
+            SerieResultante.Data_Fim = Ler_Dados(5)
+            SerieResultante.Modo_de_uso = Ler_Dados(6)
+            SerieResultante.Foi_descontinuado = Ler_Dados(7)
+            ' Runs on a second connection while this reader is still open.
+            SerieResultante.Ligacoes = QUANTOS_IPOS_DE_DOC_ESTAO_LIGADOS(SerieResultante.Codigo_Serie)
+        Finally
+            'Fechar ligacao
+            Conexao.Close()
+        End Try
 
         Return SerieResultante
     End Function
