@@ -35,6 +35,7 @@ Public Class Seriedor
         ' OLE DB binds ? placeholders by position, so the parameter name is not used. A null id is
         ' sent as an empty string.
         Cmd1.Parameters.AddWithValue("?", If(IdTipoDoc50, ""))
+        Try
         rs = Cmd1.ExecuteReader
         ' If no row matches the type, Read returns False and the GetString calls below throw.
         rs.Read()
@@ -47,7 +48,9 @@ Public Class Seriedor
         ' 'Vazio' under the database's own comparison rules. All three series must be set for the
         ' flag to be True.
         Slista.Todas_series_em_dia = UCase(Slista.Serie_da_aplicacao) <> "VAZIO" And UCase(Slista.Serie_Manual) <> "VAZIO" And UCase(Slista.Serie_Integrada) <> "VAZIO"
+        Finally
         Cnn1.Close()
+        End Try
         Return Slista
     End Function
 
@@ -129,12 +132,15 @@ Public Class Seriedor
         Cmd1.CommandType = CommandType.Text
         Cmd1.Connection = Cnn1
         Cmd1.Parameters.AddWithValue("?", If(IdTipoDoc50, ""))
+        Try
         rs = Cmd1.ExecuteReader
         rs.Read()
 
         RetorEsteValor = rs.GetString(0)
 
+        Finally
         Cnn1.Close()
+        End Try
         Return RetorEsteValor
     End Function
     Public Shared Function BUSCAR_SERIE_MANUAL_DESTE_DOCUMENTO(ByVal StConexao80 As String, ByVal IdTipoDoc50 As String) As String
@@ -156,12 +162,15 @@ Public Class Seriedor
         Cmd1.CommandType = CommandType.Text
         Cmd1.Connection = Cnn1
         Cmd1.Parameters.AddWithValue("?", If(IdTipoDoc50, ""))
+        Try
         rs = Cmd1.ExecuteReader
         rs.Read()
 
         RetorEsteValor = rs.GetString(0)
 
+        Finally
         Cnn1.Close()
+        End Try
         Return RetorEsteValor
     End Function
     Public Shared Function BUSCAR_SERIE_INTEGRADO_DESTE_DOCUMENTO(ByVal StConexao80 As String, ByVal IdTipoDoc50 As String) As String
@@ -183,12 +192,15 @@ Public Class Seriedor
         Cmd1.CommandType = CommandType.Text
         Cmd1.Connection = Cnn1
         Cmd1.Parameters.AddWithValue("?", If(IdTipoDoc50, ""))
+        Try
         rs = Cmd1.ExecuteReader
         rs.Read()
 
         RetorEsteValor = rs.GetString(0)
 
+        Finally
         Cnn1.Close()
+        End Try
         Return RetorEsteValor
     End Function
 
