@@ -27,6 +27,7 @@ Public Class Seriedor17
         cmd.CommandType = CommandType.Text
         cmd.Connection = cnn
         cmd.Parameters.AddWithValue("?", If(IdTipoDoc50, ""))
+        Try
         Dim TabelaDeDadosTemp = cmd.ExecuteReader
         TabelaDeDadosTemp.Read()
 
@@ -37,9 +38,10 @@ Public Class Seriedor17
         serai.Serie_Integrada = TabelaDeDadosTemp.GetString(2)
         serai.Todas_series_em_dia = (UCase(serai.Serie_da_aplicacao) <> "VAZIO" And UCase(serai.Serie_Manual) <> "VAZIO" And UCase(serai.Serie_Integrada) <> "VAZIO")
 
-        cnn.Close()
-
         Return serai
+        Finally
+            cnn.Close()
+        End Try
 
     End Function
 
@@ -117,13 +119,16 @@ Public Class Seriedor17
         cmd.CommandType = CommandType.Text
         cmd.Connection = cnn
         cmd.Parameters.AddWithValue("?", If(IdTipoDoc50, ""))
+        Try
         Dim TabelaDeDadosTemp = cmd.ExecuteReader
         TabelaDeDadosTemp.Read()
         Dim serie_do_teto_documento As String
         serie_do_teto_documento = TabelaDeDadosTemp.GetString(0)
-        cnn.Close()
 
         Return serie_do_teto_documento
+        Finally
+            cnn.Close()
+        End Try
 
     End Function
 
@@ -148,13 +153,16 @@ Public Class Seriedor17
         cmd.CommandType = CommandType.Text
         cmd.Connection = cnn
         cmd.Parameters.AddWithValue("?", If(IdTipoDoc50, ""))
+        Try
         Dim TabelaDeDadosTemp = cmd.ExecuteReader
         TabelaDeDadosTemp.Read()
         Dim serie_do_teto_documento As String
         serie_do_teto_documento = TabelaDeDadosTemp.GetString(0)
-        cnn.Close()
 
         Return serie_do_teto_documento
+        Finally
+            cnn.Close()
+        End Try
 
     End Function
 
@@ -178,13 +186,16 @@ Public Class Seriedor17
         cmd.CommandType = CommandType.Text
         cmd.Connection = cnn
         cmd.Parameters.AddWithValue("?", If(IdTipoDoc50, ""))
+        Try
         Dim TabelaDeDadosTemp = cmd.ExecuteReader
         TabelaDeDadosTemp.Read()
         Dim serie_do_teto_documento As String
         serie_do_teto_documento = TabelaDeDadosTemp.GetString(0)
-        cnn.Close()
 
         Return serie_do_teto_documento
+        Finally
+            cnn.Close()
+        End Try
 
     End Function
 
