@@ -90,9 +90,10 @@ Public Class Servico
 
         Dim Dr As OleDbDataReader = Cmd.ExecuteReader
 
-        Dr.Read()
-
         Dim ServicoLocal As New Servico(String_de_conexao_local80)
+
+        Try
+            Dr.Read()
 
         With ServicoLocal
             ' Dr(0) to Dr(29) follow the order of Parte11 to Parte18, and Dr(29) is the category's
@@ -147,7 +148,9 @@ Public Class Servico
 
         End With
 
-        Conn.Close()
+        Finally
+            Conn.Close()
+        End Try
 
         Return ServicoLocal
 
@@ -698,11 +701,15 @@ Public Class Servico
 
         Dim Dr As OleDbDataReader = cmd.ExecuteReader
 
-        Dr.Read()
+        Dim MeuServico As String
 
-        Dim MeuServico As String = Dr.GetString(0)
+        Try
+            Dr.Read()
 
-        conn.Close()
+            MeuServico = Dr.GetString(0)
+        Finally
+            conn.Close()
+        End Try
 
         Return MeuServico
 
@@ -777,11 +784,15 @@ Public Class Servico
 
         Dim Dr As OleDbDataReader = Cmd.ExecuteReader
 
-        Dr.Read()
+        Dim MeuServico As String
 
-        Dim MeuServico As String = Dr(0)
+        Try
+            Dr.Read()
 
-        Conn.Close()
+            MeuServico = Dr(0)
+        Finally
+            Conn.Close()
+        End Try
 
         Return MeuServico
 
@@ -972,11 +983,13 @@ Public Class Servico
 
         Dim Dr As OleDbDataReader = Cmd.ExecuteReader
 
-        Dr.Read()
+        Try
+            Dr.Read()
 
-        BB = Dr.GetBoolean(0)
-
-        Conn.Close()
+            BB = Dr.GetBoolean(0)
+        Finally
+            Conn.Close()
+        End Try
 
         Return BB
 
@@ -1001,11 +1014,15 @@ Public Class Servico
 
         Dim Dr As OleDbDataReader = cmd.ExecuteReader
 
-        Dr.Read()
+        Dim MeuServico As String
 
-        Dim MeuServico As String = Dr.GetString(0)
+        Try
+            Dr.Read()
 
-        conn.Close()
+            MeuServico = Dr.GetString(0)
+        Finally
+            conn.Close()
+        End Try
 
         Return MeuServico
 
@@ -1029,11 +1046,15 @@ Public Class Servico
 
         Dim Dr As OleDbDataReader = cmd.ExecuteReader
 
-        Dr.Read()
+        Dim MeuServico As String
 
-        Dim MeuServico As String = Dr.GetString(0)
+        Try
+            Dr.Read()
 
-        conn.Close()
+            MeuServico = Dr.GetString(0)
+        Finally
+            conn.Close()
+        End Try
 
         Return MeuServico
 
