@@ -396,11 +396,10 @@ Public Class Servico
         GarantiaSN = False
 
 
-        ' Argument seven here is Garantia50, so unidades (1) is stored as TempoDeGarantia 1.
         ' Vale_Iva50 reaches the callee as the text "True", and CBool turns it back into a
         ' Boolean. Preco_de_Venda80 is text converted to Double, so it must parse under the
         ' current culture.
-        ADICIONAR_IMPORTADO1 = ADICIONAR_SERVICO1("Novo", Designacao80, CodigoCategoria80, Inicio, Preco_de_Venda80, Vale_Iva50, unidades, EmPromocao50, Desconto50, cOD_iMPOSTO88, Codigo_ImpostoAGT80, Nome_Imposto80, Taxa_Iva80, Codigo_Motivo80, Motivo88, Codigo_cat_ImpostoAGT80, "Vazio", "Vazio", "Padrao")
+        ADICIONAR_IMPORTADO1 = ADICIONAR_SERVICO1("Novo", Designacao80, CodigoCategoria80, Inicio, Preco_de_Venda80, Vale_Iva50, Garantia50, EmPromocao50, Desconto50, cOD_iMPOSTO88, Codigo_ImpostoAGT80, Nome_Imposto80, Taxa_Iva80, Codigo_Motivo80, Motivo88, Codigo_cat_ImpostoAGT80, "Vazio", "Vazio", "Padrao")
 
         ' Both branches leave the returned value as the code produced by ADICIONAR_SERVICO1.
         If ADICIONAR_IMPORTADO1 = "Vazio" Then
@@ -926,8 +925,7 @@ Public Class Servico
     End Function
 
     ''' <summary>
-    ''' The category test is "&lt;&gt;", so this only counts rows with the same name that are
-    ''' neither this service nor in the given category.
+    ''' Counts rows with the same name in the given category, other than this service.
     ''' </summary>
     Public Function EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE(ByVal Nome_do_Produto50 As String, ByVal cODIGO_DO_pRODUTO50 As String, ByVal cODIGO_cATEGORIA50 As String) As Boolean
 
@@ -938,7 +936,7 @@ Public Class Servico
         Conn.ConnectionString = String_de_conexao_local80
         Conn.Open()
 
-        Query = "SELECT COUNT(Codigoservico) FROM tb011Servicos WHERE Designacao = ? AND Codigoservico <> ? AND CodigoCategoriaServico <> ?"
+        Query = "SELECT COUNT(Codigoservico) FROM tb011Servicos WHERE Designacao = ? AND Codigoservico <> ? AND CodigoCategoriaServico = ?"
 
         Cmd.CommandText = Query
         AdicionarParametro(Cmd, Nome_do_Produto50)

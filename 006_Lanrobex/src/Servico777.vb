@@ -73,6 +73,7 @@ Public Class Servico777
         Dim Coman1 As New OleDbCommand
         CoNex1.ConnectionString = String_de_conexao_local80
         CoNex1.Open()
+        Try
         Coman1.CommandText = QuerI1
         Coman1.CommandType = CommandType.Text
         Coman1.Connection = CoNex1
@@ -119,9 +120,10 @@ Public Class Servico777
         Servico.Valor_Iva = Servico.Preco_Com_Desconto_Sem_IVA * (Servico.TaxaDoImposto / 100)
         Servico.Preco_Com_Desconto_Com_IVA = Servico.Preco_Com_Desconto_Sem_IVA + Servico.Valor_Iva
 
-        CoNex1.Close()
-
         Return Servico
+        Finally
+            CoNex1.Close()
+        End Try
     End Function
     ''' <summary>
     ''' The connection string is the only state the data-access methods need. Instances created for
@@ -225,7 +227,7 @@ Public Class Servico777
 
         ' Preco_de_Venda80 is text converted implicitly to the Double parameter, so non-numeric
         ' text throws InvalidCastException before anything is inserted.
-        Dim Codigo_Servico As String = ADICIONAR_SERVICO1(Designacao80, CodigoCategoria80, Comentario80, Preco_de_Venda80, Vale_Iva, Quantidade_Grossista80,
+        Dim Codigo_Servico As String = ADICIONAR_SERVICO1(Designacao80, CodigoCategoria80, Comentario80, Preco_de_Venda80, Vale_Iva, Garantia80,
                                         Descontado80, Desconto_de_Promocao80, cOD_iMPOSTO88, Codigo_ImpostoAGT80, Nome_Imposto80, Taxa_Iva80, Codigo_Motivo80,
                                         Motivo88, Codigo_cat_ImpostoAGT80)
 
@@ -472,10 +474,12 @@ Public Class Servico777
         Dim Leitor As OleDbDataReader = Coman1.ExecuteReader
         Leitor.Read()
 
-        Dim Codigo_de_produto88 As String = Leitor.GetString(0)
-
-        CoNex1.Close()
-        Return Codigo_de_produto88
+        Try
+            Dim Codigo_de_produto88 As String = Leitor.GetString(0)
+            Return Codigo_de_produto88
+        Finally
+            CoNex1.Close()
+        End Try
     End Function
 
     Function LISTAR_TODOS_SERVICOS(Filtro_Estatico_Aliase_S_com_espaco_e_AND50 As String, Ordenaca50 As String) As List(Of Servico777)
@@ -654,7 +658,7 @@ Public Class Servico777
         CoNex1.Open()
 
         Dim Quer1 As String = "SELECT COUNT(Codigoservico) FROM tb011Servicos WHERE Designacao = ? AND Codigoservico <> ?" &
-               " AND CodigoCategoriaServico <> ?"
+               " AND CodigoCategoriaServico = ?"
         Coman1.CommandText = Quer1
         Coman1.CommandType = CommandType.Text
         Coman1.Connection = CoNex1
