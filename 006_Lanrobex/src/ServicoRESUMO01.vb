@@ -29,6 +29,7 @@ Public Class ServicoRESUMO01
         Dim p2 As String = ""
         Dim p3 As String = p1 & p2
 
+        Try
         Dim Sql01 As String = "SELECT " & p3 & " FROM tb07Servicos"
 
         COMANDO.CommandText = Sql01
@@ -63,9 +64,10 @@ Public Class ServicoRESUMO01
             lista.Add(Objecto)
         End While
 
-        Conexão.Close()
-
         Return lista
+        Finally
+            Conexão.Close()
+        End Try
     End Function
     Function LISTAR_TODOS_PRODUTOS_POR_NOME(DesignacaoFiltro50 As String) As List(Of ServicoRESUMO01)
         Dim sRepositorio As New CategoriaServico(String_de_conexao_local80)
@@ -80,6 +82,7 @@ Public Class ServicoRESUMO01
         Dim p2 As String = ""
         Dim p3 As String = p1 & p2
 
+        Try
         Dim Sql01 As String = "SELECT " & p3 & " FROM tb07Servicos WHERE Designacao LIKE ?"
 
         COMANDO.CommandText = Sql01
@@ -110,8 +113,10 @@ Public Class ServicoRESUMO01
             lista.Add(Objecto)
         End While
 
-        Conexão.Close()
         Return lista
+        Finally
+            Conexão.Close()
+        End Try
     End Function
 
 End Class
