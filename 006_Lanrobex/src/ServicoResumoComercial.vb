@@ -26,6 +26,7 @@ Public Class ServicoResumoComercial
 
         Conexão.ConnectionString = String_de_conexao_local80
         Conexão.Open()
+        Try
 
         'Zona 03 (Construçao da string de Comando)
         'Filtros de Linhas a Seleccionar
@@ -47,7 +48,9 @@ Public Class ServicoResumoComercial
         R = COMANDO.ExecuteReader
 
         'Zona 05 (Exercution)
-        R.Read()
+        If Not R.Read() Then
+            Return Nothing
+        End If
 
         Dim Objecto = New ServicoResumoComercial(String_de_conexao_local80)
         Objecto.Id = R.GetString(0)
@@ -58,9 +61,10 @@ Public Class ServicoResumoComercial
         ' GetDouble requires PrecoEstatico to be stored as a double-precision column.
         Objecto.PRECO_ESTATICO = R.GetDouble(2)
 
-        Conexão.Close()
-
         Return Objecto
+        Finally
+            Conexão.Close()
+        End Try
     End Function
 
 End Class
