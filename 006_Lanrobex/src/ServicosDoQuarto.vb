@@ -2,8 +2,7 @@ Imports Torvalor
 Imports System.Data.OleDb
 ''' <summary>
 ''' Data access for tb17ServicosDoQuarto; the same class holds one record's fields and runs the
-''' queries. Every method opens its own connection from the constructor's string and closes it only
-''' on the normal path, so an exception before Close leaves that connection open.
+''' queries. Every method opens its own connection from the constructor's string.
 ''' </summary>
 Public Class ServicosDoQuarto
     Public Property NumeroOrdem As Integer
@@ -63,6 +62,7 @@ Public Class ServicosDoQuarto
         ' the order of the ? marks in the SQL. A Nothing argument is sent as an empty string.
         Comando_a_ser_executado.Parameters.AddWithValue("?", If(IdServQuarto50, ""))
 
+        Try
         Ligacao_com_Bando_de_dados = Comando_a_ser_executado.ExecuteReader()
         ' The result of Read is not checked: when no row matches, the first Item read below throws
         ' instead of returning Nothing.
@@ -85,9 +85,10 @@ Public Class ServicosDoQuarto
         servico_do_quarto1.NomeCategoria = Ligacao_com_Bando_de_dados.Item(6)
         servico_do_quarto1.NomServicoGeral = Ligacao_com_Bando_de_dados.Item(7)
 
-        Conexao_Com_Banco_De_Dados.Close()
-
         Return servico_do_quarto1
+        Finally
+        Conexao_Com_Banco_De_Dados.Close()
+        End Try
 
     End Function
 
@@ -109,6 +110,7 @@ Public Class ServicosDoQuarto
         ' the value returned to the caller.
         Dim CodigoCU As String = "SQT" & numeracao1
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
@@ -148,6 +150,7 @@ Public Class ServicosDoQuarto
         leitor = Comando_a_ser_executado.ExecuteReader()
         Conexao_Com_Banco_De_Dados.Close()
         Return CodigoCU
+        End Using
     End Function
 
     ''' <summary>
@@ -165,6 +168,7 @@ Public Class ServicosDoQuarto
 
         servicoverificar = servico1.BUSCAR_UM_SERVICO_POR_CODIGO(IdServico50)
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
@@ -199,6 +203,7 @@ Public Class ServicosDoQuarto
         ' Returns True only when exactly one row changed. An unknown code gives 0 and False.
         ' Duplicate codes also give False, even though every matching row was updated.
         If storno = 1 Then Return True Else Return False
+        End Using
     End Function
 
     Public Function EXCLUIR_PARA_RECICLAGEM(ByVal IdAutocarro50 As String) As Boolean
@@ -208,12 +213,13 @@ Public Class ServicosDoQuarto
         Dim leitor As OleDbDataReader
         Dim storno As Integer
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
         ' Recycling only flags the row. It stays in the table and is still counted by
         ' QUANTOS_autocarros_EXISTEM(-1) and by the recycle count.
-        sqlstring = "UPDATE tb17ServicosDoQuarto SET Excluido = True WHERE CodigoQuarto = ?"
+        sqlstring = "UPDATE tb17ServicosDoQuarto SET Excluido = True WHERE CodigoServicoDoQuarto = ?"
 
         Comando_a_ser_executado.CommandText = sqlstring
         Comando_a_ser_executado.CommandType = CommandType.Text
@@ -225,6 +231,7 @@ Public Class ServicosDoQuarto
 
         ' Returns True only when exactly one row was flagged.
         If storno = 1 Then Return True Else Return False
+        End Using
     End Function
 
     Public Function EXCLUIR_DEFINITIVAMENTE_POR_CODIGO(ByVal IdAutocarro50 As String) As Boolean
@@ -234,10 +241,11 @@ Public Class ServicosDoQuarto
         Dim leitor As OleDbDataReader
         Dim storno As Integer
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
-        sqlstring = "DELETE FROM tb17ServicosDoQuarto WHERE CodigoQuarto = ?"
+        sqlstring = "DELETE FROM tb17ServicosDoQuarto WHERE CodigoServicoDoQuarto = ?"
 
         Comando_a_ser_executado.CommandText = sqlstring
         Comando_a_ser_executado.CommandType = CommandType.Text
@@ -248,6 +256,7 @@ Public Class ServicosDoQuarto
         Conexao_Com_Banco_De_Dados.Close()
         ' Returns True only when exactly one row was removed.
         If storno = 1 Then Return True Else Return False
+        End Using
     End Function
     Public Function EXCLUIR_DEFINITIVAMENTE_TODOS() As Boolean
         Dim sqlstring As String
@@ -260,6 +269,7 @@ Public Class ServicosDoQuarto
         ' -1 counts every row, recycled or not, to compare with what the DELETE removes.
         Total = QUANTOS_autocarros_EXISTEM(-1)
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
@@ -276,6 +286,7 @@ Public Class ServicosDoQuarto
         ' An empty table gives 0 = 0 and True. A row added between the count and the DELETE is
         ' deleted as well, but it makes the counts differ, so the method returns False.
         If storno = Total Then Return True Else Return False
+        End Using
     End Function
 
     Public Function EXCLUIR_DEFINITIVAMENTE_TODOS_que_estao_na_reciclagem() As Boolean
@@ -289,6 +300,7 @@ Public Class ServicosDoQuarto
         ' Counts only recycled rows, the same set the DELETE below removes.
         Total = QUANTOS_autocarros_EXISTEM_NA_RECICLAGEM()
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
@@ -304,6 +316,7 @@ Public Class ServicosDoQuarto
         ' Same comparison as above, limited to recycled rows. With nothing recycled it returns
         ' True.
         If storno = Total Then Return True Else Return False
+        End Using
     End Function
 
     Public Function EXISTE_UM_AUTOCARRO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal cODIGOpRODUTO50 As String, Codigo_de_Barras50 As String) As Boolean
@@ -314,6 +327,7 @@ Public Class ServicosDoQuarto
         Dim storno As Integer
         Dim Condicao1 As String
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
 
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
@@ -339,6 +353,7 @@ Public Class ServicosDoQuarto
         If storno > 0 Then ja_existe = True Else ja_existe = False
 
         Return ja_existe
+        End Using
     End Function
 
     Public Function JA_EXISTE_UM_AUTOCARRO_COM_ESTE_nome_Realmente1(ByVal NomeAutocarro50 As String) As String
@@ -349,11 +364,12 @@ Public Class ServicosDoQuarto
         Dim storno As Integer
         Dim Filtro As String
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
-        Filtro = " WHERE Designacao = ?"
-        sqlstring = "SELECT COUNT(CodigoQuarto) FROM tb17ServicosDoQuarto" + Filtro + ""
+        Filtro = " WHERE DesignacaoDoServico = ?"
+        sqlstring = "SELECT COUNT(CodigoServicoDoQuarto) FROM tb17ServicosDoQuarto" + Filtro + ""
 
         Comando_a_ser_executado.CommandText = sqlstring
         Comando_a_ser_executado.CommandType = CommandType.Text
@@ -366,6 +382,7 @@ Public Class ServicosDoQuarto
         ' The function is declared As String, so the Boolean comes back as the text "True" or
         ' "False".
         Return storno > 0
+        End Using
     End Function
 
     ''' <summary>
@@ -380,6 +397,7 @@ Public Class ServicosDoQuarto
         Dim STemEstaCategoria As String
 
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
@@ -403,6 +421,7 @@ Public Class ServicosDoQuarto
         Conexao_Com_Banco_De_Dados.Close()
         Return S
 
+        End Using
     End Function
 
     Public Function BUSCAR_CODIGO_DO_SERVICO_DO_QUARTO_POR_NOME_E_categoria(ByVal IdCategoria50 As String, ByVal NomeServicoDoQuarto50 As String) As String
@@ -413,6 +432,7 @@ Public Class ServicosDoQuarto
         Dim NomeAExtrair As String
 
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
@@ -437,6 +457,7 @@ Public Class ServicosDoQuarto
         Conexao_Com_Banco_De_Dados.Close()
 
         Return NomeAExtrair
+        End Using
     End Function
 
     ''' <summary>
@@ -451,6 +472,7 @@ Public Class ServicosDoQuarto
         Dim NomeAExtrair As String
 
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
@@ -468,6 +490,7 @@ Public Class ServicosDoQuarto
         Conexao_Com_Banco_De_Dados.Close()
 
         Return NomeAExtrair
+        End Using
     End Function
 
     Public Function LISTAR_TODOS_NOMES_DO_SERVICOS_DESTA_CATEGORIA(ByVal IdcatQuarto50 As String) As List(Of String)
@@ -481,6 +504,7 @@ Public Class ServicosDoQuarto
         Dim ExistePedidoDeFiltro1 As Boolean
 
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
@@ -503,6 +527,7 @@ Public Class ServicosDoQuarto
         End While
         Conexao_Com_Banco_De_Dados.Close()
         Return Nomes
+        End Using
     End Function
 
     ''' <summary>
@@ -531,6 +556,7 @@ Public Class ServicosDoQuarto
         End If
 
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
@@ -562,6 +588,7 @@ Public Class ServicosDoQuarto
         End While
         Conexao_Com_Banco_De_Dados.Close()
         Return Servicos_do_quarto
+        End Using
     End Function
 
     Public Function BUSCAR_lotacao_DE_UM_autocarro(ByVal IdAutocarro50 As String) As Integer
@@ -572,6 +599,7 @@ Public Class ServicosDoQuarto
         Dim Lotacao As Integer
 
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
@@ -585,6 +613,7 @@ Public Class ServicosDoQuarto
         Lotacao = leitor.Item(0)
         Conexao_Com_Banco_De_Dados.Close()
         Return Lotacao
+        End Using
     End Function
 
 
@@ -601,6 +630,7 @@ Public Class ServicosDoQuarto
         Dim autocarrosIcluidos As String
 
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
@@ -622,6 +652,7 @@ Public Class ServicosDoQuarto
 
         Conexao_Com_Banco_De_Dados.Close()
         Return Numero_de_autocarros
+        End Using
     End Function
 
     Public Function QUANTOS_autocarros_EXISTEM_NA_RECICLAGEM() As Integer
@@ -633,13 +664,14 @@ Public Class ServicosDoQuarto
         Dim autocarrosIcluidos As String
 
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
 
         ' Rows flagged by EXCLUIR_PARA_RECICLAGEM are the ones counted here.
         autocarrosIcluidos = " where Excluido = True"
-        Sqlstring = "SELECT Count(CodigoQuarto) FROM tb17ServicosDoQuarto" + autocarrosIcluidos + ""
+        Sqlstring = "SELECT Count(CodigoServicoDoQuarto) FROM tb17ServicosDoQuarto" + autocarrosIcluidos + ""
 
 
         Sqlstring = Sqlstring
@@ -652,6 +684,7 @@ Public Class ServicosDoQuarto
 
         Conexao_Com_Banco_De_Dados.Close()
         Return Numero_de_autocarros
+        End Using
     End Function
     Public Function EXISTE_UM_autocarro_COM_ESTE_NOME_ALEM_DESTE(ByVal NomeAutocarro50 As String, ByVal IdAutocarro50 As String) As Boolean
         Dim sqlstring As String
@@ -661,13 +694,14 @@ Public Class ServicosDoQuarto
         Dim qualquercoisa As Integer
         Dim Condicao1 As String
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
         ' Leaving out the row with the given code lets a record keep its own name when edited
         ' without counting as a duplicate. The name is bound first, then the code.
-        Condicao1 = " WHERE Designacao = ? AND CodigoQuarto <> ?"
-        sqlstring = "SELECT COUNT(CodigoQuarto) FROM tb17ServicosDoQuarto" + Condicao1 + ""
+        Condicao1 = " WHERE DesignacaoDoServico = ? AND CodigoServicoDoQuarto <> ?"
+        sqlstring = "SELECT COUNT(CodigoServicoDoQuarto) FROM tb17ServicosDoQuarto" + Condicao1 + ""
         Comando_a_ser_executado.CommandText = sqlstring
         Comando_a_ser_executado.CommandType = CommandType.Text
         Comando_a_ser_executado.Connection = Conexao_Com_Banco_De_Dados
@@ -678,6 +712,7 @@ Public Class ServicosDoQuarto
         qualquercoisa = leitor.GetInt32(0)
         Conexao_Com_Banco_De_Dados.Close()
         Return qualquercoisa > 0
+        End Using
     End Function
 
     Public Function EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE(ByVal NomeAutocarro50 As String, ByVal IdAutocarro50 As String, ByVal IdCategoria50 As String) As Boolean
@@ -694,10 +729,11 @@ Public Class ServicosDoQuarto
         Dim Nome_do_autocar As String
 
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
-        sqlstring = "SELECT Designacao FROM tb17ServicosDoQuarto WHERE CodigoQuarto = ?"
+        sqlstring = "SELECT DesignacaoDoServico FROM tb17ServicosDoQuarto WHERE CodigoServicoDoQuarto = ?"
         Comando_a_ser_executado.CommandText = sqlstring
         Comando_a_ser_executado.CommandType = CommandType.Text
         Comando_a_ser_executado.Connection = Conexao_Com_Banco_De_Dados
@@ -708,6 +744,7 @@ Public Class ServicosDoQuarto
         Nome_do_autocar = leitor.GetString(0)
         Conexao_Com_Banco_De_Dados.Close()
         Return Nome_do_autocar
+        End Using
     End Function
 
     Public Function LISTAR_TODOS_NOMES_DE_SERVICOS_DO_QUARTO() As List(Of String)
@@ -719,12 +756,13 @@ Public Class ServicosDoQuarto
         Dim StringAExtrair As String
 
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
 
         ' Lists every row, recycled ones included, in the order the database returns them.
-        Comando_a_ser_executado.CommandText = "SELECT Designacao FROM tb17ServicosDoQuarto"
+        Comando_a_ser_executado.CommandText = "SELECT DesignacaoDoServico FROM tb17ServicosDoQuarto"
         Comando_a_ser_executado.CommandType = CommandType.Text
         Comando_a_ser_executado.Connection = Conexao_Com_Banco_De_Dados
         Ligacao_com_Bando_de_dados = Comando_a_ser_executado.ExecuteReader()
@@ -736,6 +774,7 @@ Public Class ServicosDoQuarto
         End While
         Conexao_Com_Banco_De_Dados.Close()
         Return autocarroS
+        End Using
     End Function
 
     ''' <summary>
@@ -751,6 +790,7 @@ Public Class ServicosDoQuarto
         Dim StringAExtrair As String
 
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
@@ -770,6 +810,7 @@ Public Class ServicosDoQuarto
         End While
         Conexao_Com_Banco_De_Dados.Close()
         Return autocarroS
+        End Using
     End Function
 
     Public Function LISTAR_TODOS_CODIGOS_DOS_autocarro() As List(Of String)
@@ -781,10 +822,11 @@ Public Class ServicosDoQuarto
         Dim StringAExtrair As String
 
         Conexao_Com_Banco_De_Dados = New OleDbConnection
+        Using Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado = New OleDbCommand
         Conexao_Com_Banco_De_Dados.ConnectionString = String_de_conexao_local80
         Conexao_Com_Banco_De_Dados.Open()
-        Comando_a_ser_executado.CommandText = "SELECT CodigoAutocarro FROM tb17ServicosDoQuarto"
+        Comando_a_ser_executado.CommandText = "SELECT CodigoServicoDoQuarto FROM tb17ServicosDoQuarto"
         Comando_a_ser_executado.CommandType = CommandType.Text
         Comando_a_ser_executado.Connection = Conexao_Com_Banco_De_Dados
         Ligacao_com_Bando_de_dados = Comando_a_ser_executado.ExecuteReader()
@@ -796,6 +838,7 @@ Public Class ServicosDoQuarto
         End While
         Conexao_Com_Banco_De_Dados.Close()
         Return autocarroS
+        End Using
     End Function
 
 
