@@ -94,9 +94,9 @@ Public Class ServicosRealizadosDeUmaPSPROF
         ' so that text follows the current culture's number and date format.
         Dim Value22 As String = "'" & PU50 & "', " & Quantidade50 & ", '" & CMV50 & "', '" & Imposto50 & "',"
         Dim Value33 As String = "'" & Taxa_Iva50 & "', '" & DataRegisto50 & "', ?, '" & Desconto_Unitario50 & "',"
-        ' DescontoComercial gets the same Desconto_Unitario50 as ValorDesconto.
+        ' DescontoComercial gets DescontoCome50.
         ' BUSCAR_PRECO_TOTAL_DE_UMA_VENDA later multiplies this column by the quantity.
-        Dim Value44 As String = "?, ?, ?, '" & Desconto_Unitario50 & "',"
+        Dim Value44 As String = "?, ?, ?, '" & DescontoCome50 & "',"
         Dim Value55 As String = "" & Garantia50 & ", ?, ?, ?,"
         ' MarcadoParaNc is always False here, and Aux1, Aux2 and CaracteristicasXML1 always get
         ' "0".
@@ -130,8 +130,11 @@ Public Class ServicosRealizadosDeUmaPSPROF
             .AddWithValue("?", If(Caracteristica1, ""))
         End With
         Dim Leitor As OleDbDataReader
-        Leitor = Comando.ExecuteReader
-        Conexao.Close()
+        Try
+            Leitor = Comando.ExecuteReader
+        Finally
+            Conexao.Close()
+        End Try
     End Sub
 
     Function EXCLUIR_ITEM(Codigo_Venda50 As String, Codigo_do_Servoco50 As String) As Boolean
@@ -149,9 +152,13 @@ Public Class ServicosRealizadosDeUmaPSPROF
         Comando.Parameters.AddWithValue("?", If(Codigo_Venda50, ""))
         Comando.Parameters.AddWithValue("?", If(Codigo_do_Servoco50, ""))
         Dim leitor As OleDbDataReader
-        leitor = Comando.ExecuteReader
-        Dim QtdIntens As Integer = leitor.RecordsAffected
-        Conexao.Close()
+        Dim QtdIntens As Integer
+        Try
+            leitor = Comando.ExecuteReader
+            QtdIntens = leitor.RecordsAffected
+        Finally
+            Conexao.Close()
+        End Try
         ' Returns True when at least one row was removed, and False when nothing matched.
         If QtdIntens >= 1 Then Return True Else Return False
     End Function
@@ -177,6 +184,7 @@ Public Class ServicosRealizadosDeUmaPSPROF
         Comando.Parameters.AddWithValue("?", If(Id_Venda50, ""))
         Comando.Parameters.AddWithValue("?", If(Id_Servico50, ""))
         Dim leitor As OleDbDataReader
+        Try
         leitor = Comando.ExecuteReader
         Dim QtdIntens As Integer = leitor.RecordsAffected
         ' Every matching row is updated. The message appears whenever the count is not exactly
@@ -186,7 +194,9 @@ Public Class ServicosRealizadosDeUmaPSPROF
         Else
             MessageBox.Show("Falha ao tentar Indrementar!")
         End If
-        Conexao.Close()
+        Finally
+            Conexao.Close()
+        End Try
     End Sub
 
     Function LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Codigo_Venda_Servico50 As String) As List(Of ServicosRealizadosDeUmaPSPROF)
@@ -198,20 +208,20 @@ Public Class ServicosRealizadosDeUmaPSPROF
         Dim Coluna11 As String = "DV.CodigoServico, DV.CodigoVendaServico, DV.PrecoUnitario, DV.Quantidade,"
         Dim Coluna22 As String = "DV.ImpostoDeConsumo, DV.DescontoUnitario, DV.Caracteristica1, P.Designacao"
         Dim ColunasParaSeleccionar As String = Coluna11 & Coluna22
-        ' The comma join keeps only lines whose CodigoPecaMecanica has a row in tb03Produtos, so
-        ' lines without a product are left out of the list.
-        Dim Coluna33 As String = " WHERE DV.CodigoPecaMecanica = P.CodigoPecaMecanica"
-        ' This filters on CodigoVenda, while the other methods filter on CodigoVendaServico.
-        Dim Colunas44 As String = " and DV.CodigoVenda = ?"
+        ' The comma join keeps only lines whose CodigoServico has a row in tb011Servicos.
+        Dim Coluna33 As String = " WHERE DV.CodigoServico = P.CodigoServico"
+        ' This filters on CodigoVendaServico, like the other methods.
+        Dim Colunas44 As String = " and DV.CodigoVendaServico = ?"
         Dim Criterios As String = Coluna33 & Colunas44
 
         Dim Sql As String
-        Sql = "SELECT " & ColunasParaSeleccionar & " FROM " & NomeDaTabela23 & " as DV, tb03Produtos as P" & Criterios & ""
+        Sql = "SELECT " & ColunasParaSeleccionar & " FROM " & NomeDaTabela23 & " as DV, tb011Servicos as P" & Criterios & ""
         Comando.CommandText = Sql
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("?", If(Codigo_Venda_Servico50, ""))
         Dim Leitor As OleDbDataReader
+        Try
         Leitor = Comando.ExecuteReader
         Dim ListaItensDeVenda As New List(Of ServicosRealizadosDeUmaPSPROF)
         Dim QtdIntens As Integer = 0
@@ -225,8 +235,8 @@ Public Class ServicosRealizadosDeUmaPSPROF
                 .CodigoVenda = Leitor.GetString(1)
                 .PU_Sem_Imposto = Leitor.GetDouble(2)
                 .Quantidade = Leitor.GetInt32(3)
-                .CMV = Leitor.GetDouble(4)
-                .IVA_Unitario = Leitor.GetDouble(5)
+                .IVA_Unitario = Leitor.GetDouble(4)
+                .DescontoUnitario = Leitor.GetDouble(5)
                 .Caracteristica1 = Leitor.GetString(6)
                 .NomeDoProduto = Leitor.GetString(7)
                 ' Example: with PU 100, IVA_Unitario 14 and Quantidade 3, this gives 114 with tax,
@@ -238,8 +248,10 @@ Public Class ServicosRealizadosDeUmaPSPROF
                 ListaItensDeVenda.Add(ItemDeve)
             End With
         End While
-        Conexao.Close()
         Return ListaItensDeVenda
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 
     Function JA_EXISTE_ESTE_SERVICO_NO_SEXTO(CodigoVenda50 As String, Codigo_sERVICO50 As String) As Boolean
@@ -257,10 +269,14 @@ Public Class ServicosRealizadosDeUmaPSPROF
         Comando.Parameters.AddWithValue("?", If(CodigoVenda50, ""))
         Comando.Parameters.AddWithValue("?", If(Codigo_sERVICO50, ""))
         Dim leitor As OleDbDataReader
-        leitor = Comando.ExecuteReader
-        leitor.Read()
-        Dim Resutl As Double = leitor.GetInt32(0)
-        Conexao.Close()
+        Dim Resutl As Double
+        Try
+            leitor = Comando.ExecuteReader
+            leitor.Read()
+            Resutl = leitor.GetInt32(0)
+        Finally
+            Conexao.Close()
+        End Try
         ' True as soon as one line of this service is on the sale.
         If Resutl > 0 Then Return True Else Return False
     End Function
@@ -281,11 +297,14 @@ Public Class ServicosRealizadosDeUmaPSPROF
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("?", If(Codigo_sERVICO50, ""))
         Dim leitor As OleDbDataReader
-        leitor = Comando.ExecuteReader
-        leitor.Read()
-        Dim Resutl As Integer = leitor.GetInt32(0)
-        Conexao.Close()
-        Return Resutl
+        Try
+            leitor = Comando.ExecuteReader
+            leitor.Read()
+            Dim Resutl As Integer = leitor.GetInt32(0)
+            Return Resutl
+        Finally
+            Conexao.Close()
+        End Try
     End Function
     Function BUSCAR_PRECO_TOTAL_DE_UMA_VENDA(CodigoVenda50 As String) As Double
         Dim Conexao As New OleDbConnection
@@ -301,6 +320,7 @@ Public Class ServicosRealizadosDeUmaPSPROF
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("?", If(CodigoVenda50, ""))
         Dim leitor As OleDbDataReader
+        Try
         leitor = Comando.ExecuteReader
         Dim Quantidade As Integer
         Dim Desconto As Double
@@ -316,8 +336,10 @@ Public Class ServicosRealizadosDeUmaPSPROF
             TotalComDesconto = ((PrecoUnitario * Quantidade) - (Desconto * Quantidade))
             TotalDeTodosItens = TotalDeTodosItens + TotalComDesconto
         End While
-        Conexao.Close()
         Return TotalDeTodosItens
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 
 End Class
