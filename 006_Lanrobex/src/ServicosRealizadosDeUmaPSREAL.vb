@@ -111,7 +111,7 @@ Public Class ServicosRealizadosDeUmaPSREAL
         COMANDO.Parameters.AddWithValue("?", If(NomeUnidade50, ""))
         COMANDO.Parameters.AddWithValue("?", If(Motivo50, ""))
         COMANDO.Parameters.AddWithValue("?", If(IdMotivo50, ""))
-        COMANDO.Parameters.AddWithValue("?", Desconto_Unitario50)
+        COMANDO.Parameters.AddWithValue("?", DescontoCome50)
         COMANDO.Parameters.AddWithValue("?", Garantia50)
         COMANDO.Parameters.AddWithValue("?", If(IdImposto50, ""))
         COMANDO.Parameters.AddWithValue("?", If(NomeImposto50, ""))
@@ -189,7 +189,7 @@ Public Class ServicosRealizadosDeUmaPSREAL
 
     End Sub
     ''' <summary>
-    ''' The join with tb03Produtos leaves out lines whose code has no product row. Each typed getter
+    ''' The join with tb011Servicos leaves out lines whose code has no service row. Each typed getter
     ''' throws on a null column or on a column of another type.
     ''' </summary>
     Public Function LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Codigo_Venda_Servico50 As String) As List(Of ServicosRealizadosDeUmaPSREAL)
@@ -197,10 +197,11 @@ Public Class ServicosRealizadosDeUmaPSREAL
         Dim COMANDO As New OleDb.OleDbCommand
         CONEXAO2.ConnectionString = Me.String_de_conexao_local80
         CONEXAO2.Open()
+        Try
         Dim COLUMNA As String = "DV.CodigoServico, DV.CodigoVendaServico, DV.PrecoUnitario, DV.Quantidade,"
         Dim COLUMNA2 As String = "DV.ImpostoDeConsumo, DV.DescontoUnitario, DV.Caracteristica1, P.Designacao"
         Dim COLUMNASPRINCIPAIS As String = COLUMNA & COLUMNA2
-        Dim LINHA As String = "SELECT " & COLUMNASPRINCIPAIS & " FROM " & Me.NomeDaTabela23 & " as DV, tb03Produtos as P" & " WHERE DV.CodigoPecaMecanica = P.CodigoPecaMecanica" & " and DV.CodigoVenda = ?" & ""
+        Dim LINHA As String = "SELECT " & COLUMNASPRINCIPAIS & " FROM " & Me.NomeDaTabela23 & " as DV, tb011Servicos as P" & " WHERE DV.CodigoServico = P.CodigoServico" & " and DV.CodigoVendaServico = ?" & ""
         COMANDO.CommandText = LINHA
         COMANDO.CommandType = CommandType.Text
         COMANDO.Connection = CONEXAO2
@@ -217,10 +218,10 @@ Public Class ServicosRealizadosDeUmaPSREAL
             CLASE.CodigoVenda = CAMPO.GetString(1)
             CLASE.PU_Sem_Imposto = CAMPO.GetDouble(2)
             CLASE.Quantidade = CAMPO.GetInt32(3)
-            ' Column 4 is ImpostoDeConsumo and column 5 is DescontoUnitario, read into CMV and
-            ' IVA_Unitario as they stand.
-            CLASE.CMV = CAMPO.GetDouble(4)
-            CLASE.IVA_Unitario = CAMPO.GetDouble(5)
+            ' Column 4 is ImpostoDeConsumo and column 5 is DescontoUnitario, read into IVA_Unitario
+            ' and DescontoUnitario.
+            CLASE.IVA_Unitario = CAMPO.GetDouble(4)
+            CLASE.DescontoUnitario = CAMPO.GetDouble(5)
             CLASE.Caracteristica1 = CAMPO.GetString(6)
             CLASE.NomeDoProduto = CAMPO.GetString(7)
             ' Worked example: PU 100, IVA_Unitario 14 and quantity 3 give 114 with tax. They give
@@ -232,9 +233,11 @@ Public Class ServicosRealizadosDeUmaPSREAL
             LISTAGEM_PRODUTOS_DENTRO_DA_VENDA.Add(CLASE)
             I = I + 1
         End While
-        CONEXAO2.Close()
 
         Return LISTAGEM_PRODUTOS_DENTRO_DA_VENDA
+        Finally
+            CONEXAO2.Close()
+        End Try
     End Function
     ''' <summary>
     ''' INCREMENTAR_QUANTIDADE reports success only when this count is exactly 1. A True here does
