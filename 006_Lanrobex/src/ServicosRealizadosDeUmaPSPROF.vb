@@ -287,10 +287,10 @@ Public Class ServicosRealizadosDeUmaPSPROF
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
         Dim Coluna11 As String
-        Coluna11 = " where CodigoMaterialDePS = ?"
+        Coluna11 = " where CodigoServico = ?"
         Dim TextoComando As String
         ' The count covers all sales in the chosen table, not a single sale.
-        TextoComando = "SELECT Count(CodigoMaterialDePS) FROM " & NomeDaTabela23 & "" & Coluna11 & ""
+        TextoComando = "SELECT Count(CodigoServico) FROM " & NomeDaTabela23 & "" & Coluna11 & ""
 
         Comando.CommandText = TextoComando
         Comando.CommandType = CommandType.Text
@@ -322,14 +322,14 @@ Public Class ServicosRealizadosDeUmaPSPROF
         Dim leitor As OleDbDataReader
         Try
         leitor = Comando.ExecuteReader
-        Dim Quantidade As Integer
+        Dim Quantidade As Double
         Dim Desconto As Double
         Dim PrecoUnitario As Double
         Dim TotalComDesconto As Double
         Dim TotalDeTodosItens As Double = 0
         While leitor.Read
             PrecoUnitario = leitor.GetDouble(0)
-            Quantidade = leitor.GetInt32(1)
+            Quantidade = leitor.GetDouble(1)
             Desconto = leitor.GetDouble(2)
             ' The discount is taken per unit. Example: PU 50, discount 5 and quantity 4 give 180.
             ' No tax is added, and a sale with no lines returns 0.

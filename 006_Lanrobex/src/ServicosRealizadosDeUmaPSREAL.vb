@@ -268,17 +268,16 @@ Public Class ServicosRealizadosDeUmaPSREAL
     End Function
 
     ''' <summary>
-    ''' Counts across every sale in the current table, not within one sale. The filter is on
-    ''' CodigoMaterialDePS, not on CodigoServico.
+    ''' Counts across every sale in the current table, not within one sale.
     ''' </summary>
     Public Function QUANTOS_SERVICOS_DESTE_ESTAO_EM_USO(Codigo_sERVICO50 As String) As Integer
         Dim CONEXAO2 As New OleDb.OleDbConnection
         Dim COMANDO As New OleDb.OleDbCommand
         CONEXAO2.ConnectionString = Me.String_de_conexao_local80
         CONEXAO2.Open()
-        Dim WHER As String = " where CodigoMaterialDePS = ?"
+        Dim WHER As String = " where CodigoServico = ?"
         Dim COLUMNASPRINCIPAIS As String
-        Dim LINHA As String = "SELECT Count(CodigoMaterialDePS) FROM " & Me.NomeDaTabela23 & WHER & ""
+        Dim LINHA As String = "SELECT Count(CodigoServico) FROM " & Me.NomeDaTabela23 & WHER & ""
         COLUMNASPRINCIPAIS = LINHA
         COMANDO.CommandText = COLUMNASPRINCIPAIS
         COMANDO.CommandType = CommandType.Text

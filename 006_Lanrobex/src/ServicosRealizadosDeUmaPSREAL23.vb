@@ -600,7 +600,7 @@ Public Class ServicosRealizadosDeUmaPSREAL23
     End Function
 
     ''' <summary>
-    ''' Counts by CodigoMaterialDePS in the current table, not by CodigoServico.
+    ''' Counts by CodigoServico in the current table.
     ''' </summary>
     Public Function QUANTOS_SERVICOS_DESTE_ESTAO_EM_USO(Codigo_sERVICO50 As String) As Integer
 
@@ -608,8 +608,8 @@ Public Class ServicosRealizadosDeUmaPSREAL23
         Dim Cmd As New OleDbCommand
         Conex.ConnectionString = String_de_conexao_local80
         Conex.Open()
-        Dim ClausulaWhere As String = " where CodigoMaterialDePS = ?"
-        Dim ComandoTotAL As String = "SELECT Count(CodigoMaterialDePS) FROM " + NomeDaTabela23 + "" + ClausulaWhere + ""
+        Dim ClausulaWhere As String = " where CodigoServico = ?"
+        Dim ComandoTotAL As String = "SELECT Count(CodigoServico) FROM " + NomeDaTabela23 + "" + ClausulaWhere + ""
 
         Cmd.CommandText = ComandoTotAL
         Cmd.CommandType = Data.CommandType.Text
@@ -655,11 +655,13 @@ Public Class ServicosRealizadosDeUmaPSREAL23
         Dim L_R_total As OleDbDataReader
         L_R_total = Cmd.ExecuteReader()
 
-        L_R_total.Read()
         Dim XML As String
-        XML = L_R_total.GetString(0)
-
-        Conex.Close()
+        Try
+            L_R_total.Read()
+            XML = L_R_total.GetString(0)
+        Finally
+            Conex.Close()
+        End Try
         Return XML
 
     End Function
@@ -689,15 +691,14 @@ Public Class ServicosRealizadosDeUmaPSREAL23
         Dim PrecoFinalUnitario As Double
         Dim DescontoFinalUni As Double
         Dim DescontoFinalTotal As Double
-        Dim QtdFinal As Integer
+        Dim QtdFinal As Double
         Dim ValorTotal As Double
 
         ValorTotal = 0
         While L_R_total.Read = True
             ' All three columns must be stored as Double, or GetDouble throws.
             PrecoFinalUnitario = L_R_total.GetDouble(0)
-            ' QtdFinal is an Integer, so the Double is rounded half to even: 2.5 becomes 2 and 3.5
-            ' becomes 4.
+            ' QtdFinal is a Double, so a fractional quantity such as 2.5 is kept as it is.
             QtdFinal = L_R_total.GetDouble(1)
             DescontoFinalUni = L_R_total.GetDouble(2)
 
