@@ -64,6 +64,7 @@ Public Class SubContaNETO
 
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim CamposList As String = "Numeracao, SubcontaFilho, SubcontaNeto, Designacao, Natureza"
         Dim ValorList As String = "" & Nova_Numeracao & ", ?, ?, ?, ?"
@@ -83,7 +84,9 @@ Public Class SubContaNETO
         rdr = comm.ExecuteReader()
         MessageBox.Show("Conta adicionada com sucesso")
 
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
     End Sub
     Public Sub Actualiar(ByVal Sub_Conta_Filho50 As String, ByVal Subconta_Neto50 As String, ByVal Designacao50 As String, ByVal Natureza50 As String)
         ' Finds the row by SubcontaNeto and rewrites the other three columns. The SubcontaNeto
@@ -92,6 +95,7 @@ Public Class SubContaNETO
         Dim comm As OleDbCommand = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim stringtCampos As String = "SubcontaFilho = ?, Designacao = ?, Natureza = ?"
         Dim stringCriteria As String = "SubcontaNeto = ?"
@@ -115,7 +119,9 @@ Public Class SubContaNETO
         Else
             MessageBox.Show("Falha ao tentar Actualizar!")
         End If
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
     End Sub
     Public Sub Eliminar_SUB_CONTA_FILHO_POR_CODIGO(ByVal SunContaNeto80 As String)
         ' Deletes every row whose SubcontaNeto matches. A missing code is not an error: it affects
@@ -147,6 +153,7 @@ Public Class SubContaNETO
         Dim comm As OleDbCommand = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim commandText As String = "SELECT SubcontaFilho, SubcontaNeto, Designacao, Natureza FROM tb09SubcontasNeto WHERE SubcontaNeto = ?"
         comm.CommandText = commandText
@@ -164,8 +171,10 @@ Public Class SubContaNETO
         sub50.Designacao = rdr.GetString(2)
         sub50.Natureza = rdr.GetString(3)
 
-        conn.Close()
         Return sub50
+        Finally
+            conn.Close()
+        End Try
     End Function
     Public Function BUSCAR_CONTA_POR_DESIGNACAO(ByVal DESIGNACAO50 As String, ByVal SubContaFilho50 As String) As String
         ' Returns the SubcontaNeto that has both this Designacao and this SubContaFilho. There is
@@ -175,6 +184,7 @@ Public Class SubContaNETO
         Dim comm As OleDbCommand = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim commandText As String = "SELECT SubcontaNeto FROM tb09SubcontasNeto WHERE Designacao = ? and SubContaFilho = ?"
         comm.CommandText = commandText
@@ -186,14 +196,17 @@ Public Class SubContaNETO
         rdr.Read()
         Dim TemDeClasse As New Conta(Me.String_de_conexao_local80)
         Dim SubFilho As String = rdr.GetString(0)
-        conn.Close()
         Return SubFilho
+        Finally
+            conn.Close()
+        End Try
     End Function
     Public Function BUSCAR_DESIGNACAO_DA_CONTA_POR_CONTA(ByVal Sub_Conta_Filho50 As Integer) As String
         Dim conn As OleDbConnection = New OleDbConnection
         Dim comm As OleDbCommand = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         ' The Integer is placed inside quotes and compared as text with SubcontaNeto, so 12
         ' matches '12' but never '012'.
@@ -205,8 +218,10 @@ Public Class SubContaNETO
         rdr.Read()
         Dim TemDeClasse As New Conta(Me.String_de_conexao_local80)
         Dim ClasseAponta As String = rdr.GetString(0)
-        conn.Close()
         Return ClasseAponta
+        Finally
+            conn.Close()
+        End Try
     End Function
     Public Function LISTAR_TODAS_SUS_CONTAS_FILHO_DE_SUB_CONTA_PAI(ByVal Sub_Conta_Filho50 As String) As List(Of SubContaNETO)
         ' Builds one object per matching row, in database order. No match gives an empty list, not
