@@ -64,6 +64,7 @@ Public Class SubContaPAI
         comm = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim CamposList As String = "Numeracao, Conta, SubcontaPai, Designacao, Natureza"
         ' Nova_Numeracao and Conta50 are Integers written as literals. Only the three text values
@@ -78,8 +79,10 @@ Public Class SubContaPAI
         comm.Parameters.AddWithValue("?", If(Designacao50, ""))
         comm.Parameters.AddWithValue("?", If(Natureza50, ""))
         rdr = comm.ExecuteReader()
-        conn.Close()
         Return True
+        Finally
+            conn.Close()
+        End Try
     End Function
     Public Sub Actualiar(ByVal Conta50 As Integer, ByVal Subconta_Pai50 As String, ByVal Designacao50 As String, ByVal Natureza50 As String)
         ' Finds the row by SubcontaPai, so a sub-account can be moved to another Conta or given a
@@ -88,6 +91,7 @@ Public Class SubContaPAI
         Dim comm As OleDbCommand = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim stringtCampos As String = "Conta = " & Conta50 & ", Designacao = ?, Natureza = ?"
         Dim stringCriteria As String = "SubcontaPai = ?"
@@ -109,13 +113,16 @@ Public Class SubContaPAI
         Else
             MessageBox.Show("Falha ao tentar Actualizar!")
         End If
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
     End Sub
     Public Sub Eliminar_SUB_CONTA_PAI_POR_CODIGO(ByVal SunContaPai80 As String)
         Dim conn As OleDbConnection = New OleDbConnection
         Dim comm As OleDbCommand = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
 
         Dim stringCriteria As String = "SubcontaPai = ?"
@@ -132,7 +139,9 @@ Public Class SubContaPAI
         Else
             MessageBox.Show("Falha ao tentar Actualizar!")
         End If
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
     End Sub
     Public Function BUSCAR_UMA_SUB_CONTA_PAI(ByVal Sub_Conta_Pai50 As String) As SubContaPAI
         ' Read is not checked, so an unknown code makes GetInt32 throw. A NULL column throws as
@@ -141,6 +150,7 @@ Public Class SubContaPAI
         Dim comm As OleDbCommand = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim commandText As String = "SELECT Conta, SubcontaPai, Designacao, Natureza FROM tb09SubcontasPai WHERE SubcontaPai = ?"
         comm.CommandText = commandText
@@ -160,8 +170,10 @@ Public Class SubContaPAI
         Dim TemDeClasse2 As New Conta(Me.String_de_conexao_local80)
         TemDeClasse2 = TemDeClasse.BUSCAR_UMA_CONTA(sub50.Conta)
         sub50.CodigoClasse = TemDeClasse2.Classe_
-        conn.Close()
         Return sub50
+        Finally
+            conn.Close()
+        End Try
     End Function
     Public Function BUSCAR_CONTA_POR_DESIGNACAO(ByVal DESIGNACAO50 As String, ByVal Conta50 As Integer) As String
         ' Returns the SubcontaPai for this Designacao under this Conta. With several matches, the
@@ -170,6 +182,7 @@ Public Class SubContaPAI
         Dim comm As OleDbCommand = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim commandText As String = "SELECT SubcontaPai FROM tb09SubcontasPai WHERE Designacao = ? and Conta = " & Conta50 & ""
         comm.CommandText = commandText
@@ -180,14 +193,17 @@ Public Class SubContaPAI
         rdr.Read()
         Dim TemDeClasse As New Conta(Me.String_de_conexao_local80)
         Dim SubPai As String = rdr.GetString(0)
-        conn.Close()
         Return SubPai
+        Finally
+            conn.Close()
+        End Try
     End Function
     Public Function BUSCAR_DESIGNACAO_DA_CONTA_POR_CONTA(ByVal Sub_Conta_Pai50 As String) As String
         Dim conn As OleDbConnection = New OleDbConnection
         Dim comm As OleDbCommand = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim commandText As String = "SELECT Designacao FROM tb09SuBcontasPai WHERE SubcontaPai = ?"
         comm.CommandText = commandText
@@ -198,8 +214,10 @@ Public Class SubContaPAI
         rdr.Read()
         Dim TemDeClasse As New Conta(Me.String_de_conexao_local80)
         Dim SubPai As String = rdr.GetString(0)
-        conn.Close()
         Return SubPai
+        Finally
+            conn.Close()
+        End Try
     End Function
     Public Function LISTAR_TODAS_SUS_CONTAS_PAI_DE_UMA_CONTA(ByVal Conta50 As Integer) As List(Of SubContaPAI)
         ' Each row triggers one Conta.BUSCAR_UMA_CONTA call to fill CodigoClasse. N sub-accounts
@@ -208,6 +226,7 @@ Public Class SubContaPAI
         Dim comm As OleDbCommand = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim commandText As String = "SELECT Conta, SubcontaPai, Designacao, Natureza FROM tb09SubcontasPai WHERE Conta = " & Conta50 & ""
         comm.CommandText = commandText
@@ -229,8 +248,10 @@ Public Class SubContaPAI
             load.Add(d)
             i += 1
         Loop
-        conn.Close()
         Return load
+        Finally
+            conn.Close()
+        End Try
     End Function
     Public Function LISTAR_SUB_CONTAS_STRING_PAI_DE_UMA_CONTA(ByVal Conta50 As Integer) As List(Of String)
         ' Returns codes only, in database order. It gives an empty list when the Conta has none.
@@ -238,6 +259,7 @@ Public Class SubContaPAI
         Dim comm As OleDbCommand = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim commandText As String = "SELECT SubcontaPai FROM tb09SubcontasPai WHERE Conta = " & Conta50 & ""
         comm.CommandText = commandText
@@ -249,8 +271,10 @@ Public Class SubContaPAI
         Do While rdr.Read()
             load.Add(rdr.GetString(0))
         Loop
-        conn.Close()
         Return load
+        Finally
+            conn.Close()
+        End Try
     End Function
     Public Function BUSCAR_NUMERACAO_PARA_NOVA_SUB_CONTA_PAI_DESTA_CONTA(ByVal Conta50 As Integer) As Integer
         ' count(SubContaPai) skips NULL codes. For example, 3 rows for Conta 62 give 4, and no
@@ -259,6 +283,7 @@ Public Class SubContaPAI
         Dim comm As OleDbCommand = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim commandText As String = "SELECT count(SubContaPai) FROM tb09SubcontasPai where Conta = " & Conta50 & ""
         comm.CommandText = commandText
@@ -267,8 +292,10 @@ Public Class SubContaPAI
         Dim rdr As OleDbDataReader = comm.ExecuteReader()
         rdr.Read()
         Dim nova_numeracao As Integer = rdr.GetInt32(0)
-        conn.Close()
         Return nova_numeracao + 1
+        Finally
+            conn.Close()
+        End Try
     End Function
     Public Function LISTAR_NOMES_DE_SUB_CONTAS_PAI(ByVal Conta50 As Integer) As List(Of String)
         ' Returns designations only, in database order. It gives an empty list when nothing
@@ -277,6 +304,7 @@ Public Class SubContaPAI
         Dim comm As OleDbCommand = New OleDbCommand
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         Dim commandText As String = "SELECT Designacao FROM tb09SubcontasPai WHERE Conta = " & Conta50 & ""
         comm.CommandText = commandText
@@ -288,7 +316,9 @@ Public Class SubContaPAI
         Do While rdr.Read()
             load.Add(rdr.GetString(0))
         Loop
-        conn.Close()
         Return load
+        Finally
+            conn.Close()
+        End Try
     End Function
 End Class
