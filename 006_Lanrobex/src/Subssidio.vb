@@ -23,7 +23,7 @@ Public Class Subssidio
         Conexao.ConnectionString = Me.String_de_conexao_local80
         Conexao.Open()
         Dim ParametrosComando_P1 As String = "CodigoFuncionario = ?"
-        Dim ParametrosComando_P2 As String = " AND CodigoCategoriaSubssidio = 'HEX'"
+        Dim ParametrosComando_P2 As String = " AND CodigoCategoriaSubssidio = 'HorasExtras'"
         Dim ParametrosComando As String = ParametrosComando_P1 & ParametrosComando_P2
         Comando.CommandText = "SELECT Count(CodigoCategoriaSubssidio) FROM tb02Subssidios WHERE " & ParametrosComando & ""
         Comando.CommandType = System.Data.CommandType.Text
@@ -68,8 +68,8 @@ Public Class Subssidio
         Conexao.ConnectionString = Me.String_de_conexao_local80
         Conexao.Open()
         Dim ParametrosComando_P1 As String = "CodigoFuncionario = ?"
-        ' Either category code, 'DES' or 'Deslocacoes', counts as a travel allowance.
-        Dim ParametrosComando_P2 As String = " AND (CodigoCategoriaSubssidio = 'DES' or CodigoCategoriaSubssidio = 'Deslocacoes')"
+        ' Only the category code 'Deslocacoes' counts as a travel allowance.
+        Dim ParametrosComando_P2 As String = " AND (CodigoCategoriaSubssidio = 'Deslocacoes')"
         Dim ParametrosComando As String = ParametrosComando_P1 & ParametrosComando_P2
         Comando.CommandText = "SELECT Count(CodigoCategoriaSubssidio) FROM tb02Subssidios WHERE " & ParametrosComando & ""
         Comando.CommandType = System.Data.CommandType.Text
@@ -99,12 +99,15 @@ Public Class Subssidio
         Comando.CommandType = System.Data.CommandType.Text
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("?", If(Desiganacao50, ""))
-        Dim Leitor As OleDbDataReader = Comando.ExecuteReader()
-        Dim RESULTADO As String
-        Leitor.Read()
-        RESULTADO = Leitor.GetString(0)
-        Conexao.Close()
-        Return RESULTADO
+        Try
+            Dim Leitor As OleDbDataReader = Comando.ExecuteReader()
+            Dim RESULTADO As String
+            Leitor.Read()
+            RESULTADO = Leitor.GetString(0)
+            Return RESULTADO
+        Finally
+            Conexao.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Returns Valor from the first matching row. If the employee has no allowance in that
@@ -123,11 +126,14 @@ Public Class Subssidio
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("?", If(Codigo_Funcionario50, ""))
         Comando.Parameters.AddWithValue("?", If(Codigo_Categoria_Subssidio50, ""))
-        Dim Leitor As OleDbDataReader = Comando.ExecuteReader()
-        Leitor.Read()
-        Dim RESULTADO As String = Leitor.GetDouble(0)
-        Conexao.Close()
-        Return RESULTADO
+        Try
+            Dim Leitor As OleDbDataReader = Comando.ExecuteReader()
+            Leitor.Read()
+            Dim RESULTADO As String = Leitor.GetDouble(0)
+            Return RESULTADO
+        Finally
+            Conexao.Close()
+        End Try
     End Function
     ''' <summary>
     ''' The category is resolved from its Designacao through the subquery, and the CodigoSubssidio
@@ -147,13 +153,16 @@ Public Class Subssidio
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("?", If(Id_Func50, ""))
         Comando.Parameters.AddWithValue("?", If(Nome_do_Sibssidio50, ""))
-        Dim Leitor As OleDbDataReader = Comando.ExecuteReader()
-        Dim estado = 0
-        Dim RESULTADO As String
-        Leitor.Read()
-        RESULTADO = Leitor.GetString(0)
-        Conexao.Close()
-        Return RESULTADO
+        Try
+            Dim Leitor As OleDbDataReader = Comando.ExecuteReader()
+            Dim estado = 0
+            Dim RESULTADO As String
+            Leitor.Read()
+            RESULTADO = Leitor.GetString(0)
+            Return RESULTADO
+        Finally
+            Conexao.Close()
+        End Try
     End Function
     ''' <summary>
     ''' The second argument is matched against CodigoSubssidio. Only one row is read, so Nº is
@@ -173,19 +182,22 @@ Public Class Subssidio
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("?", If(iDfUNC50, ""))
         Comando.Parameters.AddWithValue("?", If(Codigo_da_Categoria50, ""))
-        Dim Leitor As OleDbDataReader = Comando.ExecuteReader()
-        Dim identificador As Integer = 0
-        identificador = 0
-        Leitor.Read()
-        identificador = identificador + 1
-        Dim SubssidioResumido_objecto As New SubssidioResumido
-        SubssidioResumido_objecto.Nº = identificador
-        SubssidioResumido_objecto.IdCategoria = Leitor.GetString(0)
-        SubssidioResumido_objecto.Valor = Leitor.GetDouble(1)
-        SubssidioResumido_objecto.Designação = uencont.BUSCAR_NOME_DE_UM_SUBSSIDIO(SubssidioResumido_objecto.IdCategoria)
+        Try
+            Dim Leitor As OleDbDataReader = Comando.ExecuteReader()
+            Dim identificador As Integer = 0
+            identificador = 0
+            Leitor.Read()
+            identificador = identificador + 1
+            Dim SubssidioResumido_objecto As New SubssidioResumido
+            SubssidioResumido_objecto.Nº = identificador
+            SubssidioResumido_objecto.IdCategoria = Leitor.GetString(0)
+            SubssidioResumido_objecto.Valor = Leitor.GetDouble(1)
+            SubssidioResumido_objecto.Designação = uencont.BUSCAR_NOME_DE_UM_SUBSSIDIO(SubssidioResumido_objecto.IdCategoria)
 
-        Conexao.Close()
-        Return SubssidioResumido_objecto
+            Return SubssidioResumido_objecto
+        Finally
+            Conexao.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Builds one entry per allowance row, numbered from 1 in reader order. An employee with no
@@ -348,7 +360,7 @@ Public Class Subssidio
             ElseIf Subssidio_Correspondente_Objecto.Unidade_Tempo = "Hora" Then
                 VALOR_APURADO = RESULTADO * Numero_de_Dias_de_Trabalho_Por_Mes_por50 * Numero_de_Horas_Por_Dia
             Else
-                Numero_de_Dias_de_Trabalho_Por_Mes_por50 = 0
+                VALOR_APURADO = 0
             End If
             ' Uses the same split as the per-unit allowances. Across all rows, cm + A2 always
             ' equals Remuneracao_Mesal.
