@@ -19,6 +19,7 @@ Public Class Subssidio44
         Dim Comandobd As New System.Data.OleDb.OleDbCommand
         ConexaoBD.ConnectionString = String_de_conexao_local
         ConexaoBD.Open()
+        Try
         Dim Condicao As String = " WHERE CodigoCategoriaSubssidio = ?"
         Dim Comindo As String = "SELECT ValorMinimo FROM tb02CategoriasDeSubssidio" & Condicao & ""
         Comandobd.CommandText = Comindo
@@ -32,7 +33,10 @@ Public Class Subssidio44
         leitor.Read()
         Dim Limite As Double
         Limite = leitor.GetDouble(0)
-        ConexaoBD.Close()
+        leitor.Close()
         Return Limite
+        Finally
+            ConexaoBD.Close()
+        End Try
     End Function
 End Class
