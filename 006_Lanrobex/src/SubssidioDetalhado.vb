@@ -37,7 +37,8 @@ Public Class SubssidioDetalhado
         comando.CommandType = CommandType.Text
         comando.Connection = conexaobd
         comando.Parameters.AddWithValue("?", CodigoFuncionario50)
-        Dim Leitor As System.Data.OleDb.OleDbDataReader
+        Dim Leitor As System.Data.OleDb.OleDbDataReader = Nothing
+        Try
         Leitor = comando.ExecuteReader()
         Dim todos_os_subssidio_deste_funcionario As New List(Of SubssidioDetalhado)
         While Leitor.Read()
@@ -89,8 +90,11 @@ Public Class SubssidioDetalhado
             todos_os_subssidio_deste_funcionario.Add(Subss)
         End While
 
-        conexaobd.Close()
         Return todos_os_subssidio_deste_funcionario
+        Finally
+            If Leitor IsNot Nothing Then Leitor.Close()
+            conexaobd.Close()
+        End Try
     End Function
 
 End Class
