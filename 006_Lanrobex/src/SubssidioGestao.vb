@@ -314,12 +314,15 @@ Public Class SubssidioGestao
         Dim dr As OleDb.OleDbDataReader
         dr = OleDbCommand1.ExecuteReader
 
-        dr.Read()
-
         Dim Subssidio40 As New SubssidioGestao(String_de_conexao_local80)
-        Subssidio40.Codigo_Subssidio = dr.GetString(0)
-        Subssidio40.CodigoCategoria = dr.GetString(1)
-        OleDbConnection1.Close()
+        Try
+            dr.Read()
+
+            Subssidio40.Codigo_Subssidio = dr.GetString(0)
+            Subssidio40.CodigoCategoria = dr.GetString(1)
+        Finally
+            OleDbConnection1.Close()
+        End Try
 
         Return Subssidio40
     End Function
