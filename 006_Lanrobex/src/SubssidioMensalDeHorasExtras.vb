@@ -53,11 +53,14 @@ Public Class SubssidioMensalDeHorasExtras
         Categoria = CategoriaDeSubssidio.BUSCAR_UMA_CATEGORIA_DE_SUBSSIDIO("HEX")
 
         ' Only the amount above the limit is taxable, and the limit itself is exempt. For example,
-        ' 7500 against a limit of 5000 gives 2500 taxable and 5000 exempt. Otherwise the whole
-        ' total is taxable.
+        ' 7500 against a limit of 5000 gives 2500 taxable and 5000 exempt. A total at or below the
+        ' limit is wholly exempt; a non-deductible total is wholly taxable.
         If Categoria.Descontavel = True And Vaor_Total > Categoria.Valor_Minimo Then
             Parte_Tributavel = Vaor_Total - Categoria.Valor_Minimo
             Parte_Nao_Tributável = Categoria.Valor_Minimo
+        ElseIf Categoria.Descontavel = True Then
+            Parte_Tributavel = 0
+            Parte_Nao_Tributável = Vaor_Total
         Else
             Parte_Tributavel = Vaor_Total
             Parte_Nao_Tributável = 0
