@@ -45,9 +45,11 @@ Public Class LocalTamanhoDeFactura
 
         Dim LeitorDeDados As OleDbDataReader
 
-        LeitorDeDados = Comando.ExecuteReader()
-
-        Conexao.Close()
+        Try
+            LeitorDeDados = Comando.ExecuteReader()
+        Finally
+            Conexao.Close()
+        End Try
         Return True
 
     End Function
@@ -159,16 +161,19 @@ Public Class LocalTamanhoDeFactura
 
         Dim LeitorDeDados As OleDbDataReader
 
-        LeitorDeDados = Comando.ExecuteReader()
-        LeitorDeDados.Read()
         Dim ObjDepartamento As New LocalTamanhoDeFactura
-        ' Each column comes back as Object and is converted to String. A NULL in any of the four
-        ' columns makes this conversion throw.
-        ObjDepartamento.CodigoTamanho = LeitorDeDados(0)
-        ObjDepartamento.Designacao = LeitorDeDados(1)
-        ObjDepartamento.Apelido = LeitorDeDados(2)
-        ObjDepartamento.Comentario = LeitorDeDados(3)
-        Conexao.Close()
+        Try
+            LeitorDeDados = Comando.ExecuteReader()
+            LeitorDeDados.Read()
+            ' Each column comes back as Object and is converted to String. A NULL in any of the four
+            ' columns makes this conversion throw.
+            ObjDepartamento.CodigoTamanho = LeitorDeDados(0)
+            ObjDepartamento.Designacao = LeitorDeDados(1)
+            ObjDepartamento.Apelido = LeitorDeDados(2)
+            ObjDepartamento.Comentario = LeitorDeDados(3)
+        Finally
+            Conexao.Close()
+        End Try
         Return ObjDepartamento
 
     End Function
@@ -192,22 +197,25 @@ Public Class LocalTamanhoDeFactura
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
         Dim LeitorDeDados As OleDbDataReader
-        LeitorDeDados = Comando.ExecuteReader()
         Dim Lista As New List(Of LocalTamanhoDeFactura)
         Dim VariavelAuxiliar As Integer = 0
-        While LeitorDeDados.Read
-            VariavelAuxiliar += 1
-            Dim CodigoTipoDocumento As String = LeitorDeDados.GetString(0)
+        Try
+            LeitorDeDados = Comando.ExecuteReader()
+            While LeitorDeDados.Read
+                VariavelAuxiliar += 1
+                Dim CodigoTipoDocumento As String = LeitorDeDados.GetString(0)
 
-            Dim ObjImposto As New LocalTamanhoDeFactura
-            ' This runs one more query on a new connection per row while the outer reader stays
-            ' open. For example, 20 sizes cost 21 queries and 21 connection opens.
-            ObjImposto = BUSCAR_UM_IMPOSTO_POR_CODIGO(CodigoTipoDocumento)
-            Lista.Add(ObjImposto)
-        End While
+                Dim ObjImposto As New LocalTamanhoDeFactura
+                ' This runs one more query on a new connection per row while the outer reader stays
+                ' open. For example, 20 sizes cost 21 queries and 21 connection opens.
+                ObjImposto = BUSCAR_UM_IMPOSTO_POR_CODIGO(CodigoTipoDocumento)
+                Lista.Add(ObjImposto)
+            End While
 
 
-        Conexao.Close()
+        Finally
+            Conexao.Close()
+        End Try
         Return Lista
     End Function
     ''' <summary>
@@ -308,10 +316,13 @@ Public Class LocalTamanhoDeFactura
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("?", If(cODIGO50, ""))
-        Dim LeitorDeDados As OleDbDataReader = Comando.ExecuteReader()
-        LeitorDeDados.Read()
-        Designacao = LeitorDeDados.GetString(0)
-        Conexao.Close()
+        Try
+            Dim LeitorDeDados As OleDbDataReader = Comando.ExecuteReader()
+            LeitorDeDados.Read()
+            Designacao = LeitorDeDados.GetString(0)
+        Finally
+            Conexao.Close()
+        End Try
         Return Designacao
     End Function
 
@@ -427,9 +438,11 @@ Public Class LocalTipoDeFactura
 
         Dim LeitorDeDados As OleDbDataReader
 
-        LeitorDeDados = Comando.ExecuteReader()
-
-        Conexao.Close()
+        Try
+            LeitorDeDados = Comando.ExecuteReader()
+        Finally
+            Conexao.Close()
+        End Try
         Return True
     End Function
 
@@ -530,14 +543,17 @@ Public Class LocalTipoDeFactura
 
         Dim LeitorDeDados As OleDbDataReader
 
-        LeitorDeDados = Comando.ExecuteReader()
-        LeitorDeDados.Read()
         Dim ObjDepartamento As New LocalTipoDeFactura
-        ObjDepartamento.CodigoTipoDocumento = LeitorDeDados(0)
-        ObjDepartamento.Designacao = LeitorDeDados(1)
-        ObjDepartamento.Apelido = LeitorDeDados(2)
-        ObjDepartamento.Comentario = LeitorDeDados(3)
-        Conexao.Close()
+        Try
+            LeitorDeDados = Comando.ExecuteReader()
+            LeitorDeDados.Read()
+            ObjDepartamento.CodigoTipoDocumento = LeitorDeDados(0)
+            ObjDepartamento.Designacao = LeitorDeDados(1)
+            ObjDepartamento.Apelido = LeitorDeDados(2)
+            ObjDepartamento.Comentario = LeitorDeDados(3)
+        Finally
+            Conexao.Close()
+        End Try
         Return ObjDepartamento
 
     End Function
@@ -561,20 +577,23 @@ Public Class LocalTipoDeFactura
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
         Dim LeitorDeDados As OleDbDataReader
-        LeitorDeDados = Comando.ExecuteReader()
         Dim Lista As New List(Of LocalTipoDeFactura)
         Dim VariavelAuxiliar As Integer = 0
-        While LeitorDeDados.Read
-            VariavelAuxiliar += 1
-            Dim CodigoTipoDocumento As String = LeitorDeDados.GetString(0)
+        Try
+            LeitorDeDados = Comando.ExecuteReader()
+            While LeitorDeDados.Read
+                VariavelAuxiliar += 1
+                Dim CodigoTipoDocumento As String = LeitorDeDados.GetString(0)
 
-            Dim ObjImposto As New LocalTipoDeFactura
-            ObjImposto = BUSCAR_UM_IMPOSTO_POR_CODIGO(CodigoTipoDocumento)
-            Lista.Add(ObjImposto)
-        End While
+                Dim ObjImposto As New LocalTipoDeFactura
+                ObjImposto = BUSCAR_UM_IMPOSTO_POR_CODIGO(CodigoTipoDocumento)
+                Lista.Add(ObjImposto)
+            End While
 
 
-        Conexao.Close()
+        Finally
+            Conexao.Close()
+        End Try
         Return Lista
     End Function
 
@@ -645,10 +664,13 @@ Public Class LocalTipoDeFactura
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("?", If(cODIGO50, ""))
-        Dim LeitorDeDados As OleDbDataReader = Comando.ExecuteReader()
-        LeitorDeDados.Read()
-        Designacao = LeitorDeDados.GetString(0)
-        Conexao.Close()
+        Try
+            Dim LeitorDeDados As OleDbDataReader = Comando.ExecuteReader()
+            LeitorDeDados.Read()
+            Designacao = LeitorDeDados.GetString(0)
+        Finally
+            Conexao.Close()
+        End Try
         Return Designacao
     End Function
 
