@@ -32,6 +32,7 @@ Public Class TabelaDeIRT
 
         Conec_local20.ConnectionString = String_de_conexao_local80
         Conec_local20.Open()
+        Try
         Campos_local20 = "CodigoImposto, Minimo, Maximo, ParcelaFixa, Taxa, Excesso"
         ' The & operator formats each Double as text in the current culture, and the value is
         ' written inside quotes.
@@ -45,7 +46,9 @@ Public Class TabelaDeIRT
         ' Returns True whenever the insert runs without throwing. Database errors reach the caller
         ' as exceptions.
         Dim Reader As OleDb.OleDbDataReader = Comando_local20.ExecuteReader
-        Conec_local20.Close()
+        Finally
+            Conec_local20.Close()
+        End Try
         Return True
     End Function
 
@@ -62,6 +65,8 @@ Public Class TabelaDeIRT
         Dim Comando_local50 As New OleDb.OleDbCommand
         Conec_local50.ConnectionString = String_de_conexao_local80
         Conec_local50.Open()
+        Dim Changed_Fields_count As Integer
+        Try
         Valores1_local50 = "Minimo = '" & Minimo50 & "', Maximo = '" & Maximo50 & "',"
         Valores2_local50 = "ParcelaFixa = '" & Parc_Fixa50 & "', Taxa = '" & Taxa50 & "', Excesso = '" & Excesso50 & "'"
         Valores_local50 = Valores1_local50 & Valores2_local50
@@ -73,8 +78,10 @@ Public Class TabelaDeIRT
         ' WHERE clause.
         Comando_local50.Parameters.AddWithValue("@CodigoImposto", Codigo50)
         Dim Reader As OleDb.OleDbDataReader = Comando_local50.ExecuteReader
-        Dim Changed_Fields_count = Reader.RecordsAffected
-        Conec_local50.Close()
+        Changed_Fields_count = Reader.RecordsAffected
+        Finally
+            Conec_local50.Close()
+        End Try
         If Changed_Fields_count = 1 Then
             Return True
         Else
@@ -87,6 +94,7 @@ Public Class TabelaDeIRT
         Dim Comando_local20 As New OleDb.OleDbCommand
         Conec_local20.ConnectionString = String_de_conexao_local80
         Conec_local20.Open()
+        Try
         Dim Campos_local20 As String
         Campos_local20 = "CodigoImposto, Minimo, Maximo, ParcelaFixa, Taxa, Excesso"
         Dim COMANDO_DE_SELECT10_local20 As String
@@ -113,8 +121,10 @@ Public Class TabelaDeIRT
             TABELA_DE_IRT.Excesso = Reader.GetDouble(5)
             LISTA_DE_FAIXAS.Add(TABELA_DE_IRT)
         End While
-        Conec_local20.Close()
         Return LISTA_DE_FAIXAS
+        Finally
+            Conec_local20.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -126,6 +136,7 @@ Public Class TabelaDeIRT
         Dim Comando_local20 As New OleDb.OleDbCommand
         Conec_local20.ConnectionString = String_de_conexao_local80
         Conec_local20.Open()
+        Try
         Dim Campos_local20 As String
         Campos_local20 = "CodigoImposto, Minimo, Maximo, ParcelaFixa, Taxa, Excesso"
         Dim COMANDO_DE_SELECT10_local20 As String
@@ -144,7 +155,9 @@ Public Class TabelaDeIRT
         TABELA_DE_IRT.Parcela_Fixa = Reader.GetDouble(3)
         TABELA_DE_IRT.TaxaPF = Reader.GetDouble(4)
         TABELA_DE_IRT.Excesso = Reader.GetDouble(5)
-        Conec_local20.Close()
         Return TABELA_DE_IRT
+        Finally
+            Conec_local20.Close()
+        End Try
     End Function
 End Class
