@@ -98,7 +98,7 @@ Public Class Temporizador
         Dim NUMEROS_DOS_DIAS As New List(Of Date)
         For G = 1 To 31
             Try
-                Dim t As Date = G & "-" & Mes50 & "-" & Ano50
+                Dim t As Date = New Date(Ano50, Mes50, G)
                 NUMEROS_DOS_DIAS.Add(t)
             Catch ex As Exception
             End Try
