@@ -59,13 +59,16 @@ Public Class TiposDeDocumentos
         objCmd.Connection = objConexao
         ' A Nothing code is sent as an empty string rather than as a missing value.
         objCmd.Parameters.AddWithValue("@CodigoTipoDocumento", If(CodigoTipoDocumento50, ""))
+        Try
         Dim Resultado As System.Data.OleDb.OleDbDataReader = objCmd.ExecuteReader()
         '----------
         Resultado.Read()
         ' If no row has this code, Read returns False and GetString throws, so the caller must
         ' pass an existing code.
         Codigo_da_serie = Resultado.GetString(0)
+        Finally
         objConexao.Close()
+        End Try
         '-------------
         Return Codigo_da_serie
     End Function
@@ -362,11 +365,14 @@ Public Class TiposDeDocumentos
         objCmd.CommandType = CommandType.Text
         objCmd.Connection = objConexao
         objCmd.Parameters.AddWithValue("@Designacao", If(Nome_Produto50, ""))
+        Try
         Dim Resultado As System.Data.OleDb.OleDbDataReader = objCmd.ExecuteReader()
         '----------
         Resultado.Read()
         Codigo_Produto = Resultado.GetString(0)
+        Finally
         objConexao.Close()
+        End Try
         '-------------
         Return Codigo_Produto
     End Function
@@ -398,10 +404,11 @@ Public Class TiposDeDocumentos
         objCmd.CommandType = CommandType.Text
         objCmd.Connection = objConexao
         objCmd.Parameters.AddWithValue("@CodigoTipoDocumento", If(Codigo_do_Servico50, ""))
+        Dim TD As New TiposDeDocumentos(String_de_conexao_local80)
+        Try
         Dim Resultado As System.Data.OleDb.OleDbDataReader = objCmd.ExecuteReader()
         '----------
         Resultado.Read()
-        Dim TD As New TiposDeDocumentos(String_de_conexao_local80)
         ' The GetString indexes must follow the column order in Atributos; reordering the SELECT
         ' list without changing these reads would put values into the wrong properties.
         TD.Codigo_Tipo = Resultado.GetString(0)
@@ -413,7 +420,9 @@ Public Class TiposDeDocumentos
         TD.Codigo_da_serie_Manual = Resultado.GetString(6)
         TD.Codigo_da_serie_Integrado = Resultado.GetString(7)
         '----------
+        Finally
         objConexao.Close()
+        End Try
         '-------------
         Return TD
     End Function
