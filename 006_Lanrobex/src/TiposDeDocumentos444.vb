@@ -74,10 +74,13 @@ Public Class TiposDeDocumentos444
         Dim Resultados_ As OleDbDataReader = Comando_local.ExecuteReader()
         ' The code must exist. Read's result is not checked, so with no matching row, or a null in
         ' the column, GetString throws.
-        Resultados_.Read()
-        Dim Codigo_Encontrado As String = Resultados_.GetString(0)
-        Conexao_local.Close()
-        Return Codigo_Encontrado
+        Try
+            Resultados_.Read()
+            Dim Codigo_Encontrado As String = Resultados_.GetString(0)
+            Return Codigo_Encontrado
+        Finally
+            Conexao_local.Close()
+        End Try
     End Function
     ''' <summary>
     ''' ACTUALIZAR_SO_O_CODIGO_DA_SERIE_DO_TIPO_DE_DOCUMENTO
@@ -411,10 +414,13 @@ Public Class TiposDeDocumentos444
         Dim Resultados_ As OleDbDataReader = Comando_local.ExecuteReader()
 
         ' At least one matching name must exist. With no row, or a null code, GetString throws.
-        Resultados_.Read()
-        Dim Codigo_de_Tipo_Doc As String = Resultados_.GetString(0)
-        Conexao_local.Close()
-        Return Codigo_de_Tipo_Doc
+        Try
+            Resultados_.Read()
+            Dim Codigo_de_Tipo_Doc As String = Resultados_.GetString(0)
+            Return Codigo_de_Tipo_Doc
+        Finally
+            Conexao_local.Close()
+        End Try
 
     End Function
     ''' <summary>
@@ -452,6 +458,7 @@ Public Class TiposDeDocumentos444
         Dim Resultados_ As OleDbDataReader = Comando_local.ExecuteReader()
         ' The code must exist, and the eight columns must be non-null. Otherwise, the GetString
         ' calls below throw.
+        Try
         Resultados_.Read()
         ' The returned object gets the same connection string, so its own methods work against the
         ' same database.
@@ -467,9 +474,10 @@ Public Class TiposDeDocumentos444
         Um_Tipo_doc.Codigo_da_serie_Manual = Resultados_.GetString(6)
         Um_Tipo_doc.Codigo_da_serie_Integrado = Resultados_.GetString(7)
 
-        Conexao_local.Close()
-
         Return Um_Tipo_doc
+        Finally
+            Conexao_local.Close()
+        End Try
     End Function
     ''' <summary>
     ''' LISTAR_TODOS_TIPOS_DE_DOCUMENTO
@@ -506,6 +514,7 @@ Public Class TiposDeDocumentos444
 
         Dim ListaResultante As New List(Of TiposDeDocumentos444)
         Dim N = 0
+        Try
         While Resultados_.Read()
             N = N + 1
             Dim Um_Tipo_doc As New TiposDeDocumentos444(String_de_conexao_local80)
@@ -531,7 +540,9 @@ Public Class TiposDeDocumentos444
                 End If
             End If
         End While
-        Conexao_local.Close()
+        Finally
+            Conexao_local.Close()
+        End Try
         Return ListaResultante
     End Function
     ''' <summary>
@@ -558,10 +569,13 @@ Public Class TiposDeDocumentos444
         Dim Resultados_ As OleDbDataReader = Comando_local.ExecuteReader()
 
         ' The code must exist. With no row, or a null Designacao, GetString throws.
-        Resultados_.Read()
-        Dim Nome_do_Produto_Encontrado As String = Resultados_.GetString(0)
-        Conexao_local.Close()
-        Return Nome_do_Produto_Encontrado
+        Try
+            Resultados_.Read()
+            Dim Nome_do_Produto_Encontrado As String = Resultados_.GetString(0)
+            Return Nome_do_Produto_Encontrado
+        Finally
+            Conexao_local.Close()
+        End Try
     End Function
     ''' <summary>
     ''' ESTE_DOCUMENTO_TEM_TODAS_SERIES_EM_DIA 
@@ -606,16 +620,19 @@ Public Class TiposDeDocumentos444
         Comando_local.Parameters.AddWithValue("?", If(Id_tipo_Doc50, ""))
         Dim Resultados_ As OleDbDataReader = Comando_local.ExecuteReader()
         ' The code must exist, and all three series columns must be non-null, or GetString throws.
+        Try
         Resultados_.Read()
 
         CodigoSerieP = Resultados_.GetString(0)
         CodigoSerieM = Resultados_.GetString(1)
         CodigoSerieI = Resultados_.GetString(2)
+        Finally
 
 
         ' The connection is closed before the series checks, so each check through
         ' SerieDeDocumento runs on its own.
         Conexao_local.Close()
+        End Try
         ' The application series is always required. Only the manual and integrated series can be
         ' waived by the flags.
         ESTA_SERIE_P_EM_DIA_ = (oSerie_.ESTA_SERIE_ESTA_EM_DIA(CodigoSerieP))
