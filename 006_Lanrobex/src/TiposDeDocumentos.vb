@@ -38,8 +38,9 @@ Public Class TiposDeDocumentos
         objConexao.Open()
         '---
         Dim Campo_a_buscar As String = ""
-        ' The match is case-sensitive here: "P", "M" or "I" only. Any other value, including
-        ' lowercase, falls back to the application series.
+        ' The origin is upper-cased first, as in ACTUALIZAR_UMA_SERIE, so "m" matches "M". Any
+        ' other value falls back to the application series.
+        Origem_P_ou_M_ou_I50 = UCase(Origem_P_ou_M_ou_I50)
         If Origem_P_ou_M_ou_I50 = "P" Then
             Campo_a_buscar = "CodigoSerieAplicacao"
         ElseIf Origem_P_ou_M_ou_I50 = "M" Then
@@ -455,6 +456,7 @@ Public Class TiposDeDocumentos
         Dim Lista_de_TDs_filtrada As New List(Of TiposDeDocumentos) '-- Temp 
         Dim i As Integer = 0
         '------------
+        Try
         While Resultado.Read = True
             i = i + 1
             Dim TD As New TiposDeDocumentos(String_de_conexao_local80)
@@ -483,7 +485,9 @@ Public Class TiposDeDocumentos
             '*************************
             '--------------
         End While
+        Finally
         objConexao.Close()
+        End Try
         '---------
         Return Lista_de_TDs_filtrada
     End Function

@@ -51,8 +51,9 @@ Public Class TiposDeDocumentos444
         'DETERMINA O ATRIBUTO QUE VAI SER BUSCADO
         Dim Sugestao_de_Serie_a_Buscar_ As String = ""
 
-        ' The comparison is case-sensitive: "p", "m" or "i" in lower case, or any other value,
-        ' falls to the application series.
+        ' The origin is upper-cased first, as in ACTUALIZAR_UMA_SERIE, so "m" matches "M". Any
+        ' other value falls to the application series.
+        Origem_P_ou_M_ou_I50 = UCase(Origem_P_ou_M_ou_I50)
         If (Origem_P_ou_M_ou_I50 = "P") Then
             Sugestao_de_Serie_a_Buscar_ = "CodigoSerieAplicacao"
         ElseIf (Origem_P_ou_M_ou_I50 = "M") Then
@@ -272,7 +273,7 @@ Public Class TiposDeDocumentos444
 
         Dim Serie_a_utilizar_ As String = ""
 
-        ' Unlike BUSCAR_CODIGO_DA_SERIE_POR_CODIGO_TIPO_DOCUMENTO, the origin is compared
+        ' As in BUSCAR_CODIGO_DA_SERIE_POR_CODIGO_TIPO_DOCUMENTO, the origin is compared
         ' case-insensitively here, so "m" selects the manual series.
         If UCase(Origem_P_M_I50) = "P" Then
             Serie_a_utilizar_ = "CodigoSerieAplicacao"

@@ -40,9 +40,9 @@ Public Class TiposDeDocumentos555
         BDConexao.Open()
         '_________________________________________
         CodigoEspecificoDaSerie40 = ""
-        ' The comparison is case-sensitive here, so "p" or any other value falls through to the
-        ' application column. ACTUALIZAR_UMA_SERIE upper-cases first, so the two methods differ
-        ' for lower-case input.
+        ' The origin is upper-cased first, as in ACTUALIZAR_UMA_SERIE, so "p" matches "P"; any
+        ' other value falls through to the application column.
+        Origem_P_ou_M_ou_I50 = UCase(Origem_P_ou_M_ou_I50)
         If Origem_P_ou_M_ou_I50 = "P" Then
             CodigoEspecificoDaSerie40 = "CodigoSerieAplicacao"
         ElseIf Origem_P_ou_M_ou_I50 = "M" Then
@@ -68,10 +68,13 @@ Public Class TiposDeDocumentos555
         leitor = CMD.ExecuteReader()
         ' When no row has this code, Read returns False and GetString then throws. A NULL in the
         ' column throws as well.
-        leitor.Read()
         Dim Resultado40 As String
-        Resultado40 = leitor.GetString(0)
-        BDConexao.Close()
+        Try
+            leitor.Read()
+            Resultado40 = leitor.GetString(0)
+        Finally
+            BDConexao.Close()
+        End Try
         Return Resultado40
     End Function
 
@@ -340,10 +343,13 @@ Public Class TiposDeDocumentos555
         CMD.Parameters.AddWithValue("@Designacao", If(Nome_Produto50, ""))
         'Vai Executar
         leitor = CMD.ExecuteReader()
-        leitor.Read()
         Dim Cod As String
-        Cod = leitor.GetString(0)
-        BDConexao.Close()
+        Try
+            leitor.Read()
+            Cod = leitor.GetString(0)
+        Finally
+            BDConexao.Close()
+        End Try
         '_______________________________________
         Return Cod
     End Function
@@ -375,18 +381,21 @@ Public Class TiposDeDocumentos555
         CMD.Parameters.AddWithValue("@CodigoTipoDocumento", If(Codigo_do_Servico50, ""))
         'executar
         leitor = CMD.ExecuteReader()
-        leitor.Read()
         '_______________________________________
         Dim Fic70 As New TiposDeDocumentos555(String_de_conexao_local80)
-        Fic70.Codigo_Tipo = leitor.GetString(0)
-        Fic70.Nome = leitor.GetString(1)
-        Fic70.Apelido = leitor.GetString(2)
-        Fic70.Modulo = leitor.GetString(3)
-        Fic70.Comentario = leitor.GetString(4)
-        Fic70.Codigo_da_serie_Aplicacao = leitor.GetString(5)
-        Fic70.Codigo_da_serie_Manual = leitor.GetString(6)
-        Fic70.Codigo_da_serie_Integrado = leitor.GetString(7)
-        BDConexao.Close()
+        Try
+            leitor.Read()
+            Fic70.Codigo_Tipo = leitor.GetString(0)
+            Fic70.Nome = leitor.GetString(1)
+            Fic70.Apelido = leitor.GetString(2)
+            Fic70.Modulo = leitor.GetString(3)
+            Fic70.Comentario = leitor.GetString(4)
+            Fic70.Codigo_da_serie_Aplicacao = leitor.GetString(5)
+            Fic70.Codigo_da_serie_Manual = leitor.GetString(6)
+            Fic70.Codigo_da_serie_Integrado = leitor.GetString(7)
+        Finally
+            BDConexao.Close()
+        End Try
         '_______________________________________
         Return Fic70
     End Function
@@ -417,6 +426,7 @@ Public Class TiposDeDocumentos555
         leitor = CMD.ExecuteReader()
         Dim Lista As New List(Of TiposDeDocumentos555)
         Dim Contaigem As Integer = 0
+        Try
         Do While leitor.Read = True
             Contaigem += 1
             '___________________________________________________________________________
@@ -444,7 +454,9 @@ Public Class TiposDeDocumentos555
             End If
 
         Loop
-        BDConexao.Close()
+        Finally
+            BDConexao.Close()
+        End Try
         Return Lista
     End Function
 
@@ -464,10 +476,13 @@ Public Class TiposDeDocumentos555
         CMD.Parameters.AddWithValue("@CodigoTipoDocumento", If(Codigo_Tipo50, ""))
         'Vai Executar
         leitor = CMD.ExecuteReader()
-        leitor.Read()
         Dim Nome As String
-        Nome = leitor.GetString(0)
-        BDConexao.Close()
+        Try
+            leitor.Read()
+            Nome = leitor.GetString(0)
+        Finally
+            BDConexao.Close()
+        End Try
         '_______________________________________
         Return Nome
     End Function
@@ -499,15 +514,18 @@ Public Class TiposDeDocumentos555
         CMD.Parameters.AddWithValue("@CodigoTipoDocumento", If(Id_tipo_Doc50, ""))
         'Vai Executar
         leitor = CMD.ExecuteReader()
-        leitor.Read()
         'ID da Serie/
         Dim Codigo_Apli_30 As String
         Dim Codigo_Manu_30 As String
         Dim Codigo_Inte_30 As String
-        Codigo_Apli_30 = leitor.GetString(0)
-        Codigo_Manu_30 = leitor.GetString(1)
-        Codigo_Inte_30 = leitor.GetString(2)
-        BDConexao.Close()
+        Try
+            leitor.Read()
+            Codigo_Apli_30 = leitor.GetString(0)
+            Codigo_Manu_30 = leitor.GetString(1)
+            Codigo_Inte_30 = leitor.GetString(2)
+        Finally
+            BDConexao.Close()
+        End Try
         Dim S1, S2, S3 As Boolean
         ' The application series always counts; no flag can waive it.
         S1 = Serie20.ESTA_SERIE_ESTA_EM_DIA(Codigo_Apli_30)
