@@ -106,6 +106,7 @@ Public Class TodosDocumentos444
 
         ConexaoADO.ConnectionString = Me.String_de_conexao_local80
         ConexaoADO.Open()
+        Try
 
         ' The trailing comma joins CAMPOS1 to CAMPOS3. Without it the SELECT list breaks.
         CAMPOS1 = "TD.CodigoTipoDocumento, TD.Designacao, TD.Apelido,"
@@ -208,8 +209,12 @@ Public Class TodosDocumentos444
                 Tds8.Codigo_da_Serie_do_NC_Manual = TDSAC.Codigo_da_serie_Manual
                 Tds8.Codigo_da_Serie_do_NC_Integrado = TDSAC.Codigo_da_serie_Integrado
                 Tds8.Estado_da_Serie_NC = Classe.ESTE_DOCUMENTO_TEM_TODAS_SERIES_EM_DIA("NC", Usa_Manual, Usa_Integrado)
-            Else
-                Tds8.CodigoTipoDocumento_do_FT = "XXXX"
+            ElseIf TDSAC.Codigo_Tipo = "VD" Then
+                Tds8.CodigoTipoDocumentoNome_do_VD = TDSAC.Codigo_Tipo
+                Tds8.Codigo_da_Serie_do_VD_Aplicacao = TDSAC.Codigo_da_serie_Aplicacao
+                Tds8.Codigo_da_Serie_do_VD_Manual = TDSAC.Codigo_da_serie_Manual
+                Tds8.Codigo_da_Serie_do_VD_Integrado = TDSAC.Codigo_da_serie_Integrado
+                Tds8.Estado_da_Serie_VD = Classe.ESTE_DOCUMENTO_TEM_TODAS_SERIES_EM_DIA("VD", Usa_Manual, Usa_Integrado)
 
             End If
 
@@ -220,7 +225,10 @@ Public Class TodosDocumentos444
 
         ' This is a plain And, so one False status makes the whole result False. Types with no row
         ' keep their initial True and never pull the total down.
-        Tds8.Estado_da_Serie_TODAs = Tds8.Estado_da_Serie_FT And Tds8.Estado_da_Serie_RE And Tds8.Estado_da_Serie_NE And Tds8.Estado_da_Serie_VD And Tds8.Estado_da_Serie_AC And Tds8.Estado_da_Serie_RC And Tds8.Estado_da_Serie_RG
+        Tds8.Estado_da_Serie_TODAs = Tds8.Estado_da_Serie_FT And Tds8.Estado_da_Serie_RE And Tds8.Estado_da_Serie_NE And Tds8.Estado_da_Serie_VD And Tds8.Estado_da_Serie_AC And Tds8.Estado_da_Serie_RC And Tds8.Estado_da_Serie_RG And Tds8.Estado_da_Serie_NC
         Return Tds8
+        Finally
+            ConexaoADO.Close()
+        End Try
     End Function
 End Class
