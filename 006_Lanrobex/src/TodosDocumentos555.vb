@@ -54,13 +54,14 @@ Public Class TodosDocumentos555
         Dim conexao201 As New System.Data.OleDb.OleDbConnection
         Dim comando201 As New System.Data.OleDb.OleDbCommand
         Dim sql_select, sql_from, sql_where, sql_Final, sql_select_campos_tipos_de_documetos, sql_select_outros_campos_tipos_de_documetos As String
-        Dim reader As System.Data.OleDb.OleDbDataReader
+        Dim reader As System.Data.OleDb.OleDbDataReader = Nothing
         Dim TODOS_DOCUMENTOS2 As TodosDocumentos555
         Dim TODOS_DOCUMENTOS1 As TiposDeDocumentos555
         Dim TIPOS_DE_DOCUMENTOS_LISTA As TiposDeDocumentos555
 
         conexao201.ConnectionString = String_de_conexao_local80
         conexao201.Open()
+        Try
 
 
         ' The trailing comma is what joins this list to the next one in sql_select. Without it the
@@ -163,8 +164,15 @@ Public Class TodosDocumentos555
                 TODOS_DOCUMENTOS2.Codigo_da_Serie_do_NC_Manual = TODOS_DOCUMENTOS1.Codigo_da_serie_Manual
                 TODOS_DOCUMENTOS2.Codigo_da_Serie_do_NC_Integrado = TODOS_DOCUMENTOS1.Codigo_da_serie_Integrado
                 TODOS_DOCUMENTOS2.Estado_da_Serie_NC = TIPOS_DE_DOCUMENTOS_LISTA.ESTE_DOCUMENTO_TEM_TODAS_SERIES_EM_DIA1("NC", Usa_Manual, Usa_Integrado)
+
+            ElseIf TODOS_DOCUMENTOS1.Codigo_Tipo = "VD" Then
+                TODOS_DOCUMENTOS2.CodigoTipoDocumentoNome_do_VD = TODOS_DOCUMENTOS1.Codigo_Tipo
+                TODOS_DOCUMENTOS2.Codigo_da_Serie_do_VD_Aplicacao = TODOS_DOCUMENTOS1.Codigo_da_serie_Aplicacao
+                TODOS_DOCUMENTOS2.Codigo_da_Serie_do_VD_Manual = TODOS_DOCUMENTOS1.Codigo_da_serie_Manual
+                TODOS_DOCUMENTOS2.Codigo_da_Serie_do_VD_Integrado = TODOS_DOCUMENTOS1.Codigo_da_serie_Integrado
+                TODOS_DOCUMENTOS2.Estado_da_Serie_VD = TIPOS_DE_DOCUMENTOS_LISTA.ESTE_DOCUMENTO_TEM_TODAS_SERIES_EM_DIA1("VD", Usa_Manual, Usa_Integrado)
             Else
-                TODOS_DOCUMENTOS2.CodigoTipoDocumento_do_FT = "XXXX"
+                If TODOS_DOCUMENTOS2.CodigoTipoDocumento_do_FT Is Nothing Then TODOS_DOCUMENTOS2.CodigoTipoDocumento_do_FT = "XXXX"
             End If
 
         Loop
@@ -172,8 +180,12 @@ Public Class TodosDocumentos555
         conexao201.Close()
         ' The overall status is True only when every flag listed here is True. Any type whose row
         ' fails the series check makes the whole result False.
-        TODOS_DOCUMENTOS2.Estado_da_Serie_TODAs = TODOS_DOCUMENTOS2.Estado_da_Serie_FT And TODOS_DOCUMENTOS2.Estado_da_Serie_RE And TODOS_DOCUMENTOS2.Estado_da_Serie_PP And TODOS_DOCUMENTOS2.Estado_da_Serie_VD And TODOS_DOCUMENTOS2.Estado_da_Serie_AC And TODOS_DOCUMENTOS2.Estado_da_Serie_RC And TODOS_DOCUMENTOS2.Estado_da_Serie_RG
+        TODOS_DOCUMENTOS2.Estado_da_Serie_TODAs = TODOS_DOCUMENTOS2.Estado_da_Serie_FT And TODOS_DOCUMENTOS2.Estado_da_Serie_RE And TODOS_DOCUMENTOS2.Estado_da_Serie_PP And TODOS_DOCUMENTOS2.Estado_da_Serie_VD And TODOS_DOCUMENTOS2.Estado_da_Serie_AC And TODOS_DOCUMENTOS2.Estado_da_Serie_RC And TODOS_DOCUMENTOS2.Estado_da_Serie_RG And TODOS_DOCUMENTOS2.Estado_da_Serie_NC
         Return TODOS_DOCUMENTOS2
+        Finally
+            If reader IsNot Nothing Then reader.Close()
+            conexao201.Close()
+        End Try
     End Function
 
 #End Region
