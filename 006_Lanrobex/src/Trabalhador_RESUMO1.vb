@@ -54,6 +54,7 @@ Public Class Trabalhador_RESUMO1
         Dim Comando As New OleDbCommand
         Conexao.ConnectionString = Me.String_de_conexao_local80
         Conexao.Open()
+        Try
         Dim SELECCIONAR_CAMPOS1 As String = "CodigoFuncionario, Nome"
         Dim Codigo_sql As String = "SELECT " & SELECCIONAR_CAMPOS1 & " FROM tb02Funcionarios"
         Comando.CommandText = Codigo_sql
@@ -72,14 +73,17 @@ Public Class Trabalhador_RESUMO1
             Trabalador.Nome = Leitor.GetString(1)
             Funcionarios.Add(Trabalador)
         End While
-        Conexao.Close()
         Return Funcionarios
+        Finally
+            Conexao.Close()
+        End Try
     End Function
     Public Function LISTAR_FUNCIONARIOS_POR_NOME(ByVal Nome50 As String) As Generic.List(Of Trabalhador_RESUMO1)
         Dim Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
         Conexao.ConnectionString = Me.String_de_conexao_local80
         Conexao.Open()
+        Try
         Dim Codigo_sql As String = "SELECT CodigoFuncionario, Nome FROM tb02Funcionarios WHERE Nome LIKE ?"
         Comando.CommandText = Codigo_sql
         Comando.CommandType = System.Data.CommandType.Text
@@ -98,7 +102,9 @@ Public Class Trabalhador_RESUMO1
             Trabalador.Nome = Leitor.GetString(1)
             Funcionarios.Add(Trabalador)
         End While
-        Conexao.Close()
         Return Funcionarios
+        Finally
+            Conexao.Close()
+        End Try
     End Function
 End Class
