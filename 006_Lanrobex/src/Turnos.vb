@@ -18,6 +18,7 @@ Public Class Turnos
         'Gerindo a conexion criada acima: Como abrir a conexao, forcar a sua abertura e Definindo o comando e o tipo de comando
         Conexao.ConnectionString = Me.String_de_conexao_local80
         Conexao.Open()
+        Try
         'Vou criar uma condicao laboral que serve para estabelecer o conjunto de condicoes que tem que ser verdasdeiras
 
         Dim CDC1 As String = " DataRegistoDiario = cdate('" & Data50 & "')"
@@ -29,13 +30,16 @@ Public Class Turnos
         Comando.CommandText = SQL_Query
         Comando.CommandType = System.Data.CommandType.Text
         Comando.Connection = Conexao
-        Dim Leitor As OleDbDataReader = Comando.ExecuteReader()
+        Using Leitor As OleDbDataReader = Comando.ExecuteReader()
         Leitor.Read()
         Me.Turno01 = Leitor.GetBoolean(0)
         Me.User_Abre_Turno_1 = Leitor.GetString(1)
         ' The closing user may be NULL while the shift is still open, so NULL maps to an empty
         ' string. The opening user has no such check.
         Me.User_Fecha_Turno_1 = If(Leitor.IsDBNull(2), String.Empty, Leitor.GetString(2))
+        End Using
+        Finally
         Conexao.Close()
+        End Try
     End Sub
 End Class
