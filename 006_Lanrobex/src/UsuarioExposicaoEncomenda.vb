@@ -20,6 +20,7 @@ Public Class UsuarioExposicaoEncomenda
 
         conexao.ConnectionString = Me.String_de_conexao_local
         conexao.Open()
+        Try
         sql_ = "SELECT distinct UserName FROM tb03Encomendas"
         comando.CommandText = sql_
         comando.CommandType = CommandType.Text
@@ -45,9 +46,12 @@ Public Class UsuarioExposicaoEncomenda
             End If
 
         End While
-        conexao.Close()
 
         Return Lista
+        Finally
+            If Lista_de_Resultado IsNot Nothing Then Lista_de_Resultado.Close()
+            conexao.Close()
+        End Try
 
     End Function
     Public Function LISTAR_TODOS_NOMES_DE_USUARIOS_ATENDENTES_DE_PR_SERVICOS(ByVal Codigo_Empresa50 As String) As Generic.List(Of String)
@@ -59,6 +63,7 @@ Public Class UsuarioExposicaoEncomenda
 
         conexao.ConnectionString = Me.String_de_conexao_local
         conexao.Open()
+        Try
 
         Dim Condicao_linha_vendas_servicos_ligadas_a_empresa As String = "CodigoEmpresa = ?"
         sql_ = "SELECT distinct UserName FROM tb07VendasServicos where " & Condicao_linha_vendas_servicos_ligadas_a_empresa & ""
@@ -75,9 +80,12 @@ Public Class UsuarioExposicaoEncomenda
             Dim Resultado = Lista_de_Resultado.GetString(0)
             Lista.Add(Resultado)
         End While
-        conexao.Close()
 
         Return Lista
+        Finally
+            If Lista_de_Resultado IsNot Nothing Then Lista_de_Resultado.Close()
+            conexao.Close()
+        End Try
 
     End Function
 
