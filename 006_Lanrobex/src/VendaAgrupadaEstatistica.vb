@@ -87,7 +87,7 @@ Public Class VendaAgrupadaESTATISTICA
         ' which matches only rows with an empty till code.
         comando.Parameters.AddWithValue("@CodigoCaixaIndividual", If(Codigo_Caixa50, ""))
 
-        Dim resultadoDaconsulta As OleDb.OleDbDataReader
+        Dim resultadoDaconsulta As OleDb.OleDbDataReader = Nothing
         Dim contador_de_registos As Double = 0
         Dim contadorDeVendasLancadas As Double = 0
         Dim contadorDeVendasNaoLancadas As Double = 0
@@ -97,8 +97,9 @@ Public Class VendaAgrupadaESTATISTICA
         Dim total_pago_banco As Double = 0
         Dim ValorDobDoc As Double = 0
 
-        resultadoDaconsulta = comando.ExecuteReader
         Dim TotalPagoAPrazo As Double = 0
+        Try
+        resultadoDaconsulta = comando.ExecuteReader
 
         While resultadoDaconsulta.Read()
 
@@ -135,7 +136,10 @@ Public Class VendaAgrupadaESTATISTICA
 
         End While
 
-        conn.Close()
+        Finally
+            If resultadoDaconsulta IsNot Nothing Then resultadoDaconsulta.Close()
+            conn.Close()
+        End Try
 
 
         TotalFacturacao = ValorDobDoc
