@@ -83,6 +83,7 @@ Public Class VendaAgrupadaResumido
 
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
+        Try
 
         ListaDeCampos = ""
         ' Only documents still waiting to be posted are counted, unlike VendaAgrupadaEstatistica,
@@ -130,6 +131,10 @@ Public Class VendaAgrupadaResumido
         Me.Valor_Banco = Valor_Banco
         Me.Valor_Cliente = Valor_Cliente
         Me.Valor_Total = Valor_Total
+
+        Finally
+            conn.Close()
+        End Try
 
     End Sub
 
