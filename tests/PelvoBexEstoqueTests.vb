@@ -154,6 +154,24 @@ Public Class PelvoBexEstoqueTests
         Assert.Equal({"FB1", "30", "Arroz da colheita de Março"}, {"CodigoFabrica", "Quantidade", "Observacao"}.Select(Function(C) CStr(Consultar(St, "SELECT " & C & " FROM tb18Pacotes").Single())))
     End Sub
 
+    ' FzPacotes with emptied batches hidden: a batch just added (F018pACOTES) is listed in its factory,
+    ' counts as not emptied and opens with its quantity.
+    <Fact>
+    Public Sub LoteNovoApareceEAbreNaFabrica()
+        Dim St As String = Base("INSERT INTO tb18Fabricas (Numeracao, CodigoFabrica, Designacao, Conta, SubContaPai, Observacao, CodigoProduto) VALUES (1, 'FB1', 'Descasque', 23, '23.1', '', 'P1');")
+        Using Ecra As New F018pACOTES
+            Ecra.rodapeIdPacoteLote.Text = "Novo"
+            Ecra.rodapeFabrica1.Text = "FB1"
+            Ecra.Show()
+            Ecra.textoQuantidade.Text = "30"
+            SplitFormsTests.ClicarEFecharAviso(Ecra.Button13)
+        End Using
+        Dim Lotes As New Pacote(St)
+        Dim Codigo As String = Lotes.BUSCAR_CODIGO("FB1", Lotes.LISTAR_NOMES_DE_PACOTES_DESTA_FABBRICA("FB1", True).Single())
+        Assert.True(Lotes.ESTE_LOTE_NA_ESTA_ESVAZIADO(Codigo))
+        Assert.Equal(30, Lotes.BUSCAR_UM_PACOTE(Codigo).Quantidade)
+    End Sub
+
     ' Fz02MenuMateriaPrima > new type (F014MateriaPrima): saved with no category picked from the list,
     ' it is refused and nothing is written.
     <Fact>
