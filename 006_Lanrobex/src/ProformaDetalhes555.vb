@@ -671,8 +671,11 @@ Public Class ProformaDetalhes555
 
         ' The INSERT runs here. The returned item code is what later update and delete calls need
         ' as Id_Item_Venda80.
-        Dim Ler_os_dados As OleDb.OleDbDataReader = Cmd_cp_ct80.ExecuteReader()
-        Con_cp_at80.Close()
+        Try
+            Dim Ler_os_dados As OleDb.OleDbDataReader = Cmd_cp_ct80.ExecuteReader()
+        Finally
+            Con_cp_at80.Close()
+        End Try
         Return Codigo_item_venda
 
     End Function
