@@ -31,6 +31,33 @@ Public Class VendaFRTests
         End Try
     End Sub
 
+    ' Sumo on promotion with 100 Kz off its 1000: the line put in the basket keeps the discount's
+    ' rate as the percentage it is (10), as the percent promotions and the invoice keep it.
+    <Fact>
+    Public Sub DescontoEmKwanzasGuardaATaxaEmPercentagem()
+        Dim Antes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Dim Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS
+        Try
+            Dim St As String = AbrirCaixa()
+            SplitFormsTests.Consultar(St, "UPDATE tb03Produtos SET EmPromocao = 1, DescontoDePromocao = 100 WHERE CodigoProduto = 'PX1'")
+            Dim Codigo As String
+            Using Ecra As New FrmTelaDeVenda2021_FR
+                Ecra.rodapeCodigoCliente.Text = "CLX1"
+                Ecra.rodapeCodigoTipoDocumento.Text = "FR"
+                Ecra.rodapeCodigoFactura.Text = "Novo"
+                Ecra.Show()
+                Codigo = Ecra.rodapeCodigoFactura.Text
+                Ecra.comboProduto.SelectedIndex = Ecra.comboProduto.Items.IndexOf("Sumo")
+                Ecra.TextBox1.Value = 1
+                Ecra.botaoAddProduto.PerformClick()
+            End Using
+            Dim Linha As Object() = SplitFormsTests.Consultar(St, "SELECT ValorDesconto, TaxaDoDesconto FROM tb03DetalheVendaMercadorias WHERE CodigoVenda = '" & Codigo & "'")
+            Assert.Equal({100.0, 10.0}, {CDbl(Linha(0)), CDbl(Linha(1))})
+        Finally
+            FecharCaixa(Gostos, Antes)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' The session (SplitFormsTests.Sessao) with the clients, the two products, ten of the first in
     ''' stock and what the start leaves for the sale screen: the till, the currency, the company and its
