@@ -120,6 +120,40 @@ Public Class HotelViagensPeloMenuTests
                          End Sub)
     End Sub
 
+    ' A room sale from the tile while a client holds a reservation of the room for two hours of
+    ' tomorrow: two nights from now take in those hours, so the stay's screen shows the room taken,
+    ' by that client, and offers no Continuar.
+    <Fact>
+    Public Sub EstadiaQueCobreUmaReservaMostraOQuartoIndisponivel()
+        Dim Amanha As String = Now.Date.AddDays(1).ToString("yyyy-MM-dd")
+        Dim Legenda As String = "", Mensagem As String = "", Continuar As Boolean = True
+        NaSessao(Quarto & "INSERT INTO tb01Clientes (Numeracao, CodigoCliente, Designacao, Excluido) VALUES (91, 'CLX1', 'Ana Kiala', 0);" &
+                 "INSERT INTO tb17Reservas (Numeracao, CodigoReserva, CodigoQuarto, CodigoServicoDoQuarto, CodigoCliente, DataRegisto, DataHoraRegisto, TempoEmHoras, DataHoraEntrada, DataHoraSaida, CodigoDocumentoAGT, EstadoDaReserva, ValorTotal, ValorAdiantado, Comentario, Excluido) VALUES " &
+                 "(1, 'RSV000001', 'QT1', 'SQ1', 'CLX1', '" & Amanha & "', '" & Amanha & " 09:00:00', '2', '" & Amanha & " 12:00:00', '" & Amanha & " 14:00:00', 'Vazio', 'P', 0, 0, '', 0);",
+                 Sub(St)
+                     Conduzir(Sub() Tile().NovaFacturaReciboToolStripMenuItem.PerformClick(),
+                              New Dictionary(Of Type, Action(Of Form)) From {
+                                  {GetType(FrmPreFactura), Sub(F) ClienteFinal(F)},
+                                  {GetType(FrmTelaDeVendaQuartoResumo), Sub(F)
+                                                                            Dim V = CType(F, FrmTelaDeVendaQuartoResumo)
+                                                                            V.Button2.PerformClick()
+                                                                            V.Close()
+                                                                        End Sub},
+                                  {GetType(Frm17DefineTempo), Sub(F)
+                                                                  Dim T = CType(F, Frm17DefineTempo)
+                                                                  T.comboServico.SelectedItem = "Noite"
+                                                                  T.textoQuantidade.Value = 2
+                                                                  Legenda = T.legendaControlaReserva.Text
+                                                                  Mensagem = T.legendaDadosDeOcupacao.Text
+                                                                  Continuar = T.botaoContinuar.Visible
+                                                                  T.botaoSair.PerformClick()
+                                                              End Sub}})
+                 End Sub)
+        Assert.Equal("Quarto Indisponível!", Legenda)
+        Assert.Contains("Nome do Cliente: Ana Kiala", Mensagem)
+        Assert.False(Continuar)
+    End Sub
+
     ' The room sale's Cancelar, after the stay went in: the sale, its line and the stay go; the
     ' room is free again.
     <Fact>
