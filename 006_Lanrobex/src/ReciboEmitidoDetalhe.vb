@@ -105,6 +105,7 @@ Public Class ReciboEmitidoDetalhe
 
         Dim contador_de_registos As Integer = 0
 
+        Try
         Do Until Conjunto_de_Registos_que_a_BDD_respondeu.Read() = False
             'instanciar um objecto "ReciboEmitidoDetalhe"
             Dim Objecto_Resposta As New ReciboEmitidoDetalhe(String_de_conexao_local80)
@@ -144,7 +145,9 @@ Public Class ReciboEmitidoDetalhe
             'Metendo este registo na lista de retorno.
             Registos_Retornados_pelo_BD.Add(Objecto_Resposta)
         Loop
-        Conexao_com_a_base_de_BDados.Close()
+        Finally
+            Conexao_com_a_base_de_BDados.Close()
+        End Try
         LISTAR_ITENS = Registos_Retornados_pelo_BD
     End Function
 
@@ -298,8 +301,11 @@ Public Class ReciboEmitidoDetalhe
         Comando_para_manipulacao_da_BDD.Parameters.AddWithValue("?", If(IdKilapi50, ""))
 
         ' ExecuteReader is what runs the INSERT here. The returned reader is not read.
-        Dim Conjunto_de_Registos_que_a_BDD_respondeu As OleDbDataReader = Comando_para_manipulacao_da_BDD.ExecuteReader()
-        Conexao_com_a_base_de_BDados.Close()
+        Try
+            Dim Conjunto_de_Registos_que_a_BDD_respondeu As OleDbDataReader = Comando_para_manipulacao_da_BDD.ExecuteReader()
+        Finally
+            Conexao_com_a_base_de_BDados.Close()
+        End Try
 
         ADD1 = Numero_boleto
     End Function
