@@ -218,4 +218,14 @@ Public Class LanrobexTests
         Assert.True(New KilapiDadoPgmto(Ligacao).ADICIONAR_UMA_PRESTACAO11("Kp01", "R1", "RC A/1", "Venda", 1280.2, "0", New Date(2026, 4, 10), 2, "admin", "admin"))
         Assert.False(CBool(Valor(Ligacao, "SELECT NotificarVencimento FROM tb03VendasMercadoria WHERE CodigoVenda = 'V1'")))
     End Sub
+
+    ' A credit note issued with the reason "Devolução <parcial> & troca": the reference block that goes
+    ' with the note's lines into the SAF-T as markup stays well-formed and keeps the reason.
+    <Fact>
+    Public Sub NotaDeCreditoComEComercialNoMotivoDaUmaReferenciaQueOSaftLe()
+        Dim Referencia As New ReferenciasAGT With {.NumeroDocumentoOrigemAGT = "FT A/1", .MotivoDaEmissaoAGT = "Devolução <parcial> & troca"}
+        Dim Linha As System.Xml.XmlElement = New System.Xml.XmlDocument().CreateElement("Line")
+        Linha.InnerXml = CStr(ReferenciasAGT.CRIAR_LISTA_DE_REFERENCIAS_XML(New List(Of ReferenciasAGT) From {Referencia}))
+        Assert.Equal("Devolução <parcial> & troca", Linha.SelectSingleNode("References/Reason").InnerText)
+    End Sub
 End Class
