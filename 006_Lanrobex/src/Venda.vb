@@ -726,7 +726,7 @@ Public Class Venda
         VENDA2.CodigoCAE = Rs_de_select(44)
         VENDA2.CodigoCAENata = Rs_de_select(45)
         VENDA2.EstadoDeRectificacao = UCase(Rs_de_select(46))
-        VENDA2.Foi_Confirmada = UCase(VENDA2.EstadoDeRectificacao) = "T"
+        VENDA2.Foi_Rectificada = UCase(VENDA2.EstadoDeRectificacao) = "T"
         ' Change is the amount delivered minus the amount paid: 15000 delivered against 11400 paid
         ' gives 3600. A negative result means less was delivered than was paid.
         VENDA2.Valor_Troco = VENDA2.Valor_Entregue - VENDA2.Valor_Liquido
@@ -818,10 +818,11 @@ Public Class Venda
         VENDA2.MoradaDoClienteXML = Rs_de_select(40)
         VENDA2.OrigemDoDocumento = Rs_de_select(41)
         VENDA2.CodigoMoeda = Rs_de_select(42)
+        VENDA2.TaxaMoeda = Rs_de_select(43)
         VENDA2.CodigoCAE = Rs_de_select(44)
         VENDA2.CodigoCAENata = Rs_de_select(45)
         VENDA2.EstadoDeRectificacao = UCase(Rs_de_select(46))
-        VENDA2.Foi_Confirmada = UCase(VENDA2.EstadoDeRectificacao) = "T"
+        VENDA2.Foi_Rectificada = UCase(VENDA2.EstadoDeRectificacao) = "T"
         VENDA2.Valor_Troco = VENDA2.Valor_Entregue - VENDA2.Valor_Liquido
         'Novo factor de numero por extenso
         Dim NumeroPorExtensoNM3 As New NumeroPorExtenso
@@ -857,7 +858,7 @@ Public Class Venda
             Conn_com_de_cond_colunas = "ValorAdiantado, DataDaUltimaModificacao, MotivoDaAlteracaoDoEstado, UsernameDoModificador, CodigoDeBarrasDaVenda,"
             ConexDeSelect = "Segundo, TipoDeEmissao, ValorAindaNaoLiquidado, NifDoCliente, TelefoneDoCliente,"
             Conn_de_3_concatenadas = Conn_de_3_concatenadas + Conn_com_de_cond_colunas + ConexDeSelect
-            Conn_com_de_cond_colunas = "CodigoDoDocumentoNoSaft, DataEnvioDaMercadoria, EnderecoDeCargaXML, EnderecoDeDescargaXML, MoradaDoCliente, OrigemDoDocumento, CodigoMoeda, TaxaDeCambi, CodigoActividadeEconomicaAGT,CaeNata, EstadoDeRectificacaoPorNC"
+            Conn_com_de_cond_colunas = "CodigoDoDocumentoNoSaft, DataEnvioDaMercadoria, EnderecoDeCargaXML, EnderecoDeDescargaXML, MoradaDoCliente, OrigemDoDocumento, CodigoMoeda, TaxaDeCambio, CodigoActividadeEconomicaAGT,CaeNata, EstadoDeRectificacaoPorNC"
             Conn_de_3_concatenadas = Conn_de_3_concatenadas + Conn_com_de_cond_colunas
             Conn_com_de_cond_colunas = " WHERE CodigoEncomenda = ?"
             Str_de_Select = "SELECT " + Conn_de_3_concatenadas + " FROM tb03VendasMercadoria" + Conn_com_de_cond_colunas + ""
@@ -919,7 +920,7 @@ Public Class Venda
             VendaVariada.CodigoCAENata = Rs_de_select(45)
 
             VendaVariada.EstadoDeRectificacao = UCase(Rs_de_select(46))
-            VendaVariada.Foi_Confirmada = UCase(VendaVariada.EstadoDeRectificacao) = "T"
+            VendaVariada.Foi_Rectificada = UCase(VendaVariada.EstadoDeRectificacao) = "T"
             VendaVariada.Valor_Troco = VendaVariada.Valor_Entregue - VendaVariada.Valor_Liquido
             'Novo factor de numero por extenso
             Dim NumeroPorExtensoNM3 As New NumeroPorExtenso
@@ -988,7 +989,7 @@ Public Class Venda
         VendaQueNaoExiste.TaxaMoeda = 1
         VendaQueNaoExiste.CodigoCAE = "0"
         VendaQueNaoExiste.EstadoDeRectificacao = "N"
-        VendaQueNaoExiste.Foi_Confirmada = UCase(VendaQueNaoExiste.EstadoDeRectificacao) = "T"
+        VendaQueNaoExiste.Foi_Rectificada = UCase(VendaQueNaoExiste.EstadoDeRectificacao) = "T"
         VendaQueNaoExiste.Valor_Troco = VendaQueNaoExiste.Valor_Entregue - VendaQueNaoExiste.Valor_Liquido
 
         Dim NumeroPorExtensoNM3 As New NumeroPorExtenso
@@ -1052,6 +1053,7 @@ Public Class Venda
             VENDA2.CMV = Rs_de_select(18)
             VENDA2.Valor_Total_IVA = Rs_de_select(19)
             VENDA2.Valor_Total_Com_imposto = VENDA2.Valor_Total_sem_imposto + VENDA2.Valor_Total_IVA
+            VENDA2.Valor_Liquido = VENDA2.Valor_a_caixa + VENDA2.Valor_a_banco
             VENDA2.Hora_Venda = Rs_de_select(20)
             VENDA2.Minuto_Venda = Rs_de_select(21)
             VENDA2.Estado_do_documento = Rs_de_select(22)
@@ -1080,7 +1082,7 @@ Public Class Venda
             VENDA2.CodigoCAENata = Rs_de_select(45)
 
             VENDA2.EstadoDeRectificacao = UCase(Rs_de_select(46))
-            VENDA2.Foi_Confirmada = UCase(VENDA2.EstadoDeRectificacao) = "T"
+            VENDA2.Foi_Rectificada = UCase(VENDA2.EstadoDeRectificacao) = "T"
             VENDA2.Valor_Troco = VENDA2.Valor_Entregue - VENDA2.Valor_Liquido
             'Novo factor de numero por extenso
             Dim NumeroPorExtensoNM3 As New NumeroPorExtenso

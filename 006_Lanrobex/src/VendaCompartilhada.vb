@@ -156,9 +156,7 @@ Public Class VendaCompartilhada
             Prestacao_de_servico444.TaxaMoeda = resultado_de_servico53.TaxaMoeda
             Prestacao_de_servico444.CodigoCAE = resultado_de_servico53.CaeAGT
             Prestacao_de_servico444.EstadoDeRectificacao = Resultado_de_servico53.EstadoDeRectificacao
-            ' This overwrites the Foi_Confirmada value copied above. The record counts as
-            ' confirmed only when the rectification state is "T", in any case.
-            Prestacao_de_servico444.Foi_Confirmada = UCase(Prestacao_de_servico444.EstadoDeRectificacao) = "T" 'Tipo de venda -> Mercadoria, PS, ON, NC
+            Prestacao_de_servico444.Foi_Rectificada = UCase(Prestacao_de_servico444.EstadoDeRectificacao) = "T" 'Tipo de venda -> Mercadoria, PS, ON, NC
             ' Change is the amount handed over minus the net value. For example, 5000 - 4300 gives
             ' 700. It is negative when less than the net value was handed over.
             Prestacao_de_servico444.Valor_Troco = Prestacao_de_servico444.Valor_Entregue - Prestacao_de_servico444.Valor_Liquido
@@ -224,9 +222,7 @@ Public Class VendaCompartilhada
             Prestacao_de_servico444.TaxaMoeda = Resultado22.TaxaMoeda
             Prestacao_de_servico444.CodigoCAE = Resultado22.CodigoCAE
             Prestacao_de_servico444.EstadoDeRectificacao = Resultado22.EstadoDeRectificacao
-            ' As in the service branch, this replaces the copied Foi_Confirmada with a check on
-            ' rectification state "T".
-            Prestacao_de_servico444.Foi_Confirmada = UCase(Prestacao_de_servico444.EstadoDeRectificacao) = "T" 'Tipo de venda -> Mercadoria, PS, ON, NC
+            Prestacao_de_servico444.Foi_Rectificada = UCase(Prestacao_de_servico444.EstadoDeRectificacao) = "T" 'Tipo de venda -> Mercadoria, PS, ON, NC
             Prestacao_de_servico444.Valor_Troco = Prestacao_de_servico444.Valor_Entregue - Prestacao_de_servico444.Valor_Liquido
             Dim Extenso222 As New Torvalor.NumeroPorExtenso
             Prestacao_de_servico444.Valor_Liquido_Extenso = Extenso222.CONVERTER_PARA_EXTENSO_AOA(Prestacao_de_servico444.Valor_Total_Com_imposto)

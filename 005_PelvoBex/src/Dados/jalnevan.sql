@@ -1809,7 +1809,6 @@ CREATE TABLE tb03VendasMercadoria (
   QuadroDeIsencoesJSON TEXT COLLATE NOCASE,
   QuadroDePagamentosJSON TEXT COLLATE NOCASE,
   QuadroDeRetencoesJSON TEXT COLLATE NOCASE,
-  TaxaDeCambi DOUBLE DEFAULT 0,
   TaxaDeCambio DOUBLE DEFAULT 0
 );
 CREATE TABLE tb03VendasMercadoriaProf (
