@@ -228,4 +228,21 @@ Public Class LanrobexTests
         Linha.InnerXml = CStr(ReferenciasAGT.CRIAR_LISTA_DE_REFERENCIAS_XML(New List(Of ReferenciasAGT) From {Referencia}))
         Assert.Equal("Devolução <parcial> & troca", Linha.SelectSingleNode("References/Reason").InnerText)
     End Sub
+
+    ' The sales of a period (Venda.LISTAR_VENDAS_DE_UM_PERIODO, whose list the admin's PDF summary of
+    ' invoices totals): a sale paid 600 in cash and 540 by bank, with 1200 handed over, reads back a net
+    ' of 1140 and 60 of change.
+    <Fact>
+    Public Sub VendasDoPeriodoTrazemOValorLiquidoEOTroco()
+        Dim Ligacao As String = Base(
+            "INSERT INTO tb03VendasMercadoria (CodigoVenda, CodigoCliente, NomeCliente, ValorVenda, DataRegistoDiario, Username, ValorCaixa, ValorBanco, ValorLiquidoEntregue, Confirmada, ImpostoDeConsumo, " &
+            "EstadoDoDocumento, CodigoEncomenda, DataDaUltimaModificacao, MotivoDaAlteracaoDoEstado, UsernameDoModificador, CodigoDeBarrasDaVenda, TipoDeEmissao, NifDoCliente, TelefoneDoCliente, " &
+            "CodigoDoDocumentoNoSaft, DataEnvioDaMercadoria, EnderecoDeCargaXML, EnderecoDeDescargaXML, MoradaDoCliente, OrigemDoDocumento, CodigoMoeda, CodigoActividadeEconomicaAGT, CaeNata, EstadoDeRectificacaoPorNC) " &
+            "VALUES ('VX1', '0', 'Consumidor final', 1000, '2026-12-10 00:00:00', 'admin', 600, 540, 1200, 1, 140, " &
+            "'N', 'Vazio', '2026-12-10 00:00:00', 'Vazio', 'admin', 'Vazio', 'FR', '999999999', '0', " &
+            "'FR A/1', '2026-12-10 00:00:00', 'Vazio', 'Vazio', 'Vazio', 'P', 'AOA', '47190', 'CN', 'N');")
+        Dim Lida As Venda = New Venda(Ligacao).LISTAR_VENDAS_DE_UM_PERIODO(New Date(2026, 12, 1), New Date(2026, 12, 31)).Single()
+        Assert.Equal(1140.0, Lida.Valor_Liquido)
+        Assert.Equal(60.0, Lida.Valor_Troco)
+    End Sub
 End Class
