@@ -149,6 +149,18 @@ Public Class PelvoBexRHTests
         Assert.Equal(5, Horas.LISTAR_HORAS_EXTRAS_DE_UM_FUNCIONARIO(Rui).Single().Quantidade)
     End Sub
 
+    ' FrmMenuSubssidios22 gives the overtime category a tax-free limit; the month's overtime under it
+    ' is not taxed in the salary calculation (issue 57).
+    <Fact>
+    Public Sub HorasExtrasAbaixoDoLimiteNaoSaoTributadas()
+        Dim Horas As New Lanrobex.HoraExtra(St)
+        FecharAviso(Sub() Horas.ADICIONAR_HORA_EXTRA(Rui, Now.Date, Now.Date, "Inventário", "admin", "admin", 3))
+        Assert.True(New Lanrobex.CategoriaSubssidio(St).ACTUALIZAR("HEX", "Horas extras", True, 1000000, "Hora", ""))
+        Dim Extras = New Lanrobex.SubssidioMensalGeral(St, Rui, Now.Month, Now.Year).Lista_Subssidios_de_Horas_Extras.Single()
+        Assert.True(Extras.Total > 0)
+        Assert.Equal({0, Extras.Total}, {Extras.Tributável, Extras.N_Tributável})
+    End Sub
+
     ' F_Ferias: a holiday period is added, which puts the employee on holiday, and then suspended.
     <Fact>
     Public Sub PlanoDeFerias()
