@@ -411,30 +411,6 @@ Public Class SerieDeDocumento
 
     End Function
 
-    ''' <summary>
-    ''' Affects every row of every origin and always returns True, even when no row changed.
-    ''' </summary>
-    Function DESPADRONIZAR_TODAS_SERIES() As Boolean
-
-
-        Dim Conexao As New OleDbConnection
-        Dim Comando As New OleDbCommand
-        Conexao.ConnectionString = String_de_conexao_local80
-        Conexao.Open()
-
-        Dim Dados As String = "EhPadrao = False"
-        Dim Query As String = "UPDATE tb100SerieDeDocumentos SET " & Dados & ""
-        Comando.CommandText = Query
-        Comando.CommandType = CommandType.Text
-        Comando.Connection = Conexao
-        Dim Ler_Dados As OleDbDataReader = Comando.ExecuteReader
-        Dim recordsAffected As Integer = Ler_Dados.RecordsAffected
-        Conexao.Close()
-
-        Return True
-
-    End Function
-
     Private Function DESPADRONIZAR_SERIES_DA_MESMA_ORIGEM(ByVal CodigoSerie50 As String) As Boolean
         Dim Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand

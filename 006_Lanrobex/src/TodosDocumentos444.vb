@@ -221,8 +221,6 @@ Public Class TodosDocumentos444
 
         Loop
 
-        ConexaoADO.Close()
-
         ' This is a plain And, so one False status makes the whole result False. Types with no row
         ' keep their initial True and never pull the total down.
         Tds8.Estado_da_Serie_TODAs = Tds8.Estado_da_Serie_FT And Tds8.Estado_da_Serie_RE And Tds8.Estado_da_Serie_NE And Tds8.Estado_da_Serie_VD And Tds8.Estado_da_Serie_AC And Tds8.Estado_da_Serie_RC And Tds8.Estado_da_Serie_RG And Tds8.Estado_da_Serie_NC

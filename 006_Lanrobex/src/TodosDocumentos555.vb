@@ -176,8 +176,6 @@ Public Class TodosDocumentos555
             End If
 
         Loop
-        ' All rows have been read by this point, so the connection is no longer needed.
-        conexao201.Close()
         ' The overall status is True only when every flag listed here is True. Any type whose row
         ' fails the series check makes the whole result False.
         TODOS_DOCUMENTOS2.Estado_da_Serie_TODAs = TODOS_DOCUMENTOS2.Estado_da_Serie_FT And TODOS_DOCUMENTOS2.Estado_da_Serie_RE And TODOS_DOCUMENTOS2.Estado_da_Serie_PP And TODOS_DOCUMENTOS2.Estado_da_Serie_VD And TODOS_DOCUMENTOS2.Estado_da_Serie_AC And TODOS_DOCUMENTOS2.Estado_da_Serie_RC And TODOS_DOCUMENTOS2.Estado_da_Serie_RG And TODOS_DOCUMENTOS2.Estado_da_Serie_NC

@@ -123,8 +123,6 @@ Public Class VendaAgrupadaResumido
             Valor_Total = Valor_Cliente + Valor_Caixa + Valor_Banco
         End While
 
-        conn.Close()
-
         Me.Numero_de_Registos = Numero_de_Registos
 
         Me.Valor_Caixa = Valor_Caixa
