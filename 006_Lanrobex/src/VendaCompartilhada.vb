@@ -36,7 +36,7 @@ Public Class VendaCompartilhada
             Dim Expressao As String
             Dim Comando_SQL As String
 
-            If CodigoActividade = "VENDA" Then
+            If UCase(CodigoActividade) = "VENDA" Then
                 Tabela = "tb03VendasMercadoria"
                 Coluna_De_Ordenacao = "CodigoVenda"
             ElseIf CodigoActividade = "ENCO" Or CodigoActividade = "ENCOMENDA" Then 'ENCOMENDA
@@ -55,6 +55,8 @@ Public Class VendaCompartilhada
             Dim LIGACAO As New OleDbConnection
             Dim COMANDO As New OleDbCommand
             LIGACAO.ConnectionString = String_de_conexao_local80 'StringDeConexao
+            Dim REGISTOS_AFECTADOS As Integer
+            Try
             LIGACAO.Open()
             ' The Boolean is joined into the SQL as the text True or False, so only the state and
             ' the code travel as parameters.
@@ -69,9 +71,13 @@ Public Class VendaCompartilhada
             COMANDO.Parameters.AddWithValue("@Estado", If(Estado50, ""))
             COMANDO.Parameters.AddWithValue("@Codigo", If(Codigo_Venda50, ""))
             ' RecordsAffected on the reader gives the UPDATE row count.
-            Dim LEITOR = COMANDO.ExecuteReader
-            Dim REGISTOS_AFECTADOS As Integer = LEITOR.RecordsAffected
-            LIGACAO.Close()
+            Using LEITOR = COMANDO.ExecuteReader
+                REGISTOS_AFECTADOS = LEITOR.RecordsAffected
+            End Using
+            Finally
+                COMANDO.Dispose()
+                LIGACAO.Close()
+            End Try
             ' Success means exactly one row matched. Zero rows (unknown code) or several rows
             ' (duplicate codes) both return False, but any rows already updated stay changed.
             If REGISTOS_AFECTADOS = 1 Then
@@ -142,7 +148,7 @@ Public Class VendaCompartilhada
             Prestacao_de_servico444.UsernameUltimaModificacao = Resultado_de_servico53.UsernameUltimaModificacao
             Prestacao_de_servico444.Codigo_de_barras = Resultado_de_servico53.Codigo_de_barras
             Prestacao_de_servico444.segundo = Resultado_de_servico53.segundo
-            Prestacao_de_servico444.Tipo_de_documento = Resultado_de_servico53.IdTipoDocumento
+            Prestacao_de_servico444.Tipo_de_documento = Resultado_de_servico53.Tipo_de_documento
             Prestacao_de_servico444.Valor_Residual = Resultado_de_servico53.Valor_Residual
             Prestacao_de_servico444.NifDoCliente = Resultado_de_servico53.NifCliente
             Prestacao_de_servico444.TelefoneDoCliente = Resultado_de_servico53.TelefoneCliente
@@ -265,9 +271,9 @@ Public Class VendaCompartilhada
             ' The reversal may not push the cash box or bank balance below zero.
             PermitirSaldoNegativo = False
             ' All amounts are negated so the expense entry cancels the original receipt. For
-            ' example, bank 300 and cash 700 give -300 and -700, and the total is minus the net
-            ' value.
-            Dim ValorAnulado As Double = -Venda22.Valor_Liquido
+            ' example, bank 300 and cash 700 give -300 and -700, and the total is minus their
+            ' sum, -1000.
+            Dim ValorAnulado As Double = -ValorALancar
             Dim ValorAnuladoEmBanco = -(Venda22.Valor_a_banco)
             Dim ValorANuladoEmCaixa = -(Venda22.Valor_a_caixa)
             Dim ObservacoesGastos As String = ("Anulamento da factura nº [" & Venda22.NumeroDaFacturaAGT & "]")
