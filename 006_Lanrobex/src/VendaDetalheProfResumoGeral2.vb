@@ -51,7 +51,7 @@ Public Class VendaDetalheProfResumoGeral2
         Dim Filtro_Adic As String = ""
 
         'Abrindo a linha de dados.
-        Dim MinhaConexcao As New Data.OleDb.OleDbConnection
+        Using MinhaConexcao As New Data.OleDb.OleDbConnection
         Dim MeuComando As New Data.OleDb.OleDbCommand
         MinhaConexcao.ConnectionString = String_de_conexao_local80
         MinhaConexcao.Open()
@@ -79,8 +79,7 @@ Public Class VendaDetalheProfResumoGeral2
         MeuComando.Parameters.AddWithValue("CodigoVenda", If(Codigo_da_Venda50, ""))
 
         'Colocar o resultado na linha de dados
-        Dim MeuDataReader As Data.OleDb.OleDbDataReader
-        MeuDataReader = MeuComando.ExecuteReader()
+        Using MeuDataReader As Data.OleDb.OleDbDataReader = MeuComando.ExecuteReader()
 
         Dim I00 As Integer = 0
         Dim Lista_de_Itens00 As New List(Of ProformaDetalheResumo00)
@@ -218,6 +217,8 @@ Public Class VendaDetalheProfResumoGeral2
 
         Lista_de_Itens = Lista_de_Itens00
 
+        End Using
+        End Using
     End Sub
     ''' <summary>
     ''' Same calculation as the other constructor, with two differences: detail rows are limited by
@@ -234,7 +235,7 @@ Public Class VendaDetalheProfResumoGeral2
         Dim Filtro_Adic As String = " AND D.MarcadoParaNc = " & Estado_do_exportacao_para_nota50 & ""
 
         'Abrindo a linha de dados.
-        Dim MinhaConexcao As New Data.OleDb.OleDbConnection
+        Using MinhaConexcao As New Data.OleDb.OleDbConnection
         Dim MeuComando As New Data.OleDb.OleDbCommand
         MinhaConexcao.ConnectionString = String_de_conexao_local80
         MinhaConexcao.Open()
@@ -261,8 +262,7 @@ Public Class VendaDetalheProfResumoGeral2
         MeuComando.Parameters.AddWithValue("CodigoVenda", If(Codigo_da_Venda50, ""))
 
         'Colocar o resultado na linha de dados
-        Dim MeuDataReader As Data.OleDb.OleDbDataReader
-        MeuDataReader = MeuComando.ExecuteReader()
+        Using MeuDataReader As Data.OleDb.OleDbDataReader = MeuComando.ExecuteReader()
 
         Dim I00 As Integer = 0
         Dim Lista_de_Itens00 As New List(Of ProformaDetalheResumo00)
@@ -383,5 +383,7 @@ Public Class VendaDetalheProfResumoGeral2
 
         Lista_de_Itens = Lista_de_Itens00
 
+        End Using
+        End Using
     End Sub
 End Class
