@@ -66,7 +66,6 @@ Public Class EncoDetalheResumoGeral2444
         ' A Nothing order code is sent as an empty string rather than as no value.
         Comando.Parameters.AddWithValue("@CodigoVenda", If(Codigo_da_Venda50, ""))
         Comando.Connection = Conex
-        leitor1 = Comando.ExecuteReader
 
 
         Dim contador As Integer = 0
@@ -92,6 +91,7 @@ Public Class EncoDetalheResumoGeral2444
         'Percorrer a linhas do registo de vendas conforme o codigo da venda passado
         AcordosXMLLido = "" 
         Try
+        leitor1 = Comando.ExecuteReader
         While leitor1.Read()
             ItemMomentaneo = New EncomendaDetalheResumo444
             contador = contador +  1
@@ -154,7 +154,7 @@ Public Class EncoDetalheResumoGeral2444
 
         End While
         Finally
-        leitor1.Close()
+        If leitor1 IsNot Nothing Then leitor1.Close()
         Conex.Close()
         End Try
 
@@ -234,7 +234,6 @@ Public Class EncoDetalheResumoGeral2444
         Comando.CommandType = CommandType.Text
         Comando.Parameters.AddWithValue("@CodigoVenda", If(Codigo_da_Venda50, ""))
         Comando.Connection = Conex
-        leitor1 = Comando.ExecuteReader
 
 
         Dim contador As Integer = 0
@@ -260,6 +259,7 @@ Public Class EncoDetalheResumoGeral2444
         'Percorrer a linhas do registo de vendas conforme o codigo da venda passado
         AcordosXMLLido = "" 
         Try
+        leitor1 = Comando.ExecuteReader
         While leitor1.Read()
             ItemMomentaneo = New EncomendaDetalheResumo444
             contador = contador +  1
@@ -312,7 +312,7 @@ Public Class EncoDetalheResumoGeral2444
 
         End While
         Finally
-        leitor1.Close()
+        If leitor1 IsNot Nothing Then leitor1.Close()
         Conex.Close()
         End Try
 

@@ -120,6 +120,8 @@ Public Class VendaDetalheResumoGeral2
 
         Dim AcordosXML As Object = ""
 
+        Try
+
         Dim Vetor_temporario_00 As VendaDetalheResumo00
 
         Dim Valor_gerado As Double
@@ -199,7 +201,9 @@ Public Class VendaDetalheResumoGeral2
             ' same rows.
             Lista_de_itens_00.Add(Vetor_temporario_00)
         End While
-        Conexao_local_00.Close()
+        Finally
+            Conexao_local_00.Close()
+        End Try
 
         Me.TotalSemDescontos = DEFINIR_PRECISAO_DECIMAL(Total_Sem_Desconto, 4)
         Me.TotalDescontoComercial = DEFINIR_PRECISAO_DECIMAL(Desconto_De_Comercio, 4)
@@ -316,6 +320,8 @@ Public Class VendaDetalheResumoGeral2
 
         Dim AcordosXML As Object = ""
 
+        Try
+
         Dim Vetor_temporario_00 As VendaDetalheResumo00
 
         Dim Valor_gerado As Double
@@ -374,7 +380,9 @@ Public Class VendaDetalheResumoGeral2
             ValorAdiantado_00 = DEFINIR_PRECISAO_DECIMAL(Vetor_temporario_00.ValorAdiantado, 4)
             Lista_de_itens_00.Add(Vetor_temporario_00)
         End While
-        Conexao_local_00.Close()
+        Finally
+            Conexao_local_00.Close()
+        End Try
 
         Me.TotalSemDescontos = DEFINIR_PRECISAO_DECIMAL(Total_Sem_Desconto, 4)
         Me.TotalDescontoComercial = DEFINIR_PRECISAO_DECIMAL(Desconto_De_Comercio, 4)
