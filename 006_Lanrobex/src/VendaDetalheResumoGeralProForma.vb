@@ -19,6 +19,7 @@ Public Class VendaDetalheResumoGeralProForma
 
         Cn.ConnectionString = String_de_conexao_local80
         Cn.Open()
+        Try
 
         Dim Itens = "NomeDoProduto, PrecoUnitario, Quantidade"
 
@@ -68,6 +69,9 @@ Public Class VendaDetalheResumoGeralProForma
         ' Only the consumption tax is added. The stamp tax is not part of this total.
         Total_Venda_Com_Imposto = Me.Total_Venda_Sem_Imposto + Me.Total_Imp_de_Consumo
         Lista_de_Itens = Lst_Tb_DtVdItem
+        Finally
+            Cn.Close()
+        End Try
 
     End Sub
 
