@@ -53,6 +53,7 @@ Public Class VendaImobilizado7
         ' OleDb binds "?" by position, not by name, so parameters must be added in the order the
         ' placeholders appear.
         cmd.Parameters.AddWithValue("?", If(IdCategoria50, ""))
+        Try
         leitor = cmd.ExecuteReader()
         ' Only the first matching row is used; with no match, the Item reads below throw.
         leitor.Read()
@@ -74,8 +75,10 @@ Public Class VendaImobilizado7
         Dpt.NomeCliente = "Nome do Cliente"
         Dpt.NomeDoEmissor = "Nome do Emissor"
         Dpt.NomeDoReceptor = "Nome do receptor"
-        con.Close()
         Return Dpt
+        Finally
+            con.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Lists dispatch codes, then loads each one through BUSCAR_UM_DEPARTAMENTO, which opens its
@@ -112,17 +115,19 @@ Public Class VendaImobilizado7
         cmd.CommandText = sql
         cmd.CommandType = Data.CommandType.Text
         cmd.Connection = con
-        leitor = cmd.ExecuteReader()
-
         Dim Lista As New List(Of VendaImobilizado7)
         Dim Dpt As VendaImobilizado7
+        Try
+        leitor = cmd.ExecuteReader()
         While leitor.Read
             Dim i As String = leitor.Item(0)
             Dpt = New VendaImobilizado7
             Dpt = BUSCAR_UM_DEPARTAMENTO(St50, i)
             Lista.Add(Dpt)
         End While
-        con.Close()
+        Finally
+            con.Close()
+        End Try
         Return Lista
     End Function
 
@@ -222,14 +227,17 @@ Public Class VendaImobilizado7
         cmd.CommandType = Data.CommandType.Text
         cmd.Connection = con
         cmd.Parameters.AddWithValue("?", If(CodigoVenda50, ""))
+        Try
         leitor = cmd.ExecuteReader()
         leitor.Read()
 
         Dim Resposta As Double
 
         Resposta = leitor.Item(0)
-        con.Close()
         Return Resposta
+        Finally
+            con.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -400,12 +408,15 @@ Public Class VendaImobilizado7
         cmm_local.Parameters.AddWithValue("?", If(Codigo_Venda50, ""))
 
 
+        Try
         Leitor_Local = cmm_local.ExecuteReader()
         Leitor_Local.Read()
         Dim Resposta As String
         Resposta = Leitor_Local.GetString(0)
-        con_Local.Close()
         Return Resposta
+        Finally
+            con_Local.Close()
+        End Try
     End Function
 
 
