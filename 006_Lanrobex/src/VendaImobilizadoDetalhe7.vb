@@ -31,7 +31,7 @@ Public Class VendaImobilizadoDetalhe7
 
         con.ConnectionString = St50
         con.Open()
-        Dim leitor As OleDb.OleDbDataReader
+        Dim leitor As OleDb.OleDbDataReader = Nothing
 
         Dim Cmp1, Cmp2, Cmp3, Cmp4, vcmp1, vcmp2, vcmp3, vcmp4 As String
         Dim v1, v2, v3, v4, Campos, Valores As String
@@ -70,9 +70,13 @@ Public Class VendaImobilizadoDetalhe7
         cmd.Parameters.AddWithValue("?", If(IdDepartamento50, ""))
         cmd.Parameters.AddWithValue("?", If(User50, ""))
         cmd.Parameters.AddWithValue("?", If(IdImob50, ""))
-        leitor = cmd.ExecuteReader()
-        Imobilizado.ACTUALIZAR_REDUCAO_ESTOQUE(St50, IdImob50, Quantidade50)
-        con.Close()
+        Try
+            leitor = cmd.ExecuteReader()
+            Imobilizado.ACTUALIZAR_REDUCAO_ESTOQUE(St50, IdImob50, Quantidade50)
+        Finally
+            If leitor IsNot Nothing Then leitor.Close()
+            con.Close()
+        End Try
 
 
 
@@ -93,7 +97,7 @@ Public Class VendaImobilizadoDetalhe7
 
         con.ConnectionString = St50
         con.Open()
-        Dim leitor As OleDb.OleDbDataReader
+        Dim leitor As OleDb.OleDbDataReader = Nothing
         Dim Prote, proti, prots, proto, protv As String
         Dim Campos, Juncao1, Juncao2, Juncao11, Juncao22 As String
 
@@ -121,9 +125,10 @@ Public Class VendaImobilizadoDetalhe7
         cmd.CommandType = Data.CommandType.Text
         cmd.Connection = con
         cmd.Parameters.AddWithValue("?", If(IdSaida50, ""))
+        Dim Lista As New List(Of VendaImobilizadoDetalhe7)
+        Try
         leitor = cmd.ExecuteReader()
 
-        Dim Lista As New List(Of VendaImobilizadoDetalhe7)
         Dim Dpt As VendaImobilizadoDetalhe7
 
         Dim Contador As Integer = 0
@@ -140,7 +145,10 @@ Public Class VendaImobilizadoDetalhe7
 
         End While
 
-        con.Close()
+        Finally
+            If leitor IsNot Nothing Then leitor.Close()
+            con.Close()
+        End Try
 
         Return Lista
     End Function
