@@ -78,7 +78,6 @@ Public Class VendaPSDetalheResumoGeral2
         '***  FIM - PEDIDO - FIM * *
 
         '***  CONTAR EXISTENCIAS * *
-        Dim lendo_comando_local As OleDb.OleDbDataReader = Comando_local.ExecuteReader()
         Dim Contar_existencias As Integer = 0
         Dim Total_quantidade_existente As Double = 0
         ' Collects the non-taxable base. It is copied to TotalNaoTributavel, not to the property
@@ -95,6 +94,8 @@ Public Class VendaPSDetalheResumoGeral2
         Dim acordos_XML_temp As Object = ""
         ' Reader indices 0 to 12 follow the SELECT list order exactly. Adding or reordering a
         ' column shifts every index below.
+        Try
+        Dim lendo_comando_local As OleDb.OleDbDataReader = Comando_local.ExecuteReader()
         Do While lendo_comando_local.Read = True
             Dim Objecto_local As New VendaPSDetalheResumo00
             Contar_existencias = Contar_existencias + 1
@@ -158,7 +159,9 @@ Public Class VendaPSDetalheResumoGeral2
             ValorAdiantado170 = Converter.DEFINIR_PRECISAO_DECIMAL(Objecto_local.ValorAdiantado, 4)
             lista_para_gaurdar.Add(Objecto_local)
         Loop
+        Finally
         Conecxao_local.Close()
+        End Try
 
         TotalSemDescontos = Converter.DEFINIR_PRECISAO_DECIMAL(versao_nova_de_desconto_comercial_aplicado_1, 4)
         TotalDescontoComercial = Converter.DEFINIR_PRECISAO_DECIMAL(Versao_nova_de_no_desconto_comercial_1, 4)
@@ -238,7 +241,6 @@ Public Class VendaPSDetalheResumoGeral2
         '***  FIM - PEDIDO - FIM * *
 
         '***  CONTAR EXISTENCIAS * *
-        Dim lendo_comando_local As OleDb.OleDbDataReader = Comando_local.ExecuteReader()
         Dim Contar_existencias As Integer = 0
         Dim Total_quantidade_existente As Double = 0
         Dim TotalSemDescontos70 As Double = 0
@@ -251,6 +253,8 @@ Public Class VendaPSDetalheResumoGeral2
         Dim acordos_XML_temp As Object = ""
 
         Dim ValorAdiantado70 As Double = 0
+        Try
+        Dim lendo_comando_local As OleDb.OleDbDataReader = Comando_local.ExecuteReader()
         Do While lendo_comando_local.Read = True
             Dim Objecto_local As New VendaPSDetalheResumo00
             Contar_existencias = Contar_existencias + 1
@@ -302,7 +306,9 @@ Public Class VendaPSDetalheResumoGeral2
             ValorAdiantado70 = Converter.DEFINIR_PRECISAO_DECIMAL(Objecto_local.ValorAdiantado, 4)
             lista_para_gaurdar.Add(Objecto_local)
         Loop
+        Finally
         Conecxao_local.Close()
+        End Try
 
         TotalSemDescontos = Converter.DEFINIR_PRECISAO_DECIMAL(TotalSemDescontos70, 4)
         TotalDescontoComercial = Converter.DEFINIR_PRECISAO_DECIMAL(TotalDescontoComercial70, 4)
