@@ -74,6 +74,7 @@ Public Class VendaParaGrupo
         Dim Cm As New OleDb.OleDbCommand
         Cn.ConnectionString = String_de_conexao_local80
         Cn.Open()
+        Try
         ' Documents in state 'A' and documents already posted are left out. OleDb binds ? by
         ' position, not by parameter name.
         Condição1 = "CodigoCaixaIndividual = ? AND EstadoDoDocumento <> 'A' and LancadaNaTesouraria = False"
@@ -125,8 +126,10 @@ Public Class VendaParaGrupo
             Lista_de_vendas.Add(VendaParaGrupo)
 
         End While
-        Cn.Close()
         Return Lista_de_vendas
+        Finally
+            Cn.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -161,6 +164,8 @@ Public Class VendaParaGrupo
         Condição1 = " WHERE " & Codigo_Pro1 & " = ?"
         Cn.ConnectionString = String_de_conexao_local80
         Cn.Open()
+        Dim contador As Integer
+        Try
         ' Unlike the listing, this update does not filter on EstadoDoDocumento.
         SQL = "UPDATE " & Codigo_Pro & " SET LancadaNaTesouraria = True" & Condição1 & ""
         Cm.CommandText = SQL
@@ -171,8 +176,10 @@ Public Class VendaParaGrupo
 
         ' RecordsAffected holds the number of rows changed by the UPDATE.
         DR = Cm.ExecuteReader()
-        Dim contador As Integer = DR.RecordsAffected
-        Cn.Close()
+        contador = DR.RecordsAffected
+        Finally
+            Cn.Close()
+        End Try
         If contador = 1 Then
             Return True
         Else
