@@ -17,6 +17,8 @@ Public Class VendaParaRecibo
         Dim Comando As New System.Data.OleDb.OleDbCommand
         liga.ConnectionString = Me.String_de_conexao_local80
         liga.Open()
+        Dim leitor As OleDbDataReader = Nothing
+        Try
         Dim Campos1 As String = "CodigoVenda, CodigoCliente, NomeCliente, ValorVenda, ValorTributaval,"
         Dim Campos2 As String = "DataRegistoDiario, PrazoEmDias, Username, ValorCliente, ValorCaixa,"
 
@@ -41,7 +43,7 @@ Public Class VendaParaRecibo
         Comando.Parameters.AddWithValue("?", If(Codigo_Cliente50, ""))
         Comando.CommandType = Data.CommandType.Text
         Comando.Connection = liga
-        Dim leitor As OleDbDataReader = Comando.ExecuteReader
+        leitor = Comando.ExecuteReader
         Dim lista As New List(Of Venda)
         Do While leitor.Read
 
@@ -100,7 +102,10 @@ Public Class VendaParaRecibo
 
             lista.Add(venda_em_Kilapi)
         Loop
-        liga.Close()
         Return lista
+        Finally
+            If leitor IsNot Nothing Then leitor.Close()
+            liga.Close()
+        End Try
     End Function
 End Class
