@@ -183,6 +183,7 @@ Public Class VendaProForma
         Dim CMD As New OleDb.OleDbCommand
         Conn.ConnectionString = String_de_conexao_local80
         Conn.Open()
+        Try
 
         'CORPORAÇÃO DO SELECT PARA OS DADOS DO CLIENTE QUE EU QUERO MOSTRAR PARA O USER
         Dim Campos1 As String = "CodigoVenda, CodigoCliente, NomeCliente, ValorVenda,"
@@ -207,8 +208,10 @@ Public Class VendaProForma
         venda_consultado.Valor_do_Desconto = dr.GetDouble(4)
         venda_consultado.Username = dr.GetString(5)
 
-        Conn.Close()
         Return venda_consultado
+        Finally
+            Conn.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Returns the highest Numeracao for the year plus one. For example, a maximum of 41 gives 42.
@@ -243,6 +246,7 @@ Public Class VendaProForma
         Dim CMD As New OleDb.OleDbCommand
         Conn.ConnectionString = String_de_conexao_local80
         Conn.Open()
+        Try
         Dim Sql_consulta As String = "SELECT NomeCliente FROM tb03VendasMercadoriaProForma WHERE CodigoVenda = ?"
         CMD.CommandText = Sql_consulta
         CMD.Parameters.AddWithValue("?", If(Codigo_Venda50, ""))
@@ -254,8 +258,10 @@ Public Class VendaProForma
         Dim Nome_consultado As String
         ' Throws when the sale code is not found or NomeCliente is null.
         Nome_consultado = dr.GetString(0)
-        Conn.Close()
         Return Nome_consultado
+        Finally
+            Conn.Close()
+        End Try
 
     End Function
     ''' <summary>
@@ -266,6 +272,7 @@ Public Class VendaProForma
         Dim CMD As New OleDb.OleDbCommand
         Conn.ConnectionString = String_de_conexao_local80
         Conn.Open()
+        Try
         Dim Sql_consulta As String = "SELECT ValorLiquidoEntregue FROM tb03VendasMercadoriaProForma WHERE CodigoVenda = ?"
         CMD.CommandText = Sql_consulta
         CMD.Parameters.AddWithValue("?", If(Codigo_Venda50, ""))
@@ -276,9 +283,11 @@ Public Class VendaProForma
 
         Dim valor_recebido_na_venda As Double
         valor_recebido_na_venda = dr.GetDouble(0)
-        Conn.Close()
         ' CStr formats with the current culture, so 1500.5 may come back as "1500,5".
         Return CStr(valor_recebido_na_venda)
+        Finally
+            Conn.Close()
+        End Try
 
     End Function
 
