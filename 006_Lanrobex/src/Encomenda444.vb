@@ -562,8 +562,8 @@ Public Class Encomenda444
         Dim Command1 As OleDb.OleDbCommand = New OleDb.OleDbCommand
         Connect1.ConnectionString = String_de_conexao_local80
         Connect1.Open()
-        ' Readers upper-case this column and treat "T" as confirmed. Writing "t" or "T" here
-        ' therefore makes Foi_Confirmada True on read-back. Insertion starts it at "N".
+        ' Readers upper-case this column and treat "T" as rectified. Writing "t" or "T" here
+        ' therefore makes Foi_Rectificada True on read-back. Insertion starts it at "N".
         CommandDataString = "EstadoDeRectificacaoPorNC = ?"
         actualizacao = "UPDATE tb03Encomendas SET " & CommandDataString & " WHERE CodigoVenda = ?"
         Dim Dr1 As OleDb.OleDbDataReader
@@ -758,9 +758,8 @@ Public Class Encomenda444
         Encomenda71.TaxaMoeda = Encomenda70(43)
         Encomenda71.CodigoCAE = Encomenda70(44)
         Encomenda71.EstadoDeRectificacao = UCase(Encomenda70(45))
-        ' This replaces the value read from Confirmada at index 17. The returned Foi_Confirmada is
-        ' True only when EstadoDeRectificacaoPorNC, upper-cased, is "T".
-        Encomenda71.Foi_Confirmada = UCase(Encomenda71.EstadoDeRectificacao) = "T"
+        ' Foi_Rectificada is True only when EstadoDeRectificacaoPorNC, upper-cased, is "T".
+        Encomenda71.Foi_Rectificada = UCase(Encomenda71.EstadoDeRectificacao) = "T"
         Encomenda71.Valor_Liquido = Encomenda71.Valor_a_caixa + Encomenda71.Valor_a_banco
         Encomenda71.Valor_Troco = Encomenda71.Valor_Entregue - Encomenda71.Valor_Liquido
         Dim numeropleno1 As New Torvalor.NumeroPorExtenso
@@ -854,7 +853,7 @@ Public Class Encomenda444
         Encomenda71.TaxaMoeda = Encomenda70(43)
         Encomenda71.CodigoCAE = Encomenda70(44)
         Encomenda71.EstadoDeRectificacao = UCase(Encomenda70(45))
-        Encomenda71.Foi_Confirmada = UCase(Encomenda71.EstadoDeRectificacao) = "T"
+        Encomenda71.Foi_Rectificada = UCase(Encomenda71.EstadoDeRectificacao) = "T"
         Encomenda71.Valor_Liquido = Encomenda71.Valor_a_caixa + Encomenda71.Valor_a_banco
         Encomenda71.Valor_Troco = Encomenda71.Valor_Entregue - Encomenda71.Valor_Liquido
         Dim numeropleno1 As New Torvalor.NumeroPorExtenso
@@ -944,7 +943,7 @@ Public Class Encomenda444
             Encomenda1_1.TaxaMoeda = Dr_1(43)
             Encomenda1_1.CodigoCAE = Dr_1(44)
             Encomenda1_1.EstadoDeRectificacao = UCase(Dr_1(45))
-            Encomenda1_1.Foi_Confirmada = UCase(Encomenda1_1.EstadoDeRectificacao) = "T"
+            Encomenda1_1.Foi_Rectificada = UCase(Encomenda1_1.EstadoDeRectificacao) = "T"
             Encomenda1_1.Valor_Liquido = Encomenda1_1.Valor_a_caixa + Encomenda1_1.Valor_a_banco
             Encomenda1_1.Valor_Troco = Encomenda1_1.Valor_Entregue - Encomenda1_1.Valor_Liquido
             Dim numeropleno1_1 As New Torvalor.NumeroPorExtenso
@@ -1013,7 +1012,7 @@ Public Class Encomenda444
         Encomenda1_2_3.TaxaMoeda = 1
         Encomenda1_2_3.CodigoCAE = "0"
         Encomenda1_2_3.EstadoDeRectificacao = "N"
-        Encomenda1_2_3.Foi_Confirmada = UCase(Encomenda1_2_3.EstadoDeRectificacao) = "T"
+        Encomenda1_2_3.Foi_Rectificada = UCase(Encomenda1_2_3.EstadoDeRectificacao) = "T"
         Encomenda1_2_3.Valor_Troco = Encomenda1_2_3.Valor_Entregue - Encomenda1_2_3.Valor_Liquido
         Dim numeropleno1_2_3 As New Torvalor.NumeroPorExtenso
         Encomenda1_2_3.Valor_Liquido_Extenso = numeropleno1_2_3.CONVERTER_PARA_EXTENSO_AOA(Encomenda1_2_3.Valor_Total_Com_imposto)
@@ -1101,7 +1100,7 @@ Public Class Encomenda444
             Encomenda71.TaxaMoeda = Encomenda70(43)
             Encomenda71.CodigoCAE = Encomenda70(44)
             Encomenda71.EstadoDeRectificacao = UCase(Encomenda70(45))
-            Encomenda71.Foi_Confirmada = UCase(Encomenda71.EstadoDeRectificacao) = "T"
+            Encomenda71.Foi_Rectificada = UCase(Encomenda71.EstadoDeRectificacao) = "T"
             Encomenda71.Valor_Liquido = Encomenda71.Valor_a_caixa + Encomenda71.Valor_a_banco
             Encomenda71.Valor_Troco = Encomenda71.Valor_Entregue - Encomenda71.Valor_Liquido
             Dim numeropleno1 As New Torvalor.NumeroPorExtenso
@@ -1192,9 +1191,7 @@ Public Class Encomenda444
         Dim Command1_D As OleDb.OleDbCommand = New OleDb.OleDbCommand
         Connect1_D.ConnectionString = String_de_conexao_local80
         Connect1_D.Open()
-        ' This reads UsuarioMesmo, which insertion filled from UserAcess50, and returns it
-        ' upper-cased.
-        SQL = "SELECT UsuarioMesmo FROM tb03Encomendas WHERE CodigoVenda = ?"
+        SQL = "SELECT EstadoDeRectificacaoPorNC FROM tb03Encomendas WHERE CodigoVenda = ?"
         Dim Dr1 As OleDb.OleDbDataReader
         Command1_D.CommandText = SQL
         Command1_D.CommandType = CommandType.Text

@@ -1162,8 +1162,8 @@ Public Class Venda
     End Function
 
     ''' <summary>
-    ''' Reads UsuarioMesmo, which ADICIONAR_VENDA_INICIALIZADA fills from UserAcess50, and returns
-    ''' it in upper case. GetString throws on a null value or an unknown code.
+    ''' Reads EstadoDeRectificacaoPorNC and returns it in upper case. GetString throws on a null
+    ''' value or an unknown code.
     ''' </summary>
     Public Function buscar_estado_de_rectificacao_string(CodigoVenda50 As String) As String
         Dim STR_de_Sql_select As String
@@ -1171,7 +1171,7 @@ Public Class Venda
         Dim Com As New OleDbCommand
         Conn.ConnectionString = String_de_conexao_local80
         Conn.Open()
-        STR_de_Sql_select = "SELECT UsuarioMesmo FROM tb03VendasMercadoria WHERE CodigoVenda = ?"
+        STR_de_Sql_select = "SELECT EstadoDeRectificacaoPorNC FROM tb03VendasMercadoria WHERE CodigoVenda = ?"
         Com.CommandText = STR_de_Sql_select
         Com.CommandType = CommandType.Text
         Com.Connection = Conn

@@ -566,11 +566,14 @@ Public Class VendaProf555
         CampoParametro.CommandType = CommandType.Text
         CampoParametro.Connection = BaseDeDados
         CampoParametro.Parameters.AddWithValue("?", Codigo_Venda50 & "")
+        Try
         leitor_de_ParametroAGT = CampoParametro.ExecuteReader
         leitor_de_ParametroAGT.Read()
         ID_Entidade_AGT = leitor_de_ParametroAGT.Item(0)
-        BaseDeDados.Close()
         Return ID_Entidade_AGT
+        Finally
+            BaseDeDados.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Coluna50 is pasted into the SQL as a column name, because a parameter cannot stand for a
@@ -593,11 +596,14 @@ Public Class VendaProf555
         CampoParametro.CommandType = CommandType.Text
         CampoParametro.Connection = BaseDeDados
         CampoParametro.Parameters.AddWithValue("?", CodigoVenda50 & "")
+        Try
         leitor_de_ParametroAGT = CampoParametro.ExecuteReader
         leitor_de_ParametroAGT.Read()
         ID_Entidade_AGT = leitor_de_ParametroAGT.Item(0)
-        BaseDeDados.Close()
         Return ID_Entidade_AGT
+        Finally
+            BaseDeDados.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -728,7 +734,7 @@ Public Class VendaProf555
 
     ''' <summary>
     ''' Sets EstadoDeRectificacaoPorNC. The lookups upper-case this value and treat only "T" as True
-    ''' when filling Foi_Confirmada.
+    ''' when filling Foi_Rectificada.
     ''' </summary>
     Public Function ACTUALIZAR_ESTADO_DE_RECTIFICACAO(ByVal Codigo_Venda50 As String, ByVal Estado50 As String) As Boolean
         Dim ACTUALIZAR_como_string As String
@@ -909,6 +915,7 @@ Public Class VendaProf555
         CampoParametro.CommandType = CommandType.Text
         CampoParametro.Connection = BaseDeDados
         CampoParametro.Parameters.AddWithValue("?", Codigo_da_Venda50 & "")
+        Try
         leitor_de_ParametroAGT = CampoParametro.ExecuteReader
         leitor_de_ParametroAGT.Read()
         Vendar = New VendaProf555(String_de_conexao_local80)
@@ -966,13 +973,15 @@ Public Class VendaProf555
         Vendar.CodigoCAE = leitor_de_ParametroAGT(44)
         ' Upper-casing makes 't' and 'T' equivalent for the test on the next line.
         Vendar.EstadoDeRectificacao = UCase(leitor_de_ParametroAGT(45))
-        Vendar.Foi_Confirmada = If(UCase(Vendar.EstadoDeRectificacao) = "T", True, False)
+        Vendar.Foi_Rectificada = If(UCase(Vendar.EstadoDeRectificacao) = "T", True, False)
         Vendar.Valor_Troco = Vendar.Valor_Entregue - Vendar.Valor_Liquido
         Dim String_extenso As New NumeroPorExtenso
         ' Valor_Liquido_Extenso is built from Valor_Total_Com_imposto.
         Vendar.Valor_Liquido_Extenso = String_extenso.CONVERTER_PARA_EXTENSO_AOA(Vendar.Valor_Total_Com_imposto)
-        BaseDeDados.Close()
         Return Vendar
+        Finally
+            BaseDeDados.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Loads the open sale, the row with Confirmada False. Without ORDER BY, which row comes first
@@ -1022,6 +1031,7 @@ Public Class VendaProf555
         CampoParametro.CommandText = Comando_Sql_tb00_Parametros
         CampoParametro.CommandType = CommandType.Text
         CampoParametro.Connection = BaseDeDados
+        Try
         leitor_de_ParametroAGT = CampoParametro.ExecuteReader
         leitor_de_ParametroAGT.Read()
         Vendar = New VendaProf555(String_de_conexao_local80)
@@ -1073,12 +1083,14 @@ Public Class VendaProf555
         Vendar.TaxaMoeda = leitor_de_ParametroAGT(43)
         Vendar.CodigoCAE = leitor_de_ParametroAGT(44)
         Vendar.EstadoDeRectificacao = UCase(leitor_de_ParametroAGT(45))
-        Vendar.Foi_Confirmada = If(UCase(Vendar.EstadoDeRectificacao) = "T", True, False)
+        Vendar.Foi_Rectificada = If(UCase(Vendar.EstadoDeRectificacao) = "T", True, False)
         Vendar.Valor_Troco = Vendar.Valor_Entregue - Vendar.Valor_Liquido
         Dim String_extenso As New NumeroPorExtenso
         Vendar.Valor_Liquido_Extenso = String_extenso.CONVERTER_PARA_EXTENSO_AOA(Vendar.Valor_Total_Com_imposto)
-        BaseDeDados.Close()
         Return Vendar
+        Finally
+            BaseDeDados.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Checks for existence on its own connection first, then loads the row with this order code.
@@ -1132,6 +1144,7 @@ Public Class VendaProf555
             CampoParametro.CommandType = CommandType.Text
             CampoParametro.Connection = BaseDeDados
             CampoParametro.Parameters.AddWithValue("?", Codigo_eNCOMENDA50 & "")
+            Try
             leitor_de_ParametroAGT = CampoParametro.ExecuteReader
             ' If several sales came from the same order, only the first row returned is used.
             leitor_de_ParametroAGT.Read()
@@ -1184,12 +1197,14 @@ Public Class VendaProf555
             Vendar.TaxaMoeda = leitor_de_ParametroAGT(43)
             Vendar.CodigoCAE = leitor_de_ParametroAGT(44)
             Vendar.EstadoDeRectificacao = UCase(leitor_de_ParametroAGT(45))
-            Vendar.Foi_Confirmada = If(UCase(Vendar.EstadoDeRectificacao) = "T", True, False)
+            Vendar.Foi_Rectificada = If(UCase(Vendar.EstadoDeRectificacao) = "T", True, False)
             Vendar.Valor_Troco = Vendar.Valor_Entregue - Vendar.Valor_Liquido
             Dim String_extenso As New NumeroPorExtenso
             Vendar.Valor_Liquido_Extenso = String_extenso.CONVERTER_PARA_EXTENSO_AOA(Vendar.Valor_Total_Com_imposto)
-            BaseDeDados.Close()
             Return Vendar
+            Finally
+                BaseDeDados.Close()
+            End Try
         Else
             '---ESTE OBJECTO VAI SER ASSIGNADO QUANDO NAO EXISTIR VENDA POR ESTE CODIFO
             Dim venda_inesistente As New VendaProf555(String_de_conexao_local80)
@@ -1255,7 +1270,7 @@ Public Class VendaProf555
         venda_inesistente_anualdo.TaxaMoeda = 1
         venda_inesistente_anualdo.CodigoCAE = "0"
         venda_inesistente_anualdo.EstadoDeRectificacao = "N"
-        venda_inesistente_anualdo.Foi_Confirmada = If(UCase(venda_inesistente_anualdo.EstadoDeRectificacao) = "T", True, False)
+        venda_inesistente_anualdo.Foi_Rectificada = If(UCase(venda_inesistente_anualdo.EstadoDeRectificacao) = "T", True, False)
         venda_inesistente_anualdo.Valor_Troco = venda_inesistente_anualdo.Valor_Entregue - venda_inesistente_anualdo.Valor_Liquido
 
         Dim String_extenso As New NumeroPorExtenso
@@ -1313,6 +1328,7 @@ Public Class VendaProf555
         CampoParametro.CommandText = Comando_Sql_tb00_Parametros
         CampoParametro.CommandType = CommandType.Text
         CampoParametro.Connection = BaseDeDados
+        Try
         leitor_de_ParametroAGT = CampoParametro.ExecuteReader
         ListaSal = New List(Of VendaProf555)
         While leitor_de_ParametroAGT.Read = True
@@ -1365,14 +1381,16 @@ Public Class VendaProf555
             Vendar.TaxaMoeda = leitor_de_ParametroAGT(43)
             Vendar.CodigoCAE = leitor_de_ParametroAGT(44)
             Vendar.EstadoDeRectificacao = UCase(leitor_de_ParametroAGT(45))
-            Vendar.Foi_Confirmada = If(UCase(Vendar.EstadoDeRectificacao) = "T", True, False)
+            Vendar.Foi_Rectificada = If(UCase(Vendar.EstadoDeRectificacao) = "T", True, False)
             Vendar.Valor_Troco = Vendar.Valor_Entregue - Vendar.Valor_Liquido
             Dim String_extenso As New NumeroPorExtenso
             Vendar.Valor_Liquido_Extenso = String_extenso.CONVERTER_PARA_EXTENSO_AOA(Vendar.Valor_Total_Com_imposto)
             ListaSal.Add(Vendar)
         End While
-        BaseDeDados.Close()
         Return ListaSal
+        Finally
+            BaseDeDados.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -1437,12 +1455,15 @@ Public Class VendaProf555
         CampoParametro.CommandType = CommandType.Text
         CampoParametro.Connection = BaseDeDados
         CampoParametro.Parameters.AddWithValue("?", Codigo_Venda50 & "")
+        Try
         Leitor_da_Tabela_Tbn01_Tributos_para_NC = CampoParametro.ExecuteReader
 
         Leitor_da_Tabela_Tbn01_Tributos_para_NC.Read()
         Valor_resultante_do_EnderecoXML = Leitor_da_Tabela_Tbn01_Tributos_para_NC.GetString(0)
-        BaseDeDados.Close()
         Return Valor_resultante_do_EnderecoXML
+        Finally
+            BaseDeDados.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Returns the code of the first row with Confirmada False; with none, GetString throws. The
@@ -1467,15 +1488,18 @@ Public Class VendaProf555
         CampoParametro.CommandText = COMANDO_De_seleccao
         CampoParametro.CommandType = CommandType.Text
         CampoParametro.Connection = BaseDeDados
+        Try
         Leitor_da_Tabela_Tbn01_Tributos_para_NC = CampoParametro.ExecuteReader
 
         Leitor_da_Tabela_Tbn01_Tributos_para_NC.Read()
         Codigo_da_venda_Que_acaba_de_ser_aberta = Leitor_da_Tabela_Tbn01_Tributos_para_NC.GetString(0)
-        BaseDeDados.Close()
         Return Codigo_da_venda_Que_acaba_de_ser_aberta
+        Finally
+            BaseDeDados.Close()
+        End Try
     End Function
     ''' <summary>
-    ''' Returns the UsuarioMesmo column of the sale, upper-cased. GetString throws on NULL or when
+    ''' Returns the EstadoDeRectificacaoPorNC column of the sale, upper-cased. GetString throws on NULL or when
     ''' the code is unknown.
     ''' </summary>
     Public Function buscar_estado_de_rectificacao_string(ByVal CodigoVenda50 As String) As String
@@ -1492,18 +1516,21 @@ Public Class VendaProf555
         BaseDeDados.ConnectionString = String_de_Conexao
         BaseDeDados.Open()
 
-        COMANDO_De_seleccao = "SELECT UsuarioMesmo FROM tb03VendasMercadoriaProf WHERE CodigoVenda = ?"
+        COMANDO_De_seleccao = "SELECT EstadoDeRectificacaoPorNC FROM tb03VendasMercadoriaProf WHERE CodigoVenda = ?"
 
         CampoParametro.CommandText = COMANDO_De_seleccao
         CampoParametro.CommandType = CommandType.Text
         CampoParametro.Connection = BaseDeDados
         CampoParametro.Parameters.AddWithValue("?", CodigoVenda50 & "")
+        Try
         Leitor_da_Tabela_Tbn01_Tributos_para_NC = CampoParametro.ExecuteReader
 
         Leitor_da_Tabela_Tbn01_Tributos_para_NC.Read()
         Valor_resultante = UCase(Leitor_da_Tabela_Tbn01_Tributos_para_NC.GetString(0))
-        BaseDeDados.Close()
         Return Valor_resultante
+        Finally
+            BaseDeDados.Close()
+        End Try
     End Function
     ''' <summary>
     ''' GetDouble needs the column to be a double-precision type. The Double leaves through the
@@ -1529,12 +1556,15 @@ Public Class VendaProf555
         CampoParametro.CommandType = CommandType.Text
         CampoParametro.Connection = BaseDeDados
         CampoParametro.Parameters.AddWithValue("?", Codigo_Venda50 & "")
+        Try
         Leitor_da_Tabela_Tbn01_Tributos_para_NC = CampoParametro.ExecuteReader
 
         Leitor_da_Tabela_Tbn01_Tributos_para_NC.Read()
         Valor_resultante_do_EnderecoXML = Leitor_da_Tabela_Tbn01_Tributos_para_NC.GetDouble(0)
-        BaseDeDados.Close()
         Return Valor_resultante_do_EnderecoXML
+        Finally
+            BaseDeDados.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Counts every row for this till whatever its state: open, confirmed and cancelled ('A') rows
@@ -1727,12 +1757,15 @@ Public Class VendaProf555
         CampoContaOPrimeiro.CommandType = CommandType.Text
 
         CampoContaOPrimeiro.Connection = BaseDeDados
+        Try
         leitor_da_Data_da_Primeira_Venda = CampoContaOPrimeiro.ExecuteReader
 
         leitor_da_Data_da_Primeira_Venda.Read()
         DataDaPrimeiraVenda = leitor_da_Data_da_Primeira_Venda(0)
-        BaseDeDados.Close()
         Return DataDaPrimeiraVenda
+        Finally
+            BaseDeDados.Close()
+        End Try
 
     End Function
 
