@@ -115,7 +115,8 @@ Public Class VendaServRealizadoRESUMO2PROF
         ' so it matches only rows with an empty code.
         oleDbCommand_Local80.Parameters.AddWithValue("@CodigoVendaServico", If(Codigo_da_Venda50, ""))
 
-        Dim leitor11 As OleDbDataReader
+        Dim leitor11 As OleDbDataReader = Nothing
+        Try
         leitor11 = oleDbCommand_Local80.ExecuteReader
 
         Indice = 0
@@ -169,9 +170,11 @@ Public Class VendaServRealizadoRESUMO2PROF
 
 
 
-        oleDbConnect_Local80.Close()
-
         Return ListaMessagens_GERAL
+        Finally
+            If leitor11 IsNot Nothing Then leitor11.Close()
+            oleDbConnect_Local80.Close()
+        End Try
 
     End Function
 
