@@ -54,6 +54,7 @@ Public Class VendaServRealizadoRESUMO2REAL
         Dim sqlTabela As Data.OleDb.OleDbDataReader
         sqlConexao.ConnectionString = String_de_conexao_local80
         sqlConexao.Open()
+        Try
 
         Dim CamposCodigo0 As String
         Dim CamposPreco1 As String
@@ -129,9 +130,10 @@ Public Class VendaServRealizadoRESUMO2REAL
             obj = obj2
         End While
 
-        sqlConexao.Close()
-
         Return List
+        Finally
+            sqlConexao.Close()
+        End Try
 
     End Function
 
