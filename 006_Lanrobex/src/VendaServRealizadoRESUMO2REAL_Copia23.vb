@@ -64,9 +64,10 @@ Public Class VendaServRealizadoRESUMO2REAL_Copia23
         Dim sqlConexao As New OleDb.OleDbConnection
         Dim sqlComando As New OleDb.OleDbCommand
 
-        Dim sqlTabela As Data.OleDb.OleDbDataReader
+        Dim sqlTabela As Data.OleDb.OleDbDataReader = Nothing
 
         sqlConexao.ConnectionString = String_de_conexao_local80
+        Try
         sqlConexao.Open()
 
         Dim CamposCodigo0 As String
@@ -143,7 +144,10 @@ Public Class VendaServRealizadoRESUMO2REAL_Copia23
             TotalARetirerNaFonte = TotalARetirerNaFonte + ValorRetencao
         End While
 
-        sqlConexao.Close()
+        Finally
+            If sqlTabela IsNot Nothing Then sqlTabela.Close()
+            sqlConexao.Close()
+        End Try
         ' Only the first letter is compared, without case, so "o" or "Outro" both give "O". A
         ' Nothing or empty type gives "" and no withholding.
         TipoCOntab_O_ou_D = UCase(Left(TipoCOntab_O_ou_D50, 1))
