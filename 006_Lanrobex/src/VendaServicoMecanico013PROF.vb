@@ -412,10 +412,13 @@ Public Class VendaServicoMecanico013PROF
         ADICIONAR_PARAMETRO(Comando, CodigoVendaProForma50)
         ADICIONAR_PARAMETRO(Comando, CodigoVendaProFormaAGT50)
 
-        ' If the INSERT throws, the exception leaves this method and the connection stays open.
+        ' If the INSERT throws, the exception leaves this method and the connection is closed.
         ' Otherwise the code built above is returned.
-        Leitor_insercao = Comando.ExecuteReader
-        Conexao.Close()
+        Try
+            Leitor_insercao = Comando.ExecuteReader
+        Finally
+            Conexao.Close()
+        End Try
 
         Return prefixoDeNumeracao
 
@@ -902,7 +905,7 @@ Public Class VendaServicoMecanico013PROF
         Conexao.ConnectionString = String_de_conexao_local80
         Conexao.Open()
 
-        Comando_Sql = "DELETE FROM tb011VendasServicos WHERE CodigoVendaServico = ? and ValorVenda = 0"
+        Comando_Sql = "DELETE FROM tb011VendasServicosProf WHERE CodigoVendaServico = ? and ValorVenda = 0"
 
         Comando.CommandText = Comando_Sql
         Comando.CommandType = CommandType.Text
@@ -999,7 +1002,8 @@ Public Class VendaServicoMecanico013PROF
             ' on a net value of 8500 gives 1500.
             Venda.Valor_Troco = (Venda.Valor_Entregue - Venda.Valor_Liquido)
             nossaFormatadoraAGT = New Torvalor.NumeroPorExtenso()
-            Venda.Valor_Liquido_Extenso = nossaFormatadoraAGT.CONVERTER_PARA_EXTENSO_AOA(Venda.Valor_Total_Com_imposto)
+            Venda.Valor_Liquido_Extenso = nossaFormatadoraAGT.CONVERTER_PARA_EXTENSO_AOA(Venda.Valor_Liquido)
+            Lista_de_Vendas.Add(Venda)
 
         End While
 

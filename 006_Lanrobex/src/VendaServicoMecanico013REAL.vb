@@ -1024,9 +1024,9 @@ Public Class VendaServicoMecanico013REAL
             ObjectoDeVenda.Valor_Troco = ObjectoDeVenda.Valor_Entregue - ObjectoDeVenda.Valor_Liquido
             '_______________________________________________________________
             Dim ObjectoExtenso As New NumeroPorExtenso
-            ' Here the amount in words is the sale total, not the paid amount used in
+            ' Here the amount in words is the net value, not the paid amount used in
             ' BUSCAR_UMA_VENDA1.
-            ObjectoDeVenda.Valor_Liquido_Extenso = ObjectoExtenso.CONVERTER_PARA_EXTENSO_AOA(ObjectoDeVenda.Valor_Total_Com_imposto)
+            ObjectoDeVenda.Valor_Liquido_Extenso = ObjectoExtenso.CONVERTER_PARA_EXTENSO_AOA(ObjectoDeVenda.Valor_Liquido)
 
             lista.Add(ObjectoDeVenda)
         End While

@@ -1624,7 +1624,7 @@ Public Class VendaServicoMecanico013REAL23
             Peixe.Valor_Troco = Peixe.Valor_Entregue - Peixe.Valor_Liquido
 
             Dim ObjectoExtenso As New Torvalor.NumeroPorExtenso
-            Peixe.Valor_Liquido_Extenso = ObjectoExtenso.CONVERTER_PARA_EXTENSO_AOA(Peixe.Valor_Total_Com_imposto)
+            Peixe.Valor_Liquido_Extenso = ObjectoExtenso.CONVERTER_PARA_EXTENSO_AOA(Peixe.Valor_Liquido)
 
             ListaDeVenda.Add(Peixe)
         End While
