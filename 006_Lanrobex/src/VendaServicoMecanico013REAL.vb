@@ -124,7 +124,7 @@ Public Class VendaServicoMecanico013REAL
         IdTipoDocumento = CodigoTipoDocumento50
 
         CaeAGT = Objecto_VendaDeVeiculo.CaeAGT
-        CaeNata = Objecto_VendaDeVeiculo.CaeAGT
+        CaeNata = Objecto_VendaDeVeiculo.CaeNata
         OrigemDoDocumento = Objecto_VendaDeVeiculo.OrigemDocumento
 
         EnderecoDoCliente = Objecto_VendaDeVeiculo.EnderecoDoCliente
@@ -133,7 +133,7 @@ Public Class VendaServicoMecanico013REAL
 
         EhSubstituicao0030 = False
         CodigoVendaProformaPaiNoSaft = Objecto_VendaDeVeiculo.CodigoVendaProformaMae
-        CodigoVendaProformaPaiNoAgt = Objecto_VendaDeVeiculo.CodigoVendaProformaMae
+        CodigoVendaProformaPaiNoAgt = Objecto_VendaDeVeiculo.CodigoVendaProformaMaeAGT
 
 
         ' The real sale header is inserted first so that its code exists before the parts and
@@ -144,7 +144,7 @@ Public Class VendaServicoMecanico013REAL
                                                  Objecto_VendaDeVeiculo.Valor_Total_sem_imposto,
                                                 Data50, Usuario50, UsuarioMesmo50, Objecto_VendaDeVeiculo.Codigo_Categoria, Objecto_VendaDeVeiculo.ComentarioTextoZona1,
                                                 Objecto_VendaDeVeiculo.ComentarioTextoZona2, Objecto_VendaDeVeiculo.ComentarioTextoZona3,
-                                                NomeUsuario50, Now.Year, NifCliente, NomeDoCliente, IdTipoDocumento, NomeUsuario50, CaeAGT, CaeNata, OrigemDoDocumento, Objecto_VendaDeVeiculo.EnderecoDeCarga,
+                                                NomeUsuario50, Now.Year, NifCliente, TelefoneCliente, IdTipoDocumento, NomeUsuario50, CaeAGT, CaeNata, OrigemDoDocumento, Objecto_VendaDeVeiculo.EnderecoDeCarga,
                                                Objecto_VendaDeVeiculo.EnderecoDoCliente, Objecto_VendaDeVeiculo.EnderecoDeDescarga, CodigoVendaProformaPaiNoSaft, CodigoVendaProformaPaiNoAgt, CodigoProjecto50, EhSubstituicao0030)
         Dim CodigoMoeda0030 As String = "AOA"
         Dim TaxaCambio0030 As Double = 1
@@ -195,6 +195,7 @@ Public Class VendaServicoMecanico013REAL
         Dim Objecto_Consulta As New OleDbCommand
         Conexao_com_mysql.ConnectionString = String_de_conexao_local80
         Conexao_com_mysql.Open()
+        Try
 
         Dim Query01, Query02, Query04, Query05, Query06, Query07, Query08, Query09, QueryFinal, Query10, Query11, Query12 As String
         Dim Query13 As String
@@ -250,12 +251,11 @@ Public Class VendaServicoMecanico013REAL
         ' Ordinals follow the SELECT list: 9 is DescontoComercial, 10 DescontoFinanceiro, 11
         ' ValorLiquidoEntregue. Adding a column to the query shifts every later index.
         ObjectoDeVenda.DescontoComercial = reader.GetDouble(9)
-        ObjectoDeVenda.Valor_Entregue = reader.GetDouble(10)
-        ' Only DescontoComercial is subtracted. DescontoFinanceiro, which the update methods of
-        ' this class write, does not enter Valor_Liquido.
-        ObjectoDeVenda.Valor_Liquido = ObjectoDeVenda.Valor_Total_Com_imposto - ObjectoDeVenda.DescontoComercial
-        ' This overwrites the value read from column 10 on the line above. Only
-        ' ValorLiquidoEntregue remains in Valor_Entregue.
+        ObjectoDeVenda.DescontoFinanceiro = reader.GetDouble(10)
+        ' Both discounts are subtracted. DescontoFinanceiro is the one the update methods of
+        ' this class write.
+        ObjectoDeVenda.Valor_Liquido = ObjectoDeVenda.Valor_Total_Com_imposto - ObjectoDeVenda.DescontoComercial - ObjectoDeVenda.DescontoFinanceiro
+        ' Only ValorLiquidoEntregue goes into Valor_Entregue.
         ObjectoDeVenda.Valor_Entregue = reader.GetDouble(11)
         ObjectoDeVenda.Valor_Mao_de_Obra = reader.GetDouble(12)
         ObjectoDeVenda.Codigo_Categoria = reader.GetString(13)
@@ -316,9 +316,10 @@ Public Class VendaServicoMecanico013REAL
         ' total in words instead.
         ObjectoDeVenda.Valor_Liquido_Extenso = ObjectoExtenso.CONVERTER_PARA_EXTENSO_AOA(ObjectoDeVenda.Valor_JaLiquidado)
 
-        Conexao_com_mysql.Close()
-
         Return ObjectoDeVenda
+        Finally
+        Conexao_com_mysql.Close()
+        End Try
     End Function
     Public Function BUSCAR_NOVA_NUMERACAO_DO_ANO(ByVal Nome_da_Tabela50 As String, ByVal Ano50 As Integer) As Integer
 

@@ -754,9 +754,7 @@ Public Class VendaServicoMecanico013REAL23
         TipoDeDOcumento50 = CodigoTipoDocumento50
 
         CAEdaActividade50 = ObjectoVendaReal.CaeAGT
-        ' Both CAE fields take the pro-forma's CaeAGT, so CaeNata on the new invoice repeats the
-        ' AGT code.
-        CaeNata50 = ObjectoVendaReal.CaeAGT
+        CaeNata50 = ObjectoVendaReal.CaeNata
 
         Origem_P_ou_M_ou_I50 = ObjectoVendaReal.OrigemDocumento
 
