@@ -56,10 +56,11 @@ Public Class VendaServicoPRODUTIZADOPROF
         COMANDO.Parameters.AddWithValue("?", Codigo_Venda_Proforma50)
 
         reder = COMANDO.ExecuteReader
-        ' Only the first matching row is used. With no row, GetDouble throws
-        ' InvalidOperationException; a DBNull labour value throws InvalidCastException.
-        reder.Read()
-        VALOR_M = reder.GetDouble(0)
+        ' Only the first matching row is used. With no row or a DBNull labour value,
+        ' the labour value is 0.
+        If reder.Read() AndAlso Not reder.IsDBNull(0) Then
+            VALOR_M = reder.GetDouble(0)
+        End If
         CONECTOON.Close()
 
         Return VALOR_M
@@ -94,6 +95,7 @@ Public Class VendaServicoPRODUTIZADOPROF
 
         READER = COMANDO.ExecuteReader
         TOTAL_DE_VENDA_Peca = 0.0
+        Try
 
         Do While READER.Read
             Preco_de_venda = READER.GetDouble(0)
@@ -107,7 +109,9 @@ Public Class VendaServicoPRODUTIZADOPROF
             Valor_Totaol_i = Valor_desconto_i * Quantidade_bruta_
             TOTAL_DE_VENDA_Peca = TOTAL_DE_VENDA_Peca + Valor_Totaol_i
         Loop
-        CONECTOON.Close()
+        Finally
+            CONECTOON.Close()
+        End Try
 
         Return TOTAL_DE_VENDA_Peca
     End Function
@@ -142,6 +146,7 @@ Public Class VendaServicoPRODUTIZADOPROF
 
         READER = COMANDO.ExecuteReader
         TOTAL_DE_VENDA_servico = 0.0
+        Try
         Do While READER.Read
             Preco_de_venda = READER.GetDouble(0)
             ' Same rule as for parts: Quantidade must be an integer column, or GetInt32 throws.
@@ -156,7 +161,9 @@ Public Class VendaServicoPRODUTIZADOPROF
             Valor_desconto_i = Valor_desconto_i * Quantidade_bruta_
             TOTAL_DE_VENDA_servico = TOTAL_DE_VENDA_servico + Valor_desconto_i
         Loop
-        CONECTOON.Close()
+        Finally
+            CONECTOON.Close()
+        End Try
 
         Return TOTAL_DE_VENDA_servico
     End Function
