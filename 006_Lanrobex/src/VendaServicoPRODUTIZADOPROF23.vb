@@ -59,7 +59,7 @@ Public Class VendaServicoPRODUTIZADOPROF23
 
 
         'ABR A CONEXAO
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim cmd As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -108,6 +108,7 @@ Public Class VendaServicoPRODUTIZADOPROF23
         End While
         Conexao.Close()
         Return Tot_das_vendas50
+        End Using
 
     End Function
     ''' <summary>
@@ -116,7 +117,7 @@ Public Class VendaServicoPRODUTIZADOPROF23
     ''' </summary>
     Public Function TOTALIZAR_SERVICOS(ByVal Codigo_da_Venda50 As String) As Double
         'ABR A CONEXAO
-        Dim Conexao As New OleDbConnection
+        Using Conexao As New OleDbConnection
         Dim cmd As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
@@ -165,5 +166,6 @@ Public Class VendaServicoPRODUTIZADOPROF23
         End While
         Conexao.Close()
         Return Tot_das_vendas50
+        End Using
     End Function
 End Class
