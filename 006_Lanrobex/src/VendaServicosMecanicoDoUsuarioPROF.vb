@@ -73,7 +73,8 @@ Public Class VendaServicosMecanicoDoUsuarioPROF
         cmd.CommandText = comando
         cmd.CommandType = Data.CommandType.Text
         cmd.Connection = Conexao
-        Dim Leitor3 As OleDbDataReader
+        Dim Leitor3 As OleDbDataReader = Nothing
+        Try
         Leitor3 = cmd.ExecuteReader
 
 
@@ -164,8 +165,11 @@ Public Class VendaServicosMecanicoDoUsuarioPROF
         MinhasVendas.Valor_Pago_no_Banco1 = Valor_Pago_no_Banco1
         MinhasVendas.Valor_a_pagar_a_Prazo1 = Valor_a_pagar_a_Prazo1
 
-        Conexao.Close()
         Return MinhasVendas
+        Finally
+            If Leitor3 IsNot Nothing Then Leitor3.Close()
+            Conexao.Close()
+        End Try
 
     End Function
 End Class
