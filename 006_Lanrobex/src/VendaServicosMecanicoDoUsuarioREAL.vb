@@ -34,7 +34,9 @@ Public Class VendaServicosMecanicoDoUsuarioREAL
         Dim cmd As New OleDbCommand
 
         Conexao.ConnectionString = String_de_conexao_local80
+        Dim Leitor3 As OleDbDataReader = Nothing
         Conexao.Open()
+        Try
 
         'Verifica se eh para filtrar so uma pessoa ou se eh todos os usuarios
         Dim Usuario As String
@@ -74,7 +76,6 @@ Public Class VendaServicosMecanicoDoUsuarioREAL
         cmd.CommandText = comando
         cmd.CommandType = Data.CommandType.Text
         cmd.Connection = Conexao
-        Dim Leitor3 As OleDbDataReader
         Leitor3 = cmd.ExecuteReader
 
 
@@ -165,8 +166,11 @@ Public Class VendaServicosMecanicoDoUsuarioREAL
         MinhasVendas.Valor_Pago_no_Banco1 = Valor_Pago_no_Banco1
         MinhasVendas.Valor_a_pagar_a_Prazo1 = Valor_a_pagar_a_Prazo1
 
-        Conexao.Close()
         Return MinhasVendas
+        Finally
+            If Leitor3 IsNot Nothing Then Leitor3.Close()
+            Conexao.Close()
+        End Try
 
     End Function
 
