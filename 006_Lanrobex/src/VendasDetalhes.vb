@@ -78,6 +78,7 @@ Public Class VendasDetalhes
         Dim odr As OleDbDataReader = ocomand.ExecuteReader
 
         Dim Lista_de_itens As New List(Of VendasDetalhes)
+        Try
         Dim num_reg = 0
         Do While odr.Read
 
@@ -124,7 +125,9 @@ Public Class VendasDetalhes
             num_reg = num_reg + 1
         Loop
 
-        oconection.Close()
+        Finally
+            oconection.Close()
+        End Try
 
         Return Lista_de_itens
     End Function
@@ -322,9 +325,13 @@ Public Class VendasDetalhes
         Dim dr As OleDbDataReader = com.ExecuteReader
         ' The result of Read is not checked. With no matching row, GetString throws. With several
         ' rows, the first one read is returned.
-        dr.Read()
-        Dim Cod_Item = dr.GetString(0)
-        conn.Close()
+        Dim Cod_Item As String = Nothing
+        Try
+            dr.Read()
+            Cod_Item = dr.GetString(0)
+        Finally
+            conn.Close()
+        End Try
 
         Return Cod_Item
     End Function
@@ -350,9 +357,13 @@ Public Class VendasDetalhes
 
         Dim dr As OleDbDataReader = com.ExecuteReader
         ' As above, a missing item throws at GetString, and a DBNull product code throws too.
-        dr.Read()
-        Dim Codigo_De_produto = dr.GetString(0)
-        conn.Close()
+        Dim Codigo_De_produto As String = Nothing
+        Try
+            dr.Read()
+            Codigo_De_produto = dr.GetString(0)
+        Finally
+            conn.Close()
+        End Try
 
         Return Codigo_De_produto
     End Function
@@ -489,6 +500,7 @@ Public Class VendasDetalhes
         Dim Preco_Unitario As Double
         Dim Qtd As Integer
         Dim Preco_Total_do_item As Double
+        Try
         Do While dr.Read()
             Preco_Unitario = dr.GetDouble(0)
             ' GetInt32 and GetDouble need the stored types to match exactly. A DBNull in any of
@@ -501,7 +513,9 @@ Public Class VendasDetalhes
             Preco_Total_do_item = (Preco_Unitario - Preco_Unitario_com_desconto) * Qtd
             Soma_Total = Soma_Total + Preco_Total_do_item
         Loop
-        conn.Close()
+        Finally
+            conn.Close()
+        End Try
 
         Return Soma_Total
     End Function
@@ -531,7 +545,7 @@ Public Class VendasDetalhes
         If num_reg = 1 Then
             Return True
         Else
-            Return True
+            Return False
         End If
     End Function
     Function ACTUALIZAR_TODOS_CMV() As Boolean

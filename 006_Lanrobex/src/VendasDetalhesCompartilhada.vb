@@ -127,6 +127,7 @@ Public Class VendasDetalhesCompartilhada
         Dim DR As OleDbDataReader = Cmd.ExecuteReader
         Dim LISTA As New List(Of VendasDetalhes)
         Dim I As Integer = 0
+        Try
         While DR.Read
             LISTA.Add(New VendasDetalhes(String_de_conexao_local80))
             ' The indexes follow the SELECT column order above, so any change to the column list
@@ -160,7 +161,9 @@ Public Class VendasDetalhesCompartilhada
             LISTA.Item(I).PT_com_IMposto = LISTA.Item(I).PU_Comm_Imposto * LISTA.Item(I).Quantidade
             I = I + 1
         End While
-        Conec.Close()
+        Finally
+            Conec.Close()
+        End Try
         Return LISTA
     End Function
 
@@ -273,6 +276,7 @@ Public Class VendasDetalhesCompartilhada
         Dim DR As OleDbDataReader = Cmd.ExecuteReader
         Dim LISTA As New List(Of VendasDetalhes)
         Dim I As Integer = 0
+        Try
         While DR.Read
             LISTA.Add(New VendasDetalhes(String_de_conexao_local80))
             LISTA.Item(I).CodigoItem = DR.Item(0)
@@ -303,7 +307,9 @@ Public Class VendasDetalhesCompartilhada
             LISTA.Item(I).PT_com_IMposto = LISTA.Item(I).PU_Comm_Imposto * LISTA.Item(I).Quantidade
             I = I + 1
         End While
-        Conec.Close()
+        Finally
+            Conec.Close()
+        End Try
         Return LISTA
     End Function
 
@@ -445,9 +451,13 @@ Public Class VendasDetalhesCompartilhada
         Cmd.Parameters.AddWithValue("@CodigoVenda", If(CodigoVenda50, ""))
         Cmd.Parameters.AddWithValue("@CodigoProduto", If(Codigo_Produto50, ""))
         Dim DR As OleDbDataReader = Cmd.ExecuteReader
-        DR.Read()
-        Dim Codigo_Item_Venda As String = DR.GetString(0)
-        Conec.Close()
+        Dim Codigo_Item_Venda As String = Nothing
+        Try
+            DR.Read()
+            Codigo_Item_Venda = DR.GetString(0)
+        Finally
+            Conec.Close()
+        End Try
         Return Codigo_Item_Venda
     End Function
 
@@ -537,6 +547,7 @@ Public Class VendasDetalhesCompartilhada
         Dim QTD As Integer
         Dim DES As Double
         Dim Resultado_temp As Double
+        Try
         While (DR.Read)
             ' GetDouble and GetInt32 need these exact column types, and a NULL value throws.
             PU = DR.GetDouble(0)
@@ -547,7 +558,9 @@ Public Class VendasDetalhesCompartilhada
             Resultado_temp = (PU - DES) * QTD
             Resultado = Resultado + Resultado_temp
         End While
-        Conec.Close()
+        Finally
+            Conec.Close()
+        End Try
         Return Resultado
     End Function
 End Class
