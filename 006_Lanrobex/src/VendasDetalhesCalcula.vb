@@ -42,6 +42,7 @@ Public Class VendasDetalhesCalcula
         COMANDO = New OleDbCommand
         CONEXAO.ConnectionString = Me.String_de_conexao_local80
         CONEXAO.Open()
+        Try
         ' The reads below go by column position, so this order must stay: 0 product code, 1 sale
         ' code, 2 unit price, 4 CMV, 5 per-unit tax, 6 product name.
         MATRIZ = "DV.CodigoProduto, DV.CodigoVenda, DV.PrecoUnitario, DV.Quantidade, DV.CMV,"
@@ -86,7 +87,9 @@ Public Class VendasDetalhesCalcula
             VALOR_COM_IMPOSTO = VALOR_COM_IMPOSTO + Total_de_imposto_a_pagar_CORRECTO
             VALOR_SEM_IMPOSTO = VALOR_SEM_IMPOSTO + Total_de_imposto
         Loop
+        Finally
         CONEXAO.Close()
+        End Try
         Me.CodigoVenda = CodigoVenda50
         Me.Valor_Total_da_Venda_Sem_Imposto = TOTAL_sem_imposto
         ' This receives the summed tax, which is IMPOSTO × quantity over all lines.
