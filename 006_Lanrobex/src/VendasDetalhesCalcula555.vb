@@ -73,6 +73,7 @@ Public Class VendasDetalhesCalcula555
         Dim AAA2B4 As Double = 0
         Dim AAA3B4 As Double = 0
 
+        Try
         While dr.Read()
 
             '0 DV.CodigoProduto, 
@@ -113,7 +114,10 @@ Public Class VendasDetalhesCalcula555
 
         End While
 
-        conn.Close()
+        Finally
+            dr.Close()
+            conn.Close()
+        End Try
 
         Me.CodigoVenda = CodigoVenda50
         Me.Valor_Total_da_Venda_Sem_Imposto = AAA1B4
