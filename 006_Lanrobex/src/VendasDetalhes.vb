@@ -188,18 +188,16 @@ Public Class VendasDetalhes
         ' Numeracao gets the new number unquoted, and CodigoItemVenda gets the key built from that
         ' same number.
         Valores_dos_campos_da_query = "" & Numero_de_item & ", '" & PK & "', ?, ?,"
-        ' These numbers and the date are written as quoted text. The text comes from VB string
-        ' conversion under the current culture settings, so the columns must accept that form.
-        Valores_dos_campos_da_query_2 = "'" & PU50 & "', '" & Quantidade50 & "', '" & CmV50 & "', '" & Iva_Unitario50 & "',"
-        Valores_dos_campos_da_query_3 = "'" & tAXA_iMPOSTO50 & "', '" & Data50 & "', ?,"
+        Valores_dos_campos_da_query_2 = "?, ?, ?, ?,"
+        Valores_dos_campos_da_query_3 = "?, ?, ?,"
         Valores_dos_campos_da_query_4 = "?, ?, ?,"
         Valores_dos_campos_da_query_5 = "?, ?, ?,"
         Valores_dos_campos_da_query_6 = "?, ?, ?,"
         ' Every new item starts with MarcadoParaNc = False.
-        Valores_dos_campos_da_query_7 = "False, '" & TaxaDesconto50 & "',"
+        Valores_dos_campos_da_query_7 = "False, ?,"
         ' The withholding rate and value come from the tax looked up for the product. The four
         ' name and code columns always get the fixed texts shown.
-        Dim Valores_dos_campos_da_query_8 As String = "'" & oImposto80.TaxaRetencao & "', '" & oImposto80.ValorRetencao & "', 'Sem retenção', 'Padrao', 'Sem retenção', 'Padrao'"
+        Dim Valores_dos_campos_da_query_8 As String = "?, ?, 'Sem retenção', 'Padrao', 'Sem retenção', 'Padrao'"
 
         Todos_Os_Valores_dos_campos_da_query = Valores_dos_campos_da_query + Valores_dos_campos_da_query_2 + Valores_dos_campos_da_query_3 _
                                                + Valores_dos_campos_da_query_4 + Valores_dos_campos_da_query_5 + Valores_dos_campos_da_query_6 + Valores_dos_campos_da_query_7 + Valores_dos_campos_da_query_8
@@ -207,13 +205,21 @@ Public Class VendasDetalhes
         ocomand.CommandText = Query
         ocomand.CommandType = CommandType.Text
         ocomand.Connection = oconection
-        ' OLE DB ignores parameter names and fills each "?" by position, so these twelve calls
+        ' OLE DB ignores parameter names and fills each "?" by position, so these twenty-one calls
         ' must keep the order of the placeholders in the VALUES text: CodigoVenda, CodigoProduto,
-        ' DesignacaoDoProduto, ValorDesconto, NomeUnidadeProduto, MotivoDaIsensao, CodigoMotivo,
-        ' DescontoComercial, TempoDeGarantia, CodigoDoImposto, NomeDoImposto,
-        ' CodigoCategoriaImposto.
+        ' PrecoUnitario, Quantidade, CMV, ImpostoDeConsumo, TaxaDoImpostoDeConsumo,
+        ' DataRegistoDiario, DesignacaoDoProduto, ValorDesconto, NomeUnidadeProduto,
+        ' MotivoDaIsensao, CodigoMotivo, DescontoComercial, TempoDeGarantia, CodigoDoImposto,
+        ' NomeDoImposto, CodigoCategoriaImposto, TaxaDoDesconto, TaxaRetencao,
+        ' ValorUnitarioRetencao.
         ocomand.Parameters.AddWithValue("?", If(CodigoVenda50, ""))
         ocomand.Parameters.AddWithValue("?", If(CodigoProduto50, ""))
+        ocomand.Parameters.AddWithValue("?", PU50)
+        ocomand.Parameters.AddWithValue("?", Quantidade50)
+        ocomand.Parameters.AddWithValue("?", CmV50)
+        ocomand.Parameters.AddWithValue("?", Iva_Unitario50)
+        ocomand.Parameters.AddWithValue("?", tAXA_iMPOSTO50)
+        ocomand.Parameters.Add("?", OleDbType.Date).Value = Data50
         ocomand.Parameters.AddWithValue("?", If(Nome_do_produto50, ""))
         ocomand.Parameters.AddWithValue("?", If(Desconto_Unitario50, ""))
         ocomand.Parameters.AddWithValue("?", If(Nome_da_Unidade50, ""))
@@ -226,6 +232,9 @@ Public Class VendasDetalhes
         ocomand.Parameters.AddWithValue("?", If(CodigoDoImposto50, ""))
         ocomand.Parameters.AddWithValue("?", If(NomeDoImposto50, ""))
         ocomand.Parameters.AddWithValue("?", If(Codigo_categoria_Imposto50, ""))
+        ocomand.Parameters.AddWithValue("?", TaxaDesconto50)
+        ocomand.Parameters.AddWithValue("?", oImposto80.TaxaRetencao)
+        ocomand.Parameters.AddWithValue("?", oImposto80.ValorRetencao)
 
         Dim odr As OleDbDataReader = ocomand.ExecuteReader
 
@@ -249,12 +258,13 @@ Public Class VendasDetalhes
         conn.Open()
         ' The quantity is inserted as an unquoted number. The CMV is added to the stored CMV, not
         ' set to it.
-        Campos_para_a_query = "Quantidade = Quantidade + " & QTD50 & ", CMV = CMV + '" & CMV50 & "'"
+        Campos_para_a_query = "Quantidade = Quantidade + " & QTD50 & ", CMV = CMV + ?"
         Condicao_para_query = "CodigoItemVenda = ? and CodigoVenda = ? and CodigoProduto = ?"
         Dim Query As String = "UPDATE tb03DetalheVendaMercadorias SET " & Campos_para_a_query & " WHERE " & Condicao_para_query & ""
         com.CommandText = Query
         com.CommandType = CommandType.Text
         com.Connection = conn
+        com.Parameters.AddWithValue("?", CMV50)
         com.Parameters.AddWithValue("?", If(Id_Item_Venda80, ""))
         com.Parameters.AddWithValue("?", If(Id_Venda50, ""))
         com.Parameters.AddWithValue("?", If(Id_Prod50, ""))
@@ -530,7 +540,7 @@ Public Class VendasDetalhes
 
         conn.ConnectionString = String_de_conexao_local80
         conn.Open()
-        ' The new CMV replaces the stored value, written as quoted text like the other numbers.
+        ' The new CMV replaces the stored value, written as quoted text.
         Campos_para_a_query = "CMV = '" & NovoCMV50 & "'"
         Condicao_para_query = " WHERE" + " CodigoItemVenda = ?"
         Query = "UPDATE tb03DetalheVendaMercadorias SET " & Campos_para_a_query & "" & Condicao_para_query & ""

@@ -334,22 +334,27 @@ Public Class VendasDetalhesCompartilhada
         Dim PARTE3 As String = "DescontoComercial, TempoDeGarantia, CodigoDoImposto, NomeDoImposto, CodigoCategoriaImposto, MarcadoParaNc, TaxaDoDesconto"
         Dim CAMPOS As String = PARTE0 & PARTE1 & PARTE2 & PARTE3
         Dim PARTE11 As String = "" & NUMERACAO & ", '" & CodigoItemVendaNovo & "', ?, ?,"
-        Dim PARTE12 As String = "'" & PU50 & "', " & Quantidade50 & ", '" & CmV50 & "', '" & Iva_Unitario50 & "',"
-        Dim PARTE13 As String = "'" & tAXA_iMPOSTO50 & "', '" & Data50 & "', ?,"
+        Dim PARTE12 As String = "?, " & Quantidade50 & ", ?, ?,"
+        Dim PARTE13 As String = "?, ?, ?,"
         Dim PARTE14 As String = "?, ?, ?,"
         Dim PARTE15 As String = "?, ?, ?,"
         Dim PARTE16 As String = "?, ?, ?,"
         ' New items always start unmarked for the credit note.
-        Dim PARTE17 As String = "False, '" & TaxaDesconto50 & "'"
+        Dim PARTE17 As String = "False, ?"
         CONTEUDO = PARTE11 & PARTE12 & PARTE13 & PARTE14 & PARTE15 & PARTE16 & PARTE17
         SQL = "INSERT INTO tb03DetalheVendaMercadorias (" & CAMPOS & ") VALUES (" & CONTEUDO & ")"
         Cmd.CommandText = SQL
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Conec
-        ' OLE DB binds the ? markers by position and ignores these names. The twelve values must
-        ' stay in the exact order of the markers, from CodigoVenda through CodigoCategoriaImposto.
+        ' OLE DB binds the ? markers by position and ignores these names. The eighteen values must
+        ' stay in the exact order of the markers, from CodigoVenda through TaxaDoDesconto.
         Cmd.Parameters.AddWithValue("@CodigoVenda", If(CodigoVenda50, ""))
         Cmd.Parameters.AddWithValue("@CodigoProduto", If(CodigoProduto50, ""))
+        Cmd.Parameters.AddWithValue("@PrecoUnitario", PU50)
+        Cmd.Parameters.AddWithValue("@CMV", CmV50)
+        Cmd.Parameters.AddWithValue("@ImpostoDeConsumo", Iva_Unitario50)
+        Cmd.Parameters.AddWithValue("@TaxaDoImpostoDeConsumo", tAXA_iMPOSTO50)
+        Cmd.Parameters.Add("@DataRegistoDiario", OleDbType.Date).Value = Data50
         Cmd.Parameters.AddWithValue("@NomeProduto", If(Nome_do_produto50, ""))
         Cmd.Parameters.AddWithValue("@ValorDesconto", If(Desconto_Unitario50, ""))
         Cmd.Parameters.AddWithValue("@NomeUnidade", If(Nome_da_Unidade50, ""))
@@ -362,6 +367,7 @@ Public Class VendasDetalhesCompartilhada
         Cmd.Parameters.AddWithValue("@CodigoImposto", If(CodigoDoImposto50, ""))
         Cmd.Parameters.AddWithValue("@NomeImposto", If(NomeDoImposto50, ""))
         Cmd.Parameters.AddWithValue("@CodigoCategoriaImposto", If(Codigo_categoria_Imposto50, ""))
+        Cmd.Parameters.AddWithValue("@TaxaDoDesconto", TaxaDesconto50)
         Dim DR As OleDbDataReader = Cmd.ExecuteReader
         Conec.Close()
         Dim Novo_item_detalhe As New ItemDetalhe(String_de_conexao_local80)
@@ -380,12 +386,13 @@ Public Class VendasDetalhesCompartilhada
         Conec.Open()
         ' Quantity and CMV are added to, not replaced, so CMV50 has to be the cost of the added
         ' units only.
-        Dim Valores As String = "Quantidade = Quantidade + " & QTD50 & ", CMV = CMV + '" & CMV50 & "'"
+        Dim Valores As String = "Quantidade = Quantidade + " & QTD50 & ", CMV = CMV + ?"
         Dim Alvo As String = "CodigoItemVenda = ? and CodigoVenda = ? and CodigoProduto = ?"
         SQL = "UPDATE tb03DetalheVendaMercadorias SET " & Valores & " WHERE " & Alvo & ""
         Cmd.CommandText = SQL
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Conec
+        Cmd.Parameters.AddWithValue("@CMV", CMV50)
         Cmd.Parameters.AddWithValue("@CodigoItemVenda", If(Id_Item_Venda80, ""))
         Cmd.Parameters.AddWithValue("@CodigoVenda", If(Id_Venda50, ""))
         Cmd.Parameters.AddWithValue("@CodigoProduto", If(Id_Prod50, ""))
