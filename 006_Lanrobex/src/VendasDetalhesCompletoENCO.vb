@@ -66,8 +66,12 @@ Public Class VendasDetalhesCompletoENCO
         Comando10.Parameters.AddWithValue("@CMV", Item.CMV)
         Comando10.Parameters.AddWithValue("@ImpostoDeConsumo", Item.Imposto)
         Dim Executor5 As OleDb.OleDbDataReader
-        Executor5 = Comando10.ExecuteReader
-        Conecta10.Close()
+        Try
+            Executor5 = Comando10.ExecuteReader
+            Executor5.Close()
+        Finally
+            Conecta10.Close()
+        End Try
 
         Dim Quantidade_Fornecimentos, Lista_de_itens As Integer
         Quantidade_Fornecimentos = Item.Lista_de_Loteamento.Count
