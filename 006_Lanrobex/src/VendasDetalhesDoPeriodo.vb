@@ -51,6 +51,7 @@ Public Class VendasDetalhesDoPeriodo
         valorTotal = 0
         voume = 0
         ' With no rows for the date, every total and Numero_de_Vendas stay 0.
+        Try
         While Leitor.Read
             voume = voume + 1
             ' Indexes follow the order in texto_select: 0 ValorVenda, 1 ValorCliente, 2
@@ -65,9 +66,11 @@ Public Class VendasDetalhesDoPeriodo
             totalCliente = totalCliente + ValorCliente
             valorTotal = valorTotal + ValorVenda
         End While
-
+        Finally
         'fechando a conexao
+        Leitor.Close()
         coneccao.Close()
+        End Try
 
         'retornando
         Me.Valor_Total = valorTotal
