@@ -25,6 +25,7 @@ Public Class VendasDetalhesProForma
         'preparando a coneccao
         Coneccao.ConnectionString = String_de_conexao_local80
         Coneccao.Open()
+        Try
 
         'preparando o texto_insert que adiciona a mercadoria ao cesto
         texto_insert = "CodigoVenda, NomeDoProduto, PrecoUnitario, Quantidade, ImpostoDeConsumo"
@@ -54,8 +55,10 @@ Public Class VendasDetalhesProForma
         'inserindo o item
         Leitor = comando.ExecuteReader
 
+        Finally
         'fechando a conexao
         Coneccao.Close()
+        End Try
     End Sub
 
     Public Sub EXCLUIR_ITEM(Codigo_Venda50 As String, Nome_do_Produto50 As String)
@@ -77,6 +80,7 @@ Public Class VendasDetalhesProForma
 
         'preparando um reader para fazer a consulta
         Dim Leitor As OleDbDataReader
+        Try
         Leitor = comando.ExecuteReader
 
         'indica o numero de linhas que foram afectadas pelo comando DELETE
@@ -92,8 +96,10 @@ Public Class VendasDetalhesProForma
             MessageBox.Show("Não foi possível excluir o item do cexto!")
         End If
 
+        Finally
         'fechando a conexao
         coneccao.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -130,6 +136,7 @@ Public Class VendasDetalhesProForma
         comando.Parameters.AddWithValue("?", If(Nome_do_Prod50, ""))
 
         'actualizando a quantidade
+        Try
         Leitor = comando.ExecuteReader
 
         'indica o numero de linhas que foram afectadas pelo comando UPDATE
@@ -143,8 +150,10 @@ Public Class VendasDetalhesProForma
             MessageBox.Show("Falha ao tentar Indrementar!")
         End If
 
+        Finally
         'fechando a conexao
         coneccao.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -176,6 +185,7 @@ Public Class VendasDetalhesProForma
 
         'preparando um reader para fazer a consulta
         Dim Leitor As OleDbDataReader
+        Try
         Leitor = comando.ExecuteReader
 
         'enchendo a lista com os produtos
@@ -197,11 +207,12 @@ Public Class VendasDetalhesProForma
             lista.Add(VendD)
         End While
 
-        'fechando a conexao
-        coneccao.Close()
-
         'retornando
         Return lista
+        Finally
+        'fechando a conexao
+        coneccao.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -286,6 +297,7 @@ Public Class VendasDetalhesProForma
         'somando o preco total
         Dim PrecoTotal As Double
         PrecoTotal = 0
+        Try
         While Leitor.Read
             Dim PU As Double
             Dim Quant As Integer
@@ -297,8 +309,10 @@ Public Class VendasDetalhesProForma
             PrecoTotal = PrecoTotal + Total
         End While
 
+        Finally
         'fechando a conexao
         coneccao.Close()
+        End Try
 
         'retornando
         Return PrecoTotal
