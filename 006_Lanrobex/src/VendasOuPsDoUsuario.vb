@@ -87,6 +87,7 @@ Public Class VendasOuPsDoUsuario
         COMANDO.CommandType = CommandType.Text
         COMANDO.Connection = CONECTOON
 
+        Try
         REDER = COMANDO.ExecuteReader
         Valor_venda_ = 0.0
         NAO_TRIBUTAVEL_Valor_OUT_vendido = 0.0
@@ -142,7 +143,10 @@ Public Class VendasOuPsDoUsuario
         ' amount.
         TOA.TOTAL_VENDA_COM_IVA = TOA.TOTAL_VENDA_DESCONTADO + TOA.VALOR_IVA
         TOA.TOTAL_VENDA_LIQUIDO = TOA.TOTAL_VENDA_COM_IVA - TOA.DESCONTO_FIN - TOA.VALOR_ADIANTADO
-        CONECTOON.Close()
         Return TOA
+        Finally
+            If REDER IsNot Nothing Then REDER.Close()
+            CONECTOON.Close()
+        End Try
     End Function
 End Class
