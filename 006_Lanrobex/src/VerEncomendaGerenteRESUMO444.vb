@@ -50,6 +50,7 @@ Public Class VerEncomendaGerenteRESUMO444
         Dim Comando50 As New OleDbCommand
         ComLocal50.ConnectionString = String_de_conexao_local80
         ComLocal50.Open()
+        Try
 
         'TODOS OS CAMPOS COM EXCEPÇÃO DO NUMERO
         Cmp1 = "CodigoVenda, CodigoCliente, NomeCliente, ValorVenda, DataRegistoDiario,"
@@ -75,7 +76,7 @@ Public Class VerEncomendaGerenteRESUMO444
         If FiltroOPERADOR <> "" Then
             Comando50.Parameters.AddWithValue("?", If(Username50, ""))
         End If
-        Dim DARORowS50 As OleDbDataReader = Comando50.ExecuteReader
+        Using DARORowS50 As OleDbDataReader = Comando50.ExecuteReader
         Dim AReceber_44 As Double = 0
         Dim lista50 = New List(Of VerEncomendaGerenteRESUMO444)
         Dim MeuContador50 As Integer = 0
@@ -153,8 +154,11 @@ Public Class VerEncomendaGerenteRESUMO444
             End If
             lista50.Add(ler50)
         End While
-        ComLocal50.Close()
         Return lista50
+        End Using
+        Finally
+            ComLocal50.Close()
+        End Try
     End Function
 
 End Class
