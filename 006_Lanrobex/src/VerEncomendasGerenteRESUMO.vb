@@ -40,6 +40,7 @@ Public Class VerEncomendasGerenteRESUMO
         Dim Cdb_SqlCommand As New OleDb.OleDbCommand
         Cdb_Ligacao_BD.ConnectionString = String_de_conexao_local80
         Cdb_Ligacao_BD.Open()
+        Try
         Dim SQL_Linha01 As String
         SQL_Linha01 = "V.CodigoEncomenda, " & _
                       "V.CodigoCliente, " & _
@@ -132,8 +133,10 @@ Public Class VerEncomendasGerenteRESUMO
             '#######################################################################
             Lista_de_encomendas.Add(Item_da_Lista_de_encomendas)
         End While
-        Cdb_Ligacao_BD.Close()
         Return Lista_de_encomendas
+        Finally
+            Cdb_Ligacao_BD.Close()
+        End Try
     End Function
     ''' <summary>
     ''' Lists orders in the period whose customer name contains Nome_Cliente50. Unlike
@@ -151,6 +154,7 @@ Public Class VerEncomendasGerenteRESUMO
         Dim Cdb_SqlCommand As New OleDb.OleDbCommand
         Cdb_Ligacao_BD.ConnectionString = String_de_conexao_local80
         Cdb_Ligacao_BD.Open()
+        Try
         Dim Campos_a_Listar As String
         ' This list reads ValorVenda, Desconto and Anulada rather than the fields LISTAR_VENDAS1
         ' uses, and column 9 is read as Boolean. The reader indexes below depend on this order.
@@ -212,7 +216,9 @@ Public Class VerEncomendasGerenteRESUMO
             Item_da_Lista_de_encomendas.Nome_do_Funcionario = "xxxxxxxxxxxxxxxxxxxxxx"
             Lista_de_encomendas.Add(Item_da_Lista_de_encomendas)
         End While
-        Cdb_Ligacao_BD.Close()
         Return Lista_de_encomendas
+        Finally
+            Cdb_Ligacao_BD.Close()
+        End Try
     End Function
 End Class
