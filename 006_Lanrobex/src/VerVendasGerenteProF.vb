@@ -29,8 +29,8 @@ Public Class VerVendasGerenteProF
     ''' with no row limit.
     ''' </summary>
     Public Function LISTAR_VENDAS(Data_Inicio50 As Date, Data_Fim50 As Date, Mostrar_de_Todos_Usuarios50 As Boolean, ByVal Username50 As String) As List(Of VerVendasGerenteProF)
-        Dim Cdb_Ligacao_BD As New OleDb.OleDbConnection
-        Dim Cdb_SqlCommand As New OleDb.OleDbCommand
+        Using Cdb_Ligacao_BD As New OleDb.OleDbConnection
+        Using Cdb_SqlCommand As New OleDb.OleDbCommand
         Cdb_Ligacao_BD.ConnectionString = String_de_conexao_local80
         Cdb_Ligacao_BD.Open()
         Dim Campos_a_Listar As String
@@ -61,7 +61,7 @@ Public Class VerVendasGerenteProF
         ' The user value must come last, matching the placeholder appended last in the filter.
         ' OleDb binds ? by position, so this test must match the one that builds the filter.
         If Mostrar_de_Todos_Usuarios50 = False Then Cdb_SqlCommand.Parameters.AddWithValue("?", If(Username50, ""))
-        Dim Cdb_Leitor As OleDb.OleDbDataReader = Cdb_SqlCommand.ExecuteReader
+        Using Cdb_Leitor As OleDb.OleDbDataReader = Cdb_SqlCommand.ExecuteReader
         Dim Valor_total As Double = 0
         Dim Lista_de_vendas As New List(Of VerVendasGerenteProF)
         Dim Contador_Auxiliar As Integer = 0
@@ -93,6 +93,9 @@ Public Class VerVendasGerenteProF
         End While
         Cdb_Ligacao_BD.Close()
         Return Lista_de_vendas
+        End Using
+        End Using
+        End Using
     End Function
     ''' <summary>
     ''' Lists sales in the period whose customer name contains Nome_Cliente50, optionally limited to
@@ -106,8 +109,8 @@ Public Class VerVendasGerenteProF
         If Mostrar_de_Todos_Usuarios50 = True Then Filtro_por_Utilizador = ""
         '###############################################################
 
-        Dim Cdb_Ligacao_BD As New OleDb.OleDbConnection
-        Dim Cdb_SqlCommand As New OleDb.OleDbCommand
+        Using Cdb_Ligacao_BD As New OleDb.OleDbConnection
+        Using Cdb_SqlCommand As New OleDb.OleDbCommand
         Cdb_Ligacao_BD.ConnectionString = String_de_conexao_local80
         Cdb_Ligacao_BD.Open()
         Dim Campos_a_Listar As String
@@ -135,7 +138,7 @@ Public Class VerVendasGerenteProF
         ' non-NULL NomeCliente.
         Cdb_SqlCommand.Parameters.AddWithValue("?", If(Nome_Cliente50, ""))
         If Mostrar_de_Todos_Usuarios50 = False Then Cdb_SqlCommand.Parameters.AddWithValue("?", If(Username50, ""))
-        Dim Cdb_Leitor As OleDb.OleDbDataReader = Cdb_SqlCommand.ExecuteReader
+        Using Cdb_Leitor As OleDb.OleDbDataReader = Cdb_SqlCommand.ExecuteReader
         Dim Valor_total As Double = 0
         Dim Lista_de_vendas As New List(Of VerVendasGerenteProF)
         Dim Contador_Auxiliar As Integer = 0
@@ -161,5 +164,8 @@ Public Class VerVendasGerenteProF
         End While
         Cdb_Ligacao_BD.Close()
         Return Lista_de_vendas
+        End Using
+        End Using
+        End Using
     End Function
 End Class
