@@ -53,6 +53,7 @@ Public Class VerVendasGerenteRESUMO555
         Dim StrLigacao0 As String
         Dim camposFixos, camposDinamicos, camposDinamicos3, StrCampos As String
         Dim StrCondicao0 As String
+        Try
         ' The ? here and the parameter added below must both exist or both be absent. The flag
         ' controls each of them separately.
         Dim StrCondicao_PorPessoa As String = " and UsuarioMesmo = ?"
@@ -170,9 +171,10 @@ Public Class VerVendasGerenteRESUMO555
             LISTA.Add(VerVendasGerenteRESUMO30)
         End While
 
-        conexao6.Close()
-
         Return LISTA
+        Finally
+            conexao6.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -188,6 +190,7 @@ Public Class VerVendasGerenteRESUMO555
         Dim StrLigacao0 As String
         Dim camposFixos, camposDinamicos, camposDinamicos3, StrCampos As String
         Dim StrCondicao0 As String
+        Try
         ' In this listing the user filter matches the Username column.
         Dim StrCondicao_PorPessoa As String = " and NomeCliente Like ? and Username = ?"
 
@@ -286,9 +289,10 @@ Public Class VerVendasGerenteRESUMO555
             LISTA.Add(VerVendasGerenteRESUMO30)
         End While
 
-        conexao6.Close()
-
         Return LISTA
+        Finally
+            conexao6.Close()
+        End Try
     End Function
 
 End Class
