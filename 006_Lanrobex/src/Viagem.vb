@@ -51,6 +51,7 @@ Public Class Viagem
         Dim dc As New OleDbCommand
         db.ConnectionString = String_de_conexao_local80
         db.Open()
+        Try
         ' CamposComuns1 ends with a comma, so joining the two parts gives a valid column list with
         ' no extra separator.
         Dim CamposComuns1 As String = "CodigoServico, CodigoViagem, CodigoAgencia, CodigoAgenciaChegada, CodigoFuncionario, CodigoAutocarro,"
@@ -108,9 +109,10 @@ Public Class Viagem
         Viagem.NomeFuncionario = Funcionario.BUSCAR_NOME_DE_UM_FUNCIONARIO_por_codigo_funcionario(Viagem.CodigoFuncionario)
         Viagem.NomeFuncionario2 = Funcionario.BUSCAR_NOME_DE_UM_FUNCIONARIO_por_codigo_funcionario(Viagem.CodigoFuncionario2)
 
-        db.Close()
-
         Return Viagem
+        Finally
+        db.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -159,6 +161,7 @@ Public Class Viagem
         db.ConnectionString = String_de_conexao_local80
         db.Open()
 
+        Try
         'Vou dividir a minha string em duas partes
         Dim CamposComuns1 As String = "Numeracao, CodigoServico, CodigoViagem, CodigoAgencia, CodigoAgenciaChegada, CodigoFuncionario, CodigoAutocarro,"
         Dim CamposComuns2 As String = "Designacao, DataHoraPartida, DataHoraChegada, Valor, Excluido, Comentario, NumeroDeAssentos, JaFoiFinalizada, Estado, Vagas, HoraPartida, HoraChegada, DataPartida, DataChegada, CodigoFuncionarioAdjunto"
@@ -217,7 +220,9 @@ Public Class Viagem
         dc.Connection = db
         Dim dr As OleDbDataReader = dc.ExecuteReader
         ' Closing the connection also ends the reader. The insert has already run by this point.
+        Finally
         db.Close()
+        End Try
 
         'Agora vou aproveitar para inserir o numero de
         'assentos que vão ter aquela viagem
@@ -263,6 +268,7 @@ Public Class Viagem
         db.ConnectionString = String_de_conexao_local80
         db.Open()
 
+        Try
         ' The parts are joined with no separator, so each part except the last must end with a
         ' comma.
         Dim Parte1 As String = "CodigoServico = ?, CodigoAgencia = ?, CodigoAgenciaChegada = ?, CodigoFuncionario = ?,"
@@ -291,13 +297,15 @@ Public Class Viagem
         dc.Connection = db
         Dim dr As OleDbDataReader = dc.ExecuteReader
         Dim Afectados As Integer = dr.RecordsAffected
-        db.Close()
 
         If Afectados = 1 Then
             Return True
         Else
             Return False
         End If
+        Finally
+        db.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -310,6 +318,7 @@ Public Class Viagem
         db.ConnectionString = String_de_conexao_local80
         db.Open()
 
+        Try
         Dim Sql As String = "UPDATE tb09Viagens SET Excluido = True WHERE CodigoViagem = ?"
         dc.CommandText = Sql
         dc.CommandType = CommandType.Text
@@ -317,13 +326,15 @@ Public Class Viagem
         dc.Connection = db
         Dim dr As OleDbDataReader = dc.ExecuteReader
         Dim Afectados As Integer = dr.RecordsAffected
-        db.Close()
 
         If Afectados = 1 Then
             Return True
         Else
             Return False
         End If
+        Finally
+        db.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -336,6 +347,7 @@ Public Class Viagem
         db.ConnectionString = String_de_conexao_local80
         db.Open()
 
+        Try
         Dim Campos As String = "NumeroDeAssentos = '" & NumeroDeAssentos50 & "'"
         Dim Condicao As String = " WHERE CodigoViagem = ?"
 
@@ -346,13 +358,15 @@ Public Class Viagem
         dc.Connection = db
         Dim dr As OleDbDataReader = dc.ExecuteReader
         Dim Afectados As Integer = dr.RecordsAffected
-        db.Close()
 
         If Afectados = 1 Then
             Return True
         Else
             Return False
         End If
+        Finally
+        db.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -368,6 +382,7 @@ Public Class Viagem
         db.Open()
 
         ' Vagas is an Integer, so it goes into the SQL without quotes.
+        Try
         Dim Campos As String = "Vagas = " & Vagas & ""
         Dim Condicao As String = " WHERE CodigoViagem = ?"
 
@@ -378,13 +393,15 @@ Public Class Viagem
         dc.Connection = db
         Dim dr As OleDbDataReader = dc.ExecuteReader
         Dim Afectados As Integer = dr.RecordsAffected
-        db.Close()
 
         If Afectados = 1 Then
             Return True
         Else
             Return False
         End If
+        Finally
+        db.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -398,6 +415,7 @@ Public Class Viagem
         db.Open()
 
         Dim Condicao As String = " WHERE CodigoViagem = ?"
+        Try
         Dim Sql As String = "SELECT NumeroDeAssentos FROM tb09Viagens" & Condicao & ""
         dc.CommandText = Sql
         dc.CommandType = CommandType.Text
@@ -407,9 +425,11 @@ Public Class Viagem
         ' With no matching row, Read returns False and the Item call throws.
         dr.Read()
         Dim Resultado As String = CStr(dr.Item(0))
-        db.Close()
 
         Return Resultado
+        Finally
+        db.Close()
+        End Try
     End Function
 
     Public Function QUANTAS_VAGAS_ESTATICAS_TEM_ESTA_VIAGEM1kkkkkkkkkkkkkk(ByVal CodigoAgencia50 As String) As String
@@ -419,6 +439,7 @@ Public Class Viagem
         db.Open()
 
         Dim Condicao As String = " WHERE CodigoViagem = ?"
+        Try
         Dim Sql As String = "SELECT Vagas FROM tb09Viagens" & Condicao & ""
         dc.CommandText = Sql
         dc.CommandType = CommandType.Text
@@ -427,9 +448,11 @@ Public Class Viagem
         Dim dr As OleDbDataReader = dc.ExecuteReader
         dr.Read()
         Dim Resultado As String = CStr(dr.Item(0))
-        db.Close()
 
         Return Resultado
+        Finally
+        db.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -441,6 +464,7 @@ Public Class Viagem
         db.ConnectionString = String_de_conexao_local80
         db.Open()
 
+        Try
         Dim Condicao As String = " WHERE CodigoAutocarro = ?"
         Dim Sql As String = "SELECT COUNT(CodigoViagem) FROM tb09Viagens" & Condicao & ""
         dc.CommandText = Sql
@@ -450,9 +474,11 @@ Public Class Viagem
         Dim dr As OleDbDataReader = dc.ExecuteReader
         dr.Read()
         Dim Resultado As String = CStr(dr.Item(0))
-        db.Close()
 
         Return Resultado
+        Finally
+        db.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -465,6 +491,7 @@ Public Class Viagem
         db.ConnectionString = String_de_conexao_local80
         db.Open()
 
+        Try
         Dim Condicao As String = " WHERE CodigoFuncionario = ?"
         Dim Sql As String = "SELECT COUNT(CodigoViagem) FROM tb09Viagens" & Condicao & ""
         dc.CommandText = Sql
@@ -474,9 +501,11 @@ Public Class Viagem
         Dim dr As OleDbDataReader = dc.ExecuteReader
         dr.Read()
         Dim Resultado As String = CStr(dr.Item(0))
-        db.Close()
 
         Return Resultado
+        Finally
+        db.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -498,6 +527,7 @@ Public Class Viagem
         db.ConnectionString = String_de_conexao_local80
         db.Open()
 
+        Try
         Dim Sql As String = "SELECT Designacao FROM tb09Viagens WHERE CodigoViagem = ?"
         dc.CommandText = Sql
         dc.CommandType = CommandType.Text
@@ -506,9 +536,11 @@ Public Class Viagem
         Dim dr As OleDbDataReader = dc.ExecuteReader
         dr.Read()
         Dim Nome As String = dr.GetString(0)
-        db.Close()
 
         Return Nome
+        Finally
+        db.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -521,6 +553,7 @@ Public Class Viagem
         db.ConnectionString = String_de_conexao_local80
         db.Open()
 
+        Try
         Dim Sql As String = "SELECT CodigoViagem FROM tb09Viagens WHERE Designacao = ?"
         dc.CommandText = Sql
         dc.CommandType = CommandType.Text
@@ -529,9 +562,11 @@ Public Class Viagem
         Dim dr As OleDbDataReader = dc.ExecuteReader
         dr.Read()
         Dim Codigo As String = dr.GetString(0)
-        db.Close()
 
         Return Codigo
+        Finally
+        db.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -543,6 +578,7 @@ Public Class Viagem
         db.ConnectionString = String_de_conexao_local80
         db.Open()
 
+        Try
         Dim Condicao As String = " WHERE Designacao = ?"
         Dim Sql As String = "SELECT COUNT(CodigoViagem) FROM tb09Viagens" & Condicao & ""
         dc.CommandText = Sql
@@ -552,9 +588,11 @@ Public Class Viagem
         Dim dr As OleDbDataReader = dc.ExecuteReader
         dr.Read()
         Dim Quantidade As Integer = dr.GetInt32(0)
-        db.Close()
 
         Return CStr(Quantidade > 0)
+        Finally
+        db.Close()
+        End Try
     End Function
 
     Public Function LISTAR_TODAS_VIAGENS(ByVal IdBasePartida50 As String, _
@@ -600,6 +638,7 @@ Public Class Viagem
         db.ConnectionString = String_de_conexao_local80
         db.Open()
 
+        Try
         ' Soft-deleted trips are always excluded here.
         Dim Condicao As String = " WHERE Excluido = False" & Condicoes & CondicaoLotadas
         Dim Campos As String = "CodigoViagem"
@@ -623,9 +662,11 @@ Public Class Viagem
             Viagem = BUSCAR_UMA_VIAGEM(Codigo)
             Lista.Add(Viagem)
         End While
-        db.Close()
 
         Return Lista
+        Finally
+        db.Close()
+        End Try
     End Function
 
     Public Function LISTAR_TODAS_VIAGENS_POR_NOME(ByVal Nome50 As String) As List(Of Viagem)
@@ -634,6 +675,7 @@ Public Class Viagem
         db.ConnectionString = String_de_conexao_local80
         db.Open()
 
+        Try
         Dim Condicao As String = " WHERE Excluido = False and Designacao Like ?"
         Dim Campos As String = "CodigoViagem"
 
@@ -654,9 +696,11 @@ Public Class Viagem
             Viagem = BUSCAR_UMA_VIAGEM(Codigo)
             Lista.Add(Viagem)
         End While
-        db.Close()
 
         Return Lista
+        Finally
+        db.Close()
+        End Try
     End Function
 
     Public Function LISTAR_NOMES_DE_VIAGENS() As List(Of String)
@@ -665,6 +709,7 @@ Public Class Viagem
         db.ConnectionString = String_de_conexao_local80
         db.Open()
 
+        Try
         ' Only trips that are not deleted are listed, sorted by description.
         Dim Condicao As String = " where Excluido = False"
         Dim Sql As String = "SELECT Designacao FROM tb09Viagens" & Condicao & " ORDER BY Designacao"
@@ -678,8 +723,10 @@ Public Class Viagem
             Dim Nome As String = dr.GetString(0)
             Lista.Add(Nome)
         End While
-        db.Close()
 
         Return Lista
+        Finally
+        db.Close()
+        End Try
     End Function
 End Class
