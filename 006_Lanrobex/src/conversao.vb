@@ -103,6 +103,7 @@ Public Class EncomendaConversao1
         ' instead of a null parameter.
         CommandLocal.Parameters.AddWithValue("@CodigoEncomenda", If(Codigo_Encomenda50, String.Empty))
 
+        Try
         Dim ReadLocal As OleDbDataReader = CommandLocal.ExecuteReader
 
         'Obtendo os campos propria da Encomenda
@@ -163,9 +164,10 @@ Public Class EncomendaConversao1
 
         ' Closing the connection here also ends the header reader. It must stay after the line
         ' load above.
-        ConnectionLocal.Close()
-
         Return TempEncomendaLocal
+        Finally
+        ConnectionLocal.Close()
+        End Try
 
     End Function
 
@@ -235,6 +237,7 @@ Public Class EncomendaDetalhesCompleto
         CommandLocal.Connection = ConnectionLocal
         CommandLocal.Parameters.AddWithValue("@CodigoEncomenda", If(CodigoVenda50, String.Empty))
 
+        Try
         Dim ReadLocal As OleDbDataReader = CommandLocal.ExecuteReader
         Dim ListaTempLocal As New List(Of EncomendaDetalhesCompleto)
 
@@ -261,8 +264,10 @@ Public Class EncomendaDetalhesCompleto
 
         End While
 
-        ConnectionLocal.Close()
         Return ListaTempLocal
+        Finally
+        ConnectionLocal.Close()
+        End Try
 
     End Function
 
@@ -323,6 +328,7 @@ Public Class ItemENCODetalheCompleto
         CommandLocal.Connection = ConnectionLocal
         CommandLocal.Parameters.AddWithValue("@CodigoItemEncomenda", If(Codigo_Item_de_Encomenda50, String.Empty))
 
+        Try
         Dim ReadLocal As OleDbDataReader = CommandLocal.ExecuteReader
         Dim TempListaLocal As New List(Of ItemENCODetalheCompleto)
 
@@ -341,9 +347,10 @@ Public Class ItemENCODetalheCompleto
 
         End While
 
-        ConnectionLocal.Close()
-
         Return TempListaLocal
+        Finally
+        ConnectionLocal.Close()
+        End Try
 
     End Function
 
