@@ -22,6 +22,8 @@ Public Class eNCOMENDADetalheResumoGeral
         Dim comando0 As New OleDb.OleDbCommand
         ligacao0.ConnectionString = String_de_conexao_local80
         ligacao0.Open()
+        Dim leitor As OleDb.OleDbDataReader = Nothing
+        Try
 
         Dim SQL_SELECT As String = "V.Desconto, P.Designacao, D.CodigoItemVenda, D.CodigoProduto, D.PrecoUnitario, D.Quantidade, D.CMV, D.ImpostoDeConsumo, D.QuantidadeEfectivada"
         ' The joins are written as WHERE conditions, so a line whose product has no row in
@@ -36,7 +38,6 @@ Public Class eNCOMENDADetalheResumoGeral
         comando0.Connection = ligacao0
         comando0.Parameters.AddWithValue("?", If(Codigo_da_Venda50, ""))
 
-        Dim leitor As OleDb.OleDbDataReader
         leitor = comando0.ExecuteReader
         Dim Lista00 As List(Of EncomendaDetalheResumo00)
         Dim Total_CMV00 As Double = 0
@@ -108,7 +109,7 @@ Public Class eNCOMENDADetalheResumoGeral
             Valor_Total_da_Venda00 += Item00.Total
             ' CMV is added as stored and is not multiplied by the quantity here.
             Total_CMV00 += CMV00
-            Total_imposto00 += Total_imposto_dos_itens00
+            Total_imposto00 += Total_imposto_dos_itens00 * Quantitade00
 
             Lista00.Add(Item00)
         Loop
@@ -122,6 +123,10 @@ Public Class eNCOMENDADetalheResumoGeral
         Total_Imp_de_Consumo = Total_imposto00
         Total_Imp_de_selo1 = Valor_Total_a_Pagar * (TAx00 / 100)
         Lista_de_Itens = Lista00
+        Finally
+            If leitor IsNot Nothing Then leitor.Close()
+            ligacao0.Close()
+        End Try
     End Sub
 
 End Class
