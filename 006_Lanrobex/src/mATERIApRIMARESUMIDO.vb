@@ -13,6 +13,7 @@ Public Class mATERIApRIMARESUMIDO
 
         ConexaoBaseDados.ConnectionString = Me.String_de_conexao_local80
         ConexaoBaseDados.Open()
+        Try
         Dim Campos50 = "CodigoMateriaPrima, SubContaPai, Designacao, SubContaFilho"
         Dim ComandoEmTexto = "SELECT " & Campos50 & " FROM tb14MateriaPrima"
 
@@ -20,7 +21,7 @@ Public Class mATERIApRIMARESUMIDO
         ComandoSQL.CommandType = CommandType.Text
         ComandoSQL.Connection = ConexaoBaseDados
 
-        Dim reader As OleDb.OleDbDataReader = ComandoSQL.ExecuteReader()
+        Using reader As OleDb.OleDbDataReader = ComandoSQL.ExecuteReader()
         Dim Listagem As New List(Of mATERIApRIMARESUMIDO)
         Dim i As Integer = 0
         While reader.Read
@@ -39,8 +40,11 @@ Public Class mATERIApRIMARESUMIDO
             Listagem.Add(Item50)
             i += 1
         End While
-        ConexaoBaseDados.Close()
         Return Listagem
+        End Using
+        Finally
+            ConexaoBaseDados.Close()
+        End Try
     End Function
     Property Nº As Integer
     Property ID As String
