@@ -270,8 +270,11 @@ Public Class VendasAGT
 
         ' ExecuteReader runs the INSERT. The connection is opened only here, after the XML items
         ' and signature are built, because those open their own connections.
-        resposta_da_rede = COmando_SQL.ExecuteReader
-        Conexao.Close()
+        Try
+            resposta_da_rede = COmando_SQL.ExecuteReader
+        Finally
+            Conexao.Close()
+        End Try
 
         ' This runs only after the insert succeeds. The stored last-document date and
         ' MODULOSAFT.Data_do_Ultimo_documento both take the sale's date and time.
@@ -962,7 +965,7 @@ Public Class VendasAGT
             End If
             Veio_em_branco = ""
             ' Exemption reason and code are added only for lines with a rate of 0 or less. They
-            ' come straight from MotivoDaIsensao and CodigoMotivo.
+            ' come from MotivoDaIsensao and CodigoMotivo.
             If Taxa_do_imposto <= 0 Then
                 Veio_em_branco = "<TaxExemptionReason>" & System.Security.SecurityElement.Escape(Motivo_da_isencao) & "</TaxExemptionReason><TaxExemptionCode>" & Codigo_para_Isencao & "</TaxExemptionCode>"
             End If

@@ -228,8 +228,11 @@ Public Class VendasProfAGT555
             .AddWithValue("@UsuarioMesmo", "" & Venda50.Username)
         End With
 
-        Ole_leitor_local = Ole_comando_local.ExecuteReader
-        Ole_conexao_local.Close()
+        Try
+            Ole_leitor_local = Ole_comando_local.ExecuteReader
+        Finally
+            Ole_conexao_local.Close()
+        End Try
 
         'ACTUALIZANDO A TABELA EMPRESA
 
