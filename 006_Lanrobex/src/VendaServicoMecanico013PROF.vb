@@ -405,7 +405,7 @@ Public Class VendaServicoMecanico013PROF
         ADICIONAR_PARAMETRO(Comando, CaeNata50)
         ADICIONAR_PARAMETRO(Comando, LocalDeEntregaDosProdutos50)
         ADICIONAR_PARAMETRO(Comando, UsuarioMesmo50)
-        ADICIONAR_PARAMETRO(Comando, CaeNata50)
+        ADICIONAR_PARAMETRO(Comando, Nothing)
         ADICIONAR_PARAMETRO(Comando, CodigoProjecto50)
         ' The last two values fill CodigoDaPreFactura and CodigoDaPreFacturaAGT,
         ' the final two ? marks, which come from Proximo_Mes_Para_ver.
@@ -958,7 +958,7 @@ Public Class VendaServicoMecanico013PROF
         Lista_campos_a_seleccionar = VS1 & VS2 & VS3 & Codigo_cliente
         '===============================================================
 
-        Condicao = "SELECT " & Lista_campos_a_seleccionar & " FROM tb011VendasServicosProf as V, tb07CategoriaServicos as F WHERE VS.CodigoCategoriaServico = F.CodigoCategoriaServico and CDATE(DataRegistoDiario) BETWEEN CDATE('" & Data_Inicio50 & "') AND CDATE('" & Data_Fim50 & "')"
+        Condicao = "SELECT " & Lista_campos_a_seleccionar & " FROM tb011VendasServicosProf as VS, tb01Clientes as C, tb07CategoriaServicos as F WHERE C.CodigoCliente = VS.CodigoCliente and VS.CodigoCategoriaServico = F.CodigoCategoriaServico and CDATE(VS.DataRegistoDiario) BETWEEN CDATE('" & Data_Inicio50 & "') AND CDATE('" & Data_Fim50 & "')"
         Comando.CommandText = Condicao
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao

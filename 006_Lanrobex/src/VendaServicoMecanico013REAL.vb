@@ -530,7 +530,7 @@ Public Class VendaServicoMecanico013REAL
         Objecto_Consulta.Parameters.AddWithValue("?", "" & CaeNata50)
         Objecto_Consulta.Parameters.AddWithValue("?", "" & LocalDeEntregaDosProdutos50)
         Objecto_Consulta.Parameters.AddWithValue("?", "" & UsuarioMesmo50)
-        Objecto_Consulta.Parameters.AddWithValue("?", "" & CaeNata50)
+        Objecto_Consulta.Parameters.AddWithValue("?", "")
         Objecto_Consulta.Parameters.AddWithValue("?", "" & CodigoProjecto50)
         Objecto_Consulta.Parameters.AddWithValue("?", "" & CodigoVendaProForma50)
         Objecto_Consulta.Parameters.AddWithValue("?", "" & CodigoVendaProFormaAGT50)

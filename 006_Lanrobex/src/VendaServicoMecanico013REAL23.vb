@@ -146,6 +146,7 @@ Public Class VendaServicoMecanico013REAL23
         Conexao1.ConnectionString = String_de_conexao_local80
 
         Conexao1.Open()
+        Try
 
         Dim Campos01 As String
         Dim CamposP02 As String
@@ -217,7 +218,7 @@ Public Class VendaServicoMecanico013REAL23
         ObjectoVendas.Prazo_em_dias = LeitorComida(6)
         ' Taxa_de_Iva is fixed at 0 just above, so Valor_Total_IVA always comes out as 0 here.
         ObjectoVendas.Valor_Total_IVA = ObjectoVendas.Valor_Total_sem_imposto * (Taxa_de_Iva / 100)
-        ObjectoVendas.Valor_Total_Com_imposto = ObjectoVendas.Valor_Total_sem_imposto + ObjectoVendas.Valor_Total_sem_imposto
+        ObjectoVendas.Valor_Total_Com_imposto = ObjectoVendas.Valor_Total_sem_imposto + ObjectoVendas.Valor_Total_IVA
 
         ObjectoVendas.Username = LeitorComida(7)
 
@@ -312,9 +313,10 @@ Public Class VendaServicoMecanico013REAL23
         ' The amount in words is of the sum already paid, cash plus bank, not of the budget total.
         ObjectoVendas.Valor_Liquido_Extenso = ObjectoExtenso.CONVERTER_PARA_EXTENSO_AOA(ObjectoVendas.Valor_JaLiquidado)
 
-        Conexao1.Close()
-
         Return ObjectoVendas
+        Finally
+            Conexao1.Close()
+        End Try
 
     End Function
 
@@ -334,6 +336,7 @@ Public Class VendaServicoMecanico013REAL23
 
         Conexao1.ConnectionString = String_de_conexao_local80
         Conexao1.Open()
+        Try
 
         Dim Campos01 As String
         Dim CamposP02 As String
@@ -397,7 +400,7 @@ Public Class VendaServicoMecanico013REAL23
         ObjectoVendas.DataVenda = LeitorComida(5)
         ObjectoVendas.Prazo_em_dias = LeitorComida(6)
         ObjectoVendas.Valor_Total_IVA = ObjectoVendas.Valor_Total_sem_imposto * (Taxa_de_Iva / 100)
-        ObjectoVendas.Valor_Total_Com_imposto = ObjectoVendas.Valor_Total_sem_imposto + ObjectoVendas.Valor_Total_sem_imposto
+        ObjectoVendas.Valor_Total_Com_imposto = ObjectoVendas.Valor_Total_sem_imposto + ObjectoVendas.Valor_Total_IVA
 
         ObjectoVendas.Username = LeitorComida(7)
 
@@ -488,9 +491,10 @@ Public Class VendaServicoMecanico013REAL23
         Dim ObjectoExtenso As New Torvalor.NumeroPorExtenso
         ObjectoVendas.Valor_Liquido_Extenso = ObjectoExtenso.CONVERTER_PARA_EXTENSO_AOA(ObjectoVendas.Valor_JaLiquidado)
 
-        Conexao1.Close()
-
         Return ObjectoVendas
+        Finally
+            Conexao1.Close()
+        End Try
 
     End Function
 
@@ -561,7 +565,7 @@ Public Class VendaServicoMecanico013REAL23
 
         ObjectoJoiasVendasAntiga.Codigo_de_barras = ObjectoJoiaSVendaActual.Codigo_de_barras
         ObjectoJoiasVendasAntiga.segundo = ObjectoJoiaSVendaActual.segundo
-        ObjectoJoiasVendasAntiga.Tipo_de_documento = ObjectoJoiaSVendaActual.IdTipoDocumento
+        ObjectoJoiasVendasAntiga.Tipo_de_documento = ObjectoJoiaSVendaActual.Tipo_de_documento
 
         ObjectoJoiasVendasAntiga.Valor_Residual = ObjectoJoiaSVendaActual.Valor_Residual
         ObjectoJoiasVendasAntiga.NifDoCliente = ObjectoJoiaSVendaActual.NifCliente
@@ -578,9 +582,7 @@ Public Class VendaServicoMecanico013REAL23
         ObjectoJoiasVendasAntiga.CodigoCAE = ObjectoJoiaSVendaActual.CaeAGT
         ObjectoJoiasVendasAntiga.EstadoDeRectificacao = ObjectoJoiaSVendaActual.EstadoDeRectificacao
 
-        ' Foi_Confirmada, copied above, is replaced here. It ends True only when
-        ' EstadoDeRectificacao is "T", in any letter case.
-        ObjectoJoiasVendasAntiga.Foi_Confirmada = UCase(ObjectoJoiasVendasAntiga.EstadoDeRectificacao) = "T"
+        ObjectoJoiasVendasAntiga.Foi_Rectificada = UCase(ObjectoJoiasVendasAntiga.EstadoDeRectificacao) = "T"
 
         ObjectoJoiasVendasAntiga.Valor_Troco = ObjectoJoiasVendasAntiga.Valor_Entregue - ObjectoJoiasVendasAntiga.Valor_Liquido
 
@@ -1081,7 +1083,7 @@ Public Class VendaServicoMecanico013REAL23
         ADICIONAR_PARAMETRO(Comando1, CaeNata50)
         ADICIONAR_PARAMETRO(Comando1, LocalDeEntregaDosProdutos50)
         ADICIONAR_PARAMETRO(Comando1, UsuarioMesmo50)
-        ADICIONAR_PARAMETRO(Comando1, CaeNata50)
+        ADICIONAR_PARAMETRO(Comando1, Nothing)
         ADICIONAR_PARAMETRO(Comando1, CodigoProjecto50)
         ADICIONAR_PARAMETRO(Comando1, CodigoVendaProForma50)
         ADICIONAR_PARAMETRO(Comando1, CodigoVendaProFormaAGT50)
@@ -1570,7 +1572,7 @@ Public Class VendaServicoMecanico013REAL23
         TodosOsCampos = Campos1 & Campos2 & Campos3 & Campos4
 
         Dim Comando As String = "SELECT " & TodosOsCampos &
-                            " FROM " & NomeDaTabela23 & " as V, tb07CategoriaServicos as F WHERE VS.CodigoCategoriaServico = F.CodigoCategoriaServico and CDATE(DataRegistoDiario) BETWEEN CDATE('" & CStr(Data_Inicio50) & "') AND CDATE('" & CStr(Data_Fim50) & "')"
+                            " FROM " & NomeDaTabela23 & " as VS, tb01Clientes as C, tb07CategoriaServicos as F WHERE C.CodigoCliente = VS.CodigoCliente and VS.CodigoCategoriaServico = F.CodigoCategoriaServico and CDATE(VS.DataRegistoDiario) BETWEEN CDATE('" & CStr(Data_Inicio50) & "') AND CDATE('" & CStr(Data_Fim50) & "')"
 
         Comando1.CommandText = Comando
         Comando1.CommandType = CommandType.Text
