@@ -245,4 +245,69 @@ Public Class LanrobexTests
         Assert.Equal(1140.0, Lida.Valor_Liquido)
         Assert.Equal(60.0, Lida.Valor_Troco)
     End Sub
+
+    ' Lines with cents added to a sale on a machine in Portuguese (comma decimals), then more of the
+    ' same product: the product's revenue and cost add up the prices and costs as they were given.
+    <Fact>
+    Public Sub LinhasComCentimosEmPortuguesSomamOPrecoEOCustoDados()
+        Dim Antes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
+        Try
+            Dim Ligacao As String = Base("INSERT INTO tb03Produtos (Numeracao, CodigoProduto) VALUES (1, 'P1');")
+            Dim Itens As New VendasDetalhes(Ligacao)
+            ' 2 x 12.5 at a cost of 7.5, then 1 more at a cost of 2.5.
+            Itens.ADICIONAR1("V1", "P1", "Caneta", 12.5, 2, 7.5, 1.75, 14, New Date(2026, 3, 10), "0", "Un", "", "", "0",
+                             "I1", "IVA", "C1", New List(Of ItemDetalhe), 0)
+            Itens.INCREMENTAR_QUANTIDADE(Itens.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA("V1", "P1"), "V1", "P1", 1, 2.5, New List(Of ItemDetalhe))
+            Dim Lucro As New CalculadoraDeLucroDeProdutos(Ligacao)
+            Assert.Equal(37.5, Lucro.BUSCAR_RECEITA_TOTAL_SEM_IVA_DESTE_PRODUTO("P1"), 6)
+            Assert.Equal(10.0, Lucro.BUSCAR_CMV_TOTAL_DESTE_PRODUTO("P1"), 6)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Antes
+        End Try
+    End Sub
+
+    ''' <summary>A database with the client CL1 (Ana) and the service category CAT1.</summary>
+    Private Shared Function BaseDeServicos() As String
+        Return Base("INSERT INTO tb01Clientes (CodigoCliente, Designacao) VALUES ('CL1', 'Ana');" &
+                    "INSERT INTO tb07CategoriaServicos (CodigoCategoriaServico, Designacao) VALUES ('CAT1', 'Mecânica');")
+    End Function
+
+    ' Cancelling an unconfirmed pro-forma deletes that pro-forma, not the sale of the same code.
+    <Fact>
+    Public Sub ProformaNaoConfirmadaEhExcluidaDaSuaTabela()
+        Dim Ligacao As String = Base(
+            "INSERT INTO tb011VendasServicosProf (CodigoVendaServico, ValorVenda) VALUES ('Ps1', 0);" &
+            "INSERT INTO tb011VendasServicos (CodigoVendaServico, ValorVenda) VALUES ('Ps1', 0);")
+        Assert.True(New VendaServicoMecanico013PROF(Ligacao).EXCLUIR_ESTA_VENDA_QUE_NAO_FOI_CONFIRMADA("Ps1"))
+        Assert.Equal(0L, Valor(Ligacao, "SELECT COUNT(*) FROM tb011VendasServicosProf WHERE CodigoVendaServico = 'Ps1'"))
+        Assert.Equal(1L, Valor(Ligacao, "SELECT COUNT(*) FROM tb011VendasServicos WHERE CodigoVendaServico = 'Ps1'"))
+    End Sub
+
+    ' A pro-forma (CAE Nata N47, phone 923000000, mother PP A/1) turned into a sale keeps its CAE Nata,
+    ' its mother's AGT code and the client's phone.
+    <Fact>
+    Public Sub ProformaConvertidaGuardaOCaeNataOCodigoAGTDaMaeEOTelefone()
+        Dim Ligacao As String = BaseDeServicos()
+        Dim Codigo As String = New VendaServicoMecanico013PROF(Ligacao).ADICIONAR_VENDA_INICIALIZADA("CX1", "CL1", "Ana", New Date(2026, 12, 10), "admin", "admin", "CAT1",
+            "z1", "z2", "z3", "PS", 2026, "999999999", "923000000", "FP", "Admin", "47190", "N47", "P", "Vazio", "Vazio", "Vazio", "PF1", "PP A/1", "PJ1", False)
+        Dim Factura As String = New VendaServicoMecanico013REAL(Ligacao, False).CONVERTER_PROFORMA_PARA_NORMAL(Codigo, "CX1", New Date(2026, 12, 10), "admin", "admin", "Admin", "PJ1", "FT")
+        Dim Condicao As String = " FROM tb011VendasServicos WHERE CodigoVendaServico = '" & Factura & "'"
+        Assert.Equal("N47", Valor(Ligacao, "SELECT CaeNata" & Condicao))
+        Assert.Equal("PP A/1", Valor(Ligacao, "SELECT CodigoDaPreFacturaAGT" & Condicao))
+        Assert.Equal("923000000", Valor(Ligacao, "SELECT TelefoneDoCliente" & Condicao))
+    End Sub
+
+    ' A service sale of 1000, with no tax, is worth 1000 with tax, read by its code or as the open sale;
+    ' read as a sale for a receipt, it keeps its document type FT.
+    <Fact>
+    Public Sub VendaDeServicoLidaValeOMesmoComImpostoEGuardaOTipo()
+        Dim Ligacao As String = BaseDeServicos()
+        Dim Vendas As New VendaServicoMecanico013REAL23(Ligacao, False)
+        Dim Codigo As String = Vendas.ADICIONAR_VENDA_INICIALIZADA("CXG1", "CX1", "CL1", "Ana", 1000, New Date(2026, 12, 10), "admin", "admin", "CAT1",
+            "z1", "z2", "z3", "PS", 2026, "999999999", "923000000", "FT", "Admin", "47190", "N47", "P", "Vazio", "Vazio", "Vazio", "0", "0", "PJ1")
+        Assert.Equal(1000.0, Vendas.BUSCAR_UMA_VENDA_DE_SERVICO23(Codigo).Valor_Total_Com_imposto)
+        Assert.Equal(1000.0, Vendas.BUSCAR_VENDA_QUE_ESTA_ABERTA().Valor_Total_Com_imposto)
+        Assert.Equal("FT", New VendaCompartilhada(Ligacao, "PS").BUSCAR_UMA_VENDA_OU_UMA_PS(Codigo).Tipo_de_documento)
+    End Sub
 End Class
