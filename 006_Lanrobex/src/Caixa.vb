@@ -919,46 +919,6 @@ Public Class Caixa
 
 
     ''' <summary>
-    ''' Guards BUSCAR_CODIGO_DA_CAIXA_DE_ONTEM.
-    ''' </summary>
-    Public Function EXISTE_PELO_MENOS_UMA_CAIXA_ANTES_DE_HOJE(ByVal Data50 As Date) As Boolean
-
-        ' Data50 is turned into text in the current culture, and its first ten characters are kept
-        ' to drop any time part. For example, a dd/MM/yyyy date followed by a time keeps only the
-        ' ten date characters.
-        Dim Data_Sem_Tempo As String = Left(Data50, 10)
-
-        Dim MinhaConexao As New OleDb.OleDbConnection
-        Dim Meucomando As New OleDb.OleDbCommand
-
-        MinhaConexao.ConnectionString = String_de_conexao_local80
-        MinhaConexao.Open()
-
-        ' Unlike the other date filters, the column is compared without cdate. Only the literal is
-        ' converted.
-        Dim SQL1 As String() = {"SELECT COUNT(*) FROM tb05Caixas WHERE DataRegistoDiario < cdate('" & Data_Sem_Tempo & "')"}
-        Dim SQL As String
-
-        SQL = SQL1(0)
-
-        Meucomando.CommandText = SQL
-        Meucomando.CommandType = CommandType.Text
-        Meucomando.Connection = MinhaConexao
-
-        Dim DR As OleDb.OleDbDataReader = Meucomando.ExecuteReader
-
-        DR.Read()
-
-        Dim Resultado As Integer = DR.GetInt32(0)
-
-        MinhaConexao.Close()
-
-        Return Resultado >= 1
-
-    End Function
-
-
-    ''' <summary>
     ''' With no register for the date, GetString throws. With several, the first row read is
     ''' returned.
     ''' </summary>
@@ -1072,8 +1032,7 @@ Public Class Caixa
         MinhaConexao.ConnectionString = String_de_conexao_local80
         MinhaConexao.Open()
 
-        ' This picks the latest row dated before Data_de_Hoje50, with the date filter of
-        ' EXISTE_PELO_MENOS_UMA_CAIXA_ANTES_DE_HOJE; no such row gives "Vazio".
+        ' This picks the latest row dated before Data_de_Hoje50; no such row gives "Vazio".
         Dim SeleccionarUltimaCaixa As String = " WHERE DataRegistoDiario < cdate(?) ORDER BY DataRegistoDiario DESC, Numeracao DESC"
 
         Dim SQL As String = "SELECT TOP 1 CodigoCaixa FROM tb05Caixas" & SeleccionarUltimaCaixa & ""

@@ -48,7 +48,6 @@ Public Class KIlapiDadoTodosDetalhesKKKKKK
                 Valor_Acumulado = Valor_Acumulado + Valor_da_Prestacao
             End If
         End While
-        Conexao.Close()
         Dim Valor_que_falta_Pagar As Double
         ' Example: ValorKilapi 1000 with instalments 300 and 200 (plus a cancelled 100) gives paid
         ' 500, remaining 500, 50.00%. Overpayment makes this negative.

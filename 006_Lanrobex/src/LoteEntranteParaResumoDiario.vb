@@ -75,7 +75,6 @@ Public Class LoteEntranteParaResumoDiario
             End If
 
         End While
-        Conexao10.Close()
 
         If Lista20.Count <= 0 Then
             Dim SemProdutos As New LoteEstoque(String_de_conexao_local80)

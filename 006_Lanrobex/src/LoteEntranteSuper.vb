@@ -57,7 +57,6 @@ Public Class LoteEntranteSuper
             End If
 
         End While
-        Connecao.Close()
         If Lista.Count <= 0 Then
             Dim Instancia_lote_vazio As New LoteEstoqueSuper(String_de_conexao_local80) : Instancia_lote_vazio.Data_Compra = Data_Entrada_Diario50 : Instancia_lote_vazio.DataExpiracao = Data_Entrada_Diario50
             Instancia_lote_vazio.Existencia_Actual = 0 : Instancia_lote_vazio.Existencia_Inicial = 0 : Instancia_lote_vazio.Id_Lote = "Vazio" : Instancia_lote_vazio.PrecoUnitarioDeCompra = 0

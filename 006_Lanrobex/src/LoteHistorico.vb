@@ -160,8 +160,6 @@ Public Class LoteHistorico
             objecto_historico_de_lote.Data = reader.GetDateTime(5)
             Lista_de_objectos_tb03LoteHistorico.Add(objecto_historico_de_lote)
         Loop
-        'fechar a ligacao
-        conexao.Close()
 
         'retornar lista de objectos encontrados
         Return Lista_de_objectos_tb03LoteHistorico

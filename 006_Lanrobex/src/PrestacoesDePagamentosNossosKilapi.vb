@@ -56,7 +56,6 @@ Public Class PrestacoesDePagamentosNossosKilapi
         prestacaoParaRetornar.Codigo_Fornecedor = RegistoLido.GetString(2)
         prestacaoParaRetornar.ValorDaPrestacao = RegistoLido.GetDouble(3)
         prestacaoParaRetornar.Esta_Pago = RegistoLido.GetBoolean(4)
-        Dim usernameReceptor As String = If(RegistoLido.IsDBNull(5), Nothing, RegistoLido.GetString(5))
         prestacaoParaRetornar.Data_Inicio = RegistoLido.GetDateTime(7)
         prestacaoParaRetornar.Data_Fim = RegistoLido.GetDateTime(8)
         Finally
@@ -79,9 +78,6 @@ Public Class PrestacoesDePagamentosNossosKilapi
         kilapiTemporario = kilapiTemporarioComp.BUSCAR_UM_KILAPI(prestacaoParaRetornar.Id_Kilapi)
         prestacaoParaRetornar.Actividade = kilapiTemporario.Tipo_Actividade
 
-        ' The lookups above use the stored connection string, so they do not rely on this
-        ' connection staying open.
-        ConexaoDb.Close()
         Return prestacaoParaRetornar
     End Function
     'BUSCAR_PRESTACOES, kilapi_de_recebimento

@@ -166,33 +166,7 @@ Public Class ProdutoExpirador
 
     Public Function QUANTOS_PRRODUTOS_EXPIRADOS() As Integer
 
-        Dim Conexao_com_Banco_de_Dados As New System.Data.OleDb.OleDbConnection
-        Dim Instrucao_SQL As New System.Data.OleDb.OleDbCommand
-        Dim Leitor As System.Data.OleDb.OleDbDataReader
-        Dim Option31 As String
-        Dim Query_SQL50 As String
-        Dim Chave_e_valor50 As String
-        Dim Total_de_Expirados50 As Integer
-
-        Conexao_com_Banco_de_Dados.ConnectionString = Me.String_de_conexao_local80
-        Conexao_com_Banco_de_Dados.Open()
-
-        Chave_e_valor50 = " WHERE EstoqueActual > 0 AND EssaCategoriaExpira = True AND Excluido = False AND CDATE(DataExpiracao) <= CDATE('" & Now.Date & "')"
-
-        Option31 = "SELECT COUNT(DataExpiracao) FROM tb03Produtos" & Chave_e_valor50 & ""
-
-        Query_SQL50 = Option31
-
-        Instrucao_SQL.CommandText = Query_SQL50
-        Instrucao_SQL.CommandType = CommandType.Text
-        Instrucao_SQL.Connection = Conexao_com_Banco_de_Dados
-
-        Leitor = Instrucao_SQL.ExecuteReader()
-        Leitor.Read()
-        Total_de_Expirados50 = Leitor(0)
-
-        Conexao_com_Banco_de_Dados.Close()
-        Return Total_de_Expirados50
+        Return QUANTOS_PRRODUTOS_PRESTES_A_EXPIRAR(0)
     End Function
 
 

@@ -172,15 +172,12 @@ Public Class RegistoDeSaft
         oledbconexao.Open()
 
         Dim Condicao As String
-        Dim ColunaPrincipal As String
         Dim ColunasNaBase1, ColunasNaBase2 As String
 
         '-----------------------------------------------------------------------------------------
         Condicao = " WHERE CodigoSaft = ?"
         ColunasNaBase1 = "Numeracao, CodigoSaft, DataRegistoDiario, DataHoraRegistoDiario,"
         ColunasNaBase2 = "DataInicio, DataFim, Username, Descricao,  Mes, AnoFiscal, Excluido"
-
-        ColunaPrincipal = "CodigoSaft"
 
         Dim NomeTabela As String = "tb100FicheiroDeAuditoriaFiscal"
 

@@ -228,21 +228,21 @@ Public Class SerieDeDocumento
 
         Dim SerieDoc As New SerieDeDocumento(String_de_conexao_local80)
 
+        Dim NomeDaSerie = Designacao50
+
+        ' UCase makes the comparison case-insensitive. For example, "formação" with "2024A"
+        ' stores "F2024A".
+        If UCase(Modo_de_Uso50) = "FORMAÇÃO" Then
+            NomeDaSerie = "F" & Designacao50
+        End If
+
         ' The check uses the code that is stored, so a training series is checked under its
         ' "F"-prefixed code.
-        If SerieDoc.ESTA_SERIE_AINDA_NAO_EXISTE(If(UCase(Modo_de_Uso50) = "FORMAÇÃO", "F" & Designacao50, Designacao50)) = True Then
+        If SerieDoc.ESTA_SERIE_AINDA_NAO_EXISTE(NomeDaSerie) = True Then
 
             'BUSCAR NUMERACAO
             '=========================
             Dim Numeracao As Integer = Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb100SerieDeDocumentos", "Numeracao")
-
-            Dim NomeDaSerie = Designacao50
-
-            ' UCase makes the comparison case-insensitive. For example, "formação" with "2024A"
-            ' stores "F2024A".
-            If UCase(Modo_de_Uso50) = "FORMAÇÃO" Then
-                NomeDaSerie = "F" & Designacao50
-            End If
 
             'Abrir conexao de comandos
             '==================================
@@ -328,7 +328,7 @@ Public Class SerieDeDocumento
         ' The origin character is appended whenever the suffixed code is unused, whether or not
         ' the plain year-plus-number code is taken.
         If SerieDoc.ESTA_SERIE_AINDA_NAO_EXISTE(NomeDaSerie & Origem_P_ou_M_I50) = True Then
-            NomeDaSerie = Now.Year & Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Numeracao, 2) & Origem_P_ou_M_I50
+            NomeDaSerie = NomeDaSerie & Origem_P_ou_M_I50
         End If
 
         'Abrir conexao de comandos

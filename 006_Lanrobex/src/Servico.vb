@@ -372,7 +372,6 @@ Public Class Servico
 
 
         Dim Inicio As String
-        Dim unidades As Integer
         Dim Vale_Iva50 As String
         Dim EmPromocao50 As Boolean
         Dim Garantia50 As Integer
@@ -383,7 +382,6 @@ Public Class Servico
         Dim GarantiaSN As Boolean
         Dim Mensagem1 As String
 
-        unidades = 1
         Inicio = "Importado"
         Vale_Iva50 = True
         Garantia60 = True

@@ -214,7 +214,6 @@ Public Class Servico777
         ' Fixed values for imported rows: comment "Importado", VAT applies, no promotion and a
         ' discount of 0.
         Dim Comentario80 As String = "Importado"
-        Dim Quantidade_Grossista80 As Integer = 1
         Dim Vale_Iva As String = True
         Dim Vale_Preco_Fixo80 = True
         Dim Em_promocao80 As Boolean = False

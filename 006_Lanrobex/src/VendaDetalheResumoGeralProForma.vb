@@ -62,7 +62,6 @@ Public Class VendaDetalheResumoGeralProForma
 
 
         End While
-        Cn.Close()
         Total_Venda_Sem_Imposto = ttl
         Total_Imp_de_Consumo = Me.Total_Venda_Sem_Imposto * (Adesao / 100)
         Total_Imp_de_selo = Me.Total_Venda_Sem_Imposto * (Adesao / 100)

@@ -114,7 +114,6 @@ Public Class eNCOMENDADetalheResumoGeral
             Lista00.Add(Item00)
         Loop
 
-        ligacao0.Close()
         Desconto1 = Desconto00
         Total_CMV = Total_CMV00
         Valor_Total_da_Venda = Valor_Total_da_Venda00
