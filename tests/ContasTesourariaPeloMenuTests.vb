@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports PelvoBex
 Imports Xunit
 
-' 005's clients' current account, the till's shift close and the treasury's budget (issue 24), driven
+' 005's clients' current account, the till's shift close and the treasury's budget, driven
 ' through the screens the menus open, in VendaOutrasTests' session (a copy of the built jalnevan database).
 Public Class ContasTesourariaPeloMenuTests
 

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports PelvoBex
 Imports Xunit
 
-' The MEU HOTEL and AG. VIAGENS jobs (issue 23) through the screens their menus open, driven under
+' The MEU HOTEL and AG. VIAGENS jobs through the screens their menus open, driven under
 ' Xvfb on a copy of the jalnevan database the build makes: the room's tile (FzMeuQuartosBacana17)
 ' for a reservation, a room sale and its cancelling, the travel panel (Fz02MenuViagens) for a new
 ' trip and its tickets, and the buses' screen.

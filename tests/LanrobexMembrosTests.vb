@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Xunit
 
-' The members written for the screens that called them (issue 9), through the program's own classes,
+' The members of 006's classes that the screens call, through the program's own classes,
 ' on a copy of the jalnevan database the build makes.
 Public Class LanrobexMembrosTests
 

@@ -4,7 +4,7 @@ Imports Mono.Data.Sqlite
 Imports PelvoBex
 Imports Xunit
 
-' The G. PATRIMONIAL and CTBL. GERAL tiles' jobs (issue 25), through their menus' own items and the
+' The G. PATRIMONIAL and CTBL. GERAL tiles' jobs, through their menus' own items and the
 ' screens they open, on a copy of the built jalnevan database in the session the login leaves.
 Public Class PatrimonioContabilidadePeloMenuTests
     Implements IDisposable

@@ -4,7 +4,7 @@ Imports PelvoBex
 Imports Xunit
 
 ' The assets' list and the backups' list of G. PATRIMONIAL and the trial balance's caption in CTBL.
-' GERAL (issue 36), through the screens their menus open, in the session that the G. PATRIMONIAL and
+' GERAL, through the screens their menus open, in the session that the G. PATRIMONIAL and
 ' CTBL. GERAL tests set (a copy of the built jalnevan database, the login's session).
 Public Class PatrimonioCopiasTests
     Implements IDisposable

@@ -2,7 +2,7 @@ Imports System.IO
 Imports Mono.Data.Sqlite
 Imports Xunit
 
-' The jobs of the documents, services and control-panel screens of issue 14 (frm013AddServicoRealizado,
+' The jobs of the documents, services and control-panel screens (frm013AddServicoRealizado,
 ' frm013PecaMecanica, frmGeralCategoriaServico13, FrmNotaDeCobranca, F02RelatorioMapaDeNC,
 ' FrmCatdividasConcebidas, Fz02MenuClientesMarketing, FrmOrcamentoCadastro99, and fRM00MinhaSerie
 ' that the series menus now open), through the business classes they call, on a copy of the built

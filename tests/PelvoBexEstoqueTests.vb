@@ -4,7 +4,7 @@ Imports Mono.Data.Sqlite
 Imports PelvoBex
 Imports Xunit
 
-' The jobs of the stock, product and accounting screens written for 005's menus (issue 14), through
+' The jobs of the stock, product and accounting screens that 005's menus open, through
 ' the business classes they call, on a copy of the jalnevan database the build makes.
 <Collection("Sessao005")>
 Public Class PelvoBexEstoqueTests

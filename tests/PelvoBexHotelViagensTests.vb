@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Mono.Data.Sqlite
 Imports Xunit
 
-' The hotel, travel and hub screens of PelvoBex (issues 13 and 14), through the business classes
+' The hotel, travel and hub screens of PelvoBex, through the business classes
 ' they call, on a copy of the jalnevan database the build makes.
 Public Class PelvoBexHotelViagensTests
 

@@ -4,7 +4,7 @@ Imports Mono.Data.Sqlite
 Imports PelvoBex
 Imports Xunit
 
-' The jobs of the HR screens written for 005's menus (issue 14), through the business classes they
+' The jobs of the HR screens that 005's menus open, through the business classes they
 ' call, on a copy of the jalnevan database the build makes, made the session's database as the start
 ' leaves it (the code reads VARIAVEIS_DE_CONEXAO.dalbenia and NAVEGANDO); each test puts the session
 ' and the culture back as it found them.
@@ -150,7 +150,7 @@ Public Class PelvoBexRHTests
     End Sub
 
     ' FrmMenuSubssidios22 gives the overtime category a tax-free limit; the month's overtime under it
-    ' is not taxed in the salary calculation (issue 57).
+    ' is not taxed in the salary calculation.
     <Fact>
     Public Sub HorasExtrasAbaixoDoLimiteNaoSaoTributadas()
         Dim Horas As New Lanrobex.HoraExtra(St)

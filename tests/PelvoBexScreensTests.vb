@@ -2,7 +2,7 @@ Imports System.IO
 Imports Mono.Data.Sqlite
 Imports Xunit
 
-' The jobs of the screens written for PelvoBex's menus (issue 14), through the business classes they
+' The jobs of the screens that PelvoBex's menus open, through the business classes they
 ' call, on a copy of the jalnevan database the build makes.
 Public Class PelvoBexScreensTests
 

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports PelvoBex
 Imports Xunit
 
-' The first run (issue 20), on a copy of the jalnevan database the build makes with nothing added by
+' The first run, on a copy of the jalnevan database the build makes with nothing added by
 ' hand: the company setup every module tile asks for while the company is not configured, the
 ' products taxed at IVA 14 % and exempt, the stock card of a new product, the documents' series.
 Public Class PrimeiraExecucaoTests

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports PelvoBex
 Imports Xunit
 
-' Issue 34: the attendance book signed from REC. HUMANOS, the time clock's end, the drivers' list of
+' The attendance book signed from REC. HUMANOS, the time clock's end, the drivers' list of
 ' AG. VIAGENS, each through the menu item that opens it, on a copy of the jalnevan database the build
 ' makes, in the session the start leaves.
 <Collection("Sessao005")>
@@ -101,7 +101,7 @@ Public Class RHLivroMotoristasTests
         Return Chamados
     End Function
 
-    ' Issue 53: a driver saved with his phone (Novo, name, phone, Gravar) is listed with that phone, as
+    ' A driver saved with his phone (Novo, name, phone, Gravar) is listed with that phone, as
     ' his Telefone holds it, not a fixed number.
     <Fact>
     Public Sub OMotoristaGravadoEhListadoComOSeuTelefone()

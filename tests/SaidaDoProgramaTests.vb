@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Xunit
 
-' Issue 39: the exit points that the programs reach end the process (End) after Application.Exit,
+' The exit points that the programs reach end the process (End) after Application.Exit,
 ' which under Mono ends only the innermost ShowDialog loop. A real End would stop the test host, so
 ' the handlers' IL is read; the ending itself was seen by use.
 Public Class SaidaDoProgramaTests
@@ -24,7 +24,7 @@ Public Class SaidaDoProgramaTests
         Next
     End Sub
 
-    ' Issue 42: under Mono, Application.Restart starts the new process but, like Application.Exit, ends only
+    ' Under Mono, Application.Restart starts the new process but, like Application.Exit, ends only
     ' the innermost ShowDialog loop; each restart that the program reaches is followed at once by End.
     <Fact>
     Public Sub CadaReinicioAlcancadoTerminaOPrimeiroProcesso()

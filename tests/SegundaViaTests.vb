@@ -3,7 +3,7 @@ Imports PelvoBex
 Imports Xunit
 
 ' What the sales panel (FACTURAS, Fz03MenuVendaAdinheiro) prints on the copy of the database the build
-' makes, with its first-run print preferences (issue 21): the FT's invoice when it is confirmed, the FT's
+' makes, with its first-run print preferences: the FT's invoice when it is confirmed, the FT's
 ' 2ª Via, and the credit note's print. Driven as VendasPeloMenuTests drives the panel.
 Public Class SegundaViaTests
 

@@ -1,6 +1,6 @@
 Imports Xunit
 
-' The takings of a shift reach the treasury once (issue 24): an FR confirmed in cash is left for the
+' The takings of a shift reach the treasury once: an FR confirmed in cash is left for the
 ' shift's close when the preference VENDA_TodasSeraoLancadaNaTesouraria is off (as the build makes it),
 ' and the close's grouped posting (what frmMenuVendaAgrupada does) writes its one receipt, listed by the treasury.
 Public Class TesourariaCaminhoTests

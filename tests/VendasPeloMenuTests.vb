@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports PelvoBex
 Imports Xunit
 
-' 005's sales from VENDAS e STOCK (issue 21), driven through the panels the sales menu (frmMenuSoVendas)
+' 005's sales from VENDAS e STOCK, driven through the panels the sales menu (frmMenuSoVendas)
 ' puts in its room: FACTURAS (Fz03MenuVendaAdinheiro), PRÓ-FORMAS (Fz03MenuProforma) and ENCOMENDAS
 ' (Fz03MenuEncomenda444), in VendaOutrasTests' session (a copy of the built jalnevan database).
 Public Class VendasPeloMenuTests

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports PelvoBex
 Imports Xunit
 
-' 005's sales and the till on the first run's preferences (issue 32): the 2ª Via of a pro-forma and of an
+' 005's sales and the till on the first run's preferences: the 2ª Via of a pro-forma and of an
 ' order, an FT's part in the shift's close and the treasury, and the shift's opening from the sales menu.
 ' Driven as VendasPeloMenuTests drives the panels.
 Public Class VendasTurnoTests

@@ -3641,7 +3641,7 @@ UPDATE tbConfVariveisBoleanas SET Grupo = 'AutoActivas' WHERE Nome = 'AindaNaote
 INSERT INTO tbConfVariveisDatas (Grupo, Nome, Valor) VALUES ('Inicializacao', 'LastdateDoEmitedNata', strftime('%Y-%m-%d %H:%M:%S', 'now'));
 -- The installer's default country (Instalacao0.ESVAZIAR_VARIAVEIS: NomePaisPadrao "Angola", EMPRESA_CodigoDoPais "AO").
 INSERT INTO Tb00Paises (CodigoPais, Designacao, Activo) VALUES ('AO', 'Angola', 1);
--- issue 25: the HR settings a first run works with, at what the HR settings screen (Fz01ConfiguracoesRH) offers
+-- The HR settings a first run works with, at what the HR settings screen (Fz01ConfiguracoesRH) offers
 -- first: a working day of 08H00 to 17H00, the fixed monthly salary ("Salário Fixo", its first pay type) and
 -- sheet "Folha1", INSS collected at the worker's 3 % and the employer's 8 % (the rates IRT applies; the time
 -- clock's own start value collects it), and any signer may sign the day's page of the book, so the time
@@ -3653,16 +3653,16 @@ UPDATE tbConfVariaveisstring SET Valor = 'Folha1' WHERE Nome = 'RhModeloFolhaSal
 UPDATE tb00PreferenciasGerais SET Valor = 3 WHERE Nome = 'A5_INSS';
 UPDATE tb00PreferenciasGerais SET Valor = 8 WHERE Nome = 'A8_INSSEnpregador';
 UPDATE tbConfVariveisBoleanas SET Valor = 1 WHERE Nome IN ('B3_InssEhColectavel', 'RH_QualquerAssinanteRubricaLivro');
--- issue 25: the bank of an employee without a bank account (code '0', as Frm02Funcionario's "Não possui conta
+-- The bank of an employee without a bank account (code '0', as Frm02Funcionario's "Não possui conta
 -- bancária" and the default employee have it), named NENHUM so the employee form keeps it out of its bank list.
 INSERT INTO tb12Bancos (Numeracao, CodigoDoBanco, Designacao, Abreviatura, Excluido, EhPadrao) VALUES (0, '0', 'Nenhum', 'Nenhum', 0, 0);
--- issue 34: the category and the function '0' of an employee who has none, as the drivers' quick add
+-- The category and the function '0' of an employee who has none, as the drivers' quick add
 -- (Funcionario.ADICIONAR_RESUMIDAMENTE) writes him; the category lists leave code '0' out, the function is the
 -- default one FuncaoFuncionario.ADICIONAR_FUNCAO_PADRAO writes (Nenhuma, 17 to 100 years); the category's day is the HR day.
 INSERT INTO tb02CategoriaFuncionario (Numeracao, CodigoCategoriaFuncionario, Designacao, HorasDeTrabalhoDia, DiasDeTrabalhoPorMes, Comentario, IdadeMinima, IdadeMaxima, HoraEntradaPadrao, HoraSaidaPadrao, MinutosDeTrabalhoPadrao) VALUES (0, '0', 'Nenhuma', 8, 22, 'Sem comentário', '17', '100', 8, 17, 480);
 INSERT INTO tb02FuncoesParaFuncionario (Numeracao, CodigoFuncaoFuncionario, Designacao, TempoMinimoDeTrabalho, IdadeMinima, IdadeMaxima, SubssidioMensalDaFuncao, Comentario) VALUES (0, '0', 'Nenhuma', 0, 17, 100, 0, 'Sem comentário');
--- issue 26: the public key the SAF-T generator checks the sales' signatures with (QuebraPublicaXML, read as
+-- The public key the SAF-T generator checks the sales' signatures with (QuebraPublicaXML, read as
 -- ConstantesSIGENATICAS.Chave_publicaXML): the install's own, MyNsabiYeto in MenataSystem.sql, whose private half signs them.
 UPDATE tbConfVariaveisStringRich SET Valor = '<RSAKeyValue><Modulus>ooW2tWA/dShJRmhj9nFYHnpJ+kQisdPTeCrmdn5FcPTakYVIcwhui1T7DgOHbtCEH7FBZXBVmqr6sC9txpOYJY63oaoLJVC7PFpy0vdSXZrQ2wMWc3U4bVEFX605k8AU7SZ7/QlIfSWHa+EvRnoMk1qWLqpbTrGE+pi6aXZLrSc=</Modulus><Exponent>AQAB</Exponent></RSAKeyValue>' WHERE Nome = 'QuebraPublicaXML';
--- issue 24: the numbering of the payment orders (OrdemDeSaque.ADICIONAR numbers them as PreGastos.ADICIONAR1 numbers its rows).
+-- The numbering of the payment orders (OrdemDeSaque.ADICIONAR numbers them as PreGastos.ADICIONAR1 numbers its rows).
 ALTER TABLE tb08OrdensDeSaque ADD COLUMN Numeracao INTEGER DEFAULT 0;

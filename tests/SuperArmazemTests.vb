@@ -1,8 +1,8 @@
 Imports Xunit
 
-' The members the first commit left empty that the last pass of issue 27 gave bodies, through the
-' screens their menus open, on a copy of the jalnevan database the build makes.
-Public Class MembrosVaziosRestoTests
+' The super warehouse's products panel and its stock entry, through the screens their menus open, on a
+' copy of the jalnevan database the build makes.
+Public Class SuperArmazemTests
 
     ' Painel 2 > Super Armazém (frmMenuSoArmazem2) shows the products panel Fz02MenuProdutos17, which
     ' lists the products on opening through its summary load.

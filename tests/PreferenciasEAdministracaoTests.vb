@@ -1,8 +1,8 @@
 Imports Xunit
 
-' The members the first commit left empty that the program's start reaches and no area issue names
-' (issue 27), through the program's own classes, on a copy of the jalnevan database the build makes.
-Public Class MembrosVaziosTests
+' The sales preferences the session reads, and ADMINISTRAÇÃO's payment orders, budgets and menus, through the
+' program's own classes, on a copy of the jalnevan database the build makes.
+Public Class PreferenciasEAdministracaoTests
     Implements IDisposable
 
     Private ReadOnly Cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
