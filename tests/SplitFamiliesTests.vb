@@ -1,7 +1,7 @@
 Imports PelvoBex
 Imports Xunit
 
-' Split families whose pieces came into the build: their screens driven under Xvfb on a copy of the
+' More forms whose class lies in several partial files: their screens driven under Xvfb on a copy of the
 ' jalnevan database the build makes (SplitFormsTests.Sessao, VendaFRTests.AbrirCaixa).
 Public Class SplitFamiliesTests
 

@@ -4,7 +4,7 @@ Imports Mono.Data.Sqlite
 Imports PelvoBex
 Imports Xunit
 
-' 005's forms that were split in pieces (A.vb, A.2.vb …), driven as a user drives them under Xvfb,
+' 005's forms whose class lies in several partial files (A.vb, A.Venda.vb …), driven as a user drives them under Xvfb,
 ' against a copy of the jalnevan database the build makes (Databases.targets).
 Public Class SplitFormsTests
 

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports PelvoBex
 Imports Xunit
 
-' 005's sale screens brought in with their pieces, driven under Xvfb on the session
+' 005's other sale screens, driven under Xvfb on the session
 ' of SplitFormsTests (a copy of the built jalnevan database).
 Public Class VendaOutrasTests
 
