@@ -270,14 +270,14 @@ Module ModuloVendas
     ''' Checks run in this order: no unfinished sale, then an open cash register, then the
     ''' configured screen type.
     ''' </summary>
-    Private Sub ENTRAR_NA_TELA_DE_VENDA1(tIPO_DE_DOCUMENTO80 As String)
+    Private Sub ENTRAR_NA_TELA_DE_VENDA1(Tipo_de_documento80 As String)
         Dim Tpdc As String
 
         If vd.EXISTE_UMA_VENDA_NAO_CONCLUIDA = False Then
             If UCase(NAVEGANDO.NÓS_A_NOSA_CAIXA.EstadoEmPortugues) = "ABERTO" Then
                 Tpdc = UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TIPO_DE_TELA_DE_VENDA)
 
-                ' The simple screen opens regardless of tIPO_DE_DOCUMENTO80.
+                ' The simple screen opens regardless of Tipo_de_documento80.
                 If Tpdc = "SIMPLES" Then
                     Dim EstadoActivo As New F02TelaDeVendaMBrisalor
                     EstadoActivo.ShowInTaskbar = False
@@ -285,9 +285,9 @@ Module ModuloVendas
                 Else
                     ' The comparison is case-sensitive, so a lowercase type falls to the final
                     ' message.
-                    If tIPO_DE_DOCUMENTO80 = "FT" Then
+                    If Tipo_de_documento80 = "FT" Then
                         MessageBox.Show("Esta opção é só para FR e VD")
-                    ElseIf tIPO_DE_DOCUMENTO80 = "VD" Then
+                    ElseIf Tipo_de_documento80 = "VD" Then
                         Dim nada As New FrmTelaDeVenda2021_FR
 
                         nada.ShowInTaskbar = False
@@ -295,7 +295,7 @@ Module ModuloVendas
                         nada.rodapeCodigoTipoDocumento.Text = "VD"
                         nada.rodapeUsername2.Text = Usuario2
                         nada.ShowDialog()
-                    ElseIf tIPO_DE_DOCUMENTO80 = "FR" Then
+                    ElseIf Tipo_de_documento80 = "FR" Then
                         Dim nada As New FrmTelaDeVenda2021_FR
 
                         nada.ShowInTaskbar = False

@@ -2,8 +2,8 @@ Public Class ComentarioZonas
     ''' <summary>
     ''' Returns the text unchanged.
     ''' </summary>
-    Public Shared Function CONVERTER(tEXTO80 As String) As String
-        Return tEXTO80
+    Public Shared Function CONVERTER(Texto80 As String) As String
+        Return Texto80
     End Function
     ''' <summary>
     ''' Puts "_" between items, and an empty list gives "". Items must not contain "_", or decoding

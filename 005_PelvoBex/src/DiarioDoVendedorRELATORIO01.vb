@@ -111,7 +111,7 @@ Public Class DiarioDoVendedorRELATORIO01
         Dim NUMERO_CRESCENTE As String = ""
         '========================================================================
         '==== DECLARAR UMA VARIAVEL DO TIPO LIST PARA PASSAR OS  PARAMETROS ====== 
-        Dim lINHAS_DETALHADO As New List(Of DiarioDoVendedorRELATORIO01)
+        Dim Linhas_detalhado As New List(Of DiarioDoVendedorRELATORIO01)
         '=========================================================================
 
         '============================================================================
@@ -157,7 +157,7 @@ Public Class DiarioDoVendedorRELATORIO01
         Dim VendasOuPs As List(Of VendasOuPsDoUsuario)
 
         '=========================================================================
-        Dim mES As String
+        Dim Mes As String
         Dim _Data_Assinatura_ As String
         '=========================================================================
 
@@ -295,7 +295,7 @@ Public Class DiarioDoVendedorRELATORIO01
 
             Objecto.DataAssinatura = _Data_Assinatura_
 
-            lINHAS_DETALHADO.Add(Objecto)
+            Linhas_detalhado.Add(Objecto)
 
         End While
 
@@ -304,7 +304,7 @@ Public Class DiarioDoVendedorRELATORIO01
 
 
         connDatabase.Close()
-        Return lINHAS_DETALHADO
+        Return Linhas_detalhado
         Finally
             connDatabase.Close()
         End Try

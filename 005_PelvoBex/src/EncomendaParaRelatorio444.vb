@@ -302,7 +302,7 @@ Public Class EncomendaParaRelatorio444
     ''' Builds a sample order from fixed values without opening the database, then applies the same
     ''' derivations as BUSCAR_UMA_VENDA, except for the settled amount.
     ''' </summary>
-    Public Shared Function BUSCAR_UMA_VENDA_TESTE(ByVal cODIGO_tIPOdOC50 As String) As EncomendaParaRelatorio444
+    Public Shared Function BUSCAR_UMA_VENDA_TESTE(ByVal Codigo_TipoDoc50 As String) As EncomendaParaRelatorio444
         Dim EncomendaTeste As New EncomendaParaRelatorio444
         EncomendaTeste.CodigoCliente = "0"
         EncomendaTeste.Nome_Cliente = "Cliente Exemplo de Teste"

@@ -7,7 +7,7 @@ Imports Lanrobex
 ''' </summary>
 Public Class EntradasMaisSaidasUniversalRELATORIO
 
-    Public Shared Function LISTAR(ByVal Data_Inicio50 As Date, ByVal Data_Fim50 As Date, ByVal Tipo50 As String, ByVal mONDOcOLORIDO50 As Boolean) As List(Of EntradasMaisSaidasUniversalRELATORIO)
+    Public Shared Function LISTAR(ByVal Data_Inicio50 As Date, ByVal Data_Fim50 As Date, ByVal Tipo50 As String, ByVal MondoColorido50 As Boolean) As List(Of EntradasMaisSaidasUniversalRELATORIO)
 
         Dim CONDISAOTIPO = ""
         ' UCase turns a Nothing Tipo50 into "". The filter is then kept and compared against "",
@@ -161,11 +161,11 @@ Public Class EntradasMaisSaidasUniversalRELATORIO
             REL.DescricaoGeral = "Pelo(a): " + fornecedorNome + ESTEdoc
             ' Receipts fill only DescricaoEntrada and outflows fill only DescricaoSaida, so the
             ' report can show them in separate columns. Green and red are used only when
-            ' mONDOcOLORIDO50 is True; otherwise both are black.
+            ' MondoColorido50 is True; otherwise both are black.
             If UCase(REL.TipoOperacao) = "ENTRADA" Or UCase(REL.TipoOperacao) = "RECEITA" Then
 
                 REL.DescricaoEntrada = REL.DescricaoGeral
-                If mONDOcOLORIDO50 = True Then
+                If MondoColorido50 = True Then
                     REL.CorDaOperacao = "Green"
                 Else
                     REL.CorDaOperacao = "Black"
@@ -176,7 +176,7 @@ Public Class EntradasMaisSaidasUniversalRELATORIO
 
             Else
                 REL.DescricaoEntrada = ""
-                If mONDOcOLORIDO50 = True Then
+                If MondoColorido50 = True Then
                     REL.CorDaOperacao = "Red"
                 Else
                     REL.CorDaOperacao = "Black"
@@ -229,19 +229,19 @@ Public Class EntradasMaisSaidasUniversalRELATORIO
         End Try
 
     End Function
-    Public Shared Function LISTAR_GASTOS_DE_UM_ORCAMENTO(ByVal IdOrcamento50 As String, ByVal IdCatGasto50 As String, ByVal mONDOcOLORIDO50 As Boolean) As List(Of EntradasMaisSaidasUniversalRELATORIO)
+    Public Shared Function LISTAR_GASTOS_DE_UM_ORCAMENTO(ByVal IdOrcamento50 As String, ByVal IdCatGasto50 As String, ByVal MondoColorido50 As Boolean) As List(Of EntradasMaisSaidasUniversalRELATORIO)
 
 
         Dim ORCAMENTO As New OrcamentoMensal99(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         Dim numeroDoMes, AnointVenda As Integer
-        Dim GRAVARcATEGORIA As String
+        Dim GravarCategoria As String
         Dim C As New OrcamentoMensal99(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         ' The budget is read first because its AnoFiscal and CodigoMes build the date filter.
         C = ORCAMENTO.BUSCAR_UMA_VENDA(IdOrcamento50)
         AnointVenda = C.AnoFiscal
         numeroDoMes = C.CodigoMes
 
-        GRAVARcATEGORIA = ""
+        GravarCategoria = ""
         Dim Vcon As New OleDb.OleDbConnection
         Vcon.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao : Vcon.Open()
         Dim VcmdVendaNormal As New OleDb.OleDbCommand
@@ -377,7 +377,7 @@ Public Class EntradasMaisSaidasUniversalRELATORIO
             If UCase(REL.TipoOperacao) = "ENTRADA" Or UCase(REL.TipoOperacao) = "RECEITA" Then
 
                 REL.DescricaoEntrada = REL.DescricaoGeral
-                If mONDOcOLORIDO50 = True Then
+                If MondoColorido50 = True Then
                     REL.CorDaOperacao = "Green"
                 Else
                     REL.CorDaOperacao = "Black"
@@ -387,7 +387,7 @@ Public Class EntradasMaisSaidasUniversalRELATORIO
 
             Else
                 REL.DescricaoEntrada = ""
-                If mONDOcOLORIDO50 = True Then
+                If MondoColorido50 = True Then
                     REL.CorDaOperacao = "Red"
                 Else
                     REL.CorDaOperacao = "Black"

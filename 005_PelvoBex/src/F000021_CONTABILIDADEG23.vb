@@ -48,19 +48,19 @@ Public Class F000021_CONTABILIDADEG23
 
     End Sub
     Private Sub IR_PARA_VENDA_DE_MERCADORIAS()
-        Dim VendASComprovativo As New Fz45VendaDeMercadoria
-        VendASComprovativo.Dock = DockStyle.Fill
+        Dim VendasComprovativo As New Fz45VendaDeMercadoria
+        VendasComprovativo.Dock = DockStyle.Fill
         LIMPAR_CONTENTOR(contentorSala)
-        contentorSala.Controls.Add(VendASComprovativo)
+        contentorSala.Controls.Add(VendasComprovativo)
 
     End Sub
 
 
     Private Sub IR_PARA_VENDA_DE_SERVICOS()
-        Dim VendASdeSERVICOS As New Fz45VendaDeServicos
-        VendASdeSERVICOS.Dock = DockStyle.Fill
+        Dim VendasDeServicos As New Fz45VendaDeServicos
+        VendasDeServicos.Dock = DockStyle.Fill
         LIMPAR_CONTENTOR(contentorSala)
-        contentorSala.Controls.Add(VendASdeSERVICOS)
+        contentorSala.Controls.Add(VendasDeServicos)
     End Sub
 
     Private Sub IR_PARA_LANCAMENTOS_DIVERCOS()

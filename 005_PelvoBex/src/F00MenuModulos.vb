@@ -99,14 +99,14 @@ Public Class F00MenuModulos
         CARREGAR_TABELA()
     End Sub
 
-    Private Sub ACTIVAR_DESACTIVAR(ByVal aCTIVAR_OU_dESCTIVAR50 As Boolean)
+    Private Sub ACTIVAR_DESACTIVAR(ByVal Activar_ou_Desctivar50 As Boolean)
         Dim controlador As New LicencaControladorACC
 
         If Tabela.SelectedRows.Count >= 1 Then
             ' Column 1 is the hidden ID column holding the module code. Only the first selected
             ' row is acted on.
             Dim codigoModulo As String = Tabela.SelectedRows(0).Cells(1).Value
-            Dim resultado As Boolean = LicencaControladorACC.Activar_ou_desactivar(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, codigoModulo, aCTIVAR_OU_dESCTIVAR50)
+            Dim resultado As Boolean = LicencaControladorACC.Activar_ou_desactivar(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, codigoModulo, Activar_ou_Desctivar50)
             If resultado = True Then
                 Dim mensagem As String = "Acção bem sucedida!"
                 MessageBox.Show(mensagem, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)

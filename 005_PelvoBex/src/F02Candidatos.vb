@@ -77,7 +77,7 @@ Partial Public Class F02Candidatos
     ''' This list is Nothing until code assigns it, so reading it before that point raises
     ''' NullReferenceException.
     ''' </summary>
-    Private lISTA80 As List(Of String)
+    Private Lista80 As List(Of String)
 
     ''' <summary>
     ''' The browsing position, the range and the record counters all start at zero. They hold no

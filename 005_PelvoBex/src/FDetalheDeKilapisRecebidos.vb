@@ -38,7 +38,7 @@ Public Class FDetalheDeKilapisRecebidos
 
         Next
     End Sub
-    Private Sub CARREGAR_DADOS_DESTE_KILAPI(ByVal cODIGO_DO_kILAPI As String)
+    Private Sub CARREGAR_DADOS_DESTE_KILAPI(ByVal Codigo_do_Kilapi As String)
         Dim objecto As New Lanrobex.KIlapiRecebidoTodosDetalhes(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         objecto = dd.BUSCAR_ESTADO_DE_UM_KILAPI(rodapeCodigoKilapi.Text)
         rodapeIdKilapi.Text = objecto.Id_kIL

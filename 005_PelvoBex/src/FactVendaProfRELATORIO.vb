@@ -409,13 +409,13 @@ Public Class FactVendaProfRELATORIO
                 FactVendasProfRELATORIOAux.UniversalTotalDaPaginaAte3Texto = Converter.COLOCAR_NO_FORMATO_CLIENTE(FactVendasProfRELATORIOAux.UniversalTotalDaPaginaAte3, False, "", 4)
 
                 ' A new Moeda is created and the USD rate is looked up again for every row.
-                Dim mOEDA50 As New Lanrobex.Moeda(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+                Dim Moeda50 As New Lanrobex.Moeda(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
                 ' A sale in a foreign currency keeps the rate stored with the sale. Any other sale
                 ' takes the USD rate current at print time, so reprinting the same local sale
                 ' later can show a different counter-value.
                 FactVendasProfRELATORIOAux.CambioDoDolar = _______VendaProfParaRelatorio555.TaxaDeCambio
                 If _______VendaProfParaRelatorio555.VendaEmMoedaEstrangeira = False Then
-                    FactVendasProfRELATORIOAux.CambioDoDolar = mOEDA50.BUSCAR_TAXA_POR_CODIGO("USD")
+                    FactVendasProfRELATORIOAux.CambioDoDolar = Moeda50.BUSCAR_TAXA_POR_CODIGO("USD")
                 End If
                 FactVendasProfRELATORIOAux.CambioDoDolarTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(FactVendasProfRELATORIOAux.CambioDoDolar, False, "", 4)
                 ' The counter-value is the net amount divided by the rate, set to 2 decimals.
@@ -1122,10 +1122,10 @@ Public Class FactVendaProfRELATORIO
             FactVendasProfRELATORIOAux.UniversalTotalDaPaginaAte2Texto = Converter.COLOCAR_NO_FORMATO_CLIENTE(FactVendasProfRELATORIOAux.UniversalTotalDaPaginaAte2, False, "", 4)
             FactVendasProfRELATORIOAux.UniversalTotalDaPaginaAte3Texto = Converter.COLOCAR_NO_FORMATO_CLIENTE(FactVendasProfRELATORIOAux.UniversalTotalDaPaginaAte3, False, "", 4)
 
-            Dim mOEDA50 As New Lanrobex.Moeda(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+            Dim Moeda50 As New Lanrobex.Moeda(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
             FactVendasProfRELATORIOAux.CambioDoDolar = _______VendaProfParaRelatorio555.TaxaDeCambio
             If _______VendaProfParaRelatorio555.VendaEmMoedaEstrangeira = False Then
-                FactVendasProfRELATORIOAux.CambioDoDolar = mOEDA50.BUSCAR_TAXA_POR_CODIGO("USD")
+                FactVendasProfRELATORIOAux.CambioDoDolar = Moeda50.BUSCAR_TAXA_POR_CODIGO("USD")
             End If
             FactVendasProfRELATORIOAux.CambioDoDolarTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(FactVendasProfRELATORIOAux.CambioDoDolar, False, "", 4)
             FactVendasProfRELATORIOAux.GlobalTotalGeralEmDolar = Converter.DEFINIR_PRECISAO_DECIMAL(GlobalValorLiquido / FactVendasProfRELATORIOAux.CambioDoDolar, 2)

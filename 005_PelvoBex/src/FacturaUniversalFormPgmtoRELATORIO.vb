@@ -53,7 +53,7 @@ Public Class FacturaUniversalFormPgmtoRELATORIO
 
         ' This list is always returned and is never Nothing. When the source has no rows, the
         ' report gets an empty list.
-        Dim ListaDOBjectoFinal As New List(Of FacturaUniversalFormPgmtoRELATORIO)
+        Dim ListaDoObjectoFinal As New List(Of FacturaUniversalFormPgmtoRELATORIO)
 
 
         ' Only "VD" or "VENDA", in any letter case, selects sales data. Any other value, including
@@ -84,7 +84,7 @@ Public Class FacturaUniversalFormPgmtoRELATORIO
                 objecto.GlobalCodigos = Rener.GlobalCodigos
                 objecto.GlobalNomesDaForma = Rener.GlobalNomesDaForma
                 objecto.GlobalValores = Rener.GlobalValores
-                ListaDOBjectoFinal.Add(objecto)
+                ListaDoObjectoFinal.Add(objecto)
 
             Next
 
@@ -116,14 +116,14 @@ Public Class FacturaUniversalFormPgmtoRELATORIO
                 objecto.GlobalCodigos = Rener.GlobalCodigos
                 objecto.GlobalNomesDaForma = Rener.GlobalNomesDaForma
                 objecto.GlobalValores = Rener.GlobalValores
-                ListaDOBjectoFinal.Add(objecto)
+                ListaDoObjectoFinal.Add(objecto)
 
             Next
 
         End If
 
 
-        Return ListaDOBjectoFinal
+        Return ListaDoObjectoFinal
 
     End Function
 

@@ -34,7 +34,7 @@ Public Class FacturaUniversalMotIseRELATORIO
 
         ' This list is returned even when the source has no rows, so the caller gets an empty list
         ' rather than Nothing.
-        Dim ListaDOBjectoFinal As New List(Of FacturaUniversalMotIseRELATORIO)
+        Dim ListaDoObjectoFinal As New List(Of FacturaUniversalMotIseRELATORIO)
 
 
         ' The branch rule matches the payment rows: only "VD" or "VENDA", ignoring case, means
@@ -63,7 +63,7 @@ Public Class FacturaUniversalMotIseRELATORIO
                 ' EhRegimeDeExlusaoPT is text and EhRegimeDeExlusaoEN is Boolean. Both are copied
                 ' unchanged, with no conversion between them.
                 objDefinitivo.EhRegimeDeExlusaoPT = Render.EhRegimeDeExlusaoPT
-                ListaDOBjectoFinal.Add(objDefinitivo)
+                ListaDoObjectoFinal.Add(objDefinitivo)
 
             Next
 
@@ -90,13 +90,13 @@ Public Class FacturaUniversalMotIseRELATORIO
                 objDefinitivo.ObservacaoDoRegimeDoIva = Render.ObservacaoDoRegimeDoIva
                 objDefinitivo.EhRegimeDeExlusaoEN = Render.EhRegimeDeExlusaoEN
                 objDefinitivo.EhRegimeDeExlusaoPT = Render.EhRegimeDeExlusaoPT
-                ListaDOBjectoFinal.Add(objDefinitivo)
+                ListaDoObjectoFinal.Add(objDefinitivo)
 
             Next
 
         End If
 
-        Return ListaDOBjectoFinal
+        Return ListaDoObjectoFinal
     End Function
 
 End Class

@@ -71,7 +71,7 @@ Public Class FacturaUniversalQuadoIvaRELATORIO
 
         ' This list is returned even when the source has no rows. An invoice with no VAT lines
         ' yields an empty list, not Nothing.
-        Dim ListaDOBjectoFinal As New List(Of FacturaUniversalQuadoIvaRELATORIO)
+        Dim ListaDoObjectoFinal As New List(Of FacturaUniversalQuadoIvaRELATORIO)
 
 
         ' Only "VD" or "VENDA", in any letter case, reads sales-invoice VAT rows. Any other value,
@@ -120,7 +120,7 @@ Public Class FacturaUniversalQuadoIvaRELATORIO
                 ' nothing, so every row shows whatever the source put on it.
                 objDefinitivo.TotalIncidencias = Render.TotalIncidencias
                 objDefinitivo.TotalValores = Render.TotalValores
-                ListaDOBjectoFinal.Add(objDefinitivo)
+                ListaDoObjectoFinal.Add(objDefinitivo)
             Next
 
         Else
@@ -160,13 +160,13 @@ Public Class FacturaUniversalQuadoIvaRELATORIO
                 objDefinitivo.GlobalValores = Render.GlobalValores
                 objDefinitivo.TotalIncidencias = Render.TotalIncidencias
                 objDefinitivo.TotalValores = Render.TotalValores
-                ListaDOBjectoFinal.Add(objDefinitivo)
+                ListaDoObjectoFinal.Add(objDefinitivo)
             Next
 
         End If
 
 
-        Return ListaDOBjectoFinal
+        Return ListaDoObjectoFinal
     End Function
 
 

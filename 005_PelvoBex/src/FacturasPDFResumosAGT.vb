@@ -356,12 +356,12 @@ Public Class FacturasPDFResumosAGT
     ''' footer with the sums of the item amounts. GERAR_RELATORIO calls it only for lists with at
     ''' least one item.
     ''' </summary>
-    Public Shared Function CRIAR_TABELA_DE_ITENS_DE_UMA_VENDA(ByVal Lista_de_Produtos50 As List(Of Lanrobex.VendasDetalhes), ByVal DETALHAR_iVA50 As Boolean) As PdfPTable
+    Public Shared Function CRIAR_TABELA_DE_ITENS_DE_UMA_VENDA(ByVal Lista_de_Produtos50 As List(Of Lanrobex.VendasDetalhes), ByVal Detalhar_IVA50 As Boolean) As PdfPTable
         'DECLARANDO O NÚMERO DE COLUNAS DA TABELA
         Dim Numero_de_colunas As Integer = 5
         ' The base columns are Nº, Designação, P. U, QTD and Total. Detailed IVA adds T. Venda and
         ' IVA, giving 7.
-        If DETALHAR_iVA50 = True Then
+        If Detalhar_IVA50 = True Then
             Numero_de_colunas = 7
 
         Else
@@ -470,7 +470,7 @@ Public Class FacturasPDFResumosAGT
 
         Tabela.AddCell(Total)
 
-        If DETALHAR_iVA50 = True Then
+        If Detalhar_IVA50 = True Then
             Celula_Total_Venda = New PdfPCell(New Phrase("T. Venda", Estilo_Normal_11))
             Celula_Total_Venda.HorizontalAlignment = Element.ALIGN_CENTER
             Celula_Total_Venda.VerticalAlignment = Element.ALIGN_MIDDLE
@@ -579,7 +579,7 @@ Public Class FacturasPDFResumosAGT
             ' Row cells must be added in the same order and count as the header cells. PdfPTable
             ' fills cells left to right and wraps after Numero_de_colunas cells, so a missing or
             ' extra cell shifts every later row.
-            If DETALHAR_iVA50 = True Then
+            If Detalhar_IVA50 = True Then
                 Tabela.AddCell(Conteudo_Total_SEM_IVA)
                 Tabela.AddCell(Conteudo_Total_Com_IVA)
             End If
@@ -692,7 +692,7 @@ Public Class FacturasPDFResumosAGT
 
 
         'QUANDO FOR PARA DETALHAR O IVA ACRESCENTAMOS AS DUAS COLUNAS
-        If DETALHAR_iVA50 = True Then
+        If Detalhar_IVA50 = True Then
             ' In the detailed layout, column 6 ("T. Venda") gets 70 and column 7 ("IVA") gets 60.
             Array_de_Larguras(5) = Ancho_espaco_da_totaL
             Array_de_Larguras(6) = Ancho_espaco_da_Quantidade

@@ -371,22 +371,22 @@ Public Class FacturasPDFResumosAGTSaft
     ''' Builds one sale's item table: Nº, Designação, P. U, QTD and Total, plus T. Venda and IVA
     ''' when IVA detail is asked for. A TOTAL GERAL row closes it.
     ''' </summary>
-    Public Shared Function CRIAR_TABELA_DE_ITENS_DE_UMA_VENDA(ByVal Lista_de_Produtos50 As List(Of VendasDetalhes), ByVal DETALHAR_iVA50 As Boolean) As PdfPTable
+    Public Shared Function CRIAR_TABELA_DE_ITENS_DE_UMA_VENDA(ByVal Lista_de_Produtos50 As List(Of VendasDetalhes), ByVal Detalhar_IVA50 As Boolean) As PdfPTable
 
 
-        Dim Numero_DE_cOLUNAS As Integer = 5
+        Dim Numero_de_colunas As Integer = 5
 
-        If DETALHAR_iVA50 = True Then
+        If Detalhar_IVA50 = True Then
 
-            Numero_DE_cOLUNAS = 7
+            Numero_de_colunas = 7
 
         Else
 
-            Numero_DE_cOLUNAS = 5
+            Numero_de_colunas = 5
 
         End If
 
-        Dim Tabela As PdfPTable = New PdfPTable(Numero_DE_cOLUNAS)
+        Dim Tabela As PdfPTable = New PdfPTable(Numero_de_colunas)
 
         Tabela.DefaultCell.Padding = 3
         Tabela.WidthPercentage = 30
@@ -406,10 +406,10 @@ Public Class FacturasPDFResumosAGTSaft
             11, Font.BOLD,
             corNegrita)
 
-        Dim corNegrita_DETALHE_iVA As BaseColor = New BaseColor(System.Drawing.Color.Black)
-        Dim Fonte_Normal_NEgra_detalhe_iVA As Font = FontFactory.GetFont("Times New Roman",
+        Dim corNegrita_Detalhe_IVA As BaseColor = New BaseColor(System.Drawing.Color.Black)
+        Dim Fonte_Normal_Negra_detalhe_IVA As Font = FontFactory.GetFont("Times New Roman",
           8, Font.BOLD,
-          corNegrita_DETALHE_iVA)
+          corNegrita_Detalhe_IVA)
 
         Dim corCabecalho As BaseColor = New BaseColor(System.Drawing.Color.Gainsboro)
 
@@ -463,7 +463,7 @@ Public Class FacturasPDFResumosAGTSaft
 
         ' The two extra header cells are added only in detailed mode, so the header row matches
         ' the column count chosen above.
-        If DETALHAR_iVA50 = True Then
+        If Detalhar_IVA50 = True Then
 
             Dim Total_de_Venda As PdfPCell = New PdfPCell(New Phrase("T. Venda", Fonte_Normal_NEgra))
             Total_de_Venda.HorizontalAlignment = Element.ALIGN_CENTER
@@ -551,7 +551,7 @@ Public Class FacturasPDFResumosAGTSaft
 
             ' The tax cells are created for every line but added only in detailed mode, so each
             ' row holds as many cells as the table has columns.
-            If DETALHAR_iVA50 = True Then
+            If Detalhar_IVA50 = True Then
                 Tabela.AddCell(Celula_Total_C_IVA)
                 Tabela.AddCell(celula_total_de_iva)
 
@@ -619,7 +619,7 @@ Public Class FacturasPDFResumosAGTSaft
 
         ' SetWidths needs exactly one entry per column, so the array is sized from the column
         ' count: 5 slots normally, 7 with IVA detail.
-        Dim Margem_array(Numero_DE_cOLUNAS - 1) As Integer
+        Dim Margem_array(Numero_de_colunas - 1) As Integer
 
         Margem_array(0) = Altura_da_Coluna_Numero
         Margem_array(1) = Altura_da_Coluna_Descricao
@@ -629,7 +629,7 @@ Public Class FacturasPDFResumosAGTSaft
 
         ' Slots 5 and 6 exist only in the 7-slot array; writing them in the 5-column layout would
         ' throw IndexOutOfRangeException.
-        If DETALHAR_iVA50 = True Then
+        If Detalhar_IVA50 = True Then
 
             Margem_array(5) = Altura_da_Coluna_Total_C_iva
             Margem_array(6) = Altura_da_Coluna_TOTAIS
@@ -654,8 +654,8 @@ Public Class FacturasPDFResumosAGTSaft
     ''' </summary>
     Public Shared Function CRIAR_TABELA_CABECALHO_DO_RELATORIO(ByVal Mostrar_Actividade_da_Empresa50 As Boolean) As PdfPTable
 
-        Dim Numero_DE_cOLUNAS As Integer = 3
-        Dim Tabela_de_cabecalho As PdfPTable = New PdfPTable(Numero_DE_cOLUNAS)
+        Dim Numero_de_colunas As Integer = 3
+        Dim Tabela_de_cabecalho As PdfPTable = New PdfPTable(Numero_de_colunas)
 
         Tabela_de_cabecalho.DefaultCell.Padding = 3
         Tabela_de_cabecalho.WidthPercentage = 30
@@ -769,8 +769,8 @@ Public Class FacturasPDFResumosAGTSaft
     Public Shared Function CRIAR_TABELA_DE_TOTAL_GERALm(ByVal Total_de_Venda_Sem_IVA50 As Double, ByVal Total_IVA50 As Double, ByVal Total_com_IVA50 As Double, ByVal Desconto50 As Double,
                                                        ByVal Valor_a_pagar50 As Double, ByVal Valor_ja_Pago50 As Double, ByVal Valor_em_divida50 As Double) As PdfPTable
 
-        Dim Numero_DE_cOLUNAS As Integer = 2
-        Dim Tabela_de_Totais_de_venda As PdfPTable = New PdfPTable(Numero_DE_cOLUNAS)
+        Dim Numero_de_colunas As Integer = 2
+        Dim Tabela_de_Totais_de_venda As PdfPTable = New PdfPTable(Numero_de_colunas)
 
         Tabela_de_Totais_de_venda.DefaultCell.Padding = 3
         Tabela_de_Totais_de_venda.WidthPercentage = 30

@@ -1178,23 +1178,23 @@ Public Class FacturinhasBilheteRELATORIO
                 nomesDosBancos = ""
                 numerosdeconta = ""
                 IBAN11 = ""
-                Dim SegUNDOS As String
+                Dim Segundos As String
                 Dim ContadorAux As Integer
                 ContadorAux = 0
 
                 For Each rubrica In NÓS_GOSTAMOS.LISTA_DE_BANCOS
 
                     ContadorAux = ContadorAux + 1
-                    SegUNDOS = vbNewLine
+                    Segundos = vbNewLine
 
                     If ContadorAux = 1 Then
-                        SegUNDOS = ""
+                        Segundos = ""
 
                     End If
 
-                    nomesDosBancos = nomesDosBancos + SegUNDOS + rubrica.Apelido_do_Banco01
-                    numerosdeconta = numerosdeconta + SegUNDOS + rubrica.Numero_de_Conta01
-                    IBAN11 = IBAN11 + SegUNDOS + rubrica.IBAN01
+                    nomesDosBancos = nomesDosBancos + Segundos + rubrica.Apelido_do_Banco01
+                    numerosdeconta = numerosdeconta + Segundos + rubrica.Numero_de_Conta01
+                    IBAN11 = IBAN11 + Segundos + rubrica.IBAN01
 
                 Next
 
@@ -2056,23 +2056,23 @@ Public Class FacturinhasBilheteRELATORIO
             nomesDosBancos = ""
             numerosdeconta = ""
             IBAN11 = ""
-            Dim SegUNDOS As String
+            Dim Segundos As String
             Dim ContadorAux As Integer
             ContadorAux = 0
 
             For Each rubrica In NÓS_GOSTAMOS.LISTA_DE_BANCOS
 
                 ContadorAux = ContadorAux + 1
-                SegUNDOS = vbNewLine
+                Segundos = vbNewLine
 
                 If ContadorAux = 1 Then
-                    SegUNDOS = ""
+                    Segundos = ""
 
                 End If
 
-                nomesDosBancos = nomesDosBancos + SegUNDOS + rubrica.Apelido_do_Banco01
-                numerosdeconta = numerosdeconta + SegUNDOS + rubrica.Numero_de_Conta01
-                IBAN11 = IBAN11 + SegUNDOS + rubrica.IBAN01
+                nomesDosBancos = nomesDosBancos + Segundos + rubrica.Apelido_do_Banco01
+                numerosdeconta = numerosdeconta + Segundos + rubrica.Numero_de_Conta01
+                IBAN11 = IBAN11 + Segundos + rubrica.IBAN01
 
             Next
 

@@ -694,7 +694,7 @@ Public Class FacturinhasRELATORIO
 
                 '***************************** Este valor serve para zerar o valor tributável'
                 Dim Tributario As Double = 0
-                Dim nAOtributaruduVAL As Double = 0
+                Dim NaoTributaruduVal As Double = 0
 
                 PTUnitarioComDescontoSemIc = tirR.PUnitarioComDescontoSemIc
                 ' The split depends on the unit tax amount being above zero, not on the rate. The
@@ -705,13 +705,13 @@ Public Class FacturinhasRELATORIO
                     Tributario = tirR.PTotalComDescontoSemIC
                 Else
 
-                    nAOtributaruduVAL = tirR.PTotalComDescontoSemIC
+                    NaoTributaruduVal = tirR.PTotalComDescontoSemIC
                 End If
                 tirR.ValorTributavel = Tributario
-                tirR.ValorNaoTributavel = nAOtributaruduVAL
+                tirR.ValorNaoTributavel = NaoTributaruduVal
 
                 PTotalTributavelAteFinal += Tributario 'Tributario
-                PTotalNaoTributavelAte += nAOtributaruduVAL 'NaoTributario
+                PTotalNaoTributavelAte += NaoTributaruduVal 'NaoTributario
                 tirR.TotalTributavel = PTotalTributavelAteFinal
                 tirR.TotalNaoTributavel = PTotalNaoTributavelAte
 
@@ -980,8 +980,8 @@ Public Class FacturinhasRELATORIO
                 ' with CStr in the current culture, not a stored date of the advance.
                 If X1.Valor_Adiantado > 0 Then
                     Dim auxi_estado_ev01 As String = "Vazio"
-                    Dim DataADAntamento As Date = Now.Date
-                    tirR.AdiantamentoObservacao = ModuloRelatorio.CRIAR_OBSERVACAO_DE_ADIANTAMENTO_E_ORIGEM(auxi_estado_ev01, X1.Valor_Adiantado, X1.CodigoDaMoedaDoDocumento, CStr(DataADAntamento), "", "")
+                    Dim DataAdantamento As Date = Now.Date
+                    tirR.AdiantamentoObservacao = ModuloRelatorio.CRIAR_OBSERVACAO_DE_ADIANTAMENTO_E_ORIGEM(auxi_estado_ev01, X1.Valor_Adiantado, X1.CodigoDaMoedaDoDocumento, CStr(DataAdantamento), "", "")
                 End If
 
                 '############################################DADOS BANCÁRIOS ##########################################################'
@@ -1425,20 +1425,20 @@ Public Class FacturinhasRELATORIO
 
                 '***************************** Este valor serve para zerar o valor tributável'
                 Dim Tributario As Double = 0
-                Dim nAOtributaruduVAL As Double = 0
+                Dim NaoTributaruduVal As Double = 0
 
                 PTUnitarioComDescontoSemIc = tirR.PUnitarioComDescontoSemIc
                 If tirR.ImpostoConsumoUnitario > 0 Then
                     'Tributável ' ' Tem imposto'
                     Tributario = tirR.PTotalComDescontoSemIC
                 Else
-                    nAOtributaruduVAL = tirR.PTotalComDescontoSemIC
+                    NaoTributaruduVal = tirR.PTotalComDescontoSemIC
                 End If
                 tirR.ValorTributavel = Tributario
-                tirR.ValorNaoTributavel = nAOtributaruduVAL
+                tirR.ValorNaoTributavel = NaoTributaruduVal
 
                 PTotalTributavelAteFinal += Tributario 'Tributario
-                PTotalNaoTributavelAte += nAOtributaruduVAL 'NaoTributario
+                PTotalNaoTributavelAte += NaoTributaruduVal 'NaoTributario
                 tirR.TotalTributavel = PTotalTributavelAteFinal
                 tirR.TotalNaoTributavel = PTotalNaoTributavelAte
 
@@ -1742,17 +1742,17 @@ Public Class FacturinhasRELATORIO
     ''' Chooses products or services from the activity text. "VD", "VENDA" and "VENDAS" select
     ''' products; "PS", "SERVICO" and "SERVICOS" select services; all are compared in upper case.
     ''' </summary>
-    Shared Function LISTAR_TODOS_SERVICOS_DE_UMA_VENDA(aCTIVIDADE50 As String, Codigo_da_Venda50 As String, Via50 As String, Numero_da_via50 As Integer, Mostrar_Valor_por_Extenso50 As Boolean, Mostrar_Valor_Em_Dolar50 As Boolean, Motrar_Expressao_de_segunda_via50 As Boolean, Modelo_da_factura50 As String, CodigoDaMoedaPadrao50 As String, Optional Mostrar_texto_de_garantia50 As Boolean = False) As List(Of FacturinhasRELATORIO)
+    Shared Function LISTAR_TODOS_SERVICOS_DE_UMA_VENDA(Actividade50 As String, Codigo_da_Venda50 As String, Via50 As String, Numero_da_via50 As Integer, Mostrar_Valor_por_Extenso50 As Boolean, Mostrar_Valor_Em_Dolar50 As Boolean, Motrar_Expressao_de_segunda_via50 As Boolean, Modelo_da_factura50 As String, CodigoDaMoedaPadrao50 As String, Optional Mostrar_texto_de_garantia50 As Boolean = False) As List(Of FacturinhasRELATORIO)
 
         Dim AAA01 As New List(Of FacturinhasRELATORIO)
         ' A missing or unrecognised activity falls through to the services test and then to the
         ' message.
-        Dim ITS_GOOD_ON_VENDAS As Boolean = UCase(aCTIVIDADE50) = "VD" Or UCase(aCTIVIDADE50) = "VENDA" Or UCase(aCTIVIDADE50) = "VENDAS"
+        Dim ITS_GOOD_ON_VENDAS As Boolean = UCase(Actividade50) = "VD" Or UCase(Actividade50) = "VENDA" Or UCase(Actividade50) = "VENDAS"
 
         If ITS_GOOD_ON_VENDAS Then
             AAA01 = LISTAR_PRODUTOS_DE_UMA_VENDA(Codigo_da_Venda50, Via50, Numero_da_via50, Mostrar_Valor_por_Extenso50, Mostrar_Valor_Em_Dolar50, Motrar_Expressao_de_segunda_via50, Modelo_da_factura50, CodigoDaMoedaPadrao50, Mostrar_texto_de_garantia50)
         Else
-            Dim ITS_GOOD_ON_SERVICOS As Boolean = UCase(aCTIVIDADE50) = "PS" Or UCase(aCTIVIDADE50) = "SERVICO" Or UCase(aCTIVIDADE50) = "SERVICOS"
+            Dim ITS_GOOD_ON_SERVICOS As Boolean = UCase(Actividade50) = "PS" Or UCase(Actividade50) = "SERVICO" Or UCase(Actividade50) = "SERVICOS"
             If ITS_GOOD_ON_SERVICOS Then
                 'Serviço, serviços'
                 AAA01 = LISTAR_SERVICOS_DE_UMA_VENDA(Codigo_da_Venda50, Via50, Numero_da_via50, Mostrar_Valor_por_Extenso50, Mostrar_Valor_Em_Dolar50, Motrar_Expressao_de_segunda_via50, Modelo_da_factura50, CodigoDaMoedaPadrao50, Mostrar_texto_de_garantia50)
@@ -2111,20 +2111,20 @@ Public Class FacturinhasRELATORIO
 
             '***************************** Este valor serve para zerar o valor tributável'
             Dim Tributario As Double = 0
-            Dim nAOtributaruduVAL As Double = 0
+            Dim NaoTributaruduVal As Double = 0
 
             PTUnitarioComDescontoSemIc = tirR.PUnitarioComDescontoSemIc
             If tirR.ImpostoConsumoUnitario > 0 Then
                 'Tributável ' ' Tem imposto'
                 Tributario = tirR.PTotalComDescontoSemIC
             Else
-                nAOtributaruduVAL = tirR.PTotalComDescontoSemIC
+                NaoTributaruduVal = tirR.PTotalComDescontoSemIC
             End If
             tirR.ValorTributavel = Tributario
-            tirR.ValorNaoTributavel = nAOtributaruduVAL
+            tirR.ValorNaoTributavel = NaoTributaruduVal
 
             PTotalTributavelAteFinal += Tributario 'Tributario
-            PTotalNaoTributavelAte = nAOtributaruduVAL 'NaoTributario
+            PTotalNaoTributavelAte = NaoTributaruduVal 'NaoTributario
             tirR.TotalTributavel = PTotalTributavelAteFinal
             tirR.TotalNaoTributavel = PTotalNaoTributavelAte
 

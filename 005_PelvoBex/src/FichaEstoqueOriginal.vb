@@ -240,7 +240,7 @@ Public Class FichaEstoqueOriginal
             DIARIO_DE_EXISTENCIA_HOJE.QuantidadeFINAL = Cumulativo
             DIARIO_DE_EXISTENCIA_HOJE.TotalFINAL = CumulativoTotal1
 
-            Dim DIAdoMES As String = ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Day, 2)
+            Dim DiaDoMes As String = ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Day, 2)
 
             Dim MES As String = Torvalor.Soldevan.BUSCAR_NOME_APARTIR_DO_NUMERO(Now.Month)
 
@@ -269,7 +269,7 @@ Public Class FichaEstoqueOriginal
             DIARIO_DE_EXISTENCIA_HOJE.USERNAME = EU2.NOME_COMPLETO
             ' The signature date comes from the clock when the report is built, not from the
             ' report period. For example, day 5 is written as "05" by the two-digit conversion.
-            DIARIO_DE_EXISTENCIA_HOJE.DATA_ASSINATURA = PROVINCIA1 + ", AOS " + DIAdoMES + " DE " + MES + " DE " + CStr(Now.Year)
+            DIARIO_DE_EXISTENCIA_HOJE.DATA_ASSINATURA = PROVINCIA1 + ", AOS " + DiaDoMes + " DE " + MES + " DE " + CStr(Now.Year)
 
 
             LISTA_RESPOSTA.Add(DIARIO_DE_EXISTENCIA_HOJE)
@@ -400,7 +400,7 @@ Public Class FichaEstoqueOriginal
             DIARIO_DE_ESTOQUE_INICIAL.PU_T = string_da_PU_de_lote_nao_vazio
             DIARIO_DE_ESTOQUE_INICIAL.PT_T = string_da_PT_de_lote_nao_vazio
 
-            Dim DIAdoMES As String = ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Day, 2)
+            Dim DiaDoMes As String = ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Day, 2)
 
             Dim MES As String = Torvalor.Soldevan.BUSCAR_NOME_APARTIR_DO_NUMERO(Now.Month)
 
@@ -416,7 +416,7 @@ Public Class FichaEstoqueOriginal
             DIARIO_DE_ESTOQUE_INICIAL.NOME_DO_GERENTE = NAVEGANDO.NÓS_SOMOS.Gerente
             DIARIO_DE_ESTOQUE_INICIAL.USERNAME = EU2.NOME_COMPLETO
 
-            DIARIO_DE_ESTOQUE_INICIAL.DATA_ASSINATURA = PROVINCIA1 + ", AOS " + DIAdoMES + " DE " + MES + " DE " + CStr(Now.Year)
+            DIARIO_DE_ESTOQUE_INICIAL.DATA_ASSINATURA = PROVINCIA1 + ", AOS " + DiaDoMes + " DE " + MES + " DE " + CStr(Now.Year)
 
         End If
 

@@ -12,7 +12,7 @@ Public Class FolhaSalarialRELATORIO
     ''' Builds one slip per active member of an already processed payroll, ordered by employee name.
     ''' The processing record supplies the fiscal year and month for the title.
     ''' </summary>
-    Public Shared Function CRIAR_LISTA_DA_FOLHA_PROCESSADA(CodigoProcessamento50 As String, cOLECTARinss50 As Boolean) As List(Of FolhaSalarialRELATORIO)
+    Public Shared Function CRIAR_LISTA_DA_FOLHA_PROCESSADA(CodigoProcessamento50 As String, ColectarINSS50 As Boolean) As List(Of FolhaSalarialRELATORIO)
 
 
         Dim FolhaDeSalario As ProcessamentoSalarial30
@@ -22,7 +22,7 @@ Public Class FolhaSalarialRELATORIO
         Processamento = New ProcessamentoSalarial30(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 
         ' The processing record is fetched with the INSS flag given by the caller.
-        Processamento = FolhaDeSalario.BUSCAR_UM_PROCESSAMENTO_SALARIAL(CodigoProcessamento50, cOLECTARinss50)
+        Processamento = FolhaDeSalario.BUSCAR_UM_PROCESSAMENTO_SALARIAL(CodigoProcessamento50, ColectarINSS50)
 
         Dim ComandosTXT As String
         Dim Conect As OleDb.OleDbConnection
@@ -401,7 +401,7 @@ Public Class FolhaSalarialRELATORIO
         PROCESSAR = New CalculoSalarial(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 
         ' The INSS flag and the calculation type come from the global state, not from a parameter,
-        ' unlike the processed path, which receives cOLECTARinss50.
+        ' unlike the processed path, which receives ColectarINSS50.
         PROCESSAR = SalContr.CRIAR_UM_CALCULO_SALARIAL1(FuncId, Mes50, Ano50, NÓS_GOSTAMOS.DE_ESTADO.B1_Colectar_INSS, NÓS_GOSTAMOS.DE_ESTADO.A10_TipoCalculoSalarial)
         Vencimento.ApelidoDoBanco = FuncApelidoBanco
         Vencimento.NomeDoBanco = FuncNomeBanco

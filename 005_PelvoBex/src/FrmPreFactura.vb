@@ -178,7 +178,7 @@ Public Class FrmPreFactura
     ''' Opens the invoice screen. It requires an open cash register, a resolved client code, and
     ''' available credit above zero unless the credit-limit parameter is off.
     ''' </summary>
-    Private Sub ENTRAR_NA_TELA_DE_VENDA(ByVal tIPO_DE_DOCUMENTO80 As String)
+    Private Sub ENTRAR_NA_TELA_DE_VENDA(ByVal Tipo_de_documento80 As String)
         ' The cash register state is compared in upper case against "ABERTO".
         If UCase(NÓS_A_NOSA_CAIXA.EstadoEmPortugues) <> "ABERTO" Then
             '------------------------------------------------------------------
@@ -210,7 +210,7 @@ Public Class FrmPreFactura
 
                     Objecto_tela_de_venda.ShowInTaskbar = False
 
-                    Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = tIPO_DE_DOCUMENTO80
+                    Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = Tipo_de_documento80
                     Objecto_tela_de_venda.rodapeCodigoCliente.Text = rodapeCodigoCliente.Text
                     Objecto_tela_de_venda.rodapeCodigoModulo.Text = rodapeCodigoModulo.Text
                     Objecto_tela_de_venda.rodapeCodigoDaVendaAberta.Text = "Vazio"
@@ -261,7 +261,7 @@ Public Class FrmPreFactura
     ''' Proforma and order entry. It has the same cash and client checks as the invoice, but no
     ''' credit check. The footer type must be "PP" or "NE".
     ''' </summary>
-    Private Sub ENTRAR_NA_TELA_DE_PROFORMA_ou_enco(ByVal tIPO_DE_DOCUMENTO80 As String)
+    Private Sub ENTRAR_NA_TELA_DE_PROFORMA_ou_enco(ByVal Tipo_de_documento80 As String)
 
         '----------------------------------------------------------------------------------------------
         'OBJECTIVO: DAR ACESSO A ALGUNS DOCUMENTOS CAIXA EXTRA...
@@ -281,7 +281,7 @@ Public Class FrmPreFactura
 
                 Objecto_tela_de_venda.ShowInTaskbar = False
 
-                Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = tIPO_DE_DOCUMENTO80
+                Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = Tipo_de_documento80
                 Objecto_tela_de_venda.rodapeCodigoCliente.Text = rodapeCodigoCliente.Text
                 Objecto_tela_de_venda.rodapeCodigoDaVendaAberta.Text = "Vazio"
 
@@ -293,7 +293,7 @@ Public Class FrmPreFactura
 
                 Objecto_tela_de_venda.ShowInTaskbar = False
 
-                Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = tIPO_DE_DOCUMENTO80
+                Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = Tipo_de_documento80
                 Objecto_tela_de_venda.rodapeCodigoCliente.Text = rodapeCodigoCliente.Text
                 Objecto_tela_de_venda.rodapeCodigoDaVendaAberta.Text = "Vazio"
 
@@ -429,7 +429,7 @@ Public Class FrmPreFactura
     ''' Laundry entry. The screen opens only when the conventional-sales parameter is off. This
     ''' picker closes in both cases.
     ''' </summary>
-    Private Sub ENTRAR_NA_TELA_DE_PS_LAVANDARIA(ByVal tIPO_DE_DOCUMENTO80 As String)
+    Private Sub ENTRAR_NA_TELA_DE_PS_LAVANDARIA(ByVal Tipo_de_documento80 As String)
         Dim VENDAS_DE_MODO_CONVENCIONAL As Boolean = NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda
         If VENDAS_DE_MODO_CONVENCIONAL = False Then
 
@@ -438,7 +438,7 @@ Public Class FrmPreFactura
 
             Objecto_tela_de_venda.rodapeCodigoFactura.Text = "Novo"
             Objecto_tela_de_venda.rodapeCodigoCliente.Text = rodapeCodigoCliente.Text
-            Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = tIPO_DE_DOCUMENTO80
+            Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = Tipo_de_documento80
             Objecto_tela_de_venda.ShowDialog()
 
 
@@ -453,14 +453,14 @@ Public Class FrmPreFactura
     ''' <summary>
     ''' General service screen. The proforma flag is passed as text for the target footer.
     ''' </summary>
-    Private Sub ENTRAR_NA_TELA_DE_PS_GERAL(ByVal tIPO_DE_DOCUMENTO80 As String, ByVal EhProforma50 As Boolean)
+    Private Sub ENTRAR_NA_TELA_DE_PS_GERAL(ByVal Tipo_de_documento80 As String, ByVal EhProforma50 As Boolean)
         Dim Objecto_tela_de_venda As New FrmTelaDeVendaPS23
 
         Objecto_tela_de_venda.rodapeCodigoFactura.Text = "Novo"
         Objecto_tela_de_venda.rodapeCodigoCliente.Text = rodapeCodigoCliente.Text
-        Objecto_tela_de_venda.comboTipoDocumento.Text = tIPO_DE_DOCUMENTO80
+        Objecto_tela_de_venda.comboTipoDocumento.Text = Tipo_de_documento80
         Objecto_tela_de_venda.rodapeEhProforma.Text = EhProforma50
-        Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = tIPO_DE_DOCUMENTO80
+        Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = Tipo_de_documento80
         Objecto_tela_de_venda.ShowDialog()
         Me.Close()
     End Sub
@@ -469,7 +469,7 @@ Public Class FrmPreFactura
     ''' Hotel screen. The room code and description come from the shared Codigo_do_momento and
     ''' String_do_momento, as they were when this picker opened.
     ''' </summary>
-    Private Sub ENTRAR_NA_TELA_DE_HOTEL(ByVal tIPO_DE_DOCUMENTO80 As String, ByVal EhProforma50 As Boolean)
+    Private Sub ENTRAR_NA_TELA_DE_HOTEL(ByVal Tipo_de_documento80 As String, ByVal EhProforma50 As Boolean)
 
         Dim codigo As String = QuartoDoMomento(0)
         Dim descricao As String = QuartoDoMomento(1)
@@ -484,13 +484,13 @@ Public Class FrmPreFactura
         ' The hotel screen is always opened as non-proforma, whatever EhProforma50 holds.
         Objecto_tela_de_venda.rodapeEhProforma.Text = "False"
         Objecto_tela_de_venda.rodapeCodigoCliente.Text = rodapeCodigoCliente.Text
-        Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = tIPO_DE_DOCUMENTO80
-        Objecto_tela_de_venda.comboTipoDocumento.Text = tIPO_DE_DOCUMENTO80
+        Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = Tipo_de_documento80
+        Objecto_tela_de_venda.comboTipoDocumento.Text = Tipo_de_documento80
         Objecto_tela_de_venda.ShowDialog()
         Me.Close()
     End Sub
 
-    Private Sub ENTRAR_NA_TELA_DE_HOTEL_RESERVA(ByVal tIPO_DE_DOCUMENTO80 As String, ByVal EhProforma50 As Boolean)
+    Private Sub ENTRAR_NA_TELA_DE_HOTEL_RESERVA(ByVal Tipo_de_documento80 As String, ByVal EhProforma50 As Boolean)
 
         Dim codigo As String = QuartoDoMomento(0)
         Dim descricao As String = QuartoDoMomento(1)
@@ -507,13 +507,13 @@ Public Class FrmPreFactura
     ''' <summary>
     ''' Unlike the other entry methods, this leaves the picker open after the dialog.
     ''' </summary>
-    Private Sub ENTRAR_NA_TELA_DE_encomendas(ByVal tIPO_DE_DOCUMENTO80 As String)
+    Private Sub ENTRAR_NA_TELA_DE_encomendas(ByVal Tipo_de_documento80 As String)
 
         Dim Objecto_tela_de_venda As New FrmTelaDeVenda2021_PP555
 
         Objecto_tela_de_venda.rodapeCodigoFactura.Text = "Novo"
         Objecto_tela_de_venda.rodapeCodigoCliente.Text = rodapeCodigoCliente.Text
-        Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = tIPO_DE_DOCUMENTO80
+        Objecto_tela_de_venda.rodapeCodigoTipoDocumento.Text = Tipo_de_documento80
 
         Objecto_tela_de_venda.ShowDialog()
     End Sub

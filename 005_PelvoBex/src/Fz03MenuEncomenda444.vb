@@ -472,7 +472,7 @@ Public Class Fz03MenuEncomenda444
         Dim Facetas As New F02RelatorioEncoCx44()
         Facetas.ShowDialog()
     End Sub
-    Private Sub ENTRAR_NA_TELA_DE_VENDA1(ByVal tIPO_DE_DOCUMENTO80 As String)
+    Private Sub ENTRAR_NA_TELA_DE_VENDA1(ByVal Tipo_de_documento80 As String)
         'se nao existir una venda em aberto
         'Consultando o estado do caixa
         'Verificando as config do utilizador
@@ -487,15 +487,15 @@ Public Class Fz03MenuEncomenda444
                 If MODO_DE_TELA_DE_VENDA = "SIMPLES" Then
                     LISTAR_TODAS_ENCOMENDAS("")
                 Else
-                    If tIPO_DE_DOCUMENTO80 = "FT" Then
+                    If Tipo_de_documento80 = "FT" Then
                         MessageBox.Show("Esta opção é só para FR e VD")
-                    ElseIf tIPO_DE_DOCUMENTO80 = "VD" Then
+                    ElseIf Tipo_de_documento80 = "VD" Then
                         Dim Facetas As New FrmTelaDeVenda2021_NE()
                         Facetas.ShowInTaskbar = False
                         Facetas.rodapeCodigoTipoDocumento.Text = "VD"
                         Facetas.rodapeUsername2.Text = EU2.USER_NAME
                         Facetas.ShowDialog()
-                    ElseIf tIPO_DE_DOCUMENTO80 = "FR" Then
+                    ElseIf Tipo_de_documento80 = "FR" Then
                         Dim Facetas As New FrmTelaDeVenda2021_NE()
                         Facetas.ShowInTaskbar = False
                         Facetas.rodapeCodigoTipoDocumento.Text = "FR"

@@ -498,7 +498,7 @@ Public Class Fz03MenuEncomendaLava
         Dim tela As New PelvoBex.F02RelatorioEncoCx44
         tela.ShowDialog()
     End Sub
-    Private Sub ENTRAR_NA_TELA_DE_VENDA1(ByVal tIPO_DE_DOCUMENTO80 As String)
+    Private Sub ENTRAR_NA_TELA_DE_VENDA1(ByVal Tipo_de_documento80 As String)
         Dim TVENDA10 As String
         If vd.EXISTE_UMA_VENDA_NAO_CONCLUIDA() = False Then
             'se o caixa existe estar aberto
@@ -508,16 +508,16 @@ Public Class Fz03MenuEncomendaLava
                 If TVENDA10 = "SIMPLES" Then
                     LISTAR_TODAS_ENCOMENDAS("")
                 Else
-                    If tIPO_DE_DOCUMENTO80 = "FT" Then
+                    If Tipo_de_documento80 = "FT" Then
                         MessageBox.Show("Esta opção é só para FR e VD")
-                    ElseIf tIPO_DE_DOCUMENTO80 = "VD" Then
+                    ElseIf Tipo_de_documento80 = "VD" Then
                         Dim TelaDeVenda10 As New FrmTelaDeVenda2021_SelriZo
                         TelaDeVenda10.ShowInTaskbar = False
                         TelaDeVenda10.rodapeCodigoTipoDocumento.Text = "VD"
                         TelaDeVenda10.rodapeUsername2.Text = EU2.USER_NAME
                         TelaDeVenda10.ShowDialog()
 
-                    ElseIf tIPO_DE_DOCUMENTO80 = "FR" Then
+                    ElseIf Tipo_de_documento80 = "FR" Then
                         Dim TelaDeVenda10 As New FrmTelaDeVenda2021_SelriZo
                         TelaDeVenda10.ShowInTaskbar = False
                         TelaDeVenda10.rodapeCodigoTipoDocumento.Text = "FR"

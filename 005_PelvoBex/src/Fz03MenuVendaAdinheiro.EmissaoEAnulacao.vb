@@ -106,7 +106,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
     ''' Opens a sale screen. An unfinished sale blocks this and the user may resume it instead. The
     ''' cash register must also be in state "ABERTO".
     ''' </summary>
-    Private Sub ENTRAR_NA_TELA_DE_VENDA1(ByVal tIPO_DE_DOCUMENTO80 As String)
+    Private Sub ENTRAR_NA_TELA_DE_VENDA1(ByVal Tipo_de_documento80 As String)
         If vd.EXISTE_UMA_VENDA_NAO_CONCLUIDA = False Then
             ' The state text is upper-cased first, so "Aberto" and "aberto" also pass.
             If UCase(NAVEGANDO.NÓS_A_NOSA_CAIXA.EstadoEmPortugues) = "ABERTO" Then
@@ -124,9 +124,9 @@ Partial Public Class Fz03MenuVendaAdinheiro
                     Case Else
                         ' On the non-simple path only "FR" opens a screen. "FT" and any other
                         ' value just show a message, but the grid is still reloaded.
-                        If tIPO_DE_DOCUMENTO80 = "FT" Then
+                        If Tipo_de_documento80 = "FT" Then
                             MessageBox.Show("Esta opção é só para FR e VD")
-                        ElseIf tIPO_DE_DOCUMENTO80 = "FR" Then
+                        ElseIf Tipo_de_documento80 = "FR" Then
                             With New FrmTelaDeVenda2021_FR
                                 .ShowInTaskbar = False
                                 .rodapeCodigoTipoDocumento.Text = "FR"

@@ -220,7 +220,7 @@ Public Class Fz03MenuVendaBrisalor
 
     End Sub
 
-    Private Sub ENTRAR_NA_TELA_DE_VENDA(ByVal tIPO_DE_DOCUMENTO80 As String)
+    Private Sub ENTRAR_NA_TELA_DE_VENDA(ByVal Tipo_de_documento80 As String)
         Dim Tipo_Tela As String
         Dim vendaNaoConcluida As Boolean
 
@@ -233,13 +233,13 @@ Public Class Fz03MenuVendaBrisalor
 
                 ' FT goes through the pre-invoice form. FR opens the sale screen with client "0"
                 ' and invoice "Novo", meaning a new document.
-                If tIPO_DE_DOCUMENTO80 = "FT" Then
+                If Tipo_de_documento80 = "FT" Then
                     Dim F2 As New FrmPreFactura
                     F2.rodapeCodigoTipoDocumento.Text = "FT"
                     F2.rodapeReurente.Text = "VENDA"
                     F2.ShowDialog()
 
-                ElseIf tIPO_DE_DOCUMENTO80 = "FR" Then
+                ElseIf Tipo_de_documento80 = "FR" Then
                     '*****************************************************
                     Dim F3 As New FrmTelaDeVenda2021_FR
                     F3.ShowInTaskbar = False

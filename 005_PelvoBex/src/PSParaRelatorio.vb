@@ -207,7 +207,7 @@ Public Class PSParaRelatorio
     ''' Builds a fixed sample sale for test invoices without touching the database. It returns
     ''' VendaParaRelatorio, not this class, and fields not set here keep their defaults.
     ''' </summary>
-    Public Shared Function BUSCAR_UMA_VENDA_TESTE_DE_FACTURA(cODIGO_tIPOdOC50 As String) As VendaParaRelatorio
+    Public Shared Function BUSCAR_UMA_VENDA_TESTE_DE_FACTURA(Codigo_TipoDoc50 As String) As VendaParaRelatorio
         Dim VE As New VendaParaRelatorio
 
         VE.Nome_Cliente = "Joana Pereira Santos"
@@ -228,11 +228,11 @@ Public Class PSParaRelatorio
         VE.Hora_Venda = 10
         VE.Minuto_Venda = 20
         VE.Valor_Adiantado = 0
-        VE.TipoDeEmissao = cODIGO_tIPOdOC50
+        VE.TipoDeEmissao = Codigo_TipoDoc50
         VE.NifDoCliente = "00000000ZZ000"
         VE.TelefoneDoCliente = "900000000"
         ' The number is formed from the type code, the current year and "/32".
-        VE.NumeroDaFacturaAGT = cODIGO_tIPOdOC50 & " " & Now.Year & "/32"
+        VE.NumeroDaFacturaAGT = Codigo_TipoDoc50 & " " & Now.Year & "/32"
         VE.Nome_do_Atendente = "Carlos Tavares Lopes"
         Dim Motivo_da_Isencao_HHM As String = "xxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxxx"
         VE.QuatroDigitosDoHash = "0/fr"

@@ -302,7 +302,7 @@ Public Class VendaProfParaRelatorio555
     ''' Builds fixed sample data in AOA at a rate of 1 and runs it through the same derived-value
     ''' steps as a loaded sale.
     ''' </summary>
-    Private Shared Function BUSCAR_UMA_VENDA_TESTE(ByVal cODIGO_tIPOdOC50 As String) As VendaProfParaRelatorio555
+    Private Shared Function BUSCAR_UMA_VENDA_TESTE(ByVal Codigo_TipoDoc50 As String) As VendaProfParaRelatorio555
         Dim RETORNO As New VendaProfParaRelatorio555
 
         RETORNO.CodigoCliente = "0"
