@@ -95,7 +95,7 @@ Public Class HotelViagensPeloMenuTests
                                           {GetType(F001CliForneCatMenu), Sub(F)
                                                                              Dim C = CType(F, F001CliForneCatMenu)
                                                                              C.botaoAdicionar.PerformClick()
-                                                                             C.TEXTOnOME.Text = "Hóspedes"
+                                                                             C.textoNome.Text = "Hóspedes"
                                                                              C.botaoSalavar.PerformClick()
                                                                              C.Close()
                                                                          End Sub},

@@ -69,7 +69,7 @@ Public Class ServicosPeloMenuTests
             Janela.Show()
             Janelas(AddressOf Painel.botaoRelatorio.PerformClick, Sub(Ecra As F0014Categorias)
                                                                       Ecra.botaoAdicionar.PerformClick()
-                                                                      Ecra.TEXTOnOME.Text = "Mecânica"
+                                                                      Ecra.textoNome.Text = "Mecânica"
                                                                       Ecra.botaoSalavar.PerformClick()
                                                                   End Sub)
             Janelas(AddressOf Painel.botaoNovo.PerformClick, Sub(Ecra As F014Projectos)

@@ -46,13 +46,13 @@ Partial Class F0014Categorias
         Me.opcaoEditar = New System.Windows.Forms.ToolStripMenuItem()
         Me.opcaoExcluir = New System.Windows.Forms.ToolStripMenuItem()
         Me.Panel8 = New System.Windows.Forms.Panel()
-        Me.TEXTOnOME = New System.Windows.Forms.TextBox()
+        Me.textoNome = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.legendaValidacao = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
-        Me.TEXTOpESQUISA2 = New System.Windows.Forms.TextBox()
+        Me.textoPesquisa2 = New System.Windows.Forms.TextBox()
         Me.botaoSalavar = New System.Windows.Forms.Button()
         Me.botaoExcluir = New System.Windows.Forms.Button()
         Me.botaoEditar = New System.Windows.Forms.Button()
@@ -228,7 +228,7 @@ Partial Class F0014Categorias
         'Panel8
         '
         Me.Panel8.BackColor = System.Drawing.Color.White
-        Me.Panel8.Controls.Add(Me.TEXTOnOME)
+        Me.Panel8.Controls.Add(Me.textoNome)
         Me.Panel8.Controls.Add(Me.Label1)
         Me.Panel8.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel8.Location = New System.Drawing.Point(0, 0)
@@ -237,14 +237,14 @@ Partial Class F0014Categorias
         Me.Panel8.TabIndex = 0
         Me.Panel8.Visible = False
         '
-        'TEXTOnOME
+        'textoNome
         '
-        Me.TEXTOnOME.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.TEXTOnOME.Font = New System.Drawing.Font("Century Gothic", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TEXTOnOME.Location = New System.Drawing.Point(4, 34)
-        Me.TEXTOnOME.Name = "TEXTOnOME"
-        Me.TEXTOnOME.Size = New System.Drawing.Size(560, 31)
-        Me.TEXTOnOME.TabIndex = 1
+        Me.textoNome.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.textoNome.Font = New System.Drawing.Font("Century Gothic", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.textoNome.Location = New System.Drawing.Point(4, 34)
+        Me.textoNome.Name = "textoNome"
+        Me.textoNome.Size = New System.Drawing.Size(560, 31)
+        Me.textoNome.TabIndex = 1
         '
         'Label1
         '
@@ -282,7 +282,7 @@ Partial Class F0014Categorias
         '
         Me.Panel1.BackColor = System.Drawing.Color.White
         Me.Panel1.Controls.Add(Me.PictureBox2)
-        Me.Panel1.Controls.Add(Me.TEXTOpESQUISA2)
+        Me.Panel1.Controls.Add(Me.textoPesquisa2)
         Me.Panel1.Controls.Add(Me.botaoSalavar)
         Me.Panel1.Controls.Add(Me.botaoExcluir)
         Me.Panel1.Controls.Add(Me.botaoEditar)
@@ -303,13 +303,13 @@ Partial Class F0014Categorias
         Me.PictureBox2.TabIndex = 46
         Me.PictureBox2.TabStop = False
         '
-        'TEXTOpESQUISA2
+        'textoPesquisa2
         '
-        Me.TEXTOpESQUISA2.Font = New System.Drawing.Font("Century Gothic", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TEXTOpESQUISA2.Location = New System.Drawing.Point(427, 12)
-        Me.TEXTOpESQUISA2.Name = "TEXTOpESQUISA2"
-        Me.TEXTOpESQUISA2.Size = New System.Drawing.Size(101, 31)
-        Me.TEXTOpESQUISA2.TabIndex = 2
+        Me.textoPesquisa2.Font = New System.Drawing.Font("Century Gothic", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.textoPesquisa2.Location = New System.Drawing.Point(427, 12)
+        Me.textoPesquisa2.Name = "textoPesquisa2"
+        Me.textoPesquisa2.Size = New System.Drawing.Size(101, 31)
+        Me.textoPesquisa2.TabIndex = 2
         '
         'botaoSalavar
         '
@@ -431,7 +431,7 @@ Partial Class F0014Categorias
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Panel9 As System.Windows.Forms.Panel
     Friend WithEvents Panel8 As System.Windows.Forms.Panel
-    Friend WithEvents TEXTOnOME As System.Windows.Forms.TextBox
+    Friend WithEvents textoNome As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents botaoExcluir As System.Windows.Forms.Button
     Friend WithEvents botaoEditar As System.Windows.Forms.Button
@@ -443,7 +443,7 @@ Partial Class F0014Categorias
     Friend WithEvents opcaoEditar As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents opcaoExcluir As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
-    Friend WithEvents TEXTOpESQUISA2 As System.Windows.Forms.TextBox
+    Friend WithEvents textoPesquisa2 As System.Windows.Forms.TextBox
     Friend WithEvents Column9 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column11 As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -91,7 +91,7 @@ Public Class F0014Categorias
         mostrar_esconder()
     End Sub
     Private Sub ADD()
-        TEXTOnOME.Text = ""
+        textoNome.Text = ""
         ' This text switches the save button into insert mode.
         rodapeCodigo.Text = "Novo"
 
@@ -107,7 +107,7 @@ Public Class F0014Categorias
             Exit Sub
         End If
         ' The Id comes from hidden column 1 and becomes the key for the update.
-        TEXTOnOME.Text = Tabela.SelectedRows(0).Cells(2).Value
+        textoNome.Text = Tabela.SelectedRows(0).Cells(2).Value
         rodapeCodigo.Text = Tabela.SelectedRows(0).Cells(1).Value
 
 
@@ -142,7 +142,7 @@ Public Class F0014Categorias
 
         ' The search box is locked because any search reloads the grid, which would close the edit
         ' panel.
-        TEXTOpESQUISA2.Enabled = False
+        textoPesquisa2.Enabled = False
     End Sub
     Private Sub ATENCAO_TERMINEI_A_EDICAO()
         Panel8.Visible = False
@@ -157,7 +157,7 @@ Public Class F0014Categorias
         botaoExcluir.Enabled = False
         opcaoExcluir.Enabled = False
 
-        TEXTOpESQUISA2.Enabled = True
+        textoPesquisa2.Enabled = True
     End Sub
     ''' <summary>
     ''' A footer reading "Novo" (any case) means insert; any other text is taken as the Id of the
@@ -166,27 +166,27 @@ Public Class F0014Categorias
     Private Sub botaoSalavar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoSalavar.Click
         Dim conexao As New CategoriaProjecto(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         If UCase(rodapeCodigo.Text) = "NOVO" Then
-            Dim retorno As String = conexao.ADICIONAR1(TEXTOnOME.Text, "Sem comentário")
+            Dim retorno As String = conexao.ADICIONAR1(textoNome.Text, "Sem comentário")
             ' Only a returned code longer than one character counts as a successful insert, so an
             ' empty or one-character result shows the error message.
             If retorno.Length > 1 Then
                 MessageBox.Show("Categoria registada com sucesso!", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                ' Reloading clears neither TEXTOnOME nor rodapeCodigo, so the name and code stored
+                ' Reloading clears neither textoNome nor rodapeCodigo, so the name and code stored
                 ' below still belong to the category just saved.
                 CARREGAR_TABELA()
-                Moduloteste.String_do_momento = TEXTOnOME.Text
+                Moduloteste.String_do_momento = textoNome.Text
                 ' The code returned by the insert is what gets stored here, not the "Novo" marker.
                 Moduloteste.Codigo_do_momento = retorno
             Else
                 MessageBox.Show("A acção não foi bem sucedida!" & vbNewLine & "Revê os dados e tente novamente", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Else
-            Dim retorno As Boolean = conexao.ACTUALIZAR1(rodapeCodigo.Text, TEXTOnOME.Text, "Sem comentário")
+            Dim retorno As Boolean = conexao.ACTUALIZAR1(rodapeCodigo.Text, textoNome.Text, "Sem comentário")
             If retorno Then
                 MessageBox.Show("Os dados foram gravados com sucesso!", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 CARREGAR_TABELA()
 
-                Moduloteste.String_do_momento = TEXTOnOME.Text
+                Moduloteste.String_do_momento = textoNome.Text
                 Moduloteste.Codigo_do_momento = rodapeCodigo.Text
             Else
                 MessageBox.Show("A acção não foi bem sucedida!" & vbNewLine & "Revê os dados e tente novamente", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -208,8 +208,8 @@ Public Class F0014Categorias
     Private Sub Tabela_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Tabela.CellDoubleClick
         editar()
     End Sub
-    Private Sub TEXTOpESQUISA2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TEXTOpESQUISA2.TextChanged
-        Dim nome50 As String = TEXTOpESQUISA2.Text
+    Private Sub textoPesquisa2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textoPesquisa2.TextChanged
+        Dim nome50 As String = textoPesquisa2.Text
         ' Text that fails the character check leaves the grid as it was.
         If Torvalor.Validar.Nao_existem_Caracteres_estranhos(nome50) Then
             CARREGAR_TABELA_POR_NOME(nome50)

@@ -57,7 +57,7 @@ Partial Public Class F001CliForne
             legendaNumeroComprasTotal.Text = CLIENTE2.NumeroTotalDeComprasGERAL
             legendaSaldoCorrente.Text = CLIENTE2.SaldoCorrente
             rodapeSaldoCorrente.Text = CLIENTE2.SaldoCorrente
-            LEGENDAtOTALcOMPRAS.Text = (Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(CLIENTE2.ValorTotalFacturado, True, "AOA", 4))
+            legendaTotalCompras.Text = (Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(CLIENTE2.ValorTotalFacturado, True, "AOA", 4))
 
             ' Sales and NIF flags are computed only for customers. For other entities they stay
             ' "False", so the name and NIF key locks never trigger.

@@ -164,7 +164,7 @@ Partial Class F001CliForne
         Me.Panel7 = New System.Windows.Forms.Panel()
         Me.rodapeSaldoCorrente = New System.Windows.Forms.Label()
         Me.botaoDeposito = New System.Windows.Forms.LinkLabel()
-        Me.LEGENDAtOTALcOMPRAS = New System.Windows.Forms.Label()
+        Me.legendaTotalCompras = New System.Windows.Forms.Label()
         Me.Label19 = New System.Windows.Forms.Label()
         Me.legendaSaldoCorrente = New System.Windows.Forms.Label()
         Me.Label33 = New System.Windows.Forms.Label()
@@ -1754,7 +1754,7 @@ Partial Class F001CliForne
         Me.Panel7.BackColor = System.Drawing.Color.Transparent
         Me.Panel7.Controls.Add(Me.rodapeSaldoCorrente)
         Me.Panel7.Controls.Add(Me.botaoDeposito)
-        Me.Panel7.Controls.Add(Me.LEGENDAtOTALcOMPRAS)
+        Me.Panel7.Controls.Add(Me.legendaTotalCompras)
         Me.Panel7.Controls.Add(Me.Label19)
         Me.Panel7.Controls.Add(Me.legendaSaldoCorrente)
         Me.Panel7.Controls.Add(Me.Label33)
@@ -1795,16 +1795,16 @@ Partial Class F001CliForne
         Me.botaoDeposito.TabStop = True
         Me.botaoDeposito.Text = "Depósito"
         '
-        'LEGENDAtOTALcOMPRAS
+        'legendaTotalCompras
         '
-        Me.LEGENDAtOTALcOMPRAS.BackColor = System.Drawing.Color.LightGray
-        Me.LEGENDAtOTALcOMPRAS.Font = New System.Drawing.Font("Century Gothic", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LEGENDAtOTALcOMPRAS.Location = New System.Drawing.Point(274, 170)
-        Me.LEGENDAtOTALcOMPRAS.Name = "LEGENDAtOTALcOMPRAS"
-        Me.LEGENDAtOTALcOMPRAS.Size = New System.Drawing.Size(251, 27)
-        Me.LEGENDAtOTALcOMPRAS.TabIndex = 190
-        Me.LEGENDAtOTALcOMPRAS.Text = "0,00"
-        Me.LEGENDAtOTALcOMPRAS.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.legendaTotalCompras.BackColor = System.Drawing.Color.LightGray
+        Me.legendaTotalCompras.Font = New System.Drawing.Font("Century Gothic", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.legendaTotalCompras.Location = New System.Drawing.Point(274, 170)
+        Me.legendaTotalCompras.Name = "legendaTotalCompras"
+        Me.legendaTotalCompras.Size = New System.Drawing.Size(251, 27)
+        Me.legendaTotalCompras.TabIndex = 190
+        Me.legendaTotalCompras.Text = "0,00"
+        Me.legendaTotalCompras.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label19
         '

@@ -45,7 +45,7 @@ Partial Class F001CliForne
     Friend WithEvents Panel12 As System.Windows.Forms.Panel
     Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents Button4 As System.Windows.Forms.Button
-    Friend WithEvents LEGENDAtOTALcOMPRAS As System.Windows.Forms.Label
+    Friend WithEvents legendaTotalCompras As System.Windows.Forms.Label
     Friend WithEvents Label19 As System.Windows.Forms.Label
     Friend WithEvents botaoDeposito As System.Windows.Forms.LinkLabel
     Friend WithEvents rodapeSaldoCorrente As System.Windows.Forms.Label

@@ -109,7 +109,7 @@ Public Class F001CliForneCatMenu
 
     Private Sub ADD()
 
-        Me.TEXTOnOME.Text = ""
+        Me.textoNome.Text = ""
         Me.rodapeCodigo.Text = "Novo"
         Me.botaoEditar.Enabled = False
         Me.botaoExcluir.Enabled = False
@@ -126,7 +126,7 @@ Public Class F001CliForneCatMenu
 
         If Me.Tabela.SelectedRows.Count = 1 Then
             ' seleccionou 
-            Me.TEXTOnOME.Text = Me.Tabela.SelectedRows.Item(0).Cells(2).Value
+            Me.textoNome.Text = Me.Tabela.SelectedRows.Item(0).Cells(2).Value
             Me.rodapeCodigo.Text = Me.Tabela.SelectedRows.Item(0).Cells(1).Value
             ' CONTRALAR OS BOTÕES
             Me.botaoEditar.Enabled = False
@@ -140,7 +140,7 @@ Public Class F001CliForneCatMenu
             Dim MSG As String = "Por favor, seleccione um registo!"
             MessageBox.Show(MSG, Lanrobex.programador.TituloDoMessageBoxPadrao, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
-        ' Re-validates only after rodapeCodigo holds the selected id. Setting TEXTOnOME above
+        ' Re-validates only after rodapeCodigo holds the selected id. Setting textoNome above
         ' fires TextChanged while the footer still has the previous code, so that earlier check
         ' may compare against the wrong record.
         Me.VALIDAR_NOME()
@@ -195,7 +195,7 @@ Public Class F001CliForneCatMenu
         opcaoExcluir.Enabled = False
         ' The search box is disabled while editing because any search reload calls
         ' ATENCAO_TERMINEI_A_EDICAO, which would hide the name panel mid-edit.
-        TEXTOpESQUISA2.Enabled = False
+        textoPesquisa2.Enabled = False
 
     End Sub
 
@@ -209,7 +209,7 @@ Public Class F001CliForneCatMenu
         opcaoEditar.Enabled = False
         botaoExcluir.Enabled = False
         opcaoExcluir.Enabled = False
-        TEXTOpESQUISA2.Enabled = True
+        textoPesquisa2.Enabled = True
 
     End Sub
 
@@ -221,17 +221,17 @@ Public Class F001CliForneCatMenu
         ' comparison is case-insensitive.
         If UCase(Me.rodapeCodigo.Text) = "NOVO" Then
             ' Adicionar um novo 
-            Dim Resultado As String = CLIENTE_Ctaegoria.ADICIONAR_TIPO_DE_CLIENTE(Me.TEXTOnOME.Text, "Sem comentário")
+            Dim Resultado As String = CLIENTE_Ctaegoria.ADICIONAR_TIPO_DE_CLIENTE(Me.textoNome.Text, "Sem comentário")
             ' A result of one character or fewer counts as failure; otherwise the string is the
             ' new category code kept in Codigo_do_momento.
             If Resultado.Length > 1 Then
                 ' Registou com sucesso 
                 System.Windows.Forms.MessageBox.Show("Categoria registada com sucesso!", "JALNEVAN/Notificação", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
-                String_do_momento = TEXTOnOME.Text
+                String_do_momento = textoNome.Text
                 Codigo_do_momento = Resultado
                 Me.botaoAdicionar.Enabled = True
                 Me.opcaoAdd.Enabled = True
-                String_do_momento = Me.TEXTOnOME.Text
+                String_do_momento = Me.textoNome.Text
                 Codigo_do_momento = Resultado
                 Me.CARREGAR_TABELA()
             Else
@@ -240,13 +240,13 @@ Public Class F001CliForneCatMenu
             End If
         Else
             ' ACTUALIZAR O QUE JÁ EXISTe
-            Dim Resultado As Boolean = CLIENTE_Ctaegoria.ACTUALIZAR1(Me.rodapeCodigo.Text, Me.TEXTOnOME.Text, "Sem comentário")
+            Dim Resultado As Boolean = CLIENTE_Ctaegoria.ACTUALIZAR1(Me.rodapeCodigo.Text, Me.textoNome.Text, "Sem comentário")
             If Resultado = True Then
                 System.Windows.Forms.MessageBox.Show("Os dados foram gravados com sucesso!", "JALNEVAN/Notificação", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
-                ' The reload does not touch TEXTOnOME or rodapeCodigo, so both can still be read
+                ' The reload does not touch textoNome or rodapeCodigo, so both can still be read
                 ' after it.
                 Me.CARREGAR_TABELA()
-                String_do_momento = TEXTOnOME.Text
+                String_do_momento = textoNome.Text
                 Codigo_do_momento = Me.rodapeCodigo.Text
             Else
                 ' ERRO AO ACTUALIZAR
@@ -287,9 +287,9 @@ Public Class F001CliForneCatMenu
 
     End Sub
 
-    Private Sub TEXTOpESQUISA2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TEXTOpESQUISA2.TextChanged
+    Private Sub textoPesquisa2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textoPesquisa2.TextChanged
 
-        Dim n50 As String = Me.TEXTOpESQUISA2.Text
+        Dim n50 As String = Me.textoPesquisa2.Text
         ' The table is filtered on each keystroke, but only when the text passes the character
         ' check. Otherwise the rows shown stay as they were.
         If Torvalor.Validar.Nao_existem_Caracteres_estranhos(n50) Then
@@ -333,15 +333,15 @@ Public Class F001CliForneCatMenu
         Dim CLIENTE_Ctaegoria As New Lanrobex.ClienteCategoria(dalbenia.String_de_Conexao, rodapeEntidade.Text)
         ' Runs a database check on every keystroke. The current footer code is passed so the
         ' record being edited is compared against the others.
-        If CLIENTE_Ctaegoria.EXISTE_JA_UMA_CATEGORIA_ALEM_DESTA(rodapeEntidade.Text, rodapeCodigo.Text, TEXTOnOME.Text) = False Then
-            Me.TEXTOnOME.ForeColor = Color.Black
+        If CLIENTE_Ctaegoria.EXISTE_JA_UMA_CATEGORIA_ALEM_DESTA(rodapeEntidade.Text, rodapeCodigo.Text, textoNome.Text) = False Then
+            Me.textoNome.ForeColor = Color.Black
             Me.botaoSalavar.Enabled = True
             Me.legendaValidaNome.Text = ""
             Me.legendaValidaNome.Visible = False
             Me.legendaValidaNome.ForeColor = Color.Green
             Return True
         Else
-            Me.TEXTOnOME.ForeColor = Color.Red
+            Me.textoNome.ForeColor = Color.Red
             Me.botaoSalavar.Enabled = False
             Me.legendaValidaNome.Text = "Esta categoria já exite!"
             Me.legendaValidaNome.Visible = True
@@ -351,13 +351,13 @@ Public Class F001CliForneCatMenu
 
     End Function
 
-    Private Sub TEXTOnOME_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TEXTOnOME.TextChanged
+    Private Sub textoNome_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textoNome.TextChanged
 
         VALIDAR_NOME()
 
     End Sub
 
-    Private Sub TEXTOnOME_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TEXTOnOME.KeyPress
+    Private Sub textoNome_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles textoNome.KeyPress
 
         If e.KeyChar = Chr(Keys.Enter) AndAlso Me.VALIDAR_NOME() Then
             Me.GRAVAR_DADOS()

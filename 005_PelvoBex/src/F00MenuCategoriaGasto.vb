@@ -365,7 +365,7 @@ Public Class F00MenuCategoriaGasto
 
     End Sub
 
-    Private Sub BOTAOcANCELARgRAVACAO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BOTAOcANCELARgRAVACAO.Click
+    Private Sub botaoCancelarGravacao_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoCancelarGravacao.Click
         LIMPAR_CAMPOS()
         Panel1.Visible = True
         painelFormulario.Visible = False

@@ -35,7 +35,7 @@ Partial Class F00MenuClasseGasto
         Me.botaoEditar = New System.Windows.Forms.Button()
         Me.botaoAddRubrica = New System.Windows.Forms.Button()
         Me.botaoGravar = New System.Windows.Forms.Button()
-        Me.BOTAOcANCELARgRAVACAO = New System.Windows.Forms.Button()
+        Me.botaoCancelarGravacao = New System.Windows.Forms.Button()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.botaoAdicionar2 = New System.Windows.Forms.ToolStripMenuItem()
@@ -182,23 +182,23 @@ Partial Class F00MenuClasseGasto
         Me.botaoGravar.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.botaoGravar.UseVisualStyleBackColor = True
         '
-        'BOTAOcANCELARgRAVACAO
+        'botaoCancelarGravacao
         '
-        Me.BOTAOcANCELARgRAVACAO.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BOTAOcANCELARgRAVACAO.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
-        Me.BOTAOcANCELARgRAVACAO.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.BOTAOcANCELARgRAVACAO.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.BOTAOcANCELARgRAVACAO.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BOTAOcANCELARgRAVACAO.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.BOTAOcANCELARgRAVACAO.Image = CType(resources.GetObject("BOTAOcANCELARgRAVACAO.Image"), System.Drawing.Image)
-        Me.BOTAOcANCELARgRAVACAO.Location = New System.Drawing.Point(106, 3)
-        Me.BOTAOcANCELARgRAVACAO.Name = "BOTAOcANCELARgRAVACAO"
-        Me.BOTAOcANCELARgRAVACAO.Size = New System.Drawing.Size(113, 32)
-        Me.BOTAOcANCELARgRAVACAO.TabIndex = 58
-        Me.BOTAOcANCELARgRAVACAO.Text = "Cancelar"
-        Me.BOTAOcANCELARgRAVACAO.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.BOTAOcANCELARgRAVACAO.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.BOTAOcANCELARgRAVACAO.UseVisualStyleBackColor = True
+        Me.botaoCancelarGravacao.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.botaoCancelarGravacao.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.botaoCancelarGravacao.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.botaoCancelarGravacao.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.botaoCancelarGravacao.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.botaoCancelarGravacao.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.botaoCancelarGravacao.Image = CType(resources.GetObject("botaoCancelarGravacao.Image"), System.Drawing.Image)
+        Me.botaoCancelarGravacao.Location = New System.Drawing.Point(106, 3)
+        Me.botaoCancelarGravacao.Name = "botaoCancelarGravacao"
+        Me.botaoCancelarGravacao.Size = New System.Drawing.Size(113, 32)
+        Me.botaoCancelarGravacao.TabIndex = 58
+        Me.botaoCancelarGravacao.Text = "Cancelar"
+        Me.botaoCancelarGravacao.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.botaoCancelarGravacao.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.botaoCancelarGravacao.UseVisualStyleBackColor = True
         '
         'Panel3
         '
@@ -395,7 +395,7 @@ Partial Class F00MenuClasseGasto
         Me.painelFormulario.Controls.Add(Me.Label3)
         Me.painelFormulario.Controls.Add(Me.legendaDuplicacao)
         Me.painelFormulario.Controls.Add(Me.botaoGravar)
-        Me.painelFormulario.Controls.Add(Me.BOTAOcANCELARgRAVACAO)
+        Me.painelFormulario.Controls.Add(Me.botaoCancelarGravacao)
         Me.painelFormulario.Controls.Add(Me.textoDesignacao)
         Me.painelFormulario.Controls.Add(Me.comboNatureza)
         Me.painelFormulario.Controls.Add(Me.Label1)
@@ -537,7 +537,7 @@ Partial Class F00MenuClasseGasto
     Friend WithEvents Label20 As System.Windows.Forms.Label
     Friend WithEvents botaoGravar As System.Windows.Forms.Button
     Friend WithEvents textoDesignacao As System.Windows.Forms.TextBox
-    Friend WithEvents BOTAOcANCELARgRAVACAO As System.Windows.Forms.Button
+    Friend WithEvents botaoCancelarGravacao As System.Windows.Forms.Button
     Friend WithEvents rodape As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodapeCodigoCategoria As System.Windows.Forms.ToolStripStatusLabel

@@ -216,7 +216,7 @@ Public Class F00MenuClasseGasto
             MessageBox.Show(mensagem, "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
-    Private Sub BOTAOcANCELARgRAVACAO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BOTAOcANCELARgRAVACAO.Click
+    Private Sub botaoCancelarGravacao_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoCancelarGravacao.Click
         Moduloteste.String_do_momento = ""
         Moduloteste.Codigo_do_momento = ""
         textoDesignacao.Text = ""

@@ -29,7 +29,7 @@ Partial Class F02RelatRankingVendaClientes
         Me.panelCentral = New System.Windows.Forms.Panel()
         Me.legendaInformacao = New System.Windows.Forms.Label()
         Me.Panel2 = New System.Windows.Forms.Panel()
-        Me.rODAPE = New System.Windows.Forms.StatusStrip()
+        Me.Rodape = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeData1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel()
@@ -47,7 +47,7 @@ Partial Class F02RelatRankingVendaClientes
         Me.Panel3.SuspendLayout()
         Me.panelCentral.SuspendLayout()
         Me.Panel2.SuspendLayout()
-        Me.rODAPE.SuspendLayout()
+        Me.Rodape.SuspendLayout()
         Me.SuspendLayout()
         '
         'ReportViewer1
@@ -83,7 +83,7 @@ Partial Class F02RelatRankingVendaClientes
         'panelCentral
         '
         Me.panelCentral.BackColor = System.Drawing.Color.White
-        Me.panelCentral.Controls.Add(Me.rODAPE)
+        Me.panelCentral.Controls.Add(Me.Rodape)
         Me.panelCentral.Controls.Add(Me.legendaInformacao)
         Me.panelCentral.Controls.Add(Me.ReportViewer1)
         Me.panelCentral.Dock = System.Windows.Forms.DockStyle.Fill
@@ -117,14 +117,14 @@ Partial Class F02RelatRankingVendaClientes
         Me.Panel2.Size = New System.Drawing.Size(139, 354)
         Me.Panel2.TabIndex = 1
         '
-        'rODAPE
+        'Rodape
         '
-        Me.rODAPE.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.rodapeData1, Me.ToolStripStatusLabel3, Me.rodapeData2, Me.ToolStripStatusLabel6, Me.rodapeTotal, Me.ToolStripStatusLabel2, Me.rodapeOrdenacao, Me.ToolStripStatusLabel4, Me.rodapeTipo})
-        Me.rODAPE.Location = New System.Drawing.Point(0, 332)
-        Me.rODAPE.Name = "rODAPE"
-        Me.rODAPE.Size = New System.Drawing.Size(687, 22)
-        Me.rODAPE.TabIndex = 7
-        Me.rODAPE.Text = "StatusStrip1"
+        Me.Rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.rodapeData1, Me.ToolStripStatusLabel3, Me.rodapeData2, Me.ToolStripStatusLabel6, Me.rodapeTotal, Me.ToolStripStatusLabel2, Me.rodapeOrdenacao, Me.ToolStripStatusLabel4, Me.rodapeTipo})
+        Me.Rodape.Location = New System.Drawing.Point(0, 332)
+        Me.Rodape.Name = "Rodape"
+        Me.Rodape.Size = New System.Drawing.Size(687, 22)
+        Me.Rodape.TabIndex = 7
+        Me.Rodape.Text = "StatusStrip1"
         '
         'ToolStripStatusLabel1
         '
@@ -275,8 +275,8 @@ Partial Class F02RelatRankingVendaClientes
         Me.panelCentral.ResumeLayout(False)
         Me.panelCentral.PerformLayout()
         Me.Panel2.ResumeLayout(False)
-        Me.rODAPE.ResumeLayout(False)
-        Me.rODAPE.PerformLayout()
+        Me.Rodape.ResumeLayout(False)
+        Me.Rodape.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
@@ -286,7 +286,7 @@ Partial Class F02RelatRankingVendaClientes
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents panelCentral As System.Windows.Forms.Panel
     Friend WithEvents legendaInformacao As System.Windows.Forms.Label
-    Friend WithEvents rODAPE As System.Windows.Forms.StatusStrip
+    Friend WithEvents Rodape As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodapeData1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel

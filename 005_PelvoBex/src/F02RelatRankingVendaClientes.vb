@@ -156,7 +156,7 @@ Public Class F02RelatRankingVendaClientes
     ''' </summary>
     Private Sub F02RelatVendaAdmin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Fazer com que o rodapé seja visivel
-        rODAPE.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 
         LISTAR_VENDAS_POR_CLIENTES() 'Esta é a função que faz toda a magia de obter registos e mostrar imagens.
     End Sub

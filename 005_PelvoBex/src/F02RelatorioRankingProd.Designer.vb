@@ -28,7 +28,7 @@ Partial Class F02RelatorioRankingProd
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.panelCentral = New System.Windows.Forms.Panel()
         Me.legendaInformacao = New System.Windows.Forms.Label()
-        Me.rODAPE = New System.Windows.Forms.StatusStrip()
+        Me.Rodape = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeData1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel()
@@ -50,7 +50,7 @@ Partial Class F02RelatorioRankingProd
         Me.Panel1.SuspendLayout()
         Me.Panel3.SuspendLayout()
         Me.panelCentral.SuspendLayout()
-        Me.rODAPE.SuspendLayout()
+        Me.Rodape.SuspendLayout()
         Me.Panel2.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -88,7 +88,7 @@ Partial Class F02RelatorioRankingProd
         '
         Me.panelCentral.BackColor = System.Drawing.Color.White
         Me.panelCentral.Controls.Add(Me.legendaInformacao)
-        Me.panelCentral.Controls.Add(Me.rODAPE)
+        Me.panelCentral.Controls.Add(Me.Rodape)
         Me.panelCentral.Controls.Add(Me.ReportViewer1)
         Me.panelCentral.Dock = System.Windows.Forms.DockStyle.Fill
         Me.panelCentral.Location = New System.Drawing.Point(140, 0)
@@ -109,14 +109,14 @@ Partial Class F02RelatorioRankingProd
         Me.legendaInformacao.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.legendaInformacao.Visible = False
         '
-        'rODAPE
+        'Rodape
         '
-        Me.rODAPE.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.rodapeData1, Me.ToolStripStatusLabel3, Me.rodapeData2, Me.ToolStripStatusLabel6, Me.rodapeTotal, Me.ToolStripStatusLabel2, Me.rodapeOrdenacao, Me.ToolStripStatusLabel4, Me.rodapeCodigoTipoProdutoOuServico})
-        Me.rODAPE.Location = New System.Drawing.Point(0, 422)
-        Me.rODAPE.Name = "rODAPE"
-        Me.rODAPE.Size = New System.Drawing.Size(1081, 22)
-        Me.rODAPE.TabIndex = 3
-        Me.rODAPE.Text = "StatusStrip1"
+        Me.Rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.rodapeData1, Me.ToolStripStatusLabel3, Me.rodapeData2, Me.ToolStripStatusLabel6, Me.rodapeTotal, Me.ToolStripStatusLabel2, Me.rodapeOrdenacao, Me.ToolStripStatusLabel4, Me.rodapeCodigoTipoProdutoOuServico})
+        Me.Rodape.Location = New System.Drawing.Point(0, 422)
+        Me.Rodape.Name = "Rodape"
+        Me.Rodape.Size = New System.Drawing.Size(1081, 22)
+        Me.Rodape.TabIndex = 3
+        Me.Rodape.Text = "StatusStrip1"
         '
         'ToolStripStatusLabel1
         '
@@ -323,8 +323,8 @@ Partial Class F02RelatorioRankingProd
         Me.Panel3.ResumeLayout(False)
         Me.panelCentral.ResumeLayout(False)
         Me.panelCentral.PerformLayout()
-        Me.rODAPE.ResumeLayout(False)
-        Me.rODAPE.PerformLayout()
+        Me.Rodape.ResumeLayout(False)
+        Me.Rodape.PerformLayout()
         Me.Panel2.ResumeLayout(False)
         Me.ResumeLayout(False)
 
@@ -335,7 +335,7 @@ Partial Class F02RelatorioRankingProd
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents panelCentral As System.Windows.Forms.Panel
     Friend WithEvents legendaInformacao As System.Windows.Forms.Label
-    Friend WithEvents rODAPE As System.Windows.Forms.StatusStrip
+    Friend WithEvents Rodape As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodapeData1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel

@@ -72,7 +72,7 @@ Partial Class F17Quarto
         Me.Label5 = New System.Windows.Forms.Label()
         Me.contentorTOPO = New System.Windows.Forms.Panel()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.LEGENDAtOTAL = New System.Windows.Forms.Label()
+        Me.legendaTotal = New System.Windows.Forms.Label()
         Me.contentorPesquisa = New System.Windows.Forms.Panel()
         Me.Panel5 = New System.Windows.Forms.Panel()
         Me.textoPesquisa = New System.Windows.Forms.TextBox()
@@ -532,7 +532,7 @@ Partial Class F17Quarto
         '
         Me.contentorTOPO.BackColor = System.Drawing.Color.WhiteSmoke
         Me.contentorTOPO.Controls.Add(Me.Button2)
-        Me.contentorTOPO.Controls.Add(Me.LEGENDAtOTAL)
+        Me.contentorTOPO.Controls.Add(Me.legendaTotal)
         Me.contentorTOPO.Controls.Add(Me.contentorPesquisa)
         Me.contentorTOPO.Controls.Add(Me.Button1)
         Me.contentorTOPO.Controls.Add(Me.botaoEditar)
@@ -561,16 +561,16 @@ Partial Class F17Quarto
         Me.Button2.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.Button2.UseVisualStyleBackColor = True
         '
-        'LEGENDAtOTAL
+        'legendaTotal
         '
-        Me.LEGENDAtOTAL.BackColor = System.Drawing.Color.Transparent
-        Me.LEGENDAtOTAL.Font = New System.Drawing.Font("Century Gothic", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LEGENDAtOTAL.Location = New System.Drawing.Point(511, 5)
-        Me.LEGENDAtOTAL.Name = "LEGENDAtOTAL"
-        Me.LEGENDAtOTAL.Size = New System.Drawing.Size(181, 29)
-        Me.LEGENDAtOTAL.TabIndex = 409
-        Me.LEGENDAtOTAL.Text = "0"
-        Me.LEGENDAtOTAL.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.legendaTotal.BackColor = System.Drawing.Color.Transparent
+        Me.legendaTotal.Font = New System.Drawing.Font("Century Gothic", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.legendaTotal.Location = New System.Drawing.Point(511, 5)
+        Me.legendaTotal.Name = "legendaTotal"
+        Me.legendaTotal.Size = New System.Drawing.Size(181, 29)
+        Me.legendaTotal.TabIndex = 409
+        Me.legendaTotal.Text = "0"
+        Me.legendaTotal.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'contentorPesquisa
         '
@@ -771,7 +771,7 @@ Partial Class F17Quarto
     Friend WithEvents Column10 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents LEGENDAtOTAL As System.Windows.Forms.Label
+    Friend WithEvents legendaTotal As System.Windows.Forms.Label
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents VerListaDeQuartosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

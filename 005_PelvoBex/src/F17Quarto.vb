@@ -55,7 +55,7 @@ Public Class F17Quarto
         ' rooms listed.
         Dim Quantidade = Me.Tabela2.Rows.Count()
         Dim legenda = "TOTAL: " & Quantidade
-        LEGENDAtOTAL.Text = legenda
+        legendaTotal.Text = legenda
 
         PINTAR_TABELA_INSERCAO()
 

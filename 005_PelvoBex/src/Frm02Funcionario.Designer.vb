@@ -75,7 +75,7 @@ Partial Class Frm02Funcionario
         Me.comboEstadoSalarial = New System.Windows.Forms.ComboBox()
         Me.rodape4 = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabel15 = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.rodapeCodigoCategorifUNCIONARIO = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeCodigoCategoriFuncionario = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel16 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeCodigoFuncao = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel17 = New System.Windows.Forms.ToolStripStatusLabel()
@@ -163,7 +163,7 @@ Partial Class Frm02Funcionario
         Me.rodapeCodigoFuncionario = New System.Windows.Forms.ToolStripStatusLabel()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.textoSalario = New System.Windows.Forms.Label()
-        Me.PAINELfOTO = New System.Windows.Forms.Panel()
+        Me.painelFoto = New System.Windows.Forms.Panel()
         Me.validaFoto = New System.Windows.Forms.Label()
         Me.botaoBuscaFoto = New System.Windows.Forms.LinkLabel()
         Me.FotoFuncionario = New System.Windows.Forms.PictureBox()
@@ -191,7 +191,7 @@ Partial Class Frm02Funcionario
         Me.rodape5.SuspendLayout()
         Me.rodape3.SuspendLayout()
         Me.rodape2.SuspendLayout()
-        Me.PAINELfOTO.SuspendLayout()
+        Me.painelFoto.SuspendLayout()
         CType(Me.FotoFuncionario, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -984,7 +984,7 @@ Partial Class Frm02Funcionario
         '
         'rodape4
         '
-        Me.rodape4.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel15, Me.rodapeCodigoCategorifUNCIONARIO, Me.ToolStripStatusLabel16, Me.rodapeCodigoFuncao, Me.ToolStripStatusLabel17, Me.rodapeFuncaoNaoExiste, Me.ToolStripStatusLabel18, Me.ToolStripStatusLabel19, Me.rodapeBiBom})
+        Me.rodape4.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel15, Me.rodapeCodigoCategoriFuncionario, Me.ToolStripStatusLabel16, Me.rodapeCodigoFuncao, Me.ToolStripStatusLabel17, Me.rodapeFuncaoNaoExiste, Me.ToolStripStatusLabel18, Me.ToolStripStatusLabel19, Me.rodapeBiBom})
         Me.rodape4.Location = New System.Drawing.Point(0, 252)
         Me.rodape4.Name = "rodape4"
         Me.rodape4.Size = New System.Drawing.Size(616, 22)
@@ -997,13 +997,13 @@ Partial Class Frm02Funcionario
         Me.ToolStripStatusLabel15.Size = New System.Drawing.Size(61, 17)
         Me.ToolStripStatusLabel15.Text = "Categoria:"
         '
-        'rodapeCodigoCategorifUNCIONARIO
+        'rodapeCodigoCategoriFuncionario
         '
-        Me.rodapeCodigoCategorifUNCIONARIO.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rodapeCodigoCategorifUNCIONARIO.ForeColor = System.Drawing.Color.Blue
-        Me.rodapeCodigoCategorifUNCIONARIO.Name = "rodapeCodigoCategorifUNCIONARIO"
-        Me.rodapeCodigoCategorifUNCIONARIO.Size = New System.Drawing.Size(36, 17)
-        Me.rodapeCodigoCategorifUNCIONARIO.Text = "Vazio"
+        Me.rodapeCodigoCategoriFuncionario.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rodapeCodigoCategoriFuncionario.ForeColor = System.Drawing.Color.Blue
+        Me.rodapeCodigoCategoriFuncionario.Name = "rodapeCodigoCategoriFuncionario"
+        Me.rodapeCodigoCategoriFuncionario.Size = New System.Drawing.Size(36, 17)
+        Me.rodapeCodigoCategoriFuncionario.Text = "Vazio"
         '
         'ToolStripStatusLabel16
         '
@@ -1741,7 +1741,7 @@ Partial Class Frm02Funcionario
         Me.ContentorDireito.Controls.Add(Me.rodape2)
         Me.ContentorDireito.Controls.Add(Me.Label1)
         Me.ContentorDireito.Controls.Add(Me.textoSalario)
-        Me.ContentorDireito.Controls.Add(Me.PAINELfOTO)
+        Me.ContentorDireito.Controls.Add(Me.painelFoto)
         Me.ContentorDireito.Dock = System.Windows.Forms.DockStyle.Right
         Me.ContentorDireito.Location = New System.Drawing.Point(630, 0)
         Me.ContentorDireito.Name = "ContentorDireito"
@@ -1849,16 +1849,16 @@ Partial Class Frm02Funcionario
         Me.textoSalario.Text = "0,0 KZ"
         Me.textoSalario.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'PAINELfOTO
+        'painelFoto
         '
-        Me.PAINELfOTO.Controls.Add(Me.validaFoto)
-        Me.PAINELfOTO.Controls.Add(Me.botaoBuscaFoto)
-        Me.PAINELfOTO.Controls.Add(Me.FotoFuncionario)
-        Me.PAINELfOTO.Dock = System.Windows.Forms.DockStyle.Top
-        Me.PAINELfOTO.Location = New System.Drawing.Point(0, 0)
-        Me.PAINELfOTO.Name = "PAINELfOTO"
-        Me.PAINELfOTO.Size = New System.Drawing.Size(151, 192)
-        Me.PAINELfOTO.TabIndex = 0
+        Me.painelFoto.Controls.Add(Me.validaFoto)
+        Me.painelFoto.Controls.Add(Me.botaoBuscaFoto)
+        Me.painelFoto.Controls.Add(Me.FotoFuncionario)
+        Me.painelFoto.Dock = System.Windows.Forms.DockStyle.Top
+        Me.painelFoto.Location = New System.Drawing.Point(0, 0)
+        Me.painelFoto.Name = "painelFoto"
+        Me.painelFoto.Size = New System.Drawing.Size(151, 192)
+        Me.painelFoto.TabIndex = 0
         '
         'validaFoto
         '
@@ -1946,7 +1946,7 @@ Partial Class Frm02Funcionario
         Me.rodape3.PerformLayout()
         Me.rodape2.ResumeLayout(False)
         Me.rodape2.PerformLayout()
-        Me.PAINELfOTO.ResumeLayout(False)
+        Me.painelFoto.ResumeLayout(False)
         CType(Me.FotoFuncionario, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 

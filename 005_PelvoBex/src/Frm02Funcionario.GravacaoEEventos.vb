@@ -25,7 +25,7 @@ Partial Public Class Frm02Funcionario
 
         Dim Codigo_Utilizador_Gravar = EU2.USER_NAME
 
-        Dim Codigo_Categoria_Gravar = rodapeCodigoCategorifUNCIONARIO.Text
+        Dim Codigo_Categoria_Gravar = rodapeCodigoCategoriFuncionario.Text
         Dim Funcao_Gravar = rodapeCodigoFuncao.Text
 
         ' The system level is always stored as 1.
@@ -225,7 +225,7 @@ Partial Public Class Frm02Funcionario
             rodapeCodigoDoBanco.Text = eee.Codigo_do_Banco
             textoConta.Text = eee.NumeroDeContaBancaria
             textoIbam.Text = eee.IBAN1
-            rodapeCodigoCategorifUNCIONARIO.Text = eee.CodigoCategoria
+            rodapeCodigoCategoriFuncionario.Text = eee.CodigoCategoria
             rodapeCodigoFuncao.Text = eee.CodigoFuncao
 
             ' The account and IBAN were saved as "Vazio" when empty. They are cleared here so that
@@ -368,7 +368,7 @@ Partial Public Class Frm02Funcionario
     Private Sub ComboCategorias_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboCategorias.SelectedIndexChanged
         Dim Mcf = New CategoriaFuncionario(dalbenia.String_de_Conexao)
         Mcf = cf.BUSCAR_UMA_CATEGORIA_POR_DESIGNACAO(ComboCategorias.Text)
-        rodapeCodigoCategorifUNCIONARIO.Text = Mcf.Codigo_Categoria_Funcionario
+        rodapeCodigoCategoriFuncionario.Text = Mcf.Codigo_Categoria_Funcionario
         rodapeIdadeMaximaCategoria.Text = Mcf.IdadeMaxima
         rodapeIdadeMinimaCategoria.Text = Mcf.IdadeMinima
         VALIDAT_TUDO()

@@ -19,7 +19,7 @@ Partial Class Frm02Funcionario
     Friend WithEvents rodapeTempoMinimo As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel9 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodapeIdadeTempo As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents PAINELfOTO As System.Windows.Forms.Panel
+    Friend WithEvents painelFoto As System.Windows.Forms.Panel
     Friend WithEvents validaFoto As System.Windows.Forms.Label
     Friend WithEvents botaoBuscaFoto As System.Windows.Forms.LinkLabel
     Friend WithEvents FotoFuncionario As System.Windows.Forms.PictureBox
@@ -54,7 +54,7 @@ Partial Class Frm02Funcionario
     Friend WithEvents rodapeIdadeMinimaCategoria As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodape4 As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel15 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents rodapeCodigoCategorifUNCIONARIO As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents rodapeCodigoCategoriFuncionario As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel16 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodapeCodigoFuncao As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents Label21 As System.Windows.Forms.Label

@@ -27,7 +27,7 @@ Partial Class FrmRelatProdEnco
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.panelCentral = New System.Windows.Forms.Panel()
-        Me.rODAPE = New System.Windows.Forms.StatusStrip()
+        Me.Rodape = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeData1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel()
@@ -50,7 +50,7 @@ Partial Class FrmRelatProdEnco
         Me.Panel1.SuspendLayout()
         Me.Panel3.SuspendLayout()
         Me.panelCentral.SuspendLayout()
-        Me.rODAPE.SuspendLayout()
+        Me.Rodape.SuspendLayout()
         Me.Panel2.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
@@ -88,7 +88,7 @@ Partial Class FrmRelatProdEnco
         'panelCentral
         '
         Me.panelCentral.BackColor = System.Drawing.Color.White
-        Me.panelCentral.Controls.Add(Me.rODAPE)
+        Me.panelCentral.Controls.Add(Me.Rodape)
         Me.panelCentral.Controls.Add(Me.legendaInformacao)
         Me.panelCentral.Controls.Add(Me.ReportViewer1)
         Me.panelCentral.Dock = System.Windows.Forms.DockStyle.Fill
@@ -97,14 +97,14 @@ Partial Class FrmRelatProdEnco
         Me.panelCentral.Size = New System.Drawing.Size(697, 354)
         Me.panelCentral.TabIndex = 2
         '
-        'rODAPE
+        'Rodape
         '
-        Me.rODAPE.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.rodapeData1, Me.ToolStripStatusLabel3, Me.rodapeData2, Me.ToolStripStatusLabel6, Me.rodapeTotal, Me.ToolStripStatusLabel2, Me.rodapeOrdenacao, Me.ToolStripStatusLabel4, Me.rodapeTipo, Me.ToolStripStatusLabel5, Me.rodapeUsername})
-        Me.rODAPE.Location = New System.Drawing.Point(0, 332)
-        Me.rODAPE.Name = "rODAPE"
-        Me.rODAPE.Size = New System.Drawing.Size(697, 22)
-        Me.rODAPE.TabIndex = 7
-        Me.rODAPE.Text = "StatusStrip1"
+        Me.Rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.rodapeData1, Me.ToolStripStatusLabel3, Me.rodapeData2, Me.ToolStripStatusLabel6, Me.rodapeTotal, Me.ToolStripStatusLabel2, Me.rodapeOrdenacao, Me.ToolStripStatusLabel4, Me.rodapeTipo, Me.ToolStripStatusLabel5, Me.rodapeUsername})
+        Me.Rodape.Location = New System.Drawing.Point(0, 332)
+        Me.Rodape.Name = "Rodape"
+        Me.Rodape.Size = New System.Drawing.Size(697, 22)
+        Me.Rodape.TabIndex = 7
+        Me.Rodape.Text = "StatusStrip1"
         '
         'ToolStripStatusLabel1
         '
@@ -318,8 +318,8 @@ Partial Class FrmRelatProdEnco
         Me.Panel3.ResumeLayout(False)
         Me.panelCentral.ResumeLayout(False)
         Me.panelCentral.PerformLayout()
-        Me.rODAPE.ResumeLayout(False)
-        Me.rODAPE.PerformLayout()
+        Me.Rodape.ResumeLayout(False)
+        Me.Rodape.PerformLayout()
         Me.Panel2.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
@@ -336,7 +336,7 @@ Partial Class FrmRelatProdEnco
     Friend WithEvents botaoImprimir As System.Windows.Forms.Button
     Friend WithEvents botaoCancelar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents botaoVisualizar As Bunifu.Framework.UI.BunifuThinButton2
-    Friend WithEvents rODAPE As System.Windows.Forms.StatusStrip
+    Friend WithEvents Rodape As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodapeData1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel

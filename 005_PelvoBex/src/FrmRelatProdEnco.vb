@@ -45,7 +45,7 @@ Public Class FrmRelatProdEnco
 
     Private Sub F02RelatVendaAdmin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer appears only when this flag is true.
-        rODAPE.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 
         LISTAR_VENDAS_POR_CLIENTES()
     End Sub
