@@ -41,12 +41,12 @@ Public Class F02PreRelatBalancete2
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim Dia As String = CStr(textoDia1.Text)
-        Dim Mes As String = CStr(textoMes1.Text)
-        Dim Ano As String = CStr(textoAno1.Text)
-        Dim DiaB As String = CStr(textoDia2.Text)
-        Dim MesB As String = CStr(textoMes2.Text)
-        Dim AnoB As String = CStr(textoAno2.Text)
+        Dim Dia As String = textoDia1.Text
+        Dim Mes As String = textoMes1.Text
+        Dim Ano As String = textoAno1.Text
+        Dim DiaB As String = textoDia2.Text
+        Dim MesB As String = textoMes2.Text
+        Dim AnoB As String = textoAno2.Text
 
         Dim DataFim As String
         Dim DataInicio As String

@@ -134,14 +134,14 @@ Public Class FMenuPGC
     Private Sub CARREGAR_SUB_CONTAS_NETOS(ByVal Sub_Conta_Pai50 As String)
         LIMPAR_PAINEL_DE_DETALHES()
         Dim f16 As New Fz09SubContasNeto
-        f16.textoSubContaFilho.Text = CStr(Sub_Conta_Pai50)
+        f16.textoSubContaFilho.Text = Sub_Conta_Pai50
         Panel5.Controls.Add(f16)
 
     End Sub
     Private Sub CARREGAR_SUB_CONTAS_BISNETO_PARANADA(ByVal Sub_Conta_Pai50 As String)
         LIMPAR_PAINEL_DE_DETALHES()
         Dim f16 As New Fz09SubContasNeto
-        f16.textoSubContaFilho.Text = CStr(Sub_Conta_Pai50)
+        f16.textoSubContaFilho.Text = Sub_Conta_Pai50
         f16.tabelaProdutos.DataSource = Nothing
         Panel5.Controls.Add(f16)
     End Sub
@@ -156,12 +156,12 @@ Public Class FMenuPGC
             Case 1
                 CARREGAR_SUB_CONTAS_PAI_DE_UMA_CONTA(CInt(Conta_ou_Sub_Conta50))
             Case 2
-                CARREGAR_SUB_CONTA_FILHO_DEU_UMA_SUB_CONTA_PAI(CStr(Conta_ou_Sub_Conta50))
+                CARREGAR_SUB_CONTA_FILHO_DEU_UMA_SUB_CONTA_PAI(Conta_ou_Sub_Conta50)
             Case 3
-                CARREGAR_SUB_CONTAS_NETOS(CStr(Conta_ou_Sub_Conta50))
+                CARREGAR_SUB_CONTAS_NETOS(Conta_ou_Sub_Conta50)
             Case 4
                 ' The deepest level reuses the grandchild panel with its product grid unbound.
-                CARREGAR_SUB_CONTAS_BISNETO_PARANADA(CStr(Conta_ou_Sub_Conta50))
+                CARREGAR_SUB_CONTAS_BISNETO_PARANADA(Conta_ou_Sub_Conta50)
         End Select
     End Sub
 

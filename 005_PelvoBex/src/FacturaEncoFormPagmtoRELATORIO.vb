@@ -133,7 +133,7 @@ Public Class FacturaEncoFormPagmtoRELATORIO
     Public Shared Function LISTAR_TODOS_KILAPI_DADOS_TESTE(Codigo_Recibo50 As String, CodigoDaMoeda50 As String) As List(Of FacturaEncoFormPagmtoRELATORIO)
 
         Dim novastring2 As String = "<FormasdePagamento><Forma><Codigo>NU</Codigo><Nome>Numerário</Nome><Valor>" & 9000 & "</Valor></Forma><Forma><Codigo>CD</Codigo><Nome>Cartão de Débito</Nome><Valor>" & 3430 & "</Valor></Forma></FormasdePagamento>"
-        Dim novastring1 As String = CType(novastring2, String)
+        Dim novastring1 As String = novastring2
 
         Dim formas_de_pagmto As New List(Of Lanrobex.ModoPgmtoConverter)
 
