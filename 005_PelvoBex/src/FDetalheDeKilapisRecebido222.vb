@@ -11,7 +11,7 @@ Public Class FDetalheDeKilapisRecebido222
     Private Sub PINTAR_TABELA()
     End Sub
 
-    Private Sub CARREGAR_DADOS_DESTE_KILAPI(ByVal cODIGO_DO_kILAPI50 As String)
+    Private Sub CARREGAR_DADOS_DESTE_KILAPI(ByVal Codigo_do_Kilapi50 As String)
 
         Dim nome As String = "Sem Nome"
 
