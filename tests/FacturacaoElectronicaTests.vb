@@ -15,7 +15,7 @@ Public Class FacturacaoElectronicaTests
         Return New LinhaDoDocumentoFE With {.lineNumber = n, .productCode = codigo, .productDescription = "Produto " & codigo,
             .quantity = "3", .unitOfMeasure = "Un", .unitPrice = "114", .unitPriceBase = "100", .debitAmount = "0", .creditAmount = "342",
             .reference = "FT 1", .reason = "nenhum", .referenceItemLineNo = n, .settlementAmount = "42",
-            .taxesNSON = ConverterFE.DE_LISTA_DE_IMPOSTOS_PARA_JSON(impostos)}
+            .taxesJSON = ConverterFE.DE_LISTA_DE_IMPOSTOS_PARA_JSON(impostos)}
     End Function
 
     <Fact>

@@ -58,7 +58,7 @@ Public Class ConverterFE
         Return sb.ToString()
     End Function
     ''' <summary>
-    ''' Returns the "taxes": [...] fragment. It is stored as text in LinhaDoDocumentoFE.taxesNSON
+    ''' Returns the "taxes": [...] fragment. It is stored as text in LinhaDoDocumentoFE.taxesJSON
     ''' and inserted as is by DE_LISTA_DE_PRODUTOS_PARA_JSON, which supplies the comma after it.
     ''' Nothing or an empty list yields an empty array.
     ''' </summary>
@@ -229,10 +229,10 @@ Public Class ConverterFE
             ' referenceInfo opens a nested object closed by Linha7. Its last key,
             ' referenceItemLineNo, carries no trailing comma.
             Linha3 = """referenceInfo"": {" + vbCrLf
-            ' taxesNSON must already hold a complete "taxes": [...] fragment; only the comma after
+            ' taxesJSON must already hold a complete "taxes": [...] fragment; only the comma after
             ' it is added here. If it is empty, this comma follows the one that closes
             ' referenceInfo, and the line object stops being valid JSON.
-            LinhaStringDoObjecto = p.taxesNSON & "," & vbCrLf
+            LinhaStringDoObjecto = p.taxesJSON & "," & vbCrLf
             Linha4 = """reference"": " + """" + p.reference + """," + vbCrLf
             Linha5 = """reason"": " + """" + p.reason + """," + vbCrLf
             Linha6 = """referenceItemLineNo"": " + """" + p.referenceItemLineNo + """" + vbCrLf

@@ -75,10 +75,10 @@ Public Class DadosFEParaTestes
         linha1.referenceInfoREFERENCE = "string"
         linha1.reason = "string"
         linha1.referenceItemLineNo = "string"
-        ' taxesNSON receives the already rendered "taxes": [...] text, not the list.
+        ' taxesJSON receives the already rendered "taxes": [...] text, not the list.
         ' DE_LISTA_DE_PRODUTOS_PARA_JSON inserts it as is, so it must be filled before the line is
         ' converted.
-        linha1.taxesNSON = ConverterFE.DE_LISTA_DE_IMPOSTOS_PARA_JSON(lista_de_Impostos1)
+        linha1.taxesJSON = ConverterFE.DE_LISTA_DE_IMPOSTOS_PARA_JSON(lista_de_Impostos1)
 
         linha1.settlementAmount = "string"
         lista_de_linhas.Add(linha1)

@@ -21,7 +21,7 @@ Public Class LinhaDoDocumentoFE
     ''' <summary>
     ''' Typed Object; nothing in this class keeps it in step with taxes.
     ''' </summary>
-    Public Property taxesNSON As Object
+    Public Property taxesJSON As Object
     Public Property settlementAmount As String
 
 End Class

@@ -254,7 +254,7 @@ Public Class DadosFE
             Dim listaDeImpostos As New List(Of FacturacaoElectronica.TaxaDoProduto)
             listaDeImpostos.Add(impostoDoProdutao)
 
-            producto.taxesNSON = ConverterFE.DE_LISTA_DE_IMPOSTOS_PARA_JSON(listaDeImpostos)
+            producto.taxesJSON = ConverterFE.DE_LISTA_DE_IMPOSTOS_PARA_JSON(listaDeImpostos)
 
             LinhoDocumento.Add(producto)
 
