@@ -7,10 +7,10 @@ Public Class TorvalorTests
 
     <Fact>
     Public Sub SenhaRejeitaCaracteresEstranhosEClassificaAsOutras()
-        Assert.Equal("Média", New Senha("abc123").tEXTO_SE_EH_FORTE_OU_NAO)
+        Assert.Equal("Média", New Senha("abc123").Texto_se_eh_forte_ou_nao)
         Dim comAspa As New Senha("abc'123")
         Assert.False(comAspa.E_SENHA_ACCEITAVEL)
-        Assert.Equal("Inválida", comAspa.tEXTO_SE_EH_FORTE_OU_NAO)
+        Assert.Equal("Inválida", comAspa.Texto_se_eh_forte_ou_nao)
     End Sub
 
     <Fact>

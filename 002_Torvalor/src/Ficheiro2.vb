@@ -31,7 +31,7 @@ Public Class Ficheiro2
     End Function
 
 
-    Public Shared Sub GRAVAR_FICHEIRO(ByVal Caminho80 As String, ByVal tEXTO_POR_GRAVAR50 As String)
+    Public Shared Sub GRAVAR_FICHEIRO(ByVal Caminho80 As String, ByVal Texto_por_gravar50 As String)
 
         ' FileMode.Create replaces any existing content or creates the file.
         Dim FS As FileStream = New FileStream(Caminho80, FileMode.Create, FileAccess.ReadWrite)
@@ -41,7 +41,7 @@ Public Class Ficheiro2
         SW.Flush()
         SW.BaseStream.Seek(0, SeekOrigin.Begin)
 
-        SW.Write(tEXTO_POR_GRAVAR50)
+        SW.Write(Texto_por_gravar50)
         SW.Flush()
         SW.Close()
         MessageBox.Show("GRAVADO COM SUCESSO!")

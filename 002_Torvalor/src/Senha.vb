@@ -6,7 +6,7 @@ Imports Torvalor.Validar
 Public Class Senha
 
     Public Property E_SENHA_ACCEITAVEL As Boolean
-    Public Property tEXTO_SE_EH_FORTE_OU_NAO As String
+    Public Property Texto_se_eh_forte_ou_nao As String
     Public Property Comprimento As Integer
     Public Property Diversidade As Integer
     Public Property Totalidade As Integer
@@ -78,27 +78,27 @@ Public Class Senha
                 ' Muito Fraca. Every band, even the lowest, marks the password acceptable.
                 If Pontuação_Final_da_senha_do_funcionario > 20 Then
                     Me.E_SENHA_ACCEITAVEL = True
-                    Me.tEXTO_SE_EH_FORTE_OU_NAO = "Muito Forte"
+                    Me.Texto_se_eh_forte_ou_nao = "Muito Forte"
                     Me.Cor_da_Senha = Color.Purple
                 ElseIf Pontuação_Final_da_senha_do_funcionario > 14 Then
                     Me.E_SENHA_ACCEITAVEL = True
-                    Me.tEXTO_SE_EH_FORTE_OU_NAO = "Forte"
+                    Me.Texto_se_eh_forte_ou_nao = "Forte"
                     Me.Cor_da_Senha = Color.Blue
                 ElseIf Pontuação_Final_da_senha_do_funcionario > 9 Then
                     Me.E_SENHA_ACCEITAVEL = True
-                    Me.tEXTO_SE_EH_FORTE_OU_NAO = "Média"
+                    Me.Texto_se_eh_forte_ou_nao = "Média"
                     Me.Cor_da_Senha = Color.Green
                 ElseIf Pontuação_Final_da_senha_do_funcionario > 5 Then
                     Me.E_SENHA_ACCEITAVEL = True
-                    Me.tEXTO_SE_EH_FORTE_OU_NAO = "Fraca"
+                    Me.Texto_se_eh_forte_ou_nao = "Fraca"
                     Me.Cor_da_Senha = Color.Red
                 ElseIf Pontuação_Final_da_senha_do_funcionario >= 1 Then
                     Me.E_SENHA_ACCEITAVEL = True
-                    Me.tEXTO_SE_EH_FORTE_OU_NAO = "Muito Fraca"
+                    Me.Texto_se_eh_forte_ou_nao = "Muito Fraca"
                     Me.Cor_da_Senha = Color.Red
                 Else
                     Me.E_SENHA_ACCEITAVEL = True
-                    Me.tEXTO_SE_EH_FORTE_OU_NAO = "Vazio"
+                    Me.Texto_se_eh_forte_ou_nao = "Vazio"
                     Me.Cor_da_Senha = Color.Red
                 End If
             Else
@@ -106,7 +106,7 @@ Public Class Senha
                 Me.Comprimento = 0
                 Me.Totalidade = 0
                 Me.E_SENHA_ACCEITAVEL = False
-                Me.tEXTO_SE_EH_FORTE_OU_NAO = "Inválida"
+                Me.Texto_se_eh_forte_ou_nao = "Inválida"
                 Me.Cor_da_Senha = Color.Red
             End If
         Else
@@ -114,7 +114,7 @@ Public Class Senha
             Me.Comprimento = 0
             Me.Totalidade = 0
             Me.E_SENHA_ACCEITAVEL = False
-            Me.tEXTO_SE_EH_FORTE_OU_NAO = "Inválida"
+            Me.Texto_se_eh_forte_ou_nao = "Inválida"
             Me.Cor_da_Senha = Color.Red
         End If
     End Sub

@@ -110,7 +110,7 @@ Public Class F01AlterarSenha
         Dim SenhaNova = New Torvalor.Senha(senha)
 
 
-        legendaValidaSenha.Text = SenhaNova.tEXTO_SE_EH_FORTE_OU_NAO
+        legendaValidaSenha.Text = SenhaNova.Texto_se_eh_forte_ou_nao
         legendaValidaSenha.ForeColor = SenhaNova.Cor_da_Senha
 
         If SenhaNova.E_SENHA_ACCEITAVEL Then

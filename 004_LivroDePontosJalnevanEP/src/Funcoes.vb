@@ -140,7 +140,7 @@ Public Class Funcoes
         Return If(TODOS > 0, True, False)
     End Function
 
-    Public Shared Function BUSCAR_UM_ATRIBUTO_DE_UM_FUNCIONARIO_CODIGO_DE_ASSINATURA(aTRIBUTO50 As String, Codigo_DE_ASSINATURA50 As String) As String
+    Public Shared Function BUSCAR_UM_ATRIBUTO_DE_UM_FUNCIONARIO_CODIGO_DE_ASSINATURA(Atributo50 As String, Codigo_DE_ASSINATURA50 As String) As String
         Dim CmdText As String
         Dim Dec As OleDbConnection = New OleDbConnection()
         Dim Cmd As OleDbCommand = New OleDbCommand()
@@ -149,8 +149,8 @@ Public Class Funcoes
         Dec.Open()
 
         ' The column name goes into the SQL text because a parameter can carry only a value, not
-        ' an identifier. aTRIBUTO50 must name a column of tb02Funcionarios.
-        CmdText = "SELECT " & aTRIBUTO50 & " FROM tb02Funcionarios WHERE CodigoDeAssinatura = ?"
+        ' an identifier. Atributo50 must name a column of tb02Funcionarios.
+        CmdText = "SELECT " & Atributo50 & " FROM tb02Funcionarios WHERE CodigoDeAssinatura = ?"
         CmdText = CmdText
         Cmd.CommandText = CmdText
         Cmd.CommandType = CommandType.Text

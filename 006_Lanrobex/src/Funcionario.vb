@@ -1520,10 +1520,10 @@ Public Class Funcionario
     End Function
 
     ''' <summary>
-    ''' aTRIBUTO50 is spliced in as the column name because a column name cannot be a parameter. It
+    ''' Atributo50 is spliced in as the column name because a column name cannot be a parameter. It
     ''' must be a text column of tb02Funcionarios, and only the signature code is bound.
     ''' </summary>
-    Public Function BUSCAR_UM_ATRIBUTO_DE_UM_FUNCIONARIO_CODIGO_DE_ASSINATURA(aTRIBUTO50 As String, Codigo_DE_ASSINATURA50 As String) As String
+    Public Function BUSCAR_UM_ATRIBUTO_DE_UM_FUNCIONARIO_CODIGO_DE_ASSINATURA(Atributo50 As String, Codigo_DE_ASSINATURA50 As String) As String
         Dim Conexao As New OleDbConnection
         Dim Tabela_Funcionarios As New System.Data.OleDb.OleDbCommand
         Dim SQL As String
@@ -1533,7 +1533,7 @@ Public Class Funcionario
         Conexao.ConnectionString = Me.String_de_conexao_local
         Conexao.Open()
 
-        SQL = "SELECT " & aTRIBUTO50 & " FROM tb02Funcionarios WHERE CodigoDeAssinatura = ?"
+        SQL = "SELECT " & Atributo50 & " FROM tb02Funcionarios WHERE CodigoDeAssinatura = ?"
         SQL = SQL
 
         Tabela_Funcionarios.CommandText = SQL

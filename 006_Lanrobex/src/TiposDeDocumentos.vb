@@ -516,14 +516,14 @@ Public Class TiposDeDocumentos
         Return Nome
     End Function
 
-    Public Function LISTAR_UM_ATRIBUTO_STRING(aTRIBUTO50 As String) As List(Of String)
+    Public Function LISTAR_UM_ATRIBUTO_STRING(Atributo50 As String) As List(Of String)
         '------------
         Dim objConexao As New OleDbConnection
         Dim objCmd As New OleDbCommand
         objConexao.ConnectionString = String_de_conexao_local80
         objConexao.Open()
         '---------------
-        Dim Comando_a_ser_executado As String = "SELECT distiNct " & aTRIBUTO50 & " FROM tb100TiposDocAGT"
+        Dim Comando_a_ser_executado As String = "SELECT distiNct " & Atributo50 & " FROM tb100TiposDocAGT"
         objCmd.CommandText = Comando_a_ser_executado
         objCmd.CommandType = CommandType.Text
         objCmd.Connection = objConexao

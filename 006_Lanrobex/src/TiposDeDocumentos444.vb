@@ -659,10 +659,10 @@ Public Class TiposDeDocumentos444
     ''' LISTAR_UM_ATRIBUTO_STRING
     ''' Usado nos dropdownlist
     ''' </summary>
-    ''' <param name="aTRIBUTO50"></param>
+    ''' <param name="Atributo50"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function LISTAR_UM_ATRIBUTO_STRING(ByVal aTRIBUTO50 As String) As List(Of String)
+    Public Function LISTAR_UM_ATRIBUTO_STRING(ByVal Atributo50 As String) As List(Of String)
 
         Dim Conexao_local As New OleDbConnection
         Dim Comando_local As New OleDbCommand
@@ -671,9 +671,9 @@ Public Class TiposDeDocumentos444
 
         Conexao_local.ConnectionString = String_de_conexao_local80
         Conexao_local.Open()
-        ' aTRIBUTO50 goes into the SQL text as is, so it must be a column name of
+        ' Atributo50 goes into the SQL text as is, so it must be a column name of
         ' tb100TiposDocAGT. Excluded types are included, and DISTINCT removes repeated values.
-        Instrucao_SQL_A_UTILIZAR = "SELECT distiNct " & aTRIBUTO50 & " FROM tb100TiposDocAGT"
+        Instrucao_SQL_A_UTILIZAR = "SELECT distiNct " & Atributo50 & " FROM tb100TiposDocAGT"
 
         Comando_local.CommandText = Instrucao_SQL_A_UTILIZAR
         Comando_local.CommandType = CommandType.Text

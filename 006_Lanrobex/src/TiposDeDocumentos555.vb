@@ -540,18 +540,18 @@ Public Class TiposDeDocumentos555
         Return Result
     End Function
 
-    Public Function LISTAR_UM_ATRIBUTO_STRING(ByVal aTRIBUTO50 As String) As List(Of String)
+    Public Function LISTAR_UM_ATRIBUTO_STRING(ByVal Atributo50 As String) As List(Of String)
         Dim NomeColuna30 As String = Nothing
         For Each Coluna As String In Colunas_da_tabela
             ' Matching trims and ignores case, so " designacao " resolves to "Designacao". Nothing
             ' is treated as "", matches no column and ends in the ArgumentException.
-            If String.Equals(Coluna, If(aTRIBUTO50, "").Trim(), StringComparison.OrdinalIgnoreCase) Then
+            If String.Equals(Coluna, If(Atributo50, "").Trim(), StringComparison.OrdinalIgnoreCase) Then
                 NomeColuna30 = Coluna
                 Exit For
             End If
         Next
         If NomeColuna30 Is Nothing Then
-            Throw New ArgumentException("Atributo desconhecido: " & aTRIBUTO50, "aTRIBUTO50")
+            Throw New ArgumentException("Atributo desconhecido: " & Atributo50, "Atributo50")
         End If
         Dim BDConexao As New OleDb.OleDbConnection
         Dim CMD As New OleDb.OleDbCommand
