@@ -500,10 +500,10 @@ Public Class ConverterFE
         LinhaSoftwareValidationNumber = """softwareValidationNumber"": " + """" + CABECALHO.softwareValidationNumber + """" + vbCrLf
         ' Closes softwareInfoDetail. The comma is needed because jwsSoftwareSignature follows
         ' inside softwareInfo.
-        LinhaClosingSoftwareInfoDetail = "},".ToString + vbCrLf
+        LinhaClosingSoftwareInfoDetail = "}," + vbCrLf
         LinhaJwsSoftwareSignature = """jwsSoftwareSignature"": " + """" + CABECALHO.jwsSoftwareSignature + """" + vbCrLf
         ' Closes softwareInfo, so numberOfEntries follows at the top level.
-        LinhaClosingSoftwareInfoAndJwsSSignature = "},".ToString + vbCrLf
+        LinhaClosingSoftwareInfoAndJwsSSignature = "}," + vbCrLf
         ' Ends with a comma because the documents fragment is appended right after it.
         LinhaNumeroDeDocumentos = """numberOfEntries"": " + """" + CABECALHO.numberOfEntries + """," + vbCrLf
 
@@ -567,9 +567,9 @@ Public Class ConverterFE
         LinhaProductID = """productId"":" + """" + CABECALHO.productId + """," + vbCrLf
         LinhaProductVersion = """productVersion"": " + """" + CABECALHO.productVersion + """," + vbCrLf
         LinhaSoftwareValidationNumber = """softwareValidationNumber"": " + """" + CABECALHO.softwareValidationNumber + """" + vbCrLf
-        LinhaClosingSoftwareInfoDetail = "},".ToString + vbCrLf
+        LinhaClosingSoftwareInfoDetail = "}," + vbCrLf
         LinhaJwsSoftwareSignature = """jwsSoftwareSignature"": " + """" + CABECALHO.jwsSoftwareSignature + """" + vbCrLf
-        LinhaClosingSoftwareInfoAndJwsSSignature = "},".ToString + vbCrLf
+        LinhaClosingSoftwareInfoAndJwsSSignature = "}," + vbCrLf
         LinhaNumeroDeDocumentos = """numberOfEntries"": " + """" + CABECALHO.numberOfEntries + """," + vbCrLf
 
         TUDO1 = LinhaVersaoSchemaVersion + LinhaSubmissionUUID + LinhaTaxRegistrationNumber + LinhaTimestamp
@@ -583,9 +583,7 @@ Public Class ConverterFE
         Dim LinhaAlfa As String
         LinhaCloserFechaLista = "]" + vbCrLf
         LinhaAlfa = "{" + vbCrLf + """Menata""" + ": " + """" + CABECALHO.schemaVersion + """" + vbCrLf + "}"
-        Dim cunha As String
-        cunha = LinhaAlfa + vbCrLf
-        JuntaDocumentos = cunha
+        JuntaDocumentos = LinhaAlfa + vbCrLf
         documentos = TODOS_DOCUMENTOS_EM_JSON + JuntaDocumentos + LinhaCloserFechaLista
         TUDO222 = TUDO22 + documentos
 

@@ -5,18 +5,14 @@ Public Module Tempo
     ''' date throw InvalidCastException.
     ''' </summary>
     Public Function CONVERTER_DE_PARCELAS_PARA_DATA_HORA(ByVal Dia50 As Integer, ByVal Mes50 As Integer, ByVal Ano50 As Integer, ByVal Hora50 As Integer, ByVal Minuto50 As Integer, ByVal Segundo50 As Integer) As Date
-        Dim RESULTADO As Date
         Dim T As String
         T = Dia50 & "-" & Mes50 & "-" & Ano50 & " " & Hora50 & ":" & Minuto50 & ":" & Segundo50
-        RESULTADO = T
-        Return RESULTADO
+        Return T
     End Function
     Public Function CONVERTER_DE_PARCELAS_PARA_DATA_HORA2(ByVal Data50 As Date, ByVal Hora50 As Integer, ByVal Minuto50 As Integer, ByVal Segundo50 As Integer) As Date
-        Dim RESULTADO As Date
         Dim T As String
         T = Data50.Day & "-" & Data50.Month & "-" & Data50.Year & " " & Hora50 & ":" & Minuto50 & ":" & Segundo50
-        RESULTADO = T
-        Return RESULTADO
+        Return T
     End Function
     ''' <summary>
     ''' Returns True when VB's String-to-Date conversion succeeds under the current culture. Any
@@ -98,8 +94,7 @@ Public Class Temporizador
         Dim NUMEROS_DOS_DIAS As New List(Of Date)
         For G = 1 To 31
             Try
-                Dim t As Date = New Date(Ano50, Mes50, G)
-                NUMEROS_DOS_DIAS.Add(t)
+                NUMEROS_DOS_DIAS.Add(New Date(Ano50, Mes50, G))
             Catch ex As Exception
             End Try
         Next
