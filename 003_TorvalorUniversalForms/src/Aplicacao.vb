@@ -56,8 +56,7 @@ Public Class Aplicacao
     ''' </summary>
     Public Shared Function ACTUALIZAR_CODIGO_DO_MOMENTO(ByVal Valor50 As String) As Boolean
 
-        Dim Actualizado = ACTUALIZAR_UMA_VARIAVEL_STRING_DO_SISTEMA("CodigoDoMomento", Valor50)
-        Return Actualizado
+        Return ACTUALIZAR_UMA_VARIAVEL_STRING_DO_SISTEMA("CodigoDoMomento", Valor50)
     End Function
 
     ''' <summary>
@@ -103,8 +102,7 @@ Public Class Aplicacao
     ''' </summary>
     Public Shared Function BUSCAR_CODIGO_DO_MOMENTO() As String
 
-        Dim Resposta = BUSCAR_VALOR_DE_UMA_VARIAVEL_DO_SISTEMA("CodigoDoMomento")
-        Return Resposta
+        Return BUSCAR_VALOR_DE_UMA_VARIAVEL_DO_SISTEMA("CodigoDoMomento")
 
     End Function
 
