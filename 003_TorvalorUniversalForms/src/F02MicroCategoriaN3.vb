@@ -58,10 +58,10 @@ Public Class F02MicroCategoriaN3
                     End If
                 Else
 
-                    Dim Activo11 As Boolean = selectorEspiracao.Checked
+                    Dim Expira11 As Boolean = selectorEspiracao.Checked
                     Dim Designacao11 As String = textoDesignacao.Text
                     Dim categ As New CategoriaProdutos22(rodapeStringDeConexao.Text)
-                    Dim CategoriaAdicionada As String = categ.ADICIONAR1(Designacao11, "Sem Comentário", Activo11, COD_Super_Cat)
+                    Dim CategoriaAdicionada As String = categ.ADICIONAR1(Designacao11, "Sem Comentário", Expira11, COD_Super_Cat)
 
                     ' An empty returned string means the category was not added.
                     If CategoriaAdicionada.Length > 0 Then

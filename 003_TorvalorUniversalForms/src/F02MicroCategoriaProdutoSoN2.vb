@@ -24,7 +24,7 @@ Public Class F02MicroCategoriaProdutoSoN2
 #Region "CADASTRAR NOVOS PRODUTOS"
     Private Sub CADASTRAR_OU_ACTUALIZAR()
         Dim nomeDaCategoria As String = Me.textoDesignacao.Text
-        Dim idUsuario As String = "0"
+        Dim codigoSuperCategoria As String = "0"
         Dim destino_categoria As Boolean
 
         ' Only an empty name and a name of exactly one space are rejected here.
@@ -45,7 +45,7 @@ Public Class F02MicroCategoriaProdutoSoN2
                                                                        Me.textoDesignacao.Text,
                                                                        "Sem comentário",
                                                                        estado,
-                                                                       idUsuario)
+                                                                       codigoSuperCategoria)
 
                     If operacao_actualizar_categoria = True Then
                         Dim mensagem As String = "CATEGORIA ACTUALIZADA COM SUCESSO!"
@@ -57,7 +57,7 @@ Public Class F02MicroCategoriaProdutoSoN2
                         MessageBox.Show(mensagem, "Controlo de segurança", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 Else
-                    Dim esperar As Boolean = Me.selectorEspiracao.Checked
+                    Dim expira As Boolean = Me.selectorEspiracao.Checked
                     Dim nomeProvisorio As String = Me.textoDesignacao.Text
 
                     Dim cadastrar As New CategoriaProdutos22(Me.rodapeStringDeConexao.Text)
@@ -66,8 +66,8 @@ Public Class F02MicroCategoriaProdutoSoN2
                     ' insert.
                     operacao_Cadastrar_categoria = cadastrar.ADICIONAR1(nomeProvisorio,
                                                                         "Sem Comentário",
-                                                                        esperar,
-                                                                        idUsuario)
+                                                                        expira,
+                                                                        codigoSuperCategoria)
                     'Verificando se a operação acima foi sucedida com sucesso.
                     If operacao_Cadastrar_categoria.Length > 0 Then
                         Dim mensagem As String = "CATEGORIA ADICIONADA COM SUCESSO!"

@@ -142,12 +142,12 @@ Public Class F03UnidadeProduto
 
         If Tabela.SelectedCells(0).ColumnIndex = Coluna_do_Botao_de_editar Then
             Dim codigo_no_grid As String = Tabela.Rows(IndiceLinha).Cells(1).Value.ToString 'buscar o código na coluna determinada
-            ' Cell 2 holds the designation, not the abbreviation. The standard-unit test compares
-            ' it, case-insensitive, with UN, UNIDADE and UNIDADES, and also blocks code "0".
-            Dim abreviatura_no_grid As String = Tabela.Rows(IndiceLinha).Cells(2).Value.ToString 'buscar a designação na coluna determinada
+            ' The standard-unit test compares the designation, case-insensitive, with UN, UNIDADE
+            ' and UNIDADES, and also blocks code "0".
+            Dim designacao_no_grid As String = Tabela.Rows(IndiceLinha).Cells(2).Value.ToString 'buscar a designação na coluna determinada
 
             'Não se pode editar a unidade padrão
-            If UCase(abreviatura_no_grid) <> "UN" And UCase(abreviatura_no_grid) <> "UNIDADE" And UCase(abreviatura_no_grid) <> "UNIDADES" And codigo_no_grid <> "0" Then
+            If UCase(designacao_no_grid) <> "UN" And UCase(designacao_no_grid) <> "UNIDADE" And UCase(designacao_no_grid) <> "UNIDADES" And codigo_no_grid <> "0" Then
                 Dim designacao_no_grid_texto As String = Tabela.Rows(IndiceLinha).Cells(Coluna_do_Botao_de_excluir).Value.ToString
 
                 '...IR ALTERAR ESTA UNIDADE. Preenchê-la para alteração
@@ -163,13 +163,12 @@ Public Class F03UnidadeProduto
                 MessageBox.Show(MyMessage, "Controlo de segurança", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         ElseIf Tabela.SelectedCells(0).ColumnIndex = Coluna_do_Botao_de_excluir Then
-            Dim codigo_numerico_da_UnidadeString As String
+            Dim total_de_produtos_ligados As String
 
-            codigo_numerico_da_UnidadeString = Tabela.Rows(IndiceLinha).Cells(7).Value 'total de produtos ligados à unidade
+            total_de_produtos_ligados = Tabela.Rows(IndiceLinha).Cells(7).Value 'total de produtos ligados à unidade
 
-            ' Cell 7 is the linked-product count, not a code. Deletion is offered only when the
-            ' count is 0 or less.
-            If CDbl(codigo_numerico_da_UnidadeString) <= 0 Then 'neste caso, excluir a unidade em questão.
+            ' Deletion is offered only when the linked-product count is 0 or less.
+            If CDbl(total_de_produtos_ligados) <= 0 Then 'neste caso, excluir a unidade em questão.
                 Dim codigo_no_grid As String = Tabela.Rows(IndiceLinha).Cells(1).Value.ToString
 
                 If MessageBox.Show("Tem certeza de que deseja excluir esta unidade?", "Confirmação de eliminação", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
@@ -192,7 +191,7 @@ Public Class F03UnidadeProduto
                 '   Portanto, não pode ser excluída.
 
                 Dim MyMessage As String
-                MyMessage = "Esta unidade possui (" & codigo_numerico_da_UnidadeString & ") produto (s) ligado (s) à ela!"
+                MyMessage = "Esta unidade possui (" & total_de_produtos_ligados & ") produto (s) ligado (s) à ela!"
                 MyMessage += vbCrLf & "Portanto, não pode ser excluída. Ou remova primeito o (s) produto (s) desta categoria."
                 MessageBox.Show(MyMessage, "Controlo de segurança", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
