@@ -28,7 +28,7 @@ Public Class RetencaoNaFonte
     ''' <summary>
     ''' The names, of the active categories only when SoActivas50 is True.
     ''' </summary>
-    Public Shared Function LISTAR_NOMES_TODAS_FUNCOES(ByVal String_de_conexao50 As String, ByVal SoActivas50 As Boolean) As List(Of String)
+    Public Shared Function LISTAR_NOMES_TODAS_RETENCOES(ByVal String_de_conexao50 As String, ByVal SoActivas50 As Boolean) As List(Of String)
         Return LISTAR(String_de_conexao50, If(SoActivas50, " WHERE Activo = True", "")).Select(Function(R) R.Designacao).ToList()
     End Function
 

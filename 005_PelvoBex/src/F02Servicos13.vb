@@ -313,7 +313,7 @@ Public Class F02Servicos13
         ' from the database.
         comboCategoriaIPU.Items.Clear()
         Dim categorias As New List(Of String)
-        categorias = Torvalor.UniversalForms.RetencaoNaFonte.LISTAR_NOMES_TODAS_FUNCOES(dalbenia.String_de_Conexao, True)
+        categorias = Torvalor.UniversalForms.RetencaoNaFonte.LISTAR_NOMES_TODAS_RETENCOES(dalbenia.String_de_Conexao, True)
         For Each ts As String In categorias
             comboCategoriaIPU.Items.Add(ts)
         Next
