@@ -76,9 +76,9 @@ Public Class FrmMenuRetencao
     ''' <summary>
     ''' The edit panel and the top toolbar are never shown together.
     ''' </summary>
-    Private Sub MOSTRAR_ESCONDER(Codigo50 As Boolean)
-        contentorCentralCONTEUDO.Visible = Codigo50
-        contentorTOPO.Visible = Not (Codigo50)
+    Private Sub MOSTRAR_ESCONDER(Mostrar50 As Boolean)
+        contentorCentralCONTEUDO.Visible = Mostrar50
+        contentorTOPO.Visible = Not (Mostrar50)
     End Sub
 
     Private Sub GRAVAR()
