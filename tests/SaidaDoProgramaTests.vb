@@ -14,7 +14,7 @@ Public Class SaidaDoProgramaTests
                            (GetType(PelvoBex.FrmCaixaFechada), "Button1_Click"), (GetType(PelvoBex.F00Empresa1), "SAIR_DO_APLICATIVO"),
                            (GetType(PelvoBex.F00EmpresaSimplifica), "SAIR_DO_APLICATIVO"), (GetType(PelvoBex.F000FaltaACCESS), "botaoSair_Click"),
                            (GetType(PelvoBex.F000PrimeiraCONEXAO), "botaoSair_Click"), (GetType(PelvoBex.F000021_UPGRADE), "botaoNovo_Click"),
-                           (GetType(LivroDePontosJalnevanEP.F000LOGIN), "ABRIR_FORMULARIO_DE_ASSINATURA"), (GetType(LivroDePontosJalnevanEP.Frm100Bnaco), "botaoSair_Click"),
+                           (GetType(LivroDePontosJalnevanEP.F000LOGIN), "SAIR_DO_APLICATIVO"), (GetType(LivroDePontosJalnevanEP.Frm100Bnaco), "botaoSair_Click"),
                            (GetType(PelvoBex.ControladorDeCaixa), "SAIR_DO_APLICATIVO")}
             Dim Metodo As MethodInfo = Saida.Item1.GetMethod(Saida.Item2, BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
             Dim Chamados As List(Of String) = RHLivroMotoristasTests.MetodosChamados(Metodo)

@@ -4,7 +4,7 @@ Imports Torvalor
 
 Public Class F000LOGIN
 
-    Private Sub ABRIR_FORMULARIO_DE_ASSINATURA()
+    Private Sub SAIR_DO_APLICATIVO()
 
         ' Only Yes ends the application; No leaves the sign-in screen open.
         If MessageBox.Show("Tem certeza de que deseja fechar a aplicação?",
@@ -146,7 +146,7 @@ Public Class F000LOGIN
         End If
     End Sub
     Private Sub BunifuThinButton21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BunifuThinButton21.Click
-        ABRIR_FORMULARIO_DE_ASSINATURA()
+        SAIR_DO_APLICATIVO()
     End Sub
 
     Private Sub textoSenha_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles textoSenha.KeyPress

@@ -1,14 +1,14 @@
 Imports Lanrobex
 Public Class F000LOGIN_TESTE
 
-    '<=========================ABRIR_FORMULARIO_DE_ASSINATURA=========================>
+    '<=========================SAIR_DO_APLICATIVO=========================>
 
 
     ''' <summary>
     ''' Pede confirmação ao usuário e fecha a aplicação
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub ABRIR_FORMULARIO_DE_ASSINATURA()
+    Private Sub SAIR_DO_APLICATIVO()
         Dim resposta As DialogResult
         resposta = MessageBox.Show("Tem certeza de que deseja fechar a aplicação?",
                                    "JALNEVAN/Confirmação de saída!",
