@@ -168,11 +168,10 @@ Public Class F000LOGIN
 
     Private Sub FrmAssinaturaDigital00_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
-        Dim Caminho_do_servidor As String = rodapeCaminhoDoServidor.Text
         ' Must run before any sign-in. Every data object in ENTAR_PARA_ASSINATURA_SO is built from
         ' dalbenia.String_de_Conexao and dalbenia's settings. The path comes from the public
         ' footer label, so any value set on it before Load is what gets used.
-        dalbenia.INICIAR1222222(Caminho_do_servidor)
+        dalbenia.INICIAR1222222(rodapeCaminhoDoServidor.Text)
 
         Dim PERMISSAO_RUBRICAR = dalbenia.Eu_posso_rubricar10
     End Sub

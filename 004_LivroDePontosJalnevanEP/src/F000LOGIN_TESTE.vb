@@ -156,10 +156,9 @@ Public Class F000LOGIN_TESTE
 
     Private Sub FrmAssinaturaDigital00_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
-        Dim v As String = rodapeCaminhoDoServidor.Text
         ' Runs before the first sign-in attempt and receives the footer's text, which is "Vazio"
         ' unless something has changed it.
-        INICIAR1222222(v)
+        INICIAR1222222(rodapeCaminhoDoServidor.Text)
     End Sub
 
 
