@@ -11,7 +11,7 @@ Public Class F000TESTE
     ''' </summary>
     Private Sub MOSTRAR_DATA()
         Dim Hour, minutos, segundos As String
-        Dim DIA_Numerico, DIA_Comp, MES_comp, DiaDaSemana, DIA_Letras As String
+        Dim DIA_Numerico, DIA_Comp, MES_comp, DiaDaSemana, MES_Letras As String
         Dim ANO, DataLEtras, HoraLetras, TudoJunto As String
 
         Dim agora As Date = Now
@@ -23,11 +23,10 @@ Public Class F000TESTE
         Dim ljm As Lanrobex.Lumingo = New Lanrobex.Lumingo(Now.Date, True)
         DiaDaSemana = ljm.Nome_do_Dia
         MES_comp = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Month, 2)
-        ' DIA_Letras holds the name looked up from the month number, not from the day.
-        DIA_Letras = Torvalor.Soldevan.BUSCAR_NOME_APARTIR_DO_NUMERO(Now.Month)
+        MES_Letras = Torvalor.Soldevan.BUSCAR_NOME_APARTIR_DO_NUMERO(Now.Month)
         ANO = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Year, 2)
 
-        DataLEtras = DiaDaSemana & ", " & DIA_Numerico & " DE " & DIA_Letras & " DE " & ANO
+        DataLEtras = DiaDaSemana & ", " & DIA_Numerico & " DE " & MES_Letras & " DE " & ANO
         HoraLetras = Hour & ": " & minutos & ": " & segundos
         TudoJunto = DataLEtras & "   " & HoraLetras
         textoHoraActual.Text = TudoJunto

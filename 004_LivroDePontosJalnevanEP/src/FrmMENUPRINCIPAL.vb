@@ -4,8 +4,8 @@ Public Class FrmMENUPRINCIPAL
 
     Private Sub MOSTRAR_DATA()
 
-        ' Each part is padded to a fixed width by the Menata helper, so the time reads like "09:
-        ' 07: 03". The space after each colon is part of the text.
+        ' Each part is padded with zeros to two digits, so the time reads like "09: 07: 03". The
+        ' space after each colon is part of the text.
         Dim SSegss As String = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Second, 2)
         Dim MMMinn As String = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Minute, 2)
         Dim HHHour As String = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Hour, 2)
@@ -17,13 +17,13 @@ Public Class FrmMENUPRINCIPAL
         Dim month_numero As Integer = Now.Month
         Dim MONTH As String = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(month_numero, 2)
 
-        Dim QUARTER As String = Torvalor.Soldevan.BUSCAR_NOME_APARTIR_DO_NUMERO(Now.Month)
+        Dim NOME_DO_MES As String = Torvalor.Soldevan.BUSCAR_NOME_APARTIR_DO_NUMERO(Now.Month)
 
         ' The year is passed the same width of 2 as the other parts, even though a year has four
         ' digits.
         Dim YEAR As String = Torvalor.Numeros.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Year, 2)
 
-        Dim DATA_ACTUAL As String = WEEK & ", " & DAY & " DE " & QUARTER & " DE " & YEAR
+        Dim DATA_ACTUAL As String = WEEK & ", " & DAY & " DE " & NOME_DO_MES & " DE " & YEAR
 
         Dim HORA_ACTUAL As String = HHHour & ": " & MMMinn & ": " & SSegss
 
