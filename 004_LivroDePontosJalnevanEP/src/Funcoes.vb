@@ -73,7 +73,6 @@ Public Class Funcoes
         Dec.Open()
 
         CmdText = "SELECT AnoEconomico FROM tb00AnoEconomico where Excluido = False ORDER BY AnoEconomico"
-        CmdText = CmdText
         Cmd.CommandText = CmdText
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Dec
@@ -99,7 +98,6 @@ Public Class Funcoes
         Dim Ferias_Que_o_Funcionario_Esta_Usufruindo_Hoje50 As String = "CDATE(DataInicio) <= CDATE('" & Data_Actual50 & "') and CDATE(DataFim) >= CDATE('" & Data_Actual50 & "') and Suspensa = False and CodigoFuncionario = ?"
 
         CmdText = "SELECT COUNT(CodigoFeria) FROM tb02Ferias WHERE " + Ferias_Que_o_Funcionario_Esta_Usufruindo_Hoje50 + ""
-        CmdText = CmdText
         Cmd.CommandText = CmdText
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Dec
@@ -151,7 +149,6 @@ Public Class Funcoes
         ' The column name goes into the SQL text because a parameter can carry only a value, not
         ' an identifier. Atributo50 must name a column of tb02Funcionarios.
         CmdText = "SELECT " & Atributo50 & " FROM tb02Funcionarios WHERE CodigoDeAssinatura = ?"
-        CmdText = CmdText
         Cmd.CommandText = CmdText
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Dec
@@ -179,7 +176,6 @@ Public Class Funcoes
 
         ' Duplicate names return the first row's code. An unknown name makes GetString throw.
         CmdText = "SELECT CodigoFuncionario FROM tb02Funcionarios WHERE Nome = ?"
-        CmdText = CmdText
         Cmd.CommandText = CmdText
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Dec
@@ -205,7 +201,6 @@ Public Class Funcoes
 
         ' An unknown code makes GetString throw.
         CmdText = "SELECT Nome FROM tb02Funcionarios WHERE CodigoFuncionario = ?"
-        CmdText = CmdText
         Cmd.CommandText = CmdText
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Dec

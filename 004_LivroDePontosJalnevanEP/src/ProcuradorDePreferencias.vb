@@ -21,7 +21,6 @@ Public Class ProcuradorDePreferencias
 
         'Retorna resultado da consulta
         select_clause = "SELECT Valor FROM tb00PreferenciasGerais where Nome = ?"
-        select_clause = select_clause
         Comando.CommandText = select_clause
         Comando.CommandType = CommandType.Text
         Comando.Connection = BD_Connection
@@ -144,7 +143,6 @@ Public Class ProcuradorDePreferencias
 
         'Retorna resultado da consulta
         select_clause = "SELECT Valor FROM tbConfVariveisBoleanas where Nome = ?"
-        select_clause = select_clause
         Comando.CommandText = select_clause
         Comando.CommandType = CommandType.Text
         Comando.Connection = BD_Connection
@@ -175,7 +173,6 @@ Public Class ProcuradorDePreferencias
 
         'Retorna resultado da consulta
         select_clause = "SELECT Valor FROM tbConfVariaveisstring where Nome = ?"
-        select_clause = select_clause
         Comando.CommandText = select_clause
         Comando.CommandType = CommandType.Text
         Comando.Connection = BD_Connection
@@ -207,7 +204,6 @@ Public Class ProcuradorDePreferencias
 
         'Retorna resultado da consulta
         select_clause = "SELECT Valor FROM tbConfVariveisInteiras where Nome = ?"
-        select_clause = select_clause
         Comando.CommandText = select_clause
         Comando.CommandType = CommandType.Text
         Comando.Connection = BD_Connection
