@@ -75,7 +75,7 @@ Public Class F02JustificacaoDeFaltas2
         For Each item As FuncionarioListaDeFaltas01 In Lista_FalltasDeUmFuncionario
             ' The first column is a 1-based running number, not the record id.
             contador += 1
-            Dim iD_pAG As String = item.iD_pAG
+            Dim Id_Pag As String = item.Id_Pag
             Dim Data_Falta As String = item.Data_Falta
             Dim Username As String = item.Username
             Dim EstadoPT2 As String = item.EstadoPT2
@@ -86,7 +86,7 @@ Public Class F02JustificacaoDeFaltas2
             Dim JustificaoDeferida As String = item.FaltaJustificada
             ' The values must stay in column order: hidden cells 1 (page id) and 6 (employee code)
             ' are read when justifying, and cells 7 to 9 drive the row colour.
-            Me.tabela2.Rows.Add(contador, iD_pAG, Data_Falta, Username, EstadoPT2, DescricaoDaFalta, CodigoFuncionario, JustificacaoSolicitada, JustificaoVistaDA, JustificaoDeferida)
+            Me.tabela2.Rows.Add(contador, Id_Pag, Data_Falta, Username, EstadoPT2, DescricaoDaFalta, CodigoFuncionario, JustificacaoSolicitada, JustificaoVistaDA, JustificaoDeferida)
         Next
         PINTAR_TABELA()
         ' No row is preselected after a reload, so an action needs a fresh selection.
@@ -124,12 +124,12 @@ Public Class F02JustificacaoDeFaltas2
     Private Sub JUSTIFICAR_FALTA()
         ' Exactly one row must be selected; with none selected a warning is shown instead.
         If Me.tabela2.SelectedRows.Count = 1 Then
-            Dim id_pag As String = Me.tabela2.SelectedRows(0).Cells(1).Value
+            Dim Id_Pag As String = Me.tabela2.SelectedRows(0).Cells(1).Value
             Dim idFunc As String = Me.tabela2.SelectedRows(0).Cells(6).Value
 
             Dim frm As New FrmJustificarFalta
             frm.rodapeCodigoFuncionario.Text = idFunc
-            frm.rodapePagina.Text = id_pag
+            frm.rodapePagina.Text = Id_Pag
             frm.ShowDialog()
 
             ' Reloads after the dialog closes, however it was closed, so colours show the new

@@ -5,7 +5,7 @@
 Public Class FuncionarioListaDeFaltas07
 
     Public Property Nº As String
-    Public Property iD_pAG As String
+    Public Property Id_Pag As String
     Public Property Data_Falta As String
     Public Property Username As String
     Public Property UsernameSsinante As String
@@ -103,7 +103,7 @@ Public Class FuncionarioListaDeFaltas07
             Dim Novo_funcionario As New FuncionarioListaDeFaltas07(String_de_conexao_local80)
             ' Position in this result, not a database key.
             Novo_funcionario.Nº = Controlador_de_Loup
-            Novo_funcionario.iD_pAG = Leitor_de_Pagina(0)
+            Novo_funcionario.Id_Pag = Leitor_de_Pagina(0)
             Dim Codigo55 As String = Leitor_de_Pagina(1)
             Dim E_A_S66 As String = Leitor_de_Pagina(2)
             Novo_funcionario.Data_Falta = Leitor_de_Pagina(3)

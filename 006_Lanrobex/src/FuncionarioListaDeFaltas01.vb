@@ -11,7 +11,7 @@ Imports System.Data.OleDb
 ''' </summary>
 Public Class FuncionarioListaDeFaltas01
     Public Property Nº As String
-    Public Property iD_pAG As String
+    Public Property Id_Pag As String
     Public Property CodigoFuncionario As String
     Public Property Data_Falta As String
     Public Property Username As String
@@ -85,7 +85,7 @@ Public Class FuncionarioListaDeFaltas01
         Entidade.Nº = 1
         ' Direct assignment from Reader fails on DBNull, so every selected column must hold a
         ' value.
-        Entidade.iD_pAG = Reader(0)
+        Entidade.Id_Pag = Reader(0)
         Entidade.CodigoFuncionario = Reader(1)
         Dim Estado As String = Reader(2)
         'Se alguém quiser elaborar o estado em vez da assinatura, tenho que alterar as tabelas e por causa do tempo que temos disponivel tomei esta estratégia
