@@ -66,7 +66,7 @@ Public Class PaginaDoLivroRELATORIO01
             _x1.SituacaoAssinatura = rs(2)
             _x1.DataPagina = rs(3)
             Dim Falta_Justificada As Boolean = rs(5)
-            Dim _03 As String = rs(6)
+            Dim ComentarioDaJustificacao As String = rs(6)
             Dim Hora_De_Entrada As Integer = rs(7)
             Dim MInuto_De_Entrada As Integer = rs(8)
             Dim Hora_De_Saida As Integer = rs(9)
@@ -91,7 +91,7 @@ Public Class PaginaDoLivroRELATORIO01
                 Select Case Falta_Justificada
                     Case True
                         _x1.Justificada = "Sim"
-                        _x1.Comentario = _03
+                        _x1.Comentario = ComentarioDaJustificacao
                         _x1.CorDaAssinatura = "Black"
                         _x1.CorDaJustificacao = "Black"
                     Case Else
