@@ -60,7 +60,7 @@ Partial Class frmMenuSoAgViagem
         Me.rodapeEpEstaConfigurada = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel13 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeNomeDeUsuario = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.LEGENDAtITULOmENU = New System.Windows.Forms.Panel()
+        Me.LegendaTituloMenu = New System.Windows.Forms.Panel()
         Me.legendaCabecalho = New System.Windows.Forms.Label()
         Me.contentorEsquerda = New System.Windows.Forms.Panel()
         Me.menuCompleto = New System.Windows.Forms.ToolStrip()
@@ -132,7 +132,7 @@ Partial Class frmMenuSoAgViagem
         Me.contentorSala.SuspendLayout()
         Me.rodape4.SuspendLayout()
         Me.rodapeAccess.SuspendLayout()
-        Me.LEGENDAtITULOmENU.SuspendLayout()
+        Me.LegendaTituloMenu.SuspendLayout()
         Me.contentorEsquerda.SuspendLayout()
         Me.menuCompleto.SuspendLayout()
         Me.Panel2.SuspendLayout()
@@ -175,7 +175,7 @@ Partial Class frmMenuSoAgViagem
         '
         Me.contentorCentro.BackColor = System.Drawing.Color.Transparent
         Me.contentorCentro.Controls.Add(Me.contentorSala)
-        Me.contentorCentro.Controls.Add(Me.LEGENDAtITULOmENU)
+        Me.contentorCentro.Controls.Add(Me.LegendaTituloMenu)
         Me.contentorCentro.Dock = System.Windows.Forms.DockStyle.Fill
         Me.contentorCentro.Location = New System.Drawing.Point(159, 0)
         Me.contentorCentro.Name = "contentorCentro"
@@ -408,15 +408,15 @@ Partial Class frmMenuSoAgViagem
         Me.rodapeNomeDeUsuario.Size = New System.Drawing.Size(34, 17)
         Me.rodapeNomeDeUsuario.Text = "Vazio"
         '
-        'LEGENDAtITULOmENU
+        'LegendaTituloMenu
         '
-        Me.LEGENDAtITULOmENU.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.LEGENDAtITULOmENU.Controls.Add(Me.legendaCabecalho)
-        Me.LEGENDAtITULOmENU.Dock = System.Windows.Forms.DockStyle.Top
-        Me.LEGENDAtITULOmENU.Location = New System.Drawing.Point(0, 0)
-        Me.LEGENDAtITULOmENU.Name = "LEGENDAtITULOmENU"
-        Me.LEGENDAtITULOmENU.Size = New System.Drawing.Size(1065, 28)
-        Me.LEGENDAtITULOmENU.TabIndex = 1
+        Me.LegendaTituloMenu.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.LegendaTituloMenu.Controls.Add(Me.legendaCabecalho)
+        Me.LegendaTituloMenu.Dock = System.Windows.Forms.DockStyle.Top
+        Me.LegendaTituloMenu.Location = New System.Drawing.Point(0, 0)
+        Me.LegendaTituloMenu.Name = "LegendaTituloMenu"
+        Me.LegendaTituloMenu.Size = New System.Drawing.Size(1065, 28)
+        Me.LegendaTituloMenu.TabIndex = 1
         '
         'legendaCabecalho
         '
@@ -956,7 +956,7 @@ Partial Class frmMenuSoAgViagem
         Me.rodape4.PerformLayout()
         Me.rodapeAccess.ResumeLayout(False)
         Me.rodapeAccess.PerformLayout()
-        Me.LEGENDAtITULOmENU.ResumeLayout(False)
+        Me.LegendaTituloMenu.ResumeLayout(False)
         Me.contentorEsquerda.ResumeLayout(False)
         Me.contentorEsquerda.PerformLayout()
         Me.menuCompleto.ResumeLayout(False)
@@ -974,7 +974,7 @@ Partial Class frmMenuSoAgViagem
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents contentorGeral As System.Windows.Forms.Panel
     Friend WithEvents contentorCentro As System.Windows.Forms.Panel
-    Friend WithEvents LEGENDAtITULOmENU As System.Windows.Forms.Panel
+    Friend WithEvents LegendaTituloMenu As System.Windows.Forms.Panel
     Friend WithEvents contentorEsquerda As System.Windows.Forms.Panel
     Friend WithEvents menuCompleto As System.Windows.Forms.ToolStrip
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
