@@ -29,13 +29,13 @@ Public Class FrmPreGastoRelatorio
             ReportViewer1.RefreshReport()
 
             ReportViewer1.Visible = True
-            LEGENDAnAOhArEGISTO.Visible = False
+            LegendaNaoHaRegisto.Visible = False
         Else
             MessageBox.Show("Não há registos de entrada/saída")
             ReportViewer1.Visible = False
-            LEGENDAnAOhArEGISTO.Visible = True
+            LegendaNaoHaRegisto.Visible = True
             ' The notice fills the space the hidden viewer leaves.
-            LEGENDAnAOhArEGISTO.Dock = DockStyle.Fill
+            LegendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
     End Sub
     

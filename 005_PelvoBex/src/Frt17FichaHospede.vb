@@ -17,10 +17,10 @@ Public Class Frt17FichaHospede
             ReportViewer1.LocalReport.DataSources.Add(New ReportDataSource("DsFichaHospede" & rodapeModelo.Text, Compras))
             ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LEGENDAnAOhArEGISTO.Visible = False
+            LegendaNaoHaRegisto.Visible = False
         Else
             ReportViewer1.Visible = False
-            LEGENDAnAOhArEGISTO.Visible = True
+            LegendaNaoHaRegisto.Visible = True
         End If
     End Sub
 

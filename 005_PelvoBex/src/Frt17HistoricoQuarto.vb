@@ -36,12 +36,12 @@ Public Class Frt17HistoricoQuarto
             rptDS.Value = ConsultarUnico
             Me.ReportViewer1.RefreshReport()
             Me.ReportViewer1.Visible = True
-            Me.LEGENDAnAOhArEGISTO.Visible = False
+            Me.LegendaNaoHaRegisto.Visible = False
         Else
-            Me.LEGENDAnAOhArEGISTO.Text = "Não há histórico pata presentar, no periodo seleccionado!"
+            Me.LegendaNaoHaRegisto.Text = "Não há histórico pata presentar, no periodo seleccionado!"
             Me.ReportViewer1.Visible = False
-            Me.LEGENDAnAOhArEGISTO.Visible = True
-            LEGENDAnAOhArEGISTO.Dock = DockStyle.Fill
+            Me.LegendaNaoHaRegisto.Visible = True
+            LegendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
 
     End Sub

@@ -41,13 +41,13 @@ Public Class Frt17RelatorioReserva
             dataSource.Value = COLECÇÔES
             ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LEGENDAnAOhArEGISTO.Visible = False
+            LegendaNaoHaRegisto.Visible = False
         Else
             MessageBox.Show("Não há registos de entrada/saída")
             ReportViewer1.Visible = False
-            LEGENDAnAOhArEGISTO.Visible = True
+            LegendaNaoHaRegisto.Visible = True
             ' Fill lets the notice cover the space left by the hidden viewer.
-            LEGENDAnAOhArEGISTO.Dock = DockStyle.Fill
+            LegendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
 
     End Sub

@@ -40,13 +40,13 @@ Public Class Frt17VendaDeQuarto
 
             ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LEGENDAnAOhArEGISTO.Visible = False
+            LegendaNaoHaRegisto.Visible = False
         Else
             ' With no rows the viewer is hidden and the notice fills the panel instead.
-            LEGENDAnAOhArEGISTO.Text = "Não há registos neste período!"
+            LegendaNaoHaRegisto.Text = "Não há registos neste período!"
             ReportViewer1.Visible = False
-            LEGENDAnAOhArEGISTO.Visible = True
-            LEGENDAnAOhArEGISTO.Dock = DockStyle.Fill
+            LegendaNaoHaRegisto.Visible = True
+            LegendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
     End Sub
 #End Region

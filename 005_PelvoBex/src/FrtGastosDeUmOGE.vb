@@ -35,12 +35,12 @@ Public Class FrtGastosDeUmOGE
             dataSorceReportPersonalizado.Value = conteudoDaImpressao
             ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LEGENDAnAOhArEGISTO.Visible = False
+            LegendaNaoHaRegisto.Visible = False
         Else
             ' With zero rows, the notice replaces the viewer and fills the panel.
             ReportViewer1.Visible = False
-            LEGENDAnAOhArEGISTO.Visible = True
-            LEGENDAnAOhArEGISTO.Dock = DockStyle.Fill
+            LegendaNaoHaRegisto.Visible = True
+            LegendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
     End Sub
 

@@ -33,12 +33,12 @@ Public Class FrtOrdemSaqueFicha
             datasource.Value = Data
             Me.ReportViewer1.RefreshReport()
             Me.ReportViewer1.Visible = True
-            Me.LEGENDAnAOhArEGISTO.Visible = False
+            Me.LegendaNaoHaRegisto.Visible = False
         Else
             MessageBox.Show("Não há registos de entrada/saída")
             Me.ReportViewer1.Visible = False
-            Me.LEGENDAnAOhArEGISTO.Visible = True
-            Me.LEGENDAnAOhArEGISTO.Dock = DockStyle.Fill
+            Me.LegendaNaoHaRegisto.Visible = True
+            Me.LegendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
 
     End Sub

@@ -34,12 +34,12 @@ Public Class frmRelatorioGastosDia
             reportDataSource1.Value = MOVIMENTOS
             ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LEGENDAnAOhArEGISTO.Visible = False
+            LegendaNaoHaRegisto.Visible = False
         Else
             MessageBox.Show("Não há registos de entrada/saída")
             ReportViewer1.Visible = False
-            LEGENDAnAOhArEGISTO.Visible = True
-            LEGENDAnAOhArEGISTO.Dock = DockStyle.Fill
+            LegendaNaoHaRegisto.Visible = True
+            LegendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
     End Sub
     Private Sub INICIALIZAR_E_PREPARAR_AS_DATAS()

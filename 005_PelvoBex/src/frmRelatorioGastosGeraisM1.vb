@@ -43,11 +43,11 @@ Public Class frmRelatorioGastosGeraisM1
             USAR_CoNjUnTo_DE_dados.Value = lista_documentos
             Me.ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LEGENDAnAOhArEGISTO.Visible = False
+            LegendaNaoHaRegisto.Visible = False
         Else
             ReportViewer1.Visible = False
-            LEGENDAnAOhArEGISTO.Visible = True
-            LEGENDAnAOhArEGISTO.Dock = DockStyle.Fill
+            LegendaNaoHaRegisto.Visible = True
+            LegendaNaoHaRegisto.Dock = DockStyle.Fill
 
         End If
 

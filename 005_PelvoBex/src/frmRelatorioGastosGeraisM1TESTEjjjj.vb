@@ -36,11 +36,11 @@ Public Class frmRelatorioGastosGeraisM1TESTEjjjj
             rds.Value = listEntradaSaidaDiario
             ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LEGENDAnAOhArEGISTO.Visible = False
+            LegendaNaoHaRegisto.Visible = False
         Else : ReportViewer1.Visible = False
-            LEGENDAnAOhArEGISTO.Visible = True
+            LegendaNaoHaRegisto.Visible = True
             ' Docking to fill lets the notice take the viewer's place.
-            LEGENDAnAOhArEGISTO.Dock = DockStyle.Fill
+            LegendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
 
     End Sub
