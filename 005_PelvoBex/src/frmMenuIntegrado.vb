@@ -405,7 +405,7 @@ Public Class frmMenuIntegrado
     End Sub
 
 
-    Private Sub MENUpAGINAiNICIAL_Click(sender As System.Object, e As System.EventArgs) Handles MENUpAGINAiNICIAL.Click
+    Private Sub MenuPaginaInicial_Click(sender As System.Object, e As System.EventArgs) Handles MenuPaginaInicial.Click
         ' Returns to the same home page loaded at startup. A new instance replaces whatever screen
         ' is shown.
         IR_PARA_PAGINA_INICIAL()

@@ -33,7 +33,7 @@ Partial Class frmMenuSoCtblGeral
         Me.contentorEsquerda = New System.Windows.Forms.Panel()
         Me.menuCompleto = New System.Windows.Forms.ToolStrip()
         Me.ToolStripSeparator10 = New System.Windows.Forms.ToolStripSeparator()
-        Me.MENUpAGINAiNICIAL = New System.Windows.Forms.ToolStripButton()
+        Me.MenuPaginaInicial = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.menuRecursosHumanos = New System.Windows.Forms.ToolStripDropDownButton()
         Me.CompraToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -185,7 +185,7 @@ Partial Class frmMenuSoCtblGeral
         Me.menuCompleto.Dock = System.Windows.Forms.DockStyle.Left
         Me.menuCompleto.Font = New System.Drawing.Font("Century Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.menuCompleto.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me.menuCompleto.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator10, Me.MENUpAGINAiNICIAL, Me.ToolStripSeparator8, Me.ToolStripButton1, Me.ToolStripSeparator2, Me.menuRecursosHumanos, Me.ToolStripSeparator4, Me.MenuVendas, Me.ToolStripSeparator1, Me.menuDocumentos, Me.ToolStripSeparator3, Me.menuCaixa})
+        Me.menuCompleto.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator10, Me.MenuPaginaInicial, Me.ToolStripSeparator8, Me.ToolStripButton1, Me.ToolStripSeparator2, Me.menuRecursosHumanos, Me.ToolStripSeparator4, Me.MenuVendas, Me.ToolStripSeparator1, Me.menuDocumentos, Me.ToolStripSeparator3, Me.menuCaixa})
         Me.menuCompleto.Location = New System.Drawing.Point(0, 0)
         Me.menuCompleto.Name = "menuCompleto"
         Me.menuCompleto.Size = New System.Drawing.Size(134, 694)
@@ -197,16 +197,16 @@ Partial Class frmMenuSoCtblGeral
         Me.ToolStripSeparator10.Name = "ToolStripSeparator10"
         Me.ToolStripSeparator10.Size = New System.Drawing.Size(131, 6)
         '
-        'MENUpAGINAiNICIAL
+        'MenuPaginaInicial
         '
-        Me.MENUpAGINAiNICIAL.Font = New System.Drawing.Font("Century Gothic", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.MENUpAGINAiNICIAL.Image = CType(resources.GetObject("MENUpAGINAiNICIAL.Image"), System.Drawing.Image)
-        Me.MENUpAGINAiNICIAL.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me.MENUpAGINAiNICIAL.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.MENUpAGINAiNICIAL.Name = "MENUpAGINAiNICIAL"
-        Me.MENUpAGINAiNICIAL.Size = New System.Drawing.Size(131, 54)
-        Me.MENUpAGINAiNICIAL.Text = "INÍCIO"
-        Me.MENUpAGINAiNICIAL.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.MenuPaginaInicial.Font = New System.Drawing.Font("Century Gothic", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.MenuPaginaInicial.Image = CType(resources.GetObject("MenuPaginaInicial.Image"), System.Drawing.Image)
+        Me.MenuPaginaInicial.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
+        Me.MenuPaginaInicial.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.MenuPaginaInicial.Name = "MenuPaginaInicial"
+        Me.MenuPaginaInicial.Size = New System.Drawing.Size(131, 54)
+        Me.MenuPaginaInicial.Text = "INÍCIO"
+        Me.MenuPaginaInicial.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'ToolStripSeparator2
         '
@@ -635,7 +635,7 @@ Partial Class frmMenuSoCtblGeral
     Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents MENUpAGINAiNICIAL As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MenuPaginaInicial As System.Windows.Forms.ToolStripButton
     Friend WithEvents CompraToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents VendaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuVendas As System.Windows.Forms.ToolStripDropDownButton

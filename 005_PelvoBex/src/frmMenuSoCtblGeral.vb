@@ -265,7 +265,7 @@ Public Class frmMenuSoCtblGeral
     End Sub
 
 
-    Private Sub MENUpAGINAiNICIAL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MENUpAGINAiNICIAL.Click
+    Private Sub MenuPaginaInicial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuPaginaInicial.Click
         Call IR_PARA_PAGINA_INICIAL()
 
     End Sub
