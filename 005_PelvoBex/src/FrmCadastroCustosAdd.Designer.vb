@@ -25,7 +25,7 @@ Partial Class FrmCadastroCustosAdd
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmCadastroCustosAdd))
         Me.contentorGeral = New System.Windows.Forms.Panel()
         Me.contentorCentro = New System.Windows.Forms.Panel()
-        Me.BOTAOsALVAR = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.BotaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.botaoGravar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.textoNumeroFactura = New System.Windows.Forms.RichTextBox()
@@ -70,7 +70,7 @@ Partial Class FrmCadastroCustosAdd
         '
         'contentorCentro
         '
-        Me.contentorCentro.Controls.Add(Me.BOTAOsALVAR)
+        Me.contentorCentro.Controls.Add(Me.BotaoSalvar)
         Me.contentorCentro.Controls.Add(Me.botaoGravar)
         Me.contentorCentro.Controls.Add(Me.Label1)
         Me.contentorCentro.Controls.Add(Me.textoNumeroFactura)
@@ -88,30 +88,30 @@ Partial Class FrmCadastroCustosAdd
         Me.contentorCentro.Size = New System.Drawing.Size(518, 229)
         Me.contentorCentro.TabIndex = 2
         '
-        'BOTAOsALVAR
+        'BotaoSalvar
         '
-        Me.BOTAOsALVAR.ActiveBorderThickness = 1
-        Me.BOTAOsALVAR.ActiveCornerRadius = 20
-        Me.BOTAOsALVAR.ActiveFillColor = System.Drawing.Color.Red
-        Me.BOTAOsALVAR.ActiveForecolor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.ActiveLineColor = System.Drawing.Color.Red
-        Me.BOTAOsALVAR.BackColor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.BackgroundImage = CType(resources.GetObject("BOTAOsALVAR.BackgroundImage"), System.Drawing.Image)
-        Me.BOTAOsALVAR.ButtonText = "Cancelar"
-        Me.BOTAOsALVAR.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BOTAOsALVAR.Font = New System.Drawing.Font("Century Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BOTAOsALVAR.ForeColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.IdleBorderThickness = 1
-        Me.BOTAOsALVAR.IdleCornerRadius = 20
-        Me.BOTAOsALVAR.IdleFillColor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.IdleForecolor = System.Drawing.Color.Red
-        Me.BOTAOsALVAR.IdleLineColor = System.Drawing.Color.Red
-        Me.BOTAOsALVAR.Location = New System.Drawing.Point(266, 192)
-        Me.BOTAOsALVAR.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
-        Me.BOTAOsALVAR.Name = "BOTAOsALVAR"
-        Me.BOTAOsALVAR.Size = New System.Drawing.Size(112, 42)
-        Me.BOTAOsALVAR.TabIndex = 369
-        Me.BOTAOsALVAR.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.BotaoSalvar.ActiveBorderThickness = 1
+        Me.BotaoSalvar.ActiveCornerRadius = 20
+        Me.BotaoSalvar.ActiveFillColor = System.Drawing.Color.Red
+        Me.BotaoSalvar.ActiveForecolor = System.Drawing.Color.White
+        Me.BotaoSalvar.ActiveLineColor = System.Drawing.Color.Red
+        Me.BotaoSalvar.BackColor = System.Drawing.Color.White
+        Me.BotaoSalvar.BackgroundImage = CType(resources.GetObject("BotaoSalvar.BackgroundImage"), System.Drawing.Image)
+        Me.BotaoSalvar.ButtonText = "Cancelar"
+        Me.BotaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.BotaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BotaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.IdleBorderThickness = 1
+        Me.BotaoSalvar.IdleCornerRadius = 20
+        Me.BotaoSalvar.IdleFillColor = System.Drawing.Color.White
+        Me.BotaoSalvar.IdleForecolor = System.Drawing.Color.Red
+        Me.BotaoSalvar.IdleLineColor = System.Drawing.Color.Red
+        Me.BotaoSalvar.Location = New System.Drawing.Point(266, 192)
+        Me.BotaoSalvar.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.BotaoSalvar.Name = "BotaoSalvar"
+        Me.BotaoSalvar.Size = New System.Drawing.Size(112, 42)
+        Me.BotaoSalvar.TabIndex = 369
+        Me.BotaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'botaoGravar
         '
@@ -377,6 +377,6 @@ Partial Class FrmCadastroCustosAdd
     Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodapeQuantidadeNoLote As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents botaoGravar As Bunifu.Framework.UI.BunifuThinButton2
-    Friend WithEvents BOTAOsALVAR As Bunifu.Framework.UI.BunifuThinButton2
+    Friend WithEvents BotaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents Label5 As System.Windows.Forms.Label
 End Class

@@ -95,7 +95,7 @@ Public Class FrmCadastroCustosAdd
 
     End Sub
 
-    Private Sub BOTAOsALVAR_Click_1(sender As System.Object, e As System.EventArgs) Handles BOTAOsALVAR.Click
+    Private Sub BotaoSalvar_Click_1(sender As System.Object, e As System.EventArgs) Handles BotaoSalvar.Click
         Me.Close()
     End Sub
 

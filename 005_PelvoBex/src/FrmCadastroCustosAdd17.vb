@@ -127,9 +127,9 @@ Public Class FrmCadastroCustosAdd17
 
     End Sub
 
-    Private Sub BOTAOsALVAR_Click_1(
+    Private Sub BotaoSalvar_Click_1(
         sender As System.Object,
-        e As System.EventArgs) Handles BOTAOsALVAR.Click
+        e As System.EventArgs) Handles BotaoSalvar.Click
 
         Me.Close()
 

@@ -62,7 +62,7 @@ Partial Class FrmEntradaImobilizado2
         Me.contentorTopoDesignacao = New System.Windows.Forms.Panel()
         Me.legendaProduto = New System.Windows.Forms.Label()
         Me.contentorTopoProdutos = New System.Windows.Forms.Panel()
-        Me.BOTAOsALVAR = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.BotaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.botaoGravar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.itemExcluir = New System.Windows.Forms.ToolStripMenuItem()
@@ -487,7 +487,7 @@ Partial Class FrmEntradaImobilizado2
         '
         'contentorTopoProdutos
         '
-        Me.contentorTopoProdutos.Controls.Add(Me.BOTAOsALVAR)
+        Me.contentorTopoProdutos.Controls.Add(Me.BotaoSalvar)
         Me.contentorTopoProdutos.Controls.Add(Me.botaoGravar)
         Me.contentorTopoProdutos.Dock = System.Windows.Forms.DockStyle.Left
         Me.contentorTopoProdutos.Location = New System.Drawing.Point(0, 0)
@@ -495,30 +495,30 @@ Partial Class FrmEntradaImobilizado2
         Me.contentorTopoProdutos.Size = New System.Drawing.Size(234, 51)
         Me.contentorTopoProdutos.TabIndex = 0
         '
-        'BOTAOsALVAR
+        'BotaoSalvar
         '
-        Me.BOTAOsALVAR.ActiveBorderThickness = 1
-        Me.BOTAOsALVAR.ActiveCornerRadius = 20
-        Me.BOTAOsALVAR.ActiveFillColor = System.Drawing.Color.Red
-        Me.BOTAOsALVAR.ActiveForecolor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.ActiveLineColor = System.Drawing.Color.Red
-        Me.BOTAOsALVAR.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.BOTAOsALVAR.BackgroundImage = CType(resources.GetObject("BOTAOsALVAR.BackgroundImage"), System.Drawing.Image)
-        Me.BOTAOsALVAR.ButtonText = "Cancelar"
-        Me.BOTAOsALVAR.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BOTAOsALVAR.Font = New System.Drawing.Font("Century Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BOTAOsALVAR.ForeColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.IdleBorderThickness = 1
-        Me.BOTAOsALVAR.IdleCornerRadius = 20
-        Me.BOTAOsALVAR.IdleFillColor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.IdleForecolor = System.Drawing.Color.Red
-        Me.BOTAOsALVAR.IdleLineColor = System.Drawing.Color.Red
-        Me.BOTAOsALVAR.Location = New System.Drawing.Point(6, 5)
-        Me.BOTAOsALVAR.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
-        Me.BOTAOsALVAR.Name = "BOTAOsALVAR"
-        Me.BOTAOsALVAR.Size = New System.Drawing.Size(91, 35)
-        Me.BOTAOsALVAR.TabIndex = 368
-        Me.BOTAOsALVAR.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.BotaoSalvar.ActiveBorderThickness = 1
+        Me.BotaoSalvar.ActiveCornerRadius = 20
+        Me.BotaoSalvar.ActiveFillColor = System.Drawing.Color.Red
+        Me.BotaoSalvar.ActiveForecolor = System.Drawing.Color.White
+        Me.BotaoSalvar.ActiveLineColor = System.Drawing.Color.Red
+        Me.BotaoSalvar.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.BotaoSalvar.BackgroundImage = CType(resources.GetObject("BotaoSalvar.BackgroundImage"), System.Drawing.Image)
+        Me.BotaoSalvar.ButtonText = "Cancelar"
+        Me.BotaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.BotaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BotaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.IdleBorderThickness = 1
+        Me.BotaoSalvar.IdleCornerRadius = 20
+        Me.BotaoSalvar.IdleFillColor = System.Drawing.Color.White
+        Me.BotaoSalvar.IdleForecolor = System.Drawing.Color.Red
+        Me.BotaoSalvar.IdleLineColor = System.Drawing.Color.Red
+        Me.BotaoSalvar.Location = New System.Drawing.Point(6, 5)
+        Me.BotaoSalvar.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.BotaoSalvar.Name = "BotaoSalvar"
+        Me.BotaoSalvar.Size = New System.Drawing.Size(91, 35)
+        Me.BotaoSalvar.TabIndex = 368
+        Me.BotaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'botaoGravar
         '
@@ -610,7 +610,7 @@ Partial Class FrmEntradaImobilizado2
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents itemExcluir As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents itemAddCusto As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BOTAOsALVAR As Bunifu.Framework.UI.BunifuThinButton2
+    Friend WithEvents BotaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents botaoGravar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents legendaPrecoDeCompraTotal As System.Windows.Forms.Label
     Friend WithEvents Label16 As System.Windows.Forms.Label

@@ -61,7 +61,7 @@ Public Class FrmEntradaImobilizado2
         rodapeCodigoFornecedor.Text = controler.BUSCAR_CODIGO_DE_UM_CLIENTE_POR_NOME(comboFornecedor.Text)
     End Sub
 
-    Private Sub BOTAOsALVAR_Click(sender As Object, e As EventArgs) Handles BOTAOsALVAR.Click
+    Private Sub BotaoSalvar_Click(sender As Object, e As EventArgs) Handles BotaoSalvar.Click
 
     End Sub
 

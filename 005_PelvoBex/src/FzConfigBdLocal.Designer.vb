@@ -37,7 +37,7 @@ Partial Class FzConfigBdLocal
         Me.Label8 = New System.Windows.Forms.Label()
         Me.comboModulo = New System.Windows.Forms.ComboBox()
         Me.panelRodape = New System.Windows.Forms.Panel()
-        Me.BOTAOsALVAR = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.BotaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.BunifuSeparator1 = New Bunifu.Framework.UI.BunifuSeparator()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -162,7 +162,7 @@ Partial Class FzConfigBdLocal
         'panelRodape
         '
         Me.panelRodape.BackColor = System.Drawing.Color.White
-        Me.panelRodape.Controls.Add(Me.BOTAOsALVAR)
+        Me.panelRodape.Controls.Add(Me.BotaoSalvar)
         Me.panelRodape.Controls.Add(Me.BunifuSeparator1)
         Me.panelRodape.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.panelRodape.Location = New System.Drawing.Point(0, 432)
@@ -170,31 +170,31 @@ Partial Class FzConfigBdLocal
         Me.panelRodape.Size = New System.Drawing.Size(901, 57)
         Me.panelRodape.TabIndex = 99
         '
-        'BOTAOsALVAR
+        'BotaoSalvar
         '
-        Me.BOTAOsALVAR.ActiveBorderThickness = 1
-        Me.BOTAOsALVAR.ActiveCornerRadius = 20
-        Me.BOTAOsALVAR.ActiveFillColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.ActiveForecolor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.ActiveLineColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.BackColor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.BackgroundImage = CType(resources.GetObject("BOTAOsALVAR.BackgroundImage"), System.Drawing.Image)
-        Me.BOTAOsALVAR.ButtonText = "Gravas as alterações"
-        Me.BOTAOsALVAR.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BOTAOsALVAR.Dock = System.Windows.Forms.DockStyle.Right
-        Me.BOTAOsALVAR.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BOTAOsALVAR.ForeColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.IdleBorderThickness = 1
-        Me.BOTAOsALVAR.IdleCornerRadius = 20
-        Me.BOTAOsALVAR.IdleFillColor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.IdleForecolor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.IdleLineColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.Location = New System.Drawing.Point(676, 10)
-        Me.BOTAOsALVAR.Margin = New System.Windows.Forms.Padding(5)
-        Me.BOTAOsALVAR.Name = "BOTAOsALVAR"
-        Me.BOTAOsALVAR.Size = New System.Drawing.Size(225, 47)
-        Me.BOTAOsALVAR.TabIndex = 3
-        Me.BOTAOsALVAR.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.BotaoSalvar.ActiveBorderThickness = 1
+        Me.BotaoSalvar.ActiveCornerRadius = 20
+        Me.BotaoSalvar.ActiveFillColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.ActiveForecolor = System.Drawing.Color.White
+        Me.BotaoSalvar.ActiveLineColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.BackColor = System.Drawing.Color.White
+        Me.BotaoSalvar.BackgroundImage = CType(resources.GetObject("BotaoSalvar.BackgroundImage"), System.Drawing.Image)
+        Me.BotaoSalvar.ButtonText = "Gravas as alterações"
+        Me.BotaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.BotaoSalvar.Dock = System.Windows.Forms.DockStyle.Right
+        Me.BotaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BotaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.IdleBorderThickness = 1
+        Me.BotaoSalvar.IdleCornerRadius = 20
+        Me.BotaoSalvar.IdleFillColor = System.Drawing.Color.White
+        Me.BotaoSalvar.IdleForecolor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.IdleLineColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.Location = New System.Drawing.Point(676, 10)
+        Me.BotaoSalvar.Margin = New System.Windows.Forms.Padding(5)
+        Me.BotaoSalvar.Name = "BotaoSalvar"
+        Me.BotaoSalvar.Size = New System.Drawing.Size(225, 47)
+        Me.BotaoSalvar.TabIndex = 3
+        Me.BotaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'BunifuSeparator1
         '
@@ -277,7 +277,7 @@ Partial Class FzConfigBdLocal
     Friend WithEvents SemOAssistenteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BunifuSeparator1 As Bunifu.Framework.UI.BunifuSeparator
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents BOTAOsALVAR As Bunifu.Framework.UI.BunifuThinButton2
+    Friend WithEvents BotaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents comboModulo As System.Windows.Forms.ComboBox
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip

@@ -73,7 +73,7 @@ Public Class FzConfigBdLocal
     End Sub
 
 
-    Private Sub BOTAOsALVAR_Click(sender As Object, e As EventArgs) Handles BOTAOsALVAR.Click
+    Private Sub BotaoSalvar_Click(sender As Object, e As EventArgs) Handles BotaoSalvar.Click
         'metodo de Actualizar
         ACTUALIZAR()
     End Sub

@@ -106,7 +106,7 @@ Public Class FzConfigGerais1
         BUSCAR_CONSTANTES_DO_ESTADOVALORES()
     End Sub
 
-    Private Sub BOTAOsALVAR_Click(sender As Object, e As EventArgs) Handles BOTAOsALVAR.Click
+    Private Sub BotaoSalvar_Click(sender As Object, e As EventArgs) Handles BotaoSalvar.Click
         ACTUALIZAR()
     End Sub
 

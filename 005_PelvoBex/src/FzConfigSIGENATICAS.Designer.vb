@@ -105,7 +105,7 @@ Partial Class FzConfigSIGENATICAS
         Me.selectorEdicao = New System.Windows.Forms.CheckBox()
         Me.LinkLabel3 = New System.Windows.Forms.LinkLabel()
         Me.LinkLabel4 = New System.Windows.Forms.LinkLabel()
-        Me.BOTAOsALVAR = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.BotaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.BunifuSeparator1 = New Bunifu.Framework.UI.BunifuSeparator()
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
         Me.Panel2 = New System.Windows.Forms.Panel()
@@ -924,7 +924,7 @@ Partial Class FzConfigSIGENATICAS
         Me.panelRodape.Controls.Add(Me.selectorEdicao)
         Me.panelRodape.Controls.Add(Me.LinkLabel3)
         Me.panelRodape.Controls.Add(Me.LinkLabel4)
-        Me.panelRodape.Controls.Add(Me.BOTAOsALVAR)
+        Me.panelRodape.Controls.Add(Me.BotaoSalvar)
         Me.panelRodape.Controls.Add(Me.BunifuSeparator1)
         Me.panelRodape.Controls.Add(Me.LinkLabel1)
         Me.panelRodape.Dock = System.Windows.Forms.DockStyle.Bottom
@@ -983,31 +983,31 @@ Partial Class FzConfigSIGENATICAS
         Me.LinkLabel4.TabStop = True
         Me.LinkLabel4.Text = "Gerir Moedas"
         '
-        'BOTAOsALVAR
+        'BotaoSalvar
         '
-        Me.BOTAOsALVAR.ActiveBorderThickness = 1
-        Me.BOTAOsALVAR.ActiveCornerRadius = 20
-        Me.BOTAOsALVAR.ActiveFillColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.ActiveForecolor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.ActiveLineColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.BackColor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.BackgroundImage = CType(resources.GetObject("BOTAOsALVAR.BackgroundImage"), System.Drawing.Image)
-        Me.BOTAOsALVAR.ButtonText = "Gravas as alterações"
-        Me.BOTAOsALVAR.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BOTAOsALVAR.Dock = System.Windows.Forms.DockStyle.Right
-        Me.BOTAOsALVAR.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BOTAOsALVAR.ForeColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.IdleBorderThickness = 1
-        Me.BOTAOsALVAR.IdleCornerRadius = 20
-        Me.BOTAOsALVAR.IdleFillColor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.IdleForecolor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.IdleLineColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.Location = New System.Drawing.Point(793, 10)
-        Me.BOTAOsALVAR.Margin = New System.Windows.Forms.Padding(5)
-        Me.BOTAOsALVAR.Name = "BOTAOsALVAR"
-        Me.BOTAOsALVAR.Size = New System.Drawing.Size(199, 54)
-        Me.BOTAOsALVAR.TabIndex = 3
-        Me.BOTAOsALVAR.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.BotaoSalvar.ActiveBorderThickness = 1
+        Me.BotaoSalvar.ActiveCornerRadius = 20
+        Me.BotaoSalvar.ActiveFillColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.ActiveForecolor = System.Drawing.Color.White
+        Me.BotaoSalvar.ActiveLineColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.BackColor = System.Drawing.Color.White
+        Me.BotaoSalvar.BackgroundImage = CType(resources.GetObject("BotaoSalvar.BackgroundImage"), System.Drawing.Image)
+        Me.BotaoSalvar.ButtonText = "Gravas as alterações"
+        Me.BotaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.BotaoSalvar.Dock = System.Windows.Forms.DockStyle.Right
+        Me.BotaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BotaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.IdleBorderThickness = 1
+        Me.BotaoSalvar.IdleCornerRadius = 20
+        Me.BotaoSalvar.IdleFillColor = System.Drawing.Color.White
+        Me.BotaoSalvar.IdleForecolor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.IdleLineColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.Location = New System.Drawing.Point(793, 10)
+        Me.BotaoSalvar.Margin = New System.Windows.Forms.Padding(5)
+        Me.BotaoSalvar.Name = "BotaoSalvar"
+        Me.BotaoSalvar.Size = New System.Drawing.Size(199, 54)
+        Me.BotaoSalvar.TabIndex = 3
+        Me.BotaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'BunifuSeparator1
         '
@@ -1095,7 +1095,7 @@ Partial Class FzConfigSIGENATICAS
     Friend WithEvents ComAssistenteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SemOAssistenteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BunifuSeparator1 As Bunifu.Framework.UI.BunifuSeparator
-    Friend WithEvents BOTAOsALVAR As Bunifu.Framework.UI.BunifuThinButton2
+    Friend WithEvents BotaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents selectorEstamosEmTeste As System.Windows.Forms.CheckBox
     Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
     Friend WithEvents Label1 As System.Windows.Forms.Label

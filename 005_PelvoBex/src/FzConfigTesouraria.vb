@@ -74,7 +74,7 @@ Public Class FzConfigTesouraria
     End Sub
 
 
-    Private Sub BOTAOsALVAR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BOTAOsALVAR.Click
+    Private Sub BotaoSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaoSalvar.Click
         ACTUALIZAR()
     End Sub
 

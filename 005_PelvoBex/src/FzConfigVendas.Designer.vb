@@ -9,7 +9,7 @@ Partial Class FzConfigVendas
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FzConfigVendas))
         Me.panelSala = New System.Windows.Forms.Panel()
-        Me.BOTAOsALVAR = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.BotaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.panelCasa = New System.Windows.Forms.Panel()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
@@ -205,38 +205,38 @@ Partial Class FzConfigVendas
         'panelSala
         '
         Me.panelSala.BackColor = System.Drawing.Color.White
-        Me.panelSala.Controls.Add(Me.BOTAOsALVAR)
+        Me.panelSala.Controls.Add(Me.BotaoSalvar)
         Me.panelSala.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.panelSala.Location = New System.Drawing.Point(0, 616)
         Me.panelSala.Name = "panelSala"
         Me.panelSala.Size = New System.Drawing.Size(1051, 57)
         Me.panelSala.TabIndex = 4
         '
-        'BOTAOsALVAR
+        'BotaoSalvar
         '
-        Me.BOTAOsALVAR.ActiveBorderThickness = 1
-        Me.BOTAOsALVAR.ActiveCornerRadius = 20
-        Me.BOTAOsALVAR.ActiveFillColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.ActiveForecolor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.ActiveLineColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.BackColor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.BackgroundImage = CType(resources.GetObject("BOTAOsALVAR.BackgroundImage"), System.Drawing.Image)
-        Me.BOTAOsALVAR.ButtonText = "Gravas as alterações"
-        Me.BOTAOsALVAR.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BOTAOsALVAR.Dock = System.Windows.Forms.DockStyle.Right
-        Me.BOTAOsALVAR.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BOTAOsALVAR.ForeColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.IdleBorderThickness = 1
-        Me.BOTAOsALVAR.IdleCornerRadius = 20
-        Me.BOTAOsALVAR.IdleFillColor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.IdleForecolor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.IdleLineColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.Location = New System.Drawing.Point(826, 0)
-        Me.BOTAOsALVAR.Margin = New System.Windows.Forms.Padding(5)
-        Me.BOTAOsALVAR.Name = "BOTAOsALVAR"
-        Me.BOTAOsALVAR.Size = New System.Drawing.Size(225, 57)
-        Me.BOTAOsALVAR.TabIndex = 49
-        Me.BOTAOsALVAR.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.BotaoSalvar.ActiveBorderThickness = 1
+        Me.BotaoSalvar.ActiveCornerRadius = 20
+        Me.BotaoSalvar.ActiveFillColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.ActiveForecolor = System.Drawing.Color.White
+        Me.BotaoSalvar.ActiveLineColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.BackColor = System.Drawing.Color.White
+        Me.BotaoSalvar.BackgroundImage = CType(resources.GetObject("BotaoSalvar.BackgroundImage"), System.Drawing.Image)
+        Me.BotaoSalvar.ButtonText = "Gravas as alterações"
+        Me.BotaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.BotaoSalvar.Dock = System.Windows.Forms.DockStyle.Right
+        Me.BotaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BotaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.IdleBorderThickness = 1
+        Me.BotaoSalvar.IdleCornerRadius = 20
+        Me.BotaoSalvar.IdleFillColor = System.Drawing.Color.White
+        Me.BotaoSalvar.IdleForecolor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.IdleLineColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.Location = New System.Drawing.Point(826, 0)
+        Me.BotaoSalvar.Margin = New System.Windows.Forms.Padding(5)
+        Me.BotaoSalvar.Name = "BotaoSalvar"
+        Me.BotaoSalvar.Size = New System.Drawing.Size(225, 57)
+        Me.BotaoSalvar.TabIndex = 49
+        Me.BotaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'panelCasa
         '

@@ -81,7 +81,7 @@ Partial Class frmMenuSoProgramador
         Me.GerirMunicípiosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GerirPaísesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.panelEsquerdaRodape = New System.Windows.Forms.Panel()
-        Me.BOTAOsALVAR = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.BotaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.Panel6 = New System.Windows.Forms.Panel()
         Me.legendTituloDaOpcao = New System.Windows.Forms.Label()
@@ -417,35 +417,35 @@ Partial Class frmMenuSoProgramador
         Me.GerirPaísesToolStripMenuItem.Text = "Gerir Países"
         'panelEsquerdaRodape
         Me.panelEsquerdaRodape.BackColor = System.Drawing.Color.White
-        Me.panelEsquerdaRodape.Controls.Add(Me.BOTAOsALVAR)
+        Me.panelEsquerdaRodape.Controls.Add(Me.BotaoSalvar)
         Me.panelEsquerdaRodape.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.panelEsquerdaRodape.Location = New System.Drawing.Point(0, 476)
         Me.panelEsquerdaRodape.Name = "panelEsquerdaRodape"
         Me.panelEsquerdaRodape.Size = New System.Drawing.Size(221, 50)
         Me.panelEsquerdaRodape.TabIndex = 2
-        'BOTAOsALVAR
-        Me.BOTAOsALVAR.ActiveBorderThickness = 1
-        Me.BOTAOsALVAR.ActiveCornerRadius = 20
-        Me.BOTAOsALVAR.ActiveFillColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
-        Me.BOTAOsALVAR.ActiveForecolor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.ActiveLineColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
-        Me.BOTAOsALVAR.BackColor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.BackgroundImage = CType(resources.GetObject("BOTAOsALVAR.BackgroundImage"),System.Drawing.Image)
-        Me.BOTAOsALVAR.ButtonText = "Voltar"
-        Me.BOTAOsALVAR.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BOTAOsALVAR.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
-        Me.BOTAOsALVAR.ForeColor = System.Drawing.Color.SeaGreen
-        Me.BOTAOsALVAR.IdleBorderThickness = 1
-        Me.BOTAOsALVAR.IdleCornerRadius = 20
-        Me.BOTAOsALVAR.IdleFillColor = System.Drawing.Color.White
-        Me.BOTAOsALVAR.IdleForecolor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
-        Me.BOTAOsALVAR.IdleLineColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
-        Me.BOTAOsALVAR.Location = New System.Drawing.Point(5, 5)
-        Me.BOTAOsALVAR.Margin = New System.Windows.Forms.Padding(5)
-        Me.BOTAOsALVAR.Name = "BOTAOsALVAR"
-        Me.BOTAOsALVAR.Size = New System.Drawing.Size(125, 41)
-        Me.BOTAOsALVAR.TabIndex = 5
-        Me.BOTAOsALVAR.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        'BotaoSalvar
+        Me.BotaoSalvar.ActiveBorderThickness = 1
+        Me.BotaoSalvar.ActiveCornerRadius = 20
+        Me.BotaoSalvar.ActiveFillColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.BotaoSalvar.ActiveForecolor = System.Drawing.Color.White
+        Me.BotaoSalvar.ActiveLineColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.BotaoSalvar.BackColor = System.Drawing.Color.White
+        Me.BotaoSalvar.BackgroundImage = CType(resources.GetObject("BotaoSalvar.BackgroundImage"),System.Drawing.Image)
+        Me.BotaoSalvar.ButtonText = "Voltar"
+        Me.BotaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.BotaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.BotaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
+        Me.BotaoSalvar.IdleBorderThickness = 1
+        Me.BotaoSalvar.IdleCornerRadius = 20
+        Me.BotaoSalvar.IdleFillColor = System.Drawing.Color.White
+        Me.BotaoSalvar.IdleForecolor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.BotaoSalvar.IdleLineColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.BotaoSalvar.Location = New System.Drawing.Point(5, 5)
+        Me.BotaoSalvar.Margin = New System.Windows.Forms.Padding(5)
+        Me.BotaoSalvar.Name = "BotaoSalvar"
+        Me.BotaoSalvar.Size = New System.Drawing.Size(125, 41)
+        Me.BotaoSalvar.TabIndex = 5
+        Me.BotaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'Panel2
         Me.Panel2.BackColor = System.Drawing.Color.Transparent
         Me.Panel2.Controls.Add(Me.Panel6)
@@ -556,7 +556,7 @@ End Sub
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
     Friend WithEvents menuCompleto As System.Windows.Forms.ToolStrip
-    Friend WithEvents BOTAOsALVAR As Bunifu.Framework.UI.BunifuThinButton2
+    Friend WithEvents BotaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents botaoVoltar As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator

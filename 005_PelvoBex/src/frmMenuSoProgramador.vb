@@ -37,14 +37,14 @@ Public Class frmMenuSoProgramador
     End Sub
 
     ''' <summary>
-    ''' The form has ControlBox off, so this button and BOTAOsALVAR are the ways to close it from
+    ''' The form has ControlBox off, so this button and BotaoSalvar are the ways to close it from
     ''' the panel.
     ''' </summary>
     Private Sub botaoVoltar_Click(sender As Object, e As EventArgs) Handles botaoVoltar.Click
         Me.Close()
     End Sub
 
-    Private Sub BOTAOsALVAR_Click(sender As Object, e As EventArgs) Handles BOTAOsALVAR.Click
+    Private Sub BotaoSalvar_Click(sender As Object, e As EventArgs) Handles BotaoSalvar.Click
         Me.Close()
     End Sub
 
