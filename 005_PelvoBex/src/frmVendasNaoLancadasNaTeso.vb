@@ -84,7 +84,7 @@ Public Class frmVendasNaoLancadasNaTeso
     ''' Rebuilds the grid from scratch, so reloading never duplicates rows. An empty list leaves the
     ''' grid empty.
     ''' </summary>
-    Private Sub LISTAR(ByVal Lista50 As List(Of iTENSnAOlANCADOS))
+    Private Sub LISTAR(ByVal Lista50 As List(Of ItensNaoLancados))
         Dim contador As Integer = 0
         Dim Actividade, nOrdem, Descricao, VLRTotal As String
         Dim ValorTotalDouble As Double
@@ -150,11 +150,11 @@ Public Class frmVendasNaoLancadasNaTeso
 
         Me.CALCULAR_DADOS_INFORMADOS()
     End Sub
-    Private Function LISTAR_NA_TABELA() As List(Of iTENSnAOlANCADOS)
-        Dim lista As New List(Of iTENSnAOlANCADOS)
+    Private Function LISTAR_NA_TABELA() As List(Of ItensNaoLancados)
+        Dim lista As New List(Of ItensNaoLancados)
         Dim codigoDeCaixaIndividual As String
         Dim vendaGeral, encomendasGeral, psGeral, pagamentosGeral As VendaAgrupadaESTATISTICA
-        Dim item1, item2, item3, item4 As iTENSnAOlANCADOS
+        Dim item1, item2, item3, item4 As ItensNaoLancados
         Dim totalFacturado, totalDaCaixa, totalDoBanco, totalAPrazo As Double
         Dim resposta1, resposta2, resposta3, resposta4 As String
 
@@ -173,7 +173,7 @@ Public Class frmVendasNaoLancadasNaTeso
         ' totals below either way.
         If vendaGeral.NumeroDeVendasNaoLancadas > 0 Then
 
-            item1 = New iTENSnAOlANCADOS
+            item1 = New ItensNaoLancados
             item1.NumeroOrdem = 1
             item1.Actividade = "Venda"
             item1.Descricao = "VENDA DE MERCADORIA"
@@ -203,7 +203,7 @@ Public Class frmVendasNaoLancadasNaTeso
         If encomendasGeral.NumeroDeVendasNaoLancadas > 0 Then
 
 
-            item2 = New iTENSnAOlANCADOS
+            item2 = New ItensNaoLancados
             item2.NumeroOrdem = 1
             item2.Actividade = "Enco"
             item2.Descricao = "ENCOMENDAS EMITIDAS"
@@ -232,7 +232,7 @@ Public Class frmVendasNaoLancadasNaTeso
 
         If psGeral.NumeroDeVendasNaoLancadas > 0 Then
 
-            item3 = New iTENSnAOlANCADOS
+            item3 = New ItensNaoLancados
             item3.NumeroOrdem = 1
             item3.Actividade = "PS"
             item3.Descricao = "VENDA DE SERVIÇOS"
@@ -258,7 +258,7 @@ Public Class frmVendasNaoLancadasNaTeso
 
         If pagamentosGeral.NumeroDeVendasNaoLancadas > 0 Then
 
-            item4 = New iTENSnAOlANCADOS
+            item4 = New ItensNaoLancados
             item4.NumeroOrdem = 1
             item4.Actividade = "Pgmto"
             item4.Descricao = "PAGAMENTOS RECEBIDOS"

@@ -2,7 +2,7 @@
 ''' One activity of a till (sales, orders, services, payments) with records still to post to the
 ''' treasury, as frmVendasNaoLancadasNaTeso lists them.
 ''' </summary>
-Public Class iTENSnAOlANCADOS
+Public Class ItensNaoLancados
     Public Property NumeroOrdem As Integer
     Public Property Actividade As String
     Public Property Descricao As String
