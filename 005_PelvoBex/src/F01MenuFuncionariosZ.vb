@@ -28,7 +28,7 @@ Public Class F01MenuFuncionariosZ
 
     Private Sub CARREGAR_TABELA_POR_NOME()
         Dim ListaFornecedores43 As New List(Of Lanrobex.FuncionarioResumo1)
-        ListaFornecedores43 = dd.ListarFuncionarios_rESUMIDOS_like(textoPesquisa.Text)
+        ListaFornecedores43 = dd.ListarFuncionarios_Resumidos_like(textoPesquisa.Text)
         Tabela2.Rows.Clear()
         Dim ContadorLocal44 As Integer = 0
         Dim Soma As Double = 0

@@ -66,7 +66,7 @@ Public Class FzMenuFuncionarios2
 
         Dim lista As New List(Of FuncionarioResumo1)
 
-        lista = dd.ListarFuncionarios_rESUMIDOS()
+        lista = dd.ListarFuncionarios_Resumidos()
 
         Dim numerador, numFerias As Integer : numerador = 0 : numFerias = 0
         For Each f As FuncionarioResumo1 In lista

@@ -17,6 +17,6 @@ Module ModuloRelatorioRH
 
     Friend Function NOMES_DOS_FUNCIONARIOS() As Object()
         Dim Lista As New Lanrobex.FuncionarioResumo1(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-        Return Lista.ListarFuncionarios_rESUMIDOS().Select(Function(F) CObj(F.NOME_COMPLETO)).ToArray()
+        Return Lista.ListarFuncionarios_Resumidos().Select(Function(F) CObj(F.NOME_COMPLETO)).ToArray()
     End Function
 End Module

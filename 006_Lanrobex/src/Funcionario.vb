@@ -1746,7 +1746,7 @@ Public Class Funcionario
     ''' This returns a short row for each non-excluded employee whose name contains the text. Nº
     ''' counts from 1 in the order the rows are read.
     ''' </summary>
-    Public Function ListarFuncionarios_rESUMIDOS_like(Nome_do_Funcionario50 As String) As List(Of FuncionarioResumo1)
+    Public Function ListarFuncionarios_Resumidos_like(Nome_do_Funcionario50 As String) As List(Of FuncionarioResumo1)
         Dim Conexao As New OleDbConnection
         Dim Tabela_Funcionario As New System.Data.OleDb.OleDbCommand
         Dim CONDIÇÕES As String

@@ -24,7 +24,7 @@ Public Class FuncionarioResumo1
     ''' Returns every staff member not flagged Excluido, ordered by name. Category and role are
     ''' resolved to names, and the holiday flag is taken for today.
     ''' </summary>
-    Function ListarFuncionarios_rESUMIDOS() As List(Of FuncionarioResumo1)
+    Function ListarFuncionarios_Resumidos() As List(Of FuncionarioResumo1)
         Dim Funcionario = New FeriasFuncionario(String_de_conexao_local80)
         Dim Conect As New OleDb.OleDbConnection
         Dim Comm As New OleDb.OleDbCommand
