@@ -109,11 +109,11 @@ Public Class FrmMenuPacoteABC
 
             Dim TEXTO1 As String = "Não é possível continuar, porque a caixa " & vbNewLine
             Dim TEXTO2 As String = " do dia " & TEXTO_ONTEM & " não foi fechada." & vbNewLine & vbNewLine
-            Dim tEXTO_DO_MESSAGEBOX As String = TEXTO1 & TEXTO2 + "DESEJA FECHÁ-LA E CONTINUAR?"
+            Dim Texto_do_MessageBox As String = TEXTO1 & TEXTO2 + "DESEJA FECHÁ-LA E CONTINUAR?"
 
             ' Only Yes closes the earlier register. The chosen module is not opened here, so the
             ' user has to click the tile again once the labels are refreshed.
-            If MessageBox.Show(tEXTO_DO_MESSAGEBOX, Lanrobex.programador.TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show(Texto_do_MessageBox, Lanrobex.programador.TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 'FECHAR A CAIXA DE ALGUM DIA   
                 ControladorDeCaixa.FECHAR_CAIXA_DE_UM_DIA_ANTERIOR(rodapeCaixaOntem.Text)
                 ' Refresh both registers after the close so the footer shows the new state.
@@ -146,9 +146,9 @@ Public Class FrmMenuPacoteABC
 
             Dim TEXTO1 As String = "Não é possível continuar, porque a caixa " & vbNewLine
             Dim TEXTO2 As String = " do dia " & TEXTO_ONTEM & " não foi fechada." & vbNewLine & vbNewLine
-            Dim tEXTO_DO_MESSAGEBOX As String = TEXTO1 & TEXTO2 + "DESEJA FECHÁ-LA E CONTINUAR?"
+            Dim Texto_do_MessageBox As String = TEXTO1 & TEXTO2 + "DESEJA FECHÁ-LA E CONTINUAR?"
 
-            If MessageBox.Show(tEXTO_DO_MESSAGEBOX, Lanrobex.programador.TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show(Texto_do_MessageBox, Lanrobex.programador.TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 'FECHAR A CAIXA DE ALGUM DIA
                 ControladorDeCaixa.FECHAR_CAIXA_DE_UM_DIA_ANTERIOR(rodapeCaixaOntem.Text)
                 PREPARANDO_CAIXA_DE_ONTEM()
@@ -188,9 +188,9 @@ Public Class FrmMenuPacoteABC
 
             Dim TEXTO1 As String = "Não é possível continuar, porque a caixa " & vbNewLine
             Dim TEXTO2 As String = " do dia " & TEXTO_ONTEM & " não foi fechada." & vbNewLine & vbNewLine
-            Dim tEXTO_DO_MESSAGEBOX As String = TEXTO1 & TEXTO2 + "DESEJA FECHÁ-LA E CONTINUAR?"
+            Dim Texto_do_MessageBox As String = TEXTO1 & TEXTO2 + "DESEJA FECHÁ-LA E CONTINUAR?"
 
-            If MessageBox.Show(tEXTO_DO_MESSAGEBOX, Lanrobex.programador.TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show(Texto_do_MessageBox, Lanrobex.programador.TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 'FECHAR A CAIXA DE ALGUM DIA
                 ControladorDeCaixa.FECHAR_CAIXA_DE_UM_DIA_ANTERIOR(rodapeCaixaOntem.Text)
                 PREPARANDO_CAIXA_DE_ONTEM()
@@ -229,9 +229,9 @@ Public Class FrmMenuPacoteABC
 
             Dim TEXTO1 As String = "Não é possível continuar, porque a caixa " & vbNewLine
             Dim TEXTO2 As String = " do dia " & TEXTO_ONTEM & " não foi fechada." & vbNewLine & vbNewLine
-            Dim tEXTO_DO_MESSAGEBOX As String = TEXTO1 & TEXTO2 + "DESEJA FECHÁ-LA E CONTINUAR?"
+            Dim Texto_do_MessageBox As String = TEXTO1 & TEXTO2 + "DESEJA FECHÁ-LA E CONTINUAR?"
 
-            If MessageBox.Show(tEXTO_DO_MESSAGEBOX, Lanrobex.programador.TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+            If MessageBox.Show(Texto_do_MessageBox, Lanrobex.programador.TituloDoMessageBoxPadrao, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                 'FECHAR A CAIXA DE ALGUM DIA
                 ControladorDeCaixa.FECHAR_CAIXA_DE_UM_DIA_ANTERIOR(rodapeCaixaOntem.Text)
                 PREPARANDO_CAIXA_DE_ONTEM()

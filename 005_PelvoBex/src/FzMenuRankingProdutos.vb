@@ -11,8 +11,8 @@ Public Class FzMenuRankingProdutos
         Dim CategoriaProdOuServ As String
         CategoriaProdOuServ = UCase(ComboBox1.Text)
 
-        Dim pESTAMO_TESTE As Boolean
-        pESTAMO_TESTE = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
+        Dim ESTAMOS_EM_TESTE As Boolean
+        ESTAMOS_EM_TESTE = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 
         Dim DATAON As DateTime
         Dim DATAFIM As DateTime
@@ -53,12 +53,12 @@ Public Class FzMenuRankingProdutos
         If CategoriaProdOuServ = "PRODUTOS" Or CategoriaProdOuServ = "PRODUTO" Then
 
             Label4.ForeColor = Color.Black
-            LISTA_DE_PRODUTOS = dd.LISTAR_PRODUTOS_MAIS_VENDIDOS(pESTAMO_TESTE, Linhas, TEXTO_CONDICAO_SQL, DATAON, DATAFIM)
+            LISTA_DE_PRODUTOS = dd.LISTAR_PRODUTOS_MAIS_VENDIDOS(ESTAMOS_EM_TESTE, Linhas, TEXTO_CONDICAO_SQL, DATAON, DATAFIM)
 
         ElseIf CategoriaProdOuServ = "SERVIÇOS" Or CategoriaProdOuServ = "SERVIÇO" Then
 
             Label4.ForeColor = Color.Black
-            LISTA_DE_PRODUTOS = dd.LISTAR_SERVICOS_MAIS_VENDIDOS(pESTAMO_TESTE, Linhas, TEXTO_CONDICAO_SQL, DATAON, DATAFIM)
+            LISTA_DE_PRODUTOS = dd.LISTAR_SERVICOS_MAIS_VENDIDOS(ESTAMOS_EM_TESTE, Linhas, TEXTO_CONDICAO_SQL, DATAON, DATAFIM)
 
 
         ElseIf CategoriaProdOuServ = "TODOS" Or CategoriaProdOuServ = "TODO" Then

@@ -30,7 +30,7 @@ Module MODULOSAFT
     ''' True, the destination argument is the full target file path. Otherwise it is a folder, and a
     ''' timestamped name is built inside it.
     ''' </summary>
-    Public Sub EXPORTAR_SAFT(cODIGO_DO_sAFT50 As String, Caminho__ou_da_pasta_de_destino50 As String, O_nome_esta_incluso50 As Boolean)
+    Public Sub EXPORTAR_SAFT(Codigo_do_Saft50 As String, Caminho__ou_da_pasta_de_destino50 As String, O_nome_esta_incluso50 As Boolean)
 
         Dim Caminho_do_saft_a_exportar As String
         Dim Sufeixo_SAFT, MultiplasVariaveis As String
@@ -65,7 +65,7 @@ Module MODULOSAFT
         End If
 
         ' A missing source file only shows a warning; nothing is thrown.
-        Caminho_do_saft_a_exportar = VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_do_Saft & "/Saft" & cODIGO_DO_sAFT50 & ".xml"
+        Caminho_do_saft_a_exportar = VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_do_Saft & "/Saft" & Codigo_do_Saft50 & ".xml"
         Dim Existe As Boolean = My.Computer.FileSystem.FileExists(Caminho_do_saft_a_exportar)
         If Existe = True Then
             ' CopyFile with the overwrite flag replaces a target that already exists, for example
@@ -86,7 +86,7 @@ Module MODULOSAFT
     ''' Same flow as EXPORTAR_SAFT and the same stored .xml source. Only the generated name ends in
     ''' .json, while a full path passed in is used as given.
     ''' </summary>
-    Public Sub EXPORTAR_requisicao_FE(cODIGO_DO_sAFT50 As String, Caminho__ou_da_pasta_de_destino50 As String, O_nome_esta_incluso50 As Boolean)
+    Public Sub EXPORTAR_requisicao_FE(Codigo_do_Saft50 As String, Caminho__ou_da_pasta_de_destino50 As String, O_nome_esta_incluso50 As Boolean)
 
         Dim Caminho_do_saft_a_exportar As String
         Dim Sufeixo_SAFT, MultiplasVariaveis As String
@@ -117,7 +117,7 @@ Module MODULOSAFT
             Caminho_VARIAZWL = Caminho__ou_da_pasta_de_destino50
         End If
 
-        Caminho_do_saft_a_exportar = VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_do_Saft & "/Saft" & cODIGO_DO_sAFT50 & ".xml"
+        Caminho_do_saft_a_exportar = VARIAVEIS_DE_CONEXAO.dalbenia.Pasta_do_Saft & "/Saft" & Codigo_do_Saft50 & ".xml"
         Dim Existe As Boolean = My.Computer.FileSystem.FileExists(Caminho_do_saft_a_exportar)
         If Existe = True Then
             My.Computer.FileSystem.CopyFile(Caminho_do_saft_a_exportar, Caminho_VARIAZWL, True)

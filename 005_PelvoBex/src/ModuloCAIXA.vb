@@ -28,17 +28,17 @@ Module ModuloCAIXA
     ''' three dialogs: the counter reaches 3, 3 &gt; 2, and no further check is made even if shifts
     ''' remain open.
     ''' </summary>
-    Public Sub IR_FECHAR_A_CAIXA_DE_ONTEM(ByVal uSERNAME50 As String)
+    Public Sub IR_FECHAR_A_CAIXA_DE_ONTEM(ByVal Username50 As String)
 
         Dim BASE_DE_DADOS1 As New CaixaIndividual(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-        Dim CAIXA_ABERTA As Boolean = BASE_DE_DADOS1.EXISTE_UMA_CAIXA_ABERTA_ANTES_DE_HOJE(uSERNAME50)
+        Dim CAIXA_ABERTA As Boolean = BASE_DE_DADOS1.EXISTE_UMA_CAIXA_ABERTA_ANTES_DE_HOJE(Username50)
         Dim CONTADOR_DE_IMPORTANCIA As Integer = 0
 
         Do While CAIXA_ABERTA = True
             CONTADOR_DE_IMPORTANCIA = CONTADOR_DE_IMPORTANCIA + 1
 
-            Dim Data_Caixa_Aberta As Date = BASE_DE_DADOS1.BUSCAR_DATA_DA_CAIXA_ABERTA(uSERNAME50)
-            Dim codigo_Caixa_Aberta As String = BASE_DE_DADOS1.BUSCAR_CODIGO_CAIXA_POR_DATA(uSERNAME50, Data_Caixa_Aberta)
+            Dim Data_Caixa_Aberta As Date = BASE_DE_DADOS1.BUSCAR_DATA_DA_CAIXA_ABERTA(Username50)
+            Dim codigo_Caixa_Aberta As String = BASE_DE_DADOS1.BUSCAR_CODIGO_CAIXA_POR_DATA(Username50, Data_Caixa_Aberta)
 
             Dim F As New frmVendasNaoLancadasNaTeso
 
@@ -55,7 +55,7 @@ Module ModuloCAIXA
             If CONTADOR_DE_IMPORTANCIA > 2 Then
                 CAIXA_ABERTA = False
             Else
-                CAIXA_ABERTA = BASE_DE_DADOS1.EXISTE_UMA_CAIXA_ABERTA_ANTES_DE_HOJE(uSERNAME50)
+                CAIXA_ABERTA = BASE_DE_DADOS1.EXISTE_UMA_CAIXA_ABERTA_ANTES_DE_HOJE(Username50)
             End If
         Loop
 

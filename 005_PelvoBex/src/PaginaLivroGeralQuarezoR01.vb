@@ -406,10 +406,10 @@ Public Class ValidacaoCamposNumericos
     Public Property Usou_Separador_de_Decimal As Boolean
     Public Property Cor_do_texto As Color
 
-    Sub New(tEXTO50 As String)
+    Sub New(Texto50 As String)
         'INICIAR 
         Dim String_aprovado As String = "Falha"
-        Dim Texto_controlador As String = tEXTO50
+        Dim Texto_controlador As String = Texto50
         Dim A_vingula_esta_presente As Boolean
 
         Dim pontos_estao_presentes As Boolean
@@ -420,8 +420,8 @@ Public Class ValidacaoCamposNumericos
         Dim Contem_mais_que_uma_vingula As Boolean
 
         ' The text must not be Nothing, because Contains on Nothing throws.
-        A_vingula_esta_presente = tEXTO50.Contains(",")
-        pontos_estao_presentes = tEXTO50.Contains(".")
+        A_vingula_esta_presente = Texto50.Contains(",")
+        pontos_estao_presentes = Texto50.Contains(".")
 
         If A_vingula_esta_presente = True Then
             'dividir o Texto controlador em duas partes
@@ -438,7 +438,7 @@ Public Class ValidacaoCamposNumericos
             End If
         Else
             'Contador sem a parte decimal 
-            A_primeira_parte_controlador = tEXTO50
+            A_primeira_parte_controlador = Texto50
             ' With no comma, "0" stands in for the decimal part.
             A_segunda_parte_controlador = "0"
             Contem_mais_que_uma_vingula = False

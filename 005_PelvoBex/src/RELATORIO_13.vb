@@ -198,11 +198,11 @@ Public Class FactPsQuadroIvaRELATORIO13
         ' discount are each summed as unit value times quantity.
         LINHA_designacao = "NomeDoImposto, MIN(TaxaDoImpostoDeConsumo), SUM(PrecoUnitario * Quantidade), SUM(ImpostoDeConsumo * Quantidade), "
         LINHA_Preco = "SUM(ValorDesconto * Quantidade)"
-        Dim LINHA_DAdOS As String = LINHA_designacao & LINHA_Preco
+        Dim LINHA_DADOS As String = LINHA_designacao & LINHA_Preco
         Dim WHERE As String = " WHERE CodigoVendaServico = ?"
         Dim GROUpBY As String = " Group by NomeDoImposto"
 
-        Dim comando As String = "SELECT " & LINHA_DAdOS & _
+        Dim comando As String = "SELECT " & LINHA_DADOS & _
         " FROM tb011DetalheServicosRealizados" & _
         WHERE & "" & GROUpBY & ""
 

@@ -45,7 +45,7 @@ Public Class ReciboEmitidoOK
     ''' <summary>
     ''' Loads one receipt by its code. Tax and client amounts are fixed at 0.
     ''' </summary>
-    Public Shared Function BUSCAR_UM_PAGAMENTO(ByVal cODIGO_rECIBO50 As String) As ReciboEmitidoOK
+    Public Shared Function BUSCAR_UM_PAGAMENTO(ByVal Codigo_Recibo50 As String) As ReciboEmitidoOK
         Dim DS_Pagamento As ReciboEmitidoOK
         Dim Conexao_Com_A_Base_de_Dados As New OleDb.OleDbConnection
         Dim Comando_Sql As New OleDb.OleDbCommand
@@ -86,7 +86,7 @@ Public Class ReciboEmitidoOK
         Comando_Sql.Connection = Conexao_Com_A_Base_de_Dados
         ' OleDb binds parameters by position to each ?, not by name. A Nothing code is sent as an
         ' empty string rather than DBNull.
-        Comando_Sql.Parameters.AddWithValue("@CodigoRecibo", If(cODIGO_rECIBO50, ""))
+        Comando_Sql.Parameters.AddWithValue("@CodigoRecibo", If(Codigo_Recibo50, ""))
         Sql_Todas_Tabelas = Comando_Sql.ExecuteReader()
         Dim Total_do_Recibo As Double = 0
         ' Only the first matching row is read. If no receipt has this code, the Item reads below

@@ -78,7 +78,7 @@ Public Class RegistoDeSaft
     ''' Returns every row of the given fiscal year, including rows marked Excluido. Callers must
     ''' filter on eXCLUIDO themselves. An empty year gives an empty list.
     ''' </summary>
-    Public Shared Function LISTAR_TODOS_FICHEIROS_SAFT(aNOfISCAL50 As Integer) As List(Of RegistoDeSaft)
+    Public Shared Function LISTAR_TODOS_FICHEIROS_SAFT(AnoFiscal50 As Integer) As List(Of RegistoDeSaft)
 
         Dim strSQL As String
         Dim objConex As New OleDbConnection
@@ -89,7 +89,7 @@ Public Class RegistoDeSaft
 
         objConex.Open()
 
-        Dim WhereClause As String = " WHERE AnoFiscal = " & aNOfISCAL50 & ""
+        Dim WhereClause As String = " WHERE AnoFiscal = " & AnoFiscal50 & ""
 
         Dim P1, P2, P3 As String
         P1 = "Numeracao, CodigoSaft, DataRegistoDiario, DataHoraRegistoDiario,"

@@ -252,7 +252,7 @@ Public Class frmMenuSoAgViagem
     ''' The argument is never read. Only Início, pro-forma and Clientes are reset, so botaoViagens,
     ''' botaoServicos and ToolStripButton1 are never highlighted or cleared by this routine.
     ''' </summary>
-    Private Sub SELECCIONAR(pOSICAO_DO_BOTAO50 As String)
+    Private Sub SELECCIONAR(Posicao_do_Botao50 As String)
         botaoInicio.ForeColor = CorDoTextoNormal80
         botaoInicio.BackColor = CorDoFundoNormal80
         botaoFacturasProForma.ForeColor = CorDoTextoNormal80

@@ -232,7 +232,7 @@ Public Class frmMenuSoHotel
     Private Sub PainelDeControloToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PainelDeControloToolStripMenuItem.Click
         ModuloModulos.ABRIR_PAINEL_DE_CONTROLO()
     End Sub
-    Private Sub SELECCIONAR(pOSICAO_DO_BOTAO50 As String)
+    Private Sub SELECCIONAR(Posicao_do_Botao50 As String)
 
 
         botaoInicio.ForeColor = CorDoTextoNormal80

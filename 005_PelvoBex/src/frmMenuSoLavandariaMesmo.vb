@@ -340,7 +340,7 @@ Public Class frmMenuSoLavandariaMesmo
     ''' Resets all four navigation buttons to the normal colours. Callers must call it first and
     ''' only then paint their own button as selected, or two buttons would look selected.
     ''' </summary>
-    Private Sub SELECCIONAR(pOSICAO_DO_BOTAO50 As String)
+    Private Sub SELECCIONAR(Posicao_do_Botao50 As String)
 
         Me.botaoInicio.ForeColor = CorDoTextoNormal80
         Me.botaoInicio.BackColor = CorDoFundoNormal80

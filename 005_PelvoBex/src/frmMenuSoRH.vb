@@ -45,7 +45,7 @@ Public Class frmMenuSoRH
     ''' in the selected ones. A button added to menuCompleto must also be reset here, or it stays
     ''' highlighted after another one is chosen.
     ''' </summary>
-    Private Sub SELECCIONAR(ByVal pOSICAO_DO_BOTAO50 As String)
+    Private Sub SELECCIONAR(ByVal Posicao_do_Botao50 As String)
         menuInicio.ForeColor = CorDoTextoNormal80
         menuInicio.BackColor = CorDoFundoNormal80
         botaoCandidatos.ForeColor = CorDoTextoNormal80

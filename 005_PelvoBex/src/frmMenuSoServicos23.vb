@@ -518,7 +518,7 @@ Public Class frmMenuSoServicos23
         ModuloModulos.ABRIR_PAINEL_DE_CONTROLO()
     End Sub
 
-    Private Sub SELECCIONAR(ByVal pOSICAO_DO_BOTAO50 As String)
+    Private Sub SELECCIONAR(ByVal Posicao_do_Botao50 As String)
 
         botaoInicio.ForeColor = CorDoTextoNormal80
         botaoInicio.BackColor = CorDoFundoNormal80

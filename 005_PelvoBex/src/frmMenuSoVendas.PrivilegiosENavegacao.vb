@@ -535,7 +535,7 @@ Partial Public Class frmMenuSoVendas
     ''' Resets every navigation button to normal colours. The caller then highlights the chosen one.
     ''' The argument does not change what this does.
     ''' </summary>
-    Private Sub SELECCIONAR(pOSICAO_DO_BOTAO50 As String)
+    Private Sub SELECCIONAR(Posicao_do_Botao50 As String)
 
         botaoInicio.ForeColor = CorDoTextoNormal80
         botaoInicio.BackColor = CorDoFundoNormal80

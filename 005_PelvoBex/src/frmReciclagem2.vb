@@ -93,7 +93,7 @@ Public Class frmReciclagem2
         F.Dock = DockStyle.Fill
         ContentorSala.Controls.Add(F)
     End Sub
-    Private Sub RECICLAGEM_DE_categoria_de_gASTOS()
+    Private Sub RECICLAGEM_DE_categoria_de_gastos()
         LIMPAR_CONTENTOR(ContentorSala)
         Dim F As New FzReciclagem2
         F.rodapeNomeDaEntidade.Text = "Tipos de Gastos/Receitas"
@@ -331,7 +331,7 @@ Public Class frmReciclagem2
         ElseIf TreeView1.SelectedNode.Name = "subMenuCategoriaFornecedores" Then
             RECICLAGEM_DE_categoria_de_fornecedor()
         ElseIf TreeView1.SelectedNode.Name = "subMenuTiposDeGastos" Then
-            RECICLAGEM_DE_categoria_de_gASTOS()
+            RECICLAGEM_DE_categoria_de_gastos()
         ElseIf TreeView1.SelectedNode.Name = "subMenuProdutos" Then
             RECICLAGEM_DE_PRODUTOS()
         ElseIf TreeView1.SelectedNode.Name = "subMenuCategoriaProdutos" Then

@@ -566,7 +566,7 @@ Public Class CaixaIndividual
     End Function
 
 
-    Function BUSCAR_CODIGO_CAIXA_POR_DATA(ByVal uSERNAME50 As String, ByVal Data50 As String) As String
+    Function BUSCAR_CODIGO_CAIXA_POR_DATA(ByVal Username50 As String, ByVal Data50 As String) As String
         Dim ConexaoDB As New OleDb.OleDbConnection
         Dim ComandoConecado As New OleDb.OleDbCommand
         ConexaoDB.ConnectionString = String_de_conexao_local80
@@ -583,7 +583,7 @@ Public Class CaixaIndividual
         ComandoConecado.CommandText = query
         ComandoConecado.CommandType = CommandType.Text
         ComandoConecado.Connection = ConexaoDB
-        ComandoConecado.Parameters.AddWithValue("?", If(uSERNAME50, ""))
+        ComandoConecado.Parameters.AddWithValue("?", If(Username50, ""))
 
         Dim rdata As OleDb.OleDbDataReader = ComandoConecado.ExecuteReader
         Dim CODIGO_CAIXA_INDIVIDUAL As String

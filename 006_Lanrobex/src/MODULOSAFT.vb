@@ -32,7 +32,7 @@ Module MODULOSAFT
 #Region "Operações administrativas"
     'Parte do código para importacão do modelo para ficheiro;
     'Exporta o Xml-Model
-    Public Sub EXPORTAR_SAFT(ByVal cODIGO_DO_sAFT50 As String, ByVal dalbenia_DO_modelo_Pasta_origem_do_Saft As String, ByVal Caminho__ou_da_pasta_de_destino50 As String, ByVal O_nome_esta_incluso50 As Boolean)
+    Public Sub EXPORTAR_SAFT(ByVal Codigo_do_Saft50 As String, ByVal dalbenia_DO_modelo_Pasta_origem_do_Saft As String, ByVal Caminho__ou_da_pasta_de_destino50 As String, ByVal O_nome_esta_incluso50 As Boolean)
         Dim CAMINHO_COMPLETO_DO_FICHEIRO_SAFT, CAMINHO_DA_PASTA_DE_ORIGEM_INTERNA_SAFTS As String
         Dim NOME_DO_ARQUIVO As String
         CAMINHO_COMPLETO_DO_FICHEIRO_SAFT = ""
@@ -67,7 +67,7 @@ Module MODULOSAFT
         End If
         'NESTA PRIMEIRA PARTE, A SUB-ROTINA DEFINE O NOME DO FICHEIRO
 
-        CAMINHO_DA_PASTA_DE_ORIGEM_INTERNA_SAFTS = dalbenia_DO_modelo_Pasta_origem_do_Saft & "/Saft" & cODIGO_DO_sAFT50 & ".xml"
+        CAMINHO_DA_PASTA_DE_ORIGEM_INTERNA_SAFTS = dalbenia_DO_modelo_Pasta_origem_do_Saft & "/Saft" & Codigo_do_Saft50 & ".xml"
         ' The template is "<folder>/Saft<code>.xml". If it is absent, nothing is copied and only
         ' the warning is shown.
         VERIFICAR_SE_EXISTE = My.Computer.FileSystem.

@@ -356,7 +356,7 @@ Public Class NotaDeCobranca
     ''' Deletes a note only while EmitidoMesmo is False. An issued or unknown note leaves the table
     ''' unchanged and returns False.
     ''' </summary>
-    Public Function APAGAR_MESMO(ByVal Codigo_rECIBO50 As String) As Boolean
+    Public Function APAGAR_MESMO(ByVal Codigo_Recibo50 As String) As Boolean
         Dim Conexao As New OleDbConnection
         Dim comd As New OleDbCommand
         Conexao.ConnectionString = String_de_conexao_local80
@@ -372,7 +372,7 @@ Public Class NotaDeCobranca
         comd.CommandText = comandoSql
         comd.CommandType = CommandType.Text
         comd.Connection = Conexao
-        comd.Parameters.AddWithValue("?", If(Codigo_rECIBO50, ""))
+        comd.Parameters.AddWithValue("?", If(Codigo_Recibo50, ""))
 
         Dim reader As OleDbDataReader
         reader = comd.ExecuteReader()

@@ -49,7 +49,7 @@ Public Class ReciboEmitido
         String_de_conexao_local80 = String_de_conexao_local50
     End Sub
 
-    Public Function BUSCAR_UM_PAGAMENTO(cODIGO_rECIBO50 As String) As ReciboEmitido
+    Public Function BUSCAR_UM_PAGAMENTO(Codigo_Recibo50 As String) As ReciboEmitido
 
 
 
@@ -78,7 +78,7 @@ Public Class ReciboEmitido
         cmdLocal.CommandText = cmdTEXT
         ' Nothing is sent as an empty string rather than as Null, so the query still runs and
         ' simply matches on that value.
-        cmdLocal.Parameters.AddWithValue("?", If(cODIGO_rECIBO50, ""))
+        cmdLocal.Parameters.AddWithValue("?", If(Codigo_Recibo50, ""))
         cmdLocal.CommandType = CommandType.Text
         cmdLocal.Connection = ConnLocal
         Try
@@ -131,7 +131,7 @@ Public Class ReciboEmitido
     ''' Finds a receipt by its sale or PS code together with the registration day, rather than by
     ''' receipt code.
     ''' </summary>
-    Public Function BUSCAR_UM_PAGAMENTO_por_venda_agt(cODIGO_rECIBO50 As String, DataRegistoDiario50 As Date) As ReciboEmitido
+    Public Function BUSCAR_UM_PAGAMENTO_por_venda_agt(Codigo_Recibo50 As String, DataRegistoDiario50 As Date) As ReciboEmitido
 
 
 
@@ -161,7 +161,7 @@ Public Class ReciboEmitido
         Dim cmdTEXT = "SELECT " & Colunas & " FROM " & Lugar & Luga_de_juncao & Filtro & ""
         Dim TXTsoma As Double
         cmdLocal.CommandText = cmdTEXT
-        cmdLocal.Parameters.AddWithValue("?", If(cODIGO_rECIBO50, ""))
+        cmdLocal.Parameters.AddWithValue("?", If(Codigo_Recibo50, ""))
         cmdLocal.CommandType = CommandType.Text
         cmdLocal.Connection = ConnLocal
         Dim drLocal As OleDbDataReader = cmdLocal.ExecuteReader()
@@ -205,7 +205,7 @@ Public Class ReciboEmitido
     ''' Builds a receipt from fixed values without touching the database. Only AnoFiscal and the
     ''' dates come from the clock.
     ''' </summary>
-    Public Function BUSCAR_UM_PAGAMENTO_TESTE(cODIGO_rECIBO50 As String) As ReciboEmitido
+    Public Function BUSCAR_UM_PAGAMENTO_TESTE(Codigo_Recibo50 As String) As ReciboEmitido
 
         Dim TXTsoma As Double
         TXTsoma = 0
@@ -240,7 +240,7 @@ Public Class ReciboEmitido
         Return Aux
 
     End Function
-    Public Function BUSCAR_CODIGO_AGT_POR_CODIGO_RECIBO(cODIGO_rECIBO50 As String) As String
+    Public Function BUSCAR_CODIGO_AGT_POR_CODIGO_RECIBO(Codigo_Recibo50 As String) As String
 
         Dim ConnLocal As New OleDbConnection
         Dim cmdLocal As New OleDbCommand
@@ -248,7 +248,7 @@ Public Class ReciboEmitido
         ConnLocal.Open()
         Dim cmdTEXT = "SELECT CodigoDocAGT FROM tb100RecibosDePagamento WHERE CodigoRecibo = ?"
         cmdLocal.CommandText = cmdTEXT
-        cmdLocal.Parameters.AddWithValue("?", If(cODIGO_rECIBO50, ""))
+        cmdLocal.Parameters.AddWithValue("?", If(Codigo_Recibo50, ""))
         cmdLocal.CommandType = CommandType.Text
         cmdLocal.Connection = ConnLocal
         Dim drLocal As OleDbDataReader = cmdLocal.ExecuteReader()
@@ -742,7 +742,7 @@ Public Class ReciboEmitido
     End Function
 
 
-    Public Function APAGAR_MESMO(Codigo_rECIBO50 As String) As Boolean
+    Public Function APAGAR_MESMO(Codigo_Recibo50 As String) As Boolean
 
         Dim ConnLocal As New OleDbConnection
         Dim cmdLocal As New OleDbCommand
@@ -754,7 +754,7 @@ Public Class ReciboEmitido
 
         Dim cmdTEXT = "DELETE FROM tb100RecibosDePagamento" & Criterio & ""
         cmdLocal.CommandText = cmdTEXT
-        cmdLocal.Parameters.AddWithValue("?", If(Codigo_rECIBO50, ""))
+        cmdLocal.Parameters.AddWithValue("?", If(Codigo_Recibo50, ""))
         cmdLocal.CommandType = CommandType.Text
         cmdLocal.Connection = ConnLocal
         Dim drLocal As OleDbDataReader = cmdLocal.ExecuteReader()

@@ -126,7 +126,7 @@ Public Class RecibosEmitidosAGT
     ''' <summary>
     ''' Returns the receipt whose internal code CodigoPagamento matches.
     ''' </summary>
-    Public Function BUSCAR_UM_PAGAMENTO(cODIGO_rECIBO50 As String) As RecibosEmitidosAGT
+    Public Function BUSCAR_UM_PAGAMENTO(Codigo_Recibo50 As String) As RecibosEmitidosAGT
         Dim PrimeiraParte40, PrimeiraParte41, PrimeiraParte42, PrimeiraParte43, PrimeiraParte44, PrimeiraParte45, PrimeiraParte1, PrimeiraParte2 As String
         Dim Cn_sql As New System.Data.OleDb.OleDbConnection
         Dim Cmd_sql As New System.Data.OleDb.OleDbCommand
@@ -156,7 +156,7 @@ Public Class RecibosEmitidosAGT
         Cmd_sql.Connection = Cn_sql
         ' The parameter name is ignored and only its position counts. Appending "" turns Nothing
         ' into an empty string.
-        Cmd_sql.Parameters.AddWithValue("@CodigoPagamento", cODIGO_rECIBO50 & "")
+        Cmd_sql.Parameters.AddWithValue("@CodigoPagamento", Codigo_Recibo50 & "")
         Dim Dta_sql As System.Data.OleDb.OleDbDataReader
         Try
         Dta_sql = Cmd_sql.ExecuteReader
