@@ -341,7 +341,7 @@ Partial Public Class F02TelaDeVendaMBrisalor
         Dim Quantidade As Integer = CInt(textoQuantidade.Text)
         Dim Motivo As String = "Na emissão de uma venda (REF. " & Codigo_Venda & ")"
         Dim Ps As Produto = pp.BUSCAR_UM_PRODUTO_POR_CODIGO_PRODUTO(Codigo_Produto, NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_usar_limite_maximo)
-        Dim Lotes As List(Of ItemDetalhe) = New Estoque(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto, Quantidade, EU2.USER_NAME, Motivo, False, cONTROLARsTOQUE)
+        Dim Lotes As List(Of ItemDetalhe) = New Estoque(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto, Quantidade, EU2.USER_NAME, Motivo, False, ControlarStoque)
         Dim CMV As Double = New LoteamentoCALC(Lotes).CMV
 
         If dv.JA_EXISTE_ESTE_PRODUTO_NO_SEXTO(Codigo_Venda, Codigo_Produto) = False Then
@@ -376,7 +376,7 @@ Partial Public Class F02TelaDeVendaMBrisalor
         Dim Codigo_Produto As String = pp.BUSCAR_CODIGO_DE_UM_PRODUTO_por_nome(Nome_do_Produto50)
         Dim Codigo_Item As String = dv.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA(rodapeCodigoFactura.Text, Codigo_Produto)
         Dim Historico As String = "Excluído de uma venda (REF. " & rodapeCodigoFactura.Text & ", " & Quantidade50 & " un.)"
-        If Not dv.EXCLUIR_ITEM1(Codigo_Produto, Codigo_Item, EU2.USER_NAME, cONTROLARsTOQUE, Historico) Then
+        If Not dv.EXCLUIR_ITEM1(Codigo_Produto, Codigo_Item, EU2.USER_NAME, ControlarStoque, Historico) Then
             MessageBox.Show("Falha: Não foi possível concluír a acçaõ!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         CARREGAR_factura_de_venda()

@@ -387,7 +387,7 @@ Partial Public Class FrmConverterParaVENDA
             Dim li As New List(Of ItemDetalhe)
             Dim CMV As Double = 0
             ''
-            li = est.REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto50, Quantidade50, EU2.USER_NAME, MOTIVO_E_USADO, False, cONTROLARsTOQUE)
+            li = est.REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto50, Quantidade50, EU2.USER_NAME, MOTIVO_E_USADO, False, ControlarStoque)
             ' The list returned by the stock reduction feeds the cost of goods sold. Stock is cut
             ' before the line is written, in both branches.
             produtoStk = New LoteamentoCALC(li)
@@ -402,7 +402,7 @@ Partial Public Class FrmConverterParaVENDA
             Dim li As New List(Of ItemDetalhe)
             Dim CMV As Double = 0
             ''
-            li = est.REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto50, Quantidade50, EU2.USER_NAME, MOTIVO_E_USADO, False, cONTROLARsTOQUE)
+            li = est.REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto50, Quantidade50, EU2.USER_NAME, MOTIVO_E_USADO, False, ControlarStoque)
             produtoStk = New LoteamentoCALC(li)
             CMV = produtoStk.CMV
             ''

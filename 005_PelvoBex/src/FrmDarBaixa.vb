@@ -26,7 +26,7 @@ Public Class FrmDarBaixa
 
                 ' An equal quantity is allowed, so stock can reach zero.
                 If existente >= qtd Then
-                    eeee.REDUZIR_PRODUTOS_NO_STOCK(id_produto, qtd, USER_NAME, motivo, True, cONTROLARsTOQUE)
+                    eeee.REDUZIR_PRODUTOS_NO_STOCK(id_produto, qtd, USER_NAME, motivo, True, ControlarStoque)
                     Dim mens As String = "O " & "ESTOQUE FOI ALTERADO!"
                     MessageBox.Show(mens, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Me.Close()

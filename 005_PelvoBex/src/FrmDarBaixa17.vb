@@ -19,7 +19,7 @@ Public Class FrmDarBaixa17
                 Dim STK_PEDIDO As Integer = qtdPedida
                 ' Equal is allowed, so stock may fall to exactly zero.
                 If STK_EXIST >= STK_PEDIDO Then
-                    eeee.REDUZIR_PRODUTOS_NO_STOCK(CodigoPro, STK_PEDIDO, EU2.USER_NAME, motivo, True, Module1.cONTROLARsTOQUE)
+                    eeee.REDUZIR_PRODUTOS_NO_STOCK(CodigoPro, STK_PEDIDO, EU2.USER_NAME, motivo, True, Module1.ControlarStoque)
                     MessageBox.Show("" + "O ESTOQUE FOI ALTERADO!" + "", "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Dim elecá As New F02RelatBaixaDeEstoqueSuper
                     elecá.rodapeCodigoProduto.Text = CodigoPro

@@ -125,7 +125,7 @@ Public Class FrmDetalhesDeVendaManual1
 
             Dim Lista_de_itens_lotes_adicionados_para_venda_caso_incrementar_vendas As New List(Of ItemDetalhe)
             Dim CMV_Em_Branco As Double
-            Lista_de_itens_lotes_adicionados_para_venda_caso_incrementar_vendas = est.REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto50, Quantidade50, USER_NAME, Motivo, False, cONTROLARsTOQUE)
+            Lista_de_itens_lotes_adicionados_para_venda_caso_incrementar_vendas = est.REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto50, Quantidade50, USER_NAME, Motivo, False, ControlarStoque)
             '--- Obtendo o caclulo do CMV dos itens adicionados na venda
             Dim CMV As New LoteamentoCALC(Lista_de_itens_lotes_adicionados_para_venda_caso_incrementar_vendas)
             CMV_Em_Branco = CMV.CMV

@@ -158,8 +158,8 @@ Public Class FrmEstoqueAddPro17
         If CBool(RESPOSTA_DE_ACTUALIZACAO_DO_LOTE) Then
             MessageBox.Show("ESTOQUE ADICIONADO COM SUCESSO!", "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ' This runs only after the lot update reports success, and then the form closes. CBool
-            ' needs cONTROLARsTOQUE to be text it can convert, such as "True" or "False".
-            ACTUALIZAR_O_PRECO_DE_VENDA(cONTROLARsTOQUE)
+            ' needs ControlarStoque to be text it can convert, such as "True" or "False".
+            ACTUALIZAR_O_PRECO_DE_VENDA(ControlarStoque)
             Close()
         Else
             MessageBox.Show("Os dados não foram gravados!", "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Error)

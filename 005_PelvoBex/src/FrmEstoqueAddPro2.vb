@@ -206,7 +206,7 @@ Public Class FrmEstoqueAddPro2
         If ACTUALIZADO_COM_SUCESSO Then
             MessageBox.Show("ESTOQUE ADICIONADO COM SUCESSO!", "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ' The selling price is revisited only after the lot update reports success.
-            ACTUALIZAR_O_PRECO_DE_VENDA(cONTROLARsTOQUE)
+            ACTUALIZAR_O_PRECO_DE_VENDA(ControlarStoque)
             Me.Close()
         Else
             MessageBox.Show("Os dados não foram gravados!", "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -772,7 +772,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
             QUANTIDADE_DO_ITEM = tabelaProdutos.Rows(INDICE).Cells(3).Value
             NOVO_INDICE = tabelaProdutos.Rows(INDICE).Cells(8).Value
             SECRECAO = "Cancelamento da venda nº " & CODIGO_DA_VENDA & "], pelo utilizador [" & EU2.USER_NAME & "]"
-            CODIGO_REG = ff1.EXCLUIR_ITEM1(NOVO_INDICE, CODIGO_LOTE, EU2.USER_NAME, cONTROLARsTOQUE, SECRECAO)
+            CODIGO_REG = ff1.EXCLUIR_ITEM1(NOVO_INDICE, CODIGO_LOTE, EU2.USER_NAME, ControlarStoque, SECRECAO)
             ' The returned text is converted to Boolean, so it must read "True" or "False"; other
             ' text raises an exception.
             If CODIGO_REG Then

@@ -245,7 +245,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
                 Dim razaoDeCancelamento As String = "Cancelamento da venda nº " & rodapeCodigoFactura.Text & "], pelo utilizador [" & EU2.USER_NAME & "]"
                 ' After the product dialog closes, the line is removed and added again with its
                 ' old quantity.
-                Dim Actualizado As String = CType(ff1.EXCLUIR_ITEM1(idUnico, NumeroDoDocumeto, EU2.USER_NAME, cONTROLARsTOQUE, razaoDeCancelamento), String)
+                Dim Actualizado As String = CType(ff1.EXCLUIR_ITEM1(idUnico, NumeroDoDocumeto, EU2.USER_NAME, ControlarStoque, razaoDeCancelamento), String)
                 ' The result is held as a String and compared with True, so it must read "True" or
                 ' "False". Any other text throws an InvalidCastException.
                 If Actualizado = True Then
@@ -284,7 +284,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
 
                     If estoqEactual >= quantidade_solicitada Then
                         Dim razaoDeCancelamento As String = "Cancelamento da venda nº " & rodapeCodigoFactura.Text & "], pelo utilizador [" & EU2.USER_NAME & "]"
-                        Dim Actualizado As String = CType(ff1.EXCLUIR_ITEM1(idUnico, NumeroDoDocumeto, EU2.USER_NAME, cONTROLARsTOQUE, razaoDeCancelamento), String)
+                        Dim Actualizado As String = CType(ff1.EXCLUIR_ITEM1(idUnico, NumeroDoDocumeto, EU2.USER_NAME, ControlarStoque, razaoDeCancelamento), String)
 
                         If Actualizado = True Then
                             ADICIONAR_PRODUTO_NoO_BANCO(idUnico, referencia, quantidade_solicitada)
@@ -375,7 +375,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
             Dim razaoDeCancelamento As String = "Cancelamento da venda nº " & rodapeCodigoFactura.Text & "], pelo utilizador [" & EU2.USER_NAME & "]"
             ' Cell 5 is passed as the second argument here, the same cell the quantity edit
             ' passes.
-            Dim Actualizado As String = CType(ff1.EXCLUIR_ITEM1(idUnico, referencia, EU2.USER_NAME, cONTROLARsTOQUE, razaoDeCancelamento), String)
+            Dim Actualizado As String = CType(ff1.EXCLUIR_ITEM1(idUnico, referencia, EU2.USER_NAME, ControlarStoque, razaoDeCancelamento), String)
             If Actualizado = True Then
                 Dim mensagem As String = "Um item foi excluído do Cesto!"
                 MessageBox.Show(mensagem, "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -688,7 +688,7 @@ Partial Public Class FrmQTelaDeVenda2021_FR
         DETALHAR_UM_PRODUTO(Codigo_Produto50, 1)
         Dim Venda As String = rodapeCodigoFactura.Text
         Dim Motivo As String = "Na emissão de uma venda (REF. " & Venda & ")"
-        Dim Lotes As List(Of Lanrobex.ItemDetalhe) = est.REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto50, Quantidade50, EU2.USER_NAME, Motivo, False, cONTROLARsTOQUE)
+        Dim Lotes As List(Of Lanrobex.ItemDetalhe) = est.REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto50, Quantidade50, EU2.USER_NAME, Motivo, False, ControlarStoque)
         Dim CMV As Double = New Lanrobex.LoteamentoCALC(Lotes).CMV
         If dv.JA_EXISTE_ESTE_PRODUTO_NO_SEXTO(Venda, Codigo_Produto50) Then
             dv.INCREMENTAR_QUANTIDADE(dv.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA(Venda, Codigo_Produto50), Venda, Codigo_Produto50, Quantidade50, CMV, Lotes)

@@ -16,7 +16,7 @@ Partial Public Class FrmTelaDeVenda2021_FR
             Dim descricao As String = "Cancelamento de uma venda [nº " & rodapeCodigoFactura.Text & "], pelo utilizador [" & USER_NAME & "], aos " & Now & ". NOTA: a venda não foi confirmada!"
             ' A failed row does not stop the loop, so every row is still attempted. The returned
             ' text is read as a Boolean just below.
-            Dim actT As String = ff1.EXCLUIR_ITEM1(cod2, quantidade, USER_NAME, cONTROLARsTOQUE, descricao)
+            Dim actT As String = ff1.EXCLUIR_ITEM1(cod2, quantidade, USER_NAME, ControlarStoque, descricao)
             If actT Then
                 cancelado = cancelado + 1
             End If

@@ -801,7 +801,7 @@ Partial Public Class FrmTelaDeVenda2021_FR
             Dim Venda As String = rodapeCodigoFactura.Text
             Dim Produto As String = rodapeCodigoProduto.Text
             Dim Motivo As String = "Na emissão de uma venda (REF. " & Venda & ")"
-            Dim Lotes As List(Of Lanrobex.ItemDetalhe) = est.REDUZIR_PRODUTOS_NO_STOCK(Produto, Quantidade50, EU2.USER_NAME, Motivo, False, cONTROLARsTOQUE)
+            Dim Lotes As List(Of Lanrobex.ItemDetalhe) = est.REDUZIR_PRODUTOS_NO_STOCK(Produto, Quantidade50, EU2.USER_NAME, Motivo, False, ControlarStoque)
             Dim CMV As Double = New Lanrobex.LoteamentoCALC(Lotes).CMV
             If dv.JA_EXISTE_ESTE_PRODUTO_NO_SEXTO(Venda, Produto) Then
                 dv.INCREMENTAR_QUANTIDADE(dv.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA(Venda, Produto), Venda, Produto, Quantidade50, CMV, Lotes)
@@ -835,7 +835,7 @@ Partial Public Class FrmTelaDeVenda2021_FR
     Private Sub REFAZER_LINHA(ByVal Linha As DataGridViewRow, ByVal Preco50 As Double, ByVal Quantidade50 As Double)
         Dim Produto As String = CStr(Linha.Cells(8).Value)
         Dim Razao As String = "Alteração na venda nº " & rodapeCodigoFactura.Text & ", pelo utilizador [" & EU2.USER_NAME & "]"
-        If ff1.EXCLUIR_ITEM1(Produto, CStr(Linha.Cells(5).Value), EU2.USER_NAME, cONTROLARsTOQUE, Razao) Then
+        If ff1.EXCLUIR_ITEM1(Produto, CStr(Linha.Cells(5).Value), EU2.USER_NAME, ControlarStoque, Razao) Then
             DETALHAR_UM_PRODUTO(Produto, 1)
             ADICIONAR_PRODUTO_NO_CESTO(Preco50, Quantidade50)
             CARREGAR_TODOS_DETALHES_DA_VENDA(rodapeCodigoFactura.Text)
@@ -880,7 +880,7 @@ Partial Public Class FrmTelaDeVenda2021_FR
         If tabelaProdutos.SelectedCells.Count = 0 OrElse tabelaProdutos.SelectedCells(0).ColumnIndex <> 6 Then Exit Sub
         Dim Linha As DataGridViewRow = tabelaProdutos.Rows(tabelaProdutos.SelectedCells(0).RowIndex)
         Dim Razao As String = "Cancelamento da venda nº " & rodapeCodigoFactura.Text & ", pelo utilizador [" & EU2.USER_NAME & "]"
-        If ff1.EXCLUIR_ITEM1(CStr(Linha.Cells(8).Value), CStr(Linha.Cells(5).Value), EU2.USER_NAME, cONTROLARsTOQUE, Razao) Then
+        If ff1.EXCLUIR_ITEM1(CStr(Linha.Cells(8).Value), CStr(Linha.Cells(5).Value), EU2.USER_NAME, ControlarStoque, Razao) Then
             CARREGAR_TODOS_DETALHES_DA_VENDA(rodapeCodigoFactura.Text)
             SELECCIONAR_FORMA()
         Else

@@ -20,7 +20,7 @@ Public Class FrmVendaAnulador
 
 
             Dim aaa As New Lanrobex.Venda(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-            Dim falhou As Boolean = aaa.ANULAR_COMPLETAMENTE_A_VENDA(id_venda, id_doc_AGT, motivo, USER_NAME, USER_NAME, Module1.cONTROLARsTOQUE, rodapeCodigoTipoDocumento.Text)
+            Dim falhou As Boolean = aaa.ANULAR_COMPLETAMENTE_A_VENDA(id_venda, id_doc_AGT, motivo, USER_NAME, USER_NAME, Module1.ControlarStoque, rodapeCodigoTipoDocumento.Text)
 
 
             ' As on the other paths, the customer movement is voided only on success.
@@ -235,7 +235,7 @@ Public Class FrmVendaAnulador
         If textoMotivo.Text.Length > 6 Then
 
 
-            Dim falhou As Boolean = ContraVenda.ANULAR_COMPLETAMENTA_A_NOTA_DE_CREDITO(id_nc, id_doc_AGT, motivo, USER_NAME, USER_NAME, cONTROLARsTOQUE)
+            Dim falhou As Boolean = ContraVenda.ANULAR_COMPLETAMENTA_A_NOTA_DE_CREDITO(id_nc, id_doc_AGT, motivo, USER_NAME, USER_NAME, ControlarStoque)
 
             If falhou = True Then
 
@@ -285,7 +285,7 @@ Public Class FrmVendaAnulador
 
 
             Dim recebedor1 As New Lanrobex.ReciboEmitido(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-            Dim falhou As Boolean = recebedor1.ANULAR_COMPLETAMENTE_O_RECIBO(id_venda, id_doc_AGT, motivo, USER_NAME, USER_NAME, cONTROLARsTOQUE)
+            Dim falhou As Boolean = recebedor1.ANULAR_COMPLETAMENTE_O_RECIBO(id_venda, id_doc_AGT, motivo, USER_NAME, USER_NAME, ControlarStoque)
 
 
             If falhou = True Then
@@ -326,7 +326,7 @@ Public Class FrmVendaAnulador
 
 
             Dim aaa As New Lanrobex.Encomenda444(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-            Dim falhou As Boolean = aaa.ANULAR_COMPLETAMENTE_A_ENCOMENDA(id_venda, id_doc_AGT, motivo, USER_NAME, USER_NAME, cONTROLARsTOQUE)
+            Dim falhou As Boolean = aaa.ANULAR_COMPLETAMENTE_A_ENCOMENDA(id_venda, id_doc_AGT, motivo, USER_NAME, USER_NAME, ControlarStoque)
 
 
             If falhou = True Then
@@ -374,7 +374,7 @@ Public Class FrmVendaAnulador
 
 
             Dim ggg As New Lanrobex.VendaProf555(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-            Dim falhou As Boolean = ggg.ANULAR_COMPLETAMENTE_A_VENDA(id_venda, id_doc_AGT, motivo, USER_NAME, USER_NAME, cONTROLARsTOQUE)
+            Dim falhou As Boolean = ggg.ANULAR_COMPLETAMENTE_A_VENDA(id_venda, id_doc_AGT, motivo, USER_NAME, USER_NAME, ControlarStoque)
 
 
             If falhou = True Then

@@ -8,6 +8,6 @@ Module Module1
     Public Estrada As String = "-------------------------------"
 
     'SE VAMOS CONTROLAR O TACTIL OU NAO
-    Public cONTROLARsTOQUE As Boolean = True
+    Public ControlarStoque As Boolean = True
 
 End Module
