@@ -9,7 +9,7 @@ Public Class Fz02MenuSaft
         tabela.Rows.Clear()
         If Not IsNumeric(textoAno.Text) Then Exit Sub
         For Each R In RegistoDeSaft.LISTAR_TODOS_FICHEIROS_SAFT(CInt(textoAno.Text))
-            If Not R.eXCLUIDO Then
+            If Not R.Excluido Then
                 tabela.Rows.Add(R.Codigo_Saft, R.DataRegisto, R.DataInicio, R.DataFim, R.Mes, R.Ano, R.NomeDeUsuario, R.Comentario)
             End If
         Next

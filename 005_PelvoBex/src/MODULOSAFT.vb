@@ -11,7 +11,7 @@ Module MODULOSAFT
     Public Data_do_Ultimo_documento As Date
     Public Caminho_do_XML_Modelo As String = Application.StartupPath & "/TorvalorStockxManager.xml"
     Public Caminho_do_Saft_em_Criacao As String = Application.StartupPath & "/Saft.xml"
-    Public eSTAMOS_EM_TESTE As Boolean = False
+    Public Estamos_em_teste As Boolean = False
     Public Versao_do_XML As String = "1.01_01"
 
     Public Sub EXECUTAR()

@@ -21,7 +21,7 @@ Public Class RegistoDeSaft
     Public Property Comentario As String
     Public Property Mes As Integer
     Public Property Ano As Integer
-    Public Property eXCLUIDO As Boolean
+    Public Property Excluido As Boolean
 
     ''' <summary>
     ''' Adds a new register row and returns its code. The number comes from the highest existing
@@ -76,7 +76,7 @@ Public Class RegistoDeSaft
 
     ''' <summary>
     ''' Returns every row of the given fiscal year, including rows marked Excluido. Callers must
-    ''' filter on eXCLUIDO themselves. An empty year gives an empty list.
+    ''' filter on Excluido themselves. An empty year gives an empty list.
     ''' </summary>
     Public Shared Function LISTAR_TODOS_FICHEIROS_SAFT(AnoFiscal50 As Integer) As List(Of RegistoDeSaft)
 
@@ -130,7 +130,7 @@ Public Class RegistoDeSaft
             n.Comentario = objResult(7)
             n.Mes = objResult(8)
             n.Ano = objResult(9)
-            n.eXCLUIDO = objResult(10)
+            n.Excluido = objResult(10)
 
             aLista.Add(n)
         End While
@@ -186,7 +186,7 @@ Public Class RegistoDeSaft
         n.Comentario = objResult(7)
         n.Mes = objResult(8)
         n.Ano = objResult(9)
-        n.eXCLUIDO = objResult(10)
+        n.Excluido = objResult(10)
 
         Return n
         Finally
@@ -239,7 +239,7 @@ Public Class RegistoDeSaft
         n.Comentario = objResult(7)
         n.Mes = objResult(8)
         n.Ano = objResult(9)
-        n.eXCLUIDO = objResult(10)
+        n.Excluido = objResult(10)
 
         objConex.Close()
 

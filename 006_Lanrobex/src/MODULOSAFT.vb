@@ -5,7 +5,7 @@ Module MODULOSAFT
     Public Caminho_do_XML_Modelo As String = Application.StartupPath & "/MenataStockxManager.xml" 'Indica onde esta o modelo de SAFT. 
     Public Data_do_Ultimo_documento As Date
     Public Caminho_do_Saft_em_Criacao As String = Application.StartupPath & "/Saft.xml"
-    Public eSTAMOS_EM_TESTE As Boolean = False 'Usada para determinar se o SAFT que se está a gerar é uma teste ou não e se o VD faz parte de vendas ou não.
+    Public Estamos_em_teste As Boolean = False 'Usada para determinar se o SAFT que se está a gerar é uma teste ou não e se o VD faz parte de vendas ou não.
     'SAFT 01: Caso seja true será util para determinar qual é o SAFT activo para uma dada versão do JALNEVAN que, em cada actualização do saft-ao, 
     'deve corresponder ao SAFT activo na proposta. Veja que depois que se ganha o SAFT-AO activo e o estaticist-psd, então o programa deve
     'ser porcessado em modo teste para efeitos de provisão e não para efeitos de exportação para as repartições fiscais.

@@ -15,7 +15,7 @@ Public Class RegistoDeSaft
     Public Property Comentario As String
     Public Property Mes As Integer
     Public Property Ano As Integer
-    Public Property eXCLUIDO As Boolean
+    Public Property Excluido As Boolean
     Private Property String_de_conexao_local80 As String
 #Region "Métodos_Construtores"
     ''' <summary>
@@ -149,7 +149,7 @@ Public Class RegistoDeSaft
             produto.Comentario = oledbreader(7)
             produto.Mes = oledbreader(8)
             produto.Ano = oledbreader(9)
-            produto.eXCLUIDO = oledbreader(10)
+            produto.Excluido = oledbreader(10)
             '-------------------------------------------
             '-------------------------------------------
             lista_de_produtos.Add(produto)
@@ -205,7 +205,7 @@ Public Class RegistoDeSaft
         produto.Comentario = oledbreader(7)
         produto.Mes = oledbreader(8)
         produto.Ano = oledbreader(9)
-        produto.eXCLUIDO = oledbreader(10)
+        produto.Excluido = oledbreader(10)
 
         Return produto
         Finally
@@ -261,7 +261,7 @@ Public Class RegistoDeSaft
         produto.Comentario = oledbreader(7)
         produto.Mes = oledbreader(8)
         produto.Ano = oledbreader(9)
-        produto.eXCLUIDO = oledbreader(10)
+        produto.Excluido = oledbreader(10)
 
         oledbconexao.Close()
         '-----------------------------------------------------------------------------------------------------------------------}
