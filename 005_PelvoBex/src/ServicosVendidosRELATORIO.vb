@@ -143,7 +143,7 @@ Public Class ServicosVendidosRELATORIO
             PorAdicionar.GlobalIvaTexto = Converter.COLOCAR_NO_FORMATO_CLIENTE(GlobalIiva, False, Apelido)
 
             ' A one-day period shows a single date instead of a range.
-            If CDate(DataInicio50) = CDate(DataFim50) Then
+            If DataInicio50 = DataFim50 Then
                 PorAdicionar.PeriodoDoRelatorio = CStr(DataInicio50)
             Else
                 PorAdicionar.PeriodoDoRelatorio = CStr(DataInicio50) & " - " & CStr(DataFim50)
