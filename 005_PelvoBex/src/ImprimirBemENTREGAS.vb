@@ -180,9 +180,7 @@ Public Class ImprimirBemENTREGAS
         Dim Dep As String
         Art = READER.GetString(0)
         Dep = READER.GetString(1)
-        Dim DepRecebedor = Art & vbCrLf & Dep
-
-        Return DepRecebedor
+        Return Art & vbCrLf & Dep
         Finally
             CONN.Close()
         End Try

@@ -50,8 +50,7 @@ Module LIGACOES_LOCAL
     Public Function Estado() As Boolean
         ' Closed is 0, so this is False only when closed. Open, Connecting and every other state
         ' give True.
-        Dim resp As Boolean = CBool(Ligacao.State)
-        Return resp
+        Return CBool(Ligacao.State)
     End Function
 
 
@@ -61,9 +60,7 @@ Module LIGACOES_LOCAL
         ' Resolved against the executable's folder, not the current working directory.
         Dim Cam As String = Application.StartupPath & "/TorvalorSystem.accdb"
 
-        Dim stconexao2 As String = "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Cam & "'"
-
-        Return stconexao2
+        Return "Provider='Microsoft.ACE.OLEDB.12.0';Data Source='" & Cam & "'"
 
     End Function
 End Module

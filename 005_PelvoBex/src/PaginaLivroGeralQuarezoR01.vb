@@ -389,8 +389,7 @@ Public Class CalculadoraDeHorasDeTrabalho
     Public Function QUANTOS_MINUTOS_TRABALHOU(ByVal H_Entrada50 As Integer, ByVal H_Saida50 As Integer, ByVal M_Entrada50 As Integer, ByVal M_Saida50 As Integer) As Integer
         Dim entrada50 = (H_Entrada50 * 60) + M_Entrada50
         Dim saida50 = (H_Saida50 * 60) + M_Saida50
-        Dim minuto_Trabalhado50 = saida50 - entrada50
-        Return minuto_Trabalhado50
+        Return saida50 - entrada50
     End Function
 
 End Class

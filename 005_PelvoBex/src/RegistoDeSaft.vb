@@ -347,8 +347,7 @@ Public Class RegistoDeSaft
         Else
             ' With no active register, the date of the first sale is the starting point.
             Dim Venda As New Lanrobex.Venda(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-            Dim DataDaPrimeiraVenda As Date = Venda.BUSCAR_DATA_DA_PRIMEIRA_VENDA
-            Return DataDaPrimeiraVenda
+            Return Venda.BUSCAR_DATA_DA_PRIMEIRA_VENDA
         End If
 
     End Function

@@ -161,8 +161,7 @@ Public Class Ressetador
         ' RecordsAffected on the reader gives the number of rows the DELETE removed.
         Leitor1 = Comando1.ExecuteReader
 
-        Dim AffCount2 As Integer = Leitor1.RecordsAffected
-        Return AffCount2
+        Return Leitor1.RecordsAffected
         Finally
             ConexaoOLEDB1.Close()
         End Try

@@ -232,9 +232,7 @@ Public Class TransferenciaDeDadosUSER
         MyConnectiona.Close()
 
         'Criar o Ponto de Verificaçao
-        Dim On_OK As Boolean = ContadorOrigem = ContadorDestino
-
-        Return On_OK
+        Return ContadorOrigem = ContadorDestino
 
     End Function
     '2222222222222222222222222222222222222222222222222222222222222222222222222222222222222222222222222222222
@@ -341,9 +339,7 @@ Public Class TransferenciaDeDadosUSER
         MyConnectiona.Close()
 
         'Criar o Ponto de Verificaçao
-        Dim On_OK As Boolean = ContadorOrigem = ContadorDestino
-
-        Return On_OK
+        Return ContadorOrigem = ContadorDestino
 
     End Function
     '3333333333333333333333333333333333333333333333333333333333333333333333333333333333333333333333333333333
@@ -473,9 +469,7 @@ Public Class TransferenciaDeDadosUSER
         End Try
 
         'Criar o Ponto de Verificaçao
-        Dim On_OK As Boolean = ContadorOrigem = ContadorDestino
-
-        Return On_OK
+        Return ContadorOrigem = ContadorDestino
 
     End Function
     '4444444444444444444444444444444444444444444444444444444444444444444444444444444444444444444444444444444
@@ -494,9 +488,7 @@ Public Class TransferenciaDeDadosUSER
         Dim On_TU4 As Boolean = TU4_TRANSFERIR_TODOS_UTILIZADORES(St_Origem50, St_Destino50)
 
         ' The result is True only if all four steps wrote every row they read.
-        Dim On_TUT As Boolean = On_TU1 And On_TU2 And On_TU3 And On_TU4
-
-        Return On_TUT
+        Return On_TU1 And On_TU2 And On_TU3 And On_TU4
 
     End Function
     '5555555555555555555555555555555555555555555555555555555555555555555555555555555555555555555555555555555

@@ -79,9 +79,7 @@ Public Class TransferenciaTabelasAGT
         ' Both counters rise once in every pass, so they end equal whenever the loop finishes.
         ' A failing Open or insert ends the method with an exception instead of reaching this
         ' comparison.
-        Dim Resultado50 As Boolean = QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
-
-        Return Resultado50
+        Return QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
         Finally
             CN50.Close()
         End Try
@@ -138,9 +136,7 @@ Public Class TransferenciaTabelasAGT
         End While
         CN50.Close()
 
-        Dim Resultado50 As Boolean = QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
-
-        Return Resultado50
+        Return QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
     End Function
 
     Public Shared Function TRANSFERIR_FORMAS_DE_PAGAMENTOS(sTa50 As String, sTb50 As String) As Boolean
@@ -201,9 +197,7 @@ Public Class TransferenciaTabelasAGT
         End While
         CN50.Close()
 
-        Dim Resultado50 As Boolean = QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
-
-        Return Resultado50
+        Return QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
     End Function
 
 
@@ -282,9 +276,7 @@ Public Class TransferenciaTabelasAGT
         End While
         CN50.Close()
 
-        Dim Resultado50 As Boolean = QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
-
-        Return Resultado50
+        Return QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
     End Function
 
     Public Shared Function TRANSFERIR_MOEDAS(sTa50 As String, sTb50 As String) As Boolean
@@ -341,9 +333,7 @@ Public Class TransferenciaTabelasAGT
         End While
         CN50.Close()
 
-        Dim Resultado50 As Boolean = QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
-
-        Return Resultado50
+        Return QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
     End Function
 
     Public Shared Function TRANSFERIR_MOTIVOS_DE_ISENCAO(sTa50 As String, sTb50 As String) As Boolean
@@ -417,9 +407,7 @@ Public Class TransferenciaTabelasAGT
         End While
         CN50.Close()
 
-        Dim Resultado50 As Boolean = QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
-
-        Return Resultado50
+        Return QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
     End Function
 
     Public Shared Function TRANSFERIR_REGIME_DE_IMPOSTOS(sTa50 As String, sTb50 As String) As Boolean
@@ -468,9 +456,7 @@ Public Class TransferenciaTabelasAGT
         End While
         CN50.Close()
 
-        Dim Resultado50 As Boolean = QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
-
-        Return Resultado50
+        Return QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
     End Function
 
     Public Shared Function TRANSFERIR_TIPOS_DE_DOCUMENTOS_AGT(sTa50 As String, sTb50 As String) As Boolean
@@ -543,9 +529,7 @@ Public Class TransferenciaTabelasAGT
         End While
         CN50.Close()
 
-        Dim Resultado50 As Boolean = QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
-
-        Return Resultado50
+        Return QuantidadeTransferida50 = QuantidadeTransferidaComSucesso50
     End Function
 
 
@@ -566,7 +550,6 @@ Public Class TransferenciaTabelasAGT
         ' All eight results are computed before this line, so each table is attempted even if
         ' an earlier one reported False. An exception in any copy stops the sequence, and the
         ' later tables are not copied.
-        Dim Resultado50 As Boolean = Resultado1 And Resultado2 And Resultado3 And Resultado4 And Resultado5 And Resultado6 And Resultado7 And Resultado8
-        Return Resultado50
+        Return Resultado1 And Resultado2 And Resultado3 And Resultado4 And Resultado5 And Resultado6 And Resultado7 And Resultado8
     End Function
 End Class

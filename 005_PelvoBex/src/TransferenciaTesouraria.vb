@@ -305,7 +305,6 @@ Public Class TransferenciaTesouraria
         Dim Resultado_categoria_Kilapi_Recebido As Boolean = TRANSFERIR_CATEGORIA_DE_KILAPI_RECEBIDO(St_Origem50, St_Destino50)
         ' The result covers only expense classes and expense categories; the received-credit
         ' category result is computed but not part of the returned value.
-        Dim Resultado_TUDO As Boolean = Resultado_Classe_gastos And Resultado_categoria_gastos
-        Return Resultado_TUDO
+        Return Resultado_Classe_gastos And Resultado_categoria_gastos
     End Function
 End Class

@@ -85,8 +85,7 @@ Public Class VendaProfParaRelatorio555
         Dim DR20 As OleDbDataReader = comando20.ExecuteReader()
         ' Reads the first column of the first row and converts it to String; a missing row or a
         ' NULL value gives an empty string.
-        Dim Resultado As String = If(DR20.Read() AndAlso Not IsDBNull(DR20.Item(0)), DR20.Item(0), "")
-        Return Resultado
+        Return If(DR20.Read() AndAlso Not IsDBNull(DR20.Item(0)), DR20.Item(0), "")
         Finally
             Conexao20.Close()
         End Try
