@@ -8,7 +8,7 @@ Imports Lanrobex
 ''' One service quote (pro-forma) as loaded from tb011VendasServicosProf, with totals derived from
 ''' the stored amounts.
 ''' </summary>
-Public Class VendaServicopROFORMAOK
+Public Class VendaServicoProformaOK
     Public Property Numero_venda() As Integer
     Public Property CodigoVenda() As String
     Public Property CodigoCliente() As String
@@ -63,7 +63,7 @@ Public Class VendaServicopROFORMAOK
     ''' Loads the quote whose CodigoVendaServico equals the given code, joined to its customer row.
     ''' Exactly one matching row is expected.
     ''' </summary>
-    Public Shared Function BUSCAR_UMA_VENDA_DE_SERVICO23(ByVal CodigoVenda50 As String) As VendaServicopROFORMAOK
+    Public Shared Function BUSCAR_UMA_VENDA_DE_SERVICO23(ByVal CodigoVenda50 As String) As VendaServicoProformaOK
 
         Dim CON_E As New OleDbConnection
         Dim CODIGO_DE_CONSULTA_B4 As New OleDbCommand
@@ -118,7 +118,7 @@ Public Class VendaServicopROFORMAOK
         ' throws.
         LEITOR_B4.Read()
 
-        Dim Resultado As New VendaServicopROFORMAOK
+        Dim Resultado As New VendaServicoProformaOK
 
         Dim PRAZO_EM_DIAS As Integer
         Dim ValorDoCliente As Double = 0

@@ -66,7 +66,7 @@ Public Class VendaUniversalOK
                 Dim My_Vendas = VendaServicoOK.LISTAR_VENDAS_DE_UM_PERIODO(Data_Inicio50, Data_Fim50)
                 ListaRetonada = My_Vendas
             ElseIf (item.Codigo = "ORC" Or item.Codigo = "ORCAMENTO") Then
-                Dim My_Vendas = VendaServicopROFORMAOK.LISTAR_VENDAS_DE_UM_PERIODO(Data_Inicio50, Data_Fim50)
+                Dim My_Vendas = VendaServicoProformaOK.LISTAR_VENDAS_DE_UM_PERIODO(Data_Inicio50, Data_Fim50)
                 ListaRetonada = My_Vendas
             ElseIf (item.Codigo = "NC" Or item.Codigo = "CONTRAVENDA") Then
                 Dim My_Vendas = ContraVendaOK.LISTAR_VENDAS_DE_UM_PERIODO(Data_Inicio50, Data_Fim50)
@@ -165,8 +165,8 @@ Public Class VendaUniversalOK
             myVU_OK.NomeCliente = "----"
             Return myVU_OK
         ElseIf (UCase(Actividade50) = "ORC" Or UCase(Actividade50) = "ORCAMENTO") Then
-            Dim VD As New VendaServicopROFORMAOK
-            VD = VendaServicopROFORMAOK.BUSCAR_UMA_VENDA_DE_SERVICO23(Codigo50)
+            Dim VD As New VendaServicoProformaOK
+            VD = VendaServicoProformaOK.BUSCAR_UMA_VENDA_DE_SERVICO23(Codigo50)
             Dim myVU_OK As New VendaUniversalOK
             myVU_OK.CodigoVendaSIGE = VD.CodigoVenda
             myVU_OK.CodigoVendaAGT = VD.NumeroDaFacturaAGT

@@ -7,7 +7,7 @@ Public Class frm013RelatorioDoCaixa
     Private Sub LISTAR()
         Dim Vendas As List(Of VendaUniversalOK)
         If rodapeEhProforma.Text = "True" Then
-            Vendas = VendaServicopROFORMAOK.LISTAR_VENDAS_DE_UM_PERIODO(dataInicio.Value.Date, dataFim.Value.Date)
+            Vendas = VendaServicoProformaOK.LISTAR_VENDAS_DE_UM_PERIODO(dataInicio.Value.Date, dataFim.Value.Date)
         Else
             Vendas = VendaServicoOK.LISTAR_VENDAS_DE_UM_PERIODO(dataInicio.Value.Date, dataFim.Value.Date)
         End If
