@@ -80,7 +80,7 @@ Public Class FrmMenuReset
             Dim Descricao As String = valor.Descricao
             Dim Estado As String = valor.Estado
             Dim ehPadrao As Boolean = valor.EhPadrao
-            Dim BuscaGeral As Integer = valor.TotalRegistosgERAL1
+            Dim BuscaGeral As Integer = valor.TotalRegistosGeral1
             Dim BuscaPadrao As Integer = valor.TotalRegistosPadrao1
             Dim MensagemDeErro As String = valor.MensagemDeErro
             Dim Dinabilel As Boolean = valor.Padrinizavel

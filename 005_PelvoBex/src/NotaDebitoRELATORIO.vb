@@ -108,7 +108,7 @@ Public Class NotaDebitoRELATORIO
       Dim InfoConta As String = ""
       Dim DiaHJ As String
       Dim MesHJ As String
-      Dim CAmiNHO_D_MARCA_DAgua As String
+      Dim CAMINHO_D_MARCA_DAGUA As String
       Dim caminho_do_Logo_da_empresa As String
       '
       If UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_EXPOSICAO.ModoDeUsoDoJALNEVAN) = "FORMAÇÃO" Then
@@ -168,7 +168,7 @@ Public Class NotaDebitoRELATORIO
 
       td.RodapeDespedida1 = "Obrigado pela vossa Prferência." & vbCrLf & "Volte sempre"
 
-      CAmiNHO_D_MARCA_DAgua = ""
+      CAMINHO_D_MARCA_DAGUA = ""
       caminho_do_Logo_da_empresa = ""
 
       td.AuxCorDoModeloDaFactura = "Red"

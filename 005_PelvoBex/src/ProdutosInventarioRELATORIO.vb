@@ -80,9 +80,9 @@ Public Class ProdutosInventarioRELATORIO
         loredana = " where Excluido = False order BY Designacao"
 
 
-        Dim comandolINHA As String = "SELECT " & colunas_list & " FROM tb03Produtos" & loredana & ""
+        Dim comandoLinha As String = "SELECT " & colunas_list & " FROM tb03Produtos" & loredana & ""
 
-        lnovoComando.CommandText = comandolINHA
+        lnovoComando.CommandText = comandoLinha
         lnovoComando.CommandType = CommandType.Text
         lnovoComando.Connection = laminhaConexao
         Dim lmeuLeitor As OleDb.OleDbDataReader = lnovoComando.ExecuteReader()

@@ -15,7 +15,7 @@ Public Class Ressetador
     Public Property Descricao As String
     Public Property Estado As String
     ' PROPRIEDADES PERMANENTES
-    Public Property TotalRegistosgERAL1 As Int32
+    Public Property TotalRegistosGeral1 As Int32
     Public Property TotalRegistosPadrao1 As Int32
     Public Property TotalRegistosPadronizados1 As Int32
     Public Property EhPadrao As Boolean
@@ -59,7 +59,7 @@ Public Class Ressetador
         ResetEscolhido1.Padrinizavel = Leitor1(6)
         ' Counts every row, default or not; every status rule below compares against this
         ' total.
-        ResetEscolhido1.TotalRegistosgERAL1 = QUANTOS_REGISTOS_TEM(ResetEscolhido1.NomeTabela, ResetEscolhido1.ChavePrimaria)
+        ResetEscolhido1.TotalRegistosGeral1 = QUANTOS_REGISTOS_TEM(ResetEscolhido1.NomeTabela, ResetEscolhido1.ChavePrimaria)
         ResetEscolhido1.TotalRegistosPadrao1 = 0
         ' Rules: a default table must hold exactly one row with key '0'. Any extra rows are
         ' allowed only when the table is padronizável and every row has EhPadrao set. A
@@ -74,7 +74,7 @@ Public Class Ressetador
                 ResetEscolhido1.TotalRegistosPadronizados1 = 1
             End If
             If ResetEscolhido1.TotalRegistosPadrao1 = 1 Then
-                If ResetEscolhido1.TotalRegistosgERAL1 = 1 Then
+                If ResetEscolhido1.TotalRegistosGeral1 = 1 Then
                     ResetEscolhido1.Estado = "Normal"
                     ResetEscolhido1.MensagemDeErro = "Tudo em dia"
                 Else
@@ -82,7 +82,7 @@ Public Class Ressetador
                         ' Example: 3 rows, one with key '0', all flagged EhPadrao, gives 3 =
                         ' 3, so "Normal". With 4 rows where one is unflagged, it gives 4 vs 3,
                         ' so "Falha".
-                        If ResetEscolhido1.TotalRegistosgERAL1 = ResetEscolhido1.TotalRegistosPadronizados1 Then
+                        If ResetEscolhido1.TotalRegistosGeral1 = ResetEscolhido1.TotalRegistosPadronizados1 Then
                             ResetEscolhido1.Estado = "Normal"
                             ResetEscolhido1.MensagemDeErro = "Tudo em dia"
                         Else
@@ -109,7 +109,7 @@ Public Class Ressetador
         Else
             ' Non-default tables are in order only when empty.
             ResetEscolhido1.TotalRegistosPadronizados1 = 0
-            If ResetEscolhido1.TotalRegistosgERAL1 = 0 Then
+            If ResetEscolhido1.TotalRegistosGeral1 = 0 Then
                 ResetEscolhido1.Estado = "Normal"
                 ResetEscolhido1.MensagemDeErro = "Está em dia"
             Else
@@ -231,7 +231,7 @@ Public Class Ressetador
 
 
             ' Taken before the delete so the deleted count can be checked against it.
-            Dim HaviaQuantos1 As Integer = ResetEscolhido1.TotalRegistosgERAL1
+            Dim HaviaQuantos1 As Integer = ResetEscolhido1.TotalRegistosGeral1
             Dim TotalZerrado As Integer = ZERRAR_TABELA(ResetEscolhido1)
 
             ' Tables holding 0 or 1 rows beforehand count as success without looking at the

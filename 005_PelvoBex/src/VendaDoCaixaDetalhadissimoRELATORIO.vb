@@ -365,9 +365,9 @@ Public Sub New(String_de_conexao_local50 As String)
                 ' of the invoice or the operator chosen for the report, and it is cut to 22
                 ' characters.
                 Dim NomeTodo As String = Utilizador.BUSCAR_NOME_COMPLETO_POR_USERNAME(dalbenia.String_de_Conexao, VendasDetalhesINF.NomeDeUsuario)
-                Dim NomeABREVIADo As String = Abreviar(NomeTodo, 22)
+                Dim NomeAbreviado As String = Abreviar(NomeTodo, 22)
 
-                VendasDetalhesINF.NomeDoUsuario = NomeABREVIADo
+                VendasDetalhesINF.NomeDoUsuario = NomeAbreviado
                 VendasDetalhesINF.NomeDoUsuarioActual = NOME_COMPLETO
                 VendasDetalhesINF.NomeDoResponsavel = VendasDetalhesINF.NomeDoUsuario
                 VendasDetalhesINF.NIFDaEmpresa = NÓS_SOMOS.Contribuinte
