@@ -24,10 +24,10 @@ Public Class FDetalheDeKilapisRecebido222
             ' The name is looked up as a supplier first; any exception falls back to the customer
             ' lookup, and a failure there propagates.
             Dim fornecedor As New Cliente(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "Fornecedor")
-            nome = fornecedor.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(KILAPI444444.Id_cLI)
+            nome = fornecedor.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(KILAPI444444.Id_Cli)
         Catch ex As Exception
             Dim clientee As New Cliente(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "Cliente")
-            nome = clientee.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(KILAPI444444.Id_cLI)
+            nome = clientee.BUSCAR_NOME_DE_UM_CLIENTE_POR_CODIGO(KILAPI444444.Id_Cli)
         End Try
 
         legendaIdCliente.Text = nome

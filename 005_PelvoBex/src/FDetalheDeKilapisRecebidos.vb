@@ -42,7 +42,7 @@ Public Class FDetalheDeKilapisRecebidos
         Dim objecto As New Lanrobex.KIlapiRecebidoTodosDetalhes(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         objecto = dd.BUSCAR_ESTADO_DE_UM_KILAPI(rodapeCodigoKilapi.Text)
         rodapeIdKilapi.Text = objecto.Id_kIL
-        legendaIdCliente.Text = objecto.Id_cLI
+        legendaIdCliente.Text = objecto.Id_Cli
         legendaTaxaJuros.Text = objecto.Taxa_do_Juros
         ' In en-US, 1234.5 shows as "1,234.50 KZ", but 0.5 shows as ".50 KZ" with no leading zero.
         legendaValorDividaTotal.Text = objecto.Valor_Total.ToString("#,###.00 KZ")

@@ -124,13 +124,13 @@ Public Class KilapiDadoDetalheRELATORIO01
             End If
             'INTEIRO EM STRING COM COMPRIMENTO  
             KilapiDadoDetalheRELATORIO01.Numero = ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(ContadorDeLinhas, 2)
-            KilapiDadoDetalheRELATORIO01.CodigoDoCliente = DadosDoKilapi.Id_cLI
+            KilapiDadoDetalheRELATORIO01.CodigoDoCliente = DadosDoKilapi.Id_Cli
 
             BuscarCliente = New Lanrobex.Cliente(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "Cliente")
             Cliennt = New Lanrobex.Cliente(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "Cliente")
             ' The client is fetched again on every row. All rows get the same client because
-            ' Id_cLI comes from the single debt lookup.
-            Cliennt = BuscarCliente.BUSCAR_UM_CLIENTE_POR_CODIGO("Cliente", DadosDoKilapi.Id_cLI)
+            ' Id_Cli comes from the single debt lookup.
+            Cliennt = BuscarCliente.BUSCAR_UM_CLIENTE_POR_CODIGO("Cliente", DadosDoKilapi.Id_Cli)
             KilapiDadoDetalheRELATORIO01.NomeDoCliente = Cliennt.Nome_Cliente
 
             KilapiDadoDetalheRELATORIO01.MoradaDoCliente = Cliennt.Endereco

@@ -114,12 +114,12 @@ Public Class KilapiRecebidoDetalheRELATORIO01
 
             ' The row number counts rows read, starting at 1, with a length of 2 requested.
             Classe.Numero = ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(valor_do_codigo, 2)
-            Classe.CodigoDoFornecedor = mil.Id_cLI
+            Classe.CodigoDoFornecedor = mil.Id_Cli
 
             Dim mcliente As New Lanrobex.Cliente(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "Fornecedor")
             ' This lookup runs again for every row, although the supplier code does not change
             ' between rows.
-            mcliente = mcliente.BUSCAR_UM_CLIENTE_POR_CODIGO("Fornecedor", mil.Id_cLI)
+            mcliente = mcliente.BUSCAR_UM_CLIENTE_POR_CODIGO("Fornecedor", mil.Id_Cli)
             Classe.NomeDoFornecedor = mcliente.Nome_Cliente
             Classe.MoradaDoFornecedor = mcliente.Endereco
 

@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class KIlapiDadoTodosDetalhesKKKKKK
     Public Property Id_kIL As String
-    Public Property Id_cLI As String
+    Public Property Id_Cli As String
     Public Property Valor_Total As Double
     Public Property Valor_ja_Pago As Double
     Public Property Valor_Faltante As Double
@@ -53,7 +53,7 @@ Public Class KIlapiDadoTodosDetalhesKKKKKK
         ' 500, remaining 500, 50.00%. Overpayment makes this negative.
         Valor_que_falta_Pagar = CDbl(Objecto_do_Ultimo_kilapi.ValorKilapi) - Valor_Acumulado
         Dim Objecto_kilapi_detalhado As New KIlapiDadoTodosDetalhesKKKKKK(Me.String_de_conexao_local80)
-        Objecto_kilapi_detalhado.Id_cLI = Objecto_do_Ultimo_kilapi.CodigoCliente
+        Objecto_kilapi_detalhado.Id_Cli = Objecto_do_Ultimo_kilapi.CodigoCliente
         Objecto_kilapi_detalhado.Id_kIL = Codigo_do_Kilapi50
 
         ' FormatNumber returns a string rounded to 2 decimals, which is turned back into a Double

@@ -9,7 +9,7 @@ Imports Torvalor.Buscas
 Public Class KIlapiRecebidoTodosDetalhes
 
     Public Property Id_kIL As String
-    Public Property Id_cLI As String
+    Public Property Id_Cli As String
     Public Property Valor_Total As Double
     Public Property Valor_ja_Pago As Double
     Public Property Valor_Faltante As Double
@@ -106,7 +106,7 @@ Public Class KIlapiRecebidoTodosDetalhes
 
         Dim KilapiRec22 As KIlapiRecebidoTodosDetalhes = New KIlapiRecebidoTodosDetalhes(String_de_conexao_local80)
 
-        KilapiRec22.Id_cLI = LocalK22222.CodigoFornecedor()
+        KilapiRec22.Id_Cli = LocalK22222.CodigoFornecedor()
         KilapiRec22.Id_kIL = Codigo_do_Kilapi50
 
         ' FormatNumber rounds to two decimals and returns text, which is converted back to Double

@@ -8,7 +8,7 @@ Imports Torvalor.Buscas
 Public Class KIlapiRecebidoTodosDetalhesKKKKKK222
 
     Public Property Id_kIL As String
-    Public Property Id_cLI As String
+    Public Property Id_Cli As String
     Public Property Valor_Total As Double
     Public Property Valor_ja_Pago As Double
     Public Property Valor_Faltante As Double
@@ -63,7 +63,7 @@ Public Class KIlapiRecebidoTodosDetalhesKKKKKK222
 
         Dim KilapiRec22 As KIlapiRecebidoTodosDetalhesKKKKKK222 = New KIlapiRecebidoTodosDetalhesKKKKKK222(String_de_conexao_local80)
 
-        KilapiRec22.Id_cLI = LocalK22222.CodigoFornecedor()
+        KilapiRec22.Id_Cli = LocalK22222.CodigoFornecedor()
         KilapiRec22.Id_kIL = Codigo_do_Kilapi50
 
         ' The percentage is rounded to two decimals through FormatNumber before it is stored and
