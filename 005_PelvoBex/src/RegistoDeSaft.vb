@@ -142,7 +142,7 @@ Public Class RegistoDeSaft
     End Function
 
 
-    Public Shared Function LISTAR_TODOS_PRODUTOS1(Codigo50 As String) As RegistoDeSaft
+    Public Shared Function BUSCAR_UM_REGISTO(Codigo50 As String) As RegistoDeSaft
 
         Dim strSQL As String
         Dim objConex As New OleDbConnection
