@@ -28,7 +28,7 @@ Public Class Frt17RelatorioReserva
         Dim DataSet As String = "DsQuartoReserva" & MODELO
 
         Dim COLECÇÔES As New List(Of QuartosReservaRELATORIO)
-        COLECÇÔES = QuartosReservaRELATORIO.LISTAR_REGISTO_DE_ORCAMENTO(CODIGO, ETAPA, COLORIR_)
+        COLECÇÔES = QuartosReservaRELATORIO.LISTAR_REGISTO_DE_RESERVAS(CODIGO, ETAPA, COLORIR_)
         If COLECÇÔES.Count > 0 Then
             '1. LIMPAR
             ReportViewer1.LocalReport.DataSources.Clear()

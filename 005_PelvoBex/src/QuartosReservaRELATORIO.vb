@@ -56,7 +56,7 @@ Public Class QuartosReservaRELATORIO
     ''' row also carries the same company, user, footer and signature data, so the report can take
     ''' these fields from any row.
     ''' </summary>
-    Shared Function LISTAR_REGISTO_DE_ORCAMENTO(CodigoOrcamento50 As String, Etapa_INICIO_ou_FINAL_ou_GERAL50 As String, UsarCor50 As Boolean) As List(Of QuartosReservaRELATORIO)
+    Shared Function LISTAR_REGISTO_DE_RESERVAS(CodigoOrcamento50 As String, Etapa_INICIO_ou_FINAL_ou_GERAL50 As String, UsarCor50 As Boolean) As List(Of QuartosReservaRELATORIO)
 
         Dim addCAMPO1 As String
         Dim addCampo2 As String
