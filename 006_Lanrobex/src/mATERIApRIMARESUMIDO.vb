@@ -7,7 +7,7 @@ Public Class MateriaPrimaResumido
     ''' LoteEstoqueMatPri10 per row, using the same connection string. Nº is the zero-based position
     ''' in reader order.
     ''' </summary>
-    Function LISTAR_IMOBILIZADOS_RESUMIDO() As List(Of MateriaPrimaResumido)
+    Function LISTAR_MATERIAS_PRIMAS_RESUMIDO() As List(Of MateriaPrimaResumido)
         Dim ConexaoBaseDados As New OleDb.OleDbConnection
         Dim ComandoSQL As New OleDb.OleDbCommand
 
