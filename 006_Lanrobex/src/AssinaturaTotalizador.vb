@@ -91,7 +91,7 @@ Public Class AssinaturaTotalizador
 
 
         Dim AtrazoEntrada As Integer = Tempo.EXTRAIR_MINUTOS_DE_ATRAZO_NA_ENTRADA(DataInicial, DatahoraEntrada50)
-        Dim AtrazoSaida As Integer = pOReXCLUIRmESMO.EXTRAIR_MINUTOS_DE_ATRAZO_NA_SAIDA(DataFinal, DataHoraSaida50)
+        Dim AtrazoSaida As Integer = PorExcluirMesmo.EXTRAIR_MINUTOS_DE_ATRAZO_NA_SAIDA(DataFinal, DataHoraSaida50)
 
         MinutosPreAtrazo = AtrazoEntrada
         MinutosDePosAtrazo = AtrazoSaida

@@ -1,5 +1,5 @@
 ''' <summary>
-''' One order line as built by eNCOMENDADetalheResumoGeral. Quantities are whole units.
+''' One order line as built by EncomendaDetalheResumoGeral. Quantities are whole units.
 ''' </summary>
 Public Class EncomendaDetalheResumo00
     Public Property Codigo_Item As String

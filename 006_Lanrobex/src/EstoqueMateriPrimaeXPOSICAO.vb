@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 ''' Deducts a requested quantity of raw material from the lots in tb18LoteMateriaPrima. Lots are
 ''' taken in the order the reader returns them.
 ''' </summary>
-Public Class EstoqueMateriPrimaeXPOSICAO
+Public Class EstoqueMateriPrimaExposicao
     '_______ ESTOQUE DE MATERIA PRIMIA ENCOMENDADO ___ POR UMA SAIDA __
 
     Private Property String_de_conexao_local As String

@@ -1,4 +1,4 @@
-Public Class eNCOMENDADetalheResumoGeral
+Public Class EncomendaDetalheResumoGeral
 
     Public Property Valor_Total_da_Venda() As Double
     Public Property Valor_Total_a_Pagar() As Double

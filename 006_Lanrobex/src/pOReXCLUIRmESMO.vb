@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Esta classe é para resolver problemas outros que são usados comumente em mais de uma classe
 ''' </summary>
-Public Class pOReXCLUIRmESMO
+Public Class PorExcluirMesmo
     ''' <summary>
     ''' Esta classe é para resolver problemas outros que são usados comumente em mais de uma classe
     ''' </summary>
