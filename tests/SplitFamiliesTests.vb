@@ -44,7 +44,7 @@ Public Class SplitFamiliesTests
             Dim Vendas As New Lanrobex.Venda(St)
             Dim Factura As String = Vendas.ADICIONAR_VENDA_INICIALIZADA("CXG1", "CXI1", 2026, "CLX1", "Ana Kiala", Now, "FT", "", "", "P", "Vazio", "Vazio", "admin", "admin", "Admin", "47190", "Aqui", "Vazio", "Vazio")
             Vendas.CONFIRMAR_VENDA_ACTUALIZANDO_A2(New Lanrobex.FinalizacaoDeVenda With {.CodigoVenda = Factura, .CodigoCliente = "CLX1", .NomeCliente = "Ana Kiala", .CodigoTipoDoc = "FT",
-                                                    .Username = "admin", .TotalBrutoSemDescontoComercial = 2280, .ValorCliente = 2280, .tAXACAMBIO50 = "1"}, "FT 2026A/1", "abcd")
+                                                    .Username = "admin", .TotalBrutoSemDescontoComercial = 2280, .ValorCliente = 2280, .TaxaCambio50 = "1"}, "FT 2026A/1", "abcd")
             Call New Lanrobex.KilapiDado(St).ADICIONAR("CXI1", "Venda de mercadoria", "Venda", "CLX1", 2280, 0, 30, Now.Date, Now.Date.AddDays(30), Factura, "FT 2026A/1", 2026, "admin", "admin", 0)
             ' No copies to print; the receipt lists as many lines as the menu's preference allows.
             NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.RECIBO_NumeroDeCopias = 0

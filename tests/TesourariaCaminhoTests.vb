@@ -14,7 +14,7 @@ Public Class TesourariaCaminhoTests
                 Dim Factura As String = Vendas.ADICIONAR_VENDA_INICIALIZADA("CX1", Turno, 2026, "0", "Consumidor Final", Now, "FR", "", "", "P", "Vazio", "Vazio", "admin", "admin", "Admin", "47190", "Aqui", "Vazio", "Vazio")
                 Assert.True(Vendas.CONFIRMAR_VENDA_ACTUALIZANDO_A2(New Lanrobex.FinalizacaoDeVenda With {.CodigoVenda = Factura, .CodigoCliente = "0", .NomeCliente = "Consumidor Final", .CodigoTipoDoc = "FR",
                                                                    .Username = "admin", .TotalBrutoSemDescontoComercial = 1140, .ValorCaixa = 1140, .CodigocaixaGeral = "CX1",
-                                                                   .CodigocaixaIndividual = Turno, .tAXACAMBIO50 = "1"}, "FR 2026/1", "abcd"))
+                                                                   .CodigocaixaIndividual = Turno, .TaxaCambio50 = "1"}, "FR 2026/1", "abcd"))
                 Dim Grupo As String = New Lanrobex.GrupoDeGasto(St).ADICIONAR1(1140, "Venda", "Conjunto de vendas", "CX1", Turno, Now.Date)
                 Assert.True(New Lanrobex.GrupoGeral(St).LANCAR_GRUPO_NA_TESOURARIA(Turno, "Venda", Grupo, "admin", "admin"))
                 Dim Receitas = SplitFormsTests.Consultar(St, "SELECT COUNT(*), SUM(ValorCaixa) FROM tb08Gastos WHERE Operacao = 'Receita' AND CodigoCaixaIndividual = '" & Turno & "'")

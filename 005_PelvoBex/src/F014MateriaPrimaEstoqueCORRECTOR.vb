@@ -30,8 +30,8 @@ Public Class F014MateriaPrimaEstoqueCORRECTOR
 
 
         '' PREENCHER DADOS DE UMA MATERIA PRIMA
-        Me.textoExistencia.Text = y.eXISTENCIA
-        Me.rodapeExistencia.Text = y.eXISTENCIA
+        Me.textoExistencia.Text = y.Existencia
+        Me.rodapeExistencia.Text = y.Existencia
         Me.textoPrecoUnitario.Text = y.Preco_Compra
         Me.rodapePU.Text = y.Preco_Compra
         Me.textoFornecedor.Text = y.Nome_Fornecedor

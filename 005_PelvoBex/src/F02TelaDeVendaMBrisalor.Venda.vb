@@ -61,7 +61,7 @@ Partial Public Class F02TelaDeVendaMBrisalor
             .TotalBrutoComDescontoComercial = CodigoConstaEDebito, .Credito = CodigoConstaEDebito, .Valortributavel = CodigoConstaEDebito,
             .TotalDescontoFinanceiro = CDbl(rodapeDescontoFinanceiro.Text), .TotalIVA = CDbl(rodapeIVATotal.Text), .TotalBrutoComIVA = CDbl(rodapeTotalBrutoComIVA.Text),
             .TotalPorPagar = Apagar, .ValorCaixa = Apagar, .ValorEntregue = CDbl(rodapeValorEntregue.Text), .CMV = CDbl(rodapeCMVTotal.Text),
-            .CodigocaixaGeral = rodapeCodigoCaixa.Text, .CodigocaixaIndividual = NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, .cODIGOmOEDA50 = "AOA", .tAXACAMBIO50 = "1"}
+            .CodigocaixaGeral = rodapeCodigoCaixa.Text, .CodigocaixaIndividual = NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, .CodigoMoeda50 = "AOA", .TaxaCambio50 = "1"}
 
         Dim Assinatura As PreAssinatura = New VendasAGT(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao).ADICIONAR_VENDA24(Venda)
         If vv.CONFIRMAR_VENDA_ACTUALIZANDO_A2(Venda, Assinatura.Codigo_do_documentoAgt, Assinatura.Quatro_caracteres) Then

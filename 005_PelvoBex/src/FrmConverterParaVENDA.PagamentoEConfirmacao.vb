@@ -321,7 +321,7 @@ Partial Public Class FrmConverterParaVENDA
             .ValorCliente = Numero(rodapeValorPrazo.Text), .ValorEntregue = Numero(rodapeValorEntregue.Text), .CMV = Numero(rodapeTotalGeralCMV.Text),
             .PrazoEmDias = Numero(rodapePrazo.Text), .NumeroPrestacoes = Numero(rodapeNumeroPrestacoes.Text),
             .CodigocaixaGeral = rodapeCodigoCaixa.Text, .CodigocaixaIndividual = NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual,
-            .cODIGOmOEDA50 = rodapeCodigoMoeda.Text, .tAXACAMBIO50 = rodapeTaxaCambio.Text}
+            .CodigoMoeda50 = rodapeCodigoMoeda.Text, .TaxaCambio50 = rodapeTaxaCambio.Text}
         Dim Assinatura As Lanrobex.PreAssinatura = REGISTAR_DOCUMENTO_NA_AGT(Venda)
         If ssa.CONFIRMAR_VENDA_ACTUALIZANDO_A2(Venda, Assinatura.Codigo_do_documentoAgt, Assinatura.Quatro_caracteres) Then
             If UCase(rodapeNomeEntidade.Text) = "ENCOMENDA" Or UCase(rodapeNomeEntidade.Text) = "ENCO" Then

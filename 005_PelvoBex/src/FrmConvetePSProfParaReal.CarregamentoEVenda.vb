@@ -312,10 +312,10 @@ Partial Public Class FrmConvetePSProfParaReal
         FacturaFinalizadaToShow_STEP_1.DataHoraVenda = data_para_transportacao
         FacturaFinalizadaToShow_STEP_1.DataDataEntrega = textoDataEnvioDaMercadoria.Value
 
-        FacturaFinalizadaToShow_STEP_1.cODIGOmOEDA50 = rodapeCodigoMoeda.Text
+        FacturaFinalizadaToShow_STEP_1.CodigoMoeda50 = rodapeCodigoMoeda.Text
         ' CDbl uses the current culture's decimal separator, so the exchange rate text must be
         ' written in that format.
-        FacturaFinalizadaToShow_STEP_1.tAXACAMBIO50 = CDbl(rodapeTaxaCambio.Text)
+        FacturaFinalizadaToShow_STEP_1.TaxaCambio50 = CDbl(rodapeTaxaCambio.Text)
 
         FacturaFinalizadaToShow_STEP_1.LocalDeEntregaDosProdutosJalnevan80 = Aqui_Ali
         FacturaFinalizadaToShow_STEP_1.FormasDePagamentoJalnevan = FormasDePagamentoJalnevan

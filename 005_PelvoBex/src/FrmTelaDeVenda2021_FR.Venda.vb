@@ -974,7 +974,7 @@ Partial Public Class FrmTelaDeVenda2021_FR
             .ValorCaixa = Numero(rodapeValorCaixa.Text), .ValorBanco = Numero(rodapeValorBanco.Text), .ValorCliente = Numero(rodapeValorPrazo.Text),
             .ValorEntregue = Numero(rodapeValorEntregue.Text), .CMV = Numero(rodapeTotalGeralCMV.Text), .PrazoEmDias = Numero(rodapePrazo.Text),
             .NumeroPrestacoes = Numero(rodapeNumeroPrestacoes.Text), .CodigocaixaGeral = rodapeCodigoCaixa.Text,
-            .CodigocaixaIndividual = NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, .cODIGOmOEDA50 = rodapeCodigoMoeda.Text, .tAXACAMBIO50 = rodapeTaxaCambio.Text}
+            .CodigocaixaIndividual = NAVEGANDO.NÓS_A_MINHA_CAIXA.CodigoCaixaIndividual, .CodigoMoeda50 = rodapeCodigoMoeda.Text, .TaxaCambio50 = rodapeTaxaCambio.Text}
 
         ' The standard sale (code "0") is not registered with AGT and keeps these defaults.
         Dim Assinatura As New Lanrobex.PreAssinatura(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao) With {.Quatro_caracteres = "mnta", .Codigo_do_documentoAgt = "FR " & Now.Year & "/0"}

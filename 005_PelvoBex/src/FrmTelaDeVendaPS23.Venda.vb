@@ -329,9 +329,9 @@ Partial Public Class FrmTelaDeVendaPS23
          .DataVenda = DataCurta
          .DataHoraVenda = Now0
          .DataDataEntrega = textoDataEnvioDaMercadoria.Value
-         .cODIGOmOEDA50 = rodapeCodigoMoeda.Text
+         .CodigoMoeda50 = rodapeCodigoMoeda.Text
          ' CDbl throws if the exchange rate footer is not numeric.
-         .tAXACAMBIO50 = CDbl(rodapeTaxaCambio.Text)
+         .TaxaCambio50 = CDbl(rodapeTaxaCambio.Text)
          .LocalDeEntregaDosProdutosJalnevan80 = Descrição_do_endereço50
          .FormasDePagamentoJalnevan = FORMAS_DE_PAGAMENTO
          .FormasDePagamentoAgtXML = MODO_DE_PAGAMENTO_NO_XML

@@ -185,10 +185,10 @@ Public Class EncomendaConversao2
             Comando10.Dispose()
         End Try
 
-        Quantidade_Fornecimentos = Encomenda.lISTA_DE_PRODUTOS.Count
+        Quantidade_Fornecimentos = Encomenda.Lista_de_produtos.Count
         Lista_de_itens = 0
         ' Each order line becomes one sale item row, together with its stock lots.
-        For Each p04 In Encomenda.lISTA_DE_PRODUTOS
+        For Each p04 In Encomenda.Lista_de_produtos
             ItemVend5.ADICIONAR_DETALHES_DE_UMA_VENDA1(Codigo_De_Venda, p04)
             Lista_de_itens += 1
         Next

@@ -82,11 +82,11 @@ Public Class FinalizacaoDeVenda
     Public Property CodigocaixaGeral As String
     Public Property CodigocaixaIndividual As String
 
-    Public Property cODIGOmOEDA50 As String
+    Public Property CodigoMoeda50 As String
     ''' <summary>
     ''' Stored as text, so it must be parsed before arithmetic.
     ''' </summary>
-    Public Property tAXACAMBIO50 As String
+    Public Property TaxaCambio50 As String
     Public Property LocalDeEntregaDosProdutosJalnevan80 As String
 
     Public Property MoradaDoClienteXML80 As String

@@ -7,7 +7,7 @@ Public Class LoteMateriaPrimaDetalhado
     Property Nome_Fornecedor As String
     Property Preco_Compra As String
     Property Quantidade As String
-    Property eXISTENCIA As Integer
+    Property Existencia As Integer
     Property Data_Expiracao As Date
 
     Private Property String_de_conexao_local80 As String
@@ -59,7 +59,7 @@ Public Class LoteMateriaPrimaDetalhado
         lm.Preco_Compra = CStr(LEITOR.GetDouble(2))
         lm.Data_Expiracao = LEITOR.GetDateTime(3)
         lm.Quantidade = CStr(LEITOR.GetInt32(5))
-        lm.eXISTENCIA = LEITOR.GetInt32(6)
+        lm.Existencia = LEITOR.GetInt32(6)
         lm.Id_Fornecedor = LEITOR.GetString(8)
         ' The supplier name is looked up through Cliente with the kind "Fornecedor", while this
         ' connection is still open.

@@ -15,7 +15,7 @@ Public Class NotaDeCobranca
 
     Public Property DatarrEGISTO As DateTime
     Public Property Username As String
-    Public Property aNOfISCAL As Integer
+    Public Property AnoFiscal As Integer
 
 
     Public Property CodigoDoCliente As String
@@ -86,7 +86,7 @@ Public Class NotaDeCobranca
 
         NotanCobranca.DatarrEGISTO = reader(5)
         NotanCobranca.Username = reader(6)
-        NotanCobranca.aNOfISCAL = reader(7)
+        NotanCobranca.AnoFiscal = reader(7)
 
         NotanCobranca.CodigoDoCliente = reader(8)
         NotanCobranca.NomeDoDoCliente = reader(9)
@@ -159,7 +159,7 @@ Public Class NotaDeCobranca
 
             NotanCobranca.DatarrEGISTO = reader(4)
             NotanCobranca.Username = reader(5)
-            NotanCobranca.aNOfISCAL = reader(6)
+            NotanCobranca.AnoFiscal = reader(6)
 
             _NOTAS_DE_COBRANCA.Add(NotanCobranca)
 

@@ -262,7 +262,7 @@ Public Class Venda
         StrDosContactos = "NifDoCliente = ?, TelefoneDoCliente = ?,"
         ' OrigemDoDocumento is overwritten with 'P', whatever origin was stored when the sale was
         ' opened. Both DataEnvioDaMercadoria and DataDaEntrega take Venda50.DataDataEntrega.
-        StrPorOutro = "CodigoDoDocumentoNoSaft = ?, MotivoDaIsencao = '" + Qauro_de_impostos + "', QuatroDigitosDoHash = ?, DataEnvioDaMercadoria = '" + CStr(Venda50.DataDataEntrega) + "', DataDaEntrega = '" + CStr(Venda50.DataDataEntrega) + "', FormasDePagamento = ?, EnderecoDeDescargaXML = ?, MoradaDoCliente = ?, OrigemDoDocumento = '" & CAEAGT & "', CodigoMoeda = ?, TaxaDeCambio = '" & Venda50.tAXACAMBIO50 & "', OrderReferencesAGT = ?, ReferencesAGT = ?, CodigoActividadeEconomicaAGT = ?, LocalDeEntregaDosprodutos = ?, NotificarVencimento = " & Foitudopaogoraespera & ","
+        StrPorOutro = "CodigoDoDocumentoNoSaft = ?, MotivoDaIsencao = '" + Qauro_de_impostos + "', QuatroDigitosDoHash = ?, DataEnvioDaMercadoria = '" + CStr(Venda50.DataDataEntrega) + "', DataDaEntrega = '" + CStr(Venda50.DataDataEntrega) + "', FormasDePagamento = ?, EnderecoDeDescargaXML = ?, MoradaDoCliente = ?, OrigemDoDocumento = '" & CAEAGT & "', CodigoMoeda = ?, TaxaDeCambio = '" & Venda50.TaxaCambio50 & "', OrderReferencesAGT = ?, ReferencesAGT = ?, CodigoActividadeEconomicaAGT = ?, LocalDeEntregaDosprodutos = ?, NotificarVencimento = " & Foitudopaogoraespera & ","
         ' Every Global* total and ValorRetencaoNaFonte is reset to 0. The electronic-invoice
         ' fields are reset to 'Vazio' and AgtFoiSubmetidoNaFE to False. Confirming the same sale
         ' again therefore clears whatever those columns held before.
@@ -299,7 +299,7 @@ Public Class Venda
         ADICIONAR_PARAMETRO_DE_TEXTO(Comando_De_Sql_de_Update, Venda50.FormasDePagamentoAgtXML)
         ADICIONAR_PARAMETRO_DE_TEXTO(Comando_De_Sql_de_Update, Venda50.EnderecoDescargaXML)
         ADICIONAR_PARAMETRO_DE_TEXTO(Comando_De_Sql_de_Update, Venda50.MoradaDoClienteXML80)
-        ADICIONAR_PARAMETRO_DE_TEXTO(Comando_De_Sql_de_Update, Venda50.cODIGOmOEDA50)
+        ADICIONAR_PARAMETRO_DE_TEXTO(Comando_De_Sql_de_Update, Venda50.CodigoMoeda50)
         ADICIONAR_PARAMETRO_DE_TEXTO(Comando_De_Sql_de_Update, Venda50.OrderReferencesXML50)
         ADICIONAR_PARAMETRO_DE_TEXTO(Comando_De_Sql_de_Update, Venda50.ReferencesXML50)
         ADICIONAR_PARAMETRO_DE_TEXTO(Comando_De_Sql_de_Update, Venda50.CaeAGT)

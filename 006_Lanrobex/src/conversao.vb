@@ -39,7 +39,7 @@ Public Class EncomendaConversao1
     Public Property Anulada As Boolean
     Public Property Lancada_na_tesouraria As Boolean
 
-    Public Property lISTA_DE_PRODUTOS As List(Of EncomendaDetalhesCompleto)
+    Public Property Lista_de_produtos As List(Of EncomendaDetalhesCompleto)
 
 
     'Conexao
@@ -160,7 +160,7 @@ Public Class EncomendaConversao1
         Dim n As New EncomendaDetalhesCompleto(Me.String_de_conexao_local80)
         ' This uses the code passed in, not the code read from the row. An order with 5 lines
         ' costs 1 + 1 + 5 = 7 queries.
-        TempEncomendaLocal.lISTA_DE_PRODUTOS = n.LISTAR_TODOS_PRODUTOS_DE_UMA_ENCOMENDA(Codigo_Encomenda50)
+        TempEncomendaLocal.Lista_de_produtos = n.LISTAR_TODOS_PRODUTOS_DE_UMA_ENCOMENDA(Codigo_Encomenda50)
 
         ' Closing the connection here also ends the header reader. It must stay after the line
         ' load above.
