@@ -273,14 +273,14 @@ Public Class AnoEconomico
     ''' <summary>
     ''' Also counts rows marked Excluido, so a year that was excluded still reports as existing.
     ''' </summary>
-    Function ESTE_ANO_ECONOMICO_EXISTE(aNOeCONOMICO80 As Int32) As Boolean
+    Function ESTE_ANO_ECONOMICO_EXISTE(AnoEconomico80 As Int32) As Boolean
         Dim C As New OleDbConnection,
             CM As New OleDbCommand
 
         C.ConnectionString = String_de_conexao_local80
         C.Open()
 
-        Dim condicao As String = " WHERE AnoEconomico = " & aNOeCONOMICO80 & ""
+        Dim condicao As String = " WHERE AnoEconomico = " & AnoEconomico80 & ""
 
         Dim Comando_sql As String
 

@@ -278,7 +278,7 @@ Public Class AnoEconomico17
     ''' <summary>
     ''' True when at least one row has this year, even if that row is marked deleted.
     ''' </summary>
-    Public Function ESTE_ANO_ECONOMICO_EXISTE(ByVal aNOeCONOMICO80 As Integer) As Boolean
+    Public Function ESTE_ANO_ECONOMICO_EXISTE(ByVal AnoEconomico80 As Integer) As Boolean
 
         Dim _OleDbConnection1 As New OleDbConnection
         Dim _OleDbcComando As New OleDbCommand
@@ -288,7 +288,7 @@ Public Class AnoEconomico17
         Dim _CamposRetornar As String = Nothing
         Dim _CamposCriterio As String = Nothing
 
-        _CamposCriterio = " WHERE AnoEconomico = " & aNOeCONOMICO80 & ""
+        _CamposCriterio = " WHERE AnoEconomico = " & AnoEconomico80 & ""
         _CamposRetornar = "SELECT COUNT(AnoEconomico) FROM tb00AnoEconomico" & _CamposCriterio & ""
 
         _OleDbConnection1.Open()

@@ -55,11 +55,11 @@ Public Class AssinaturaDoLivroDePontos
         Command.Parameters.AddWithValue("@CodigoFuncionario", If(Codigo_Funcionario50, ""))
         Try
         Dim Reader As OleDb.OleDbDataReader = Command.ExecuteReader()
-        Dim pOS10 As Integer = 0
+        Dim Pos10 As Integer = 0
         Reader.Read()
 
         FuncAssinante60 = New FuncionarioAssinante(String_de_conexao_local80)
-        pOS10 += 1
+        Pos10 += 1
         FuncAssinante60.CodigoFuncionario = Reader(0)
         FuncAssinante60.Assinatura = Reader(1)
         FuncAssinante60.DataRegisto = Reader.GetDateTime(2)
@@ -156,10 +156,10 @@ Public Class AssinaturaDoLivroDePontos
         Command.Parameters.AddWithValue("@CodigoPaginaLivro", If(Codigo_Pagina_Livro50, ""))
         Dim Reader As OleDb.OleDbDataReader = Command.ExecuteReader()
         Dim FuncionariosAssinantes70 As New List(Of FuncionarioAssinante)
-        Dim pOS10 As Integer = 0
+        Dim Pos10 As Integer = 0
         Do While Reader.Read()
             Dim FuncionarioAssinante80 As New FuncionarioAssinante(String_de_conexao_local80)
-            pOS10 += 1
+            Pos10 += 1
             FuncionarioAssinante80.CodigoFuncionario = Reader(0)
             FuncionarioAssinante80.Assinatura = Reader(1)
             FuncionarioAssinante80.DataRegisto = Reader.GetDateTime(2)
@@ -383,7 +383,7 @@ Public Class AssinaturaDoLivroDePontos
     ''' holiday on Data_Actulizacao50 gets no write and False. The totaliser is given today's date,
     ''' not Data_Actulizacao50.
     ''' </summary>
-    Public Function ASSINAR_SAIDA_DO_FUNCIONARIO_PELO_ADMIN(ByVal IdFunc50 As String, ByVal IdPagina50 As String, ByVal Assinatura50 As String, ByVal Data_Actulizacao50 As DateTime, ByVal Hora_Entrada50 As Integer, ByVal Hora_Saida50 As Integer, ByVal Minuto_Entrada50 As Integer, ByVal Minuto_Saida50 As Integer, ByVal Descricao50 As String, ByVal DataHoraEntrada50 As DateTime, ByVal DataHoraSaida50 As DateTime, ByVal aUTOtEMPOeXTRA50 As Boolean) As Boolean
+    Public Function ASSINAR_SAIDA_DO_FUNCIONARIO_PELO_ADMIN(ByVal IdFunc50 As String, ByVal IdPagina50 As String, ByVal Assinatura50 As String, ByVal Data_Actulizacao50 As DateTime, ByVal Hora_Entrada50 As Integer, ByVal Hora_Saida50 As Integer, ByVal Minuto_Entrada50 As Integer, ByVal Minuto_Saida50 As Integer, ByVal Descricao50 As String, ByVal DataHoraEntrada50 As DateTime, ByVal DataHoraSaida50 As DateTime, ByVal AutoTempoExtra50 As Boolean) As Boolean
         Dim Assinou_a_entrada50 As Boolean = True
         Dim ConnectionUpdate60 As OleDb.OleDbConnection
         Dim Hoje60 As Date = Now.Date.Date
@@ -392,7 +392,7 @@ Public Class AssinaturaDoLivroDePontos
             Dim AssinaturaTotalizador60 As AssinaturaTotalizador
             ' Arguments are connection, page, employee, day, entry, exit and the
             ' automatic-overtime flag. Its totals are copied into the SET text below.
-            AssinaturaTotalizador60 = New AssinaturaTotalizador(String_de_conexao_local80, IdPagina50, IdFunc50, Hoje60, DataHoraEntrada50, DataHoraSaida50, aUTOtEMPOeXTRA50)
+            AssinaturaTotalizador60 = New AssinaturaTotalizador(String_de_conexao_local80, IdPagina50, IdFunc50, Hoje60, DataHoraEntrada50, DataHoraSaida50, AutoTempoExtra50)
             Dim TotalCalculadoDeTrabalhados70 As Integer = AssinaturaTotalizador60.MinutosTrabalhados
             Dim TotalDeDisperdicados70 As Integer = AssinaturaTotalizador60.MinutosDescontoTotal
             Dim TotalCalculadoDeExtra70 As Integer = AssinaturaTotalizador60.MinutosExtraTotal
@@ -451,7 +451,7 @@ Public Class AssinaturaDoLivroDePontos
     ''' totals run from when the row was inserted. An employee on holiday today gets no write and
     ''' False.
     ''' </summary>
-    Public Function ASSINAR_SAIDA_DO_FUNCIONARIO_PELO_FUNCIONARIO(ByVal CodigoFuncionario50 As String, ByVal Codigo_Pagina_Assinatura50 As String, ByVal Hora_Saida50 As Integer, ByVal Minuto_Saida50 As Integer, ByVal SenhaDoAssinate50 As String, ByVal aUTOtEMPOeXTRA50 As Boolean, ByVal EstamosSoNoIntervalo50 As Boolean) As Boolean
+    Public Function ASSINAR_SAIDA_DO_FUNCIONARIO_PELO_FUNCIONARIO(ByVal CodigoFuncionario50 As String, ByVal Codigo_Pagina_Assinatura50 As String, ByVal Hora_Saida50 As Integer, ByVal Minuto_Saida50 As Integer, ByVal SenhaDoAssinate50 As String, ByVal AutoTempoExtra50 As Boolean, ByVal EstamosSoNoIntervalo50 As Boolean) As Boolean
         Dim OK50 As Boolean = False
         Dim FeriasFuncionario60 As New FeriasFuncionario(String_de_conexao_local80)
         Dim Data_da_assinatura_da_saida80 As Date = DateTime.Now
@@ -459,7 +459,7 @@ Public Class AssinaturaDoLivroDePontos
         If FeriasFuncionario60.ESTE_FUNCIONARIO_ESTA_DE_FERIA_HOJE(CodigoFuncionario50, Hoje60) = False Then
             Dim DataHoraEntrada60 = BUSCAR_DATA_HORA_ENTRADA(Codigo_Pagina_Assinatura50, CodigoFuncionario50)
             Dim AssinaturaTotalizador60 As AssinaturaTotalizador
-            AssinaturaTotalizador60 = New AssinaturaTotalizador(String_de_conexao_local80, Codigo_Pagina_Assinatura50, CodigoFuncionario50, Hoje60, DataHoraEntrada60, Data_da_assinatura_da_saida80, aUTOtEMPOeXTRA50)
+            AssinaturaTotalizador60 = New AssinaturaTotalizador(String_de_conexao_local80, Codigo_Pagina_Assinatura50, CodigoFuncionario50, Hoje60, DataHoraEntrada60, Data_da_assinatura_da_saida80, AutoTempoExtra50)
             Dim TotalCalculadoDeTrabalhados70 As Integer = AssinaturaTotalizador60.MinutosTrabalhados
             Dim TotalDeDisperdicados70 As Integer = AssinaturaTotalizador60.MinutosDescontoTotal
             Dim TotalCalculadoDeExtra70 As Integer = AssinaturaTotalizador60.MinutosExtraTotal
@@ -980,11 +980,11 @@ Public Class AssinaturaDoLivroDePontos
         Command60.Parameters.AddWithValue("@CodigoPaginaLivro", If(Codigo_Pagina_Livro50, ""))
         Command60.Parameters.AddWithValue("@CodigoFuncionario", If(Codigo_Funcionario50, ""))
         Dim Reader As OleDb.OleDbDataReader = Command60.ExecuteReader()
-        Dim pOS10 As Integer = 0
+        Dim Pos10 As Integer = 0
         Reader.Read()
 
         FuncAssinante60 = New FuncionarioAssinante(String_de_conexao_local80)
-        pOS10 += 1
+        Pos10 += 1
         FuncAssinante60.CodigoFuncionario = Reader.GetString(0)
         FuncAssinante60.Assinatura = Reader.GetString(1)
         FuncAssinante60.DataRegisto = Reader.GetDateTime(2)

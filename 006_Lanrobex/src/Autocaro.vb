@@ -120,8 +120,8 @@ Public Class Autocaro
         'CRIAR OS ASSENTOS PARA CADA AUTOCARRO CRIADO
 
         Dim Assentos_Classe_local As New Assentos(String_de_conexao_local80)
-        Dim cONTADOR_local100 As Integer
-        cONTADOR_local100 = Assentos_Classe_local.ADICIONAR_TODOS_ASSENTOS(CodAuto, BarCode50, NumAssentos50)
+        Dim Contador_local100 As Integer
+        Contador_local100 = Assentos_Classe_local.ADICIONAR_TODOS_ASSENTOS(CodAuto, BarCode50, NumAssentos50)
 
 
         Return CodAuto
@@ -307,7 +307,7 @@ Public Class Autocaro
 
         End If
     End Function
-    Public Function EXISTE_UM_AUTOCARRO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal cODIGOpRODUTO50 As String, ByVal Codigo_de_Barras50 As String) As Boolean
+    Public Function EXISTE_UM_AUTOCARRO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal CodigoProduto50 As String, ByVal Codigo_de_Barras50 As String) As Boolean
 
         Dim Conexao_local90 As New OleDb.OleDbConnection
         Dim Comando_local90 As New OleDb.OleDbCommand
@@ -322,7 +322,7 @@ Public Class Autocaro
         Comando_local90.CommandType = CommandType.Text
         Comando_local90.Connection = Conexao_local90
         Comando_local90.Parameters.AddWithValue("?", If(Codigo_de_Barras50, ""))
-        Comando_local90.Parameters.AddWithValue("?", If(cODIGOpRODUTO50, ""))
+        Comando_local90.Parameters.AddWithValue("?", If(CodigoProduto50, ""))
 
         Dim Resultado_local80 As OleDb.OleDbDataReader
 

@@ -192,7 +192,7 @@ Public Class ClasseGasto
         DBcmd.CommandType = CommandType.Text
         DBcmd.Connection = DBcon
         Dim DBresultados As OleDb.OleDbDataReader = DBcmd.ExecuteReader
-        Dim lISTA As New List(Of ClasseGasto)
+        Dim Lista As New List(Of ClasseGasto)
 
 
         While DBresultados.Read <> False
@@ -206,11 +206,11 @@ Public Class ClasseGasto
             classeG.CodigoClasse = DBresultados(5)
             classeG.CodigoConta = DBresultados(6)
             classeG.Apelido = DBresultados(7)
-            lISTA.Add(classeG)
+            Lista.Add(classeG)
 
         End While
         DBcon.Close()
-        Return lISTA
+        Return Lista
     End Function
     Function LISTAR_NOMES_DE_CATEGORIAS(Optional ByVal Natureza0 As String = "Todas") As List(Of String)
         Dim Criterios As String = ""
@@ -259,7 +259,7 @@ Public Class ClasseGasto
         DBcon.Close()
         Return Designacao
     End Function
-    Function NAO_EXISTE_CATEGORIA_COM_ESTE_NOME_ALEM_DESTA(ByVal nOME50 As String, ByVal Codigo50 As String) As Boolean
+    Function NAO_EXISTE_CATEGORIA_COM_ESTE_NOME_ALEM_DESTA(ByVal Nome50 As String, ByVal Codigo50 As String) As Boolean
         'declaração de Objectos necessários para a execução de comandos sql na bd
         Dim DBcon As New OleDb.OleDbConnection
         Dim DBcmd As New OleDb.OleDbCommand
@@ -269,7 +269,7 @@ Public Class ClasseGasto
         ' has this name.
         Dim Criterios As String = " WHERE Designacao = ? AND CodigoClasseGasto <> ?"
         DBcmd.CommandText = "SELECT COUNT(*) FROM tb00ClasseGastos" & Criterios & ""
-        DBcmd.Parameters.AddWithValue("?", If(nOME50, ""))
+        DBcmd.Parameters.AddWithValue("?", If(Nome50, ""))
         DBcmd.Parameters.AddWithValue("?", If(Codigo50, ""))
         DBcmd.CommandType = CommandType.Text
         DBcmd.Connection = DBcon

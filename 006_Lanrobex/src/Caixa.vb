@@ -753,9 +753,9 @@ Public Class Caixa
 
 
     ''' <summary>
-    ''' Reads a Boolean flag column named by vARIAVEL50 for one register.
+    ''' Reads a Boolean flag column named by Variavel50 for one register.
     ''' </summary>
-    Public Function ESTA_VARIAVEL_JA_FOI_LANCADA(ByVal Codigo_Caixa50 As String, ByVal vARIAVEL50 As String) As Boolean
+    Public Function ESTA_VARIAVEL_JA_FOI_LANCADA(ByVal Codigo_Caixa50 As String, ByVal Variavel50 As String) As Boolean
         Dim MinhaConexao As New OleDb.OleDbConnection
         Dim Meucomando As New OleDb.OleDbCommand
 
@@ -764,7 +764,7 @@ Public Class Caixa
 
         ' The column name comes from the caller inside brackets, and the value is read as a
         ' Boolean. Any other column type makes GetBoolean throw.
-        Dim SQL1 As String() = {"SELECT [" & vARIAVEL50.Replace("]", "]]") & "] FROM tb05Caixas WHERE CodigoCaixa = ?"}
+        Dim SQL1 As String() = {"SELECT [" & Variavel50.Replace("]", "]]") & "] FROM tb05Caixas WHERE CodigoCaixa = ?"}
         Dim SQL As String
 
         SQL = SQL1(0)
@@ -788,7 +788,7 @@ Public Class Caixa
     ''' <summary>
     ''' Sets the Boolean column named by Variavel50. Succeeds only when exactly one row changed.
     ''' </summary>
-    Public Function ACTUALIZAR_ESTADO_DE_UMA_VARIAVEL(ByVal CodigoCaixa50 As String, ByVal Variavel50 As String, ByVal aCTIVAR50 As Boolean) As Boolean
+    Public Function ACTUALIZAR_ESTADO_DE_UMA_VARIAVEL(ByVal CodigoCaixa50 As String, ByVal Variavel50 As String, ByVal Activar50 As Boolean) As Boolean
 
         Dim MinhaConexao As New OleDb.OleDbConnection
         Dim Meucomando As New OleDb.OleDbCommand
@@ -796,9 +796,9 @@ Public Class Caixa
         MinhaConexao.Open()
 
         Dim Parte1 As String = ""
-        ' aCTIVAR50 becomes the text True or False, which Access SQL reads as a Boolean literal.
+        ' Activar50 becomes the text True or False, which Access SQL reads as a Boolean literal.
         ' The column name is bracketed, with "]" doubled so the name stays a single identifier.
-        Dim Parte2 As String = "[" & Variavel50.Replace("]", "]]") & "] = " & aCTIVAR50 & ""
+        Dim Parte2 As String = "[" & Variavel50.Replace("]", "]]") & "] = " & Activar50 & ""
         Dim Parte3 As String = Parte1 & Parte2
 
         Dim SQL As String = "UPDATE tb05Caixas SET " & Parte3 & " WHERE CodigoCaixa = ?"

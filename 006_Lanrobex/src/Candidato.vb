@@ -675,7 +675,7 @@ Public Class Candidato
     ''' excluded so that saving an edit without renaming is not reported as a duplicate. For a new
     ''' candidate, pass a code that matches no row.
     ''' </summary>
-    Public Function EXISTE_ALGUEM_COM_ESTE_NOME_ALEM_DESTE(iDcAND50 As String, nOME50 As String) As Boolean
+    Public Function EXISTE_ALGUEM_COM_ESTE_NOME_ALEM_DESTE(iDcAND50 As String, Nome50 As String) As Boolean
         Dim Conexao5 As New OleDb.OleDbConnection
         Dim Comando5 As New OleDb.OleDbCommand
 
@@ -692,7 +692,7 @@ Public Class Candidato
         Comando5.CommandType = CommandType.Text
         Comando5.Connection = Conexao5
 
-        AdicionarParametro(Comando5, nOME50)
+        AdicionarParametro(Comando5, Nome50)
         AdicionarParametro(Comando5, iDcAND50)
 
         Dim DR As OleDb.OleDbDataReader = Comando5.ExecuteReader

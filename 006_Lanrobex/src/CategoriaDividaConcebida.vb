@@ -217,7 +217,7 @@ Public Class CategoriaDividaConcebida
 
     End Function
 
-    Public Function BUSCAR_NOME_POR_CODIGO(ByVal cODIGO50 As String) As String
+    Public Function BUSCAR_NOME_POR_CODIGO(ByVal Codigo50 As String) As String
         Dim conect As New OleDb.OleDbConnection
         Dim comand As New OleDb.OleDbCommand
         Dim Sql As String
@@ -228,7 +228,7 @@ Public Class CategoriaDividaConcebida
         Sql = "SELECT Designacao FROM tb08CategoriaKilapiConcebido WHERE CodigoCategoria = ?"
         comand.CommandText = Sql
         comand.CommandType = CommandType.Text
-        comand.Parameters.AddWithValue("@CodigoCategoria", If(cODIGO50, ""))
+        comand.Parameters.AddWithValue("@CodigoCategoria", If(Codigo50, ""))
         comand.Connection = conect
 
         Dim RetValue As String = Nothing

@@ -356,14 +356,14 @@ Public Class CategoriaGasto
     ''' True when no other row has this designation. The category's own code is left out, so saving
     ''' a category under its unchanged name passes. For a new category, pass a code no row has.
     ''' </summary>
-    Public Function NAO_EXISTE_CATEGORIA_COM_ESTE_NOME_ALEM_DESTA(nOME50 As String, Codigo50 As String) As Boolean
+    Public Function NAO_EXISTE_CATEGORIA_COM_ESTE_NOME_ALEM_DESTA(Nome50 As String, Codigo50 As String) As Boolean
         Dim CONEXAO20 As New OleDbConnection 'Conexao ao servidor na nuvem
         Dim Codigo20 As New OleDbCommand 'Codigo a executar aos dados
         CONEXAO20.ConnectionString = String_de_conexao_local80
         CONEXAO20.Open()
         Dim Condicao30 As String = " WHERE Designacao = ? AND CodigoCategoriaGasto <> ?"
         Codigo20.CommandText = "SELECT COUNT(*) FROM tb00CategoriasGastos" & Condicao30 & "" 'Enviando o Select
-        Codigo20.Parameters.AddWithValue("?", If(nOME50, ""))
+        Codigo20.Parameters.AddWithValue("?", If(Nome50, ""))
         Codigo20.Parameters.AddWithValue("?", If(Codigo50, ""))
         Codigo20.CommandType = CommandType.Text
         Codigo20.Connection = CONEXAO20  ' executando a Conexao

@@ -35,10 +35,10 @@ Public Class CategoriaProjecto
         '*********** INSERIR CATEGORIA ************
 
         'Obtendo o código mais recente.
-        Dim nUMERACAO_Moeda As Integer = BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb14CategoriaProjecto", "Numeracao")
+        Dim Numeracao_Moeda As Integer = BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb14CategoriaProjecto", "Numeracao")
 
         'Obtendo o código mais recente
-        Dim CODIGO_Moeda As String = "CAT0" & nUMERACAO_Moeda
+        Dim CODIGO_Moeda As String = "CAT0" & Numeracao_Moeda
 
 
         If 1 > 0 Then
@@ -59,7 +59,7 @@ Public Class CategoriaProjecto
 
             ' Here Excluido is written explicitly. Boolean False concatenates as the text False,
             ' which the SQL reads as the boolean value.
-            ConteudoaCampos = "" & nUMERACAO_Moeda & ", " & _
+            ConteudoaCampos = "" & Numeracao_Moeda & ", " & _
             "'" & CODIGO_Moeda & "', " & _
             "?," & _
             " ?, " & _
@@ -272,7 +272,7 @@ Public Class CategoriaProjecto
     ''' Counts rows of tb14CategoriaProjecto holding this code, deleted ones included. It reads no
     ''' projects table, and the result is 0 for an unknown code.
     ''' </summary>
-    Public Function QUANTOS_PROJECTOS_TEM_ESSA_CATEGORIA(cODIGOCategoria50 As String) As Integer
+    Public Function QUANTOS_PROJECTOS_TEM_ESSA_CATEGORIA(CodigoCategoria50 As String) As Integer
         'Abrir Conexão SQL
         Dim ObjConexaoSQL As New OleDbConnection
         Dim ObjCommandoSQL As New OleDbCommand
@@ -288,7 +288,7 @@ Public Class CategoriaProjecto
         ObjCommandoSQL.CommandText = StringSQL
         ObjCommandoSQL.CommandType = CommandType.Text
         ObjCommandoSQL.Connection = ObjConexaoSQL
-        ObjCommandoSQL.Parameters.AddWithValue("?", If(cODIGOCategoria50, ""))
+        ObjCommandoSQL.Parameters.AddWithValue("?", If(CodigoCategoria50, ""))
         ObjDataReader1 = ObjCommandoSQL.ExecuteReader()
 
 

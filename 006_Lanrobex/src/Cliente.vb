@@ -1217,7 +1217,7 @@ Public Class Cliente
                               ByVal Id_Auto_Fact50 As String, ByVal Endereco_Expdedicao50 As String, ByVal Endereco_Facturacao50 As String, ByVal Provincia50 As String,
                               ByVal Municipio50 As String, ByVal Pais50 As String, ByVal Nome_da_Rua50 As String, ByVal Numero_da_Porta50 As String,
                              ByVal nome_De_Contacto50 As String,
-                             ByVal Limite_de_credito50 As Double, ByVal NomeDaEmpresaCliente50 As String, ByVal CanalNotify50 As String, ByVal gENERO50 As String, ByVal TipoContabilidade50 As String) As String
+                             ByVal Limite_de_credito50 As Double, ByVal NomeDaEmpresaCliente50 As String, ByVal CanalNotify50 As String, ByVal Genero50 As String, ByVal TipoContabilidade50 As String) As String
         '-----------------------------------------------------------------------------------------------------------
         Dim NOME_DA_TABELA_ENTIDADE As String = Me.NOME_DA_TABELA_ENTIDADE
         Dim NOME_DO_CODIGO_DA_CATEGORIA As String = Me.NOME_DO_CODIGO_DA_CATEGORIA
@@ -1327,7 +1327,7 @@ Public Class Cliente
         ' billing address argument.
         MyCommand.Parameters.AddWithValue("?", If(Endereco_Facturacao50, ""))
         MyCommand.Parameters.AddWithValue("?", If(CanalNotify50, ""))
-        MyCommand.Parameters.AddWithValue("?", If(gENERO50, ""))
+        MyCommand.Parameters.AddWithValue("?", If(Genero50, ""))
         MyCommand.Parameters.AddWithValue("?", If(TipoContabilidade50, ""))
         Dim MyReader As Data.OleDb.OleDbDataReader
         ' The number of inserted rows is not checked. If no exception is raised, the generated
@@ -1850,7 +1850,7 @@ Public Class Cliente
     ''' Returns the names of non-deleted records in one category, sorted by name. A Nothing category
     ''' code is sent as an empty string.
     ''' </summary>
-    Public Function LISTAR_NOMES_DE_CLINTES_DESTA_CATEGORIA(ByVal cODIGO_CATEGORIA50 As String) As List(Of String)
+    Public Function LISTAR_NOMES_DE_CLINTES_DESTA_CATEGORIA(ByVal Codigo_Categoria50 As String) As List(Of String)
         '-----------------------------------------------------------------------------------------------------------
         Dim NOME_DA_TABELA_ENTIDADE As String = Me.NOME_DA_TABELA_ENTIDADE
         Dim NOME_DO_CODIGO_DA_ENTIDADE As String = Me.NOME_DO_CODIGO_DA_ENTIDADE
@@ -1872,7 +1872,7 @@ Public Class Cliente
         MyCommand.CommandText = strCmdText
         MyCommand.CommandType = CommandType.Text
         MyCommand.Connection = MyConn
-        MyCommand.Parameters.AddWithValue("?", If(cODIGO_CATEGORIA50, ""))
+        MyCommand.Parameters.AddWithValue("?", If(Codigo_Categoria50, ""))
 
         Dim MyReader As Data.OleDb.OleDbDataReader
         MyReader = MyCommand.ExecuteReader()

@@ -338,7 +338,7 @@ Public Class ClienteCategoria
     ''' <summary>
     ''' Returns the designation for a code. A code with no row makes GetString throw.
     ''' </summary>
-    Public Function BUSCAR_NOME_DE_UMA_CATEGORIA_DE_CLIENTES(ByVal cODIGO_cATEGORIA_cLIENTE5050 As String) As String
+    Public Function BUSCAR_NOME_DE_UMA_CATEGORIA_DE_CLIENTES(ByVal Codigo_Categoria_Cliente5050 As String) As String
         '************************************************************************************************
         'Este funcao busca o nome de uma categoria na sua base de dados localizada em GetLocalBD
         '************************************************************************************************
@@ -364,7 +364,7 @@ Public Class ClienteCategoria
         _Comando_SQL_ = _PARAMETRO_PESQ_
 
         _Command_.CommandText = _Comando_SQL_
-        _Command_.Parameters.AddWithValue("?", If(cODIGO_cATEGORIA_cLIENTE5050, ""))
+        _Command_.Parameters.AddWithValue("?", If(Codigo_Categoria_Cliente5050, ""))
         _Command_.CommandType = CommandType.Text
         _Command_.Connection = _GetLocal_Connection_
         _Reader_ = _Command_.ExecuteReader
@@ -431,10 +431,10 @@ Public Class ClienteCategoria
 
     End Function
     ''' <summary>
-    ''' Counts the other categories that already use the designation nOME80. The own code is
+    ''' Counts the other categories that already use the designation Nome80. The own code is
     ''' excluded so that saving a category under its unchanged name does not match itself.
     ''' </summary>
-    Public Function EXISTE_JA_UMA_CATEGORIA_ALEM_DESTA(ByVal Entidade50 As String, ByVal Codigo_Categoria50 As String, ByVal nOME80 As String) As Boolean
+    Public Function EXISTE_JA_UMA_CATEGORIA_ALEM_DESTA(ByVal Entidade50 As String, ByVal Codigo_Categoria50 As String, ByVal Nome80 As String) As Boolean
 
         '************************************************************************************************
         'Este funcao a existencia de uma categoria igual
@@ -465,7 +465,7 @@ Public Class ClienteCategoria
 
         _Command_.CommandText = _Comando_SQL_
         ' The name goes first and the code second, matching Designacao = ? and <> ? in _CONDICAO_.
-        _Command_.Parameters.AddWithValue("?", If(nOME80, ""))
+        _Command_.Parameters.AddWithValue("?", If(Nome80, ""))
         _Command_.Parameters.AddWithValue("?", If(Codigo_Categoria50, ""))
         _Command_.CommandType = CommandType.Text
         _Command_.Connection = _GetLocal_Connection_

@@ -283,7 +283,7 @@ Public Class CompraDoHospede
 
 #Region "VERIFICAR A EXISTENCIA DE NOMES E CODIGO DE BARRAS"
 
-    Public Function EXISTE_UM_AUTOCARRO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal cODIGOpRODUTO50 As String, ByVal Codigo_de_Barras50 As String) As Boolean
+    Public Function EXISTE_UM_AUTOCARRO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal CodigoProduto50 As String, ByVal Codigo_de_Barras50 As String) As Boolean
     End Function
     Public Function JA_EXISTE_UM_AUTOCARRO_COM_ESTE_nome_Realmente1(ByVal NomeAutocarro50 As String) As String
     End Function

@@ -63,11 +63,11 @@ Public Class Diario17
 
 
         Dim Ano As Integer = Data50.Year
-        Dim eXISTE_UM_E_UM_SO_DIARIO_PARA_HOJE As Boolean
+        Dim Existe_um_e_um_so_diario_para_hoje As Boolean
 
 
-        eXISTE_UM_E_UM_SO_DIARIO_PARA_HOJE = EXISTE_UM_E_UM_SO_DIARIO_PARA_HOHE1(Data50)
-        If eXISTE_UM_E_UM_SO_DIARIO_PARA_HOJE = False Then
+        Existe_um_e_um_so_diario_para_hoje = EXISTE_UM_E_UM_SO_DIARIO_PARA_HOHE1(Data50)
+        If Existe_um_e_um_so_diario_para_hoje = False Then
 
             Dim Ano_Padrao_17 As New AnoEconomico17(String_de_conexao_local80)
             If Ano_Padrao_17.BUSCAR_ANO_PADRAO() = 0 Then

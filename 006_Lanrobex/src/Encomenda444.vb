@@ -234,7 +234,7 @@ Public Class Encomenda444
     ''' Confirmada to True. It returns True only if exactly one row changed, and it may also book
     ''' the amount paid now as a receipt.
     ''' </summary>
-    Function CONFIRMAR_VENDA_ACTUALIZANDO_A2(ByVal Codigo_Caixa50 As String, ByVal CodigoCaixaInd50 As String, ByVal Codigo_do_no_saft50 As String, ByVal Codigo_Venda50 As String, ByVal Novo_codigo_do_Cliente50 As String, ByVal Apelido_do_Cliente50 As String, ByVal Valor_da_Venda50 As Double, ByVal Imposto_de_consumo50 As Double, ByVal Prazo_Pagamento50 As Integer, ByVal Valor_pago_no_Banco50 As Double, ByVal Valor_pago_na_Caixa50 As Double, ByVal Valor_a_pagar_a_Prazo50 As Double, ByVal Valor_Entregue50 As Double, ByVal Taxa_de_Juros50 As Double, ByVal Numero_de_prestacoes50 As Integer, ByVal CMV50 As Double, ByVal Desconto_Comercial50 As Double, ByVal Desconto_financeiro50 As Double, ByVal Tipo_de_Documento50 As String, ByVal Nif_Cli50 As String, ByVal Telef_Cli5 As String, ByVal Valor_Tributavel50 As Double, ByVal Quatro_digitos_da_Assinatura50 As String, ByVal Data_Envio50 As Date, ByVal Formas_de_pagamento50 As String, ByVal Endereco_de_DescargaXML51 As String, ByVal Morada_do_ClienteXML52 As String, ByVal OrigemDoDocumento_P_ou_M50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal LancarTodaVenda50 As Boolean, ByVal cODIGOmOEDA50 As String, ByVal tAXACAMBIO50 As Double, ByVal OrderReferencesXML50 As String, ByVal ReferencesXML50 As String, ByVal CodigoDaActividadeEconomica50 As String, ByVal LocalDeEntregaDosProdutos50 As String, ByVal DataEntregaPrevista50 As Date) As Boolean
+    Function CONFIRMAR_VENDA_ACTUALIZANDO_A2(ByVal Codigo_Caixa50 As String, ByVal CodigoCaixaInd50 As String, ByVal Codigo_do_no_saft50 As String, ByVal Codigo_Venda50 As String, ByVal Novo_codigo_do_Cliente50 As String, ByVal Apelido_do_Cliente50 As String, ByVal Valor_da_Venda50 As Double, ByVal Imposto_de_consumo50 As Double, ByVal Prazo_Pagamento50 As Integer, ByVal Valor_pago_no_Banco50 As Double, ByVal Valor_pago_na_Caixa50 As Double, ByVal Valor_a_pagar_a_Prazo50 As Double, ByVal Valor_Entregue50 As Double, ByVal Taxa_de_Juros50 As Double, ByVal Numero_de_prestacoes50 As Integer, ByVal CMV50 As Double, ByVal Desconto_Comercial50 As Double, ByVal Desconto_financeiro50 As Double, ByVal Tipo_de_Documento50 As String, ByVal Nif_Cli50 As String, ByVal Telef_Cli5 As String, ByVal Valor_Tributavel50 As Double, ByVal Quatro_digitos_da_Assinatura50 As String, ByVal Data_Envio50 As Date, ByVal Formas_de_pagamento50 As String, ByVal Endereco_de_DescargaXML51 As String, ByVal Morada_do_ClienteXML52 As String, ByVal OrigemDoDocumento_P_ou_M50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal LancarTodaVenda50 As Boolean, ByVal CodigoMoeda50 As String, ByVal TaxaCambio50 As Double, ByVal OrderReferencesXML50 As String, ByVal ReferencesXML50 As String, ByVal CodigoDaActividadeEconomica50 As String, ByVal LocalDeEntregaDosProdutos50 As String, ByVal DataEntregaPrevista50 As Date) As Boolean
         Dim CommandDataString, CommandDataString2, CommandDataString3, CommandDataString4, CommandDataString5, CommandDataString6, CommandDataString7, CommandDataString8, CommandDataString9 As String
         Dim campos_sql, datavalues, SQLCOMAND As String
         Dim DataDaUltimaModificacao80 As String = Torvalor.Converter.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Now.Date.Date, Now.Hour, Now.Minute, Now.Second)
@@ -270,7 +270,7 @@ Public Class Encomenda444
 
         ' Confirmation changes MotivoDaIsencao from the initial "IVA" to "Nenhum". Both the
         ' shipping date and the delivery date receive Data_Envio50.
-        campos_sql = "CodigoDoDocumentoNoSaft = ?, MotivoDaIsencao = '" & Estado & "', QuatroDigitosDoHash = ?, DataEnvioDaMercadoria = '" & Data_Envio50 & "', DataDaEntrega = '" & Data_Envio50 & "', FormasDePagamento = ?, EnderecoDeDescargaXML = ?, MoradaDoCliente = ?, OrigemDoDocumento = ?, CodigoMoeda = ?, TaxaDeCambio = '" & tAXACAMBIO50 & "', OrderReferencesAGT = ?, ReferencesAGT = ?, CodigoActividadeEconomicaAGT = ?, LocalDeEntregaDosprodutos = ?,"
+        campos_sql = "CodigoDoDocumentoNoSaft = ?, MotivoDaIsencao = '" & Estado & "', QuatroDigitosDoHash = ?, DataEnvioDaMercadoria = '" & Data_Envio50 & "', DataDaEntrega = '" & Data_Envio50 & "', FormasDePagamento = ?, EnderecoDeDescargaXML = ?, MoradaDoCliente = ?, OrigemDoDocumento = ?, CodigoMoeda = ?, TaxaDeCambio = '" & TaxaCambio50 & "', OrderReferencesAGT = ?, ReferencesAGT = ?, CodigoActividadeEconomicaAGT = ?, LocalDeEntregaDosprodutos = ?,"
         ' NotificarVencimento is set to True here. ACTUALIZAR_EFECTIVACAO sets it back to False.
         datavalues = "DataEntregaPrevista = '" & DataEntregaPrevista50 & "', NotificarVencimento = " & NotificarVencimento50 & ""
 
@@ -297,7 +297,7 @@ Public Class Encomenda444
         Command1.Parameters.AddWithValue("?", "" & Endereco_de_DescargaXML51)
         Command1.Parameters.AddWithValue("?", "" & Morada_do_ClienteXML52)
         Command1.Parameters.AddWithValue("?", "" & OrigemDoDocumento_P_ou_M50)
-        Command1.Parameters.AddWithValue("?", "" & cODIGOmOEDA50)
+        Command1.Parameters.AddWithValue("?", "" & CodigoMoeda50)
         Command1.Parameters.AddWithValue("?", "" & OrderReferencesXML50)
         Command1.Parameters.AddWithValue("?", "" & ReferencesXML50)
         Command1.Parameters.AddWithValue("?", "" & CodigoDaActividadeEconomica50)
@@ -511,7 +511,7 @@ Public Class Encomenda444
     ''' <summary>
     ''' This cancels the order locally and then in the SAF-T records.
     ''' </summary>
-    Public Function ANULAR_COMPLETAMENTE_A_ENCOMENDA(ByVal Codigo_Venda50 As String, ByVal CodigoAGT50 As String, ByVal Motivo50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal cONTROLAR_DATA_EXPIRACAO50 As Boolean) As Boolean
+    Public Function ANULAR_COMPLETAMENTE_A_ENCOMENDA(ByVal Codigo_Venda50 As String, ByVal CodigoAGT50 As String, ByVal Motivo50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal Controlar_Data_Expiracao50 As Boolean) As Boolean
         Dim EncomendaDetalhes1 As New EncomendaDetalhes444(String_de_conexao_local80)
         Dim Encomenda1 As New Encomenda444(String_de_conexao_local80)
         Dim EncomendaAGT1 As New EncomendaAGT444(String_de_conexao_local80)

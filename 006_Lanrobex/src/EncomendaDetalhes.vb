@@ -23,7 +23,7 @@ Public Class EncomendaDetalhes
     End Sub
 
     Public Function ADICIONAR1(CodigoVenda50 As String, CodigoProduto50 As String, PU50 As Double, Quantidade50 As Integer, CmV50 As Double,
-                                Iva_Unitario50 As Double, tAXA_DO_iVA50 As Double, dATA_eNCO50 As Date) As String
+                                Iva_Unitario50 As Double, Taxa_do_Iva50 As Double, Data_Enco50 As Date) As String
 
         Dim numeracao As Integer = Buscas.BUSCAR_NOVA_NUMERACAO(Me.String_de_conexao_local80, "tb03DetalheEncomendas", "Numeracao")
         Dim NUMERACION_ITEN_DE_Venda As String = "It00" & numeracao
@@ -45,7 +45,7 @@ Public Class EncomendaDetalhes
         sexto_Conect.Open()
 
         primeiro_valores = numeracao & ", ?, ?, ?, '" & PU50 & "', " & Quantidade50
-        segunda_parte_dos_VALORES = ", '" & CmV50 & "', '" & Iva_Unitario50 & "', " & QtdEfectivada & ", '" & tAXA_DO_iVA50 & "', '" & dATA_eNCO50 & "'"
+        segunda_parte_dos_VALORES = ", '" & CmV50 & "', '" & Iva_Unitario50 & "', " & QtdEfectivada & ", '" & Taxa_do_Iva50 & "', '" & Data_Enco50 & "'"
         Dim TODOS_OS_VALORES As String = primeiro_valores + segunda_parte_dos_VALORES
 
         Dim QUERY As String = "INSERT INTO tb03DetalheEncomendas (" & TODOS_OS_CAMPOS & ") VALUES (" & TODOS_OS_VALORES & ")"

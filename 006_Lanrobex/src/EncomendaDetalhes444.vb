@@ -223,7 +223,7 @@ Public Class EncomendaDetalhes444
     ''' Inserts one line and returns its item code. CMV always starts at 0, and MarcadoParaNc always
     ''' starts False.
     ''' </summary>
-    Public Function ADICIONAR1111(ByVal CodigoVenda50 As String, ByVal CodigoProduto50 As String, ByVal Nome_do_produto50 As String, ByVal PU50 As Double, ByVal Quantidade50 As Double, ByVal Iva_Unitario50 As Double, ByVal tAXA_iMPOSTO50 As Double, ByVal Data50 As Date, ByVal Desconto_Unitario50 As String, ByVal Nome_da_Unidade50 As String, ByVal Motivo_da_Isencao50 As String, ByVal Codigo_motivo50 As String, ByVal Tempo_de_garantia50 As String, ByVal CodigoDoImposto50 As String, ByVal NomeDoImposto50 As String, ByVal Codigo_categoria_Imposto50 As String, ByVal TaxaDesconto50 As Double, ByVal Cor50 As String, ByVal ObservacaoEstado50 As String, ByVal ObservacaoPedidoCliente50 As String, ByVal DataHoraParaReceber50 As Date) As String
+    Public Function ADICIONAR1111(ByVal CodigoVenda50 As String, ByVal CodigoProduto50 As String, ByVal Nome_do_produto50 As String, ByVal PU50 As Double, ByVal Quantidade50 As Double, ByVal Iva_Unitario50 As Double, ByVal Taxa_Imposto50 As Double, ByVal Data50 As Date, ByVal Desconto_Unitario50 As String, ByVal Nome_da_Unidade50 As String, ByVal Motivo_da_Isencao50 As String, ByVal Codigo_motivo50 As String, ByVal Tempo_de_garantia50 As String, ByVal CodigoDoImposto50 As String, ByVal NomeDoImposto50 As String, ByVal Codigo_categoria_Imposto50 As String, ByVal TaxaDesconto50 As Double, ByVal Cor50 As String, ByVal ObservacaoEstado50 As String, ByVal ObservacaoPedidoCliente50 As String, ByVal DataHoraParaReceber50 As Date) As String
 
 
         Dim Colunas_name As String
@@ -266,7 +266,7 @@ Public Class EncomendaDetalhes444
         ' ObservacaoEstadoDoArtigo and ObservacaoPedidoDoCliente.
         Valores1 = ("" & CodigoNovo & ", '" & CodigodoItem & "', ?, ?,")
         Valores2 = ("'" & PU50 & "', '" & Quantidade50 & "', '" & CMVZERO & "', '" & Iva_Unitario50 & "',")
-        Valores3 = ("'" & tAXA_iMPOSTO50 & "', '" & Data50 & "', ?,")
+        Valores3 = ("'" & Taxa_Imposto50 & "', '" & Data50 & "', ?,")
         Valores4 = ("?, ?, ?,")
         Valores5 = ("?, ?, ?,")
         Valores6 = ("?, ?, ?,")

@@ -105,16 +105,16 @@ Public Class EnderecoAGT
         Catch ex As Exception
         End Try
     End Function
-    Public Shared Function CONVERTER_DE_LISTA_AGT_PARA_XML(eNDERECOS_DE_eXPEDICAO50 As List(Of EnderecoAGT))
+    Public Shared Function CONVERTER_DE_LISTA_AGT_PARA_XML(Enderecos_de_Expedicao50 As List(Of EnderecoAGT))
         Dim XmlFinal As Object = "em criação"
 
 
         Return XmlFinal
     End Function
-    Public Shared Function CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(eNDERECOxml50) As String
+    Public Shared Function CONVERTER_DE_XML_PARA_ENDERECO_DETALHADO(EnderecoXML50) As String
 
         Dim EnderecoAgt As New EnderecoAGT
-        EnderecoAgt = CONVERTER_DE_XML_PARA_AGT(eNDERECOxml50)
+        EnderecoAgt = CONVERTER_DE_XML_PARA_AGT(EnderecoXML50)
         Dim Refs As String = ", " & EnderecoAgt.Referecia
         If UCase(EnderecoAgt.Referecia) = "VAZIO" Or EnderecoAgt.Referecia = "" Then Refs = ""
 

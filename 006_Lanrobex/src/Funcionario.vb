@@ -319,7 +319,7 @@ Public Class Funcionario
         Return Codigo_da_Funcionario
     End Function
 
-    Public Function ADICIONAR_RESUMIDAMENTE(Nome50 As String, Genero50 As String, Username50 As String, uSUARIOmESMO50 As String, Telefone50 As String) As String 'o usuario mesmo é o mesmo login que o funcionário tem
+    Public Function ADICIONAR_RESUMIDAMENTE(Nome50 As String, Genero50 As String, Username50 As String, UsuarioMesmo50 As String, Telefone50 As String) As String 'o usuario mesmo é o mesmo login que o funcionário tem
 
         Dim SubssidioGestao As New SubssidioGestao(String_de_conexao_local)
         Dim Novo_Numeracao As Integer = Torvalor.Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local, "tb02Funcionarios", "Numeracao")
@@ -1377,7 +1377,7 @@ Public Class Funcionario
     ''' <summary>
     ''' This is an exact match on Nome, with excluded employees counted.
     ''' </summary>
-    Public Function EXISTE_UM_FUNCIONARIO_COM_ESTE_NOME(nOME50 As String) As Boolean
+    Public Function EXISTE_UM_FUNCIONARIO_COM_ESTE_NOME(Nome50 As String) As Boolean
         Dim Conexao As New OleDbConnection
         Dim Tabela_Categoria As New System.Data.OleDb.OleDbCommand
         Dim SQL As String
@@ -1397,7 +1397,7 @@ Public Class Funcionario
 
 
         Tabela_Categoria.Connection = Conexao
-        Adicionar_Parametro(Tabela_Categoria, nOME50)
+        Adicionar_Parametro(Tabela_Categoria, Nome50)
 
 
         Leitor = Tabela_Categoria.ExecuteReader

@@ -46,7 +46,7 @@ Public Class FuncionarioListaDeFaltas01
     Sub New(String_de_conexao_local50 As String)
         Me.String_de_conexao_local80 = String_de_conexao_local50
     End Sub
-    Function BUSCAR_UMA_ASSINATURA(Cod_Func50 As String, cODIGOlIVRO50 As String) As FuncionarioListaDeFaltas01
+    Function BUSCAR_UMA_ASSINATURA(Cod_Func50 As String, CodigoLivro50 As String) As FuncionarioListaDeFaltas01
         Dim Conn As New OleDbConnection
         Dim Cmd As New OleDbCommand
         Dim SQL_selecao_de_dados As String
@@ -69,7 +69,7 @@ Public Class FuncionarioListaDeFaltas01
         Cmd.CommandText = SQL_selecao_de_dados
         ' OLE DB binds "?" markers by position, not by name, so these two calls must stay in the
         ' same order as the markers in Condicao: page code first, then employee code.
-        Cmd.Parameters.AddWithValue("@CodigoPaginaLivro", If(cODIGOlIVRO50, ""))
+        Cmd.Parameters.AddWithValue("@CodigoPaginaLivro", If(CodigoLivro50, ""))
         Cmd.Parameters.AddWithValue("@CodigoFuncionario", If(Cod_Func50, ""))
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Conn

@@ -46,7 +46,7 @@ Public Class Imposto
         MessageBox.Show("Não é permitido eliminar, por que´~oes de segurança!")
     End Function
 
-    Public Function Actualiar(Id_Imposto80 As String, Designacao50 As String, Taxa80 As Double, Eh_Estatico50 As Boolean, Montante50 As Double, eSTADO50 As String) As Boolean
+    Public Function Actualiar(Id_Imposto80 As String, Designacao50 As String, Taxa80 As Double, Eh_Estatico50 As Boolean, Montante50 As Double, Estado50 As String) As Boolean
         ' Each fragment except the last ends with a comma so the concatenation forms one valid SET
         ' list. Dropping a trailing comma breaks the SQL.
         Dim t1 As String = "DescricaoDoImposto = ?,"
@@ -77,7 +77,7 @@ Public Class Imposto
         Cmd.Parameters.AddWithValue("?", Taxa80)
         Cmd.Parameters.AddWithValue("?", Eh_Estatico50)
         Cmd.Parameters.AddWithValue("?", Montante50)
-        Cmd.Parameters.AddWithValue("?", If(eSTADO50, String.Empty))
+        Cmd.Parameters.AddWithValue("?", If(Estado50, String.Empty))
         Cmd.Parameters.AddWithValue("?", If(Id_Imposto80, String.Empty))
         Read = Cmd.ExecuteReader
         ' RecordsAffected is available from the reader of a non-query command.
@@ -122,7 +122,7 @@ Public Class Imposto
         End If
     End Function
 
-    Public Function BUSCAR_UM_IMPOSTO_POR_NOME(ByVal nOME_do_Imposto50 As String) As Imposto
+    Public Function BUSCAR_UM_IMPOSTO_POR_NOME(ByVal Nome_do_Imposto50 As String) As Imposto
         ' The column order here fixes the indexes Read(0) to Read(11) below. Adding or moving a
         ' column requires renumbering every assignment. The trailing commas join the three parts
         ' into one list.
@@ -149,7 +149,7 @@ Public Class Imposto
         Cmd.CommandText = Queri
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Conn
-        Cmd.Parameters.AddWithValue("?", If(nOME_do_Imposto50, String.Empty))
+        Cmd.Parameters.AddWithValue("?", If(Nome_do_Imposto50, String.Empty))
         Read = Cmd.ExecuteReader
         ' The result of Read is not checked. With no matching row the first Read(0) throws, so
         ' callers must pass an existing name. With several matches only the first row is used.
@@ -367,16 +367,16 @@ Public Class Imposto
         Cmd.Connection = Conn
         Read = Cmd.ExecuteReader
 
-        Dim nOME As String
-        Dim lISTA_De_Resutados As New List(Of String)
+        Dim Nome As String
+        Dim Lista_de_Resutados As New List(Of String)
 
         While Read.Read
             ' GetString throws if DescricaoDoImposto is null in any selected row.
-            nOME = Read.GetString(0)
-            lISTA_De_Resutados.Add(nOME)
+            Nome = Read.GetString(0)
+            Lista_de_Resutados.Add(Nome)
         End While
         Conn.Close()
-        Return lISTA_De_Resutados
+        Return Lista_de_Resutados
     End Function
 
     Public Function LISTAR_TODOS_CODIGO_DE_IMPOSTOS_ACTIVOS() As List(Of String)
@@ -393,15 +393,15 @@ Public Class Imposto
         Cmd.Connection = Conn
         Read = Cmd.ExecuteReader
 
-        Dim nOME As String
-        Dim lISTA_De_Resutados As New List(Of String)
+        Dim Nome As String
+        Dim Lista_de_Resutados As New List(Of String)
 
         While Read.Read
-            nOME = Read.GetString(0)
-            lISTA_De_Resutados.Add(nOME)
+            Nome = Read.GetString(0)
+            Lista_de_Resutados.Add(Nome)
         End While
         Conn.Close()
-        Return lISTA_De_Resutados
+        Return Lista_de_Resutados
     End Function
 
     Public Function LISTAR_SO_NOMES_DE_IMPOSTOS_DA_CATEGORIA_IVA() As List(Of String)
@@ -420,19 +420,19 @@ Public Class Imposto
         Cmd.Connection = Conn
         Read = Cmd.ExecuteReader
 
-        Dim nOME As String
+        Dim Nome As String
         Dim LISTA_De_Resutados As New List(Of String)
 
         While Read.Read
-            nOME = Read.GetString(0)
-            LISTA_De_Resutados.Add(nOME)
+            Nome = Read.GetString(0)
+            LISTA_De_Resutados.Add(Nome)
         End While
         Conn.Close()
         Return LISTA_De_Resutados
     End Function
 
-    Public Function BUSCAR_NOME_POR_CODIGO_SIGE(cODIGO50 As String) As String
-        Dim nOME As String
+    Public Function BUSCAR_NOME_POR_CODIGO_SIGE(Codigo50 As String) As String
+        Dim Nome As String
         Dim Conn As New OleDbConnection
         Dim Cmd As New OleDbCommand
         Dim Read As OleDbDataReader
@@ -446,18 +446,18 @@ Public Class Imposto
         Cmd.CommandText = Queri
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Conn
-        Cmd.Parameters.AddWithValue("?", If(cODIGO50, String.Empty))
+        Cmd.Parameters.AddWithValue("?", If(Codigo50, String.Empty))
         Read = Cmd.ExecuteReader
         Read.Read()
-        nOME = Read.GetString(0)
+        Nome = Read.GetString(0)
         Finally
             Conn.Close()
         End Try
-        Return nOME
+        Return Nome
     End Function
 
     Public Function BUSCAR_NOME_POR_CODIGO_AGT(CodigoDoImpostoAGT50 As String) As String
-        Dim nOME As String
+        Dim Nome As String
         Dim Conn As New OleDbConnection
         Dim Cmd As New OleDbCommand
         Dim Read As OleDbDataReader
@@ -472,13 +472,13 @@ Public Class Imposto
         Cmd.Parameters.AddWithValue("?", If(CodigoDoImpostoAGT50, String.Empty))
         Read = Cmd.ExecuteReader
         Read.Read()
-        nOME = Read.GetString(0)
+        Nome = Read.GetString(0)
         Conn.Close()
-        Return nOME
+        Return Nome
     End Function
 
     Public Function BUSCAR_CODIGO_AGT_POR_NOME(CodigoDoImpostoAGT50 As String) As String
-        Dim nOME As String
+        Dim Nome As String
         Dim Conn As New OleDbConnection
         Dim Cmd As New OleDbCommand
         Dim Read As OleDbDataReader
@@ -493,9 +493,9 @@ Public Class Imposto
         Cmd.Parameters.AddWithValue("?", If(CodigoDoImpostoAGT50, String.Empty))
         Read = Cmd.ExecuteReader
         Read.Read()
-        nOME = Read.GetString(0)
+        Nome = Read.GetString(0)
         Conn.Close()
-        Return nOME
+        Return Nome
     End Function
 
     Public Function BASCA_ME_O_CODIGO_DA_CATEGORIA_POR_NOME(Nome_do_Imposto50 As String) As String

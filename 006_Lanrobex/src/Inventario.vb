@@ -366,7 +366,7 @@ Public Class Inventario
     ''' This removes only the tb03Inventarios row. It returns True only when exactly one row was
     ''' deleted.
     ''' </summary>
-    Function EXCLUIRDEFINITIVAMENTE(ByVal cODIGOpROCESSAMENTO50 As String) As Boolean
+    Function EXCLUIRDEFINITIVAMENTE(ByVal CodigoProcessamento50 As String) As Boolean
         Dim sql_commad80 As String
         Dim pgcn80 As New OleDb.OleDbConnection
         Dim dr80 As OleDb.OleDbDataReader
@@ -380,7 +380,7 @@ Public Class Inventario
         cmd80.CommandText = sql_commad80
         cmd80.CommandType = CommandType.Text
         cmd80.Connection = pgcn80
-        cmd80.Parameters.AddWithValue("@CodigoInventario", If(cODIGOpROCESSAMENTO50, ""))
+        cmd80.Parameters.AddWithValue("@CodigoInventario", If(CodigoProcessamento50, ""))
         dr80 = cmd80.ExecuteReader()
 
         RowCounts80 = dr80.RecordsAffected

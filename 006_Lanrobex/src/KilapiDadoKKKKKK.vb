@@ -305,7 +305,7 @@ Public Class KilapiDadoKKKKKK
         Return tipo
     End Function
 
-    Function BUSCAR_CODIGO_DO_KILAPI_DESTA_VENDA(ByVal cODIGO_dA_VENDA_OU_PS80 As String) As String
+    Function BUSCAR_CODIGO_DO_KILAPI_DESTA_VENDA(ByVal Codigo_da_Venda_ou_PS80 As String) As String
         Dim DBCONEXAO As OleDbConnection
         DBCONEXAO = New OleDbConnection
         Dim DBCOMANDANTE As OleDbCommand
@@ -321,7 +321,7 @@ Public Class KilapiDadoKKKKKK
         DBCOMANDANTE.CommandText = SSQL
         DBCOMANDANTE.CommandType = Data.CommandType.Text
         DBCOMANDANTE.Connection = DBCONEXAO
-        DBCOMANDANTE.Parameters.AddWithValue("@CodigoDoDocumento", If(cODIGO_dA_VENDA_OU_PS80, ""))
+        DBCOMANDANTE.Parameters.AddWithValue("@CodigoDoDocumento", If(Codigo_da_Venda_ou_PS80, ""))
 
         Dim Resultado As OleDbDataReader
         Resultado = DBCOMANDANTE.ExecuteReader

@@ -8,7 +8,7 @@ Imports System.Data.OleDb
 ''' </summary>
 Public Class LocalModeloDeFactura
 
-    Public Shared Function ADICIONAR(ByVal CodigoTamanho50 As String, ByVal cODIGOtIPO50 As String, ByVal CodigoModelo50 As String, ByVal Designacao50 As String, ByVal Apelido50 As String, ByVal Comentario80 As String) As Boolean
+    Public Shared Function ADICIONAR(ByVal CodigoTamanho50 As String, ByVal CodigoTipo50 As String, ByVal CodigoModelo50 As String, ByVal Designacao50 As String, ByVal Apelido50 As String, ByVal Comentario80 As String) As Boolean
 
         Dim vKon As New OleDbConnection
         Dim vcmd As New OleDbCommand
@@ -52,7 +52,7 @@ Public Class LocalModeloDeFactura
         ' The parameters follow the column order in vcamposAInserir. A Nothing argument is stored
         ' as an empty string, not NULL.
         vcmd.Parameters.AddWithValue("@CodigoTamanho", If(CodigoTamanho50, ""))
-        vcmd.Parameters.AddWithValue("@CodigoTipoDocumento", If(cODIGOtIPO50, ""))
+        vcmd.Parameters.AddWithValue("@CodigoTipoDocumento", If(CodigoTipo50, ""))
         vcmd.Parameters.AddWithValue("@CodigoModelo", If(CodigoModelo50, ""))
         vcmd.Parameters.AddWithValue("@Designacao", If(Designacao50, ""))
         vcmd.Parameters.AddWithValue("@Apelido", If(Apelido50, ""))
@@ -290,7 +290,7 @@ Public Class LocalModeloDeFactura
     ''' <summary>
     ''' Returns every template of one paper size, deleted ones included.
     ''' </summary>
-    Public Shared Function LISTAR_MODELOS_DESTE_TAMANHO(ByVal cODIGOtAMANHO50 As String) As List(Of LocalModeloDeFactura)
+    Public Shared Function LISTAR_MODELOS_DESTE_TAMANHO(ByVal CodigoTamanho50 As String) As List(Of LocalModeloDeFactura)
 
         Dim vKon As New OleDbConnection
         Dim vcmd As New OleDbCommand
@@ -308,7 +308,7 @@ Public Class LocalModeloDeFactura
         vcmd.CommandText = vsql
         vcmd.CommandType = CommandType.Text
         vcmd.Connection = vKon
-        vcmd.Parameters.AddWithValue("@CodigoTamanho", If(cODIGOtAMANHO50, ""))
+        vcmd.Parameters.AddWithValue("@CodigoTamanho", If(CodigoTamanho50, ""))
 
         Dim vregisto As OleDbDataReader
 
@@ -617,7 +617,7 @@ Public Class LocalModeloDeFactura
     ''' <summary>
     ''' Does not check Excluido. If no row matches, GetString throws.
     ''' </summary>
-    Public Shared Function BUSCAR_NOME_POR_CODIGO(ByVal cODIGO50 As String) As String
+    Public Shared Function BUSCAR_NOME_POR_CODIGO(ByVal Codigo50 As String) As String
 
         Dim vNome As String
 
@@ -634,7 +634,7 @@ Public Class LocalModeloDeFactura
         vcmd.CommandText = vsql
         vcmd.CommandType = CommandType.Text
         vcmd.Connection = vKon
-        vcmd.Parameters.AddWithValue("@CodigoModelo", If(cODIGO50, ""))
+        vcmd.Parameters.AddWithValue("@CodigoModelo", If(Codigo50, ""))
 
         Dim vregisto As OleDbDataReader
 
@@ -651,7 +651,7 @@ Public Class LocalModeloDeFactura
     ''' <summary>
     ''' Does not check Excluido. If no row matches, GetString throws.
     ''' </summary>
-    Public Shared Function BUSCAR_APELIDO_POR_CODIGO(ByVal cODIGO50 As String) As String
+    Public Shared Function BUSCAR_APELIDO_POR_CODIGO(ByVal Codigo50 As String) As String
 
         Dim vApelido As String
 
@@ -668,7 +668,7 @@ Public Class LocalModeloDeFactura
         vcmd.CommandText = vsql
         vcmd.CommandType = CommandType.Text
         vcmd.Connection = vKon
-        vcmd.Parameters.AddWithValue("@CodigoModelo", If(cODIGO50, ""))
+        vcmd.Parameters.AddWithValue("@CodigoModelo", If(Codigo50, ""))
 
         Dim vregisto As OleDbDataReader
 

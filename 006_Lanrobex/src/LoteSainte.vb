@@ -55,7 +55,7 @@ Public Class LoteSainte
 
         Dim lote_alvo As Lote = New Lote(Me.String_de_conexao_local80)
         Dim Codigo_Lote As String
-        Dim eXISTENCIA As Integer
+        Dim Existencia As Integer
         Dim dados_do_lote As LoteSainte
         Dim quantidade_que_saiu As Integer
 
@@ -65,13 +65,13 @@ Public Class LoteSainte
             ' Each batch triggers three more lookups, each on its own connection, while this
             ' reader stays open.
             quantidade_que_saiu = ls1.BUSCAR_QUANTIDADE_QUE_SAIU_DESTE_LOTE_HOJE(Data_Alvo50, Codigo_Lote)
-            eXISTENCIA = lote_alvo.BUSCAR_QUANTIDADE_QUE_EXISTIA_NO_LOTE_NESTE_DIA(Codigo_Lote, Data_Alvo50)
+            Existencia = lote_alvo.BUSCAR_QUANTIDADE_QUE_EXISTIA_NO_LOTE_NESTE_DIA(Codigo_Lote, Data_Alvo50)
 
             Dim es As LoteEstoque = New LoteEstoque(Me.String_de_conexao_local80)
 
             dados_do_lote = New LoteSainte(Me.String_de_conexao_local80)
             dados_do_lote.Id_Lote = Codigo_Lote
-            dados_do_lote.ExistenciaAs18Horas = eXISTENCIA
+            dados_do_lote.ExistenciaAs18Horas = Existencia
             dados_do_lote.Quantidade_que_Saiu = quantidade_que_saiu
             ' Stock before the day is stock after the day plus what left that day. For example, 40
             ' left at the end and 15 taken out gives 55.

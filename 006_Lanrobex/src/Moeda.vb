@@ -268,7 +268,7 @@ Public Class Moeda
     ''' <summary>
     ''' A code with no row throws when GetString is reached.
     ''' </summary>
-    Function BUSCAR_NOME_POR_CODIGO(ByVal cODIGO50 As String) As String
+    Function BUSCAR_NOME_POR_CODIGO(ByVal Codigo50 As String) As String
         Dim NomeMoeda As String
         Dim ConexaoBaseDados As New OleDb.OleDbConnection
         Dim ComandoSQL As New OleDb.OleDbCommand
@@ -278,14 +278,14 @@ Public Class Moeda
         ComandoSQL.CommandText = ComandEmTexto
         ComandoSQL.CommandType = CommandType.Text
         ComandoSQL.Connection = ConexaoBaseDados
-        ComandoSQL.Parameters.AddWithValue("?", If(cODIGO50, ""))
+        ComandoSQL.Parameters.AddWithValue("?", If(Codigo50, ""))
         Dim leitor As OleDb.OleDbDataReader = ComandoSQL.ExecuteReader
         leitor.Read()
         NomeMoeda = leitor.GetString(0)
         ConexaoBaseDados.Close()
         Return NomeMoeda
     End Function
-    Function BUSCAR_TAXA_POR_CODIGO(ByVal cODIGO50 As String) As Double
+    Function BUSCAR_TAXA_POR_CODIGO(ByVal Codigo50 As String) As Double
         Dim TaxaN As Double
         Dim ConexaoBaseDados As New OleDb.OleDbConnection
         Dim ComandoSQL As New OleDb.OleDbCommand
@@ -295,7 +295,7 @@ Public Class Moeda
         ComandoSQL.CommandText = ComandEmTexto
         ComandoSQL.CommandType = CommandType.Text
         ComandoSQL.Connection = ConexaoBaseDados
-        ComandoSQL.Parameters.AddWithValue("?", If(cODIGO50, ""))
+        ComandoSQL.Parameters.AddWithValue("?", If(Codigo50, ""))
         Dim leitor As OleDb.OleDbDataReader = ComandoSQL.ExecuteReader
         leitor.Read()
         ' The field is converted to Double implicitly, and a null value fails here.

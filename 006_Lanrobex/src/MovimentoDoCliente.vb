@@ -298,7 +298,7 @@ Public Class MovimentoDoCliente
     ''' database returns the rows, since there is no ORDER BY. Each item is loaded by a separate
     ''' BUSCAR_UM_MOVIMENTO call on its own connection while this reader stays open.
     ''' </summary>
-    Function LISTAR_MOVIMENTOS(ByVal NOME_DA_ENTIDADE As String, ByVal cODIGO_DO_cLIENTE50 As String) As List(Of MovimentoDoCliente)
+    Function LISTAR_MOVIMENTOS(ByVal NOME_DA_ENTIDADE As String, ByVal Codigo_do_Cliente50 As String) As List(Of MovimentoDoCliente)
 
         Dim Conexao50 As New OleDbConnection
         Dim Comando50 As New OleDbCommand
@@ -316,7 +316,7 @@ Public Class MovimentoDoCliente
         Dim Comando_Sql_Puro As String = "SELECT " & Campos50 & " FROM " & Tabelas & "" & clausula_WHERE & ""
 
         Comando50.CommandText = Comando_Sql_Puro
-        Comando50.Parameters.AddWithValue("@CodigoCliente", If(cODIGO_DO_cLIENTE50, ""))
+        Comando50.Parameters.AddWithValue("@CodigoCliente", If(Codigo_do_Cliente50, ""))
         Comando50.CommandType = CommandType.Text
         Comando50.Connection = Conexao50
         Dim DataReader50 As OleDbDataReader = Comando50.ExecuteReader
@@ -327,7 +327,7 @@ Public Class MovimentoDoCliente
             Contador += 1
 
             Dim Cliente50 As New MovimentoDoCliente(Me.String_de_conexao_local80, NOME_DA_ENTIDADE)
-            Cliente50 = BUSCAR_UM_MOVIMENTO(NOME_DA_ENTIDADE, cODIGO_DO_cLIENTE50, DataReader50.GetString(0))
+            Cliente50 = BUSCAR_UM_MOVIMENTO(NOME_DA_ENTIDADE, Codigo_do_Cliente50, DataReader50.GetString(0))
             Cliente50.Numero = Contador
             ListarClientes50.Add(Cliente50)
         Loop

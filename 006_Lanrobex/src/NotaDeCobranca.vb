@@ -37,7 +37,7 @@ Public Class NotaDeCobranca
         Dim CAMPOS As String
         Dim CAMPOS1 As String
         Dim CAMPOS2 As String
-        Dim cAMPOSfinal As String
+        Dim CamposFinal As String
         Dim comdstring As String
 
         Dim Conexao As New OleDbConnection
@@ -61,10 +61,10 @@ Public Class NotaDeCobranca
         CAMPOS = "CodigoNotaCobranca, CodigoNotaCobrancaAGT, CodigoTipoDocumento, ValorDaNota, DescontoFinanceiro,"
         CAMPOS1 = "DataRegistoDiario, Username, AnoFiscal, CodigoCliente, NomeCliente, NifCliente, TelefoneCliente"
         CAMPOS2 = ""
-        cAMPOSfinal = CAMPOS & CAMPOS1 & CAMPOS2
+        CamposFinal = CAMPOS & CAMPOS1 & CAMPOS2
 
         procurar_nota_por_Id_Venda = " where CodigoNotaCobranca = ?"
-        comdstring = "SELECT " & cAMPOSfinal & " FROM tb100NotasDeCobranca" & procurar_nota_por_Id_Venda & ""
+        comdstring = "SELECT " & CamposFinal & " FROM tb100NotasDeCobranca" & procurar_nota_por_Id_Venda & ""
         comd.CommandText = comdstring
         comd.CommandType = CommandType.Text
         comd.Connection = Conexao
@@ -105,7 +105,7 @@ Public Class NotaDeCobranca
         Dim CAMPOS As String
         Dim CAMPOS1 As String
         Dim CAMPOS2 As String
-        Dim cAMPOSfinal As String
+        Dim CamposFinal As String
         Dim comdstring As String
 
         Dim Conexao As New OleDbConnection
@@ -127,11 +127,11 @@ Public Class NotaDeCobranca
         CAMPOS = "CodigoNotaCobranca, CodigoTipoDocumento, ValorDaNota, DescontoFinanceiro,"
         CAMPOS1 = "DataRegistoDiario, Username, AnoFiscal,"
         CAMPOS2 = "Username"
-        cAMPOSfinal = CAMPOS & CAMPOS1 & CAMPOS2
+        CamposFinal = CAMPOS & CAMPOS1 & CAMPOS2
 
         procurar_nota_por_Id_Venda = ""
         ' The limit is an Integer, so only digits reach the SQL text here.
-        comdstring = "SELECT TOP " & TopVendasNoMenu & " " & cAMPOSfinal & " FROM tb100NotasDeCobranca"
+        comdstring = "SELECT TOP " & TopVendasNoMenu & " " & CamposFinal & " FROM tb100NotasDeCobranca"
         comd.CommandText = comdstring
         comd.CommandType = CommandType.Text
         comd.Connection = Conexao

@@ -19,7 +19,7 @@ Public Class PaginaDoLivroDePontos
     ''' under the new page code.
     ''' </summary>
     Function ADICIONAR_PAGINA_NO_LIVRO(ByVal DataRegisto50 As Date, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal Historico50 As String, ByVal HoraE50 As Integer, ByVal MinutoE50 As Integer,
-                                       ByVal HoraS50 As Integer, ByVal MinutoS50 As Integer, ByVal aUTOtEMPOeXTRA50 As Boolean, ByVal ColectarINSS50 As Boolean, ByVal TipoCalculoSalarial50 As String) As Boolean
+                                       ByVal HoraS50 As Integer, ByVal MinutoS50 As Integer, ByVal AutoTempoExtra50 As Boolean, ByVal ColectarINSS50 As Boolean, ByVal TipoCalculoSalarial50 As String) As Boolean
         Dim Funcionario1 As New Funcionario(String_de_conexao_local80)
         Dim HoraE, MinutoE, HoraS, MinutoS As Integer
         Dim DiferencaEmMi As Integer
@@ -77,7 +77,7 @@ Public Class PaginaDoLivroDePontos
             ' differs from this function's own parameter order.
             Make_A_New_SIGNATURE1.ADICIONAR_ASSINATURA(item.Codigo_Funcionario, item.CodigoCategoria, Codigo_Pagina, DataRegisto50, Username50, UsuarioMesmo50, HoraE, HoraS, MinutoE, MinutoS)
             Dim Intervalo_do_Funcionario1 As New IntervalosDoFuncionario(String_de_conexao_local80)
-            Intervalo_do_Funcionario1.ADICIONAR_INTERVALO_PADRAO(item.Codigo_Funcionario, Codigo_Pagina, aUTOtEMPOeXTRA50)
+            Intervalo_do_Funcionario1.ADICIONAR_INTERVALO_PADRAO(item.Codigo_Funcionario, Codigo_Pagina, AutoTempoExtra50)
         Next
         Connection1.Close()
         ' Returns True whenever no exception is thrown. Failures from the insert or the loop
@@ -108,7 +108,7 @@ Public Class PaginaDoLivroDePontos
         ' same date, both give False.
         Return (RESULTADO = 1)
     End Function
-    Function EXISTE_UMA_PAGINA_deste_codigo(ByVal cODIGOpAGINA50 As String) As Boolean
+    Function EXISTE_UMA_PAGINA_deste_codigo(ByVal CodigoPagina50 As String) As Boolean
         Dim Connection1 As New OleDb.OleDbConnection
         Dim Command1 As New OleDb.OleDbCommand
         Dim sql As String ' Uma string para guardar o comando em SQL
@@ -120,7 +120,7 @@ Public Class PaginaDoLivroDePontos
         Command1.CommandText = sql
         Command1.CommandType = CommandType.Text
         Command1.Connection = Connection1
-        Command1.Parameters.AddWithValue("@CodigoPaginaLivro", If(cODIGOpAGINA50, ""))
+        Command1.Parameters.AddWithValue("@CodigoPaginaLivro", If(CodigoPagina50, ""))
         Dim myReader1 As OleDbDataReader = Command1.ExecuteReader()
         myReader1.Read()
         Dim RESULTADO As Integer
@@ -128,10 +128,10 @@ Public Class PaginaDoLivroDePontos
         Connection1.Close()
         Return (RESULTADO = 1)
     End Function
-    Function BUSCAR_OBSERVACAO_DESTA_PAGINA(ByVal cODIGOpAGINA50 As String) As String
+    Function BUSCAR_OBSERVACAO_DESTA_PAGINA(ByVal CodigoPagina50 As String) As String
         ' When the code does not match exactly one page, the text "Vazio" is returned instead
         ' of a note. A page whose note is literally "Vazio" looks the same to callers.
-        If EXISTE_UMA_PAGINA_deste_codigo(cODIGOpAGINA50) = True Then
+        If EXISTE_UMA_PAGINA_deste_codigo(CodigoPagina50) = True Then
             Dim Connection1 As New OleDb.OleDbConnection
             Dim Command1 As New OleDb.OleDbCommand
             Dim sql As String ' Uma string para guardar o comando em SQL
@@ -146,7 +146,7 @@ Public Class PaginaDoLivroDePontos
             Command1.CommandText = sql ' Atribu a string do comando a conexao actual
             Command1.CommandType = CommandType.Text
             Command1.Connection = Connection1 ' Atribui a ligacao ao commando
-            Command1.Parameters.AddWithValue("@CodigoPaginaLivro", If(cODIGOpAGINA50, ""))
+            Command1.Parameters.AddWithValue("@CodigoPaginaLivro", If(CodigoPagina50, ""))
 
             Dim myReader1 As OleDbDataReader = Command1.ExecuteReader()
             myReader1.Read()

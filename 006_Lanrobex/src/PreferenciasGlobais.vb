@@ -42,9 +42,9 @@ Public Class PreferenciasGlobais
     ''' Writes only the multiple-cash-register flag. The result is what the store reports for that
     ''' single write.
     ''' </summary>
-    Public Function ACTUALIZAR_todas(ByVal uSAR_mULTIPLOS_cAIXAS50 As Boolean) As Boolean
+    Public Function ACTUALIZAR_todas(ByVal Usar_Multiplos_Caixas50 As Boolean) As Boolean
         Dim procurador As New ProcuradorDePreferencias(String_de_conexao_local80)
-        Dim MultiploCaxia = procurador.ACTUALIZAR_PREFERENCIA_booleana("GRL_SistemaMultiplosCaixas", uSAR_mULTIPLOS_cAIXAS50)
+        Dim MultiploCaxia = procurador.ACTUALIZAR_PREFERENCIA_booleana("GRL_SistemaMultiplosCaixas", Usar_Multiplos_Caixas50)
         Dim DADOS_GUADADOS As Boolean = MultiploCaxia
         '----------------------
         ACTUALIZAR_todas = DADOS_GUADADOS

@@ -111,7 +111,7 @@ Public Class PreferenciasModulares
     End Function
 
 
-    Public Function ACTUALIZAR_todas(ByVal uSAR_mULTIPLOS_cAIXAS50 As Boolean) As Boolean
+    Public Function ACTUALIZAR_todas(ByVal Usar_Multiplos_Caixas50 As Boolean) As Boolean
 
 
     End Function

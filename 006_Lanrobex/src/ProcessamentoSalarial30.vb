@@ -168,7 +168,7 @@ Public Class ProcessamentoSalarial30
     End Function
 
     'INSTRUCAO PARA ADICIONAR UM PROCESSAMENTO ARRUMACAO 2
-    Function ADICIONAR(ByVal DataRegisto50 As Date, ByVal Descricao50 As String, ByVal aNO50 As Integer, ByVal mES50 As Integer, ByVal Valor50 As Double, ByVal NumFuncionarios50 As Integer, ByVal Historico50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal InssColectavel50 As Boolean, ByVal TipoDeCalculoSalarial50 As String) As String
+    Function ADICIONAR(ByVal DataRegisto50 As Date, ByVal Descricao50 As String, ByVal Ano50 As Integer, ByVal Mes50 As Integer, ByVal Valor50 As Double, ByVal NumFuncionarios50 As Integer, ByVal Historico50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal InssColectavel50 As Boolean, ByVal TipoDeCalculoSalarial50 As String) As String
         'aqui eu crio uma variavel para guardar o id
         Dim NumeracaoMelhorada As Integer
         ' The same generated code keys the run row and is passed to ADICIONAR_TODOS_FUNCIONARIOS,
@@ -206,7 +206,7 @@ Public Class ProcessamentoSalarial30
         Dim ValuesCampos3 As String
         ' These values must follow the 17 columns of SelectCampos_FINAL one for one.
         ValuesCampos = "" & NumeracaoMelhorada & ", '" & CodigoProcessoSalarialGerado & "', '" & DataRegisto50 & "', ?,"
-        ValuesCampos1 = "?, " & aNO50 & ", " & mES50 & ", ?, "
+        ValuesCampos1 = "?, " & Ano50 & ", " & Mes50 & ", ?, "
         ' Valor50 and DataRegisto50 are turned into text with the current culture, so what Access
         ' receives depends on that culture's separators and date format.
         ValuesCampos2 = "'" & Valor50 & "', " & NumFuncionarios50 & ", " & ConfirmadoFalse & ", " & ConfirmadoFalse & ","
@@ -233,7 +233,7 @@ Public Class ProcessamentoSalarial30
         ' still open.
         Dim FuncionarioProcessado As New FuncionarioProcessados30(String_de_conexao_local80)
         'neste caso eu mando o id ja com a numeracao CODIGO UNICO
-        Dim variavelDeAjuste = FuncionarioProcessado.ADICIONAR_TODOS_FUNCIONARIOS(CodigoProcessoSalarialGerado, DataRegisto50, aNO50, mES50, InssColectavel50, TipoDeCalculoSalarial50)
+        Dim variavelDeAjuste = FuncionarioProcessado.ADICIONAR_TODOS_FUNCIONARIOS(CodigoProcessoSalarialGerado, DataRegisto50, Ano50, Mes50, InssColectavel50, TipoDeCalculoSalarial50)
 
         Conexao.Close()
         Return CodigoProcessoSalarialGerado
@@ -241,7 +241,7 @@ Public Class ProcessamentoSalarial30
     End Function
 
     'ACTUALIZAR O PROGRAMA ARRUMACAO 3
-    Function actualizar(ByVal IdProcess50 As String, ByVal Descricao50 As String, ByVal aNO50 As Integer, ByVal mES50 As Integer, ByVal Valor50 As Double, ByVal NumFuncionarios50 As Integer, ByVal Historico50 As String, ByVal TotalSalBase50 As Double, ByVal IRT50 As Double, ByVal INSS50 As Double, ByVal Liquido50 As Double, ByVal Despesas50 As Double, ByVal InssColectavel50 As Boolean) As Boolean
+    Function actualizar(ByVal IdProcess50 As String, ByVal Descricao50 As String, ByVal Ano50 As Integer, ByVal Mes50 As Integer, ByVal Valor50 As Double, ByVal NumFuncionarios50 As Integer, ByVal Historico50 As String, ByVal TotalSalBase50 As Double, ByVal IRT50 As Double, ByVal INSS50 As Double, ByVal Liquido50 As Double, ByVal Despesas50 As Double, ByVal InssColectavel50 As Boolean) As Boolean
         ' Every update sets Confirmado to True, whatever its earlier value.
         Dim Confirmado As Boolean = True
         Dim Resultado As Boolean = True
@@ -260,7 +260,7 @@ Public Class ProcessamentoSalarial30
         Dim Condicao As String
         Dim ValuesCampos_FINAL(0) As String
         Dim _Selectexp As String
-        ActualizarCampos = "AnoFiscal = " & aNO50 & ", CodigoMes = " & mES50 & ", Historico = ?,"
+        ActualizarCampos = "AnoFiscal = " & Ano50 & ", CodigoMes = " & Mes50 & ", Historico = ?,"
         ActualizarCampos1 = "ValorTotalProcessado = '" & Valor50 & "', TotalFuncionarios = " & NumFuncionarios50 & ","
         ActualizarCampos2 = "Confirmado = " & Confirmado & ", Descricao = ?,"
         ActualizarCampos3 = "TotalSalarioBase = '" & TotalSalBase50 & "', TotalIRT = '" & IRT50 & "', TotalINSS = '" & INSS50 & "',"
@@ -293,7 +293,7 @@ Public Class ProcessamentoSalarial30
     End Function
 
     'INSTRUCCAO PARA EXCLUIR DEFINITIVAMENTE ARRUMACAO 4
-    Function EXCLUIRDEFINITIVAMENTE(ByVal cODIGOpROCESSAMENTO50 As String) As Boolean
+    Function EXCLUIRDEFINITIVAMENTE(ByVal CodigoProcessamento50 As String) As Boolean
         ' The matching row of tb02ProcessamentoSalarial is deleted with its members, so a later run
         ' given the same code does not count them again; True is returned only when exactly one
         ' run row went.
@@ -305,7 +305,7 @@ Public Class ProcessamentoSalarial30
         Comando.CommandText = SelectExp
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
-        Comando.Parameters.AddWithValue("@CodigoProcSalarial", If(cODIGOpROCESSAMENTO50, ""))
+        Comando.Parameters.AddWithValue("@CodigoProcSalarial", If(CodigoProcessamento50, ""))
         Dim Leitor As OleDbDataReader = Comando.ExecuteReader
         Dim Afectados As Integer
         Afectados = Leitor.RecordsAffected

@@ -439,7 +439,7 @@ Public Class Produto
         Return Resultado > 0
     End Function
 
-    Public Function EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(cODIGOpRODUTO50 As String, ByVal Codigo_de_Barras50 As String) As Boolean
+    Public Function EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(CodigoProduto50 As String, ByVal Codigo_de_Barras50 As String) As Boolean
         Dim Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
         Conexao.ConnectionString = String_de_conexao_local80
@@ -450,7 +450,7 @@ Public Class Produto
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
         Comando.Parameters.AddWithValue("?", If(Codigo_de_Barras50, ""))
-        Comando.Parameters.AddWithValue("?", If(cODIGOpRODUTO50, ""))
+        Comando.Parameters.AddWithValue("?", If(CodigoProduto50, ""))
         Dim Leitor As OleDbDataReader = Comando.ExecuteReader()
         Leitor.Read()
         Dim Resultado As Integer = Leitor.GetInt32(0)
@@ -883,7 +883,7 @@ Public Class Produto
         Return CodigoProduto
     End Function
 
-    Public Function ADICIONAR_IMPORTADO1(ByVal CodigoCategoria80 As String, ByVal BarCode50 As String, ByVal Designacao80 As String, ByVal Preco_Fixo_de_Compra50 As Double, ByVal ML80 As Double, ByVal Preco_de_Venda80 As String, ByVal Quantidade50 As Integer, ByVal DataExp50 As Date, ByVal User50 As String, ByVal UsuarioMesmo50 As String, ByVal UsarLeitor50 As Boolean, ByVal cOD_iMPOSTO88 As String, ByVal Codigo_ImpostoAGT80 As String, ByVal Codigo_cat_ImpostoAGT80 As String, ByVal Nome_Imposto80 As String, ByVal Codigo_Motivo80 As String, ByVal Motivo88 As String, ByVal Taxa_Iva80 As Double, ByVal NomeCategoria50 As String, ByVal EssaCategoriaExpira50 As Boolean) As Object
+    Public Function ADICIONAR_IMPORTADO1(ByVal CodigoCategoria80 As String, ByVal BarCode50 As String, ByVal Designacao80 As String, ByVal Preco_Fixo_de_Compra50 As Double, ByVal ML80 As Double, ByVal Preco_de_Venda80 As String, ByVal Quantidade50 As Integer, ByVal DataExp50 As Date, ByVal User50 As String, ByVal UsuarioMesmo50 As String, ByVal UsarLeitor50 As Boolean, ByVal Cod_Imposto88 As String, ByVal Codigo_ImpostoAGT80 As String, ByVal Codigo_cat_ImpostoAGT80 As String, ByVal Nome_Imposto80 As String, ByVal Codigo_Motivo80 As String, ByVal Motivo88 As String, ByVal Taxa_Iva80 As Double, ByVal NomeCategoria50 As String, ByVal EssaCategoriaExpira50 As Boolean) As Object
         MessageBox.Show("Opção não disponível!")
     End Function
 
@@ -977,12 +977,12 @@ Public Class Produto
         Conexao.Close()
         If rowsAffected = 1 Then Return True Else Return False 'Verificando se somente uma linha foi afectada
     End Function
-    Public Function ACTUALIZAR_DATA_DE_EXPIRACAO_E_STOCK(ByVal CodigoProduto50 As String, ByVal Data50 As Date, ByVal sTOCK50 As Integer) As Boolean
+    Public Function ACTUALIZAR_DATA_DE_EXPIRACAO_E_STOCK(ByVal CodigoProduto50 As String, ByVal Data50 As Date, ByVal Stock50 As Integer) As Boolean
         Dim Explicacao, Conexao, Valores, ComandoSQL As String
 
         Dim Conexao1 = New OleDbConnection : Dim Comando As OleDbCommand = New OleDbCommand
         Conexao1.ConnectionString = String_de_conexao_local80 : Conexao1.Open()
-        Dim Valores1 As String = "DataExpiracao = '" + CStr(Data50) + "',EstoqueActual = " + CStr(sTOCK50) + ""
+        Dim Valores1 As String = "DataExpiracao = '" + CStr(Data50) + "',EstoqueActual = " + CStr(Stock50) + ""
         Dim Restricoes As String = " WHERE CodigoProduto = ?"
         ComandoSQL = "UPDATE tb03Produtos SET " + Valores1 + "" + Restricoes + ""
         Comando.CommandText = ComandoSQL : Comando.CommandType = CommandType.Text : Comando.Connection = Conexao1 : Comando.Parameters.AddWithValue("?", If(CodigoProduto50, "")) : Dim Leitor As OleDbDataReader = Comando.ExecuteReader()

@@ -453,7 +453,7 @@ Public Class Produto17
         Connection.Close()
         Return CodigoProduto
     End Function
-    Public Function ADICIONAR_IMPORTADO1(ByVal CodigoCategoria80 As String, ByVal BarCode50 As String, ByVal Designacao80 As String, ByVal Preco_Fixo_de_Compra50 As Double, ByVal ML80 As Double, ByVal Preco_de_Venda80 As String, ByVal Quantidade50 As Integer, ByVal DataExp50 As Date, ByVal User50 As String, ByVal UsuarioMesmo50 As String, ByVal UsarLeitor50 As Boolean, ByVal cOD_iMPOSTO88 As String, ByVal Codigo_ImpostoAGT80 As String, ByVal Codigo_cat_ImpostoAGT80 As String, ByVal Nome_Imposto80 As String, ByVal Codigo_Motivo80 As String, ByVal Motivo88 As String, ByVal Taxa_Iva80 As Double, ByVal NomeCategoria50 As String, ByVal EssaCategoriaExpira50 As Boolean)
+    Public Function ADICIONAR_IMPORTADO1(ByVal CodigoCategoria80 As String, ByVal BarCode50 As String, ByVal Designacao80 As String, ByVal Preco_Fixo_de_Compra50 As Double, ByVal ML80 As Double, ByVal Preco_de_Venda80 As String, ByVal Quantidade50 As Integer, ByVal DataExp50 As Date, ByVal User50 As String, ByVal UsuarioMesmo50 As String, ByVal UsarLeitor50 As Boolean, ByVal Cod_Imposto88 As String, ByVal Codigo_ImpostoAGT80 As String, ByVal Codigo_cat_ImpostoAGT80 As String, ByVal Nome_Imposto80 As String, ByVal Codigo_Motivo80 As String, ByVal Motivo88 As String, ByVal Taxa_Iva80 As Double, ByVal NomeCategoria50 As String, ByVal EssaCategoriaExpira50 As Boolean)
         Dim Produto As New Produto17(String_de_conexao_local80)
         Dim LoteEstoque As New LoteEstoqueSuper(String_de_conexao_local80)
         Dim Codigo_Unidade_Produto50 As String = "0"
@@ -480,7 +480,7 @@ Public Class Produto17
         Dim NomeUnidade50 As String = "Un"
         Dim ApelidoUnidade50 As String = "Un"
         Dim DataDeRegisto As Date = Now.Date
-        Dim CodigoProduto30 As String = Produto.ADICIONAR1(Codigo_cat_ImpostoAGT80, Designacao80, CDbl(Preco_de_Venda80), CodigoCategoria80, Codigo_Unidade_Produto50, Quantidade_Grossista50, StockMinimo50, StockMaximo50, Comentario50, Limite_Preventivo50, MetodoCusteio50, BarCode50, Nome_Criterio_de_preco50, Codigo_do_Criterio50, CBool(Vale_IVA50), Auto_Actualizacao_de_Precos50, CStr(ML80), Caracterizacao_Aduaneira50, Numero_Onu50, Preco_Fixo_de_Compra50, EmPromocao50, DescontoDepromocao50, DescontoPromocionalUnidade50, Taxa_Iva80, Codigo_Motivo80, Motivo88, cOD_iMPOSTO88, TempoDeGarantia50, Nome_Imposto80, Codigo_ImpostoAGT80, CodigoManual50, UsarLeitor50, EssaCategoriaExpira50, NomeCategoria50, NomeUnidade50, ApelidoUnidade50)
+        Dim CodigoProduto30 As String = Produto.ADICIONAR1(Codigo_cat_ImpostoAGT80, Designacao80, CDbl(Preco_de_Venda80), CodigoCategoria80, Codigo_Unidade_Produto50, Quantidade_Grossista50, StockMinimo50, StockMaximo50, Comentario50, Limite_Preventivo50, MetodoCusteio50, BarCode50, Nome_Criterio_de_preco50, Codigo_do_Criterio50, CBool(Vale_IVA50), Auto_Actualizacao_de_Precos50, CStr(ML80), Caracterizacao_Aduaneira50, Numero_Onu50, Preco_Fixo_de_Compra50, EmPromocao50, DescontoDepromocao50, DescontoPromocionalUnidade50, Taxa_Iva80, Codigo_Motivo80, Motivo88, Cod_Imposto88, TempoDeGarantia50, Nome_Imposto80, Codigo_ImpostoAGT80, CodigoManual50, UsarLeitor50, EssaCategoriaExpira50, NomeCategoria50, NomeUnidade50, ApelidoUnidade50)
         If CodigoProduto30 <> "Vazio" Then
             Dim Numero_do_documento As String = "0"
             Dim DataDocumento As Date = Now.Date
@@ -604,12 +604,12 @@ Public Class Produto17
 
     End Function
 
-    Public Function ACTUALIZAR_DATA_DE_EXPIRACAO_E_STOCK(ByVal CodigoProduto50 As String, ByVal Data50 As Date, ByVal sTOCK50 As Integer) As Boolean
+    Public Function ACTUALIZAR_DATA_DE_EXPIRACAO_E_STOCK(ByVal CodigoProduto50 As String, ByVal Data50 As Date, ByVal Stock50 As Integer) As Boolean
         Dim Connection As New OleDbConnection
         Dim Command As New OleDbCommand
         Connection.ConnectionString = String_de_conexao_local80
         Connection.Open()
-        Dim campo As String = "DataExpiracao = '" & Data50 & "',EstoqueActual = " & sTOCK50 & ""
+        Dim campo As String = "DataExpiracao = '" & Data50 & "',EstoqueActual = " & Stock50 & ""
         Dim Filtro As String = " WHERE CodigoProduto = ?"
         Dim Query As String = "UPDATE tb03Produtos SET " & campo & "" & Filtro & ""
         Command.CommandText = Query
@@ -836,7 +836,7 @@ Public Class Produto17
             Return False
         End If
     End Function
-    Public Function EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal cODIGOpRODUTO50 As String, ByVal Codigo_de_Barras50 As String) As Boolean
+    Public Function EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal CodigoProduto50 As String, ByVal Codigo_de_Barras50 As String) As Boolean
         Dim Connection As New OleDbConnection
         Dim Command As New OleDbCommand
         Connection.ConnectionString = String_de_conexao_local80
@@ -847,7 +847,7 @@ Public Class Produto17
         Command.CommandType = CommandType.Text
         Command.Connection = Connection
         ADICIONAR_PARAMETRO(Command, Codigo_de_Barras50)
-        ADICIONAR_PARAMETRO(Command, cODIGOpRODUTO50)
+        ADICIONAR_PARAMETRO(Command, CodigoProduto50)
         Dim Reader As OleDb.OleDbDataReader
         Reader = Command.ExecuteReader()
         Reader.Read()

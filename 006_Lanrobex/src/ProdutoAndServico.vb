@@ -37,7 +37,7 @@ Public Class ProdutoAndServico
         End Select
     End Function
 
-    Public Function EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal cODIGOpRODUTO50 As String, ByVal Codigo_de_Barras50 As String,
+    Public Function EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal CodigoProduto50 As String, ByVal Codigo_de_Barras50 As String,
                                                                     ByVal Objecto_PRODUTO_SERVICO50 As String) As Boolean
 
         Dim _Produto As New Produto(Me.String_de_conexao_local80)
@@ -45,11 +45,11 @@ Public Class ProdutoAndServico
 
         Select Case UCase(Objecto_PRODUTO_SERVICO50)
             Case "PRODUTO", "PRODUTOS", "VD"
-                EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE = _Produto.EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(cODIGOpRODUTO50, Codigo_de_Barras50)
+                EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE = _Produto.EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(CodigoProduto50, Codigo_de_Barras50)
             ' Every label that is not a product label is checked against services, including
             ' unrecognised ones.
             Case Else
-                EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE = _Servico.EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(cODIGOpRODUTO50, Codigo_de_Barras50)
+                EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE = _Servico.EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(CodigoProduto50, Codigo_de_Barras50)
         End Select
     End Function
 

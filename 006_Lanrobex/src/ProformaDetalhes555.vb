@@ -577,7 +577,7 @@ Public Class ProformaDetalhes555
 
 #Region "INSERT"
 
-    Public Function ADICIONAR1(ByVal CodigoVenda50 As String, ByVal CodigoProduto50 As String, ByVal Nome_do_produto50 As String, ByVal PU50 As Double, ByVal Quantidade50 As Double, ByVal Iva_Unitario50 As Double, ByVal tAXA_iMPOSTO50 As Double, ByVal Data50 As Date, ByVal Desconto_Unitario50 As String, ByVal Nome_da_Unidade50 As String, ByVal Motivo_da_Isencao50 As String, ByVal Codigo_motivo50 As String, ByVal Tempo_de_garantia50 As String, ByVal CodigoDoImposto50 As String, ByVal NomeDoImposto50 As String, ByVal Codigo_categoria_Imposto50 As String, ByVal TaxaDesconto50 As Double) As String
+    Public Function ADICIONAR1(ByVal CodigoVenda50 As String, ByVal CodigoProduto50 As String, ByVal Nome_do_produto50 As String, ByVal PU50 As Double, ByVal Quantidade50 As Double, ByVal Iva_Unitario50 As Double, ByVal Taxa_Imposto50 As Double, ByVal Data50 As Date, ByVal Desconto_Unitario50 As String, ByVal Nome_da_Unidade50 As String, ByVal Motivo_da_Isencao50 As String, ByVal Codigo_motivo50 As String, ByVal Tempo_de_garantia50 As String, ByVal CodigoDoImposto50 As String, ByVal NomeDoImposto50 As String, ByVal Codigo_categoria_Imposto50 As String, ByVal TaxaDesconto50 As Double) As String
 
         ' The same number is written to Numeracao and used to build CodigoItemVenda, so the two
         ' columns stay tied for every inserted row.
@@ -625,7 +625,7 @@ Public Class ProformaDetalhes555
         ' current culture's format, not as parameters. The database has to accept that text form,
         ' for example the culture's decimal separator.
         Campos_Items_Vendas_Desempactado2 = "'" & PU50 & "', '" & Quantidade50 & "', '" & Custo_medio_ponderado_do_produto & "', '" & Iva_Unitario50 & "',"
-        Campos_Items_Vendas_Desempactado3 = "'" & tAXA_iMPOSTO50 & "', '" & Data50 & "', ?,"
+        Campos_Items_Vendas_Desempactado3 = "'" & Taxa_Imposto50 & "', '" & Data50 & "', ?,"
         Campos_Items_Vendas_Desempactado4 = "?, ?, ?,"
         Dim Campos_Items_Vendas_Desempactado4_1 As String '      'Codigo_motivo50, 'Tempo_garantia50 
         Campos_Items_Vendas_Desempactado4_1 = "?, ?, ?,"

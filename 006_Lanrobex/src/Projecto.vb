@@ -259,7 +259,7 @@ Public Class Projecto
         End If
         End Using
     End Function
-    Function ACTUALIZAR_TAXA(ByVal CodigopROJECTO50 As String, ByVal nOVAtAXA50 As Double) As Boolean
+    Function ACTUALIZAR_TAXA(ByVal CodigopROJECTO50 As String, ByVal NovaTaxa50 As Double) As Boolean
         Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
@@ -269,7 +269,7 @@ Public Class Projecto
         Meu_Comando.CommandText = S1
         Meu_Comando.CommandType = CommandType.Text
         Meu_Comando.Connection = Minha_Conexao
-        ADICIONAR_PARAMETRO(Meu_Comando, CStr(nOVAtAXA50))
+        ADICIONAR_PARAMETRO(Meu_Comando, CStr(NovaTaxa50))
         ADICIONAR_PARAMETRO(Meu_Comando, CodigopROJECTO50)
         Dim Meu_Leitor As OleDbDataReader
         Meu_Leitor = Meu_Comando.ExecuteReader
@@ -386,7 +386,7 @@ Public Class Projecto
         End Using
     End Function
 
-    Function EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE(ByVal Nome_do_Produto50 As String, ByVal cODIGO_DO_pRODUTO50 As String, ByVal cODIGO_cATEGORIA50 As String) As Boolean
+    Function EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE(ByVal Nome_do_Produto50 As String, ByVal Codigo_do_Produto50 As String, ByVal Codigo_Categoria50 As String) As Boolean
         Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
@@ -400,8 +400,8 @@ Public Class Projecto
 
         Meu_Comando.Connection = Minha_Conexao
         ADICIONAR_PARAMETRO(Meu_Comando, Nome_do_Produto50)
-        ADICIONAR_PARAMETRO(Meu_Comando, cODIGO_DO_pRODUTO50)
-        ADICIONAR_PARAMETRO(Meu_Comando, cODIGO_cATEGORIA50)
+        ADICIONAR_PARAMETRO(Meu_Comando, Codigo_do_Produto50)
+        ADICIONAR_PARAMETRO(Meu_Comando, Codigo_Categoria50)
 
         Dim Meu_Leitor As OleDbDataReader
         Meu_Leitor = Meu_Comando.ExecuteReader
@@ -415,7 +415,7 @@ Public Class Projecto
         End Using
     End Function
 
-    Function ESTE_PRODUTO_VALE_IVA1(ByVal cODIGO_DO_pRODUTO50 As String) As Boolean
+    Function ESTE_PRODUTO_VALE_IVA1(ByVal Codigo_do_Produto50 As String) As Boolean
         Using Minha_Conexao As New OleDbConnection
         Dim Meu_Comando As New OleDbCommand
         Minha_Conexao.ConnectionString = String_de_conexao_local80
@@ -427,7 +427,7 @@ Public Class Projecto
         Meu_Comando.CommandType = CommandType.Text
 
         Meu_Comando.Connection = Minha_Conexao
-        ADICIONAR_PARAMETRO(Meu_Comando, cODIGO_DO_pRODUTO50)
+        ADICIONAR_PARAMETRO(Meu_Comando, Codigo_do_Produto50)
 
         Dim Meu_Leitor As OleDbDataReader
         Meu_Leitor = Meu_Comando.ExecuteReader
@@ -547,10 +547,10 @@ Public Class Projecto
         End If
         End Using
     End Function
-    Function ACTUALIZAR_CUSTO_POR_CODIGO_VENDA_PRO_FORMA1(ByVal IdvENDApROFORMA50 As String) As Boolean
+    Function ACTUALIZAR_CUSTO_POR_CODIGO_VENDA_PRO_FORMA1(ByVal IdVendaProforma50 As String) As Boolean
         Dim S2 As VendaServicoPRODUTIZADOPROF
         S2 = New VendaServicoPRODUTIZADOPROF(String_de_conexao_local80)
-        Dim sERVICO_tOTALIZADOR1 As ServicoTOTALIZADOR = S2.TOTALIZAR_TUDO1(IdvENDApROFORMA50)
+        Dim Servico_Totalizador1 As ServicoTOTALIZADOR = S2.TOTALIZAR_TUDO1(IdVendaProforma50)
 
         Dim S3 As VendaServicoMecanico013PROF
         S3 = New VendaServicoMecanico013PROF(String_de_conexao_local80)
@@ -562,12 +562,12 @@ Public Class Projecto
         Dim S1, S11, S111 As String
         Dim N_Linhas As Integer
         S11 = " WHERE CodigoVendaServicoProF = ?"
-        S1 = "PrecoDoProjecto = '" & sERVICO_tOTALIZADOR1.Total_a_pagar & "'"
+        S1 = "PrecoDoProjecto = '" & Servico_Totalizador1.Total_a_pagar & "'"
         S111 = "UPDATE tb14ProJectosDeCC SET " & S1 & "" & S11 & ""
         Meu_Comando.CommandText = S111
         Meu_Comando.CommandType = CommandType.Text
         Meu_Comando.Connection = Minha_Conexao
-        ADICIONAR_PARAMETRO(Meu_Comando, IdvENDApROFORMA50)
+        ADICIONAR_PARAMETRO(Meu_Comando, IdVendaProforma50)
         Dim Meu_Leitor As OleDbDataReader
 
         Meu_Leitor = Meu_Comando.ExecuteReader

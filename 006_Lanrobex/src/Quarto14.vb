@@ -294,7 +294,7 @@ Public Class Quarto14
 
     End Function
 
-    Function EXISTE_UM_AUTOCARRO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal cODIGOpRODUTO50 As String, ByVal Codigo_de_Barras50 As String) As Boolean
+    Function EXISTE_UM_AUTOCARRO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal CodigoProduto50 As String, ByVal Codigo_de_Barras50 As String) As Boolean
 
         Using Conexao As New OleDbConnection
         Dim Comando As New OleDbCommand
@@ -308,7 +308,7 @@ Public Class Quarto14
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
         ADICIONAR_PARAMETRO(Comando, Codigo_de_Barras50)
-        ADICIONAR_PARAMETRO(Comando, cODIGOpRODUTO50)
+        ADICIONAR_PARAMETRO(Comando, CodigoProduto50)
         Dim Registro As OleDb.OleDbDataReader
         Registro = Comando.ExecuteReader
         Registro.Read()

@@ -703,7 +703,7 @@ Public Class ReciboEmitido
     ''' Full cancellation runs in this order: mark the receipt, annul the instalments paid with it,
     ''' then update the AGT record.
     ''' </summary>
-    Public Function ANULAR_COMPLETAMENTE_O_RECIBO(CodigoReciboSige50 As String, CodigoAGT50 As String, Motivo50 As String, Username50 As String, UsuarioMesmo50 As String, cONTROLAR_DATA_EXPIRACAO50 As Boolean) As Boolean
+    Public Function ANULAR_COMPLETAMENTE_O_RECIBO(CodigoReciboSige50 As String, CodigoAGT50 As String, Motivo50 As String, Username50 As String, UsuarioMesmo50 As String, Controlar_Data_Expiracao50 As Boolean) As Boolean
 
         'Preparar actualizações ao detalhes
         'Buscar os Dados da Proforma

@@ -368,7 +368,7 @@ Public Class ReciboEmitidoDetalhe
     ''' Replaces DataDocOrigem on one line. The date is written into the SQL as text in the current
     ''' culture's format. Returns True only when exactly one row changed.
     ''' </summary>
-    Public Function ACTUALIZAR_DATA_da_venda_original(CodigodETALHErECIBO50 As String, _
+    Public Function ACTUALIZAR_DATA_da_venda_original(CodigoDetalheRecibo50 As String, _
                                                        Data50 As Date) _
                             As Boolean
 
@@ -393,7 +393,7 @@ Public Class ReciboEmitidoDetalhe
         Comando_para_manipulacao_da_BDD.CommandText = Codigo_que_vai_para_a_BDD
         Comando_para_manipulacao_da_BDD.CommandType = Data.CommandType.Text
         Comando_para_manipulacao_da_BDD.Connection = Conexao_com_a_base_de_BDados
-        Comando_para_manipulacao_da_BDD.Parameters.AddWithValue("?", If(CodigodETALHErECIBO50, ""))
+        Comando_para_manipulacao_da_BDD.Parameters.AddWithValue("?", If(CodigoDetalheRecibo50, ""))
 
         Dim Conjunto_de_Registos_que_a_BDD_respondeu As OleDbDataReader = Comando_para_manipulacao_da_BDD.ExecuteReader()
 

@@ -404,7 +404,7 @@ Public Class Reserva
         End Using
     End Function
 
-    Public Function EXISTE_UM_AUTOCARRO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(cODIGOpRODUTO50 As String, Codigo_de_Barras50 As String) As Boolean
+    Public Function EXISTE_UM_AUTOCARRO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(CodigoProduto50 As String, Codigo_de_Barras50 As String) As Boolean
 
         Using _OleDbConnection As New OleDb.OleDbConnection
         Dim _OleDbCommand As New OleDb.OleDbCommand
@@ -420,7 +420,7 @@ Public Class Reserva
         _OleDbCommand.CommandType = CommandType.Text
         _OleDbCommand.Connection = _OleDbConnection
         _OleDbCommand.Parameters.AddWithValue("?", Codigo_de_Barras50)
-        _OleDbCommand.Parameters.AddWithValue("?", cODIGOpRODUTO50)
+        _OleDbCommand.Parameters.AddWithValue("?", CodigoProduto50)
         Dim _OleDbDataReader As OleDb.OleDbDataReader
         _OleDbDataReader = _OleDbCommand.ExecuteReader
         _OleDbDataReader.Read()

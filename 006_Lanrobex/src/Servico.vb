@@ -368,7 +368,7 @@ Public Class Servico
     ''' promotion, bases "Vazio" and retention code "Padrao". The return type is undeclared, so it
     ''' returns Object.
     ''' </summary>
-    Public Function ADICIONAR_IMPORTADO1(ByVal CodigoCategoria80 As String, ByVal Designacao80 As String, ByVal Preco_de_Venda80 As String, ByVal User50 As String, ByVal cOD_iMPOSTO88 As String, ByVal Codigo_ImpostoAGT80 As String, ByVal Codigo_cat_ImpostoAGT80 As String, ByVal Nome_Imposto80 As String, ByVal Codigo_Motivo80 As String, ByVal Motivo88 As String, ByVal Taxa_Iva80 As Double, ByVal NomeCategoria50 As String)
+    Public Function ADICIONAR_IMPORTADO1(ByVal CodigoCategoria80 As String, ByVal Designacao80 As String, ByVal Preco_de_Venda80 As String, ByVal User50 As String, ByVal Cod_Imposto88 As String, ByVal Codigo_ImpostoAGT80 As String, ByVal Codigo_cat_ImpostoAGT80 As String, ByVal Nome_Imposto80 As String, ByVal Codigo_Motivo80 As String, ByVal Motivo88 As String, ByVal Taxa_Iva80 As Double, ByVal NomeCategoria50 As String)
 
 
         Dim Inicio As String
@@ -397,7 +397,7 @@ Public Class Servico
         ' Vale_Iva50 reaches the callee as the text "True", and CBool turns it back into a
         ' Boolean. Preco_de_Venda80 is text converted to Double, so it must parse under the
         ' current culture.
-        ADICIONAR_IMPORTADO1 = ADICIONAR_SERVICO1("Novo", Designacao80, CodigoCategoria80, Inicio, Preco_de_Venda80, Vale_Iva50, Garantia50, EmPromocao50, Desconto50, cOD_iMPOSTO88, Codigo_ImpostoAGT80, Nome_Imposto80, Taxa_Iva80, Codigo_Motivo80, Motivo88, Codigo_cat_ImpostoAGT80, "Vazio", "Vazio", "Padrao")
+        ADICIONAR_IMPORTADO1 = ADICIONAR_SERVICO1("Novo", Designacao80, CodigoCategoria80, Inicio, Preco_de_Venda80, Vale_Iva50, Garantia50, EmPromocao50, Desconto50, Cod_Imposto88, Codigo_ImpostoAGT80, Nome_Imposto80, Taxa_Iva80, Codigo_Motivo80, Motivo88, Codigo_cat_ImpostoAGT80, "Vazio", "Vazio", "Padrao")
 
         ' Both branches leave the returned value as the code produced by ADICIONAR_SERVICO1.
         If ADICIONAR_IMPORTADO1 = "Vazio" Then
@@ -614,7 +614,7 @@ Public Class Servico
     ''' <summary>
     ''' There is no Excluido filter, so barcodes of services in the recycle bin also count as taken.
     ''' </summary>
-    Public Function EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal cODIGOpRODUTO50 As String, ByVal Codigo_de_Barras50 As String) As Boolean
+    Public Function EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal CodigoProduto50 As String, ByVal Codigo_de_Barras50 As String) As Boolean
 
         Dim Conn = New OleDbConnection
         Dim Cmd = New OleDbCommand
@@ -627,7 +627,7 @@ Public Class Servico
 
         Cmd.CommandText = Query
         AdicionarParametro(Cmd, Codigo_de_Barras50)
-        AdicionarParametro(Cmd, cODIGOpRODUTO50)
+        AdicionarParametro(Cmd, CodigoProduto50)
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Conn
 
@@ -925,7 +925,7 @@ Public Class Servico
     ''' <summary>
     ''' Counts rows with the same name in the given category, other than this service.
     ''' </summary>
-    Public Function EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE(ByVal Nome_do_Produto50 As String, ByVal cODIGO_DO_pRODUTO50 As String, ByVal cODIGO_cATEGORIA50 As String) As Boolean
+    Public Function EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE(ByVal Nome_do_Produto50 As String, ByVal Codigo_do_Produto50 As String, ByVal Codigo_Categoria50 As String) As Boolean
 
         Dim Conn = New OleDbConnection
         Dim Cmd = New OleDbCommand
@@ -938,8 +938,8 @@ Public Class Servico
 
         Cmd.CommandText = Query
         AdicionarParametro(Cmd, Nome_do_Produto50)
-        AdicionarParametro(Cmd, cODIGO_DO_pRODUTO50)
-        AdicionarParametro(Cmd, cODIGO_cATEGORIA50)
+        AdicionarParametro(Cmd, Codigo_do_Produto50)
+        AdicionarParametro(Cmd, Codigo_Categoria50)
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Conn
 
@@ -955,7 +955,7 @@ Public Class Servico
 
     End Function
 
-    Public Function ESTE_PRODUTO_VALE_IVA1(ByVal cODIGO_DO_pRODUTO50 As String) As Boolean
+    Public Function ESTE_PRODUTO_VALE_IVA1(ByVal Codigo_do_Produto50 As String) As Boolean
 
         Dim Conn = New OleDbConnection
         Dim Cmd = New OleDbCommand
@@ -973,7 +973,7 @@ Public Class Servico
         Query = "SELECT ValeIva FROM tb011Servicos WHERE Codigoservico = ?"
 
         Cmd.CommandText = Query
-        AdicionarParametro(Cmd, cODIGO_DO_pRODUTO50)
+        AdicionarParametro(Cmd, Codigo_do_Produto50)
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Conn
 

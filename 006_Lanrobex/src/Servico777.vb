@@ -208,7 +208,7 @@ Public Class Servico777
         Return CodigoServico
     End Function
     Function ADICIONAR_IMPORTADO1(CodigoCategoria80 As String, Designacao80 As String, Preco_de_Venda80 As String, User50 As String,
-                       cOD_iMPOSTO88 As String, Codigo_ImpostoAGT80 As String, Codigo_cat_ImpostoAGT80 As String, Nome_Imposto80 As String, _
+                       Cod_Imposto88 As String, Codigo_ImpostoAGT80 As String, Codigo_cat_ImpostoAGT80 As String, Nome_Imposto80 As String, _
                        Codigo_Motivo80 As String, Motivo88 As String, Taxa_Iva80 As Double, NomeCategoria50 As String)
 
         ' Fixed values for imported rows: comment "Importado", VAT applies, no promotion and a
@@ -227,7 +227,7 @@ Public Class Servico777
         ' Preco_de_Venda80 is text converted implicitly to the Double parameter, so non-numeric
         ' text throws InvalidCastException before anything is inserted.
         Dim Codigo_Servico As String = ADICIONAR_SERVICO1(Designacao80, CodigoCategoria80, Comentario80, Preco_de_Venda80, Vale_Iva, Garantia80,
-                                        Descontado80, Desconto_de_Promocao80, cOD_iMPOSTO88, Codigo_ImpostoAGT80, Nome_Imposto80, Taxa_Iva80, Codigo_Motivo80,
+                                        Descontado80, Desconto_de_Promocao80, Cod_Imposto88, Codigo_ImpostoAGT80, Nome_Imposto80, Taxa_Iva80, Codigo_Motivo80,
                                         Motivo88, Codigo_cat_ImpostoAGT80)
 
         If Codigo_Servico <> "Vazio" Then Return Codigo_Servico
@@ -399,7 +399,7 @@ Public Class Servico777
         ' the result is False.
         If Quantas_Entradas88 = 1 Then Return True Else Return False
     End Function
-    Function EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(cODIGOpRODUTO50 As String, Codigo_de_Barras50 As String) As Boolean
+    Function EXISTE_UM_PRODUTO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(CodigoProduto50 As String, Codigo_de_Barras50 As String) As Boolean
         Dim CoNex1 As New OleDbConnection
         Dim Coman1 As New OleDbCommand
         CoNex1.ConnectionString = String_de_conexao_local80
@@ -416,7 +416,7 @@ Public Class Servico777
         Coman1.CommandType = CommandType.Text
         Coman1.Connection = CoNex1
         Coman1.Parameters.AddWithValue("@CodigoDeBarras", If(Codigo_de_Barras50, ""))
-        Coman1.Parameters.AddWithValue("@CodigoServico", If(cODIGOpRODUTO50, ""))
+        Coman1.Parameters.AddWithValue("@CodigoServico", If(CodigoProduto50, ""))
 
         Dim Leitor As OleDbDataReader = Coman1.ExecuteReader
         Leitor.Read()
@@ -649,8 +649,8 @@ Public Class Servico777
         Return Resultado
 
     End Function
-    Function EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE(Nome_do_Produto50 As String, cODIGO_DO_pRODUTO50 As String,
-                                                                          cODIGO_cATEGORIA50 As String) As Boolean
+    Function EXISTE_UM_SERVICO_DESTA_CATEGORIA_COM_ESTE_NOME_MAS_NAO_EH_ESTE(Nome_do_Produto50 As String, Codigo_do_Produto50 As String,
+                                                                          Codigo_Categoria50 As String) As Boolean
         Dim CoNex1 As New OleDbConnection
         Dim Coman1 As New OleDbCommand
         CoNex1.ConnectionString = String_de_conexao_local80
@@ -662,8 +662,8 @@ Public Class Servico777
         Coman1.CommandType = CommandType.Text
         Coman1.Connection = CoNex1
         Coman1.Parameters.AddWithValue("@Designacao", If(Nome_do_Produto50, ""))
-        Coman1.Parameters.AddWithValue("@CodigoServico", If(cODIGO_DO_pRODUTO50, ""))
-        Coman1.Parameters.AddWithValue("@CodigoCategoriaServico", If(cODIGO_cATEGORIA50, ""))
+        Coman1.Parameters.AddWithValue("@CodigoServico", If(Codigo_do_Produto50, ""))
+        Coman1.Parameters.AddWithValue("@CodigoCategoriaServico", If(Codigo_Categoria50, ""))
 
         Dim Leitor As OleDbDataReader = Coman1.ExecuteReader
         Leitor.Read()
@@ -675,7 +675,7 @@ Public Class Servico777
         Dim Resultado As Boolean = Contador1 > 0 'Se contador é maior do que 0, Então já existe
         Return Resultado
     End Function
-    Function ESTE_PRODUTO_VALE_IVA1(cODIGO_DO_pRODUTO50 As String) As Boolean
+    Function ESTE_PRODUTO_VALE_IVA1(Codigo_do_Produto50 As String) As Boolean
         Dim CoNex1 As New OleDbConnection
         Dim Coman1 As New OleDbCommand
         CoNex1.ConnectionString = String_de_conexao_local80
@@ -685,7 +685,7 @@ Public Class Servico777
         Coman1.CommandText = Quer1
         Coman1.CommandType = CommandType.Text
         Coman1.Connection = CoNex1
-        Coman1.Parameters.AddWithValue("@CodigoServico", If(cODIGO_DO_pRODUTO50, ""))
+        Coman1.Parameters.AddWithValue("@CodigoServico", If(Codigo_do_Produto50, ""))
 
         Dim Leitor As OleDbDataReader = Coman1.ExecuteReader
         Leitor.Read()

@@ -319,7 +319,7 @@ Public Class ServicosDoQuarto
         End Using
     End Function
 
-    Public Function EXISTE_UM_AUTOCARRO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal cODIGOpRODUTO50 As String, Codigo_de_Barras50 As String) As Boolean
+    Public Function EXISTE_UM_AUTOCARRO_COM_ESTE_CODIGO_DE_BARRAS_ALEM_DESTE(ByVal CodigoProduto50 As String, Codigo_de_Barras50 As String) As Boolean
         Dim sqlstring As String
         Dim Conexao_Com_Banco_De_Dados As OleDbConnection
         Dim Comando_a_ser_executado As OleDbCommand
@@ -339,7 +339,7 @@ Public Class ServicosDoQuarto
         Comando_a_ser_executado.CommandType = CommandType.Text
         Comando_a_ser_executado.Connection = Conexao_Com_Banco_De_Dados
         Comando_a_ser_executado.Parameters.AddWithValue("?", If(Codigo_de_Barras50, ""))
-        Comando_a_ser_executado.Parameters.AddWithValue("?", If(cODIGOpRODUTO50, ""))
+        Comando_a_ser_executado.Parameters.AddWithValue("?", If(CodigoProduto50, ""))
 
         leitor = Comando_a_ser_executado.ExecuteReader()
         leitor.Read()

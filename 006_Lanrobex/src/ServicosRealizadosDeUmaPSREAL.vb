@@ -89,9 +89,9 @@ Public Class ServicosRealizadosDeUmaPSREAL
         Dim VALORES As String = VALOR1 & VALOR2 & VALOR3 & VALOR4 & VALOR5 & VALOR6 & VALOR7
 
 
-        Dim lINHA As String = "INSERT INTO " & Me.NomeDaTabela23 & " (" & COLUNAS & ") VALUES (" & VALORES & ")"
+        Dim Linha As String = "INSERT INTO " & Me.NomeDaTabela23 & " (" & COLUNAS & ") VALUES (" & VALORES & ")"
 
-        COMANDO.CommandText = lINHA
+        COMANDO.CommandText = Linha
         COMANDO.CommandType = CommandType.Text
         COMANDO.Connection = CONEXAO2
         COMANDO.Parameters.AddWithValue("?", ID_PSSERVICO_REGISTO)

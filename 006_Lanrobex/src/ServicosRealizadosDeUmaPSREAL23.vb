@@ -267,7 +267,7 @@ Public Class ServicosRealizadosDeUmaPSREAL23
                                         Motivo50 As String, NomeUnidade50 As String,
                                         Garantia50 As Integer, IdImposto50 As String,
                                         NomeImposto50 As String, IdCatImp50 As String,
-                                        eHPROFORMA50 As Boolean) As String
+                                        EhProforma50 As Boolean) As String
 
 
         Dim NovoCodigoVendaSERVICO As Integer = BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, NomeDaTabela23, "Numeracao")
@@ -280,7 +280,7 @@ Public Class ServicosRealizadosDeUmaPSREAL23
         Novo_IPU = ImpostoNovoIPU.BUSCAR_UM_IMPOSTO(String_de_conexao_local80, "PS", CodigoServico50)
         Dim TaxaDeRetencao As Double = Novo_IPU.TaxaRetencao
         ' Pro-forma lines carry no withholding value.
-        If eHPROFORMA50 = True Then TaxaDeRetencao = 0.0
+        If EhProforma50 = True Then TaxaDeRetencao = 0.0
         Dim ValorRetencao As Double
         Dim PVP As Double = PU50 - Desconto_Unitario50
         ' Withholding is per unit, on the discounted price: PU 100, discount 10, rate 6.5 gives 90

@@ -21,7 +21,7 @@ Public Class SubContaFILHO
                     ByVal Subconta_Filho50 As String,
                     ByVal Designacao50 As String,
                     ByVal Natureza50 As String,
-                    nUMERO_DA_oRDENACAO550 As Integer,
+                    Numero_da_Ordenacao550 As Integer,
                         ByVal Mostrar_SMS50 As Boolean)
 
         ' Numeracao comes from Buscas. The order number passed in by the caller is stored
@@ -54,7 +54,7 @@ Public Class SubContaFILHO
         COMANDO.Parameters.AddWithValue("@SubcontaFilho", If(Subconta_Filho50, ""))
         COMANDO.Parameters.AddWithValue("@Designacao", If(Designacao50, ""))
         COMANDO.Parameters.AddWithValue("@Natureza", If(Natureza50, ""))
-        COMANDO.Parameters.AddWithValue("@OrdemDePesquisa", nUMERO_DA_oRDENACAO550)
+        COMANDO.Parameters.AddWithValue("@OrdemDePesquisa", Numero_da_Ordenacao550)
 
         'EXECUTAR OS COMANDOS
         Dim leitor As OleDbDataReader = COMANDO.ExecuteReader

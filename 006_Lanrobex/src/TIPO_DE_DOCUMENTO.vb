@@ -305,7 +305,7 @@ Public Class LocalTamanhoDeFactura
     ''' Looks up by code without checking Excluido. The code must exist, or the read after the
     ''' unchecked Read throws.
     ''' </summary>
-    Public Shared Function BUSCAR_NOME_POR_CODIGO(cODIGO50 As String) As String
+    Public Shared Function BUSCAR_NOME_POR_CODIGO(Codigo50 As String) As String
         Dim Conexao As New OleDb.OleDbConnection
         Dim Comando As New OleDb.OleDbCommand
         Dim Designacao As String
@@ -315,7 +315,7 @@ Public Class LocalTamanhoDeFactura
         Comando.CommandText = ComandoSql
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
-        Comando.Parameters.AddWithValue("?", If(cODIGO50, ""))
+        Comando.Parameters.AddWithValue("?", If(Codigo50, ""))
         Try
             Dim LeitorDeDados As OleDbDataReader = Comando.ExecuteReader()
             LeitorDeDados.Read()
@@ -330,7 +330,7 @@ Public Class LocalTamanhoDeFactura
     ''' Same rule as the name lookup: deleted rows are found, and a missing code makes the read
     ''' throw.
     ''' </summary>
-    Public Shared Function BUSCAR_APELIDO_POR_CODIGO(cODIGO50 As String) As String
+    Public Shared Function BUSCAR_APELIDO_POR_CODIGO(Codigo50 As String) As String
         Dim Conexao As New OleDb.OleDbConnection
         Dim Comando As New OleDb.OleDbCommand
         Dim Designacao As String
@@ -341,7 +341,7 @@ Public Class LocalTamanhoDeFactura
         Comando.CommandText = ComandoSql
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
-        Comando.Parameters.AddWithValue("?", If(cODIGO50, ""))
+        Comando.Parameters.AddWithValue("?", If(Codigo50, ""))
         Dim LeitorDeDados As OleDbDataReader = Comando.ExecuteReader()
         LeitorDeDados.Read()
         Designacao = LeitorDeDados.GetString(0)
@@ -653,7 +653,7 @@ Public Class LocalTipoDeFactura
     ''' <summary>
     ''' Code lookup ignores Excluido. A missing code makes the read throw.
     ''' </summary>
-    Public Shared Function BUSCAR_NOME_POR_CODIGO(cODIGO50 As String) As String
+    Public Shared Function BUSCAR_NOME_POR_CODIGO(Codigo50 As String) As String
         Dim Conexao As New OleDb.OleDbConnection
         Dim Comando As New OleDb.OleDbCommand
         Dim Designacao As String
@@ -663,7 +663,7 @@ Public Class LocalTipoDeFactura
         Comando.CommandText = ComandoSql
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
-        Comando.Parameters.AddWithValue("?", If(cODIGO50, ""))
+        Comando.Parameters.AddWithValue("?", If(Codigo50, ""))
         Try
             Dim LeitorDeDados As OleDbDataReader = Comando.ExecuteReader()
             LeitorDeDados.Read()
@@ -674,7 +674,7 @@ Public Class LocalTipoDeFactura
         Return Designacao
     End Function
 
-    Public Shared Function BUSCAR_APELIDO_POR_CODIGO(cODIGO50 As String) As String
+    Public Shared Function BUSCAR_APELIDO_POR_CODIGO(Codigo50 As String) As String
         Dim Conexao As New OleDb.OleDbConnection
         Dim Comando As New OleDb.OleDbCommand
         Dim Designacao As String
@@ -685,7 +685,7 @@ Public Class LocalTipoDeFactura
         Comando.CommandText = ComandoSql
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conexao
-        Comando.Parameters.AddWithValue("?", If(cODIGO50, ""))
+        Comando.Parameters.AddWithValue("?", If(Codigo50, ""))
         Dim LeitorDeDados As OleDbDataReader = Comando.ExecuteReader()
         LeitorDeDados.Read()
         Designacao = LeitorDeDados.GetString(0)

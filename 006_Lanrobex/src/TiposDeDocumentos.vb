@@ -74,7 +74,7 @@ Public Class TiposDeDocumentos
         Return Codigo_da_serie
     End Function
     Public Function ACTUALIZAR_SO_O_CODIGO_DA_SERIE_DO_TIPO_DE_DOCUMENTO(CodigoTipoDocumento50 As String,
-                                                                     sERIE_Aplicacao50 As String,
+                                                                     Serie_Aplicacao50 As String,
                                                                      Serie_Manual50 As String,
                                                                      Serie_Integrado50 As String) As Boolean
         '---------------
@@ -93,7 +93,7 @@ Public Class TiposDeDocumentos
         objCmd.CommandText = Comando_a_ser_executado
         objCmd.CommandType = CommandType.Text
         objCmd.Connection = objConexao
-        objCmd.Parameters.AddWithValue("@CodigoSerieAplicacao", If(sERIE_Aplicacao50, ""))
+        objCmd.Parameters.AddWithValue("@CodigoSerieAplicacao", If(Serie_Aplicacao50, ""))
         objCmd.Parameters.AddWithValue("@CodigoSerieManual", If(Serie_Manual50, ""))
         objCmd.Parameters.AddWithValue("@CodigoSerieIntegrado", If(Serie_Integrado50, ""))
         objCmd.Parameters.AddWithValue("@CodigoTipoDocumento", If(CodigoTipoDocumento50, ""))

@@ -87,12 +87,12 @@ Public Class TiposDeDocumentos444
     ''' ACTUALIZAR_SO_O_CODIGO_DA_SERIE_DO_TIPO_DE_DOCUMENTO
     ''' </summary>
     ''' <param name="CodigoTipoDocumento50"></param>
-    ''' <param name="sERIE_Aplicacao50"></param>
+    ''' <param name="Serie_Aplicacao50"></param>
     ''' <param name="Serie_Manual50"></param>
     ''' <param name="Serie_Integrado50"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Function ACTUALIZAR_SO_O_CODIGO_DA_SERIE_DO_TIPO_DE_DOCUMENTO(ByVal CodigoTipoDocumento50 As String, ByVal sERIE_Aplicacao50 As String, ByVal Serie_Manual50 As String, ByVal Serie_Integrado50 As String) As Boolean
+    Public Function ACTUALIZAR_SO_O_CODIGO_DA_SERIE_DO_TIPO_DE_DOCUMENTO(ByVal CodigoTipoDocumento50 As String, ByVal Serie_Aplicacao50 As String, ByVal Serie_Manual50 As String, ByVal Serie_Integrado50 As String) As Boolean
 
         Dim Conexao_local As New OleDbConnection
         Dim Comando_local As New OleDbCommand
@@ -107,7 +107,7 @@ Public Class TiposDeDocumentos444
         Comando_local.CommandText = Instrucao_SQL_A_UTILIZAR
         Comando_local.CommandType = CommandType.Text
         Comando_local.Connection = Conexao_local
-        Comando_local.Parameters.AddWithValue("?", If(sERIE_Aplicacao50, ""))
+        Comando_local.Parameters.AddWithValue("?", If(Serie_Aplicacao50, ""))
         Comando_local.Parameters.AddWithValue("?", If(Serie_Manual50, ""))
         Comando_local.Parameters.AddWithValue("?", If(Serie_Integrado50, ""))
         Comando_local.Parameters.AddWithValue("?", If(CodigoTipoDocumento50, ""))

@@ -80,7 +80,7 @@ Public Class TiposDeDocumentos555
 
 
 
-    Public Function ACTUALIZAR_SO_O_CODIGO_DA_SERIE_DO_TIPO_DE_DOCUMENTO(ByVal CodigoTipoDocumento50 As String, ByVal sERIE_Aplicacao50 As String, ByVal Serie_Manual50 As String, ByVal Serie_Integrado50 As String) As Boolean
+    Public Function ACTUALIZAR_SO_O_CODIGO_DA_SERIE_DO_TIPO_DE_DOCUMENTO(ByVal CodigoTipoDocumento50 As String, ByVal Serie_Aplicacao50 As String, ByVal Serie_Manual50 As String, ByVal Serie_Integrado50 As String) As Boolean
         Dim BDConexao As New OleDb.OleDbConnection
         Dim CMD As New OleDb.OleDbCommand
         Dim leitor As OleDb.OleDbDataReader
@@ -99,7 +99,7 @@ Public Class TiposDeDocumentos555
         ' OLE DB binds each ? by position, not by name; the parameter names are only labels. These
         ' four AddWithValue calls must stay in the same order as the placeholders in the SQL
         ' above.
-        CMD.Parameters.AddWithValue("@CodigoSerieAplicacao", If(sERIE_Aplicacao50, ""))
+        CMD.Parameters.AddWithValue("@CodigoSerieAplicacao", If(Serie_Aplicacao50, ""))
         CMD.Parameters.AddWithValue("@CodigoSerieManual", If(Serie_Manual50, ""))
         CMD.Parameters.AddWithValue("@CodigoSerieIntegrado", If(Serie_Integrado50, ""))
         CMD.Parameters.AddWithValue("@CodigoTipoDocumento", If(CodigoTipoDocumento50, ""))

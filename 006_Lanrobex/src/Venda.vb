@@ -494,7 +494,7 @@ Public Class Venda
     ''' transaction, so items already returned to stock stay returned even when a later step fails
     ''' or returns False.
     ''' </summary>
-    Public Function ANULAR_COMPLETAMENTE_A_VENDA(ByVal Codigo_Venda50 As String, CodigoAGT50 As String, Motivo50 As String, Username50 As String, UsuarioMesmo50 As String, cONTROLAR_DATA_EXPIRACAO50 As Boolean, IdTipoDocumento50 As String) As Boolean
+    Public Function ANULAR_COMPLETAMENTE_A_VENDA(ByVal Codigo_Venda50 As String, CodigoAGT50 As String, Motivo50 As String, Username50 As String, UsuarioMesmo50 As String, Controlar_Data_Expiracao50 As Boolean, IdTipoDocumento50 As String) As Boolean
         Dim DetalheDeMercadoria As New VendasDetalhes(String_de_conexao_local80)
         Dim Divida_Anulada, VendaFoiAnulada As Boolean
         Dim Venda As New Venda(String_de_conexao_local80)
@@ -508,7 +508,7 @@ Public Class Venda
             Dim DescricaoDaDevolucao50 As String = "Cancelamento da venda número [" + Codigo_Venda50 + "], efectuado pelo utilizador[" + Username50 + "], aos " + CStr(Now) + "."
             ' Each line goes back to stock with a description naming the sale, the user and the
             ' current time, so the stock movement can be traced to this cancellation.
-            DetalhaDeMercadoria233.DEVOLVER_UM_ITEM_NO_ESTOQUE(DetalhaDeMercadoria23.CodigoProduto, DetalhaDeMercadoria23.CodigoItem, Username50, UsuarioMesmo50, cONTROLAR_DATA_EXPIRACAO50, DescricaoDaDevolucao50)
+            DetalhaDeMercadoria233.DEVOLVER_UM_ITEM_NO_ESTOQUE(DetalhaDeMercadoria23.CodigoProduto, DetalhaDeMercadoria23.CodigoItem, Username50, UsuarioMesmo50, Controlar_Data_Expiracao50, DescricaoDaDevolucao50)
         Next
         VendaFoiAnulada = Venda.ASSINALAR_O_ANULAMENTO_DE_VENDA_CHECKANDO_A(Codigo_Venda50, Motivo50)
         Divida_Anulada = Dividadmae.ANULAR_ESTA_DIVIDA_POR_ANULAMENTA_DA_FACTURA(Codigo_Venda50, CodigoAGT50)

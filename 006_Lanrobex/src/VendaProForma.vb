@@ -13,7 +13,7 @@ Public Class VendaProForma
 
         Me.String_de_conexao_local80 = String_de_conexao_local50
     End Sub
-    Public Function ADICIONAR_VENDA_INICIALIZADA(CodigoCaixa50 As String, CodigoCliente50 As String, Nome_Cliente50 As String, DataVenda50 As Date, Username50 As String, uSUARIOmESMO50 As String, hORA50 As Integer, mINUTO50 As Integer, Ano50 As Integer) As String
+    Public Function ADICIONAR_VENDA_INICIALIZADA(CodigoCaixa50 As String, CodigoCliente50 As String, Nome_Cliente50 As String, DataVenda50 As Date, Username50 As String, UsuarioMesmo50 As String, Hora50 As Integer, Minuto50 As Integer, Ano50 As Integer) As String
         ' The same number is stored in Numeracao and built into the sale code, so both always
         ' agree for the new row.
         Dim nova_numeracao As Integer = Torvalor.Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb03VendasMercadoriaProForma", "Numeracao")
@@ -46,9 +46,9 @@ Public Class VendaProForma
         ' The type is set explicitly so the value is bound as an OLE DB date.
         CMD.Parameters.Add("?", OleDb.OleDbType.Date).Value = DataVenda50
         CMD.Parameters.AddWithValue("?", If(Username50, ""))
-        CMD.Parameters.AddWithValue("?", hORA50)
-        CMD.Parameters.AddWithValue("?", mINUTO50)
-        CMD.Parameters.AddWithValue("?", If(uSUARIOmESMO50, ""))
+        CMD.Parameters.AddWithValue("?", Hora50)
+        CMD.Parameters.AddWithValue("?", Minuto50)
+        CMD.Parameters.AddWithValue("?", If(UsuarioMesmo50, ""))
         CMD.CommandType = CommandType.Text
         CMD.Connection = Conn
         Dim dr As OleDb.OleDbDataReader = CMD.ExecuteReader()
@@ -109,7 +109,7 @@ Public Class VendaProForma
     ''' Returns True only when exactly one row matched the sale code. Parameters follow the order
     ''' name, value, discount, then code.
     ''' </summary>
-    Function ACTUALIZAR_DESCONTO_VALOR_VENDA_e_nome(Codigo_Venda_pRO_fORMA50 As String, vALOR_vENDA50 As Double, Desconto50 As Double, Nome50 As String) As Boolean
+    Function ACTUALIZAR_DESCONTO_VALOR_VENDA_e_nome(Codigo_Venda_pRO_fORMA50 As String, Valor_Venda50 As Double, Desconto50 As Double, Nome50 As String) As Boolean
         Dim Objecto_da_venda_pro_forma As New VendaProForma(String_de_conexao_local80)
         Dim Conn As New OleDb.OleDbConnection
         Dim CMD As New OleDb.OleDbCommand
@@ -119,7 +119,7 @@ Public Class VendaProForma
         Dim Sql_update_Cliente As String = "UPDATE tb03VendasMercadoriaProForma SET " & Parte_2_do_codigo & " WHERE CodigoVenda = ?"
         CMD.CommandText = Sql_update_Cliente
         CMD.Parameters.AddWithValue("?", If(Nome50, ""))
-        CMD.Parameters.AddWithValue("?", vALOR_vENDA50)
+        CMD.Parameters.AddWithValue("?", Valor_Venda50)
         CMD.Parameters.AddWithValue("?", Desconto50)
         CMD.Parameters.AddWithValue("?", If(Codigo_Venda_pRO_fORMA50, ""))
         CMD.CommandType = CommandType.Text

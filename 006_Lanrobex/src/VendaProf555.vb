@@ -347,7 +347,7 @@ Public Class VendaProf555
                                                     ByVal CMV50 As Double, ByVal Desconto_Comercial50 As Double, ByVal Desconto_financeiro50 As Double, ByVal Tipo_de_Documento50 As String, ByVal Nif_Cli50 As String, ByVal Telef_Cli5 As String,
                                                     ByVal Valor_Tributavel50 As Double, ByVal Quatro_digitos_da_Assinatura50 As String, ByVal Data_Envio50 As Date, ByVal Formas_de_pagamento50 As String, ByVal Endereco_de_DescargaXML51 As String,
                                                     ByVal Morada_do_ClienteXML52 As String, ByVal OrigemDoDocumento_P_ou_M50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String,
-                                                    ByVal LancarTodaVenda50 As Boolean, ByVal cODIGOmOEDA50 As String, ByVal tAXACAMBIO50 As Double,
+                                                    ByVal LancarTodaVenda50 As Boolean, ByVal CodigoMoeda50 As String, ByVal TaxaCambio50 As Double,
                                                     ByVal OrderReferencesXML50 As String, ByVal ReferencesXML50 As String, ByVal CodigoDaActividadeEconomica50 As String, ByVal LocalDeEntregaDosProdutos50 As String) As Boolean
         Dim VAR_CONFIRMAR As String
         Dim String_de_Conexao As String
@@ -406,7 +406,7 @@ Public Class VendaProf555
         ' MotivoDaIsencao is reset to "Nenhum", and DataEnvioDaMercadoria and DataDaEntrega both
         ' receive Data_Envio50. Dates and the exchange rate are concatenated as text in the
         ' current culture's format.
-        metade_Comando_de_confirmacao_9 = "CodigoDoDocumentoNoSaft = ?, MotivoDaIsencao = '" & estado_actual & "', QuatroDigitosDoHash = ?, DataEnvioDaMercadoria = '" & Data_Envio50 & "', DataDaEntrega = '" & Data_Envio50 & "', FormasDePagamento = ?, EnderecoDeDescargaXML = ?, MoradaDoCliente = ?, OrigemDoDocumento = ?, CodigoMoeda = ?, TaxaDeCambio = '" & tAXACAMBIO50 & "', OrderReferencesAGT = ?, ReferencesAGT = ?, CodigoActividadeEconomicaAGT = ?, LocalDeEntregaDosprodutos = ?"
+        metade_Comando_de_confirmacao_9 = "CodigoDoDocumentoNoSaft = ?, MotivoDaIsencao = '" & estado_actual & "', QuatroDigitosDoHash = ?, DataEnvioDaMercadoria = '" & Data_Envio50 & "', DataDaEntrega = '" & Data_Envio50 & "', FormasDePagamento = ?, EnderecoDeDescargaXML = ?, MoradaDoCliente = ?, OrigemDoDocumento = ?, CodigoMoeda = ?, TaxaDeCambio = '" & TaxaCambio50 & "', OrderReferencesAGT = ?, ReferencesAGT = ?, CodigoActividadeEconomicaAGT = ?, LocalDeEntregaDosprodutos = ?"
         ' The fragments are joined in the order 1, 2, 3, 7, 10, 4, 5, 6, 8, 9, not in numeric
         ' order. The "?" marks inside them are bound in this joined order, so moving a fragment
         ' means reordering the AddWithValue calls below.
@@ -431,7 +431,7 @@ Public Class VendaProf555
         CampoParametro.Parameters.AddWithValue("?", Endereco_de_DescargaXML51 & "")
         CampoParametro.Parameters.AddWithValue("?", Morada_do_ClienteXML52 & "")
         CampoParametro.Parameters.AddWithValue("?", OrigemDoDocumento_P_ou_M50 & "")
-        CampoParametro.Parameters.AddWithValue("?", cODIGOmOEDA50 & "")
+        CampoParametro.Parameters.AddWithValue("?", CodigoMoeda50 & "")
         CampoParametro.Parameters.AddWithValue("?", OrderReferencesXML50 & "")
         CampoParametro.Parameters.AddWithValue("?", ReferencesXML50 & "")
         CampoParametro.Parameters.AddWithValue("?", CodigoDaActividadeEconomica50 & "")
@@ -677,7 +677,7 @@ Public Class VendaProf555
     ''' Cancels locally first. ANULAR_VENDA_NO_SAFT runs with CodigoAGT50 and state "A" only when
     ''' exactly one local row was marked. The return value reflects only the local mark.
     ''' </summary>
-    Public Function ANULAR_COMPLETAMENTE_A_VENDA(ByVal Codigo_Venda50 As String, ByVal CodigoAGT50 As String, ByVal Motivo50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal cONTROLAR_DATA_EXPIRACAO50 As Boolean) As Boolean
+    Public Function ANULAR_COMPLETAMENTE_A_VENDA(ByVal Codigo_Venda50 As String, ByVal CodigoAGT50 As String, ByVal Motivo50 As String, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal Controlar_Data_Expiracao50 As Boolean) As Boolean
         Dim DEVOLVER As New ProformaDetalhes555(String_de_conexao_local80)
         Dim VENDABACALHAU As New VendaProf555(String_de_conexao_local80)
         Dim ANULAR As New VendasProfAGT555(String_de_conexao_local80)

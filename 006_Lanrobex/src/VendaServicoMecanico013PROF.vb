@@ -146,7 +146,7 @@ Public Class VendaServicoMecanico013PROF
     Public Function ADICIONAR_VENDA_INICIALIZADA(ByVal CodigoCaixa50 As String, ByVal CodigoCliente50 As String, ByVal Nome_Cliente50 As String, ByVal Data_Diario50 As Date,
                                                  ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal Codigo_Cat_Servico50 As String,
                                                  ByVal ComentarioZona1 As String, ByVal ComentarioZona2 As String, ByVal ComentarioZona3 As String,
-                                                 ByVal pREFIXOdAfACTURA50 As String, ByVal Ano50 As Integer, ByVal Nif_Cli50 As String, ByVal Telefone50 As String,
+                                                 ByVal PrefixoDaFactura50 As String, ByVal Ano50 As Integer, ByVal Nif_Cli50 As String, ByVal Telefone50 As String,
                                                  ByVal IdTipoDOC50 As String, ByVal NomeCompletoDoUsuario50 As String, ByVal CAEdaActividade50 As String,
                                                  ByVal CaeNata50 As String, ByVal Origem_P_ou_M_ou_I50 As String, ByVal NossoEnderecoXML50 As String,
                                                  ByVal EnderecoXMLDoCliente50 As String, ByVal LocalDeEntregaDosProdutos50 As String, ByVal CodigoVendaProForma50 As String,
@@ -436,7 +436,7 @@ Public Class VendaServicoMecanico013PROF
                                                   ByVal Nif_Cli50 As String, ByVal Telef_Cli5 As String, ByVal Valor_Tributavel50 As Double,
                                                   ByVal Quatro_digitos_da_Assinatura50 As String, ByVal Data_Envio50 As Date, ByVal Formas_de_pagamento50 As String,
                                                   ByVal Endereco_de_DescargaXML51 As Object, ByVal Morada_do_ClienteXML52 As Object, ByVal OrigemDoDocumento_P_ou_M50 As String,
-                                                  ByVal LancarTodaVenda50 As Boolean, ByVal cODIGOmOEDA50 As String, ByVal tAXACAMBIO50 As Double, ByVal OrderReferencesXML50 As Object,
+                                                  ByVal LancarTodaVenda50 As Boolean, ByVal CodigoMoeda50 As String, ByVal TaxaCambio50 As Double, ByVal OrderReferencesXML50 As Object,
                                                   ByVal ReferencesXML50 As Object, ByVal CodigoDaActividadeEconomica50 As String, ByVal LocalDeEntregaDosProdutos50 As String) As Boolean
 
         Dim Codigo_do_utilizador_registado50 As String
@@ -514,7 +514,7 @@ Public Class VendaServicoMecanico013PROF
         Sql_quatro_digitos_da_Assinatura = "QuatroDigitosDoHash = ?, DataEnvioDaMercadoria = '" & Data_Envio50 & "', "
         Sql_data_de_entrega = "DataDaEntrega = '" & Data_Envio50 & "', FormasDePagamento = ?,"
         Sql_Endereco_de_descargaXML = "EnderecoDeDescargaXML = ?, MoradaDoCliente = ?,"
-        Sql_origem_do_documento = " OrigemDoDocumento = ?, CodigoMoeda = ?, TaxaDeCambio = '" & tAXACAMBIO50 & "',"
+        Sql_origem_do_documento = " OrigemDoDocumento = ?, CodigoMoeda = ?, TaxaDeCambio = '" & TaxaCambio50 & "',"
         Sql_OrderReferences = " OrderReferencesAGT = ?, ReferencesAGT = ?,"
         Sql_codigo_de_actividade_economica = "CodigoActividadeEconomicaAGT = ?, LocalDeEntregaDosprodutos = ?"
         '================================================================================================================
@@ -539,7 +539,7 @@ Public Class VendaServicoMecanico013PROF
         ADICIONAR_PARAMETRO(Comando, Endereco_de_DescargaXML51)
         ADICIONAR_PARAMETRO(Comando, Morada_do_ClienteXML52)
         ADICIONAR_PARAMETRO(Comando, OrigemDoDocumento_P_ou_M50)
-        ADICIONAR_PARAMETRO(Comando, cODIGOmOEDA50)
+        ADICIONAR_PARAMETRO(Comando, CodigoMoeda50)
         ADICIONAR_PARAMETRO(Comando, OrderReferencesXML50)
         ADICIONAR_PARAMETRO(Comando, ReferencesXML50)
         ADICIONAR_PARAMETRO(Comando, CodigoDaActividadeEconomica50)

@@ -382,7 +382,7 @@ Public Class VendaServicoMecanico013REAL
     Public Function ADICIONAR_VENDA_INICIALIZADA(ByVal CodigoCaixa50 As String, ByVal CodigoCliente50 As String, ByVal Nome_Cliente50 As String, ByVal ValorDaVenda50 As Double,
                 ByVal Data_Diario50 As Date, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal Codigo_Cat_Servico50 As String, ByVal ComentarioZona1 As String,
                 ByVal ComentarioZona2 As String, ByVal ComentarioZona3 As String,
-                ByVal pREFIXOdAfACTURA50 As String, ByVal Ano50 As Integer, ByVal Nif_Cli50 As String, ByVal Telefone50 As String,
+                ByVal PrefixoDaFactura50 As String, ByVal Ano50 As Integer, ByVal Nif_Cli50 As String, ByVal Telefone50 As String,
                 ByVal IdTipoDOC50 As String, ByVal NomeCompletoDoUsuario50 As String, ByVal CAEdaActividade50 As String,
                 ByVal CaeNata50 As String, ByVal Origem_P_ou_M_ou_I50 As String, ByVal NossoEnderecoXML50 As String,
                 ByVal EnderecoXMLDoCliente50 As String, ByVal LocalDeEntregaDosProdutos50 As String, ByVal CodigoVendaProForma50 As String,
@@ -555,7 +555,7 @@ Public Class VendaServicoMecanico013REAL
          ByVal Nif_Cli50 As String, ByVal Telef_Cli5 As String,
          ByVal Valor_Tributavel50 As Double, ByVal Quatro_digitos_da_Assinatura50 As String, ByVal Data_Envio50 As Date,
          ByVal Formas_de_pagamento50 As String, ByVal Endereco_de_DescargaXML51 As String, ByVal Morada_do_ClienteXML52 As String, ByVal OrigemDoDocumento_P_ou_M50 As String, ByVal LancarTodaVenda50 As Boolean,
-         ByVal cODIGOmOEDA50 As String, ByVal tAXACAMBIO50 As Double, ByVal OrderReferencesXML50 As String, ByVal ReferencesXML50 As String,
+         ByVal CodigoMoeda50 As String, ByVal TaxaCambio50 As Double, ByVal OrderReferencesXML50 As String, ByVal ReferencesXML50 As String,
          ByVal CodigoDaActividadeEconomica50 As String, ByVal LocalDeEntregaDosProdutos50 As String) As Boolean
         '__________________________________________________________________________________________________________________
 
@@ -614,7 +614,7 @@ Public Class VendaServicoMecanico013REAL
         '_____________19_________________________________________________________________
         QueryFinal0011 = "DataDaEntrega = '" & Data_Envio50 & "', FormasDePagamento = ?,"
         QueryFinal0012 = "EnderecoDeDescargaXML = ?, MoradaDoCliente = ?,"
-        QueryFinal0013 = " OrigemDoDocumento = ?, CodigoMoeda = ?, TaxaDeCambio = '" & tAXACAMBIO50 & "',"
+        QueryFinal0013 = " OrigemDoDocumento = ?, CodigoMoeda = ?, TaxaDeCambio = '" & TaxaCambio50 & "',"
 
 
         '______________________17__________________________________________________________________________________
@@ -644,7 +644,7 @@ Public Class VendaServicoMecanico013REAL
         Objecto_Consulta.Parameters.AddWithValue("?", "" & Endereco_de_DescargaXML51)
         Objecto_Consulta.Parameters.AddWithValue("?", "" & Morada_do_ClienteXML52)
         Objecto_Consulta.Parameters.AddWithValue("?", "" & OrigemDoDocumento_P_ou_M50)
-        Objecto_Consulta.Parameters.AddWithValue("?", "" & cODIGOmOEDA50)
+        Objecto_Consulta.Parameters.AddWithValue("?", "" & CodigoMoeda50)
         Objecto_Consulta.Parameters.AddWithValue("?", "" & OrderReferencesXML50)
         Objecto_Consulta.Parameters.AddWithValue("?", "" & ReferencesXML50)
         Objecto_Consulta.Parameters.AddWithValue("?", "" & CodigoDaActividadeEconomica50)

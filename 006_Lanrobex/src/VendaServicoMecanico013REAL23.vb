@@ -906,7 +906,7 @@ Public Class VendaServicoMecanico013REAL23
                                             ByVal CodigoCaixa50 As String, ByVal IdCaixaIndividual50 As String,
                                             ByVal CodigoCliente50 As String, ByVal Nome_Cliente50 As String, ByVal ValorDaVenda50 As Double,
                                             ByVal Data_Diario50 As Date, ByVal Username50 As String, ByVal UsuarioMesmo50 As String, ByVal Codigo_Cat_Servico50 As String, ByVal ComentarioZona1 As String, ByVal ComentarioZona2 As String,
-                                            ByVal ComentarioZona3 As String, ByVal pREFIXOdAfACTURA50 As String, ByVal Ano50 As Integer,
+                                            ByVal ComentarioZona3 As String, ByVal PrefixoDaFactura50 As String, ByVal Ano50 As Integer,
                                             ByVal Nif_Cli50 As String, ByVal Telefone50 As String, ByVal IdTipoDOC50 As String, ByVal NomeCompletoDoUsuario50 As String,
                                             ByVal CAEdaActividade50 As String, ByVal CaeNata50 As String, ByVal Origem_P_ou_M_ou_I50 As String,
                                             ByVal NossoEnderecoXML50 As String, ByVal EnderecoXMLDoCliente50 As String, ByVal LocalDeEntregaDosProdutos50 As String,

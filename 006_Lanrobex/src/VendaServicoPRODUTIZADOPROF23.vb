@@ -41,12 +41,12 @@ Public Class VendaServicoPRODUTIZADOPROF23
         ValorMo = BUSCA_VALOR_da_mao_de_obra1(Codigo_da_Venda_Proforma50)
         ValorDesconto = 0
 
-        Dim sERVICOS As New ServicoTOTALIZADOR
-        sERVICOS.ValorPecas = ValorPeca
-        sERVICOS.ValorServicos = ValorServo
-        sERVICOS.ValorMaoDeObra = ValorMo
-        sERVICOS.Total_a_pagar = sERVICOS.ValorPecas + sERVICOS.ValorServicos + sERVICOS.ValorMaoDeObra - ValorDesconto
-        Return sERVICOS
+        Dim Servicos As New ServicoTOTALIZADOR
+        Servicos.ValorPecas = ValorPeca
+        Servicos.ValorServicos = ValorServo
+        Servicos.ValorMaoDeObra = ValorMo
+        Servicos.Total_a_pagar = Servicos.ValorPecas + Servicos.ValorServicos + Servicos.ValorMaoDeObra - ValorDesconto
+        Return Servicos
     End Function
     Public Function BUSCA_VALOR_da_mao_de_obra1(ByVal Codigo_Venda_Proforma50 As String) As Double
         Return 7777

@@ -133,7 +133,7 @@ Public Class VendasDetalhes
     End Function
     Sub ADICIONAR1(ByVal CodigoVenda50 As String, ByVal CodigoProduto50 As String, ByVal Nome_do_produto50 As String, _
      ByVal PU50 As Double, ByVal Quantidade50 As Double, ByVal CmV50 As Double, ByVal Iva_Unitario50 As Double, _
-     ByVal tAXA_iMPOSTO50 As Double, _
+     ByVal Taxa_Imposto50 As Double, _
     ByVal Data50 As Date, ByVal Desconto_Unitario50 As String, ByVal Nome_da_Unidade50 As String, _
    ByVal Motivo_da_Isencao50 As String, ByVal Codigo_motivo50 As String, ByVal Tempo_de_garantia50 As String,
     ByVal CodigoDoImposto50 As String, ByVal NomeDoImposto50 As String, ByVal Codigo_categoria_Imposto50 As String, Lista_de_Lotes50 As List(Of ItemDetalhe),
@@ -218,7 +218,7 @@ Public Class VendasDetalhes
         ocomand.Parameters.AddWithValue("?", Quantidade50)
         ocomand.Parameters.AddWithValue("?", CmV50)
         ocomand.Parameters.AddWithValue("?", Iva_Unitario50)
-        ocomand.Parameters.AddWithValue("?", tAXA_iMPOSTO50)
+        ocomand.Parameters.AddWithValue("?", Taxa_Imposto50)
         ocomand.Parameters.Add("?", OleDbType.Date).Value = Data50
         ocomand.Parameters.AddWithValue("?", If(Nome_do_produto50, ""))
         ocomand.Parameters.AddWithValue("?", If(Desconto_Unitario50, ""))

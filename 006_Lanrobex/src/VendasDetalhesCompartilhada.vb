@@ -318,7 +318,7 @@ Public Class VendasDetalhesCompartilhada
     ''' Always inserts into the goods-sale table, with the item code built from the next Numeracao
     ''' value.
     ''' </summary>
-    Public Sub ADICIONAR1(ByVal CodigoVenda50 As String, ByVal CodigoProduto50 As String, ByVal Nome_do_produto50 As String, ByVal PU50 As Double, ByVal Quantidade50 As Integer, ByVal CmV50 As Double, ByVal Iva_Unitario50 As Double, ByVal tAXA_iMPOSTO50 As Double, ByVal Data50 As Date, ByVal Desconto_Unitario50 As String, ByVal Nome_da_Unidade50 As String, ByVal Motivo_da_Isencao50 As String, ByVal Codigo_motivo50 As String, ByVal Tempo_de_garantia50 As String, ByVal CodigoDoImposto50 As String, ByVal NomeDoImposto50 As String, ByVal Codigo_categoria_Imposto50 As String, ByVal Lista_de_Lotes50 As List(Of ItemDetalhe), ByVal TaxaDesconto50 As Double)
+    Public Sub ADICIONAR1(ByVal CodigoVenda50 As String, ByVal CodigoProduto50 As String, ByVal Nome_do_produto50 As String, ByVal PU50 As Double, ByVal Quantidade50 As Integer, ByVal CmV50 As Double, ByVal Iva_Unitario50 As Double, ByVal Taxa_Imposto50 As Double, ByVal Data50 As Date, ByVal Desconto_Unitario50 As String, ByVal Nome_da_Unidade50 As String, ByVal Motivo_da_Isencao50 As String, ByVal Codigo_motivo50 As String, ByVal Tempo_de_garantia50 As String, ByVal CodigoDoImposto50 As String, ByVal NomeDoImposto50 As String, ByVal Codigo_categoria_Imposto50 As String, ByVal Lista_de_Lotes50 As List(Of ItemDetalhe), ByVal TaxaDesconto50 As Double)
         Dim NUMERACAO As Integer = Torvalor.Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb03DetalheVendaMercadorias", "Numeracao")
         ' The number comes from a separate lookup before this insert and is not padded, so 57
         ' gives It0057 and 1234 gives It001234.
@@ -353,7 +353,7 @@ Public Class VendasDetalhesCompartilhada
         Cmd.Parameters.AddWithValue("@PrecoUnitario", PU50)
         Cmd.Parameters.AddWithValue("@CMV", CmV50)
         Cmd.Parameters.AddWithValue("@ImpostoDeConsumo", Iva_Unitario50)
-        Cmd.Parameters.AddWithValue("@TaxaDoImpostoDeConsumo", tAXA_iMPOSTO50)
+        Cmd.Parameters.AddWithValue("@TaxaDoImpostoDeConsumo", Taxa_Imposto50)
         Cmd.Parameters.Add("@DataRegistoDiario", OleDbType.Date).Value = Data50
         Cmd.Parameters.AddWithValue("@NomeProduto", If(Nome_do_produto50, ""))
         Cmd.Parameters.AddWithValue("@ValorDesconto", If(Desconto_Unitario50, ""))

@@ -125,11 +125,11 @@ Public Class Viagem
                                ByVal IdFunc50 As String, _
                                ByVal IdFuncAjudante50 As String, _
                                ByVal IdAutocarro50 As String, _
-                               ByVal dESCRICAO50 As String, _
+                               ByVal Descricao50 As String, _
                                ByVal DataHoraPartida50 As Date, _
-                               ByVal DatahORAcHEGADA50 As Date, _
-                               ByVal vALOR50 As Double, _
-                               ByVal cOMENTARIO50 As String, _
+                               ByVal DataHoraChegada50 As Date, _
+                               ByVal Valor50 As Double, _
+                               ByVal Comentario50 As String, _
                                ByVal HoraPartida50 As String, _
                                ByVal HoraChegada50 As String) As String
         'Agora vou buscar o numero de assentos deste autocarro, que vai ser os
@@ -143,7 +143,7 @@ Public Class Viagem
         Dim Dt_partida As Date = DataHoraPartida50.Date
         ' Only the day is kept here; a departure at 14:30 stores that day at midnight.
         ' LISTAR_TODAS_VIAGENS filters on this column by day.
-        Dim Dt_chegada As Date = DatahORAcHEGADA50.Date
+        Dim Dt_chegada As Date = DataHoraChegada50.Date
 
         'Aqui vou definir que o estado da viagem é Normal, quando a viagem estiver lotada
         'o estado estará como lotada
@@ -184,8 +184,8 @@ Public Class Viagem
         ' conversion. The database must accept that format. Only the values bound through "?"
         ' avoid that conversion.
         Dim ValoresGerais2 As String = "'" & DataHoraPartida50 & "', " & _
-                                        "'" & DatahORAcHEGADA50 & "', " & _
-                                        "'" & vALOR50 & "', " & _
+                                        "'" & DataHoraChegada50 & "', " & _
+                                        "'" & Valor50 & "', " & _
                                         "False, " & _
                                         "?, " & _
                                         NumeroDeAssentos & ", " & _
@@ -212,8 +212,8 @@ Public Class Viagem
         dc.Parameters.AddWithValue("?", If(IdAgencia2, ""))
         dc.Parameters.AddWithValue("?", If(IdFunc50, ""))
         dc.Parameters.AddWithValue("?", If(IdAutocarro50, ""))
-        dc.Parameters.AddWithValue("?", If(dESCRICAO50, ""))
-        dc.Parameters.AddWithValue("?", If(cOMENTARIO50, ""))
+        dc.Parameters.AddWithValue("?", If(Descricao50, ""))
+        dc.Parameters.AddWithValue("?", If(Comentario50, ""))
         dc.Parameters.AddWithValue("?", If(HoraPartida50, ""))
         dc.Parameters.AddWithValue("?", If(HoraChegada50, ""))
         dc.Parameters.AddWithValue("?", If(IdFuncAjudante50, ""))
@@ -252,16 +252,16 @@ Public Class Viagem
                                 ByVal IdFunc50 As String, _
                                 ByVal IdFuncAjudante50 As String, _
                                 ByVal IdAutocarro50 As String, _
-                                ByVal dESCRICAO50 As String, _
+                                ByVal Descricao50 As String, _
                                 ByVal DataHoraPartida50 As Date, _
-                                ByVal DatahORAcHEGADA50 As Date, _
-                                ByVal vALOR50 As Double, _
-                                ByVal cOMENTARIO50 As String, _
+                                ByVal DataHoraChegada50 As Date, _
+                                ByVal Valor50 As Double, _
+                                ByVal Comentario50 As String, _
                                 ByVal HoraPartida50 As String, _
                                 ByVal HoraChegada50 As String) As Boolean
         'Agora vou buscar as datas sem a hora
         Dim Dt_partida As Date = DataHoraPartida50.Date
-        Dim Dt_chegada As Date = DatahORAcHEGADA50.Date
+        Dim Dt_chegada As Date = DataHoraChegada50.Date
 
         Dim db As New OleDbConnection
         Dim dc As New OleDbCommand
@@ -273,7 +273,7 @@ Public Class Viagem
         ' comma.
         Dim Parte1 As String = "CodigoServico = ?, CodigoAgencia = ?, CodigoAgenciaChegada = ?, CodigoFuncionario = ?,"
         Dim Parte2 As String = "CodigoAutocarro = ?, Designacao = ?, DataHoraPartida = '" & DataHoraPartida50 & "',"
-        Dim Parte3 As String = "DataHoraChegada = '" & DatahORAcHEGADA50 & "', Valor = '" & vALOR50 & "', Comentario = ?, HoraPartida = ?, HoraChegada = ?,"
+        Dim Parte3 As String = "DataHoraChegada = '" & DataHoraChegada50 & "', Valor = '" & Valor50 & "', Comentario = ?, HoraPartida = ?, HoraChegada = ?,"
         Dim Parte4 As String = "DataPartida = '" & Dt_partida & "', DataChegada = '" & Dt_chegada & "', CodigoFuncionarioAdjunto = ?"
         Dim Condicao As String = " WHERE CodigoViagem = ?"
         Dim Campos As String = Parte1 & Parte2 & Parte3 & Parte4
@@ -286,8 +286,8 @@ Public Class Viagem
         dc.Parameters.AddWithValue("?", If(IdAgencia2, ""))
         dc.Parameters.AddWithValue("?", If(IdFunc50, ""))
         dc.Parameters.AddWithValue("?", If(IdAutocarro50, ""))
-        dc.Parameters.AddWithValue("?", If(dESCRICAO50, ""))
-        dc.Parameters.AddWithValue("?", If(cOMENTARIO50, ""))
+        dc.Parameters.AddWithValue("?", If(Descricao50, ""))
+        dc.Parameters.AddWithValue("?", If(Comentario50, ""))
         dc.Parameters.AddWithValue("?", If(HoraPartida50, ""))
         dc.Parameters.AddWithValue("?", If(HoraChegada50, ""))
         dc.Parameters.AddWithValue("?", If(IdFuncAjudante50, ""))
