@@ -1189,8 +1189,8 @@ Public Class Cliente
         MyCommand.Parameters.AddWithValue("?", If(Porta50, ""))
         ' The two identical XML parameters
         ' fill EnderecoDeExpedicao and EnderecoPadraoXML in turn.
-        MyCommand.Parameters.AddWithValue("?", If(CStr(NovoEnderecoXML50), ""))
-        MyCommand.Parameters.AddWithValue("?", If(CStr(NovoEnderecoXML50), ""))
+        MyCommand.Parameters.AddWithValue("?", If(NovoEnderecoXML50, ""))
+        MyCommand.Parameters.AddWithValue("?", If(NovoEnderecoXML50, ""))
         MyCommand.Parameters.AddWithValue("?", If(Codigo_do_Cliente50, ""))
         Dim MyReader As Data.OleDb.OleDbDataReader
         MyReader = MyCommand.ExecuteReader()

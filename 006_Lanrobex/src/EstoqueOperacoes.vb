@@ -70,7 +70,7 @@ Public Class EstoqueOperacoes
             Dim Resumo_linha_total_desconto, Resumo_linha_de_existencia, Resumo_linha_de_desconto_actual, Resumo_linha_faltante As String
             Resumo_linha_total_desconto = "Total à descontar: " & Quantidade_por_descontar & vbCrLf
             Resumo_linha_de_existencia = "Existência no lote: " & EXISTENCIA_DE_LOTE & vbCrLf
-            Resumo_linha_de_desconto_actual = "Desconto actual: " & CStr(Desconto_por_lote_temp) & vbCrLf
+            Resumo_linha_de_desconto_actual = "Desconto actual: " & Desconto_por_lote_temp & vbCrLf
             Resumo_linha_faltante = "Falta: " & CStr(Quantidade_a_Descontar) & vbCrLf
             todo_resumo = Resumo_linha_total_desconto & Resumo_linha_de_existencia & Resumo_linha_de_desconto_actual & Resumo_linha_faltante
             'Adicinando um gasto neste lote em relacao ao resultado....
@@ -140,7 +140,7 @@ Public Class EstoqueOperacoes
             Dim Resumo_linha_total_desconto, Resumo_linha_de_existencia, Resumo_linha_de_desconto_actual, Resumo_linha_faltante As String
             Resumo_linha_total_desconto = "Total à descontar: " & Quantidade_por_descontar & vbCrLf
             Resumo_linha_de_existencia = "Existência no lote: " & EXISTENCIA_DE_LOTE & vbCrLf
-            Resumo_linha_de_desconto_actual = "Desconto actual: " & CStr(Desconto_por_lote_temp) & vbCrLf
+            Resumo_linha_de_desconto_actual = "Desconto actual: " & Desconto_por_lote_temp & vbCrLf
             Resumo_linha_faltante = "Falta: " & CStr(Quantidade_a_Descontar) & vbCrLf
             todo_resumo = Resumo_linha_total_desconto & Resumo_linha_de_existencia & Resumo_linha_de_desconto_actual & Resumo_linha_faltante
             'INICIANDO OBJECTO DE LOTE _ PARA PERMITIR AS BUSCAS 

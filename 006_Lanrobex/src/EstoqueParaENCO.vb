@@ -32,7 +32,7 @@ Public Class EstoqueParaENCO
             'funciona com todos os que nao forem menor do que 0 
             If Quantidade_A_Subtrair_Cont > 0 Then
                 Dim Quantidade_a_Subtrair_Final As Integer = 0
-                Dim Existencia_do_Codigo_Temp As Integer = CInt(Item_do_lote.Existencia)
+                Dim Existencia_do_Codigo_Temp As Integer = Item_do_lote.Existencia
                 '___________________ PARA PEGAR NO NUMERO DESCONTADO PELO LOTE ________________
                 If Existencia_do_Codigo_Temp >= Quantidade_A_Subtrair_Cont Then
                     Quantidade_a_Subtrair_Final = Quantidade_A_Subtrair_Cont
@@ -46,16 +46,16 @@ Public Class EstoqueParaENCO
                     Somador_da_Quantidade_Descontada += Quantidade_a_Subtrair_Final
                 End If
                 '_____________________ ATENCÂO DESCONTO _____________________
-                Dim Desconto_final_de_facto_do_lote_numero_unico_Da_encomenda As Double = Lote_Normal_Temp.REDUIR_PRODUTO_NUM_LOTE1(CStr(Item_do_lote.Id_Lote), _
-                                                                                                               CInt(Quantidade_a_Subtrair_Final), _
+                Dim Desconto_final_de_facto_do_lote_numero_unico_Da_encomenda As Double = Lote_Normal_Temp.REDUIR_PRODUTO_NUM_LOTE1(Item_do_lote.Id_Lote, _
+                                                                                                               Quantidade_a_Subtrair_Final, _
                                                                                                                Username50, UsuarioMesmo50, String_temporaria, False)
                 '_________ INSTANCIANDO O ITEM DETALHE DA ENCOMEDA PARA DESCRICAO DA ORIGEM DO LOTE QUE FOI APROVEITADO 
                 Dim Itens_de_detalhes_de_encomenda_aproveitamento_estoque As New ItemENCODetalheCompleto(Me.String_de_conexao_local)
-                Itens_de_detalhes_de_encomenda_aproveitamento_estoque.Codigo_Lote = CStr(Item_do_lote.Id_Lote) 'Lote_aproveitado
+                Itens_de_detalhes_de_encomenda_aproveitamento_estoque.Codigo_Lote = Item_do_lote.Id_Lote 'Lote_aproveitado
                 Itens_de_detalhes_de_encomenda_aproveitamento_estoque.Preco_Compra = CDbl(Item_do_lote.Preco_Compra)
                 ' Items drawn from stock carry the literal code "Vazio".
-                Itens_de_detalhes_de_encomenda_aproveitamento_estoque.Codigo_Item = CStr("Vazio") '
-                Itens_de_detalhes_de_encomenda_aproveitamento_estoque.Quantidade = CInt(Quantidade_a_Subtrair_Final)
+                Itens_de_detalhes_de_encomenda_aproveitamento_estoque.Codigo_Item = "Vazio" '
+                Itens_de_detalhes_de_encomenda_aproveitamento_estoque.Quantidade = Quantidade_a_Subtrair_Final
                 Lista_de_itens_do_stock.Add(Itens_de_detalhes_de_encomenda_aproveitamento_estoque)
             End If
         Next

@@ -279,7 +279,7 @@ Public Class VendaCompartilhada
             Dim ObservacoesGastos As String = ("Anulamento da factura nº [" & Venda22.NumeroDaFacturaAGT & "]")
             ' The entry is filed as a "Venda" document in the "Receita" group, with the AGT
             ' invoice number as its reference and today's date without time.
-            ResgistoNaTesouraria = Gastos_de_factura_ao_consumidor3.ADICIONAR(IdCaixa50, IdCaixaIndividual50, Venda22.Codigo_Cliente, Venda22.NumeroDaFacturaAGT, CDbl(ValorAnulado), Now.Date, Username50, CDbl(ValorAnuladoEmBanco),
+            ResgistoNaTesouraria = Gastos_de_factura_ao_consumidor3.ADICIONAR(IdCaixa50, IdCaixaIndividual50, Venda22.Codigo_Cliente, Venda22.NumeroDaFacturaAGT, ValorAnulado, Now.Date, Username50, CDbl(ValorAnuladoEmBanco),
                                                                            CDbl(ValorANuladoEmCaixa), ObservacoesGastos, TipoDocumento, CategoriaDoGrupo, False, PermitirSaldoNegativo, IdMovimento)
             ' A non-empty result from ADICIONAR is taken as a successful booking. An empty string
             ' means the treasury entry was not written.
