@@ -14,7 +14,7 @@ Public Class Fz03MenuNotaCobranca
         tabela.Rows.Clear()
         If Not IsNumeric(textoQuantas.Text) Then Exit Sub
         For Each N In NOTAS().LISTAR_NOTAS_DE_COBRANCA(CInt(textoQuantas.Text))
-            tabela.Rows.Add(N.CodigoRecibo, N.CodigoTipoDocumento, N.DatarrEGISTO, N.Valor_recibo.ToString("N2"), N.Valor_desconto.ToString("N2"), N.Username, N.AnoFiscal)
+            tabela.Rows.Add(N.CodigoRecibo, N.CodigoTipoDocumento, N.DataRegisto, N.Valor_recibo.ToString("N2"), N.Valor_desconto.ToString("N2"), N.Username, N.AnoFiscal)
         Next
     End Sub
 

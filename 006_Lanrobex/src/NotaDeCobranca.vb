@@ -13,7 +13,7 @@ Public Class NotaDeCobranca
     Public Property Valor_recibo As Double
     Public Property Valor_desconto As Double  'Novo
 
-    Public Property DatarrEGISTO As DateTime
+    Public Property DataRegisto As DateTime
     Public Property Username As String
     Public Property AnoFiscal As Integer
 
@@ -84,7 +84,7 @@ Public Class NotaDeCobranca
         NotanCobranca.Valor_recibo = reader(3)
         NotanCobranca.Valor_desconto = reader(4)
 
-        NotanCobranca.DatarrEGISTO = reader(5)
+        NotanCobranca.DataRegisto = reader(5)
         NotanCobranca.Username = reader(6)
         NotanCobranca.AnoFiscal = reader(7)
 
@@ -157,7 +157,7 @@ Public Class NotaDeCobranca
             NotanCobranca.Valor_recibo = reader(2)
             NotanCobranca.Valor_desconto = reader(3)
 
-            NotanCobranca.DatarrEGISTO = reader(4)
+            NotanCobranca.DataRegisto = reader(4)
             NotanCobranca.Username = reader(5)
             NotanCobranca.AnoFiscal = reader(6)
 
