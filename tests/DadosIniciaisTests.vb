@@ -48,7 +48,7 @@ Public Class DadosIniciaisTests
                 Janela.Show()
                 Ecra.comboTamanhoFRVendaMercadoria.SelectedItem = If(Tamanho = "A4", "AG08", "A4")
                 Ecra.textoNumProdNoMenu.Text = ""
-                SplitFormsTests.FecharAvisosDurante(Sub() HotelViagensPeloMenuTests.Clicar(Ecra.BotaoSalvar))
+                SplitFormsTests.FecharAvisosDurante(Sub() HotelViagensPeloMenuTests.Clicar(Ecra.botaoSalvar))
             End Using
             Assert.Equal(Tamanho, New Lanrobex.PreferenciasDeFacturas(St).BUSCAR_TODAS().TAMANHO_FR_MERCADORIA)
         Finally

@@ -95,7 +95,7 @@ Public Class FrmCadastroCustosAdd
 
     End Sub
 
-    Private Sub BotaoSalvar_Click_1(sender As System.Object, e As System.EventArgs) Handles BotaoSalvar.Click
+    Private Sub botaoSalvar_Click_1(sender As System.Object, e As System.EventArgs) Handles botaoSalvar.Click
         Me.Close()
     End Sub
 

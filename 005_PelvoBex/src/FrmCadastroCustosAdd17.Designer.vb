@@ -25,7 +25,7 @@ Partial Class FrmCadastroCustosAdd17
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmCadastroCustosAdd17))
         Me.contentorGeral = New System.Windows.Forms.Panel()
         Me.contentorCentro = New System.Windows.Forms.Panel()
-        Me.BotaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.botaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.botaoGravar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.textoNumeroFactura = New System.Windows.Forms.RichTextBox()
@@ -70,7 +70,7 @@ Partial Class FrmCadastroCustosAdd17
         '
         'contentorCentro
         '
-        Me.contentorCentro.Controls.Add(Me.BotaoSalvar)
+        Me.contentorCentro.Controls.Add(Me.botaoSalvar)
         Me.contentorCentro.Controls.Add(Me.botaoGravar)
         Me.contentorCentro.Controls.Add(Me.Label1)
         Me.contentorCentro.Controls.Add(Me.textoNumeroFactura)
@@ -88,30 +88,30 @@ Partial Class FrmCadastroCustosAdd17
         Me.contentorCentro.Size = New System.Drawing.Size(518, 229)
         Me.contentorCentro.TabIndex = 2
         '
-        'BotaoSalvar
+        'botaoSalvar
         '
-        Me.BotaoSalvar.ActiveBorderThickness = 1
-        Me.BotaoSalvar.ActiveCornerRadius = 20
-        Me.BotaoSalvar.ActiveFillColor = System.Drawing.Color.Red
-        Me.BotaoSalvar.ActiveForecolor = System.Drawing.Color.White
-        Me.BotaoSalvar.ActiveLineColor = System.Drawing.Color.Red
-        Me.BotaoSalvar.BackColor = System.Drawing.Color.White
-        Me.BotaoSalvar.BackgroundImage = CType(resources.GetObject("BotaoSalvar.BackgroundImage"), System.Drawing.Image)
-        Me.BotaoSalvar.ButtonText = "Cancelar"
-        Me.BotaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BotaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BotaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.IdleBorderThickness = 1
-        Me.BotaoSalvar.IdleCornerRadius = 20
-        Me.BotaoSalvar.IdleFillColor = System.Drawing.Color.White
-        Me.BotaoSalvar.IdleForecolor = System.Drawing.Color.Red
-        Me.BotaoSalvar.IdleLineColor = System.Drawing.Color.Red
-        Me.BotaoSalvar.Location = New System.Drawing.Point(266, 192)
-        Me.BotaoSalvar.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
-        Me.BotaoSalvar.Name = "BotaoSalvar"
-        Me.BotaoSalvar.Size = New System.Drawing.Size(112, 42)
-        Me.BotaoSalvar.TabIndex = 369
-        Me.BotaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.botaoSalvar.ActiveBorderThickness = 1
+        Me.botaoSalvar.ActiveCornerRadius = 20
+        Me.botaoSalvar.ActiveFillColor = System.Drawing.Color.Red
+        Me.botaoSalvar.ActiveForecolor = System.Drawing.Color.White
+        Me.botaoSalvar.ActiveLineColor = System.Drawing.Color.Red
+        Me.botaoSalvar.BackColor = System.Drawing.Color.White
+        Me.botaoSalvar.BackgroundImage = CType(resources.GetObject("botaoSalvar.BackgroundImage"), System.Drawing.Image)
+        Me.botaoSalvar.ButtonText = "Cancelar"
+        Me.botaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.botaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.botaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.IdleBorderThickness = 1
+        Me.botaoSalvar.IdleCornerRadius = 20
+        Me.botaoSalvar.IdleFillColor = System.Drawing.Color.White
+        Me.botaoSalvar.IdleForecolor = System.Drawing.Color.Red
+        Me.botaoSalvar.IdleLineColor = System.Drawing.Color.Red
+        Me.botaoSalvar.Location = New System.Drawing.Point(266, 192)
+        Me.botaoSalvar.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.botaoSalvar.Name = "botaoSalvar"
+        Me.botaoSalvar.Size = New System.Drawing.Size(112, 42)
+        Me.botaoSalvar.TabIndex = 369
+        Me.botaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'botaoGravar
         '
@@ -377,6 +377,6 @@ Partial Class FrmCadastroCustosAdd17
     Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodapeQuantidadeNoLote As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents botaoGravar As Bunifu.Framework.UI.BunifuThinButton2
-    Friend WithEvents BotaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
+    Friend WithEvents botaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents Label5 As System.Windows.Forms.Label
 End Class

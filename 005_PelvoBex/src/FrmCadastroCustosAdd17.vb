@@ -127,9 +127,9 @@ Public Class FrmCadastroCustosAdd17
 
     End Sub
 
-    Private Sub BotaoSalvar_Click_1(
+    Private Sub botaoSalvar_Click_1(
         sender As System.Object,
-        e As System.EventArgs) Handles BotaoSalvar.Click
+        e As System.EventArgs) Handles botaoSalvar.Click
 
         Me.Close()
 

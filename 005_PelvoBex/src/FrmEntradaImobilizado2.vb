@@ -61,7 +61,7 @@ Public Class FrmEntradaImobilizado2
         rodapeCodigoFornecedor.Text = controler.BUSCAR_CODIGO_DE_UM_CLIENTE_POR_NOME(comboFornecedor.Text)
     End Sub
 
-    Private Sub BotaoSalvar_Click(sender As Object, e As EventArgs) Handles BotaoSalvar.Click
+    Private Sub botaoSalvar_Click(sender As Object, e As EventArgs) Handles botaoSalvar.Click
 
     End Sub
 

@@ -36,11 +36,11 @@ Public Class FrmEntradaSaidaJustifica
             rds.Value = (ListaDePonto)
             ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LegendaNaoHaRegisto.Visible = False
+            legendaNaoHaRegisto.Visible = False
         Else
             ReportViewer1.Visible = False
-            LegendaNaoHaRegisto.Visible = True
-            LegendaNaoHaRegisto.Dock = DockStyle.Fill
+            legendaNaoHaRegisto.Visible = True
+            legendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
     End Sub
 

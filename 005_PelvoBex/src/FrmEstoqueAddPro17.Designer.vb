@@ -130,7 +130,7 @@ Partial Class FrmEstoqueAddPro17
         Me.contentorTopoDesignacao = New System.Windows.Forms.Panel()
         Me.legendaProduto = New System.Windows.Forms.Label()
         Me.contentorTopoProdutos = New System.Windows.Forms.Panel()
-        Me.BotaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.botaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.botaoGravar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.rodapeExpira = New System.Windows.Forms.ToolStripStatusLabel()
         Me.contentorGeral.SuspendLayout()
@@ -1085,7 +1085,7 @@ Partial Class FrmEstoqueAddPro17
         '
         'contentorTopoProdutos
         '
-        Me.contentorTopoProdutos.Controls.Add(Me.BotaoSalvar)
+        Me.contentorTopoProdutos.Controls.Add(Me.botaoSalvar)
         Me.contentorTopoProdutos.Controls.Add(Me.botaoGravar)
         Me.contentorTopoProdutos.Dock = System.Windows.Forms.DockStyle.Left
         Me.contentorTopoProdutos.Location = New System.Drawing.Point(0, 0)
@@ -1093,30 +1093,30 @@ Partial Class FrmEstoqueAddPro17
         Me.contentorTopoProdutos.Size = New System.Drawing.Size(234, 51)
         Me.contentorTopoProdutos.TabIndex = 0
         '
-        'BotaoSalvar
+        'botaoSalvar
         '
-        Me.BotaoSalvar.ActiveBorderThickness = 1
-        Me.BotaoSalvar.ActiveCornerRadius = 20
-        Me.BotaoSalvar.ActiveFillColor = System.Drawing.Color.Red
-        Me.BotaoSalvar.ActiveForecolor = System.Drawing.Color.White
-        Me.BotaoSalvar.ActiveLineColor = System.Drawing.Color.Red
-        Me.BotaoSalvar.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.BotaoSalvar.BackgroundImage = CType(resources.GetObject("BotaoSalvar.BackgroundImage"), System.Drawing.Image)
-        Me.BotaoSalvar.ButtonText = "Cancelar"
-        Me.BotaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BotaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BotaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.IdleBorderThickness = 1
-        Me.BotaoSalvar.IdleCornerRadius = 20
-        Me.BotaoSalvar.IdleFillColor = System.Drawing.Color.White
-        Me.BotaoSalvar.IdleForecolor = System.Drawing.Color.Red
-        Me.BotaoSalvar.IdleLineColor = System.Drawing.Color.Red
-        Me.BotaoSalvar.Location = New System.Drawing.Point(6, 5)
-        Me.BotaoSalvar.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
-        Me.BotaoSalvar.Name = "BotaoSalvar"
-        Me.BotaoSalvar.Size = New System.Drawing.Size(91, 35)
-        Me.BotaoSalvar.TabIndex = 368
-        Me.BotaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.botaoSalvar.ActiveBorderThickness = 1
+        Me.botaoSalvar.ActiveCornerRadius = 20
+        Me.botaoSalvar.ActiveFillColor = System.Drawing.Color.Red
+        Me.botaoSalvar.ActiveForecolor = System.Drawing.Color.White
+        Me.botaoSalvar.ActiveLineColor = System.Drawing.Color.Red
+        Me.botaoSalvar.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.botaoSalvar.BackgroundImage = CType(resources.GetObject("botaoSalvar.BackgroundImage"), System.Drawing.Image)
+        Me.botaoSalvar.ButtonText = "Cancelar"
+        Me.botaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.botaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.botaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.IdleBorderThickness = 1
+        Me.botaoSalvar.IdleCornerRadius = 20
+        Me.botaoSalvar.IdleFillColor = System.Drawing.Color.White
+        Me.botaoSalvar.IdleForecolor = System.Drawing.Color.Red
+        Me.botaoSalvar.IdleLineColor = System.Drawing.Color.Red
+        Me.botaoSalvar.Location = New System.Drawing.Point(6, 5)
+        Me.botaoSalvar.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.botaoSalvar.Name = "botaoSalvar"
+        Me.botaoSalvar.Size = New System.Drawing.Size(91, 35)
+        Me.botaoSalvar.TabIndex = 368
+        Me.botaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'botaoGravar
         '
@@ -1209,7 +1209,7 @@ Partial Class FrmEstoqueAddPro17
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents itemExcluir As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents itemAddCusto As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BotaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
+    Friend WithEvents botaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents botaoGravar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents Rodape2 As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel

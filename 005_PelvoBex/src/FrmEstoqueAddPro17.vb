@@ -438,7 +438,7 @@ Public Class FrmEstoqueAddPro17
     ''' Cancel deletes the lot begun at load. The form has no control box, so Cancel and a
     ''' successful save are the only ways to close it.
     ''' </summary>
-    Private Sub BotaoSalvar_Click(sender As Object, e As EventArgs) Handles BotaoSalvar.Click
+    Private Sub botaoSalvar_Click(sender As Object, e As EventArgs) Handles botaoSalvar.Click
         Dim LOTE As String = rodapeCodigoLote.Text
         Dim RESULTADO_DE_ACTUALIZACAO_DO_ESTADO As Boolean = le.EXCLUIR_ESTE_LOTE(LOTE)
         If RESULTADO_DE_ACTUALIZACAO_DO_ESTADO Then

@@ -530,7 +530,7 @@ Public Class FrmEstoqueAddPro2
         adicionar_ou_excluir("+")
     End Sub
 
-    Private Sub BotaoSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaoSalvar.Click
+    Private Sub botaoSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoSalvar.Click
 
         Dim lote1 As String = rodapeCodigoLote.Text
         ' Deletes the lot created on load. If that fails the form stays open so the user can

@@ -48,7 +48,7 @@ Partial Class FrmPainelDeControloM1
         Me.contentorCentro = New System.Windows.Forms.Panel()
         Me.contentorSala = New System.Windows.Forms.Panel()
         Me.Panel5 = New System.Windows.Forms.Panel()
-        Me.LegendaTituloMenu = New System.Windows.Forms.Label()
+        Me.legendaTituloMenu = New System.Windows.Forms.Label()
         Me.contentorEsquerda = New System.Windows.Forms.Panel()
         Me.Panel8 = New System.Windows.Forms.Panel()
         Me.MenuArvore = New System.Windows.Forms.TreeView()
@@ -149,25 +149,25 @@ Partial Class FrmPainelDeControloM1
         'Panel5
         '
         Me.Panel5.BackColor = System.Drawing.Color.Gray
-        Me.Panel5.Controls.Add(Me.LegendaTituloMenu)
+        Me.Panel5.Controls.Add(Me.legendaTituloMenu)
         Me.Panel5.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel5.Location = New System.Drawing.Point(0, 0)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(875, 24)
         Me.Panel5.TabIndex = 1
         '
-        'LegendaTituloMenu
+        'legendaTituloMenu
         '
-        Me.LegendaTituloMenu.BackColor = System.Drawing.Color.Transparent
-        Me.LegendaTituloMenu.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.LegendaTituloMenu.Font = New System.Drawing.Font("Century Gothic", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LegendaTituloMenu.ForeColor = System.Drawing.Color.White
-        Me.LegendaTituloMenu.Location = New System.Drawing.Point(0, 0)
-        Me.LegendaTituloMenu.Name = "LegendaTituloMenu"
-        Me.LegendaTituloMenu.Size = New System.Drawing.Size(875, 24)
-        Me.LegendaTituloMenu.TabIndex = 0
-        Me.LegendaTituloMenu.Text = "TÍTULO DO MENU"
-        Me.LegendaTituloMenu.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.legendaTituloMenu.BackColor = System.Drawing.Color.Transparent
+        Me.legendaTituloMenu.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.legendaTituloMenu.Font = New System.Drawing.Font("Century Gothic", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.legendaTituloMenu.ForeColor = System.Drawing.Color.White
+        Me.legendaTituloMenu.Location = New System.Drawing.Point(0, 0)
+        Me.legendaTituloMenu.Name = "legendaTituloMenu"
+        Me.legendaTituloMenu.Size = New System.Drawing.Size(875, 24)
+        Me.legendaTituloMenu.TabIndex = 0
+        Me.legendaTituloMenu.Text = "TÍTULO DO MENU"
+        Me.legendaTituloMenu.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'contentorEsquerda
         '
@@ -537,7 +537,7 @@ Partial Class FrmPainelDeControloM1
     Friend WithEvents botaoSair As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
     Friend WithEvents botaoVoltar As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents LegendaTituloMenu As System.Windows.Forms.Label
+    Friend WithEvents legendaTituloMenu As System.Windows.Forms.Label
     Friend WithEvents Panel8 As System.Windows.Forms.Panel
     Friend WithEvents MenuArvore As System.Windows.Forms.TreeView
     Friend WithEvents Panel7 As System.Windows.Forms.Panel

@@ -124,7 +124,7 @@ Public Class FrmPainelDeControloM1
         contentorSala.Controls.Clear()
         contentorSala.Controls.Add(Carregar)
         ' The treasury and HR pages set the title label. Other pages leave it as it was.
-        LegendaTituloMenu.Text = "CONFIGURAÇÕES DE TESOURARIA"
+        legendaTituloMenu.Text = "CONFIGURAÇÕES DE TESOURARIA"
     End Sub
 
     Private Sub IR_PARA_RECURSOS_HUMANOS()
@@ -132,7 +132,7 @@ Public Class FrmPainelDeControloM1
         Carregar.Dock = DockStyle.Fill
         contentorSala.Controls.Clear()
         contentorSala.Controls.Add(Carregar)
-        LegendaTituloMenu.Text = "CONFIGURAÇÕES DE RECURSOS HUMANOS"
+        legendaTituloMenu.Text = "CONFIGURAÇÕES DE RECURSOS HUMANOS"
     End Sub
 
     ''' <summary>

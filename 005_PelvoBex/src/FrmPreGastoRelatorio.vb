@@ -29,13 +29,13 @@ Public Class FrmPreGastoRelatorio
             ReportViewer1.RefreshReport()
 
             ReportViewer1.Visible = True
-            LegendaNaoHaRegisto.Visible = False
+            legendaNaoHaRegisto.Visible = False
         Else
             MessageBox.Show("Não há registos de entrada/saída")
             ReportViewer1.Visible = False
-            LegendaNaoHaRegisto.Visible = True
+            legendaNaoHaRegisto.Visible = True
             ' The notice fills the space the hidden viewer leaves.
-            LegendaNaoHaRegisto.Dock = DockStyle.Fill
+            legendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
     End Sub
     

@@ -23,7 +23,7 @@ Partial Class Frt17FichaHospede
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.ReportViewer1 = New Microsoft.Reporting.WinForms.ReportViewer()
-        Me.LegendaNaoHaRegisto = New System.Windows.Forms.Label()
+        Me.legendaNaoHaRegisto = New System.Windows.Forms.Label()
         Me.rodape = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeModelo = New System.Windows.Forms.ToolStripStatusLabel()
@@ -40,16 +40,16 @@ Partial Class Frt17FichaHospede
         Me.ReportViewer1.Size = New System.Drawing.Size(800, 528)
         Me.ReportViewer1.TabIndex = 0
         '
-        'LegendaNaoHaRegisto
+        'legendaNaoHaRegisto
         '
-        Me.LegendaNaoHaRegisto.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.LegendaNaoHaRegisto.Font = New System.Drawing.Font("Century Gothic", 20.0!)
-        Me.LegendaNaoHaRegisto.ForeColor = System.Drawing.Color.Red
-        Me.LegendaNaoHaRegisto.Name = "LegendaNaoHaRegisto"
-        Me.LegendaNaoHaRegisto.TabIndex = 1
-        Me.LegendaNaoHaRegisto.Text = "O HÓSPEDE NÃO TEM COMPRAS NESTA OCUPAÇÃO"
-        Me.LegendaNaoHaRegisto.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.LegendaNaoHaRegisto.Visible = False
+        Me.legendaNaoHaRegisto.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.legendaNaoHaRegisto.Font = New System.Drawing.Font("Century Gothic", 20.0!)
+        Me.legendaNaoHaRegisto.ForeColor = System.Drawing.Color.Red
+        Me.legendaNaoHaRegisto.Name = "legendaNaoHaRegisto"
+        Me.legendaNaoHaRegisto.TabIndex = 1
+        Me.legendaNaoHaRegisto.Text = "O HÓSPEDE NÃO TEM COMPRAS NESTA OCUPAÇÃO"
+        Me.legendaNaoHaRegisto.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.legendaNaoHaRegisto.Visible = False
         '
         'rodape
         '
@@ -84,7 +84,7 @@ Partial Class Frt17FichaHospede
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(800, 550)
-        Me.Controls.Add(Me.LegendaNaoHaRegisto)
+        Me.Controls.Add(Me.legendaNaoHaRegisto)
         Me.Controls.Add(Me.ReportViewer1)
         Me.Controls.Add(Me.rodape)
         Me.Font = New System.Drawing.Font("Century Gothic", 9.0!)
@@ -99,7 +99,7 @@ Partial Class Frt17FichaHospede
     End Sub
 
     Friend WithEvents ReportViewer1 As Microsoft.Reporting.WinForms.ReportViewer
-    Friend WithEvents LegendaNaoHaRegisto As System.Windows.Forms.Label
+    Friend WithEvents legendaNaoHaRegisto As System.Windows.Forms.Label
     Friend WithEvents rodape As System.Windows.Forms.StatusStrip
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodapeModelo As System.Windows.Forms.ToolStripStatusLabel

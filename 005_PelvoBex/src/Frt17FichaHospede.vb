@@ -17,10 +17,10 @@ Public Class Frt17FichaHospede
             ReportViewer1.LocalReport.DataSources.Add(New ReportDataSource("DsFichaHospede" & rodapeModelo.Text, Compras))
             ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LegendaNaoHaRegisto.Visible = False
+            legendaNaoHaRegisto.Visible = False
         Else
             ReportViewer1.Visible = False
-            LegendaNaoHaRegisto.Visible = True
+            legendaNaoHaRegisto.Visible = True
         End If
     End Sub
 

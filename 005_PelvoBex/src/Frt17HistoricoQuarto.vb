@@ -36,12 +36,12 @@ Public Class Frt17HistoricoQuarto
             rptDS.Value = ConsultarUnico
             Me.ReportViewer1.RefreshReport()
             Me.ReportViewer1.Visible = True
-            Me.LegendaNaoHaRegisto.Visible = False
+            Me.legendaNaoHaRegisto.Visible = False
         Else
-            Me.LegendaNaoHaRegisto.Text = "Não há histórico pata presentar, no periodo seleccionado!"
+            Me.legendaNaoHaRegisto.Text = "Não há histórico pata presentar, no periodo seleccionado!"
             Me.ReportViewer1.Visible = False
-            Me.LegendaNaoHaRegisto.Visible = True
-            LegendaNaoHaRegisto.Dock = DockStyle.Fill
+            Me.legendaNaoHaRegisto.Visible = True
+            legendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
 
     End Sub

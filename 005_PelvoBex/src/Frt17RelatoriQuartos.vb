@@ -41,12 +41,12 @@ Public Class Frt17RelatoriQuartos
             ReportViewer1.RefreshReport()
 
             ReportViewer1.Visible = True
-            LegendaNaoHaRegisto.Visible = False
+            legendaNaoHaRegisto.Visible = False
         Else
             MessageBox.Show("Não há registos para apresentar!")
             ReportViewer1.Visible = False
-            LegendaNaoHaRegisto.Visible = True
-            LegendaNaoHaRegisto.Dock = DockStyle.Fill
+            legendaNaoHaRegisto.Visible = True
+            legendaNaoHaRegisto.Dock = DockStyle.Fill
 
         End If
 

@@ -26,7 +26,7 @@ Partial Class Frt17RelatorioReserva
         Me.ReportViewer1 = New Microsoft.Reporting.WinForms.ReportViewer()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Panel3 = New System.Windows.Forms.Panel()
-        Me.LegendaNaoHaRegisto = New System.Windows.Forms.Label()
+        Me.legendaNaoHaRegisto = New System.Windows.Forms.Label()
         Me.rodape = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeCodigoOrcamento = New System.Windows.Forms.ToolStripStatusLabel()
@@ -67,7 +67,7 @@ Partial Class Frt17RelatorioReserva
         '
         'Panel3
         '
-        Me.Panel3.Controls.Add(Me.LegendaNaoHaRegisto)
+        Me.Panel3.Controls.Add(Me.legendaNaoHaRegisto)
         Me.Panel3.Controls.Add(Me.rodape)
         Me.Panel3.Controls.Add(Me.ReportViewer1)
         Me.Panel3.Dock = System.Windows.Forms.DockStyle.Fill
@@ -76,17 +76,17 @@ Partial Class Frt17RelatorioReserva
         Me.Panel3.Size = New System.Drawing.Size(560, 316)
         Me.Panel3.TabIndex = 5
         '
-        'LegendaNaoHaRegisto
+        'legendaNaoHaRegisto
         '
-        Me.LegendaNaoHaRegisto.Font = New System.Drawing.Font("Century Gothic", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LegendaNaoHaRegisto.ForeColor = System.Drawing.Color.Red
-        Me.LegendaNaoHaRegisto.Location = New System.Drawing.Point(64, 86)
-        Me.LegendaNaoHaRegisto.Name = "LegendaNaoHaRegisto"
-        Me.LegendaNaoHaRegisto.Size = New System.Drawing.Size(211, 95)
-        Me.LegendaNaoHaRegisto.TabIndex = 2
-        Me.LegendaNaoHaRegisto.Text = "NÃO HÁ REGISTOS DE ENTRADA/SAÍDAS"
-        Me.LegendaNaoHaRegisto.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.LegendaNaoHaRegisto.Visible = False
+        Me.legendaNaoHaRegisto.Font = New System.Drawing.Font("Century Gothic", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.legendaNaoHaRegisto.ForeColor = System.Drawing.Color.Red
+        Me.legendaNaoHaRegisto.Location = New System.Drawing.Point(64, 86)
+        Me.legendaNaoHaRegisto.Name = "legendaNaoHaRegisto"
+        Me.legendaNaoHaRegisto.Size = New System.Drawing.Size(211, 95)
+        Me.legendaNaoHaRegisto.TabIndex = 2
+        Me.legendaNaoHaRegisto.Text = "NÃO HÁ REGISTOS DE ENTRADA/SAÍDAS"
+        Me.legendaNaoHaRegisto.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.legendaNaoHaRegisto.Visible = False
         '
         'rodape
         '
@@ -234,7 +234,7 @@ Partial Class Frt17RelatorioReserva
     End Sub
     Friend WithEvents ReportViewer1 As Microsoft.Reporting.WinForms.ReportViewer
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents LegendaNaoHaRegisto As System.Windows.Forms.Label
+    Friend WithEvents legendaNaoHaRegisto As System.Windows.Forms.Label
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents rodape As System.Windows.Forms.StatusStrip
     Friend WithEvents Panel2 As System.Windows.Forms.Panel

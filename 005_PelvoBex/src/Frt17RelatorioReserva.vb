@@ -41,13 +41,13 @@ Public Class Frt17RelatorioReserva
             dataSource.Value = COLECÇÔES
             ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LegendaNaoHaRegisto.Visible = False
+            legendaNaoHaRegisto.Visible = False
         Else
             MessageBox.Show("Não há registos de entrada/saída")
             ReportViewer1.Visible = False
-            LegendaNaoHaRegisto.Visible = True
+            legendaNaoHaRegisto.Visible = True
             ' Fill lets the notice cover the space left by the hidden viewer.
-            LegendaNaoHaRegisto.Dock = DockStyle.Fill
+            legendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
 
     End Sub

@@ -40,13 +40,13 @@ Public Class Frt17VendaDeQuarto
 
             ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LegendaNaoHaRegisto.Visible = False
+            legendaNaoHaRegisto.Visible = False
         Else
             ' With no rows the viewer is hidden and the notice fills the panel instead.
-            LegendaNaoHaRegisto.Text = "Não há registos neste período!"
+            legendaNaoHaRegisto.Text = "Não há registos neste período!"
             ReportViewer1.Visible = False
-            LegendaNaoHaRegisto.Visible = True
-            LegendaNaoHaRegisto.Dock = DockStyle.Fill
+            legendaNaoHaRegisto.Visible = True
+            legendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
     End Sub
 #End Region

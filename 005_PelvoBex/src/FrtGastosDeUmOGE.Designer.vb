@@ -31,7 +31,7 @@ Partial Class FrtGastosDeUmOGE
         Me.rodapeCodigoOrcamento = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel3 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeCodigoCategoriaGasto = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.LegendaNaoHaRegisto = New System.Windows.Forms.Label()
+        Me.legendaNaoHaRegisto = New System.Windows.Forms.Label()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.Panel4 = New System.Windows.Forms.Panel()
         Me.selectorMundoColorido = New System.Windows.Forms.CheckBox()
@@ -65,7 +65,7 @@ Partial Class FrtGastosDeUmOGE
         'Panel3
         '
         Me.Panel3.Controls.Add(Me.rodape)
-        Me.Panel3.Controls.Add(Me.LegendaNaoHaRegisto)
+        Me.Panel3.Controls.Add(Me.legendaNaoHaRegisto)
         Me.Panel3.Controls.Add(Me.ReportViewer1)
         Me.Panel3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel3.Location = New System.Drawing.Point(144, 0)
@@ -106,17 +106,17 @@ Partial Class FrtGastosDeUmOGE
         Me.rodapeCodigoCategoriaGasto.Size = New System.Drawing.Size(39, 17)
         Me.rodapeCodigoCategoriaGasto.Text = "Todas"
         '
-        'LegendaNaoHaRegisto
+        'legendaNaoHaRegisto
         '
-        Me.LegendaNaoHaRegisto.Font = New System.Drawing.Font("Century Gothic", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LegendaNaoHaRegisto.ForeColor = System.Drawing.Color.Red
-        Me.LegendaNaoHaRegisto.Location = New System.Drawing.Point(27, 73)
-        Me.LegendaNaoHaRegisto.Name = "LegendaNaoHaRegisto"
-        Me.LegendaNaoHaRegisto.Size = New System.Drawing.Size(413, 246)
-        Me.LegendaNaoHaRegisto.TabIndex = 2
-        Me.LegendaNaoHaRegisto.Text = "NÃO HÁ REGISTOS DE ENTRADA/SAÍDAS"
-        Me.LegendaNaoHaRegisto.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.LegendaNaoHaRegisto.Visible = False
+        Me.legendaNaoHaRegisto.Font = New System.Drawing.Font("Century Gothic", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.legendaNaoHaRegisto.ForeColor = System.Drawing.Color.Red
+        Me.legendaNaoHaRegisto.Location = New System.Drawing.Point(27, 73)
+        Me.legendaNaoHaRegisto.Name = "legendaNaoHaRegisto"
+        Me.legendaNaoHaRegisto.Size = New System.Drawing.Size(413, 246)
+        Me.legendaNaoHaRegisto.TabIndex = 2
+        Me.legendaNaoHaRegisto.Text = "NÃO HÁ REGISTOS DE ENTRADA/SAÍDAS"
+        Me.legendaNaoHaRegisto.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.legendaNaoHaRegisto.Visible = False
         '
         'Panel2
         '
@@ -193,7 +193,7 @@ Partial Class FrtGastosDeUmOGE
     End Sub
     Friend WithEvents ReportViewer1 As Microsoft.Reporting.WinForms.ReportViewer
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents LegendaNaoHaRegisto As System.Windows.Forms.Label
+    Friend WithEvents legendaNaoHaRegisto As System.Windows.Forms.Label
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents botaoRecarregar As System.Windows.Forms.Button

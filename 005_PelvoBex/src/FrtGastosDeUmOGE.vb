@@ -35,12 +35,12 @@ Public Class FrtGastosDeUmOGE
             dataSorceReportPersonalizado.Value = conteudoDaImpressao
             ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LegendaNaoHaRegisto.Visible = False
+            legendaNaoHaRegisto.Visible = False
         Else
             ' With zero rows, the notice replaces the viewer and fills the panel.
             ReportViewer1.Visible = False
-            LegendaNaoHaRegisto.Visible = True
-            LegendaNaoHaRegisto.Dock = DockStyle.Fill
+            legendaNaoHaRegisto.Visible = True
+            legendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
     End Sub
 

@@ -33,12 +33,12 @@ Public Class FrtOrdemSaqueFicha
             datasource.Value = Data
             Me.ReportViewer1.RefreshReport()
             Me.ReportViewer1.Visible = True
-            Me.LegendaNaoHaRegisto.Visible = False
+            Me.legendaNaoHaRegisto.Visible = False
         Else
             MessageBox.Show("Não há registos de entrada/saída")
             Me.ReportViewer1.Visible = False
-            Me.LegendaNaoHaRegisto.Visible = True
-            Me.LegendaNaoHaRegisto.Dock = DockStyle.Fill
+            Me.legendaNaoHaRegisto.Visible = True
+            Me.legendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
 
     End Sub

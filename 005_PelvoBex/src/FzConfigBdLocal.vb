@@ -73,7 +73,7 @@ Public Class FzConfigBdLocal
     End Sub
 
 
-    Private Sub BotaoSalvar_Click(sender As Object, e As EventArgs) Handles BotaoSalvar.Click
+    Private Sub botaoSalvar_Click(sender As Object, e As EventArgs) Handles botaoSalvar.Click
         'metodo de Actualizar
         ACTUALIZAR()
     End Sub

@@ -32,7 +32,7 @@ Partial Class FzConfigCtblGeral
         Me.panelCentral = New System.Windows.Forms.Panel()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.panelRodape = New System.Windows.Forms.Panel()
-        Me.BotaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.botaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.BunifuSeparator1 = New Bunifu.Framework.UI.BunifuSeparator()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -109,7 +109,7 @@ Partial Class FzConfigCtblGeral
         'panelRodape
         '
         Me.panelRodape.BackColor = System.Drawing.Color.White
-        Me.panelRodape.Controls.Add(Me.BotaoSalvar)
+        Me.panelRodape.Controls.Add(Me.botaoSalvar)
         Me.panelRodape.Controls.Add(Me.BunifuSeparator1)
         Me.panelRodape.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.panelRodape.Location = New System.Drawing.Point(0, 277)
@@ -117,31 +117,31 @@ Partial Class FzConfigCtblGeral
         Me.panelRodape.Size = New System.Drawing.Size(901, 57)
         Me.panelRodape.TabIndex = 99
         '
-        'BotaoSalvar
+        'botaoSalvar
         '
-        Me.BotaoSalvar.ActiveBorderThickness = 1
-        Me.BotaoSalvar.ActiveCornerRadius = 20
-        Me.BotaoSalvar.ActiveFillColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.ActiveForecolor = System.Drawing.Color.White
-        Me.BotaoSalvar.ActiveLineColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.BackColor = System.Drawing.Color.White
-        Me.BotaoSalvar.BackgroundImage = CType(resources.GetObject("BotaoSalvar.BackgroundImage"), System.Drawing.Image)
-        Me.BotaoSalvar.ButtonText = "Gravas as alterações"
-        Me.BotaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BotaoSalvar.Dock = System.Windows.Forms.DockStyle.Right
-        Me.BotaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BotaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.IdleBorderThickness = 1
-        Me.BotaoSalvar.IdleCornerRadius = 20
-        Me.BotaoSalvar.IdleFillColor = System.Drawing.Color.White
-        Me.BotaoSalvar.IdleForecolor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.IdleLineColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.Location = New System.Drawing.Point(676, 10)
-        Me.BotaoSalvar.Margin = New System.Windows.Forms.Padding(5)
-        Me.BotaoSalvar.Name = "BotaoSalvar"
-        Me.BotaoSalvar.Size = New System.Drawing.Size(225, 47)
-        Me.BotaoSalvar.TabIndex = 3
-        Me.BotaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.botaoSalvar.ActiveBorderThickness = 1
+        Me.botaoSalvar.ActiveCornerRadius = 20
+        Me.botaoSalvar.ActiveFillColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.ActiveForecolor = System.Drawing.Color.White
+        Me.botaoSalvar.ActiveLineColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.BackColor = System.Drawing.Color.White
+        Me.botaoSalvar.BackgroundImage = CType(resources.GetObject("botaoSalvar.BackgroundImage"), System.Drawing.Image)
+        Me.botaoSalvar.ButtonText = "Gravas as alterações"
+        Me.botaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.botaoSalvar.Dock = System.Windows.Forms.DockStyle.Right
+        Me.botaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.botaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.IdleBorderThickness = 1
+        Me.botaoSalvar.IdleCornerRadius = 20
+        Me.botaoSalvar.IdleFillColor = System.Drawing.Color.White
+        Me.botaoSalvar.IdleForecolor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.IdleLineColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.Location = New System.Drawing.Point(676, 10)
+        Me.botaoSalvar.Margin = New System.Windows.Forms.Padding(5)
+        Me.botaoSalvar.Name = "botaoSalvar"
+        Me.botaoSalvar.Size = New System.Drawing.Size(225, 47)
+        Me.botaoSalvar.TabIndex = 3
+        Me.botaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'BunifuSeparator1
         '
@@ -228,7 +228,7 @@ Partial Class FzConfigCtblGeral
     Friend WithEvents SemOAssistenteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BunifuSeparator1 As Bunifu.Framework.UI.BunifuSeparator
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents BotaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
+    Friend WithEvents botaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents selectorLancarPsNoPGC As System.Windows.Forms.CheckBox
     Friend WithEvents selectorLancarVendaNoPGC As System.Windows.Forms.CheckBox

@@ -33,7 +33,7 @@ Public Class FzConfigCtblGeral
     Private Sub Fz01ConfiguracoesRH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BUSCAR_CONSTANTES_DO_ESTADOVALORES()
     End Sub
-    Private Sub BotaoSalvar_Click(sender As System.Object, e As System.EventArgs) Handles BotaoSalvar.Click
+    Private Sub botaoSalvar_Click(sender As System.Object, e As System.EventArgs) Handles botaoSalvar.Click
         ACTUALIZAR()
     End Sub
 End Class

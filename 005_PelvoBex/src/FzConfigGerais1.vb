@@ -106,7 +106,7 @@ Public Class FzConfigGerais1
         BUSCAR_CONSTANTES_DO_ESTADOVALORES()
     End Sub
 
-    Private Sub BotaoSalvar_Click(sender As Object, e As EventArgs) Handles BotaoSalvar.Click
+    Private Sub botaoSalvar_Click(sender As Object, e As EventArgs) Handles botaoSalvar.Click
         ACTUALIZAR()
     End Sub
 

@@ -105,7 +105,7 @@ Partial Class FzConfigSIGENATICAS
         Me.selectorEdicao = New System.Windows.Forms.CheckBox()
         Me.LinkLabel3 = New System.Windows.Forms.LinkLabel()
         Me.LinkLabel4 = New System.Windows.Forms.LinkLabel()
-        Me.BotaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.botaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.BunifuSeparator1 = New Bunifu.Framework.UI.BunifuSeparator()
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
         Me.Panel2 = New System.Windows.Forms.Panel()
@@ -924,7 +924,7 @@ Partial Class FzConfigSIGENATICAS
         Me.panelRodape.Controls.Add(Me.selectorEdicao)
         Me.panelRodape.Controls.Add(Me.LinkLabel3)
         Me.panelRodape.Controls.Add(Me.LinkLabel4)
-        Me.panelRodape.Controls.Add(Me.BotaoSalvar)
+        Me.panelRodape.Controls.Add(Me.botaoSalvar)
         Me.panelRodape.Controls.Add(Me.BunifuSeparator1)
         Me.panelRodape.Controls.Add(Me.LinkLabel1)
         Me.panelRodape.Dock = System.Windows.Forms.DockStyle.Bottom
@@ -983,31 +983,31 @@ Partial Class FzConfigSIGENATICAS
         Me.LinkLabel4.TabStop = True
         Me.LinkLabel4.Text = "Gerir Moedas"
         '
-        'BotaoSalvar
+        'botaoSalvar
         '
-        Me.BotaoSalvar.ActiveBorderThickness = 1
-        Me.BotaoSalvar.ActiveCornerRadius = 20
-        Me.BotaoSalvar.ActiveFillColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.ActiveForecolor = System.Drawing.Color.White
-        Me.BotaoSalvar.ActiveLineColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.BackColor = System.Drawing.Color.White
-        Me.BotaoSalvar.BackgroundImage = CType(resources.GetObject("BotaoSalvar.BackgroundImage"), System.Drawing.Image)
-        Me.BotaoSalvar.ButtonText = "Gravas as alterações"
-        Me.BotaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BotaoSalvar.Dock = System.Windows.Forms.DockStyle.Right
-        Me.BotaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BotaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.IdleBorderThickness = 1
-        Me.BotaoSalvar.IdleCornerRadius = 20
-        Me.BotaoSalvar.IdleFillColor = System.Drawing.Color.White
-        Me.BotaoSalvar.IdleForecolor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.IdleLineColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.Location = New System.Drawing.Point(793, 10)
-        Me.BotaoSalvar.Margin = New System.Windows.Forms.Padding(5)
-        Me.BotaoSalvar.Name = "BotaoSalvar"
-        Me.BotaoSalvar.Size = New System.Drawing.Size(199, 54)
-        Me.BotaoSalvar.TabIndex = 3
-        Me.BotaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.botaoSalvar.ActiveBorderThickness = 1
+        Me.botaoSalvar.ActiveCornerRadius = 20
+        Me.botaoSalvar.ActiveFillColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.ActiveForecolor = System.Drawing.Color.White
+        Me.botaoSalvar.ActiveLineColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.BackColor = System.Drawing.Color.White
+        Me.botaoSalvar.BackgroundImage = CType(resources.GetObject("botaoSalvar.BackgroundImage"), System.Drawing.Image)
+        Me.botaoSalvar.ButtonText = "Gravas as alterações"
+        Me.botaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.botaoSalvar.Dock = System.Windows.Forms.DockStyle.Right
+        Me.botaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.botaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.IdleBorderThickness = 1
+        Me.botaoSalvar.IdleCornerRadius = 20
+        Me.botaoSalvar.IdleFillColor = System.Drawing.Color.White
+        Me.botaoSalvar.IdleForecolor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.IdleLineColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.Location = New System.Drawing.Point(793, 10)
+        Me.botaoSalvar.Margin = New System.Windows.Forms.Padding(5)
+        Me.botaoSalvar.Name = "botaoSalvar"
+        Me.botaoSalvar.Size = New System.Drawing.Size(199, 54)
+        Me.botaoSalvar.TabIndex = 3
+        Me.botaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'BunifuSeparator1
         '
@@ -1095,7 +1095,7 @@ Partial Class FzConfigSIGENATICAS
     Friend WithEvents ComAssistenteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SemOAssistenteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BunifuSeparator1 As Bunifu.Framework.UI.BunifuSeparator
-    Friend WithEvents BotaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
+    Friend WithEvents botaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents selectorEstamosEmTeste As System.Windows.Forms.CheckBox
     Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
     Friend WithEvents Label1 As System.Windows.Forms.Label

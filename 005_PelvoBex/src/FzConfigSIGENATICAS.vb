@@ -105,7 +105,7 @@ Public Class FzConfigSIGENATICAS
         BUSCAR_CONSTANTES_DO_ESTADOVALORES()
         BUSCAR_DADOS_LOCAIS()
     End Sub
-    Private Sub BotaoSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaoSalvar.Click
+    Private Sub botaoSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoSalvar.Click
         ACTUALIZAR()
     End Sub
     Private Sub LinkLabel4_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked

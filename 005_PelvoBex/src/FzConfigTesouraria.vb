@@ -74,7 +74,7 @@ Public Class FzConfigTesouraria
     End Sub
 
 
-    Private Sub BotaoSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BotaoSalvar.Click
+    Private Sub botaoSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoSalvar.Click
         ACTUALIZAR()
     End Sub
 

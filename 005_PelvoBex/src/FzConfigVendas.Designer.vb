@@ -9,7 +9,7 @@ Partial Class FzConfigVendas
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FzConfigVendas))
         Me.panelSala = New System.Windows.Forms.Panel()
-        Me.BotaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.botaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.panelCasa = New System.Windows.Forms.Panel()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
@@ -205,38 +205,38 @@ Partial Class FzConfigVendas
         'panelSala
         '
         Me.panelSala.BackColor = System.Drawing.Color.White
-        Me.panelSala.Controls.Add(Me.BotaoSalvar)
+        Me.panelSala.Controls.Add(Me.botaoSalvar)
         Me.panelSala.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.panelSala.Location = New System.Drawing.Point(0, 616)
         Me.panelSala.Name = "panelSala"
         Me.panelSala.Size = New System.Drawing.Size(1051, 57)
         Me.panelSala.TabIndex = 4
         '
-        'BotaoSalvar
+        'botaoSalvar
         '
-        Me.BotaoSalvar.ActiveBorderThickness = 1
-        Me.BotaoSalvar.ActiveCornerRadius = 20
-        Me.BotaoSalvar.ActiveFillColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.ActiveForecolor = System.Drawing.Color.White
-        Me.BotaoSalvar.ActiveLineColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.BackColor = System.Drawing.Color.White
-        Me.BotaoSalvar.BackgroundImage = CType(resources.GetObject("BotaoSalvar.BackgroundImage"), System.Drawing.Image)
-        Me.BotaoSalvar.ButtonText = "Gravas as alterações"
-        Me.BotaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BotaoSalvar.Dock = System.Windows.Forms.DockStyle.Right
-        Me.BotaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BotaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.IdleBorderThickness = 1
-        Me.BotaoSalvar.IdleCornerRadius = 20
-        Me.BotaoSalvar.IdleFillColor = System.Drawing.Color.White
-        Me.BotaoSalvar.IdleForecolor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.IdleLineColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.Location = New System.Drawing.Point(826, 0)
-        Me.BotaoSalvar.Margin = New System.Windows.Forms.Padding(5)
-        Me.BotaoSalvar.Name = "BotaoSalvar"
-        Me.BotaoSalvar.Size = New System.Drawing.Size(225, 57)
-        Me.BotaoSalvar.TabIndex = 49
-        Me.BotaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.botaoSalvar.ActiveBorderThickness = 1
+        Me.botaoSalvar.ActiveCornerRadius = 20
+        Me.botaoSalvar.ActiveFillColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.ActiveForecolor = System.Drawing.Color.White
+        Me.botaoSalvar.ActiveLineColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.BackColor = System.Drawing.Color.White
+        Me.botaoSalvar.BackgroundImage = CType(resources.GetObject("botaoSalvar.BackgroundImage"), System.Drawing.Image)
+        Me.botaoSalvar.ButtonText = "Gravas as alterações"
+        Me.botaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.botaoSalvar.Dock = System.Windows.Forms.DockStyle.Right
+        Me.botaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.botaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.IdleBorderThickness = 1
+        Me.botaoSalvar.IdleCornerRadius = 20
+        Me.botaoSalvar.IdleFillColor = System.Drawing.Color.White
+        Me.botaoSalvar.IdleForecolor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.IdleLineColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.Location = New System.Drawing.Point(826, 0)
+        Me.botaoSalvar.Margin = New System.Windows.Forms.Padding(5)
+        Me.botaoSalvar.Name = "botaoSalvar"
+        Me.botaoSalvar.Size = New System.Drawing.Size(225, 57)
+        Me.botaoSalvar.TabIndex = 49
+        Me.botaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'panelCasa
         '

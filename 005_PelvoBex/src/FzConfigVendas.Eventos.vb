@@ -147,7 +147,7 @@ Partial Public Class FzConfigVendas
     ''' <summary>
     ''' Saves the invoicing preferences from whatever the controls hold at the moment of the click.
     ''' </summary>
-    Private Sub BotaoSalvar_Click(sender As Object, e As EventArgs) Handles BotaoSalvar.Click
+    Private Sub botaoSalvar_Click(sender As Object, e As EventArgs) Handles botaoSalvar.Click
         ACTUALIZAR_PREFERENCIAS_DA_FACTURA_DE_VENDA()
     End Sub
 

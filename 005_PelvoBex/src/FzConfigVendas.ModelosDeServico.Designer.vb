@@ -33,7 +33,7 @@ Partial Class FzConfigVendas
     Friend WithEvents Label29 As System.Windows.Forms.Label
     Friend WithEvents comboTamanhoPP As System.Windows.Forms.ComboBox
     Friend WithEvents legendaComentarioPP As System.Windows.Forms.Label
-    Friend WithEvents BotaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
+    Friend WithEvents botaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
     Friend WithEvents botaoVerFRDeVendaServico As System.Windows.Forms.LinkLabel
     Friend WithEvents Label12 As System.Windows.Forms.Label

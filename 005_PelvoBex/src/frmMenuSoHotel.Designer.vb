@@ -57,7 +57,7 @@ Partial Class frmMenuSoHotel
         Me.rodapeEpEstaConfigurada = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel13 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeNomeDeUsuario = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.LegendaTituloMenu = New System.Windows.Forms.Panel()
+        Me.legendaTituloMenu = New System.Windows.Forms.Panel()
         Me.legendaCabecalho = New System.Windows.Forms.Label()
         Me.contentorEsquerda = New System.Windows.Forms.Panel()
         Me.menuCompleto = New System.Windows.Forms.ToolStrip()
@@ -131,7 +131,7 @@ Partial Class frmMenuSoHotel
         Me.contentorSala.SuspendLayout()
         Me.rodape4.SuspendLayout()
         Me.rodapeAccess.SuspendLayout()
-        Me.LegendaTituloMenu.SuspendLayout()
+        Me.legendaTituloMenu.SuspendLayout()
         Me.contentorEsquerda.SuspendLayout()
         Me.menuCompleto.SuspendLayout()
         Me.Panel2.SuspendLayout()
@@ -174,7 +174,7 @@ Partial Class frmMenuSoHotel
         '
         Me.contentorCentro.BackColor = System.Drawing.Color.Transparent
         Me.contentorCentro.Controls.Add(Me.contentorSala)
-        Me.contentorCentro.Controls.Add(Me.LegendaTituloMenu)
+        Me.contentorCentro.Controls.Add(Me.legendaTituloMenu)
         Me.contentorCentro.Dock = System.Windows.Forms.DockStyle.Fill
         Me.contentorCentro.Location = New System.Drawing.Point(159, 0)
         Me.contentorCentro.Name = "contentorCentro"
@@ -407,15 +407,15 @@ Partial Class frmMenuSoHotel
         Me.rodapeNomeDeUsuario.Size = New System.Drawing.Size(34, 17)
         Me.rodapeNomeDeUsuario.Text = "Vazio"
         '
-        'LegendaTituloMenu
+        'legendaTituloMenu
         '
-        Me.LegendaTituloMenu.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.LegendaTituloMenu.Controls.Add(Me.legendaCabecalho)
-        Me.LegendaTituloMenu.Dock = System.Windows.Forms.DockStyle.Top
-        Me.LegendaTituloMenu.Location = New System.Drawing.Point(0, 0)
-        Me.LegendaTituloMenu.Name = "LegendaTituloMenu"
-        Me.LegendaTituloMenu.Size = New System.Drawing.Size(1065, 28)
-        Me.LegendaTituloMenu.TabIndex = 1
+        Me.legendaTituloMenu.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.legendaTituloMenu.Controls.Add(Me.legendaCabecalho)
+        Me.legendaTituloMenu.Dock = System.Windows.Forms.DockStyle.Top
+        Me.legendaTituloMenu.Location = New System.Drawing.Point(0, 0)
+        Me.legendaTituloMenu.Name = "legendaTituloMenu"
+        Me.legendaTituloMenu.Size = New System.Drawing.Size(1065, 28)
+        Me.legendaTituloMenu.TabIndex = 1
         '
         'legendaCabecalho
         '
@@ -969,7 +969,7 @@ Partial Class frmMenuSoHotel
         Me.rodape4.PerformLayout()
         Me.rodapeAccess.ResumeLayout(False)
         Me.rodapeAccess.PerformLayout()
-        Me.LegendaTituloMenu.ResumeLayout(False)
+        Me.legendaTituloMenu.ResumeLayout(False)
         Me.contentorEsquerda.ResumeLayout(False)
         Me.contentorEsquerda.PerformLayout()
         Me.menuCompleto.ResumeLayout(False)
@@ -987,7 +987,7 @@ Partial Class frmMenuSoHotel
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents contentorGeral As System.Windows.Forms.Panel
     Friend WithEvents contentorCentro As System.Windows.Forms.Panel
-    Friend WithEvents LegendaTituloMenu As System.Windows.Forms.Panel
+    Friend WithEvents legendaTituloMenu As System.Windows.Forms.Panel
     Friend WithEvents contentorEsquerda As System.Windows.Forms.Panel
     Friend WithEvents menuCompleto As System.Windows.Forms.ToolStrip
     Friend WithEvents Panel2 As System.Windows.Forms.Panel

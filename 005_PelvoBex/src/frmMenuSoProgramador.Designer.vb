@@ -81,7 +81,7 @@ Partial Class frmMenuSoProgramador
         Me.GerirMunicípiosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GerirPaísesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.panelEsquerdaRodape = New System.Windows.Forms.Panel()
-        Me.BotaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
+        Me.botaoSalvar = New Bunifu.Framework.UI.BunifuThinButton2()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.Panel6 = New System.Windows.Forms.Panel()
         Me.legendTituloDaOpcao = New System.Windows.Forms.Label()
@@ -417,35 +417,35 @@ Partial Class frmMenuSoProgramador
         Me.GerirPaísesToolStripMenuItem.Text = "Gerir Países"
         'panelEsquerdaRodape
         Me.panelEsquerdaRodape.BackColor = System.Drawing.Color.White
-        Me.panelEsquerdaRodape.Controls.Add(Me.BotaoSalvar)
+        Me.panelEsquerdaRodape.Controls.Add(Me.botaoSalvar)
         Me.panelEsquerdaRodape.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.panelEsquerdaRodape.Location = New System.Drawing.Point(0, 476)
         Me.panelEsquerdaRodape.Name = "panelEsquerdaRodape"
         Me.panelEsquerdaRodape.Size = New System.Drawing.Size(221, 50)
         Me.panelEsquerdaRodape.TabIndex = 2
-        'BotaoSalvar
-        Me.BotaoSalvar.ActiveBorderThickness = 1
-        Me.BotaoSalvar.ActiveCornerRadius = 20
-        Me.BotaoSalvar.ActiveFillColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
-        Me.BotaoSalvar.ActiveForecolor = System.Drawing.Color.White
-        Me.BotaoSalvar.ActiveLineColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
-        Me.BotaoSalvar.BackColor = System.Drawing.Color.White
-        Me.BotaoSalvar.BackgroundImage = CType(resources.GetObject("BotaoSalvar.BackgroundImage"),System.Drawing.Image)
-        Me.BotaoSalvar.ButtonText = "Voltar"
-        Me.BotaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.BotaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
-        Me.BotaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
-        Me.BotaoSalvar.IdleBorderThickness = 1
-        Me.BotaoSalvar.IdleCornerRadius = 20
-        Me.BotaoSalvar.IdleFillColor = System.Drawing.Color.White
-        Me.BotaoSalvar.IdleForecolor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
-        Me.BotaoSalvar.IdleLineColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
-        Me.BotaoSalvar.Location = New System.Drawing.Point(5, 5)
-        Me.BotaoSalvar.Margin = New System.Windows.Forms.Padding(5)
-        Me.BotaoSalvar.Name = "BotaoSalvar"
-        Me.BotaoSalvar.Size = New System.Drawing.Size(125, 41)
-        Me.BotaoSalvar.TabIndex = 5
-        Me.BotaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        'botaoSalvar
+        Me.botaoSalvar.ActiveBorderThickness = 1
+        Me.botaoSalvar.ActiveCornerRadius = 20
+        Me.botaoSalvar.ActiveFillColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.botaoSalvar.ActiveForecolor = System.Drawing.Color.White
+        Me.botaoSalvar.ActiveLineColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.botaoSalvar.BackColor = System.Drawing.Color.White
+        Me.botaoSalvar.BackgroundImage = CType(resources.GetObject("botaoSalvar.BackgroundImage"),System.Drawing.Image)
+        Me.botaoSalvar.ButtonText = "Voltar"
+        Me.botaoSalvar.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.botaoSalvar.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
+        Me.botaoSalvar.ForeColor = System.Drawing.Color.SeaGreen
+        Me.botaoSalvar.IdleBorderThickness = 1
+        Me.botaoSalvar.IdleCornerRadius = 20
+        Me.botaoSalvar.IdleFillColor = System.Drawing.Color.White
+        Me.botaoSalvar.IdleForecolor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.botaoSalvar.IdleLineColor = System.Drawing.Color.FromArgb(CType(CType(255,Byte),Integer), CType(CType(128,Byte),Integer), CType(CType(0,Byte),Integer))
+        Me.botaoSalvar.Location = New System.Drawing.Point(5, 5)
+        Me.botaoSalvar.Margin = New System.Windows.Forms.Padding(5)
+        Me.botaoSalvar.Name = "botaoSalvar"
+        Me.botaoSalvar.Size = New System.Drawing.Size(125, 41)
+        Me.botaoSalvar.TabIndex = 5
+        Me.botaoSalvar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         'Panel2
         Me.Panel2.BackColor = System.Drawing.Color.Transparent
         Me.Panel2.Controls.Add(Me.Panel6)
@@ -556,7 +556,7 @@ End Sub
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
     Friend WithEvents menuCompleto As System.Windows.Forms.ToolStrip
-    Friend WithEvents BotaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
+    Friend WithEvents botaoSalvar As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents botaoVoltar As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator

@@ -37,14 +37,14 @@ Public Class frmMenuSoProgramador
     End Sub
 
     ''' <summary>
-    ''' The form has ControlBox off, so this button and BotaoSalvar are the ways to close it from
+    ''' The form has ControlBox off, so this button and botaoSalvar are the ways to close it from
     ''' the panel.
     ''' </summary>
     Private Sub botaoVoltar_Click(sender As Object, e As EventArgs) Handles botaoVoltar.Click
         Me.Close()
     End Sub
 
-    Private Sub BotaoSalvar_Click(sender As Object, e As EventArgs) Handles BotaoSalvar.Click
+    Private Sub botaoSalvar_Click(sender As Object, e As EventArgs) Handles botaoSalvar.Click
         Me.Close()
     End Sub
 

@@ -5,7 +5,7 @@ Partial Class frmMenuSoVendas
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents contentorGeral As System.Windows.Forms.Panel
     Friend WithEvents contentorCentro As System.Windows.Forms.Panel
-    Friend WithEvents LegendaTituloMenu As System.Windows.Forms.Panel
+    Friend WithEvents legendaTituloMenu As System.Windows.Forms.Panel
     Friend WithEvents contentorEsquerda As System.Windows.Forms.Panel
     Friend WithEvents menuCompleto As System.Windows.Forms.ToolStrip
     Friend WithEvents Panel2 As System.Windows.Forms.Panel

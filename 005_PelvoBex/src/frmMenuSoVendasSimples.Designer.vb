@@ -29,7 +29,7 @@ Partial Class frmMenuSoVendasSimples
         Me.contentorCentro = New System.Windows.Forms.Panel()
         Me.contentorSala = New System.Windows.Forms.Panel()
         Me.Panel5 = New System.Windows.Forms.Panel()
-        Me.LegendaTituloMenu = New System.Windows.Forms.Label()
+        Me.legendaTituloMenu = New System.Windows.Forms.Label()
         Me.contentorEsquerda = New System.Windows.Forms.Panel()
         Me.menuCompleto = New System.Windows.Forms.ToolStrip()
         Me.ToolStripSeparator10 = New System.Windows.Forms.ToolStripSeparator()
@@ -185,25 +185,25 @@ Partial Class frmMenuSoVendasSimples
         'Panel5
         '
         Me.Panel5.BackColor = System.Drawing.Color.Gray
-        Me.Panel5.Controls.Add(Me.LegendaTituloMenu)
+        Me.Panel5.Controls.Add(Me.legendaTituloMenu)
         Me.Panel5.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel5.Location = New System.Drawing.Point(0, 0)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(962, 24)
         Me.Panel5.TabIndex = 1
         '
-        'LegendaTituloMenu
+        'legendaTituloMenu
         '
-        Me.LegendaTituloMenu.BackColor = System.Drawing.Color.Transparent
-        Me.LegendaTituloMenu.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.LegendaTituloMenu.Font = New System.Drawing.Font("Century Gothic", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LegendaTituloMenu.ForeColor = System.Drawing.Color.White
-        Me.LegendaTituloMenu.Location = New System.Drawing.Point(0, 0)
-        Me.LegendaTituloMenu.Name = "LegendaTituloMenu"
-        Me.LegendaTituloMenu.Size = New System.Drawing.Size(962, 24)
-        Me.LegendaTituloMenu.TabIndex = 0
-        Me.LegendaTituloMenu.Text = "TÍTULO DO MENU"
-        Me.LegendaTituloMenu.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.legendaTituloMenu.BackColor = System.Drawing.Color.Transparent
+        Me.legendaTituloMenu.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.legendaTituloMenu.Font = New System.Drawing.Font("Century Gothic", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.legendaTituloMenu.ForeColor = System.Drawing.Color.White
+        Me.legendaTituloMenu.Location = New System.Drawing.Point(0, 0)
+        Me.legendaTituloMenu.Name = "legendaTituloMenu"
+        Me.legendaTituloMenu.Size = New System.Drawing.Size(962, 24)
+        Me.legendaTituloMenu.TabIndex = 0
+        Me.legendaTituloMenu.Text = "TÍTULO DO MENU"
+        Me.legendaTituloMenu.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'contentorEsquerda
         '
@@ -974,7 +974,7 @@ Partial Class frmMenuSoVendasSimples
     Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents LegendaTituloMenu As System.Windows.Forms.Label
+    Friend WithEvents legendaTituloMenu As System.Windows.Forms.Label
     Friend WithEvents ToolStripStatusLabel18 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodapeEpEstaConfigurada As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator

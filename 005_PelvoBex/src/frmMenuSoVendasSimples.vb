@@ -130,7 +130,7 @@ Partial Public Class frmMenuSoVendasSimples
         Dim Fz00PaginaInicialGeral1 As New Fz00PaginaInicialGeral
         Fz00PaginaInicialGeral1.Dock = DockStyle.Fill
         contentorSala.Controls.Add(Fz00PaginaInicialGeral1)
-        LegendaTituloMenu.Text = "INÍCIO"
+        legendaTituloMenu.Text = "INÍCIO"
     End Sub
 
 
@@ -139,7 +139,7 @@ Partial Public Class frmMenuSoVendasSimples
         Dim o As New Fz02MenuProdutos
         o.Dock = DockStyle.Fill
         contentorSala.Controls.Add(o)
-        LegendaTituloMenu.Text = "OS NOSSOS PRODUTOS"
+        legendaTituloMenu.Text = "OS NOSSOS PRODUTOS"
 
     End Sub
 
@@ -169,7 +169,7 @@ Partial Public Class frmMenuSoVendasSimples
         Dim o As New Fz03MenuVendaBrisalor
         o.Dock = DockStyle.Fill
         contentorSala.Controls.Add(o)
-        LegendaTituloMenu.Text = "PAINEL DE VENDAS"
+        legendaTituloMenu.Text = "PAINEL DE VENDAS"
     End Sub
 
     ''' <summary>
@@ -356,14 +356,14 @@ Partial Public Class frmMenuSoVendasSimples
         Dim o As New Fz03MenuProforma
         o.Dock = DockStyle.Fill
         contentorSala.Controls.Add(o)
-        LegendaTituloMenu.Text = "PRÓ-FORMAS"
+        legendaTituloMenu.Text = "PRÓ-FORMAS"
     End Sub
     Private Sub IR_PARA_MENU_VENDAS_ENCOMENDA()
         contentorSala.Controls.Clear()
         Dim o As New Fz03MenuEncomenda444
         o.Dock = DockStyle.Fill
         contentorSala.Controls.Add(o)
-        LegendaTituloMenu.Text = "ENCOMENDAS"
+        legendaTituloMenu.Text = "ENCOMENDAS"
 
     End Sub
     Private Sub IR_PARA_NOTA_DE_CREDITO()
@@ -371,7 +371,7 @@ Partial Public Class frmMenuSoVendasSimples
         Dim o As New Fz03MenuDocumentosNC
         o.Dock = DockStyle.Fill
         contentorSala.Controls.Add(o)
-        LegendaTituloMenu.Text = "NOTAS DE CRÉDITO"
+        legendaTituloMenu.Text = "NOTAS DE CRÉDITO"
     End Sub
 
     Private Sub IR_PARA_RECIBOS()
@@ -379,7 +379,7 @@ Partial Public Class frmMenuSoVendasSimples
         Dim o As New Fz03MenuRecibosProC
         o.Dock = DockStyle.Fill
         contentorSala.Controls.Add(o)
-        LegendaTituloMenu.Text = "RECIBOS EMITIDOS"
+        legendaTituloMenu.Text = "RECIBOS EMITIDOS"
     End Sub
 
     ''' <summary>

@@ -34,12 +34,12 @@ Public Class frmRelatorioGastosDia
             reportDataSource1.Value = MOVIMENTOS
             ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LegendaNaoHaRegisto.Visible = False
+            legendaNaoHaRegisto.Visible = False
         Else
             MessageBox.Show("Não há registos de entrada/saída")
             ReportViewer1.Visible = False
-            LegendaNaoHaRegisto.Visible = True
-            LegendaNaoHaRegisto.Dock = DockStyle.Fill
+            legendaNaoHaRegisto.Visible = True
+            legendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
     End Sub
     Private Sub INICIALIZAR_E_PREPARAR_AS_DATAS()

@@ -43,11 +43,11 @@ Public Class frmRelatorioGastosGeraisM1
             USAR_CoNjUnTo_DE_dados.Value = lista_documentos
             Me.ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LegendaNaoHaRegisto.Visible = False
+            legendaNaoHaRegisto.Visible = False
         Else
             ReportViewer1.Visible = False
-            LegendaNaoHaRegisto.Visible = True
-            LegendaNaoHaRegisto.Dock = DockStyle.Fill
+            legendaNaoHaRegisto.Visible = True
+            legendaNaoHaRegisto.Dock = DockStyle.Fill
 
         End If
 

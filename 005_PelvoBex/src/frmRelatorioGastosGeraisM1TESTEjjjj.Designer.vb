@@ -26,7 +26,7 @@ Partial Class frmRelatorioGastosGeraisM1TESTEjjjj
         Me.ReportViewer1 = New Microsoft.Reporting.WinForms.ReportViewer()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Panel3 = New System.Windows.Forms.Panel()
-        Me.LegendaNaoHaRegisto = New System.Windows.Forms.Label()
+        Me.legendaNaoHaRegisto = New System.Windows.Forms.Label()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.Panel4 = New System.Windows.Forms.Panel()
         Me.rodape = New System.Windows.Forms.StatusStrip()
@@ -61,7 +61,7 @@ Partial Class frmRelatorioGastosGeraisM1TESTEjjjj
         '
         'Panel3
         '
-        Me.Panel3.Controls.Add(Me.LegendaNaoHaRegisto)
+        Me.Panel3.Controls.Add(Me.legendaNaoHaRegisto)
         Me.Panel3.Controls.Add(Me.ReportViewer1)
         Me.Panel3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel3.Location = New System.Drawing.Point(123, 0)
@@ -69,17 +69,17 @@ Partial Class frmRelatorioGastosGeraisM1TESTEjjjj
         Me.Panel3.Size = New System.Drawing.Size(662, 347)
         Me.Panel3.TabIndex = 5
         '
-        'LegendaNaoHaRegisto
+        'legendaNaoHaRegisto
         '
-        Me.LegendaNaoHaRegisto.Font = New System.Drawing.Font("Century Gothic", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LegendaNaoHaRegisto.ForeColor = System.Drawing.Color.Red
-        Me.LegendaNaoHaRegisto.Location = New System.Drawing.Point(54, 90)
-        Me.LegendaNaoHaRegisto.Name = "LegendaNaoHaRegisto"
-        Me.LegendaNaoHaRegisto.Size = New System.Drawing.Size(550, 167)
-        Me.LegendaNaoHaRegisto.TabIndex = 2
-        Me.LegendaNaoHaRegisto.Text = "NÃO HÁ REGISTOS DE ENTRADA/SAÍDAS"
-        Me.LegendaNaoHaRegisto.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.LegendaNaoHaRegisto.Visible = False
+        Me.legendaNaoHaRegisto.Font = New System.Drawing.Font("Century Gothic", 36.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.legendaNaoHaRegisto.ForeColor = System.Drawing.Color.Red
+        Me.legendaNaoHaRegisto.Location = New System.Drawing.Point(54, 90)
+        Me.legendaNaoHaRegisto.Name = "legendaNaoHaRegisto"
+        Me.legendaNaoHaRegisto.Size = New System.Drawing.Size(550, 167)
+        Me.legendaNaoHaRegisto.TabIndex = 2
+        Me.legendaNaoHaRegisto.Text = "NÃO HÁ REGISTOS DE ENTRADA/SAÍDAS"
+        Me.legendaNaoHaRegisto.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.legendaNaoHaRegisto.Visible = False
         '
         'Panel2
         '
@@ -164,7 +164,7 @@ Partial Class frmRelatorioGastosGeraisM1TESTEjjjj
     End Sub
     Friend WithEvents ReportViewer1 As Microsoft.Reporting.WinForms.ReportViewer
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents LegendaNaoHaRegisto As System.Windows.Forms.Label
+    Friend WithEvents legendaNaoHaRegisto As System.Windows.Forms.Label
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents botaoRecarregar As System.Windows.Forms.Button

@@ -36,11 +36,11 @@ Public Class frmRelatorioGastosGeraisM1TESTEjjjj
             rds.Value = listEntradaSaidaDiario
             ReportViewer1.RefreshReport()
             ReportViewer1.Visible = True
-            LegendaNaoHaRegisto.Visible = False
+            legendaNaoHaRegisto.Visible = False
         Else : ReportViewer1.Visible = False
-            LegendaNaoHaRegisto.Visible = True
+            legendaNaoHaRegisto.Visible = True
             ' Docking to fill lets the notice take the viewer's place.
-            LegendaNaoHaRegisto.Dock = DockStyle.Fill
+            legendaNaoHaRegisto.Dock = DockStyle.Fill
         End If
 
     End Sub
