@@ -70,7 +70,7 @@ Partial Class Frm17DefineTempo
     Me.rodapeCategoriaServico = New System.Windows.Forms.ToolStripStatusLabel()
     Me.StatusStrip2 = New System.Windows.Forms.StatusStrip()
     Me.ToolStripStatusLabel12 = New System.Windows.Forms.ToolStripStatusLabel()
-    Me.LEGENDAnOMEsERVICO = New System.Windows.Forms.ToolStripStatusLabel()
+    Me.legendaNomeServico = New System.Windows.Forms.ToolStripStatusLabel()
     Me.ToolStripStatusLabel16 = New System.Windows.Forms.ToolStripStatusLabel()
     Me.rodapePrecoBruto = New System.Windows.Forms.ToolStripStatusLabel()
     Me.ToolStripStatusLabel20 = New System.Windows.Forms.ToolStripStatusLabel()
@@ -588,7 +588,7 @@ Partial Class Frm17DefineTempo
     '
     'StatusStrip2
     '
-    Me.StatusStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel12, Me.LEGENDAnOMEsERVICO, Me.ToolStripStatusLabel16, Me.rodapePrecoBruto, Me.ToolStripStatusLabel20, Me.rodapePrecoUnitarioComDesconto, Me.ToolStripStatusLabel24, Me.rodapeDescontoUnitario, Me.ToolStripStatusLabel28, Me.rodapeEhProforma, Me.ToolStripStatusLabel31, Me.rodapeGarantia, Me.ToolStripStatusLabel11, Me.legendaQuantidade, Me.ToolStripStatusLabel4, Me.rodapeValorTotal})
+    Me.StatusStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel12, Me.legendaNomeServico, Me.ToolStripStatusLabel16, Me.rodapePrecoBruto, Me.ToolStripStatusLabel20, Me.rodapePrecoUnitarioComDesconto, Me.ToolStripStatusLabel24, Me.rodapeDescontoUnitario, Me.ToolStripStatusLabel28, Me.rodapeEhProforma, Me.ToolStripStatusLabel31, Me.rodapeGarantia, Me.ToolStripStatusLabel11, Me.legendaQuantidade, Me.ToolStripStatusLabel4, Me.rodapeValorTotal})
     Me.StatusStrip2.Location = New System.Drawing.Point(0, 135)
     Me.StatusStrip2.Name = "StatusStrip2"
     Me.StatusStrip2.Size = New System.Drawing.Size(807, 22)
@@ -602,13 +602,13 @@ Partial Class Frm17DefineTempo
     Me.ToolStripStatusLabel12.Size = New System.Drawing.Size(87, 17)
     Me.ToolStripStatusLabel12.Text = "Nome Serviço: "
     '
-    'LEGENDAnOMEsERVICO
+    'legendaNomeServico
     '
-    Me.LEGENDAnOMEsERVICO.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-    Me.LEGENDAnOMEsERVICO.ForeColor = System.Drawing.Color.Green
-    Me.LEGENDAnOMEsERVICO.Name = "LEGENDAnOMEsERVICO"
-    Me.LEGENDAnOMEsERVICO.Size = New System.Drawing.Size(36, 17)
-    Me.LEGENDAnOMEsERVICO.Text = "Vazio"
+    Me.legendaNomeServico.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.legendaNomeServico.ForeColor = System.Drawing.Color.Green
+    Me.legendaNomeServico.Name = "legendaNomeServico"
+    Me.legendaNomeServico.Size = New System.Drawing.Size(36, 17)
+    Me.legendaNomeServico.Text = "Vazio"
     '
     'ToolStripStatusLabel16
     '
@@ -940,7 +940,7 @@ Partial Class Frm17DefineTempo
   Friend WithEvents rodapeCategoriaServico As System.Windows.Forms.ToolStripStatusLabel
   Friend WithEvents StatusStrip2 As System.Windows.Forms.StatusStrip
   Friend WithEvents ToolStripStatusLabel12 As System.Windows.Forms.ToolStripStatusLabel
-  Friend WithEvents LEGENDAnOMEsERVICO As System.Windows.Forms.ToolStripStatusLabel
+  Friend WithEvents legendaNomeServico As System.Windows.Forms.ToolStripStatusLabel
   Friend WithEvents ToolStripStatusLabel16 As System.Windows.Forms.ToolStripStatusLabel
   Friend WithEvents rodapePrecoBruto As System.Windows.Forms.ToolStripStatusLabel
   Friend WithEvents ToolStripStatusLabel20 As System.Windows.Forms.ToolStripStatusLabel

@@ -137,7 +137,7 @@ Public Class Frm17DefineTempo
     Me.rodapeprecounitario.Text = esteServicoDeUmQuarto80.PrecoDeVenda
     Me.rodapePrecoBruto.Text = esteServicoDeUmQuarto80.PrecoDeVenda
     Me.legendaPrecoUnitario.Text = PrecoDeVendaASTRING
-    Me.LEGENDAnOMEsERVICO.Text = esteServicoDeUmQuarto80.NomServicoDoQuarto
+    Me.legendaNomeServico.Text = esteServicoDeUmQuarto80.NomServicoDoQuarto
     Me.rodapePrecoUnitarioComDesconto.Text = PrecoComDescontoComercialAPLICADO
     Me.rodapeDescontoUnitario.Text = descontoComercial  'EsteMontanteDeDescontoSeraMultiplicadoCom a quantidade quando for Visível..
 
@@ -203,10 +203,10 @@ Public Class Frm17DefineTempo
     ''
     ''INICIALIZAR VARIAVEIS COM OS VALORES SA COUTADA
     ''
-    If Me.rodapeCodigoServico.Text <> "Vazio" And Me.LEGENDAnOMEsERVICO.Text.Length > 0 Then
+    If Me.rodapeCodigoServico.Text <> "Vazio" And Me.legendaNomeServico.Text.Length > 0 Then
 
 
-      NomeDoEnsaio = Me.LEGENDAnOMEsERVICO.Text
+      NomeDoEnsaio = Me.legendaNomeServico.Text
       NumeroQuarto = Me.rodapeCodigoQuarto.Text
       CodigoServicoDoQuarto = Me.rodapeCodigoServicoDoQuarto.Text
       MinCodigoDoClienteDoQuarto = Me.rodapeCodigoCliente.Text

@@ -30,7 +30,7 @@ Partial Class Frm17Reserva
         Me.textoQuantidade2 = New System.Windows.Forms.NumericUpDown()
         Me.textoMinuto = New System.Windows.Forms.ComboBox()
         Me.textoHora = New System.Windows.Forms.ComboBox()
-        Me.LEGENDAhORAsAIDA = New System.Windows.Forms.Label()
+        Me.legendaHoraSaida = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.textoPreco = New System.Windows.Forms.TextBox()
         Me.Label4 = New System.Windows.Forms.Label()
@@ -86,7 +86,7 @@ Partial Class Frm17Reserva
         Me.Panel4.Controls.Add(Me.textoQuantidade2)
         Me.Panel4.Controls.Add(Me.textoMinuto)
         Me.Panel4.Controls.Add(Me.textoHora)
-        Me.Panel4.Controls.Add(Me.LEGENDAhORAsAIDA)
+        Me.Panel4.Controls.Add(Me.legendaHoraSaida)
         Me.Panel4.Controls.Add(Me.Label6)
         Me.Panel4.Controls.Add(Me.textoPreco)
         Me.Panel4.Controls.Add(Me.Label4)
@@ -188,16 +188,16 @@ Partial Class Frm17Reserva
         Me.textoHora.TabIndex = 411
         Me.textoHora.Text = "00"
         '
-        'LEGENDAhORAsAIDA
+        'legendaHoraSaida
         '
-        Me.LEGENDAhORAsAIDA.BackColor = System.Drawing.Color.Transparent
-        Me.LEGENDAhORAsAIDA.Font = New System.Drawing.Font("Century Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LEGENDAhORAsAIDA.Location = New System.Drawing.Point(12, 291)
-        Me.LEGENDAhORAsAIDA.Name = "LEGENDAhORAsAIDA"
-        Me.LEGENDAhORAsAIDA.Size = New System.Drawing.Size(566, 27)
-        Me.LEGENDAhORAsAIDA.TabIndex = 410
-        Me.LEGENDAhORAsAIDA.Text = "Adiantamento:"
-        Me.LEGENDAhORAsAIDA.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.legendaHoraSaida.BackColor = System.Drawing.Color.Transparent
+        Me.legendaHoraSaida.Font = New System.Drawing.Font("Century Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.legendaHoraSaida.Location = New System.Drawing.Point(12, 291)
+        Me.legendaHoraSaida.Name = "legendaHoraSaida"
+        Me.legendaHoraSaida.Size = New System.Drawing.Size(566, 27)
+        Me.legendaHoraSaida.TabIndex = 410
+        Me.legendaHoraSaida.Text = "Adiantamento:"
+        Me.legendaHoraSaida.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Label6
         '
@@ -501,6 +501,6 @@ Partial Class Frm17Reserva
     Friend WithEvents textoQuantidade2 As System.Windows.Forms.NumericUpDown
     Friend WithEvents botaoSair As Bunifu.Framework.UI.BunifuThinButton2
     Friend WithEvents botaoContinuar As Bunifu.Framework.UI.BunifuThinButton2
-    Friend WithEvents LEGENDAhORAsAIDA As System.Windows.Forms.Label
+    Friend WithEvents legendaHoraSaida As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
 End Class

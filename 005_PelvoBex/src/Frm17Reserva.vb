@@ -69,7 +69,7 @@ Public Class Frm17Reserva
         ' The dates are kept only as label text, and GRAVAR_RESERVA parses them back with CDate,
         ' so both conversions depend on the current culture.
         rodapedatahORAFim.Text = datafinalTotal
-        LEGENDAhORAsAIDA.Text = datafinalTotal
+        legendaHoraSaida.Text = datafinalTotal
 
 
     End Sub

@@ -205,8 +205,8 @@ Partial Class FrmQTelaDeVenda2021_FR
         Me.textoStockExistente = New System.Windows.Forms.Label()
         Me.ContentorProdutoPreco = New System.Windows.Forms.Panel()
         Me.textoPrecoUnitarioVisulizacao = New System.Windows.Forms.Label()
-        Me.ContentorProdutoNomeEaLERTA = New System.Windows.Forms.Panel()
-        Me.cONTENTORpRODUTOnOME = New System.Windows.Forms.Panel()
+        Me.ContentorProdutoNomeEAlerta = New System.Windows.Forms.Panel()
+        Me.ContentorProdutoNome = New System.Windows.Forms.Panel()
         Me.textoDescricaoProduto = New System.Windows.Forms.Label()
         Me.ContentorProdutoAlerta = New System.Windows.Forms.Panel()
         Me.indicadorMinimo = New System.Windows.Forms.PictureBox()
@@ -308,8 +308,8 @@ Partial Class FrmQTelaDeVenda2021_FR
         Me.ContentorProdutoObservacao.SuspendLayout()
         Me.ContentorProdutoEstoque.SuspendLayout()
         Me.ContentorProdutoPreco.SuspendLayout()
-        Me.ContentorProdutoNomeEaLERTA.SuspendLayout()
-        Me.cONTENTORpRODUTOnOME.SuspendLayout()
+        Me.ContentorProdutoNomeEAlerta.SuspendLayout()
+        Me.ContentorProdutoNome.SuspendLayout()
         Me.ContentorProdutoAlerta.SuspendLayout()
         CType(Me.indicadorMinimo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelTopProdutoCombo.SuspendLayout()
@@ -1676,7 +1676,7 @@ Partial Class FrmQTelaDeVenda2021_FR
         'ContentorProdutoDetalhes
         '
         Me.ContentorProdutoDetalhes.Controls.Add(Me.Panel4)
-        Me.ContentorProdutoDetalhes.Controls.Add(Me.ContentorProdutoNomeEaLERTA)
+        Me.ContentorProdutoDetalhes.Controls.Add(Me.ContentorProdutoNomeEAlerta)
         Me.ContentorProdutoDetalhes.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ContentorProdutoDetalhes.Location = New System.Drawing.Point(0, 0)
         Me.ContentorProdutoDetalhes.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
@@ -1766,28 +1766,28 @@ Partial Class FrmQTelaDeVenda2021_FR
         Me.textoPrecoUnitarioVisulizacao.Text = "----"
         Me.textoPrecoUnitarioVisulizacao.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'ContentorProdutoNomeEaLERTA
+        'ContentorProdutoNomeEAlerta
         '
-        Me.ContentorProdutoNomeEaLERTA.BackColor = System.Drawing.Color.Transparent
-        Me.ContentorProdutoNomeEaLERTA.Controls.Add(Me.cONTENTORpRODUTOnOME)
-        Me.ContentorProdutoNomeEaLERTA.Controls.Add(Me.ContentorProdutoAlerta)
-        Me.ContentorProdutoNomeEaLERTA.Dock = System.Windows.Forms.DockStyle.Top
-        Me.ContentorProdutoNomeEaLERTA.Location = New System.Drawing.Point(0, 0)
-        Me.ContentorProdutoNomeEaLERTA.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
-        Me.ContentorProdutoNomeEaLERTA.Name = "ContentorProdutoNomeEaLERTA"
-        Me.ContentorProdutoNomeEaLERTA.Size = New System.Drawing.Size(1436, 44)
-        Me.ContentorProdutoNomeEaLERTA.TabIndex = 1
+        Me.ContentorProdutoNomeEAlerta.BackColor = System.Drawing.Color.Transparent
+        Me.ContentorProdutoNomeEAlerta.Controls.Add(Me.ContentorProdutoNome)
+        Me.ContentorProdutoNomeEAlerta.Controls.Add(Me.ContentorProdutoAlerta)
+        Me.ContentorProdutoNomeEAlerta.Dock = System.Windows.Forms.DockStyle.Top
+        Me.ContentorProdutoNomeEAlerta.Location = New System.Drawing.Point(0, 0)
+        Me.ContentorProdutoNomeEAlerta.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
+        Me.ContentorProdutoNomeEAlerta.Name = "ContentorProdutoNomeEAlerta"
+        Me.ContentorProdutoNomeEAlerta.Size = New System.Drawing.Size(1436, 44)
+        Me.ContentorProdutoNomeEAlerta.TabIndex = 1
         '
-        'cONTENTORpRODUTOnOME
+        'ContentorProdutoNome
         '
-        Me.cONTENTORpRODUTOnOME.BackColor = System.Drawing.Color.Transparent
-        Me.cONTENTORpRODUTOnOME.Controls.Add(Me.textoDescricaoProduto)
-        Me.cONTENTORpRODUTOnOME.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.cONTENTORpRODUTOnOME.Location = New System.Drawing.Point(0, 0)
-        Me.cONTENTORpRODUTOnOME.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
-        Me.cONTENTORpRODUTOnOME.Name = "cONTENTORpRODUTOnOME"
-        Me.cONTENTORpRODUTOnOME.Size = New System.Drawing.Size(1373, 44)
-        Me.cONTENTORpRODUTOnOME.TabIndex = 2
+        Me.ContentorProdutoNome.BackColor = System.Drawing.Color.Transparent
+        Me.ContentorProdutoNome.Controls.Add(Me.textoDescricaoProduto)
+        Me.ContentorProdutoNome.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ContentorProdutoNome.Location = New System.Drawing.Point(0, 0)
+        Me.ContentorProdutoNome.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
+        Me.ContentorProdutoNome.Name = "ContentorProdutoNome"
+        Me.ContentorProdutoNome.Size = New System.Drawing.Size(1373, 44)
+        Me.ContentorProdutoNome.TabIndex = 2
         '
         'textoDescricaoProduto
         '
@@ -2832,8 +2832,8 @@ Partial Class FrmQTelaDeVenda2021_FR
         Me.ContentorProdutoObservacao.ResumeLayout(False)
         Me.ContentorProdutoEstoque.ResumeLayout(False)
         Me.ContentorProdutoPreco.ResumeLayout(False)
-        Me.ContentorProdutoNomeEaLERTA.ResumeLayout(False)
-        Me.cONTENTORpRODUTOnOME.ResumeLayout(False)
+        Me.ContentorProdutoNomeEAlerta.ResumeLayout(False)
+        Me.ContentorProdutoNome.ResumeLayout(False)
         Me.ContentorProdutoAlerta.ResumeLayout(False)
         CType(Me.indicadorMinimo, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelTopProdutoCombo.ResumeLayout(False)

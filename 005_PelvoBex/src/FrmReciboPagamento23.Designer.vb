@@ -41,7 +41,7 @@ Partial Class FrmReciboPagamento23
         Me.legendaValorTotal = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.legendaDescontoTotal = New System.Windows.Forms.Label()
-        Me.COMOmOEDA = New System.Windows.Forms.Label()
+        Me.comoMoeda = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.legendaValorResidual = New System.Windows.Forms.Label()
@@ -263,7 +263,7 @@ Partial Class FrmReciboPagamento23
         Me.GroupBox1.Controls.Add(Me.legendaValorTotal)
         Me.GroupBox1.Controls.Add(Me.Label8)
         Me.GroupBox1.Controls.Add(Me.legendaDescontoTotal)
-        Me.GroupBox1.Controls.Add(Me.COMOmOEDA)
+        Me.GroupBox1.Controls.Add(Me.comoMoeda)
         Me.GroupBox1.Controls.Add(Me.Label4)
         Me.GroupBox1.Controls.Add(Me.Label7)
         Me.GroupBox1.Controls.Add(Me.legendaValorResidual)
@@ -343,16 +343,16 @@ Partial Class FrmReciboPagamento23
         Me.legendaDescontoTotal.Text = "Vazio"
         Me.legendaDescontoTotal.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'COMOmOEDA
+        'comoMoeda
         '
-        Me.COMOmOEDA.BackColor = System.Drawing.Color.White
-        Me.COMOmOEDA.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.COMOmOEDA.Location = New System.Drawing.Point(151, 131)
-        Me.COMOmOEDA.Name = "COMOmOEDA"
-        Me.COMOmOEDA.Size = New System.Drawing.Size(350, 21)
-        Me.COMOmOEDA.TabIndex = 154
-        Me.COMOmOEDA.Text = "Vazio"
-        Me.COMOmOEDA.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.comoMoeda.BackColor = System.Drawing.Color.White
+        Me.comoMoeda.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.comoMoeda.Location = New System.Drawing.Point(151, 131)
+        Me.comoMoeda.Name = "comoMoeda"
+        Me.comoMoeda.Size = New System.Drawing.Size(350, 21)
+        Me.comoMoeda.TabIndex = 154
+        Me.comoMoeda.Text = "Vazio"
+        Me.comoMoeda.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Label4
         '
@@ -1020,7 +1020,7 @@ Partial Class FrmReciboPagamento23
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents botaoConfirmarSo As System.Windows.Forms.Button
     Friend WithEvents botaoAnular As System.Windows.Forms.Button
-    Friend WithEvents COMOmOEDA As System.Windows.Forms.Label
+    Friend WithEvents comoMoeda As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents legendaValorLiquido As System.Windows.Forms.Label

@@ -23,8 +23,8 @@ Partial Class FrmTelaDeVenda2021_NE
     Friend WithEvents ContentorProdutoEstoque As System.Windows.Forms.Panel
     Friend WithEvents ContentorProdutoPreco As System.Windows.Forms.Panel
     Friend WithEvents textoPrecoUnitarioVisulizacao As System.Windows.Forms.Label
-    Friend WithEvents ContentorProdutoNomeEaLERTA As System.Windows.Forms.Panel
-    Friend WithEvents cONTENTORpRODUTOnOME As System.Windows.Forms.Panel
+    Friend WithEvents ContentorProdutoNomeEAlerta As System.Windows.Forms.Panel
+    Friend WithEvents ContentorProdutoNome As System.Windows.Forms.Panel
     Friend WithEvents textoDescricaoProduto As System.Windows.Forms.Label
     Friend WithEvents ContentorProdutoAlerta As System.Windows.Forms.Panel
     Friend WithEvents indicadorMinimo As System.Windows.Forms.PictureBox

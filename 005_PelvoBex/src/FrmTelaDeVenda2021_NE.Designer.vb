@@ -195,8 +195,8 @@ Partial Class FrmTelaDeVenda2021_NE
         Me.textoStockExistente = New System.Windows.Forms.Label()
         Me.ContentorProdutoPreco = New System.Windows.Forms.Panel()
         Me.textoPrecoUnitarioVisulizacao = New System.Windows.Forms.Label()
-        Me.ContentorProdutoNomeEaLERTA = New System.Windows.Forms.Panel()
-        Me.cONTENTORpRODUTOnOME = New System.Windows.Forms.Panel()
+        Me.ContentorProdutoNomeEAlerta = New System.Windows.Forms.Panel()
+        Me.ContentorProdutoNome = New System.Windows.Forms.Panel()
         Me.textoDescricaoProduto = New System.Windows.Forms.Label()
         Me.ContentorProdutoAlerta = New System.Windows.Forms.Panel()
         Me.indicadorMinimo = New System.Windows.Forms.PictureBox()
@@ -295,8 +295,8 @@ Partial Class FrmTelaDeVenda2021_NE
         Me.Panel4.SuspendLayout()
         Me.ContentorProdutoEstoque.SuspendLayout()
         Me.ContentorProdutoPreco.SuspendLayout()
-        Me.ContentorProdutoNomeEaLERTA.SuspendLayout()
-        Me.cONTENTORpRODUTOnOME.SuspendLayout()
+        Me.ContentorProdutoNomeEAlerta.SuspendLayout()
+        Me.ContentorProdutoNome.SuspendLayout()
         Me.ContentorProdutoAlerta.SuspendLayout()
         CType(Me.indicadorMinimo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelTopProdutoCombo.SuspendLayout()
@@ -1581,7 +1581,7 @@ Partial Class FrmTelaDeVenda2021_NE
         'ContentorProdutoDetalhes
         '
         Me.ContentorProdutoDetalhes.Controls.Add(Me.Panel4)
-        Me.ContentorProdutoDetalhes.Controls.Add(Me.ContentorProdutoNomeEaLERTA)
+        Me.ContentorProdutoDetalhes.Controls.Add(Me.ContentorProdutoNomeEAlerta)
         Me.ContentorProdutoDetalhes.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ContentorProdutoDetalhes.Location = New System.Drawing.Point(0, 0)
         Me.ContentorProdutoDetalhes.Name = "ContentorProdutoDetalhes"
@@ -1652,26 +1652,26 @@ Partial Class FrmTelaDeVenda2021_NE
         Me.textoPrecoUnitarioVisulizacao.Text = "0.000.000.000,00 KZ"
         Me.textoPrecoUnitarioVisulizacao.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'ContentorProdutoNomeEaLERTA
+        'ContentorProdutoNomeEAlerta
         '
-        Me.ContentorProdutoNomeEaLERTA.BackColor = System.Drawing.Color.Transparent
-        Me.ContentorProdutoNomeEaLERTA.Controls.Add(Me.cONTENTORpRODUTOnOME)
-        Me.ContentorProdutoNomeEaLERTA.Controls.Add(Me.ContentorProdutoAlerta)
-        Me.ContentorProdutoNomeEaLERTA.Dock = System.Windows.Forms.DockStyle.Top
-        Me.ContentorProdutoNomeEaLERTA.Location = New System.Drawing.Point(0, 0)
-        Me.ContentorProdutoNomeEaLERTA.Name = "ContentorProdutoNomeEaLERTA"
-        Me.ContentorProdutoNomeEaLERTA.Size = New System.Drawing.Size(961, 36)
-        Me.ContentorProdutoNomeEaLERTA.TabIndex = 1
+        Me.ContentorProdutoNomeEAlerta.BackColor = System.Drawing.Color.Transparent
+        Me.ContentorProdutoNomeEAlerta.Controls.Add(Me.ContentorProdutoNome)
+        Me.ContentorProdutoNomeEAlerta.Controls.Add(Me.ContentorProdutoAlerta)
+        Me.ContentorProdutoNomeEAlerta.Dock = System.Windows.Forms.DockStyle.Top
+        Me.ContentorProdutoNomeEAlerta.Location = New System.Drawing.Point(0, 0)
+        Me.ContentorProdutoNomeEAlerta.Name = "ContentorProdutoNomeEAlerta"
+        Me.ContentorProdutoNomeEAlerta.Size = New System.Drawing.Size(961, 36)
+        Me.ContentorProdutoNomeEAlerta.TabIndex = 1
         '
-        'cONTENTORpRODUTOnOME
+        'ContentorProdutoNome
         '
-        Me.cONTENTORpRODUTOnOME.BackColor = System.Drawing.Color.Transparent
-        Me.cONTENTORpRODUTOnOME.Controls.Add(Me.textoDescricaoProduto)
-        Me.cONTENTORpRODUTOnOME.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.cONTENTORpRODUTOnOME.Location = New System.Drawing.Point(0, 0)
-        Me.cONTENTORpRODUTOnOME.Name = "cONTENTORpRODUTOnOME"
-        Me.cONTENTORpRODUTOnOME.Size = New System.Drawing.Size(914, 36)
-        Me.cONTENTORpRODUTOnOME.TabIndex = 2
+        Me.ContentorProdutoNome.BackColor = System.Drawing.Color.Transparent
+        Me.ContentorProdutoNome.Controls.Add(Me.textoDescricaoProduto)
+        Me.ContentorProdutoNome.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ContentorProdutoNome.Location = New System.Drawing.Point(0, 0)
+        Me.ContentorProdutoNome.Name = "ContentorProdutoNome"
+        Me.ContentorProdutoNome.Size = New System.Drawing.Size(914, 36)
+        Me.ContentorProdutoNome.TabIndex = 2
         '
         'textoDescricaoProduto
         '
@@ -2635,8 +2635,8 @@ Partial Class FrmTelaDeVenda2021_NE
         Me.Panel4.ResumeLayout(False)
         Me.ContentorProdutoEstoque.ResumeLayout(False)
         Me.ContentorProdutoPreco.ResumeLayout(False)
-        Me.ContentorProdutoNomeEaLERTA.ResumeLayout(False)
-        Me.cONTENTORpRODUTOnOME.ResumeLayout(False)
+        Me.ContentorProdutoNomeEAlerta.ResumeLayout(False)
+        Me.ContentorProdutoNome.ResumeLayout(False)
         Me.ContentorProdutoAlerta.ResumeLayout(False)
         CType(Me.indicadorMinimo, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelTopProdutoCombo.ResumeLayout(False)

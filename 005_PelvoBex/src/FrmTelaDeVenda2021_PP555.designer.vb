@@ -170,8 +170,8 @@ Partial Class FrmTelaDeVenda2021_PP555
         Me.textoStockExistente = New System.Windows.Forms.Label()
         Me.ContentorProdutoPreco = New System.Windows.Forms.Panel()
         Me.textoPrecoUnitarioVisulizacao = New System.Windows.Forms.Label()
-        Me.ContentorProdutoNomeEaLERTA = New System.Windows.Forms.Panel()
-        Me.cONTENTORpRODUTOnOME = New System.Windows.Forms.Panel()
+        Me.ContentorProdutoNomeEAlerta = New System.Windows.Forms.Panel()
+        Me.ContentorProdutoNome = New System.Windows.Forms.Panel()
         Me.textoDescricaoProduto = New System.Windows.Forms.Label()
         Me.ContentorProdutoAlerta = New System.Windows.Forms.Panel()
         Me.indicadorMinimo = New System.Windows.Forms.PictureBox()
@@ -259,8 +259,8 @@ Partial Class FrmTelaDeVenda2021_PP555
         Me.Panel4.SuspendLayout()
         Me.ContentorProdutoEstoque.SuspendLayout()
         Me.ContentorProdutoPreco.SuspendLayout()
-        Me.ContentorProdutoNomeEaLERTA.SuspendLayout()
-        Me.cONTENTORpRODUTOnOME.SuspendLayout()
+        Me.ContentorProdutoNomeEAlerta.SuspendLayout()
+        Me.ContentorProdutoNome.SuspendLayout()
         Me.ContentorProdutoAlerta.SuspendLayout()
         CType(Me.indicadorMinimo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelTopProdutoCombo.SuspendLayout()
@@ -1132,7 +1132,7 @@ Partial Class FrmTelaDeVenda2021_PP555
         Me.ContentorProduto.TabIndex = 6
         'ContentorProdutoDetalhes
         Me.ContentorProdutoDetalhes.Controls.Add(Me.Panel4)
-        Me.ContentorProdutoDetalhes.Controls.Add(Me.ContentorProdutoNomeEaLERTA)
+        Me.ContentorProdutoDetalhes.Controls.Add(Me.ContentorProdutoNomeEAlerta)
         Me.ContentorProdutoDetalhes.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ContentorProdutoDetalhes.Location = New System.Drawing.Point(0, 0)
         Me.ContentorProdutoDetalhes.Name = "ContentorProdutoDetalhes"
@@ -1189,23 +1189,23 @@ Partial Class FrmTelaDeVenda2021_PP555
         Me.textoPrecoUnitarioVisulizacao.TabIndex = 1
         Me.textoPrecoUnitarioVisulizacao.Text = "0.000.000.000,00 KZ"
         Me.textoPrecoUnitarioVisulizacao.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        'ContentorProdutoNomeEaLERTA
-        Me.ContentorProdutoNomeEaLERTA.BackColor = System.Drawing.Color.Transparent
-        Me.ContentorProdutoNomeEaLERTA.Controls.Add(Me.cONTENTORpRODUTOnOME)
-        Me.ContentorProdutoNomeEaLERTA.Controls.Add(Me.ContentorProdutoAlerta)
-        Me.ContentorProdutoNomeEaLERTA.Dock = System.Windows.Forms.DockStyle.Top
-        Me.ContentorProdutoNomeEaLERTA.Location = New System.Drawing.Point(0, 0)
-        Me.ContentorProdutoNomeEaLERTA.Name = "ContentorProdutoNomeEaLERTA"
-        Me.ContentorProdutoNomeEaLERTA.Size = New System.Drawing.Size(961, 36)
-        Me.ContentorProdutoNomeEaLERTA.TabIndex = 1
-        'cONTENTORpRODUTOnOME
-        Me.cONTENTORpRODUTOnOME.BackColor = System.Drawing.Color.Transparent
-        Me.cONTENTORpRODUTOnOME.Controls.Add(Me.textoDescricaoProduto)
-        Me.cONTENTORpRODUTOnOME.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.cONTENTORpRODUTOnOME.Location = New System.Drawing.Point(0, 0)
-        Me.cONTENTORpRODUTOnOME.Name = "cONTENTORpRODUTOnOME"
-        Me.cONTENTORpRODUTOnOME.Size = New System.Drawing.Size(914, 36)
-        Me.cONTENTORpRODUTOnOME.TabIndex = 2
+        'ContentorProdutoNomeEAlerta
+        Me.ContentorProdutoNomeEAlerta.BackColor = System.Drawing.Color.Transparent
+        Me.ContentorProdutoNomeEAlerta.Controls.Add(Me.ContentorProdutoNome)
+        Me.ContentorProdutoNomeEAlerta.Controls.Add(Me.ContentorProdutoAlerta)
+        Me.ContentorProdutoNomeEAlerta.Dock = System.Windows.Forms.DockStyle.Top
+        Me.ContentorProdutoNomeEAlerta.Location = New System.Drawing.Point(0, 0)
+        Me.ContentorProdutoNomeEAlerta.Name = "ContentorProdutoNomeEAlerta"
+        Me.ContentorProdutoNomeEAlerta.Size = New System.Drawing.Size(961, 36)
+        Me.ContentorProdutoNomeEAlerta.TabIndex = 1
+        'ContentorProdutoNome
+        Me.ContentorProdutoNome.BackColor = System.Drawing.Color.Transparent
+        Me.ContentorProdutoNome.Controls.Add(Me.textoDescricaoProduto)
+        Me.ContentorProdutoNome.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ContentorProdutoNome.Location = New System.Drawing.Point(0, 0)
+        Me.ContentorProdutoNome.Name = "ContentorProdutoNome"
+        Me.ContentorProdutoNome.Size = New System.Drawing.Size(914, 36)
+        Me.ContentorProdutoNome.TabIndex = 2
         'textoDescricaoProduto
         Me.textoDescricaoProduto.Dock = System.Windows.Forms.DockStyle.Fill
         Me.textoDescricaoProduto.Font = New System.Drawing.Font("Century Gothic", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1872,8 +1872,8 @@ Partial Class FrmTelaDeVenda2021_PP555
         Me.Panel4.ResumeLayout(False)
         Me.ContentorProdutoEstoque.ResumeLayout(False)
         Me.ContentorProdutoPreco.ResumeLayout(False)
-        Me.ContentorProdutoNomeEaLERTA.ResumeLayout(False)
-        Me.cONTENTORpRODUTOnOME.ResumeLayout(False)
+        Me.ContentorProdutoNomeEAlerta.ResumeLayout(False)
+        Me.ContentorProdutoNome.ResumeLayout(False)
         Me.ContentorProdutoAlerta.ResumeLayout(False)
         CType(Me.indicadorMinimo, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelTopProdutoCombo.ResumeLayout(False)

@@ -16,7 +16,7 @@ Partial Public Class FrmTelaDeVendaBilhetes
         ' trip record.
         DETALHAR_UM_PRODUTO(ViagemEncontradaNaBaseDeDados.CodigoServico) 'desta viagem e deste serviço
 
-        Me.LEGENDAnOMEsERVICO.Text = ViagemEncontradaNaBaseDeDados.NomeServico
+        Me.legendaNomeServico.Text = ViagemEncontradaNaBaseDeDados.NomeServico
         ' The seat list is read again from rodapeCodigoViagem, not from the trip object loaded
         ' above.
         LISTAR_ASSENTOS_DESTA_VIAGEM()

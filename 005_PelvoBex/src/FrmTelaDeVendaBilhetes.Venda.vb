@@ -203,9 +203,9 @@ Partial Public Class FrmTelaDeVendaBilhetes
 
         ' "Vazio" marks that no service is selected. A service name must also be present before
         ' anything is added.
-        If rodapeCodigoServico.Text <> "Vazio" And LEGENDAnOMEsERVICO.Text.Length > 0 Then
+        If rodapeCodigoServico.Text <> "Vazio" And legendaNomeServico.Text.Length > 0 Then
             '=========================
-            Dim NOME_DO_PRODUTO94 As String = LEGENDAnOMEsERVICO.Text
+            Dim NOME_DO_PRODUTO94 As String = legendaNomeServico.Text
             ' Each add counts one unit. Repeated adds of the same service go through
             ' INCREMENTAR_QUANTIDADE.
             Dim varQuantidadeCalculada94 As Double = 1

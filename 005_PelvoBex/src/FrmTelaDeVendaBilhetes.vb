@@ -71,7 +71,7 @@ Partial Public Class FrmTelaDeVendaBilhetes
     ''' Visual Basic identifiers are case-insensitive, so code may reach this label with any casing.
     ''' A second member whose name differs only in case will not compile.
     ''' </summary>
-    Friend WithEvents LEGENDAnOMEsERVICO As System.Windows.Forms.Label
+    Friend WithEvents legendaNomeServico As System.Windows.Forms.Label
     Friend WithEvents ToolStripStatusLabel57 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodapeCodigoAssentoViagem As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents textoTelefone As System.Windows.Forms.TextBox

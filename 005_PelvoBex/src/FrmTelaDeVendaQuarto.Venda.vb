@@ -187,7 +187,7 @@ Partial Public Class FrmTelaDeVendaQuarto
         rodapeCodigoMotivoDeIsencao.Text = esteProduto.CodigoMotivoDeIsencao
 
         rodapeCategoriaServico.Text = esteProduto.Codigo_Categoria
-        LEGENDAnOMEsERVICO.Text = esteQuartoObj.NomServicoDoQuarto
+        legendaNomeServico.Text = esteQuartoObj.NomServicoDoQuarto
 
         rodapePrecoBruto.Text = esteQuartoObj.PrecoDeVenda
         ' The discounted unit price starts equal to the gross price; CALCULAR runs only after all
@@ -205,7 +205,7 @@ Partial Public Class FrmTelaDeVendaQuarto
 
         ' "Vazio" means no service is selected, and an empty name means no service details were
         ' loaded.
-        If rodapeCodigoServico.Text <> "Vazio" And LEGENDAnOMEsERVICO.Text.Length > 0 Then
+        If rodapeCodigoServico.Text <> "Vazio" And legendaNomeServico.Text.Length > 0 Then
 
             Dim NomeProdt502, CodigodaVenda50, CODIGO_DO_ESTE_SERVICO_DO_QUARTO As String
             Dim RespostaDoOBJ As String
@@ -217,7 +217,7 @@ Partial Public Class FrmTelaDeVendaQuarto
 
             Dim CodigoCategoriaDoImposto, CodigoDoImposto, NomeDoImposto, MotivoDaIsencao, CodigoMotivoDaIsencao, UnidadeDeMedidaX As String
 
-            NomeProdt502 = LEGENDAnOMEsERVICO.Text
+            NomeProdt502 = legendaNomeServico.Text
             ' Each call adds exactly one unit.
             QuantidadeProdt507 = 1
             CODIGO_DO_ESTE_SERVICO_DO_QUARTO = rodapeCodigoServico.Text

@@ -59,7 +59,7 @@ Partial Public Class FrmTelaDeVendaQuarto
     ''' SelectedIndex, SelectedItem or SelectedIndexChanged that code could read or handle.
     ''' </summary>
     Friend WithEvents comboTipoDocumento As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents LEGENDAnOMEsERVICO As System.Windows.Forms.Label
+    Friend WithEvents legendaNomeServico As System.Windows.Forms.Label
     Friend WithEvents ToolStripStatusLabel57 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodapeCodigoAssentoViagem As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents textoTelefone As System.Windows.Forms.TextBox

@@ -131,7 +131,7 @@ Partial Public Class FrmTelaDeVendaQuartoNN
         Me.rodapeCodigoMotivoDeIsencao.Text = ReservaDoServico2.CodigoMotivoDeIsencao
         Me.rodapeCategoriaServico.Text = ReservaDoServico2.Codigo_Categoria
 
-        Me.LEGENDAnOMEsERVICO.Text = ReservaDeServicoDoQuarto.NomServicoDoQuarto
+        Me.legendaNomeServico.Text = ReservaDeServicoDoQuarto.NomServicoDoQuarto
 
         Me.rodapePrecoBruto.Text = ReservaDeServicoDoQuarto.PrecoDeVenda
         ' Gross and discounted unit price both start at the sale price. CALCULAR runs last so it

@@ -272,7 +272,7 @@ Partial Class FrmTelaDeVendaQuartoNN
         Me.ToolStripStatusLabel90 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeCodigoMotivoDeIsencao = New System.Windows.Forms.ToolStripStatusLabel()
         Me.contentorDadosPessoais = New System.Windows.Forms.Panel()
-        Me.LEGENDAnOMEsERVICO = New System.Windows.Forms.Label()
+        Me.legendaNomeServico = New System.Windows.Forms.Label()
         Me.ImageList2 = New System.Windows.Forms.ImageList(Me.components)
         Me.selectorRetencao = New System.Windows.Forms.CheckBox()
         Me.menuOperacaoProduto.SuspendLayout()
@@ -2397,24 +2397,24 @@ Partial Class FrmTelaDeVendaQuartoNN
         'contentorDadosPessoais
         '
         Me.contentorDadosPessoais.BackColor = System.Drawing.Color.White
-        Me.contentorDadosPessoais.Controls.Add(Me.LEGENDAnOMEsERVICO)
+        Me.contentorDadosPessoais.Controls.Add(Me.legendaNomeServico)
         Me.contentorDadosPessoais.Dock = System.Windows.Forms.DockStyle.Top
         Me.contentorDadosPessoais.Location = New System.Drawing.Point(0, 0)
         Me.contentorDadosPessoais.Name = "contentorDadosPessoais"
         Me.contentorDadosPessoais.Size = New System.Drawing.Size(748, 28)
         Me.contentorDadosPessoais.TabIndex = 0
         '
-        'LEGENDAnOMEsERVICO
+        'legendaNomeServico
         '
-        Me.LEGENDAnOMEsERVICO.BackColor = System.Drawing.Color.White
-        Me.LEGENDAnOMEsERVICO.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.LEGENDAnOMEsERVICO.Font = New System.Drawing.Font("Century Gothic", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LEGENDAnOMEsERVICO.Location = New System.Drawing.Point(0, 0)
-        Me.LEGENDAnOMEsERVICO.Name = "LEGENDAnOMEsERVICO"
-        Me.LEGENDAnOMEsERVICO.Size = New System.Drawing.Size(748, 28)
-        Me.LEGENDAnOMEsERVICO.TabIndex = 396
-        Me.LEGENDAnOMEsERVICO.Text = "---"
-        Me.LEGENDAnOMEsERVICO.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.legendaNomeServico.BackColor = System.Drawing.Color.White
+        Me.legendaNomeServico.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.legendaNomeServico.Font = New System.Drawing.Font("Century Gothic", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.legendaNomeServico.Location = New System.Drawing.Point(0, 0)
+        Me.legendaNomeServico.Name = "legendaNomeServico"
+        Me.legendaNomeServico.Size = New System.Drawing.Size(748, 28)
+        Me.legendaNomeServico.TabIndex = 396
+        Me.legendaNomeServico.Text = "---"
+        Me.legendaNomeServico.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'ImageList2
         '

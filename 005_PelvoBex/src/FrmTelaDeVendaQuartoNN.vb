@@ -49,7 +49,7 @@ Partial Public Class FrmTelaDeVendaQuartoNN
     ''' selection, only Text.
     ''' </summary>
     Friend WithEvents comboTipoDocumento As ToolStripStatusLabel
-    Friend WithEvents LEGENDAnOMEsERVICO As Label
+    Friend WithEvents legendaNomeServico As Label
     Friend WithEvents ToolStripStatusLabel57 As ToolStripStatusLabel
     Friend WithEvents rodapeCodigoAssentoViagem As ToolStripStatusLabel
     Friend WithEvents Label4 As Label

@@ -38,7 +38,7 @@ Partial Class FrtVendaAdminVertical
         Me.rodapeUsername = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel5 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeActividade = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.PAINELiNFORMACAO = New System.Windows.Forms.Panel()
+        Me.painelInformacao = New System.Windows.Forms.Panel()
         Me.legendaConselho = New System.Windows.Forms.Label()
         Me.legendaDadosEmissao = New System.Windows.Forms.Label()
         Me.legendaNomefuncionario = New System.Windows.Forms.Label()
@@ -51,7 +51,7 @@ Partial Class FrtVendaAdminVertical
         Me.Panel3.SuspendLayout()
         Me.Panel4.SuspendLayout()
         Me.rodape.SuspendLayout()
-        Me.PAINELiNFORMACAO.SuspendLayout()
+        Me.painelInformacao.SuspendLayout()
         Me.Panel2.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -88,7 +88,7 @@ Partial Class FrtVendaAdminVertical
         'Panel4
         '
         Me.Panel4.Controls.Add(Me.rodape)
-        Me.Panel4.Controls.Add(Me.PAINELiNFORMACAO)
+        Me.Panel4.Controls.Add(Me.painelInformacao)
         Me.Panel4.Controls.Add(Me.ReportViewer1)
         Me.Panel4.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel4.Location = New System.Drawing.Point(149, 0)
@@ -169,18 +169,18 @@ Partial Class FrtVendaAdminVertical
         Me.rodapeActividade.Size = New System.Drawing.Size(35, 17)
         Me.rodapeActividade.Text = "Vazio"
         '
-        'PAINELiNFORMACAO
+        'painelInformacao
         '
-        Me.PAINELiNFORMACAO.BackColor = System.Drawing.Color.White
-        Me.PAINELiNFORMACAO.Controls.Add(Me.legendaConselho)
-        Me.PAINELiNFORMACAO.Controls.Add(Me.legendaDadosEmissao)
-        Me.PAINELiNFORMACAO.Controls.Add(Me.legendaNomefuncionario)
-        Me.PAINELiNFORMACAO.Controls.Add(Me.legendaData)
-        Me.PAINELiNFORMACAO.Location = New System.Drawing.Point(101, 28)
-        Me.PAINELiNFORMACAO.Name = "PAINELiNFORMACAO"
-        Me.PAINELiNFORMACAO.Size = New System.Drawing.Size(555, 344)
-        Me.PAINELiNFORMACAO.TabIndex = 3
-        Me.PAINELiNFORMACAO.Visible = False
+        Me.painelInformacao.BackColor = System.Drawing.Color.White
+        Me.painelInformacao.Controls.Add(Me.legendaConselho)
+        Me.painelInformacao.Controls.Add(Me.legendaDadosEmissao)
+        Me.painelInformacao.Controls.Add(Me.legendaNomefuncionario)
+        Me.painelInformacao.Controls.Add(Me.legendaData)
+        Me.painelInformacao.Location = New System.Drawing.Point(101, 28)
+        Me.painelInformacao.Name = "painelInformacao"
+        Me.painelInformacao.Size = New System.Drawing.Size(555, 344)
+        Me.painelInformacao.TabIndex = 3
+        Me.painelInformacao.Visible = False
         '
         'legendaConselho
         '
@@ -329,7 +329,7 @@ Partial Class FrtVendaAdminVertical
         Me.Panel4.PerformLayout()
         Me.rodape.ResumeLayout(False)
         Me.rodape.PerformLayout()
-        Me.PAINELiNFORMACAO.ResumeLayout(False)
+        Me.painelInformacao.ResumeLayout(False)
         Me.Panel2.ResumeLayout(False)
         Me.ResumeLayout(False)
 
@@ -349,7 +349,7 @@ Partial Class FrtVendaAdminVertical
     Friend WithEvents rodapeUsername As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
     Public WithEvents rodapeActividade As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents PAINELiNFORMACAO As System.Windows.Forms.Panel
+    Friend WithEvents painelInformacao As System.Windows.Forms.Panel
     Friend WithEvents legendaConselho As System.Windows.Forms.Label
     Friend WithEvents legendaDadosEmissao As System.Windows.Forms.Label
     Friend WithEvents legendaNomefuncionario As System.Windows.Forms.Label

@@ -20,7 +20,7 @@ Public Class FrtVendaAdminVertical
 
         ' An empty list hides the viewer and shows the no-sales notice instead.
         If Lista_Transferencia.Count > 0 Then
-            PAINELiNFORMACAO.Visible = False
+            painelInformacao.Visible = False
             ReportViewer1.Visible = True
             ' Clearing first keeps repeated reloads from stacking data sources.
             ReportViewer1.LocalReport.DataSources.Clear()
@@ -35,7 +35,7 @@ Public Class FrtVendaAdminVertical
             ReportViewer1.RefreshReport()
         Else
             ReportViewer1.Visible = False
-            PAINELiNFORMACAO.Visible = True
+            painelInformacao.Visible = True
             INFORMAR_QUE_NAO_HOUVE_VENDA()
         End If
 
@@ -68,7 +68,7 @@ Public Class FrtVendaAdminVertical
     Private Sub F_RelatorioVendasMODELO1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer still carries the report inputs when hidden.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
-        PAINELiNFORMACAO.Dock = DockStyle.Fill
+        painelInformacao.Dock = DockStyle.Fill
 
         ' The footer labels must hold dates the current culture can parse before the form loads;
         ' the conversion throws if they still read "Vazio".

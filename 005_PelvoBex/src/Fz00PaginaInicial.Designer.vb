@@ -38,7 +38,7 @@ Partial Class Fz00PaginaInicial
         Me.imagemFotografia = New System.Windows.Forms.PictureBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.legendaNomeCompleto = New System.Windows.Forms.Label()
-        Me.LEGENDAcARGO = New System.Windows.Forms.Label()
+        Me.legendaCargo = New System.Windows.Forms.Label()
         Me.Panel6 = New System.Windows.Forms.Panel()
         Me.ImagemRelogio = New System.Windows.Forms.PictureBox()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -166,7 +166,7 @@ Partial Class Fz00PaginaInicial
         Me.Panel7.Controls.Add(Me.imagemFotografia)
         Me.Panel7.Controls.Add(Me.Label3)
         Me.Panel7.Controls.Add(Me.legendaNomeCompleto)
-        Me.Panel7.Controls.Add(Me.LEGENDAcARGO)
+        Me.Panel7.Controls.Add(Me.legendaCargo)
         Me.Panel7.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel7.Location = New System.Drawing.Point(0, 125)
         Me.Panel7.Name = "Panel7"
@@ -202,15 +202,15 @@ Partial Class Fz00PaginaInicial
         Me.legendaNomeCompleto.Text = "Joana Pereira Costa"
         Me.legendaNomeCompleto.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'LEGENDAcARGO
+        'legendaCargo
         '
-        Me.LEGENDAcARGO.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LEGENDAcARGO.Location = New System.Drawing.Point(70, 70)
-        Me.LEGENDAcARGO.Name = "LEGENDAcARGO"
-        Me.LEGENDAcARGO.Size = New System.Drawing.Size(147, 41)
-        Me.LEGENDAcARGO.TabIndex = 6
-        Me.LEGENDAcARGO.Text = "Gestor de Stock"
-        Me.LEGENDAcARGO.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.legendaCargo.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.legendaCargo.Location = New System.Drawing.Point(70, 70)
+        Me.legendaCargo.Name = "legendaCargo"
+        Me.legendaCargo.Size = New System.Drawing.Size(147, 41)
+        Me.legendaCargo.TabIndex = 6
+        Me.legendaCargo.Text = "Gestor de Stock"
+        Me.legendaCargo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Panel6
         '
@@ -309,7 +309,7 @@ Partial Class Fz00PaginaInicial
     Friend WithEvents imagemFotografia As System.Windows.Forms.PictureBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents legendaNomeCompleto As System.Windows.Forms.Label
-    Friend WithEvents LEGENDAcARGO As System.Windows.Forms.Label
+    Friend WithEvents legendaCargo As System.Windows.Forms.Label
     Friend WithEvents ImagemRelogio As System.Windows.Forms.PictureBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents legendaHora As System.Windows.Forms.Label
