@@ -8,7 +8,7 @@ Public Class FrmAnimaExportacao
 
     End Sub
 
-    Dim tEMPOtOTAL80 As Integer = 3
+    Dim TempoTotal80 As Integer = 3
     Private Sub APRESENTAR_DADOS()
         Dim itemActual As Integer = 0
 
@@ -47,11 +47,11 @@ Public Class FrmAnimaExportacao
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        legendaTempo.Text = CStr(tEMPOtOTAL80 - 1)
-        tEMPOtOTAL80 = tEMPOtOTAL80 - 1
+        legendaTempo.Text = CStr(TempoTotal80 - 1)
+        TempoTotal80 = TempoTotal80 - 1
         ' With 500 ms ticks starting from 3, the label shows 2, 1, 0, -1 and the form closes on
         ' the fourth tick, about two seconds in.
-        If tEMPOtOTAL80 < 0 Then
+        If TempoTotal80 < 0 Then
             Timer1.Enabled = False
             Me.Close()
 

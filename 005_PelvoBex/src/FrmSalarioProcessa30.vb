@@ -141,10 +141,10 @@ Public Class FrmSalarioProcessa30
         End If
     End Sub
 
-    Private Sub BUSCAR_E_ESCREVER_DADOS_GERAIS(ByVal cODIGOpROCESSAMENTO50 As String)
+    Private Sub BUSCAR_E_ESCREVER_DADOS_GERAIS(ByVal CodigoProcessamento50 As String)
         Dim dbax As New ProcessamentoSalarial30(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         Dim ObjectoTB As New ProcessamentoSalarial30(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-        ObjectoTB = dbax.BUSCAR_UM_PROCESSAMENTO_SALARIAL(cODIGOpROCESSAMENTO50, NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.B1_Colectar_INSS)
+        ObjectoTB = dbax.BUSCAR_UM_PROCESSAMENTO_SALARIAL(CodigoProcessamento50, NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.B1_Colectar_INSS)
         textoHistorico.Text = ObjectoTB.Historico
         TextBox1.Text = ObjectoTB.Descricao
         ' Setting comboMes.Text to a listed month selects it and raises

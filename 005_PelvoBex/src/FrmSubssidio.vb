@@ -17,7 +17,7 @@ Public Class FrmSubssidio
         Next
     End Sub
 
-    Private Sub bUSCAR_E_ESCREVER()
+    Private Sub BUSCAR_E_ESCREVER()
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         'Se NOVO entao o funcionario ssta introduzindo um Subssidio nova
         'Caso contrario, o funcionario esta actualizando uma Subssidio existente
@@ -62,7 +62,7 @@ Public Class FrmSubssidio
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         ' Categories must be loaded first so the stored name can be found in the combo.
         Call Carregar_Categorias_De_subssidio()
-        Call bUSCAR_E_ESCREVER()
+        Call BUSCAR_E_ESCREVER()
     End Sub
 
     Private Sub BunifuThinButton21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BunifuThinButton21.Click

@@ -17,16 +17,16 @@ Public Class Fz02MenuServicos114
             ''-------MEMORIAS------------
             Dim cor As Color = Color.Black
             Dim MANUNtencao_NORMAL As String
-            Dim mANUTENCAO_MINIMA As String
+            Dim Manutencao_minima As String
             Dim Categoria As String
             ''------------Aqui define a cor das linhas-------------
             MANUNtencao_NORMAL = tabelaProdutos.Rows(contador).Cells(numeroColunaQuantidaDEstock).Value
-            mANUTENCAO_MINIMA = tabelaProdutos.Rows(contador).Cells(numeroColunaQuantidaDEstockMinimo).Value
+            Manutencao_minima = tabelaProdutos.Rows(contador).Cells(numeroColunaQuantidaDEstockMinimo).Value
             Categoria = tabelaProdutos.Rows(contador).Cells(numeroColunaCategoria).Value
             ' Cell 10 holds the real sale code and cell 12 the document type. A row stays black
             ' while the real sale code is "0", turns blue once invoiced with FR, and turns green
             ' for any other type.
-            If mANUTENCAO_MINIMA <> "0" Then
+            If Manutencao_minima <> "0" Then
                 If UCase(Categoria) = "FR" Then
                     cor = Color.Blue
                 Else

@@ -27,7 +27,7 @@ Public Class Fz02Turnos
 
         Dim popula As CaixaIndividual
         Dim Nome_selecionado = comboNomes.Text
-        Dim lISTA As List(Of CaixaIndividual)
+        Dim Lista As List(Of CaixaIndividual)
 
         Dim username_selecionado As String = "Todos"
 
@@ -39,12 +39,12 @@ Public Class Fz02Turnos
         ' The grid is cleared before the query runs, so a failing query leaves it empty.
         Me.Tabela_Funcionario.Rows.Clear()
 
-        lISTA = New List(Of CaixaIndividual)
+        Lista = New List(Of CaixaIndividual)
         popula = New CaixaIndividual(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-        lISTA = popula.LISTAR_TODAS_CAIXAS_INDIVIDUAIS_DESTA_DATA_E_UTILIZADOR(username_selecionado, DataSelecionadaNaInterface)
+        Lista = popula.LISTAR_TODAS_CAIXAS_INDIVIDUAIS_DESTA_DATA_E_UTILIZADOR(username_selecionado, DataSelecionadaNaInterface)
         Dim linha = 0
 
-        For Each iten As CaixaIndividual In lISTA
+        For Each iten As CaixaIndividual In Lista
             linha += 1
             Dim linhaLetra = Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(linha, 2)
 

@@ -291,7 +291,7 @@ Public Class Fz03MenuEncomendaLava
             If MODULOSAFT.Data_do_Ultimo_documento <= Now Then
                 If Tabela.SelectedRows.Count = 1 Then
                     Dim IdVendaAqui As String = Tabela.SelectedRows(0).Cells(1).Value
-                    Dim CodigoDaVendaAGTaQUi As String = Tabela.SelectedRows(0).Cells(2).Value
+                    Dim CodigoDaVendaAGTAqui As String = Tabela.SelectedRows(0).Cells(2).Value
 
                     Dim TIPODEDOCUMENTO As String = Tabela.SelectedRows(0).Cells(9).Value
 
@@ -308,7 +308,7 @@ Public Class Fz03MenuEncomendaLava
                                 NovaTelaDeVenda.rodapeCodigoTipoDocumento.Text = CodigoTipoDocumento50
                                 NovaTelaDeVenda.rodapeCodigoEntidade.Text = IdVendaAqui
                                 NovaTelaDeVenda.rodapeCodigoPreFactura.Text = IdVendaAqui
-                                NovaTelaDeVenda.rodapeCodigoPreFacturaAGT.Text = CodigoDaVendaAGTaQUi
+                                NovaTelaDeVenda.rodapeCodigoPreFacturaAGT.Text = CodigoDaVendaAGTAqui
                                 NovaTelaDeVenda.rodapeNomeEntidade.Text = "Encomenda"
                                 NovaTelaDeVenda.rodapeEhParaServico.Text = "True"
                                 NovaTelaDeVenda.ShowDialog()

@@ -511,14 +511,14 @@ Public Class Fz03MenuVendaBrisalor
         End If
     End Sub
 
-    Private Sub ENTRAR_NA_FR_MESMO(ByVal tIPOdEdoc50 As String)
+    Private Sub ENTRAR_NA_FR_MESMO(ByVal TipoDeDoc50 As String)
         Dim dataDoSistema, DataUltimoDoc As String
         Dim m, ms, ml As String
 
         ' This is the same date guard as for the credit note and receipt: continue only when the
         ' last document date is not after now.
         If Data_do_Ultimo_documento <= Now Then
-            Call ENTRAR_NA_TELA_DE_VENDA(tIPOdEdoc50)
+            Call ENTRAR_NA_TELA_DE_VENDA(TipoDeDoc50)
         Else
             ' Left(..., 10) takes the first ten characters of the date's text form, which depends
             ' on the current culture.
