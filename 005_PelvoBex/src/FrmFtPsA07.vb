@@ -22,7 +22,7 @@ Public Class FrmFtPsA07
         Dim quantidade As Integer = FM
 
 
-        Dim CodFormulario As String = CInt(quantidade)
+        Dim CodFormulario As String = quantidade
         Dim CodFactura As String
         CodFactura = Me.rodapeCodigoFactura.Text
         Dim EhProforma As Boolean

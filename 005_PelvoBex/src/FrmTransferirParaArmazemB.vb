@@ -113,8 +113,8 @@ Public Class FrmTransferirParaArmazemB
         Dim estoqueTotalB As Integer = 0
         If IsNumeric(Me.rodapeQuantidadeActualB.Text) Then estoqueTotalB = Me.rodapeQuantidadeActualB.Text
 
-        Dim CalculoB_A1_B As Integer = CInt(estoqueTotalB) + CInt(quantidadePedidaPeloCliente)
-        Dim CalculoA1_A1 As Integer = CInt(quantidadeDisponivelDoEstoque) - CInt(quantidadePedidaPeloCliente)
+        Dim CalculoB_A1_B As Integer = estoqueTotalB + quantidadePedidaPeloCliente
+        Dim CalculoA1_A1 As Integer = quantidadeDisponivelDoEstoque - quantidadePedidaPeloCliente
 
         Me.legendaQuantidadeNovaA2.Text = CalculoB_A1_B
         Me.LegendaQuantidadeArmazemFica.Text = CalculoA1_A1

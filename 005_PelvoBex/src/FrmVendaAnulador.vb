@@ -188,7 +188,7 @@ Public Class FrmVendaAnulador
                         If UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FR_MERCADORIA) = "A4" = False Then
                             'Vamos Recuperar a Factura de PS
 
-                            AbreRelatorio_de_PS(rodapeIdVenda.Text, 2, 1, CBool(False), Strings.Left(rodaeIdDocAGT.Text, 2))
+                            AbreRelatorio_de_PS(rodapeIdVenda.Text, 2, 1, False, Strings.Left(rodaeIdDocAGT.Text, 2))
                         Else
                             'Como já Hé essa Factura entã  se deve mostrar
                             Dim xx As Integer = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.FACTURA_NumeroDeCopias

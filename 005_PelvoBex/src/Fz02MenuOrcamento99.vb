@@ -67,8 +67,8 @@ Public Class Fz02MenuOrcamento99
             EstadoPT = item.EstadoPT
             NomeMes = item.NomeMes
             Dim A As String = item.AnoFiscal
-            QtdDespesasPrevistas = QtdDespesasPrevistas + CDbl(item.DespesasPrevistas)
-            QtdReceitasPrevistas = QtdReceitasPrevistas + CDbl(item.ReceitasPrevistas)
+            QtdDespesasPrevistas = QtdDespesasPrevistas + item.DespesasPrevistas
+            QtdReceitasPrevistas = QtdReceitasPrevistas + item.ReceitasPrevistas
 
             ' The argument order must match the designer column order, indices 0 to 9: Nº, Id,
             ' DESCRIÇÃO, MÊS, ANO, receitas and despesas previstas, the two hidden realizadas
