@@ -10,8 +10,7 @@ Public Class FrmAfterUPDATE
         ' The caller must set rodapeVersao before the form loads, or the designer text "Vazio" is
         ' stored as the version.
         Dim _VALOR As String = rodapeVersao.Text
-        Dim _ACTUALIZADO = Aplicacao.ACTUALIZAR_UMA_VARIAVEL_STRING_DO_SISTEMA("Versao", _VALOR)
-        Return _ACTUALIZADO
+        Return Aplicacao.ACTUALIZAR_UMA_VARIAVEL_STRING_DO_SISTEMA("Versao", _VALOR)
     End Function
 
     Private Sub botaoCancelar_Click(sender As Object, e As EventArgs) Handles botaoCancelar.Click

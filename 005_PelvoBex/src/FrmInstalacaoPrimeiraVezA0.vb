@@ -78,8 +78,7 @@ Public Class FrmInstalacaoPrimeiraVezA0
             End If
 
             ' Runs on the worker thread, so nothing here may touch controls.
-            Dim BancoBaixado = Instalacao0.BAIXAR_BANCO_DE_DADOS("C:\Wimdowsbd\jalnevan.zip")
-            Return BancoBaixado
+            Return Instalacao0.BAIXAR_BANCO_DE_DADOS("C:\Wimdowsbd\jalnevan.zip")
         End If
     End Function
     Private Sub buscadorDeBaseDeDados_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles buscadorDeBaseDeDados.RunWorkerCompleted

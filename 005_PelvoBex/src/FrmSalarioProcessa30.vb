@@ -202,8 +202,7 @@ Public Class FrmSalarioProcessa30
     ''' Arguments are year then month. The result reads "SALÁRIOS (month/year)".
     ''' </summary>
     Private Function CRIA_DESCRICAO(ByVal NomeAno50 As String, ByVal NomeMes50 As String) As String
-        Dim vCriaDescricao As String = "SALÁRIOS (" & NomeMes50 & "/" & NomeAno50 & ")"
-        Return vCriaDescricao
+        Return "SALÁRIOS (" & NomeMes50 & "/" & NomeAno50 & ")"
     End Function
 
     Private Sub ADICIONAR_NOVO_PROCESSAMENTO()
