@@ -49,7 +49,7 @@ Public Class Fz02MenuOrcamento99
         QtdDespesasPrevistas = 0
         QtdDespesasRealizadas = 0
         For Each item As Lanrobex.OrcamentoMensal99 In ListaRegisto
-            ' Running row number starting at 1, passed to the helper with a length of 2.
+            ' Running row number starting at 1, converted to text with a length of 2.
             nr = nr + 1
             Dim NrIndicador As String
             NrIndicador = ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(nr, 2)
