@@ -11,23 +11,23 @@ Public Class Fz02MenuServicos114
         ''-----------------------------------------
         For contador = 0 To Numero_total_de_linhas - 1 ''O numero de linha é -1 pois a primeira linha começa com zero
             ''----ESTES SÃO OS NÚMEROS DE COLUNAS A VERIFICAR---------
-            Dim numeroColunaQuantidaDEstock As Integer = 9
-            Dim numeroColunaQuantidaDEstockMinimo As Integer = 10
-            Dim numeroColunaCategoria As Integer = 12
+            Dim numeroColunaVendaProforma As Integer = 9
+            Dim numeroColunaVendaReal As Integer = 10
+            Dim numeroColunaTipoDocumento As Integer = 12
             ''-------MEMORIAS------------
             Dim cor As Color = Color.Black
-            Dim MANUNtencao_NORMAL As String
-            Dim Manutencao_minima As String
-            Dim Categoria As String
+            Dim CodigoVendaProforma As String
+            Dim CodigoVendaReal As String
+            Dim TipoDocumento As String
             ''------------Aqui define a cor das linhas-------------
-            MANUNtencao_NORMAL = tabelaProdutos.Rows(contador).Cells(numeroColunaQuantidaDEstock).Value
-            Manutencao_minima = tabelaProdutos.Rows(contador).Cells(numeroColunaQuantidaDEstockMinimo).Value
-            Categoria = tabelaProdutos.Rows(contador).Cells(numeroColunaCategoria).Value
+            CodigoVendaProforma = tabelaProdutos.Rows(contador).Cells(numeroColunaVendaProforma).Value
+            CodigoVendaReal = tabelaProdutos.Rows(contador).Cells(numeroColunaVendaReal).Value
+            TipoDocumento = tabelaProdutos.Rows(contador).Cells(numeroColunaTipoDocumento).Value
             ' Cell 10 holds the real sale code and cell 12 the document type. A row stays black
             ' while the real sale code is "0", turns blue once invoiced with FR, and turns green
             ' for any other type.
-            If Manutencao_minima <> "0" Then
-                If UCase(Categoria) = "FR" Then
+            If CodigoVendaReal <> "0" Then
+                If UCase(TipoDocumento) = "FR" Then
                     cor = Color.Blue
                 Else
                     cor = Color.Green
