@@ -14,15 +14,15 @@ Public Class FrmFormasPgmto
         For ROW As Integer = 0 To fim
             ' Index 4 is the hidden Padrao column and index 5 is the Usar column, following the
             ' column order set up in the designer.
-            Dim ColRow_Estado_Usar As Integer = 4
+            Dim ColRow_Estado_Padrao As Integer = 4
             Dim ColRow_Estado_Usado As Integer = 5
-            Dim ESTADO_USAR As String
+            Dim ESTADO_PADRAO As String
             Dim ESTADO_USADO As String
             Dim COR As System.Drawing.Color = Color.Black
-            ESTADO_USAR = Strings.UCase(Tabela.Rows(ROW).Cells(ColRow_Estado_Usar).Value)
+            ESTADO_PADRAO = Strings.UCase(Tabela.Rows(ROW).Cells(ColRow_Estado_Padrao).Value)
             ESTADO_USADO = Strings.UCase(Tabela.Rows(ROW).Cells(ColRow_Estado_Usado).Value)
             If Strings.UCase(ESTADO_USADO) = "SIM" Then
-                If Strings.UCase(ESTADO_USAR) = "SIM" Then
+                If Strings.UCase(ESTADO_PADRAO) = "SIM" Then
                     COR = Color.Blue
                 Else
                     COR = Color.Green
