@@ -97,7 +97,7 @@ Partial Class Frm17DefineTempo
     Me.ToolStripStatusLabel6 = New System.Windows.Forms.ToolStripStatusLabel()
     Me.rodapeDataHoraInicio = New System.Windows.Forms.ToolStripStatusLabel()
     Me.ToolStripStatusLabel9 = New System.Windows.Forms.ToolStripStatusLabel()
-    Me.rodapedatahORAFim = New System.Windows.Forms.ToolStripStatusLabel()
+    Me.rodapeDataHoraFim = New System.Windows.Forms.ToolStripStatusLabel()
     Me.ToolStripStatusLabel8 = New System.Windows.Forms.ToolStripStatusLabel()
     Me.rodapeprecounitario = New System.Windows.Forms.ToolStripStatusLabel()
     Me.ToolStripStatusLabel10 = New System.Windows.Forms.ToolStripStatusLabel()
@@ -708,7 +708,7 @@ Partial Class Frm17DefineTempo
     '
     'rodape
     '
-    Me.rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.rodapeCodigoQuarto, Me.ToolStripStatusLabel3, Me.rodapeCodigoCliente, Me.ToolStripStatusLabel5, Me.rodapeCodigoServicoDoQuarto, Me.ToolStripStatusLabel7, Me.rodapeTempoEmHora, Me.ToolStripStatusLabel6, Me.rodapeDataHoraInicio, Me.ToolStripStatusLabel9, Me.rodapedatahORAFim, Me.ToolStripStatusLabel8, Me.rodapeprecounitario, Me.ToolStripStatusLabel10, Me.rodapeCodigoFactura})
+    Me.rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.rodapeCodigoQuarto, Me.ToolStripStatusLabel3, Me.rodapeCodigoCliente, Me.ToolStripStatusLabel5, Me.rodapeCodigoServicoDoQuarto, Me.ToolStripStatusLabel7, Me.rodapeTempoEmHora, Me.ToolStripStatusLabel6, Me.rodapeDataHoraInicio, Me.ToolStripStatusLabel9, Me.rodapeDataHoraFim, Me.ToolStripStatusLabel8, Me.rodapeprecounitario, Me.ToolStripStatusLabel10, Me.rodapeCodigoFactura})
     Me.rodape.Location = New System.Drawing.Point(0, 157)
     Me.rodape.Name = "rodape"
     Me.rodape.Size = New System.Drawing.Size(807, 22)
@@ -792,13 +792,13 @@ Partial Class Frm17DefineTempo
     Me.ToolStripStatusLabel9.Size = New System.Drawing.Size(58, 17)
     Me.ToolStripStatusLabel9.Text = "Data fim: "
     '
-    'rodapedatahORAFim
+    'rodapeDataHoraFim
     '
-    Me.rodapedatahORAFim.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-    Me.rodapedatahORAFim.ForeColor = System.Drawing.Color.Green
-    Me.rodapedatahORAFim.Name = "rodapedatahORAFim"
-    Me.rodapedatahORAFim.Size = New System.Drawing.Size(36, 17)
-    Me.rodapedatahORAFim.Text = "Vazio"
+    Me.rodapeDataHoraFim.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+    Me.rodapeDataHoraFim.ForeColor = System.Drawing.Color.Green
+    Me.rodapeDataHoraFim.Name = "rodapeDataHoraFim"
+    Me.rodapeDataHoraFim.Size = New System.Drawing.Size(36, 17)
+    Me.rodapeDataHoraFim.Text = "Vazio"
     '
     'ToolStripStatusLabel8
     '
@@ -901,7 +901,7 @@ Partial Class Frm17DefineTempo
   Friend WithEvents ToolStripStatusLabel6 As System.Windows.Forms.ToolStripStatusLabel
   Friend WithEvents rodapeDataHoraInicio As System.Windows.Forms.ToolStripStatusLabel
   Friend WithEvents ToolStripStatusLabel9 As System.Windows.Forms.ToolStripStatusLabel
-  Friend WithEvents rodapedatahORAFim As System.Windows.Forms.ToolStripStatusLabel
+  Friend WithEvents rodapeDataHoraFim As System.Windows.Forms.ToolStripStatusLabel
   Friend WithEvents textoMinuto As System.Windows.Forms.ComboBox
   Friend WithEvents textoHora As System.Windows.Forms.ComboBox
   Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox

@@ -101,7 +101,7 @@ Public Class Frm17DefineTempo
       ' in VALIDAR_LIBERDADE_DO_QUARTO and ADICIONAR_ITEM_NO_CEXTO, so all three must run under
       ' the same culture.
       Me.rodapeDataHoraInicio.Text = dataComHoraDeEntrada
-      Me.rodapedatahORAFim.Text = dataComHoraSaida
+      Me.rodapeDataHoraFim.Text = dataComHoraSaida
       Me.legendaDataSaida.Text = dataComHoraSaida
       ' This holds the plain number, not the formatted string. It is read back as a Double and
       ' stored with the occupation.
@@ -216,7 +216,7 @@ Public Class Frm17DefineTempo
       esteValorTotal = Me.rodapeValorTotal.Text
       Dim valorAuxAADanha As Integer = Tempo * QuantidadeServicosRealizados
       datahIoraInicio = Me.rodapeDataHoraInicio.Text
-      dataHoraFim = Me.rodapedatahORAFim.Text
+      dataHoraFim = Me.rodapeDataHoraFim.Text
       MinCodigoDoServico = Me.rodapeCodigoServico.Text
       ' The footer text must parse as a Boolean, for example "True" or "False".
       minEhServicoProForma = Me.rodapeEhProforma.Text
@@ -383,8 +383,8 @@ Public Class Frm17DefineTempo
       DataNoInicio = Me.rodapeDataHoraInicio.Text
     End If
     DataNoFim = Now
-    If IsDate(Me.rodapedatahORAFim.Text) Then
-      DataNoFim = Me.rodapedatahORAFim.Text
+    If IsDate(Me.rodapeDataHoraFim.Text) Then
+      DataNoFim = Me.rodapeDataHoraFim.Text
     End If
 
     Dim estarLivre As Boolean

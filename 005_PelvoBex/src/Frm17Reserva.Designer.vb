@@ -57,7 +57,7 @@ Partial Class Frm17Reserva
         Me.ToolStripStatusLabel6 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.rodapeDataHoraInicio = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel9 = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.rodapedatahORAFim = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.rodapeDataHoraFim = New System.Windows.Forms.ToolStripStatusLabel()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Panel1.SuspendLayout()
@@ -304,7 +304,7 @@ Partial Class Frm17Reserva
         '
         'rodape
         '
-        Me.rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.rodapeCodigoQuarto, Me.ToolStripStatusLabel2, Me.rodapeCodigoCategoriaQuarto, Me.ToolStripStatusLabel3, Me.rodapeCodigoCliente, Me.ToolStripStatusLabel5, Me.rodapeCodigoServicoDoQuarto, Me.ToolStripStatusLabel4, Me.rodapeValorTotal, Me.ToolStripStatusLabel7, Me.rodapeTempoEmHora, Me.ToolStripStatusLabel6, Me.rodapeDataHoraInicio, Me.ToolStripStatusLabel9, Me.rodapedatahORAFim})
+        Me.rodape.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabel1, Me.rodapeCodigoQuarto, Me.ToolStripStatusLabel2, Me.rodapeCodigoCategoriaQuarto, Me.ToolStripStatusLabel3, Me.rodapeCodigoCliente, Me.ToolStripStatusLabel5, Me.rodapeCodigoServicoDoQuarto, Me.ToolStripStatusLabel4, Me.rodapeValorTotal, Me.ToolStripStatusLabel7, Me.rodapeTempoEmHora, Me.ToolStripStatusLabel6, Me.rodapeDataHoraInicio, Me.ToolStripStatusLabel9, Me.rodapeDataHoraFim})
         Me.rodape.Location = New System.Drawing.Point(0, 32)
         Me.rodape.Name = "rodape"
         Me.rodape.Size = New System.Drawing.Size(695, 22)
@@ -414,13 +414,13 @@ Partial Class Frm17Reserva
         Me.ToolStripStatusLabel9.Size = New System.Drawing.Size(58, 15)
         Me.ToolStripStatusLabel9.Text = "Data fim: "
         '
-        'rodapedatahORAFim
+        'rodapeDataHoraFim
         '
-        Me.rodapedatahORAFim.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rodapedatahORAFim.ForeColor = System.Drawing.Color.Green
-        Me.rodapedatahORAFim.Name = "rodapedatahORAFim"
-        Me.rodapedatahORAFim.Size = New System.Drawing.Size(36, 15)
-        Me.rodapedatahORAFim.Text = "Vazio"
+        Me.rodapeDataHoraFim.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rodapeDataHoraFim.ForeColor = System.Drawing.Color.Green
+        Me.rodapeDataHoraFim.Name = "rodapeDataHoraFim"
+        Me.rodapeDataHoraFim.Size = New System.Drawing.Size(36, 15)
+        Me.rodapeDataHoraFim.Text = "Vazio"
         '
         'Panel2
         '
@@ -495,7 +495,7 @@ Partial Class Frm17Reserva
     Friend WithEvents ToolStripStatusLabel6 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents rodapeDataHoraInicio As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel9 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents rodapedatahORAFim As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents rodapeDataHoraFim As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents textoMinuto As System.Windows.Forms.ComboBox
     Friend WithEvents textoHora As System.Windows.Forms.ComboBox
     Friend WithEvents textoQuantidade2 As System.Windows.Forms.NumericUpDown

@@ -68,7 +68,7 @@ Public Class Frm17Reserva
         rodapeDataHoraInicio.Text = dataEntrada
         ' The dates are kept only as label text, and GRAVAR_RESERVA parses them back with CDate,
         ' so both conversions depend on the current culture.
-        rodapedatahORAFim.Text = datafinalTotal
+        rodapeDataHoraFim.Text = datafinalTotal
         legendaHoraSaida.Text = datafinalTotal
 
 
@@ -86,7 +86,7 @@ Public Class Frm17Reserva
         Dim quantidade As Integer = Convert.ToInt32(textoQuantidade2.Value)
 
         Dim datafinalTotal As DateTime
-        datafinalTotal = CDate(rodapedatahORAFim.Text)
+        datafinalTotal = CDate(rodapeDataHoraFim.Text)
         Dim codigoQuarto As String = rodapeCodigoQuarto.Text
         Dim codigoServicoDoQuarto As String = rodapeCodigoServicoDoQuarto.Text
         Dim codigoCategoria As String = rodapeCodigoCategoriaQuarto.Text
