@@ -133,7 +133,7 @@ Public Class Fz03MenuEncomendaLava
         Dim VENDAS As New List(Of Lanrobex.VerEncomendaGerenteRESUMO444)
         Dim ITEM As Lanrobex.VerEncomendaGerenteRESUMO444
         VENDAS = g0.LISTAR_VENDAS(Filtro50, D_inicial, D_Final, Quant_Produto_Na_Factura, Requerente, EfectivadaOuNaoEmString)
-        Dim Id_Numerico1, IdVendaReal, DocAGT, Nome_De_TipoDoc, NomeCliente, TotaALPAGAR, TDOC1, DATA1, HORA, CODIGOCLINTE, VALORPAGO1, VALOREMKWANZAS, HORAEMAntes2, MINUTO2, DOC1 As String
+        Dim Id_Numerico1, IdVendaReal, DocAGT, Nome_De_TipoDoc, NomeCliente, TotalAPagar, TDOC1, DATA1, HORA, CODIGOCLINTE, VALORPAGO1, VALOREMKWANZAS, HORAEMAntes2, MINUTO2, DOC1 As String
         Dim EfectivaStr, LancEmContabilidade As String
         Dim CodigoDaTesouraria1 As String
         Dim Estado_do_Documento1 As String
@@ -151,7 +151,7 @@ Public Class Fz03MenuEncomendaLava
             HORAEMAntes2 = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(ITEM.Hora, 2)
             MINUTO2 = Torvalor.Converter.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(ITEM.Minuto, 2)
             HORA = HORAEMAntes2 & "H" & MINUTO2
-            TotaALPAGAR = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(ITEM.Valor_Liquido, False, "AOA", 4)
+            TotalAPagar = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(ITEM.Valor_Liquido, False, "AOA", 4)
             TDOC1 = ITEM.Id_TipoDoc
             Efectivo = ITEM.OrigemDoDocumento
             Nome_De_TipoDoc = ITEM.Nome_TipoDoc
@@ -193,7 +193,7 @@ Public Class Fz03MenuEncomendaLava
             OK = (Estado_do_Documento1 <> "A") Or selectorMostrarAnulados.Checked
             If OK = True Then
                 Numero1 += 1
-                Tabela.Rows.Add(Id_Numerico1, IdVendaReal, DocAGT, Nome_De_TipoDoc, NomeCliente, TotaALPAGAR, VALORPAGO1, VALOREMKWANZAS, DATA1, DOC1, TDOC1, CODIGOCLINTE, Estado_do_Documento1, Efectivada1, SigeCodeDaVendaEfectivada, AgtCodeDaVendaEfectivada, EfectivaStr, Efectivo, DataVencimentoSemHora, DiasRestantes, CodigoDaTesouraria1, LancEmContabilidade)
+                Tabela.Rows.Add(Id_Numerico1, IdVendaReal, DocAGT, Nome_De_TipoDoc, NomeCliente, TotalAPagar, VALORPAGO1, VALOREMKWANZAS, DATA1, DOC1, TDOC1, CODIGOCLINTE, Estado_do_Documento1, Efectivada1, SigeCodeDaVendaEfectivada, AgtCodeDaVendaEfectivada, EfectivaStr, Efectivo, DataVencimentoSemHora, DiasRestantes, CodigoDaTesouraria1, LancEmContabilidade)
 
             End If
         Next
