@@ -76,11 +76,11 @@ Public Class OleDbTests
         NaCultura("pt-PT",
             Sub()
                 ' cdate(DataRegistoDiario) < cdate(?) with "01/12/2026": 1 December, not 12 January.
-                Dim Caixa As CaixaReSUM = New CaixaReSUM(Ligacao).BUSCAR_A_ULTIMA_CAIXA_ANTES_DE_HOJE(New Date(2026, 12, 1))
+                Dim Caixa As CaixaResum = New CaixaResum(Ligacao).BUSCAR_A_ULTIMA_CAIXA_ANTES_DE_HOJE(New Date(2026, 12, 1))
                 Assert.Equal("C2", Caixa.Codigo_Caixa)
                 Assert.Equal(New Date(2026, 11, 20), Caixa.Data_Abertura)
                 Assert.True(Caixa.Aberto_bOOLEANO)
-                Assert.Equal("Vazio", New CaixaReSUM(Ligacao).BUSCAR_A_ULTIMA_CAIXA_ANTES_DE_HOJE(New Date(2026, 11, 5)).Codigo_Caixa)
+                Assert.Equal("Vazio", New CaixaResum(Ligacao).BUSCAR_A_ULTIMA_CAIXA_ANTES_DE_HOJE(New Date(2026, 11, 5)).Codigo_Caixa)
 
                 ' A date written into the SQL text: DataRegistoDiario = cdate('20/11/2026').
                 Dim Turno As New Turnos(Ligacao, New Date(2026, 11, 20))

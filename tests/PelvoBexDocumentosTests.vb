@@ -4,7 +4,7 @@ Imports Xunit
 
 ' The jobs of the documents, services and control-panel screens (frm013AddServicoRealizado,
 ' frm013PecaMecanica, frmGeralCategoriaServico13, FrmNotaDeCobranca, F02RelatorioMapaDeNC,
-' FrmCatdividasConcebidas, Fz02MenuClientesMarketing, FrmOrcamentoCadastro99, and fRM00MinhaSerie
+' FrmCatdividasConcebidas, Fz02MenuClientesMarketing, FrmOrcamentoCadastro99, and Frm00MinhaSerie
 ' that the series menus now open), through the business classes they call, on a copy of the built
 ' jalnevan database.
 Public Class PelvoBexDocumentosTests
@@ -148,7 +148,7 @@ Public Class PelvoBexDocumentosTests
         Assert.Equal(900.0, Orcamento.DespesasPrevistas)
     End Sub
 
-    ' fRM00MinhaSerie, opened by the series menus with the origin "P": a new series of that origin is
+    ' Frm00MinhaSerie, opened by the series menus with the origin "P": a new series of that origin is
     ' the one shown, and once discontinued there is none.
     <Fact>
     Public Sub SerieNovaDaOrigemPEAPadraoAteSerDescontinuada()

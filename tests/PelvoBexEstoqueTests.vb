@@ -138,12 +138,12 @@ Public Class PelvoBexEstoqueTests
         Assert.Equal({"MP1", "Arroz em casca", "Cereais"}, {M.Codigo_Materia_Prima, M.Designacao, M.Categoria_Mat})
     End Sub
 
-    ' FzPacotes > new batch (F018pACOTES): the batch is saved in its factory with the quantity and the
+    ' FzPacotes > new batch (F018Pacotes): the batch is saved in its factory with the quantity and the
     ' observation typed.
     <Fact>
     Public Sub LoteNovoGuardaAObservacaoEscrita()
         Dim St As String = Base("")
-        Using Ecra As New F018pACOTES
+        Using Ecra As New F018Pacotes
             Ecra.rodapeIdPacoteLote.Text = "Novo"
             Ecra.rodapeFabrica1.Text = "FB1"
             Ecra.Show()
@@ -154,12 +154,12 @@ Public Class PelvoBexEstoqueTests
         Assert.Equal({"FB1", "30", "Arroz da colheita de Março"}, {"CodigoFabrica", "Quantidade", "Observacao"}.Select(Function(C) CStr(Consultar(St, "SELECT " & C & " FROM tb18Pacotes").Single())))
     End Sub
 
-    ' FzPacotes with emptied batches hidden: a batch just added (F018pACOTES) is listed in its factory,
+    ' FzPacotes with emptied batches hidden: a batch just added (F018Pacotes) is listed in its factory,
     ' counts as not emptied and opens with its quantity.
     <Fact>
     Public Sub LoteNovoApareceEAbreNaFabrica()
         Dim St As String = Base("INSERT INTO tb18Fabricas (Numeracao, CodigoFabrica, Designacao, Conta, SubContaPai, Observacao, CodigoProduto) VALUES (1, 'FB1', 'Descasque', 23, '23.1', '', 'P1');")
-        Using Ecra As New F018pACOTES
+        Using Ecra As New F018Pacotes
             Ecra.rodapeIdPacoteLote.Text = "Novo"
             Ecra.rodapeFabrica1.Text = "FB1"
             Ecra.Show()

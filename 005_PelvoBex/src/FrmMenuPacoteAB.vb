@@ -10,7 +10,7 @@ Imports PelvoBex.UserLoggedInInfo
 Public Class FrmMenuPacoteAB
 
     'INICIALIZAR...
-    Dim dd As New CaixaReSUM(dalbenia.String_de_Conexao)
+    Dim dd As New CaixaResum(dalbenia.String_de_Conexao)
 
 
     'controlos extras...

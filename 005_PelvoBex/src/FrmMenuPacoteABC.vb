@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 
 
 Public Class FrmMenuPacoteABC
-    Dim dd As New Lanrobex.CaixaReSUM(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+    Dim dd As New Lanrobex.CaixaResum(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 
 
     Private Sub CONTROLO_DOS_MODULOS()

@@ -7,7 +7,7 @@ Public Class FrmMenuPacoteABCD
     Inherits System.Windows.Forms.Form
 
 
-    Dim dd As New Lanrobex.CaixaReSUM(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+    Dim dd As New Lanrobex.CaixaResum(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
     ''' <summary>
     ''' DECIDE O QUE SE PODE EXIBIR OU NAO DENTRO DESTE MENU
     ''' </summary>

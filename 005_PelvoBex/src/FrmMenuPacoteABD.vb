@@ -1,4 +1,4 @@
-Imports Lanrobex.CaixaReSUM
+Imports Lanrobex.CaixaResum
 Imports Lanrobex
 Imports PelvoBex.VARIAVEIS_DE_CONEXAO
 Imports PelvoBex.VARIAVEIS_DE_CONEXAO_Documentos
@@ -11,7 +11,7 @@ Imports PelvoBex.MODULOSAFT
 ''' </summary>
 Public Class FrmMenuPacoteABD
 #Region "Exclusivo do frmMenuPacoteABD"
-    Private dd As New CaixaReSUM(String_de_Conexao)
+    Private dd As New CaixaResum(String_de_Conexao)
 
 
     Private Sub CONTROLO_DOS_MODULOS()

@@ -5,7 +5,7 @@ Imports Lanrobex
 ''' when that module returns.
 ''' </summary>
 Public Class FrmMenuPacoteAC
-    Dim dd As New CaixaReSUM(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+    Dim dd As New CaixaResum(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 
     Private Sub CONTROLO_DOS_MODULOS()
     End Sub

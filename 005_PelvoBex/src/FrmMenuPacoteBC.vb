@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class FrmMenuPacoteBC
 
-    Dim dd As New Lanrobex.CaixaReSUM(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+    Dim dd As New Lanrobex.CaixaResum(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 
 #Region "RESPONSAVEL PELO APARECIMENTO DOS MODULOS"
     Private Sub CONTROLO_DOS_MODULOS()

@@ -18,7 +18,7 @@ Public Class FrmPainelDeControloM1
     End Sub
 
     Private Sub itemSeriesdeDocumentos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemSeriesdeDocumentos.Click
-        Dim Abrir As New fRM00MinhaSerie
+        Dim Abrir As New Frm00MinhaSerie
         Abrir.rodapeOrigem.Text = "P"
         Abrir.ShowDialog()
     End Sub

@@ -307,7 +307,7 @@ Partial Public Class FrmPainelDeControloM2
     End Sub
 
     Private Sub SériesDeDocumentosToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itemSeriesdeDocumentos.Click
-        Dim X As New fRM00MinhaSerie
+        Dim X As New Frm00MinhaSerie
         X.rodapeOrigem.Text = "P"
         X.ShowDialog()
         X.Dispose()

@@ -883,7 +883,7 @@ Partial Public Class FrmPainelDeControloM2
     End Sub
 
     Private Sub SolicitarSériesDeDocumentosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SolicitarSériesDeDocumentosToolStripMenuItem.Click
-        Dim Form As New fRM00MinhaSerie
+        Dim Form As New Frm00MinhaSerie
         With Form
             .rodapeOrigem.Text = "P"
             .ShowDialog()

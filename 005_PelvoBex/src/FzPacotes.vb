@@ -61,7 +61,7 @@ Public Class FzPacotes
 
         ' A True result opens the batch; False is refused with the emptied warning.
         If pc.ESTE_LOTE_NA_ESTA_ESVAZIADO(CODIGO_DO_PACOTE) Then
-            Dim telapacote As New F018pACOTES
+            Dim telapacote As New F018Pacotes
             telapacote.rodapeIdPacoteLote.Text = CODIGO_DO_PACOTE
             ' ShowDialog blocks, so the reload below runs after the edit window closes and picks
             ' up its changes.
@@ -93,7 +93,7 @@ Public Class FzPacotes
     End Sub
 
     Private Sub ADICIONAR_NOVO_LOTE()
-        Dim telapacote As New F018pACOTES
+        Dim telapacote As New F018Pacotes
         ' "Novo" goes in place of a batch code; the factory code comes from the footer label.
         telapacote.rodapeIdPacoteLote.Text = "Novo"
         telapacote.rodapeFabrica1.Text = rodapeCodigoFabrica.Text

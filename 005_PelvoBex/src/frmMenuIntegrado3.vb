@@ -7,7 +7,7 @@ Public Class frmMenuIntegrado3
     ''' <summary>
     ''' Created once per form instance from the shared connection string.
     ''' </summary>
-    Dim dd As New Lanrobex.CaixaReSUM(dalbenia.String_de_Conexao)
+    Dim dd As New Lanrobex.CaixaResum(dalbenia.String_de_Conexao)
 
     Private Sub CONTROLO_DOS_MODULOS()
 

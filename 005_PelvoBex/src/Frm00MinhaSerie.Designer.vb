@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class fRM00MinhaSerie
+Partial Class Frm00MinhaSerie
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -168,14 +168,14 @@ Partial Class fRM00MinhaSerie
         Me.botaoNovaSerie.Size = New System.Drawing.Size(240, 26)
         Me.botaoNovaSerie.Text = "Criar uma nova série"
         '
-        'fRM00MinhaSerie
+        'Frm00MinhaSerie
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(774, 345)
         Me.Controls.Add(Me.Panel1)
         Me.MainMenuStrip = Me.MenuStrip1
-        Me.Name = "fRM00MinhaSerie"
+        Me.Name = "Frm00MinhaSerie"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "ANG GESTÃO/A minha série de documentos"
         Me.Panel1.ResumeLayout(False)

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class FPreCaixafECHOaTRAZADO
+Partial Class FPreCaixaFechoAtrazado
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -23,7 +23,7 @@ Partial Class FPreCaixafECHOaTRAZADO
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FPreCaixafECHOaTRAZADO))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FPreCaixaFechoAtrazado))
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Panel4 = New System.Windows.Forms.Panel()
         Me.rodape2 = New System.Windows.Forms.StatusStrip()
@@ -590,14 +590,14 @@ Partial Class FPreCaixafECHOaTRAZADO
         Me.ImageList1.Images.SetKeyName(0, "BomA32.png")
         Me.ImageList1.Images.SetKeyName(1, "Informacao32.png")
         '
-        'FPreCaixafECHOaTRAZADO
+        'FPreCaixaFechoAtrazado
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(495, 422)
         Me.Controls.Add(Me.Panel1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
-        Me.Name = "FPreCaixafECHOaTRAZADO"
+        Me.Name = "FPreCaixaFechoAtrazado"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "JALNEVAN/Fecho de caixa"

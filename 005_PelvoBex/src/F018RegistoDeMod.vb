@@ -1,4 +1,4 @@
-Public Class F018rEGISTOdEmod
+Public Class F018RegistoDeMod
 
     Dim dd As New Lanrobex.Pacote(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
     Dim ss As New Lanrobex.Fabrica(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)

@@ -2,7 +2,7 @@
 ''' Summary of one cash register session from tb05Caixas. When no session is found, the result has
 ''' Codigo_Caixa and EstadoEmPortugues set to "Vazio" and today's date.
 ''' </summary>
-Public Class CaixaReSUM
+Public Class CaixaResum
     Public Property Codigo_Caixa As String
     Public Property Data_Abertura As Date
     Public Property Aberto_bOOLEANO As Boolean
@@ -14,10 +14,10 @@ Public Class CaixaReSUM
         String_de_conexao_local80 = String_de_conexao_local50
     End Sub
     '
-    Public Function BUSCAR_A_ULTIMA_CAIXA_ANTES_DE_HOJE(ByVal Data50 As Date) As CaixaReSUM
+    Public Function BUSCAR_A_ULTIMA_CAIXA_ANTES_DE_HOJE(ByVal Data50 As Date) As CaixaResum
         '
-        Dim UltimaCaixa80 As New CaixaReSUM(String_de_conexao_local80)
-        Dim CaixaRetorno80 As New CaixaReSUM(String_de_conexao_local80)
+        Dim UltimaCaixa80 As New CaixaResum(String_de_conexao_local80)
+        Dim CaixaRetorno80 As New CaixaResum(String_de_conexao_local80)
         ' The count runs first, so the Read below happens only when at least one earlier session
         ' exists.
         Dim ExisteCaixaAntesDeHoje As Boolean = UltimaCaixa80.EXISTE_CAIXA_ANTES_DE_HOJE(Data50)
@@ -70,10 +70,10 @@ Public Class CaixaReSUM
         Return CaixaRetorno80
     End Function
     '
-    Public Function BUSCAR_A_CAIXA_DE_HOJE(ByVal Data50 As Date) As CaixaReSUM
+    Public Function BUSCAR_A_CAIXA_DE_HOJE(ByVal Data50 As Date) As CaixaResum
         '
-        Dim UltimaCaixa80 As New CaixaReSUM(String_de_conexao_local80)
-        Dim CaixaRetorno80 As New CaixaReSUM(String_de_conexao_local80)
+        Dim UltimaCaixa80 As New CaixaResum(String_de_conexao_local80)
+        Dim CaixaRetorno80 As New CaixaResum(String_de_conexao_local80)
         ' This guard checks for any session dated on or before Data50. The query
         ' below then looks for an exact match on Data50.
         Dim ExisteCaixaAntesDeHoje As Boolean = UltimaCaixa80.EXISTE_CAIXA_ANTES_DE_HOJE(Data50.AddDays(1))

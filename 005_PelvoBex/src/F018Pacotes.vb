@@ -1,6 +1,6 @@
 Imports Lanrobex
 
-Public Class F018pACOTES
+Public Class F018Pacotes
 
     Dim dd As New Pacote(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 

@@ -3,7 +3,7 @@ Imports BunifuAnimatorNS
 Imports Lanrobex
 
 
-Public Class FPreCaixafECHOaTRAZADO
+Public Class FPreCaixaFechoAtrazado
     Private Sub CONTROLO_DOS_BOTOES()
 
         'CHECKBox banco:

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class F018rEGISTOdEmod
+Partial Class F018RegistoDeMod
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -283,7 +283,7 @@ Partial Class F018rEGISTOdEmod
         Me.Label2.Text = "REGISTO DE MÃO-DE-OBRA DIREITA"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'F018rEGISTOdEmod
+        'F018RegistoDeMod
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -292,7 +292,7 @@ Partial Class F018rEGISTOdEmod
         Me.Controls.Add(Me.StatusStrip1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.SizableToolWindow
         Me.Margin = New System.Windows.Forms.Padding(2)
-        Me.Name = "F018rEGISTOdEmod"
+        Me.Name = "F018RegistoDeMod"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "REGISTO DE MOD"
         Me.StatusStrip1.ResumeLayout(False)

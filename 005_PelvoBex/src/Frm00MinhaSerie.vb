@@ -1,4 +1,4 @@
-Public Class fRM00MinhaSerie
+Public Class Frm00MinhaSerie
     Dim kk As New Lanrobex.SerieDeDocumento(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 
     Private Sub BUSCAR_DADOS_DA_SERIE_ACTUAL()
