@@ -139,7 +139,7 @@ Partial Public Class F001CliForne
     ''' Order matters: captions first, then the category and country lists are filled before the
     ''' record loads, so the combos already hold the items whose text is assigned.
     ''' </summary>
-    Private Sub F_Clientes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F001CliForne_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         PREPARAR_AMBIENTE()
         ' The footers carry the state flags that drive validation and saving. They are shown only
         ' in test mode but are used either way.

@@ -4,7 +4,7 @@ Imports Torvalor.UniversalForms
 Partial Public Class F00Empresa1
     Inherits System.Windows.Forms.Form
 
-    Private Sub F00Empresa_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F00Empresa1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ''''BloquearTIntPoint'''''''
         Dim dim_nifBloqueado As Boolean = Rapido.ESTE_PC_AINDA_NAO_REGISTOU_NENHUM_MODULO()
         ' The tax number can be edited only while this computer has no registered module; once one

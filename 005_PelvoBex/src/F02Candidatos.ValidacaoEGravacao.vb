@@ -567,7 +567,7 @@ Partial Public Class F02Candidatos
     ''' <summary>
     ''' Test-only controls are shown only when the test flag is set.
     ''' </summary>
-    Private Sub F02Funcionarios_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F02Candidatos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         botaoPreencherTeste.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         rodape1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         rodape2.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

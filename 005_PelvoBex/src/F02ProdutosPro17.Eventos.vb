@@ -210,7 +210,7 @@ Partial Public Class F02ProdutosPro17
         End If
     End Sub
 
-    Private Sub FrmProduto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F02ProdutosPro17_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rodapeUsarCodigoManual.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_UsarCodigoManual.ToString
         rodapeUsarLeitor.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_USAR_LEITOR_DE_CODIGO_DE_BARRAS
         Me.textoCodigoBarras.Enabled = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_USAR_LEITOR_DE_CODIGO_DE_BARRAS

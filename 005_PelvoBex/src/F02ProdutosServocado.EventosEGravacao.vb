@@ -2,7 +2,7 @@ Imports Lanrobex
 Partial Public Class F02ProdutosServocado
     Inherits System.Windows.Forms.Form
 
-    Sub FrmProduto_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Sub F02ProdutosServocado_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         rodapeUsarCodigoManual.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_UsarCodigoManual.ToString
         rodapeUsarLeitor.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_USAR_LEITOR_DE_CODIGO_DE_BARRAS
         PREPARAR_CAMPOS()

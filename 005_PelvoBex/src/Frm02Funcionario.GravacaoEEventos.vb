@@ -295,7 +295,7 @@ Partial Public Class Frm02Funcionario
     ''' <summary>
     ''' For a record still marked "Novo", Panel3 stays disabled until the employee exists.
     ''' </summary>
-    Private Sub F02Funcionarios3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm02Funcionario_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Panel3.Enabled = True
         If UCase(rodapeCodigoFuncionario.Text) = "NOVO" Then
             Panel3.Enabled = False

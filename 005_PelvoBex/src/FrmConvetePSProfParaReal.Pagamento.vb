@@ -419,7 +419,7 @@ Partial Public Class FrmConvetePSProfParaReal
         CARREGAR_TODOS_DETALHES_DA_VENDA()
     End Sub
 
-    Private Sub FrmServiLavandaria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmConvetePSProfParaReal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' CARREGAMENTO_INICIAL runs first and payment setup second. The proforma items are then
         ' copied into the sale in rodapeCodigoVendaReal77, and the amounts and confirm button

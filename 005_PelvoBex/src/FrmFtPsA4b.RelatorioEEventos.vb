@@ -181,7 +181,7 @@ Partial Public Class FrmFtPsA4b
         ' from the customer record.
         BUSCAR_E_TETALHAR_CLIENTE(VendaEncontrada.Codigo_Cliente)
     End Sub
-    Private Sub FrFacturaRvGrande_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsA4b_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         '1-4444-4
         rodapeCAE.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_EMPRESA2.Codigo_CAE

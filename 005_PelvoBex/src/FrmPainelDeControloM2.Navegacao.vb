@@ -127,7 +127,7 @@ Partial Public Class FrmPainelDeControloM2
     ''' applied to the menus, and the home panel is loaded last so the content area opens on it once
     ''' the menus are set.
     ''' </summary>
-    Private Sub frmMenuSoVendas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmPainelDeControloM2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim pdc As New ProcuradorDePreferencias(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         Dim AderiuNaFE As Boolean : AderiuNaFE = pdc.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("AderiuNaFE")
         ' The title changes only when the preference reads true; otherwise the title set in the

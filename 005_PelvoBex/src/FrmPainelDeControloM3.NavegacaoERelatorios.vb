@@ -59,7 +59,7 @@ Partial Public Class FrmPainelDeControloM3
     ''' the company configuration and the module visibility. The home page is placed last, after all
     ''' of those calls have run.
     ''' </summary>
-    Private Sub frmMenuSoVendas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmPainelDeControloM3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         carregar_visibilidade()
         ' The test-only menu and footer fields appear only while SIGE_Estamos_em_teste is true. In
         ' normal use they stay hidden.
