@@ -339,7 +339,7 @@ Partial Public Class F001CliForne
 
     End Sub
 
-    Private Sub ACTUALIZAR_FOTO(cODIGO_fORNECEDOR50 As String)
+    Private Sub ACTUALIZAR_FOTO(Codigo_Entidade50 As String)
         Dim nomeDoNegocio, nomeDaEntidade, chaveEstrangeira50 As String
         ' The photo is written only when the footer path is not "Vazio". Loading a stored photo
         ' sets "Vazio", so an unchanged photo is not saved again.
@@ -354,7 +354,7 @@ Partial Public Class F001CliForne
                 chaveEstrangeira50 = "CodigoFornecedor"
             End If
 
-            FotografiaNova17.Actalizar_Foto_Num_Banco_com_quadro(nomeDoNegocio, nomeDaEntidade, FotoCliente, chaveEstrangeira50, cODIGO_fORNECEDOR50)
+            FotografiaNova17.Actalizar_Foto_Num_Banco_com_quadro(nomeDoNegocio, nomeDaEntidade, FotoCliente, chaveEstrangeira50, Codigo_Entidade50)
 
         End If
 
@@ -435,8 +435,8 @@ Partial Public Class F001CliForne
         ' the code of an existing record to update.
         If UCase(rodapeCodigoCliente.Text) = "NOVO" Then
             Dim Objcliente As New Lanrobex.Cliente(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, rodapeEntidade.Text)
-            Dim cODIGO_cLIENTE_cRIADO40 As String
-            cODIGO_cLIENTE_cRIADO40 = Objcliente.ADICIONAR(Codigo_Da_Categoria10, Designacao, EnderecoDetalhado, Telefone90, NumeroTelefone2, Email50, site, _
+            Dim Codigo_Cliente_Criado40 As String
+            Codigo_Cliente_Criado40 = Objcliente.ADICIONAR(Codigo_Da_Categoria10, Designacao, EnderecoDetalhado, Telefone90, NumeroTelefone2, Email50, site, _
             NomeContribuinte50, Comentario, CodigoCliente, codigo_da_cidade,
                CodigoPostal, NumeroFax, idAutoFacturacao, Endereco_ativo, endereco_ativoXML, NOME_PROVINCIA, NOME_MUNICIPIO, NOME_PAIS, Nome_da_RuaOUAvenida, _
                Numero_da_porta, NomeContacto, Limite_De_Credito_POSSIVEL_COBRAR_COM_FACTURADO_SEM_PAGAR_NESTE_CLIENTE, StateOrProvince, _
@@ -444,8 +444,8 @@ Partial Public Class F001CliForne
             ' The session values are set from the returned code before the success message is
             ' shown.
             String_do_momento = Designacao
-            Codigo_do_momento = cODIGO_cLIENTE_cRIADO40
-            If cODIGO_cLIENTE_cRIADO40.Length > 0 Then
+            Codigo_do_momento = Codigo_Cliente_Criado40
+            If Codigo_Cliente_Criado40.Length > 0 Then
                 Dim advertencia As String
                 advertencia = "REGISTO GRAVADO COM SUCESSO!"
                 MessageBox.Show(advertencia, "SIGENTA/Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -454,7 +454,7 @@ Partial Public Class F001CliForne
                 Dim codigoEnderecoCliente As String
                 ' The default address is stored under the newly returned code, so it must be added
                 ' after the record insert.
-                codigoEnderecoCliente = ObjEndereco.ADICIONAR(cODIGO_cLIENTE_cRIADO40, NOME_PAIS, NOME_PROVINCIA, codigo_da_cidade, Nome_da_RuaOUAvenida, _
+                codigoEnderecoCliente = ObjEndereco.ADICIONAR(Codigo_Cliente_Criado40, NOME_PAIS, NOME_PROVINCIA, codigo_da_cidade, Nome_da_RuaOUAvenida, _
                 Numero_da_porta, CodigoPostal, Endereco_ou_Morada_ou_Pontoreferencia)
                 'Se foi possível registar o EndereçoPadrão, então sigamos com o procedimento de padronzação
                 If codigoEnderecoCliente.Length > 0 Then
@@ -462,7 +462,7 @@ Partial Public Class F001CliForne
                     ' The result of PADRONIZAR is negated here, so True means standardisation did
                     ' not happen.
                     NaoEFoiPadronizado = Not ObjEndereco.PADRONIZAR(NOME_PAIS, NOME_PROVINCIA, NOME_MUNICIPIO, codigo_da_cidade, Nome_da_RuaOUAvenida, _
-                                                                    Numero_da_porta, CodigoPostal, cODIGO_cLIENTE_cRIADO40, codigoEnderecoCliente)
+                                                                    Numero_da_porta, CodigoPostal, Codigo_Cliente_Criado40, codigoEnderecoCliente)
                     If NaoEFoiPadronizado = True Then
                         MessageBox.Show("O endereço padrão não foi registado, mas não foi padronizado", "For Developer", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
@@ -472,7 +472,7 @@ Partial Public Class F001CliForne
                 End If
                 'resolvendo o problema da imagem
                 Try
-                    ACTUALIZAR_FOTO(cODIGO_cLIENTE_cRIADO40)
+                    ACTUALIZAR_FOTO(Codigo_Cliente_Criado40)
                 Catch ex As Exception
 
                 End Try
@@ -483,7 +483,7 @@ Partial Public Class F001CliForne
                 ObservacoesDoMovimento = "Cadastro do cliente (1ª vez)"
                 ' Audit movement for the first registration. It is written only after the record
                 ' and address steps have run.
-                CodigoMovimento = ObjGestorDeMovimentos.CRIAR_MOVIMENTO_GERAL_DO_CLIENTE88880(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, cODIGO_cLIENTE_cRIADO40, ObservacoesDoMovimento, "GERAL", "Vazio", USER_NAME)
+                CodigoMovimento = ObjGestorDeMovimentos.CRIAR_MOVIMENTO_GERAL_DO_CLIENTE88880(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, Codigo_Cliente_Criado40, ObservacoesDoMovimento, "GERAL", "Vazio", USER_NAME)
                 Me.Close()
             Else
                 Dim advertencia As String
@@ -495,18 +495,18 @@ Partial Public Class F001CliForne
         Else
             Dim Objcliente As New Lanrobex.Cliente(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, rodapeEntidade.Text)
             Dim ForiexisteNovoCliente As Boolean
-            Dim cODIGO_cLIENTE As String
-            cODIGO_cLIENTE = rodapeCodigoCliente.Text
+            Dim Codigo_Cliente As String
+            Codigo_Cliente = rodapeCodigoCliente.Text
             ' Code "0" or the designation "CONSUMIDOR FINAL" (any case) replaces the active
             ' address with one built from the current province and city. Both the plain and XML
             ' address values get that same result.
-            If cODIGO_cLIENTE = "0" Or UCase(Designacao) = "CONSUMIDOR FINAL" Then
+            If Codigo_Cliente = "0" Or UCase(Designacao) = "CONSUMIDOR FINAL" Then
                 Endereco_ativo = EnderecoAGT.CRIAR_ENDERECO_XML_DE_TEXTE_OU_DO_CONSUMIDOR_FINAL(NAVEGANDO.NÓS_SOMOS.Provincia, NAVEGANDO.NÓS_SOMOS.City)
                 endereco_ativoXML = Endereco_ativo
             End If
             ' On update the channel is always sent as "Nenhum", so the channel combo's value is
             ' saved only on insert.
-            ForiexisteNovoCliente = Objcliente.ACTUALIZAR1(cODIGO_cLIENTE, Codigo_Da_Categoria10, Designacao, EnderecoDetalhado, Telefone90, NumeroTelefone2, Email50, _
+            ForiexisteNovoCliente = Objcliente.ACTUALIZAR1(Codigo_Cliente, Codigo_Da_Categoria10, Designacao, EnderecoDetalhado, Telefone90, NumeroTelefone2, Email50, _
                     site, NomeContribuinte50, Comentario, CodigoCliente, codigo_da_cidade,
                    CodigoPostal, NumeroFax, idAutoFacturacao, Endereco_ativo, endereco_ativoXML, NOME_PROVINCIA, NOME_MUNICIPIO, NOME_PAIS,
                    Nome_da_RuaOUAvenida, Numero_da_porta, NomeContacto, Limite_De_Credito_POSSIVEL_COBRAR_COM_FACTURADO_SEM_PAGAR_NESTE_CLIENTE, _
@@ -531,7 +531,7 @@ Partial Public Class F001CliForne
                     ' Unlike the insert branch, the PADRONIZAR result is used as returned here, so
                     ' False triggers the not-standardised note.
                     NaoEFoiPadronizado = ObjEndereco.PADRONIZAR(NOME_PAIS, NOME_PROVINCIA, NOME_MUNICIPIO, codigo_da_cidade, Nome_da_RuaOUAvenida, _
-                                                                Numero_da_porta, CodigoPostal, cODIGO_cLIENTE, codigo_do_endereco)
+                                                                Numero_da_porta, CodigoPostal, Codigo_Cliente, codigo_do_endereco)
 
                     If ForiexisteNovoEndereco = True And NaoEFoiPadronizado = False Then
                         Dim advertenciaDeEndereco As String
@@ -549,12 +549,12 @@ Partial Public Class F001CliForne
                 ObservacoesDoMovimento = "Actualização de dados"
                 ' Audit movement for the update. Here it is written before the photo step, while
                 ' on insert the photo comes first.
-                CodigoMovimento = ObjGestorDeMovimentos.CRIAR_MOVIMENTO_GERAL_DO_CLIENTE88880(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, cODIGO_cLIENTE, ObservacoesDoMovimento, "GERAL", "Vazio", USER_NAME)
+                CodigoMovimento = ObjGestorDeMovimentos.CRIAR_MOVIMENTO_GERAL_DO_CLIENTE88880(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, Codigo_Cliente, ObservacoesDoMovimento, "GERAL", "Vazio", USER_NAME)
                 'resolvendo o problema da imagem
                 Try
                     ' Photo errors are swallowed here too, so the form still closes after a
                     ' successful update.
-                    ACTUALIZAR_FOTO(cODIGO_cLIENTE)
+                    ACTUALIZAR_FOTO(Codigo_Cliente)
                 Catch ex As Exception
 
                 End Try

@@ -34,11 +34,11 @@ Partial Public Class F02Candidatos
     ''' Unlike the province lookup, municipalities are found by the province's code, passed as a
     ''' string.
     ''' </summary>
-    Private Sub LISTAR_MUNICIPIOS(ByVal cODIGOdApROVINCIA50 As String)
+    Private Sub LISTAR_MUNICIPIOS(ByVal CodigoDaProvincia50 As String)
         Dim lista As New List(Of String) 'funciona com vetor dinamico (List)
 
         Dim municipioObjecto As New Municipio(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-        lista = municipioObjecto.LISTAR_NOMES_DE_MUNICIPIOS_DESTA_PROVINCIA_POR_CODIGO_PROVINCIA(cODIGOdApROVINCIA50)
+        lista = municipioObjecto.LISTAR_NOMES_DE_MUNICIPIOS_DESTA_PROVINCIA_POR_CODIGO_PROVINCIA(CodigoDaProvincia50)
 
         ' Clearing first keeps municipalities of a previously chosen province from staying in the
         ' list. A province with no municipalities leaves it empty.

@@ -477,7 +477,7 @@ Partial Public Class F02ProdutosPro
     ''' <summary>
     ''' This saves the photo in tb03Produtos for the given code using the main connection.
     ''' </summary>
-    Private Sub ACTUALIZAR_FOTO(ByVal cODIGO_fORNECEDOR50 As String)
+    Private Sub ACTUALIZAR_FOTO(ByVal Codigo_Produto50 As String)
         '########################################################
         ' Actualizando a foto do cliente.
         'Para o nosso caso não precisaremos deste fragmento por 
@@ -489,7 +489,7 @@ Partial Public Class F02ProdutosPro
             Dim ConexãoLocal As String = dalbenia.String_de_Conexao
             Dim Nome_da_Tabela51 As String = "tb03Produtos"
             Dim Campo_de_Pesquisa52 As String = "CodigoProduto"
-            Dim Montante_a_Pesquisar53 As String = cODIGO_fORNECEDOR50
+            Dim Montante_a_Pesquisar53 As String = Codigo_Produto50
 
             'Fazendo a actualização 
             FotografiaNova17.Actalizar_Foto_Num_Banco_com_quadro(ConexãoLocal, Nome_da_Tabela51, FotoFornecedor, Campo_de_Pesquisa52, Montante_a_Pesquisar53)

@@ -487,7 +487,7 @@ Partial Public Class F02ProdutosPro17
 
     End Sub
 
-    Private Sub ACTUALIZAR_FOTO(cODIGO_fORNECEDOR50 As String)
+    Private Sub ACTUALIZAR_FOTO(Codigo_Produto50 As String)
         '--------------------------actulizando a foto do cliente caso exista---------------
 
         If Not (rodapeCaminhoDaFoto.Text = "Vazio") And Not (rodapeCaminhoDaFoto.Text = "Vazio") Then
@@ -499,7 +499,7 @@ Partial Public Class F02ProdutosPro17
             stringConexao = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
             tabelaDestino = "tb03Produtos"
             parametroDestino = "CodigoProduto"
-            clienteRef = cODIGO_fORNECEDOR50
+            clienteRef = Codigo_Produto50
 
             ' Writes the picture box image to the tb03Produtos row with this CodigoProduto. It is
             ' skipped while the path label is "Vazio", which is what loading sets.

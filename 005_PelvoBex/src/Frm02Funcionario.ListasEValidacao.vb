@@ -25,9 +25,9 @@ Partial Public Class Frm02Funcionario
     ''' Takes a province code, not a name as the province list does. The list is cleared before
     ''' refilling for the same reason.
     ''' </summary>
-    Private Sub LISTAR_MUNICIPIOS(ByVal cODIGOdApROVINCIA50 As String)
+    Private Sub LISTAR_MUNICIPIOS(ByVal CodigoDaProvincia50 As String)
         Dim sT As New List(Of String)
-        sT = (New Municipio(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)).LISTAR_NOMES_DE_MUNICIPIOS_DESTA_PROVINCIA_POR_CODIGO_PROVINCIA(cODIGOdApROVINCIA50)
+        sT = (New Municipio(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)).LISTAR_NOMES_DE_MUNICIPIOS_DESTA_PROVINCIA_POR_CODIGO_PROVINCIA(CodigoDaProvincia50)
         comboMunicipios.Items.Clear()
         For Each s As String In sT
             comboMunicipios.Items.Add(s)
@@ -69,7 +69,7 @@ Partial Public Class Frm02Funcionario
             ' and 61 fails.
             Dim IdadeCorrecta As Boolean = (IdadeActual) >= IdadeMinimaFuncao And IdadeActual <= IdadeMaximaFuncao
             Dim IdadeValida As Boolean = (IdadeActual) >= CInt(rodapeIdadeMinimaRH.Text) And IdadeActual <= CInt(rodapeIdadeMaximaRH.Text)
-            Dim tEMPOCORRECTO As Boolean = TempoDeServicoActual >= TempoMinimoServico
+            Dim TempoCorrecto As Boolean = TempoDeServicoActual >= TempoMinimoServico
 
             ' The HR-wide age range is checked first, then the job's age range, then service time.
             ' Only the first failure is reported.
@@ -80,7 +80,7 @@ Partial Public Class Frm02Funcionario
                     legendaValidaIdade.Visible = True
                     rodapeIdadeTempo.Text = CStr(False)
                     legendaValidaIdade.Visible = True
-                ElseIf Not tEMPOCORRECTO Then
+                ElseIf Not TempoCorrecto Then
                     Dim tempo As String = "Esta função exige " & CStr(TempoMinimoServico) & " anos de servíço na empresa. E Este funcionário ainda não possui."
                     legendaValidaIdade.Text = tempo
                     legendaValidaIdade.ForeColor = Color.Red

@@ -217,9 +217,9 @@ Partial Public Class FrmConverterParaVENDA
         Dim Codigo_da_Entidade As String = rodapeCodigoEntidade.Text
 
         Dim NUMERO_DA_NOVA_VENDA As String = INICIALIZAR_VENDA(Codigo_do_cliente, Nome_do_cliente, rodapeNIF.Text, Telefone_do_cliente)
-        Dim veRIFICADOR_de_produtos_todos As Boolean = ADICIONAR_TODOS_PRODUTOS1(NUMERO_DA_NOVA_VENDA)
+        Dim Verificador_de_produtos_todos As Boolean = ADICIONAR_TODOS_PRODUTOS1(NUMERO_DA_NOVA_VENDA)
 
-        If veRIFICADOR_de_produtos_todos = True Then
+        If Verificador_de_produtos_todos = True Then
             Me.CONTINUAR_COM_A_VENDA_NOVA1(NUMERO_DA_NOVA_VENDA, Codigo_do_cliente, Nome_do_cliente, rodapeNIF.Text, Telefone_do_cliente, Codigo_da_Entidade)
         Else
             MessageBox.Show("Falha: produtos não adicionados todos produtos!")

@@ -93,15 +93,15 @@ Partial Public Class FrmConverterParaVENDA
     ''' item count, and the stock check at the end overrides whatever they decided.
     ''' </summary>
     Private Sub VALIDAR_VENDA()
-        Dim eHServico As Boolean = False
+        Dim EhServico As Boolean = False
         ' Only a text of "TRUE", in any case, marks a service sale. Anything else leaves the stock
         ' count in force.
         If UCase(rodapeEhParaServico.Text) = "TRUE" Or UCase(rodapeEhParaServico.Text) = "TRUE" Then
-            eHServico = rodapeEhParaServico.Text
+            EhServico = rodapeEhParaServico.Text
         End If
         Dim totalSemStock As Integer = 0
         ' Service sales skip the stock count, so missing stock never blocks them.
-        If IsNumeric(rodapeTotalSemEstoque.Text) And eHServico = False Then
+        If IsNumeric(rodapeTotalSemEstoque.Text) And EhServico = False Then
             totalSemStock = rodapeTotalSemEstoque.Text
         End If
         ''

@@ -364,9 +364,9 @@ Partial Public Class FrmNotaCredito10
 
     End Sub
 
-    Private Sub BUSCAR_VALOR_RESIDUAL_DA_VENDA_OU_DA_PS(ByVal iDaCTIVIDADE50 As String)
+    Private Sub BUSCAR_VALOR_RESIDUAL_DA_VENDA_OU_DA_PS(ByVal IdActividade50 As String)
 
-        Dim Objecto_Desconto_Financeiro As New NotaCreditoEstatistica(rodapeVendaOrigem.Text, iDaCTIVIDADE50)
+        Dim Objecto_Desconto_Financeiro As New NotaCreditoEstatistica(rodapeVendaOrigem.Text, IdActividade50)
         ' Each group of Total, Devolvido and Disponivel is copied from NotaCreditoEstatistica for
         ' the origin invoice. The values are stored in footer labels that the rest of the form
         ' reads back as numbers.

@@ -488,10 +488,10 @@ Partial Public Class FrmQTelaDeVenda2021_FR
             legendaModoVendaPadrao.Visible = True
         End If
 
-        Dim lADO_DO_PAINEL As String = UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.LADO_DO_PAINEL_NA_TELA_DE_VENDAS)
+        Dim LadoDoPainel As String = UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.LADO_DO_PAINEL_NA_TELA_DE_VENDAS)
 
         ' Both spellings dock the panel left. Any other value docks it right.
-        If lADO_DO_PAINEL = "ESQUERDO" Or lADO_DO_PAINEL = "ESQUERDA" Then
+        If LadoDoPainel = "ESQUERDO" Or LadoDoPainel = "ESQUERDA" Then
             ContentorEsquerda.Dock = DockStyle.Left
         Else
             ContentorEsquerda.Dock = DockStyle.Right
