@@ -202,10 +202,10 @@ Partial Public Class F02ProdutosPro
 
         Else
 
-            Dim MmMOT As New MotivoDeIsencao(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-            MmMOT = mi.BUSCAR_UM_MOTIVO_POR_NOME(comboMotivoIsencao.Text)
-            rodapeNomeMotivo.Text = MmMOT.DescricaoCompleta
-            rodapeCidgoMotivo.Text = MmMOT.Codigo_motivo
+            Dim Motivo As New MotivoDeIsencao(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
+            Motivo = mi.BUSCAR_UM_MOTIVO_POR_NOME(comboMotivoIsencao.Text)
+            rodapeNomeMotivo.Text = Motivo.DescricaoCompleta
+            rodapeCidgoMotivo.Text = Motivo.Codigo_motivo
         End If
 
 
