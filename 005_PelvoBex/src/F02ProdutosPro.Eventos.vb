@@ -446,7 +446,7 @@ Partial Public Class F02ProdutosPro
         ' give 60 units, and at a purchase price of 150 the purchase total is 9000.
         Dim QUANTIDADETOTAL As Integer = StockInicial * REFERENCIAESTOQUE
         Dim PRECODECOMPRA As Double = rodapePrecoDeCompra.Text
-        Dim TOTAL_EM_COMPRA As Double = CDbl(PRECODECOMPRA * QUANTIDADETOTAL)
+        Dim TOTAL_EM_COMPRA As Double = PRECODECOMPRA * QUANTIDADETOTAL
         Dim TOTAL_EM_DESCONTOS As Double = 0
         Dim TOTAL_EM_DESCONTOS_COMO_PERCENTAGENS As Double = 0
         ' The opening lot has no supplier, freight, discounts or extra costs, so all of these are

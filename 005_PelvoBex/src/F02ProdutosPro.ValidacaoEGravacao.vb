@@ -386,7 +386,7 @@ Partial Public Class F02ProdutosPro
                 ' the inner test. An expiring product dated after today passes only when its days
                 ' remaining exceed the alert days. Example: alert 30 days, expiry in 10 days,
                 ' expiring product: the stock is rejected as about to expire.
-                If DIAS_RESTANTES_ATE_EXPIRAO > CType(Stockinicial, Integer) Or JaExpira = False Or validadeinicial <= VALIDADE2 Then
+                If DIAS_RESTANTES_ATE_EXPIRAO > Stockinicial Or JaExpira = False Or validadeinicial <= VALIDADE2 Then
 
                     If validade_maior Then
                         LegendaValidacao.Text = "Todos campos estão correctamente preenchidos"

@@ -29,7 +29,7 @@ Partial Public Class FrmConverterParaVENDA
         ' The rate and currency are read from the footer after DESCREVER_CLIENTE runs, so the
         ' summary uses whatever that call left there. The rate is cut to 4 decimals before the
         ' summary is built.
-        Dim TaxaDecambio As Double = CDbl(Converter.DEFINIR_PRECISAO_DECIMAL(rodapeTaxaCambio.Text, 4))
+        Dim TaxaDecambio As Double = Converter.DEFINIR_PRECISAO_DECIMAL(rodapeTaxaCambio.Text, 4)
         CodigoMoedaEntidade = rodapeCodigoMoeda.Text
 
         Dim ResumoVenda2019 As New EncoDetalheResumoGeral2444(dalbenia.String_de_Conexao, CodigoEntidade, CodigoMoedaEntidade, TaxaDecambio)
@@ -153,7 +153,7 @@ Partial Public Class FrmConverterParaVENDA
 
         Call DESCREVER_CLIENTE(novaVenda.Codigo_Cliente)
 
-        Dim TaxaDecambio As Double = CDbl(Converter.DEFINIR_PRECISAO_DECIMAL(rodapeTaxaCambio.Text, 4))
+        Dim TaxaDecambio As Double = Converter.DEFINIR_PRECISAO_DECIMAL(rodapeTaxaCambio.Text, 4)
         CodigoMoedaEntidade = rodapeCodigoMoeda.Text
 
         Dim ResumoVenda2019 As New VendaDetalheProfResumoGeral2(dalbenia.String_de_Conexao, CodigoEntidade, CodigoMoedaEntidade, TaxaDecambio)

@@ -108,7 +108,7 @@ Partial Public Class FrmReciboPagamentos
                 Dim Msg1 = "O Valor Informado não deve ser nulo, nem maior que a dívidaé válido!" + vbNewLine
                 ' Spaces, which some cultures use as the group separator, are replaced with dots
                 ' in the amount shown.
-                Dim Msg2 = "Informe um valor Entre [0 e " & CDbl(v1).ToString("#,###.00").Replace(" ", ".") & " Kz" & "]"
+                Dim Msg2 = "Informe um valor Entre [0 e " & v1.ToString("#,###.00").Replace(" ", ".") & " Kz" & "]"
                 MessageBox.Show(Msg1 + Msg2, "JALNEVAN/Validação de dados", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Else
