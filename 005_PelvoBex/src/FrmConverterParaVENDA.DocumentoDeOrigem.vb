@@ -398,10 +398,8 @@ Partial Public Class FrmConverterParaVENDA
     ''' Any exception from that call reaches the caller.
     ''' </summary>
     Private Function REGISTAR_DOCUMENTO_NA_AGT(ByVal DadosDaVendaBD As Lanrobex.FinalizacaoDeVenda) As Lanrobex.PreAssinatura
-        Dim ResultadoDaAssinaruraAgt As Lanrobex.PreAssinatura
         Dim VendaAGT As New VendasAGT(dalbenia.String_de_Conexao)
-        ResultadoDaAssinaruraAgt = VendaAGT.ADICIONAR_VENDA24(DadosDaVendaBD)
-        Return ResultadoDaAssinaruraAgt
+        Return VendaAGT.ADICIONAR_VENDA24(DadosDaVendaBD)
     End Function
 
     ''' <summary>

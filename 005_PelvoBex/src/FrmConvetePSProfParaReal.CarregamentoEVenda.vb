@@ -228,8 +228,7 @@ Partial Public Class FrmConvetePSProfParaReal
     ''' </summary>
     Private Function REGISTAR_DOCUMENTO_NA_AGT1(aa As Lanrobex.FinalizacaoDeVenda) As Lanrobex.PreAssinatura
         '=========================================================================================================================================================== esta funcao jaza aqui.
-        Dim RESULTADO_DO_PROCESSO_DA_AGT = ww.ADICIONAR_VENDA24(aa)
-        Return RESULTADO_DO_PROCESSO_DA_AGT
+        Return ww.ADICIONAR_VENDA24(aa)
 
     End Function
     'PASSO 10
