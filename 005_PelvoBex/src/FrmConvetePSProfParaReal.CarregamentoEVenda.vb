@@ -286,7 +286,7 @@ Partial Public Class FrmConvetePSProfParaReal
         Dim EhPrestacaoDeServico As Boolean = True
 
         'ATENCAO AQUI O UNICO REQUISITO FUNDAMENTAL E SO PREENCHER A INSTANCIA fINALIZACAO DE VENDA
-        Dim DESConto_comercial As String = rodapeTotalGeralDescontoComercial.Text
+        Dim Desconto_comercial As String = rodapeTotalGeralDescontoComercial.Text
         FacturaFinalizadaToShow_STEP_1 = New Lanrobex.FinalizacaoDeVenda
         'COMECAMOS A ALIMENTAR As PROPRIEDADES DA INSTANCIA FinalizacaoDeVenda
         FacturaFinalizadaToShow_STEP_1.CodigoVenda = rodapeCodigoVendaReal77.Text
@@ -332,8 +332,8 @@ Partial Public Class FrmConvetePSProfParaReal
         FacturaFinalizadaToShow_STEP_1.NIF = rodapeNIFCli.Text
         FacturaFinalizadaToShow_STEP_1.Dalbenia_NsabiYeto50 = dalbenia.NsabiYamePrivada
         FacturaFinalizadaToShow_STEP_1.TotalBrutoSemDescontoComercial = CDbl(rodapeTotalGeralSemDesconto.Text)
-        FacturaFinalizadaToShow_STEP_1.TotalDescontoComercial = CDbl(DESConto_comercial)
-        FacturaFinalizadaToShow_STEP_1.TotalBrutoComDescontoComercial = CDbl(rodapeTotalGeralSemDesconto.Text) - CDbl(DESConto_comercial)
+        FacturaFinalizadaToShow_STEP_1.TotalDescontoComercial = CDbl(Desconto_comercial)
+        FacturaFinalizadaToShow_STEP_1.TotalBrutoComDescontoComercial = CDbl(rodapeTotalGeralSemDesconto.Text) - CDbl(Desconto_comercial)
         FacturaFinalizadaToShow_STEP_1.TotalIVA = CDbl(rodapeTotalGeralIva.Text)
         FacturaFinalizadaToShow_STEP_1.TotalBrutoComIVA = CDbl(rodapeTotalGeralComImposto.Text)
         '-----------------------------------------------------------------------FINAL
