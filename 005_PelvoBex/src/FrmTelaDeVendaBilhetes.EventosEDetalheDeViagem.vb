@@ -124,7 +124,7 @@ Partial Public Class FrmTelaDeVendaBilhetes
     End Sub
 
 
-    Private Sub FrmServiLavandaria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmTelaDeVendaBilhetes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         CARREGAMENTO_INICIAL()
 

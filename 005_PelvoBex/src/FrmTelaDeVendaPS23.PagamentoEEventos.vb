@@ -392,7 +392,7 @@ Partial Public Class FrmTelaDeVendaPS23
 
 #Region "Verbos reservados a eventos da tela, executados automaticamente para actualizar e manter sincronismo com a camada de apresentação"
 
-    Private Sub FrmServiLavandaria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmTelaDeVendaPS23_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CARREGAMENTO_INICIAL()
         PREPARAR_PAGAMENTOS()
         DEFINIR_TITULO_DO_RELATORIO()

@@ -84,7 +84,7 @@ Partial Public Class FrmTelaDeVendaQuarto
         Me.Text = titulo1
 
     End Sub
-    Private Sub FrmServiLavandaria_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmTelaDeVendaQuarto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CARREGAMENTO_INICIAL()
         PREPARAR_PAGAMENTOS()
         DEFINIR_TITULO_DO_RELATORIO()

@@ -587,7 +587,7 @@ Partial Public Class FrmTelaDeVendaQuartoNN
         Me.Text = TEXTO_DO_TITULO
     End Sub
 
-    Private Sub FrmServiLavandaria_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmTelaDeVendaQuartoNN_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CARREGAMENTO_INICIAL()
 
         PREPARAR_PAGAMENTOS()

@@ -253,7 +253,7 @@ Partial Public Class FrmTelaDeVendaQuartoResumo
         Me.Text = titulo
     End Sub
 
-    Private Sub FrmServiLavandaria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmTelaDeVendaQuartoResumo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CARREGAMENTO_INICIAL()
         PREPARAR_PAGAMENTOS()
         DEFINIR_TITULO_DO_RELATORIO()

@@ -4,7 +4,7 @@ Imports PelvoBex.REGISTO_TEMPORARIO
 Partial Public Class Fz02MenuProdutos
     Inherits System.Windows.Forms.UserControl
 
-    Private Sub Fz02MenuProduto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fz02MenuProdutos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The status footer is shown only in test mode.
         rodape.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

@@ -18,7 +18,7 @@ Partial Public Class Fz02MenuProdutos17
     ''' The grid columns are hidden before any data is loaded, and the footer stays hidden when this
     ''' control opens.
     ''' </summary>
-    Private Sub Fz02MenuProduto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz02MenuProdutos17_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         rodape.Visible = False
         CONTROLAR_COLUNAS_DA_TABELA()
         Dim cop_DE_BASE As Integer = 1
