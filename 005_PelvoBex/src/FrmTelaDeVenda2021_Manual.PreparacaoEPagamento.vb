@@ -385,13 +385,13 @@ Partial Public Class FrmTelaDeVenda2021_Manual
         '  '======================================================================
 
         Dim TAMANHO_EFECTIVO_DA_TABELA As Integer = TabelaPagamentos2.Rows.Count
-        Dim pADDING_SUPERIOR_DO_TITULO As Integer = 16
+        Dim PADDING_SUPERIOR_DO_TITULO As Integer = 16
         '//---------------------------------------------------------------------
         Dim TAMANHO_DO_TITULO As Integer = 24
         Dim TAMANHO_ACUMULADO_DAS_LINHAS As Integer = TAMANHO_DO_TITULO * TAMANHO_EFECTIVO_DA_TABELA
         ' Panel height is padding plus one 24-pixel line per row plus 5. Example: 4 rows gives 16
         ' + 96 + 5 = 117.
-        Dim TAMANHO_DESTE_PAINEL As Integer = pADDING_SUPERIOR_DO_TITULO + TAMANHO_ACUMULADO_DAS_LINHAS + 5
+        Dim TAMANHO_DESTE_PAINEL As Integer = PADDING_SUPERIOR_DO_TITULO + TAMANHO_ACUMULADO_DAS_LINHAS + 5
         PanelMultiplosPagamentos.Height = TAMANHO_DESTE_PAINEL
 
     End Sub

@@ -176,16 +176,16 @@ Partial Public Class FrmTelaDeVendaQuartoNN
 
     Private Sub LISTAR_MOEDAS()
 
-        Dim lISTA_54 As New List(Of String)
+        Dim Lista_54 As New List(Of String)
 
 
-        lISTA_54 = ddww.LISTAR_TODOS_CODIGOS()
+        Lista_54 = ddww.LISTAR_TODOS_CODIGOS()
 
 
         ' Clearing first keeps currency codes from being duplicated when the list is loaded again.
         comboMoeda.Items.Clear()
 
-        For Each x In lISTA_54
+        For Each x In Lista_54
             comboMoeda.Items.Add(x)
 
         Next

@@ -34,7 +34,7 @@ Partial Public Class Fz02MenuProdutosServicados
             Dim qtEstoqueStrUn As String = qtEstoque & " Un"
             Dim qtEstoqueInt As Integer = qtEstoque
             Dim EXCLUINDO As Boolean = pt.Foi_Excluido
-            Dim pROMOCAO As String = pt.Esta_em_promocao_ptBR
+            Dim Promocao As String = pt.Esta_em_promocao_ptBR
             Dim ESTE_PRECO_EXPIRA As Boolean = pt.Este_produto_Expira
             Dim ESTE_PRAZO_ESTA_EXPIRINDO = "Normal"
             ' A row is marked "Expirado" only when the product expires and expired entries exist;
@@ -46,7 +46,7 @@ Partial Public Class Fz02MenuProdutosServicados
             ' Column order here is relied on elsewhere: index 1 holds the product code read by
             ' edit, delete and deactivate, and index 11 holds the promotion text read by
             ' COLOCAR_EM_PROMOCAO.
-            tabelaProdutos.Rows.Add(ordem4, codigo, codigoManual, nome, qtEstoqueStrUn, min, maxi, precoDeVendaActual, met_custeio, ESTE_PRAZO_ESTA_EXPIRINDO, EXCLUINDO, pROMOCAO, ESTE_PRECO_EXPIRA, qtEstoqueInt)
+            tabelaProdutos.Rows.Add(ordem4, codigo, codigoManual, nome, qtEstoqueStrUn, min, maxi, precoDeVendaActual, met_custeio, ESTE_PRAZO_ESTA_EXPIRINDO, EXCLUINDO, Promocao, ESTE_PRECO_EXPIRA, qtEstoqueInt)
             ' Stock value accumulates as price times units, e.g. 2.5 x 4 units adds 10.
             valorTotal += pt.Preco_de_Venda_Com_Desconto_Com_Imposto * pt.STOCK
         Next
@@ -90,14 +90,14 @@ Partial Public Class Fz02MenuProdutosServicados
             Dim qtEstoqueInt As Integer = qtEstoque
             ' The summary source has no deletion flag, so every row here shows as not excluded.
             Dim EXCLUINDO As Boolean = False
-            Dim pROMOCAO As String = pt.Esta_em_promocao_ptBR
+            Dim Promocao As String = pt.Esta_em_promocao_ptBR
             Dim ESTE_PRECO_EXPIRA As Boolean = pt.Este_produto_Expira
             Dim ESTE_PRAZO_ESTA_EXPIRINDO = "Normal"
             If pt.Existe_Expirados And pt.Este_produto_Expira Then
                 ESTE_PRAZO_ESTA_EXPIRINDO = "Expirado"
             End If
 
-            tabelaProdutos.Rows.Add(ordem4, codigo, codigoManual, nome, qtEstoqueStrUn, min, maxi, precoDeVendaActual, met_custeio, ESTE_PRAZO_ESTA_EXPIRINDO, EXCLUINDO, pROMOCAO, ESTE_PRECO_EXPIRA, qtEstoqueInt)
+            tabelaProdutos.Rows.Add(ordem4, codigo, codigoManual, nome, qtEstoqueStrUn, min, maxi, precoDeVendaActual, met_custeio, ESTE_PRAZO_ESTA_EXPIRINDO, EXCLUINDO, Promocao, ESTE_PRECO_EXPIRA, qtEstoqueInt)
             valorTotal += pt.Preco_de_Venda_Com_Desconto_Com_Imposto * pt.STOCK
         Next
 
@@ -240,7 +240,7 @@ Partial Public Class Fz02MenuProdutosServicados
 
     Private Sub DESACTIVAR_ESTE_PRODUTO_P_RECICLAGEM()
         If tabelaProdutos.SelectedRows.Count = 1 Then
-            Dim pRODUTOCodigo As String = tabelaProdutos.SelectedRows(0).Cells(1).Value.ToString
+            Dim ProdutoCodigo As String = tabelaProdutos.SelectedRows(0).Cells(1).Value.ToString
             If MessageBox.Show("Tem certeza de que deseja DESACTIVAR este produto?", "Confirmação de exclusão!", MessageBoxButtons.YesNo) = DialogResult.Yes Then
                 ' InputBox returns an empty string when cancelled, so cancelling ends at the
                 ' length message below rather than doing nothing.
@@ -249,7 +249,7 @@ Partial Public Class Fz02MenuProdutosServicados
                 If motivo.Length > 5 Then
                     ' The reason and the current user's name, full name and gender are sent along
                     ' with the code.
-                    Dim desativar = pp.EXCLUIR_PARA_RECICLAGEM12(pRODUTOCodigo, motivo, EU2.USER_NAME, EU2.NOME_COMPLETO, EU2.Genero)
+                    Dim desativar = pp.EXCLUIR_PARA_RECICLAGEM12(ProdutoCodigo, motivo, EU2.USER_NAME, EU2.NOME_COMPLETO, EU2.Genero)
                     If desativar = True Then
                         MessageBox.Show("Oproduto foi desactivado com sucesso!" & "Não voltará a aparecer nesta lista" & vbNewLine &
                                         "Pode voltar a activá-lo a partir da reciclagem", "Controlo de segurança", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -36,18 +36,18 @@ Partial Public Class Fz02MenuProdutosServicados
             ACTIVAR_OU_DESACTIVAR_BOTOES(False)
         End If
     End Sub
-    Private Sub ACTIVAR_OU_DESACTIVAR_BOTOES(ByVal mOSTRAR50 As Boolean)
-        botaoEditar.Enabled = mOSTRAR50
-        botaoExcluir.Enabled = mOSTRAR50
-        botaoDesactivar1.Enabled = mOSTRAR50
-        botaoEditarProduto.Enabled = mOSTRAR50
-        ExcluirDefinitivamenteToolStripMenuItem.Enabled = mOSTRAR50
-        opcaoAdicionar.Enabled = mOSTRAR50
-        opcaoFicha.Enabled = mOSTRAR50
-        botaoExcluirIten.Enabled = mOSTRAR50
-        itemBaixaDeEstoque.Enabled = mOSTRAR50
-        botaoPromocao.Enabled = mOSTRAR50
-        botaoEstadoDeVencimento.Enabled = mOSTRAR50
+    Private Sub ACTIVAR_OU_DESACTIVAR_BOTOES(ByVal Mostrar50 As Boolean)
+        botaoEditar.Enabled = Mostrar50
+        botaoExcluir.Enabled = Mostrar50
+        botaoDesactivar1.Enabled = Mostrar50
+        botaoEditarProduto.Enabled = Mostrar50
+        ExcluirDefinitivamenteToolStripMenuItem.Enabled = Mostrar50
+        opcaoAdicionar.Enabled = Mostrar50
+        opcaoFicha.Enabled = Mostrar50
+        botaoExcluirIten.Enabled = Mostrar50
+        itemBaixaDeEstoque.Enabled = Mostrar50
+        botaoPromocao.Enabled = Mostrar50
+        botaoEstadoDeVencimento.Enabled = Mostrar50
     End Sub
     Private Sub PREPARAR_VISIBILIDADE_DOS_BOTOES1()
     End Sub
