@@ -151,7 +151,7 @@ Partial Public Class FrmTelaDeVenda2021_FR
 
     Private Sub digitar_valor_da_caixa()
 
-        Dim MOde As String = Me.rodapeContaFormaPagamento.Text
+        Dim Mode As String = Me.rodapeContaFormaPagamento.Text
 
         Dim ValorEntregue As Double = 0
         If IsNumeric(Me.textoValorCaixa.Text) Then
@@ -160,12 +160,12 @@ Partial Public Class FrmTelaDeVenda2021_FR
 
         Dim TotalGeral As Double = Me.rodapeTotalGeralaPagar.Text
 
-        If UCase(MOde) = "CAIXA" Then
+        If UCase(Mode) = "CAIXA" Then
             Me.rodapeValorCaixa.Text = TotalGeral
             Me.rodapeValorBanco.Text = 0
             Me.rodapeValorPrazo.Text = 0
 
-        ElseIf UCase(MOde) = "BANCO" Then
+        ElseIf UCase(Mode) = "BANCO" Then
             Me.rodapeValorCaixa.Text = 0
             Me.rodapeValorBanco.Text = TotalGeral
             Me.rodapeValorPrazo.Text = 0
@@ -183,7 +183,7 @@ Partial Public Class FrmTelaDeVenda2021_FR
         Dim CodigoDaFormaDePagamento As String = Me.rodapeCodigoForma.Text
 
         Dim ModoPadrao As New Lanrobex.FormaDePgmtDaFacturaresumo
-        ModoPadrao = Lanrobex.ModoPgmtoConverter.DE_NUMEROS_PARA_XML_E_TOTAIS(Me.ComboFormaDePagamento.Text, CodigoDaFormaDePagamento, MOde, TotalGeral)
+        ModoPadrao = Lanrobex.ModoPgmtoConverter.DE_NUMEROS_PARA_XML_E_TOTAIS(Me.ComboFormaDePagamento.Text, CodigoDaFormaDePagamento, Mode, TotalGeral)
         Me.rodapeFormasDePagamento.Text = ModoPadrao.Texto
 
         CALCULA_TROCO()

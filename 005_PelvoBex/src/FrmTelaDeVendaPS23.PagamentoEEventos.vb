@@ -98,7 +98,7 @@ Partial Public Class FrmTelaDeVendaPS23
         Dim Desconto_financeiro As Double, Desconto_total As Double
         Dim Taxa_de_cambio As Double = ConversaoPARAELIMINAR.DEFINIR_PRECISAO_DECIMAL(rodapeTaxaCambio.Text, 4)
         Dim Codigo_da_moeda As String = rodapeCodigoMoeda.Text
-        Dim ReaL As Boolean = CBool(rodapeEhProforma.Text)
+        Dim Real As Boolean = CBool(rodapeEhProforma.Text)
         Dim Taxa_De_Cambioo As Double = rodapeTaxaCambio.Text
         Dim Contabilidade_Em As String = UCase(rodapeTipoContabilidade.Text)
         '05/03/2018
@@ -152,7 +152,7 @@ Partial Public Class FrmTelaDeVendaPS23
         Dim Listaz As New List(Of ServicosRealizadosDeUmaPSREAL23)
         Dim Lista_Produtos = New ServicosRealizadosDeUmaPSREAL23(
                         dalbenia.String_de_Conexao,
-                        ReaL
+                        Real
                         )
 
 

@@ -221,7 +221,7 @@ Partial Public Class FrmTelaDeVendaPS23
                   'Adicionar detalhes detalhados
                   If Not UCase(Numero_de_entrada_do_servico) = "VAZIO" And NÓS_GOSTAMOS.DE_FACTURAS_de_PS.PS_AddDestalhesDeTalhados Then
 
-                     Dim CodigoiTEM As String = If(tabelaProdutos.SelectedRows.Count > 0, tabelaProdutos.SelectedRows(0).Cells(7).Value, "")
+                     Dim CodigoItem As String = If(tabelaProdutos.SelectedRows.Count > 0, tabelaProdutos.SelectedRows(0).Cells(7).Value, "")
                      ADICIONAR_DESCRICAO(Codigo_do_documento50, Codigo_do_servico50, Numero_de_entrada_do_servico, Servico_ESCOLHIDO)
 
                   End If
@@ -545,10 +545,10 @@ Partial Public Class FrmTelaDeVendaPS23
    ''' <summary>
    ''' The dialog is modal, so the sale screen waits until the detail entry is closed.
    ''' </summary>
-   Private Sub ADICIONAR_DESCRICAO(ByVal Codigo_Venda80 As String, ByVal Codigo_Servico80 As String, ByVal CodigoiTEM80 As String, ByVal NomeServico80 As String)
+   Private Sub ADICIONAR_DESCRICAO(ByVal Codigo_Venda80 As String, ByVal Codigo_Servico80 As String, ByVal CodigoItem80 As String, ByVal NomeServico80 As String)
       Dim Descricao_Form As New FrmDetalheDetalhadoServico
 
-      Descricao_Form.rodapeCodigoDetalhe.Text = CodigoiTEM80
+      Descricao_Form.rodapeCodigoDetalhe.Text = CodigoItem80
       Descricao_Form.rodapeCodigoVenda.Text = Codigo_Venda80
       Descricao_Form.legendaNomeServico.Text = NomeServico80
       Descricao_Form.rodapeEhProforma.Text = rodapeEhProforma.Text

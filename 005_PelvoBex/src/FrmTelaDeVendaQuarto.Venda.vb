@@ -211,7 +211,7 @@ Partial Public Class FrmTelaDeVendaQuarto
             Dim RespostaDoOBJ As String
             Dim ProformaBoleano As Boolean
             Dim CodusuInsertOrEdit As String
-            Dim PRecoBruto, QuantidadeProdt507, SubTotal80, desconto0, TaxaImposto, PrecoIVA, PercentagemDoDesconto50 As Double
+            Dim PrecoBruto, QuantidadeProdt507, SubTotal80, desconto0, TaxaImposto, PrecoIVA, PercentagemDoDesconto50 As Double
             Dim casasdecimais As Double
             Dim Garantia As String
 
@@ -226,7 +226,7 @@ Partial Public Class FrmTelaDeVendaQuarto
             CodusuInsertOrEdit = EU2.USER_NAME
 
             ' These Text-to-Double assignments throw when the footer fields do not hold numbers.
-            PRecoBruto = rodapePrecoBruto.Text
+            PrecoBruto = rodapePrecoBruto.Text
 
             desconto0 = 0
             If rodapeDescontoUnitario.Text <> "" Then
@@ -237,11 +237,11 @@ Partial Public Class FrmTelaDeVendaQuarto
 
             ' Guards against dividing by zero for free services. Example: discount 500 on price
             ' 5000 gives 10 percent.
-            If PRecoBruto > 0 Then
-                PercentagemDoDesconto50 = (desconto0 / PRecoBruto) * 100
+            If PrecoBruto > 0 Then
+                PercentagemDoDesconto50 = (desconto0 / PrecoBruto) * 100
             End If
 
-            SubTotal80 = PRecoBruto * QuantidadeProdt507
+            SubTotal80 = PrecoBruto * QuantidadeProdt507
 
             Dim SERV As New ServicosRealizadosDeUmaPSREAL23(dalbenia.String_de_Conexao, rodapeEhProforma.Text)
 
@@ -272,7 +272,7 @@ Partial Public Class FrmTelaDeVendaQuarto
 
                 Dim UltimoNumeroDaLinha As String
 
-                UltimoNumeroDaLinha = SERV.ADICIONAR_NOVO_ITEM(CodigodaVenda50, CODIGO_DO_ESTE_SERVICO_DO_QUARTO, NomeProdt502, PRecoBruto,
+                UltimoNumeroDaLinha = SERV.ADICIONAR_NOVO_ITEM(CodigodaVenda50, CODIGO_DO_ESTE_SERVICO_DO_QUARTO, NomeProdt502, PrecoBruto,
                                                           QuantidadeProdt507, TaxaImposto, desconto0, RespostaDoOBJ, casasdecimais,
                                                            PrecoIVA, DataDeInsercao, PercentagemDoDesconto50, CodigoMotivoDaIsencao,
                                                            MotivoDaIsencao, UnidadeDeMedidaX, Garantia, CodigoDoImposto, NomeDoImposto,

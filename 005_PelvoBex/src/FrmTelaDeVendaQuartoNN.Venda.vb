@@ -446,7 +446,7 @@ Partial Public Class FrmTelaDeVendaQuartoNN
 
         End If
 
-        Dim MYtaxaDeCambio As Double = 1
+        Dim MyTaxaDeCambio As Double = 1
 
         Dim ValorDeTroco As Double = 0
         Dim textodetroco As String = CStr(0)
@@ -463,13 +463,13 @@ Partial Public Class FrmTelaDeVendaQuartoNN
         'COLOCANDO TEXTUAL DO TROCO
 
         'PASSANDO O TROCO PARA USD
-        If IsNumeric(Me.rodapeTaxaCambio.Text) Then MYtaxaDeCambio = CDbl(Me.rodapeTaxaCambio.Text)
+        If IsNumeric(Me.rodapeTaxaCambio.Text) Then MyTaxaDeCambio = CDbl(Me.rodapeTaxaCambio.Text)
         textodetroco = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(TotalEntregueMZN, True, Me.rodapeCodigoMoeda.Text, 4)
 
         If (TotalEntregueMZN >= 0) Then
             ' The change is divided by the rate to show it in the selected currency. Example:
             ' tendered 8500, total 8000, rate 850 gives 500 / 850 ≈ 0.588.
-            ValorDeTroco = TotalEntregueMZN / MYtaxaDeCambio
+            ValorDeTroco = TotalEntregueMZN / MyTaxaDeCambio
             TextoRetudo = Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(ValorDeTroco, True, Me.rodapeCodigoMoeda.Text, 4)
         Else
             textodetroco = CStr(0)

@@ -612,13 +612,13 @@ NODAR_ISSO_NO_FUTURO:
             Dim Venda As String = rodapeCodigoFactura.Text
             ' CBool gives a Boolean that is stored as a string, so the dialog receives "True" or
             ' "False".
-            Dim EHposroforma100 As String = CBool(rodapeEhProforma.Text)
+            Dim EhProforma100 As String = CBool(rodapeEhProforma.Text)
 
             'Janela de facturacao Mecanica
             Dim TelaMecanicaServico2 As New F02ServicosEdicaoNaVenda
 
 
-            TelaMecanicaServico2.rodapeEhProforma.Text = EHposroforma100.ToString
+            TelaMecanicaServico2.rodapeEhProforma.Text = EhProforma100.ToString
             TelaMecanicaServico2.rodapeCodigoServico.Text = CodigoServico
             TelaMecanicaServico2.rodapeCodigoVenda.Text = Venda
             TelaMecanicaServico2.rodapeCodigoItem.Text = CodigoItem

@@ -472,9 +472,9 @@ Partial Public Class Fz02MenuProdutos
                         Else
                             'AQUI VEMOS SE ESTE PRODUTO JA PASSOU POR ENTRADA DE ESTOQUE
                             Dim LinhaUm As String = "ESTE PRODUTO NÃO PODE SER EXCLUÍDO!" & vbCrLf & "PORQUE JÁ REGISTOU BAIXA DE STOCK"
-                            Dim LInhaDois As String = "Se não pretende comercializá-lo, pode desactivá-lo,"
+                            Dim LinhaDois As String = "Se não pretende comercializá-lo, pode desactivá-lo,"
                             Dim LinhaTres As String = "Clicando no botão <<Desactivar>>"
-                            Dim Mensagem10 As String = String.Concat(LinhaUm, vbCrLf, vbCrLf, LInhaDois, LinhaTres)
+                            Dim Mensagem10 As String = String.Concat(LinhaUm, vbCrLf, vbCrLf, LinhaDois, LinhaTres)
                             MessageBox.Show(Mensagem10, "Controlo de segurança",
                          MessageBoxButtons.OK, MessageBoxIcon.Error)
 
@@ -492,9 +492,9 @@ Partial Public Class Fz02MenuProdutos
 
             Else
                 Dim LinhaUm As String = "ESTE PRODUTO NÃO PODE SER EXCLUÍDO!" & vbCrLf & "PORQUE TEM UNIDADES EM STOCK"
-                Dim LInhaDois As String = "Se não pretende comercializá-lo, pode desactivá-lo,"
+                Dim LinhaDois As String = "Se não pretende comercializá-lo, pode desactivá-lo,"
                 Dim LinhaTres As String = "Clicando no botão <<Desactivar>>"
-                Dim Mensagem10 As String = String.Concat(LinhaUm, vbCrLf, vbCrLf, LInhaDois, LinhaTres)
+                Dim Mensagem10 As String = String.Concat(LinhaUm, vbCrLf, vbCrLf, LinhaDois, LinhaTres)
                 MessageBox.Show(Mensagem10, "Controlo de segurança",
                          MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If

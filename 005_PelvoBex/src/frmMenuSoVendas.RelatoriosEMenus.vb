@@ -23,11 +23,11 @@ Partial Public Class frmMenuSoVendas
     Private Sub botaoRelatorioPF_Click(ByVal sender As Object, ByVal e As EventArgs) Handles botaoRelatorioPF.Click
         ' Verificar se existem facturas pró-forma para mostrar
 
-        Dim NrsDeFacturasPRoFroma As Integer = pfpf.QUANTAR_VENDAS_EXISTEM
+        Dim NrsDeFacturasProForma As Integer = pfpf.QUANTAR_VENDAS_EXISTEM
 
         ' Reports open only when at least one pro-forma exists. With zero, a notice is shown
         ' instead of an empty report.
-        If (NrsDeFacturasPRoFroma > 0) Then
+        If (NrsDeFacturasProForma > 0) Then
             'abrir o formulario
             Dim openfs As New F02RelatVendaProfCx555
             openfs.rodapeInicio.Text = Now.Date
