@@ -106,7 +106,6 @@ Partial Public Class FrmTelaDeVenda2021_SelriZo
         Dim t As Integer = tabelaProdutos.Rows.Count
         Dim Total_de_produtos_322 As Double = 0
 
-        Dim hasProduct As Boolean
         Dim w As String
 
 
@@ -123,9 +122,7 @@ Partial Public Class FrmTelaDeVenda2021_SelriZo
 
         Next
 
-        hasProduct = Total_de_produtos_322 > 0
-
-        Return hasProduct
+        Return Total_de_produtos_322 > 0
 
     End Function
 

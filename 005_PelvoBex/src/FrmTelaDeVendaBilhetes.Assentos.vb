@@ -201,8 +201,7 @@ Partial Public Class FrmTelaDeVendaBilhetes
         ' beforehand.
         Dim RetornoDaOperacao1 As Boolean = asvg.ASSINALAR_COMO_OCUPADO(CodigoDoAssentoViagem, True, CodigoDoClienteQueVaiOcupar, IdVendaSige50, IdVendaAGT50, EstaComCrianca50, EstaComBagagem50)
         Dim RetornoDaOperacao2 As Boolean = kkkkk.ACTUALIZAR_NUMERO_DE_VAGAS_DINAMICAMENTE1(CodigoViagem)
-        Dim RetornoDaOperaca3 As Boolean = RetornoDaOperacao1 And RetornoDaOperacao2
-        Return RetornoDaOperaca3
+        Return RetornoDaOperacao1 And RetornoDaOperacao2
     End Function
 
     Private Function ADICIONAR_DETALHES() As Boolean
@@ -219,8 +218,7 @@ Partial Public Class FrmTelaDeVendaBilhetes
         ' For "FT" this box is disabled, so the stored name is whatever it held before.
         Dim Nome As String = Me.textoApelido2.Text
         'fazendo buscas e retornando
-        Dim Adicionarou As Boolean = OPA.ADICIONAR(CodigoDaVenda, CodigoDaViagem, Nome, NumeroDoAssento, Bi, Telefone, Estado)
-        Return Adicionarou
+        Return OPA.ADICIONAR(CodigoDaVenda, CodigoDaViagem, Nome, NumeroDoAssento, Bi, Telefone, Estado)
     End Function
 
     ''' <summary>

@@ -117,9 +117,7 @@ Partial Public Class FrmTelaDeVendaBilhetes
         End If
 
 
-        Dim TitulO_ As String = "ANGO GESTÃO/EMITINDO  [" & TituloXXXX & "]"
-
-        Me.Text = TitulO_
+        Me.Text = "ANGO GESTÃO/EMITINDO  [" & TituloXXXX & "]"
 
     End Sub
 
