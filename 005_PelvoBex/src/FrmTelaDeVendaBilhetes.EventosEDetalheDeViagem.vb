@@ -95,21 +95,21 @@ Partial Public Class FrmTelaDeVendaBilhetes
     ''' </summary>
     Private Sub DEFINIR_TITULO_DO_RELATORIO()
         Dim TipoDoc As String = rodapeCodigoTipoDocumento.Text
-        Dim TituloXXXX As String = "DOCUMENTO"
+        Dim TituloDoDocumento As String = "DOCUMENTO"
 
 
         If UCase(TipoDoc) = "FT" Then
-            TituloXXXX = "FACTURA"
+            TituloDoDocumento = "FACTURA"
         Else
 
 
             If UCase(TipoDoc) = "FR" Then
-                TituloXXXX = "FACTURA RECIBO"
+                TituloDoDocumento = "FACTURA RECIBO"
             Else
 
 
                 If UCase(TipoDoc) = "PP" Then
-                    TituloXXXX = UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS_de_PS.NomeDaProforma)
+                    TituloDoDocumento = UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS_de_PS.NomeDaProforma)
                 End If
 
             End If
@@ -117,7 +117,7 @@ Partial Public Class FrmTelaDeVendaBilhetes
         End If
 
 
-        Me.Text = "ANGO GESTÃO/EMITINDO  [" & TituloXXXX & "]"
+        Me.Text = "ANGO GESTÃO/EMITINDO  [" & TituloDoDocumento & "]"
 
     End Sub
 
