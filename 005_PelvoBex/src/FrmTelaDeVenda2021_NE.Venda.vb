@@ -283,7 +283,7 @@ Dim xx1 As New Moeda(dalbenia.String_de_Conexao)
         rodapeTaxaDoIVA.Text = produto.Taxa_do_IVA
         rodapeIVA.Text = produto.Imposto_de_Consumo
         rodapePrecoComDescontoComIVA.Text = produto.Preco_de_Venda_Com_Desconto_Com_Imposto
-        textoPrecoUnitarioVisulizacao.Text = CDbl(produto.Preco_de_Venda_Com_Desconto_Com_Imposto).ToString("#,##0.00")
+        textoPrecoUnitarioVisulizacao.Text = produto.Preco_de_Venda_Com_Desconto_Com_Imposto.ToString("#,##0.00")
         rodapeValeIva.Text = produto.Vale_IVA
         rodapeCodigoMotivo.Text = produto.CodigoMotivo
         rodapeMotivo.Text = produto.Nome_motivo

@@ -416,7 +416,7 @@ Partial Public Class FrmTelaDeVenda2021_PP555
             rodapeTaxaDoIVA.Text = .Taxa_do_IVA
             rodapeIVA.Text = .Imposto_de_Consumo
             rodapePrecoComDescontoComIVA.Text = .Preco_de_Venda_Com_Desconto_Com_Imposto
-            textoPrecoUnitarioVisulizacao.Text = CDbl(.Preco_de_Venda_Com_Desconto_Com_Imposto).ToString("#,##0.00")
+            textoPrecoUnitarioVisulizacao.Text = .Preco_de_Venda_Com_Desconto_Com_Imposto.ToString("#,##0.00")
             rodapeValeIva.Text = .Vale_IVA
             rodapeCodigoMotivo.Text = .CodigoMotivo
             rodapeMotivo.Text = .Nome_motivo
