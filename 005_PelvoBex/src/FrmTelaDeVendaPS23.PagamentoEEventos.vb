@@ -19,10 +19,10 @@ Partial Public Class FrmTelaDeVendaPS23
         Dim Codigo_Venda As String = rodapeCodigoFactura.Text
         Dim stt As String = rodapeEhProforma.Text
         ' The proforma flag text must read as True or False, or CBool throws.
-        Dim Real As Boolean = CBool(stt)
+        Dim EhProforma As Boolean = CBool(stt)
         Dim ITEM = New ServicosRealizadosDeUmaPSREAL23(
                            dalbenia.String_de_Conexao,
-                           Real
+                           EhProforma
                            )
         Dim Resultado As Boolean = ITEM.EXCLUIR_ITEM(Codigo_Venda, Codigo_Item)
         If Resultado = True Then
@@ -41,9 +41,9 @@ Partial Public Class FrmTelaDeVendaPS23
             Dim Codigo_Servico As String = tabelaProdutos.SelectedRows(0).Cells(7).Value
             Dim Codigo_Venda As String = rodapeCodigoFactura.Text
             Dim stt As String = rodapeEhProforma.Text
-            Dim Real As Boolean = CBool(stt)
+            Dim EhProforma As Boolean = CBool(stt)
             Dim edit = New F02ServicosEdicaoNaVenda
-            edit.rodapeEhProforma.Text = Real.ToString
+            edit.rodapeEhProforma.Text = EhProforma.ToString
             edit.rodapeCodigoServico.Text = Codigo_Servico
             edit.rodapeCodigoVenda.Text = Codigo_Venda
             edit.rodapeCodigoItem.Text = Codigo_Item
@@ -98,7 +98,7 @@ Partial Public Class FrmTelaDeVendaPS23
         Dim Desconto_financeiro As Double, Desconto_total As Double
         Dim Taxa_de_cambio As Double = ConversaoPARAELIMINAR.DEFINIR_PRECISAO_DECIMAL(rodapeTaxaCambio.Text, 4)
         Dim Codigo_da_moeda As String = rodapeCodigoMoeda.Text
-        Dim Real As Boolean = CBool(rodapeEhProforma.Text)
+        Dim EhProforma As Boolean = CBool(rodapeEhProforma.Text)
         Dim Taxa_De_Cambioo As Double = rodapeTaxaCambio.Text
         Dim Contabilidade_Em As String = UCase(rodapeTipoContabilidade.Text)
         '05/03/2018
@@ -152,7 +152,7 @@ Partial Public Class FrmTelaDeVendaPS23
         Dim Listaz As New List(Of ServicosRealizadosDeUmaPSREAL23)
         Dim Lista_Produtos = New ServicosRealizadosDeUmaPSREAL23(
                         dalbenia.String_de_Conexao,
-                        Real
+                        EhProforma
                         )
 
 
