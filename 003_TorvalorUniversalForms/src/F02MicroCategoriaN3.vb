@@ -107,7 +107,7 @@ Public Class F02MicroCategoriaN3
 
     End Sub
 
-    Private Sub F_Categorias_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub F02MicroCategoriaN3_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         ' rodapeEstamosEmTeste.Text must hold text CBool accepts, such as "True" or "False";
         ' anything else, like "Vazio", throws during Load.

@@ -107,7 +107,7 @@ Public Class F02MicroCategoriaProdutoSoN1
 
 
     End Sub
-    Private Sub F_Categorias_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F02MicroCategoriaProdutoSoN1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer label text is converted implicitly to Boolean, so the caller must set it to
         ' "True" or "False" before Load. Other text throws InvalidCastException.
         rodape.Visible = rodapeEstamosEmTeste.Text

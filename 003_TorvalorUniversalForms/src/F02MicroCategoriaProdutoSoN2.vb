@@ -116,7 +116,7 @@ Public Class F02MicroCategoriaProdutoSoN2
 #End Region
 
 #Region "FORM LOAD"
-    Private Sub F_Categorias_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F02MicroCategoriaProdutoSoN2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer's test flag must read "True" or "False" (or a number); other text makes CBool
         ' throw before the category is loaded.
         Me.rodape.Visible = CBool(Me.rodapeEstamosEmTeste.Text)

@@ -121,7 +121,7 @@ Public Class F03UnidadeProduto
 
 #End Region
 
-    Private Sub F_Categorias_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F03UnidadeProduto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The status text converts implicitly to Boolean, so the footer stays hidden unless it was
         ' set to "True" before Load. Text that is not a Boolean string throws InvalidCastException
         ' here.

@@ -152,7 +152,7 @@ Public Class FrmMenuRetencao
 
     End Sub
 
-    Private Sub FrmInsercaoDoisAnalisados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmMenuRetencao_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         PREPARAR_AMBIENTE()
         LISTAR_TUDO()
     End Sub

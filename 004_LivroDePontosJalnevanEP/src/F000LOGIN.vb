@@ -166,7 +166,7 @@ Public Class F000LOGIN
         textoSenha.UseSystemPasswordChar = Not selectorMostrar.Checked
     End Sub
 
-    Private Sub FrmAssinaturaDigital00_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub F000LOGIN_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         ' Must run before any sign-in. Every data object in ENTAR_PARA_ASSINATURA_SO is built from
         ' dalbenia.String_de_Conexao and dalbenia's settings. The path comes from the public

@@ -154,7 +154,7 @@ Public Class F000LOGIN_TESTE
         textoSenha.UseSystemPasswordChar = Not selectorMostrar.Checked
     End Sub
 
-    Private Sub FrmAssinaturaDigital00_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F000LOGIN_TESTE_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         ' Runs before the first sign-in attempt and receives the footer's text, which is "Vazio"
         ' unless something has changed it.

@@ -45,7 +45,7 @@ Public Class F01AlterarSenha
         textoNome.Text = Nome_do_funcionario
     End Sub
 
-    Private Sub F0UsuarioMudarSenha_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F01AlterarSenha_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         BUSCAR_E_ESCREVER()
     End Sub
 

@@ -105,7 +105,7 @@ Public Class F02JustificacaoDeFaltas2
         End If
     End Sub
 
-    Private Sub F02JustificacaoDeFaltas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F02JustificacaoDeFaltas2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer with the raw filter values shows only in test mode, but the list is always
         ' read from it.
         Me.RODAPE.Visible = dalbenia.EstamosEmTeste

@@ -15,7 +15,7 @@ Public Class F000021_CONTABILIDADEG23
 
     End Sub
 
-    Private Sub MenuTesteDeVenda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F000021_CONTABILIDADEG23_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
         Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()
         INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()

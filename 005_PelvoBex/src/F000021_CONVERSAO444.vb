@@ -61,7 +61,7 @@ Public Class F000021_CONVERSAO444
     End Sub
 
 
-    Private Sub MenuTesteDeVenda_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_CONVERSAO444_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' These two run before any user or company data is read below, so keep them first.
         LIGACOES_LOCAL.INICIALIZAR()

@@ -55,7 +55,7 @@ Public Class F000021_C_CIVIL
     ''' INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL opens a Diario on that connection. Only after that is
     ''' the default menu placed in the container.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F000021_C_CIVIL_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         '//chama o gerador de documentos
         Call LIGACOES_LOCAL.INICIALIZAR()
         Call Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()

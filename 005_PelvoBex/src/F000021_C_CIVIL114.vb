@@ -36,7 +36,7 @@ Public Class F000021_C_CIVIL114
     ''' from VARIAVEIS_DE_CONEXAO.Dalbenia.String_de_Conexao. The projects panel is loaded last as
     ''' the default view.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_C_CIVIL114_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
         Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()
         Call INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()

@@ -20,7 +20,7 @@ Public Class F000021_DEFINIÇÕES
 
 
     End Sub
-    Private Sub MenuTesteDeVenda_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_DEFINIÇÕES_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
         Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()
         INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()

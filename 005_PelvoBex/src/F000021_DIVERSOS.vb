@@ -44,7 +44,7 @@ Class F000021_DIVERSOS
     ''' The connection is set up before INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL creates a Diario on
     ''' dalbenia.String_de_Conexao, and the expenses panel is loaded last.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_DIVERSOS_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         INICIALIZAR()
         Aplicacao.INICIALIZAR_A_CONEXAO21()
         INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()

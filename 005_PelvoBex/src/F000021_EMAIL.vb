@@ -41,7 +41,7 @@ Public Class F000021_EMAIL
 
     End Sub
 
-    Private Sub MenuTesteDeVenda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_EMAIL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Connection setup runs first because the ledger check below queries the database.
         LIGACOES_LOCAL.INICIALIZAR()
         Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()

@@ -36,7 +36,7 @@ Public Class F000021_ENCOMENDA40444
 
 
     End Sub
-    Private Sub MenuTesteDeVenda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_ENCOMENDA40444_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
         Aplicacao.INICIALIZAR_A_CONEXAO21()
         EU2.Cria(textoUsername.Text)

@@ -24,7 +24,7 @@ Public Class F000021_FACTURAS_PRODUTOS
     ''' The company values load last, after both initialisation calls in this handler. Moving
     ''' INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL above them would run it before that setup.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F000021_FACTURAS_PRODUTOS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
 
         Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()

@@ -17,7 +17,7 @@ Public Class F000021_FACTURAS_SERVICOS
     ''' The local links setup runs first, then the connection, then the company values. The company
     ''' step comes last, so both setup calls have finished before it starts.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F000021_FACTURAS_SERVICOS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
         Aplicacao.INICIALIZAR_A_CONEXAO21()
         INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()

@@ -16,7 +16,7 @@ Public Class F000021_FACTURA_UNIVERSAL
     ''' Sets up the connections, then loads the company for the entered user, then shows the
     ''' connection string in the footer once setup has run.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_FACTURA_UNIVERSAL_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
 
         Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()

@@ -47,7 +47,7 @@ Public Class F000021_HOTELARIA
     ''' Order matters. Both connection setup calls run before the company step, because that step
     ''' opens a journal on the connection string. The rooms panel is added last.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_HOTELARIA_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
         Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()
         INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()

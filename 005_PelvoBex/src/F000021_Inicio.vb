@@ -104,7 +104,7 @@ Public Class F000021_Inicio
         F.ShowDialog()
 
     End Sub
-    Private Sub F00Inicializacao_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_Inicio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim MyNsabi As String = Lanrobex.Aplicacao.BUSCAR_VALOR_DE_UMA_VARIAVEL_DO_SISTEMA("MyNsabi")
         Dim MyNsabiYeto As String = Lanrobex.Aplicacao.BUSCAR_VALOR_DE_UMA_VARIAVEL_DO_SISTEMA("MyNsabiYeto")

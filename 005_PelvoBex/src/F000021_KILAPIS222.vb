@@ -44,7 +44,7 @@ Public Class F000021_KILAPIS222
     ''' Connections are set up before the journal check and before the first view is placed in
     ''' contentorSala.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_KILAPIS222_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
         ' Criar e abrir a caixa
         Aplicacao.INICIALIZAR_A_CONEXAO21()

@@ -59,7 +59,7 @@ Public Class F000021_NOTIFICACOES
     ''' which opens a Diario on dalbenia.String_de_Conexao. IR_PARA_REGISTOS runs last, so the first
     ''' panel only appears after the session steps have finished.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F000021_NOTIFICACOES_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
         INICIALIZAR_A_CONEXAO21()
         INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()

@@ -18,7 +18,7 @@ Public Class F000021_PROFORMA40555
     ''' Runs when the form opens, so textoUsername still holds its designer text and that value is
     ''' what gets passed below.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F000021_PROFORMA40555_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call LIGACOES_LOCAL.INICIALIZAR()
         Call Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()
         Call EU2.Cria(textoUsername.Text)

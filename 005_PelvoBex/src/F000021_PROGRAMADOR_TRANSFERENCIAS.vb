@@ -42,7 +42,7 @@ Public Class F000021_PROGRAMADOR_TRANSFERENCIAS
     ''' The user and journal setup runs last, after the local links and the connection are
     ''' initialised, because it opens a journal on the dalbenia connection string.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub F000021_PROGRAMADOR_TRANSFERENCIAS_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
         Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()
         INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()

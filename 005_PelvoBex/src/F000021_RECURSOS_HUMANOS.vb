@@ -53,7 +53,7 @@ Public Class F000021_RECURSOS_HUMANOS
     ''' held at that point. The candidate screen is added to contentorSala last, so it is the screen
     ''' shown when the form opens.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_RECURSOS_HUMANOS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         INICIALIZAR()
 
         Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()

@@ -35,7 +35,7 @@ Public Class F000021_SEGURANCA40
     ''' Order matters: the two connection setups run before the company values are loaded for the
     ''' user.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_SEGURANCA40_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
         INICIALIZAR_A_CONEXAO21()
         INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()

@@ -40,7 +40,7 @@ Public Class F000021_TERCEIROS
     ''' Connection setup runs first because the next step builds a Diario from
     ''' VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_TERCEIROS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
 
         Aplicacao.INICIALIZAR_A_CONEXAO21()

@@ -44,7 +44,7 @@ Public Class F000021_TESOURARIA
         contentorSala.Controls.Add(novoForm)
     End Sub
 
-    Private Sub MenuTesteDeVenda_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_TESOURARIA_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         LIGACOES_LOCAL.INICIALIZAR()
         Aplicacao.INICIALIZAR_A_CONEXAO21()

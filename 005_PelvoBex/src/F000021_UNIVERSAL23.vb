@@ -35,7 +35,7 @@ Public Class F000021_UNIVERSAL23
     ''' Order matters: both connections are set up before the company values load, and the menu
     ''' opens last. ShowDialog blocks inside Load, so this form appears only after the menu closes.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F000021_UNIVERSAL23_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
         Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()
 

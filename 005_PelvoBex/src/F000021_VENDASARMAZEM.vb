@@ -33,7 +33,7 @@ Public Class F000021_VENDASARMAZEM
     ''' Order matters here: the two connection initialisers run first, then the company values and
     ''' privileges load, and the product menu is built last.
     ''' </summary>
-    Private Sub MenuTesteDeVenda_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000021_VENDASARMAZEM_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
         Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()
         INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()

@@ -51,7 +51,7 @@ Public Class F000021_VENDA_DE_LAVANDARIA
 
     End Sub
 
-    Private Sub MenuTesteDeVenda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F000021_VENDA_DE_LAVANDARIA_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The connection is set up first because INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL builds the
         ' journal from dalbenia.String_de_Conexao.

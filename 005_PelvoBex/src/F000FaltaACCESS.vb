@@ -30,7 +30,7 @@ Public Class F000FaltaACCESS
     End Sub
 
 
-    Private Sub Frm100Access_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000FaltaACCESS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Together with ControlBox being off, this leaves no title bar, so botaoSair is the
         ' visible way to close the window.
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None

@@ -16,7 +16,7 @@ Public Class F000_teste_MAM_VI
         Call INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()
     End Sub
 
-    Private Sub F00Login_de_Teste_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F000_teste_MAM_VI_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()
     End Sub
 

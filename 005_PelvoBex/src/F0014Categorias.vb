@@ -58,7 +58,7 @@ Public Class F0014Categorias
 #End Region
 
 #Region "JAVA SCRIPT"
-    Private Sub F_GeralEp_Categoria_Cliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F0014Categorias_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer that shows the Id is only visible when the test flag is set.
         RODAPE.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         CARREGAR_TABELA()

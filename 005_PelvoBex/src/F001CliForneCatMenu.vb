@@ -71,7 +71,7 @@ Public Class F001CliForneCatMenu
 
     End Sub
 
-    Private Sub F_GeralEp_Categoria_Cliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F001CliForneCatMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The footer with entity and id is shown only when the test-mode flag is set.
         Me.RODAPE.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -223,7 +223,7 @@ Public Class F001EnderecoDeClientes
     ''' Countries are loaded before the address is written. The written values then override the
     ''' single-country preselection.
     ''' </summary>
-    Private Sub F_Clientes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F001EnderecoDeClientes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Hiding the strip does not affect its labels; the form still reads its state from them.
         StatusStrip1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

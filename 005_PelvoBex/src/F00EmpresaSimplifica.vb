@@ -352,7 +352,7 @@ Public Class F00EmpresaSimplifica
     End Sub
 
 
-    Private Sub F00Empresa_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F00EmpresaSimplifica_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The NIF can only be edited while this PC has not registered any module.
         Dim segurancaNet As Boolean = Rapido.ESTE_PC_AINDA_NAO_REGISTOU_NENHUM_MODULO()
         textoNIF.Enabled = segurancaNet

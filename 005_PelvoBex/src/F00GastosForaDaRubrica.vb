@@ -80,7 +80,7 @@ Public Class F00GastosForaDaRubrica
             MessageBox.Show(msg1, "Confirmação de exclusão!", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
-    Private Sub F00CadastroDePerfisDeUsuarios_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F00GastosForaDaRubrica_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer is visible only in test mode, but its hidden label still supplies the budget
         ' code.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

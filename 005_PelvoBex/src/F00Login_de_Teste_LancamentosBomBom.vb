@@ -13,7 +13,7 @@ Public Class F00Login_de_Teste_LancamentosBomBom
 
     End Sub
 
-    Private Sub F00Login_de_Teste_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub F00Login_de_Teste_LancamentosBomBom_Load(sender As Object, e As EventArgs) Handles Me.Load
 
     End Sub
 End Class

@@ -187,7 +187,7 @@ Public Class F00MenuCategoriaGasto
         End If
 
     End Sub
-    Private Sub F00CadastroDePerfisDeUsuarios_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F00MenuCategoriaGasto_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The administrator delete and the status strip holding the codes are shown only in test
         ' mode.
         botaoExcluircomoAdministrador.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -156,7 +156,7 @@ Public Class F00MenuClasseGasto
         End If
     End Sub
 
-    Private Sub F00CadastroDePerfisDeUsuarios_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F00MenuClasseGasto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The developer delete item and the footer with the codes appear only in test mode. The
         ' footer still holds the mode value when it is hidden.
         botaoExcluirComoAdmin.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -94,7 +94,7 @@ Public Class F00MenuModulos
         botaoInicializar.Enabled = rodapeEditavel.Text = True Or NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
     End Sub
 
-    Private Sub F_GeralEp_Categoria_Cliente_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F00MenuModulos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         PREPARAR_DADOS()
         CARREGAR_TABELA()
     End Sub

@@ -73,7 +73,7 @@ Public Class F014MateriaPrima
 
     End Sub
 
-    Private Sub F_CTBL_IMOBILIZADOS_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F014MateriaPrima_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         BUSCAR_E_ESCREVER_UM_IMOBILIZADO()
         LISTAR_CATEGORIAS()

@@ -113,7 +113,7 @@ Public Class F014MateriaPrimaEstoqueCORRECTOR
         Me.rodapeValoCaixa.Text = calCU.Preco_Da_Factura_com_IC_incluido
 
     End Sub
-    Private Sub F_CTBL_IMOBILIZADOS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F014MateriaPrimaEstoqueCORRECTOR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call BUSCAR_E_ESCREVER_UMA_MATERIA_PRIMA()
     End Sub
 

@@ -211,7 +211,7 @@ Public Class F014Projectos
     ''' The lists must be filled before BUSCAR_E_ESCREVER_UM_servico, so the texts it sets can match
     ''' list items.
     ''' </summary>
-    Private Sub F02Produtos2020_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F014Projectos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' The module code is sent with new records as the servico argument.
         Me.rodapeCodigoModulo.Text = CodigoModulo

@@ -26,7 +26,7 @@ Public Class F018Fabrica
         rodapeSubConta.Text = FabricaEncontrada.SubContaPai
     End Sub
 
-    Private Sub F_CTBL_Tipos_Imobilizados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F018Fabrica_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The caller sets rodapeCodigo to a unit code before showing the form to edit it. "Novo"
         ' and "Nova" both mean there is nothing to load.
         If rodapeCodigo.Text <> "Novo" And rodapeCodigo.Text <> "Nova" Then

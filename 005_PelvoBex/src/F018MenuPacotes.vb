@@ -1,7 +1,7 @@
 Public Class F018MenuPacotes
 
 
-    Private Sub F018pACOTES_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F018MenuPacotes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Clear first so only one FzPacotes fills Panel2.
         Panel2.Controls.Clear()
         Dim frm As New FzPacotes

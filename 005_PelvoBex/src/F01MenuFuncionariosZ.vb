@@ -141,7 +141,7 @@ Public Class F01MenuFuncionariosZ
 
     '===================================================================================================================
 
-    Private Sub FrmInsercaoDoisAnalisados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F01MenuFuncionariosZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer that shows the current code is visible only when the test flag is set. Its
         ' text is still used as state when it is hidden.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -36,7 +36,7 @@ Public Class F02FichaDeStoqueSuper
         Me.ReportViewer1.RefreshReport()
 
     End Sub
-    Private Sub F02FichaDeStoqueOriginal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F02FichaDeStoqueSuper_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         rodapeData1.Value = Torvalor.Tempo.DEFINIR_PRIMEIRA_DATA_DO_MES1(Now.Year, CStr(Now.Month))
 

@@ -97,7 +97,7 @@ Public Class F02PreRelatBalancete2
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Me.Close()
     End Sub
-    Private Sub F03MenuRelatorioVendas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F02PreRelatBalancete2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         INICIALIZAR_E_PREPARAR_AS_DATAS()
     End Sub
 End Class

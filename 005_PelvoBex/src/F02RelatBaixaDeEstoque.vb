@@ -66,7 +66,7 @@ Public Class F02RelatBaixaDeEstoque
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Close()
     End Sub
-    Private Sub F_RelatorioVendasIndividual_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F02RelatBaixaDeEstoque_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         legendaInformacao.Dock = DockStyle.Fill
         Dim DATA_INSTALACAO_TORVALOR As Date = BUSCAR_DATA_DE_INSTALACAO(dalbenia.String_de_Conexao)
         ' MinDate and MaxDate are set before Value because a Value outside the range throws. An

@@ -73,7 +73,7 @@ Public Class F02RelatBaixaDeEstoqueSuper
         Me.Close()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F02RelatBaixaDeEstoqueSuper_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         '-------------------------------------------------------------------------
         '-------------- MAXIMIZAR AS DATAS --------------------------------
         Dim DATA_DE_INSTALACAO As Date = Torvalor.LicencaControladorACC.BUSCAR_DATA_DE_INSTALACAO(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)

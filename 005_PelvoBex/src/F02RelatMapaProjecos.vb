@@ -53,7 +53,7 @@ Public Class F02RelatMapaProjecos
         Me.Close()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub F02RelatMapaProjecos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

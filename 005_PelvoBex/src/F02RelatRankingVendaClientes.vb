@@ -154,7 +154,7 @@ Public Class F02RelatRankingVendaClientes
     ''' <summary>
     ''' The report is built once when the form opens, with no button press needed.
     ''' </summary>
-    Private Sub F02RelatVendaAdmin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F02RelatRankingVendaClientes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Fazer com que o rodapé seja visivel
         Rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

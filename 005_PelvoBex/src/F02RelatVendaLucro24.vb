@@ -48,7 +48,7 @@ Public Class F02RelatVendaLucro24
         Me.Close()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Private Sub F02RelatVendaLucro24_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         ' Hiding the footer does not stop its labels from carrying the dates.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

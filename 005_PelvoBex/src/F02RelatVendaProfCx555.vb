@@ -66,7 +66,7 @@ Public Class F02RelatVendaProfCx555
         Close()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub F02RelatVendaProfCx555_Load(sender As Object, e As EventArgs) Handles Me.Load
         INICIALIZAR_E_PREPARAR_AS_DATAS()
         CARREGAR_O_RELATORIO()
     End Sub

@@ -82,7 +82,7 @@ Public Class F02RelatorioEncoCx44
     End Sub
 
 
-    Private Sub F_RelatorioVendasIndividual_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F02RelatorioEncoCx44_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer is shown only in test mode, but it still keeps the dates used by every
         ' reload.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -61,7 +61,7 @@ Public Class F02RelatorioMapaDeRecibos
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs)
         Me.Close()
     End Sub
-    Private Sub F_RelatorioVendasIndividual_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F02RelatorioMapaDeRecibos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Only visibility depends on test mode; the labels are filled and read either way.
         rodape.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         ' Must run before the load below: the footer labels start as "Vazio", which CDate cannot

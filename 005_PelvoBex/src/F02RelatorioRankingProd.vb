@@ -83,7 +83,7 @@ Public Class F02RelatorioRankingProd
         textoDataInicio.Value = Convert.ToDateTime(rodapeData1.Text)
         textodataFim.Value = Convert.ToDateTime(rodapeData2.Text)
     End Sub
-    Private Sub F02RelatVendaAdmin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F02RelatorioRankingProd_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         INICIALIZAR_DATA()
         Carrega_Relatorio_Interno_Sintetico()
     End Sub

@@ -318,7 +318,7 @@ Public Class F02Servicos13
             comboCategoriaIPU.Items.Add(ts)
         Next
     End Sub
-    Private Sub F02Produtos2020_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F02Servicos13_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         legendaValidacao.Text = ""
         LISTAR_CATEGORIAS_IMPOSTO()
         LISTAR_IMPOSTOS()

@@ -98,7 +98,7 @@ Public Class F02ServicosEdicaoNaVenda
     End Function
 
 
-    Private Sub F02Produtos2020_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F02ServicosEdicaoNaVenda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footers are shown only in test mode. They hold the working values either way.
         rodape1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         rodape3.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

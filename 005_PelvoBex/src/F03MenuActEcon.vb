@@ -77,7 +77,7 @@ Public Class F03MenuActEcon
 
     '*****************************************************************************************
 
-    Private Sub F_Categorias_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F03MenuActEcon_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '.........................
         CARREGAR_TABELA_GERAL()
     End Sub

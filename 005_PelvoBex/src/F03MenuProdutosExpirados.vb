@@ -142,7 +142,7 @@ Public Class F03MenuProdutosExpirados
     '====================================================== ===========================
     '===========================================CARREGAMENTO DO FORMULÁRIO ============  
     '============================================================================================================================
-    Private Sub F_Categorias_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F03MenuProdutosExpirados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call buscar_e_escreve()
         ' The strip is shown only in test mode, but rodapeTotal is still filled and read while it
         ' is hidden.

@@ -112,7 +112,7 @@ Public Class F03MenuRelatorioVendasServicos
         Me.Close()
     End Sub
 
-    Private Sub F03MenuRelatorioVendas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F03MenuRelatorioVendasServicos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         INICIALIZAR_E_PREPARAR_AS_DATAS()
 

@@ -82,7 +82,7 @@ Public Class F03ProdutosExpirados
     End If
 
   End Sub
-  Private Sub F_Categorias_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+  Private Sub F03ProdutosExpirados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
     StatusStrip1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
     CARREGAR_TABELA_GERAL()
   End Sub

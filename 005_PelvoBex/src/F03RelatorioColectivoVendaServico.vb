@@ -48,7 +48,7 @@ Public Class F03RelatorioColectivoVendaServico
     End Sub
 
 
-    Private Sub F_RelatorioVendasMODELO1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F03RelatorioColectivoVendaServico_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' CDate parses the label text with the current culture, so the caller must fill the status
         ' bar with valid dates before the form is shown; the designer default "Vazio" throws here.

@@ -56,7 +56,7 @@ Public Class F03RelatorioIndividualVendaServico
         Me.Close()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F03RelatorioIndividualVendaServico_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Label text is converted to Date using the current culture, so the caller must set both
         ' dates before the form is shown; the default "Vazio" fails to convert.
         Dim RodapeInicio1 As Date = Me.rodapeInicio.Text

@@ -35,7 +35,7 @@ Public Class F04DiarioDeTodasContaR
         Carrega_Relatorio(Lista_de_Movimentos)
     End Sub
 
-    Private Sub F_CTBL_Diario_Relatado_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub F04DiarioDeTodasContaR_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         CARREGAR_MESMO_O_RELATORIO()
     End Sub
 

@@ -9,7 +9,7 @@ Public Class F04DiarioDeUmaContaR
     End Sub
 
 
-    Private Sub F_DiarioDeUmaConta_Relatorio_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F04DiarioDeUmaContaR_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Footer labels must be filled before Load; CDate throws on unparseable text.
         Carrega_Relatorio(CDate(rodapeDataDiario.Text), rodapeConta.Text)

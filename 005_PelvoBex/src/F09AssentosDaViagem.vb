@@ -112,7 +112,7 @@ Public Class F09AssentosDaViagem
 
         rodapeCodigoAutocarro.Text = DadoACarregar.CodigoAutocarro
     End Sub
-    Private Sub FrmInsercaoDoisAnalisados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F09AssentosDaViagem_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' PREPARAR_AMBIENTE must run first: it fills rodapeCodigoAutocarro from the trip in
         ' rodapeCodigoViagem, and both listings below read those labels.
         PREPARAR_AMBIENTE()

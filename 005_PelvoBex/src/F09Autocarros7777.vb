@@ -226,7 +226,7 @@ Public Class F09Autocarros7777
     ''' <summary>
     ''' Both combos are filled before the first grid load.
     ''' </summary>
-    Private Sub FrmInsercaoDoisAnalisados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F09Autocarros7777_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         PREPARAR_AMBIENTE()
         CARREGAR_CATGORIAS()
         LISTAR_ORES()

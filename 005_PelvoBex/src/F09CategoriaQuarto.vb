@@ -121,7 +121,7 @@ Public Class F09CategoriaQuarto
         contentorAjustePesquisa1.BackColor = contentorPesquisa.BackColor
         contentorAjustePesquisa2.BackColor = contentorPesquisa.BackColor
     End Sub
-    Private Sub FrmInsercaoDoisAnalisados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F09CategoriaQuarto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer is shown only in test mode, but its label still carries the current code when
         ' hidden.
         Me.rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

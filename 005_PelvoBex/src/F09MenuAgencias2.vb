@@ -225,7 +225,7 @@ Public Class F09MenuAgencias2
     End Sub
     'Eventos
     '================================================================================
-    Private Sub FrmInsercaoDoisAnalisados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F09MenuAgencias2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer with the diagnostic code is shown only when the test flag is on.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

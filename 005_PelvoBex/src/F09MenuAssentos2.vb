@@ -170,7 +170,7 @@ Public Class F09MenuAssentos2
 
     End Sub
 
-    Private Sub FrmInsercaoDoisAnalisados_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F09MenuAssentos2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

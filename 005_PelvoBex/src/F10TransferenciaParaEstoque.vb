@@ -57,7 +57,7 @@ Public Class F10TransferenciaParaEstoque
     ''' Both lookups read the footer labels, so the caller must set the factory and package codes
     ''' before showing the form; otherwise the designer default "Vazio" is sent as the code.
     ''' </summary>
-    Private Sub F_Stock_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F10TransferenciaParaEstoque_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         LISTAR_MATERIAS_PRIMAS()
         BUSCAR_CMV_DESTE_cACOTE(Me.rodapeCodigoPacote.Text)

@@ -68,7 +68,7 @@ Public Class F11CategoriaQuartos
         CARREGAR_TABELA()
     End Sub
 
-    Private Sub F_Hospedaria_Categoria_Quartos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F11CategoriaQuartos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CARREGAR_TABELA()
     End Sub
 

@@ -97,7 +97,7 @@ Public Class F11Hospedes
         Next
     End Sub
 
-    Private Sub F_Hospedaria_Hospedes_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub F11Hospedes_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         DEFINICAO_DA_DATA_ACTUAL()
         CARREGAR_NOME_DE_CATEGORIAS_DE_QUARTOS()
         CARREGAR_NOME_DE_CATEGORIAS_DE_HOSPEDES()

@@ -66,7 +66,7 @@ Public Class F11Quartos
         fh.Show()
     End Sub
 
-    Private Sub F_Hspedaria_Quartos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F11Quartos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         CARREGAR_TABELA()
         CARREGAR_NOME_DE_CATEGORIAS()
     End Sub

@@ -72,7 +72,7 @@ Public Class F14CategoriasEJuros
         contentorAjustePesquisa2.BackColor = contentorPesquisa.BackColor
     End Sub
 
-    Private Sub FrmInsercaoDoisAnalisados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F14CategoriasEJuros_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PREPARAR_AMBIENTE()
         LISTAR_TODOS_REGISTO()
     End Sub

@@ -45,7 +45,7 @@ Public Class F14RelatMapaFinanceiro
         Me.Close()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F14RelatMapaFinanceiro_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer shows only when SIGE_Estamos_em_teste is True.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         INICIALIZAR_E_PREPARAR_AS_DATAS()

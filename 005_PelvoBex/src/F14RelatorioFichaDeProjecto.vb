@@ -26,7 +26,7 @@ Public Class F14RelatorioFichaDeProjecto
         Me.Close()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F14RelatorioFichaDeProjecto_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Hiding the status bar keeps the label text, so the report still gets the code.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

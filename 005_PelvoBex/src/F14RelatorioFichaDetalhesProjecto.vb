@@ -47,7 +47,7 @@ Public Class F14RelatorioFichaDetalhesProjecto
         Me.Close()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F14RelatorioFichaDetalhesProjecto_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Hiding the strip outside test mode does not change its label, which still supplies the
         ' project code below.
         Me.StatusStrip1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

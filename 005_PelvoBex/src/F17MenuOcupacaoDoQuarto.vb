@@ -172,7 +172,7 @@ Public Class F17MenuOcupacaoDoQuarto
     ''' <summary>
     ''' Categories and colours are filled before the grid loads.
     ''' </summary>
-    Private Sub FrmInsercaoDoisAnalisados_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub F17MenuOcupacaoDoQuarto_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' The footer is shown only in test mode, but its labels hold the vehicle and category
         ' codes that saving reads, even while hidden.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

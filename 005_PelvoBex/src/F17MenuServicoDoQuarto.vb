@@ -207,7 +207,7 @@ Public Class F17MenuServicoDoQuarto
 
     '===========================================ZONA DE CARREGAMENRO DE EVENTOS
 
-    Private Sub FrmInsercaoDoisAnalisados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F17MenuServicoDoQuarto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Every save sends this label's value as the general service code. When a record is opened
         ' for editing, BUSCAR_E_ESCREVER replaces it with the stored code.
         rodapeCodigoServico.Text = "HT"

@@ -185,7 +185,7 @@ Public Class F17Quarto
         contentorAjustePesquisa1.BackColor = Me.contentorPesquisa.BackColor
         contentorAjustePesquisa2.BackColor = Me.contentorPesquisa.BackColor
     End Sub
-    Private Sub FrmInsercaoDoisAnalisados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F17Quarto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer is shown only when the test flag is set. Its labels still hold the state used
         ' by save.
         Me.rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -34,7 +34,7 @@ Public Class F18AddMatPriNumPacote
 
     End Sub
 
-    Private Sub F18DetalhesDoLoteMesmo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F18AddMatPriNumPacote_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CARREGAR_TODOS_DETALHES()
     End Sub
 

@@ -61,7 +61,7 @@ Public Class FDetalheDeKilapisRecebido222
         CARRGAR_TABELA()
     End Sub
 
-    Private Sub FDetalheDeKilapisDados_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FDetalheDeKilapisRecebido222_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

@@ -60,7 +60,7 @@ Public Class FDetalheDeKilapisRecebidos
         End If
         CARRGAR_TABELA()
     End Sub
-    Private Sub FDetalheDeKilapisDados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FDetalheDeKilapisRecebidos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The caller must set rodapeCodigoKilapi.Text before showing the form, since that hidden
         ' label is the only key read here.
         CARREGAR_DADOS_DESTE_KILAPI(rodapeCodigoKilapi.Text)

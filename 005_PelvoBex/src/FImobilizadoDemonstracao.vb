@@ -45,7 +45,7 @@ Public Class FImobilizadoDemonstracao
     ''' <summary>
     ''' Runs only once, on load; the labels are not refreshed if the record changes afterwards.
     ''' </summary>
-    Private Sub fmImobilizados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FImobilizadoDemonstracao_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         BUSCAR_E_ESCREVER_UM_IMOBILIZADO()
 
     End Sub

@@ -55,7 +55,7 @@ Public Class FImobilizadoTeste
     'LISTAR IMOBILIZADOS TOTAL
     Private vvv As New ImobilizadoRESUMIDO(dalbenia.String_de_Conexao)
 
-    Private Sub fmImobilizados_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FImobilizadoTeste_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         Dim lLista As New List(Of ImobilizadoRESUMIDO)
 

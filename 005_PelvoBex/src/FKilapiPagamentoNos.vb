@@ -71,7 +71,7 @@ Public Class FKilapiPagamentoNos
         rodapeActividade.Text = prs.Actividade
     End Sub
 
-    Private Sub FKilapiPagamento_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FKilapiPagamentoNos_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         BUSCAR_E_ESCREVER()
     End Sub

@@ -83,7 +83,7 @@ Public Class FLancamentoPersonal
         End Try
     End Sub
 
-    Private Sub Diversos000_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FLancamentoPersonal_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         BUSCAR_E_ESCREVER()
     End Sub
 

@@ -111,7 +111,7 @@ Public Class FPreCaixaFechoAtrazado
     ''' only. CONTROLO_DOS_BOTOES then sets Checked from the treasury flag, and if that changes it,
     ''' CheckedChanged refills with the bank included.
     ''' </summary>
-    Private Sub FPreCaixaAbertura_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FPreCaixaFechoAtrazado_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         BUSCAR_E_ESCREVER(Me.selectorBanco.Checked)
         CONTROLO_DOS_BOTOES()
     End Sub

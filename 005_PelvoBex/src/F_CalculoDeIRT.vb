@@ -41,7 +41,7 @@ Public Class F_CalculoDeIRT
 
 
     End Sub
-    Private Sub F_Teste_dos_calculos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F_CalculoDeIRT_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

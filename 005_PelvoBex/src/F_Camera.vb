@@ -35,7 +35,7 @@ Public Class F_Camera
         End If
     End Sub
 
-    Private Sub F_Cadastro_Aluno_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F_Camera_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         VERIFICAR_CAMERA()
 

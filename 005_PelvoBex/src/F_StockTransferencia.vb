@@ -47,7 +47,7 @@ Public Class F_StockTransferencia
     ''' <summary>
     ''' The footer labels act as this form's inputs and must be set by the caller before Load runs.
     ''' </summary>
-    Private Sub F_Stock_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F_StockTransferencia_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         BUSCAR_CMV_DESTE_cACOTE(rodapeCodigoPacote.Text)
 

@@ -121,7 +121,7 @@ Public Class FpPrestacaoDeServicos
     End Sub
 
 
-    Private Sub FpVendaMercadoria_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FpPrestacaoDeServicos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.DEFINIR_PRIVILEGIOS_DO_CLIENTE_ACTUAL()
         Me.LISTAR_PRODUTOS_NO_BOMBO_BOX()
     End Sub

@@ -27,7 +27,7 @@ Public Class FrDetalheDeUmKilapiDado222
 
     End Sub
 
-    Private Sub FrDetalheDeUmKilapiDado_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrDetalheDeUmKilapiDado222_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The footer is shown only in test mode, but it still carries the id when hidden.
         Me.rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

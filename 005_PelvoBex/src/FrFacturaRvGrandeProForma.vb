@@ -25,7 +25,7 @@ Public Class FrFacturaRvGrandeProForma
     ''' The sale code is read from the footer label, whose designer default is "001", so callers set
     ''' it before showing; the copy is always "1".
     ''' </summary>
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrFacturaRvGrandeProForma_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'FINALMENTE IMPRIMINDO
         CARREGAR_RELATORIO(rodapeCodigoFactura.Text, "1")

@@ -44,7 +44,7 @@ Public Class Frm02DetalhePrdutoVendido
         ' Replaces the title set in the designer.
         Me.Text = "Ango Gestão/Detalhes das receitas de um produto"
     End Sub
-    Private Sub F_RelatorioVendasIndividual_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm02DetalhePrdutoVendido_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
 
         Dim dataInstalacao As Date = Torvalor.LicencaControladorACC.BUSCAR_DATA_DE_INSTALACAO(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)

@@ -163,7 +163,7 @@ Public Class Frm02ListaDeProdutos22
     End Sub
 
     'Formulário está pronto...
-    Private Sub F_RelatorioVendasIndividual_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm02ListaDeProdutos22_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         'Visibilidade do rodapé
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

@@ -70,7 +70,7 @@ Public Class Frm02MapaDeProdutosEXP
         Me.ReportViewer1.LocalReport.Refresh()
         Me.ReportViewer1.RefreshReport()
     End Sub
-    Private Sub F_RelatorioVendasIndividual_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm02MapaDeProdutosEXP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer shows the model name and is visible only in test mode.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste 'Visibilidade do rodapé conforme o modo de teste
         Call Carrega_Relatorio_Detalhado()

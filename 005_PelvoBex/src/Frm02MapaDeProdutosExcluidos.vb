@@ -54,7 +54,7 @@ Public Class Frm02MapaDeProdutosExcluidos
     End Sub
 
     
-    Private Sub F_RelatorioVendasIndividual_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm02MapaDeProdutosExcluidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The model footer is shown only when this flag is set.
         Me.rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Carrega_Relatorio_Detalhado()

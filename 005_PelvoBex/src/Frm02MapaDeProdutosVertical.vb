@@ -74,7 +74,7 @@ Public Class Frm02MapaDeProdutosVertical
 
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm02MapaDeProdutosVertical_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Apresentação do estado:
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         'Mecanismo do relatório:

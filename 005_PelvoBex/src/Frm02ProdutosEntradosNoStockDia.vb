@@ -101,7 +101,7 @@ Public Class Frm02ProdutosEntradosNoStockDia
 #End Region
 
 #Region "REPORT VIEWER1"
-    Private Sub F_RelatorioVendasIndividual_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Frm02ProdutosEntradosNoStockDia_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Changing the date may raise ValueChanged and reload as well.
         textoDataInicio.Value = Now.Date
         ' The footer shows only in test mode, yet its labels still drive loading: the model label

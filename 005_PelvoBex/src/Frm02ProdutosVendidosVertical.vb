@@ -105,7 +105,7 @@ Public Class Frm02ProdutosVendidosVertical
         Me.Text = Titulo
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm02ProdutosVendidosVertical_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim InicioDaLicenca As Date = Torvalor.LicencaControladorACC.BUSCAR_DATA_DE_INSTALACAO(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         ' Both pickers are limited to the range from the installation date to today, and Value
         ' must stay inside that range.

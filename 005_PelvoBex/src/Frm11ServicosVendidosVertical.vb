@@ -73,7 +73,7 @@ Public Class Frm11ServicosVendidosVertical
         Me.Text = Titulo
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm11ServicosVendidosVertical_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim DataInstaladaNoCliente As Date = Torvalor.LicencaControladorACC.BUSCAR_DATA_DE_INSTALACAO(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
         ' MinDate is set before MaxDate. This assumes the installation date is not after today,
         ' since DateTimePicker rejects a MaxDate below MinDate.

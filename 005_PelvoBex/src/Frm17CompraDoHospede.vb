@@ -50,7 +50,7 @@ Public Class Frm17CompraDoHospede
 		End If
 	End Sub
 
-	Private Sub Frm17Reserva_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+	Private Sub Frm17CompraDoHospede_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 		' Runs on Load, so the category label must already be set or the list comes back for the
 		' wrong category.
 		LISTAR_SERVICOS_DESTA_ACTEGORIA()

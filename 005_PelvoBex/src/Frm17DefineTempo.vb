@@ -336,7 +336,7 @@ Public Class Frm17DefineTempo
   ''' The room code footer must already be set by the opener, because all three steps look it up.
   ''' DETALHAR_SERVICO_GERAL must run before any calculation, since that reads the tax rate footer.
   ''' </summary>
-  Private Sub Frm17Reserva_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+  Private Sub Frm17DefineTempo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
     INICIALIZAÇÃO()
     DETALHAR_SERVICO_GERAL()
     LISTAR_SERVICOS_DESTA_ACTEGORIA()

@@ -54,7 +54,7 @@ Public Class FrmAnoFiscal23
         End If
     End Function
 
-    Private Sub F_GeralEp_Categoria_Fornecedor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmAnoFiscal23_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         BUSCAR_UMA_CATEGORIA()
     End Sub
 

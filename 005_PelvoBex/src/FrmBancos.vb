@@ -141,7 +141,7 @@ Public Class FrmBancos
     '###################################################################################################################################################################################################
     '####################
     '####################
-    Private Sub FrmInsercaoDoisAnalisados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmBancos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The whole status strip, not just the code label, is hidden outside test mode.
         Me.rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         PREPARAR_AMBIENTE()

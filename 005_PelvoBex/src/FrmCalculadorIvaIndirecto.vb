@@ -58,7 +58,7 @@ Public Class FrmCalculadorIvaIndirecto
         CALCULAR()
     End Sub
 
-    Private Sub frmCalculadoraIVA_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmCalculadorIvaIndirecto_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' The label still holds the rate while hidden outside test mode.
         rodapeTaxaIva.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         LISTAR_IMPOSTOS()

@@ -156,7 +156,7 @@ Public Class FrmCategoriaImobilizado
         contentorAjustePesquisa1.BackColor = contentorPesquisa.BackColor
         contentorAjustePesquisa2.BackColor = contentorPesquisa.BackColor
     End Sub
-    Private Sub FrmInsercaoDoisAnalisados_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub FrmCategoriaImobilizado_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         PREPARAR_AMBIENTE()
 
         '3. Preencher a tabela

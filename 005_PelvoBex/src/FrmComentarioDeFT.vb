@@ -52,7 +52,7 @@ Public Class FrmComentarioDeFT
         Close()
     End Sub
 
-    Private Sub FrmComentarioDaFacturadePS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmComentarioDeFT_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CARREGAR_COMENTARIOS()
     End Sub
 End Class

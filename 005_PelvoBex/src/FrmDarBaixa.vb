@@ -45,7 +45,7 @@ Public Class FrmDarBaixa
             MessageBox.Show(aviso, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
-    Private Sub FrmVendaAnulador_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmDarBaixa_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer is shown only in test mode but still holds the product id and stock that
         ' Button3_Click reads.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

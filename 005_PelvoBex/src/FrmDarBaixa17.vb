@@ -45,7 +45,7 @@ Public Class FrmDarBaixa17
         End If
     End Sub
 
-    Private Sub FrmVendaAnulador_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmDarBaixa17_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer shows only in test mode, yet its labels still carry the caller's product id
         ' and stock.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

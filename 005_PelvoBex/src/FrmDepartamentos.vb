@@ -101,7 +101,7 @@ Public Class FrmDepartamentos
         contentorAjustePesquisa1.BackColor() = contentorPesquisa.BackColor
         contentorAjustePesquisa2.BackColor() = contentorPesquisa.BackColor
     End Sub
-    Private Sub FrmInsercaoDoisAnalisados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmDepartamentos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         PREPARAR_AMBIENTE()
         LISTAR_TODOS_REGISTO()
     End Sub

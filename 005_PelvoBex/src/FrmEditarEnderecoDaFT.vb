@@ -113,7 +113,7 @@ Public Class FrmEditarEnderecoDaFT
     ''' The caller must fill the status-bar labels, the sale id in particular, before showing the
     ''' form. The strip is hidden outside test mode, but its labels are still read.
     ''' </summary>
-    Private Sub FrmPersonalizarDenderecodaFT_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmEditarEnderecoDaFT_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         BUSCAR_UM_ENDERECO_ATG()
     End Sub

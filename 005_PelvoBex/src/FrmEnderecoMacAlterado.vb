@@ -5,7 +5,7 @@ Public Class FrmEnderecoMacAlterado
         Application.Exit()
     End Sub
 
-    Private Sub FSerialPlanoExpirado_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmEnderecoMacAlterado_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' With no border, Sair is the only way out.
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
     End Sub

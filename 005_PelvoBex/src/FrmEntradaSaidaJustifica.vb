@@ -51,7 +51,7 @@ Public Class FrmEntradaSaidaJustifica
 #End Region
 
 
-    Private Sub frmRelatorioGastosDia_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmEntradaSaidaJustifica_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         CARREGAR_FACUTA_MESMO()
 

@@ -58,7 +58,7 @@ Public Class FrmFacturaAuto
     ''' The status bar labels are the only input, so the caller must fill the invoice number, copy,
     ''' model, size, duplicate count and activity before the form loads.
     ''' </summary>
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFacturaAuto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim ACTIVIDADE As String = rodapeActividade.Text
         rodapeNumeroDeCopias.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_AGT.FACTURA_Numero_De_Copias

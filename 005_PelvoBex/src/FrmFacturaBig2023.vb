@@ -390,7 +390,7 @@ Public Class FrmFacturaBig2023
     ''' The template code is worked out from the settings before the report loads, because both
     ''' loaders read it back from rodapeModelo.
     ''' </summary>
-    Private Sub FrFacturaRvGrande_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmFacturaBig2023_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer strips show the raw routing values and are visible only in test mode. They
         ' stay the working state either way, since the loaders read them whether visible or not.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -50,7 +50,7 @@ Public Class FrmFacturaGrandePS
         rds.Value = ProdutosDestaVenda
         ReportViewer1.RefreshReport()
     End Sub
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFacturaGrandePS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rodape1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Dim T_V As String = rodapeNumeroModelo.Text
         Dim C_F As String = rodapeCodigoVenda.Text

@@ -85,7 +85,7 @@ Public Class FrmFacturaPequena02
         Me.rodapeTamanho.Text = Strings.Left(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.TAMANHO_FT_MERCADORIA, 1)
 
     End Sub
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFacturaPequena02_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Preferences must run first because the loader reads the footer labels they fill.
         CARREGAR_PREFERENCIAS()

@@ -22,7 +22,7 @@ Public Class FrmFacturaServicoShort23
     ''' Runs when the form is shown, so the caller must fill the footer labels first.
     ''' CARREGAR_PREFERENCIAS reads the document type from them.
     ''' </summary>
-    Private Sub FrFacturaRvGrande_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmFacturaServicoShort23_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         rodapeNumeroDeCopias.Text = CStr(NAVEGANDO.NÓS_GOSTAMOS.DE_AGT.FACTURA_Numero_De_Copias)
         CARREGAR_PREFERENCIAS()

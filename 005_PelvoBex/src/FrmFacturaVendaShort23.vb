@@ -69,7 +69,7 @@ Public Class FrmFacturaVendaShort23
 
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmFacturaVendaShort23_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         rodapeNumeroDeCopias.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_AGT.FACTURA_Numero_De_Copias
         CARREGAR_PREFERENCIAS()

@@ -72,7 +72,7 @@ Public Class FrmFacturaVendaShortNoShow23
 
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFacturaVendaShortNoShow23_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         ' The footer is shown only in test mode, but its labels still carry the load inputs.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -66,7 +66,7 @@ Public Class FrmFacturinha
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub FrFacturaRvGrande_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFacturinha_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' The footer is hidden outside test mode, but its labels still carry the inputs.
         Me.rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

@@ -122,7 +122,7 @@ Public Class FrmFtPsA04
     End Sub
 
 
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsA04_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The technical details in the status bar show only in test mode.
         StatusStrip1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -56,7 +56,7 @@ Public Class FrmFtPsA05
         Me.ReportViewer1.RefreshReport()
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsA05_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         StatusStrip1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Dim modelDaFacturaBuscada As String = rodapeNumeroModelo.Text
         Dim codigoFactura As String = rodapeCodigoFactura.Text

@@ -58,7 +58,7 @@ Public Class FrmFtPsA06
 
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsA06_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
 
     End Sub

@@ -76,7 +76,7 @@ Public Class FrmFtPsA07
 
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsA07_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
     End Sub

@@ -74,7 +74,7 @@ Public Class FrmFtPsA08
         ReportViewer1.RefreshReport()
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsA08_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
 
         StatusStrip1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -59,7 +59,7 @@ Public Class FrmFtPsA09
     ''' <summary>
     ''' The caller fills the footer labels before showing the form, because loading reads them.
     ''' </summary>
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsA09_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         StatusStrip1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

@@ -55,7 +55,7 @@ Public Class FrmFtPsA10
         Me.ReportViewer1.RefreshReport()
 
     End Sub
-    Private Sub FrFacturaRvGrande_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsA10_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         StatusStrip1.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

@@ -103,7 +103,7 @@ Public Class FrmFtPsA4Horizontal
         End With
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsA4Horizontal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Dim Tipo_Modelo_String_Usado As String
 

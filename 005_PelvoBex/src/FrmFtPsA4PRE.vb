@@ -40,7 +40,7 @@ Public Class FrmFtPsA4PRE
     Private Sub cadastrar_novo()
 
     End Sub
-    Private Sub frmDadosDoCarrdo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsA4PRE_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The status bar with the codes is shown only in test mode.
         Rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

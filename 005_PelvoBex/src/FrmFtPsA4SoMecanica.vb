@@ -185,7 +185,7 @@ Public Class FrmFtPsA4SoMecanica
     ''' <summary>
     ''' StatusStrip1, which holds the rodape input labels, is visible only while in test mode.
     ''' </summary>
-    Private Sub FrFacturaRvGrande_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsA4SoMecanica_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         '*********************************************************************************
         'Escodendo coisas desnecessárias

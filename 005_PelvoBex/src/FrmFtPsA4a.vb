@@ -97,7 +97,7 @@ Public Class FrmFtPsA4a
 
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsA4a_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         StatusStrip1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

@@ -63,7 +63,7 @@ Public Class FrmFtPsA99
         reportDataSource1.Value = listaProdutos
         ReportViewer1.RefreshReport()
     End Sub
-    Private Sub FrFacturaRvGrande_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsA99_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         StatusStrip1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Dim ModeloDoc As String
         ModeloDoc = rodapeNumeroModelo.Text

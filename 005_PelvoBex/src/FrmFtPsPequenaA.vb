@@ -104,7 +104,7 @@ Public Class FrmFtPsPequenaA
         CARREGAR_RELATORIO()
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFtPsPequenaA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.StatusStrip1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Dim modeloLido, codigoFacturaLido As String
         modeloLido = rodapeNumeroModelo.Text

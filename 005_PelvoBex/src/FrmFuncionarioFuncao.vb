@@ -168,7 +168,7 @@ Public Class FrmFuncionarioFuncao
         End If
     End Sub
 
-    Private Sub FrmInsercaoDoisAnalisados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmFuncionarioFuncao_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer, including the code label, is shown only in test mode.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         LISTAR_TUDO()

@@ -210,7 +210,7 @@ Public Class FrmFuncionariosLista10
     End Sub
 
 
-    Private Sub FrmFuncionariosLista22_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmFuncionariosLista10_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Years are loaded before the first report so the period combos have items when a map is
         ' chosen.
         LISTAR_ANOS_E_MESES()

@@ -55,7 +55,7 @@ Public Class FrmGastosExtorno
 
   End Sub
 
-  Private Sub frmCompras_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub FrmGastosExtorno_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     ' The footer is visible only in test mode.
     Rodape.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
     BUSCAR_E_ESCREVER()

@@ -40,7 +40,7 @@ Public Class FrmMenuPacoteAB
     End Sub
 
 
-    Private Sub frmMenuAdmin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmMenuPacoteAB_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The control panel tile is enabled if the user holds any one of the three permissions.
         BunifuTileButton9.Enabled = EUPOSSO.ADMINISTAR_O_SISTEMA Or EUPOSSO.GERIR_UTILIZADORES Or EUPOSSO.EMITIR_ADMINISTRAR_SISTEMA

@@ -27,7 +27,7 @@ Public Class FrmMenuPacoteABC
     ''' Runs once when the menu opens. The settings tile is enabled if the user has any one of the
     ''' three rights. Both footer strips show only in test mode.
     ''' </summary>
-    Private Sub frmMenuAdmin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmMenuPacoteABC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '-----------------Controlar o acesso ao botão de administração--------------------
 

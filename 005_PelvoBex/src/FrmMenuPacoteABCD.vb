@@ -38,7 +38,7 @@ Public Class FrmMenuPacoteABCD
 
     End Sub
 
-    Private Sub frmMenuAdmin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmMenuPacoteABCD_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Or evaluates all three permissions. Holding any one of them enables the settings tile.
         BunifuTileButton9.Enabled = EUPOSSO.ADMINISTAR_O_SISTEMA Or EUPOSSO.GERIR_UTILIZADORES Or EUPOSSO.EMITIR_ADMINISTRAR_SISTEMA
 

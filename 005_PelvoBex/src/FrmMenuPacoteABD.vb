@@ -49,7 +49,7 @@ Public Class FrmMenuPacoteABD
     ''' <summary>
     ''' The footer text is filled before the box labels. The window is made borderless at load time.
     ''' </summary>
-    Private Sub frmMenuAdmin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmMenuPacoteABD_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Settings is enabled when the user holds any one of these three permissions.
         BunifuTileButton9.Enabled = EUPOSSO.ADMINISTAR_O_SISTEMA Or EUPOSSO.GERIR_UTILIZADORES Or EUPOSSO.EMITIR_ADMINISTRAR_SISTEMA

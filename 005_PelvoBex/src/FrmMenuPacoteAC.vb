@@ -20,7 +20,7 @@ Public Class FrmMenuPacoteAC
     Private Sub PREPARANDO_CAIXA_DE_ONTEM()
 
     End Sub
-    Private Sub frmMenuAdmin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmMenuPacoteAC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Settings is enabled when the user holds any one of the three rights.
         BunifuTileButton9.Enabled = ADMINISTAR_O_SISTEMA Or GERIR_UTILIZADORES Or EMITIR_ADMINISTRAR_SISTEMA
         rodapeUsername.Text = EU2.USER_NAME

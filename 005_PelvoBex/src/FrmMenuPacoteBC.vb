@@ -36,7 +36,7 @@ Public Class FrmMenuPacoteBC
 
 #Region "EVENTOS"
 
-    Private Sub frmMenuAdmin_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmMenuPacoteBC_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Settings stay disabled unless the user has at least one of these three rights.
         BunifuTileButton9.Enabled = EUPOSSO.ADMINISTAR_O_SISTEMA Or EUPOSSO.GERIR_UTILIZADORES Or EUPOSSO.EMITIR_ADMINISTRAR_SISTEMA

@@ -125,7 +125,7 @@ Public Class FrmMenuReset
         PINTAR_TABELA_INSERCAO()
         Tabela.ClearSelection()
     End Sub
-    Private Sub FrmFormasPgmto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmMenuReset_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer, including the module code, is only visible in test mode, but the labels are
         ' filled either way.
         StatusStrip1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -232,7 +232,7 @@ Public Class FrmMenuSubssidios22
         contentorTOPO.Visible = Not (Codigo50)
     End Sub
 
-    Private Sub FrmInsercaoDoisAnalisados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmMenuSubssidios22_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The status strip with the record code is shown only in test mode.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         CARREGAR_TABELA()

@@ -138,7 +138,7 @@ Public Class FrmNCView2023
         End If
 
     End Sub
-    Private Sub FrFacturaRvGrande_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmNCView2023_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Must run first, because it sets the template label that the loader reads.
         CARREGAR_PREFERENCIAS()
         CARREGAR_FACUTA_MESMO()

@@ -149,7 +149,7 @@ Public Class FrmNotasView2023
 
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmNotasView2023_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' A code of "0" skips template selection, so the model stays "Vazio" and nothing is
         ' loaded.
         If rodapeCodigoFactura.Text <> "0" Then

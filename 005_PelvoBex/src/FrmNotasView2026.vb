@@ -44,7 +44,7 @@ Public Class FrmNotasView2026
 
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmNotasView2026_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim estouAImprimirPorDefeito As Boolean = rodapeEstouProgramando.Text
         Dim accao As String = (UCase(Me.rodapeActividade.Text))
 

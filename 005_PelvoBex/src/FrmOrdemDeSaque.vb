@@ -171,7 +171,7 @@ Public Class FrmOrdemDeSaque
     End Sub
 
 
-    Private Sub frmCompras_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmOrdemDeSaque_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer is shown only in test mode, but its labels are filled either way.
         Rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         rodapeCodigoCaixa.Text = NAVEGANDO.NÓS_A_NOSA_CAIXA.Codigo_Caixa

@@ -129,7 +129,7 @@ Public Class FrmOrdemDeSaquePagamento
 
     End Sub
 
-    Private Sub frmCompras_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmOrdemDeSaquePagamento_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Rodape.Visible = (NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste)
 
         CONTROLADOR_DE_CAMPOS()

@@ -64,7 +64,7 @@ Public Class FrmPGCFinanceiros1
 
     End Sub
 
-    Private Sub FMenuPGC_Load(ByVal Sender As System.Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub FrmPGCFinanceiros1_Load(ByVal Sender As System.Object, ByVal e As EventArgs) Handles MyBase.Load
 
         CARREGAR_CONTAS()
 

@@ -62,7 +62,7 @@ Public Class FrmPagarKilapi222
     ''' <summary>
     ''' rodapeIdKilapi must be set before the form loads; otherwise the lookup uses "Vazio".
     ''' </summary>
-    Private Sub FKilapiPagamento_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmPagarKilapi222_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         BUSCAR_E_ESCREVER()
     End Sub
 

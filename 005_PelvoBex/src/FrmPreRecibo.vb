@@ -58,7 +58,7 @@ Public Class FrmPreRecibo
         End If
     End Sub
 
-    Private Sub FrmPreFactura_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmPreRecibo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Hiding the strip outside test mode does not stop its label from carrying the client
         ' code.
         Rodape5.Visible = NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

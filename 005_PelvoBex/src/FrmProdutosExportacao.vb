@@ -162,7 +162,7 @@ Public Class FrmProdutosExportacao
 #End Region
 
 #Region "LOAD DO FORMULÁRIO"
-    Private Sub FrmImportarProdutos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmProdutosExportacao_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer with entity and tax id shows only when the test flag is on.
         rodape2.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         ESCOLHER_E_CARREGAR_UAMA_ENTIDADE("")

@@ -364,7 +364,7 @@ Public Class FrmProformaView2023
         End If
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmProformaView2023_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         rodapenumerodeCopias.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_AGT.FACTURA_Numero_De_Copias
 

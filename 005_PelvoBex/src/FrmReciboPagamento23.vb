@@ -683,7 +683,7 @@ Public Class FrmReciboPagamento23
     ''' The payment forms are listed and the default is chosen before INICIALIZAR, because the
     ''' summary ends in SELECCIONAR_FORMA, which reads the combo text.
     ''' </summary>
-    Private Sub FrmPagamentoNovo_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Private Sub FrmReciboPagamento23_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         LISTAR_FORMA_DE_PAGAMENTO()
         ComboFormaDePagamento.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.FORMA_DE_PAGAMENTO_PADRAO
         Me.INICIALIZAR()

@@ -174,7 +174,7 @@ Public Class FrmRegistoIRT
 
     End Sub
 
-    Private Sub FrmInsercaoDoisAnalisados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmRegistoIRT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer with the record code is shown only in test mode. Its text still drives GRAVAR
         ' when it is hidden.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -43,7 +43,7 @@ Public Class FrmRelatProdEnco
         ReportViewer1.RefreshReport()
     End Sub
 
-    Private Sub F02RelatVendaAdmin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmRelatProdEnco_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer appears only when this flag is true.
         Rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

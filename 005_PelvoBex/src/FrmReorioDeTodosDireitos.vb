@@ -28,7 +28,7 @@ Public Class FrmReorioDeTodosDireitos
     ''' <summary>
     ''' The report is rebuilt each time the form loads.
     ''' </summary>
-    Private Sub F02RelatVendaAdmin_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmReorioDeTodosDireitos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         Call LISTAR_VENDAS_POR_CLIENTES()
 

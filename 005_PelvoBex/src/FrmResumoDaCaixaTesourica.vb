@@ -4,7 +4,7 @@ Public Class FrmResumoDaCaixaTesourica
 
     Private dd As GastosCalculador = New GastosCalculador(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 
-    Private Sub FPreCaixaAbertura_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmResumoDaCaixaTesourica_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer is hidden outside test mode, but its date label is still read as the working
         ' date.
         rodape4.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -172,7 +172,7 @@ Public Class FrmSaftMensal
         End If
 
     End Sub
-    Private Sub FrmSaft_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmSaftMensal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         rodape.Enabled = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Listar_anos()
         Listar_MESES()

@@ -180,7 +180,7 @@ Public Class FrmTelaVendaImobilizado
 
     End Sub
 
-    Private Sub FrmServiLavandaria_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmTelaVendaImobilizado_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CARREGAMENTO_INICIAL()
     End Sub
 

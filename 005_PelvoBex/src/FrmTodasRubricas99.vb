@@ -321,7 +321,7 @@ Public Class FrmTodasRubricas99
     ''' All items of the budget are updated before anything is listed. If that update fails, a
     ''' message is shown but loading still goes ahead.
     ''' </summary>
-    Private Sub FrmTodasRubricas_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmTodasRubricas99_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ACTUALIZAR_TUDO()
         CARREGAR_TODAS_TABELAS()
     End Sub

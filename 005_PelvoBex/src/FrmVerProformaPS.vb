@@ -229,7 +229,7 @@ Public Class FrmVerProformaPS
     ''' test/real type first. Totals and client data are read before the report is built from the
     ''' same sale code.
     ''' </summary>
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmVerProformaPS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rodapeCAE.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_EMPRESA2.Codigo_CAE
         ' The diagnostic footers are shown only when the program runs in test mode.
         rodape1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -30,7 +30,7 @@ Public Class Frt01ClientesMovmto
 
 
 
-    Private Sub frm013RelatorioDoAdmin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frt01ClientesMovmto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         ' Runs even when the footer is hidden: person and code come from its labels, which read
         ' "Vazio" unless set before Load.

@@ -45,7 +45,7 @@ Public Class Frt17HistoricoQuarto
         End If
 
     End Sub
-    Private Sub frmRelatorioGastosDia_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub Frt17HistoricoQuarto_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
         ' The footer is hidden outside test mode, but its labels still supply the model and room
         ' code.

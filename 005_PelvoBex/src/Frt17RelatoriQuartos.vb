@@ -52,7 +52,7 @@ Public Class Frt17RelatoriQuartos
 
     End Sub
 
-    Private Sub frmRelatorioGastosDia_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frt17RelatoriQuartos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' The footer with the layout name appears only in test mode.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -52,7 +52,7 @@ Public Class Frt17RelatorioReserva
 
     End Sub
 
-    Private Sub frmRelatorioGastosDia_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frt17RelatorioReserva_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Dim MÊS As String = BUSCAR_NOME_APARTIR_DO_NUMERO_InicialMaiuscula(Now.Month)
         comboMes.Text = MÊS

@@ -51,7 +51,7 @@ Public Class Frt17TabelaDeprecos
 
     End Sub
 
-    Private Sub frmRelatorioGastosDia_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frt17TabelaDeprecos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer holding the model name shows only when this flag is true.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

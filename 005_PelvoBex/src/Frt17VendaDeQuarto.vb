@@ -54,7 +54,7 @@ Public Class Frt17VendaDeQuarto
 
 #Region "Acções ecrã"
 
-    Private Sub frmRelatorioGastosDia_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frt17VendaDeQuarto_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Dim mes As String = Torvalor.Soldevan.BUSCAR_NOME_APARTIR_DO_NUMERO_InicialMaiuscula(Now.Month)
         CARREGAR_ORCAMENTO()

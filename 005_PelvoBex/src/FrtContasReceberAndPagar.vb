@@ -111,7 +111,7 @@ Public Class FrtContasReceberAndPagar
         Me.Close()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub FrtContasReceberAndPagar_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         INICIALIZAR_E_PREPARAR_AS_DATAS()
 
         CARREGAR_DADOS_COM_FILTRO()

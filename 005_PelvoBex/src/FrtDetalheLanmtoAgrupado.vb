@@ -35,7 +35,7 @@ Public Class FrtDetalheLanmtoAgrupado
 
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrtDetalheLanmtoAgrupado_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         CARREGAR_RELATORIO()

@@ -28,7 +28,7 @@ Public Class FrtEstruturaSGBD
 
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrtEstruturaSGBD_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CARREGAR_FACUTA_MESMO()
     End Sub
 

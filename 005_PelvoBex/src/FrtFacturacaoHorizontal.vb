@@ -96,7 +96,7 @@ Public Class FrtFacturacaoHorizontal
     ''' Dates must be prepared first, because the report reads its period from the footer labels,
     ''' not the pickers.
     ''' </summary>
-    Private Sub F_RelatorioVendasIndividual_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrtFacturacaoHorizontal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         INICIALIZAR_E_PREPARAR_AS_DATAS()
         CARREGAR_O_RELATORIO()
     End Sub

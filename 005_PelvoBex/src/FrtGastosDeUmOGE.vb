@@ -45,7 +45,7 @@ Public Class FrtGastosDeUmOGE
     End Sub
 
 
-    Private Sub frmRelatorioGastosDia_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrtGastosDeUmOGE_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         CARREGAR_FACUTA_MESMO()
     End Sub
 

@@ -72,7 +72,7 @@ Public Class FrtInventario
 
 
     End Sub
-    Private Sub frm013RelatorioDoAdmin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrtInventario_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         'SE SIGE ESTIVER EM TESTE PODE VER A BARRA DO ROADAPE

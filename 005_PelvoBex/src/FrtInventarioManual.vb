@@ -94,7 +94,7 @@ Public Class FrtInventarioManual
         Me.Text = novoTitulo
     End Sub
 
-    Private Sub frm013RelatorioDoCaixa_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrtInventarioManual_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer is only shown in test mode, but its labels still hold the inventory code and
         ' model read above.
         RODAPE.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -58,7 +58,7 @@ Public Class FrtMapaImobilizados
         ReportViewer1.RefreshReport()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrtMapaImobilizados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer showing the model and the excluded-only flag is visible only when this flag
         ' is set.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

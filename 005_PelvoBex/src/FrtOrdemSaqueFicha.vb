@@ -43,7 +43,7 @@ Public Class FrtOrdemSaqueFicha
 
     End Sub
 
-    Private Sub frmRelatorioGastosDia_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrtOrdemSaqueFicha_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         'PARAMETRO DO SISTEMA
         Me.rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         'CARREGAR MES ACTUAL

@@ -41,7 +41,7 @@ Public Class FrtPrivilegiosDoUsuario
         Me.Close()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub FrtPrivilegiosDoUsuario_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Carrega_Relatorio_Detalhado()
     End Sub

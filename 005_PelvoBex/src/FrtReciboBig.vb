@@ -89,7 +89,7 @@ Public Class FrtReciboBig
         End With
     End Sub
 
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrtReciboBig_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         rodapeDuplicidade.Text = CStr(NAVEGANDO.NÓS_GOSTAMOS.DE_AGT.FACTURA_Numero_De_Copias)

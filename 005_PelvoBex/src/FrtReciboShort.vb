@@ -93,7 +93,7 @@ Public Class FrtReciboShort
 
 
     Dim zz As New PelvoBex.PagamentosRELATORIO(PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-    Private Sub FrFacturaRvGrande_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrtReciboShort_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         rodapeDuplicidade.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_AGT.FACTURA_Numero_De_Copias

@@ -43,7 +43,7 @@ Public Class FrtSaqueMapa
         '------------------
     End Sub
 
-    Private Sub frmRelatorioGastosDia_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrtSaqueMapa_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.rodapeCodigoSaque.Text = Now.Year
 
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

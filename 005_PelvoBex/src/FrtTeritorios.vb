@@ -30,7 +30,7 @@ Public Class FrtTeritorios
     Private Sub Button2_Click(sender As Object, e As EventArgs)
         Me.Close()
     End Sub
-    Private Sub F_RelatorioVendasIndividual_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrtTeritorios_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Carrega_Relatorio_Detalhado()
     End Sub

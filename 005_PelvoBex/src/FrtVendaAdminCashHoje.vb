@@ -73,7 +73,7 @@ Public Class FrtVendaAdminCashHoje
     End Sub
 #End Region
 
-    Private Sub F_RelatorioVendasMODELO1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrtVendaAdminCashHoje_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer is only shown in test mode, but its labels always carry the report inputs.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         INICIALIZAR_E_PREPARAR_AS_DATAS()

@@ -65,7 +65,7 @@ Public Class FrtVendaAdminVertical
         legendaConselho.Text = CONSELHO
     End Sub
 
-    Private Sub F_RelatorioVendasMODELO1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrtVendaAdminVertical_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer still carries the report inputs when hidden.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         painelInformacao.Dock = DockStyle.Fill

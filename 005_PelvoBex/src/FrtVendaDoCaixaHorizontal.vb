@@ -92,7 +92,7 @@ Public Class FrtVendaDoCaixaHorizontal
         Me.Close()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrtVendaDoCaixaHorizontal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer is only shown in test mode, but it still holds the query filters while
         ' hidden.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

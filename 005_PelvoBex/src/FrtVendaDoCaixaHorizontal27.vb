@@ -90,7 +90,7 @@ Public Class FrtVendaDoCaixaHorizontal27
         Me.Close()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrtVendaDoCaixaHorizontal27_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer is shown only in test mode.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         INICIALIZAR_E_PREPARAR_AS_DATAS()

@@ -84,7 +84,7 @@ Public Class FrtVendaDoCaixaVertical
         Me.Close()
     End Sub
 
-    Private Sub F_RelatorioVendasIndividual_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrtVendaDoCaixaVertical_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Must run before the report loads, because the report takes its dates from the footer
         ' labels.

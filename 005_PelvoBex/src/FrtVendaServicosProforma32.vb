@@ -46,7 +46,7 @@ Public Class FrtVendaServicosProforma32
         Me.Close()
     End Sub
 
-    Private Sub frm013RelatorioDoCaixa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrtVendaServicosProforma32_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer is shown only in test mode, but its labels are still read when hidden.
         RODAPE.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

@@ -59,7 +59,7 @@ Public Class Fz00ConfiguracaoDeConstantes
 
     End Sub
 
-    Private Sub Fz00ConfiguracaoDaEmpresa_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fz00ConfiguracaoDeConstantes_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         BUSCAR_CONSTANTES_DO_ESTADOVALORES()
     End Sub

@@ -25,7 +25,7 @@ Public Class Fz00PaginaInicialGeral
         Me.rodapeCaminhoDoServidor.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
     End Sub
 
-    Private Sub Fz00PaginaInicial_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz00PaginaInicialGeral_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The whole footer shows only in test mode.
         Me.Rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         ' The saved setting goes into the footer label first because the background loader reads

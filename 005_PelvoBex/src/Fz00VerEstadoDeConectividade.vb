@@ -7,7 +7,7 @@ Public Class Fz00VerEstadoDeConectividade
 
     End Sub
 
-    Private Sub Fz00MenuUsuarios_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Fz00VerEstadoDeConectividade_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Carregar_Tabela()
     End Sub
 

@@ -148,7 +148,7 @@ Public Class Fz013MenuPSMecanica
     End Sub
 
 
-    Private Sub FzModelo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fz013MenuPSMecanica_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda = True Then
             Tabela.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells
         Else

@@ -380,7 +380,7 @@ Public Class Fz013MenuPSUniversal
 
     End Sub
 
-    Private Sub FzModelo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fz013MenuPSUniversal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim podeVer_vendas_de_todos_usuario As Boolean = DireitosDoUsuario.BUSCAR_UMA_AUTORIZACAO(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, EU2.USER_NAME, "VD00")
         Dim poderModificarDadosDaMercadoria As Boolean = DireitosDoUsuario.BUSCAR_UMA_AUTORIZACAO(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, EU2.USER_NAME, "GR01")
         Dim Actividade As Boolean = rodapeEhProForma.Text

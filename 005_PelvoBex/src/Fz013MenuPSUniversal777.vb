@@ -529,7 +529,7 @@ Public Class Fz013MenuPSUniversal777
         End If
 
     End Sub
-    Private Sub FzModelo_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fz013MenuPSUniversal777_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         Dim pro_forma As Boolean = rodapeEhProForma.Text
 

@@ -259,7 +259,7 @@ Public Class Fz013MenuPSUniversalPROF
         End If
 
     End Sub
-    Private Sub FzModelo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz013MenuPSUniversalPROF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Button4.Visible = ModuloExposicao.MOstrarBotoesDeExportacao
         ' & "" turns a Nothing setting into an empty caption instead of leaving Nothing.
         Button3.Text = NÓS_GOSTAMOS.DE_FACTURAS_de_PS.NomeDaProforma & ""

@@ -275,7 +275,7 @@ Public Class Fz013MenuPsLavandaria
 
     End Sub
 
-    Private Sub FzModelo_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Fz013MenuPsLavandaria_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         If NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda = True Then
             Tabela.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells

@@ -155,7 +155,7 @@ Public Class Fz01Inventario
         CARREGAR_TABELA()
     End Sub
 
-    Private Sub Fz01LivroDePontos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz01Inventario_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The status strip is shown only while the test-mode flag is set.
         rodapeCima.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Dim estadoControlaHoras As Boolean = NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO.Controlar_Horas

@@ -106,7 +106,7 @@ Public Class Fz01SalarioProcessa30
         CARREGAR_TABELA()
     End Sub
 
-    Private Sub Fz01LivroDePontos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz01SalarioProcessa30_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The footer is debug information and is shown only in test mode.
         rodapeCima.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -91,7 +91,7 @@ Public Class Fz02FornecedoresKilapieiros
             opcaoVerDetalhes.Enabled = False
         End If
     End Sub
-    Private Sub Fz02MenuFornecedores_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz02FornecedoresKilapieiros_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda Then
             Tabela2.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells
         End If

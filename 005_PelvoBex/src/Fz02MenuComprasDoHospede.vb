@@ -64,7 +64,7 @@ Public Class Fz02MenuComprasDoHospede
     '################################################################################################
 
 
-    Private Sub Fz02MenuProduto_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fz02MenuComprasDoHospede_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' The footer is shown only in test mode, but its label is still read as the filter when
         ' hidden.

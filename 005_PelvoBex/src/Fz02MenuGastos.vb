@@ -330,7 +330,7 @@ Public Class Fz02MenuGastos
     ''' Sets column auto-size from the screen setting before the first load. selectorAjustarTela
     ''' overrides it later either way.
     ''' </summary>
-    Private Sub Fz02MenuProduto_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fz02MenuGastos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         If NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda = True Then
             tabelaProdutos.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells
         End If

@@ -307,7 +307,7 @@ Public Class Fz02MenuLancamentosCTBL
     ''' When the global screen flag is set, columns size to their displayed cells from the start.
     ''' The table loads before the categories are listed.
     ''' </summary>
-    Private Sub Fz02MenuProduto_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fz02MenuLancamentosCTBL_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         If NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda = True Then
             Me.tabelaProdutos.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells
         End If

@@ -224,7 +224,7 @@ Public Class Fz02MenuOrcamento99
             End If
         End If
     End Sub
-    Private Sub Fz02MenuProduto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz02MenuOrcamento99_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         rodapeAno.Text = Now.Year
         rodapeMes.Text = Now.Month

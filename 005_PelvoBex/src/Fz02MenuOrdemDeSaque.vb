@@ -208,7 +208,7 @@ Public Class Fz02MenuOrdemDeSaque
         Me.PREPARAR_VISIBILIDADE_DOS_BOTOES1()
     End Sub
 
-    Private Sub Fz02MenuProduto_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub Fz02MenuOrdemDeSaque_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         ' The first load filters on the current year and month through these labels.
         Me.rodapeAno.Text = Now.Year
         Me.rodapeMes.Text = Now.Month

@@ -64,7 +64,7 @@ Public Class Fz02MenuPaca
 
     End Sub
 
-    Private Sub Fz02MenuProduto_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Fz02MenuPaca_Load(sender As Object, e As EventArgs) Handles Me.Load
         CARREGAR_TABELA_GERAL("")
     End Sub
 

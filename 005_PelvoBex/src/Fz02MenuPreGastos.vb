@@ -204,7 +204,7 @@ Public Class Fz02MenuPreGastos
     ''' The footer labels are set before CARREGAR_TABELA_GERAL runs, because that method reads the
     ''' year and month from them.
     ''' </summary>
-    Private Sub Fz02MenuProduto_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fz02MenuPreGastos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         rodapeAno.Text = Now.Year
         rodapeMes.Text = Now.Month
         comboAno.Text = Now.Year

@@ -69,7 +69,7 @@ Public Class Fz02MenuQuartosBacana17
         PREPARAR_VISIBILIDADE_DOS_BOTOES2()
     End Sub
 
-    Private Sub Fz02MenuProduto_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fz02MenuQuartosBacana17_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         painelCaixaDeQuartos.AutoScroll = True
         LISTAR_BASES()
         CARREGAR_TABELA_GERAL()

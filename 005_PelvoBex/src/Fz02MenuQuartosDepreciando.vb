@@ -112,7 +112,7 @@ Public Class Fz02MenuQuartosDepreciando
     ''' The bases are listed before the table is loaded, so the combos already hold their entries
     ''' when it is filled.
     ''' </summary>
-    Private Sub Fz02MenuProduto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz02MenuQuartosDepreciando_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LISTAR_BASES()
         CARREGAR_TABELA_GERAL()
     End Sub

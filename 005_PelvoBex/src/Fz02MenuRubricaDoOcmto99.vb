@@ -215,7 +215,7 @@ Public Class Fz02MenuRubricaDoOcmto99
 
     End Sub
 
-    Private Sub Fz02MenuProduto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz02MenuRubricaDoOcmto99_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The footer year and month must hold numbers before CARREGAR_TABELA_GERAL runs, because
         ' it converts both to Integer.

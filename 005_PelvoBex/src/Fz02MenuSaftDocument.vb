@@ -198,7 +198,7 @@ Public Class Fz02MenuSaftDocument
 
     End Sub
 
-    Private Sub Fz02MenuProduto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz02MenuSaftDocument_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Listar_anos()
         ' Changing MinDate or MaxDate can move a picker's value and fire ValueChanged, which
         ' reloads the table before the explicit load below.

@@ -112,7 +112,7 @@ Public Class Fz02MenuServicos114
     ''' Categories are listed before the first table load. That load uses no WHERE fragment and the
     ''' initial sort text, name ascending.
     ''' </summary>
-    Private Sub Fz02MenuProduto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz02MenuServicos114_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AJUSTAR_TABELA()
         LISTAR_CATEGORIAS()
         CARREGAR_TABELA_GERAL("")

@@ -123,7 +123,7 @@ Public Class Fz02MenuViagens
         PREPARAR_VISIBILIDADE_DOS_BOTOES2()
     End Sub
 
-    Private Sub Fz02MenuProduto_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub Fz02MenuViagens_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         ' The bases are listed before the first load so the combos hold valid choices when the
         ' filters are read.
         LISTAR_BASES()

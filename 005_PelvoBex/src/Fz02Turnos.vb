@@ -138,7 +138,7 @@ Public Class Fz02Turnos
 
     End Sub
 
-    Private Sub Fz01LivroDePontos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz02Turnos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Setting the date raises ValueChanged, which loads the table before comboNomes has any
         ' items. Errors from that early load are caught in the ValueChanged handler.
         Me.textoData.Value = Now.Date

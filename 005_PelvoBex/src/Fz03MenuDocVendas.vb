@@ -130,7 +130,7 @@ Public Class Fz03MenuDocVendas
         PINTAR_TABELA_INSERCAO()
     End Sub
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-    Private Sub FzModelo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz03MenuDocVendas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' DisplayedCells sizes columns to the rows currently on screen, which replaces the
         ' designer widths.
         If (NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda = True) Then

@@ -6,7 +6,7 @@ Imports bunifuAnimatorNS
 
 Public Class Fz03MenuDocumentosNC
 
-    Private Sub FzModelo_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fz03MenuDocumentosNC_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         'As colunas tecnicas so ficam visiveis em modo de teste
         Me.Tabela.Columns(6).Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Me.Tabela.Columns(8).Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

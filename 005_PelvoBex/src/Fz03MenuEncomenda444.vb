@@ -9,7 +9,7 @@ Public Class Fz03MenuEncomenda444
     Private vd As New Encomenda444(dalbenia.String_de_Conexao)
     Private ff1 As New EncomendaDetalhes444(dalbenia.String_de_Conexao)
 
-    Private Sub FzModelo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fz03MenuEncomenda444_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LinkLabel1.Visible = MOstrarBotoesDeExportacao
         Tabela.Columns(1).Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Tabela.Columns(7).Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -4,7 +4,7 @@ Public Class Fz03MenuEncomendaLava
     Dim rrSo As New CaixaIndividual(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
     Dim vd As New Lanrobex.Encomenda444(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
     Dim ff1 As New Lanrobex.EncomendaDetalhes444(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
-    Private Sub FzModelo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz03MenuEncomendaLava_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.Tabela.Columns.Item(1).Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         Me.Tabela.Columns.Item(7).Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

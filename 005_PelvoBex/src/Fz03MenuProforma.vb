@@ -10,7 +10,7 @@ Public Class Fz03MenuProforma
     Dim vd As New Lanrobex.VendaProf555(dalbenia.String_de_Conexao)
     Dim ff1 As New Lanrobex.ProformaDetalhes555(dalbenia.String_de_Conexao)
 
-    Private Sub FzModelo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz03MenuProforma_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Button1.Visible = MOstrarBotoesDeExportacao '////////<IMPORTAR DOCUMENTO>//////////////
 
         ' Sale id, payment state, type id, client id, raw state, flag, SIGE code and origin are

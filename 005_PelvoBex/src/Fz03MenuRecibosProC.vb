@@ -74,7 +74,7 @@ Public Class Fz03MenuRecibosProC
         PINTAR_TABELA_INSERCAO()
     End Sub
 
-    Private Sub FzModelo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz03MenuRecibosProC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The state column is shown only in test mode, but it is always filled and read by index.
         Tabela.Columns(7).Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         If NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda = True Then

@@ -84,7 +84,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
 
     End Sub
 
-    Private Sub FzModelo_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fz03MenuVendaAdinheiro_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Both pickers accept only dates from the installation date up to today.
         Dim DATA_INICIACAO As DateTime = Torvalor.LicencaControladorACC.BUSCAR_DATA_DE_INSTALACAO(dalbenia.String_de_Conexao)

@@ -291,7 +291,7 @@ Public Class Fz03MenuVendaBrisalor
         End If
     End Sub
 
-    Private Sub FzModelo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Fz03MenuVendaBrisalor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Columns 6 to 10, 12 and 13 carry codes that the actions read by index. They are shown
         ' only in test mode, and hidden cells keep their values.

@@ -64,7 +64,7 @@ Public Class FzConfigBdLocal
     ''' The module list is filled before the stored values are read, so the combo already holds the
     ''' names when its text is set.
     ''' </summary>
-    Private Sub Fz01ConfiguracoesRH_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FzConfigBdLocal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'listar
         LISTAR_MODULOS()
         'ler e ecrever

@@ -30,7 +30,7 @@ Public Class FzConfigCtblGeral
     ''' <summary>
     ''' Filling the boxes on load means a save without edits writes back the stored values.
     ''' </summary>
-    Private Sub Fz01ConfiguracoesRH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FzConfigCtblGeral_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BUSCAR_CONSTANTES_DO_ESTADOVALORES()
     End Sub
     Private Sub botaoSalvar_Click(sender As System.Object, e As System.EventArgs) Handles botaoSalvar.Click

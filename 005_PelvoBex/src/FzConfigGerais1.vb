@@ -102,7 +102,7 @@ Public Class FzConfigGerais1
 
 
 
-    Private Sub Fz01ConfiguracoesRH_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FzConfigGerais1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         BUSCAR_CONSTANTES_DO_ESTADOVALORES()
     End Sub
 

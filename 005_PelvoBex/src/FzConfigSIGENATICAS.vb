@@ -101,7 +101,7 @@ Public Class FzConfigSIGENATICAS
             Return False
         End If
     End Function
-    Private Sub Fz01ConfiguracoesRH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FzConfigSIGENATICAS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         BUSCAR_CONSTANTES_DO_ESTADOVALORES()
         BUSCAR_DADOS_LOCAIS()
     End Sub

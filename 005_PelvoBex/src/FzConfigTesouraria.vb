@@ -69,7 +69,7 @@ Public Class FzConfigTesouraria
 
 #End Region
 
-    Private Sub Fz01ConfiguracoesRH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FzConfigTesouraria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BUSCAR_CONSTANTES_DO_ESTADOVALORES()
     End Sub
 

@@ -102,7 +102,7 @@ Public Class FzConfigUsusrios
             MessageBox.Show(MENSAGEM, "JALNEVAN/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
-    Private Sub Fz01ConfiguracoesRH_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FzConfigUsusrios_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         BUSCAR_CONSTANTES_DO_ESTADOVALORES()
     End Sub
 

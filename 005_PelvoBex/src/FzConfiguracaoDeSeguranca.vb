@@ -30,7 +30,7 @@ Public Class FzConfiguracaoDeSeguranca
 
     End Sub
 
-    Private Sub FzConfigVendas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FzConfiguracaoDeSeguranca_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call BUSCAR_CONSTANTES_DO_ESTADOVALORES()
     End Sub
     Private Sub ACTUAALIZAR_NUMERO_DE_TENTATIVAS()

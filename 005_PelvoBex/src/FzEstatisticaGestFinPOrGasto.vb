@@ -17,7 +17,7 @@ Public Class FzEstatisticaGestFinPOrGasto
         End Try
     End Sub
 
-    Private Sub FzEstatisticaCcEstados_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FzEstatisticaGestFinPOrGasto_Load(sender As Object, e As EventArgs) Handles Me.Load
         'INICIALIZAR FILTROS LIMIGES
         Dim HojeDate As Date = Now().Date
         ' Thirty days, not a calendar month: from 31 January this gives 1 January.

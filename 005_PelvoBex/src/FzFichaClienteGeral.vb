@@ -164,7 +164,7 @@ Public Class FzFichaClienteGeral
         Me.Text = NOME_LECTIVO
     End Sub
 
-    Private Sub FzFichaGeral_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FzFichaClienteGeral_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer is shown only while the test flag is on. It is hidden, not removed, so its
         ' text still drives the load.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -178,7 +178,7 @@ Public Class FzMenuFuncionarios2
         End If
     End Sub
 
-    Private Sub FzModelo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FzMenuFuncionarios2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The checkbox starts from the shared screen setting. Later toggles go through
         ' selectorAjustamento_CheckedChanged.
         selectorAjustamento.Checked = NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda

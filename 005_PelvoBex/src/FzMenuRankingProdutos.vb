@@ -101,7 +101,7 @@ Public Class FzMenuRankingProdutos
 
     End Sub
 
-    Private Sub FzModelo_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FzMenuRankingProdutos_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         If NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste = True Then
             rodape.Visible = True

@@ -113,7 +113,7 @@ Public Class FzMenuRankingVendas
         End If
     End Sub
 
-    Private Sub FzModelo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FzMenuRankingVendas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 
         If NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda Then

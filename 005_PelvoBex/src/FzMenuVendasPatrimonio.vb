@@ -37,7 +37,7 @@ Public Class FzMenuVendasPatrimonio
         Tabela.ClearSelection()
     End Sub
 
-    Private Sub FzModelo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FzMenuVendasPatrimonio_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.CARREGAR_TABELA()
     End Sub
 

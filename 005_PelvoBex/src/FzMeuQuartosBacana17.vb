@@ -154,7 +154,7 @@ Public Class FzMeuQuartosBacana17
         BUSCAR_E_ESCREVER_DADOS(número)
 
     End Sub
-    Private Sub Torvalor_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub FzMeuQuartosBacana17_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         PREPARA()
 

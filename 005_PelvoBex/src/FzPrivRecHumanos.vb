@@ -4,7 +4,7 @@ Public Class FzPrivRecHumanos
     ''' The username is read from rodapeUsername, so it must be set before this control loads.
     ''' Otherwise the lookup uses the designer text.
     ''' </summary>
-    Private Sub FzPrivVendas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FzPrivRecHumanos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The save button and footer are shown only when SIGE_Estamos_em_teste is true.
         Button1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         RODAPE.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -1,5 +1,5 @@
 Public Class FzPrivTesouraria
-    Private Sub FzPrivVendas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FzPrivTesouraria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Button1.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         RODAPE.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
 

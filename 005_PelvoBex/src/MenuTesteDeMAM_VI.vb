@@ -1,6 +1,6 @@
 Public Class MenuTesteDeMAM_VI
 
-    Private Sub MenuTesteDeVenda_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MenuTesteDeMAM_VI_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
     Private Sub CARREGAR_RELATORIO()

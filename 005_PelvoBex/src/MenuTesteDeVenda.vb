@@ -52,7 +52,7 @@ Public Class F000021_VENDA_DE_SERVIÇOS23
         End If
     End Sub
 
-    Private Sub MenuTesteDeVenda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F000021_VENDA_DE_SERVIÇOS23_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Connection setup runs first. INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL reads
         ' VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao when it builds the Diario. The default

@@ -4,7 +4,7 @@ Imports PelvoBex.VARIAVEIS_DE_CONEXAO
 Public Class MenuTesteNewFactura2021
 
 
-    Private Sub MenuTesteDeVenda_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub MenuTesteNewFactura2021_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         rodapeCaminhoDoServidor.Text = dalbenia.Servidor
 

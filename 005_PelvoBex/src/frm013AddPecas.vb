@@ -151,7 +151,7 @@ Public Class frm013AddPecas
 
     End Sub
 
-    Private Sub F02TelaDeVendaM01_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frm013AddPecas_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         If NAVEGANDO.NÓS_GOSTAMOS.DE_ECRAM.M1_A_tabela_Cexto_Nas_telas_de_Venda = True Then
             tabelaProdutos.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells

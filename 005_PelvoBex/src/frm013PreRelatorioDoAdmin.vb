@@ -104,7 +104,7 @@ Public Class frm013PreRelatorioDoAdmin
 
     End Sub
 
-    Private Sub F03MenuRelatorioVendasTodos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm013PreRelatorioDoAdmin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer showing layout and pró-forma values is visible only when that test flag is
         ' set.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -49,7 +49,7 @@ Public Class frm013TelaDePagamento
 
     End Sub
 
-    Private Sub F00000_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm013TelaDePagamento_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Keeps only the last character of the model and the first character of the size.
         rodapeModelo.Text = Strings.Right(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.MODELO_DE_FR_SERVICO, 1)

@@ -3,7 +3,7 @@ Public Class frm013TelaDePagamentoSO
     Private Sub CARREGAR_DADOS()
     End Sub
 
-    Private Sub F00000_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frm013TelaDePagamentoSO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The footer with the detailed figures is shown only when SIGE_Estamos_em_teste is true.
         Me.panelRodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         CARREGAR_DADOS()

@@ -135,7 +135,7 @@ Public Class frmCliFornRelatorio
 
     End Sub
 
-    Private Sub frm013RelatorioDoAdmin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmCliFornRelatorio_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ListaCategorias()
         ListaCidades()
         ' The footer can be hidden, but its entity text is still used as a filter.

@@ -193,7 +193,7 @@ Public Class frmDividaConcebida222
     ''' The footer with the record, cash box, category and supplier codes is visible only in test
     ''' mode. Saving still reads its labels even when it is hidden.
     ''' </summary>
-    Private Sub frmCompras_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmDividaConcebida222_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         ' An empty cash box code, or "Vazio", blocks saving in botaoGravar2_Click.
         rodapeCodigoCaixa.Text = NAVEGANDO.NÓS_A_NOSA_CAIXA.Codigo_Caixa

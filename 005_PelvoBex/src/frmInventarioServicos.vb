@@ -84,7 +84,7 @@ Public Class frmInventarioServicos
     ''' With the footer at "1", radioModelo1 is already checked, so no CheckedChanged fires and the
     ''' explicit call below does the first load.
     ''' </summary>
-    Private Sub frm013RelatorioDoAdmin_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmInventarioServicos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         'CARREGAR DADOS
         If rodapeModelo.Text = "1" Then

@@ -260,7 +260,7 @@ Public Class frmMenuIntegrado
         contentorSala.Controls.Add(jj)
         Label1.Text = "MENU TESOURARIA"
     End Sub
-    Private Sub frmMenuModerno_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMenuIntegrado_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim licenca As New Torvalor.LicencaControladorACC
         ' The extra menu button shows only while this flag is True.
         botaoMenuAntigo.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -32,7 +32,7 @@ Public Class frmMenuIntegrado3
         ' one of the three rights is enough to enable it.
         BunifuTileButton9.Enabled = EUPOSSO.ADMINISTAR_O_SISTEMA Or EUPOSSO.GERIR_UTILIZADORES Or EUPOSSO.EMITIR_ADMINISTRAR_SISTEMA
     End Sub
-    Private Sub frmMenuAdmin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMenuIntegrado3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
         rodapeUsername.Text = EU2.USER_NAME

@@ -25,7 +25,7 @@ Public Class frmMenuSoAdministrativo01
         rodapeEpEstaConfigurada.Text = yP.BUSCAR_VALO_DE_UMA_PREFERENCIA_Booleana("GERAL_EmpresaJaFoiConfigurada").ToString
     End Sub
 
-    Private Sub frmMenuSoRH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMenuSoAdministrativo01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         CARREGAMENTO_INICIAL()
 

@@ -77,7 +77,7 @@ Public Class frmMenuSoAgViagem
         mostrar_informacao_do_turno()
     End Sub
 
-    Private Sub frmMenuSoVendas_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMenuSoAgViagem_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' The diagnostic footers and the Exposição menu appear only in test mode;
         ' preparar_ambiente_de_trabalho applies the footer rule again on every refresh.
         menuExposicao.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

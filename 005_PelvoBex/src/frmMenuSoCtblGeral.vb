@@ -259,7 +259,7 @@ Public Class frmMenuSoCtblGeral
 
 
     '-------------------
-    Private Sub frmMenuModerno_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmMenuSoCtblGeral_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The home page is loaded at start so the host panel is never empty on first display.
         Call IR_PARA_PAGINA_INICIAL()
     End Sub

@@ -60,7 +60,7 @@ Public Class frmMenuSoHotel
         Me.Text = ALL3Strings
         mostrar_informacao_do_turno()
     End Sub
-    Private Sub frmMenuSoVendas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMenuSoHotel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         menuExposicao.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         rodapeAccess.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         rodape4.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -131,7 +131,7 @@ Public Class frmMenuSoLavandariaMesmo
     ''' contentorSala back to the home page and highlights INÍCIO, so the room always ends on the
     ''' home page. The heading is set back to INÍCIO as well.
     ''' </summary>
-    Private Sub frmMenuSoVendas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMenuSoLavandariaMesmo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' The diagnostics menu and both footer strips are shown only while SIGE_Estamos_em_teste
         ' is true.

@@ -68,7 +68,7 @@ Public Class frmMenuSoPatrimunio
         rodapeDataDeHoje.Text = CStr(NAVEGANDO.NÓS_A_NOSA_CAIXA.Data_Abertura)
         rodapeEstadoDaCaixa.Text = NAVEGANDO.NÓS_A_NOSA_CAIXA.EstadoEmPortugues
     End Sub
-    Private Sub frmMenuSoVenda200_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMenuSoPatrimunio_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CONTROLAR_CONFIGURACAO_DA_EMPRESA()
         CONTROLA_NOTIFICACOES_DE_FACTURAS()
     End Sub

@@ -32,7 +32,7 @@ Public Class frmMenuSoProgramador
     ''' <summary>
     ''' Opens on the general view so the centre area is never empty.
     ''' </summary>
-    Private Sub frmMenupROGRAMADOR_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMenuSoProgramador_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         IR_PARA_DEFINICOES_PROGRAMAR_1()
     End Sub
 

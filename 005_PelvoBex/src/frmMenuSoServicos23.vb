@@ -168,7 +168,7 @@ Public Class frmMenuSoServicos23
     ''' and ir_para_inicio runs last, so the start page replaces the sales view that
     ''' IR_PARA_MENU_VENDAS has just loaded.
     ''' </summary>
-    Private Sub frmMenuSoVendas_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMenuSoServicos23_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
 
         ' The Exposição menu and both footers are shown only when SIGE_Estamos_em_teste is True.

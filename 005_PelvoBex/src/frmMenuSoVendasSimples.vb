@@ -45,7 +45,7 @@ Partial Public Class frmMenuSoVendasSimples
     ''' below only stays if it loads afterwards. The cash register prompt comes last, over whichever
     ''' panel is showing.
     ''' </summary>
-    Private Sub frmMenuSoVendas_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMenuSoVendasSimples_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ModuloESTADO.CONTROLAR_CONFIGURACAO_DA_EMPRESA()
 

@@ -59,7 +59,7 @@ Public Class frmRelatorioGastosGeraisM1
         DATA_FECHO = Me.textoDataCompleta.Value.Date
     End Sub
 
-    Private Sub frmRelatorioGastosDia_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRelatorioGastosGeraisM1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' The status footer shows only when the test-mode flag is set.
         Me.rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -44,7 +44,7 @@ Public Class frmRelatorioGastosGeraisM1TESTEjjjj
         End If
 
     End Sub
-    Private Sub frmRelatorioGastosDia_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmRelatorioGastosGeraisM1TESTEjjjj_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste
         CARREGAR_FACUTA_MESMO()
     End Sub

@@ -136,7 +136,7 @@ Public Class frmVendasNaoLancadasNaTeso
     ''' CALCULAR_DADOS_INFORMADOS reads. rodapeDataCaixa and rodapeEmAtrazo must be set before the
     ''' form loads, because the "Vazio" default does not convert to a Date.
     ''' </summary>
-    Private Sub frmVerificacaoDeCaixaAnterior_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmVendasNaoLancadasNaTeso_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '------------------------------------------------------------
 
         Me.BUSCAR_E_ESCREVER()

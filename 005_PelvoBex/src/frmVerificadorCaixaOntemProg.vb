@@ -2,7 +2,7 @@ Imports Lanrobex
 
 Public Class frmVerificadorCaixaOntemProg
 
-    Private Sub frmVerificacaoDeCaixaAnterior_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmVerificadorCaixaOntemProg_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Read on Load, so the caller must set this footer label before showing the form;
         ' otherwise its designer text "Vazio" is used as the register code.
         Dim CodigoCaixaOnTemp = rodapeCodigoCaixa.Text

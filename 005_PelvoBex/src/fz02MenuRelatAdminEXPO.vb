@@ -129,7 +129,7 @@ Public Class fz02MenuRelatAdminEXPO
         End If
     End Sub
 
-    Private Sub FzModelo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub fz02MenuRelatAdminEXPO_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The footer stays hidden outside test mode, but its labels still hold the report type and
         ' activity that the code reads.
         rodape.Visible = NAVEGANDO.NÓS_GOSTAMOS.DE_PROGRAMADOR.SIGE_Estamos_em_teste

@@ -39,7 +39,7 @@ Public Class fzMenuImobilizados1
         Tabela.ClearSelection()
 
     End Sub
-    Private Sub FzModelo_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub fzMenuImobilizados1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         CARREGAR_TABELA()
     End Sub
 
