@@ -215,7 +215,7 @@ Partial Public Class F001CliForne
                 Dim PAD = "Não"
                 If item.Padrao = True Then PAD = "Sim"
                 totalDeLinhas += 1
-                tabela2.Rows.Add(totalDeLinhas, item.CodigoeNDERECO, item.Codigo_Cliente, item.Cidade, item.Rua, item.Porta, item.Provincia, item.CodigoPais, item.CodigoPostal, item.PontoDeReferencia, PAD, item.Padrao, item.Foi_Excluido, item.EnderecoXML)
+                tabela2.Rows.Add(totalDeLinhas, item.CodigoEndereco, item.Codigo_Cliente, item.Cidade, item.Rua, item.Porta, item.Provincia, item.CodigoPais, item.CodigoPostal, item.PontoDeReferencia, PAD, item.Padrao, item.Foi_Excluido, item.EnderecoXML)
             Next
             ' No row is left selected, so editing, deleting and setting the default each need an
             ' explicit selection.

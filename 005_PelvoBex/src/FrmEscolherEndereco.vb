@@ -11,7 +11,7 @@ Public Class FrmEscolherEndereco
         Moduloteste.Codigo_do_momento = "Vazio"
         Moduloteste.String_do_momento = "Vazio"
         For Each Endereco In New EnderecosDeCliente(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, rodapeCodigoEntidade.Text).LISTAR_ENDERECOS(rodapeCodigoCliente.Text)
-            tabela.Rows.Add(Endereco.CodigoeNDERECO, Endereco.EnderecoCompletoCALCULADO, Endereco.Padrao)
+            tabela.Rows.Add(Endereco.CodigoEndereco, Endereco.EnderecoCompletoCALCULADO, Endereco.Padrao)
         Next
     End Sub
 

@@ -14,7 +14,7 @@ Public Class EnderecosDeCliente
     ''' table.
     ''' </summary>
     Public Property Numero As Integer
-    Public Property CodigoeNDERECO As String
+    Public Property CodigoEndereco As String
     Public Property Codigo_Cliente As String
 
     Public Property CodigoPais As String
@@ -475,7 +475,7 @@ Public Class EnderecosDeCliente
         ' Column indexes follow the SELECT order built in Campos_10 to Campos_40: 0 is the address
         ' code, 1 the owner code, 2 the country, and so on up to 11 for the XML. Reordering the
         ' SELECT needs the same change here.
-        ENDERECO_DO_CLIENTE_10.CodigoeNDERECO = Leitura_Dados_Fornecedor10(0)
+        ENDERECO_DO_CLIENTE_10.CodigoEndereco = Leitura_Dados_Fornecedor10(0)
         ENDERECO_DO_CLIENTE_10.Codigo_Cliente = Leitura_Dados_Fornecedor10(1)
         ENDERECO_DO_CLIENTE_10.CodigoPais = Leitura_Dados_Fornecedor10(2)
         '============================================================
@@ -701,7 +701,7 @@ Public Class EnderecosDeCliente
     ''' </summary>
     Public Function BUSCAR_ENDERECO_VAZIO() As EnderecosDeCliente
         Dim ENDERECO_VAZIO_DO_CLIENTE10 As New EnderecosDeCliente(String_de_conexao_local80, NOME_DA_ENTIDADE)
-        ENDERECO_VAZIO_DO_CLIENTE10.CodigoeNDERECO = ""
+        ENDERECO_VAZIO_DO_CLIENTE10.CodigoEndereco = ""
         ENDERECO_VAZIO_DO_CLIENTE10.Codigo_Cliente = ""
         ENDERECO_VAZIO_DO_CLIENTE10.CodigoPais = ""
         ENDERECO_VAZIO_DO_CLIENTE10.NomePais = "AO"
