@@ -472,8 +472,8 @@ Public Class ContraVenda
                                                            ByVal Username50 As String,
                                                            ByVal UsuarioMesmo50 As String,
                                                            ByVal LancarTodaVenda50 As Boolean,
-                                                           ByVal cODIGOmOEDA50 As String,
-                                                           ByVal tAXACAMBIO50 As Double) As Boolean
+                                                           ByVal CodigoMoeda50 As String,
+                                                           ByVal TaxaCambio50 As Double) As Boolean
         'Muda o estado de quem nao foi confirmado para confirmado
         Dim DataConfirmacao50 As String = Torvalor.Converter.COLOCATR_ESTA_DATA_EM_TEMPO_COMPLETO_SAFT(Now.Date.Date, Now.Hour, Now.Minute, Now.Second)
         Dim EstadoSaft50 As String = "Normal"
@@ -510,7 +510,7 @@ Public Class ContraVenda
         Dim seCAO09 As String
         seCAO09 = "NifDoCliente = ?, TelefoneDoCliente = ?,"
         Dim seCAO10 As String
-        seCAO10 = "CodigoDoDocumentoNoSaft = ?, MotivoDaIsencao = '" & Motdaintercao24 & "', QuatroDigitosDoHash = ?, DataEnvioDaMercadoria = '" & Data_Envio50 & "', DataDaEntrega = '" & Data_Envio50 & "', FormasDePagamento = ?, EnderecoDeDescargaXML = ?, MoradaDoCliente = ?, OrigemDoDocumento = ?, CodigoMoeda = ?, TaxaDeCambio = '" & tAXACAMBIO50 & "'"
+        seCAO10 = "CodigoDoDocumentoNoSaft = ?, MotivoDaIsencao = '" & Motdaintercao24 & "', QuatroDigitosDoHash = ?, DataEnvioDaMercadoria = '" & Data_Envio50 & "', DataDaEntrega = '" & Data_Envio50 & "', FormasDePagamento = ?, EnderecoDeDescargaXML = ?, MoradaDoCliente = ?, OrigemDoDocumento = ?, CodigoMoeda = ?, TaxaDeCambio = '" & TaxaCambio50 & "'"
         Dim sEcaoTodas As String
         sEcaoTodas = SECAO01 & seCAO02 & seCAO03 & seCAO04 & seCAO05 & seCAO06 & seCAO07 & seCAO08 & seCAO09 & seCAO10
         'Instrucao SQL
@@ -536,7 +536,7 @@ Public Class ContraVenda
         ADICIONAR_PARAMETRO_TEXTO(Comand, EnderecoDoClienteXML50)
         ADICIONAR_PARAMETRO_TEXTO(Comand, EnderecoDoClienteXML50)
         ADICIONAR_PARAMETRO_TEXTO(Comand, OrigemDoDocumento_P_ou_M50)
-        ADICIONAR_PARAMETRO_TEXTO(Comand, cODIGOmOEDA50)
+        ADICIONAR_PARAMETRO_TEXTO(Comand, CodigoMoeda50)
         ADICIONAR_PARAMETRO_TEXTO(Comand, Codigo_Venda50)
         'Enviar os dados
         Dim Mvto As OleDb.OleDbDataReader = Comand.ExecuteReader

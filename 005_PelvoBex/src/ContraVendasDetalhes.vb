@@ -18,7 +18,7 @@ Public Class ContraVendasDetalhes
     ''' discount columns.
     ''' </summary>
     Public Shared Sub ADICIONAR(ByVal CodigoContraVenda50 As String, ByVal CodigoItem50 As String, ByVal CodigoProduto50 As String, ByVal Nome_do_produto50 As String, _
-                           ByVal PU50 As Double, ByVal Quantidade50 As Integer, CmV50 As Double, Iva_Unitario50 As Double, tAXA_iMPOSTO50 As Double, ByVal Data50 As Date, _
+                           ByVal PU50 As Double, ByVal Quantidade50 As Integer, CmV50 As Double, Iva_Unitario50 As Double, Taxa_Imposto50 As Double, ByVal Data50 As Date, _
                            Desconto_Unitario50 As String, Nome_da_Unidade50 As String, Motivo_da_Isencao50 As String, Codigo_motivo50 As String, Tempo_de_garantia50 As String, _
                            CodigoDoImposto50 As String, NomeDoImposto50 As String, Codigo_categoria_Imposto50 As String, CodigoVendaOrigem50 As String, TaxaDoDesconto50 As Double)
 
@@ -67,7 +67,7 @@ Public Class ContraVendasDetalhes
         Comando.Parameters.AddWithValue("@Quantidade", Quantidade50)
         Comando.Parameters.AddWithValue("@CMV", CmV50)
         Comando.Parameters.AddWithValue("@ImpostoDeConsumo", Iva_Unitario50)
-        Comando.Parameters.AddWithValue("@TaxaDoImpostoDeConsumo", tAXA_iMPOSTO50)
+        Comando.Parameters.AddWithValue("@TaxaDoImpostoDeConsumo", Taxa_Imposto50)
         Comando.Parameters.AddWithValue("@DataRegistoDiario", Data50)
         Comando.Parameters.AddWithValue("@DesignacaoDoProduto", Nome_do_produto50)
         ' The same discount value is bound here and again to DescontoComercial, so both columns

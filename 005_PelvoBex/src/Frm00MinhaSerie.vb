@@ -49,7 +49,7 @@ Public Class Frm00MinhaSerie
         End If
     End Sub
 
-    Private Sub fRM00MinhaSerie_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm00MinhaSerie_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call BUSCAR_DADOS_DA_SERIE_ACTUAL()
     End Sub
 
