@@ -4,7 +4,7 @@ Public Class F018Pacotes
 
     Dim dd As New Pacote(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
 
-    Private Sub F018pACOTES_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub F018Pacotes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The caller sets this label before showing the form: "Novo" opens an empty new lot, and
         ' any other text is taken as the id of the lot to load.
         If rodapeIdPacoteLote.Text <> "Novo" Then

@@ -140,7 +140,7 @@ Public Class F018RegistoDeMod
 
     End Sub
 
-    Private Sub F018rEGISTOdEmod_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub F018RegistoDeMod_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         BUSCAR_DADOS_E_ESCREVE_LOS()
 

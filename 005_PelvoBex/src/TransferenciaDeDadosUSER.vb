@@ -112,10 +112,8 @@ Public Class TransferenciaDeDadosUSER
         End Try
 
         'Criar o Ponto de Verificaçao
-        Dim On_OK As Boolean = ContadorOrigem = ContadorDestino
-
         ' For example, 12 source rows with 11 written gives False.
-        Return On_OK
+        Return ContadorOrigem = ContadorDestino
 
     End Function
     '1111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111111
