@@ -131,4 +131,33 @@ Public Class VendaFRTests
         Assert.Equal({8.0, 7.0}, {CDbl(Stock(0)), CDbl(Stock(1))})
     End Sub
 
+    ' The screen's product editing (EDITAR_PRODUTO, which no control of this screen starts) lets only a
+    ' user who manages products (the admin) edit the product; a cashier without that right is told he may not.
+    <Fact>
+    Public Sub SoQuemGereProdutosEditaOProduto()
+        Dim Antes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Dim Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS
+        Try
+            Dim St As String = AbrirCaixa()
+            Assert.True(Torvalor.UniversalForms.Utilizador.GRAVAR(St, "caixa1", "Ana Caixa", "1234", Torvalor.UniversalForms.Utilizador.CODIGO_DO_TIPO(St, "Caixa"), True))
+            For Each Utilizador As String In {"caixa1", "admin"}
+                EU2.USER_NAME = Utilizador
+                EUPOSSO.EXECUTAR_PRIVILEGIOS()
+                Using Ecra As New FrmTelaDeVenda2021_FR
+                    Ecra.rodapeCodigoCliente.Text = "CLX1"
+                    Ecra.rodapeCodigoTipoDocumento.Text = "FR"
+                    Ecra.rodapeCodigoFactura.Text = "Novo"
+                    Ecra.Show()
+                    Ecra.comboProduto.SelectedIndex = Ecra.comboProduto.Items.IndexOf("Sumo")
+                    Dim Editar As Reflection.MethodInfo = GetType(FrmTelaDeVenda2021_FR).GetMethod("EDITAR_PRODUTO", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    VendaNEPPTests.EditarProduto(Sub() Editar.Invoke(Ecra, Nothing), Ecra.rodapeEhChefeDeVendas.Text, Utilizador = "admin")
+                End Using
+            Next
+        Finally
+            EU2.USER_NAME = ""
+            EUPOSSO.EXECUTAR_PRIVILEGIOS()
+            FecharCaixa(Gostos, Antes)
+        End Try
+    End Sub
+
 End Class

@@ -201,4 +201,49 @@ Public Class VendaNEPPTests
                     End Sub)
     End Sub
 
+    ' A click on the price of the product picked lets only a user who manages products (the admin) edit
+    ' the product; a cashier without that right is told he may not, on both screens.
+    <Fact>
+    Public Sub OPrecoSoAbreOProdutoAQuemGereProdutos()
+        EmPortugues(Sub()
+                        Dim St As String = Sessao()
+                        Assert.True(Torvalor.UniversalForms.Utilizador.GRAVAR(St, "caixa1", "Ana Caixa", "1234", Torvalor.UniversalForms.Utilizador.CODIGO_DO_TIPO(St, "Caixa"), True))
+                        Try
+                            For Each Utilizador As String In {"caixa1", "admin"}
+                                EU2.USER_NAME = Utilizador
+                                EUPOSSO.EXECUTAR_PRIVILEGIOS()
+                                Using Ecra As New FrmTelaDeVenda2021_NE
+                                    Ecra.rodapeCodigoTipoDocumento.Text = "NE"
+                                    Ecra.rodapeCodigoCliente.Text = "CLN1"
+                                    Avisos(AddressOf Ecra.Show)
+                                    Ecra.comboProduto.SelectedIndex = Ecra.comboProduto.Items.IndexOf("Arroz")
+                                    EditarProduto(Sub() Clique(Ecra.textoPrecoUnitarioVisulizacao), Ecra.rodapeEhChefeDeVendas.Text, Utilizador = "admin")
+                                End Using
+                                Using Ecra As New FrmTelaDeVenda2021_PP555
+                                    Ecra.rodapeCodigoTipoDocumento.Text = "PP"
+                                    Ecra.rodapeCodigoCliente.Text = "CLN1"
+                                    Avisos(AddressOf Ecra.Show)
+                                    Ecra.comboProduto.SelectedIndex = Ecra.comboProduto.Items.IndexOf("Arroz")
+                                    EditarProduto(Sub() Clique(Ecra.textoPrecoUnitarioVisulizacao), Ecra.rodapeEhChefeDeVendas.Text, Utilizador = "admin")
+                                End Using
+                            Next
+                        Finally
+                            EU2.USER_NAME = ""
+                            EUPOSSO.EXECUTAR_PRIVILEGIOS()
+                        End Try
+                    End Sub)
+    End Sub
+
+    ' A click of the mouse on a control, as the control hands it to its Click.
+    Private Shared Sub Clique(ByVal Controlo As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Controlo, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The sale screen's product editing, as Editar starts it: the screen lets a user who manages
+    ''' products edit (its flag, EhChefeDeVendas); another is only told he may not.</summary>
+    Friend Shared Sub EditarProduto(ByVal Editar As Action, ByVal EhChefeDeVendas As String, ByVal GereProdutos As Boolean)
+        Assert.Equal(GereProdutos, CBool(EhChefeDeVendas))
+        If Not GereProdutos Then Assert.Equal({"MessageBoxForm"}, RHPeloMenuTests.Modais(Editar))
+    End Sub
+
 End Class

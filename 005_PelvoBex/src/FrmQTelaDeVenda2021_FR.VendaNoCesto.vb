@@ -471,8 +471,8 @@ Partial Public Class FrmQTelaDeVenda2021_FR
 
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' The sales-chief flag is set to "true" on every load.
-        rodapeEhChefeDeVendas.Text = "true"
+        ' The sales-chief flag is the right to manage products, read on every load.
+        rodapeEhChefeDeVendas.Text = CStr(EUPOSSO.GERIR_PRODUTO)
         ' Stock hints are hidden for module "PS".
         textoStockExistente.Visible = UCase(rodapeCodigoModulo.Text) <> "PS"
         textoAlertaStck.Visible = UCase(rodapeCodigoModulo.Text) <> "PS"

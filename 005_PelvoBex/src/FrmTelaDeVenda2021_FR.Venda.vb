@@ -45,7 +45,7 @@ Partial Public Class FrmTelaDeVenda2021_FR
     ''T() PREENCHE A VARIAVEl rodapeEhChefeDeVendas  --------------------------
     Private Sub Form2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
-        Me.rodapeEhChefeDeVendas.Text = "true"
+        Me.rodapeEhChefeDeVendas.Text = CStr(EUPOSSO.GERIR_PRODUTO)
 
         Me.textoStockExistente.Visible = UCase(Me.rodapeCodigoModulo.Text) <> "PS"
         Me.textoAlertaStck.Visible = UCase(Me.rodapeCodigoModulo.Text) <> "PS"

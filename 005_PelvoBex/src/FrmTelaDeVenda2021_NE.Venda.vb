@@ -47,7 +47,7 @@ Dim xx1 As New Moeda(dalbenia.String_de_Conexao)
     ''' (rodapeCodigoDaVendaAberta, "Vazio" for a new one) before showing the screen.
     ''' </summary>
     Private Sub FrmTelaDeVenda2021_NE_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        Me.rodapeEhChefeDeVendas.Text = "true"
+        Me.rodapeEhChefeDeVendas.Text = CStr(EUPOSSO.GERIR_PRODUTO)
         EhVendaPadrao80 = Me.rodapeEhVendaPadrao.Text
         If EhVendaPadrao80 = True Then
             textoValorCaixa.BackColor = Color.Black

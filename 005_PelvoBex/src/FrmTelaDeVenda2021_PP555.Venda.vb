@@ -262,7 +262,7 @@ Partial Public Class FrmTelaDeVenda2021_PP555
     ''' takes no payment, so there is no payment method to prepare.
     ''' </summary>
     Private Sub FrmTelaDeVenda2021_PP555_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        Me.rodapeEhChefeDeVendas.Text = "true"
+        Me.rodapeEhChefeDeVendas.Text = CStr(EUPOSSO.GERIR_PRODUTO)
         EhVendaPadrao80 = Me.rodapeEhVendaPadrao.Text
         If EhVendaPadrao80 = True Then
             comboProduto.BackColor = Color.Black
