@@ -282,6 +282,39 @@ Public Class DefinicoesPeloMenuTests
         Assert.Equal({"<Privada/>", "<Publica/>"}, {CStr(Lidas.Chave_privadaXML), CStr(Lidas.Chave_publicaXML)})
     End Sub
 
+    ' The programmer's settings (FzConfigSIGENATICAS) open locked; the edit switch unlocks the keys and
+    ' the certificate only for a user who administers the system, with his own password: the fixed word
+    ' it took before, or a cashier with his own password, leaves them locked.
+    <Fact>
+    Public Sub AEdicaoDasDefinicoesDoProgramadorPedeUmAdministrador()
+        Dim St As String = BancoDeTeste.Base()
+        VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St}
+        Assert.True(Utilizador.GRAVAR(St, "caixa1", "Ana Caixa", "1234", Utilizador.CODIGO_DO_TIPO(St, "Caixa"), True))
+        Using Menata As New MenataJuntoAoAnfitriao, Janela As New Form, Ecra As New FzConfigSIGENATICAS
+            Janela.Controls.Add(Ecra)
+            Janela.Show()
+            ' The user turns the switch and types the word asked for in the box it opens.
+            Dim Ligar = Function(Quem As String, Senha As String, Ligado As Boolean) As Boolean
+                            EU2.USER_NAME = Quem
+                            EUPOSSO.EXECUTAR_PRIVILEGIOS()
+                            RHPeloMenuTests.Modais(Sub() Ecra.selectorEdicao.Checked = Ligado,
+                                                   Sub(Caixa)
+                                                       Dim Texto As TextBox = Caixa.Controls.OfType(Of TextBox)().SingleOrDefault()
+                                                       If Texto Is Nothing Then Exit Sub
+                                                       Texto.Text = Senha
+                                                       Caixa.AcceptButton.PerformClick()
+                                                   End Sub)
+                            Return Ecra.TabControl1.Enabled
+                        End Function
+            Assert.False(Ecra.TabControl1.Enabled)
+            Assert.False(Ligar("admin", "EU", True))
+            Assert.False(Ligar("admin", "admin", False))
+            Assert.False(Ligar("caixa1", "1234", True))
+            Assert.False(Ligar("caixa1", "1234", False))
+            Assert.True(Ligar("admin", "admin", True))
+        End Using
+    End Sub
+
     Private Shared Function Consultar(ByVal St As String, ByVal Sql As String) As Object
         Using Base As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & St.Split("'"c)(3)), Comando As New Mono.Data.Sqlite.SqliteCommand(Sql, Base)
             Base.Open()

@@ -104,6 +104,7 @@ Public Class FzConfigSIGENATICAS
     Private Sub FzConfigSIGENATICAS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         BUSCAR_CONSTANTES_DO_ESTADOVALORES()
         BUSCAR_DADOS_LOCAIS()
+        TabControl1.Enabled = selectorEdicao.Checked
     End Sub
     Private Sub botaoSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botaoSalvar.Click
         ACTUALIZAR()
@@ -132,7 +133,7 @@ Public Class FzConfigSIGENATICAS
             TabControl1.Enabled = selectorEdicao.Checked
         Else
             Dim PASSWORD As String = UCase(InputBox("DIgite a cheve de segurança:", "Autenticação (Nando crazy key)"))
-            If PASSWORD = "EU" Or PASSWORD = "CANCELAR" Then
+            If Torvalor.UniversalForms.Utilizador.ESTE_USUARIO_EXISTE(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, EU2.USER_NAME, PASSWORD) And EUPOSSO.EMITIR_ADMINISTRAR_SISTEMA Then
                 TabControl1.Enabled = selectorEdicao.Checked
             Else
                 MessageBox.Show("Chave de segurança errada!" & vbNewLine & "You can se Nando Crazy Key", "Programador/Validação", MessageBoxButtons.OK, MessageBoxIcon.Error)
