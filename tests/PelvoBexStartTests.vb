@@ -61,4 +61,33 @@ Public Class PelvoBexStartTests
         End Try
     End Sub
 
+    ' ENTRAR_MESMO: a user whose employee (Usuarios links the two) is on holiday today is told so and not
+    ' let in; the first-run admin, linked to no employee, is not on holiday.
+    <Fact>
+    Public Sub UmUtilizadorDeFeriasNaoEntra()
+        Dim Antes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Dim Ligacao As Lanrobex.ApppConfig = PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia, Utilizador0 As String = PelvoBex.EU2.USER_NAME
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-PT")
+        Try
+            Dim St As String = BancoDeTeste.Base()
+            PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = St}
+            Assert.True(Utilizador.GRAVAR(St, "caixa1", "Ana Caixa", "1234", Utilizador.CODIGO_DO_TIPO(St, "Caixa"), True))
+            Dim Ana As String = New Lanrobex.Funcionario(St).ADICIONAR_RESUMIDAMENTE("Ana Caixa", "F", "admin", "admin", "923000000")
+            SplitFormsTests.Consultar(St, "INSERT INTO Usuarios (Username, CodigoFuncionario) VALUES ('caixa1', '" & Ana & "')")
+            Call New Lanrobex.FeriasFuncionario(St).ADICIONAR_FERIA(Ana, Now.Date.AddDays(-1), Now.Date.AddDays(10), "Anuais", "admin", "admin")
+            Assert.Equal(Ana, PelvoBex.Usuario1.BUSCAR("caixa1").CODIGO)
+            Assert.Null(PelvoBex.Usuario1.BUSCAR("admin").CODIGO)
+            PelvoBex.EU2.USER_NAME = ""
+            Using Login As New PelvoBex.frmLoginNovo
+                Dim Entrar As Reflection.MethodInfo = GetType(PelvoBex.frmLoginNovo).GetMethod("ENTRAR_MESMO", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Assert.Equal({"MessageBoxForm"}, RHPeloMenuTests.Modais(Sub() Entrar.Invoke(Login, {"caixa1", "1234"})))
+            End Using
+            Assert.Equal("", PelvoBex.EU2.USER_NAME)
+        Finally
+            PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
+            PelvoBex.EU2.USER_NAME = Utilizador0
+            Threading.Thread.CurrentThread.CurrentCulture = Antes
+        End Try
+    End Sub
+
 End Class

@@ -30,9 +30,9 @@ Public Class Usuario1
         ' is given.
         Comando10.Parameters.AddWithValue("@Username", If(Username50, ""))
         Using dr10 As OleDbDataReader = Comando10.ExecuteReader()
-        ' Only the first matching row is used. If no row matches, the GetString calls below raise
-        ' an exception.
-        dr10.Read()
+        ' Only the first matching row is used. A username no employee is linked to gives an empty
+        ' user.
+        If Not dr10.Read() Then Return New Usuario1
         Dim obt10 As New Usuario1
         obt10.USER_NAME = dr10.GetString(0)
         obt10.CODIGO = dr10.GetString(1)

@@ -10,7 +10,7 @@ Public Class frmLoginNovo
 
     Private Sub ENTRAR_MESMO(ByVal Username50 As String, ByVal Senha50 As String)
         Dim ESTEUTILIZADOREXISTE As Boolean = True
-        Dim OUTRAAUTENTIDADE As Boolean = True
+        Dim OUTRAAUTENTIDADE As Boolean = Not ff.ESTE_FUNCIONARIO_ESTA_DE_FERIA_HOJE(Usuario1.BUSCAR(Username50).CODIGO, Now.Date)
 
 
         If ESTEUTILIZADOREXISTE = True Then
