@@ -77,11 +77,11 @@ Public Class F000021_SEGURANCA40
     End Sub
 
     Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
-        MessageBox.Show(CStr(NAVEGANDO.NÓS_ENCRIPTAMOS.Chave_privada_PEM))
+        If EUPOSSO.EMITIR_ADMINISTRAR_SISTEMA Then MessageBox.Show(CStr(NAVEGANDO.NÓS_ENCRIPTAMOS.Chave_privada_PEM))
     End Sub
 
     Private Sub Button7_Click(sender As System.Object, e As System.EventArgs) Handles Button7.Click
-        MessageBox.Show(CStr(NAVEGANDO.NÓS_ENCRIPTAMOS.Chave_privada_XML))
+        If EUPOSSO.EMITIR_ADMINISTRAR_SISTEMA Then MessageBox.Show(CStr(NAVEGANDO.NÓS_ENCRIPTAMOS.Chave_privada_XML))
     End Sub
 
     Private Sub Button8_Click(sender As System.Object, e As System.EventArgs) Handles Button8.Click
