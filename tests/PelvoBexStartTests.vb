@@ -90,4 +90,26 @@ Public Class PelvoBexStartTests
         End Try
     End Sub
 
+    ' The session screens (contabilidade, encomendas, notificações) start the session on Load for the
+    ' user and password in their boxes, as the login does: with a wrong password no session is made.
+    <Fact>
+    Public Sub OsEcrasDeSessaoRecusamUmaSenhaErrada()
+        Dim Ligacao As Lanrobex.ApppConfig = PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia, Antes As String = PelvoBex.EU2.USER_NAME
+        PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = Base()}
+        Try
+            For Each Ecra As Windows.Forms.Form In {New PelvoBex.F000021_CONTABILIDADEG23, New PelvoBex.F000021_ENCOMENDA40444, New PelvoBex.F000021_NOTIFICACOES}
+                Using Ecra
+                    PelvoBex.EU2.USER_NAME = ""
+                    Ecra.Controls.Find("textoSenha", True)(0).Text = "errada"
+                    RHPeloMenuTests.Modais(Sub() Ecra.GetType().GetMethod("INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ecra, Nothing))
+                    Assert.Equal("", PelvoBex.EU2.USER_NAME)
+                    Assert.False(PelvoBex.EUPOSSO.EMITIR_ADMINISTRAR_SISTEMA)
+                End Using
+            Next
+        Finally
+            PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
+            PelvoBex.EU2.USER_NAME = Antes
+        End Try
+    End Sub
+
 End Class

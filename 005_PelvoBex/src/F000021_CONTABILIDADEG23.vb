@@ -9,6 +9,7 @@ Public Class F000021_CONTABILIDADEG23
     Private Sub INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()
 
         Dim utilizador As String = textoUsername.Text
+        If Torvalor.UniversalForms.Utilizador.ESTE_USUARIO_EXISTE(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, utilizador, textoSenha.Text) = False Then Exit Sub
         EU2.Cria(utilizador)
         Iniciando.Carregar_Valores(utilizador)
         EUPOSSO.EXECUTAR_PRIVILEGIOS()

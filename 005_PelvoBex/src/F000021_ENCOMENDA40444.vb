@@ -18,6 +18,7 @@ Public Class F000021_ENCOMENDA40444
         ' *** atribuicao dos valores necessários à finalidade desta funçao
 
         _LOGIN = textoUsername.Text
+        If Torvalor.UniversalForms.Utilizador.ESTE_USUARIO_EXISTE(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, _LOGIN, textoSenha.Text) = False Then Exit Sub
         EU2.Cria(_LOGIN)
 
         Call Iniciando.Carregar_Valores(_LOGIN)
@@ -39,7 +40,7 @@ Public Class F000021_ENCOMENDA40444
     Private Sub F000021_ENCOMENDA40444_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LIGACOES_LOCAL.INICIALIZAR()
         Aplicacao.INICIALIZAR_A_CONEXAO21()
-        EU2.Cria(textoUsername.Text)
+        If Torvalor.UniversalForms.Utilizador.ESTE_USUARIO_EXISTE(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, textoUsername.Text, textoSenha.Text) Then EU2.Cria(textoUsername.Text)
         INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()
         IR_PARA_MENU_VENDAS()
     End Sub

@@ -4,8 +4,9 @@ Imports Lanrobex
 Imports Torvalor
 
 ''' <summary>
-''' Test form. On load it starts the session for the name in textoUsername, closes yesterday's cash,
-''' makes sure today has a journal, and then shows the expense panel in contentorSala.
+''' Test form. On load, when textoSenha holds the password of the name in textoUsername, it starts that
+''' user's session, closes yesterday's cash and makes sure today has a journal; then it shows the
+''' expense panel in contentorSala.
 ''' </summary>
 Public Class F000021_NOTIFICACOES
 
@@ -13,8 +14,9 @@ Public Class F000021_NOTIFICACOES
 
         Dim ControladoraDeDiario As New Diario(dalbenia.String_de_Conexao)
         ' The session user is whatever is typed in textoUsername, which defaults to "admin" in the
-        ' designer. textoSenha is not read here.
+        ' designer; with a password in textoSenha that is not that user's, no session is started.
         Dim UsernameActual As String = textoUsername.Text
+        If Torvalor.UniversalForms.Utilizador.ESTE_USUARIO_EXISTE(dalbenia.String_de_Conexao, UsernameActual, textoSenha.Text) = False Then Exit Sub
         EU2.Cria(UsernameActual)
 
 
