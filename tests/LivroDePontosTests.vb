@@ -157,4 +157,67 @@ Public Class LivroDePontosTests
         End Try
     End Sub
 
+    ''' <summary>The folder of a server that holds the database of the connection, as the sign-in screens take it.</summary>
+    Private Shared Function PastaDoServidor(ByVal Ligacao As String) As String
+        Dim Pasta As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(Pasta, "Dados", "Bancos"))
+        File.Copy(Ligacao.Split("'"c)(3), Path.Combine(Pasta, "Dados", "Bancos", "jalnevan.accdb"))
+        Return Pasta
+    End Function
+
+    ''' <summary>Entry and exit time of the employee's row on today's page, in the database of the folder.</summary>
+    Private Shared Function HorasDoDia(ByVal Pasta As String, ByVal Codigo As String) As Integer()
+        Using Conexao As New SqliteConnection("Data Source=" & Path.Combine(Pasta, "Dados", "Bancos", "jalnevan.accdb"))
+            Conexao.Open()
+            Using Leitor As SqliteDataReader = New SqliteCommand("SELECT HoraEntrada, MinutoEntrada, HoraSaida, MinutoSaida FROM tb02AssinaturaFuncionarios WHERE CodigoFuncionario = '" & Codigo & "'", Conexao).ExecuteReader()
+                Assert.True(Leitor.Read())
+                Return {Leitor.GetInt32(0), Leitor.GetInt32(1), Leitor.GetInt32(2), Leitor.GetInt32(3)}
+            End Using
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ANovaPaginaDoDiaGuardaAHoraDeSaidaDasDefinicoes()
+        ' Entry at 8:15 and exit at 17:30 in the settings.
+        Dim Ligacao As String = Base("DELETE FROM tb02Funcionarios;" &
+            "INSERT INTO tb02CategoriaFuncionario VALUES (1, 'C1', 'Técnico', 0, 1000, 1000, 1000, 1000, 8, 22, '', 1.5, '18', '60', 8, 0, 17, 0, 480, 1, 0, 1000);" &
+            "INSERT INTO tb02FuncoesParaFuncionario VALUES (1, 'FN1', 'Operador', 0, 18, 60, 0, '', 0);" &
+            "INSERT INTO tb12Bancos (CodigoDoBanco, Designacao, Abreviatura) VALUES ('B1', 'Banco Um', 'BU');" &
+            "UPDATE tbConfVariveisInteiras SET Valor = 15 WHERE Nome = 'RH_MinutoEntrada';" &
+            "UPDATE tbConfVariveisInteiras SET Valor = 30 WHERE Nome = 'RH_MinutoSaida';")
+        Dim Novo As String = New Lanrobex.Funcionario(Ligacao).ADICIONAR("Rui", "", "", "M", "Solteiro", New Date(1990, 1, 1), "BI1", New Date(2020, 1, 1), "Luanda", "", "", "Luanda", "", "", "", New Date(2024, 1, 1), "admin", "", "C1", "FN1", 1, "", "", "", "Angolana", "B1", "", "")
+
+        ' The first sign-in of the day opens today's page; the menu it then shows is closed.
+        Dim Pasta As String = PastaDoServidor(Ligacao)
+        Using Login As New F000LOGIN, Relogio As New Windows.Forms.Timer With {.Interval = 200}
+            AddHandler Relogio.Tick, Sub()
+                                         For Each Janela As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().ToList()
+                                             If TypeOf Janela Is FrmMENUPRINCIPAL OrElse Janela.GetType().Name = "MessageBoxForm" Then Janela.BeginInvoke(New Action(AddressOf Janela.Close))
+                                         Next
+                                     End Sub
+            Relogio.Start()
+            Login.rodapeCaminhoDoServidor.Text = Pasta
+            Login.Show()
+            Login.textoSenha.Text = Novo
+            Login.botaoEntrar.PerformClick()
+        End Using
+        Assert.Equal({8, 15, 17, 30}, HorasDoDia(Pasta, Novo))
+
+        ' The other sign-in screen, for one who may initialise the book.
+        Pasta = PastaDoServidor(Ligacao)
+        Using Login As New F000LOGIN_TESTE
+            Login.rodapeCaminhoDoServidor.Text = Pasta
+            Login.Show()
+            Login.textoSenha.Text = Novo
+            Login.botaoEntrar.PerformClick()
+        End Using
+        Assert.Equal({8, 15, 17, 30}, HorasDoDia(Pasta, Novo))
+
+        ' The shared page helper fills every employee's row from the same settings.
+        Pasta = PastaDoServidor(Ligacao)
+        INICIAR1222222(Pasta)
+        Assert.True(Funcoes.ADICIONAR_PAGINA_NO_LIVRO1(Now.Date, "admin", "", "0"))
+        Assert.Equal({8, 15, 17, 30}, HorasDoDia(Pasta, Novo))
+    End Sub
+
 End Class

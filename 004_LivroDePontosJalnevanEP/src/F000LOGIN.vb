@@ -34,8 +34,8 @@ Public Class F000LOGIN
         EXISTE_UMA_PAGINA_PARA_HOJE1 = ETAPA01.EXISTE_UMA_PAGINA_PARA_HOJE(Now.Date)
         Dim HORA_ENT1 As Integer = dalbenia.Hora_de_entrada
         Dim MINUTO_ENT1 As Integer = dalbenia.Minuto_de_entrada
-        Dim HORA_SA1 As Integer = dalbenia.Hora_de_entrada
-        Dim MINUTO_SA1 As Integer = dalbenia.Minuto_de_entrada
+        Dim HORA_SA1 As Integer = dalbenia.Hora_de_Saida
+        Dim MINUTO_SA1 As Integer = dalbenia.Minuto_de_Saida
         Dim AUtoHE1 As Boolean = dalbenia.AutoHoraExtra10
         Dim COLECTAINSIKSNS1 As Boolean = dalbenia.ColectarINSS60
         Dim METDECALC1 As String = dalbenia.TipoDeCalculoSalarial

@@ -32,8 +32,8 @@ Public Class F000LOGIN_TESTE
     Private Sub ENTAR_PARA_ASSINATURA_SO()
         Dim A As Integer = Hora_de_entrada
         Dim B As Integer = Minuto_de_entrada
-        Dim C As Integer = Hora_de_entrada
-        Dim D As Integer = Minuto_de_entrada
+        Dim C As Integer = Hora_de_Saida
+        Dim D As Integer = Minuto_de_Saida
         Dim E As Boolean = AutoHoraExtra10
         Dim F As Boolean = ColectarINSS60
         Dim G As String = TipoDeCalculoSalarial

@@ -403,12 +403,12 @@ Public Class Funcoes
         ' The page row is written first; each signature insert then opens its own connection.
         Dim LISTA As List(Of String) = LISTA_DE_CODIGOS_DE_TODOS_FUNCIONARIOS()
 
-        ' All four defaults come from Hora_de_entrada and Minuto_de_entrada. No literal 7, 15 or
-        ' 30 is used.
+        ' The entry pair comes from Hora_de_entrada and Minuto_de_entrada, the exit pair from
+        ' Hora_de_Saida and Minuto_de_Saida. No literal 7, 15 or 30 is used.
         Dim Hora_de_Saida_As_7_Horas_50 As Integer = Hora_de_entrada
         Dim Hora_de_Saida_As_7_Horas_e_30_Minutos_50 As Integer = Minuto_de_entrada
-        Dim Hora_As_15_Horas_50 As Integer = Hora_de_entrada
-        Dim Hora_As_15_Horas_e_30_Minutos_50 As Integer = Minuto_de_entrada
+        Dim Hora_As_15_Horas_50 As Integer = Hora_de_Saida
+        Dim Hora_As_15_Horas_e_30_Minutos_50 As Integer = Minuto_de_Saida
 
 
         For Each Elemento In LISTA
