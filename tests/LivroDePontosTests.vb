@@ -220,4 +220,12 @@ Public Class LivroDePontosTests
         Assert.Equal({8, 15, 17, 30}, HorasDoDia(Pasta, Novo))
     End Sub
 
+    <Fact>
+    Public Sub UmaVariavelDoSistemaAusenteLeSeVazia()
+        Using New MenataJuntoAoAnfitriao("TorvalorSystem.accdb")
+            Assert.Equal("Aqui", LivroDePontosJalnevanEP.Aplicacao.BUSCAR_VALOR_DE_UMA_VARIAVEL_DO_SISTEMA1("Servidor"))
+            Assert.Equal("", LivroDePontosJalnevanEP.Aplicacao.BUSCAR_VALOR_DE_UMA_VARIAVEL_DO_SISTEMA1("NaoExiste"))
+        End Using
+    End Sub
+
 End Class

@@ -103,10 +103,9 @@ Public Class Aplicacao
         Try
             Dim Leitor_3 As OleDb.OleDbDataReader
             Leitor_3 = Comando_2.ExecuteReader()
-            ' The result of Read is not checked. If no row matches, or Valor is null, GetString
-            ' throws.
-            Leitor_3.Read()
-            Valor_da_variavel = Leitor_3.GetString(0)
+            ' No matching row, or a null Valor, reads as an empty string.
+            Valor_da_variavel = ""
+            If Leitor_3.Read() AndAlso Not Leitor_3.IsDBNull(0) Then Valor_da_variavel = Leitor_3.GetString(0)
         Finally
             Conexao_2.Close()
         End Try
