@@ -43,6 +43,53 @@ Public Class LivroDePontosTests
     End Sub
 
     <Fact>
+    Public Sub TrocarASenhaDuasVezesPeloMenu()
+        Dim Ligacao As String = Base("INSERT INTO tb02AssinaturaFuncionarios (CodigoPaginaLivro, CodigoFuncionario, Assinatura, DataRegisto, Username, HoraEntrada, MinutoEntrada, UsernameDoAssinante, AssinouNaEntrada, AssinouNaSaida) VALUES ('P1', 'F1', 'Presente', date('now') || ' 00:00:00', 'ana', 0, 0, '1234', 0, 0);")
+        ' Each opening of the password form is filled with the current and the new password, and confirmed.
+        Dim Pares As New Queue(Of String())({New String() {"1234", "5678"}, New String() {"5678", "9012"}})
+        Dim Rodapes As New List(Of String)
+        Using Menu As New FrmMENUPRINCIPAL, Relogio As New Windows.Forms.Timer With {.Interval = 200}
+            AddHandler Relogio.Tick, Sub()
+                                         Dim Abertas As List(Of Windows.Forms.Form) = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().ToList()
+                                         For Each Janela As Windows.Forms.Form In Abertas
+                                             If Janela.GetType().Name = "MessageBoxForm" Then
+                                                 Janela.BeginInvoke(New Action(AddressOf Janela.Close))
+                                             ElseIf TypeOf Janela Is F01AlterarSenha AndAlso Not Abertas.Any(Function(F) F.GetType().Name = "MessageBoxForm") Then
+                                                 Dim Troca As F01AlterarSenha = DirectCast(Janela, F01AlterarSenha)
+                                                 If Troca.Tag Is Nothing Then
+                                                     Dim Par As String() = Pares.Dequeue()
+                                                     Troca.Tag = Par
+                                                     Rodapes.Add(Troca.rodapeSenhaActual.Text)
+                                                     Troca.textoSenhaActual.Text = Par(0)
+                                                     Troca.textoSenhaNova.Text = Par(1)
+                                                     Troca.textoSenhaConfirmacao.Text = Par(1)
+                                                     Troca.BeginInvoke(New Action(Sub()
+                                                                                      Troca.botaoConfirmarSo.PerformClick()
+                                                                                      Troca.Tag = "Confirmada"
+                                                                                  End Sub))
+                                                 ElseIf "Confirmada".Equals(Troca.Tag) Then
+                                                     ' A refused change leaves the form open.
+                                                     Troca.BeginInvoke(New Action(AddressOf Troca.Close))
+                                                 End If
+                                             End If
+                                         Next
+                                     End Sub
+            Relogio.Start()
+            Menu.rodapeCodigoAssinatura.Text = "1234"
+            Menu.rodapeCodigoPagina.Text = "P1"
+            Menu.Show()
+            Menu.TrocarMinhaSenhaToolStripMenuItem.PerformClick()
+            Menu.TrocarMinhaSenhaToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Empty(Pares)
+        ' The second change asks for the password the first one set.
+        Dim Funcionario As New Lanrobex.Funcionario(Ligacao)
+        Assert.True(Funcionario.EXISTE_UM_FUNCIONARIO_COM_ESTE_CODIGO_DE_ASSINATURA("9012"))
+        ' The form's footer never shows the password.
+        Assert.DoesNotContain("1234", Rodapes)
+    End Sub
+
+    <Fact>
     Public Sub OResumoMensalSomaExtrasEDescontosDoMes()
         Const Colunas As String = "INSERT INTO tb02AssinaturaFuncionarios (CodigoPaginaLivro, CodigoFuncionario, Assinatura, DataRegisto, Username, FaltaJustificada, ComentarioJustificacao, HoraEntrada, MinutoEntrada, HoraSaida, MinutoSaida, AssinouNaEntrada, AssinouNaSaida, MinutosTrabalhados, MinutosDeTrabalhoPadrao, MinutosDePreTarazo, MinutosDePosAtrazo, MinutosDeAtrazoTotal, MinutosIntervaloTotal, MinutosintervaloDescontavel, MinutosIntervaloNaoDescontavel, MinutosExtraAutomatico, MinutosExtramanual) VALUES "
         Base(Colunas & "('P1', 'F1', 'Presente', '2026-03-02 00:00:00', 'ana', 0, '', 8, 5, 17, 40, 1, 1, 575, 480, 5, 0, 5, 60, 10, 50, 40, 30)," &

@@ -118,8 +118,6 @@ Public Class F000TESTE
 
     Private Sub TrocarMinhaSenhaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrocarMinhaSenhaToolStripMenuItem.Click
         Dim frt As F01AlterarSenha = New F01AlterarSenha
-        ' The signature code is handed over as the current password.
-        frt.rodapeSenhaActual.Text = rodapeCodigoAssinatura.Text
         frt.rodapeCodigoFuncionario.Text = rodapeCodigoFuncionario.Text
         frt.ShowDialog()
     End Sub

@@ -4,9 +4,10 @@ Public Class F01AlterarSenha
 
 
         Dim Sfuncionario As New Lanrobex.Funcionario(dalbenia.String_de_Conexao)
+        Dim SenhaActual As String = Sfuncionario.BUSCAR_CODIGO_DE_ASSINATURA(rodapeCodigoFuncionario.Text)
 
-        Dim SenhaNovaEhDiferenteDaSenhaActual = rodapeSenhaActual.Text <> textoSenhaNova.Text
-        Dim SenhaActualCorrecta = rodapeSenhaActual.Text = textoSenhaActual.Text
+        Dim SenhaNovaEhDiferenteDaSenhaActual = SenhaActual <> textoSenhaNova.Text
+        Dim SenhaActualCorrecta = SenhaActual = textoSenhaActual.Text
 
 
         If SenhaNovaEhDiferenteDaSenhaActual Then

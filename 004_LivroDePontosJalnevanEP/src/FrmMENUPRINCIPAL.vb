@@ -297,9 +297,7 @@ Public Class FrmMENUPRINCIPAL
 
     Private Sub TrocarMinhaSenhaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TrocarMinhaSenhaToolStripMenuItem.Click
 
-        ' The signing code is handed over as the current password.
         Dim x As New F01AlterarSenha()
-        x.rodapeSenhaActual.Text = rodapeCodigoAssinatura.Text
         x.rodapeCodigoFuncionario.Text = rodapeCodigoFuncionario.Text
         x.ShowDialog()
     End Sub
