@@ -80,6 +80,9 @@ Public Class LivroDePontosTests
             Menu.Show()
             Menu.TrocarMinhaSenhaToolStripMenuItem.PerformClick()
             Menu.TrocarMinhaSenhaToolStripMenuItem.PerformClick()
+            ' Signing the entry afterwards still finds the employee under the new password.
+            Menu.botaoEntrada.PerformClick()
+            Assert.Equal({"F1", "Olá, Sr. Ana"}, {Menu.rodapeCodigoFuncionario.Text, Menu.textoNomeCompleto.Text})
         End Using
         Assert.Empty(Pares)
         ' The second change asks for the password the first one set.

@@ -120,6 +120,8 @@ Public Class F000TESTE
         Dim frt As F01AlterarSenha = New F01AlterarSenha
         frt.rodapeCodigoFuncionario.Text = rodapeCodigoFuncionario.Text
         frt.ShowDialog()
+        ' The later lookups by signing code need the password as it is now stored.
+        rodapeCodigoAssinatura.Text = New Lanrobex.Funcionario(dalbenia.String_de_Conexao).BUSCAR_CODIGO_DE_ASSINATURA(rodapeCodigoFuncionario.Text)
     End Sub
 
 

@@ -300,6 +300,8 @@ Public Class FrmMENUPRINCIPAL
         Dim x As New F01AlterarSenha()
         x.rodapeCodigoFuncionario.Text = rodapeCodigoFuncionario.Text
         x.ShowDialog()
+        ' The later lookups by signing code need the password as it is now stored.
+        rodapeCodigoAssinatura.Text = New Lanrobex.Funcionario(dalbenia.String_de_Conexao).BUSCAR_CODIGO_DE_ASSINATURA(rodapeCodigoFuncionario.Text)
     End Sub
 
     Private Sub VerFaltasToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VerFaltasToolStripMenuItem.Click
