@@ -20,9 +20,9 @@ Public Class ContaBancariaRELATORIO
         Try
         ' Concatenating the Booleans puts the text True and False into the SQL, so the database
         ' must accept those words as values.
-        Dim Frase_filtro01 As String = " WHERE CB.CodigoDoBanco = B.CodigoDoBanco and ApareceNaFactura = " & True & " and Excluido = " & False
+        Dim Frase_filtro01 As String = " WHERE CB.CodigoDoBanco = B.CodigoDoBanco and CB.ApareceNaFactura = " & True & " and CB.Excluido = " & False
         Dim Frase_Sql As String = "CB.NumeroDeConta, CB.Iban, B.Designacao, B.Abreviatura"
-        Comando.CommandText = "SELECT " & Frase_Sql & " FROM tb12ContasBancarias" & Frase_filtro01 & ""
+        Comando.CommandText = "SELECT " & Frase_Sql & " FROM tb12ContasBancarias as CB,tb12Bancos as B" & Frase_filtro01 & ""
         Comando.CommandType = CommandType.Text
         Comando.Connection = Conex
         Registos = Comando.ExecuteReader
