@@ -1597,7 +1597,7 @@ Public Class ContraVenda
         Conn.Open()
         Dim InstrucaoSql As String
         Dim odj As String = " WHERE CodigoEncomenda = ?"
-        InstrucaoSql = "SELECT COUNT(CodigoVenda) FROM tb03ContraVendasMercadoria" & odj & ""
+        InstrucaoSql = "SELECT COUNT(CodigoContraVenda) FROM tb03ContraVendasMercadoria" & odj & ""
         Comand.CommandText = InstrucaoSql
         Comand.CommandType = CommandType.Text
         Comand.Connection = Conn
@@ -1624,7 +1624,7 @@ Public Class ContraVenda
         'COMANDO SQL
         Dim InstrucaoSql As String
 
-        InstrucaoSql = "SELECT COUNT(CodigoVenda) FROM tb03ContraVendasMercadoria"
+        InstrucaoSql = "SELECT COUNT(CodigoContraVenda) FROM tb03ContraVendasMercadoria"
         Comand.CommandText = InstrucaoSql
         Comand.CommandType = CommandType.Text
         Comand.Connection = Conn

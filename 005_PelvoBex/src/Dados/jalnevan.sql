@@ -1268,8 +1268,7 @@ CREATE TABLE tb03ContraVendasMercadoria (
   DataDocumentoOrigem DATETIME,
   VendaPadrao BOOLEAN DEFAULT 0,
   UsuarioMesmo TEXT COLLATE NOCASE,
-  CodigoCaixaIndividual TEXT COLLATE NOCASE,
-  CodigoVenda TEXT COLLATE NOCASE
+  CodigoCaixaIndividual TEXT COLLATE NOCASE
 );
 CREATE TABLE tb03DetalheContraVendaMercadorias (
   Numeracao INTEGER DEFAULT 0,
