@@ -43,7 +43,10 @@ Public Class FactVenServFormPagmtoRELATORIO13
         Dim READ As OleDbDataReader
         READ = COM.ExecuteReader
         ' Only the first row returned for this sale code is used.
-        READ.Read()
+        If Not READ.Read() Then
+            LIN.Close()
+            Return New List(Of FacturaUniversalFormPgmtoRELATORIO)
+        End If
         'OBTER OS VALORES DAS PROPRIEDADES------------------------
         FORMASDEPAGAMENTO = READ.Item(0)
         CODIGOMOEDA = READ.Item(1)
