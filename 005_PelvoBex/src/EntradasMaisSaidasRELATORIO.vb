@@ -146,17 +146,16 @@ Public Class EntradasMaisSaidasRELATORIO
         CamposGerais = "Comentario, CodigoCategoriaGasto, Operacao"
         TODOS_CAMPOS = CamposDaEntrada + CamposDoUsuario + CamposQueTenhoNaCaixa + CamposGerais
 
-        ' The single ? is bound by position, since OleDb ignores the parameter name. Only entries
-        ' dated on the day the session opened are read, whatever the session's own code, and
-        ' excluded rows are skipped.
-        Critério4 = "Excluido = False and CDATE(DataRegistoDiario) = CDATE(?)"
+        ' The single ? is bound by position, since OleDb ignores the parameter name. Only the
+        ' entries of this session are read, and excluded rows are skipped.
+        Critério4 = "Excluido = False and CodigoCaixa = ?"
 
         CRITERIO = Critério4
         SELECIONAR_TUDO = "SELECT " & TODOS_CAMPOS & " FROM tb08Gastos WHERE " & CRITERIO & ""
         ComandoSQL = SELECIONAR_TUDO
         COMANDO.CommandText = ComandoSQL
         COMANDO.CommandType = CommandType.Text
-        COMANDO.Parameters.Add("@DataAbertura", OleDb.OleDbType.Date).Value = DataEmQue_Caixa_FoiAberto3
+        COMANDO.Parameters.AddWithValue("@CodigoCaixa", If(Codigo_Caixa50, ""))
         COMANDO.Connection = BD
         Dim REGISTRO As OleDb.OleDbDataReader
         REGISTRO = COMANDO.ExecuteReader
