@@ -142,7 +142,7 @@ Public Class EstatisticaUniversalDeClientes
         Banco.ConnectionString = VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao
         Banco.Open()
 
-        Condicao = ""
+        Condicao = " WHERE CDATE(DataRegisto) BETWEEN ? AND ?"
         'string
         Campos = "CodigoProvincia, COUNT(CodigoCliente)"
 
@@ -150,6 +150,8 @@ Public Class EstatisticaUniversalDeClientes
         Comando.CommandText = SQL_Comando
         Comando.CommandType = CommandType.Text
         Comando.Connection = Banco
+        Comando.Parameters.Add("@DataInicio", OleDbType.Date).Value = Data_Inicio50
+        Comando.Parameters.Add("@DataFim", OleDbType.Date).Value = DataFim50
 
         LeitorDeDados = Comando.ExecuteReader
         Dim Objectos As New List(Of EstatisticaUniversalDeClientes)
