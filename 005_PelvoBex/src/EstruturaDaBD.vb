@@ -21,15 +21,15 @@ Public Class EstruturaDaBD
     Public Property PosicaoModular As String
 
     ''' <summary>
-    ''' Deletes every row of the named table in the main database (dalbenia.String_de_Conexao). The
+    ''' Deletes every row of the named table in the database of the given connection string. The
     ''' name is joined into the SQL unquoted, so it must be a plain table identifier.
     ''' </summary>
-    Function ESVAZIAR_UMA_TABELA(ByVal NomeDaTabela50 As String) As Boolean
+    Function ESVAZIAR_UMA_TABELA(ByVal StringDeConexao50 As String, ByVal NomeDaTabela50 As String) As Boolean
 
         Dim conexao As New OleDb.OleDbConnection
         Dim comando As New OleDb.OleDbCommand
         Dim StCriation As String
-        conexao.ConnectionString = dalbenia.String_de_Conexao
+        conexao.ConnectionString = StringDeConexao50
         conexao.Open()
 
         StCriation = "DELETE FROM " & NomeDaTabela50 & ""
@@ -195,9 +195,9 @@ Public Class EstruturaDaBD
     End Function 'fim de funcao
 
     ''' <summary>
-    ''' Empties each catalogue table. Rows are counted through StringDeConexao50, while the DELETE
-    ''' runs against the main database. Returns True only when every table ends with zero counted
-    ''' rows. An empty catalogue gives True.
+    ''' Empties each catalogue table in the database of StringDeConexao50, where its rows are also
+    ''' counted. Returns True only when every table ends with zero counted rows. An empty catalogue
+    ''' gives True.
     ''' </summary>
     Function ESVAZIAR_TODAS_TABELAS(ByVal StringDeConexao50 As String) As Boolean
         Dim CONN02 As New OleDb.OleDbConnection
@@ -234,7 +234,7 @@ Public Class EstruturaDaBD
                 QtTabelasEsvaziadas = QtTabelasEsvaziadas + 1
                 QtFalhasNoEsvaziamento += 0
             Else
-                Dim TABELA_FOI_EESVAZIADA = ESVAZIAR_UMA_TABELA(NomeDaTabela50)
+                Dim TABELA_FOI_EESVAZIADA = ESVAZIAR_UMA_TABELA(StringDeConexao50, NomeDaTabela50)
                 ' Success is decided by recounting after the delete, not by the delete's own
                 ' return value.
                 Dim QtdeDeRegistosAindaExistentesNaTabela = QUANTOS_REGISTOS_TEM_ESTA_TABELA(StringDeConexao50, NomeDaTabela50, NomeChavePrimaria50)
