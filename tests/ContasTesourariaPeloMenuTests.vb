@@ -139,6 +139,26 @@ Public Class ContasTesourariaPeloMenuTests
             End Sub)
     End Sub
 
+    ' TESOURARIA > Relatório > Diário reads one cash session: a second session opened the same day
+    ' keeps its entries to itself.
+    <Fact>
+    Public Sub RelatorioDoDiaLevaSoOsRegistosDaSuaCaixa()
+        VendaOutrasTests.NaSessao(
+            Sub(St)
+                Assert.True(New Lanrobex.Diario(St).ADICIONAR_DIARIO_INCLUIR_CAIXA_GERAL(Now.Date, False, "admin"))
+                Dim Caixa As String = New Lanrobex.Caixa(St).BUSCAR_CAIXA_POR_DATA(Now.Date).Codigo_Caixa
+                Dim Outra As String = New Lanrobex.Caixa(St).ADICIONAR(Now.Date, "Tarde", "14:00", "22:00", 0, 0, "admin", "admin")
+                Dim Registos As New Lanrobex.Gastos(St)
+                Registos.ADICIONAR(Caixa, "0", "0", "FR1", 3000, Now.Date, "admin", 0, 3000, "Vendas", "0", "Receita", False, True, "0")
+                Registos.ADICIONAR(Outra, "0", "0", "FR2", 700, Now.Date, "admin", 0, 700, "Vendas da tarde", "0", "Receita", False, True, "0")
+                Registos.ADICIONAR(Caixa, "0", "0", "SN", 1500, Now.Date, "admin", 0, 1500, "Água", "0", "Despesa", False, True, "0")
+                Dim Diario As List(Of EntradasMaisSaidasRELATORIO) = EntradasMaisSaidasRELATORIO.LISTAR_VENDAS_DESTE_USUARIO_DURANTE_UM_DIA(Caixa, True, False)
+                Assert.Equal({"FR1", "SN"}, Diario.Select(Function(L) L.NumeroFactura))
+                Assert.Equal({3000.0, 1500.0}, {Diario.Last().ValorTotalEntradas, Diario.Last().ValorTotalSaidas})
+                Assert.Equal("FR2", EntradasMaisSaidasRELATORIO.LISTAR_VENDAS_DESTE_USUARIO_DURANTE_UM_DIA(Outra, True, False).Single().NumeroFactura)
+            End Sub)
+    End Sub
+
     ' TESOURARIA > Orçamento (Fz02MenuPreGastos): Receita and Despesa add the month's lines in the
     ' treasury's entry form; Aprovar turns the expense into a payment order.
     <Fact>

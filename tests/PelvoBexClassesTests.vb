@@ -214,4 +214,56 @@ Public Class PelvoBexClassesTests
         End Try
     End Sub
 
+    ' The company's accounts printed on the invoices: those marked to appear and not excluded, each
+    ' with its bank's name and abbreviation.
+    <Fact>
+    Public Sub ContasDaEmpresaNasFacturasComOSeuBanco()
+        Base("INSERT INTO tb12Bancos (CodigoDoBanco, Designacao, Abreviatura, Excluido) VALUES ('B1', 'Banco Um', 'BU', 0), ('B2', 'Banco Dois', 'BD', 0);" &
+             "INSERT INTO tb12ContasBancarias (CodigoDoBanco, CodigoContaBancaria, NumeroDeConta, Iban, ApareceNaFactura, Excluido) VALUES " &
+             "('B1', 'CB1', '111', 'AO06 1', 1, 0), ('B2', 'CB2', '222', 'AO06 2', 0, 0), ('B2', 'CB3', '333', 'AO06 3', 1, 1), ('B2', 'CB4', '444', 'AO06 4', 1, 0);")
+        Dim Contas As List(Of ContaBancariaRELATORIO) = ContaBancariaRELATORIO.LISTAR_TODAS_CONTAS_DESTA_EMPRESA()
+        Assert.Equal({"111 AO06 1 Banco Um BU", "444 AO06 4 Banco Dois BD"}, Contas.Select(Function(C) C.NumeroDeConta10 & " " & C.NumeroIBAN10 & " " & C.NomeCompletoDoBanco10 & " " & C.ApelidoDoBanco10).OrderBy(Function(T) T))
+        Assert.Equal({1, 2}, Contas.Select(Function(C) C.NumeroOrdem10))
+    End Sub
+
+    ' A credit note found by the order it came from; any credit note at all counts as a sale made.
+    <Fact>
+    Public Sub NotaDeCreditoAchadaPelaEncomendaDeOrigem()
+        Base("")
+        Assert.False(ContraVenda.EXISTE_VENDA_REALIZADA())
+        Base("INSERT INTO tb03ContraVendasMercadoria (Numeracao, CodigoContraVenda, CodigoEncomenda) VALUES (1, 'NC1', 'EN7');")
+        Assert.True(ContraVenda.EXISTE_UMA_VENDA_QUE_VEIO_DA_ENCOMENDA("EN7"))
+        Assert.False(ContraVenda.EXISTE_UMA_VENDA_QUE_VEIO_DA_ENCOMENDA("EN8"))
+        Assert.True(ContraVenda.EXISTE_VENDA_REALIZADA())
+    End Sub
+
+    ' The big invoice's payment lines of a goods sale; a code with no sale gives none.
+    <Fact>
+    Public Sub MeiosDePagamentoDaVendaNaFacturaGrandeENenhumSemVenda()
+        Dim Formas As String = "<FormasdePagamento><Forma><Codigo>NU</Codigo><Nome>Numerário</Nome><Valor>1000</Valor></Forma></FormasdePagamento>"
+        Base("INSERT INTO tb03VendasMercadoria (CodigoVenda, FormasDePagamento, CodigoMoeda, TaxaDeCambio) VALUES ('V1', '" & Formas & "', 'AOA', 1);")
+        Assert.Equal("NU 1000", FacturaUniversalFormPgmtoRELATORIO.LISTAR_TODOS_KILAPI_DADOS("VD", "V1").Select(Function(M) M.CodigoFormaPgmto & " " & M.ValorPago).Single())
+        Assert.Empty(FacturaUniversalFormPgmtoRELATORIO.LISTAR_TODOS_KILAPI_DADOS("VD", "NaoExiste"))
+    End Sub
+
+    ' The customers by province over a period count only those registered in it.
+    <Fact>
+    Public Sub ClientesPorProvinciaSoOsRegistadosNoPeriodo()
+        Base("INSERT INTO tb01Clientes (CodigoCliente, Designacao, CodigoProvincia, DataRegisto) VALUES " &
+             "('C1', 'Ana', 'LDA', '2020-03-02 00:00:00'), ('C2', 'Rui', 'LDA', '2020-03-20 00:00:00'), ('C3', 'Eva', 'HBO', '2020-03-15 00:00:00'), ('C4', 'Leo', 'HBO', '2020-04-01 00:00:00'), ('C5', 'Mia', 'BGO', '2019-12-31 00:00:00');")
+        Dim Grupos As List(Of EstatisticaUniversalDeClientes) = EstatisticaUniversalDeClientes.LISTAR(New Date(2020, 3, 1), New Date(2020, 3, 31), 5)
+        Assert.Equal({"LDA=2", "HBO=1"}, Grupos.Select(Function(G) G.NomeDaaClasse & "=" & G.Quantidade))
+    End Sub
+
+    ' Emptying a table of the database given: its rows go, and the run's own database keeps them.
+    <Fact>
+    Public Sub EsvaziarUmaTabelaApagaNaBaseIndicada()
+        Dim Principal As String = Base("INSERT INTO tb12Bancos (CodigoDoBanco, Designacao) VALUES ('B1', 'Banco Um');")
+        Dim Outra As String = BancoDeTeste.Base("INSERT INTO tb12Bancos (CodigoDoBanco, Designacao) VALUES ('B1', 'Banco Um');")
+        Dim Estrutura As New EstruturaDaBD
+        Assert.True(Estrutura.ESVAZIAR_UMA_TABELA(Outra, "tb12Bancos"))
+        Assert.Equal(0, Estrutura.QUANTOS_REGISTOS_TEM_ESTA_TABELA(Outra, "tb12Bancos", "CodigoDoBanco"))
+        Assert.Equal(2, Estrutura.QUANTOS_REGISTOS_TEM_ESTA_TABELA(Principal, "tb12Bancos", "CodigoDoBanco"))
+    End Sub
+
 End Class
