@@ -54,6 +54,29 @@ Public Class PelvoBexClassesTests
         Assert.Equal("500", Paga.<creditAmount>.Value)
     End Sub
 
+    ' An invoice is signed over its fields joined by ";": number, the company's tax number, type,
+    ' date, the customer's tax number, country, name and total.
+    <Fact>
+    Public Sub FacturaEhAssinadaComOsCamposSeparadosPorPontoEVirgula()
+        Dim Somos As Lanrobex.Parametros = NAVEGANDO.NÓS_SOMOS
+        Dim Encriptamos As Lanrobex.ConstantesDeRSA = NAVEGANDO.NÓS_ENCRIPTAMOS
+        Using Rsa As Security.Cryptography.RSA = Security.Cryptography.RSA.Create()
+            Try
+                NAVEGANDO.NÓS_SOMOS = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Lanrobex.Parametros)), Lanrobex.Parametros)
+                NAVEGANDO.NÓS_SOMOS.Contribuinte = "5417000001"
+                NAVEGANDO.NÓS_ENCRIPTAMOS = CType(Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Lanrobex.ConstantesDeRSA)), Lanrobex.ConstantesDeRSA)
+                NAVEGANDO.NÓS_ENCRIPTAMOS.Chave_privada_XML = Rsa.ToXmlString(True)
+
+                Dim Assinatura As String = DadosFE.ASSINAR_FACTURA("FT A/9", "FT", #12/10/2026#, "5417", "AO", "Ana Kiala", "1140")
+                Dim Texto As String = "FT A/9;5417000001;FT;2026-12-10;5417;AO;Ana Kiala;1140"
+                Assert.True(Rsa.VerifyData(Encoding.UTF8.GetBytes(Texto), Convert.FromBase64String(Assinatura), Security.Cryptography.HashAlgorithmName.SHA256, Security.Cryptography.RSASignaturePadding.Pkcs1))
+            Finally
+                NAVEGANDO.NÓS_SOMOS = Somos
+                NAVEGANDO.NÓS_ENCRIPTAMOS = Encriptamos
+            End Try
+        End Using
+    End Sub
+
     <Fact>
     Public Sub DocumentoVenceQuandoOPrazoPassaComANotificacaoLigada()
         Dim Campos As String = "INSERT INTO tb03VendasMercadoria (CodigoVenda, CodigoDoDocumentoNoSaft, NomeCliente, Username, DataRegistoDiario, PrazoEmDias, EstadoDoDocumento, NotificarVencimento) VALUES "

@@ -293,7 +293,7 @@ Public Class DadosFE
         ' The signature is computed over this exact text. Changing the order of fields, their
         ' separators or the date format gives a different signature for the same invoice.
         Dim texto_parte1 As String = NdeFactura50 & ";" & NomeDaEmpresaNoTexto25 & ";" & TipoDoc50 & ";" & DataFactura50 & ";"
-        Dim texto_parte2 As String = rd50 & ";" & PaisDaFactura25 & "" & NomeCli50SemEspaco & ";" & ValorFactura50
+        Dim texto_parte2 As String = rd50 & ";" & PaisDaFactura25 & ";" & NomeCli50SemEspaco & ";" & ValorFactura50
         Dim texto_a_encriptar As String = texto_parte1 & texto_parte2
 
         ' The text is signed with SHA-256 using the system private key.
