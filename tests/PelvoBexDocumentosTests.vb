@@ -199,4 +199,20 @@ Public Class PelvoBexDocumentosDaVendaTests
         Assert.True(Lida.Foi_Confirmada)
         Assert.False(Lida.Foi_Rectificada)
     End Sub
+
+    ' An order of 1000 with 140 of tax, less a commercial discount of 10 and a financial one of 5,
+    ' nets 1125.
+    <Fact>
+    Public Sub EncomendaLevaOTotalComImpostoAoValorLiquido()
+        PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao = Base(
+            "INSERT INTO tb03Encomendas (CodigoVenda, CodigoCliente, NomeCliente, ValorVenda, DataRegistoDiario, Username, CMV, DescontoComercial, DescontoFinanceiro, ImpostoDeConsumo, " &
+            "EstadoDoDocumento, CodigoEncomenda, DataDaUltimaModificacao, MotivoDaAlteracaoDoEstado, UsernameDoModificador, CodigoDeBarrasDaVenda, TipoDeEmissao, NifDoCliente, TelefoneDoCliente, " &
+            "CodigoDoDocumentoNoSaft, DataEnvioDaMercadoria, EnderecoDeCargaXML, EnderecoDeDescargaXML, MoradaDoCliente, OrigemDoDocumento, CodigoActividadeEconomicaAGT, EstadoDeRectificacaoPorNC) " &
+            "VALUES ('EX1', '0', 'Consumidor final', 1000, '2026-12-10 00:00:00', 'admin', '0', 10, 5, 140, " &
+            "'N', 'EX1', '2026-12-10 00:00:00', 'Vazio', 'admin', 'Vazio', 'NE', '999999999', '0', " &
+            "'NE A/1', '2026-12-10 00:00:00', 'Vazio', 'Vazio', 'Vazio', 'P', '47190', 'N');")
+
+        Dim Encomenda As PelvoBex.VendaUniversalOK = PelvoBex.VendaUniversalOK.CONVERTER_DOCUMENTO_PARA_VENDA_UNIVERSAL("EX1", "ENCO")
+        Assert.Equal(1125.0, Encomenda.ValorLiquido)
+    End Sub
 End Class

@@ -224,6 +224,7 @@ Public Class EncomendaOK
         Encomenda_Enc.EstadoDeRectificacao = UCase(DR(45))
         Encomenda_Enc.Foi_Rectificada = (UCase(Encomenda_Enc.EstadoDeRectificacao) = "T")
 
+        Encomenda_Enc.Valor_Total_Com_imposto = Encomenda_Enc.ValorVendaSemImposto - Encomenda_Enc.ValorDescontoComercial + Encomenda_Enc.ValorImposto
         Encomenda_Enc.ValorLiquido = Encomenda_Enc.Valor_Total_Com_imposto - Encomenda_Enc.ValorDescontoFinanceiro
 
         Dim N As New NumeroPorExtenso
