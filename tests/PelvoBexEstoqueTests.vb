@@ -121,6 +121,32 @@ Public Class PelvoBexEstoqueTests
                                   End Sub)
     End Sub
 
+    ' F014MateriaPrimaEstoqueCORRECTOR (FzMatPriEstoque2's Devolver): lot LM1, 25 left at 80, gives back
+    ' 4 only with its return entry; a save whose footer totals are no number posts nothing and leaves
+    ' the lot whole.
+    <Fact>
+    Public Sub DevolucaoDeMateriaPrimaSoDescontaOLoteComOLancamento()
+        Dim St As String = Base(Produto &
+            "INSERT INTO tb09SubcontasPai (Conta, SubcontaPai, Designacao) VALUES (32, '32.1', 'Cereais');" &
+            "INSERT INTO tb14MateriaPrima (Numeracao, CodigoMateriaPrima, SubContaPai, Designacao, Observacao, SubContaFilho) VALUES (1, 'MP1', '32.1', 'Arroz em casca', '', '32.1.1');" &
+            "INSERT INTO tb18LoteMateriaPrima (CodigoLoteMatPri, CodigoMateriaPrima, PrecoCompra, DataExpiracao, QuantidadeInicial, Existencia, CodigoFornecedor) VALUES ('LM1', 'MP1', 80, '2027-01-01 00:00:00', 40, 25, 'F1');")
+        Using Ecra As New F014MateriaPrimaEstoqueCORRECTOR
+            Ecra.rodapeCodigoMatPrima.Text = "MP1"
+            Ecra.rodapeIdLote.Text = "LM1"
+            Ecra.Show()
+            Ecra.textoQuantidade.Text = "5"
+            ' The pre-tax total as the footer holds it before any recalculation.
+            Ecra.rodapePrecoTotalSemImposto.Text = "Vazio"
+            Assert.Throws(Of InvalidCastException)(Sub() SplitFormsTests.ClicarEFecharAviso(Ecra.botaoGuardar))
+            Assert.Equal(25, CInt(Consultar(St, "SELECT Existencia FROM tb18LoteMateriaPrima").Single()))
+
+            Ecra.textoQuantidade.Text = "4"
+            SplitFormsTests.ClicarEFecharAviso(Ecra.botaoGuardar)
+        End Using
+        Assert.Equal(21, CInt(Consultar(St, "SELECT Existencia FROM tb18LoteMateriaPrima").Single()))
+        Assert.Equal(320.0, CDbl(Consultar(St, "SELECT Valor FROM tb05Movimentos").Single()))
+    End Sub
+
     ' FzMenuFabricas2 and Fz02MenuMateriaPrima: the factories, with the product each makes, and the raw
     ' materials, with their category.
     <Fact>

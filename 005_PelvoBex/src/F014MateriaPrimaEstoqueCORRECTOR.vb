@@ -38,8 +38,8 @@ Public Class F014MateriaPrimaEstoqueCORRECTOR
         Me.rodapeIdFornecedor.Text = y.Id_Fornecedor
     End Sub
     ''' <summary>
-    ''' Deducts the quantity from the lot first, then posts the return entry for the totals last
-    ''' shown in the footer.
+    ''' Posts the return entry for the totals last shown in the footer, then deducts the quantity
+    ''' from the lot.
     ''' </summary>
     Private Sub ADICIONAR_MATERIA_PRIMA_NUM_LOTE()
 
@@ -63,11 +63,8 @@ Public Class F014MateriaPrimaEstoqueCORRECTOR
         Dim B_reforde As String = ("  Fornecedor (" & reforde & ")")
         Descricao_do_lancamento = A_reforde & B_reforde
 
-        '(dar saida)
-        df.DESCONTAR_QUANTIDADE_NUM_LOTE(Id_LOTE, Quantidade)
-
-        ' This runs after the lot is already reduced, so a conversion failure here or in the
-        ' posting leaves that deduction in place.
+        ' This runs before the lot is reduced, so a conversion failure here or in the posting
+        ' leaves the lot as it was.
         Dim rodapeValoCaixa_double As Double = 0
         If rodapeValoCaixa.Text <> "" Then rodapeValoCaixa_double = rodapeValoCaixa.Text
 
@@ -83,6 +80,9 @@ Public Class F014MateriaPrimaEstoqueCORRECTOR
         aaa.LANCAR_DEVOLUCAO_DE_MATERIA_PRIMA_NUMA_CONTA_ESPECIFICA(A_SUBCONTA_PARA_REGISTO,
             Montante_com_imposto_incluido, Montante_de_Imposto_de_Consumo, Descricao_do_lancamento,
             rodapeValoCaixa_double, NOme_do_user, Mostrar_detalhes, EU2.USER_NAME)
+
+        '(dar saida)
+        df.DESCONTAR_QUANTIDADE_NUM_LOTE(Id_LOTE, Quantidade)
 
     End Sub
     ''' <summary>
