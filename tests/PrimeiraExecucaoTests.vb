@@ -219,6 +219,26 @@ Public Class PrimeiraExecucaoTests
         End Try
     End Sub
 
+    ' F02ProdutosPro17's footer keeps the barcode reader option, which its save stores with the
+    ' product, apart from the maximum-limit option.
+    <Fact>
+    Public Sub ProdutoGuardaNoRodapeAOpcaoDoLeitorDeBarras()
+        Dim Gostos As Lanrobex.Preferencias = NAVEGANDO.NÓS_GOSTAMOS
+        Try
+            Dim St As String = VendaFRTests.AbrirCaixa()
+            NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+            NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_USAR_LEITOR_DE_CODIGO_DE_BARRAS = True
+            NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_usar_limite_maximo = False
+            Using Ecra As New F02ProdutosPro17
+                Ecra.rodapeCodigoProduto.Text = "Novo"
+                Ecra.Show()
+                Assert.Equal({"True", "False"}, {Ecra.rodapeUsarLeitor.Text, Ecra.rodapeUsarLimiteMaximo.Text})
+            End Using
+        Finally
+            VendaFRTests.FecharCaixa(Gostos, Threading.Thread.CurrentThread.CurrentCulture)
+        End Try
+    End Sub
+
     ' Every document type the program issues has the build year's series for its three origins, as the
     ' login gives a new year's series to all types, so the login finds them in order and each sale,
     ' order, pro-forma and receipt screen reads its series.

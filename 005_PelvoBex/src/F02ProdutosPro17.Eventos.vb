@@ -215,7 +215,7 @@ Partial Public Class F02ProdutosPro17
         rodapeUsarLeitor.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_USAR_LEITOR_DE_CODIGO_DE_BARRAS
         Me.textoCodigoBarras.Enabled = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_USAR_LEITOR_DE_CODIGO_DE_BARRAS
 
-        rodapeUsarLeitor.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_usar_limite_maximo
+        rodapeUsarLimiteMaximo.Text = NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS.PRODUTO_usar_limite_maximo
 
         ' Initial stock can be typed only when registering a new product.
         textoStockInicial.Enabled = UCase(rodapeCodigoProduto.Text) = "NOVO"
