@@ -95,11 +95,13 @@ Public Class PelvoBexStartTests
     <Fact>
     Public Sub OsEcrasDeSessaoRecusamUmaSenhaErrada()
         Dim Ligacao As Lanrobex.ApppConfig = PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia, Antes As String = PelvoBex.EU2.USER_NAME
+        Dim AdminAntes As Boolean = PelvoBex.EUPOSSO.EMITIR_ADMINISTRAR_SISTEMA
         PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = Base()}
         Try
             For Each Ecra As Windows.Forms.Form In {New PelvoBex.F000021_CONTABILIDADEG23, New PelvoBex.F000021_ENCOMENDA40444, New PelvoBex.F000021_NOTIFICACOES}
                 Using Ecra
                     PelvoBex.EU2.USER_NAME = ""
+                    PelvoBex.EUPOSSO.EMITIR_ADMINISTRAR_SISTEMA = False
                     Ecra.Controls.Find("textoSenha", True)(0).Text = "errada"
                     RHPeloMenuTests.Modais(Sub() Ecra.GetType().GetMethod("INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ecra, Nothing))
                     Assert.Equal("", PelvoBex.EU2.USER_NAME)
@@ -109,6 +111,7 @@ Public Class PelvoBexStartTests
         Finally
             PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia = Ligacao
             PelvoBex.EU2.USER_NAME = Antes
+            PelvoBex.EUPOSSO.EMITIR_ADMINISTRAR_SISTEMA = AdminAntes
         End Try
     End Sub
 
