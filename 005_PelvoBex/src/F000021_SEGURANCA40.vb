@@ -23,10 +23,12 @@ Public Class F000021_SEGURANCA40
 
     ''' <summary>
     ''' Reads textoUsername only here, which runs only from Load, so it uses the designer default
-    ''' "admin" unless changed before Load. Editing the box later does not reload.
+    ''' "admin" unless changed before Load. Editing the box later does not reload. With a password
+    ''' in textoSenha that is not that user's, no session is started.
     ''' </summary>
     Private Sub INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()
         Dim USERNAME As String = Me.textoUsername.Text
+        If Torvalor.UniversalForms.Utilizador.ESTE_USUARIO_EXISTE(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, USERNAME, Me.textoSenha.Text) = False Then Exit Sub
         EU2.Cria(USERNAME)
         Iniciando.Carregar_Valores(USERNAME)
     End Sub
