@@ -217,14 +217,14 @@ Public Class VendaNEPPTests
                                     Ecra.rodapeCodigoCliente.Text = "CLN1"
                                     Avisos(AddressOf Ecra.Show)
                                     Ecra.comboProduto.SelectedIndex = Ecra.comboProduto.Items.IndexOf("Arroz")
-                                    EditarProduto(Sub() Clique(Ecra.textoPrecoUnitarioVisulizacao), Ecra.rodapeEhChefeDeVendas.Text, Utilizador = "admin")
+                                    EditarProduto(Sub() HotelViagensPeloMenuTests.Clicar(Ecra.textoPrecoUnitarioVisulizacao), Ecra.rodapeEhChefeDeVendas.Text, Utilizador = "admin")
                                 End Using
                                 Using Ecra As New FrmTelaDeVenda2021_PP555
                                     Ecra.rodapeCodigoTipoDocumento.Text = "PP"
                                     Ecra.rodapeCodigoCliente.Text = "CLN1"
                                     Avisos(AddressOf Ecra.Show)
                                     Ecra.comboProduto.SelectedIndex = Ecra.comboProduto.Items.IndexOf("Arroz")
-                                    EditarProduto(Sub() Clique(Ecra.textoPrecoUnitarioVisulizacao), Ecra.rodapeEhChefeDeVendas.Text, Utilizador = "admin")
+                                    EditarProduto(Sub() HotelViagensPeloMenuTests.Clicar(Ecra.textoPrecoUnitarioVisulizacao), Ecra.rodapeEhChefeDeVendas.Text, Utilizador = "admin")
                                 End Using
                             Next
                         Finally
@@ -232,11 +232,6 @@ Public Class VendaNEPPTests
                             EUPOSSO.EXECUTAR_PRIVILEGIOS()
                         End Try
                     End Sub)
-    End Sub
-
-    ' A click of the mouse on a control, as the control hands it to its Click.
-    Private Shared Sub Clique(ByVal Controlo As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Controlo, {EventArgs.Empty})
     End Sub
 
     ''' <summary>The sale screen's product editing, as Editar starts it: the screen lets a user who manages

@@ -117,7 +117,6 @@ Public Class EntradasMaisSaidasRELATORIO
         Dim numeracaoCaixa As String = Lanrobex.ConversaoPARAELIMINAR.Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(CAIXA.Numeracao_Caixa, 3)
         Dim procurarMinhaAssinaturaNestaBaseDeDados = Torvalor.UniversalForms.ChefeAssinateRESUMO.BUSCAR_UMA_ASSINATURA_COMPLETA(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao, "TSR")
 
-        Dim DataEmQue_Caixa_FoiAberto3 As Date = CAIXA.Data_Abertura
         Dim BD As New OleDb.OleDbConnection
         Dim COMANDO As New OleDb.OleDbCommand
 
