@@ -108,6 +108,23 @@ Public Class ServicosFeitosTests
         End Sub)
     End Sub
 
+    ' The services sold by the user (F03MenuRelatorioVendasServicos, "Detalhado" ticked): the
+    ' individual report lists each of his two services sold, not his one-line summary.
+    <Fact>
+    Public Sub RelatorioIndividualDetalhadoListaCadaServicoVendido()
+        HotelViagensPeloMenuTests.NaSessao("INSERT INTO tb07VendasServicos (CodigoVendaServico, CodigoCliente, ApelidoCliente, DataRegistoDiario, Username, ValorVendaServico, ValorCaixa, ValorBanco, ValorCliente) VALUES " &
+                                           "('S1', '0', 'Consumidor final', '2026-12-10 08:00:00', 'admin', 1000, 1000, 0, 0), ('S2', '0', 'Consumidor final', '2026-12-10 09:00:00', 'admin', 500, 500, 0, 0);", Sub(St)
+            Using Relatorio As New F03RelatorioIndividualVendaServico
+                Relatorio.rodapeInicio.Text = CStr(New Date(2026, 12, 10))
+                Relatorio.rodapeFim.Text = CStr(New Date(2026, 12, 10, 23, 59, 59))
+                Relatorio.rodapeTipoRelatorio.Text = "Detalhado"
+                Relatorio.Show()
+                Dim Linhas = Assert.IsType(Of List(Of PrServicoAllUsersDetalhadoRELATORIO01))(Relatorio.ReportViewer1.LocalReport.DataSources.Single().Value)
+                Assert.Equal({"S1", "S2"}, Linhas.Select(Function(L) L.CodigoVendaServico))
+            End Using
+        End Sub)
+    End Sub
+
     ' The services and client of ServicosPeloMenuTests, and a service (project) category.
     Friend Const Projecto As String = ServicosPeloMenuTests.Servicos & "INSERT INTO tb14CategoriaProjecto (Numeracao, CodigoCategoriaProjecto, Designacao, Comentario, Excluido) VALUES (1, 'CP1', 'Mecânica', '', 0);"
 

@@ -7,7 +7,7 @@ Public Class F03RelatorioIndividualVendaServico
     ''' The dataset name passed to ReportDataSource must match the dataset name inside the embedded
     ''' rdlc, or the report finds no data.
     ''' </summary>
-    Public Sub Carrega_Relatorio_Sintetico(ByVal Data_Inicio50 As Date, ByVal Data_Final50 As Date, Username50 As String)
+    Public Sub Carrega_Relatorio_Detalhado(ByVal Data_Inicio50 As Date, ByVal Data_Final50 As Date, Username50 As String)
         Dim ObjDestaTabela As PrServicoAllUsersDetalhadoRELATORIO01 = New PrServicoAllUsersDetalhadoRELATORIO01
         Dim source As List(Of PrServicoAllUsersDetalhadoRELATORIO01) = New List(Of PrServicoAllUsersDetalhadoRELATORIO01)
 
@@ -31,7 +31,7 @@ Public Class F03RelatorioIndividualVendaServico
         Me.ReportViewer1.RefreshReport()
     End Sub
 
-    Public Sub Carrega_Relatorio_Detalhado(ByVal Data_Inicio50 As Date, ByVal Data_Final50 As Date, Username50 As String)
+    Public Sub Carrega_Relatorio_Sintetico(ByVal Data_Inicio50 As Date, ByVal Data_Final50 As Date, Username50 As String)
 
         Dim source As List(Of PrServicoAllUsersSinteticoRELATORIO01) = New List(Of PrServicoAllUsersSinteticoRELATORIO01)
 
