@@ -161,6 +161,30 @@ Public Class PelvoBexDocumentosTests
         Assert.False(Series.EXISTE_UMA_SERIE_PADRAO_EM_DIA23("P"))
     End Sub
 
+    ' The manual document's sale, "Adicionar produto" (FrmDetalhesDeVendaManual1): a product not yet
+    ' on the sale, confirmed with a quantity of 2, becomes the sale's line with that quantity and its
+    ' price.
+    <Fact>
+    Public Sub ProdutoConfirmadoNaVendaManualEntraNaVenda()
+        Dim Antes As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Dim Gostos As Lanrobex.Preferencias = PelvoBex.NAVEGANDO.NÓS_GOSTAMOS
+        Try
+            Dim St As String = VendaFRTests.AbrirCaixa()
+            Using Ecra As New PelvoBex.FrmDetalhesDeVendaManual1
+                Ecra.rodapeCodigoVenda.Text = "VMX1"
+                Ecra.Show()
+                Ecra.comboProduto.SelectedItem = "Sumo"
+                Ecra.textoQuantidade.Text = "2"
+                Ecra.botaoConfirmarSo.PerformClick()
+            End Using
+            Dim Linha = New Lanrobex.VendasDetalhes(St).LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA("VMX1").Single()
+            Assert.Equal("PX1", Linha.CodigoProduto)
+            Assert.Equal({2.0, 1000.0}, {Linha.Quantidade, Linha.PU_Sem_Imposto})
+        Finally
+            VendaFRTests.FecharCaixa(Gostos, Antes)
+        End Try
+    End Sub
+
     ' FrmTodasRubricas99: a budget's executed receipts of 1000.4 and expenses of 250.5 give a receipt
     ' total and a balance with their cents.
     <Fact>

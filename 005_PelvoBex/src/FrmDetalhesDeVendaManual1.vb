@@ -87,14 +87,14 @@ Public Class FrmDetalhesDeVendaManual1
         produtoja_foi_inserido_na_venda = dv.JA_EXISTE_ESTE_PRODUTO_NO_SEXTO(Venda_Em_Branco, Codigo_Produto50)
         '--- independentemente dos erro que sairam antes do fim desta rotina esta motivacao deve ficar
         Dim Motivo As String = "Na emissão de uma venda (REF. " & Venda_Em_Branco & ")"
-        ' A product not yet in the sale has its stock reduced and its CMV computed from the lots
-        ' taken. A product already present has its stock reduced again and its existing detail
-        ' line incremented.
+        ' A product not yet in the sale has its stock reduced, its CMV computed from the lots
+        ' taken and a new detail line written. A product already present has its stock reduced
+        ' again and its existing detail line incremented.
         If produtoja_foi_inserido_na_venda = False Then
             '''' O PRODUTO AINDA NAO FOI INSERIDO 
             Dim custo_de_mercadoria_Vendida As Double
             Dim Lista_de_itens_lotes_adicionados_para_venda As New List(Of ItemDetalhe)
-            Lista_de_itens_lotes_adicionados_para_venda = est.REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto50, Codigo_Produto50, Quantidade50, USER_NAME, Motivo, False)
+            Lista_de_itens_lotes_adicionados_para_venda = est.REDUZIR_PRODUTOS_NO_STOCK(Codigo_Produto50, Quantidade50, USER_NAME, Motivo, False, ControlarStoque)
             '--- o drive esta retornando esta lista para ser exibida
             Dim Calculo_do_CMV_para_obejto_vendido As New LoteamentoCALC(Lista_de_itens_lotes_adicionados_para_venda)
             custo_de_mercadoria_Vendida = Calculo_do_CMV_para_obejto_vendido.CMV
@@ -116,6 +116,8 @@ Public Class FrmDetalhesDeVendaManual1
             Dim motivo_em_branco As String = rodapeMotivo.Text
             Dim codigo_do_motivo_em_branco As String = rodapeCodigoMotivo.Text
             Dim Categoria_de_imposto As String = rodapeCodigoCategoriaImposto.Text
+            dv.ADICIONAR1(Venda_Em_Branco, Codigo_Produto50, Nome_do_produto50, Preco_bruto_Un, Quantidade50, custo_de_mercadoria_Vendida, Imposto_Un, Taxa_de_iva, Data_de_venda_em_branco, Desconto_por_Produto_em_branco,
+                          Codigo_do_Codigo_de_unidade, motivo_em_branco, codigo_do_motivo_em_branco, Garantia, Codigo_de_imposto, nomeDoImposto, Categoria_de_imposto, Lista_de_itens_lotes_adicionados_para_venda, 0)
 
         Else
 
