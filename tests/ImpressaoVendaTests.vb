@@ -45,6 +45,28 @@ Public Class ImpressaoVendaTests
         Assert.Equal(2280.0, VendaParaRelatorio.BUSCAR_UMA_VENDA("VFR").Valor_JaLiquidado)
     End Sub
 
+    ' The small invoice's window (FrmFacturaPequena02) on a confirmed FT's code, small size chosen
+    ' and refreshed: the report gets that invoice's line.
+    <Fact>
+    Public Sub FacturaPequenaRecebeALinhaDaFacturaDoCodigo()
+        Dim Pequena As FrmFacturaPequena02 = Nothing
+        ' Opened while the sale's own print shows, when the session still holds what the print reads.
+        Vender("FT", Function(Janela)
+                         If Pequena Is Nothing AndAlso TypeOf Janela Is FrmFacturaBig2023 Then
+                             Pequena = New FrmFacturaPequena02
+                             Pequena.rodapeCodigoFactura.Text = CType(Janela, FrmFacturaBig2023).rodapeCodigoFactura.Text
+                             Pequena.Show()
+                             Pequena.rodapeTamanho.Text = "P"
+                             Pequena.Button1.PerformClick()
+                         End If
+                         Return Nothing
+                     End Function)
+        Using Pequena
+            Dim Linha As FactVendaRELATORIO = Assert.Single(CType(Pequena.ReportViewer1.LocalReport.DataSources.Single().Value, List(Of FactVendaRELATORIO)))
+            Assert.Equal({"Sumo", "2.280,0000"}, {Linha.NomeProduto, Linha.GlobalValorLiquidoTexto})
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Sells two of the first product for 3000 in cash on the FR sale screen as a document of the type,
     ''' one copy, to the client (none: the screen's own choice) on the FR's paper size if one is given;

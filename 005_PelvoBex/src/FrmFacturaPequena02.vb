@@ -16,6 +16,7 @@ Public Class FrmFacturaPequena02
         Dim ativar2atvia As Boolean = selectorSegundaVia.Checked
 
         Dim SmartData2 As New List(Of FactVendaRELATORIO)
+        SmartData2 = FactVendaRELATORIO.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA(Codigo_Factura_, rodapeVia.Text, 1, ExibirValorEmExtenso2, Moeda2, ativar2atvia, modelo_scelto2, "AOA")
         'Define report DATA SOURCE
         Dim dataSource_FACTURA_mercadoria_G As ReportDataSource
         Dim dataSource_FACTURA_mercadoria_M As ReportDataSource
