@@ -234,6 +234,23 @@ Public Class VendaNEPPTests
                     End Sub)
     End Sub
 
+    ' Editar endereço de descarga on the pro-forma lists the client's addresses; the one picked becomes
+    ' the delivery address.
+    <Fact>
+    Public Sub ProformaTomaOEnderecoDeDescargaEscolhido()
+        EmPortugues(Sub()
+                        Dim St As String = Sessao()
+                        Call New Lanrobex.EnderecosDeCliente(St, "Cliente").ADICIONAR("CLN1", "AO", "Luanda", "Luanda", "Rua da Missão", "7", "", "Vazio")
+                        Using Ecra As New FrmTelaDeVenda2021_PP555
+                            Ecra.rodapeCodigoTipoDocumento.Text = "PP"
+                            Ecra.rodapeCodigoCliente.Text = "CLN1"
+                            Avisos(AddressOf Ecra.Show)
+                            Assert.Empty(DefinicoesPeloMenuTests.Conduzir(Of FrmEscolherEndereco)(AddressOf Ecra.botaoCambiarEndereco.PerformClick, Sub(Janela) Janela.botaoEscolher.PerformClick()))
+                            Assert.Contains("Rua da Missão", Ecra.rodapeEnderecoLegivel.Text)
+                        End Using
+                    End Sub)
+    End Sub
+
     ''' <summary>The sale screen's product editing, as Editar starts it: the screen lets a user who manages
     ''' products edit (its flag, EhChefeDeVendas); another is only told he may not.</summary>
     Friend Shared Sub EditarProduto(ByVal Editar As Action, ByVal EhChefeDeVendas As String, ByVal GereProdutos As Boolean)

@@ -24,6 +24,10 @@ Partial Public Class FrmTelaDeVenda2021_PP555
     Private Sub EDITAR_ENDERECO_DE_DESCARGA()
         Codigo_do_momento = "Vazio"
         String_do_momento = "Vazio"
+        Dim ESCOLHER_ENDERECO As New FrmEscolherEndereco
+        ESCOLHER_ENDERECO.rodapeCodigoEntidade.Text() = "Cliente"
+        ESCOLHER_ENDERECO.rodapeCodigoCliente.Text() = rodapeCodigoCliente.Text
+        ESCOLHER_ENDERECO.ShowDialog()
         If UCase(Codigo_do_momento) <> "VAZIO" And UCase(Codigo_do_momento) <> "VAZIO" Then
 
             Dim OBJECTO As New Lanrobex.EnderecosDeCliente(dalbenia.String_de_Conexao, "Cliente")
