@@ -1109,7 +1109,7 @@ Public Class Fz013MenuPSUniversal
                 tela.ShowDialog()
                 CARREGAR_TODAS_VENDAS()
 
-            ElseIf UCase(NAVEGANDO.NÓS_A_MINHA_CAIXA.EstaAberto) = False Then
+            ElseIf NAVEGANDO.NÓS_A_MINHA_CAIXA.Existe Then
                 Dim ESCOLHA_DO_USER As Boolean = MessageBox.Show("O caixa já foi fechado. Deseja reabrir?", "Controlo do caixa!", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes
 
 

@@ -1264,7 +1264,7 @@ Public Class Fz013MenuPSUniversal777
                 Telaa.ShowDialog()
                 Call CARREGAR_TODAS_VENDAS()
 
-            ElseIf Not UCase(NAVEGANDO.NÓS_A_MINHA_CAIXA.EstaAberto) Then
+            ElseIf NAVEGANDO.NÓS_A_MINHA_CAIXA.Existe Then
 
                 Dim questionarCaixa As DialogResult = MessageBox.Show("O caixa já foi fechado. Deseja reabrir?", "Controlo do caixa!", MessageBoxButtons.YesNo)
 

@@ -583,7 +583,7 @@ Public Class Fz013MenuPSUniversalPROF
                 Tela.ShowDialog()
                 Carregar_Tabela()
 
-            ElseIf Not UCase(NÓS_A_MINHA_CAIXA.EstaAberto) Then
+            ElseIf NÓS_A_MINHA_CAIXA.Existe Then
                 Dim Resposta As Boolean = MessageBox.Show("O caixa já foi fechado. Deseja reabrir?", "Controlo do caixa!", MessageBoxButtons.YesNo) = DialogResult.Yes
                 If Resposta = True Then
                     Dim HoraLocal = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Hour, 2) & ": " & Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Minute, 2) & ": " & Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Second, 2)

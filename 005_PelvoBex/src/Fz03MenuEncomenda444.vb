@@ -219,7 +219,7 @@ Public Class Fz03MenuEncomenda444
                 _FzEncomenda.rodapeCodigoModulo.Text = rodapeCodigoModulo.Text
                 _FzEncomenda.ShowDialog()
                 LISTAR_TODAS_ENCOMENDAS("")
-            ElseIf Not CBool(UCase(NAVEGANDO.NÓS_A_MINHA_CAIXA.EstaAberto)) Then
+            ElseIf NAVEGANDO.NÓS_A_MINHA_CAIXA.Existe Then
                 If MessageBox.Show("O caixa já foi fechado. Deseja reabrir?", "Controlo do caixa!", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                     Dim hor As String = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Hour, 2)
                     Dim min As String = Converter_Numero_inteiro_em_String_e_definir_o_Comprimento(Now.Minute, 2)

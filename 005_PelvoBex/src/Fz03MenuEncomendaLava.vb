@@ -218,7 +218,7 @@ Public Class Fz03MenuEncomendaLava
                 tela.ShowDialog()
                 LISTAR_TODAS_ENCOMENDAS("")
             Else
-                If UCase(NAVEGANDO.NÓS_A_MINHA_CAIXA.EstaAberto) <> True Then
+                If NAVEGANDO.NÓS_A_MINHA_CAIXA.Existe Then
                     Pergunta60 = MessageBox.Show("O caixa já foi fechado. Deseja reabrir?", "Controlo do caixa!", MessageBoxButtons.YesNo) = DialogResult.Yes
                     '...vou perguntar se o segmento quere reabrir
                     If Pergunta60 Then

@@ -352,7 +352,7 @@ Public Class Fz03MenuProforma
                 NovaVenda.ShowDialog()
                 Carregar_Tabela()
 
-            ElseIf Not UCase(NÓS_A_MINHA_CAIXA.EstaAberto) Then
+            ElseIf NÓS_A_MINHA_CAIXA.Existe Then
                 'O Caixa já está FECHADO
 
                 CaixaFechadaDeveSerReaberta = MessageBox.Show("O caixa já foi fechado. Deseja reabrir?", "Controlo do caixa!", MessageBoxButtons.YesNo) = DialogResult.Yes

@@ -448,7 +448,7 @@ Partial Public Class Fz03MenuVendaAdinheiro
                 ' ShowDialog blocks until the pre-invoice form closes, so the reload picks up
                 ' whatever it saved.
                 Call CARREGAR_TABELA_GERAL()
-            ElseIf UCase(NAVEGANDO.NÓS_A_MINHA_CAIXA.EstaAberto) = False Then
+            ElseIf NAVEGANDO.NÓS_A_MINHA_CAIXA.Existe Then
                 'Entao nao esta aberto precido de saber se ja foi aberto
                 If MessageBox.Show("O caixa já foi fechado. Deseja reabrir?", "Controlo do caixa!", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                     Dim horas, minutos, segundos, data, codigocaixa As String
