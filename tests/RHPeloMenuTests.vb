@@ -304,6 +304,18 @@ Public Class RHPeloMenuTests
         End Using
     End Sub
 
+    ' Funções (FrmFuncionarioFuncao) → Editar: the role opens with its own name in black and no
+    ' notice, as only another role's name counts as taken.
+    <Fact>
+    Public Sub AFuncaoAbertaParaEditarNaoSeDaPorRepetida()
+        Using Funcoes As New FrmFuncionarioFuncao
+            Funcoes.Show()
+            Funcoes.Tabela.Rows.Cast(Of DataGridViewRow)().Single(Function(L) CStr(L.Cells(1).Value) = "FN1").Selected = True
+            Funcoes.botaoEditar.PerformClick()
+            Assert.Equal({"Operador", "Black", "False"}, {Funcoes.textoDesignacao.Text, Funcoes.textoDesignacao.ForeColor.Name, CStr(Funcoes.legendaValidacao2.Visible)})
+        End Using
+    End Sub
+
 End Class
 
 ' The time clock (004) from its start: the sign-in (F000LOGIN) on the server folder, as its splash opens it.

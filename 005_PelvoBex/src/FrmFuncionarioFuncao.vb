@@ -178,9 +178,10 @@ Public Class FrmFuncionarioFuncao
         ' a message instead.
         If Tabela.SelectedRows.Count = 1 Then
             Dim SELECCIONADO As String = Tabela.SelectedRows(0).Cells(1).Value
-            BUSCAR_E_ESCREVER(SELECCIONADO)
-            ' The footer is set after the fields are filled, so on save it holds this role's code.
+            ' The footer is set before the fields are filled, so the validation their text changes
+            ' run leaves this role out of the duplicate-name search, and on save it holds its code.
             rodapeCodigoFuncao.Text = SELECCIONADO
+            BUSCAR_E_ESCREVER(SELECCIONADO)
             MOSTRAR_ESCONDER(True)
         Else
             MessageBox.Show("Por favor, seleccione um registo", "Jalnevan/Notificação", MessageBoxButtons.OK, MessageBoxIcon.Error)
