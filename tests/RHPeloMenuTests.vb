@@ -316,6 +316,23 @@ Public Class RHPeloMenuTests
         End Using
     End Sub
 
+    ' The state's parameters (Fz00ConfiguracaoDeConstantes): the dollar's rate changed and saved, the
+    ' currency keeps the name and abbreviation stored.
+    <Fact>
+    Public Sub OsParametrosDoEstadoGravadosGuardamAMoeda()
+        Dim Procurador As New Lanrobex.ProcuradorDePreferencias(St)
+        Procurador.ACTUALIZAR_PREFERENCIA_STRING("EMPRESA_NomeDaMoeda", "Kwanza angolano")
+        Procurador.ACTUALIZAR_PREFERENCIA_STRING("EMPRESA_ApelidoDaMoeda", "Kz")
+        Using Menata As New MenataJuntoAoAnfitriao, Janela As New Form, Constantes As New Fz00ConfiguracaoDeConstantes
+            Janela.Controls.Add(Constantes)
+            Janela.Show()
+            Constantes.textoDolar.Text = "900"
+            Assert.Equal({"MessageBoxForm"}, Modais(AddressOf Constantes.botaoGravar.PerformClick))
+        End Using
+        Dim Estado = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+        Assert.Equal({"900", "Kwanza angolano", "Kz"}, {CStr(Estado.A7_Cambi_do_Dolar1), Estado.NomeDaMoeda, Estado.ApelidoDaMoeda})
+    End Sub
+
 End Class
 
 ' The time clock (004) from its start: the sign-in (F000LOGIN) on the server folder, as its splash opens it.

@@ -2,9 +2,8 @@ Imports Lanrobex
 Public Class Fz00ConfiguracaoDeConstantes
     Dim dd As New ConstantesDoEstado(VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao)
     ''' <summary>
-    ''' Only the tax, profit, dollar and withholding fields are filled from storage. The currency
-    ''' name and abbreviation boxes keep their designer text, and that text is saved back on every
-    ''' write.
+    ''' Fills the tax, profit, dollar and withholding fields and the currency name and abbreviation
+    ''' from storage, so a save writes back what is stored unless the user changed it.
     ''' </summary>
     Private Sub BUSCAR_CONSTANTES_DO_ESTADOVALORES()
 
@@ -16,6 +15,8 @@ Public Class Fz00ConfiguracaoDeConstantes
         Me.textoTaxaDeLucro.Text = constantes.A4_TaxaDeLucro
         Me.textoDolar.Text = constantes.A7_Cambi_do_Dolar1
         Me.textoTaxaRetencaoNaFonte.Text = constantes.TaxaRetencaoNaFonte
+        Me.textoNomeMoeda.Text = constantes.NomeDaMoeda
+        Me.textoApelidoMoeda.Text = constantes.ApelidoDaMoeda
 
     End Sub
     Private Sub ACTUALIZAR()
