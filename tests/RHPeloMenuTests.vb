@@ -333,6 +333,22 @@ Public Class RHPeloMenuTests
         Assert.Equal({"900", "Kwanza angolano", "Kz"}, {CStr(Estado.A7_Cambi_do_Dolar1), Estado.NomeDaMoeda, Estado.ApelidoDaMoeda})
     End Sub
 
+    ' The third parties' rights (FzPrivTerceiros): Controlo total ticked for a user with none, and the
+    ' panel left, the user holds the three rights.
+    <Fact>
+    Public Sub OControloTotalDeTerceirosSeGrava()
+        Consultar("INSERT INTO Usuarios (Username, CodigoFuncionario) VALUES ('ana', '" & Eva & "')")
+        Using Janela As New Form, Direitos As New FzPrivTerceiros, Outro As New TextBox
+            Direitos.rodapeUsername.Text = "ana"
+            Janela.Controls.AddRange({Direitos, Outro})
+            Janela.Show()
+            Direitos.selectorA00SuperGestorRh.Checked = True
+            Janela.ValidateChildren()
+        End Using
+        Dim Direito = New Lanrobex.PrivilegiosDaTerceiros(St).BUSCAR_POR_USERNAME("ana")
+        Assert.Equal({True, True, True}, {Direito.D01_Gerir_Clientes, Direito.D02_Gerir_Fornecedores, Direito.D03_Gerir_Terceiros_avancado})
+    End Sub
+
 End Class
 
 ' The time clock (004) from its start: the sign-in (F000LOGIN) on the server folder, as its splash opens it.

@@ -43,9 +43,15 @@ Public Class FzPrivTerceiros
         selectordD01.Checked = DataPasser.D01_Gerir_Clientes
         SelectorD02.Checked = DataPasser.D02_Gerir_Fornecedores
         selectorD03.Checked = DataPasser.D03_Gerir_Terceiros_avancado
-        ' Only the three D boxes are passed to ACTUALIZAR; this box is loaded here but never saved
-        ' by this panel.
+        ' This box has no column of its own: ticking or clearing it sets the three D boxes, which
+        ' ACTUALIZAR saves.
         selectorA00SuperGestorRh.Checked = DataPasser.D00_VENDA_FULL
+    End Sub
+
+    Private Sub selectorA00SuperGestorRh_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles selectorA00SuperGestorRh.CheckedChanged
+        selectordD01.Checked = selectorA00SuperGestorRh.Checked
+        SelectorD02.Checked = selectorA00SuperGestorRh.Checked
+        selectorD03.Checked = selectorA00SuperGestorRh.Checked
     End Sub
 
     ''' <summary>
