@@ -357,4 +357,18 @@ Public Class PatrimonioContabilidadePeloMenuTests
         Assert.Equal(10000.0, CDbl(Linhas("SELECT ValorInicial FROM tb05CaixasIndividual").Single()(0)))
     End Sub
 
+    ' FrmCategoriaImobilizado > Editar > Gravar: a category stored with depreciation by mileage keeps
+    ' its type when edited and saved.
+    <Fact>
+    Public Sub UmaCategoriaEditadaGuardaOSeuTipoDeAmortizacao()
+        Lanrobex.CategoriaImobilizado.ADICIONAR(St, "Viaturas", 25, 4, "Anos", "1.1", "Corpórea", "Por Kilometragem", "Sem comentário")
+        Using Ecra As New FrmCategoriaImobilizado
+            Ecra.Show()
+            Ecra.Tabela.Rows(0).Selected = True
+            Ecra.botaoEditar.PerformClick()
+            Avisado(AddressOf Ecra.botaoGravar.PerformClick)
+        End Using
+        Assert.Equal("Por Kilometragem", CStr(Linhas("SELECT TipoAmortizacao FROM tb06CategoriaImobilizados").Single()(0)))
+    End Sub
+
 End Class

@@ -52,8 +52,7 @@ Public Class FrmCategoriaImobilizado
 
         '3. Preencher o formulário com os novdos resultados
         textoDesignacao.Text = NovoImobilizado.Designacao
-        ' Tipo de amortização is not loaded from the record and keeps whatever text it already
-        ' shows.
+        comboTipoAmorizacao.Text = NovoImobilizado.Tipo_Amortizacao
         textoTaxa.Text = NovoImobilizado.Taxa
         textoTempo.Text = NovoImobilizado.Tempo
         textoConta.Text = NovoImobilizado.Conta_Contabil
