@@ -342,4 +342,22 @@ Public Class PelvoBexEstoqueTests
         Assert.True(Custos.EXCLUIR_ITEM(Custos.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA("Lt01")(0).CodigoCustoDoLote))
         Assert.Equal({"Descarga"}, Custos.LISTAR_TODOS_PRODUTOS_DE_UMA_VENDA("Lt01").Select(Function(C) C.Designacao))
     End Sub
+
+    ' Exportar serviços (FrmProdutosExportacao for services): Excluir existente on a service puts the
+    ' service in the recycle bin and leaves a product of the same name alone.
+    <Fact>
+    Public Sub ServicoExcluidoNaExportacaoEhOServico()
+        HotelViagensPeloMenuTests.NaSessao("INSERT INTO tb03Produtos (Numeracao, CodigoProduto, Designacao) VALUES (1, 'P1', 'Alojamento');",
+            Sub(St)
+                Using Ecra As New FrmProdutosExportacao
+                    Ecra.rodapeEntidade.Text = "Servico"
+                    Ecra.Show()
+                    Ecra.Tabela.Rows(0).Selected = True
+                    SplitFormsTests.FecharAvisosDurante(AddressOf Ecra.botaoExcluir.PerformClick)
+                End Using
+                Assert.True(CBool(Consultar(St, "SELECT Excluido FROM tb011Servicos WHERE CodigoServico = 'HT'").Single()))
+                Assert.False(CBool(Consultar(St, "SELECT Excluido FROM tb03Produtos WHERE CodigoProduto = 'P1'").Single()))
+            End Sub)
+    End Sub
+
 End Class

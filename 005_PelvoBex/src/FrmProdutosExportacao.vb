@@ -176,9 +176,10 @@ Public Class FrmProdutosExportacao
         ' is selected.
         If Tabela.SelectedRows.Count = 0 Then Exit Sub
         ' Index 2 is the Designação column, because hidden columns still count in the Cells index.
-        ' The product is removed by its name, not by an id.
+        ' The entry is removed by its name, not by an id: a service by the code found for its name.
         Dim Causa As String = Tabela.SelectedRows(0).Cells(2).Value
-        Dim Resultado As Boolean = pp.EXCLUIR_POR_DESIGANACAO_PARA_RECICLAGEM(Causa)
+        Dim Resultado As Boolean = If(UCase(Me.rodapeEntidade.Text) = "PRODUTO", pp.EXCLUIR_POR_DESIGANACAO_PARA_RECICLAGEM(Causa),
+                                      ss.EXCLUIR(ss.BUSCAR_CODIGO_DE_UM_SERVICO_POR_NOME(Causa)))
         If Resultado = True Then
             MessageBox.Show("O produto existente foi excluído!", "Notificação", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ESCOLHER_E_CARREGAR_UAMA_ENTIDADE("")
