@@ -92,6 +92,22 @@ Public Class OrcamentosTests
         Assert.False(Proformas.EXISTE_UMA_VENDA_NAO_CONCLUIDA())
     End Sub
 
+    ' A budget's items (Fz02MenuRubricaDoOcmto99): each row's hidden Id, which delete and approve send
+    ' on, holds the item's own code, not its budget's.
+    <Fact>
+    Public Sub CadaRubricaDoOrcamentoLevaOSeuCodigo()
+        SplitFormsTests.Consultar(Servicos.St, "INSERT INTO tb00ClasseGastos (Numeracao, CodigoClasseGasto, Designacao, Apelido) VALUES (1, 'CL1', 'Gerais', 'Gerais');" &
+            "INSERT INTO tb00CategoriasGastos (Numeracao, CodigoCategoriaGasto, Designacao, Comentario, Natureza, SubContaPai, Apelido, CodigoClasseGasto) VALUES (91, 'CG1', 'Rendas', '', 'Despesa', '', 'Rendas', 'CL1');" &
+            "INSERT INTO tb08RubricasDoOrcamento (CodigoRubricaOrcamento, CodigoCategoriaGasto, NomeCategoriaGasto, CodigoOrcamento, AnoFiscal, CodigoMes, DataRegistoDiario, Nomedeusuario, ValorPrevisto, ValorRealizado, SaldoDaRubrica, Natureza) " &
+            "VALUES ('0091', 'CG1', 'Rendas', 'OME01', 2026, 3, '2026-03-01 00:00:00', 'admin', 500, 120, 380, 'Despesa');")
+        Using Janela As New Form, Rubricas As New Fz02MenuRubricaDoOcmto99
+            Rubricas.rodapeCodigoOrcamento.Text = "OME01"
+            Janela.Controls.Add(Rubricas)
+            Janela.Show()
+            Assert.Equal({"0091"}, Rubricas.tabelaProdutos.Rows.Cast(Of DataGridViewRow)().Select(Function(Linha) CStr(Linha.Cells(1).Value)))
+        End Using
+    End Sub
+
     ''' <summary>The quote's windows: Joana Silva in the first, then the two services, confirmed.</summary>
     Private Shared Function Orcamento(ByVal Ecra As Form) As Boolean
         If TypeOf Ecra Is FrmPreFactura Then

@@ -70,7 +70,7 @@ Public Class Fz02MenuRubricaDoOcmto99
             ' hidden Id column, which edit, delete and approve read back as Cells(1).
             tabelaProdutos.Rows.Add(
          seq,
-         CodigoOrcamento,
+         ROC99.CodigoRubricaOrcamento,
          DescGasto,
          V_Previsto,
          V_Realizado,
