@@ -33,6 +33,21 @@ Public Class PelvoBexHotelViagensTests
         Assert.Equal(1L, Ler(St, "SELECT COUNT(*) FROM tb17OcupacoesDeQuarto WHERE Excluido = 1"))
     End Sub
 
+    ' F11CategoriaQuartos: a category picked in the grid and updated as it is keeps its goods costs.
+    <Fact>
+    Public Sub CategoriaActualizadaSemMudancasGuardaOsCustos()
+        Dim St As String = Base("INSERT INTO tb04CategoriaQuartos (Numeracao, CodigoCategoriaQuarto, Designacao, NumeroCamas, PrecoHora, PrecoDia, Comentario, CustoMercadoriaHora, CustoMercadoriaDia) VALUES (1, 'Q01', 'Duplo', 2, 500, 3000, '', 100, 800);")
+        NaSessao(St, Sub()
+                         Using Janela As New PelvoBex.F11CategoriaQuartos
+                             Janela.Show()
+                             Janela.DataGridView1.Rows(0).Selected = True
+                             GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Janela.DataGridView1, {New DataGridViewCellEventArgs(1, 0)})
+                             HotelViagensPeloMenuTests.Conduzir(Sub() Janela.Button2.PerformClick(), New Dictionary(Of Type, Action(Of Form)))
+                         End Using
+                     End Sub)
+        Assert.Equal({100.0, 800.0}, {CDbl(Ler(St, "SELECT CustoMercadoriaHora FROM tb04CategoriaQuartos")), CDbl(Ler(St, "SELECT CustoMercadoriaDia FROM tb04CategoriaQuartos"))})
+    End Sub
+
     ' FrmTelaDeVendaQuarto: choosing a room lists the services of that room's category.
     <Fact>
     Public Sub VendaDeQuartoListaOsServicosDaCategoriaDoQuarto()

@@ -45,8 +45,8 @@ Public Class F11CategoriaQuartos
         textoPrecoDia.Text = cat.Preco_Dia
         textoComentario.Text = cat.Comentario
 
-        textoCustoMercadoriaHora.Text = cat.PrecoHora
-        textoCustoMercadoriaDia.Text = cat.Preco_Dia
+        textoCustoMercadoriaHora.Text = cat.CMV_Hora
+        textoCustoMercadoriaDia.Text = cat.CMV_Dia
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
