@@ -270,6 +270,20 @@ Public Class HotelViagensPeloMenuTests
                          End Sub)
     End Sub
 
+    ' MEU HOTEL, Tabelas > Gerir Quartos (F17Quarto): the room picked and Excluir confirmed goes to
+    ' the recycle bin.
+    <Fact>
+    Public Sub QuartoExcluidoVaiParaAReciclagem()
+        NaSessao(Quarto, Sub(St)
+                             Using Menata As New MenataJuntoAoAnfitriao, Ecra As New F17Quarto
+                                 Ecra.Show()
+                                 Ecra.Tabela2.Rows(0).Selected = True
+                                 Conduzir(Sub() Ecra.Button1.PerformClick(), New Dictionary(Of Type, Action(Of Form)))
+                             End Using
+                             Assert.True(CBool(SplitFormsTests.Consultar(St, "SELECT Excluido FROM tb17Quartos WHERE CodigoQuarto = 'QT1'")(0)))
+                         End Sub)
+    End Sub
+
     ''' <summary>The room's tile as the rooms panel (Fz02MenuQuartosBacana17) makes it, shown.</summary>
     Private Shared Function Tile() As FzMeuQuartosBacana17
         Dim Janela As New Form

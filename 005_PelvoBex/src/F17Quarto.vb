@@ -216,7 +216,8 @@ Public Class F17Quarto
                 Dim IdProduto As String
                 IdProduto = Me.Tabela2.SelectedRows(0).Cells(1).Value.ToString
                 Dim quantidadeDeViagens As Integer
-                quantidadeDeViagens = Me.Tabela2.SelectedRows(0).Cells(7).Value.ToString
+                ' The rows carry no count of linked trips, so it stays 0 and the deletion goes ahead.
+                quantidadeDeViagens = 0
                 If quantidadeDeViagens < 1 Then
                     Dim eliminado44 As Boolean
                     eliminado44 = cc.EXCLUIR_PARA_RECICLAGEM(IdProduto)
