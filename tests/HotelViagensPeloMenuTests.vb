@@ -284,6 +284,22 @@ Public Class HotelViagensPeloMenuTests
                          End Sub)
     End Sub
 
+    ' MEU HOTEL, Tabelas > Gerir Quartos, Novo: the room is saved with the bar code typed for it.
+    <Fact>
+    Public Sub QuartoNovoGuardaOCodigoDeBarras()
+        NaSessao(Quarto, Sub(St)
+                             Using Menata As New MenataJuntoAoAnfitriao, Ecra As New F17Quarto
+                                 Ecra.Show()
+                                 Ecra.botaoNovo.PerformClick()
+                                 Ecra.comboCategoria.SelectedItem = "Duplo"
+                                 Ecra.textoDesignacao.Text = "Quarto 102"
+                                 Ecra.textoCodigoDeBarras.Text = "QB102"
+                                 Conduzir(Sub() Ecra.botaoGravar.PerformClick(), New Dictionary(Of Type, Action(Of Form)))
+                             End Using
+                             Assert.Equal("QB102", SplitFormsTests.Consultar(St, "SELECT CodigoDeBarras FROM tb17Quartos WHERE Designacao = 'Quarto 102'")(0))
+                         End Sub)
+    End Sub
+
     ''' <summary>The room's tile as the rooms panel (Fz02MenuQuartosBacana17) makes it, shown.</summary>
     Private Shared Function Tile() As FzMeuQuartosBacana17
         Dim Janela As New Form

@@ -122,7 +122,7 @@ Public Class F17Quarto
         ' other value is taken as an existing room code.
         If UCase(rodapeCodigoQuarto.Text) = "NOVO" Then
             Dim CodigoDevolvido As String
-            CodigoDevolvido = cc.ADICIONAR_AUTOCARRO(CodigoCategoria50, Designacao50, Comentario50, Estado50, Deveres50)
+            CodigoDevolvido = cc.ADICIONAR_AUTOCARRO(CodigoCategoria50, Designacao50, textoCodigoDeBarras.Text, Estado50, Deveres50)
             If CodigoDevolvido.Length > 0 Then
                 Dim Notificacao = "SERVÍÇO REGISTADO COM SUCESSO!"
                 MessageBox.Show(Notificacao, "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -145,7 +145,7 @@ Public Class F17Quarto
         ' Update only if no other room has this designation. The current code is excluded so
         ' saving an unchanged name is allowed.
         If cc.EXISTE_UM_QUARTO_COM_ESTE_NOME_MAS_NAO_EH_ESTE(textoDesignacao.Text, rodapeCodigoQuarto.Text) = False Then
-            Dim activo = cc.ACTUALIZAR_AUTOCARRO(Codigo_Quarto50, CodigoCategoria50, Designacao50, Comentario50, Estado50, Deveres50)
+            Dim activo = cc.ACTUALIZAR_AUTOCARRO(Codigo_Quarto50, CodigoCategoria50, Designacao50, textoCodigoDeBarras.Text, Estado50, Deveres50)
             If activo = True Then
                 Dim Notificacao = "DADOS ACTUALIZADOS COM SUCESSO!"
                 MessageBox.Show(Notificacao, "Confirmação", MessageBoxButtons.OK, MessageBoxIcon.Information)
