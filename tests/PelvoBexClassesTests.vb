@@ -194,6 +194,18 @@ Public Class PelvoBexClassesTests
                                   End Sub)
     End Sub
 
+    ' FrtHistoricoEntrada's list of the fixed assets' entries: each entry once, whatever the number of assets.
+    <Fact>
+    Public Sub HistoricoDasEntradasDeBensListaCadaEntradaUmaVez()
+        VendaOutrasTests.NaSessao(Sub(St)
+                                      SplitFormsTests.Consultar(St, "INSERT INTO tb06Imobilizados (Numeracao, CodigoImobilizado, Designacao) VALUES (1, 'IM1', 'Mesa'), (2, 'IM2', 'Cadeira');")
+                                      SplitFormsTests.Consultar(St, "INSERT INTO tb06ImobilizadoEntrada (Numeracao, CodigoFuncionarioRecebe, CodigoFornecedorNoImobilizadoEntrada, UsernameRecebe, CodigoImobilizadoNasEntradas, CodigoEntradaImobilizado) VALUES " &
+                                          "(1, 'F1', 'FO1', 'admin', 'IM1', '001'), (2, 'F1', 'FO1', 'admin', 'IM2', '002');")
+                                      NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+                                      Assert.Equal({"001", "002"}, New ImprimirBemENTRADAS().LISTAR_PRODUTOS("", "", "1", False, "").Select(Function(E) E.NumeroOrdem))
+                                  End Sub)
+    End Sub
+
     <Fact>
     Public Sub EntradasESaidasDoPeriodoPelaNatureza()
         Base("INSERT INTO tb08Gastos (DataRegistoDiario, Operacao, Comentario, ValorGasto, Excluido) VALUES ('2026-12-10 08:00:00', 'Receita', 'Aluguer', 100, 0), ('2026-12-11 17:00:00', 'Entrada', 'Juros', 50, 0)," &

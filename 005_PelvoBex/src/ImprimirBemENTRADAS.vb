@@ -80,7 +80,7 @@ Public Class ImprimirBemENTRADAS
         Dim CAMPOS As String = c1 & c2 & c3 & c5
 
         Dim STR_SQL As String
-        Dim CLAUSULAS As String = STR_EXIBIR500 & STR_ORDENAR_POR500
+        Dim CLAUSULAS As String = STR_EXIBIR500 & " AND E.CodigoImobilizadoNasEntradas = I.CodigoImobilizado" & STR_ORDENAR_POR500
 
         STR_SQL = "SELECT " & CAMPOS & " FROM tb06ImobilizadoEntrada as E, tb06Imobilizados as I" & CLAUSULAS & ""
         ComandoIE.CommandText = STR_SQL
