@@ -194,6 +194,21 @@ Public Class PelvoBexClassesTests
                                   End Sub)
     End Sub
 
+    ' The mechanics' summary of services by operator: an operator's totals come from the documents the
+    ' report lists, the services sold or, when asked, the pro-formas.
+    <Fact>
+    Public Sub ResumoDosMecanicosSomaOsDocumentosDaTabelaPedida()
+        VendaOutrasTests.NaSessao(Sub(St)
+                                      Dim Servico As String = " (CodigoVendaServico, DataRegistoDiario, Username, UsuarioMesmo, ValorVenda, Confirmada, EstadoDoDocumento) VALUES "
+                                      SplitFormsTests.Consultar(St, "INSERT INTO tb011VendasServicos" & Servico & "('S1', '2026-12-10 08:00:00', 'admin', 'admin', 300, 1, 'N');")
+                                      SplitFormsTests.Consultar(St, "INSERT INTO tb011VendasServicosProf" & Servico & "('P1', '2026-12-10 08:00:00', 'admin', 'admin', 1000, 1, 'N');")
+                                      Dim Resumo As New RelatoriosPsMecanicosModSintetico01(St)
+                                      Dim Inicio As New Date(2026, 12, 10), Fim As New Date(2026, 12, 10, 23, 59, 59)
+                                      Assert.Equal(300.0, Resumo.LISTAR_VENDAS_DESTE_USUARIO_DURANTE_UM_DIA1(Inicio, Fim, "Todos", False).Single().ValorDaVendaSemIva)
+                                      Assert.Equal(1000.0, Resumo.LISTAR_VENDAS_DESTE_USUARIO_DURANTE_UM_DIA1(Inicio, Fim, "Todos", True).Single().ValorDaVendaSemIva)
+                                  End Sub)
+    End Sub
+
     ' FrtHistoricoEntrada's list of the fixed assets' entries: each entry once, whatever the number of assets.
     <Fact>
     Public Sub HistoricoDasEntradasDeBensListaCadaEntradaUmaVez()

@@ -104,11 +104,15 @@ Public Class RelatoriosPsMecanicosModSintetico01
             'Buscar por username
             Quadro.Username = leitor63.GetString(0)
             Dim V43 = New Lanrobex.VendaServicosMecanicoDoUsuarioREAL(dalbenia.String_de_Conexao)
-            Dim VendaDoProduto1 As Lanrobex.VendaServicosMecanicoDoUsuarioREAL
+            Dim VendaDoProduto1 As Object
             VendaDoProduto1 = New Lanrobex.VendaServicosMecanicoDoUsuarioREAL(dalbenia.String_de_Conexao)
             ' The totals come from a separate lookup by username and the same dates, not from this
-            ' reader.
-            VendaDoProduto1 = V43.BUSCAR_VALOR_DA_VENDA_DE_UM_USUARIO_NESTE_PERIODO(Data_Inicio50, Data_Fim50, Quadro.Username)
+            ' reader, in the table the operators were listed from.
+            If Eh_Proforma50 = True Then
+                VendaDoProduto1 = New Lanrobex.VendaServicosMecanicoDoUsuarioPROF(dalbenia.String_de_Conexao).BUSCAR_VALOR_DA_VENDA_DE_UM_USUARIO_NESTE_PERIODO(Data_Inicio50, Data_Fim50, Quadro.Username)
+            Else
+                VendaDoProduto1 = V43.BUSCAR_VALOR_DA_VENDA_DE_UM_USUARIO_NESTE_PERIODO(Data_Inicio50, Data_Fim50, Quadro.Username)
+            End If
 
             Quadro.NomeDoFuncionario = Utilizador.BUSCAR_NOME_COMPLETO_POR_USERNAME(dalbenia.String_de_Conexao, Quadro.Username)
 

@@ -3,7 +3,7 @@ Imports System.Management
 
 
 ''' <summary>
-''' Totals confirmed service sales in a date range, read from tb011VendasServicosProf, for a single
+''' Totals confirmed service sales in a date range, read from tb011VendasServicos, for a single
 ''' user or for everyone. It returns a new instance filled with the sums.
 ''' </summary>
 Public Class VendaServicosMecanicoDoUsuarioREAL
@@ -67,7 +67,7 @@ Public Class VendaServicosMecanicoDoUsuarioREAL
         Condicao = " WHERE Confirmada = True and EstadoDoDocumento <> 'A' and EstadoDoDocumento <> 'Sim' and " & Usuario & ""
 
         Dim NomeDaTabelaConsultada As String
-        NomeDaTabelaConsultada = "tb011VendasServicosProf"
+        NomeDaTabelaConsultada = "tb011VendasServicos"
 
         Dim comando As String
         comando = "SELECT " & Campos_a_consultar & " FROM " & NomeDaTabelaConsultada & "" & Condicao & ""
