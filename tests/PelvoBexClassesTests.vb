@@ -209,6 +209,18 @@ Public Class PelvoBexClassesTests
                                   End Sub)
     End Sub
 
+    ' The sales summary by user carries the company's data in its header.
+    <Fact>
+    Public Sub ResumoDasVendasLevaOsDadosDaEmpresaNoCabecalho()
+        VendaOutrasTests.NaSessao(Sub(St)
+                                      SplitFormsTests.Consultar(St, "UPDATE tb00ParametrosEmpresa SET Contribuinte = '5417000000', Sede = 'Rua A', Email = 'geral@empresa.ao', Telefone1 = '923000000';")
+                                      NAVEGANDO.NÓS_SOMOS = New Lanrobex.Parametros(St)
+                                      SplitFormsTests.Consultar(St, "INSERT INTO tb03VendasMercadoria (CodigoVenda, DataRegistoDiario, Username, UsuarioMesmo, ValorVenda, EstadoDoDocumento) VALUES ('V1', '2026-12-10 08:00:00', 'admin', 'admin', 1000, 'N');")
+                                      Dim Linha As ResumoDasVendasRELATORIO01 = New ResumoDasVendasRELATORIO01(St).LISTAR_VENDAS_DESTE_USUARIO_DURANTE_UM_DIA1(New Date(2026, 12, 10), New Date(2026, 12, 10, 23, 59, 59), "Todos").Single()
+                                      Assert.Equal("NIF: 5417000000" & vbNewLine & "ENDEREÇO: RUA A" & vbNewLine & "EMAIL: GERAL@EMPRESA.AO" & vbNewLine & "TELEFONE: " & UCase(NAVEGANDO.NÓS_SOMOS.Telefones), Linha.CabecalhoDoRelatorio)
+                                  End Sub)
+    End Sub
+
     ' FrtHistoricoEntrada's list of the fixed assets' entries: each entry once, whatever the number of assets.
     <Fact>
     Public Sub HistoricoDasEntradasDeBensListaCadaEntradaUmaVez()

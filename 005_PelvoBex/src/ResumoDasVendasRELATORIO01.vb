@@ -128,6 +128,10 @@ Public Class ResumoDasVendasRELATORIO01
 
             ''CABECALHO =================================================================================================================================
             ''
+            ResumoUmDia.NIFDaEmpresa = NAVEGANDO.NÓS_SOMOS.Contribuinte
+            ResumoUmDia.EnderecoDaEmpresa = NAVEGANDO.NÓS_SOMOS.Sede
+            ResumoUmDia.EmailDaEmpresa = NAVEGANDO.NÓS_SOMOS.Email
+            ResumoUmDia.DadoTelefonico = NAVEGANDO.NÓS_SOMOS.Telefones
             Dim NIF As String = "NIF: " & ResumoUmDia.NIFDaEmpresa & vbNewLine
             Dim Endereco As String = "ENDEREÇO: " & ResumoUmDia.EnderecoDaEmpresa & vbNewLine
             Dim Email As String = "EMAIL: " & ResumoUmDia.EmailDaEmpresa & vbNewLine
