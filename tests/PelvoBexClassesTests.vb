@@ -221,6 +221,18 @@ Public Class PelvoBexClassesTests
                                   End Sub)
     End Sub
 
+    ' The cashiers' summary: the net sale's running total adds each cashier's net sale (after the
+    ' financial discount and the advance), not the sale with its tax.
+    <Fact>
+    Public Sub ResumoDosCaixasSomaAVendaLiquidaDeCadaCaixa()
+        VendaOutrasTests.NaSessao(Sub(St)
+                                      SplitFormsTests.Consultar(St, "INSERT INTO tb03VendasMercadoria (CodigoVenda, DataRegistoDiario, Username, ValorVenda, ImpostoDeConsumo, DescontoFinanceiro, ValorAdiantado, EstadoDoDocumento) VALUES ('V1', '2026-12-10 08:00:00', 'admin', 1000, 140, 40, 100, 'N');")
+                                      Dim Linha As VendaDoCaixaSinteticoRELATORIO = New VendaDoCaixaSinteticoRELATORIO(St).LISTAR_VENDAS_DESTE_USUARIO_DURANTE_UM_DIA1("Venda", New Date(2026, 12, 10), New Date(2026, 12, 10, 23, 59, 59), "Todos").Single()
+                                      Assert.Equal(1000.0, Linha.ValorDaVendaLiquido)
+                                      Assert.Equal(Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(1000.0, True, "AOA", 4), Linha.ValorDaVendaLiquidoTexto)
+                                  End Sub)
+    End Sub
+
     ' FrtHistoricoEntrada's list of the fixed assets' entries: each entry once, whatever the number of assets.
     <Fact>
     Public Sub HistoricoDasEntradasDeBensListaCadaEntradaUmaVez()

@@ -151,9 +151,8 @@ Public Class VendaDoCaixaSinteticoRELATORIO
             imr.ValorBanco = VendasOuPsDoUsuarioDadosDoRecibo.TOTAL_BANCO
             imr.ValorCliente = VendasOuPsDoUsuarioDadosDoRecibo.TOTAL_CLIENTE
 
-            ' The running sale total adds the with-IC value read above, not the
-            ' ValorDaVendaLiquido set on this row.
-            VendaLiquido = VendaLiquido + VendaComIC
+            ' The running sale total adds the net value set on this row.
+            VendaLiquido = VendaLiquido + imr.ValorDaVendaLiquido
             VendaCaixa = VendaCaixa + imr.ValorCaixa
             VendaBanco = VendaBanco + imr.ValorBanco
             VendaCliente = VendaCliente + imr.ValorCliente
