@@ -221,6 +221,16 @@ Public Class PelvoBexClassesTests
                                   End Sub)
     End Sub
 
+    ' The sales summary by user: each user's row carries the amounts of his sales in the period.
+    <Fact>
+    Public Sub ResumoDasVendasLevaOsValoresDeCadaUtilizador()
+        VendaOutrasTests.NaSessao(Sub(St)
+                                      SplitFormsTests.Consultar(St, "INSERT INTO tb03VendasMercadoria (CodigoVenda, DataRegistoDiario, Username, UsuarioMesmo, ValorVenda, ImpostoDeConsumo, ValorCaixa, ValorBanco, EstadoDoDocumento) VALUES ('V1', '2026-12-10 08:00:00', 'admin', 'admin', 1000, 140, 800, 340, 'N');")
+                                      Dim Linha As ResumoDasVendasRELATORIO01 = New ResumoDasVendasRELATORIO01(St).LISTAR_VENDAS_DESTE_USUARIO_DURANTE_UM_DIA1(New Date(2026, 12, 10), New Date(2026, 12, 10, 23, 59, 59), "Todos").Single()
+                                      Assert.Equal({1140.0, 800.0, 340.0}, {Linha.ValorDaVendaLiquido, Linha.ValorCaixa, Linha.ValorBanco})
+                                  End Sub)
+    End Sub
+
     ' The cashiers' summary: the net sale's running total adds each cashier's net sale (after the
     ' financial discount and the advance), not the sale with its tax.
     <Fact>

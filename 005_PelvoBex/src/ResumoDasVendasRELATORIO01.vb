@@ -114,6 +114,13 @@ Public Class ResumoDasVendasRELATORIO01
             '
             Dim ihmEmpresa40 As New Lanrobex.VendasOuPsDoUsuario(dalbenia.String_de_Conexao)
             Dim TipodeVendaPs As String = "Venda"
+            Dim VendasDoUsuario As Lanrobex.VendasOuPsDoUsuario = ihmEmpresa40.BUSCAR_VALOR_DA_VENDA_DE_UM_USUARIO_NESTE_PERIODO(TipodeVendaPs, Data_Inicio50, Data_Fim50, ResumoUmDia.NomeDeUsuario)
+            ResumoUmDia.ValorDaVendaLiquido = VendasDoUsuario.TOTAL_VENDA_LIQUIDO
+            ResumoUmDia.ValorDaVendaComIC = VendasDoUsuario.TOTAL_VENDA_COM_IVA
+            ResumoUmDia.ValorAdiantado = VendasDoUsuario.VALOR_ADIANTADO
+            ResumoUmDia.ValorCaixa = VendasDoUsuario.TOTAL_CAIXA
+            ResumoUmDia.ValorBanco = VendasDoUsuario.TOTAL_BANCO
+            ResumoUmDia.ValorCliente = VendasDoUsuario.TOTAL_CLIENTE
             ResumoUmDia.RodapePublicidadeJALNEVAN = programador.DEFINIR_RODAPE_BUBLICIDADE_JALNEVAN("0")
             ResumoUmDia.InfoCertificadoAGT = programador.DEFINIR_INFO_CERTIFICADO_AGT("")
             ResumoUmDia.NomeEmpresa = UCase(NAVEGANDO.NÓS_SOMOS.Designacao)
