@@ -72,6 +72,31 @@ Public Class SaftLicencaTests
         End Try
     End Sub
 
+    ' The receipts of the SAF-T: of a receipt of 100 and an annulled one of 40, both are counted, but
+    ' only the 100 goes into the total credit.
+    <Fact>
+    Public Sub UmReciboAnuladoNaoEntraNoTotalDoSaft()
+        Dim EmCriacao As String = MODULOSAFT.Caminho_do_Saft_em_Criacao
+        Dim Pasta As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+        Dim Colunas As String = "INSERT INTO tb100Payments (AnoFiscal, CodigoPagamento, CodigoPagamentoAGT, PeridoContabilistico, IdentificacaoDaTransacao, DataRegistoDiario, CodigoTipoRecibo, " &
+            "DescricaoDoRecibo, EstadoDoDocumento, FormasDePagamento, Username, DataHoraGravacao, CodigoCliente, LinhasDoDocumento, Totais, ValorDebitoAd, ValorCreditoAd, EstadoDoRecibo, " &
+            "OrigemDoDocumento, CodigoMoeda, TaxaDeCambio) VALUES "
+        VARIAVEIS_DE_CONEXAO.dalbenia = New Lanrobex.ApppConfig With {.String_de_Conexao = Base(
+            Colunas & "(2026, 'RX1', 'RC A/1', 12, 'T1', '2026-12-10 00:00:00', 'RC', 'Recibo', '', '', 'admin', '2026-12-10T10:00:00', '0', '', '', '0', '100', 'N', 'P', 'AOA', '1');" &
+            Colunas & "(2026, 'RX2', 'RC A/2', 12, 'T2', '2026-12-10 00:00:00', 'RC', 'Recibo', '', '', 'admin', '2026-12-10T11:00:00', '0', '', '', '0', '40', 'A', 'P', 'AOA', '1');")}
+        Try
+            MODULOSAFT.Caminho_do_Saft_em_Criacao = Path.Combine(Pasta, "Saft.xml")
+            File.WriteAllText(MODULOSAFT.Caminho_do_Saft_em_Criacao, "<AuditFile><Header/><MasterFiles/><SourceDocuments><SalesInvoices/><MovementOfGoods/><WorkingDocuments/><Payments/></SourceDocuments></AuditFile>")
+            Assert.True(SaftPayment.ADICIONAR_TODOS(#12/1/2026#, #12/31/2026#))
+            Dim Xml As New XmlDocument
+            Xml.Load(MODULOSAFT.Caminho_do_Saft_em_Criacao)
+            Assert.Equal("2", Xml.SelectSingleNode("//Payments/NumberOfEntries").InnerText)
+            Assert.Equal("100.00", Xml.SelectSingleNode("//Payments/TotalCredit").InnerText)
+        Finally
+            MODULOSAFT.Caminho_do_Saft_em_Criacao = EmCriacao
+        End Try
+    End Sub
+
     ' The month's SAF-T exported again onto the file picked the first time (the save dialog has asked
     ' to replace it): the file is written anew with the record's current content, and nothing fails.
     <Fact>

@@ -153,6 +153,7 @@ Public Class SaftPayment
             Documento_de_pagamento.Totais = x.TotaisXML
             Documento_de_pagamento.Linhas = x.LinhaXML
             Documento_de_pagamento.Situacao = x.Situacao_DOc
+            Documento_de_pagamento.Estado_Do_Recibo = x.Estado_do_Recibo
 
             Documento_de_pagamento.Forma_de_pagamento = x.Lista_de_Formas_de_pgmto_em_XML
 
