@@ -224,6 +224,18 @@ Public Class PelvoBexDocumentosDaVendaTests
         Assert.False(Lida.Foi_Rectificada)
     End Sub
 
+    ' A code that no document has is found as none: each document's lookup gives Nothing.
+    <Fact>
+    Public Sub UmCodigoSemDocumentoNaoDevolveNenhumDocumento()
+        PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao = Base("")
+        Assert.Null(PelvoBex.VendaOK.BUSCAR_UMA_VENDA_DE_MERCADORIA23("VX9"))
+        Assert.Null(PelvoBex.VendaProformaOK.BUSCAR_UMA_VENDA("VX9"))
+        Assert.Null(PelvoBex.VendaServicoOK.BUSCAR_UMA_VENDA_DE_SERVICO23("VX9"))
+        Assert.Null(PelvoBex.VendaServicoProformaOK.BUSCAR_UMA_VENDA_DE_SERVICO23("VX9"))
+        Assert.Null(PelvoBex.ContraVendaOK.BUSCAR_UMA_VENDA1("VX9"))
+        Assert.Null(PelvoBex.ReciboEmitidoOK.BUSCAR_UM_PAGAMENTO("VX9"))
+    End Sub
+
     ' An order of 1000 with 140 of tax, less a commercial discount of 10 and a financial one of 5,
     ' nets 1125.
     <Fact>

@@ -53,8 +53,8 @@ Public Class ContraVendaOK
     Public Property MotivoDaEmissao As String
 
     ''' <summary>
-    ''' Loads one credit note by its code. The code must exist and none of the read columns may be
-    ''' null, because each field is cast straight into a typed property.
+    ''' Loads one credit note by its code, or Nothing when no note has it. None of the read columns
+    ''' may be null, because each field is cast straight into a typed property.
     ''' </summary>
     Public Shared Function BUSCAR_UMA_VENDA1(ByVal Codigo_da_Venda50 As String) As ContraVendaOK
         'Codigo CONTRAVENDA
@@ -98,9 +98,11 @@ Public Class ContraVendaOK
 
         Dim leitor As OleDbDataReader = Comm_VENDA.ExecuteReader
 
-        ' Only the first matching row is used. With no match the reader holds no row, and reading
-        ' field 0 throws.
-        leitor.Read()
+        ' Only the first matching row is used. With no match, Nothing is returned.
+        If Not leitor.Read() Then
+            Conn_VENDA.Close()
+            Return Nothing
+        End If
 
         Dim Objecto_Linha_De_Venda_OK2 = New ContraVendaOK
         Objecto_Linha_De_Venda_OK2.CodigoContaVenda = leitor(0)

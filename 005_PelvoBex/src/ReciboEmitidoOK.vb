@@ -89,10 +89,9 @@ Public Class ReciboEmitidoOK
         Comando_Sql.Parameters.AddWithValue("@CodigoRecibo", If(Codigo_Recibo50, ""))
         Sql_Todas_Tabelas = Comando_Sql.ExecuteReader()
         Dim Total_do_Recibo As Double = 0
-        ' Only the first matching row is read. If no receipt has this code, the Item reads below
-        ' throw an exception instead of returning Nothing.
+        ' Only the first matching row is read. If no receipt has this code, Nothing is returned.
         Try
-        Sql_Todas_Tabelas.Read()
+        If Not Sql_Todas_Tabelas.Read() Then Return Nothing
         DS_Pagamento = New ReciboEmitidoOK
         ' Each field is converted implicitly from the reader value, so a DBNull in any column
         ' makes this method throw.

@@ -114,9 +114,8 @@ Public Class VendaOK
 
         Reader = Cmd.ExecuteReader ' 02 avança almento pode imprimir
 
-        ' Only the first matching row is read. A row with this code must exist, because the Read
-        ' result is not checked before the columns are accessed.
-        Reader.Read() ' 03 avança registo seguido dentro da tabela
+        ' Only the first matching row is read. When no row has this code, Nothing is returned.
+        If Not Reader.Read() Then Return Nothing ' 03 avança registo seguido dentro da tabela
 
         Universal = New VendaOK
 

@@ -89,7 +89,8 @@ Public Class VendaProformaOK
         Dim lista_Vendas_deste_vendedor As New List(Of VendaProformaOK), Contador As Integer
         Contador = 0
 
-        Lender.Read()
+        ' When no pro-forma has this code, Nothing is returned.
+        If Not Lender.Read() Then Return Nothing
         Venda_final = New VendaProformaOK
         Contador = Contador + 1
 

@@ -88,7 +88,8 @@ Public Class VendaServicoOK
         LeitorDeDados20 = ComandoBD.ExecuteReader()
 
         'Agora vou ler o primeiro registo da tabela
-        LeitorDeDados20.Read()
+        ' With no row for this code, Nothing is returned.
+        If Not LeitorDeDados20.Read() Then Return Nothing
 
         VendaBuscada = New VendaServicoOK
         ValorLiquidoDaVenda = 0

@@ -61,7 +61,7 @@ Public Class VendaServicoProformaOK
 
     ''' <summary>
     ''' Loads the quote whose CodigoVendaServico equals the given code, joined to its customer row.
-    ''' Exactly one matching row is expected.
+    ''' With no matching row, Nothing is returned.
     ''' </summary>
     Public Shared Function BUSCAR_UMA_VENDA_DE_SERVICO23(ByVal CodigoVenda50 As String) As VendaServicoProformaOK
 
@@ -114,9 +114,8 @@ Public Class VendaServicoProformaOK
 
 
         LEITOR_B4 = CODIGO_DE_CONSULTA_B4.ExecuteReader
-        ' The result of Read is not checked. With no matching row, the first field access below
-        ' throws.
-        LEITOR_B4.Read()
+        ' With no matching row, Nothing is returned.
+        If Not LEITOR_B4.Read() Then Return Nothing
 
         Dim Resultado As New VendaServicoProformaOK
 
