@@ -236,6 +236,29 @@ Public Class PelvoBexDocumentosDaVendaTests
         Assert.Null(PelvoBex.ReciboEmitidoOK.BUSCAR_UM_PAGAMENTO("VX9"))
     End Sub
 
+    ''' <summary>The same service document of 1000 with 140 of tax, a commercial discount of 50 and a
+    ''' financial one of 20, nothing paid yet, as a service sale (tb011VendasServicos) and a quote.</summary>
+    Private Shared Function DocumentoDeServico(Tabela As String) As String
+        Return "INSERT INTO " & Tabela & " (CodigoVendaServico, CodigoCliente, NomeCliente, ValorVenda, DataRegistoDiario, Username, CMV, ImpostoDeConsumo, DescontoComercial, DescontoFinanceiro, " &
+            "CodigoCategoriaServico, EstadoDoDocumento, ComentarioZona1, ComentarioZona2, ComentarioZona3, ComentarioZona4, CodigoEncomenda, DataDaUltimaModificacao, MotivoDaAlteracaoDoEstado, " &
+            "UsernameDoModificador, CodigoDeBarrasDaVenda, TipoDeEmissao, NifDoCliente, TelefoneDoCliente, CodigoDoDocumentoNoSaft, DataEnvioDaMercadoria, EnderecoDeCargaXML, EnderecoDeDescargaXML, " &
+            "MoradaDoCliente, OrigemDoDocumento, OrderReferencesAGT, ReferencesAGT, CodigoActividadeEconomicaAGT, CaeNata, LocalDeEntregaDosprodutos, EstadoDeRectificacaoPorNC, UsuarioMesmo, " &
+            "CodigoTipoProjecto, CodigoProjecto, CodigoDaPreFactura, CodigoDaPreFacturaAGT) " &
+            "VALUES ('PX1', '0', 'Consumidor final', 1000, '2026-12-10 00:00:00', 'admin', '0', 140, 50, 20, " &
+            "'Vazio', 'N', 'Vazio', 'Vazio', 'Vazio', 'Vazio', 'Vazio', '2026-12-10 00:00:00', 'Vazio', " &
+            "'admin', 'Vazio', 'FT', '999999999', '0', 'FT A/1', '2026-12-10 00:00:00', 'Vazio', 'Vazio', " &
+            "'Vazio', 'P', 'Vazio', 'Vazio', '47190', 'CN', 'Vazio', 'N', 'admin', " &
+            "'Vazio', 'Vazio', 'Vazio', 'Vazio');"
+    End Function
+
+    ' A service sale takes its commercial discount off, as every other document does: it nets
+    ' 1000 - 50 + 140 - 20 = 1070.
+    <Fact>
+    Public Sub VendaDeServicoTiraODescontoComercialDoValorLiquido()
+        PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao = Base(DocumentoDeServico("tb011VendasServicos"))
+        Assert.Equal(1070.0, PelvoBex.VendaServicoOK.BUSCAR_UMA_VENDA_DE_SERVICO23("PX1").ValorLiquido)
+    End Sub
+
     ' An order of 1000 with 140 of tax, less a commercial discount of 10 and a financial one of 5,
     ' nets 1125.
     <Fact>

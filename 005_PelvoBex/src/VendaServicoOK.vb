@@ -207,11 +207,11 @@ Public Class VendaServicoOK
         VendaBuscada.CodigoVendaProformaMae = LeitorDeDados20.Item(59)
         VendaBuscada.CodigoVendaProformaMaeAGT = LeitorDeDados20.Item(60)
 
-        ' The commercial discount is added back, not subtracted. For example, 1000 without tax
-        ' plus a 50 commercial discount plus 140 tax gives 1190.
-        VendaBuscada.Valor_Total_Com_imposto = VendaBuscada.ValorVendaSemImposto + VendaBuscada.ValorDescontoComercial + VendaBuscada.ValorImposto
+        ' The commercial discount comes off before tax is added. For example, 1000 without tax
+        ' less a 50 commercial discount plus 140 tax gives 1090.
+        VendaBuscada.Valor_Total_Com_imposto = VendaBuscada.ValorVendaSemImposto - VendaBuscada.ValorDescontoComercial + VendaBuscada.ValorImposto
 
-        ' The financial discount comes off after tax. For example, 1190 - 20 = 1170.
+        ' The financial discount comes off after tax. For example, 1090 - 20 = 1070.
         VendaBuscada.ValorLiquido = VendaBuscada.Valor_Total_Com_imposto - VendaBuscada.ValorDescontoFinanceiro
 
         ' This replaces the value just read from column 47, so the returned sale always has origin
