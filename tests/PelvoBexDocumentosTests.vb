@@ -259,6 +259,15 @@ Public Class PelvoBexDocumentosDaVendaTests
         Assert.Equal(1070.0, PelvoBex.VendaServicoOK.BUSCAR_UMA_VENDA_DE_SERVICO23("PX1").ValorLiquido)
     End Sub
 
+    ' A quote with nothing paid yet writes its net value of 1070 in words, not the 0 paid.
+    <Fact>
+    Public Sub OrcamentoEscreveOValorLiquidoPorExtenso()
+        PelvoBex.VARIAVEIS_DE_CONEXAO.dalbenia.String_de_Conexao = Base(DocumentoDeServico("tb011VendasServicosProf"))
+        Dim Orcamento As PelvoBex.VendaServicoProformaOK = PelvoBex.VendaServicoProformaOK.BUSCAR_UMA_VENDA_DE_SERVICO23("PX1")
+        Assert.Equal(1070.0, Orcamento.ValorLiquido)
+        Assert.Equal(New Torvalor.NumeroPorExtenso().CONVERTER_PARA_EXTENSO_AOA(1070), Orcamento.Valor_Liquido_Extenso)
+    End Sub
+
     ' An order of 1000 with 140 of tax, less a commercial discount of 10 and a financial one of 5,
     ' nets 1125.
     <Fact>

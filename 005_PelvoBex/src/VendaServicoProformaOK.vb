@@ -260,8 +260,8 @@ Public Class VendaServicoProformaOK
 
 
             Dim EXTENSO As New NumeroPorExtenso
-            ' The text in words describes the paid amount (cash plus bank), not ValorLiquido.
-            .Valor_Liquido_Extenso = EXTENSO.CONVERTER_PARA_EXTENSO_AOA(.Valor_JaLiquidado)
+            ' The net value in words.
+            .Valor_Liquido_Extenso = EXTENSO.CONVERTER_PARA_EXTENSO_AOA(.ValorLiquido)
 
         End With
 
