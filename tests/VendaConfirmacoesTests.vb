@@ -41,6 +41,22 @@ Public Class VendaConfirmacoesTests
                                   End Sub)
     End Sub
 
+    ' frm013TelaDePagamentoSO (the payment window of a service invoice): 9000 due and 5000 handed over
+    ' in cash is refused with the notice that too little was handed over; 9000 handed over is taken.
+    <Fact>
+    Public Sub PagamentoInferiorAoDevidoEhRecusadoNaJanelaDePagamento()
+        VendaOutrasTests.NaSessao(Sub(St)
+                                      Using Ecra As New frm013TelaDePagamentoSO
+                                          Ecra.Show()
+                                          Ecra.rodapeTotalComIva.Text = "9000"
+                                          Ecra.textoValorCaixa.Text = "5000"
+                                          Assert.StartsWith("O VALOR ENTREGUE É INFERIOR", VendasPeloMenuTests.Conduzir(AddressOf Ecra.botaoConfirmar.PerformClick).Single())
+                                          Ecra.textoValorCaixa.Text = "9000"
+                                          Assert.Empty(VendasPeloMenuTests.Conduzir(AddressOf Ecra.botaoConfirmar.PerformClick))
+                                      End Using
+                                  End Sub)
+    End Sub
+
     ' The same screen with the cash typed with a thousands point ("1.500"), which it cannot read:
     ' the screen stays open and refuses the sale; a discount typed and erased again leaves the sale
     ' to be confirmed at its full price.

@@ -107,7 +107,8 @@ Public Class frm013TelaDePagamentoSO
 
         '1. Sendo o troco positivo, pode confirmar o pagamento
         '2. Mas se for negativo, mostra uma mensagem
-        If rodapeValorTroco.Text >= 0 Then
+        ' The change is worked out from the amounts, because its footer shows 0 when too little is handed over.
+        If CDbl(rodapeValorEntregue.Text) >= CDbl(rodapeValorApagar.Text) Then
             ACTUALIZAR_VALORES_DA_VENDA()
             Exit Sub
         End If
