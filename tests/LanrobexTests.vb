@@ -156,6 +156,17 @@ Public Class LanrobexTests
         Assert.Equal(2, Anos.CONTAR_TODOS_ANOS())
     End Sub
 
+    ' An expense class with one category, on which two expenses were proposed (tb08PreGastos): the
+    ' class counts both proposals as its links.
+    <Fact>
+    Public Sub ClasseDeGastoContaOsPreGastosDasSuasCategorias()
+        Dim Classes As New ClasseGasto(Base(
+            "INSERT INTO tb00ClasseGastos (Numeracao, CodigoClasseGasto, Designacao, Apelido) VALUES (1, 'CL1', 'Gerais', 'Gerais');" &
+            "INSERT INTO tb00CategoriasGastos (Numeracao, CodigoCategoriaGasto, Designacao, Natureza, CodigoClasseGasto) VALUES (91, 'CG91', 'Rendas', 'Despesa', 'CL1');" &
+            "INSERT INTO tb08PreGastos (Numeracao, CodigoGasto, CodigoCategoriaGasto, ValorGasto) VALUES (1, 'PG1', 'CG91', 100), (2, 'PG2', 'CG91', 50);"))
+        Assert.Equal(2, Classes.QUANTAS_LIGACOES_TEM_COM_PRE_GASTOS("CL1"))
+    End Sub
+
     <Fact>
     Public Sub AutocarroDaMesmaCategoriaComOMesmoNomeEhEncontrado()
         Dim Autocarros As New Autocaro(Base(

@@ -310,7 +310,8 @@ Public Class ClasseGasto
         DBcon2.ConnectionString = String_de_conexao_local80
         DBcon2.Open()
 
-        DBcmd2.CommandText = "SELECT COUNT(*) FROM tb00ClasseGastos WHERE CodigoClasseGasto = ?"
+        ' Pre-expenses point at a category, so they are counted through the categories of this class.
+        DBcmd2.CommandText = "SELECT COUNT(*) FROM tb08PreGastos as G, tb00CategoriasGastos as CG WHERE G.CodigoCategoriaGasto = CG.CodigoCategoriaGasto and CG.CodigoClasseGasto = ?"
         DBcmd2.Parameters.AddWithValue("?", If(CodigoCategoria50, ""))
         DBcmd2.CommandType = CommandType.Text
         DBcmd2.Connection = DBcon2
