@@ -147,6 +147,17 @@ Public Class LanrobexTests
         Assert.Equal(0.0, New IRT(Ligacao, 100000, True).IRT)
     End Sub
 
+    ' The summary of the employee categories: a category paid 1000 an hour in grade 1 and 1500 in grade 4,
+    ' 8 hours a day and 22 days a month, earns 176000 a month in grade 1 and 264000 in grade 4.
+    <Fact>
+    Public Sub ResumoDasCategoriasDaOSalarioDoQuartoEscalaoComASuaTaxa()
+        Dim Resumo As New CategoriaFuncionarioResumo(Base(
+            "INSERT INTO tb02CategoriaFuncionario VALUES (1, 'C1', 'Técnico', 0, 1000, 1000, 1000, 1500, 8, 22, '', 1.5, '18', '60', 8, 0, 17, 0, 480, 1, 0, 1000);"))
+        Dim Tecnico As CategoriaFuncionarioResumo = Resumo.LISTAR_CATEGORIAS_DE_FUNCIONARIOS().Single(Function(C) C.ID = "C1")
+        Assert.Equal(176000.0, Tecnico.S_Hora_Escalao1)
+        Assert.Equal(264000.0, Tecnico.S_Hora_Escalao4)
+    End Sub
+
     <Fact>
     Public Sub ContarTodosAnosContaTambemOsQueNaoSaoPadrao()
         ' The build's database holds this year as the default; a year added takes its place.

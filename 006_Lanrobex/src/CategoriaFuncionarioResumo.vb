@@ -59,7 +59,7 @@ Public Class CategoriaFuncionarioResumo
             ' Monthly salary is the hourly rate times hours per day times days per month, all from
             ' the category lookup rather than this row; for example 500 × 8 × 22 = 88000.
             recebido.S_Hora_Escalao1 = EscalaoCategoria.SalarioHoraEscalao1 * EscalaoCategoria.HorasPorDia * EscalaoCategoria.DiasPorMes
-            recebido.S_Hora_Escalao4 = recebido.S_Hora_Escalao1
+            recebido.S_Hora_Escalao4 = ExistentCategoria.BUSCAR_SALARIO_MENSAL_DE_UMA_CATEGORIA_POR_CODIGO_CATEGORIA(recebido.ID, 4)
 
             Lista_resultado_resumo.Add(recebido)
             IndexCat = IndexCat + 1
