@@ -251,6 +251,15 @@ Public Class LanrobexTests
         Assert.Equal("Devolução <parcial> & troca", Linha.SelectSingleNode("References/Reason").InnerText)
     End Sub
 
+    ' Lanrobex's MODULOSAFT.EXECUTAR keeps the date of the last SAF-T document of the database it is given.
+    <Fact>
+    Public Sub DataDoUltimoDocumentoSaftEhLidaDaBaseDada()
+        Dim Ligacao As String = Base("INSERT INTO tb100DocumentosSaft (Numeracao, CodigoDocumento, DataRegistoDiario) VALUES (1, 'D1', '2026-03-10 00:00:00');")
+        Dim Modulo As Type = GetType(ClasseGasto).Assembly.GetType("Lanrobex.MODULOSAFT")
+        Modulo.GetMethod("EXECUTAR").Invoke(Nothing, {Ligacao})
+        Assert.Equal(New Date(2026, 3, 10), CDate(Modulo.GetField("Data_do_Ultimo_documento").GetValue(Nothing)))
+    End Sub
+
     ' The sales of a period (Venda.LISTAR_VENDAS_DE_UM_PERIODO, whose list the admin's PDF summary of
     ' invoices totals): a sale paid 600 in cash and 540 by bank, with 1200 handed over, reads back a net
     ' of 1140 and 60 of change.

@@ -21,7 +21,8 @@ Module MODULOSAFT
 #End Region
 #Region "Subs e functions privados e públicos por ordem"
     'Obtem a ultima data de utilização do software;
-    Public Sub EXECUTAR()
+    Public Sub EXECUTAR(ByVal String_de_conexao_local50 As String)
+        String_de_conexao_local80 = String_de_conexao_local50
         Dim VENDAS_SAFTS As New VendasAGT(String_de_conexao_local80)
         ' Kept in a module-level variable, so every caller sees the date from the latest EXECUTAR.
         Data_do_Ultimo_documento = VENDAS_SAFTS.BUSCAR_DATA_DO_ULTIMO_DOCUMENTO
