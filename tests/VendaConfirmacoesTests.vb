@@ -42,7 +42,8 @@ Public Class VendaConfirmacoesTests
     End Sub
 
     ' frm013TelaDePagamentoSO (the payment window of a service invoice): 9000 due and 5000 handed over
-    ' in cash is refused with the notice that too little was handed over; 9000 handed over is taken.
+    ' in cash is refused with the notice that too little was handed over; 9000 handed over is taken, also
+    ' after a discount typed as "10%", which the window cannot read and counts as none.
     <Fact>
     Public Sub PagamentoInferiorAoDevidoEhRecusadoNaJanelaDePagamento()
         VendaOutrasTests.NaSessao(Sub(St)
@@ -52,6 +53,7 @@ Public Class VendaConfirmacoesTests
                                           Ecra.textoValorCaixa.Text = "5000"
                                           Assert.StartsWith("O VALOR ENTREGUE É INFERIOR", VendasPeloMenuTests.Conduzir(AddressOf Ecra.botaoConfirmar.PerformClick).Single())
                                           Ecra.textoValorCaixa.Text = "9000"
+                                          Ecra.textoDesconto.Text = "10%"
                                           Assert.Empty(VendasPeloMenuTests.Conduzir(AddressOf Ecra.botaoConfirmar.PerformClick))
                                       End Using
                                   End Sub)

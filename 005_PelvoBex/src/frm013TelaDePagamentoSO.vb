@@ -23,9 +23,8 @@ Public Class frm013TelaDePagamentoSO
 
         'INICIANDO O DESCONTO A VALOR NUMÉRICO
         Dim valorDesconto As Double = 0
-        ' Empty text counts as 0. CDbl throws on text that is not a number in the current culture,
-        ' and the cash and bank boxes below count text that is not a number as 0.
-        If rodapeDesconto.Text <> "" Then valorDesconto = CDbl(rodapeDesconto.Text)
+        ' Empty text or text that is not a number counts as 0, as in the cash and bank boxes below.
+        Double.TryParse(rodapeDesconto.Text, valorDesconto)
 
         'Pegando o valor entregue pelo cliente
         Dim valorEntregueCaixa As Double = 0.0
