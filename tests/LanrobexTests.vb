@@ -82,6 +82,28 @@ Public Class LanrobexTests
         Assert.False(Intervalos.EXISTE_UM_INTERVALO_ABERTO_DESTE_CARA("F1", Now.Date))
     End Sub
 
+    ' A restore from a copy that cannot be read (another program holds it) leaves the database as it was.
+    <Fact>
+    Public Sub RestauroDeUmaCopiaQueNaoSeLeDeixaOBancoComoEstava()
+        Dim Pasta As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(Pasta, "Dados/Bancos"))
+        Dim Banco As String = Path.Combine(Pasta, "Dados/Bancos/jalnevan.accdb")
+        File.WriteAllText(Banco, "dados")
+        File.WriteAllText(Path.Combine(Pasta, "copia.accdb"), "copia")
+        Dim Aqui = GetType(CopiasSigenatica).Assembly.GetType("Lanrobex.Moduloteste").GetField("Pasta_Servidora_Aqui")
+        Dim Antes As Object = Aqui.GetValue(Nothing)
+        Aqui.SetValue(Nothing, Pasta)
+        Try
+            Using Menata As New MenataJuntoAoAnfitriao, Copia As New FileStream(Path.Combine(Pasta, "copia.accdb"), FileMode.Open, FileAccess.Read, FileShare.None)
+                Record.Exception(Sub() CopiasSigenatica.EXECUTAR_UM_RESTAURO_DO_SERVIDOR(Copia.Name))
+            End Using
+        Finally
+            Aqui.SetValue(Nothing, Antes)
+        End Try
+        Assert.Equal("dados", File.ReadAllText(Banco))
+        Directory.Delete(Pasta, True)
+    End Sub
+
     <Fact>
     Public Sub EntradaESaidaDeImobilizadoMovemOEstoque()
         Dim Ligacao As String = Base(

@@ -947,7 +947,8 @@ Public Class CopiasSigenatica
     ''' <summary>
     ''' Replaces the live database file, at the server folder plus the configured database name,
     ''' with the given copy. The source is checked first, so a path that does not exist never
-    ''' deletes the live file. Restores are not logged here.
+    ''' deletes the live file, and it is copied beside the live file before that is deleted, so a
+    ''' copy that fails leaves the live file in place. Restores are not logged here.
     ''' </summary>
     Public Shared Function EXECUTAR_UM_RESTAURO_DO_SERVIDOR(ByVal Ficheiro_de_origem50 As String) As Boolean
 
@@ -967,6 +968,8 @@ Public Class CopiasSigenatica
 
             Dim Testao_da_databases As Boolean
 
+            My.Computer.FileSystem.CopyFile(Ficheiro_de_origem50, Caminho_competo_do_banco80 & ".restauro", True)
+
             ' teste para ver se o ficheiro já existe
             ' Se existir, eliminar
 
@@ -975,8 +978,8 @@ Public Class CopiasSigenatica
 
             If Testao_da_databases = True Then
 
-                ' The old file must be gone before CopyFile, which does not overwrite. If it is
-                ' still there, CopyFile throws after the message below.
+                ' The old file must be gone before MoveFile, which does not overwrite. If it is
+                ' still there, MoveFile throws after the message below.
                 My.Computer.FileSystem.DeleteFile(Caminho_competo_do_banco80)
 
             Else
@@ -998,7 +1001,7 @@ Public Class CopiasSigenatica
 
             'entradas:  Origem, e Nome do destino
 
-            My.Computer.FileSystem.CopyFile(Ficheiro_de_origem50,
+            My.Computer.FileSystem.MoveFile(Caminho_competo_do_banco80 & ".restauro",
                                                 Caminho_competo_do_banco80)
 
             EXECUTAR_UM_RESTAURO_DO_SERVIDOR = True
