@@ -337,6 +337,23 @@ Public Class LanrobexTests
         Assert.Equal(1L, Valor(Ligacao, "SELECT COUNT(*) FROM tb011VendasServicos WHERE CodigoVendaServico = 'Ps1'"))
     End Sub
 
+    ' A pro-forma and a sale of the same code, each with one part: each lists its own part, by name.
+    <Fact>
+    Public Sub PecasDaProformaEDaVendaDoMesmoCodigoSaoAsDeCadaUma()
+        Dim Ligacao As String = BaseDeServicos()
+        Dim Proforma As String = New VendaServicoMecanico013PROF(Ligacao).ADICIONAR_VENDA_INICIALIZADA("CX1", "CL1", "Ana", New Date(2026, 12, 10), "admin", "admin", "CAT1",
+            "z1", "z2", "z3", "PS", 2026, "999999999", "923000000", "PP", "Admin", "47190", "N47", "P", "Vazio", "Vazio", "Vazio", "0", "0", "PJ1", False)
+        Dim Venda As String = New VendaServicoMecanico013REAL(Ligacao, False).ADICIONAR_VENDA_INICIALIZADA("CX1", "CL1", "Ana", 0, New Date(2026, 12, 10), "admin", "admin", "CAT1",
+            "z1", "z2", "z3", "PS", 2026, "999999999", "923000000", "FT", "Admin", "47190", "N47", "P", "Vazio", "Vazio", "Vazio", "0", "0", "PJ1", False)
+        Assert.Equal(Proforma, Venda)
+        Valor(Ligacao, "INSERT INTO tb011MateriaisPS (CodigoMaterialDePS, Designacao) VALUES ('M1', 'Filtro de óleo'), ('M2', 'Correia');" &
+              "INSERT INTO tb011DetalheMateriaisUsadosProf (CodigoVendaServico, CodigoMaterialDePS, PrecoUnitario, Quantidade) VALUES ('" & Proforma & "', 'M1', 100, 2);" &
+              "INSERT INTO tb011DetalheMateriaisUsados (CodigoVendaServico, CodigoMaterialDePS, PrecoUnitario, Quantidade) VALUES ('" & Venda & "', 'M2', 50, 1);")
+        Assert.Equal({"Filtro de óleo"}, New DetalhePecasPROF(Ligacao).LISTAR_TODAS_PECAS1(Proforma).Select(Function(P) P.Nome_da_Peca))
+        Assert.Equal({"Filtro de óleo"}, New DetalhePecasREAL(Ligacao, True).LISTAR_TODAS_PECAS1(Proforma).Select(Function(P) P.Nome_da_Peca))
+        Assert.Equal({"Correia"}, New DetalhePecasREAL(Ligacao, False).LISTAR_TODAS_PECAS1(Venda).Select(Function(P) P.Nome_da_Peca))
+    End Sub
+
     ' A pro-forma (CAE Nata N47, phone 923000000, mother PP A/1) turned into a sale keeps its CAE Nata,
     ' its mother's AGT code and the client's phone.
     <Fact>

@@ -65,14 +65,15 @@ Public Class DetalhePecasPROF
 
         Campos3 = Campos_de_encomenda & Campos2
 
-        ' The join on tb011VendasServicosProf keeps only lines whose sale exists in that table.
-        Condicao3 = " and DM.CodigoVendaServico = VS.CodigoVendaServico"
+        ' The joins keep only lines whose sale exists in tb011VendasServicosProf and whose part
+        ' exists in tb011MateriaisPS.
+        Condicao3 = " and DM.CodigoVendaServico = VS.CodigoVendaServico and DM.CodigoMaterialDePS = M.CodigoMaterialDePS"
 
         Condicao_de_venda = "WHERE DM.CodigoVendaServico = ?"
 
         Condicao1 = Condicao_de_venda & Condicao3
 
-        Tabela_de_venda = "tb011DetalheMateriaisUsados as DM, tb011VendasServicosProf as VS"
+        Tabela_de_venda = "tb011DetalheMateriaisUsadosProf as DM, tb011VendasServicosProf as VS, tb011MateriaisPS as M"
 
         String_SQL = "SELECT " & Campos3 & " FROM " & Tabela_de_venda & " " & Condicao1 & ""
 

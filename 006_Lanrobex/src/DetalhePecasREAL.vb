@@ -64,11 +64,12 @@ Public Class DetalhePecasREAL
         D2 = "M.Designacao"
         ' D1 ends with a comma, so D2 is appended with no separator and must not start with one.
         Campos = D1 + D2
-        LigacaoTabela = " and DM.CodigoVendaServico = VS.CodigoVendaServico"
+        LigacaoTabela = " and DM.CodigoVendaServico = VS.CodigoVendaServico and DM.CodigoMaterialDePS = M.CodigoMaterialDePS"
         Condicao = "WHERE DM.CodigoVendaServico = ?"
         ' LigacaoTabela starts with a space so that it does not run into the "?".
         CondicaoLigacaoTabela = Condicao & LigacaoTabela
-        Tabela = "tb011DetalheMateriaisUsados as DM, tb011VendasServicos as VS"
+        ' The parts table follows the proforma flag, as the sales table of VendaDB does.
+        Tabela = "tb011DetalheMateriaisUsados" & If(EhProforma23, "Prof", "") & " as DM, " & VendaDB.NomeDaTabela23 & " as VS, tb011MateriaisPS as M"
         BaseDeDados = "SELECT " & Campos & " FROM " & Tabela & " " & CondicaoLigacaoTabela & ""
         cmd.CommandText = BaseDeDados
         cmd.CommandType = CommandType.Text
