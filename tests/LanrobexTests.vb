@@ -129,6 +129,16 @@ Public Class LanrobexTests
         Assert.Equal({4, 2}, Lotes.Select(Function(L) L.Quantidade))
     End Sub
 
+    ' The item of a product that the order does not have is none.
+    <Fact>
+    Public Sub ProdutoQueNaoEstaNaEncomendaNaoTemItem()
+        Dim Ligacao As String = Base(
+            "INSERT INTO tb03DetalheEncomendas (CodigoItemEncomenda, CodigoEncomenda, CodigoProduto) VALUES ('I1', 'E1', 'P1');")
+        Dim Linhas As New EncomendaDetalhes(Ligacao)
+        Assert.Equal("I1", Linhas.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA("E1", "P1"))
+        Assert.Null(Linhas.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA("E1", "P2"))
+    End Sub
+
     <Fact>
     Public Sub OcupacaoOcupaOQuartoEASaidaLiberta()
         Dim Ligacao As String = Base(

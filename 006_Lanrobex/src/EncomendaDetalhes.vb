@@ -271,9 +271,8 @@ Public Class EncomendaDetalhes
         ' LER DADOS E TRANSMITAR
         Dim sextoread As OleDb.OleDbDataReader = sexto_coma.ExecuteReader
 
-        sextoread.Read()
-
-        Codigo_item_encontrado = sextoread.GetString(0)
+        ' A product that is not in the order has no item: Nothing is returned.
+        If sextoread.Read() Then Codigo_item_encontrado = sextoread.GetString(0)
 
         sexto_Conect.Close()
 
