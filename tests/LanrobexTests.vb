@@ -139,6 +139,16 @@ Public Class LanrobexTests
         Assert.Null(Linhas.BUSCAR_CODIGO_ITEM_DESTE_PRODUTO_E_DESTA_VENDA("E1", "P2"))
     End Sub
 
+    ' 5 of the raw material MP1 come from MP1's lot, not from the lot of MP2 read before it.
+    <Fact>
+    Public Sub MateriaPrimaPedidaSaiSoDosSeusLotes()
+        Dim Ligacao As String = Base(
+            "INSERT INTO tb18LoteMateriaPrima (CodigoLoteMatPri, CodigoMateriaPrima, Existencia) VALUES ('L1', 'MP2', 10), ('L2', 'MP1', 8);")
+        Dim Estoque As New EstoqueMateriPrimaExposicao(Ligacao)
+        RHPeloMenuTests.Modais(Sub() Estoque.DESCONTAR_MATERIA_PRIMA_NOS_LOTES("MP1", 5))
+        Assert.Equal("10 3", Valor(Ligacao, "SELECT group_concat(Existencia, ' ') FROM (SELECT Existencia FROM tb18LoteMateriaPrima ORDER BY CodigoLoteMatPri)"))
+    End Sub
+
     <Fact>
     Public Sub OcupacaoOcupaOQuartoEASaidaLiberta()
         Dim Ligacao As String = Base(

@@ -1,8 +1,8 @@
 Imports System.Data.OleDb
 
 ''' <summary>
-''' Deducts a requested quantity of raw material from the lots in tb18LoteMateriaPrima. Lots are
-''' taken in the order the reader returns them.
+''' Deducts a requested quantity of one raw material from its lots in tb18LoteMateriaPrima. Lots
+''' are taken in the order the reader returns them.
 ''' </summary>
 Public Class EstoqueMateriPrimaExposicao
     '_______ ESTOQUE DE MATERIA PRIMIA ENCOMENDADO ___ POR UMA SAIDA __
@@ -12,7 +12,7 @@ Public Class EstoqueMateriPrimaExposicao
         Me.String_de_conexao_local = String_de_conexao_local50
     End Sub
     '----- Metodo para SUBTRAIR PRODUTOS DO ESTOQUE -----'
-    Public Sub DESCONTAR_MATERIA_PRIMA_NOS_LOTES(ByVal Quantidade_que_eu_quero50 As Integer)
+    Public Sub DESCONTAR_MATERIA_PRIMA_NOS_LOTES(ByVal Id_da_Materia_Prima50 As String, ByVal Quantidade_que_eu_quero50 As Integer)
         '-------- INICIO DA FUNCAO----------
         'OLEDB- definindo a ligação
         Dim Minhaconexao As New OleDbConnection
@@ -21,9 +21,10 @@ Public Class EstoqueMateriPrimaExposicao
         Minhaconexao.Open()
         Try
         Dim Campos_a_pesquisar As String = "CodigoLoteMatPri, Existencia"
-        ' This filter is not limited to one raw material, so any lot with positive stock can be
-        ' drawn from. Empty lots are never read, so they never get an update.
-        Dim Where As String = "Existencia > 0"
+        ' Only the lots of this raw material with positive stock are drawn from. Empty lots are
+        ' never read, so they never get an update.
+        Dim Where As String = "Existencia > 0 and CodigoMateriaPrima = ?"
+        MeuComando.Parameters.AddWithValue("@CodigoMateriaPrima", If(Id_da_Materia_Prima50, ""))
         Dim MeuReader As OleDbDataReader
         Dim Contador As Integer 'bjectivo de contar (Contador +=1)
         MeuComando.CommandText = "SELECT " & Campos_a_pesquisar & " FROM tb18LoteMateriaPrima where " & Where & ""
