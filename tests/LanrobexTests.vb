@@ -172,6 +172,15 @@ Public Class LanrobexTests
         Assert.False(Ocupacoes.ACTUALIZAR_SAIDA_DO_HOSPEDE("Q1", Codigo, Now))
     End Sub
 
+    ' The rooms' list of category names gives the names of the room categories, not of the rooms.
+    <Fact>
+    Public Sub NomesDeCategoriasDosQuartosSaoOsDasCategorias()
+        Dim Quartos As New Hotel_Quarto(Base(
+            "INSERT INTO tb04CategoriaQuartos (Numeracao, CodigoCategoriaQuarto, Designacao) VALUES (1, 'Q01', 'Duplo');" &
+            "INSERT INTO tb04Quartos (Numeracao, CodigoQuarto, CodigoCategoriaQuarto, Designacao) VALUES (1, 'Qt01', 'Q01', 'Quarto 1');"))
+        Assert.Equal({"Duplo"}, Quartos.LISTARNOMES_DE_CATEGORIAS())
+    End Sub
+
     <Fact>
     Public Sub IRTDaFaixaSobreAMateriaColectavelDepoisDoINSS()
         ' The IRT table the build ships (Angola's, group A).

@@ -510,7 +510,7 @@ Public Class Hotel_Quarto
         Condicao_campos = "Designacao"
         Condicao_valores = ""
         Campos_a_Buscar = Condicao_campos & Condicao_valores
-        SQL = "SELECT " & Campos_a_Buscar & " FROM tb04Quartos"
+        SQL = "SELECT " & Campos_a_Buscar & " FROM tb04CategoriaQuartos"
         SQL = SQL
 
         OleDbCommand.CommandText = SQL
