@@ -64,6 +64,14 @@ Public Class LanrobexTests
         Assert.Equal(0.0, Itens.BUSCAR_PRECO_TOTAL_DE_UMA_VENDA("V2"))
     End Sub
 
+    ' A product code with no row in the products table carries no withholding.
+    <Fact>
+    Public Sub ProdutoSemRegistoNaoTemRetencaoNaFonte()
+        Dim Imposto As ImpostoNovoIPU = ImpostoNovoIPU.BUSCAR_UM_IMPOSTO(Base(), "VD", "P9")
+        Assert.False(Imposto.PossuiRetencao)
+        Assert.Equal(0.0, Imposto.TaxaRetencao)
+    End Sub
+
     <Fact>
     Public Sub SaldoDoClienteSomaEntradasESaidas()
         Dim Clientes As New Cliente(Base("INSERT INTO tb01Clientes (CodigoCliente, Designacao, SaldoContacorrente) VALUES ('Cli1', 'Ana', 200);"), "Cliente")

@@ -8,7 +8,8 @@ Public Class ImpostoNovoIPU
 
     ''' <summary>
     ''' Reads the withholding flag and rate for one item. Only "VD" selects the products table; any
-    ''' other area value uses services. Only the first matching row is read.
+    ''' other area value uses services. Only the first matching row is read; with none, the item has
+    ''' no withholding.
     ''' </summary>
     Public Shared Function BUSCAR_UM_IMPOSTO(String_de_conexao_local50 As String, Area_VD_ou_PS50 As String, IdProdutoOuServico50 As String) As ImpostoNovoIPU
         Dim Tabela As String = "tb011Servicos"
@@ -41,7 +42,7 @@ Public Class ImpostoNovoIPU
         Cmd.Parameters.AddWithValue("?", If(IdProdutoOuServico50, ""))
         Dim Reader As OleDbDataReader = Cmd.ExecuteReader()
 
-        Reader.Read()
+        If Not Reader.Read() Then Return New ImpostoNovoIPU
 
         Dim IPU_Alvo As New ImpostoNovoIPU
 
