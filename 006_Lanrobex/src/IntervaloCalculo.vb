@@ -15,7 +15,8 @@ Public Class IntervaloCalculo
     End Sub
     ''' <summary>
     ''' Adds up the TempoDecorrido of the employee's non-deleted breaks in the given category on the
-    ''' given date. Each break is loaded by its code.
+    ''' given date. Each break is loaded by its code. The category's minimum and maximum come with it,
+    ''' and the excess is the part of the total above that maximum.
     ''' </summary>
     Public Function BUSCAR_SOMATORIO_DESTE_TIPO_DE_INTERVALO_NO_DIA(ByVal iDcATEGORIA50 As String, ByVal Data50 As Date, ByVal iDfUNC50 As String) As IntervaloCalculo
         Dim MyRetorno As New IntervaloCalculo(String_de_conexao_local)
@@ -51,6 +52,16 @@ Public Class IntervaloCalculo
             TotalTempoIntervalo = TotalTempoIntervalo + MyIntervaloAcompanhado.TempoDecorrido
             ListaInterval.Add(MyIntervaloAcompanhado)
         End While
+        End Using
+        ' The category's minimum and maximum, against which the day's total is measured.
+        cmd.Parameters.Clear()
+        cmd.CommandText = "SELECT TempoMinimo, TempoMaximo FROM tb02CategoriasDeIntervalo WHERE CodigoCategoriaIntervalo = ?"
+        cmd.Parameters.AddWithValue("@CodigoCategoria", If(iDcATEGORIA50, String.Empty))
+        Using dr As OleDbDataReader = cmd.ExecuteReader()
+        If dr.Read() Then
+            TempoMinimoCalculado = CInt(dr(0))
+            TempoMaximoCalculado = CInt(dr(1))
+        End If
         End Using
         End Using
         cn.Close()
