@@ -316,6 +316,17 @@ Public Class LanrobexTests
         Assert.False(CBool(Valor(Ligacao, "SELECT NotificarVencimento FROM tb03VendasMercadoria WHERE CodigoVenda = 'V1'")))
     End Sub
 
+    ' An instalment on client Cli1's debt (CAE Nata "Venda") is stored under Cli1.
+    <Fact>
+    Public Sub PrestacaoGuardaOClienteDaDivida()
+        Dim Ligacao As String = Base(
+            "INSERT INTO tb03VendasMercadoria (CodigoVenda, ValorAindaNaoLiquidado, NotificarVencimento) VALUES ('V1', 2280.3, 1);" &
+            "INSERT INTO tb08KilapiDado (Numeracao, CodigoKilapiDado, Historico, CodigoCaeNata, CodigoCliente, ValorKilapi, TaxaJuros, PrazoEmDias, DataRegistoDiario, CodigoVendaOuPS, CodigoDocumentoAGT, Username, ValorResidual) " &
+            "VALUES (1, 'Kp01', 'Venda de mercadoria', 'Venda', 'Cli1', 2280.3, 0, 30, '2026-03-10 00:00:00', 'V1', 'FT A/1', 'admin', 2280.3);")
+        Assert.True(New KilapiDadoPgmto(Ligacao).ADICIONAR_UMA_PRESTACAO11("Kp01", "R1", "RC A/1", "Venda", 500, "0", New Date(2026, 4, 10), 1, "admin", "admin"))
+        Assert.Equal("Cli1", Valor(Ligacao, "SELECT CodigoCliente FROM tb08KilapiDadoPgmto"))
+    End Sub
+
     ' A credit note issued with the reason "Devolução <parcial> & troca": the reference block that goes
     ' with the note's lines into the SAF-T as markup stays well-formed and keeps the reason.
     <Fact>

@@ -103,7 +103,7 @@ Public Class KilapiDadoPgmto
 
 
         CodigoCaeNata = Objkilapi_Original.CodigoCaeNata
-        Novo_Codigo_nata_E_Divida = Objkilapi_Original.CodigoCaeNata
+        Novo_Codigo_nata_E_Divida = Objkilapi_Original.CodigoCliente
         Id_VendaOuPS = Objkilapi_Original.IdVendaOuPS
         Id_DocumentoAGT = Objkilapi_Original.IdDocumentoAGT
         Ok_Kilapi_Dime_E_Adiciona_Os_Pontos = False
