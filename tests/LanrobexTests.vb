@@ -327,6 +327,20 @@ Public Class LanrobexTests
         Assert.Equal("Cli1", Valor(Ligacao, "SELECT CodigoCliente FROM tb08KilapiDadoPgmto"))
     End Sub
 
+    ' A debt of 1000 to supplier FOR1 paid with 250 and 150: each payment row lists that debt, 400
+    ' paid and 600 still owed.
+    <Fact>
+    Public Sub PagamentosDaDividaRecebidaListamAPropriaDivida()
+        Dim Ligacao As String = Base(
+            "INSERT INTO tb01Fornecedores (CodigoFornecedor, Designacao) VALUES ('FOR1', 'Grossista');" &
+            "INSERT INTO tb08KilapiRecebido (Numeracao, AnoEconomico, CodigoKilapiRecebido, CodigoCategoria, Historico, CodigoFornecedor, ValorKilapi, TaxaJuros, PrazoEmDias, DataRegistoDiario, CodigoDocumentoAGT, Anulado, ValorResidual, UsuarioMesmo) " &
+            "VALUES (1, 2026, 'KR01', 'CF', 'Compra', 'FOR1', 1000, 0, 30, '2026-03-10 00:00:00', 'FT 7', 0, 600, 'admin');" &
+            "INSERT INTO tb08KilapiRecebidoPgmto (Numeracao, CodigoKilapiRecebidoPgmto, CodigoKilapiRecebido, ValorDaPrestacao) VALUES (1, 'KRP01', 'KR01', 250), (2, 'KRP02', 'KR01', 150);")
+        Dim Lista As List(Of KIlapiRecebidoTodosDetalhes) = New KIlapiRecebidoTodosDetalhes(Ligacao).LISTAR_TODOS_KILAPI_DADOS11("KR01")
+        Assert.Equal({"KR01", "KR01"}, Lista.Select(Function(K) K.Id_kIL))
+        Assert.Equal({400.0, 600.0}, {Lista(0).Valor_ja_Pago, Lista(0).Valor_Faltante})
+    End Sub
+
     ' A credit note issued with the reason "Devolução <parcial> & troca": the reference block that goes
     ' with the note's lines into the SAF-T as markup stays well-formed and keeps the reason.
     <Fact>

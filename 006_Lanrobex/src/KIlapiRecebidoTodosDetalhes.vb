@@ -22,9 +22,9 @@ Public Class KIlapiRecebidoTodosDetalhes
         Me.String_de_conexao_local80 = String_de_conexao_local50
     End Sub
     ''' <summary>
-    ''' Returns one entry per payment row that matches the given debt code. Each row's
-    ''' CodigoKilapiRecebidoPgmto is passed to BUSCAR_ESTADO_DE_UM_KILAPI, and the summary it
-    ''' returns is added. The list is empty when no row matches, and a Nothing code is sent as "".
+    ''' Returns one entry per payment row that matches the given debt code. For each row the debt
+    ''' code is passed to BUSCAR_ESTADO_DE_UM_KILAPI, and the summary it returns is added. The list
+    ''' is empty when no row matches, and a Nothing code is sent as "".
     ''' </summary>
     Public Function LISTAR_TODOS_KILAPI_DADOS11(ByVal Codigo_do_Kilapi50 As String) As List(Of KIlapiRecebidoTodosDetalhes)
         Dim Comando_Local As OleDbCommand = New OleDbCommand
@@ -49,7 +49,7 @@ Public Class KIlapiRecebidoTodosDetalhes
             Dim Codigo_De_Kilapi_Recebido_Pagamanento As String = Leitor_Local.GetString(0)
 
             Dim Contribuinte_KILAPI As KIlapiRecebidoTodosDetalhes = New KIlapiRecebidoTodosDetalhes(String_de_conexao_local80)
-            Contribuinte_KILAPI = BUSCAR_ESTADO_DE_UM_KILAPI(Codigo_De_Kilapi_Recebido_Pagamanento)
+            Contribuinte_KILAPI = BUSCAR_ESTADO_DE_UM_KILAPI(Codigo_do_Kilapi50)
             Lista.Add(Contribuinte_KILAPI)
         End While
         Conexao_Local.Close()
