@@ -261,6 +261,20 @@ Public Class PelvoBexEstoqueTests
         Assert.Equal(875.0, New Ficha(St, #3/2/2026#, "P1").Lotes_Não_Vazios.Single().Total)
     End Sub
 
+    ' The stock cards and the sales' stock reduction: a batch costing 12 plus 0.5 a unit keeps its unit
+    ' cost of 12.5.
+    <Fact>
+    Public Sub LoteComCentimosGuardaOCustoUnitario()
+        Dim St As String = Base("INSERT INTO tb03Produtos (Numeracao, CodigoProduto, MetodoCusteio) VALUES (1, 'P1', 'FIFO');" &
+                                "INSERT INTO tb03LoteProdutosSUPER (CodigoLote, CodigoProduto, PrecoCompraUnitario, CustoAdicionalUnitario, DataExpiracao, QuantidadeInicial, Existencia, DataRegistoDiario) VALUES ('LS1', 'P1', '12', 0.5, '2027-06-30 00:00:00', 70, 70, '2026-03-01 00:00:00');" &
+                                "INSERT INTO tb03LoteProdutos (CodigoLote, CodigoProduto, PrecoCompraUnitario, CustoAdicionalUnitario, DataExpiracao, QuantidadeInicial, Existencia, DataRegistoDiario) VALUES ('L1', 'P1', 12, 0.5, '2027-06-30 00:00:00', 70, 70, '2026-03-01 00:00:00');")
+        Assert.Equal(12.5, New FichaSuper(St, #3/2/2026#, "P1").Lotes_Não_Vazios.Single().Preco_Compra)
+        Assert.Equal(12.5, New Ficha(St, #3/2/2026#, "P1").Lotes_Não_Vazios.Single().Preco_Compra)
+        Assert.Equal(12.5, New LoteNaoVazioSuper(St).LISTAR_TODOS_LOTES_ORIGINAIS_NAO_VAZIOS_AGORA("P1").Single().Preco_Compra)
+        Assert.Equal(12.5, New LoteNaoVazio17(St).LISTAR_TODOS_LOTES_ORIGINAIS_NAO_VAZIOS_AGORA("P1").Single().Preco_Compra)
+        Assert.Equal(12.5, New LoteNaoVazio(St).LISTAR_TODOS_LOTES_ORIGINAIS_NAO_VAZIOS_AGORA("P1").Single().Preco_Compra)
+    End Sub
+
     ' FrmDefinidorDeTaxaDePrecos and FrmArredondamentoDePrecos: the margin that gives the price typed in
     ' or rounded up reaches the product through VeriaveisDoMomento.
     <Fact>

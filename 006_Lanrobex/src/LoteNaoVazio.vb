@@ -6,7 +6,7 @@ Public Class LoteNaoVazio
     Property Id_Lote As String
     Property Existencia_Inicial As Integer
     Property Existencia As Integer
-    Property Preco_Compra As Integer
+    Property Preco_Compra As Double
     Property Total As Double
 
     Property Data_Expiracao As Date
@@ -77,9 +77,7 @@ Public Class LoteNaoVazio
                 Lote_Produto.Id_Lote = KEY1
                 Lote_Produto.Existencia_Inicial = quantidade1
                 Lote_Produto.Data_Expiracao = LEITOR.GetDateTime(2)
-                ' CInt rounds to a whole number, with halves going to the even number, so 12.5
-                ' becomes 12 and 12.6 becomes 13.
-                Lote_Produto.Preco_Compra = CInt(LEITOR.GetDouble(1))
+                Lote_Produto.Preco_Compra = LEITOR.GetDouble(1)
                 Lote_Produto.Existencia = I
                 ' The value uses the unrounded price: a price of 12.4 and 70 left give 868.
                 Lote_Produto.Total = (LEITOR.GetDouble(1) * Lote_Produto.Existencia)
@@ -153,7 +151,7 @@ Public Class LoteNaoVazio
             Dim Lote_Produto = New LoteNaoVazio(Me.String_de_conexao_local80)
             Lote_Produto.Id_Lote = LEITOR.GetString(0)
             ' Total is not set in this method, so it stays 0.
-            Lote_Produto.Preco_Compra = CInt(LEITOR.GetDouble(1))
+            Lote_Produto.Preco_Compra = LEITOR.GetDouble(1)
             Lote_Produto.Data_Expiracao = LEITOR.GetDateTime(2)
             Lote_Produto.Existencia_Inicial = LEITOR.GetInt32(3)
             Lote_Produto.Existencia = LEITOR.GetInt32(4)

@@ -6,7 +6,7 @@ Public Class LoteNaoVazio17
     Public Property Id_Lote As String
     Public Property Existencia_Inicial As Integer
     Public Property Existencia As Integer
-    Public Property Preco_Compra As Integer
+    Public Property Preco_Compra As Double
     Public Property Total As Double
     Public Property Data_Expiracao As Date
     Public Property Data_Compra As Date
