@@ -46,20 +46,9 @@ Public Class LanrobexTests
         Assert.Equal(45, Totais.TotalTempoIntervalo)
         Assert.Equal(30, Totais.TotalTempoMaximo)
         Assert.Equal(15, Totais.TotalExcessoDeIntrvalos)
-    End Sub
 
-    ' The day's sum of one break category (the time clock's page per category): 45 minutes of lunch
-    ' against the category's 10 to 30 are 15 in excess.
-    <Fact>
-    Public Sub SomatorioDoDiaLeOMinimoEOMaximoDaCategoria()
-        Dim Ligacao As String = Base(
-            "INSERT INTO tb02CategoriasDeIntervalo VALUES (1, 'CINT01', 'Almoço', 10, 30, 1, 0, 0);" &
-            "INSERT INTO tb02Funcionarios (Numeracao, CodigoFuncionario, Nome) VALUES (1, 'F1', 'Ana');")
-        Dim Intervalos As New IntervalosDoFuncionario(Ligacao)
-        Dim Inicio As New Date(2026, 3, 10, 12, 0, 0)
-        Dim Feito As Boolean
-        Dim Codigo As String = Intervalos.ADICIONAR_INTERVALO("CINT01", "F1", "Almoço", "", "P1", Inicio, False, Feito)
-        Intervalos.TERMINAR_INTERVALO_SO_ASSINALAR_COMO_FUNCIONARIO(Codigo, Inicio.AddMinutes(45), "Fim", False)
+        ' The day's sum of this break category (the time clock's page per category) reads the
+        ' category's 10 to 30 minutes too.
         Dim Dia As IntervaloCalculo = New IntervaloCalculo(Ligacao).BUSCAR_SOMATORIO_DESTE_TIPO_DE_INTERVALO_NO_DIA("CINT01", Inicio.Date, "F1")
         Assert.Equal({45, 10, 30, 15}, {Dia.TotalTempoIntervalo, Dia.TotalTempoMinimo, Dia.TotalTempoMaximo, Dia.TotalExcessoDeIntrvalos})
     End Sub
