@@ -145,7 +145,6 @@ Public Class VendaDoCaixaSinteticoRELATORIO
 
             imr.ValorDaVendaLiquido = VendasOuPsDoUsuarioDadosDoRecibo.TOTAL_VENDA_LIQUIDO
             imr.ValorDaVendaComIC = VendasOuPsDoUsuarioDadosDoRecibo.TOTAL_VENDA_COM_IVA
-            Dim VendaComIC As Double = imr.ValorDaVendaComIC
             imr.ValorAdiantado = VendasOuPsDoUsuarioDadosDoRecibo.VALOR_ADIANTADO
             imr.ValorCaixa = VendasOuPsDoUsuarioDadosDoRecibo.TOTAL_CAIXA
             imr.ValorBanco = VendasOuPsDoUsuarioDadosDoRecibo.TOTAL_BANCO

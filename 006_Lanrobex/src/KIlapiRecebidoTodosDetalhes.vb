@@ -46,8 +46,6 @@ Public Class KIlapiRecebidoTodosDetalhes
         Numeros = 0
         While Leitor_Local.Read
             Numeros = Numeros + 1
-            Dim Codigo_De_Kilapi_Recebido_Pagamanento As String = Leitor_Local.GetString(0)
-
             Dim Contribuinte_KILAPI As KIlapiRecebidoTodosDetalhes = New KIlapiRecebidoTodosDetalhes(String_de_conexao_local80)
             Contribuinte_KILAPI = BUSCAR_ESTADO_DE_UM_KILAPI(Codigo_do_Kilapi50)
             Lista.Add(Contribuinte_KILAPI)
