@@ -447,4 +447,14 @@ Public Class LanrobexTests
         Assert.Equal(1000.0, Vendas.BUSCAR_VENDA_QUE_ESTA_ABERTA().Valor_Total_Com_imposto)
         Assert.Equal("FT", New VendaCompartilhada(Ligacao, "PS").BUSCAR_UMA_VENDA_OU_UMA_PS(Codigo).Tipo_de_documento)
     End Sub
+
+    ' A conversation with client Cli1 on 10 March, read back in the full listing (each row by its code).
+    <Fact>
+    Public Sub ConversaComOClienteEhLidaComAsSuasDatas()
+        Dim Relacoes As New Relacionamento(Base(
+            "INSERT INTO tb01RelacionamentosCliente VALUES (1, 'R001', 'Cli1', 'Visita', 'Telefone', '2026-03-09 00:00:00', '2026-03-10 00:00:00', 'Proposta', 'admin');"))
+        Dim Lida As Relacionamento = Relacoes.LISTAR_TODOS_GASTOS("", Now, Now).Single()
+        Assert.Equal({"R001", "Cli1", "admin"}, {Lida.CodigoRelacionamento, Lida.CodigoCliente, Lida.NomeDeUsuario})
+        Assert.Equal({New Date(2026, 3, 9), New Date(2026, 3, 10)}, {CDate(Lida.DataRegisto), CDate(Lida.DataConversa)})
+    End Sub
 End Class

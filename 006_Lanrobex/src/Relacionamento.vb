@@ -57,9 +57,10 @@ Public Class Relacionamento
     Relacionamento.CodigoCliente = LeitorDeDados.GetString(1)
     Relacionamento.TipoDeContacto = LeitorDeDados.GetString(2)
     Relacionamento.CanalDoContacto = LeitorDeDados.GetString(3)
-    Relacionamento.DataRegisto = LeitorDeDados.GetString(1)
-    Relacionamento.DataConversa = LeitorDeDados.GetString(1)
-    Relacionamento.DataproximoContacto = LeitorDeDados.GetString(1)
+    Relacionamento.DataRegisto = LeitorDeDados(4)
+    Relacionamento.DataConversa = LeitorDeDados(5)
+    ' No column holds a next contact: this keeps the contact's date, as Access's date number.
+    Relacionamento.DataproximoContacto = LeitorDeDados.GetDateTime(5).ToOADate()
     Relacionamento.DescricaoDaConcersa = LeitorDeDados.GetString(6)
     Relacionamento.NomeDeUsuario = LeitorDeDados.GetString(7)
     Relacionamento.NomeCliente = "Joao Exemplo"
