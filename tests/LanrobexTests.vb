@@ -457,4 +457,12 @@ Public Class LanrobexTests
         Assert.Equal({"R001", "Cli1", "admin"}, {Lida.CodigoRelacionamento, Lida.CodigoCliente, Lida.NomeDeUsuario})
         Assert.Equal({New Date(2026, 3, 9), New Date(2026, 3, 10)}, {CDate(Lida.DataRegisto), CDate(Lida.DataConversa)})
     End Sub
+
+    ' General services of two categories: asking for HT gives only the hotel's, TODOS gives all.
+    <Fact>
+    Public Sub NomesDosServicosDaCategoriaSaoSoOsDela()
+        Dim Servicos As New ServicosDoQuarto(Base("INSERT INTO tb011Servicos (Numeracao, CodigoCategoriaServico, CodigoServico, Designacao) VALUES (2, 'CAT1', 'S2', 'Lavagem');"))
+        Assert.Equal({"Alojamento"}, Servicos.LISTAR_TODOS_NOMES_DO_SERVICOS_DESTA_CATEGORIA("HT"))
+        Assert.Equal(2, Servicos.LISTAR_TODOS_NOMES_DO_SERVICOS_DESTA_CATEGORIA("Todos").Count)
+    End Sub
 End Class

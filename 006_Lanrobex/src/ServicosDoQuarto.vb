@@ -510,13 +510,14 @@ Public Class ServicosDoQuarto
         Conexao_Com_Banco_De_Dados.Open()
         Filtrar = ""
         ExistePedidoDeFiltro1 = UCase(IdcatQuarto50) <> "TODOS" And UCase(IdcatQuarto50) <> "TODAS"
-        If ExistePedidoDeFiltro1 = True Then Filtrar = " WHERE "
+        If ExistePedidoDeFiltro1 = True Then Filtrar = " WHERE CodigoCategoriaServico = ?"
 
-        ' Names come from tb011Servicos, one entry per row, in the order the database returns
-        ' them.
-        Comando_a_ser_executado.CommandText = "SELECT Designacao FROM tb011Servicos"
+        ' Names come from tb011Servicos, of the category asked or of all of them for "TODOS" or
+        ' "TODAS", one entry per row, in the order the database returns them.
+        Comando_a_ser_executado.CommandText = "SELECT Designacao FROM tb011Servicos" & Filtrar
         Comando_a_ser_executado.CommandType = CommandType.Text
         Comando_a_ser_executado.Connection = Conexao_Com_Banco_De_Dados
+        If ExistePedidoDeFiltro1 = True Then Comando_a_ser_executado.Parameters.AddWithValue("?", If(IdcatQuarto50, ""))
         Ligacao_com_Bando_de_dados = Comando_a_ser_executado.ExecuteReader()
         Nomes = New List(Of String)
         While (Ligacao_com_Bando_de_dados.Read())
