@@ -465,4 +465,10 @@ Public Class LanrobexTests
         Assert.Equal({"Alojamento"}, Servicos.LISTAR_TODOS_NOMES_DO_SERVICOS_DESTA_CATEGORIA("HT"))
         Assert.Equal(2, Servicos.LISTAR_TODOS_NOMES_DO_SERVICOS_DESTA_CATEGORIA("Todos").Count)
     End Sub
+
+    ' A day with no diary row yet has its shift closed.
+    <Fact>
+    Public Sub DiaSemDiarioTemOTurnoFechado()
+        Assert.False(New Turnos(Base(), New Date(2091, 1, 2)).Turno01)
+    End Sub
 End Class

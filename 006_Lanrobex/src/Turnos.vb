@@ -8,7 +8,7 @@ Public Class Turnos
     Private Property String_de_conexao_local80 As String
     ''' <summary>
     ''' Loads shift one's status for the given day from tb05Diario. If there is no row for that
-    ''' date, Read returns False and the Get calls throw.
+    ''' date, the shift stays closed and both user names stay Nothing.
     ''' </summary>
     Sub New(ByVal String_de_conexao_local50 As String, ByVal Data50 As Date)
         Me.String_de_conexao_local80 = String_de_conexao_local50
@@ -31,12 +31,13 @@ Public Class Turnos
         Comando.CommandType = System.Data.CommandType.Text
         Comando.Connection = Conexao
         Using Leitor As OleDbDataReader = Comando.ExecuteReader()
-        Leitor.Read()
+        If Leitor.Read() Then
         Me.Turno01 = Leitor.GetBoolean(0)
         Me.User_Abre_Turno_1 = Leitor.GetString(1)
         ' The closing user may be NULL while the shift is still open, so NULL maps to an empty
         ' string. The opening user has no such check.
         Me.User_Fecha_Turno_1 = If(Leitor.IsDBNull(2), String.Empty, Leitor.GetString(2))
+        End If
         End Using
         Finally
         Conexao.Close()
