@@ -350,4 +350,13 @@ Public Class PelvoBexClassesTests
         Assert.Equal(2, Estrutura.QUANTOS_REGISTOS_TEM_ESTA_TABELA(Principal, "tb12Bancos", "CodigoDoBanco"))
     End Sub
 
+    ' A client's movement is stored under its new code; one that cannot be stored (a blank amount)
+    ' gives an empty code, which is what its callers take as the failure.
+    <Fact>
+    Public Sub MovimentoDoClienteQueFalhaNaoDevolveCodigo()
+        Dim Movimentos As New Lanrobex.MovimentoDoCliente(Base(""), "Cliente")
+        Assert.StartsWith("MOV", Movimentos.ADICIONAR8888("CL1", "Cliente", "Venda", "FT", "FT 2026A/1", "1000", 0, "admin", True))
+        Assert.Equal("", Movimentos.ADICIONAR8888("CL1", "Cliente", "Venda", "FT", "FT 2026A/2", "", 0, "admin", True))
+    End Sub
+
 End Class

@@ -98,7 +98,7 @@ Public Class MovimentoDoCliente
 
     ''' <summary>
     ''' Inserts one movement and returns its code, "MOV" followed by the new Numeracao converted
-    ''' with length 6. Any exception is caught and "0" is returned instead. RelevanciaFiscal50 is
+    ''' with length 6. Any exception is caught and "" is returned instead. RelevanciaFiscal50 is
     ''' written to EsteRegistoEhFiscal.
     ''' </summary>
     Public Function ADICIONAR8888(ByVal CIdCli50 As String,
@@ -179,7 +179,7 @@ Public Class MovimentoDoCliente
             Comando50.Parameters.AddWithValue("@TipoEntidade", If(NomeEntidade50, ""))
             Comando50.Parameters.AddWithValue("@TipoMovimento", If(TipoMov50, ""))
             Comando50.Parameters.AddWithValue("@CodigoTipoDocumento", If(IdTipoDoc50, ""))
-            ' CDbl throws on a non-numeric string, which ends in the "0" return.
+            ' CDbl throws on a non-numeric string, which ends in the "" return.
             Comando50.Parameters.AddWithValue("@ValorMovimento", CDbl(ValoMovimento50))
             Comando50.Parameters.AddWithValue("@NomeDeUsuario", If(Username50, ""))
             Comando50.Parameters.AddWithValue("@CodigoDoDocumento", If(CodigoDocumentoAGT50, ""))
@@ -191,7 +191,7 @@ Public Class MovimentoDoCliente
             Return Codigo_dO_Movimento50
 
         Catch ex As Exception
-            Return "0"
+            Return ""
         End Try
 
     End Function
