@@ -227,4 +227,20 @@ Public Class PelvoBexScreensTests
         Assert.False(Categorias.EXISTE_JA_UMA_CATEGORIA_ALEM_DESTA("Cliente", "CATX", "Particulares"))
     End Sub
 
+    ' G. PATRIMONIAL > Construção civil (frmMenuSoCOnstrucao114): the panel that a menu button takes
+    ' out of the room is released, so switching back and forth holds no more than the one shown.
+    <Fact>
+    Public Sub MenuDaConstrucaoLibertaOPainelQueSai()
+        VendaOutrasTests.NaSessao(
+            Sub(St)
+                Using Menu As New PelvoBex.frmMenuSoCOnstrucao114
+                    Menu.Show()
+                    Dim Projectos As Control = Menu.contentorSala.Controls(0)
+                    Menu.botaoContasAReceber.PerformClick()
+                    Assert.True(Projectos.IsDisposed)
+                    Assert.IsType(Of PelvoBex.Fz02MenuClientesKilapieiros)(Menu.contentorSala.Controls.Cast(Of Control)().Single())
+                End Using
+            End Sub)
+    End Sub
+
 End Class

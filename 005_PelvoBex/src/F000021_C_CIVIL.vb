@@ -41,7 +41,7 @@ Public Class F000021_C_CIVIL
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' The container is cleared first, so only one menu is shown at a time. The new menu fills
         ' it through Dock Fill.
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR(contentorSala)
 
         Dim y As New Fz013MenuPSUniversal
         y.Dock = DockStyle.Fill
@@ -61,7 +61,7 @@ Public Class F000021_C_CIVIL
         Call Lanrobex.Aplicacao.INICIALIZAR_A_CONEXAO21()
         '//cria uma caixa-geral  para as vendas efectuadas
         Call INICIALIZAR_VALORES_DA_EMPRESA_ACTUAL()
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR(contentorSala)
 
         Dim y As New Fz013MenuPSMecanica
         y.Dock = DockStyle.Fill
@@ -183,7 +183,7 @@ Public Class F000021_C_CIVIL
         ff.ShowDialog()
     End Sub
     Private Sub Button25_Click(sender As Object, e As EventArgs) Handles Button25.Click
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR(contentorSala)
 
         Dim y As New Fz02MenuPaca
         y.Dock = DockStyle.Fill
@@ -209,7 +209,7 @@ Public Class F000021_C_CIVIL
         ff.ShowDialog()
     End Sub
     Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR(contentorSala)
 
         Dim y As New Fz02MenuServicos114
         y.Dock = DockStyle.Fill

@@ -26,7 +26,7 @@ Public Class F000021_C_CIVIL114
     Private Sub IR_PARA_CONTAS_A_RECEBER()
         ' Clearing first keeps contentorSala to a single Fill-docked child. Every panel switch
         ' follows this clear-then-add order.
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim Actualizados As New Fz02MenuClientesKilapieiros
         Actualizados.Dock = DockStyle.Fill
         contentorSala.Controls.Add(Actualizados)
@@ -65,7 +65,7 @@ Public Class F000021_C_CIVIL114
         Relatorio.ShowDialog()
     End Sub
     Private Sub Button25_Click(sender As System.Object, e As System.EventArgs) Handles Button25.Click
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim COnta As New Fz02MenuPaca
         COnta.Dock = DockStyle.Fill
         contentorSala.Controls.Add(COnta)
@@ -75,7 +75,7 @@ Public Class F000021_C_CIVIL114
     ''' The startup view, Button4 and Button5 use Fz02MenuServicos114.
     ''' </summary>
     Private Sub ir_para_projectos()
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim proj As New Fz02MenuServicos114
         proj.Dock = DockStyle.Fill
         contentorSala.Controls.Add(proj)
@@ -93,7 +93,7 @@ Public Class F000021_C_CIVIL114
     End Sub
 
     Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR(contentorSala)
         Dim proj As New Fz02MenuServicos114
         proj.Dock = DockStyle.Fill
         contentorSala.Controls.Add(proj)
@@ -103,14 +103,14 @@ Public Class F000021_C_CIVIL114
         Dim Areas As String = UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS_de_PS.Area_de_Actuacao)
 
         Dim Serviçoso As New Fz013MenuPSUniversal
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR(contentorSala)
         Serviçoso.Dock = DockStyle.Fill
         contentorSala.Controls.Add(Serviçoso)
     End Sub
     Private Sub IR_PARA_PRO_FORMA()
         Dim Areas As String = UCase(NAVEGANDO.NÓS_GOSTAMOS.DE_FACTURAS_de_PS.Area_de_Actuacao)
         Dim Proforma As New Fz013MenuPSUniversalPROF
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR(contentorSala)
         Proforma.Dock = DockStyle.Fill
         contentorSala.Controls.Add(Proforma)
     End Sub

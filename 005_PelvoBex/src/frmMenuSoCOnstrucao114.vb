@@ -6,7 +6,7 @@
 Public Class frmMenuSoCOnstrucao114
 
     Private Sub MOSTRAR(ByVal Ecra50 As Control)
-        contentorSala.Controls.Clear()
+        LIMPAR_CONTENTOR(contentorSala)
         Ecra50.Dock = DockStyle.Fill
         contentorSala.Controls.Add(Ecra50)
     End Sub
