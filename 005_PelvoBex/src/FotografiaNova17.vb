@@ -44,9 +44,9 @@ Public Class FotografiaNova17
     Public Shared Function BUSCAR_UMA_FOTO(ByVal String_de_Conexao50 As String, ByVal Nome_da_Tabela50 As String, ByVal Nome_Campo_Filtrador50 As String, ByVal Valo_do_Campo_Filtrador50 As String) As Image
         ' Any failure, such as no matching row or a null Fotografia, falls through to the default
         ' picture.
+        Dim Nova_conexao_com_Abertura As OleDb.OleDbConnection = Nothing
         Try
             Dim CMD80 As OleDb.OleDbCommand
-            Dim Nova_conexao_com_Abertura As OleDb.OleDbConnection
             Dim sql As String
             Dim dr As OleDb.OleDbDataReader
             Dim Bytedazaro As Byte()
@@ -81,6 +81,8 @@ Public Class FotografiaNova17
             BUSCAR_UMA_FOTO = foto
 
 
+        Finally
+            If Nova_conexao_com_Abertura IsNot Nothing Then Nova_conexao_com_Abertura.Close()
         End Try
     End Function
 
