@@ -243,4 +243,27 @@ Public Class PelvoBexScreensTests
             End Sub)
     End Sub
 
+    ' F02ProdutosPro17: a margin that is not yet a number (a lone comma, as when typing ",5") counts
+    ' as 0, so a cost typed then still prices the product instead of leaving the last prices.
+    <Fact>
+    Public Sub MargemQueNaoEhNumeroContaComoZeroNosPrecos()
+        Dim Gostos As Lanrobex.Preferencias = PelvoBex.NAVEGANDO.NÓS_GOSTAMOS, Cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Dim St As String = VendaFRTests.AbrirCaixa()
+            PelvoBex.NAVEGANDO.NÓS_GOSTAMOS.DE_ESTADO = New Lanrobex.ConstantesDoEstado(St).BUSCAR_TODAS_CONSTANTES()
+            Using Ecra As New PelvoBex.F02ProdutosPro17
+                Ecra.rodapeCodigoProduto.Text = "Novo"
+                Ecra.Show()
+                Ecra.textoPrecoDeCompra1.Text = "1000"
+                Ecra.textoTaxa.Text = "20"
+                Assert.Equal("1200", Ecra.rodapePrecoSemDescontoSemIva.Text)
+                Ecra.textoTaxa.Text = ","
+                Ecra.textoPrecoDeCompra1.Text = "2000"
+                Assert.Equal("2000", Ecra.rodapePrecoSemDescontoSemIva.Text)
+            End Using
+        Finally
+            VendaFRTests.FecharCaixa(Gostos, Cultura)
+        End Try
+    End Sub
+
 End Class

@@ -396,15 +396,17 @@ Partial Public Class F02ProdutosPro17
             End If
 
 
-            ' The margin has no IsNumeric guard, unlike price, tax and discount. An empty or
-            ' non-numeric margin makes CDbl throw, and the empty Catch then leaves every label and
-            ' footer value as it was. Only the tax-rate label's visibility is set here; its text
-            ' still comes from the product load.
+            ' Like price, tax and discount, an empty or non-numeric margin counts as 0, so the
+            ' labels and footer values below are still rewritten. Only the tax-rate label's
+            ' visibility is set here; its text still comes from the product load.
             legendataXaDoIva.Visible = True
 
             ''## obter a margem de lucro
-            MargemDeLucro = CDbl(rodapeMargemDeLucro.Text.Replace(".", ""))
-            MargemDeLucro = DEFINIR_PRECISAO_DECIMAL(MargemDeLucro, 4)
+            MargemDeLucro = 0
+            If IsNumeric(rodapeMargemDeLucro.Text) Then
+                MargemDeLucro = CDbl(rodapeMargemDeLucro.Text.Replace(".", ""))
+                MargemDeLucro = DEFINIR_PRECISAO_DECIMAL(MargemDeLucro, 4)
+            End If
 
             '## obter valorAcrescentado 
             ValorAcrescentado = DEFINIR_PRECISAO_DECIMAL(Preco_de_Compra * (MargemDeLucro / 100), 4)
