@@ -192,4 +192,25 @@ Public Class UniversalFormsTests
         Assert.False(ControladorDeData.ESTE_UTILIZADOR_NAO_RECUOU_A_DATA(Futuro))
     End Sub
 
+    ' Both category screens (levels 2 and 3) opened with an empty code, which their load takes for a
+    ' new category, add the category when saved.
+    <Fact>
+    Public Sub CategoriaComCodigoVazioEhAdicionada()
+        Dim St As String = Base("")
+        Using Menata As New MenataJuntoAoAnfitriao, N2 As New F02MicroCategoriaProdutoSoN2, N3 As New F02MicroCategoriaN3
+            N2.rodapeCodigoMicroCategoria.Text = ""
+            N2.rodapeStringDeConexao.Text = St
+            N3.rodapeCodigoMicroCategoria.Text = ""
+            N3.rodapeStringDeConexao.Text = St
+            For Each Par In {Tuple.Create(Of Form, String)(N2, "Bebidas"), Tuple.Create(Of Form, String)(N3, "Sumos")}
+                Par.Item1.Show()
+                DefinicoesPeloMenuTests.Controlo(Of TextBox)(Par.Item1, "textoDesignacao").Text = Par.Item2
+                SplitFormsTests.ClicarEFecharAviso(DefinicoesPeloMenuTests.Controlo(Of Button)(Par.Item1, "BunifuThinButton21"))
+            Next
+        End Using
+        Dim Categoria As New CategoriaProdutos22(St)
+        Assert.True(Categoria.JA_EXISTE_CATEGORIA_COM_ESTE_NOME("Novo", "Bebidas"))
+        Assert.True(Categoria.JA_EXISTE_CATEGORIA_COM_ESTE_NOME("Novo", "Sumos"))
+    End Sub
+
 End Class

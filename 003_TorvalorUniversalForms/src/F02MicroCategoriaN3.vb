@@ -44,7 +44,7 @@ Public Class F02MicroCategoriaN3
             If EXISTE_DUPLICIDADE = False Then
                 'Se a categoria já existe, ela será actualizaza.
                 'Caso contrário será feita uma nova inserção 
-                If rodapeCodigoMicroCategoria.Text <> "Novo" Then
+                If rodapeCodigoMicroCategoria.Text <> "Novo" And rodapeCodigoMicroCategoria.Text <> "" Then
                     Dim Categ As New CategoriaProdutos22(rodapeStringDeConexao.Text)
                     Dim Actualizou As Boolean = Categ.ACTUALIZAR(rodapeCodigoMicroCategoria.Text, textoDesignacao.Text, "Sem comentário", selectorEspiracao.Checked, COD_Super_Cat)
                     If Actualizou Then

@@ -34,9 +34,9 @@ Public Class F02MicroCategoriaProdutoSoN2
             destino_categoria = EXISTE_DUPLICIDADE() 'Recebe True ou False
 
             If destino_categoria = False Then
-                ' Any code other than "Novo" takes the update path, including the code loaded for
-                ' editing.
-                If Me.rodapeCodigoMicroCategoria.Text <> "Novo" Then 'se for diferente a string é porque já tem categorias
+                ' As on load, "Novo" and an empty code add a new category; any other code, such as
+                ' the one loaded for editing, takes the update path.
+                If ((Me.rodapeCodigoMicroCategoria.Text <> "Novo") And (Me.rodapeCodigoMicroCategoria.Text <> "")) Then 'se for diferente a string é porque já tem categorias
 
                     Dim objecto As New CategoriaProdutos22(Me.rodapeStringDeConexao.Text)
                     Dim estado As Boolean = Me.selectorEspiracao.Checked
