@@ -106,4 +106,14 @@ Public Class PreferenciasEAdministracaoTests
             End Sub)
     End Sub
 
+    ' A receipt registered for the tax authority (FrmReciboPagamento23, on confirming a receipt) takes
+    ' the next number of its own type and series, whatever numbers the other series hold.
+    <Fact>
+    Public Sub OsRecibosDeUmaSerieSeguemANumeracaoDaSerie()
+        Dim St As String = Base("INSERT INTO tb100Payments (Numeracao, CodigoDaSerie, CodigoTipoRecibo, CodigoPagamentoAGT) VALUES (1, 'B', 'RC', 'RC B/1');")
+        Dim Recibos As New Lanrobex.RecibosEmitidosAGT(St)
+        Dim Novo = Function() Recibos.ADICIONAR_DOCUMENTO1(Now.Year, "A", "", Now.Month, "", Now.Date, Now, "RC", "Recibo", "CLX1", 0, 100, "P", New Lanrobex.DetalheDetalhado(St), "admin", "admin", "AOA", 1)
+        Assert.Equal({"RC A/1", "RC A/2"}, {Novo(), Novo()})
+    End Sub
+
 End Class

@@ -213,9 +213,9 @@ Public Class RecibosEmitidosAGT
 
         Dim NUMERACAO_DO_RECIBO_DENTRO_DA_SERIE_ANUAL As Integer
         Dim Actual_Cabecalho_Entradas As New RecibosEmitidosAGT(Me.String_de_conexao_local80)
-        ' This is MAX(Numeracao) among rows of the same type and series, plus 1. The Numeracao
-        ' values are the table-wide ones. For example, if rows of that type and series hold
-        ' Numeracao 5 and 9, this returns 10.
+        ' This is the count of rows of the same type and series, plus 1, so the numbers run in
+        ' sequence within the series. For example, if two rows of that type and series exist,
+        ' this returns 3, whatever their table-wide Numeracao.
         NUMERACAO_DO_RECIBO_DENTRO_DA_SERIE_ANUAL = Actual_Cabecalho_Entradas.BUSCAR_NOVA_NUMERACAO(Id_Tipo50, Codigo_da_Serie50)
         Dim CodigoPagamentoAGT As String
         ' With type "RC", series "A" and series number 10, the code is "RC A/10". This is the
@@ -298,7 +298,7 @@ Public Class RecibosEmitidosAGT
     End Function
 
     ''' <summary>
-    ''' Returns the next series number for a document type and series.
+    ''' Returns the next series number for a document type and series: its receipts counted, plus 1.
     ''' </summary>
     Public Function BUSCAR_NOVA_NUMERACAO(Codigo_Tipo_Doc50 As String, Codigo_da_Serie50 As String) As Integer
         Dim Cn_sql As New System.Data.OleDb.OleDbConnection
@@ -308,7 +308,7 @@ Public Class RecibosEmitidosAGT
         Dim PrimeiraParte, PrimeiraParte50, Condicao, Sql As String
         PrimeiraParte50 = " WHERE CodigoTipoRecibo = ? and CodigoDaSerie = ?"
         Condicao = ""
-        PrimeiraParte = "SELECT MAX(Numeracao) FROM tb100Payments" & PrimeiraParte50 & ""
+        PrimeiraParte = "SELECT COUNT(*) FROM tb100Payments" & PrimeiraParte50 & ""
         Sql = PrimeiraParte & Condicao
         Cmd_sql.CommandText = Sql
         Cmd_sql.CommandType = CommandType.Text
@@ -320,8 +320,7 @@ Public Class RecibosEmitidosAGT
 
         Dim Numeracao101 As Integer
         Dta_sql.Read()
-        ' MAX over no matching rows returns NULL, and GetInt32 then throws. The catch turns this
-        ' into 0, so the first receipt of a type and series gets 1.
+        ' COUNT over no matching rows returns 0, so the first receipt of a type and series gets 1.
         Try
             Numeracao101 = Dta_sql.GetInt32(0)
         Catch ex As Exception
