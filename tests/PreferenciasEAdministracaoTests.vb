@@ -116,4 +116,13 @@ Public Class PreferenciasEAdministracaoTests
         Assert.Equal({"RC A/1", "RC A/2"}, {Novo(), Novo()})
     End Sub
 
+    ' The day's service totals add up that day's confirmed service sales only.
+    <Fact>
+    Public Sub OsTotaisDoDiaSomamAsPrestacoesDeServicoConfirmadas()
+        Dim St As String = Base("INSERT INTO tb011VendasServicos (CodigoVendaServico, ValorVenda, ValorCaixa, ValorBanco, ValorCliente, Desconto, Confirmada, DataRegistoDiario) VALUES " &
+                                "('Ps1', 100, 60, 40, 0, 5, 1, '2025-03-04 00:00:00'), ('Ps2', 50, 50, 0, 0, 0, 1, '2025-03-04 00:00:00'), ('Ps3', 70, 70, 0, 0, 0, 0, '2025-03-04 00:00:00'), ('Ps4', 90, 90, 0, 0, 0, 1, '2025-03-05 00:00:00');")
+        Dim Totais As New Lanrobex.PrestacaoDeServicoDoPeriodo(St, #3/4/2025#)
+        Assert.Equal({150.0, 110.0, 40.0, 5.0, 2.0}, {Totais.Valor_Total, Totais.Valor_Caixa, Totais.Valor_Banco, Totais.Valor_Desconto, CDbl(Totais.Numero_de_Vendas)})
+    End Sub
+
 End Class

@@ -20,7 +20,8 @@ Public Class PrestacaoDeServicoDoPeriodo
     ''' Totals the confirmed tb011VendasServicos rows dated Data50. With no rows, every total and
     ''' the count stay 0.
     ''' </summary>
-    Sub New(Data50 As Date)
+    Sub New(String_de_conexao_local50 As String, Data50 As Date)
+        Me.String_de_conexao_local80 = String_de_conexao_local50
         Dim selecao_local As String
         Dim Criterio_local As String
         Dim Comando_local50 As String
