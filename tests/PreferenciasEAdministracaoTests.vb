@@ -107,13 +107,15 @@ Public Class PreferenciasEAdministracaoTests
     End Sub
 
     ' A receipt registered for the tax authority (FrmReciboPagamento23, on confirming a receipt) takes
-    ' the next number of its own type and series, whatever numbers the other series hold.
+    ' the next number of its own type and series, whatever numbers the other series hold; annulling
+    ' the receipt (FACTURAS > Recibos > Anular, FrmVendaAnulador) by that number marks its record.
     <Fact>
     Public Sub OsRecibosDeUmaSerieSeguemANumeracaoDaSerie()
         Dim St As String = Base("INSERT INTO tb100Payments (Numeracao, CodigoDaSerie, CodigoTipoRecibo, CodigoPagamentoAGT) VALUES (1, 'B', 'RC', 'RC B/1');")
         Dim Recibos As New Lanrobex.RecibosEmitidosAGT(St)
         Dim Novo = Function() Recibos.ADICIONAR_DOCUMENTO1(Now.Year, "A", "", Now.Month, "", Now.Date, Now, "RC", "Recibo", "CLX1", 0, 100, "P", New Lanrobex.DetalheDetalhado(St), "admin", "admin", "AOA", 1)
         Assert.Equal({"RC A/1", "RC A/2"}, {Novo(), Novo()})
+        Assert.True(Recibos.ACTUALIZAR_E_ANULAR_RECIBO_NA_AGT("RC A/2", "Recibo em duplicado", "admin"))
     End Sub
 
     ' The day's service totals add up that day's confirmed service sales only.

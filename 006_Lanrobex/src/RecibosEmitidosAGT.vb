@@ -384,8 +384,7 @@ Public Class RecibosEmitidosAGT
         Cabecalho_Entradas_ITENS = "LinhasDoDocumento = ?"
 
         Dim Sql As String
-        ' This row is matched on CodigoPagamentoAGT, the series code. Annulment matches on
-        ' CodigoPagamento instead.
+        ' This row is matched on CodigoPagamentoAGT, the series code, as annulment matches it.
         Sql = "UPDATE tb100Payments SET " & Cabecalho_Entradas_ITENS & " WHERE CodigoPagamentoAGT = ?"
         Cmd_sql.CommandText = Sql
         Cmd_sql.CommandType = CommandType.Text
@@ -429,14 +428,14 @@ Public Class RecibosEmitidosAGT
         Dim ENTRADA_DO_DOCUMENTO As String = "EstadoDoDocumento = ?, EstadoDoRecibo = 'A'"
 
         Dim Sql As String
-        ' The row is matched on the internal code CodigoPagamento. EstadoDoRecibo is set to 'A' in
-        ' the same statement as the status text.
-        Sql = "UPDATE tb100Payments SET " & ENTRADA_DO_DOCUMENTO & " WHERE CodigoPagamento = ?"
+        ' The row is matched on the series code CodigoPagamentoAGT, which the receipt keeps as its
+        ' AGT code. EstadoDoRecibo is set to 'A' in the same statement as the status text.
+        Sql = "UPDATE tb100Payments SET " & ENTRADA_DO_DOCUMENTO & " WHERE CodigoPagamentoAGT = ?"
         Cmd_sql.CommandText = Sql
         Cmd_sql.CommandType = CommandType.Text
         Cmd_sql.Connection = Cn_sql
         Cmd_sql.Parameters.AddWithValue("@EstadoDoDocumento", Situacao_do_documento & "")
-        Cmd_sql.Parameters.AddWithValue("@CodigoPagamento", Codigo_Documento50 & "")
+        Cmd_sql.Parameters.AddWithValue("@CodigoPagamentoAGT", Codigo_Documento50 & "")
         Dim Dta_sql As System.Data.OleDb.OleDbDataReader
         Dta_sql = Cmd_sql.ExecuteReader
         Dim ver As Integer
