@@ -86,4 +86,14 @@ Public Class LanrobexMembrosTests
         Assert.Equal({7000.0, 9000.0}, {Turnos.BUSCAR_CAIXA_POR_CODIGO_CAIXA_INDIVIDUAL(Primeiro).ValorFinal, Turnos.BUSCAR_CAIXA_POR_CODIGO_CAIXA_INDIVIDUAL(Segundo).ValorFinal})
     End Sub
 
+    ' Membro30: a page's signatures list its employees not excluded, by name, each with its code and
+    ' name, and one employee's signature on a page is his.
+    <Fact>
+    Public Sub AssinaturasDaPaginaListamOsFuncionarios()
+        Dim Livro As New Lanrobex.Membro30(Base("INSERT INTO tb02Funcionarios (Numeracao, CodigoFuncionario, Nome, Excluido) VALUES (1, 'F1', 'Rui', 0), (2, 'F2', 'Ana', 0), (3, 'F3', 'Zita', 1);" &
+            "INSERT INTO tb02AssinaturaFuncionarios (CodigoPaginaLivro, CodigoFuncionario, Assinatura, DataRegisto) VALUES ('P1', 'F1', 'Presente', '2026-03-02 00:00:00'), ('P1', 'F2', 'Faltoso', '2026-03-02 00:00:00'), ('P1', 'F3', 'Presente', '2026-03-02 00:00:00');"))
+        Assert.Equal({"F2 Ana", "F1 Rui"}, Livro.LISTAR_FUNCIONARIOS_COM_ASSINTURA_NESTA_PAGINA("P1").Select(Function(F) F.CodigoFuncionario & " " & F.NomeFuncionario))
+        Assert.Equal("Rui", Livro.BUSCAR_ASSINATURA_DE_UM_FUNCIONÁRIO("P1", "F1").NomeFuncionario)
+    End Sub
+
 End Class

@@ -381,6 +381,10 @@ Public Class Membro30
         While objReader.Read()
             Dim objFI As New FuncionarioProcessados30(Me.String_de_conexao_local80)
             k = k + 1
+            ' Of the signature's columns, the payroll member holds the employee's code and name.
+            objFI.CodigoFuncionario = objReader(0)
+            objFI.NomeFuncionario = objReader(10)
+            Lista_de_todos_Funcionarios5.Add(objFI)
         End While
         objLigacao.Close()
 
@@ -420,6 +424,8 @@ Public Class Membro30
         objReader.Read()
         Dim objFI As New FuncionarioProcessados30(Me.String_de_conexao_local80)
         k = k + 1
+        objFI.CodigoFuncionario = objReader(0)
+        objFI.NomeFuncionario = objReader(10)
 
         objLigacao.Close()
 
