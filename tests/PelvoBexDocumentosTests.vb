@@ -97,13 +97,15 @@ Public Class PelvoBexDocumentosTests
         Assert.Equal("FT", New Lanrobex.NotaDeCobrancaDetalhe(St).LISTAR_ITENS(Codigo, 100).Single().CodigoTipoDocumento)
     End Sub
 
-    ' F02RelatorioMapaDeNC: a credit note of today is in today's map, with its document and value.
+    ' F02RelatorioMapaDeNC: a credit note of today is in today's map, with its document type, document
+    ' and value.
     <Fact>
     Public Sub NotaDeCreditoNoMapaDoDia()
         Dim Notas As New Lanrobex.NotaDecredito(Base(""))
         Dim Codigo As String = Notas.ADICIONAR_VENDA_INICIALIZADA("CX1", "Venda", "FT 2026/3", 4500, Now, Now.Year, "admin")
         Dim Nota = Notas.LISTAR_VENDAS(Now.Date, Now.Date, 100).Single()
         Assert.Equal(Codigo, Nota.CodigoRecibo)
+        Assert.Equal("NC", Nota.CodigoTipoDocumento)
         Assert.Equal("FT 2026/3", Nota.CodigoDocOrigem)
         Assert.Equal(4500.0, Nota.Valor)
         Assert.Empty(Notas.LISTAR_VENDAS(Now.Date.AddDays(-9), Now.Date.AddDays(-1), 100))

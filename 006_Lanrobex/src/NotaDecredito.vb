@@ -133,7 +133,7 @@ Public Class NotaDecredito
         Uid_seleccionado80 = Torvalor.Buscas.BUSCAR_NOVA_NUMERACAO(String_de_conexao_local80, "tb100NotaDeCredito", "Numeracao")
         ' The code is "00" followed by the number; for example, 17 gives "0017".
         Num_fact_org80 = "00" & Uid_seleccionado80
-        Numero_da_factura_final80 = "ND"
+        Numero_da_factura_final80 = "NC"
         Dim MENATALigacao80 As New System.Data.OleDb.OleDbConnection
         Dim MENATAcmd80 As New System.Data.OleDb.OleDbCommand
         MENATALigacao80.ConnectionString = String_de_conexao_local80
