@@ -60,8 +60,9 @@ Public Class PreferenciasEAdministracaoTests
             End Sub)
     End Sub
 
-    ' ADMINISTRAÇÃO > Orçamentos mensais (Fz02MenuOrcamento99): two months' budgets add up in the
-    ' legends' planned revenue and expenses, and Editar opens a budget still open in its form.
+    ' ADMINISTRAÇÃO > Orçamentos mensais (Fz02MenuOrcamento99): a month lists its own budget alone; on
+    ' "Todos", two months' budgets add up in the legends' planned revenue and expenses, and Editar
+    ' opens a budget still open in its form.
     <Fact>
     Public Sub OsOrcamentosSomamOsPrevistosEAbremParaEditar()
         VendaOutrasTests.NaSessao(
@@ -73,6 +74,9 @@ Public Class PreferenciasEAdministracaoTests
                 Using Janela As New Windows.Forms.Form, Painel As New PelvoBex.Fz02MenuOrcamento99
                     Janela.Controls.Add(Painel)
                     Janela.Show()
+                    Painel.comboMes.SelectedItem = "Fevereiro"
+                    Assert.Equal({"500"}, Painel.tabelaProdutos.Rows.Cast(Of Windows.Forms.DataGridViewRow).Select(Function(L) CStr(L.Cells(5).Value)))
+                    Painel.comboMes.SelectedItem = "Todos"
                     Assert.Equal({Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(1500.0, True, "AOA", 4), Torvalor.Converter.COLOCAR_NO_FORMATO_CLIENTE(1100.0, True, "AOA", 4)},
                                  {Painel.legendaReceitas.Text, Painel.legendaDespesas.Text})
                     Painel.tabelaProdutos.Rows(0).Selected = True

@@ -110,18 +110,14 @@ Public Class OrcamentoMensal99
 
     Public Function LISTAR_TODOS_GASTOS(ByVal Operacao50 As String, ByVal Ano50 As Integer, ByVal Mes50 As Integer) As List(Of OrcamentoMensal99)
 
-        Dim SufixoL1 As String = ""
-        If Operacao50 <> "Todas" And Operacao50 <> "Todos" Then
-            SufixoL1 = " AND G.Operacao = '" & Operacao50 & "'"
-        End If
-
-
-        Dim FraseDoMesL1 As String = "(G.AnoEconomico = " & Ano50 & " AND G.CodigoMes = " & Mes50 & ")"
+        ' A budget holds both its receipts and its expenses and the table has no Operacao column,
+        ' so Operacao50 narrows nothing: the year, the month and Excluido do.
+        Dim FraseDoMesL1 As String = "(G.AnoFiscal = " & Ano50 & " AND G.CodigoMes = " & Mes50 & ")"
         If Mes50 = 0 Then
-            FraseDoMesL1 = "G.AnoEconomico = " & Ano50 & ""
+            FraseDoMesL1 = "G.AnoFiscal = " & Ano50 & ""
         End If 'Se tiver zero eh porque quer mostrar tudo no ano, senao filtra pelo mes especifico
 
-        Dim SufixoAgl As String = " AND " & FraseDoMesL1 & SufixoL1
+        Dim SufixoAgl As String = " AND " & FraseDoMesL1
 
         Dim ConexaoBaseL10 As New OleDbConnection
         Dim ComandoL10 As New OleDbCommand
@@ -129,7 +125,6 @@ Public Class OrcamentoMensal99
         ConexaoBaseL10.Open()
         Dim ListaDeCamposAmostrar As String = "G.CodigoOrcamento"
         Dim FrasePt1 As String = " WHERE G.Excluido = False" & SufixoAgl & ""
-        FrasePt1 = ""
         Dim ComandoDeBuscaL10 As String = "SELECT " & ListaDeCamposAmostrar & " FROM tb08orcamentosMensais as G" & FrasePt1 & ""
 
         ComandoL10.CommandText = ComandoDeBuscaL10
