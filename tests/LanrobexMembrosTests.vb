@@ -96,4 +96,12 @@ Public Class LanrobexMembrosTests
         Assert.Equal("Rui", Livro.BUSCAR_ASSINATURA_DE_UM_FUNCIONÁRIO("P1", "F1").NomeFuncionario)
     End Sub
 
+    ' PreGastos: whether a proposed expense was carried out is read from that expense, not from
+    ' another of its category.
+    <Fact>
+    Public Sub PreGastoEfectivadoEhODoProprioCodigo()
+        Dim PreGastos As New Lanrobex.PreGastos(Base("INSERT INTO tb08PreGastos (Numeracao, CodigoGasto, CodigoCategoriaGasto, Efectivado) VALUES (1, 'PG1', 'CG91', 0), (2, 'PG2', 'CG91', 1);"))
+        Assert.Equal({False, True}, {PreGastos.ESTE_CUSTO_PROPOSTO_FOI_EFECTIVADO("PG1"), PreGastos.ESTE_CUSTO_PROPOSTO_FOI_EFECTIVADO("PG2")})
+    End Sub
+
 End Class

@@ -404,15 +404,13 @@ Public Class PreGastos
         Coneccao_com_tabela.ConnectionString = String_de_conexao_local80
         Coneccao_com_tabela.Open()
 
-        ' The argument is compared with CodigoCategoriaGasto, so the first row of that category
-        ' answers.
-        Dim FILTRO As String = " WHERE CodigoCategoriaGasto = ?"
+        Dim FILTRO As String = " WHERE CodigoGasto = ?"
 
 
         '' Colunas a mostrar
         Dim Comando_como_string As String = "SELECT Efectivado FROM tb08PreGastos" & FILTRO & ""
         Comando_banco_de_dados.CommandText = Comando_como_string
-        Comando_banco_de_dados.Parameters.AddWithValue("@CodigoCategoriaGasto", If(CodigoCompra50, ""))
+        Comando_banco_de_dados.Parameters.AddWithValue("@CodigoGasto", If(CodigoCompra50, ""))
 
         '' Estabelecer que os nossos comando vai procurar dados
         Comando_banco_de_dados.CommandType = CommandType.Text
